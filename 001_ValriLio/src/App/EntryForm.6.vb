@@ -1,0 +1,6 @@
+Namespace App
+Partial Public Class EntryForm
+    Inherits Form
+
+End Class
+End Namespace

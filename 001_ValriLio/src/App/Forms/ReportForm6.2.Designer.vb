@@ -1,0 +1,7 @@
+Namespace App.Forms
+Partial Class ReportForm6
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents HelpBox As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+End Class
+End Namespace

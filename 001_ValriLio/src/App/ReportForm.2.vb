@@ -1,0 +1,6 @@
+Namespace App
+Partial Public Class ReportForm
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

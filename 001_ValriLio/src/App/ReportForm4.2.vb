@@ -1,0 +1,89 @@
+Namespace App
+Partial Public Class ReportForm4
+    Inherits Form
+
+    Public Function ImportRow(ByVal record As Object, Optional rows As ArrayList = Nothing) As Integer
+        Dim newId As Integer = 0
+        Try
+
+            Dim firstId As Integer
+            Dim secondId As Integer
+
+            Dim firstName As String = Localization.StringTable.EmptyText
+            Dim secondName As String = Localization.StringTable.EmptyText
+
+            Dim kind As Integer = 0
+            Dim kindText As String = Localization.StringTable.GetText3499
+            Me.LookupRow(record(ColumnKeyQ), rows, kind, kindText)
+            kind -= 1
+
+            If record(ColumnKeyC) <> Localization.StringTable.EmptyText And (kind = 0 Or kind = 3) Then
+                kind = 1
+                kindText = Localization.StringTable.DecodedText3239
+            End If
+
+            If Me.CurrentMode = Localization.StringTable.CachedText1437 Or Me.CurrentMode = Localization.StringTable.CachedText6210 Then
+                firstName = Localization.StringTable.ModeTextA
+                secondName = Localization.StringTable.ModeTextB
+            ElseIf Me.CurrentMode = Localization.StringTable.CachedString700 Or Me.CurrentMode = Localization.StringTable.StringEntry10868 Then
+                firstName = Localization.StringTable.ModeTextC
+                secondName = Localization.StringTable.ModeTextD
+            End If
+
+            firstId = Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.DbSession.connectionString, Localization.StringTable.QueryPrefix & firstName & Localization.StringTable.GetString1059, True)
+            secondId = Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.DbSession.connectionString, Localization.StringTable.QueryPrefix & secondName & Localization.StringTable.GetString1059, True)
+
+            newId = Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder.connectionString, Localization.StringTable.LazyString2009, -1)
+
+            Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder.connectionString, Localization.StringTable.StringEntry10941 & newId & Localization.StringTable.GetString1160 & record(ColumnKeyB) & Localization.StringTable.GetString1129, False, True, Localization.StringTable.GetString1077 & newId)
+
+            Dim sql As String = Localization.StringTable.StringEntry10942
+
+            sql += Localization.StringTable.StringEntry10943 & IIf(Me.CurrentMode = Localization.StringTable.CachedText1437 _
+                    Or Me.CurrentMode = Localization.StringTable.CachedText6210, Forms.BalanceTools.Choice38, Forms.BalanceTools.Choice29) & Localization.StringTable.StringEntry10944 & IIf(Me.CurrentMode = Localization.StringTable.CachedText1437 _
+                    Or Me.CurrentMode = Localization.StringTable.CachedText6210, Localization.StringTable.GetString847, Localization.StringTable.GetString838) & Localization.StringTable.GetString1059
+
+            sql += Localization.StringTable.StringEntry10763 & record(ColumnKeyC) & Localization.StringTable.StringEntry10945 & record(ColumnKeyD) & Localization.StringTable.Fragment1 & record(ColumnKeyE) & Localization.StringTable.Fragment2 & record(ColumnKeyP) & Localization.StringTable.GetString1059
+
+            sql += Localization.StringTable.LazyString2237 & firstId & Localization.StringTable.LazyString2238 & secondId & Localization.StringTable.LazyString2261 & firstName & Localization.StringTable.LazyString2262 & secondName & Localization.StringTable.GetString1059
+
+            sql += Localization.StringTable.StringEntry10946 & record(ColumnKeyF) & Localization.StringTable.Fragment3 & record(ColumnKeyG) & Localization.StringTable.GetString1059
+
+            sql += Localization.StringTable.LazyString2240 & record(ColumnKeyH) & Localization.StringTable.Fragment4 & record(ColumnKeyI) & Localization.StringTable.GetCachedString9288 & record(ColumnKeyJ) & Localization.StringTable.Fragment5 & record(ColumnKeyK) & Localization.StringTable.GetString1059
+
+            sql += Localization.StringTable.LazyString2241 & record(ColumnKeyL) & Localization.StringTable.LazyString2243 & record(ColumnKeyM) & Localization.StringTable.GetString1059
+
+            sql += Localization.StringTable.LazyString2235 & record(ColumnKeyN) & Localization.StringTable.LazyString2285 & record(ColumnKeyO) & Localization.StringTable.StringEntry10947
+
+            sql += Localization.StringTable.StringEntry10948 & kindText & Localization.StringTable.StringEntry10765 & kind
+
+            sql += Localization.StringTable.GetString1121 & newId
+
+            Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder.connectionString, sql, True, True, Localization.StringTable.EmptyText)
+
+            If Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.LazyString2221 & newId, True) = 0 Then
+
+                Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.LazyString2222 & newId & Localization.StringTable.QuerySuffix, False, True, Localization.StringTable.GetString1077 & newId)
+
+                Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.StringEntry10949 & record(ColumnKeyB) & Localization.StringTable.StringEntry10950 & IIf(Me.CurrentMode = Localization.StringTable.CachedText1437 _
+                 Or Me.CurrentMode = Localization.StringTable.CachedText6210, Localization.StringTable.GetString847, Localization.StringTable.GetString838) & Localization.StringTable.LazyString2233 & IIf(Me.CurrentMode = Localization.StringTable.CachedText1437 _
+                 Or Me.CurrentMode = Localization.StringTable.CachedText6210, Forms.BalanceTools.Choice38, Forms.BalanceTools.Choice29) & Localization.StringTable.StringEntry10763 & record(ColumnKeyC) & Localization.StringTable.StringEntry10764 & kindText & Localization.StringTable.StringEntry10765 & kind & Localization.StringTable.StringEntry10951 & record(ColumnKeyH) & Localization.StringTable.StringEntry10952 & record(ColumnKeyI) & Localization.StringTable.StringEntry10759 & firstName & Localization.StringTable.StringEntry10760 & secondName & Localization.StringTable.StringEntry10761 & firstId & Localization.StringTable.StringEntry10762 & secondId & Localization.StringTable.GetString1046 & newId, True, True, Localization.StringTable.EmptyText)
+
+                Try
+                    If record(ColumnKeyR) <> 0 Then
+                        Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.StringEntry10953 & Forms.DataHelpers.RunCounter & Localization.StringTable.StringEntry10954 & record(ColumnKeyR) & Localization.StringTable.GetString1121 & newId, False, True, Localization.StringTable.EmptyText)
+                    End If
+                Catch
+                End Try
+
+            End If
+
+        Catch ex As Exception : MsgBox(Err.Description)
+        End Try
+
+        Return newId
+
+    End Function
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace DataEntry
+Partial Class DataEntryForm2
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Imports App.Forms
+Imports Localization
+
+Namespace Reports
+Module RecordLoader
+    ''' <summary>
+    ''' Data slots run from 1 to 15. LastColumn = 15 gives the array 16 elements, and index 0 is
+    ''' never read.
+    ''' </summary>
+    Public ReadOnly ColumnOne = 1, ColumnTwo = 2, ColumnThree = 3, ColumnFour = 4, ColumnFive = 5, ColumnSix = 6, ColumnSeven = 7, ColumnEight = 8, ColumnNine = 9, ColumnTen = 10, ColumnEleven = 11, ColumnTwelve = 12, ColumnThirteen = 13, ColumnFourteen = 14, ColumnFifteen = 15, LastColumn = 15
+    Public RowValues(LastColumn) As Object
+    ''' <summary>
+    ''' Loads the first row of the settings query into RowValues, then fills empty fields with
+    ''' defaults. Any exception ends the load silently.
+    ''' </summary>
+    Public Sub LoadRecord()
+        Try
+            ' Resizing on every call clears values from an earlier load, so a field missing now
+            ' cannot keep an old value.
+            ReDim RowValues(LastColumn)
+            ' Every slot starts as EmptyValue. The default checks below rely on this to spot
+            ' fields the record did not supply.
+            ReportHelpers.FillArrayRange(RowValues, StringTable.EmptyValue, 0)
+            DataHelpers.ConnectionHolder2.Command = New OleDb.OleDbCommand(StringTable.CachedStringAt19106, DataHelpers.ConnectionHolder2.connectionString)
+            DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader()
+            DataHelpers.ConnectionHolder2.Reader.Read()
+            If DataHelpers.ConnectionHolder2.Reader.HasRows = True Then
+                ' If one field fails to read, the fields after it keep EmptyValue and are then
+                ' given the defaults below.
+                Try
+                    RowValues(ColumnOne) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedString5445)
+                    RowValues(ColumnTwo) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19107)
+                    RowValues(ColumnThree) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19108)
+                    RowValues(ColumnFour) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19109)
+                    RowValues(ColumnFive) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19110)
+                    RowValues(ColumnSix) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19111)
+                    RowValues(ColumnSeven) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19112)
+                    RowValues(ColumnEight) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19113)
+                    RowValues(ColumnNine) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19114)
+                    RowValues(ColumnTen) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19115)
+                    RowValues(ColumnEleven) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19116)
+                    RowValues(ColumnTwelve) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19117)
+                    RowValues(ColumnThirteen) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19118)
+                    RowValues(ColumnFourteen) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19119)
+                    RowValues(ColumnFifteen) = DataHelpers.ConnectionHolder2.Reader(StringTable.CachedStringAt19120)
+                Catch : End Try
+            Else
+                RowValues(ColumnEight) = StringTable.EmptyValue
+            End If
+            ' The connection is closed before the defaults are applied, because they need no
+            ' database access.
+            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing) 'close db
+            ' ColumnFour and ColumnEight get no default here and stay EmptyValue when the record
+            ' leaves them empty. ColumnSix reuses ColumnTwo's default and ColumnSeven reuses
+            ' ColumnThree's.
+            If RowValues(ColumnOne) = StringTable.EmptyValue Then RowValues(ColumnOne) = StringTable.CachedStringAt19121
+            If RowValues(ColumnTwo) = StringTable.EmptyValue Then RowValues(ColumnTwo) = StringTable.CachedStringAt19122
+            If RowValues(ColumnThree) = StringTable.EmptyValue Then RowValues(ColumnThree) = StringTable.CachedStringAt19123
+            If RowValues(ColumnFive) = StringTable.EmptyValue Then RowValues(ColumnFive) = StringTable.CachedStringAt19124
+            If RowValues(ColumnSix) = StringTable.EmptyValue Then RowValues(ColumnSix) = StringTable.CachedStringAt19122
+            If RowValues(ColumnSeven) = StringTable.EmptyValue Then RowValues(ColumnSeven) = StringTable.CachedStringAt19123
+            ' This default is the number 1, not a string like the others.
+            If RowValues(ColumnNine) = StringTable.EmptyValue Then RowValues(ColumnNine) = 1
+            If RowValues(ColumnTen) = StringTable.EmptyValue Then RowValues(ColumnTen) = StringTable.GetString1018
+            If RowValues(ColumnEleven) = StringTable.EmptyValue Then RowValues(ColumnEleven) = StringTable.CachedStringAt19125
+            If RowValues(ColumnTwelve) = StringTable.EmptyValue Then RowValues(ColumnTwelve) = StringTable.CachedStringAt19126
+            If RowValues(ColumnThirteen) = StringTable.EmptyValue Then RowValues(ColumnThirteen) = StringTable.CachedStringAt19127
+            If RowValues(ColumnFourteen) = StringTable.EmptyValue Then RowValues(ColumnFourteen) = StringTable.CachedStringAt19128
+            If RowValues(ColumnFifteen) = StringTable.EmptyValue Then RowValues(ColumnFifteen) = StringTable.CachedStringAt19129
+        Catch : End Try
+    End Sub
+End Module
+End Namespace

@@ -1,0 +1,74 @@
+Namespace ValriLio
+Partial Class CBook
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents PnlGrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnPrnt As System.Windows.Forms.Button
+    Friend WithEvents BtnQry As System.Windows.Forms.Button
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents DGrdLst As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnMod As System.Windows.Forms.Button
+    Friend WithEvents BtnRem As System.Windows.Forms.Button
+    Friend WithEvents BtnMBack As System.Windows.Forms.Button
+    Friend WithEvents PnlCashEntry As mySWTOOL.melraRel.MyPnlEntry
+    Friend WithEvents LblBANK As System.Windows.Forms.Label
+    Friend WithEvents LblDATE As System.Windows.Forms.Label
+    Friend WithEvents LblCHQNO As System.Windows.Forms.Label
+    Friend WithEvents TxtCHQNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPARTY As System.Windows.Forms.Label
+    Friend WithEvents LblAMOUNT As System.Windows.Forms.Label
+    Friend WithEvents TxtAMOUNT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblREMARK As System.Windows.Forms.Label
+    Friend WithEvents TxtREMARK As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtDate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblAccName As System.Windows.Forms.Label
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlButtons As System.Windows.Forms.Panel
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtCash As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblNewMod As System.Windows.Forms.Label
+    Friend WithEvents BtnPrintRec As System.Windows.Forms.Button
+    Friend WithEvents btnPayDetail As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents pnlPayType As System.Windows.Forms.Panel
+    Friend WithEvents txtEVATSrno As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtEOSrNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents rdEVatFull As System.Windows.Forms.RadioButton
+    Friend WithEvents rdEVatPopular As System.Windows.Forms.RadioButton
+    Friend WithEvents rdEVatLight As System.Windows.Forms.RadioButton
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents rdEOFull As System.Windows.Forms.RadioButton
+    Friend WithEvents rdEOPopular As System.Windows.Forms.RadioButton
+    Friend WithEvents rdEOLight As System.Windows.Forms.RadioButton
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtLANCountVAT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtPayRemark As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents lblPCity As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lblPArea As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents xlblName As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents xlblChqNo As System.Windows.Forms.Label
+    Friend WithEvents xlblDate As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents oPaymentType As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtDSCQty As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtLANCount As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents cmbServiceType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmbPayRcvdBy As System.Windows.Forms.ComboBox
+    Friend WithEvents chkDSC As CheckBox
+    Friend WithEvents SchkeInvest As CheckBox
+    Friend WithEvents SchkEasyVAT As CheckBox
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Namespace ValriLio
+Partial Class Company
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtVendorid As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtVendorNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents btnShoweWay As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnShowGST As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnShowTDS As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnShowIT As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtNickNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label72 As Label
+    Friend WithEvents ChkShowAll As CheckBox
+    Friend WithEvents Label73 As Label
+    Friend WithEvents TxtGroupName As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents cboNewCType As ComboBox
+    Friend WithEvents PnlGroupOpt As Panel
+    Friend WithEvents RdGroupCmp As RadioButton
+    Friend WithEvents RdDirCmpGrp As RadioButton
+    Friend WithEvents RdGroup As RadioButton
+    Friend WithEvents RdAll As RadioButton
+    Friend WithEvents RdDirCmp As RadioButton
+    Friend WithEvents BtnGrpBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnShoweInvoice As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtEIUSRPSWD As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label74 As Label
+    Friend WithEvents TxtEIUSRNM As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents btnShowAPI As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents txtAPIPassword As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label75 As Label
+    Friend WithEvents txtAPIUsrNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtUdymRegNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents lblUdynRegNo As Label
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents ChkShowClose As CheckBox
+    Friend WithEvents txtStartYr As ComboBox
+    Friend WithEvents txtCloseYr As ComboBox
+    Friend WithEvents Label76 As Label
+    Friend WithEvents Label77 As Label
+    Friend WithEvents DgSRNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgNAME As DataGridViewTextBoxColumn
+    Friend WithEvents DgPAGER As DataGridViewTextBoxColumn
+    Friend WithEvents DgCategoryStr As DataGridViewTextBoxColumn
+    Friend WithEvents DgGSTNo As DataGridViewTextBoxColumn
+    Friend WithEvents DgITSTATUS As DataGridViewTextBoxColumn
+    Friend WithEvents DgTypeStr As DataGridViewTextBoxColumn
+    Friend WithEvents DgPANO As DataGridViewTextBoxColumn
+    Friend WithEvents DgEmail As DataGridViewTextBoxColumn
+    Friend WithEvents DgADD1 As DataGridViewTextBoxColumn
+    Friend WithEvents DgADD2 As DataGridViewTextBoxColumn
+    Friend WithEvents DgAREA As DataGridViewTextBoxColumn
+    Friend WithEvents DgCITY As DataGridViewTextBoxColumn
+    Friend WithEvents DgPIN As DataGridViewTextBoxColumn
+    Friend WithEvents DgPHONE As DataGridViewTextBoxColumn
+    Friend WithEvents DgFAX As DataGridViewTextBoxColumn
+    Friend WithEvents DgTELEX As DataGridViewTextBoxColumn
+    Friend WithEvents DgSTDT As DataGridViewTextBoxColumn
+    Friend WithEvents DgSTNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgCSTDT As DataGridViewTextBoxColumn
+    Friend WithEvents DgCSTNO As DataGridViewTextBoxColumn
+    Friend WithEvents DDgSTDT As DataGridViewTextBoxColumn
+    Friend WithEvents DDgCSTDT As DataGridViewTextBoxColumn
+    Friend WithEvents DgITCA As DataGridViewTextBoxColumn
+    Friend WithEvents DgTAN As DataGridViewTextBoxColumn
+    Friend WithEvents DgSTCA As DataGridViewTextBoxColumn
+    Friend WithEvents DgCTYPE As DataGridViewTextBoxColumn
+    Friend WithEvents DgCategory As DataGridViewTextBoxColumn
+End Class
+End Namespace

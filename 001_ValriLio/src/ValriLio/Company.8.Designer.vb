@@ -1,0 +1,71 @@
+Namespace ValriLio
+Partial Class Company
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents DtProfR As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents TxtProfRNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents DtServTax As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents TxtServTaxNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents DtExcise As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents TxtExciseNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents LblEMAIL As System.Windows.Forms.Label
+    Friend WithEvents TxtEMAIL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents LblNewMod As System.Windows.Forms.Label
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents btnNewUser As System.Windows.Forms.Button
+    Friend WithEvents PnlPassword As System.Windows.Forms.Panel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents BtnPassOk As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnPassBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlPassConf As System.Windows.Forms.Panel
+    Friend WithEvents BtnFPass As System.Windows.Forms.Button
+    Friend WithEvents TxtPasswd As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents PnlPassEnt As System.Windows.Forms.Panel
+    Friend WithEvents ChkLock As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtPassAns As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents TxtPasswdEnt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPassEnt As System.Windows.Forms.Label
+    Friend WithEvents txtReEntPass As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents btnSetPasswd As System.Windows.Forms.Button
+    Friend WithEvents BtnRestore As System.Windows.Forms.Button
+    Friend WithEvents BtnBackup As System.Windows.Forms.Button
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents chkNRI As System.Windows.Forms.CheckBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents CboITS As System.Windows.Forms.ComboBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents DtGST As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents txtGSTNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents DtTAN As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents DtPAN As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents BtnAccSch As Button
+    Friend WithEvents TxtASFormat As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents btnShowPass As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnRectifyMaster As Button
+    Friend WithEvents btnSuggestion As Button
+    Friend WithEvents btnQuery As Button
+    Friend WithEvents btnRefFrnd As Button
+    Friend WithEvents Label45 As Label
+End Class
+End Namespace

@@ -1,0 +1,72 @@
+Namespace ValriLio
+Partial Class Company
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CboState As ComboBox
+    Friend WithEvents btnLANSetup As Button
+    Friend WithEvents btnLanUpdate As Button
+    Friend WithEvents lblCompo As Label
+    Friend WithEvents CboCStatus As ComboBox
+    Friend WithEvents btnGroup As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents TxtAddrHead As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlAddr As Panel
+    Friend WithEvents Label52 As Label
+    Friend WithEvents CboNState As ComboBox
+    Friend WithEvents BtnAddrBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtNAddHead As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label51 As Label
+    Friend WithEvents TxtNMob As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label50 As Label
+    Friend WithEvents TxtNFax As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label47 As Label
+    Friend WithEvents TxtNPh As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtNPin As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtNAdd2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtNAdd1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents CboNArea As ComboBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents CboNCt As ComboBox
+    Friend WithEvents Label54 As Label
+    Friend WithEvents Label55 As Label
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label59 As Label
+    Friend WithEvents Label58 As Label
+    Friend WithEvents BtnAdd2 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnAdd1 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlGType As Panel
+    Friend WithEvents RdGSTNA As RadioButton
+    Friend WithEvents Label60 As Label
+    Friend WithEvents RdRegular As RadioButton
+    Friend WithEvents RdComposite As RadioButton
+    Friend WithEvents Label61 As Label
+    Friend WithEvents TxtSupportEmail As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSaleEmail As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label63 As Label
+    Friend WithEvents TxtTiming As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label64 As Label
+    Friend WithEvents TxtSupportPhno As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label65 As Label
+    Friend WithEvents PnlPasswd As Panel
+    Friend WithEvents BtnBackPasswd As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label62 As Label
+    Friend WithEvents TxtEPass As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label66 As Label
+    Friend WithEvents TxtEUNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtGSTPass As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label67 As Label
+    Friend WithEvents TxtGSTUNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtTDSPass As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label68 As Label
+    Friend WithEvents TxtTdsUNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label69 As Label
+    Friend WithEvents Label70 As Label
+    Friend WithEvents TxtITPass As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label71 As Label
+    Friend WithEvents TxtITUNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnPasswd As mySWTOOL.melraRel.MyButton.StylishButton
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class FrmAutoEnt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PnlCashEntry As mySWTOOL.melraRel.MyPnlEntry
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents CboVoucType As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtParty As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtCash As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblAcc1 As System.Windows.Forms.Label
+    Friend WithEvents BtnBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DtDate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblCHQNO As System.Windows.Forms.Label
+    Friend WithEvents TxtCHQNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblAcc2 As System.Windows.Forms.Label
+    Friend WithEvents LblAMOUNT As System.Windows.Forms.Label
+    Friend WithEvents TxtAMOUNT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblREMARK As System.Windows.Forms.Label
+    Friend WithEvents TxtREMARK As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TxtFrom As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtEnd As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents CboType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TxtVariation As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents CboHoliday As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TxtRndOff As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblAccName As System.Windows.Forms.Label
+    Friend WithEvents PnlAtoInv As System.Windows.Forms.Panel
+    Friend WithEvents TxtAgentNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblAGENT As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents CboTaxes As System.Windows.Forms.ComboBox
+    Friend WithEvents PnlGoodsEnt As System.Windows.Forms.Panel
+    Friend WithEvents LblGSTRate As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents LblUnit As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents TxtGoodsNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblExpFormat As System.Windows.Forms.Label
+    Friend WithEvents CboExpFormat As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents CboInvType As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPplace As System.Windows.Forms.ComboBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents LblPGstNo As Label
+    Friend WithEvents LblBTYPE As Label
+    Friend WithEvents CboBTYPE As ComboBox
+    Friend WithEvents ChkPCash As CheckBox
+    Friend WithEvents PnlCash As Panel
+    Friend WithEvents Label60 As Label
+    Friend WithEvents Label59 As Label
+    Friend WithEvents TxtCGSTNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCParty As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlRecord As Panel
+    Friend WithEvents BtnSaveRec As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgRec As DataGridView
+    Friend WithEvents Label14 As Label
+    Friend WithEvents DgMark As DataGridViewCheckBoxColumn
+    Friend WithEvents DgDate As DataGridViewTextBoxColumn
+    Friend WithEvents DgAmt As DataGridViewTextBoxColumn
+    Friend WithEvents LblTODate As Label
+End Class
+End Namespace

@@ -1,0 +1,86 @@
+Namespace ValriLio
+Partial Class FrmReturnDet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAssGender As System.Windows.Forms.TextBox
+    Friend WithEvents txtAssAddr As System.Windows.Forms.TextBox
+    Friend WithEvents txtAssName As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents lbladddr As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents dtAssDOB As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents pnl_user_contact As System.Windows.Forms.Panel
+    Friend WithEvents txt_sec_emailid As System.Windows.Forms.TextBox
+    Friend WithEvents txt_sec_mobileno As System.Windows.Forms.TextBox
+    Friend WithEvents txt_email_id As System.Windows.Forms.TextBox
+    Friend WithEvents txt_mobile_no As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_sec_emailid As System.Windows.Forms.Label
+    Friend WithEvents lbl_sec_mobileno As System.Windows.Forms.Label
+    Friend WithEvents lbl_email As System.Windows.Forms.Label
+    Friend WithEvents lbl_mobile As System.Windows.Forms.Label
+    Friend WithEvents pnl_user_contact_step2 As System.Windows.Forms.Panel
+    Friend WithEvents btn_Cancel_pnlContact_step2 As System.Windows.Forms.Button
+    Friend WithEvents btn_Save_pnlContact_step2 As System.Windows.Forms.Button
+    Friend WithEvents txt_emailpin As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txt_mobilepin As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtcontactPan As System.Windows.Forms.TextBox
+    Friend WithEvents txtdesignation As System.Windows.Forms.TextBox
+    Friend WithEvents txtfirstName As System.Windows.Forms.TextBox
+    Friend WithEvents txtmiddleName As System.Windows.Forms.TextBox
+    Friend WithEvents txtSurname As System.Windows.Forms.TextBox
+    Friend WithEvents dtrodob As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents txtWStatus As System.Windows.Forms.TextBox
+    Friend WithEvents txtWemail As System.Windows.Forms.TextBox
+    Friend WithEvents txtWBld As System.Windows.Forms.TextBox
+    Friend WithEvents txtWWard As System.Windows.Forms.TextBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents txtWAC As System.Windows.Forms.TextBox
+    Friend WithEvents txtWRange As System.Windows.Forms.TextBox
+    Friend WithEvents txtWAoNo As System.Windows.Forms.TextBox
+    Friend WithEvents taxWAType As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents dgBankDet As System.Windows.Forms.DataGridView
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents cmb_country As System.Windows.Forms.ComboBox
+    Friend WithEvents txt_pincode As System.Windows.Forms.TextBox
+    Friend WithEvents txt_town As System.Windows.Forms.TextBox
+    Friend WithEvents txt_area As System.Windows.Forms.TextBox
+    Friend WithEvents txt_street As System.Windows.Forms.TextBox
+    Friend WithEvents txt_flatno As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_state As System.Windows.Forms.Label
+    Friend WithEvents lbl_town As System.Windows.Forms.Label
+    Friend WithEvents lbl_area As System.Windows.Forms.Label
+    Friend WithEvents lbl_street As System.Windows.Forms.Label
+    Friend WithEvents lbl_flat As System.Windows.Forms.Label
+    Friend WithEvents cmb_state As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_pincode As System.Windows.Forms.Label
+    Friend WithEvents lbl_country As System.Windows.Forms.Label
+    Friend WithEvents btnITRV As System.Windows.Forms.Button
+    Friend WithEvents btnITRForm As System.Windows.Forms.Button
+    Friend WithEvents lblRSd As System.Windows.Forms.Label
+    Friend WithEvents lblProfiled As System.Windows.Forms.Label
+    Friend WithEvents btnProfileData As System.Windows.Forms.Button
+    Friend WithEvents chkOptProfile As System.Windows.Forms.CheckBox
+
+End Class
+End Namespace

@@ -1,0 +1,72 @@
+Namespace ValriLio
+Partial Class GCPDet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtNVal As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtNTotProdV As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents DgDocDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DDgDocDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDOCNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTValue As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTCQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTCValue As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents lblCons1 As System.Windows.Forms.Label
+    Friend WithEvents lblPord1 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents TxtPFMRate As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPFMTot As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TxtPRate As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPTot As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DgPGNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPUnit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPRate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPTot As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPFMLINK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtTotPVal As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtDateCol As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents TxtCh3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCh3 As System.Windows.Forms.Label
+    Friend WithEvents LblCh2 As System.Windows.Forms.Label
+    Friend WithEvents TxtCh2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtMedBatch As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents btnEditGoods As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnAddGoods As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtGroup As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblGroup As System.Windows.Forms.Label
+    Friend WithEvents StylishButton1 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents StylishButton2 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlProdMargin As System.Windows.Forms.Panel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtPMargin As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPMTotAmt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlFormulaOthdet As System.Windows.Forms.Panel
+    Friend WithEvents ChkConLastRate As System.Windows.Forms.CheckBox
+    Friend WithEvents DgPC As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgNGoods As DataGridViewTextBoxColumn
+    Friend WithEvents DgNUnit As DataGridViewTextBoxColumn
+    Friend WithEvents DgNQTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgNRate As DataGridViewTextBoxColumn
+    Friend WithEvents DgNAmt As DataGridViewTextBoxColumn
+    Friend WithEvents DgNGid As DataGridViewTextBoxColumn
+    Friend WithEvents DgNMARGINRT As DataGridViewTextBoxColumn
+    Friend WithEvents DgNTOTVALM As DataGridViewTextBoxColumn
+    Friend WithEvents DgNCNRATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgNFMLINK As DataGridViewTextBoxColumn
+    Friend WithEvents DgNSrNo As DataGridViewTextBoxColumn
+    Friend WithEvents DgNQ1 As DataGridViewTextBoxColumn
+    Friend WithEvents DgNQ2 As DataGridViewTextBoxColumn
+    Friend WithEvents DgNQ3 As DataGridViewTextBoxColumn
+    Friend WithEvents DgNQ4 As DataGridViewTextBoxColumn
+End Class
+End Namespace

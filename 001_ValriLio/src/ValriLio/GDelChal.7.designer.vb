@@ -1,0 +1,69 @@
+Namespace ValriLio
+Partial Class GDelChal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblBILL As Label
+    Friend WithEvents TxtBILL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtDATE As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblDATE As Label
+    Friend WithEvents LblPARTY As Label
+    Friend WithEvents TxtPartyNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents TxtOrdNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtORDDATE As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label10 As Label
+    Friend WithEvents TxtAgentNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblAGENT As Label
+    Friend WithEvents DgMARK As DataGridViewCheckBoxColumn
+    Friend WithEvents DgDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DDgDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgCHNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgORDDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DDgORDDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgORDNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgBILL As DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTYNM As DataGridViewTextBoxColumn
+    Friend WithEvents DgPGSTNo As DataGridViewTextBoxColumn
+    Friend WithEvents DgTQTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgAMOUNT As DataGridViewTextBoxColumn
+    Friend WithEvents DgREMARK As DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTYCT As DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTYAREA As DataGridViewTextBoxColumn
+    Friend WithEvents DgSLINK As DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgSRNO As DataGridViewTextBoxColumn
+    Friend WithEvents Label11 As Label
+    Friend WithEvents btnAddParty As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnAddGoods As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnEditGoods As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnViewRem As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents txtGRemark As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label49 As Label
+    Friend WithEvents PnlViewRem As Panel
+    Friend WithEvents Label12 As Label
+    Friend WithEvents TxtGRemarkE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnRemBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label103 As Label
+    Friend WithEvents btnBookEdit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnBookAdd As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnEditParty As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtTradAcNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblTRADACC As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents txtFBook As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents PnlConDet As Panel
+    Friend WithEvents LblEMAIL As Label
+    Friend WithEvents TxtConEMAIL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtConGSTNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents TxtConNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents CboCONState As ComboBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents LblNAME As Label
+    Friend WithEvents BtnConBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents TxtCONADD1 As ComboBox
+    Friend WithEvents TxtCONAREA As ComboBox
+End Class
+End Namespace

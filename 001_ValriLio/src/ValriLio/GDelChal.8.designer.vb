@@ -1,0 +1,77 @@
+Namespace ValriLio
+Partial Class GDelChal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboCONcity As System.Windows.Forms.ComboBox
+    Friend WithEvents LblPIN As System.Windows.Forms.Label
+    Friend WithEvents TxtCONPIN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblADD1 As System.Windows.Forms.Label
+    Friend WithEvents txtCONbuildno As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCONADD2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblAREA As System.Windows.Forms.Label
+    Friend WithEvents LblCITY As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents BtnConsDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents ChkHalf As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkHalf2Copy As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtCh3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCh2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCh3 As System.Windows.Forms.Label
+    Friend WithEvents LblCh2 As System.Windows.Forms.Label
+    Friend WithEvents TxtMedBatch As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents DtDateCol As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents chkSameOfComp As System.Windows.Forms.CheckBox
+    Friend WithEvents PnlGOtherDet As System.Windows.Forms.Panel
+    Friend WithEvents BtnGOtherDetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DtGDate2 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents DtGDate1 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblGText8 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText8 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText7 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText7 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText6 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText6 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText5 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText5 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGDate2 As System.Windows.Forms.Label
+    Friend WithEvents LblGDate1 As System.Windows.Forms.Label
+    Friend WithEvents LblGNum4 As System.Windows.Forms.Label
+    Friend WithEvents TxtGNum4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum3 As System.Windows.Forms.Label
+    Friend WithEvents TxtGNum3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum2 As System.Windows.Forms.Label
+    Friend WithEvents TxtGNum2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum1 As System.Windows.Forms.Label
+    Friend WithEvents TxtGNum1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText4 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText3 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText2 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText1 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+    Friend WithEvents btnMoreDetail As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgGNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTOTAMT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGRem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCol1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCol2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBatchId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGNUMBER1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGNUMBER2 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace

@@ -1,0 +1,254 @@
+Imports System.ComponentModel
+Imports System.Data.SqlClient
+Imports Newtonsoft.Json
+Imports Newtonsoft.Json.Linq
+
+
+Namespace ValriLio
+Partial Public Class GGEXPORT
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Adds period totals into slots 1 to 5 of each array: taxable value, IGST, CGST, SGST and
+    ''' cess. Slot 0 is never touched. Values are added to what the caller passes in, so the arrays
+    ''' must be zeroed first and need at least six elements.
+    ''' </summary>
+    Private Sub GetCMP8Data(ByRef OutwardArr As Double(), ByRef InwardArr As Double())
+        Try
+            Dim wQRY As String = ""
+            Dim cmd As OleDb.OleDbCommand
+            Dim dr As OleDb.OleDbDataReader
+
+            Dim cmd1 As OleDb.OleDbCommand
+            Dim dr1 As OleDb.OleDbDataReader
+
+            ' Each table pass has its own Try. If one pass fails, it stops early, but the later
+            ' passes still run and the totals stay partial.
+            Try
+                wQRY = "ENTFLAG = 1 AND CNCLFLG <> 'Y'"
+                ' The bar's maximum is the count of rows matching the same filter as the reader
+                ' below. Val turns a non-numeric result into 0.
+                PrgBar.ProgressBar1.Maximum = Val(GetValue(structY.Con, "SELECT COUNT(SRNO) FROM GSALE WHERE " & wQRY, True))
+                PrgBar.ShowPrgsForm("PLEASE WAIT")
+                cmd = New OleDb.OleDbCommand("SELECT * FROM GSALE WHERE " & wQRY & " ORDER BY DATE,BILL", structY.Con)
+                dr = cmd.ExecuteReader
+                Do While dr.Read
+                    Try
+                        ' CheckEntry decides whether a row falls in the chosen period. Rows
+                        ' outside it are read but add nothing.
+                        If CheckEntry(dr("date")) = True Then
+                            OutwardArr(1) += dr("AMTAFTDISC")
+                            OutwardArr(2) += dr("IGST")
+                            OutwardArr(3) += dr("CGST")
+                            OutwardArr(4) += dr("SGST")
+                            OutwardArr(5) += dr("Cess")
+                        End If
+                        ' Progress advances for every row read, in or out of the period, so it
+                        ' keeps pace with the unfiltered count.
+                        PrgBar.ShowProgress()
+                    Catch
+                    End Try
+                Loop
+                dr.Close()
+                cmd.Dispose()
+                PrgBar.Close()
+            Catch
+            End Try
+            Try
+                ' GSALE rows with ENTFLAG 2 and type 'S' are added to the outward totals with the
+                ' same sign as ordinary sales.
+                wQRY = "ENTFLAG = 2 AND INVCTYPESTR='S' AND CNCLFLG <> 'Y'"
+                PrgBar.ProgressBar1.Maximum = Val(GetValue(structY.Con, "SELECT COUNT(SRNO) FROM GSALE WHERE " & wQRY, True))
+                PrgBar.ShowPrgsForm("PLEASE WAIT")
+                cmd = New OleDb.OleDbCommand("SELECT * FROM GSALE WHERE " & wQRY & " ORDER BY DATE,BILL", structY.Con)
+                dr = cmd.ExecuteReader
+                Do While dr.Read
+                    Try
+                        If CheckEntry(dr("date")) = True Then
+                            OutwardArr(1) += dr("AMTAFTDISC")
+                            OutwardArr(2) += dr("IGST")
+                            OutwardArr(3) += dr("CGST")
+                            OutwardArr(4) += dr("SGST")
+                            OutwardArr(5) += dr("Cess")
+                        End If
+                        PrgBar.ShowProgress()
+                    Catch
+                    End Try
+                Loop
+                dr.Close()
+                cmd.Dispose()
+                PrgBar.Close()
+            Catch
+            End Try
+            Try
+                ' The filter is the same as the pass above, but on GPURCH. These rows are
+                ' subtracted, e.g. a sale of 1000 with IGST 180 less a row here of 200 with IGST
+                ' 36 leaves 800 and 144.
+                wQRY = "ENTFLAG = 2 AND INVCTYPESTR='S' AND CNCLFLG <> 'Y'"
+                PrgBar.ProgressBar1.Maximum = Val(GetValue(structY.Con, "SELECT COUNT(SRNO) FROM GPURCH WHERE " & wQRY, True))
+                PrgBar.ShowPrgsForm("PLEASE WAIT")
+                cmd = New OleDb.OleDbCommand("SELECT * FROM GPURCH WHERE " & wQRY & " ORDER BY DATE,BILL", structY.Con)
+                dr = cmd.ExecuteReader
+                Do While dr.Read
+                    Try
+                        If CheckEntry(dr("date")) = True Then
+                            OutwardArr(1) -= dr("AMTAFTDISC")
+                            OutwardArr(2) -= dr("IGST")
+                            OutwardArr(3) -= dr("CGST")
+                            OutwardArr(4) -= dr("SGST")
+                            OutwardArr(5) -= dr("Cess")
+                        End If
+                        PrgBar.ShowProgress()
+                    Catch
+                    End Try
+                Loop
+                dr.Close()
+                cmd.Dispose()
+                PrgBar.Close()
+            Catch
+            End Try
+
+            Try
+                ' Inward totals start from GPURCH entries with CATEGORY 2 or INVCTYPE 3.
+                wQRY = "ENTFLAG = 1 AND (CATEGORY=2 OR INVCTYPE=3) AND CNCLFLG <> 'Y'"
+                PrgBar.ProgressBar1.Maximum = Val(GetValue(structY.Con, "SELECT COUNT(SRNO) FROM GPURCH WHERE " & wQRY, True))
+                PrgBar.ShowPrgsForm("PLEASE WAIT")
+                cmd = New OleDb.OleDbCommand("SELECT * FROM GPURCH WHERE " & wQRY & " ORDER BY DATE,BILL", structY.Con)
+                dr = cmd.ExecuteReader
+                Do While dr.Read
+                    Try
+                        If CheckEntry(dr("date")) = True Then
+                            ' For INVCTYPE 3, the bill is totalled from its item lines in GGOODDET
+                            ' rather than from the bill header.
+                            If dr("INVCTYPE") = 3 Then
+                                cmd1 = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & Transactions.BILL_IN & " AND SLINK = " & dr("srno") & " ORDER BY DATE", structY.Con)
+                                dr1 = cmd1.ExecuteReader
+                                Do While dr1.Read
+                                    ' Only items whose GGOODS row has GTYPE 1 count. That lookup
+                                    ' runs on structC.Con, while the bill tables use structY.Con.
+                                    If GetValue(structC.Con, "SELECT GTYPE FROM GGOODS WHERE SRNO = " & dr1("GOODS"), True) = 1 Then
+                                        ' Item lines supply GROSSWOTAX as the taxable value, where
+                                        ' bill headers supply AMTAFTDISC.
+                                        InwardArr(1) += dr1("GROSSWOTAX")
+                                        InwardArr(2) += dr1("IGST")
+                                        InwardArr(3) += dr1("CGST")
+                                        InwardArr(4) += dr1("SGST")
+                                        InwardArr(5) += dr1("Cess")
+                                    End If
+                                Loop
+                                dr1.Close()
+                                cmd1.Dispose()
+                            Else
+                                ' The other qualifying bills (CATEGORY 2) add their header amounts
+                                ' directly.
+                                InwardArr(1) += dr("AMTAFTDISC")
+                                InwardArr(2) += dr("IGST")
+                                InwardArr(3) += dr("CGST")
+                                InwardArr(4) += dr("SGST")
+                                InwardArr(5) += dr("Cess")
+                            End If
+                        End If
+                        PrgBar.ShowProgress()
+                    Catch
+                    End Try
+                Loop
+                dr.Close()
+                cmd.Dispose()
+                PrgBar.Close()
+            Catch
+            End Try
+            Try
+                ' This filter uses the I-prefixed columns ICATEGORY and IINVCTYPE. Matching GSALE
+                ' rows are added to the inward totals, with item lines read under RET_PURC.
+                wQRY = "ENTFLAG = 2 AND INVCTYPESTR='P' AND (ICATEGORY=2 OR IINVCTYPE=3) AND CNCLFLG <> 'Y'"
+                PrgBar.ProgressBar1.Maximum = Val(GetValue(structY.Con, "SELECT COUNT(SRNO) FROM GSALE WHERE " & wQRY, True))
+                PrgBar.ShowPrgsForm("PLEASE WAIT")
+                cmd = New OleDb.OleDbCommand("SELECT * FROM GSALE WHERE " & wQRY & " ORDER BY DATE,BILL", structY.Con)
+                dr = cmd.ExecuteReader
+                Do While dr.Read
+                    Try
+                        If CheckEntry(dr("date")) = True Then
+                            ' The same item-line rule as above applies, keyed on IINVCTYPE and the
+                            ' RET_PURC flag.
+                            If dr("IINVCTYPE") = 3 Then
+                                cmd1 = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & Transactions.RET_PURC & " AND SLINK = " & dr("srno") & " ORDER BY DATE", structY.Con)
+                                dr1 = cmd1.ExecuteReader
+                                Do While dr1.Read
+                                    If GetValue(structC.Con, "SELECT GTYPE FROM GGOODS WHERE SRNO = " & dr1("GOODS"), True) = 1 Then
+                                        InwardArr(1) += dr1("GROSSWOTAX")
+                                        InwardArr(2) += dr1("IGST")
+                                        InwardArr(3) += dr1("CGST")
+                                        InwardArr(4) += dr1("SGST")
+                                        InwardArr(5) += dr1("Cess")
+                                    End If
+                                Loop
+                                dr1.Close()
+                                cmd1.Dispose()
+                            Else
+                                InwardArr(1) += dr("AMTAFTDISC")
+                                InwardArr(2) += dr("IGST")
+                                InwardArr(3) += dr("CGST")
+                                InwardArr(4) += dr("SGST")
+                                InwardArr(5) += dr("Cess")
+                            End If
+                        End If
+                        PrgBar.ShowProgress()
+                    Catch
+                    End Try
+                Loop
+                dr.Close()
+                cmd.Dispose()
+                PrgBar.Close()
+            Catch
+            End Try
+            Try
+                ' The same filter is applied to GPURCH. Every amount from these rows is subtracted
+                ' from the inward totals, whether taken from item lines or from headers.
+                wQRY = "ENTFLAG = 2 AND INVCTYPESTR='P' AND (ICATEGORY=2 OR IINVCTYPE=3) AND CNCLFLG <> 'Y'"
+                PrgBar.ProgressBar1.Maximum = Val(GetValue(structY.Con, "SELECT COUNT(SRNO) FROM GPURCH WHERE " & wQRY, True))
+                PrgBar.ShowPrgsForm("PLEASE WAIT")
+                cmd = New OleDb.OleDbCommand("SELECT * FROM GPURCH WHERE " & wQRY & " ORDER BY DATE,BILL", structY.Con)
+                dr = cmd.ExecuteReader
+                Do While dr.Read
+                    Try
+                        If CheckEntry(dr("date")) = True Then
+                            If dr("IINVCTYPE") = 3 Then
+                                cmd1 = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & Transactions.RET_PURC & " AND SLINK = " & dr("srno") & " ORDER BY DATE", structY.Con)
+                                dr1 = cmd1.ExecuteReader
+                                Do While dr1.Read
+                                    If GetValue(structC.Con, "SELECT GTYPE FROM GGOODS WHERE SRNO = " & dr1("GOODS"), True) = 1 Then
+                                        InwardArr(1) -= dr1("GROSSWOTAX")
+                                        InwardArr(2) -= dr1("IGST")
+                                        InwardArr(3) -= dr1("CGST")
+                                        InwardArr(4) -= dr1("SGST")
+                                        InwardArr(5) -= dr1("Cess")
+                                    End If
+                                Loop
+                                dr1.Close()
+                                cmd1.Dispose()
+                            Else
+                                InwardArr(1) -= dr("AMTAFTDISC")
+                                InwardArr(2) -= dr("IGST")
+                                InwardArr(3) -= dr("CGST")
+                                InwardArr(4) -= dr("SGST")
+                                InwardArr(5) -= dr("Cess")
+                            End If
+                        End If
+                        PrgBar.ShowProgress()
+                    Catch
+                    End Try
+                Loop
+                dr.Close()
+                cmd.Dispose()
+                PrgBar.Close()
+            Catch
+            End Try
+        Catch ex As Exception
+            ' Only errors raised outside the per-pass Try blocks reach this message.
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+
+End Class
+End Namespace

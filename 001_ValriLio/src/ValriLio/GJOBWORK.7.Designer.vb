@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class GJobwork
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TxtJWRate As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnJWAdd As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtJWQty As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents TxtJWDesc As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtJwDate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents PnlJwGrid As System.Windows.Forms.Panel
+    Friend WithEvents BtnJWNew As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnJWMod As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnJWRem As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgJwDet As System.Windows.Forms.DataGridView
+    Friend WithEvents DgJWDesc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWPartyNm As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWRt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWTotAmt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWRecOn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWstatus As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWRemark As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWParty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJWSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnExcel As System.Windows.Forms.Button
+    Friend WithEvents chkAll As System.Windows.Forms.CheckBox
+    Friend WithEvents btnEditParty As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnEditGoods As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgGNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTOTAMT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJCol1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgJCol2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGDTYPE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBatchId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgBalQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGRem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtGRem As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents btnGroupChallan As System.Windows.Forms.Button
+    Friend WithEvents BtnGoodsHelp As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtGoodsNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlParty As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents btnAll As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnFilter As System.Windows.Forms.Button
+    Friend WithEvents BtnPartyBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtMSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents BtnPNew As System.Windows.Forms.Button
+    Friend WithEvents BtnPMod As System.Windows.Forms.Button
+    Friend WithEvents DgPartyH As System.Windows.Forms.DataGridView
+    Friend WithEvents DgPName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPTypeStr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPGstNoH As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPCLBAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPArea As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPCity As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace

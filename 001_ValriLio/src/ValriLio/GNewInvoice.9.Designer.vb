@@ -1,0 +1,75 @@
+Namespace ValriLio
+Partial Class GNewInvoice
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnCustHelp As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtCustNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DgPName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPTypeStr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPMGSTNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPCLBAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPArea As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPCity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPSrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents DgGNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGrossQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDedRt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRATEWOTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTOTWOTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGDisc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDISCAMT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGROSSWOTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDISCAMTINV As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGROSSWOTAXInv As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgdCGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgdSGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgdIGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgAMTWITHTAX1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGstRate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGUnit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTOT1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTAXABLE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGRem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents CboCommType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents DgMARK As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DgBTYPESTR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSUPNM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSGSTNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DDgDATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBILL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTYNM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPGSTNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPSTATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgAMOUNT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgREMARK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgAMTAFTDISC As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRTOTTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRAddCharge As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBTYPE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSUPID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCommAMT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgComType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgNBales As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTransNM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblhelphead As System.Windows.Forms.Label
+    Friend WithEvents btnSuppGroup As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtSuppGroup As mySWTOOL.melraRel.myTextbox1.MyTextbox
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace ValriLio
+Partial Class GOrdForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtIGST As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAMOUNT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtRCESS As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCGST As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSGST As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label76 As Label
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Label78 As Label
+    Friend WithEvents LblAMOUNT As Label
+    Friend WithEvents LblGSTRate As Label
+    Friend WithEvents LblGSTRate1 As Label
+    Friend WithEvents LblBTYPE As Label
+    Friend WithEvents CboBTYPE As ComboBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents TxtTTotal As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents TxtTCESS As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents TxtTCGST As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents TxtTSGST As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents TxtTIGST As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlGTotal As Panel
+    Friend WithEvents btnEditParty As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnAddParty As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label17 As Label
+    Friend WithEvents DgMARK As DataGridViewCheckBoxColumn
+    Friend WithEvents DgORDDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DDgORDDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgORDNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTYNM As DataGridViewTextBoxColumn
+    Friend WithEvents DgPGSTNo As DataGridViewTextBoxColumn
+    Friend WithEvents DgQDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgTotal1 As DataGridViewTextBoxColumn
+    Friend WithEvents DgValidTo As DataGridViewTextBoxColumn
+    Friend WithEvents DgDelDate As DataGridViewTextBoxColumn
+    Friend WithEvents DDgQDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgQNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgTQTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgAMOUNT As DataGridViewTextBoxColumn
+    Friend WithEvents DgIGST1 As DataGridViewTextBoxColumn
+    Friend WithEvents DgSGST1 As DataGridViewTextBoxColumn
+    Friend WithEvents DgCGST1 As DataGridViewTextBoxColumn
+    Friend WithEvents DgCess1 As DataGridViewTextBoxColumn
+    Friend WithEvents DgREMARK As DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTYCT As DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTYAREA As DataGridViewTextBoxColumn
+    Friend WithEvents DgPARTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgSRNO As DataGridViewTextBoxColumn
+    Friend WithEvents pnlGTaxEntry As Panel
+    Friend WithEvents LblGDelDate As Label
+    Friend WithEvents DtGDeldate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents BtnOthDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlOthDet As Panel
+    Friend WithEvents BtnOthBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtTitle2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label22 As Label
+    Friend WithEvents TxtSubject As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents TxtDearTxt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents BtnViewRem As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents txtGRemark As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label49 As Label
+    Friend WithEvents PnlViewRem As Panel
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace ValriLio
+Partial Class GOrdForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtGRemarkE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnRemBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents cmbPrintFormat As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnConsDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlConDet As System.Windows.Forms.Panel
+    Friend WithEvents LblEMAIL As System.Windows.Forms.Label
+    Friend WithEvents TxtConEMAIL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtConGSTNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents TxtConNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents CboCONState As System.Windows.Forms.ComboBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents LblNAME As System.Windows.Forms.Label
+    Friend WithEvents BtnConBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TxtCONADD1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtCONAREA As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCONcity As System.Windows.Forms.ComboBox
+    Friend WithEvents LblPIN As System.Windows.Forms.Label
+    Friend WithEvents TxtCONPIN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblADD1 As System.Windows.Forms.Label
+    Friend WithEvents txtCONbuildno As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCONADD2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblAREA As System.Windows.Forms.Label
+    Friend WithEvents LblCITY As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents TxtForm3Text As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents chkSameOfComp As System.Windows.Forms.CheckBox
+    Friend WithEvents btnEditGoods As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnAddGoods As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnPerforma As System.Windows.Forms.Button
+    Friend WithEvents PnlGOtherDet As System.Windows.Forms.Panel
+    Friend WithEvents BtnGOtherDetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DtGDate2 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents DtGDate1 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblGText8 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText8 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText7 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText7 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText6 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText6 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText5 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText5 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGDate2 As System.Windows.Forms.Label
+    Friend WithEvents LblGDate1 As System.Windows.Forms.Label
+    Friend WithEvents LblGNum4 As System.Windows.Forms.Label
+    Friend WithEvents TxtGNum4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum3 As System.Windows.Forms.Label
+    Friend WithEvents TxtGNum3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum2 As System.Windows.Forms.Label
+    Friend WithEvents TxtGNum2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum1 As System.Windows.Forms.Label
+    Friend WithEvents TxtGNum1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText4 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText3 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText2 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText1 As System.Windows.Forms.Label
+    Friend WithEvents TxtGText1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+    Friend WithEvents btnMoreDetail As mySWTOOL.melraRel.MyButton.StylishButton
+End Class
+End Namespace

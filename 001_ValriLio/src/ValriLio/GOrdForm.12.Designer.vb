@@ -1,0 +1,72 @@
+Namespace ValriLio
+Partial Class GOrdForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PnlDirectParty As System.Windows.Forms.Panel
+    Friend WithEvents TxtCParty As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCGSTNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents ChkDirectParty As System.Windows.Forms.CheckBox
+    Friend WithEvents PnlQtyDet As System.Windows.Forms.Panel
+    Friend WithEvents PnlQtyEntry As System.Windows.Forms.Panel
+    Friend WithEvents LblLDate As System.Windows.Forms.Label
+    Friend WithEvents DtQDDate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents BtnQdetSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtQDQty As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblLQty As System.Windows.Forms.Label
+    Friend WithEvents BtnQdetExit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblLotTitle As System.Windows.Forms.Label
+    Friend WithEvents PnlQtyGrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnQNew As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnQRem As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgQtyDet As System.Windows.Forms.DataGridView
+    Friend WithEvents DgCQDATESTR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCqdate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BtnQMod As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnQtyDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgGNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTOTAMT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCess As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTOTAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGDelDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGRem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTEXT8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGNUMBER1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGNUMBER2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGNUMBER3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGNUMBER4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGDATE1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGDATE2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGQTYDET As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PnlGoodsH As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnGAll As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnGfilter As System.Windows.Forms.Button
+    Friend WithEvents BtnGoodsBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents DgGoodsH As System.Windows.Forms.DataGridView
+    Friend WithEvents DgHGName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHCCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHGCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHGstRate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHCESSRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHGTypeStr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHDetail As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class GPurcSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label29 As Label
+    Friend WithEvents LblTInvVal As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents CboMonth As ComboBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents CboFBType As ComboBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents TxtERefNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtERDate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label35 As Label
+    Friend WithEvents LblFInvType As Label
+    Friend WithEvents CboFInvType As ComboBox
+    Friend WithEvents Label38 As Label
+    Friend WithEvents TxtVehicleNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label36 As Label
+    Friend WithEvents TxtTransMod As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtSupply As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents cboPplace As ComboBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents LblFExFormat As Label
+    Friend WithEvents CboFExFormat As ComboBox
+    Friend WithEvents Label41 As Label
+    Friend WithEvents ChkPCash As CheckBox
+    Friend WithEvents Label49 As Label
+    Friend WithEvents txtGRemark As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents cboRndType As ComboBox
+    Friend WithEvents Label50 As Label
+    Friend WithEvents btnCancel As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblCLink As Label
+    Friend WithEvents CboCLink As ComboBox
+    Friend WithEvents ChkChSame As CheckBox
+    Friend WithEvents LblTDSAmt As Label
+    Friend WithEvents TxtTDS As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblTDS As Label
+    Friend WithEvents TxtTDSRt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlOldGDet As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents lblPartyNameD As Label
+    Friend WithEvents BtnOInvBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents RdGd As RadioButton
+    Friend WithEvents RdInvc As RadioButton
+    Friend WithEvents DgOldGDet As DataGridView
+    Friend WithEvents BtnOldGDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgOBill As DataGridViewTextBoxColumn
+    Friend WithEvents DgODate As DataGridViewTextBoxColumn
+    Friend WithEvents DgODue As DataGridViewTextBoxColumn
+    Friend WithEvents DgOGName As DataGridViewTextBoxColumn
+    Friend WithEvents DgOQTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgOGRATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgOUSTR As DataGridViewTextBoxColumn
+    Friend WithEvents DgORATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgOGTOT1 As DataGridViewTextBoxColumn
+    Friend WithEvents DgOGDISC As DataGridViewTextBoxColumn
+    Friend WithEvents DgOGWOTAX As DataGridViewTextBoxColumn
+    Friend WithEvents DgOCGST As DataGridViewTextBoxColumn
+End Class
+End Namespace

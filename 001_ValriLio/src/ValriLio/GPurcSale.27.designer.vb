@@ -1,0 +1,69 @@
+Namespace ValriLio
+Partial Class GPurcSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DgOSGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOIGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOCESS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOAMTWTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgODISCRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOSGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOCGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOIGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOCESSRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOREM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgOSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnPrntChallan As System.Windows.Forms.Button
+    Friend WithEvents PnlCash As System.Windows.Forms.Panel
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents TxtCGSTNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents TxtCParty As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlClrDetail As System.Windows.Forms.Panel
+    Friend WithEvents PnlClrDetGrid As System.Windows.Forms.Panel
+    Friend WithEvents BtnClrNew As System.Windows.Forms.Button
+    Friend WithEvents BtnClrMod As System.Windows.Forms.Button
+    Friend WithEvents BtnClrRem As System.Windows.Forms.Button
+    Friend WithEvents BtnBackClrDetGrid As System.Windows.Forms.Button
+    Friend WithEvents DgIPaid As System.Windows.Forms.DataGridView
+    Friend WithEvents DgTYPESTR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIREMARK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgISrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTYPE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgISLINK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIFLAG As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIPARTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents PnlClrDetEntry As System.Windows.Forms.Panel
+    Friend WithEvents lblBank As System.Windows.Forms.Label
+    Friend WithEvents CboBank As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtClrBank As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblChqNo As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents RdCash As System.Windows.Forms.RadioButton
+    Friend WithEvents RdBank As System.Windows.Forms.RadioButton
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents TxtIRemark As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtIDate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents BtnBackClrDetEnt As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnClrDetSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlClrType As System.Windows.Forms.Panel
+    Friend WithEvents RdOther As System.Windows.Forms.RadioButton
+    Friend WithEvents RdInterest As System.Windows.Forms.RadioButton
+    Friend WithEvents RdInvoiceAmt As System.Windows.Forms.RadioButton
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents TxtIAMOUNT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlClearance As System.Windows.Forms.Panel
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents DtDELDATE As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents PnlClrMain As Panel
+    Friend WithEvents RdFully As RadioButton
+    Friend WithEvents RdPartly As RadioButton
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Namespace ValriLio
+Partial Class GPurcSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtALAmt2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAL2 As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents TxtALAmt1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnALBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtAL1 As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents TxtTotAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnAddLs As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents PnlASummary As System.Windows.Forms.Panel
+    Friend WithEvents RdASelParty As System.Windows.Forms.RadioButton
+    Friend WithEvents RdAAllParty As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtAParty As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblATotCamt As System.Windows.Forms.Label
+    Friend WithEvents LblATotInv As System.Windows.Forms.Label
+    Friend WithEvents CboAMonth As System.Windows.Forms.ComboBox
+    Friend WithEvents LblATotInt As System.Windows.Forms.Label
+    Friend WithEvents LblATotPAmt As System.Windows.Forms.Label
+    Friend WithEvents CboClrSt As System.Windows.Forms.ComboBox
+    Friend WithEvents LblATotAdj As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents LblStStr As System.Windows.Forms.Label
+    Friend WithEvents chkGSTMax As System.Windows.Forms.CheckBox
+    Friend WithEvents LblCh3 As System.Windows.Forms.Label
+    Friend WithEvents TxtCh3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCh2 As System.Windows.Forms.Label
+    Friend WithEvents btnAddGoods As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label94 As Label
+    Friend WithEvents Label88 As Label
+    Friend WithEvents txtGRemark1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label95 As Label
+    Friend WithEvents Label96 As Label
+    Friend WithEvents PnlDCDet As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents Label97 As Label
+    Friend WithEvents TxtDsearch As TextBox
+    Friend WithEvents BtnDSelect As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgDCDet As DataGridView
+    Friend WithEvents BtnDCDetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnDCDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label98 As Label
+    Friend WithEvents DgDMark As DataGridViewCheckBoxColumn
+    Friend WithEvents DgDCDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DDgDCDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgDCNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgDORDDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DDgDORDDATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgDORDNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgDPARTYNM As DataGridViewTextBoxColumn
+    Friend WithEvents DgDPGSTNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgDTQTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgDAMOUNT As DataGridViewTextBoxColumn
+    Friend WithEvents DgDREMARK As DataGridViewTextBoxColumn
+    Friend WithEvents DgDPARTYCT As DataGridViewTextBoxColumn
+    Friend WithEvents DgDPARTYAREA As DataGridViewTextBoxColumn
+    Friend WithEvents DgDPARTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgDSRNO As DataGridViewTextBoxColumn
+    Friend WithEvents LblClStock As Label
+End Class
+End Namespace

@@ -1,0 +1,71 @@
+Namespace ValriLio
+Partial Class GPurcSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label126 As Windows.Forms.Label
+    Friend WithEvents lblStkQTot As Windows.Forms.Label
+    Friend WithEvents BtnOJWDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlJWDetail As System.Windows.Forms.Panel
+    Friend WithEvents TxtJWOrgCh As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblJWOrgChNo As Windows.Forms.Label
+    Friend WithEvents DtJWOrgCh As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblJWOrgChDt As Windows.Forms.Label
+    Friend WithEvents BtnOJWDetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblOWDetail As Windows.Forms.Label
+    Friend WithEvents TxtOWDetail As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents CboJWState As Windows.Forms.ComboBox
+    Friend WithEvents LblJWState As Windows.Forms.Label
+    Friend WithEvents LblJWGSTNo As Windows.Forms.Label
+    Friend WithEvents TxtJWGSTNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents CboJWNature As Windows.Forms.ComboBox
+    Friend WithEvents Label127 As Windows.Forms.Label
+    Friend WithEvents TxtJWBill As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblJWBillNo As Windows.Forms.Label
+    Friend WithEvents DtJWBillDt As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblJWBillDt As Windows.Forms.Label
+    Friend WithEvents Label128 As Windows.Forms.Label
+    Friend WithEvents PnlGPurcInv As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents Label129 As Windows.Forms.Label
+    Friend WithEvents TxtGPurInvSearch As TextBox
+    Friend WithEvents BtnGPurcInvSelect As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnGPurcInvBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgGPurcInv As DataGridView
+    Friend WithEvents DgGPInvNo As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPInvDate As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPGrossAmt As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPDisc As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPTaxable As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPCGST As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPSGST As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPIGST As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPCESS As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPAMOUNT As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPRemark As DataGridViewTextBoxColumn
+    Friend WithEvents DgGPSrno As DataGridViewTextBoxColumn
+    Friend WithEvents Label130 As Windows.Forms.Label
+    Friend WithEvents BtnCopyPurcRec As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlGOtherDet As System.Windows.Forms.Panel
+    Friend WithEvents BtnGOtherDetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DtGDate2 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents DtGDate1 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblGText8 As Windows.Forms.Label
+    Friend WithEvents TxtGText8 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText7 As Windows.Forms.Label
+    Friend WithEvents TxtGText7 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText6 As Windows.Forms.Label
+    Friend WithEvents TxtGText6 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText5 As Windows.Forms.Label
+    Friend WithEvents TxtGText5 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGDate2 As Windows.Forms.Label
+    Friend WithEvents LblGDate1 As Windows.Forms.Label
+    Friend WithEvents LblGNum4 As Windows.Forms.Label
+    Friend WithEvents TxtGNum4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum3 As Windows.Forms.Label
+    Friend WithEvents TxtGNum3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum2 As Windows.Forms.Label
+    Friend WithEvents TxtGNum2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNum1 As Windows.Forms.Label
+    Friend WithEvents TxtGNum1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGText4 As Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace ValriLio
+Partial Class GPurcSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnLSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblLNum1 As System.Windows.Forms.Label
+    Friend WithEvents lblLotPrompt As System.Windows.Forms.Label
+    Friend WithEvents TxtLNum1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtLText3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtLQty As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblLText3 As System.Windows.Forms.Label
+    Friend WithEvents LblLQty As System.Windows.Forms.Label
+    Friend WithEvents TxtLText2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblLText1 As System.Windows.Forms.Label
+    Friend WithEvents LblLText2 As System.Windows.Forms.Label
+    Friend WithEvents TxtLText1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtLPurcDet As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtLDesc As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents rdAllV As System.Windows.Forms.RadioButton
+    Friend WithEvents rdSelectedV As System.Windows.Forms.RadioButton
+    Friend WithEvents lblHelpPrompt As System.Windows.Forms.Label
+    Friend WithEvents lblMainRndOff As System.Windows.Forms.Label
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents TxtGOthChrgVl As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtGOthChrgRt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPurcRateTI As System.Windows.Forms.Label
+    Friend WithEvents TxtPRate As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtTotProfLs As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblTotPurAmt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblTotPurc As System.Windows.Forms.Label
+    Friend WithEvents LblTotProfLs As System.Windows.Forms.Label
+    Friend WithEvents LblLDate As System.Windows.Forms.Label
+    Friend WithEvents DtLDate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblSailed As System.Windows.Forms.Label
+    Friend WithEvents BtnGdExcel As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DtSailed As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents DtSupp As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents TxtSupRef As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents DgLDesc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLQClr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLQBal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgLText1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLText2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLText3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLNum1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLGSrno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLPLINK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLSrno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnQoutation As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtQDetail As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents CboExRtType As System.Windows.Forms.ComboBox
+    Friend WithEvents LblExRtType As System.Windows.Forms.Label
+    Friend WithEvents DtDATECol As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblAPRate As System.Windows.Forms.Label
+    Friend WithEvents CboAPRate As System.Windows.Forms.ComboBox
+    Friend WithEvents DgGNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGstRate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGUnit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRATEWOTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTOTWOTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDISCAMT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGROSSWOTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGCess As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class GPurcSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DgAMTWITHTAX1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGRem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGDisc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGCessRt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTOT1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTAXABLE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGGroup As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTAXES1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PnlClrDet As System.Windows.Forms.Panel
+    Friend WithEvents TxtClrAmt1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents RdNCash As System.Windows.Forms.RadioButton
+    Friend WithEvents RdNBank As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtClrBank1 As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents BtnClrBank As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtOBANK As System.Windows.Forms.ComboBox
+    Friend WithEvents cboOcity As System.Windows.Forms.ComboBox
+    Friend WithEvents LblNCHQNO As System.Windows.Forms.Label
+    Friend WithEvents TxtCHQNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblOBANK As System.Windows.Forms.Label
+    Friend WithEvents LblOCITY As System.Windows.Forms.Label
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents Label150 As System.Windows.Forms.Label
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents btnTransSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlBankCash As System.Windows.Forms.Panel
+    Friend WithEvents chkRemoveRecord As System.Windows.Forms.CheckBox
+    Friend WithEvents Label151 As System.Windows.Forms.Label
+    Friend WithEvents txtclrRem As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtMRP1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblMRP1 As System.Windows.Forms.Label
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+    Friend WithEvents lblGCount As Label
+    Friend WithEvents CboFYr As ComboBox
+    Friend WithEvents Label153 As Label
+    Friend WithEvents CboCurYear As System.Windows.Forms.ComboBox
+    Friend WithEvents Label154 As Label
+    Friend WithEvents lblJobInwRate As Label
+    Friend WithEvents BtnJExpGdet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtJEPAmt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlJWOutGdet As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnJWGDetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgJWGDet As DataGridView
+    Friend WithEvents DgJWSel As DataGridViewCheckBoxColumn
+    Friend WithEvents DgJWGoodsnm As DataGridViewTextBoxColumn
+    Friend WithEvents DgJWQty As DataGridViewTextBoxColumn
+    Friend WithEvents DgJWRate As DataGridViewTextBoxColumn
+    Friend WithEvents DgJWGTot As DataGridViewTextBoxColumn
+    Friend WithEvents DgJWGoods As DataGridViewTextBoxColumn
+    Friend WithEvents DgJWGSrno As DataGridViewTextBoxColumn
+    Friend WithEvents LblJWGDetTitle As Label
+    Friend WithEvents LblJEChalDet As Label
+    Friend WithEvents lblTotQty As Label
+    Friend WithEvents Label155 As Label
+    Friend WithEvents ChkHalf As CheckBox
+    Friend WithEvents ChkHalf2Copy As CheckBox
+    Friend WithEvents cboJWYr As ComboBox
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Namespace ValriLio
+Partial Class GPurcSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label156 As Label
+    Friend WithEvents TxtColor As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblColor As Label
+    Friend WithEvents TxtModel As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblModel As Label
+    Friend WithEvents PnlGoods As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents btnGoodsBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtMSearch As TextBox
+    Friend WithEvents DgGoods As DataGridView
+    Friend WithEvents DgHGName As DataGridViewTextBoxColumn
+    Friend WithEvents DgHCCode As DataGridViewTextBoxColumn
+    Friend WithEvents DgHGCode As DataGridViewTextBoxColumn
+    Friend WithEvents DgHGstRate As DataGridViewTextBoxColumn
+    Friend WithEvents DgHCESSRT As DataGridViewTextBoxColumn
+    Friend WithEvents DgHGTypeStr As DataGridViewTextBoxColumn
+    Friend WithEvents DgHDetail As DataGridViewTextBoxColumn
+    Friend WithEvents DgHGType As DataGridViewTextBoxColumn
+    Friend WithEvents DgHUType As DataGridViewTextBoxColumn
+    Friend WithEvents DgHGSrNo As DataGridViewTextBoxColumn
+    Friend WithEvents Label116 As Label
+    Friend WithEvents btnGoodsNew As Button
+    Friend WithEvents btnGoodsModify As Button
+    Friend WithEvents btnULed1 As Button
+    Friend WithEvents txtFreeQ As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents lblFreeQ As Label
+    Friend WithEvents btnEWB As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlParty As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents CboGRegType As ComboBox
+    Friend WithEvents LblGRegType As Label
+    Friend WithEvents BtnPMBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtPMSearch As TextBox
+    Friend WithEvents Label157 As Label
+    Friend WithEvents BtnPMNew As Button
+    Friend WithEvents BtnPMMod As Button
+    Friend WithEvents DgPartyMast As DataGridView
+    Friend WithEvents BtnPartyHelp As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtPartyNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlCourier As Panel
+    Friend WithEvents DtCTo As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents DtCFrom As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label158 As Label
+    Friend WithEvents Label159 As Label
+    Friend WithEvents PnlCourierDet As Panel
+    Friend WithEvents Label160 As Label
+    Friend WithEvents TxtCPCs As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label161 As Label
+    Friend WithEvents TxtCProd As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label162 As Label
+    Friend WithEvents TxtCRemark As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label163 As Label
+    Friend WithEvents Label164 As Label
+    Friend WithEvents Label165 As Label
+    Friend WithEvents TxtCCGSTAmt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCSGSTAmt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCIGSTAmt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCIGSTRt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCSGSTRt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCCGSTRt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label166 As Label
+    Friend WithEvents Label167 As Label
+    Friend WithEvents Label168 As Label
+    Friend WithEvents Label169 As Label
+End Class
+End Namespace

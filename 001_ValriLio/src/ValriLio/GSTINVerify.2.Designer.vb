@@ -1,0 +1,76 @@
+Namespace ValriLio
+Partial Class GSTINVerify
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt_code As TextBox
+    Friend WithEvents pic_box_captcha As PictureBox
+    Friend WithEvents pnlCapcha As Panel
+    Friend WithEvents ProgressBar As ProgressBar
+    Friend WithEvents lblProgress As Label
+    Friend WithEvents lblHeader As Label
+    Friend WithEvents pnlGSTINForm As Panel
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txtGSTIN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txtPartyName As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents btnProceed As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnNext As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnClose As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents WebUrlTimer As Timer
+    Friend WithEvents CapchaTimer As Timer
+    Friend WithEvents btnRefreshCapcha As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnPrev As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents lblCount As Label
+    Friend WithEvents pnlGSTN As Panel
+    Friend WithEvents lblBusActivities As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents lblConBuss As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents lblGSTINStatus As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents lblPayerType As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents lblDtCancel As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents lblDtReg As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents lblSJursidiction As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents lblCJurisdiction As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents lblGSTN As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents lblLegalName As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents btnUpdate As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents pnLogin As Panel
+    Friend WithEvents LblPass As Label
+    Friend WithEvents txtPassword As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents lbUser As Label
+    Friend WithEvents txtUsername As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents pnlProfileDet As Panel
+    Friend WithEvents btnOthBuss As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnPOS As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label3 As Label
+    Friend WithEvents rdAPINo As RadioButton
+    Friend WithEvents rdAPIYes As RadioButton
+    Friend WithEvents btnDataSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnContact As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnProfile As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents pnlProfile As Panel
+    Friend WithEvents dgBussActive As DataGridView
+    Friend WithEvents cdgBussActivity As DataGridViewTextBoxColumn
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents lblCompRating As Label
+    Friend WithEvents lblStatus As Label
+    Friend WithEvents lblTaxPayer As Label
+    Friend WithEvents lblConstBuss As Label
+    Friend WithEvents Label7 As Label
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Namespace ValriLio
+Partial Class GSubGoods
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PnlGrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnPrnt As System.Windows.Forms.Button
+    Friend WithEvents BtnQry As System.Windows.Forms.Button
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents DGrdLst As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnMod As System.Windows.Forms.Button
+    Friend WithEvents BtnRem As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents PnlEntry As mySWTOOL.melraRel.MyPnlEntry
+    Friend WithEvents LblOPBAL As System.Windows.Forms.Label
+    Friend WithEvents TxtOPBAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblOPRATE As System.Windows.Forms.Label
+    Friend WithEvents TxtOPRATE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPURCHASE As System.Windows.Forms.Label
+    Friend WithEvents TxtPURCHASE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblSALE As System.Windows.Forms.Label
+    Friend WithEvents TxtSALE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCURSALE As System.Windows.Forms.Label
+    Friend WithEvents TxtCURSALE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPRET As System.Windows.Forms.Label
+    Friend WithEvents TxtPRET As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblSRET As System.Windows.Forms.Label
+    Friend WithEvents TxtSRET As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPURRATE As System.Windows.Forms.Label
+    Friend WithEvents TxtPURRATE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblREMARK As System.Windows.Forms.Label
+    Friend WithEvents TxtREMARK As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TxtOPVAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPURCHVAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSALEVAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TxtBalance As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGType As System.Windows.Forms.Label
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents Btnrefresh As System.Windows.Forms.Button
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnMUpdtPrice As System.Windows.Forms.Button
+    Friend WithEvents PnlPurcPrice As System.Windows.Forms.Panel
+    Friend WithEvents BtnBackUPrice As System.Windows.Forms.Button
+    Friend WithEvents BtnUpdtPrice As System.Windows.Forms.Button
+    Friend WithEvents RdMaster As System.Windows.Forms.RadioButton
+    Friend WithEvents RdLatest As System.Windows.Forms.RadioButton
+    Friend WithEvents RdHighest As System.Windows.Forms.RadioButton
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents RdLowest As System.Windows.Forms.RadioButton
+    Friend WithEvents RdAverage As System.Windows.Forms.RadioButton
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtJobWkin As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtJobWkOut As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents TxtCons As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents TxtProd As mySWTOOL.melraRel.myTextbox1.MyTextbox
+End Class
+End Namespace

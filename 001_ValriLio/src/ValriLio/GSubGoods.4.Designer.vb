@@ -1,0 +1,76 @@
+Namespace ValriLio
+Partial Class GSubGoods
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnGarmCN As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnGarmPD As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnGarmSR As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnGarmPR As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnGarmOI As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnGarmOO As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgMARK As DataGridViewCheckBoxColumn
+    Friend WithEvents DgGNAME As DataGridViewTextBoxColumn
+    Friend WithEvents DgGSTRATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgCURBALQTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgGTYPESTR As DataGridViewTextBoxColumn
+    Friend WithEvents DgPURRATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgCURBALVAL As DataGridViewTextBoxColumn
+    Friend WithEvents DgCURSALE As DataGridViewTextBoxColumn
+    Friend WithEvents DgCURSAVAL As DataGridViewTextBoxColumn
+    Friend WithEvents DgOPBAL As DataGridViewTextBoxColumn
+    Friend WithEvents DgOPRATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgCUROPVAL As DataGridViewTextBoxColumn
+    Friend WithEvents DgPURCHASE As DataGridViewTextBoxColumn
+    Friend WithEvents DgSALE As DataGridViewTextBoxColumn
+    Friend WithEvents DgPRET As DataGridViewTextBoxColumn
+    Friend WithEvents DgSRET As DataGridViewTextBoxColumn
+    Friend WithEvents DgJWIN As DataGridViewTextBoxColumn
+    Friend WithEvents DgJWOUT As DataGridViewTextBoxColumn
+    Friend WithEvents DgCHIN As DataGridViewTextBoxColumn
+    Friend WithEvents DgCHOUT As DataGridViewTextBoxColumn
+    Friend WithEvents DgPROD As DataGridViewTextBoxColumn
+    Friend WithEvents DgCONS As DataGridViewTextBoxColumn
+    Friend WithEvents DgOTIn As DataGridViewTextBoxColumn
+    Friend WithEvents DgOTOut As DataGridViewTextBoxColumn
+    Friend WithEvents DgREMARK As DataGridViewTextBoxColumn
+    Friend WithEvents DgGCODE As DataGridViewTextBoxColumn
+    Friend WithEvents DgSRNO As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ1CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ2CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ3CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ4CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ5CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ6CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ7CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ8CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ9CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ10CL As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ1OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ2OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ3OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ4OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ5OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ6OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ7OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ8OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ9OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ10OP As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ1P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ2P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ3P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ4P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ5P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ6P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ7P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ8P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ9P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ10P As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ1S As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ1OI As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ2OI As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ3OI As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ4OI As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ5OI As DataGridViewTextBoxColumn
+    Friend WithEvents DgQ6OI As DataGridViewTextBoxColumn
+End Class
+End Namespace

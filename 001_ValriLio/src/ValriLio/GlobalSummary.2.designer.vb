@@ -1,0 +1,72 @@
+Namespace ValriLio
+Partial Class GlobalSummary
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PnlReturnBord As Panel
+    Friend WithEvents Label3 As Label
+    Friend WithEvents PnlHeader As Panel
+    Friend WithEvents cmbMonthly As ComboBox
+    Friend WithEvents BtnProceed As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblRPeriod As Label
+    Friend WithEvents BtnClose As Button
+    Friend WithEvents BtnMin As Button
+    Friend WithEvents pnlReturnModify As Panel
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents txtPartyGSTIN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtPartyName As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents cmbGSTR1 As ComboBox
+    Friend WithEvents cmbGSTR3B As ComboBox
+    Friend WithEvents BtnSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnRetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents dt1 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents dt3B As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtARNG1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtARNG3B As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents cmbAssType As ComboBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents pnlRegularEdit As Panel
+    Friend WithEvents pnlCompositeEdit As Panel
+    Friend WithEvents Label34 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents cmbGSTR4 As ComboBox
+    Friend WithEvents txtARNG4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents dt4 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents txtARNITC4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents dtITC4 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents cmbITC4 As ComboBox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents lblPeriod As Label
+    Friend WithEvents txtARNCITC4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents dtCITC4 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents cmbCITC4 As ComboBox
+    Friend WithEvents Label62 As Label
+    Friend WithEvents PnlAnnualEdit As Panel
+    Friend WithEvents PnlAnl9edit As Panel
+    Friend WithEvents txtARNG9C As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents dt9C As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents cmbGSTR9C As ComboBox
+    Friend WithEvents Label67 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents cmbGSTR9 As ComboBox
+    Friend WithEvents txtARNG9 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents dt9 As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents txtARNG9A As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label84 As Label
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label86 As Label
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label88 As Label
+End Class
+End Namespace

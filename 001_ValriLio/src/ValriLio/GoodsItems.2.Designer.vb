@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class GoodsItems
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PnlEntry As mySWTOOL.melraRel.MyPnlEntry
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblOPBAL As System.Windows.Forms.Label
+    Friend WithEvents TxtName As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlGrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnPrnt As System.Windows.Forms.Button
+    Friend WithEvents BtnQry As System.Windows.Forms.Button
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents DGrdLst As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnMod As System.Windows.Forms.Button
+    Friend WithEvents BtnRem As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtCOMM As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents RdFinProd As System.Windows.Forms.RadioButton
+    Friend WithEvents RdRawMat As System.Windows.Forms.RadioButton
+    Friend WithEvents RdKgs As System.Windows.Forms.RadioButton
+    Friend WithEvents RdMeters As System.Windows.Forms.RadioButton
+    Friend WithEvents RdTradItem As System.Windows.Forms.RadioButton
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtGCODE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents lblUType As Label
+    Friend WithEvents lblGType As Label
+    Friend WithEvents pnlGType As Panel
+    Friend WithEvents pnlUType As Panel
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents TxtRemark As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents TxtDetail As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblNewMod As Label
+    Friend WithEvents Label64 As Label
+    Friend WithEvents CboTAXES1 As ComboBox
+    Friend WithEvents CboBTYPE1 As ComboBox
+    Friend WithEvents Label49 As Label
+    Friend WithEvents rdOthr As RadioButton
+    Friend WithEvents rdNos As RadioButton
+    Friend WithEvents rdWorkInPrc As RadioButton
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents RdGd As RadioButton
+    Friend WithEvents RdServ As RadioButton
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents TxtRate3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents TxtRate2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents TxtRate1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCd As Label
+    Friend WithEvents TxtCd As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents ChkExmpt As CheckBox
+    Friend WithEvents pnlRateAppl As Panel
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label11 As Label
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class InvSummary
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents PnlGroup As System.Windows.Forms.Panel
+    Friend WithEvents RdAllGds As System.Windows.Forms.RadioButton
+    Friend WithEvents RdSelGds As System.Windows.Forms.RadioButton
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents LblPARTY As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents RdAllParty As System.Windows.Forms.RadioButton
+    Friend WithEvents RdSelParty As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtAgentNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblAGENT As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents RdAllAgent As System.Windows.Forms.RadioButton
+    Friend WithEvents RdSelAgent As System.Windows.Forms.RadioButton
+    Friend WithEvents BtnProceed As System.Windows.Forms.Button
+    Friend WithEvents LblTODate As System.Windows.Forms.Label
+    Friend WithEvents DtFrom As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents DtTo As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents RdAllInv As System.Windows.Forms.RadioButton
+    Friend WithEvents RdSelInv As System.Windows.Forms.RadioButton
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents PnlGoodGrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents BtnGdExcel As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DgGoodsDet As System.Windows.Forms.DataGridView
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TxtGSearch As System.Windows.Forms.TextBox
+    Friend WithEvents TxtInv As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents RdSale As System.Windows.Forms.RadioButton
+    Friend WithEvents RdPurch As System.Windows.Forms.RadioButton
+    Friend WithEvents LblTInvVal As System.Windows.Forms.Label
+    Friend WithEvents lblTCess As System.Windows.Forms.Label
+    Friend WithEvents LblTIGST As System.Windows.Forms.Label
+    Friend WithEvents LblTCGST As System.Windows.Forms.Label
+    Friend WithEvents LblTSGST As System.Windows.Forms.Label
+    Friend WithEvents LblTaxable As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents LblTotQty As System.Windows.Forms.Label
+    Friend WithEvents DgGNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGHSN As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGUnit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGROSSWOTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSTRT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGCess As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgAMTWITHTAX1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents RdAllGrp As RadioButton
+    Friend WithEvents RdSelGrp As RadioButton
+End Class
+End Namespace

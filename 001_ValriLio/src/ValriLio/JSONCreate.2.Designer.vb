@@ -1,0 +1,74 @@
+Namespace ValriLio
+Partial Class JSONCreate
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlJson As Panel
+    Friend WithEvents LblHeader As Label
+    Friend WithEvents BtnClose As Button
+    Friend WithEvents chkB2CS As CheckBox
+    Friend WithEvents chkB2CL As CheckBox
+    Friend WithEvents chkB2B As CheckBox
+    Friend WithEvents chkAll As CheckBox
+    Friend WithEvents chkDOCISSUE As CheckBox
+    Friend WithEvents chkNILL As CheckBox
+    Friend WithEvents chkHSN As CheckBox
+    Friend WithEvents chkAT As CheckBox
+    Friend WithEvents chkCDNUR As CheckBox
+    Friend WithEvents chkCDNR As CheckBox
+    Friend WithEvents chkEXP As CheckBox
+    Friend WithEvents btnGenerateJs As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label1 As Label
+    Friend WithEvents BtnMin As Button
+    Friend WithEvents lblMonth As Label
+    Friend WithEvents pnlJsonCreate As Panel
+    Friend WithEvents pnlJsonSuccess As Panel
+    Friend WithEvents btnSubmitJsonFile As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents rdJsonView As RadioButton
+    Friend WithEvents rdTextView As RadioButton
+    Friend WithEvents btnJsonView As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnCallWebsite As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnExploreJson As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnJsonCopy As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents lblJsonTitle As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents pnlJsonViewer As Panel
+    Friend WithEvents dgJson As DataGridView
+    Friend WithEvents btnExpandView As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents pnlG2JsonCreate As Panel
+    Friend WithEvents btnGenrateG2 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents chkG2ITCRVSL As CheckBox
+    Friend WithEvents chkG2NILL As CheckBox
+    Friend WithEvents chkG2HSN As CheckBox
+    Friend WithEvents chkG2TXI As CheckBox
+    Friend WithEvents chkG2CDNUR As CheckBox
+    Friend WithEvents chkG2CDN As CheckBox
+    Friend WithEvents chkG2B2BUR As CheckBox
+    Friend WithEvents chkG2IMPS As CheckBox
+    Friend WithEvents chkG2IMPG As CheckBox
+    Friend WithEvents chkG2B2B As CheckBox
+    Friend WithEvents chkG2All As CheckBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents btnSubmitJsonGSP As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents pnlGSTR3b As Panel
+    Friend WithEvents btnGSTR3bJson As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label3 As Label
+    Friend WithEvents pnlG4JsonCreate As Panel
+    Friend WithEvents chkG4ATADJ As CheckBox
+    Friend WithEvents btnGenrateG4 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents chkG4TXOS As CheckBox
+    Friend WithEvents chkG4AT As CheckBox
+    Friend WithEvents chkG4CDNUR As CheckBox
+    Friend WithEvents chkG4CDNR As CheckBox
+    Friend WithEvents chkG4B2BUR As CheckBox
+    Friend WithEvents chkG4IMPS As CheckBox
+    Friend WithEvents chkG4B2B As CheckBox
+    Friend WithEvents chkG4All As CheckBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents pnlITC4JsonCreate As Panel
+    Friend WithEvents btnGenrateITC4 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents chkI4J2M As CheckBox
+    Friend WithEvents chkI4M2JW As CheckBox
+    Friend WithEvents chkI4All As CheckBox
+    Friend WithEvents Label7 As Label
+End Class
+End Namespace

@@ -1,0 +1,7 @@
+Namespace ValriLio
+Partial Class MDISAcc
+    Inherits System.Windows.Forms.Form
+
+
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Namespace ValriLio
+Partial Class OpBalance
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As Label
+    Friend WithEvents PnlGrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnPrnt As System.Windows.Forms.Button
+    Friend WithEvents BtnQry As System.Windows.Forms.Button
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents DGrdLst As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnMod As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents PnlEntry As mySWTOOL.melraRel.MyPnlEntry
+    Friend WithEvents LblOPBAL As System.Windows.Forms.Label
+    Friend WithEvents TxtOPBAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblREMARK As System.Windows.Forms.Label
+    Friend WithEvents TxtREMARK As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents CboBType As System.Windows.Forms.ComboBox
+    Friend WithEvents LblAccName As System.Windows.Forms.Label
+    Friend WithEvents LblTotClBal As System.Windows.Forms.Label
+    Friend WithEvents LblTotTitle As System.Windows.Forms.Label
+    Friend WithEvents LblTotOpBal As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LblTotDBBal As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents LblTotCrBal As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents LblTotOpCRBal As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents LblTotOpDBBal As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents LblTotClCRBal As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LblTotClDBBal As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents btnExcel As System.Windows.Forms.Button
+    Friend WithEvents pnlsummary As System.Windows.Forms.Panel
+    Friend WithEvents PnlOp As System.Windows.Forms.Panel
+    Friend WithEvents RdOpAll As System.Windows.Forms.RadioButton
+    Friend WithEvents RdOpCr As System.Windows.Forms.RadioButton
+    Friend WithEvents RdOpDB As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlCl As System.Windows.Forms.Panel
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents RdClAll As System.Windows.Forms.RadioButton
+    Friend WithEvents RdClCr As System.Windows.Forms.RadioButton
+    Friend WithEvents RdClDb As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlTot As System.Windows.Forms.Panel
+    Friend WithEvents btnRefreshEVSrno As System.Windows.Forms.Button
+    Friend WithEvents DtDate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblDATE As System.Windows.Forms.Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents CboPTypeS As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtSetCr As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents Label41 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents TxtSetDB As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents BtnFilter As Button
+    Friend WithEvents Label13 As Label
+    Friend WithEvents rdDBCrClBal As RadioButton
+    Friend WithEvents rdDBCrOpBal As RadioButton
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents btnETax As Button
+End Class
+End Namespace

@@ -1,0 +1,71 @@
+Namespace ValriLio
+Partial Class Party
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnCollectEOParty As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlBankDet As System.Windows.Forms.Panel
+    Friend WithEvents PnlBankDetGrd As System.Windows.Forms.Panel
+    Friend WithEvents BtnBankNew As System.Windows.Forms.Button
+    Friend WithEvents BtnBankMod As System.Windows.Forms.Button
+    Friend WithEvents BtnBankRem As System.Windows.Forms.Button
+    Friend WithEvents DgBankAcc As System.Windows.Forms.DataGridView
+    Friend WithEvents PnlBankDetEnt As System.Windows.Forms.Panel
+    Friend WithEvents BtnBankSave As System.Windows.Forms.Button
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents TxtMicrCd As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents TxtBSRCd As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents DgBSelect As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DgBBanknm As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBAcNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGBIFSC As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBAcType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBBranch As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBBSRCd As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBMICR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnUGST21 As System.Windows.Forms.Button
+    Friend WithEvents btnUAcc21 As System.Windows.Forms.Button
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents btnUAcc22 As System.Windows.Forms.Button
+    Friend WithEvents btnUGST22 As System.Windows.Forms.Button
+    Friend WithEvents pnlActButn As System.Windows.Forms.Panel
+    Friend WithEvents btnActPnl As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents DtGSTClose As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents lblGSTCloseDt As System.Windows.Forms.Label
+    Friend WithEvents btnEQ As System.Windows.Forms.Button
+    Friend WithEvents btnGQ As System.Windows.Forms.Button
+    Friend WithEvents btnAQ As System.Windows.Forms.Button
+    Friend WithEvents btnAllQClr As System.Windows.Forms.Button
+    Friend WithEvents lblCnt As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents txtOTDSAc As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents pnlRegNosDate As System.Windows.Forms.Panel
+    Friend WithEvents btnUAcc23 As System.Windows.Forms.Button
+    Friend WithEvents btnUGST23 As System.Windows.Forms.Button
+    Friend WithEvents PnlShipDet As System.Windows.Forms.Panel
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents CboSState As System.Windows.Forms.ComboBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents BtnShipBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents TxtSADD1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtSAREA As System.Windows.Forms.ComboBox
+    Friend WithEvents cboScity As System.Windows.Forms.ComboBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents TxtSPIN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents txtSbuildno As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSADD2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class Party
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents BtnShipDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtSGSTIN As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents lblUdynRegNo As System.Windows.Forms.Label
+    Friend WithEvents TxtUdymRegNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents btnUAcc24 As System.Windows.Forms.Button
+    Friend WithEvents btnUGST24 As System.Windows.Forms.Button
+    Friend WithEvents BtnEAdet As System.Windows.Forms.Button
+    Friend WithEvents BtnEGdet As System.Windows.Forms.Button
+    Friend WithEvents PnlEGDet As System.Windows.Forms.Panel
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents TxtEGRenewFrom As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnEGDetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents CboEGIType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents DtEGIdate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents TxtEGLanCount As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents TxtEGIYear As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents PnlEADet As System.Windows.Forms.Panel
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents TxtEARenewFrom As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnEADetBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents CboEAIType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents DtEAIdate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents TxtEALanCount As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents TxtEAIYear As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents DgMARK As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DgNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPTYPE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCITY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBranch As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIFSC As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgAcno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSTNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSTTYPE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgAREA As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPHONE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgESrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgASrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDBGROUP As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCRGROUP As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPAGER As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgEMAIL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTYPE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDBSIDE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCRSIDE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTRANSDET As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgVSrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDosPartyID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgIsClose As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgUDYMREGNO As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class Party
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnMin As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Pnlgrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnQry As System.Windows.Forms.Button
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents DgLedger As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnMod As System.Windows.Forms.Button
+    Friend WithEvents BtnRem As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents pnlEntry As mySWTOOL.melraRel.MyPnlEntry
+    Friend WithEvents LblNAME As System.Windows.Forms.Label
+    Friend WithEvents TxtAccNAME As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPERSON As System.Windows.Forms.Label
+    Friend WithEvents TxtPERSON As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblTYPE As System.Windows.Forms.Label
+    Friend WithEvents LblADD1 As System.Windows.Forms.Label
+    Friend WithEvents txtbuildno As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtADD2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblAREA As System.Windows.Forms.Label
+    Friend WithEvents LblCITY As System.Windows.Forms.Label
+    Friend WithEvents LblPIN As System.Windows.Forms.Label
+    Friend WithEvents TxtPIN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPHONE As System.Windows.Forms.Label
+    Friend WithEvents TxtPHONE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblFAX As System.Windows.Forms.Label
+    Friend WithEvents TxtFAX As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblTELEX As System.Windows.Forms.Label
+    Friend WithEvents TxtTELEX As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPAGER As System.Windows.Forms.Label
+    Friend WithEvents TxtPAGER As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblREMARK As System.Windows.Forms.Label
+    Friend WithEvents TxtREMARK As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCHNO As System.Windows.Forms.Label
+    Friend WithEvents TxtCHNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblEMAIL As System.Windows.Forms.Label
+    Friend WithEvents TxtEMAIL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPANO As System.Windows.Forms.Label
+    Friend WithEvents CboPType As System.Windows.Forms.ComboBox
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtAREA As System.Windows.Forms.ComboBox
+    Friend WithEvents cbocity As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnLabel As System.Windows.Forms.Button
+    Friend WithEvents txtPAN As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents ChkAll As System.Windows.Forms.CheckBox
+    Friend WithEvents PnlButtons As System.Windows.Forms.Panel
+    Friend WithEvents TxtTAN As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents LblLength As System.Windows.Forms.Label
+    Friend WithEvents TxtLength As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TxtADD1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtstdcd As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnPrnt As System.Windows.Forms.Button
+    Friend WithEvents TxtBranch As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblNewMod As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents PnlCopyAcc As System.Windows.Forms.Panel
+    Friend WithEvents PnlCopyBTN As System.Windows.Forms.Panel
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class Party
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblASrNo As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtVSrNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtESrNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCSTNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSTNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtExciseNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtServTaxNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtCSTDT As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblCSTDT As System.Windows.Forms.Label
+    Friend WithEvents DtSTDT As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents LblSTDT As System.Windows.Forms.Label
+    Friend WithEvents DtExcise As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents DtServTax As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents LblCSTNO As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents LblSTNO As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtCloseYr As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents cboIsClose As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TxtREGKEY As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtACTKEY As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblACTKEY As System.Windows.Forms.Label
+    Friend WithEvents LblREGKEY As System.Windows.Forms.Label
+    Friend WithEvents PnlMain As System.Windows.Forms.Panel
+    Friend WithEvents btnSch As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents TxtCrSch As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtDbSch As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents pnlbankDetail As System.Windows.Forms.Panel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtCSearch As System.Windows.Forms.TextBox
+    Friend WithEvents lblCSearch As System.Windows.Forms.Label
+    Friend WithEvents ChkNtViewSInv As System.Windows.Forms.CheckBox
+    Friend WithEvents CboTransId As System.Windows.Forms.ComboBox
+    Friend WithEvents LblKM As System.Windows.Forms.Label
+    Friend WithEvents txtKM As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnBankBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtBranchNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents CboAcType As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtBName As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAcNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtSuppIFSC As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents BtnBankDet As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents txtCloseYr1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents btnExcelView As System.Windows.Forms.Button
+    Friend WithEvents PnlTDSEntOpt As System.Windows.Forms.Panel
+    Friend WithEvents RdTdsPurcExp As System.Windows.Forms.RadioButton
+    Friend WithEvents RdTdsChqPay As System.Windows.Forms.RadioButton
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents CboChqTemplete As System.Windows.Forms.ComboBox
+    Friend WithEvents LblChqTemplete As System.Windows.Forms.Label
+    Friend WithEvents btnCollectGParty As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnCollectParty As mySWTOOL.melraRel.MyButton.StylishButton
+End Class
+End Namespace

@@ -1,0 +1,79 @@
+Namespace ValriLio
+Partial Class PurcSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CboBTYPE1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents TxtIntrTaxRt1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents TxtIntrTaxAmt1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents TxtAmtTax1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlLstTax1 As System.Windows.Forms.Panel
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents LblEXCISEP1 As System.Windows.Forms.Label
+    Friend WithEvents TxtLSTA1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtLSTP1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblLSTP1 As System.Windows.Forms.Label
+    Friend WithEvents TxtEXCISEA1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtEXCISEP1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents PnlServTax1 As System.Windows.Forms.Panel
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents TxtSTA1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents TxtSTP1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents TxtSBC1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSEA1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSBCRt1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSEP1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents TxtSHEA1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSHEP1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents TxtSBC As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSBCRt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents btnCopy As System.Windows.Forms.Button
+    Friend WithEvents btnEMainInvoice As System.Windows.Forms.Button
+    Friend WithEvents btnViewPDF As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lblKKC As System.Windows.Forms.Label
+    Friend WithEvents txtKC As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtKCRt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblKKC1 As System.Windows.Forms.Label
+    Friend WithEvents txtKC1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtKCRt1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents DgGNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTOTAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGREMARK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCATEGORY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGB As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGH As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGRATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGDISC As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGGOODS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGSLINK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnChallan As System.Windows.Forms.Button
+    Friend WithEvents lblBank As System.Windows.Forms.Label
+    Friend WithEvents CboBank As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtClrBank As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents LblChqNo As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Namespace ValriLio
+Partial Class PurcSaleRet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Pnlgrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnPrnt As Button
+    Friend WithEvents BtnQry As Button
+    Friend WithEvents TxtSearch As TextBox
+    Friend WithEvents DGrdLst As DataGridView
+    Friend WithEvents Label1 As Label
+    Friend WithEvents BtnNew As Button
+    Friend WithEvents BtnMod As Button
+    Friend WithEvents BtnRem As Button
+    Friend WithEvents BtnExit As Button
+    Friend WithEvents LblCH_BILL As Label
+    Friend WithEvents LblDATE As Label
+    Friend WithEvents LblBILL As Label
+    Friend WithEvents TxtBILL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPARTY As Label
+    Friend WithEvents LblAMOUNT As Label
+    Friend WithEvents TxtAMOUNT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblREMARK As Label
+    Friend WithEvents TxtREMARK As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtREMARK1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblAGENT As Label
+    Friend WithEvents LblTRADACC As Label
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlEntry As Panel
+    Friend WithEvents CboCH_BILL As ComboBox
+    Friend WithEvents DtDATE As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents PnlGoodGrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnGPrnt As Button
+    Friend WithEvents TxtGSearch As TextBox
+    Friend WithEvents DgGoodsDet As DataGridView
+    Friend WithEvents Label8 As Label
+    Friend WithEvents BtnGNew As Button
+    Friend WithEvents BtnGMod As Button
+    Friend WithEvents BtnGRem As Button
+    Friend WithEvents PnlGoodEntry As mySWTOOL.melraRel.MyPnlEntry
+    Friend WithEvents LblQTY As Label
+    Friend WithEvents TxtQTY As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblRATE As Label
+    Friend WithEvents TxtRATE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents TxtGRemark As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblMARKA As Label
+    Friend WithEvents TxtMARKA As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCOUNT As Label
+    Friend WithEvents TxtCOUNT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnGSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnGBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label19 As Label
+    Friend WithEvents BtnGQry As Button
+    Friend WithEvents Label11 As Label
+    Friend WithEvents TxtGAMOUNT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents ChkGoods As CheckBox
+    Friend WithEvents TxtPREFNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPREFNO As Label
+    Friend WithEvents DgGNAME As DataGridViewTextBoxColumn
+    Friend WithEvents DgQTY As DataGridViewTextBoxColumn
+    Friend WithEvents DgMARKA As DataGridViewTextBoxColumn
+    Friend WithEvents DgRATE As DataGridViewTextBoxColumn
+    Friend WithEvents DgGTOTAL As DataGridViewTextBoxColumn
+    Friend WithEvents DgCOUNT As DataGridViewTextBoxColumn
+End Class
+End Namespace

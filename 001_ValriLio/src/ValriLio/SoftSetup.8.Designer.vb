@@ -1,0 +1,74 @@
+Namespace ValriLio
+Partial Class SoftSetup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblBillPad As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Txttc7 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Txttc6 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Txttc5 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Txttc4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Txttc3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Txttc2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Txttc1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnUsrDefBil As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents RdBPrntS As RadioButton
+    Friend WithEvents RdBPrntU As RadioButton
+    Friend WithEvents BtnSaveInvc As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBackInvc As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents TxtTotLine As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblTotLine As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents TxtAdjLine As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblAdjLine As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents TxtGapLine As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGapLine As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents TxtCSTPERC As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents TxtACSTPERC As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents LblEXCISEP As Label
+    Friend WithEvents TxtVATPerc As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblLSTP As Label
+    Friend WithEvents TxtAVATPERC As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPayText As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label50 As Label
+    Friend WithEvents TxtRecText As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label51 As Label
+    Friend WithEvents CboInvType As ComboBox
+    Friend WithEvents cboXLSImport As ComboBox
+    Friend WithEvents Label52 As Label
+    Friend WithEvents DtdefPSlip As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label53 As Label
+    Friend WithEvents PnlUForm As Panel
+    Friend WithEvents PnlUEnt As Panel
+    Friend WithEvents Label63 As Label
+    Friend WithEvents TxtUFormNm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnUEntBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnUSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label59 As Label
+    Friend WithEvents TxtUDescr As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents RdUStdForm As RadioButton
+    Friend WithEvents RdUOthForm As RadioButton
+    Friend WithEvents Label62 As Label
+    Friend WithEvents CboUForm As ComboBox
+    Friend WithEvents PnlUGrd As Panel
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace ValriLio
+Partial Class SubGoods
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PnlGrid As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents BtnPrnt As System.Windows.Forms.Button
+    Friend WithEvents BtnQry As System.Windows.Forms.Button
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents DGrdLst As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnMod As System.Windows.Forms.Button
+    Friend WithEvents BtnRem As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents PnlEntry As mySWTOOL.melraRel.MyPnlEntry
+    Friend WithEvents LblSTORAGE As Label
+    Friend WithEvents TxtSTORAGE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblOPBAL As Label
+    Friend WithEvents TxtOPBAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblOPRATE As Label
+    Friend WithEvents TxtOPRATE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPURCHASE As Label
+    Friend WithEvents TxtPURCHASE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblSALE As Label
+    Friend WithEvents TxtSALE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPRODUCE As Label
+    Friend WithEvents TxtPRODUCE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCONSUME As Label
+    Friend WithEvents TxtCONSUME As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblOTHPURCH As Label
+    Friend WithEvents TxtOTHPURCH As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblOTHSALE As Label
+    Friend WithEvents TxtOTHSALE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCURSALE As Label
+    Friend WithEvents TxtCURSALE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPRET As Label
+    Friend WithEvents TxtPRET As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblSRET As Label
+    Friend WithEvents TxtSRET As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCHALIN As Label
+    Friend WithEvents TxtCHALIN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblCHALOUT As Label
+    Friend WithEvents TxtCHALOUT As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblPURRATE As Label
+    Friend WithEvents TxtPURRATE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblREMARK As Label
+    Friend WithEvents TxtREMARK As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGNAME As Label
+    Friend WithEvents TxtGNAME As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGCODE As Label
+    Friend WithEvents TxtGCODE As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents TxtOPVAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPURCHVAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSALEVAL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents TxtBalance As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblGType As Label
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LblTitle As Label
+    Friend WithEvents BtnPrnPrice As Button
+    Friend WithEvents BtnMUpdtPrice As Button
+    Friend WithEvents PnlPurcPrice As Panel
+    Friend WithEvents BtnUpdtPrice As Button
+    Friend WithEvents RdMaster As RadioButton
+    Friend WithEvents RdLatest As RadioButton
+End Class
+End Namespace

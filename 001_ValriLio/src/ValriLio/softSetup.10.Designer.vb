@@ -1,0 +1,70 @@
+Namespace ValriLio
+Partial Class SoftSetup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtXLSPath As Label
+    Friend WithEvents BtnXBrw As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Label24 As Label
+    Friend WithEvents txtPdfPath As Label
+    Friend WithEvents btnPBrw As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents bankPath As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents OpenFilePath As OpenFileDialog
+    Friend WithEvents TxtCrno As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents TxtDbno As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents txtIEPath As Label
+    Friend WithEvents btnIeBrw As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents chkPskip As CheckBox
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents TxtNProf As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtGProf As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtClBal As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents LblNProf As Label
+    Friend WithEvents LblClBal As Label
+    Friend WithEvents LblGProf As Label
+    Friend WithEvents RdFRepI As RadioButton
+    Friend WithEvents RdFRepA As RadioButton
+    Friend WithEvents BtnDefAcBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnTrad As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnPnl As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnBS As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlActual As Panel
+    Friend WithEvents BtnClrJV As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnJV As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnJVAcc As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents CboGrProfAc1 As ComboBox
+    Friend WithEvents Label54 As Label
+    Friend WithEvents Label55 As Label
+    Friend WithEvents CboPnlAcc As ComboBox
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label61 As Label
+    Friend WithEvents Label60 As Label
+    Friend WithEvents CboPLNtProfAc As ComboBox
+    Friend WithEvents Label57 As Label
+    Friend WithEvents CboGrProfAc As ComboBox
+    Friend WithEvents Label58 As Label
+    Friend WithEvents BtnClub As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlDefAcc As Panel
+    Friend WithEvents Label36 As Label
+    Friend WithEvents TxtTrDb As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label35 As Label
+    Friend WithEvents TxtTrCr As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents TxtExp As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents TxtIncm As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents TxtLiab As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents TxtAsset As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents txtB As mySWTOOL.melraRel.myTextbox1.MyTextbox
+End Class
+End Namespace
