@@ -51,7 +51,7 @@ Module PrintModule
     ''' </summary>
     Public ReadOnly TICK = "&#8730;"
 
-    Public Sub afill(ByVal PArr, ByVal ArVal, Optional ByVal StartPos As Integer = 0)
+    Public Sub afill(ByVal PArr As Object, ByVal ArVal As Object, Optional ByVal StartPos As Integer = 0)
 
         For x As Integer = StartPos To PArr.Length - 1
             PArr(x) = ArVal
@@ -201,7 +201,7 @@ Module PrintModule
     ''' FindVal, or -1. Empty elements are skipped. An ArrayList is measured by Count and anything
     ''' else by Length. An exception during the scan stops it and returns -1.
     ''' </summary>
-    Public Function AScan(ByRef PArr, ByVal ColInd As Integer, ByVal FindVal, Optional ByVal StartInd As Integer = 0) As Integer
+    Public Function AScan(ByRef PArr As Object, ByVal ColInd As Integer, ByVal FindVal As Object, Optional ByVal StartInd As Integer = 0) As Integer
         Dim Ret As Integer = -1
         Dim Stp As Integer = 0
         If IsNothing(PArr) = False Then
@@ -246,7 +246,7 @@ Module PrintModule
     ''' the width in characters, in that order.
     ''' </summary>
     Public Sub PrnGridReg(ByVal PrntFlg As Boolean, Optional ByVal GrdNm As DataGridView = Nothing, _
-    Optional ByVal ColSelArr = Nothing, Optional ByVal RepLen As Integer = 0, _
+    Optional ByVal ColSelArr As Object = Nothing, Optional ByVal RepLen As Integer = 0, _
     Optional ByVal RepHead1 As String = "", Optional ByVal RepHead2 As String = "", Optional ByVal RepHead3 As String = "", Optional ByVal GridChk As Boolean = True, _
     Optional ByVal RowHd As Boolean = False)
         Dim x As Integer
