@@ -342,7 +342,7 @@ Public Class JsonValidate
                             Try
                                 ' Marker rows have an empty line field, so CInt throws and nothing
                                 ' is highlighted for them.
-                                dgJson.Rows(CInt(ErrPart(0).Replace("""", ""))).DefaultCellStyle.BackColor = Color.MistyRose
+                                dgJson.Rows(CInt(ErrPart(0).Replace("""", "")) - 1).DefaultCellStyle.BackColor = Color.MistyRose
                             Catch ex2 As Exception
 
                             End Try
@@ -369,9 +369,8 @@ Public Class JsonValidate
         Dim StrSpace As String
         ArryStr = xjson
         Dim myrecordArray() As String
-        ' CChar keeps only the first character of vbCrLf, so this splits on CR. Every piece after
-        ' the first starts with the LF.
-        myrecordArray = ArryStr.Split(CChar(vbCrLf))
+        ' One piece a line of the reflowed text.
+        myrecordArray = Split(ArryStr, vbCrLf)
         StrSpace = ""
         LineCount = 0
 
@@ -423,7 +422,7 @@ Public Class JsonValidate
             Next
             Try
 
-                ' Drops rows that are blank after trimming, such as the LF-only pieces left by the
+                ' Drops rows that are blank after trimming, such as the empty pieces left by the
                 ' doubled breaks before "}," and "],".
                 For i = 0 To dgJson.Rows.Count - 1
                     If dgJson.Rows(i).Cells("cdgLineText").Value.ToString.Trim = "" Then
@@ -448,7 +447,7 @@ Public Class JsonValidate
                 ' nothing.
                 Dim LineNo As Integer = Val(dgErrList.Rows(e.RowIndex).Cells("cdgLine").Value)
                 If LineNo <> 0 Then
-                    dgJson.Rows(LineNo).Selected = True
+                    dgJson.Rows(LineNo - 1).Selected = True
                     dgJson.Focus()
                 End If
             End If

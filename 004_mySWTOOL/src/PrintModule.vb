@@ -5,7 +5,7 @@ Imports mySWTOOL.melraRel
 ''' Holds printer control strings and report state shared between calls. OutStr and HeadArr persist
 ''' from the build call to the print call.
 ''' </summary>
-Module PrintModule
+Public Module PrintModule
 
     Public PrntFlName As String = ""
     Public InitPrn As String = Chr(27) + "t" + Chr(1)

@@ -29,6 +29,15 @@ Public Module ToolModule
     Public RetQueryPrm As New ArrayList
     Public QryColArr(,) As String
 
+    ''' <summary>
+    ''' Drops the conditions of the last grid query.
+    ''' </summary>
+    Public Sub ClearAllConditions()
+        queryStr = ""
+        RetQueryStr = ""
+        RetQueryPrm.Clear()
+    End Sub
+
 #Region "Padding"
     ''' <summary>
     ''' Pads or cuts to exactly wid characters: ("ABCDEF", 3) gives "ABC".
@@ -49,11 +58,15 @@ Public Module ToolModule
         Return Replicate(PadChar, wid - oname.Length) & oname
     End Function
 
+    ''' <summary>
+    ''' Centres in wid characters: ("ABC", 9) gives "   ABC   ". Text as wide as wid or wider comes
+    ''' back as it is.
+    ''' </summary>
     Public Function Padcentre(ByVal intstr As String, ByVal wid As Integer) As String
-        If IsNothing(intstr) Then intstr = ""
-        Dim lineWid As Integer = (wid - intstr.Length) \ 2
-        If lineWid > 0 Then intstr = Space(lineWid) & intstr
-        Return Padright(intstr, wid, " ")
+        If IsNothing(intstr) Then Return Padright("", wid)
+        Dim lineWid As Integer = (wid - intstr.Length) / 2
+        If lineWid <= 0 Then Return intstr
+        Return Padright(Space(lineWid) & intstr & Space(lineWid), wid, " ")
     End Function
 
     Public Function Replicate(ByVal PrChr As String, ByVal PrnLen As Integer) As String
@@ -75,6 +88,53 @@ Public Module ToolModule
         Dim Amt As Decimal = Math.Round(CDec(Val(Replace(AmtVal & "", ",", ""))), Decimals, MidpointRounding.AwayFromZero)
         If RetNum Then Return CDbl(Amt)
         Return Amt.ToString(IIf(CommaFlag, "#,##0", "0") & IIf(Decimals > 0, "." & New String("0"c, Decimals), ""), Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    Enum RoundType
+        Normal = 0
+        ExtraExtreme = Normal
+    End Enum
+
+    ''' <summary>
+    ''' AmtVal rounded half away from zero to Decimals places.
+    ''' </summary>
+    Public Function GetRoundedVal(ByVal AmtVal As Object, Optional ByVal Decimals As Integer = 2, Optional ByVal RndType As RoundType = RoundType.Normal) As Double
+        Return Math.Round(Val(AmtVal & ""), Decimals, MidpointRounding.AwayFromZero)
+    End Function
+
+    Private ReadOnly WordOnes() As String = {"", "One", "Two", "Three", "Four", "Five", "Six", "Seven", "Eight", "Nine", "Ten", "Eleven", "Twelve", "Thirteen", "Fourteen", "Fifteen", "Sixteen", "Seventeen", "Eighteen", "Nineteen"}
+    Private ReadOnly WordTens() As String = {"", "", "Twenty", "Thirty", "Forty", "Fifty", "Sixty", "Seventy", "Eighty", "Ninety"}
+
+    Private Function NumInWord(ByVal Num As Long) As String
+        Dim Ret As String = ""
+        ' Indian grouping: crore, lakh, thousand, hundred.
+        Dim Units() As Long = {10000000, 100000, 1000, 100}
+        Dim Names() As String = {"Crore", "Lakh", "Thousand", "Hundred"}
+        For I As Integer = 0 To 3
+            If Num >= Units(I) Then
+                Ret &= NumInWord(Num \ Units(I)) & " " & Names(I) & " "
+                Num = Num Mod Units(I)
+            End If
+        Next
+        If Num >= 20 Then
+            Ret &= WordTens(Num \ 10) & " " & WordOnes(Num Mod 10)
+        Else
+            Ret &= WordOnes(Num)
+        End If
+        Return Ret.Trim
+    End Function
+
+    ''' <summary>
+    ''' Amount in words, Indian style: 123456.78 gives "Rupees One Lakh Twenty Three Thousand Four
+    ''' Hundred Fifty Six and Paise Seventy Eight Only".
+    ''' </summary>
+    Public Function ConvAmtInWord(ByVal AmtVal As Object) As String
+        Dim Amt As Decimal = Math.Round(Math.Abs(CDec(Val(AmtVal & ""))), 2, MidpointRounding.AwayFromZero)
+        Dim Rs As Long = Decimal.Truncate(Amt)
+        Dim Ps As Integer = (Amt - Rs) * 100
+        Dim Ret As String = "Rupees " & IIf(Rs = 0, "Zero", NumInWord(Rs))
+        If Ps > 0 Then Ret &= " and Paise " & NumInWord(Ps)
+        Return Ret & " Only"
     End Function
 #End Region
 
@@ -159,6 +219,25 @@ Public Module ToolModule
         End If
         Dim Mn As Integer = IIf(Val(Parts(1)) = 0, Today.Month, Val(Parts(1)))
         Return Padleft(CInt(Val(Parts(0))), 2, "0"c) & SepChr & Padleft(Mn, 2, "0"c) & SepChr & Padleft(Yr, 4, "0"c)
+    End Function
+
+    Private Function ToDate(ByVal DateStr As Object, ByVal SaveFrmtFlg As Boolean) As Date
+        If TypeOf DateStr Is Date Then Return CDate(DateStr).Date
+        Dim Dmy() As Integer = GetDayMonYear(CStr(DateStr), SaveFrmtFlg)
+        Return New Date(Dmy(2), Dmy(1), Dmy(0))
+    End Function
+
+    ''' <summary>
+    ''' Days from FromDate to ToDate, negative when ToDate is earlier: ("01/04/2024", "15/04/2024")
+    ''' gives 14. Texts are "dd/MM/yyyy", or "yyyyMMdd" with SaveFrmtFlg. A blank date gives 0.
+    ''' </summary>
+    Public Function GetDateDifference(ByVal FromDate As Object, ByVal ToDate As Object, Optional ByVal SaveFrmtFlg As Boolean = False) As Integer
+        If IsBlankDate(FromDate) OrElse IsBlankDate(ToDate) Then Return 0
+        Return (ToolModule.ToDate(ToDate, SaveFrmtFlg) - ToolModule.ToDate(FromDate, SaveFrmtFlg)).Days
+    End Function
+
+    Public Function GetDayDiff(ByVal FromDate As Object, ByVal ToDate As Object, Optional ByVal SaveFrmtFlg As Boolean = False) As Integer
+        Return GetDateDifference(FromDate, ToDate, SaveFrmtFlg)
     End Function
 #End Region
 
@@ -261,7 +340,7 @@ Public Module ToolModule
     ''' <summary>
     ''' Sets up grid columns for the fields of Rdr. With AddCols the columns are created, named
     ''' after the fields (check box for Boolean, right-aligned for numbers); otherwise the bound
-    ''' columns are only sized and titled. Widths are in characters, headings replace field names.
+    ''' columns are only sized and titled. Widths are in pixels, headings replace field names.
     ''' </summary>
     Public Sub HelpGrdCol(ByRef Grd As DataGridView, ByVal Rdr As OleDbDataReader, ByVal SortMode As Boolean, ByVal PrntCntrl As Control, ByVal ColWidth() As Integer, ByVal ColHead() As String, ByVal AddCols As Boolean)
         If AddCols Then Grd.Columns.Clear()
@@ -290,9 +369,11 @@ Public Module ToolModule
             End Select
             Col.HeaderText = FldNm
             If Not IsNothing(ColHead) AndAlso I < ColHead.Length AndAlso ColHead(I) <> "" Then Col.HeaderText = ColHead(I)
-            If Not IsNothing(ColWidth) AndAlso I < ColWidth.Length AndAlso ColWidth(I) > 0 Then Col.Width = ColWidth(I) * 8
-            ' The key field, last in the list, is fetched but not shown.
-            If Not IsNothing(ColWidth) AndAlso I < ColWidth.Length AndAlso ColWidth(I) = 0 Then Col.Visible = False
+            ' Forms give a width of 1 to the fields they fetch but do not show, such as the key.
+            If Not IsNothing(ColWidth) AndAlso I < ColWidth.Length AndAlso ColWidth(I) > 0 Then
+                Col.MinimumWidth = 2
+                Col.Width = Math.Max(ColWidth(I), 2)
+            End If
             Col.SortMode = IIf(SortMode, DataGridViewColumnSortMode.Automatic, DataGridViewColumnSortMode.NotSortable)
         Next
         If Not IsNothing(PrntCntrl) Then Grd.Parent = PrntCntrl

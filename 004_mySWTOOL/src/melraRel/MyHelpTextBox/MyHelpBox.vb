@@ -687,8 +687,9 @@ Namespace melraRel.MyHelpTextBox
                         End If
                     End If
                     ' Closing a modeless shown form disposes it, which is why HlpBtn_Click checks
-                    ' IsDisposed and creates a new form.
-                    HlpFrm.Close()
+                    ' IsDisposed and creates a new form. On Mono the grid loses focus while the form
+                    ' is being disposed, which brings this call back; the form closes only once.
+                    If Not HlpFrm.Disposing Then HlpFrm.Close()
                     Me.Focus()
                 End If
             Catch ex As Exception

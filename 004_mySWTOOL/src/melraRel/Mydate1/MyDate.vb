@@ -107,6 +107,9 @@ Namespace melraRel.Mydate1
             ' the separators, so blank checks compare the trimmed Text with this string.
             DtFormat = "__" & DateSep & "__" & DateSep & "____"
             Text = ""
+            ' Mono's MaskedTextBox leaves the prompts out of Text ("  /  /"), so the empty text is
+            ' taken from the box itself.
+            DtFormat = Trim(Text)
 
             BtnShowCal.Size = New Size(30, Me.Height)
 
@@ -506,6 +509,21 @@ Namespace melraRel.Mydate1
         ''' are skipped. Nothing runs while the pop-up is open, so moving focus into the calendar
         ''' raises no error.
         ''' </summary>
+        ''' <summary>
+        ''' Mono's MaskedTextBox never raises TypeValidationCompleted, so there the box parses its
+        ''' own text and runs the same check when focus leaves it.
+        ''' </summary>
+        Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+            MyBase.OnValidating(e)
+            If Not IsNothing(Type.GetType("Mono.Runtime")) Then
+                Dim Dt As Date
+                Dim Ok As Boolean = Date.TryParseExact(Me.Text, "dd" & DateSep & "MM" & DateSep & "yyyy", fInfo, Globalization.DateTimeStyles.None, Dt)
+                Dim te As New TypeValidationEventArgs(GetType(System.DateTime), Ok, IIf(Ok, Dt, Nothing), "")
+                MaskedTextBox1_TypeValidationCompleted(Me, te)
+                e.Cancel = e.Cancel Or te.Cancel
+            End If
+        End Sub
+
         Private Sub MaskedTextBox1_TypeValidationCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.TypeValidationEventArgs) Handles MyBase.TypeValidationCompleted
 
             Dim th As Date
