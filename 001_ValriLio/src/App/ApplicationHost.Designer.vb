@@ -2,9 +2,9 @@ Option Strict On
 Option Explicit On
 
 
-Namespace App
+Namespace My
     
-    Partial Friend Class ApplicationHost
+    Partial Friend Class MyApplication
         Inherits Global.Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
@@ -18,7 +18,7 @@ Namespace App
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = My.Forms.MainWindow
+            Me.MainForm = My.Forms.Login
         End Sub
     End Class
 End Namespace

@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class CEWBILLEntry
     Inherits System.Windows.Forms.Form
 

@@ -105,7 +105,7 @@ Partial Public Class Company
                 End Try
                 AddNewHelpValue(cbocity, CITYLIST)
                 AddNewHelpValue(txtArea, AREALIST)
-                FillGrid()
+                CmpFillGrid()
                 PnlGrid.Visible = True
                 pnlEntry.Visible = False
                 DgCmpList.Focus()

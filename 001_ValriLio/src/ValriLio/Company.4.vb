@@ -54,5 +54,32 @@ Partial Public Class Company
 
     End Function
 
+    ''' <summary>
+    ''' Adds a default additional charge (GADDLS) with its ledger account when none of that name
+    ''' exists yet; returns the charge's SRNO.
+    ''' </summary>
+    Function InsertDefAddLess(xParticular As String, xGApli As String, xAcName As String, xAcType As Integer, xAcTypeStr As String, Optional ChkYearFlag As Boolean = False) As Integer
+        Dim xId As Integer = 0
+        Dim Cmd As New OleDb.OleDbCommand("SELECT SRNO FROM GADDLS WHERE PARTICULAR = ?", Tool.structC.Con)
+        Cmd.Parameters.AddWithValue("@PARTICULAR", xParticular)
+        Dim Dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
+        If Dr.Read Then xId = Val(Dr("SRNO") & "")
+        Tool.DisposeCmd(Cmd, Dr, Nothing)
+        If xId > 0 Then Return xId
+
+        Dim xAcId As Integer = InsertDefAddLessAc(xAcName, xAcType, xAcTypeStr, ChkYearFlag)
+        xId = Tool.GetNextId(Tool.structC.Con, "GADDLS", -1)
+        Cmd = New OleDb.OleDbCommand("INSERT INTO GADDLS (SRNO,PARTICULAR,PARTYNM,PARTYTY,GAPLI,GSTRT,PARTY,ACODE,AGSTYPE,GUQC) VALUES (?,?,?,?,?,0,?,'','S','')", Tool.structC.Con)
+        Cmd.Parameters.AddWithValue("@SRNO", xId)
+        Cmd.Parameters.AddWithValue("@PARTICULAR", xParticular)
+        Cmd.Parameters.AddWithValue("@PARTYNM", xAcName)
+        Cmd.Parameters.AddWithValue("@PARTYTY", xAcTypeStr)
+        Cmd.Parameters.AddWithValue("@GAPLI", xGApli)
+        Cmd.Parameters.AddWithValue("@PARTY", xAcId)
+        Cmd.ExecuteNonQuery()
+        Cmd.Dispose()
+        Return xId
+    End Function
+
 End Class
 End Namespace

@@ -64,9 +64,123 @@ Partial Public Class Company
     Public ListGroupID As Integer
     ''' <summary>
     ''' Not declared WithEvents, so no Handles clause can name this field, and any event wiring for
-    ''' it has to go through AddHandler. The type resolves through Imports mySWTOOL, so imsTools
-    ''' here is mySWTOOL.imsTools.
+    ''' it has to go through AddHandler.
     ''' </summary>
-    Dim TxtPswd As imsTools.myTextbox1.MyTextbox
+    Dim TxtPswd As mySWTOOL.melraRel.myTextbox1.MyTextbox
+
+    Private Sub Company_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ReDim OAddr1Arr(10)
+        ReDim OAddr2Arr(10)
+        lblFinYear.Text = CurrYear & " - " & (CurrYear + 1)
+        cmdstr = "SELECT * FROM Company ORDER BY NAME"
+        CmpFillGrid()
+        pnlEntry.Visible = False
+        PnlGrid.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' A company is saved only with a name that no other company has.
+    ''' </summary>
+    Private Function CheckCompany() As Boolean
+        If TXTCNAME.Text.Trim = "" Then
+            MsgBox("Enter the company name !", MsgBoxStyle.Information, "Company")
+            Return False
+        End If
+        Dim Cmd As New OleDb.OleDbCommand("SELECT COUNT(*) FROM Company WHERE NAME = ? AND SRNO <> ?", structM.Con)
+        Cmd.Parameters.AddWithValue("@NAME", TXTCNAME.Text.Trim)
+        Cmd.Parameters.AddWithValue("@SRNO", IIf(ModifyFlag, CompanyID, -1))
+        Dim Dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
+        Dim xCount As Integer = IIf(Dr.Read, Val(Dr(0) & ""), 0)
+        DisposeCmd(Cmd, Dr, Nothing)
+        If xCount > 0 Then
+            MsgBox("Company " & TXTCNAME.Text.Trim & " already exists !", MsgBoxStyle.Information, "Company")
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnNew.Click
+        ModifyFlag = False
+        For Each xCtrl As Control In pnlEntry.Controls
+            If TypeOf xCtrl Is TextBox Then xCtrl.Text = ""
+        Next
+        PrintModule.afill(OAddr1Arr, "", 0)
+        PrintModule.afill(OAddr2Arr, "", 0)
+        PnlGrid.Visible = False
+        pnlEntry.Visible = True
+        TXTCNAME.Focus()
+    End Sub
+
+    Private Sub BtnMod_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMod.Click
+        If IsNothing(DgCmpList.CurrentRow) Then Exit Sub
+        ModifyFlag = True
+        ShowRecord()
+        PnlGrid.Visible = False
+        pnlEntry.Visible = True
+        TXTCNAME.Focus()
+    End Sub
+
+    Private Sub BtnBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnBack.Click
+        pnlEntry.Visible = False
+        PnlGrid.Visible = True
+        DgCmpList.Focus()
+    End Sub
+
+    Private Sub DgCmpList_CellMouseDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DgCmpList.CellMouseDoubleClick
+        If e.RowIndex >= 0 Then BtnProceed_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the chosen company in the year chosen at Login: its folder DATAPATH\SRNO (a branch
+    ''' company keeps its years under its group's folder DATAPATH\G + group), its company database
+    ''' ACCDATA.MDB (structC) and the year (Tool.ChangeYear), then shows MDISAcc.
+    ''' </summary>
+    Private Sub BtnProceed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnProceed.Click
+        If IsNothing(DgCmpList.CurrentRow) Then Exit Sub
+        Try
+            CompanyID = DgCmpList.CurrentRow.Cells(DgSRNO.Name).Value
+            CmpName = DgCmpList.CurrentRow.Cells(DgNAME.Name).Value & ""
+            SetCompArr(CompanyID)
+            COMPPATH = DATAPATH & "\" & CompanyID
+            GCOMPPATH = DATAPATH & "\G" & Val(CompArr(CNGLINK) & "")
+            If Not IsNothing(structC.Con) Then structC.DisposeConnection(structC)
+            CreateDB.CheckDatabase(3)
+            structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & COMPPATH & "\ACCDATA.mdb;Jet OLEDB:Database Password=" & MstrPswd)
+            AlterCompanyTable()
+            ChangeYear()
+            Me.Hide()
+            MDISAcc.Show()
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "Company")
+        End Try
+    End Sub
+
+    Private Sub BtnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExit.Click, btn_exit.Click
+        Application.Exit()
+    End Sub
+
+    ''' <summary>
+    ''' Brings an existing year's database (structY) up to the columns that later releases read:
+    ''' the GSTR-2B match marks of GPURCH and GSALE. A column that is already there is left alone.
+    ''' </summary>
+    Public Sub AlterCompanyYearTable()
+        DBQuery(structY.Con, "ALTER TABLE GPURCH ADD GSTR2BMATCHFLAG TEXT(1),GSTR2BPERIOD TEXT", False, True, "")
+        DBQuery(structY.Con, "ALTER TABLE GSALE  ADD GSTR2BMATCHFLAG TEXT(1),GSTR2BPERIOD TEXT", False, True, "")
+    End Sub
+
+    Private Sub CboCStatus_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles CboCStatus.KeyDown, CboCType.KeyDown, CboCategory.KeyDown, CboITS.KeyDown, CboNArea.KeyDown, CboNCt.KeyDown, CboNState.KeyDown, CboState.KeyDown, ChkLock.KeyDown, RdComposite.KeyDown, RdGSTNA.KeyDown, RdRegular.KeyDown, TxtTAN.KeyDown, cboNewCType.KeyDown, cbocity.KeyDown, chkNRI.KeyDown, txtArea.KeyDown, txtCloseYr.KeyDown, txtPAN.KeyDown, txtStartYr.KeyDown
+        Tool.ContKyDwn(sender, e.KeyCode)
+    End Sub
+
+    Private Sub DgCmpList_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DgCmpList.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.Handled = True
+            BtnProceed_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub BtnMin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMin.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
 End Class
 End Namespace

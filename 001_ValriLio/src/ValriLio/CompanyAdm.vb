@@ -107,8 +107,8 @@ Partial Public Class Company
                         GgroupId = 0
                     End Try
                     '******Address information
-                    plbs.afill(OAddr1Arr, "", 0)
-                    plbs.afill(OAddr2Arr, "", 0)
+                    PrintModule.afill(OAddr1Arr, "", 0)
+                    PrintModule.afill(OAddr2Arr, "", 0)
                     Try
                         TxtAddrHead.Text = (Dr.Item("MADDHD").ToString).Trim
                         OAddr1Arr(1) = (Dr.Item("NADDHD1").ToString).Trim
@@ -221,8 +221,8 @@ Partial Public Class Company
                     Call ClearText(Me, pnlEntry)
                     Call ClearText(Me, PnlPasswd)
                     Call ClearText(Me, PnlAddr)
-                    plbs.afill(OAddr1Arr, "", 0)
-                    plbs.afill(OAddr2Arr, "", 0)
+                    PrintModule.afill(OAddr1Arr, "", 0)
+                    PrintModule.afill(OAddr2Arr, "", 0)
                 End If
 
                 Dim disposeLink As OleDbConnection = Nothing

@@ -8,7 +8,7 @@ Partial Class EBILLEntry
     Friend WithEvents txtRate As MyTextbox
     Friend WithEvents LblProVal As Label
     Friend WithEvents PnlType As Panel
-    Friend WithEvents BtnGoodsHelp As MyButton.StylishButton
+    Friend WithEvents BtnGoodsHelp As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents lblUnit As Label
     Friend WithEvents lblGscode As Label
     Friend WithEvents lblGsname As Label
@@ -30,8 +30,8 @@ Partial Class EBILLEntry
     Friend WithEvents LblGST As Label
     Friend WithEvents TxtCRate As MyTextbox
     Friend WithEvents TxtGSTRate As MyTextbox
-    Friend WithEvents btnDBack As MyButton.StylishButton
-    Friend WithEvents btnDSave As MyButton.StylishButton
+    Friend WithEvents btnDBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnDSave As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents lblNetVal As Label
     Friend WithEvents cmbQState As ComboBox
     Friend WithEvents Label22 As Label
@@ -62,11 +62,11 @@ Partial Class EBILLEntry
     Friend WithEvents Label34 As Label
     Friend WithEvents txtMDiscount As MyTextbox
     Friend WithEvents Label35 As Label
-    Friend WithEvents btnEWBJson As MyButton.StylishButton
+    Friend WithEvents btnEWBJson As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents Label36 As Label
     Friend WithEvents Label37 As Label
     Friend WithEvents Label38 As Label
-    Friend WithEvents dtEBillDate As Mydate1.MyDate
+    Friend WithEvents dtEBillDate As mySWTOOL.melraRel.Mydate1.MyDate
     Friend WithEvents pnlVehicleType As Panel
     Friend WithEvents rdVTypeOver As RadioButton
     Friend WithEvents rdVTypeRegular As RadioButton

@@ -311,7 +311,7 @@ Module ETOLModule
     Public Sub CollectOFArrData(LastLogName As String)
         ' Only oFPathArr is cleared; oFDateArr and oFTimeArr keep earlier values wherever nothing
         ' below overwrites them.
-        plbs.afill(OnLineITPara.oFPathArr, "", 0)
+        PrintModule.afill(OnLineITPara.oFPathArr, "", 0)
         Dim MyData As String
         If My.Computer.FileSystem.FileExists(LastLogName) Then
             MyData = My.Computer.FileSystem.ReadAllText(LastLogName)

@@ -39,16 +39,16 @@ Module FormSkin
     ''' </summary>
     Public Sub FormatCntrl1(ByRef cntrl As Control, Optional IsFormatGrid As Boolean = True)
         Dim i As Integer = 0
-        If cntrl.GetType.ToString = "mySWTOOL.imsTools.MyButton.StylishButton" Or
+        If cntrl.GetType.ToString = "mySWTOOL.melraRel.MyButton.StylishButton" Or
             cntrl.GetType.ToString = "System.Windows.Forms.Button" Then
-        ElseIf cntrl.GetType.ToString = "mySWTOOL.imsTools.myTextbox1.MyTextbox" Then
+        ElseIf cntrl.GetType.ToString = "mySWTOOL.melraRel.myTextbox1.MyTextbox" Then
             Dim mytext As New mySWTOOL.melraRel.myTextbox1.MyTextbox
             mytext = CType(cntrl, mySWTOOL.melraRel.myTextbox1.MyTextbox)
             mytext.BackColor = TxtBackColor
             mytext.InActiveBackColor = TxtABackColor
             mytext.ActiveBackColor = TxtBackColor
             cntrl = mytext
-        ElseIf cntrl.GetType.ToString = "mySWTOOL.imsTools.Mydate1.MyDate" Then
+        ElseIf cntrl.GetType.ToString = "mySWTOOL.melraRel.Mydate1.MyDate" Then
         End If
         If cntrl.Controls.Count >= 1 Then
             For i = 0 To cntrl.Controls.Count - 1
@@ -157,7 +157,7 @@ Module FormSkin
                 Or cntrl.GetType.ToString = "System.Windows.Forms.RichTextBox" Or cntrl.GetType.ToString = "System.Windows.Forms.StatusStrip" Then
 
                 cntrl.Font = New System.Drawing.Font(cntrl.Font.FontFamily, cntrl.Font.Size * WidthRatio, cntrl.Font.Style, System.Drawing.GraphicsUnit.Point)
-            ElseIf cntrl.GetType.ToString = "mySWTOOL.imsTools.MyButton.StylishButton" _
+            ElseIf cntrl.GetType.ToString = "mySWTOOL.melraRel.MyButton.StylishButton" _
                     Or cntrl.GetType.ToString = "Microsoft.VisualBasic.Compatibility.VB6.DirListBox" _
                     Or cntrl.GetType.ToString = "Microsoft.VisualBasic.Compatibility.VB6.DriveListBox" _
                     Or cntrl.GetType.ToString = "Microsoft.VisualBasic.Compatibility.VB6.FileListBox" _
@@ -165,21 +165,21 @@ Module FormSkin
                 ' HeightRatio equals the clamped minimum here, so these controls scale like the
                 ' others.
                 cntrl.Font = New System.Drawing.Font(cntrl.Font.FontFamily, cntrl.Font.Size * HeightRatio, cntrl.Font.Style, System.Drawing.GraphicsUnit.Point)
-            ElseIf cntrl.GetType.ToString = "mySWTOOL.imsTools.myTextbox1.MyTextbox" Then
+            ElseIf cntrl.GetType.ToString = "mySWTOOL.melraRel.myTextbox1.MyTextbox" Then
                 Dim mytext As New mySWTOOL.melraRel.myTextbox1.MyTextbox
                 mytext = CType(cntrl, mySWTOOL.melraRel.myTextbox1.MyTextbox)
                 mytext.Font = New System.Drawing.Font(cntrl.Font.FontFamily, cntrl.Font.Size * WidthRatio, cntrl.Font.Style, System.Drawing.GraphicsUnit.Point)
                 mytext.ActiveFont = New System.Drawing.Font(mytext.ActiveFont.FontFamily, mytext.ActiveFont.Size * WidthRatio, mytext.ActiveFont.Style, System.Drawing.GraphicsUnit.Point)
                 mytext.InActiveFont = New System.Drawing.Font(mytext.InActiveFont.FontFamily, mytext.InActiveFont.Size * WidthRatio, mytext.InActiveFont.Style, System.Drawing.GraphicsUnit.Point)
                 cntrl = mytext
-            ElseIf cntrl.GetType.ToString = "mySWTOOL.imsTools.MyHelpTextBox.MyHelpBox" Then
+            ElseIf cntrl.GetType.ToString = "mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox" Then
                 Dim mytext As New mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
                 mytext = CType(cntrl, mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox)
                 mytext.Font = New System.Drawing.Font(cntrl.Font.FontFamily, cntrl.Font.Size * WidthRatio, cntrl.Font.Style, System.Drawing.GraphicsUnit.Point)
                 mytext.ActiveFont = New System.Drawing.Font(mytext.ActiveFont.FontFamily, mytext.ActiveFont.Size * WidthRatio, mytext.ActiveFont.Style, System.Drawing.GraphicsUnit.Point)
                 mytext.InActiveFont = New System.Drawing.Font(mytext.InActiveFont.FontFamily, mytext.InActiveFont.Size * WidthRatio, mytext.InActiveFont.Style, System.Drawing.GraphicsUnit.Point)
                 cntrl = mytext
-            ElseIf cntrl.GetType.ToString = "mySWTOOL.imsTools.Mydate1.MyDate" Then
+            ElseIf cntrl.GetType.ToString = "mySWTOOL.melraRel.Mydate1.MyDate" Then
                 Dim mytext As New mySWTOOL.melraRel.Mydate1.MyDate
                 mytext = CType(cntrl, mySWTOOL.melraRel.Mydate1.MyDate)
                 mytext.Font = New System.Drawing.Font(cntrl.Font.FontFamily, cntrl.Font.Size * WidthRatio, cntrl.Font.Style, System.Drawing.GraphicsUnit.Point)

@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class FrmAutoEnt
     Inherits System.Windows.Forms.Form
 
@@ -1428,5 +1429,12 @@ Partial Class FrmAutoEnt
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents Label291 As System.Windows.Forms.Label
+    Friend WithEvents LblTotRec As System.Windows.Forms.Label
+    Friend WithEvents RdAnnaul As System.Windows.Forms.RadioButton
+    Friend WithEvents RdPeriod As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlAmtType As System.Windows.Forms.Panel
+    Friend WithEvents rdTotalAmount As System.Windows.Forms.RadioButton
+    Friend WithEvents rdTransactionAmt As System.Windows.Forms.RadioButton
 End Class
 End Namespace

@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class GAGCOMM
     Inherits System.Windows.Forms.Form
 
@@ -849,5 +850,11 @@ Partial Class GAGCOMM
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents DgPArea As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPCLBAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPCity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPGSTNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPSrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label8 As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -45,7 +45,7 @@ Partial Public Class GAdvance
 
             ' Fax is shown only when there is no phone, and the website only when an email is set.
             Dim xt As String = IIf(CompArr(CPHONE) <> "", "Phone : <b>" & CompArr(CPHONE) & "</b>" & IIf(CompArr(CMOBILE) <> "", " M)<b>" & CompArr(CMOBILE) & "</b>", ""), IIf(CompArr(CFAX) <> "", "  Fax :<b>" & CompArr(CFAX) & "</b>", "")) & "" & _
-                      IIf(CompArr(CEMAIL) <> "", plbs.HtmlSpace() & plbs.HtmlSpace() & "e-Mail : <b>" & CompArr(CEMAIL) & "</b>" & IIf(CompArr(CWEBSITE) <> "", plbs.HtmlSpace() & plbs.HtmlSpace() & "Web :<b>" & CompArr(CWEBSITE) & "</b>", ""), "")
+                      IIf(CompArr(CEMAIL) <> "", PrintModule.HtmlSpace() & PrintModule.HtmlSpace() & "e-Mail : <b>" & CompArr(CEMAIL) & "</b>" & IIf(CompArr(CWEBSITE) <> "", PrintModule.HtmlSpace() & PrintModule.HtmlSpace() & "Web :<b>" & CompArr(CWEBSITE) & "</b>", ""), "")
             staddress = "<b>" & CompArr(CADD1) & IIf(CompArr(CADD1) <> "", ", ", "") & CompArr(CADD2)
             ' The line break after the street is added only when the first or second address line
             ' is present.
@@ -128,7 +128,7 @@ Partial Public Class GAdvance
             INVMTCH.Add(New Object(1) {"?cgstno?", csgstno})
             Dim PLAR(10) As Object
             ''Loop Started for Bill Product
-            PLAR(0) = plbs.HtmlSpace()
+            PLAR(0) = PrintModule.HtmlSpace()
             Dim pgname As String = ""
             Dim pgAliasName As String = ""
             Dim ptype As String = ""
@@ -219,7 +219,7 @@ Partial Public Class GAdvance
             For ch As Integer = PLLIST.Count To lstno
 
                 PLAR = New Object(14) {}
-                plbs.afill(PLAR)
+                PrintModule.afill(PLAR)
                 PLLIST.Add(PLAR)
             Next
 

@@ -176,7 +176,7 @@ Partial Public Class GExpenditure
             ' The loop bound is inclusive: with one real row and t = 15, it adds 15 blank rows.
             For y = herTbl.Count To t
                 ReDim xTmp(12)
-                plbs.afill(xTmp, "", 0)
+                PrintModule.afill(xTmp, "", 0)
                 herTbl.Add(xTmp)
             Next
             retTbl.Add(New Object() {"INVREC", New Object() {herTbl, "?s?", "?part?", "?hc?", "?tval?", "?cgr?",

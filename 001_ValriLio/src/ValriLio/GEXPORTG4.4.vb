@@ -18,8 +18,8 @@ Partial Public Class GEXPORTG4
             ' Every summary array is zeroed before any section adds to it, so running the export
             ' twice does not double the totals. Index use seen below: 0 invoice count, 1 IGST, 2
             ' CGST, 3 SGST, 4 cess, 5 taxable value, 6 invoice value, 7 supplier count.
-            plbs.afill(SummaryB2BArr, 0, 0) : plbs.afill(SummaryB2BRCArr, 0, 0) : plbs.afill(SummaryB2CLArr, 0, 0) : plbs.afill(SummaryCDNRArr, 0, 0) : plbs.afill(SummaryCDNURArr, 0, 0) : plbs.afill(SummaryImpSArr, 0, 0) : plbs.afill(SummaryTXOSArr, 0, 0)
-            plbs.afill(SummaryAdvRecArr, 0, 0) : plbs.afill(SummaryCNRArr, 0, 0) : plbs.afill(SummaryDNRArr, 0, 0) : plbs.afill(SummaryCNURArr, 0, 0) : plbs.afill(SummaryDNURArr, 0, 0)
+            PrintModule.afill(SummaryB2BArr, 0, 0) : PrintModule.afill(SummaryB2BRCArr, 0, 0) : PrintModule.afill(SummaryB2CLArr, 0, 0) : PrintModule.afill(SummaryCDNRArr, 0, 0) : PrintModule.afill(SummaryCDNURArr, 0, 0) : PrintModule.afill(SummaryImpSArr, 0, 0) : PrintModule.afill(SummaryTXOSArr, 0, 0)
+            PrintModule.afill(SummaryAdvRecArr, 0, 0) : PrintModule.afill(SummaryCNRArr, 0, 0) : PrintModule.afill(SummaryDNRArr, 0, 0) : PrintModule.afill(SummaryCNURArr, 0, 0) : PrintModule.afill(SummaryDNURArr, 0, 0)
 
             If RdExcel.Checked = True Then
                 ' A new Excel instance opens just the template, so Item(1) is that workbook.

@@ -8,32 +8,32 @@ Partial Public Class GExpenditure
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents LblNCHQNO As Label
-    Friend WithEvents TxtCHQNO As imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtCHQNO As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents LblOBANK As Label
     Friend WithEvents LblOCITY As Label
     Friend WithEvents RdASelParty As RadioButton
     Friend WithEvents RdAAllParty As RadioButton
-    Friend WithEvents TxtAParty As imsTools.MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtAParty As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents CboAMonth As ComboBox
     Friend WithEvents Label87 As Label
     Friend WithEvents Panel3 As Panel
-    Friend WithEvents TxtAExp As imsTools.MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtAExp As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents RdASelExp As RadioButton
     Friend WithEvents RdAAllExp As RadioButton
     Friend WithEvents Label8 As Label
     Friend WithEvents CboTAXES1 As ComboBox
     Friend WithEvents PnlExclTax As Panel
     Friend WithEvents Label9 As Label
-    Friend WithEvents TxtIntrTaxAmt1 As imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtIntrTaxAmt1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents pnlTaxPanel As Panel
     Friend WithEvents btnVerify As Button
     Friend WithEvents PnlTDSac As Panel
     Friend WithEvents CboTDSSect As ComboBox
     Friend WithEvents LblTDS As Label
-    Friend WithEvents TxtTDSAc As imsTools.MyHelpTextBox.MyHelpBox
-    Friend WithEvents TxtTDSRt As imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtTDSAc As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtTDSRt As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents Label100 As Label
-    Friend WithEvents TxtTDS As imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtTDS As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents btnULed1 As Button
     Friend WithEvents chkGSTTakenasCredit As CheckBox
 

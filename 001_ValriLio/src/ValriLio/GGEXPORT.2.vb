@@ -111,7 +111,7 @@ CP1:
                             xInvNo = XR("IBILL").ToString
                             xInvDate = GetXLDate(XR("IDATE").ToString)
                             If XR("INVCTYPESTR") = "S" Then
-                                If chkPreINV.Checked Then xInvNo = GstTool.GSetupArr(GstTool.GBPREFIX) & IIf(SetupArr(SGINVPFXMONTH) = 1, AutoRunK.padleft(imsTools.ToolModule.GetMon(xInvDate, False), 2, "0"c), "") & IIf(SetupArr(SGINVPFXSEPTR) = 1, "/", "") & xInvNo & GstTool.GSetupArr(GstTool.GBPOSTFIX)
+                                If chkPreINV.Checked Then xInvNo = GstTool.GSetupArr(GstTool.GBPREFIX) & IIf(SetupArr(SGINVPFXMONTH) = 1, AutoRunK.padleft(mySWTOOL.melraRel.ToolModule.GetMon(xInvDate, False), 2, "0"c), "") & IIf(SetupArr(SGINVPFXSEPTR) = 1, "/", "") & xInvNo & GstTool.GSetupArr(GstTool.GBPOSTFIX)
                             End If
                         Catch
                         End Try

@@ -15,12 +15,6 @@ Partial Public Class GImport
     Private ReadOnly IPINCODE, ISTD, IPHONE, ICONTACTPERSON, IVENDORID As Object
     Private ReadOnly IEMAILID, IGSTRETTYPE, IPOPBALANCE As Object
 
-    Private Function SqlText(ByVal Value As Object) As String
-        ' Doubling each quote keeps a name such as O'Neil (stored as O''Neil) inside its SQL
-        ' literal; appending "" turns Nothing into an empty string.
-        Return (Value & "").Replace("'", "''")
-    End Function
-
     Public Function ImportPartyMaster(ByVal ValueArr As Object, Optional ByVal MPartyRegTypeArr As ArrayList = Nothing) As Integer
         ' Returns 0 only if a failure comes before the new SRNO is taken; later failures still
         ' return that SRNO after the message box.

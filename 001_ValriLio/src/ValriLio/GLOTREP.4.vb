@@ -152,7 +152,7 @@ Partial Public Class GLOTREP
                 xFileStr = xFileStr.Replace("?des?", "<B>" & xDescr & "</B>")
                 ' The total rows are sized from the first data row.
                 Dim TotRow(0 To LotArr(0).Length - 1) As Object
-                plbs.afill(TotRow, "", 0)
+                PrintModule.afill(TotRow, "", 0)
                 TotRow(2) = "Closing Balance"
                 If TotArr(1) < TotArr(2) Then
                     TotRow(5) = plbs.Transform(TotArr(2) - TotArr(1), "9999999999.99")
@@ -170,7 +170,7 @@ Partial Public Class GLOTREP
                 ' ReDim without Preserve makes a new array. LotArr still holds the closing row, so
                 ' refilling the old array would change that row.
                 ReDim TotRow(0 To TotRow.Length - 1)
-                plbs.afill(TotRow, "", 0)
+                PrintModule.afill(TotRow, "", 0)
                 TotRow(2) = "<b>Total</b>"
                 TotRow(5) = "<b>" & plbs.Transform(TotArr(1), "9999999999.99") & "</b>"
                 TotRow(6) = "<b>" & plbs.Transform(TotArr(2), "9999999999.99") & "</b>"

@@ -4,13 +4,6 @@ Namespace ValriLio
 Partial Public Class GNINVREP
     Inherits System.Windows.Forms.Form
 
-    Public ReadOnly CUSTOMERDUE As Object
-    Public ReadOnly CUSTOMERPAYMENT As Object
-
-    Public ReadOnly AGENTCOMMISSION As Object
-    Public ReadOnly LRREGISTER As Object
-    Public ReadOnly INTERESTDUE As Object
-    Public ReadOnly AGENTINVOICECOMMISSION As Object
 
     Private Sub GNINVREP_Load(sender As System.Object, e As System.EventArgs)
         Try

@@ -48,23 +48,23 @@ Partial Public Class GNINVREP
                     LrNoLrDateWiseDetail += "<table border=1 width=390 style=""border-collapse: collapse"" bordercolor=""#000000"">"
                     ' A blank ChkLastVal is swapped for a space so the heading cell still renders.
                     ' Colspan 5 matches the five columns below.
-                    LrNoLrDateWiseDetail += "<tr height=25>" & plbs.TdStart(100, 5, 0, "L", 2, "Arial", "", True, False, False, 0, 0) + IIf(ChkLastVal.Trim = "", plbs.HtmlSpace(0), ChkLastVal) & plbs.TdEnd(True, True, False, False, True) + "</tr>"
+                    LrNoLrDateWiseDetail += "<tr height=25>" & PrintModule.TdStart(100, 5, 0, "L", 2, "Arial", "", True, False, False, 0, 0) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace(0), ChkLastVal) & PrintModule.TdEnd(True, True, False, False, True) + "</tr>"
                     LrNoLrDateWiseDetail += "<tr>"
-                    LrNoLrDateWiseDetail += plbs.TdStart(20, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR No." + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(10, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR Date" + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(10, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Bales" + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(30, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Supplier" + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(30, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Customer" + plbs.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(20, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR No." + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR Date" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Bales" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Supplier" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Customer" + PrintModule.TdEnd(True, True, False, False, True)
                     LrNoLrDateWiseDetail += "</tr>"
 
                     For n = 0 To ResultArr.Count - 1
 
                         LrNoLrDateWiseDetail += "<tr>"
-                        LrNoLrDateWiseDetail += plbs.TdStart(20, 0, 0, "L", w_char, "Arial", "", True, False, False, 0, 0) + ResultArr(n)(0).ToString + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(10, 0, 0, "L", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(1).ToString + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(10, 0, 0, "R", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(2).ToString + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(30, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(3).ToString + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(30, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(4).ToString + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(20, 0, 0, "L", w_char, "Arial", "", True, False, False, 0, 0) + ResultArr(n)(0).ToString + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "L", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(1).ToString + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "R", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(2).ToString + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(3).ToString + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(4).ToString + PrintModule.TdEnd(True, True, False, False, True)
                         LrNoLrDateWiseDetail += "</tr>"
                         ' The total is the sum of the grouped bales, so it equals the sum of
                         ' column 27 over all TransArr rows.
@@ -76,10 +76,10 @@ Partial Public Class GNINVREP
                         LrNoLrDateWiseDetail += "<tr>"
                         ' Colspan 2 spans LR No. and LR Date, so the bale total sits under the
                         ' Bales column.
-                        LrNoLrDateWiseDetail += plbs.TdStart(30, 2, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Transport Totals" + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(10, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + TDOccTotalBale.ToString + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(30, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(30, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 2, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Transport Totals" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + TDOccTotalBale.ToString + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
                         LrNoLrDateWiseDetail += "</tr>"
                     End If
                     LrNoLrDateWiseDetail += "</table>"
@@ -95,30 +95,30 @@ Partial Public Class GNINVREP
                     ' exclusive. With OptTransNm checked there are 9 columns, which matches
                     ' colspan 9.
                     If OptTransNm.Checked Then
-                        LrNoLrDateWiseDetail += "<tr height=25>" & plbs.TdStart(100, 9, 0, "L", 2, "Arial", "", True, False, False, 0, 0) + IIf(ChkLastVal.Trim = "", plbs.HtmlSpace(0), ChkLastVal) & plbs.TdEnd(True, True, False, False, True) + "</tr>"
+                        LrNoLrDateWiseDetail += "<tr height=25>" & PrintModule.TdStart(100, 9, 0, "L", 2, "Arial", "", True, False, False, 0, 0) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace(0), ChkLastVal) & PrintModule.TdEnd(True, True, False, False, True) + "</tr>"
                     End If
                     LrNoLrDateWiseDetail += "<tr>"
-                    LrNoLrDateWiseDetail += plbs.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Sr. No." + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR No." + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR Date" + plbs.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Sr. No." + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR No." + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR Date" + PrintModule.TdEnd(True, True, False, False, True)
                     If Not OptTransNm.Checked Then
-                        LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Transporter" + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Transporter" + PrintModule.TdEnd(True, True, False, False, True)
                     End If
-                    LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Supplier" + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice Date" + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice No." + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice Amount" + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Customer" + plbs.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += plbs.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "No. of bales" + plbs.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Supplier" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice Date" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice No." + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice Amount" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Customer" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "No. of bales" + PrintModule.TdEnd(True, True, False, False, True)
                     LrNoLrDateWiseDetail += "</tr>"
                     For n = 0 To TransArr.Count - 1
 
                         LrNoLrDateWiseDetail += "<tr>"
-                        LrNoLrDateWiseDetail += plbs.TdStart(3, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(1) + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(17) + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(3, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(18) + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(1) + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(17) + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(18) + PrintModule.TdEnd(True, True, False, False, True)
                         If Not OptTransNm.Checked Then
-                            LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(25).ToString + plbs.TdEnd(True, True, False, False, True)
+                            LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(25).ToString + PrintModule.TdEnd(True, True, False, False, True)
                         End If
                         strSUP = TransArr(n)(4)
                         ' GSTIN and place each go on their own line only when their option is
@@ -126,38 +126,38 @@ Partial Public Class GNINVREP
                         ' place give "A<br>X", with no empty line.
                         strSUP += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(n)(5)) <> "", "<br>", "") & TransArr(n)(5), "")
                         strSUP += IIf(ChkPlace.Checked, IIf(Trim(TransArr(n)(6)) <> "", "<br>", "") & TransArr(n)(6), "")
-                        LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + strSUP + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(2) + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(3) + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(8, 0, 0, "VTR", w_char, "Arial", "", False, False, False, 0, 0) + plbs.Transform(TransArr(n)(13), "999999999999.99").Trim + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + strSUP + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(2) + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(3) + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "", False, False, False, 0, 0) + plbs.Transform(TransArr(n)(13), "999999999999.99").Trim + PrintModule.TdEnd(True, True, False, False, True)
                         ' strSUP is reused for the customer cell from columns 7 to 9, following
                         ' the same rules as the supplier.
                         strSUP = TransArr(n)(7)
                         strSUP += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(n)(8)) <> "", "<br>", "") & TransArr(n)(8), "")
                         strSUP += IIf(ChkPlace.Checked, IIf(Trim(TransArr(n)(9)) <> "", "<br>", "") & TransArr(n)(9), "")
-                        LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + strSUP + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(8, 0, 0, "VTR", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(27).ToString + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + strSUP + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(27).ToString + PrintModule.TdEnd(True, True, False, False, True)
                         LrNoLrDateWiseDetail += "</tr>"
                     Next n
                     ' Each empty cell here lines up with a column in the header. Any column added
                     ' above needs a matching cell in this row, or the totals drift.
                     If TransArr.Count > 1 Then
                         LrNoLrDateWiseDetail += "<tr>"
-                        LrNoLrDateWiseDetail += plbs.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
                         If Not OptTransNm.Checked Then
-                            LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
+                            LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
                         End If
-                        LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
                         ' The totals in this branch are not summed here. They are read from pgArr
                         ' index 5 (amount) and 8 (bales), which the caller fills, so pgArr is
                         ' needed whenever more than one row is listed.
-                        LrNoLrDateWiseDetail += plbs.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + plbs.Transform(pgArr(5), "999999999999.99").Trim + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + plbs.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += plbs.TdStart(8, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + pgArr(8).ToString.Trim + plbs.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + plbs.Transform(pgArr(5), "999999999999.99").Trim + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + pgArr(8).ToString.Trim + PrintModule.TdEnd(True, True, False, False, True)
                         LrNoLrDateWiseDetail += "</tr>"
                     End If
                     LrNoLrDateWiseDetail += "</table>"

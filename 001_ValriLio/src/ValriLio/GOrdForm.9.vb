@@ -214,10 +214,10 @@ Partial Public Class GOrdForm
                 csfulladd &= IIf(csfulladd <> "", "<BR>", "") & Tool.structC.Dr("CITY") & IIf(Tool.structC.Dr("PIN") <> "", " - ", "") & Tool.structC.Dr("PIN")
                 ' Reading My.Forms.PrintOpt uses that form's default instance and creates it if
                 ' needed, so the result depends on what that instance holds. Types 10 and 11 keep
-                ' the state on the last address line after plbs.HtmlSpace(3); the other types put
+                ' the state on the last address line after PrintModule.HtmlSpace(3); the other types put
                 ' it on a new line.
                 If My.Forms.PrintOpt.CboInvType.SelectedIndex = 10 Or My.Forms.PrintOpt.CboInvType.SelectedIndex = 11 Then
-                    csfulladd &= plbs.HtmlSpace(3) & Tool.structC.Dr("STATE").ToString & IIf(Tool.structC.Dr("STATE").ToString.Trim = "", "", " (" & Tool.GetStateCode(Tool.structC.Dr("STATE")) & ")")
+                    csfulladd &= PrintModule.HtmlSpace(3) & Tool.structC.Dr("STATE").ToString & IIf(Tool.structC.Dr("STATE").ToString.Trim = "", "", " (" & Tool.GetStateCode(Tool.structC.Dr("STATE")) & ")")
                 Else
                     csfulladd &= IIf(csfulladd <> "", "<BR>", "") & Tool.structC.Dr("STATE").ToString & IIf(Tool.structC.Dr("STATE").ToString.Trim = "", "", " (" & Tool.GetStateCode(Tool.structC.Dr("STATE")) & ")")
                 End If
@@ -597,7 +597,7 @@ Partial Public Class GOrdForm
                 For CNTR As Integer = 1 To (20 - ArrLn.Count - ArrGd.Count - manyGst)
                     ' Nine cells, one for each INVREC placeholder; charge rows use ten.
                     Dim mArrLn(8) As Object
-                    afill(mArrLn, plbs.HtmlSpace(0), 0)
+                    afill(mArrLn, PrintModule.HtmlSpace(0), 0)
                     ArrLn.Add(mArrLn)
                 Next
             End If

@@ -8,41 +8,41 @@ Partial Public Class GOrdForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents TxtALsgst4 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALigst3 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALcgst3 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALsgst3 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALigst2 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALcgst2 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALsgst2 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALigst1 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALcgst1 As myTextbox1.MyTextbox
-    Friend WithEvents TxtALsgst1 As myTextbox1.MyTextbox
+    Friend WithEvents TxtALsgst4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALigst3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALcgst3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALsgst3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALigst2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALcgst2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALsgst2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALigst1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALcgst1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtALsgst1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents Label70 As Label
     Friend WithEvents Label72 As Label
     Friend WithEvents Label74 As Label
     Friend WithEvents Label69 As Label
     Friend WithEvents Label80 As Label
-    Friend WithEvents TxtALAmt5 As myTextbox1.MyTextbox
-    Friend WithEvents TxtAL5 As MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtALAmt5 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAL5 As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents Label81 As Label
-    Friend WithEvents TxtALAmt4 As myTextbox1.MyTextbox
-    Friend WithEvents TxtAL4 As MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtALAmt4 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAL4 As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents Label82 As Label
-    Friend WithEvents TxtALAmt3 As myTextbox1.MyTextbox
-    Friend WithEvents TxtAL3 As MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtALAmt3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAL3 As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents Label83 As Label
-    Friend WithEvents TxtALAmt2 As myTextbox1.MyTextbox
-    Friend WithEvents TxtAL2 As MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtALAmt2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAL2 As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents Label84 As Label
-    Friend WithEvents TxtALAmt1 As myTextbox1.MyTextbox
-    Friend WithEvents BtnALBack As MyButton.StylishButton
-    Friend WithEvents TxtAL1 As MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtALAmt1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnALBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtAL1 As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents Label85 As Label
     Friend WithEvents Label86 As Label
     Friend WithEvents LblMaxGSTRt As Label
-    Friend WithEvents txtAddLess As myTextbox1.MyTextbox
-    Friend WithEvents BtnAddLs As MyButton.StylishButton
+    Friend WithEvents txtAddLess As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents BtnAddLs As mySWTOOL.melraRel.MyButton.StylishButton
 
     Private cmdstr As String
     ''' <summary>

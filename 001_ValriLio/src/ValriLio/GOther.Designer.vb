@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class GOther
     Inherits System.Windows.Forms.Form
 

@@ -41,7 +41,7 @@ Private Sub SaveInvoiceDetail()
                 ' intact.
                 DBQuery(structY.Con, "UPDATE GINVPAIDDET SET " _
                         & "INVNO = '" & Convert.ToString(DgGoodsDet.Item(DgInvNo.Name, I).Value).Replace("'", "''") & "'," _
-                        & "INVDATE = '" & mySwTool.imsTools.ToolModule.SetDateInSaveFormat(DgGoodsDet.Item(DgINVDATE.Name, I).Value) & "'," _
+                        & "INVDATE = '" & mySWTOOL.melraRel.ToolModule.SetDateInSaveFormat(DgGoodsDet.Item(DgINVDATE.Name, I).Value) & "'," _
                         & "INVAMT = " & Val(DgGoodsDet.Item(DgINVAMT.Name, I).Value) & "," _
                         & "IGRSAMT = " & Val(DgGoodsDet.Item(DgGoodsAmt.Name, I).Value) & "," _
                         & "CLRAMT = " & Val(DgGoodsDet.Item(DgGCLRAMT.Name, I).Value) & "," _
@@ -279,7 +279,7 @@ Private Sub DgInv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Form
             Dr.Read()
             If Dr.HasRows Then
                 DgGoodsDet.CurrentRow.Cells(DgInvNo.Name).Value = Dr.Item("INVNO").ToString.Trim
-                DgGoodsDet.CurrentRow.Cells(DgINVDATE.Name).Value = mySwtool.imsTools.ToolModule.SetDateInShowFormat(Dr.Item("INVDATE").ToString)
+                DgGoodsDet.CurrentRow.Cells(DgINVDATE.Name).Value = mySWTOOL.melraRel.ToolModule.SetDateInShowFormat(Dr.Item("INVDATE").ToString)
                 DgGoodsDet.CurrentRow.Cells(DgGoodsAmt.Name).Value = Dr.Item("AMTAFTINVDISC")
                 DgGoodsDet.CurrentRow.Cells(DgINVAMT.Name).Value = Dr.Item("AMOUNT")
                 DgGoodsDet.CurrentRow.Cells(DgINVID.Name).Value = Dr.Item("SrNo")

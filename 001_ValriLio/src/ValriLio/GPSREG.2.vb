@@ -1,4 +1,4 @@
-Imports mySwtool.imsTools.Mydate1
+Imports mySWTOOL.melraRel.Mydate1
 Imports System.Data.OleDb
 Namespace ValriLio
 Partial Public Class GPSREG

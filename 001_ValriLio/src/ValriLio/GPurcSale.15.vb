@@ -4,7 +4,7 @@ Namespace ValriLio
 Partial Public Class GPurcSale
     Inherits System.Windows.Forms.Form
 
-    Public Function SetPartyGoodsHelp(ByVal xPartyId As Integer, ByRef xTxtGoodsNm As MyHelpTextBox.MyHelpBox, Optional ByVal xChkTable As String = "GGOODS", Optional ByVal xOldCond As String = "") As Boolean
+    Public Function SetPartyGoodsHelp(ByVal xPartyId As Integer, ByRef xTxtGoodsNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox, Optional ByVal xChkTable As String = "GGOODS", Optional ByVal xOldCond As String = "") As Boolean
         If xPartyId > 0 Then
             If GSetupArr(GPARTYGDS) = "Y" And GSetupArr(GALLGDSHLP) = "Y" Then
                 ' Clears the link flag on every goods row before marking this party's items, so

@@ -96,7 +96,7 @@ Partial Public Class GPurcSale
             Dim fulladds As String
             ' Mobile and fax are appended only inside the phone part, so without a phone number
             ' neither prints. Likewise, the website prints only with an e-mail address.
-            fulladds = IIf(Tool.CompArr(Tool.CPHONE) <> "", "Phone  <b>" & Tool.CompArr(Tool.CPHONE) & "</b>" & IIf(Tool.CompArr(Tool.CMOBILE) <> "", " M)<b>" & Tool.CompArr(Tool.CMOBILE) & "</b>", "") & IIf(Tool.CompArr(Tool.CFAX) <> "", "  Fax <b>" & Tool.CompArr(Tool.CFAX) & "</b>", ""), "") & IIf(Tool.CompArr(Tool.CEMAIL) <> "", PLBS.HtmlSpace(0) & PLBS.HtmlSpace(0) & "e-Mail : <b>" & Tool.CompArr(Tool.CEMAIL) & "</b>" & IIf(Tool.CompArr(Tool.CWEBSITE) <> "", PLBS.HtmlSpace(0) & PLBS.HtmlSpace(0) & "Web :<b>" & Tool.CompArr(Tool.CWEBSITE) & "</b>", ""), "")
+            fulladds = IIf(Tool.CompArr(Tool.CPHONE) <> "", "Phone  <b>" & Tool.CompArr(Tool.CPHONE) & "</b>" & IIf(Tool.CompArr(Tool.CMOBILE) <> "", " M)<b>" & Tool.CompArr(Tool.CMOBILE) & "</b>", "") & IIf(Tool.CompArr(Tool.CFAX) <> "", "  Fax <b>" & Tool.CompArr(Tool.CFAX) & "</b>", ""), "") & IIf(Tool.CompArr(Tool.CEMAIL) <> "", PrintModule.HtmlSpace(0) & PrintModule.HtmlSpace(0) & "e-Mail : <b>" & Tool.CompArr(Tool.CEMAIL) & "</b>" & IIf(Tool.CompArr(Tool.CWEBSITE) <> "", PrintModule.HtmlSpace(0) & PrintModule.HtmlSpace(0) & "Web :<b>" & Tool.CompArr(Tool.CWEBSITE) & "</b>", ""), "")
             ' With ADD1 "A", ADD2 "B", no area, CITY "C" and PIN "123", this builds "<b>A, B<br>C
             ' - 123</b>".
             fulladd = "<b>" & Tool.CompArr(Tool.CADD1) & IIf(Tool.CompArr(Tool.CADD1) <> "", ", ", "") & Tool.CompArr(Tool.CADD2)
@@ -205,7 +205,7 @@ Partial Public Class GPurcSale
 
                 If tmpstr.Trim <> "" Then
                     Dim tgstno As String = Tool.GetValue(Tool.structC.Con, "SELECT GSTNO FROM PARTY WHERE SRNO = " & Tool.structY.Dr("AGENT"), True)
-                    If tgstno <> "" Then tmpstr &= PLBS.HtmlSpace(5) & "(GSTIN  " & tgstno & ")"
+                    If tgstno <> "" Then tmpstr &= PrintModule.HtmlSpace(5) & "(GSTIN  " & tgstno & ")"
                 End If
 
                 m_arr.Add(New Object() {"?agent?", tmpstr})
@@ -319,7 +319,7 @@ Partial Public Class GPurcSale
 
             Dim totledgerval As Double = 0, totledgerval2 As Double = 0
             Dim ggroupprev1 As Integer = -1
-            PLBS.Afill(arrpartgrp, "", 0)
+            PrintModule.Afill(arrpartgrp, "", 0)
             ' With GarmFlag, lines are ordered by GGROUP so lines of one group are consecutive. A
             ' heading is written whenever the group changes, so without this order a group could
             ' get more than one heading.
@@ -352,7 +352,7 @@ Partial Public Class GPurcSale
                         End If
                         ' Reset for every line so size quantities from the previous line never
                         ' carry over; zero quantities print blank.
-                        PLBS.Afill(arrpartgrp, "", 0)
+                        PrintModule.Afill(arrpartgrp, "", 0)
                         If DetDr("GQ1") > 0 Then arrpartgrp(1) = DetDr("GQ1") Else arrpartgrp(1) = ""
                         If DetDr("GQ2") > 0 Then arrpartgrp(2) = DetDr("GQ2") Else arrpartgrp(2) = ""
                         If DetDr("GQ3") > 0 Then arrpartgrp(3) = DetDr("GQ3") Else arrpartgrp(3) = ""
@@ -365,7 +365,7 @@ Partial Public Class GPurcSale
                         If DetDr("GQ10") > 0 Then arrpartgrp(10) = DetDr("GQ10") Else arrpartgrp(10) = ""
                         arrpartgrp(11) = DetDr("GMRP")
                     Else
-                        PLBS.Afill(arrpartgrp, "", 0)
+                        PrintModule.Afill(arrpartgrp, "", 0)
                     End If
                 Catch
                 End Try
@@ -623,7 +623,7 @@ Partial Public Class GPurcSale
             End If
             For cntt = tblContArr.Count To totpages
                 Dim m_arr1(20) As Object
-                PLBS.Afill(m_arr1, PLBS.HtmlSpace(0), 0)
+                PrintModule.Afill(m_arr1, PrintModule.HtmlSpace(0), 0)
                 tblContArr.Add(m_arr1)
             Next
 

@@ -893,7 +893,7 @@ Partial Public Class GSTKREG
                 Dim pRstArr(9) As Object
                 Dim prnarr(pRstArr.Length) As Object
                 Dim pTotalAmt(2) As Double
-                plbs.afill(pTotalAmt, 0, 0)
+                PrintModule.afill(pTotalAmt, 0, 0)
                 Dim pLastDate, pPartyGroup, pPartyName As String
                 Dim pOldPartyGroup, mQtyDec, mRateDec As Integer
                 Dim pPartyId, pBpurc, pBsale As Boolean
@@ -1070,12 +1070,12 @@ Partial Public Class GSTKREG
                                     If pOldPartyGroup <> structY.Dr("GGROUP") Then
                                         If MainArr.Count > 0 Then
                                             ReDim pRstArr(pRstArr.Length - 1)
-                                            plbs.afill(pRstArr, plbs.HtmlSpace(0), 0)
+                                            PrintModule.afill(pRstArr, PrintModule.HtmlSpace(0), 0)
                                             pRstArr(8) = plbs.Transform(pTotalAmt(1), "9999999999.99")
                                             pRstArr(9) = plbs.Transform(pTotalAmt(2), "9999999999.99")
 
                                             MainArr.Add(pRstArr)
-                                            plbs.afill(pTotalAmt, 0, 0)
+                                            PrintModule.afill(pTotalAmt, 0, 0)
                                             prnarr(0) = MainArr
                                             pPstr.Add(New Object() {"PSREC1", prnarr.Clone})
 
@@ -1196,12 +1196,12 @@ Partial Public Class GSTKREG
                 If pGroup = True Then
                     If MainArr.Count > 0 Then
                         ReDim pRstArr(pRstArr.Length - 1)
-                        plbs.afill(pRstArr, plbs.HtmlSpace(0), 0)
+                        PrintModule.afill(pRstArr, PrintModule.HtmlSpace(0), 0)
                         pRstArr(8) = plbs.Transform(pTotalAmt(1), "9999999999.99")
                         pRstArr(9) = plbs.Transform(pTotalAmt(2), "9999999999.99")
 
                         MainArr.Add(pRstArr)
-                        plbs.afill(pTotalAmt, 0, 0)
+                        PrintModule.afill(pTotalAmt, 0, 0)
                         prnarr(0) = MainArr
                         pPstr.Add(New Object() {"PSREC1", prnarr.Clone})
 

@@ -308,5 +308,35 @@ Partial Public Class GSTSetup
         Return dBool
     End Function
 
+    ''' <summary>
+    ''' A new year starts with the GST setup of the year before: its GSETUP row is copied into the open
+    ''' year (structY), column by column. Nothing is copied when that year has no database.
+    ''' </summary>
+    Public Sub CopyPreviousYrGSTSETUP()
+        Dim xPrevFile As String = IO.Path.GetDirectoryName(YEARPATH & "") & "\.." & (CurrYear - 1) & "\ACCYEAR.mdb"
+        If Not My.Computer.FileSystem.FileExists(xPrevFile) Then Exit Sub
+        StructPrev.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & xPrevFile & ";Jet OLEDB:Database Password=" & MstrPswd & ";")
+        Try
+            Dim xCmd As New OleDb.OleDbCommand("SELECT * FROM GSETUP", StructPrev.Con)
+            Dim xDr As OleDb.OleDbDataReader = xCmd.ExecuteReader
+            If xDr.Read Then
+                Dim xNames As New List(Of String), xMarks As New List(Of String), xValues As New List(Of Object)
+                For i As Integer = 0 To xDr.FieldCount - 1
+                    xNames.Add("[" & xDr.GetName(i) & "]")
+                    xMarks.Add("?")
+                    xValues.Add(xDr(i))
+                Next
+                Dim xIns As New OleDb.OleDbCommand("INSERT INTO GSETUP (" & String.Join(",", xNames) & ") VALUES (" & String.Join(",", xMarks) & ")", structY.Con)
+                For i As Integer = 0 To xValues.Count - 1
+                    xIns.Parameters.AddWithValue("@P" & i, xValues(i))
+                Next
+                xIns.ExecuteNonQuery()
+                xIns.Dispose()
+            End If
+            DisposeCmd(xCmd, xDr, Nothing)
+        Finally
+            StructPrev.DisposeConnection(StructPrev)
+        End Try
+    End Sub
 End Class
 End Namespace

@@ -95,10 +95,10 @@ Partial Class GlobalSummary
         Me.ChkGSTR3B = New System.Windows.Forms.CheckBox()
         Me.ChkGSTR1 = New System.Windows.Forms.CheckBox()
         Me.ChkGSTR3 = New System.Windows.Forms.CheckBox()
-        Me.BtnReset = New myGTOOL.Tools.MyButton()
-        Me.btnQSumm2 = New myGTOOL.Tools.MyButton()
-        Me.btnExcelSummary = New myGTOOL.Tools.MyButton()
-        Me.BtnViewGReturn22 = New myGTOOL.Tools.MyButton()
+        Me.BtnReset = New mySWTOOL.melraRel.MyButton.StylishButton()
+        Me.btnQSumm2 = New mySWTOOL.melraRel.MyButton.StylishButton()
+        Me.btnExcelSummary = New mySWTOOL.melraRel.MyButton.StylishButton()
+        Me.BtnViewGReturn22 = New mySWTOOL.melraRel.MyButton.StylishButton()
         Me.btnBulkRetUpdate = New System.Windows.Forms.Button()
         Me.cmbMQ = New System.Windows.Forms.ComboBox()
         Me.lblQ = New System.Windows.Forms.Label()
@@ -107,17 +107,17 @@ Partial Class GlobalSummary
         Me.DgASSDetail = New System.Windows.Forms.DataGridView()
         Me.DgAllData = New System.Windows.Forms.DataGridView()
         Me.lblCancelDt = New System.Windows.Forms.Label()
-        Me.MyButton2 = New myGTOOL.Tools.MyButton()
-        Me.txtSearchAss = New myGTOOL.Tools.MyTextbox()
+        Me.MyButton2 = New mySWTOOL.melraRel.MyButton.StylishButton()
+        Me.txtSearchAss = New mySWTOOL.melraRel.myTextbox1.MyTextbox()
         Me.Label54 = New System.Windows.Forms.Label()
         Me.btnUpdtGSTRReturn = New System.Windows.Forms.Button()
         Me.lblTotAss = New System.Windows.Forms.Label()
-        Me.BtnAModify = New myGTOOL.Tools.MyButton()
-        Me.BtnAssback = New myGTOOL.Tools.MyButton()
+        Me.BtnAModify = New mySWTOOL.melraRel.MyButton.StylishButton()
+        Me.BtnAssback = New mySWTOOL.melraRel.MyButton.StylishButton()
         Me.LblAllData = New System.Windows.Forms.Label()
         Me.Label180 = New System.Windows.Forms.Label()
         Me.Label181 = New System.Windows.Forms.Label()
-        Me.btnDataProceed = New myGTOOL.Tools.MyButton()
+        Me.btnDataProceed = New mySWTOOL.melraRel.MyButton.StylishButton()
         Me.btnRefAss = New System.Windows.Forms.Button()
         Me.lblRegDt = New System.Windows.Forms.Label()
         Me.PnlReturnBord.SuspendLayout()
@@ -1560,7 +1560,7 @@ Partial Class GlobalSummary
         Me.BtnReset.Location = New System.Drawing.Point(293, 7)
         Me.BtnReset.Name = "BtnReset"
         Me.BtnReset.Size = New System.Drawing.Size(62, 21)
-        Me.BtnReset.Style = myGTOOL.Tools.MyButton.myStyle.Two
+        Me.BtnReset.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Two
         Me.BtnReset.TabIndex = 860
         Me.BtnReset.Text = "Reset"
         Me.BtnReset.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
@@ -1574,7 +1574,7 @@ Partial Class GlobalSummary
         Me.btnQSumm2.Location = New System.Drawing.Point(357, 9)
         Me.btnQSumm2.Name = "btnQSumm2"
         Me.btnQSumm2.Size = New System.Drawing.Size(41, 31)
-        Me.btnQSumm2.Style = myGTOOL.Tools.MyButton.myStyle.Two
+        Me.btnQSumm2.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Two
         Me.btnQSumm2.TabIndex = 859
         Me.btnQSumm2.Text = "Quick Refresh"
         Me.btnQSumm2.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
@@ -1588,7 +1588,7 @@ Partial Class GlobalSummary
         Me.btnExcelSummary.Location = New System.Drawing.Point(17, 10)
         Me.btnExcelSummary.Name = "btnExcelSummary"
         Me.btnExcelSummary.Size = New System.Drawing.Size(28, 31)
-        Me.btnExcelSummary.Style = myGTOOL.Tools.MyButton.myStyle.Two
+        Me.btnExcelSummary.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Two
         Me.btnExcelSummary.TabIndex = 857
         Me.btnExcelSummary.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnExcelSummary.UseVisualStyleBackColor = False
@@ -1601,7 +1601,7 @@ Partial Class GlobalSummary
         Me.BtnViewGReturn22.Location = New System.Drawing.Point(250, 421)
         Me.BtnViewGReturn22.Name = "BtnViewGReturn22"
         Me.BtnViewGReturn22.Size = New System.Drawing.Size(62, 37)
-        Me.BtnViewGReturn22.Style = myGTOOL.Tools.MyButton.myStyle.Two
+        Me.BtnViewGReturn22.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Two
         Me.BtnViewGReturn22.TabIndex = 856
         Me.BtnViewGReturn22.Text = "Quick" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Summary"
         Me.BtnViewGReturn22.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
@@ -1737,7 +1737,7 @@ Partial Class GlobalSummary
         Me.MyButton2.Location = New System.Drawing.Point(610, 421)
         Me.MyButton2.Name = "MyButton2"
         Me.MyButton2.Size = New System.Drawing.Size(46, 51)
-        Me.MyButton2.Style = myGTOOL.Tools.MyButton.myStyle.Two
+        Me.MyButton2.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Two
         Me.MyButton2.TabIndex = 841
         Me.MyButton2.Text = "Report"
         Me.MyButton2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
@@ -1752,7 +1752,7 @@ Partial Class GlobalSummary
         Me.txtSearchAss.AllowsNegative = False
         Me.txtSearchAss.AllowsSpaces = True
         Me.txtSearchAss.AllowType = False
-        Me.txtSearchAss.AlphaCase = myGTOOL.Tools.MyTextbox.AlphabetCase.UpperCase
+        Me.txtSearchAss.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.UpperCase
         Me.txtSearchAss.BackColor = System.Drawing.Color.Ivory
         Me.txtSearchAss.CharCase = True
         Me.txtSearchAss.conStr = Nothing
@@ -1769,8 +1769,8 @@ Partial Class GlobalSummary
         Me.txtSearchAss.Location = New System.Drawing.Point(10, 436)
         Me.txtSearchAss.MaxValue = 999999999999999.0R
         Me.txtSearchAss.MinValue = 0R
-        Me.txtSearchAss.myFlag = myGTOOL.Tools.MyTextbox.myFlag1.uppercase
-        Me.txtSearchAss.myPhone = myGTOOL.Tools.MyTextbox.myPhone1.unknown
+        Me.txtSearchAss.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.uppercase
+        Me.txtSearchAss.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.unknown
         Me.txtSearchAss.Name = "txtSearchAss"
         Me.txtSearchAss.OpenHelpUp = False
         Me.txtSearchAss.PinCode = False
@@ -1821,7 +1821,7 @@ Partial Class GlobalSummary
         Me.BtnAModify.Location = New System.Drawing.Point(742, 421)
         Me.BtnAModify.Name = "BtnAModify"
         Me.BtnAModify.Size = New System.Drawing.Size(48, 51)
-        Me.BtnAModify.Style = myGTOOL.Tools.MyButton.myStyle.Two
+        Me.BtnAModify.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Two
         Me.BtnAModify.TabIndex = 541
         Me.BtnAModify.Text = "Modify" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Return" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Status"
         Me.BtnAModify.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
@@ -1835,7 +1835,7 @@ Partial Class GlobalSummary
         Me.BtnAssback.Location = New System.Drawing.Point(750, 6)
         Me.BtnAssback.Name = "BtnAssback"
         Me.BtnAssback.Size = New System.Drawing.Size(34, 37)
-        Me.BtnAssback.Style = myGTOOL.Tools.MyButton.myStyle.Two
+        Me.BtnAssback.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Two
         Me.BtnAssback.TabIndex = 506
         Me.BtnAssback.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
         Me.BtnAssback.UseVisualStyleBackColor = False
@@ -1887,7 +1887,7 @@ Partial Class GlobalSummary
         Me.btnDataProceed.Name = "btnDataProceed"
         Me.btnDataProceed.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.btnDataProceed.Size = New System.Drawing.Size(84, 51)
-        Me.btnDataProceed.Style = myGTOOL.Tools.MyButton.myStyle.Two
+        Me.btnDataProceed.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Two
         Me.btnDataProceed.TabIndex = 4
         Me.btnDataProceed.Text = "Click to" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "show GSTR" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Status"
         Me.btnDataProceed.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage

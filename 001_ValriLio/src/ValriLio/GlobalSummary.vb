@@ -20,10 +20,10 @@ Partial Public Class GlobalSummary
     Friend WithEvents Label2 As Label
     Friend WithEvents Label1 As Label
     Friend WithEvents PnlAllData As Panel
-    Friend WithEvents BtnReset As myGTOOL.Tools.MyButton
-    Friend WithEvents btnQSumm2 As myGTOOL.Tools.MyButton
-    Friend WithEvents btnExcelSummary As myGTOOL.Tools.MyButton
-    Friend WithEvents BtnViewGReturn22 As myGTOOL.Tools.MyButton
+    Friend WithEvents BtnReset As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnQSumm2 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnExcelSummary As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnViewGReturn22 As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents btnBulkRetUpdate As Button
     Friend WithEvents cmbMQ As ComboBox
     Friend WithEvents lblQ As Label
@@ -40,17 +40,17 @@ Partial Public Class GlobalSummary
     Friend WithEvents DgASSDetail As DataGridView
     Friend WithEvents DgAllData As DataGridView
     Friend WithEvents lblCancelDt As Label
-    Friend WithEvents MyButton2 As myGTOOL.Tools.MyButton
-    Friend WithEvents txtSearchAss As myGTOOL.Tools.MyTextbox
+    Friend WithEvents MyButton2 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents txtSearchAss As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents Label54 As Label
     Friend WithEvents btnUpdtGSTRReturn As Button
     Friend WithEvents lblTotAss As Label
-    Friend WithEvents BtnAModify As myGTOOL.Tools.MyButton
-    Friend WithEvents BtnAssback As myGTOOL.Tools.MyButton
+    Friend WithEvents BtnAModify As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnAssback As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents LblAllData As Label
     Friend WithEvents Label180 As Label
     Friend WithEvents Label181 As Label
-    Friend WithEvents btnDataProceed As myGTOOL.Tools.MyButton
+    Friend WithEvents btnDataProceed As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents btnRefAss As Button
     Friend WithEvents lblRegDt As Label
 

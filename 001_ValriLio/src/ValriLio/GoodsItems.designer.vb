@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class GoodsItems
     Inherits System.Windows.Forms.Form
 
@@ -1618,5 +1619,35 @@ Partial Class GoodsItems
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents DgCODE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCOMM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDETAIL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGCODE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgGTYPESTR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHEAD As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgLAST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgMARK As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DgNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgNEXT1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgREMARK As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgTYPE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgUTYPE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgUTYPESTR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents LblEXCISEP As System.Windows.Forms.Label
+    Friend WithEvents LblLSTP As System.Windows.Forms.Label
+    Friend WithEvents TxtACSTPERC As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAVATPERC As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtCSTPERC As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPurcRate As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSaleRate As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtVATPerc As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents pnlVatCST As System.Windows.Forms.Panel
 End Class
 End Namespace

@@ -1408,7 +1408,7 @@ Module GstTool
         Dim TmpDayDiff As Integer = 0
         Try
             If (SaveFrmtFlg = False And SmDt.Length >= 10 And BigDt.Length >= 10) Or (SaveFrmtFlg = True And SmDt.Length >= 8 And BigDt.Length >= 8) Then
-                If IsBlankDate(SmDt, True) = True Or IsBlankDate(BigDt, True) = True Then Return 0
+                If ToolModule.IsBlankDate(SmDt, True) = True Or ToolModule.IsBlankDate(BigDt, True) = True Then Return 0
 
                 Dim st() As Integer
                 Dim en() As Integer

@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class ImpExcel
     Inherits System.Windows.Forms.Form
 
@@ -1190,5 +1191,78 @@ Partial Class ImpExcel
 
     End Sub
 
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents BtnImp As System.Windows.Forms.Button
+    Friend WithEvents BtnPartyBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnPartyHelp As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnPrnt As System.Windows.Forms.Button
+    Friend WithEvents BtnQry As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents CboBank As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents CboParty As System.Windows.Forms.TextBox
+    Friend WithEvents DDgBDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBalance As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgBankId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgChqNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgCrDb As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgDesc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHPType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgHideFlag As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPArea As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPCLBAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPCity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPGSTNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPSrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgPTypeStr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgParty As System.Windows.Forms.DataGridView
+    Friend WithEvents DgPartyId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgRemark As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSRNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DgSrNumber As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents LblBANK As System.Windows.Forms.Label
+    Friend WithEvents LblPARTY As System.Windows.Forms.Label
+    Friend WithEvents LblREMARK As System.Windows.Forms.Label
+    Friend WithEvents PnlButtons As System.Windows.Forms.Panel
+    Friend WithEvents PnlParty As mySWTOOL.melraRel.MyPnlDGrdLst
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents TotCNT As System.Windows.Forms.Label
+    Friend WithEvents TxtImpStart As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtMSearch As System.Windows.Forms.TextBox
+    Friend WithEvents TxtREMARK As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents btnAll As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnFileBrw As System.Windows.Forms.Button
+    Friend WithEvents btnFormatSetup As System.Windows.Forms.Button
+    Friend WithEvents btnHIDE As System.Windows.Forms.Button
+    Friend WithEvents btnIDBIImport As System.Windows.Forms.Button
+    Friend WithEvents btnImportCSV As System.Windows.Forms.Button
+    Friend WithEvents btnMulSave As System.Windows.Forms.Button
+    Friend WithEvents btnPendingRec As System.Windows.Forms.Button
+    Friend WithEvents btnRemove As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnShowAll As System.Windows.Forms.Button
+    Friend WithEvents btnShowPendTrfRec As System.Windows.Forms.Button
+    Friend WithEvents btnStartImport As System.Windows.Forms.Button
+    Friend WithEvents btnUH As System.Windows.Forms.Button
+    Friend WithEvents btnfilter As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents cmbFormat As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbFrmID As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPcat As System.Windows.Forms.ComboBox
+    Friend WithEvents pnlEntry As System.Windows.Forms.Panel
+    Friend WithEvents pnlImpFile As System.Windows.Forms.Panel
+    Friend WithEvents txtFileName As System.Windows.Forms.TextBox
 End Class
 End Namespace

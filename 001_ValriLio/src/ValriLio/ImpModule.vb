@@ -238,7 +238,7 @@ Module ImpModule
     ''' Column numbers in the layout are 1-based. Single quotes are removed because values go into
     ''' SQL string literals. Disabled or out-of-range columns yield "".
     ''' </summary>
-    Function GetFrmValue(ByRef splarr, ByVal IFrmArr As Array) As Object
+    Function GetFrmValue(ByRef splarr As Object, ByVal IFrmArr As Array) As Object
         Dim getvl As String = ""
         Try
             If IFrmArr(0) = "Y" Then
@@ -256,7 +256,7 @@ Module ImpModule
     ''' is then "". For example, 20250708 with day (7,2), month (5,2) and year (1,4) gives
     ''' 08/07/2025.
     ''' </summary>
-    Function GetDateinOurFormat(ByVal DtStr As String, DArr, MArr, YArr) As String
+    Function GetDateinOurFormat(ByVal DtStr As String, DArr As Object, MArr As Object, YArr As Object) As String
         Dim xDt As String = ""
         Dim Cdt As Integer
         Try

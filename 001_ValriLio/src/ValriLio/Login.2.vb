@@ -4,7 +4,7 @@ Namespace ValriLio
 Partial Public Class Login
     Inherits Form
 
-    Private Sub FrmLOGIN_Load(sender As Object, e As EventArgs)
+    Private Sub FrmLOGIN_Load(sender As Object, e As EventArgs) Handles Me.Load
         SetSystemDateSeting()
         FormSkin.Form_Skin(Me, True)
         Try

@@ -23,7 +23,7 @@ Partial Public Class Login
     Dim UAppPath As String
     Dim APasswd As String, PasswdAns As String
 
-    Private Sub FrmLOGIN_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmLOGIN_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             If pnlBank.Visible = True Then
                 btnBankBack_Click(sender, e)
@@ -132,7 +132,7 @@ Partial Public Class Login
         End If
     End Sub
 
-    Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_exit.Click
         Try
             structM.DisposeConnection(structM)
             Dim BackupOption As Integer = 0
@@ -224,7 +224,7 @@ Partial Public Class Login
         End Try
     End Sub
 
-    Private Sub btnMin_Click(sender As Object, e As EventArgs)
+    Private Sub btnMin_Click(sender As Object, e As EventArgs) Handles btnMin.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
 

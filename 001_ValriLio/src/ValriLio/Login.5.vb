@@ -8,7 +8,7 @@ Partial Public Class Login
     Friend WithEvents cboUsrNm As System.Windows.Forms.ComboBox
     Friend WithEvents cboTabId As System.Windows.Forms.ComboBox
 
-    Private Sub cboUsrNm_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub cboUsrNm_KeyDown(sender As Object, e As KeyEventArgs) Handles cboUsrNm.KeyDown
         ContKyDwn(sender, e.KeyCode)
     End Sub
     ''' <summary>

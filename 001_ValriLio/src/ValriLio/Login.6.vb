@@ -224,7 +224,7 @@ Partial Public Class Login
     ''' have at least as many items. A SelectedIndex beyond its count throws
     ''' ArgumentOutOfRangeException, and -1 clears its selection as well.
     ''' </summary>
-    Private Sub cboUsrNm_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboUsrNm_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboUsrNm.SelectedIndexChanged
         cboTabId.SelectedIndex = cboUsrNm.SelectedIndex
     End Sub
 
@@ -233,7 +233,7 @@ Partial Public Class Login
     ''' example, 100 steps at a 20 ms interval take about 2 seconds. Equality is tested before
     ''' incrementing, so Value never goes past Maximum, which the ProgressBar would reject.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         If ProgressBar1.Value = ProgressBar1.Maximum Then
             ProgressBar1.Visible = False
             ' The timer is stopped before the form is hidden and Company is shown, so a queued

@@ -101,7 +101,7 @@ Partial Public Class Login
         GetUserPolicy = UPStatus
     End Function
 
-    Private Sub BtnBrw_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnBrw_Click(sender As System.Object, e As System.EventArgs) Handles BtnBrw.Click
         Dim MyCurrDtPath As String = "" : MyCurrDtPath = DATAPATH
         Try
             Dim FBD As New FolderBrowserDialog
@@ -149,12 +149,12 @@ Partial Public Class Login
 SkipBrw:
     End Sub
 
-    Private Sub btnActivate_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnActivate_Click(sender As System.Object, e As System.EventArgs) Handles btnActivate.Click
         NEntry.ShowDialog()
         NEntry.BringToFront()
     End Sub
 
-    Public Sub lblVersion_Click(sender As System.Object, e As System.EventArgs) 'CODE ADDED 04DEC'20
+    Public Sub lblVersion_Click(sender As System.Object, e As System.EventArgs) Handles lblVersion.Click 'CODE ADDED 04DEC'20
         Try
             Dim AppSPath As String = My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData
             Try
@@ -175,13 +175,13 @@ SkipBrw:
         End Try
     End Sub
 
-    Private Sub Label7_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label7_Click(sender As System.Object, e As System.EventArgs) Handles Label7.Click
         frmContactUs.Close()
         frmContactUs.CallFromMDI = True
         frmContactUs.Show()
     End Sub
 
-    Private Sub Label10_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label10_Click(sender As System.Object, e As System.EventArgs) Handles Label10.Click
         OpenWebPage("http://www.vendor.example/download.php", HtmPath, AppWinStyle.MaximizedFocus)
     End Sub
 
@@ -289,32 +289,32 @@ SkipBrw:
         End Try
     End Sub
 
-    Private Sub lblMySrNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblMySrNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblMySrNo.Click
         NEntry.ShowDialog()
         NEntry.BringToFront()
     End Sub
 
-    Private Sub lblS_M_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblS_M_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblS_M.Click
         NEntry.ShowDialog()
         NEntry.BringToFront()
     End Sub
 
-    Private Sub lblMySrNo_MouseHover(sender As Object, e As System.EventArgs)
+    Private Sub lblMySrNo_MouseHover(sender As Object, e As System.EventArgs) Handles lblMySrNo.MouseHover
         MyShowToolTip(lblMySrNo)
     End Sub
 
-    Private Sub lblS_M_MouseHover(sender As System.Object, e As System.EventArgs)
+    Private Sub lblS_M_MouseHover(sender As System.Object, e As System.EventArgs) Handles lblS_M.MouseHover
         MyShowToolTip(lblS_M)
     End Sub
 
-    Private Sub lblWhatsNew_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub lblWhatsNew_Click(sender As System.Object, e As System.EventArgs) Handles lblWhatsNew.Click
         Try
             Shell("Notepad.exe " & Chr(34) & eSUPPORTPATH & "\nACC.txt" & Chr(34), vbNormalFocus, False, -1)
         Catch
         End Try
     End Sub
 
-    Private Sub lblDisclaimer_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub lblDisclaimer_Click(sender As System.Object, e As System.EventArgs) Handles lblDisclaimer.Click
         Me.Enabled = False
         Disclaimer.Show()
     End Sub

@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Login
     Inherits System.Windows.Forms.Form
 
@@ -1142,5 +1143,46 @@ Partial Class Login
 
     End Sub
 
+    Friend WithEvents BtnBrw As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnFPass As System.Windows.Forms.Button
+    Friend WithEvents BtnPassBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnPassOk As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnSelPath As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents LBLCONTACTUS As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LblPassEnt As System.Windows.Forms.Label
+    Friend WithEvents LblPassTitle As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PnlSelPath As System.Windows.Forms.Panel
+    Friend WithEvents StylishButton1 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtPassAns As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents btnActivate As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnBankBack As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnLiveCare As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnMin As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents chkSavePath As System.Windows.Forms.CheckBox
+    Friend WithEvents components As System.ComponentModel.Container
+    Friend WithEvents lblBank As System.Windows.Forms.Label
+    Friend WithEvents lblDisclaimer As System.Windows.Forms.Label
+    Friend WithEvents lblOwner As System.Windows.Forms.Label
+    Friend WithEvents lblSurrender As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents lblWhatsNew As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -13,7 +13,7 @@ Partial Public Class MDISAcc
     ''' Releases the connections of structC and structY on every close, then either ends the program
     ''' or goes back to the Company form.
     ''' </summary>
-    Private Sub MDIForm_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MDIForm_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         structC.DisposeConnection(structC)
         structY.DisposeConnection(structY)
         ' structM is disposed only on the path that quits, so it stays open for the Company form

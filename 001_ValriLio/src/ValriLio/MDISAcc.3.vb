@@ -6,7 +6,7 @@ Namespace ValriLio
 Partial Public Class MDISAcc
     Inherits System.Windows.Forms.Form
 
-    Private Sub MDIForm_Load(ByVal sender As System.Object, e As System.EventArgs)
+    Private Sub MDIForm_Load(ByVal sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         Dim SerNook As Boolean = True
         ' The form stays hidden while menus are pruned so the user never sees items flash and
@@ -468,5 +468,11 @@ Partial Public Class MDISAcc
     End Sub
 
 
+
+    Private Sub SOFTWARESETUPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SOFTWARESETUPToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        SoftSetup.Show()
+    End Sub
 End Class
 End Namespace

@@ -5,13 +5,13 @@ Namespace ValriLio
 Partial Public Class MDISAcc
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The day and month are always two digits and the year four, whatever the culture. The
         ' time part follows the current culture's long time format.
         tstripDTtime.Text = Format(Now.Date, "dd/MM/yyyy") + " " + Now.ToLongTimeString
     End Sub
 
-    Private Sub StripMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StripMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StripMin.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
@@ -20,7 +20,7 @@ Partial Public Class MDISAcc
     ''' again as the return to the main form. That is why the search state is cleared and the
     ''' options are recomputed here rather than in each child form.
     ''' </summary>
-    Private Sub ToolStrip2_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStrip2_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStrip2.VisibleChanged
 
         If ToolStrip2.Visible Then
             ' The sender and arguments of the visibility event are passed straight through to this
@@ -61,7 +61,7 @@ Partial Public Class MDISAcc
 
     End Sub
 
-    Private Sub EXIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EXIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EXIToolStripMenuItem.Click
         ' Only a Yes answer closes the form. No leaves everything as it was.
         If MsgBox("Are you sure you wish to quit from Company ?", vbYesNo, "EXIT FROM COMPANY") = vbYes Then
             Me.Close()
@@ -69,7 +69,7 @@ Partial Public Class MDISAcc
 
     End Sub
 
-    Private Sub LedgerAccounToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LedgerAccounToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LedgerAccounToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         ' The default form instance keeps its properties between openings. OptionFlag and CloseMe
@@ -80,27 +80,27 @@ Partial Public Class MDISAcc
         Party.Show()
     End Sub
 
-    Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         Schedule.OptionFlag = Schedule.TRANSACTION
         Schedule.Show()
     End Sub
 
-    Private Sub OPENINGBALANCEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OPENINGBALANCEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OPENINGBALANCEToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         OpBalance.ClFlag = False
         OpBalance.Show()
     End Sub
 
-    Private Sub GOODSITEMSToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GOODSITEMSToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GOODSITEMSToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         GoodsItems.Show()
     End Sub
 
-    Private Sub PAYINSLIPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PAYINSLIPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PAYINSLIPToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         ' BBook serves both pay-in slips and cheque entry, and CBook serves both cash received and
@@ -111,7 +111,7 @@ Partial Public Class MDISAcc
 
     End Sub
 
-    Private Sub CHEQUEENTRYToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CHEQUEENTRYToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CHEQUEENTRYToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         BBook.CloseMe = True
@@ -119,7 +119,7 @@ Partial Public Class MDISAcc
         BBook.Show()
     End Sub
 
-    Private Sub CASHRECEIVEDToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CASHRECEIVEDToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CASHRECEIVEDToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         CBook.CloseMe = True
@@ -127,7 +127,7 @@ Partial Public Class MDISAcc
         CBook.Show()
     End Sub
 
-    Private Sub CASHPAIDToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CASHPAIDToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CASHPAIDToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         CBook.CloseMe = True
@@ -135,34 +135,29 @@ Partial Public Class MDISAcc
         CBook.Show()
     End Sub
 
-    Private Sub JOURNALVOUCHERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub JOURNALVOUCHERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles JOURNALVOUCHERToolStripMenuItem.Click
         ShButton = False
         JVBook.CloseMe = True
         ToolStrip2.Visible = False
         JVBook.Show()
     End Sub
 
-    Private Sub PURCHASEINVOICEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PURCHASEINVOICEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PURCHASEINVOICEToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         PurcSale.OptionFlag = Transactions.T_PURCHASE
         PurcSale.Show()
     End Sub
 
-    Private Sub SALESINVOICEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SALESINVOICEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SALESINVOICEToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         PurcSale.OptionFlag = Transactions.T_SALES
         PurcSale.Show()
     End Sub
 
-    Private Sub SOFTWARESETUPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        ShButton = False
-        ToolStrip2.Visible = False
-        SoftSetup.Show()
-    End Sub
 
-    Private Sub DAILYACCOUNTSToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DAILYACCOUNTSToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DAILYACCOUNTSToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         LedgerBook.CloseMe = True
@@ -170,7 +165,7 @@ Partial Public Class MDISAcc
         LedgerBook.Show()
     End Sub
 
-    Private Sub LEDGERBOOKToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LEDGERBOOKToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LEDGERBOOKToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
         LedgerBook.CloseMe = True
@@ -238,25 +233,25 @@ Partial Public Class MDISAcc
         RVATREG.Show()
     End Sub
 
-    Private Sub TRADINGACToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TRADINGACToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TRADINGACToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RTRPLBS.Flag = RTRPLBS.TRADING
         RTRPLBS.Show()
     End Sub
 
-    Private Sub PROFITLOSSACToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PROFITLOSSACToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PROFITLOSSACToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RTRPLBS.Flag = RTRPLBS.PROLOSS
         RTRPLBS.Show()
     End Sub
 
-    Private Sub BALANCESHEETToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BALANCESHEETToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BALANCESHEETToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RTRPLBS.Flag = RTRPLBS.BLSHEET
         RTRPLBS.Show()
     End Sub
 
-    Private Sub TRIALBALANCEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TRIALBALANCEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TRIALBALANCEToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RTRIAL.Show()
     End Sub
@@ -267,13 +262,13 @@ Partial Public Class MDISAcc
         PrintOpt.Show()
     End Sub
 
-    Private Sub GOODSONLINEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GOODSONLINEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GOODSONLINEToolStripMenuItem.Click
         ToolStrip2.Visible = False
         SubGoods.Flag = SubGoods.GOODS_ONLINE
         SubGoods.Show()
     End Sub
 
-    Private Sub OPENINGGOODSENTRYToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OPENINGGOODSENTRYToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OPENINGGOODSENTRYToolStripMenuItem.Click
         ToolStrip2.Visible = False
         OpGoods.Show()
     End Sub
@@ -284,7 +279,7 @@ Partial Public Class MDISAcc
         SubGoods.Show()
     End Sub
 
-    Private Sub PURCHASERETURNToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PURCHASERETURNToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PURCHASERETURNToolStripMenuItem.Click
         ToolStrip2.Visible = False
         PurcSaleRet.OptionFlag = Transactions.T_PURCHASERETURN
         PurcSaleRet.Show()

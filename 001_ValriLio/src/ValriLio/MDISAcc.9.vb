@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports mySWTOOL
 Imports mySWTOOL.ImsTools
-Imports mySWTOOL.ImsTools.Mydate1
+Imports mySWTOOL.melraRel.Mydate1
 Imports System.Linq
 Imports AutocompleteMenuNS
 Imports VALRILIO.ReportStatement
@@ -86,8 +86,8 @@ Namespace ValriLio
 
                         ' Dates are compared as numbers through VAL(DATE), so the stored format
                         ' must sort numerically. A blank bound leaves that side of the range open.
-                        If IsBlank(DtFrom) = False Then SDWhre &= " AND VAL(DATE)>=" & DtFrom.SetDateInSaveFormat
-                        If IsBlank(DtTo) = False Then SDWhre &= " AND VAL(DATE)<=" & DtTo.SetDateInSaveFormat
+                        If DtFrom.IsBlankDate("", False) = False Then SDWhre &= " AND VAL(DATE)>=" & DtFrom.SetDateInSaveFormat
+                        If DtTo.IsBlankDate("", False) = False Then SDWhre &= " AND VAL(DATE)<=" & DtTo.SetDateInSaveFormat
 
                         PWhere &= SDWhre
                         SWhere &= SDWhre
@@ -162,8 +162,8 @@ Namespace ValriLio
                 Dim GstTot() As Double, iCMD As OleDbCommand, iReader As OleDbDataReader, J As Integer
 
                 If RdAnnaul.Checked = False Then
-                    If IsBlank(DtFrom) = False Then Where &= " AND VAL(DATE)>=" & DtFrom.SetDateInSaveFormat
-                    If IsBlank(DtTo) = False Then Where &= " AND VAL(DATE)<=" & DtTo.SetDateInSaveFormat
+                    If DtFrom.IsBlankDate("", False) = False Then Where &= " AND VAL(DATE)>=" & DtFrom.SetDateInSaveFormat
+                    If DtTo.IsBlankDate("", False) = False Then Where &= " AND VAL(DATE)<=" & DtTo.SetDateInSaveFormat
                 End If
 
                 DgGSDet.Rows.Clear()
@@ -366,6 +366,84 @@ Namespace ValriLio
 
         End Sub
 
-    End Class
+    
+    ''' <summary>
+    ''' Fills DgBCDet from BALANCE and returns the column totals as {opening, received (DBBAL), paid
+    ''' (CRBAL), net (CLBAL)}. For example, two rows with OPBAL 100 and 50 give xAry(0) = 150. With
+    ''' no rows, or on a failed query, the totals are whatever was summed so far.
+    ''' </summary>
+    Private Function FillBCDet(Optional ByVal xCondStr As String = "", Optional ByVal xVisFlag As Boolean = False, Optional xDetFlag As String = "") As Double()
+        Dim xAry(3) As Double
+        Dim Cmd2 As New OleDbCommand
+        Dim Reader2 As OleDbDataReader
+        Dim Con2 As OleDbConnection
+        Dim xRNo As Integer = 0
+
+        Try
+            ' The grid is cleared first so that xRNo, starting at 0, always matches the index of
+            ' the row just added.
+            DgBCDet.Rows.Clear()
+
+            ' xCondStr is appended to the SQL text as given, so it must start with a space and "
+            ' WHERE". The command runs on the shared structY.Con, which this method never opens or
+            ' closes.
+            Cmd2 = New OleDbCommand("SELECT PARTYNM,OPBAL,DBBAL,CRBAL,CLBAL,SRNO FROM BALANCE" & xCondStr, structY.Con)
+            Reader2 = Cmd2.ExecuteReader()
+            While Reader2.Read
+                DgBCDet.Rows.Add(1)
+                DgBCDet.Item(DgBCName.Name, xRNo).Value = Reader2.Item("PARTYNM").ToString().Trim
+                DgBCDet.Item(DgBCOpbal.Name, xRNo).Value = Reader2.Item("OPBAL")
+                DgBCDet.Item(DgBCAmtRec.Name, xRNo).Value = Reader2.Item("DBBAL")
+                DgBCDet.Item(DgBCAmtPaid.Name, xRNo).Value = Reader2.Item("CRBAL")
+                DgBCDet.Item(DgBCNetBal.Name, xRNo).Value = Reader2.Item("CLBAL")
+                DgBCDet.Item(DgBCSRNO.Name, xRNo).Value = Reader2.Item("SRNO")
+
+                ' The totals are read back from the grid cells rather than from the reader, so
+                ' each cell must hold a number the += can convert.
+                xAry(0) += DgBCDet.Item(DgBCOpbal.Name, xRNo).Value
+                xAry(1) += DgBCDet.Item(DgBCAmtRec.Name, xRNo).Value
+                xAry(2) += DgBCDet.Item(DgBCAmtPaid.Name, xRNo).Value
+                xAry(3) += DgBCDet.Item(DgBCNetBal.Name, xRNo).Value
+                xRNo += 1
+            End While
+
+            ' Con2 is set to Nothing, so DisposeCmd gets no connection to act on.
+            Con2 = Nothing
+            DisposeCmd(Cmd2, Reader2, Con2)
+        Catch
+            ' On an error the message is shown and execution continues. Rows already added stay in
+            ' the grid, and the partial totals are still returned.
+            MsgBox(Err.Description)
+        End Try
+        If DgBCDet.RowCount > 0 Then
+            ' "X" only computes totals. Tag, title and panels stay as they were, so a totals
+            ' refresh does not change which book the detail button opens.
+            If xDetFlag <> "X" Then
+                ' Any flag other than "B" gets the "CASH" title.
+                lblBCTitle.Text = IIf(xDetFlag = "B", "BANK", "CASH") & " SUMMARY DETAIL"
+                ' BtnBCDet_Click reads this Tag to choose between the bank book and the cash book.
+                DgBCDet.Tag = xDetFlag
+                If xDetFlag = "B" Or xDetFlag = "C" Then
+                    pnlBCDet.Visible = True
+                    btnBCDet.Visible = True
+                Else
+                    btnBCDet.Visible = False
+                End If
+
+                If xVisFlag = True Then
+                    ' The summary panel stays disabled until btnBCExit re-enables it.
+                    pnlBCSummary.Enabled = False
+
+                    pnlBCDet.BringToFront()
+                    DgBCDet.Focus()
+                End If
+            End If
+        Else
+
+        End If
+
+        Return xAry
+    End Function
+End Class
 
 End Namespace

@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class NEntry
     Inherits System.Windows.Forms.Form
 
@@ -1642,5 +1643,109 @@ Partial Public Class NEntry
 
     End Sub
 
+    Friend WithEvents BtnPrint As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnQAttach As System.Windows.Forms.Button
+    Friend WithEvents Btnsave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents CboEntAs As System.Windows.Forms.ComboBox
+    Friend WithEvents CboState As System.Windows.Forms.ComboBox
+    Friend WithEvents CboTRTYPE As System.Windows.Forms.ComboBox
+    Friend WithEvents CboType As System.Windows.Forms.ComboBox
+    Friend WithEvents DtPay As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Dtdate As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents LblDedrType As System.Windows.Forms.Label
+    Friend WithEvents LblEMAIL As System.Windows.Forms.Label
+    Friend WithEvents MyButton1 As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TxtAdd1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtAdd2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtContPer As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtDesg As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtEMAIL As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtFrmName As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtID2 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtID3 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtMob As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtOthType As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPin As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents btnCross As System.Windows.Forms.Label
+    Friend WithEvents btnPRcpt As System.Windows.Forms.Button
+    Friend WithEvents btnPsubmit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents cbocity As System.Windows.Forms.ComboBox
+    Friend WithEvents lblPleaseWait As System.Windows.Forms.Label
+    Friend WithEvents pnlBank As System.Windows.Forms.Panel
+    Friend WithEvents pnlCompanyInfo As System.Windows.Forms.Panel
+    Friend WithEvents pnlEntry As System.Windows.Forms.Panel
+    Friend WithEvents pnlLogo As System.Windows.Forms.Panel
+    Friend WithEvents pnlPcInfo As System.Windows.Forms.Panel
+    Friend WithEvents txtArea As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEntRegNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtGSTIN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtID1 As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtInstallBy As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtPAmt As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtPPath As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtPRefNo As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtPbank As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents txtPhone As mySWTOOL.melraRel.myTextbox1.MyTextbox
+
+    ''' <summary>
+    ''' The text form of the registration files (valrilio.fco and the year markers): each
+    ''' character of the trimmed text raised by its position plus 5, the whole then reversed.
+    ''' DeConv2SecText reads it back. (The same pair stands in 007's GSTOLModule.)
+    ''' </summary>
+    Public Shared Function Conv2SecText(ByVal xValue As String) As String
+        Dim Strdata As String = ""
+        xValue = xValue.Trim
+        For I As Integer = 0 To xValue.Length - 1
+            Strdata = Strdata & Chr(Asc(xValue.Substring(I, 1)) + I + 5)
+        Next
+        Return AutoRunK.RevNumber(Strdata)
+    End Function
+
+    Public Shared Function DeConv2SecText(ByVal xValue As String) As String
+        Dim Strdata As String = ""
+        xValue = AutoRunK.RevNumber(xValue.Trim)
+        For I As Integer = 0 To xValue.Length - 1
+            Try
+                Strdata = Strdata & Chr(Asc(xValue.Substring(I, 1)) - I - 5)
+            Catch ex As Exception
+            End Try
+        Next
+        Return Strdata
+    End Function
 End Class
 End Namespace

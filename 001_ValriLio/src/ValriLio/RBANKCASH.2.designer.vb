@@ -5,8 +5,8 @@ Partial Class RBANKCASH
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents LblTitle As Label
-    Friend WithEvents btn_exit As imsTools.MyButton.StylishButton
-    Friend WithEvents MyPnlDGrdLst1 As imsTools.MyPnlDGrdLst
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents MyPnlDGrdLst1 As mySWTOOL.melraRel.MyPnlDGrdLst
     Friend WithEvents BtnProceed As Button
     Friend WithEvents LblBANK As Label
     Friend WithEvents Panel1 As Panel
@@ -18,7 +18,7 @@ Partial Class RBANKCASH
     Friend WithEvents RdDailyBBook As RadioButton
     Friend WithEvents ChkRemarks As CheckBox
     Friend WithEvents ChkRunBal As CheckBox
-    Friend WithEvents txtBank As imsTools.MyHelpTextBox.MyHelpBox
+    Friend WithEvents txtBank As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents Label3 As Label
     Friend WithEvents Panel2 As Panel
     Friend WithEvents rdC2B As RadioButton
@@ -31,16 +31,16 @@ Partial Class RBANKCASH
     Friend WithEvents CboMonth As ComboBox
     Friend WithEvents RdQtr As RadioButton
     Friend WithEvents RdMonthly As RadioButton
-    Friend WithEvents DtFrom As imsTools.Mydate1.MyDate
-    Friend WithEvents DtTo As imsTools.Mydate1.MyDate
+    Friend WithEvents DtFrom As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents DtTo As mySWTOOL.melraRel.Mydate1.MyDate
     Friend WithEvents Label291 As Label
     Friend WithEvents TxtParty As TextBox
-    Friend WithEvents BtnPartyHelp As imsTools.MyButton.StylishButton
-    Friend WithEvents PnlParty As imsTools.MyPnlDGrdLst
+    Friend WithEvents BtnPartyHelp As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents PnlParty As mySWTOOL.melraRel.MyPnlDGrdLst
     Friend WithEvents ChkSelAll As CheckBox
     Friend WithEvents Label58 As Label
     Friend WithEvents CmbPCate As ComboBox
-    Friend WithEvents BtnPartyBack As imsTools.MyButton.StylishButton
+    Friend WithEvents BtnPartyBack As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents TxtMSearch As TextBox
     Friend WithEvents Label50 As Label
     Friend WithEvents DgParty As DataGridView

@@ -22,7 +22,7 @@ Namespace ValriLio
                 CUField As Double,
                 Party
 
-            plbs.afill(bbb)
+            PrintModule.afill(bbb)
             ' Non-zero only when a party is chosen; the opening-balance block below is printed
             ' only when this is 0, since a book's balance has no meaning for a single party.
             Party = IIf((TxtParty.Text <> ""), PrArr.length - 1, 0)
@@ -65,10 +65,10 @@ Namespace ValriLio
             I = Len(bbb(10))
             bbb(9) = Replicate("-", I)
             bbb(11) = Replicate("-", I)
-            If plbs.DwidthOn.Trim() <> "" Then
+            If PrintModule.DwidthOn.Trim() <> "" Then
                 ' In double-width mode each character prints twice as wide, so the name is centred
                 ' in half the width, e.g. I = 80 gives 40 columns.
-                bbb(1) = " " + plbs.DwidthOn + Padc(Upper(CompArr(CNAME)), CInt(I / 2)) + plbs.DwidthOff
+                bbb(1) = " " + PrintModule.DwidthOn + Padc(Upper(CompArr(CNAME)), CInt(I / 2)) + PrintModule.DwidthOff
             Else
                 bbb(1) = Padc(Upper(AllTrim(CompArr(CNAME))), I)
             End If

@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class RBANKCASH
     Inherits System.Windows.Forms.Form
 
@@ -842,5 +843,8 @@ Partial Class RBANKCASH
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents btnAll As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents btnfilter As mySWTOOL.melraRel.MyButton.StylishButton
 End Class
 End Namespace

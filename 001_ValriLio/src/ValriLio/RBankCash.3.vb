@@ -349,8 +349,8 @@ ByVal HLn As Object, ByRef Page As Object, ByVal Flag As Object, ByRef Dflag As 
             If (RScope = 1) And Not Dflag Then        ' PRINT ONLY DATE IF DATE CHANGED(SHOW ALL VCH UNDER 1ST VCH DATE)
                 Dim WeekDay As Date = GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(SVar(CCDATE), True))
 
-                Str3 = plbs.BoldOn + plbs.UnderOn + Padc(WeekdayName(CInt(WeekDay.DayOfWeek) + 1, False, FirstDayOfWeek.System) + " " + Padl(DateModule.Day(SVar(CCDATE)), 2, "0") + ", " + _
-        MonthName(DateModule.Month(SVar(CCDATE)) - 1, False), Len(HLn(9))) + plbs.UnderOff + plbs.BoldOff
+                Str3 = PrintModule.BoldOn + PrintModule.UnderOn + Padc(WeekdayName(CInt(WeekDay.DayOfWeek) + 1, False, FirstDayOfWeek.System) + " " + Padl(DateModule.Day(SVar(CCDATE)), 2, "0") + ", " + _
+        MonthName(DateModule.Month(SVar(CCDATE)) - 1, False), Len(HLn(9))) + PrintModule.UnderOff + PrintModule.BoldOff
                 plbs.PrintLine(SVar(FHANDLE), Str3)
                 Crow += 1
                 plbs.PrintLine(SVar(FHANDLE), Replicate(" ", Len(HLn(9))))
@@ -367,7 +367,7 @@ ByVal HLn As Object, ByRef Page As Object, ByVal Flag As Object, ByRef Dflag As 
                     If Str1 <> "" Then
                         ' The indent is wider when a date column leads the line.
                         BPrnLine = Space(IIf(RScope > 1, 19, 13)) + "("
-                        BPrnLine = BPrnLine + plbs.CompOn + Str1 + plbs.CompOff
+                        BPrnLine = BPrnLine + PrintModule.CompOn + Str1 + PrintModule.CompOff
                         BPrnLine = BPrnLine + ")"
                         plbs.PrintLine(SVar(FHANDLE), BPrnLine)        ' Spool PrnLine
                         Crow += 1

@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class RGLEDGER
     Inherits System.Windows.Forms.Form
 
@@ -1096,5 +1097,17 @@ Partial Class RGLEDGER
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents BtnPartyHelp As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents ChkCGSTN As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkCPAN As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkPGSTN As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkPPan As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkPcode As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkPrintCAddr As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkPrintPAddr As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TxtParty As System.Windows.Forms.TextBox
+    Friend WithEvents btnConfirmationLetter As System.Windows.Forms.Button
+    Friend WithEvents lblLedgCnt As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -11,8 +11,8 @@ Partial Public Class RINTCAL
         Dim PRNITM_AMT As Object = 65
         ' When the printer has a double-width code, the company name is centred in half the width,
         ' because each character then takes two columns and the line still spans 65.
-        If Not plbs.DwidthOn = "" Then
-            Retstr = plbs.DwidthOn & Padc(Upper(CompArr(Tool.CNAME)), PRNITM_AMT / 2) & plbs.DwidthOff
+        If Not PrintModule.DwidthOn = "" Then
+            Retstr = PrintModule.DwidthOn & Padc(Upper(CompArr(Tool.CNAME)), PRNITM_AMT / 2) & PrintModule.DwidthOff
         Else
             Retstr = Padc(Upper(CompArr(Tool.CNAME)), PRNITM_AMT)
         End If

@@ -1,6 +1,7 @@
 Imports mySWTOOL.melraRel.MyButton
 
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class RINTCAL
     Inherits System.Windows.Forms.Form
 

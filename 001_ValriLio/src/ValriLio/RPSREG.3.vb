@@ -19,25 +19,25 @@ Partial Public Class RPSREG
             ' 1 to 12, and slot 0 is never read.
             ReDim Arr(12)
             ReDim Arr(1)(12)
-            plbs.afill(Arr(1), 0.0#, 0)
+            PrintModule.afill(Arr(1), 0.0#, 0)
             ReDim Arr(2)(12)
-            plbs.afill(Arr(2), 0.0#, 0)
+            PrintModule.afill(Arr(2), 0.0#, 0)
 
             Arr(3) = 0.0#
             Arr(4) = 0.0#
 
 
             ReDim Arr(5)(12)
-            plbs.afill(Arr(5), 0.0#, 0)
+            PrintModule.afill(Arr(5), 0.0#, 0)
             ReDim Arr(6)(12)
-            plbs.afill(Arr(6), 0.0#, 0)
+            PrintModule.afill(Arr(6), 0.0#, 0)
             Arr(7) = 0.0#
             Arr(8) = 0.0#
 
             ReDim Arr(9)(12)
-            plbs.afill(Arr(9), 0.0#, 0)
+            PrintModule.afill(Arr(9), 0.0#, 0)
             ReDim Arr(10)(12)
-            plbs.afill(Arr(10), 0.0#, 0)
+            PrintModule.afill(Arr(10), 0.0#, 0)
 
             Arr(11) = 0.0#
             Arr(12) = 0.0#

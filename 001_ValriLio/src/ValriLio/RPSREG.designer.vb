@@ -1,4 +1,5 @@
 Namespace ValriLio
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class RPSREG
     Inherits System.Windows.Forms.Form
 
@@ -708,5 +709,40 @@ Partial Class RPSREG
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents BtnProceed As System.Windows.Forms.Button
+    Friend WithEvents CboAGENT As System.Windows.Forms.ComboBox
+    Friend WithEvents CboPARTY As System.Windows.Forms.ComboBox
+    Friend WithEvents CboTRADACC As System.Windows.Forms.ComboBox
+    Friend WithEvents DtFrom As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents DtTo As mySWTOOL.melraRel.Mydate1.MyDate
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents LblAGENT As System.Windows.Forms.Label
+    Friend WithEvents LblDATE As System.Windows.Forms.Label
+    Friend WithEvents LblEffDay As System.Windows.Forms.Label
+    Friend WithEvents LblInvDueDay As System.Windows.Forms.Label
+    Friend WithEvents LblPARTY As System.Windows.Forms.Label
+    Friend WithEvents LblTRADACC As System.Windows.Forms.Label
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents RdDetail As System.Windows.Forms.RadioButton
+    Friend WithEvents RdInvDue As System.Windows.Forms.RadioButton
+    Friend WithEvents RdInvPay As System.Windows.Forms.RadioButton
+    Friend WithEvents RdSortDate As System.Windows.Forms.RadioButton
+    Friend WithEvents RdSortParty As System.Windows.Forms.RadioButton
+    Friend WithEvents RdSummary As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtAgentNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtIntDay As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtIntrRate As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtInvDueDay As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents TxtPartyNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents TxtTradAcNm As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents pnlEnt As mySWTOOL.melraRel.MyPnlDGrdLst
 End Class
 End Namespace

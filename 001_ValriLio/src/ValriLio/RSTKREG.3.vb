@@ -24,10 +24,10 @@ Namespace ValriLio
 				' The width of every rule, centred title and the return value comes from this
 				' heading. Changing its text changes the whole report width.
 				LineCnt = Len(RnArr(6))
-				If plbs.DwidthOn <> "" Then
+				If PrintModule.DwidthOn <> "" Then
 					' The name is centred in half the width, since the double-width codes print
 					' each character twice as wide.
-					RnArr(1) = plbs.DwidthOn + Padc(Upper(CompArr(CNAME)), LineCnt / 2) + plbs.DwidthOff
+					RnArr(1) = PrintModule.DwidthOn + Padc(Upper(CompArr(CNAME)), LineCnt / 2) + PrintModule.DwidthOff
 				Else
 					RnArr(1) = Padc(Upper(CompArr(CNAME)), LineCnt)
 				End If
@@ -166,8 +166,8 @@ Namespace ValriLio
 									"        Rate      Sale Amt    Balance    Bal Amount"
 
 						LineCnt = Len(RnArr(7))
-						If plbs.DwidthOn <> "" Then
-							RnArr(1) = plbs.DwidthOn + Padc(Upper(CompArr(CNAME)), LineCnt / 2) + plbs.DwidthOff
+						If PrintModule.DwidthOn <> "" Then
+							RnArr(1) = PrintModule.DwidthOn + Padc(Upper(CompArr(CNAME)), LineCnt / 2) + PrintModule.DwidthOff
 						Else
 							RnArr(1) = Padc(Upper(CompArr(CNAME)), LineCnt)
 						End If
@@ -357,8 +357,8 @@ Namespace ValriLio
 									  Padl(AllTrim(SetupArr(SPM3)), 10, " ") + "   " +
 									  Padl(AllTrim(SetupArr(SPM3)), 10, " ") + "        Rate     Purch Amt      Sale Amt"
 						LineCnt = Len(RnArr(7))
-						If plbs.DwidthOn <> "" Then
-							RnArr(1) = plbs.DwidthOn + Padc(Upper(CompArr(CNAME)), LineCnt / 2) + plbs.DwidthOff
+						If PrintModule.DwidthOn <> "" Then
+							RnArr(1) = PrintModule.DwidthOn + Padc(Upper(CompArr(CNAME)), LineCnt / 2) + PrintModule.DwidthOff
 						Else
 							RnArr(1) = Padc(Upper(CompArr(CNAME)), LineCnt)
 						End If

@@ -122,7 +122,7 @@ Partial Class SoftSetup
         Me.txtB.AllowsNegative = False
         Me.txtB.AllowsSpaces = True
         Me.txtB.AllowType = False
-        Me.txtB.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.txtB.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.txtB.CharCase = True
         Me.txtB.conStr = Nothing
         Me.txtB.DecimalsPlaces = CType(0, Short)
@@ -139,8 +139,8 @@ Partial Class SoftSetup
         Me.txtB.Location = New System.Drawing.Point(532, 215)
         Me.txtB.MaxValue = 999999999999999.0R
         Me.txtB.MinValue = 0.0R
-        Me.txtB.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.txtB.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.txtB.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.txtB.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.txtB.Name = "txtB"
         Me.txtB.OpenHelpUp = False
         Me.txtB.PinCode = False
@@ -157,7 +157,7 @@ Partial Class SoftSetup
         Me.txtP.AllowsNegative = False
         Me.txtP.AllowsSpaces = True
         Me.txtP.AllowType = False
-        Me.txtP.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.txtP.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.txtP.CharCase = True
         Me.txtP.conStr = Nothing
         Me.txtP.DecimalsPlaces = CType(0, Short)
@@ -174,8 +174,8 @@ Partial Class SoftSetup
         Me.txtP.Location = New System.Drawing.Point(532, 191)
         Me.txtP.MaxValue = 999999999999999.0R
         Me.txtP.MinValue = 0.0R
-        Me.txtP.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.txtP.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.txtP.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.txtP.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.txtP.Name = "txtP"
         Me.txtP.OpenHelpUp = False
         Me.txtP.PinCode = False
@@ -203,7 +203,7 @@ Partial Class SoftSetup
         Me.txtT.AllowsNegative = False
         Me.txtT.AllowsSpaces = True
         Me.txtT.AllowType = False
-        Me.txtT.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.txtT.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.txtT.CharCase = True
         Me.txtT.conStr = Nothing
         Me.txtT.DecimalsPlaces = CType(0, Short)
@@ -220,8 +220,8 @@ Partial Class SoftSetup
         Me.txtT.Location = New System.Drawing.Point(532, 167)
         Me.txtT.MaxValue = 999999999999999.0R
         Me.txtT.MinValue = 0.0R
-        Me.txtT.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.txtT.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.txtT.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.txtT.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.txtT.Name = "txtT"
         Me.txtT.OpenHelpUp = False
         Me.txtT.PinCode = False
@@ -261,7 +261,7 @@ Partial Class SoftSetup
         Me.TxtAsset.AllowsNegative = False
         Me.TxtAsset.AllowsSpaces = True
         Me.TxtAsset.AllowType = False
-        Me.TxtAsset.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.TxtAsset.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.TxtAsset.CharCase = True
         Me.TxtAsset.conStr = Nothing
         Me.TxtAsset.DecimalsPlaces = CType(0, Short)
@@ -278,8 +278,8 @@ Partial Class SoftSetup
         Me.TxtAsset.Location = New System.Drawing.Point(533, 379)
         Me.TxtAsset.MaxValue = 999999999999999.0R
         Me.TxtAsset.MinValue = 0.0R
-        Me.TxtAsset.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.TxtAsset.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.TxtAsset.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.TxtAsset.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.TxtAsset.Name = "TxtAsset"
         Me.TxtAsset.OpenHelpUp = False
         Me.TxtAsset.PinCode = False
@@ -307,7 +307,7 @@ Partial Class SoftSetup
         Me.TxtLiab.AllowsNegative = False
         Me.TxtLiab.AllowsSpaces = True
         Me.TxtLiab.AllowType = False
-        Me.TxtLiab.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.TxtLiab.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.TxtLiab.CharCase = True
         Me.TxtLiab.conStr = Nothing
         Me.TxtLiab.DecimalsPlaces = CType(0, Short)
@@ -324,8 +324,8 @@ Partial Class SoftSetup
         Me.TxtLiab.Location = New System.Drawing.Point(533, 356)
         Me.TxtLiab.MaxValue = 999999999999999.0R
         Me.TxtLiab.MinValue = 0.0R
-        Me.TxtLiab.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.TxtLiab.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.TxtLiab.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.TxtLiab.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.TxtLiab.Name = "TxtLiab"
         Me.TxtLiab.OpenHelpUp = False
         Me.TxtLiab.PinCode = False
@@ -353,7 +353,7 @@ Partial Class SoftSetup
         Me.TxtIncm.AllowsNegative = False
         Me.TxtIncm.AllowsSpaces = True
         Me.TxtIncm.AllowType = False
-        Me.TxtIncm.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.TxtIncm.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.TxtIncm.CharCase = True
         Me.TxtIncm.conStr = Nothing
         Me.TxtIncm.DecimalsPlaces = CType(0, Short)
@@ -370,8 +370,8 @@ Partial Class SoftSetup
         Me.TxtIncm.Location = New System.Drawing.Point(533, 333)
         Me.TxtIncm.MaxValue = 999999999999999.0R
         Me.TxtIncm.MinValue = 0.0R
-        Me.TxtIncm.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.TxtIncm.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.TxtIncm.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.TxtIncm.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.TxtIncm.Name = "TxtIncm"
         Me.TxtIncm.OpenHelpUp = False
         Me.TxtIncm.PinCode = False
@@ -399,7 +399,7 @@ Partial Class SoftSetup
         Me.TxtExp.AllowsNegative = False
         Me.TxtExp.AllowsSpaces = True
         Me.TxtExp.AllowType = False
-        Me.TxtExp.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.TxtExp.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.TxtExp.CharCase = True
         Me.TxtExp.conStr = Nothing
         Me.TxtExp.DecimalsPlaces = CType(0, Short)
@@ -416,8 +416,8 @@ Partial Class SoftSetup
         Me.TxtExp.Location = New System.Drawing.Point(533, 310)
         Me.TxtExp.MaxValue = 999999999999999.0R
         Me.TxtExp.MinValue = 0.0R
-        Me.TxtExp.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.TxtExp.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.TxtExp.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.TxtExp.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.TxtExp.Name = "TxtExp"
         Me.TxtExp.OpenHelpUp = False
         Me.TxtExp.PinCode = False
@@ -445,7 +445,7 @@ Partial Class SoftSetup
         Me.TxtTrCr.AllowsNegative = False
         Me.TxtTrCr.AllowsSpaces = True
         Me.TxtTrCr.AllowType = False
-        Me.TxtTrCr.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.TxtTrCr.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.TxtTrCr.CharCase = True
         Me.TxtTrCr.conStr = Nothing
         Me.TxtTrCr.DecimalsPlaces = CType(0, Short)
@@ -462,8 +462,8 @@ Partial Class SoftSetup
         Me.TxtTrCr.Location = New System.Drawing.Point(533, 287)
         Me.TxtTrCr.MaxValue = 999999999999999.0R
         Me.TxtTrCr.MinValue = 0.0R
-        Me.TxtTrCr.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.TxtTrCr.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.TxtTrCr.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.TxtTrCr.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.TxtTrCr.Name = "TxtTrCr"
         Me.TxtTrCr.OpenHelpUp = False
         Me.TxtTrCr.PinCode = False
@@ -491,7 +491,7 @@ Partial Class SoftSetup
         Me.TxtTrDb.AllowsNegative = False
         Me.TxtTrDb.AllowsSpaces = True
         Me.TxtTrDb.AllowType = False
-        Me.TxtTrDb.AlphaCase = MySWTOOL.imsTools.myTextbox1.MyTextbox.AlphabetCase.Nochange
+        Me.TxtTrDb.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Nochange
         Me.TxtTrDb.CharCase = True
         Me.TxtTrDb.conStr = Nothing
         Me.TxtTrDb.DecimalsPlaces = CType(0, Short)
@@ -508,8 +508,8 @@ Partial Class SoftSetup
         Me.TxtTrDb.Location = New System.Drawing.Point(533, 264)
         Me.TxtTrDb.MaxValue = 999999999999999.0R
         Me.TxtTrDb.MinValue = 0.0R
-        Me.TxtTrDb.myFlag = MySWTOOL.imsTools.myTextbox1.MyTextbox.myFlag1.Master
-        Me.TxtTrDb.myPhone = MySWTOOL.imsTools.myTextbox1.MyTextbox.myPhone1.Master
+        Me.TxtTrDb.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Master
+        Me.TxtTrDb.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.Master
         Me.TxtTrDb.Name = "TxtTrDb"
         Me.TxtTrDb.OpenHelpUp = False
         Me.TxtTrDb.PinCode = False
@@ -529,7 +529,7 @@ Partial Class SoftSetup
         Me.BtnClub.Margin = New System.Windows.Forms.Padding(0)
         Me.BtnClub.Name = "BtnClub"
         Me.BtnClub.Size = New System.Drawing.Size(242, 67)
-        Me.BtnClub.Style = MySWTOOL.imsTools.MyButton.StylishButton.myStyle.[Auto]
+        Me.BtnClub.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.[Auto]
         Me.BtnClub.TabIndex = 15
         Me.BtnClub.Text = "Clubbed Trading A/c " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "and Profit && Loss A/c"
         Me.BtnClub.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
@@ -547,7 +547,7 @@ Partial Class SoftSetup
         Me.BtnBS.Margin = New System.Windows.Forms.Padding(0)
         Me.BtnBS.Name = "BtnBS"
         Me.BtnBS.Size = New System.Drawing.Size(123, 67)
-        Me.BtnBS.Style = MySWTOOL.imsTools.MyButton.StylishButton.myStyle.[Auto]
+        Me.BtnBS.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.[Auto]
         Me.BtnBS.TabIndex = 14
         Me.BtnBS.Text = "Balance Sheet"
         Me.BtnBS.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
@@ -566,7 +566,7 @@ Partial Class SoftSetup
         Me.BtnPnl.Margin = New System.Windows.Forms.Padding(0)
         Me.BtnPnl.Name = "BtnPnl"
         Me.BtnPnl.Size = New System.Drawing.Size(126, 67)
-        Me.BtnPnl.Style = MySWTOOL.imsTools.MyButton.StylishButton.myStyle.[Auto]
+        Me.BtnPnl.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.[Auto]
         Me.BtnPnl.TabIndex = 13
         Me.BtnPnl.Text = "Profit and loss A/c"
         Me.BtnPnl.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
@@ -584,7 +584,7 @@ Partial Class SoftSetup
         Me.BtnTrad.Margin = New System.Windows.Forms.Padding(0)
         Me.BtnTrad.Name = "BtnTrad"
         Me.BtnTrad.Size = New System.Drawing.Size(116, 67)
-        Me.BtnTrad.Style = MySWTOOL.imsTools.MyButton.StylishButton.myStyle.[Auto]
+        Me.BtnTrad.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.[Auto]
         Me.BtnTrad.TabIndex = 12
         Me.BtnTrad.Text = "Trading A/c"
         Me.BtnTrad.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText

@@ -288,13 +288,13 @@ Partial Module Tool
             ' Exact type names are compared, so derived controls other than those listed are not
             ' cleared, though their children still are searched.
             If cntrl.GetType.ToString = "System.Windows.Forms.TextBox" Or cntrl.GetType.ToString() = "System.Windows.Forms.MaskedTextBox" _
-            Or cntrl.GetType.ToString() = "mySWTOOL.imsTools.myTextbox1.MyTextbox" Then
+            Or cntrl.GetType.ToString() = "mySWTOOL.melraRel.myTextbox1.MyTextbox" Then
                 cntrl.Text = ""
-            ElseIf cntrl.GetType.ToString() = "mySWTOOL.imsTools.MyHelpTextBox.MyHelpBox" Then
+            ElseIf cntrl.GetType.ToString() = "mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox" Then
                 Dim x As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox = cntrl
                 cntrl.Text = ""
                 x.SetHelpValue(0)
-            ElseIf cntrl.GetType.ToString() = "mySWTOOL.imsTools.Mydate1.MyDate" Then
+            ElseIf cntrl.GetType.ToString() = "mySWTOOL.melraRel.Mydate1.MyDate" Then
                 cntrl.Text = ""
             ElseIf cntrl.GetType.ToString() = "System.Windows.Forms.ComboBox" Then
                 Dim CboBx As New System.Windows.Forms.ComboBox

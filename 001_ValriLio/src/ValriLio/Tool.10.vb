@@ -5,7 +5,6 @@ Imports MessagingToolkit.QRCode.Codec.Data
 Imports MessagingToolkit.Barcode
 Namespace ValriLio
 Partial Module Tool
-    Public Const GANNUAL = &H14
 
     Public Function GetStateName(ByVal Statecode As String) As Object
         GetStateName = ""
@@ -77,9 +76,9 @@ Partial Module Tool
                         Try
                             ' Each listed item is used verbatim as a reader column name. An alias,
                             ' expression or padded name that cannot be read gives "" in that slot.
-                            GetMultValue(iv) = rdr(xfildval(iv))
+                            GetMultValue.SetValue(rdr(xfildval(iv)), iv)
                         Catch
-                            GetMultValue(iv) = ""
+                            GetMultValue.SetValue("", iv)
                         End Try
                     Next
                 End If

@@ -10,17 +10,6 @@ Imports System.Drawing.Imaging
 Namespace ValriLio
 Module Tool
 
-    Public WordPath As String
-    Public ExcelPath As String
-    Public HtmPath As String
-    Public JSonOpenPath As String
-    ''' <summary>
-    ''' The x fields name the settings files; the other four hold the program paths read from them.
-    ''' </summary>
-    Public xDOCPath As String
-    Public xIEPath As String
-    Public xXlsPath As String
-    Public xJSonPath As String
 
     Public Sub CheckIEPath()
         Try

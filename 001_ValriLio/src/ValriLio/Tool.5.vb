@@ -189,7 +189,7 @@ Partial Module Tool
         Else
             ' No SCHDEF row matched, so the defaults are cleared rather than left over from an
             ' earlier call.
-            plbs.afill(SDefaultArr, 0, 0)
+            PrintModule.afill(SDefaultArr, 0, 0)
         End If
         ' The command and reader are released on both paths before returning.
         DisposeCmd(xMastCmd, ZMastRdr, Nothing)

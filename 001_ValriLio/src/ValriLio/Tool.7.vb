@@ -33,6 +33,7 @@ Partial Module Tool
         ' A fresh array is built on every call, so nothing from a previously loaded company
         ' survives in CompArr. If no row matches, every slot stays Nothing.
         CompArr = New Object(COMPARRLEN) {}
+        Dim Con As OleDb.OleDbConnection = structM.Con, Cmd As OleDb.OleDbCommand, Dr As OleDb.OleDbDataReader
 
         Cmd = New OleDb.OleDbCommand("SELECT * FROM COMPANY WHERE SRNO = " & CompanyID, Con)
         Dr = Cmd.ExecuteReader

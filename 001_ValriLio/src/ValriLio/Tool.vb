@@ -70,6 +70,17 @@ Partial Module Tool
     ''' Starts as monthly, the same value as ASS_MONTHLY.
     ''' </summary>
     Public AssRetPeriod As String = "M"
+    Public AssRetPeriodQ1, AssRetPeriodQ2, AssRetPeriodQ3, AssRetPeriodQ4 As String
+
+    ''' <summary>
+    ''' Company kinds of COMPANY.NGRPTYPE: a direct company, a group, and a branch company of a group
+    ''' (NGLINK), whose data stands under the group's folder.
+    ''' </summary>
+    Public Enum eGrpTyp
+        Direct = 0
+        Group = 1
+        Branch = 2
+    End Enum
 
     Public ShButton As Boolean = False
     Public IsGARROLINFlag As Boolean = False

@@ -1,12 +1,5 @@
 Namespace ValriLio
 Partial Module Transactions
-    Public ReadOnly LCRACC
-    Public ReadOnly LAMNT
-    Public ReadOnly LREFNO
-    Public ReadOnly LDBACC
-    Public ReadOnly LREMARK
-    Public ReadOnly LADATE
-    Public ReadOnly LLINK
 
     Public Function RefreshOpBalRecord(Optional RectFlag As Boolean = False) As Boolean
         Try

@@ -1,10 +1,6 @@
 Imports System.Data.OleDb
 Namespace ValriLio
 Partial Module Transactions
-    Public ReadOnly G_OUT As Object
-    Public ReadOnly BILL_IN As Object
-    Public ReadOnly OTH_IN As Object
-    Public ReadOnly OPEN_IN As Object
 
     Public Function BalCrForward() As Boolean
         '''' TRANSFER OF BALANCE FROM LAST YEAR

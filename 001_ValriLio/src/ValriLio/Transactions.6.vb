@@ -6,12 +6,6 @@ Imports myGTOOL.StockGrid
 
 Namespace ValriLio
 Partial Module Transactions
-	Public ReadOnly T_EXPENSE As Object
-	Public ReadOnly T_INCOME As Object
-	Public ReadOnly T_PURCHASE As Object
-	Public ReadOnly T_PURCHASERETURN As Object
-	Public ReadOnly T_SALES As Object
-	Public ReadOnly T_SALESRETURN As Object
 	
 	Public Function CrBalPost() As Boolean
 	Dim DbSide, CrSide As Integer

@@ -1,7 +1,5 @@
 Namespace ValriLio
 Partial Module Transactions
-    Public ReadOnly D_GOODS
-    Public ReadOnly D_GSTGOODS
 
     Public Function UpdtSubGoodsBalVal(Optional GoodsId As Integer = 0) As Boolean
         Dim CurQty, OpVal, BalVal As Double

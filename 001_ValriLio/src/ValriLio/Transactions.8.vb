@@ -114,12 +114,6 @@ Partial Module Transactions
         Return xNewId
     End Function
 
-    Private Function SqlText(ByVal xValue As Object) As String
-        ' Single quotes are doubled so the value stays inside its SQL literal, for example it's
-        ' becomes it''s. DBNull becomes an empty string.
-        Return Replace(xValue.ToString, "'", "''")
-    End Function
-
     Private Function SqlNum(ByVal xValue As Object) As String
         ' The invariant culture keeps a dot as the decimal separator in every locale, so 1234.5 is
         ' written as 1234.5, not 1234,5. "R" keeps full precision. A DBNull value throws here,

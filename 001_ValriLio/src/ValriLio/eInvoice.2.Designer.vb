@@ -4,43 +4,43 @@ Namespace ValriLio
 Partial Class eInvoice
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents BtneInvoiceCan As MyButton.StylishButton
-    Friend WithEvents BtneInvoice As MyButton.StylishButton
+    Friend WithEvents BtneInvoiceCan As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtneInvoice As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents DGrdLst As System.Windows.Forms.DataGridView
-    Friend WithEvents btn_exit As MyButton.StylishButton
+    Friend WithEvents btn_exit As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents LblTitle As System.Windows.Forms.Label
     Friend WithEvents Pnlgrid As MyPnlDGrdLst
-    Friend WithEvents BtnCrNote As MyButton.StylishButton
-    Friend WithEvents BtnDbNote As MyButton.StylishButton
-    Friend WithEvents BtnTaxInv As MyButton.StylishButton
+    Friend WithEvents BtnCrNote As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnDbNote As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnTaxInv As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents chkAll As System.Windows.Forms.CheckBox
-    Friend WithEvents BtnIRNDet As MyButton.StylishButton
+    Friend WithEvents BtnIRNDet As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents PnlIRNDet As System.Windows.Forms.Panel
     Friend WithEvents Label149 As System.Windows.Forms.Label
-    Friend WithEvents BtnIRNDetSave As MyButton.StylishButton
-    Friend WithEvents BtnIRNDetBack As MyButton.StylishButton
+    Friend WithEvents BtnIRNDetSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnIRNDetBack As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents Label148 As System.Windows.Forms.Label
-    Friend WithEvents TxtIRN As myTextbox1.MyTextbox
-    Friend WithEvents DtIRN As Mydate1.MyDate
+    Friend WithEvents TxtIRN As mySWTOOL.melraRel.myTextbox1.MyTextbox
+    Friend WithEvents DtIRN As mySWTOOL.melraRel.Mydate1.MyDate
     Friend WithEvents Label184 As System.Windows.Forms.Label
     Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
     Friend WithEvents lblSearch As System.Windows.Forms.Label
-    Friend WithEvents BtnCancelInvDet As MyButton.StylishButton
+    Friend WithEvents BtnCancelInvDet As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents PnlCancelInv As System.Windows.Forms.Panel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents BtnCancelInvSave As MyButton.StylishButton
-    Friend WithEvents BtnCancelInvBack As MyButton.StylishButton
+    Friend WithEvents BtnCancelInvSave As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnCancelInvBack As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents TxtCanRem As myTextbox1.MyTextbox
+    Friend WithEvents TxtCanRem As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents chkUploaded As System.Windows.Forms.CheckBox
     Friend WithEvents Label44 As System.Windows.Forms.Label
     Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents cboFUploaded As System.Windows.Forms.ComboBox
     Friend WithEvents cboFSelected As System.Windows.Forms.ComboBox
-    Friend WithEvents BtnResetUploaded As MyButton.StylishButton
-    Friend WithEvents BtnSetUploaded As MyButton.StylishButton
+    Friend WithEvents BtnResetUploaded As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents BtnSetUploaded As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents CboFBType As System.Windows.Forms.ComboBox
     Friend WithEvents CboFInvType As System.Windows.Forms.ComboBox
     Friend WithEvents CboFExFormat As System.Windows.Forms.ComboBox
@@ -53,11 +53,11 @@ Partial Class eInvoice
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents RdASelParty As System.Windows.Forms.RadioButton
     Friend WithEvents RdAAllParty As System.Windows.Forms.RadioButton
-    Friend WithEvents BtnImport As MyButton.StylishButton
+    Friend WithEvents BtnImport As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents PnlImport As System.Windows.Forms.Panel
-    Friend WithEvents BtnBrowse As MyButton.StylishButton
-    Friend WithEvents TxtImpPath As myTextbox1.MyTextbox
+    Friend WithEvents BtnBrowse As mySWTOOL.melraRel.MyButton.StylishButton
+    Friend WithEvents TxtImpPath As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents BtnImportM As MyButton.StylishButton
+    Friend WithEvents BtnImportM As mySWTOOL.melraRel.MyButton.StylishButton
 End Class
 End Namespace

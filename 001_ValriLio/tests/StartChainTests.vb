@@ -1,0 +1,93 @@
+Imports ValriLio
+
+' The forms are WinForms windows, so the tests run one after another on one thread.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The start chain as Login hands it on after its licence check: the data folders of a fresh
+''' program folder (Login's paths, MASTERS.MDB copied from ASUPPORT and opened as structM), then
+''' Company and MDISAcc.
+''' </summary>
+Public Class StartChainTests
+
+    Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ValriLio" & Guid.NewGuid.ToString("N"))
+
+    Shared Sub New()
+        ' Windows always holds the user's short date pattern, which the date boxes read; Mono's
+        ' registry starts empty.
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Dim Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+        Directory.CreateDirectory(Path.Combine(Root, "ADATA"))
+        ' As Login.FrmLOGIN_Load sets them for a program folder Root.
+        Tool.EXEPATH = Root
+        Tool.LanFilePath = Root
+        Tool.eSUPPORTPATH = Support
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT"
+        Tool.DATAPATH = Root & "\ADATA"
+        Tool.REPORTPATH = Root & "\ADATA"
+        Tool.UPDTPATH = Root & "\UPATH"
+        GSTOLModule.MAINUPDTPATH = Root & "\UPDTFILE"
+        Directory.CreateDirectory(Tool.UPDTPATH)
+        File.Copy(Path.Combine(Support, "MASTERS.MDB"), Path.Combine(Tool.DATAPATH, "MASTERS.MDB"))
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
+        DateModule.SetSystemDateSeting()
+        Tool.CurrYear = 2024
+    End Sub
+
+    Private Shared Function Ctl(Of T As Control)(ByVal Frm As Form, ByVal Name As String) As T
+        Return CType(Frm.Controls.Find(Name, True)(0), T)
+    End Function
+
+    Private Shared Function GridNames(ByVal Frm As Company) As List(Of String)
+        Dim Names As New List(Of String)
+        For Each Row As DataGridViewRow In Frm.DgCmpList.Rows
+            Names.Add(Row.Cells(Frm.DgNAME.Name).Value & "")
+        Next
+        Return Names
+    End Function
+
+    Private Shared Function NewCompany(ByVal Name As String) As Company
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = Name
+        Frm.Btnsave.PerformClick()
+        Return Frm
+    End Function
+
+    <Fact>
+    Public Sub Company_ListsTheCompaniesOfMasters()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO Company (SRNO,NAME) VALUES (" & Tool.GetNextId(Tool.structM.Con, "Company", -1) & ",'LISTED TRADERS')", True, True, "")
+        Dim Frm As New Company
+        Frm.Show()
+        Assert.Contains("LISTED TRADERS", GridNames(Frm))
+        Assert.Equal(CInt(Val(Tool.GetValue(Tool.structM.Con, "SELECT COUNT(*) FROM Company", True))), Frm.DgCmpList.RowCount)
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Company_NewCompanyIsSavedAndListed()
+        Dim Frm As Company = NewCompany("NEW WORKS")
+        Assert.Equal(1, CInt(Val(Tool.GetValue(Tool.structM.Con, "SELECT COUNT(*) FROM Company WHERE NAME = 'NEW WORKS'", True))))
+        Assert.Contains("NEW WORKS", GridNames(Frm))
+        Assert.False(Frm.pnlEntry.Visible)
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Proceed_OpensTheYearAndShowsMDISAcc()
+        Dim Frm As Company = NewCompany("YEAR OPEN LTD")
+        Dim Row As DataGridViewRow = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = "YEAR OPEN LTD")
+        Frm.DgCmpList.CurrentCell = Row.Cells(Frm.DgNAME.Name)
+        Frm.BtnProceed.PerformClick()
+        Dim Id As Integer = Row.Cells(Frm.DgSRNO.Name).Value
+        Assert.Equal(Id, Tool.CompanyID)
+        Assert.Equal("YEAR OPEN LTD", Tool.CmpName)
+        Assert.True(File.Exists(Path.Combine(Tool.DATAPATH, Id.ToString, "2024", "ACCYEAR.mdb")))
+        Assert.Equal(ConnectionState.Open, Tool.structY.Con.State)
+        Assert.Equal(ConnectionState.Open, Tool.structC.Con.State)
+        Assert.True(Global.My.MyProject.Forms.MDISAcc.Visible)
+        Assert.True(Global.My.MyProject.Forms.MDISAcc.MainMenuStrip Is Nothing OrElse Global.My.MyProject.Forms.MDISAcc.MainMenuStrip.Items.Count > 0)
+        Global.My.MyProject.Forms.MDISAcc.Close()
+    End Sub
+End Class
