@@ -16,6 +16,8 @@ Public Class StartChainTests
         ' Windows always holds the user's short date pattern, which the date boxes read; Mono's
         ' registry starts empty.
         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        ' ... and the culture that reads dates as that pattern writes them (LANG=en_GB.UTF-8 for the program).
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("en-GB")
         Dim Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
         Directory.CreateDirectory(Path.Combine(Root, "ADATA"))
         ' As Login.FrmLOGIN_Load sets them for a program folder Root.
@@ -32,6 +34,11 @@ Public Class StartChainTests
         Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
         DateModule.SetSystemDateSeting()
         Tool.CurrYear = 2024
+        Dialogs.Watch()
+    End Sub
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
     End Sub
 
     Private Shared Function Ctl(Of T As Control)(ByVal Frm As Form, ByVal Name As String) As T
@@ -83,10 +90,10 @@ Public Class StartChainTests
         Dim Id As Integer = Row.Cells(Frm.DgSRNO.Name).Value
         Assert.Equal(Id, Tool.CompanyID)
         Assert.Equal("YEAR OPEN LTD", Tool.CmpName)
-        Assert.True(File.Exists(Path.Combine(Tool.DATAPATH, Id.ToString, "2024", "ACCYEAR.mdb")))
+        Assert.True(File.Exists(Path.Combine(Tool.DATAPATH, Id.ToString, "2024", "ACCYEAR.mdb")), String.Join(" | ", Dialogs.Shown))
         Assert.Equal(ConnectionState.Open, Tool.structY.Con.State)
         Assert.Equal(ConnectionState.Open, Tool.structC.Con.State)
-        Assert.True(Global.My.MyProject.Forms.MDISAcc.Visible)
+        Assert.True(Global.My.MyProject.Forms.MDISAcc.Visible, String.Join(" | ", Dialogs.Shown))
         Assert.True(Global.My.MyProject.Forms.MDISAcc.MainMenuStrip Is Nothing OrElse Global.My.MyProject.Forms.MDISAcc.MainMenuStrip.Items.Count > 0)
         Global.My.MyProject.Forms.MDISAcc.Close()
     End Sub

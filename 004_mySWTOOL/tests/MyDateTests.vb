@@ -24,6 +24,9 @@ Public Class MyDateTests
             OnValidating(e)
             Return Not e.Cancel
         End Function
+        Public Sub LeaveBox()
+            OnLostFocus(EventArgs.Empty)
+        End Sub
     End Class
 
     <Fact>
@@ -33,6 +36,9 @@ Public Class MyDateTests
         Dt.MaxDate = #3/31/2025#
         Assert.True(Dt.Check("15/03/2025"))
         Assert.Equal("20250315", Dt.SetDateInSaveFormat())
+        ' Leaving the box brings its calendar to the date typed.
+        Dt.LeaveBox()
+        Assert.Equal(#3/15/2025#, Dt.cal.SelectionStart)
         Assert.False(Dt.Check("01/04/2025"))
         Assert.False(Dt.Check("31/03/2024"))
     End Sub

@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.Security.Cryptography
 Imports System.Text
-Module AISTool
+Public Module AISTool
     Public Const TISDATA = 1
     Public Const AISDATA = 2
     Public Const AIS_TDSTCS = 1

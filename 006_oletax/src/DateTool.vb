@@ -1,4 +1,4 @@
-Module DateTool
+Public Module DateTool
     Public Function SetDateInShowFormat(SaveDateFormat As String, Optional RetDtVal As Boolean = False)
         Dim ConvDt As Object = ""
         Try

@@ -184,7 +184,7 @@ Partial Public Class EtaxOLApi
         Return DataArr
     End Function
 
-    Private Sub chkProfileDone_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkProfileDone_CheckedChanged(sender As Object, e As EventArgs) Handles chkRSDone.CheckedChanged, chkRHDone.CheckedChanged, chkProfileDone.CheckedChanged, chk26ASTextDone.CheckedChanged, chkAISJson.CheckedChanged, chkTISJson.CheckedChanged, chkAISPdf.CheckedChanged, chkITRVDone.CheckedChanged, chkFORMDone.CheckedChanged, chkJSONDone.CheckedChanged, chkIntimation.CheckedChanged, chkUploadITR.CheckedChanged
         Try
             Dim xChk As CheckBox = DirectCast(sender, CheckBox)
             If xChk.Checked Then

@@ -54,7 +54,7 @@ Partial Public Class EtaxOLApi
 
     Private Function SaveDetailRecord(ByVal xMTabid As Integer, ByVal xOptFlag As Integer, ByVal xPartNM As String,
                                    ByVal xInfDesc As String, ByVal xInfSrc As String, ByVal xAmtDesc As String,
-                                   ByVal xRepVal As Double, ByVal xProcVal As Double, ByVal xDeriVal As Double,
+                                   ByVal xRepVal As Double, Optional ByVal xProcVal As Double = 0, Optional ByVal xDeriVal As Double = 0,
                                    Optional ByVal xT1 As String = "", Optional ByVal xT2 As String = "",
                                    Optional ByVal xT3 As String = "", Optional ByVal xT4 As String = "",
                                    Optional ByVal xT5 As String = "", Optional ByVal xN1 As Double = 0,

@@ -12,12 +12,12 @@ Partial Class EtaxOLApi
         Me.lblProcess = New System.Windows.Forms.Label()
         Me.pnlLogin = New System.Windows.Forms.Panel()
         Me.btnProceed = New System.Windows.Forms.Button()
-        Me.btnShowNU = New myGTOOL.Tools.MyButton()
+        Me.btnShowNU = New mySWTOOL.melraRel.MyButton.StylishButton()
         Me.Label62 = New System.Windows.Forms.Label()
         Me.chkUpdt = New System.Windows.Forms.CheckBox()
-        Me.txtPassword = New myGTOOL.Tools.MyTextbox()
+        Me.txtPassword = New mySWTOOL.melraRel.myTextbox1.MyTextbox()
         Me.LblLNPass = New System.Windows.Forms.Label()
-        Me.txtUserName = New myGTOOL.Tools.MyTextbox()
+        Me.txtUserName = New mySWTOOL.melraRel.myTextbox1.MyTextbox()
         Me.LblLNUser = New System.Windows.Forms.Label()
         Me.btncaptchaRefresh = New System.Windows.Forms.Button()
         Me.pictureBox1 = New System.Windows.Forms.PictureBox()
@@ -129,7 +129,7 @@ Partial Class EtaxOLApi
         Me.btnShowNU.Location = New System.Drawing.Point(333, 81)
         Me.btnShowNU.Name = "btnShowNU"
         Me.btnShowNU.Size = New System.Drawing.Size(35, 22)
-        Me.btnShowNU.Style = myGTOOL.Tools.MyButton.myStyle.MyStyle5
+        Me.btnShowNU.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.MyStyle5
         Me.btnShowNU.TabIndex = 39
         Me.btnShowNU.TabStop = False
         Me.btnShowNU.Text = "Show"
@@ -167,7 +167,7 @@ Partial Class EtaxOLApi
         Me.txtPassword.AllowsNegative = False
         Me.txtPassword.AllowsSpaces = True
         Me.txtPassword.AllowType = False
-        Me.txtPassword.AlphaCase = myGTOOL.Tools.MyTextbox.AlphabetCase.Uppercase
+        Me.txtPassword.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Default
         Me.txtPassword.CharCase = True
         Me.txtPassword.conStr = Nothing
         Me.txtPassword.DecimalsPlaces = CType(0, Short)
@@ -185,8 +185,8 @@ Partial Class EtaxOLApi
         Me.txtPassword.MaxLength = 15
         Me.txtPassword.MaxValue = 999999999999999.0R
         Me.txtPassword.MinValue = 0R
-        Me.txtPassword.myFlag = myGTOOL.Tools.MyTextbox.myFlag1.NONE
-        Me.txtPassword.myPhone = myGTOOL.Tools.MyTextbox.myPhone1.None
+        Me.txtPassword.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Default
+        Me.txtPassword.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.None
         Me.txtPassword.Name = "txtPassword"
         Me.txtPassword.OpenHelpUp = False
         Me.txtPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
@@ -214,7 +214,7 @@ Partial Class EtaxOLApi
         Me.txtUserName.AllowsNegative = False
         Me.txtUserName.AllowsSpaces = True
         Me.txtUserName.AllowType = False
-        Me.txtUserName.AlphaCase = myGTOOL.Tools.MyTextbox.AlphabetCase.Uppercase
+        Me.txtUserName.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Default
         Me.txtUserName.CharCase = True
         Me.txtUserName.conStr = Nothing
         Me.txtUserName.DecimalsPlaces = CType(0, Short)
@@ -232,8 +232,8 @@ Partial Class EtaxOLApi
         Me.txtUserName.MaxLength = 15
         Me.txtUserName.MaxValue = 999999999999999.0R
         Me.txtUserName.MinValue = 0R
-        Me.txtUserName.myFlag = myGTOOL.Tools.MyTextbox.myFlag1.NONE
-        Me.txtUserName.myPhone = myGTOOL.Tools.MyTextbox.myPhone1.None
+        Me.txtUserName.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Default
+        Me.txtUserName.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.None
         Me.txtUserName.Name = "txtUserName"
         Me.txtUserName.OpenHelpUp = False
         Me.txtUserName.PinCode = False

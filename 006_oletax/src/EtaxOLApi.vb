@@ -64,12 +64,12 @@ Partial Public Class EtaxOLApi
     Friend WithEvents lblProcess As System.Windows.Forms.Label
     Friend WithEvents pnlLogin As System.Windows.Forms.Panel
     Friend WithEvents btnProceed As System.Windows.Forms.Button
-    Friend WithEvents btnShowNU As myGTOOL.Tools.MyButton
+    Friend WithEvents btnShowNU As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents Label62 As System.Windows.Forms.Label
     Friend WithEvents chkUpdt As System.Windows.Forms.CheckBox
-    Friend WithEvents txtPassword As myGTOOL.Tools.MyTextbox
+    Friend WithEvents txtPassword As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents LblLNPass As System.Windows.Forms.Label
-    Friend WithEvents txtUserName As myGTOOL.Tools.MyTextbox
+    Friend WithEvents txtUserName As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents LblLNUser As System.Windows.Forms.Label
     Friend WithEvents btncaptchaRefresh As System.Windows.Forms.Button
     Friend WithEvents pictureBox1 As System.Windows.Forms.PictureBox
@@ -128,9 +128,8 @@ Partial Public Class EtaxOLApi
         ' Paths and arguments are read only when AssId is not already positive. Otherwise
         ' SERVERPATH keeps whatever it held.
         If Not (AssId > 0) Then
-            ' The whole path is upper-cased, and every "\ITO" segment is removed, not just a
-            ' trailing one.
-            xPath = Application.StartupPath.ToUpper.Replace("\ITO", "")
+            ' Every "\ITO" segment is removed, whatever its case, not just a trailing one.
+            xPath = Replace(Application.StartupPath, "\ITO", "", 1, -1, CompareMethod.Text)
             EOEXEPATH = xPath
             If My.Computer.FileSystem.FileExists(xPath & "\SoftPath.Tax") Then
                 SERVERPATH = My.Computer.FileSystem.ReadAllText(xPath & "\SoftPath.Tax").Trim
@@ -214,8 +213,5 @@ Partial Public Class EtaxOLApi
     End Sub
 
     Private Sub EtaxOLApi_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-    End Sub
-
-    Private Sub EtaxOLApi_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
     End Sub
 End Class

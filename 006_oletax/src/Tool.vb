@@ -7,7 +7,7 @@ Imports iTextSharp.text.pdf
 Imports iTextSharp.text
 
 
-Module Tool
+Public Module Tool
     Public Const WD_CHROME As Integer = 1
     Public Const WD_FIREFOX As Integer = 2
     Public Const WD_IE As Integer = 3
@@ -182,14 +182,14 @@ Module Tool
     Public IexplorerPath As String = ""
 
     ''' <summary>
-    ''' Uppercases the startup path and drops "\ITO", so these text files sit in the parent folder
-    ''' when the program runs from an ITO subfolder. The resulting paths are all upper case.
+    ''' Drops "\ITO" (in any case) from the startup path, so these text files sit in the parent folder
+    ''' when the program runs from an ITO subfolder. The path keeps its case, which Mono needs.
     ''' </summary>
-    Public srcPDFPath As String = Application.StartupPath.ToUpper.Replace("\ITO", "") & "\pdfpath.txt"
-    Public srcDOCPath As String = Application.StartupPath.ToUpper.Replace("\ITO", "") & "\docpath.txt"
-    Public srcIEPath As String = Application.StartupPath.ToUpper.Replace("\ITO", "") & "\iepath.txt"
-    Public srcXlsPath As String = Application.StartupPath.ToUpper.Replace("\ITO", "") & "\xlspath.txt"
-    Public srcJSonPath As String = Application.StartupPath.ToUpper.Replace("\ITO", "") & "\Jsonpath.txt"
+    Public srcPDFPath As String = Replace(Application.StartupPath, "\ITO", "", 1, -1, CompareMethod.Text) & "\pdfpath.txt"
+    Public srcDOCPath As String = Replace(Application.StartupPath, "\ITO", "", 1, -1, CompareMethod.Text) & "\docpath.txt"
+    Public srcIEPath As String = Replace(Application.StartupPath, "\ITO", "", 1, -1, CompareMethod.Text) & "\iepath.txt"
+    Public srcXlsPath As String = Replace(Application.StartupPath, "\ITO", "", 1, -1, CompareMethod.Text) & "\xlspath.txt"
+    Public srcJSonPath As String = Replace(Application.StartupPath, "\ITO", "", 1, -1, CompareMethod.Text) & "\Jsonpath.txt"
     Public wdFlag As Integer = WD_CHROME
     Public HideBrowser As Boolean = False
 
@@ -1023,7 +1023,7 @@ xerr:
                         For i As Integer = 0 To xArrVal.Length - 1
                             xCLogData(i) = xArrVal(i)
                         Next
-                    Catch x
+                    Catch x As Exception
                         ' When the file has more than 17 lines, the loop throws at slot 17. This
                         ' fallback keeps the whole split array, so every line is written back.
                         xCLogData = xStr.Split(vbCrLf)
@@ -1037,7 +1037,7 @@ xerr:
                     My.Computer.FileSystem.CreateDirectory(xLogFileFol)
                 End If
             End If
-        Catch xe
+        Catch xe As Exception
         End Try
 
         Try
@@ -1830,6 +1830,35 @@ xerr:
         Dim xResult As String = String.Format("P{0}-{1}", xMillis, xGuid.ToString())
         Return xResult
     End Function
+
+    ''' <summary>
+    ''' The password as the byte array that PdfReader takes, one byte per character.
+    ''' </summary>
+    Public Function ADBO(ByVal xPassword As String) As Byte()
+        Dim xBytes(xPassword.Length - 1) As Byte
+        For i As Integer = 0 To xPassword.Length - 1
+            xBytes(i) = CByte(Asc(xPassword.Chars(i)))
+        Next
+        Return xBytes
+    End Function
+
+    ''' <summary>
+    ''' Opens the page in Chrome, else Internet Explorer, else the browser at IEPath, each only
+    ''' where it is installed. With ChromeFlag False Chrome is not tried; xWait waits for the
+    ''' browser to close.
+    ''' </summary>
+    Public Sub OpenWebPage(PageUrl As String, IEPath As String, Optional ChromeFlag As Boolean = True, Optional xWStyle As AppWinStyle = AppWinStyle.MaximizedFocus, Optional xWait As Boolean = False)
+        Dim SafeUrl As String = Replace(PageUrl, """", "%22")
+        For Each xBrowser As String In New String() {IIf(ChromeFlag, "C:\Program Files\Google\Chrome\Application\chrome.exe", ""), "C:\Program Files\Internet Explorer\iexplore.exe", IEPath}
+            If xBrowser <> "" AndAlso My.Computer.FileSystem.FileExists(xBrowser) Then
+                Try
+                    Shell("""" & xBrowser & """ """ & SafeUrl & """", xWStyle, xWait, -1)
+                    Exit Sub
+                Catch
+                End Try
+            End If
+        Next
+    End Sub
 
     ''' <summary>
     ''' This is a Structure, so assigning it copies the fields. Calling OpenConnection on a copy

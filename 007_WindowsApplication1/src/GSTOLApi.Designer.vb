@@ -20,12 +20,12 @@ Partial Class GSTOLApi
         Me.pgBar = New System.Windows.Forms.ProgressBar()
         Me.lblProcess = New System.Windows.Forms.Label()
         Me.pnlLogin = New System.Windows.Forms.Panel()
-        Me.btnShowNU = New myGTOOL.Tools.MyButton()
+        Me.btnShowNU = New mySWTOOL.melraRel.MyButton.StylishButton()
         Me.Label62 = New System.Windows.Forms.Label()
         Me.chkUpdt = New System.Windows.Forms.CheckBox()
-        Me.txtPassword = New myGTOOL.Tools.MyTextbox()
+        Me.txtPassword = New mySWTOOL.melraRel.myTextbox1.MyTextbox()
         Me.LblLNPass = New System.Windows.Forms.Label()
-        Me.txtUserName = New myGTOOL.Tools.MyTextbox()
+        Me.txtUserName = New mySWTOOL.melraRel.myTextbox1.MyTextbox()
         Me.LblLNUser = New System.Windows.Forms.Label()
         Me.lblCnt = New System.Windows.Forms.Label()
         Me.pgbar1 = New System.Windows.Forms.ProgressBar()
@@ -194,7 +194,7 @@ Partial Class GSTOLApi
         Me.btnShowNU.Location = New System.Drawing.Point(303, 71)
         Me.btnShowNU.Name = "btnShowNU"
         Me.btnShowNU.Size = New System.Drawing.Size(35, 22)
-        Me.btnShowNU.Style = myGTOOL.Tools.MyButton.myStyle.Show
+        Me.btnShowNU.Style = mySWTOOL.melraRel.MyButton.StylishButton.myStyle.Show
         Me.btnShowNU.TabIndex = 39
         Me.btnShowNU.TabStop = False
         Me.btnShowNU.Text = "Show"
@@ -232,7 +232,7 @@ Partial Class GSTOLApi
         Me.txtPassword.AllowsNegative = False
         Me.txtPassword.AllowsSpaces = True
         Me.txtPassword.AllowType = False
-        Me.txtPassword.AlphaCase = myGTOOL.Tools.MyTextbox.AlphabetCase.Upper
+        Me.txtPassword.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Upper
         Me.txtPassword.CharCase = True
         Me.txtPassword.conStr = Nothing
         Me.txtPassword.DecimalsPlaces = CType(0, Short)
@@ -250,8 +250,8 @@ Partial Class GSTOLApi
         Me.txtPassword.MaxLength = 15
         Me.txtPassword.MaxValue = 9.99999999999999E+14R
         Me.txtPassword.MinValue = 0R
-        Me.txtPassword.myFlag = myGTOOL.Tools.MyTextbox.myFlag1.Text
-        Me.txtPassword.myPhone = myGTOOL.Tools.MyTextbox.myPhone1.General
+        Me.txtPassword.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Text
+        Me.txtPassword.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.General
         Me.txtPassword.Name = "txtPassword"
         Me.txtPassword.OpenHelpUp = False
         Me.txtPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
@@ -279,7 +279,7 @@ Partial Class GSTOLApi
         Me.txtUserName.AllowsNegative = False
         Me.txtUserName.AllowsSpaces = True
         Me.txtUserName.AllowType = False
-        Me.txtUserName.AlphaCase = myGTOOL.Tools.MyTextbox.AlphabetCase.Upper
+        Me.txtUserName.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Upper
         Me.txtUserName.CharCase = True
         Me.txtUserName.conStr = Nothing
         Me.txtUserName.DecimalsPlaces = CType(0, Short)
@@ -297,8 +297,8 @@ Partial Class GSTOLApi
         Me.txtUserName.MaxLength = 15
         Me.txtUserName.MaxValue = 9.99999999999999E+14R
         Me.txtUserName.MinValue = 0R
-        Me.txtUserName.myFlag = myGTOOL.Tools.MyTextbox.myFlag1.Text
-        Me.txtUserName.myPhone = myGTOOL.Tools.MyTextbox.myPhone1.General
+        Me.txtUserName.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1.Text
+        Me.txtUserName.myPhone = mySWTOOL.melraRel.myTextbox1.MyTextbox.myPhone1.General
         Me.txtUserName.Name = "txtUserName"
         Me.txtUserName.OpenHelpUp = False
         Me.txtUserName.PinCode = False
@@ -435,12 +435,19 @@ Partial Class GSTOLApi
     Friend WithEvents pgBar As ProgressBar
     Friend WithEvents lblProcess As Label
     Friend WithEvents pnlLogin As Panel
-    Friend WithEvents btnShowNU As myGTOOL.Tools.MyButton
+    Friend WithEvents btnShowNU As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents Label62 As Label
     Friend WithEvents btnLogin As Button
     Friend WithEvents chkUpdt As CheckBox
-    Friend WithEvents txtPassword As myGTOOL.Tools.MyTextbox
+    Friend WithEvents txtPassword As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents LblLNPass As Label
-    Friend WithEvents txtUserName As myGTOOL.Tools.MyTextbox
+    Friend WithEvents txtUserName As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents LblLNUser As Label
+    Friend WithEvents lblCnt As Label
+    Friend WithEvents pgbar1 As ProgressBar
+    Friend WithEvents pnlOTP As Panel
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents btnValidateOTP As Button
+    Friend WithEvents txtOTP As TextBox
 End Class

@@ -26,31 +26,31 @@ Partial Public Class GSTOLApi
                     ' month 7 gives "07" & CurrYear, and month 2 gives "02" & (CurrYear + 1). Val
                     ' returns 0 for an empty or non-numeric GSTMonthStr, which gives "00" &
                     ' CurrYear. The month-based cases below repeat this same formula.
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     G3B_AutoPopulatedData(xPeriod)
                     If LogOFlag Then LogOut()
                 Case "DRAFTGSTR3BDATA"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     G3B_GetPreviewOfDraftData(xPeriod, False)
                     If LogOFlag Then LogOut()
                 Case "PROCEEDTOPAYMENT"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     G3B_ProceedToPayment(xPeriod, False, False)
                     If LogOFlag Then LogOut()
                 Case "CHKLIABAFTERFILE"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     G3B_ProceedToPayment(xPeriod, True, False)
                     If LogOFlag Then LogOut()
                 Case "DOSETOFFLIABILITY"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     ' Without the return file, the set-off step is skipped silently and the
                     ' session still logs out.
@@ -61,7 +61,7 @@ Partial Public Class GSTOLApi
                     If LogOFlag Then LogOut()
                 Case "FILE_GSTR3B_RETURN"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     G3B_FileReturn(xPeriod, GSTReturnUpload, True)
                     If LogOFlag Then LogOut()
@@ -72,7 +72,7 @@ Partial Public Class GSTOLApi
                         ' year, "03" & (CurrYear + 1), whatever month is selected.
                         xPeriod = "03" & (CurrYear + 1).ToString()
                     Else
-                        xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                        xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     End If
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     xFileName = GetGSTUploadReturnDetail(xPeriod, GSTReturnUpload)
@@ -85,7 +85,7 @@ Partial Public Class GSTOLApi
                     If GSTReturnUpload = "GSTR9" Then
                         xPeriod = "03" & (CurrYear + 1).ToString()
                     Else
-                        xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                        xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     End If
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     If My.Computer.FileSystem.FileExists(GSTReturnFilePath) Then
@@ -95,18 +95,18 @@ Partial Public Class GSTOLApi
                     If LogOFlag Then LogOut()
                 Case "GENERATEERRORREPORT"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     xFileName = G1_Req2GenerateErrorReport(xPeriod, GSTReturnUpload, GSTReturnFilePath, dtFromStr, dtToStr)
                     If LogOFlag Then LogOut()
                 Case "DOWNLOADERRORREPORT"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     xFileName = G1_DownLoadErrorReport(xPeriod, GSTReturnUpload, GSTReturnFilePath)
                     If LogOFlag Then LogOut()
                 Case "GENERATERETURNSUMMARY"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     Dim xRtnRoleStatus As String = GetGSTReturnRoleStatus(xPeriod, GSTReturnUpload, True)
                     ' Any status other than "NF", "FIL" or "RTF" leaves this case without action.
@@ -121,7 +121,7 @@ Partial Public Class GSTOLApi
                     If LogOFlag Then LogOut()
                 Case "COLLECTGSTR1SUMMARY"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     Dim xRtnRoleStatus As String = GetGSTReturnRoleStatus(xPeriod, GSTReturnUpload, True)
                     ' The summary is fetched for every status except "NF", including a return that
@@ -134,7 +134,7 @@ Partial Public Class GSTOLApi
                     If LogOFlag Then LogOut()
                 Case "RESETGSTR1"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     Dim xRtnRoleStatus As String = GetGSTReturnRoleStatus(xPeriod, GSTReturnUpload, True)
                     ' The reset goes ahead only when the status is "RTF".
@@ -166,7 +166,7 @@ Partial Public Class GSTOLApi
                     If LogOFlag Then LogOut()
                 Case "FILE_GSTR1_RETURN"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
                     G1_FileReturn(xPeriod, GSTReturnUpload, True)
                     If LogOFlag Then LogOut()
@@ -185,7 +185,7 @@ Partial Public Class GSTOLApi
                     If LogOFlag Then LogOut()
                 Case "QRMP35CHALLAN"
                     Dim xSelMonth As Integer = Val(GSTMonthStr)
-                    xPeriod = StrTool.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                    xPeriod = ToolModule.Padleft(xSelMonth, 2, "0") & IIf(xSelMonth = 1 Or xSelMonth = 2 Or xSelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                     Try
                         ' The earlier challan file is removed before fetching. A missing file or a
                         ' failed delete is ignored.
@@ -204,7 +204,7 @@ Partial Public Class GSTOLApi
                     ' Only months 3, 6, 9 and 12 are checked, and month 3 takes CurrYear + 1.
                     For SelMonth As Integer = 3 To 12 Step 3
                         If xGetMonthArr(SelMonth) = True Then
-                            xPeriod = StrTool.Padleft(SelMonth, 2, "0") & IIf(SelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                            xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & IIf(SelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                             xGetFlag(SelMonth) = GetCMP08(xPeriod)
                         End If
                     Next
@@ -212,7 +212,7 @@ Partial Public Class GSTOLApi
                     For SelMonth As Integer = 3 To 12 Step 3
                         ' The period is built for every quarter, but only quarters whose fetch
                         ' returned True are saved.
-                        xPeriod = StrTool.Padleft(SelMonth, 2, "0") & IIf(SelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
+                        xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & IIf(SelMonth = 3, (CurrYear + 1).ToString(), CurrYear.ToString())
                         If xGetFlag(SelMonth) = True Then
                             xFileName = xFilePath & "\CMP08_" & xPeriod & "_" & AssId & ".json"
                             Try
@@ -274,13 +274,13 @@ Partial Public Class GSTOLApi
                     ' throughout.
                     For SelMonth As Integer = 4 To 12
                         If xGetMonthArr(SelMonth) = True Then
-                            xPeriod = StrTool.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
+                            xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
                             xGetFlag(SelMonth) = GetGstr3B(xPeriod)
                         End If
                     Next
                     For SelMonth As Integer = 1 To 3
                         If xGetMonthArr(SelMonth) = True Then
-                            xPeriod = StrTool.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
+                            xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
                             xGetFlag(SelMonth) = GetGstr3B(xPeriod)
                         End If
                     Next
@@ -293,9 +293,9 @@ Partial Public Class GSTOLApi
                         If xGetFlag(SelMonth) = True Then
                             Try
                                 If SelMonth <= 3 Then
-                                    xPeriod = StrTool.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
+                                    xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
                                 Else
-                                    xPeriod = StrTool.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
+                                    xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
                                 End If
                                 Logger("GSTR-3B DATA SAVING : " & xPeriod)
                                 xFileName = xFilePath & "\GSTR3B_ARN_" & xPeriod & "_" & AssId & ".json"
@@ -327,7 +327,7 @@ Partial Public Class GSTOLApi
                     For SelMonth As Integer = 4 To 12
                         If xGetMonthArr(SelMonth) = True Then
                             Try
-                                xPeriod = StrTool.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
+                                xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
                                 xGetFlag(SelMonth) = GetGSTR1(xPeriod)
                             Catch
                             End Try
@@ -336,7 +336,7 @@ Partial Public Class GSTOLApi
                     For SelMonth As Integer = 1 To 3
                         If xGetMonthArr(SelMonth) = True Then
                             Try
-                                xPeriod = StrTool.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
+                                xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
                                 xGetFlag(SelMonth) = GetGSTR1(xPeriod)
                             Catch
                             End Try
@@ -354,9 +354,9 @@ Partial Public Class GSTOLApi
                         If xGetFlag(SelMonth) = True Then
                             Try
                                 If SelMonth <= 3 Then
-                                    xPeriod = StrTool.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
+                                    xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
                                 Else
-                                    xPeriod = StrTool.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
+                                    xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
                                 End If
                                 ' The party file is read first because the B2B, CDNR, B2BA, CDNRA
                                 ' and summary saves take this string. If the file is missing or
@@ -468,7 +468,7 @@ Partial Public Class GSTOLApi
                     For SelMonth As Integer = 4 To 12
                         If xGetMonthArr(SelMonth) = True Then
                             Try
-                                xPeriod = StrTool.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
+                                xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
                                 xGetFlag(SelMonth) = GetGSTR2A(xPeriod)
                             Catch
                             End Try
@@ -477,7 +477,7 @@ Partial Public Class GSTOLApi
                     For SelMonth As Integer = 1 To 3
                         If xGetMonthArr(SelMonth) = True Then
                             Try
-                                xPeriod = StrTool.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
+                                xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
                                 xGetFlag(SelMonth) = GetGSTR2A(xPeriod)
                             Catch
                             End Try
@@ -493,9 +493,9 @@ Partial Public Class GSTOLApi
                         If xGetFlag(SelMonth) = True Then
                             Try
                                 If SelMonth <= 3 Then
-                                    xPeriod = StrTool.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
+                                    xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
                                 Else
-                                    xPeriod = StrTool.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
+                                    xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
                                 End If
                                 xFileName = xFilePath & "\GSTR2A_B2B_" & xPeriod & "_" & AssId & ".json"
                                 If My.Computer.FileSystem.FileExists(xFileName) Then
@@ -614,7 +614,7 @@ Partial Public Class GSTOLApi
                     For SelMonth As Integer = 4 To 12
                         If xGetMonthArr(SelMonth) = True Then
                             Try
-                                xPeriod = StrTool.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
+                                xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
                                 xGetFlag(SelMonth) = GetGstr2b(xPeriod, "")
                             Catch ex As Exception
                             End Try
@@ -623,7 +623,7 @@ Partial Public Class GSTOLApi
                     For SelMonth As Integer = 1 To 3
                         If xGetMonthArr(SelMonth) = True Then
                             Try
-                                xPeriod = StrTool.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
+                                xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
                                 xGetFlag(SelMonth) = GetGstr2b(xPeriod, "")
                             Catch
                             End Try
@@ -636,7 +636,7 @@ Partial Public Class GSTOLApi
                         ' January–March, and each month takes its own year.
                         If xGetFlag(SelMonth) = True Then
                             Try
-                                xPeriod = StrTool.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
+                                xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & CurrYear.ToString()
                                 Logger("GSTR-2B DATA SAVING  : " & xPeriod)
                                 xFileName = xFilePath & "\GSTR2B_" & xPeriod & "_" & AssId & ".json"
                                 If My.Computer.FileSystem.FileExists(xFileName) Then
@@ -649,7 +649,7 @@ Partial Public Class GSTOLApi
                     For SelMonth As Integer = 1 To 3
                         If xGetFlag(SelMonth) = True Then
                             Try
-                                xPeriod = StrTool.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
+                                xPeriod = ToolModule.Padleft(SelMonth, 2, "0") & (CurrYear + 1).ToString()
                                 Logger("GSTR-2B DATA SAVING  : " & xPeriod)
                                 xFileName = xFilePath & "\GSTR2B_" & xPeriod & "_" & AssId & ".json"
                                 If My.Computer.FileSystem.FileExists(xFileName) Then
@@ -745,12 +745,12 @@ Partial Public Class GSTOLApi
                     xPeriod = CurrYear.ToString()
                     xFileName = xFilePath & "\LiabilityLedger_" & CurrYear & "_" & AssId & ".json"
                     GotoReturnHome("https://services.gst.gov.in/services/auth/fowelcome", "https://return.gst.gov.in/returns/auth/dashboard")
-                    Dim xMon As Integer = DateTool.GetMon(dtToStr, False), xYr As Integer = DateTool.GetYear(dtToStr, False)
+                    Dim xMon As Integer = ToolModule.GetMon(dtToStr, False), xYr As Integer = ToolModule.GetYear(dtToStr, False)
                     ' The ledger is requested up to the last complete month. When dtToStr is not
                     ' the last day of its month, the end month steps back by one, and January
                     ' wraps to December of the previous year. Example: a to-date of 15 January
                     ' gives "12" with the year minus one, while a to-date of 31 May keeps "05".
-                    If Not DateTool.GetDay(dtToStr, False) = DateTool.GetLastDayOfMon(dtToStr, False) Then
+                    If Not ToolModule.GetDay(dtToStr, False) = ToolModule.GetLastDayOfMon(dtToStr, False) Then
                         If xMon = 1 Then
                             xMon = 12
                             xYr -= 1
@@ -759,7 +759,7 @@ Partial Public Class GSTOLApi
                         End If
                     End If
                     ' The result is MMYYYY, for example month 5 becomes "05" followed by the year.
-                    Dim xFinToDt As String = StrTool.Padleft(xMon, 2, "0") & xYr
+                    Dim xFinToDt As String = ToolModule.Padleft(xMon, 2, "0") & xYr
                     ' The start is always April of CurrYear, in the same MMYYYY form.
                     GetLibilityLedger("04" & CurrYear, xFinToDt)
                     Logger("LIABILITY LEDGER DATA SAVING ...")
@@ -790,11 +790,11 @@ Partial Public Class GSTOLApi
                     ' GetDateDifference(a, b) is used as b minus a, as the "> 0" test below relies
                     ' on. A negative value here means EndDt lies after today, so the end is pulled
                     ' back to today.
-                    If DateTool.GetDateDifference(EndDt, DateTool.GetDateInEntryFormat(Now.Date, True), False) < 0 Then EndDt = DateTool.GetDateInEntryFormat(Now.Date, True)
+                    If ToolModule.GetDateDifference(EndDt, DateTool.GetDateInEntryFormat(Now.Date, True), False) < 0 Then EndDt = DateTool.GetDateInEntryFormat(Now.Date, True)
                     ' xMorethanYrFlag stays False for the first GetChallanHistory call and is True
                     ' for every later chunk.
                     Dim xToDt As Date = Nothing, xMorethanYrFlag As Boolean = False, StartDtDiff As Integer = 0
-                    StartDtDiff = DateTool.GetDateDifference(StartDt, EndDt, False)
+                    StartDtDiff = ToolModule.GetDateDifference(StartDt, EndDt, False)
                     ' The range is fetched in chunks. Each pass covers StartDt to StartDt + 180
                     ' days inclusive, and the next pass starts the day after. Example: a 400-day
                     ' range is fetched as days 0–180, then 181–361, then 362–400 in the final
@@ -814,7 +814,7 @@ Partial Public Class GSTOLApi
                                     GetChallanHistory(StartDt, EndDt, xMorethanYrFlag)
                                     Exit Do
                                 End If
-                                StartDtDiff = DateTool.GetDateDifference(StartDt, EndDt, False)
+                                StartDtDiff = ToolModule.GetDateDifference(StartDt, EndDt, False)
                             Catch
                             End Try
                         Else

@@ -555,7 +555,7 @@ Module GSTOLModule
         Try
 
             If Not IsNothing(sDueDt1) Then
-                If Not DateTool.IsBlankDate(sDueDt1, False) Then
+                If Not ToolModule.IsBlankDate(sDueDt1, False) Then
                     If sDueDt1 <> "" Then
                         If UCase(Mid(DefDateFormat, 1, 2)) = "DD" Then
                             ConvToDt = sDueDt1
@@ -643,9 +643,9 @@ Module GSTOLModule
                         yearstr = "20" & yearstr
                     End If
                     If isSaveFormat Then
-                        retstr = myGTOOL.StrTool.Padleft(daystr, 2, "0") & myGTOOL.StrTool.Padleft(monthStr, 2, "0") & yearstr
+                        retstr = ToolModule.Padleft(daystr, 2, "0") & ToolModule.Padleft(monthStr, 2, "0") & yearstr
                     Else
-                        retstr = myGTOOL.StrTool.Padleft(daystr, 2, "0") & "/" & myGTOOL.StrTool.Padleft(monthStr, 2, "0") & "/" & yearstr
+                        retstr = ToolModule.Padleft(daystr, 2, "0") & "/" & ToolModule.Padleft(monthStr, 2, "0") & "/" & yearstr
                     End If
                 Catch ex As Exception
                 End Try
@@ -842,7 +842,7 @@ Module GSTOLModule
     End Function
     Public Function GetFinYear(ByVal xDate As String)
         Dim RetStr As Integer = 0
-        If DateTool.IsBlankDate(xDate, False) Then Return RetStr
+        If ToolModule.IsBlankDate(xDate, False) Then Return RetStr
         If xDate.Length < 10 Then Return RetStr
         RetStr = Mid(xDate, 7, 4)
 

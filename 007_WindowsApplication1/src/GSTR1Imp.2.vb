@@ -206,7 +206,7 @@ Partial Module GSTR1Imp
                                 ' The invoice number is built from the month and the position in
                                 ' the file. For example, CMonth 5 with the third summary gives
                                 ' "B2CS_05_3".
-                                InvNo = "B2CS_" & StrTool.Padleft(CMonth, 2, "0"c) & "_" & kk + 1
+                                InvNo = "B2CS_" & ToolModule.Padleft(CMonth, 2, "0"c) & "_" & kk + 1
 
                                 ' The financial year runs April to March. Months 4 to 12 are dated
                                 ' in CurrYear and months 1 to 3 in CurrYear + 1, so CMonth 2 gives

@@ -166,7 +166,7 @@ Partial Module GSTR1Imp
                                     If Not IsNothing(ajson_cdnr.Item("ont_dt")) Then
                                         onoteDate = ajson_cdnr.Item("ont_dt").ToString.Replace("-", "/")
                                     End If
-                                    nmonth = DateTool.GetMon(noteDate, False)
+                                    nmonth = ToolModule.GetMon(noteDate, False)
                                 Catch ex As Exception
                                 End Try
 
@@ -263,7 +263,7 @@ Partial Module GSTR1Imp
                                 Try
                                     If IsAmend Then
                                         sql = "UPDATE " & itemTab & " SET "
-                                        sql &= "OMONTH=" & myGTOOL.DateTool.GetMon(onoteDate, False) & ","
+                                        sql &= "OMONTH=" & ToolModule.GetMon(onoteDate, False) & ","
                                         sql &= "OINVDATE=" & DateTool.SetDateInSaveFormat(onoteDate) & ",OINVDATESTR='" & Replace(onoteDate, "'", "''") & "',"
                                         sql &= "OINVNO='" & Replace(CStr(ajson_cdnr.Item("ont_num")), "'", "''") & "'"
                                         sql &= " WHERE Tabid=" & NextDocId

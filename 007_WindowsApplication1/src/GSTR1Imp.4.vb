@@ -111,7 +111,7 @@ Partial Module GSTR1Imp
                                 If Not IsNothing(DetHash3("nt_dt")) Then ondate = DetHash3("nt_dt").ToString().Replace("-", "/")
                                 If Not IsNothing(DetHash3("ont_dt")) Then oindate = DetHash3("ont_dt").ToString().Replace("-", "/")
                                 ' The note-date month is written as OCDMONTH further down.
-                                ondtm = DateTool.GetMon(ondate, False)
+                                ondtm = ToolModule.GetMon(ondate, False)
                             Catch ex As Exception
                             End Try
 
@@ -159,7 +159,7 @@ Partial Module GSTR1Imp
                                 ' taken from ont_num and ont_dt.
                                 If IsAmend = True Then
                                     StrSql = "UPDATE DBCRNOTE SET "
-                                    StrSql += "OMONTH=" & DateTool.GetMon(oindate, False) & ","
+                                    StrSql += "OMONTH=" & ToolModule.GetMon(oindate, False) & ","
                                     StrSql += "OINVDATE=" & DateTool.SetDateInSaveFormat(oindate) & ",OINVDATESTR='" & Replace(oindate, "'", "''") & "',"
                                     StrSql += "OINVNO='" & Replace(DetHash3("ont_num"), "'", "''") & "'"
                                     StrSql += " WHERE Tabid=" & cnt

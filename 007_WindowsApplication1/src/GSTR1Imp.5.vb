@@ -147,7 +147,7 @@ Partial Module GSTR1Imp
                                     End If
                                     ' InvMon comes from the invoice date, while CMonth is the
                                     ' return month chosen by the caller. Both are saved.
-                                    InvMon = DateTool.GetMon(invDate, False)
+                                    InvMon = ToolModule.GetMon(invDate, False)
                                 Catch
 
                                 End Try
@@ -261,7 +261,7 @@ Partial Module GSTR1Imp
                                         End If
                                         qryStr = "UPDATE " & ConMain & " SET "
                                         qryStr = qryStr & "OINVDATE=" & DateTool.SetDateInSaveFormat(OIdtStr) & ",OINVDATESTR = '" & OIdtStr.Replace("'", "''") & "',"
-                                        qryStr += "OINVNO='" & jInvoiceData.Item("oinum").ToString.Replace("'", "''") & "',OMONTH=" & DateTool.GetMon(OIdtStr, False)
+                                        qryStr += "OINVNO='" & jInvoiceData.Item("oinum").ToString.Replace("'", "''") & "',OMONTH=" & ToolModule.GetMon(OIdtStr, False)
                                         qryStr = qryStr & " WHERE Tabid=" & TabId
                                         Call MDBTool.DBQuery(StructM.Con, qryStr, True)
                                     End If

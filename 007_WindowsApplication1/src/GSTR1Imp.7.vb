@@ -5,12 +5,6 @@ Imports System.Data.Odbc
 
 Partial Module GSTR1Imp
 
-    ''' <summary>
-    ''' Section codes used in MF. Codes 13 to 19 and 21 to 24 are named here, and 20 is not assigned
-    ''' by this import.
-    ''' </summary>
-    Const S_N9 As Integer = 13, S_N10 As Integer = 14, S_N11 As Integer = 15, S_N12 As Integer = 16, S_N13 As Integer = 17, S_N14 As Integer = 18, S_N15 As Integer = 19
-    Const S_D2 As Integer = 21, S_D3 As Integer = 22, S_D4 As Integer = 23, S_D5 As Integer = 24
 
     ''' <summary>
     ''' Returns the return type read from the file. It stays 0 when the file is missing or cannot be

@@ -221,7 +221,7 @@ Module GSTR2AImp
 
                                     Try
                                         InvDate = INV("idt").ToString.Replace("-", "/")
-                                        INVDATESTR = GetDay(InvDate, False) & "-" & GetC3Month(GetMon(InvDate, False)) & "-" & GetYear(InvDate, False)
+                                        INVDATESTR = GetDay(InvDate, False) & "-" & GetMonthName(GetMon(InvDate, False), "", False, 3) & "-" & GetYear(InvDate, False)
                                         Dim InvMonth As Integer = GetMon(InvDate, False)
                                         Qry = "UPDATE " & xTable1 & " SET "
                                         Qry += "INVDATE=" & SetDateInSaveFormat(InvDate) & ","

@@ -89,7 +89,7 @@ Partial Module GSTR2BImp
                             ' Dashes in the portal date become slashes before the date is passed
                             ' to DateTool.
                             xMyDate = inv.Item("dt").ToString.Replace("-", "/")
-                            xInvNo = DateTool.GetDay(xMyDate) & "-" & DateTool.GetC3Month(DateTool.GetMon(xMyDate)) & "-" & DateTool.GetYear(xMyDate)
+                            xInvNo = ToolModule.GetDay(xMyDate) & "-" & GetMonthName(ToolModule.GetMon(xMyDate), "", False, 3) & "-" & ToolModule.GetYear(xMyDate)
                             ' This links the row to a purchase already held in IMPUINVMAST with
                             ' the same bill number and supplier GSTIN. The result is stored as
                             ' REFBILLID.
@@ -159,7 +159,7 @@ Partial Module GSTR2BImp
                                     Try
                                         If xTITLE = "B2BA" Then
                                             xBInvDate = inv.Item("oidt").ToString.Replace("-", "/")
-                                            xBInvDateStr = DateTool.GetDay(xBInvDate) & "-" & DateTool.GetC3Month(DateTool.GetMon(xBInvDate)) & "-" & DateTool.GetYear(xBInvDate)
+                                            xBInvDateStr = ToolModule.GetDay(xBInvDate) & "-" & GetMonthName(ToolModule.GetMon(xBInvDate), "", False, 3) & "-" & ToolModule.GetYear(xBInvDate)
                                             tSqlStr += "OBILLNO='" & inv.Item("oinum").ToString.Replace("'", "''") & "',OBILLDATE=" & DateTool.SetDateInSaveFormat(xBInvDate) & ",OBILLDATESTR = '" & xBInvDateStr & "',"
                                         End If
                                     Catch
@@ -167,7 +167,7 @@ Partial Module GSTR2BImp
                                     ' These bill-of-entry and ISD fields do not apply to supplier
                                     ' documents, so they are blanked.
                                     tSqlStr += "OISDNO='',OISDDATE=0,OISDDATESTR = '',ICEDATE=0,ICEDATESTR = '',PORTCODE='',"
-                                    tSqlStr += "INVMONTH = " & DateTool.GetMon(xMyDate)
+                                    tSqlStr += "INVMONTH = " & ToolModule.GetMon(xMyDate)
                                     tSqlStr += " WHERE Tabid=" & CStr(xTabId)
                                     MDBTool.DBQuery(StructM.Con, tSqlStr, True)
                                     ' CLAIMMONTH records the statement month only for rows with
@@ -201,7 +201,7 @@ Partial Module GSTR2BImp
                         Catch
                         End Try
                         xMyDate = b2b.Item("boedt").ToString.Replace("-", "/")
-                        xInvNo = DateTool.GetDay(xMyDate) & "-" & DateTool.GetC3Month(DateTool.GetMon(xMyDate)) & "-" & DateTool.GetYear(xMyDate)
+                        xInvNo = ToolModule.GetDay(xMyDate) & "-" & GetMonthName(ToolModule.GetMon(xMyDate), "", False, 3) & "-" & ToolModule.GetYear(xMyDate)
                         ' Imports carry no CGST or SGST, so the total is taxable value plus IGST
                         ' plus cess. For example, 10000 + 1800 + 0 gives 11800.
                         xTotVal = Val(b2b.Item("txval")) + Val(b2b.Item("igst")) + Val(b2b.Item("cess"))
@@ -226,7 +226,7 @@ Partial Module GSTR2BImp
                             ' April–March financial year starts, so January to March use the next
                             ' year. For example, CurrYear 2023 gives 24 for CMonth 2 and 23 for
                             ' CMonth 5.
-                            tSqlStr += "FILERETURNPERIOD = '" & DateTool.GetC3Month(CMonth) & "-" & Mid(IIf(CMonth <= 3, CurrYear + 1, CurrYear), 3, 2) & "',"
+                            tSqlStr += "FILERETURNPERIOD = '" & GetMonthName(CMonth, "", False, 3) & "-" & Mid(IIf(CMonth <= 3, CurrYear + 1, CurrYear), 3, 2) & "',"
                             ' Import rows are always saved with ISITC 'No' and no credit amounts.
                             ' For these rows itcavl only decides CLAIMMONTH below.
                             tSqlStr += "ISITC = 'No',TAIGST = 0 ,TACGST = 0,TASGST = 0,TACESS = 0,CFS = 'Y',OISDNO='',OISDDATE=0,OISDDATESTR = '',INVMONTH = 0"
@@ -263,7 +263,7 @@ Partial Module GSTR2BImp
                             Catch
                             End Try
                             xMyDate = b2b.Item("boedt").ToString.Replace("-", "/")
-                            xInvNo = DateTool.GetDay(xMyDate) & "-" & DateTool.GetC3Month(DateTool.GetMon(xMyDate)) & "-" & DateTool.GetYear(xMyDate)
+                            xInvNo = ToolModule.GetDay(xMyDate) & "-" & GetMonthName(ToolModule.GetMon(xMyDate), "", False, 3) & "-" & ToolModule.GetYear(xMyDate)
                             xTotVal = Val(b2b.Item("txval")) + Val(b2b.Item("igst")) + Val(b2b.Item("cess"))
                             Try
                                 xTabId = MDBTool.GetNextId(StructM.Con, "GSTR2BMAST", "TabId")
@@ -286,7 +286,7 @@ Partial Module GSTR2BImp
                                 tSqlStr += "TOTALSGST = 0,TOTALCESS = " & NumTool.GetRoundedVal(Val(b2b.Item("cess"))) & ","
                                 tSqlStr += "REASON = '',DIFFRATE=0,REFBILLID=0,"
                                 tSqlStr += "FILERETURNDT=" & DateTool.SetDateInSaveFormat(b2b.Item("recdt").ToString) & ",FILERETURNDTSTR = '" & b2b.Item("recdt").ToString.Replace("'", "''") & "',"
-                                tSqlStr += "FILERETURNPERIOD = '" & DateTool.GetC3Month(CMonth) & "-" & Mid(IIf(CMonth <= 3, CurrYear + 1, CurrYear), 3, 2) & "',"
+                                tSqlStr += "FILERETURNPERIOD = '" & GetMonthName(CMonth, "", False, 3) & "-" & Mid(IIf(CMonth <= 3, CurrYear + 1, CurrYear), 3, 2) & "',"
                                 tSqlStr += "ISITC = 'No',TAIGST = 0 ,TACGST = 0,TASGST = 0,TACESS = 0,CFS = 'Y',OISDNO='',OISDDATE=0,OISDDATESTR = '',INVMONTH = 0"
                                 tSqlStr += " WHERE Tabid=" & CStr(xTabId)
                                 MDBTool.DBQuery(StructM.Con, tSqlStr, True)

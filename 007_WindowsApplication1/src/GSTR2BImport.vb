@@ -100,7 +100,7 @@ Partial Module GSTR2BImp
                                     xPrgLbl.Update()
                                 Catch
                                 End Try
-                                RetCount = GSTR2BIMPORT(JsonList, CMonth, "B2B", False, xPrgBar, xPrgLbl, False)
+                                RetCount = ProcessGSTR2B(JsonList, CMonth, "B2B", False, xPrgBar, xPrgLbl, False)
                                 If (RetCount > 0) Then
                                     ' Assigned, not added. Slot 12 is the only slot that two
                                     ' categories share.
@@ -130,7 +130,7 @@ Partial Module GSTR2BImp
                                     xPrgLbl.Update()
                                 Catch
                                 End Try
-                                RetCount = GSTR2BIMPORT(JsonList, CMonth, "CDNR", False, xPrgBar, xPrgLbl, False)
+                                RetCount = ProcessGSTR2B(JsonList, CMonth, "CDNR", False, xPrgBar, xPrgLbl, False)
                                 If (RetCount > 0) Then
                                     RetArr(14) = RetCount
                                     Try
@@ -158,7 +158,7 @@ Partial Module GSTR2BImp
                                     xPrgLbl.Update()
                                 Catch
                                 End Try
-                                RetCount = GSTR2BIMPORT(JsonList, CMonth, "IMPG", False, xPrgBar, xPrgLbl, False)
+                                RetCount = ProcessGSTR2B(JsonList, CMonth, "IMPG", False, xPrgBar, xPrgLbl, False)
                                 If (RetCount > 0) Then
                                     RetArr(12) = RetCount
                                     Try
@@ -184,7 +184,7 @@ Partial Module GSTR2BImp
                         If (IsNothing(JsonList) = False) Then
                             ' True imports these as amendments, matching the ISAMEND=1 delete
                             ' above.
-                            RetCount = GSTR2BIMPORT(JsonList, CMonth, "B2BA", True, xPrgBar, xPrgLbl, False)
+                            RetCount = ProcessGSTR2B(JsonList, CMonth, "B2BA", True, xPrgBar, xPrgLbl, False)
                             If (RetCount > 0) Then
                                 RetArr(22) = RetCount
                             End If
@@ -199,7 +199,7 @@ Partial Module GSTR2BImp
                             MDBTool.DBQuery(StructM.Con, "DELETE FROM GSTR2BMAST WHERE LBLTITLE='IMPGSEZ' AND ISAMEND=0 And (isnull(GSTFLAG) Or GSTFLAG <> 1) AND CMONTH = " & CMonth, False)
                         End If
                         If (IsNothing(JsonList) = False) Then
-                            RetCount = GSTR2BIMPORT(JsonList, CMonth, "IMPGSEZ", False, xPrgBar, xPrgLbl, False)
+                            RetCount = ProcessGSTR2B(JsonList, CMonth, "IMPGSEZ", False, xPrgBar, xPrgLbl, False)
                             If (RetCount > 0) Then
                                 ' Adds to the IMPG count already in slot 12.
                                 RetArr(12) += RetCount

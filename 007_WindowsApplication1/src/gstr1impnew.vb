@@ -34,7 +34,6 @@ Partial Module GSTR1Imp
     Private Const S_N6 As Integer = 10
     Private Const S_N7 As Integer = 11
     Private Const S_N8 As Integer = 12
-    Private Const S_N9 As Integer = 13
     Private Const S_D1 As Integer = 20
     Private Const S_D2 As Integer = 21
     Private Const S_D3 As Integer = 22

@@ -53,11 +53,12 @@ Namespace Global.System.Data.OleDb
             If State = ConnectionState.Open Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is open.")
             Dim FilePath As String = LocalPath(DataSource)
             If Not Global.System.IO.File.Exists(FilePath) Then Throw New OleDbException("Could not find file '" & DataSource & "'.", Nothing)
-            Inner = New Global.Mono.Data.Sqlite.SqliteConnection("Data Source=" & FilePath)
-            Inner.Open()
             ' Jet lets one connection write while another still reads the same file; WAL mode
-            ' and a busy timeout give SQLite the same.
-            Using Cmd As New Global.Mono.Data.Sqlite.SqliteCommand("PRAGMA journal_mode=WAL; PRAGMA busy_timeout=10000;", Inner)
+            ' and a busy timeout give SQLite the same. (Mono's default Journal Mode would switch
+            ' the file back on every Open, which needs a lock that other open connections hold.)
+            Inner = New Global.Mono.Data.Sqlite.SqliteConnection("Data Source=" & FilePath & ";Journal Mode=Wal")
+            Inner.Open()
+            Using Cmd As New Global.Mono.Data.Sqlite.SqliteCommand("PRAGMA busy_timeout=10000;", Inner)
                 Cmd.ExecuteNonQuery()
             End Using
         End Sub
@@ -145,7 +146,7 @@ Namespace Global.System.Data.OleDb
         Public Function ExecuteReader() As OleDbDataReader
             Dim Sqls As Collections.Generic.List(Of String) = JetSql.Translate(CommandText)
             Dim Cmd As Global.Mono.Data.Sqlite.SqliteCommand = MakeCommand(Sqls(Sqls.Count - 1))
-            Return New OleDbDataReader(JetSql.Run(Function() Cmd.ExecuteReader()))
+            Return New OleDbDataReader(JetSql.Run(Function() Cmd.ExecuteReader()), Cmd)
         End Function
 
         Public Sub Dispose() Implements Global.System.IDisposable.Dispose
@@ -180,10 +181,12 @@ Namespace Global.System.Data.OleDb
         Implements Global.System.IDisposable
 
         Private ReadOnly Inner As Global.Mono.Data.Sqlite.SqliteDataReader
+        Private ReadOnly InnerCmd As Global.Mono.Data.Sqlite.SqliteCommand
         Private OnRow As Boolean
 
-        Friend Sub New(ByVal reader As Global.Mono.Data.Sqlite.SqliteDataReader)
+        Friend Sub New(ByVal reader As Global.Mono.Data.Sqlite.SqliteDataReader, ByVal cmd As Global.Mono.Data.Sqlite.SqliteCommand)
             Inner = reader
+            InnerCmd = cmd
         End Sub
 
         Public Function Read() As Boolean
@@ -262,10 +265,11 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Close()
             Inner.Close()
+            InnerCmd.Dispose()
         End Sub
 
         Public Sub Dispose() Implements Global.System.IDisposable.Dispose
-            Inner.Close()
+            Close()
         End Sub
     End Class
 

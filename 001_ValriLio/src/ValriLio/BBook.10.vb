@@ -3,7 +3,7 @@ Namespace ValriLio
 Partial Public Class BBook
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnSaveInvData_Click(sender As Object, e As EventArgs)
+    Private Sub btnSaveInvData_Click(sender As Object, e As EventArgs) Handles btnSaveInvData.Click
         Try
             If txtAmt1.Value > 0 Then
                 GoodsID1 = TxtGoodsNm1.HelpValues(6)
@@ -126,7 +126,7 @@ Partial Public Class BBook
 
     End Sub
 
-    Private Sub btnExitInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExitInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExitInvoice.Click
         If btnSaveInvData.Enabled Then
             If MsgBox("Would you like to Save Invoice Data ?", vbYesNo) = vbYes Then
                 btnSaveInvData_Click(sender, e)
@@ -151,7 +151,7 @@ Partial Public Class BBook
         pnlPayType.Focus()
     End Sub
 
-    Private Sub btnGenInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnGenInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenInvoice.Click
         pnlPayType.Enabled = False
         pnlInvoice.Visible = True
         pnlInvoice.Enabled = True
@@ -165,7 +165,7 @@ Partial Public Class BBook
 
     End Sub
 
-    Private Sub txtAmt1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAmt1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmt1.LostFocus
         CalBillValue()
     End Sub
 
@@ -227,7 +227,7 @@ Partial Public Class BBook
 
     End Function
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim Amt As Double = 0
         Dim xChkETax As Boolean = ChkETax.Checked
         Dim xChkETDS As Boolean = ChkETds.Checked
@@ -290,7 +290,7 @@ Partial Public Class BBook
 
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim Amt As Double = 0
         Dim xChkETax As Boolean = iChkETax.Checked
         Dim xChkETDS As Boolean = iChkETds.Checked
@@ -366,12 +366,12 @@ Partial Public Class BBook
         CalBillValue()
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         txtAmt5.Text = txtLANCount.Value * 750
         CalBillValue()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim Amt As Double = 0
         If ChkEVat.Checked Then
             Amt = 1000

@@ -8,7 +8,7 @@ Partial Public Class BBook
 
 #Region "Invoice Section"
 
-    Private Sub btnPrepareInvoice_Click(sender As Object, e As EventArgs)
+    Private Sub btnPrepareInvoice_Click(sender As Object, e As EventArgs) Handles btnPrepareInvoice.Click
         Dim Con As New OleDbConnection
         Try
             btnSaveInvData_Click(sender, e)

@@ -96,7 +96,7 @@ Partial Public Class BBook
         If CurrYear > 2018 Then UpDtGGOODMast(Goodsid, GQty, ADDITION, BILL_OUT, Nothing)
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim itmx As Double = 0
         Dim itmText As String = ""
         If iChkEROC.Checked Then
@@ -119,14 +119,14 @@ Partial Public Class BBook
         CalBillValue()
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Dim Itmx As Double = 0
         If ChkEROC.Checked Then Itmx = 2900
         txtAmt3.Text = Itmx
         CalBillValue()
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Dim Itmx As Double = 0 : Dim ItmText As String = ""
         If ichkeXbrl.Checked Then
             ' Only Yes or No set a price here. Cancel leaves 0 and an empty category.
@@ -145,7 +145,7 @@ Partial Public Class BBook
     End Sub
 
 
-    Private Sub cboRndType_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboRndType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboRndType.SelectedIndexChanged
         CalBillValue()
     End Sub
 
@@ -230,7 +230,7 @@ Partial Public Class BBook
     ''' Party details are copied into the Balance table of the year database, so both must be
     ''' updated together.
     ''' </summary>
-    Private Sub BtnUpdtAdd_Click(sender As Object, e As EventArgs)
+    Private Sub BtnUpdtAdd_Click(sender As Object, e As EventArgs) Handles BtnUpdtAdd.Click
         DBQuery(structC.Con, "UPDATE Party SET BUILDNO = '" & Replace(txtbuildno.Text, "'", "''") & "',ADD1='" & Replace(TxtADD1.Text.Trim, "'", "''") & "',ADD2='" & Replace(TxtADD2.Text.Trim, "'", "''") & "',AREA='" & Replace(TxtAREA.Text.Trim, "'", "''") & "',CITY='" & Replace(cbocity.Text.Trim, "'", "''") & "',PIN='" & Replace(TxtPIN.Text.Trim, "'", "''") & "'," _
             & "TELEX='" & Replace(TxtTELEX.Text, "'", "''") & "',PAGER='" & Replace(TxtPAGER.Text.Trim, "'", "''") & "',EMAIL='" & Replace(TxtEMAIL.Text.Trim, "'", "''") & "', PHONE='" & Replace(TxtPHONE.Text.Trim, "'", "''") & "' WHERE SRNO=" & PartyID, True, True, "")
         DBQuery(structC.Con, "UPDATE Party SET STATE='" & Replace(CboState.Text, "'", "''") & "' WHERE SRNO=" & PartyID, False, True, "")
@@ -244,7 +244,7 @@ Partial Public Class BBook
         MsgBox("Address detail of '" & CboParty.Text & "' is updated successfully ...", MsgBoxStyle.Information)
         btnPartyAdrBack_Click(sender, e)
     End Sub
-    Private Sub CboParty_TextChanged(sender As Object, e As EventArgs)
+    Private Sub CboParty_TextChanged(sender As Object, e As EventArgs) Handles CboParty.TextChanged
         ShowAddressDet()
         Try
             ' Skipped while modifying, so the type saved on the entry is not replaced by the
@@ -290,7 +290,7 @@ Partial Public Class BBook
         End Try
     End Sub
 
-    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         For v As Integer = 0 To DGrdLst.RowCount - 1
             DGrdLst.Item(DgRCFLAG.Name, v).Value = ChkAll.Checked
         Next
@@ -300,23 +300,23 @@ Partial Public Class BBook
         DBQuery(structY.Con, "UPDATE BBOOK SET RCFLAG = " & ChkAll.Checked, True, True, "")
     End Sub
 
-    Private Sub btnDscRcpt_Click(sender As Object, e As EventArgs)
+    Private Sub btnDscRcpt_Click(sender As Object, e As EventArgs) Handles btnDscRcpt.Click
         DscRcptFlag = True
         plbs.ViewReport(plbs.PRN_BRECEIPTPAY, Me, True, False, False)
     End Sub
 
-    Private Sub txtDSCQtyx_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtDSCQtyx_LostFocus(sender As Object, e As EventArgs) Handles txtDSCQtyx.LostFocus
         txtDSCQty.Text = txtDSCQtyx.Text
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs)
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         txtQty7.Text = txtDSCQty.Value
         ' txtDSCQty must be non-zero for the rate to be meaningful.
         txtRate7.Text = TxtAMOUNT.Value / txtDSCQty.Value
         txtAmt7.Text = txtQty7.Value * txtRate7.Value
     End Sub
 
-    Private Sub txtQty7_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtQty7_LostFocus(sender As Object, e As EventArgs) Handles txtQty7.LostFocus
         txtAmt7.Text = txtQty7.Value * txtRate7.Value
         CalBillValue()
     End Sub

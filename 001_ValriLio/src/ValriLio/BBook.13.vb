@@ -246,7 +246,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUGST_Click(sender As Object, e As EventArgs)
+    Private Sub btnUGST_Click(sender As Object, e As EventArgs) Handles btnUGST.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim partyTitleY As String = xlblName.Text.Trim
             Dim srnoY As String = txtGSrno.Text.Trim

@@ -43,7 +43,7 @@ Partial Public Class BBook
     ''' Only works when IsGARROLINFlag or IsVelvetiaCall is set. The serial number and name are read
     ''' from the text boxes on screen, not from the stored ASrNo and PName.
     ''' </summary>
-    Private Sub btnUAcc20_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnUAcc20_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUAcc20.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim Xname As String = xlblName.Text.Trim
             Dim XSrno As String = CType(txtASrno, TextBox).Text.Trim
@@ -62,7 +62,7 @@ Partial Public Class BBook
     ''' Uses the stored ASrNo and PName, so it works on the record already loaded rather than on
     ''' text typed into the boxes.
     ''' </summary>
-    Private Sub btnUAcc201_Click(sender As Object, e As EventArgs)
+    Private Sub btnUAcc201_Click(sender As Object, e As EventArgs) Handles btnUAcc201.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If ASrNo <> "" Then
                 If MsgBox("Would you like to upload file of '" + PName + "' with number '" + ASrNo + "' ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -76,7 +76,7 @@ Partial Public Class BBook
     ''' <summary>
     ''' Same as the account upload, but for the GST product, using txtGSrno.
     ''' </summary>
-    Private Sub btnUGST20_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnUGST20_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUGST20.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim Xname As String = xlblName.Text.Trim
             Dim XSrno As String = CType(txtGSrno, TextBox).Text.Trim
@@ -92,7 +92,7 @@ Partial Public Class BBook
     ''' <summary>
     ''' Uses the stored GSrNo and PName.
     ''' </summary>
-    Private Sub btnUGST21_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnUGST21_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUGST21.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If GSrNo <> "" Then
                 If MsgBox("EASYGST" + vbCrLf + "Would you like to upload file of '" + PName + "' with number '" + GSrNo + "' ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -103,11 +103,11 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub CboParty_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CboParty_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles CboParty.KeyDown
         ' Space or F1 opens the party list, the same as the help button.
         If e.KeyCode = Keys.Space Or e.KeyCode = Keys.F1 Then BtnPartyHelp_Click(sender, e)
     End Sub
-    Private Sub Button9_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button9.Click
         Dim xAmt As Double = 0
         ' 2200 is the charge added when eXBRL is ticked. Unticking it writes 0, so the bill total
         ' always matches the box.
@@ -116,7 +116,7 @@ Partial Public Class BBook
         ' The bill value is worked out again after the amount changes.
         Call CalBillValue()
     End Sub
-    Private Sub btnRefreshType_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnRefreshType_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRefreshType.Click
         Dim Xcout As Integer = 0
         ProgressBar1.Visible = True
         Try
@@ -213,14 +213,14 @@ Partial Public Class BBook
             DgNew.Focus()
         End If
     End Sub
-    Private Sub BtnAParty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnAParty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAParty.Click
         If PartyID > 0 Then DgRowFocus(DgParty, DgParty.Columns(DgPName.Name).Index, DgParty.Columns(DgPSrNo.Name).Index, PartyID)
         ' After the stored party is focused, the name cell of the first row is selected.
         If DgParty.RowCount > 0 Then DgParty.Item(DgPName.Name, 0).Selected = True
         ' PnlGrid is disabled while the picker is shown so that keys go to the party grid.
         PnlParty.Visible = True : PnlParty.BringToFront() : PnlGrid.Enabled = False : DgParty.Focus()
     End Sub
-    Private Sub txtAParty_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtAParty_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtAParty.GotFocus
         CType(BtnAParty, Control).Visible = True
         If CType(TxtAParty, TextBox).Text.Trim = "" Then
             Try
@@ -236,23 +236,23 @@ Partial Public Class BBook
             End Try
         End If
     End Sub
-    Private Sub TXTAParty_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub TXTAParty_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtAParty.KeyDown
         ' Space opens the party picker.
         If e.KeyCode = Keys.Space Then BtnAParty_Click(sender, e)
     End Sub
-    Private Sub lblSelectRec_MouseHover(sender As Object, e As EventArgs)
+    Private Sub lblSelectRec_MouseHover(sender As Object, e As EventArgs) Handles lblSelectRec.MouseHover
         MyShowToolTip(lblSelectRec)
     End Sub
     Private Sub PnlParty_VisibleChanged(sender As Object, e As EventArgs) Handles PnlParty.VisibleChanged
         ' HotKeyPress follows whether the party picker is visible.
         HotKeyPress = CType(PnlParty, Control).Visible
     End Sub
-    Private Sub txtBanke_Leave(sender As Object, e As EventArgs)
+    Private Sub txtBanke_Leave(sender As Object, e As EventArgs) Handles txtBanke.Leave
         ' The bank text is copied both to the bank box and to the account label.
         CType(CboBank, TextBox).Text = CType(txtBanke, TextBox).Text
         LblAccName.Text = CType(txtBanke, TextBox).Text
     End Sub
-    Private Sub btnUGST2122_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnUGST2122_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUGST2122.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If GSrNo <> "" Then
                 If MsgBox("EASYGST" + vbCrLf + "Would you like to upload file of '" + PName + "' with number '" + GSrNo + "' ?", MsgBoxStyle.YesNo, "EASYGST ACTIVATION 2021") = MsgBoxResult.Yes Then
@@ -263,7 +263,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUAcc21_Click(sender As Object, e As EventArgs)
+    Private Sub btnUAcc21_Click(sender As Object, e As EventArgs) Handles btnUAcc21.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If ASrNo <> "" Then
                 If MsgBox("Would you like to upload file of '" + PName + "' with number '" + ASrNo + "' ?", MsgBoxStyle.YesNo, "VALRILIO ACTIVATION 2021") = MsgBoxResult.Yes Then
@@ -274,7 +274,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUGST21clr_Click(sender As Object, e As EventArgs)
+    Private Sub btnUGST21clr_Click(sender As Object, e As EventArgs) Handles btnUGST21clr.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim Xname As String = xlblName.Text.Trim
             Dim XSrno As String = CType(txtGSrno, TextBox).Text.Trim
@@ -300,7 +300,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUA22Clr_Click(sender As Object, e As EventArgs)
+    Private Sub btnUA22Clr_Click(sender As Object, e As EventArgs) Handles btnUA22Clr.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim Xname As String = xlblName.Text.Trim
             Dim XSrno As String = CType(txtASrno, TextBox).Text.Trim
@@ -313,7 +313,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUG22Clr_Click(sender As Object, e As EventArgs)
+    Private Sub btnUG22Clr_Click(sender As Object, e As EventArgs) Handles btnUG22clr.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim Xname As String = xlblName.Text.Trim
             Dim XSrno As String = CType(txtGSrno, TextBox).Text.Trim
@@ -326,7 +326,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUGST24_Click(sender As Object, e As EventArgs)
+    Private Sub btnUGST24_Click(sender As Object, e As EventArgs) Handles btnUGST24.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If GSrNo <> "" Then
                 If MsgBox("EASYGST" + vbCrLf + "Would you like to upload file of '" + PName + "' with number '" + GSrNo + "' ?", MsgBoxStyle.YesNo, "EASYGST ACTIVATION FY 2024-25") = MsgBoxResult.Yes Then
@@ -337,7 +337,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUAcc24_Click(sender As Object, e As EventArgs)
+    Private Sub btnUAcc24_Click(sender As Object, e As EventArgs) Handles btnUAcc24.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If ASrNo <> "" Then
                 If MsgBox("Would you like to upload file of '" + PName + "' with number '" + ASrNo + "' ?", MsgBoxStyle.YesNo, "VALRILIO ACTIVATION FY 2024-25") = MsgBoxResult.Yes Then
@@ -348,7 +348,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUGST22_Click(sender As Object, e As EventArgs)
+    Private Sub btnUGST22_Click(sender As Object, e As EventArgs) Handles btnUGST22.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If GSrNo <> "" Then
                 If MsgBox("EASYGST" + vbCrLf + "Would you like to upload file of '" + PName + "' with number '" + GSrNo + "' ?", MsgBoxStyle.YesNo, "EASYGST ACTIVATION FY 2022-23") = MsgBoxResult.Yes Then
@@ -363,7 +363,7 @@ Partial Public Class BBook
     ''' Shows or hides the activation buttons, only for authorised users; for anyone else the click
     ''' does nothing.
     ''' </summary>
-    Private Sub btnActPnl_Click(sender As Object, e As EventArgs)
+    Private Sub btnActPnl_Click(sender As Object, e As EventArgs) Handles btnActPnl.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If pnlActButn.Visible Then
                 pnlActButn.Visible = False
@@ -372,7 +372,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUAcc22_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnUAcc22_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUAcc22.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If ASrNo <> "" Then
                 If MsgBox("Would you like to upload file of '" + PName + "' with number '" + ASrNo + "' ?", MsgBoxStyle.YesNo, "VALRILIO ACTIVATION FY 2022-23") = MsgBoxResult.Yes Then
@@ -383,7 +383,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUGST23_Click(sender As Object, e As EventArgs)
+    Private Sub btnUGST23_Click(sender As Object, e As EventArgs) Handles btnUGST23.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If GSrNo <> "" Then
                 If MsgBox("EASYGST" + vbCrLf + "Would you like to upload file of '" + PName + "' with number '" + GSrNo + "' ?", MsgBoxStyle.YesNo, "EASYGST ACTIVATION FY 2023-24") = MsgBoxResult.Yes Then
@@ -394,7 +394,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUAcc23_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnUAcc23_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUAcc23.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If ASrNo <> "" Then
                 If MsgBox("Would you like to upload file of '" + PName + "' with number '" + ASrNo + "' ?", MsgBoxStyle.YesNo, "VALRILIO ACTIVATION FY 2023-24") = MsgBoxResult.Yes Then
@@ -405,7 +405,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUG23clr_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnUG23clr_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUG23clr.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim Xname As String = xlblName.Text.Trim
             Dim XSrno As String = CType(txtGSrno, TextBox).Text.Trim

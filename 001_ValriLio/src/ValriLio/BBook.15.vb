@@ -10,7 +10,7 @@ Namespace ValriLio
 Partial Public Class BBook
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnUA23Clr_Click(sender As Object, e As EventArgs)
+    Private Sub btnUA23Clr_Click(sender As Object, e As EventArgs) Handles btnUA23Clr.Click
         ' When neither flag is set, the click does nothing and shows no message. Or evaluates both
         ' flags.
         If IsGARROLINFlag Or IsVelvetiaCall Then
@@ -31,7 +31,7 @@ Partial Public Class BBook
             End If
         End If
     End Sub
-    Private Sub btnUG24clr_Click(sender As Object, e As EventArgs)
+    Private Sub btnUG24clr_Click(sender As Object, e As EventArgs) Handles btnUG24clr.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim rName As String = xlblName.Text.Trim
             Dim rGstNo As String = txtGSrno.Text.Trim
@@ -49,7 +49,7 @@ Partial Public Class BBook
         End If
     End Sub
 
-    Private Sub btnUA24Clr_Click(sender As Object, e As EventArgs)
+    Private Sub btnUA24Clr_Click(sender As Object, e As EventArgs) Handles btnUA24Clr.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim rName As String = xlblName.Text.Trim
             Dim rAcrNo As String = txtASrno.Text.Trim

@@ -5,7 +5,7 @@ Namespace ValriLio
 Partial Public Class BBook
     Inherits System.Windows.Forms.Form
 
-    Private Sub BBook_Load(sender As Object, e As EventArgs)
+    Private Sub BBook_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Kept in its own Try so that a missing setup entry or grid column only skips the
             ' two-decimal format and does not stop the rest of the load.

@@ -247,7 +247,7 @@ Partial Public Class BBook
             Arr(1) = DtPDate.Text : Arr(2) = TxtPSlipNo.Text
             PSlipHead(Arr, BankID) : PSlipData(Arr, BankID, xCondStr)
             ' The page number is printed only when the slip runs past one page.
-            If Page > 1 Then PrintLine("Page : " & Page)
+            If Page > 1 Then filestr &= "<br>Page : " & Page
         End If
         Return True
     End Function

@@ -5,7 +5,7 @@ Partial Public Class CBook
     Inherits System.Windows.Forms.Form
 
 #Region "Purpose :Form Close by MODE No. Buttom "
-    Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_exit.Click
         ' Closes the innermost open panel first and closes the form only when none is showing.
         If PnlParty.Visible Then
             BtnPartyBack_Click(sender, e)
@@ -19,7 +19,7 @@ Partial Public Class CBook
     End Sub
 #End Region
 
-    Private Sub DGrdLst_KeyDown(ByVal sender As System.Object, ByVal e As KeyEventArgs)
+    Private Sub DGrdLst_KeyDown(ByVal sender As System.Object, ByVal e As KeyEventArgs) Handles DGrdLst.KeyDown
         With DGrdLst
             If .Rows.Count > 0 Then
                 If e.Alt And e.KeyCode = Keys.F7 Then
@@ -53,7 +53,7 @@ Partial Public Class CBook
         End With
     End Sub
 
-    Private Sub BtnPrintRec_Click(sender As Object, e As EventArgs)
+    Private Sub BtnPrintRec_Click(sender As Object, e As EventArgs) Handles BtnPrintRec.Click
         Dscrcptflag = False
         CurrBillRecrod = DGrdLst.CurrentRow.Index
         CurreMailAddress = GetValue(structC.Con, "SELECT EMAIL FROM PARTY WHERE SRNO=" & DGrdLst.CurrentRow.Cells(DgPARTYID.Name).Value, False)

@@ -4,44 +4,44 @@ Namespace ValriLio
 Partial Public Class CBook
     Inherits Form
 
-    Private Sub btnSaveInvData_Click(sender As Object, e As EventArgs)
+    Private Sub btnSaveInvData_Click(sender As Object, e As EventArgs) Handles btnSaveInvData.Click
         ' If a HelpValues lookup throws, the GoodsID fields not yet reached keep their previous
         ' values, and the updates below still run.
         Try
             ' A goods id is stored only for lines with a positive amount. Other lines save 0.
             ' HelpValues item 6 holds the selected goods id.
             If txtAmt1.Value() > 0 Then
-                GoodsID1 = TxtGoodsNm1.HelpValues.Item(6)
+                GoodsID1 = TxtGoodsNm1.HelpValues(6)
             Else
                 GoodsID1 = 0
             End If
             If txtAmt2.Value() > 0 Then
-                GoodsID2 = TxtGoodsNm2.HelpValues.Item(6)
+                GoodsID2 = TxtGoodsNm2.HelpValues(6)
             Else
                 GoodsID2 = 0
             End If
             If txtAmt3.Value() > 0 Then
-                GoodsID3 = TxtGoodsNm3.HelpValues.Item(6)
+                GoodsID3 = TxtGoodsNm3.HelpValues(6)
             Else
                 GoodsID3 = 0
             End If
             If txtAmt4.Value() > 0 Then
-                GoodsID4 = TxtGoodsNm4.HelpValues.Item(6)
+                GoodsID4 = TxtGoodsNm4.HelpValues(6)
             Else
                 GoodsID4 = 0
             End If
             If txtAmt5.Value() > 0 Then
-                GoodsID5 = TxtGoodsNm5.HelpValues.Item(6)
+                GoodsID5 = TxtGoodsNm5.HelpValues(6)
             Else
                 GoodsID5 = 0
             End If
             If txtAmt6.Value() > 0 Then
-                GoodsID6 = TxtGoodsNm6.HelpValues.Item(6)
+                GoodsID6 = TxtGoodsNm6.HelpValues(6)
             Else
                 GoodsID6 = 0
             End If
             If txtAmt7.Value() > 0 Then
-                GoodsID7 = TxtGoodsNm7.HelpValues.Item(6)
+                GoodsID7 = TxtGoodsNm7.HelpValues(6)
             Else
                 GoodsID7 = 0
             End If
@@ -55,7 +55,7 @@ Partial Public Class CBook
 
         DBQuery(structY.Con, "UPDATE BBook SET [GOODSID7] = " & GoodsID7 & ",[GCAT7] = " & txtGCat7.Value() & ",[GQTY7] = " & txtQty7.Value() & ",[GRATE7] = " & txtRate7.Value() & ",[GAMT7] = " & txtAmt7.Value() & ",[GTAXAMT7] = " & txtTaxAmt7.Value() & ",[GTOTAMT7] = " & txtTotAmt7.Value() & " WHERE [SRNO] = " & CBookID, True, True, "")
     End Sub
-    Private Sub btnExitInvoice_Click(sender As Object, e As EventArgs)
+    Private Sub btnExitInvoice_Click(sender As Object, e As EventArgs) Handles btnExitInvoice.Click
         If btnSaveInvData.Enabled Then
             If MsgBox("Would you like to Save Invoice Data ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then btnSaveInvData_Click(sender, e)
         End If
@@ -158,7 +158,7 @@ Partial Public Class CBook
     Private Sub btnRefreshColor_Click(sender As Object, e As EventArgs) Handles btnRefreshColor.Click
         SetGridColor(-1)
     End Sub
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim TotAmt As Double = 0
         ' When unchecked, the amount is 0 and xCatStr keeps its previous value.
         If iChkEROC.Checked Then
@@ -182,7 +182,7 @@ Partial Public Class CBook
         txtGCat3.Text = xCatStr
         CalBillValue()
     End Sub
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Dim TotAmt As Double = 0
         If ichkeXbrl.Checked Then
             ' Only Yes and No set a price. Cancel leaves the amount at 0 and xCatStr unchanged.

@@ -21,7 +21,7 @@ Partial Public Class CBook
         btnPartyAdrBack_Click(sender, e)
     End Sub
 
-    Private Sub TxtParty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtParty.TextChanged
         ShowAddressDet()
         Try
             'SHOW EXCISE TYPE OF PARTY

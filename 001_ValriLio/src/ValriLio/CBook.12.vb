@@ -14,7 +14,7 @@ Namespace ValriLio
             Return CStr(value).Replace("'", "''")
         End Function
 
-        Private Sub btnMoveProceed_Click(sender As System.Object, e As System.EventArgs)
+        Private Sub btnMoveProceed_Click(sender As System.Object, e As System.EventArgs) Handles btnMoveProceed.Click
             Dim Count As Integer = 0
             Dim J As Integer
             For J = 0 To DGrdLst.RowCount - 1

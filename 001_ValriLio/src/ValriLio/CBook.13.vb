@@ -4,7 +4,7 @@ Namespace ValriLio
 Partial Public Class CBook
     Inherits System.Windows.Forms.Form
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' The company serial number is read from the displayed text starting at character 104; Val
         ' returns 0 if the text is shorter or not numeric there.
         Dim struc As Integer = Val(Mid(ComboBox1.Text, 104))
@@ -39,7 +39,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub btnMoveBack_Click(sender As Object, e As EventArgs)
+    Private Sub btnMoveBack_Click(sender As Object, e As EventArgs) Handles btnMoveBack.Click
         ' The company connection is closed only when it was opened here, never when it is the
         ' shared structC one.
         If StructCopyC.Con.State = ConnectionState.Open Then If closeconC Then StructCopyC.Con.Close()
@@ -49,7 +49,7 @@ Partial Public Class CBook
         DGrdLst.Focus()
     End Sub
 
-    Private Sub btnMovetoOtherComp_Click(sender As Object, e As EventArgs)
+    Private Sub btnMovetoOtherComp_Click(sender As Object, e As EventArgs) Handles btnMovetoOtherComp.Click
         PnlMove2OCompany.BringToFront()
         PnlMove2OCompany.Visible = True
         PnlMove2OCompany.Enabled = True
@@ -59,7 +59,7 @@ Partial Public Class CBook
         ComboBox1.Focus()
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs)
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         txtQty7.Text = txtDSCQty.Value()
         ' The rate is the amount per unit, for example 500 / 4 = 125, so the amount recomputes to
         ' 4 * 125 = 500.
@@ -67,19 +67,19 @@ Partial Public Class CBook
         txtAmt7.Text = txtQty7.Value() * txtRate7.Value()
     End Sub
 
-    Private Sub txtQty7_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtQty7_LostFocus(sender As Object, e As EventArgs) Handles txtQty7.LostFocus
         txtAmt7.Text = txtQty7.Value() * txtRate7.Value()
         CalBillValue()
     End Sub
 
-    Private Sub BtnTDet_Click(sender As Object, e As EventArgs)
+    Private Sub BtnTDet_Click(sender As Object, e As EventArgs) Handles BtnTDet.Click
         PnlCashEntry.Visible = False
         PnlTDet.Visible = True
         PnlTDet.BringToFront()
         If RdSal.Checked Then TxtSTAmt.Focus() Else If RdOth.Checked Then TxtOTAmt.Focus() Else RdNo.Focus()
     End Sub
 
-    Private Sub RdSal_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RdSal_CheckedChanged(sender As Object, e As EventArgs) Handles RdSal.CheckedChanged
         PnlSDet.Visible = RdSal.Checked
         PnlODet.Visible = RdOth.Checked
         Try
@@ -113,7 +113,7 @@ Partial Public Class CBook
         ContKyDwn(sender, e.KeyCode)
     End Sub
 
-    Private Sub TxtSTAmt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtSTAmt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSTAmt.Leave
         ' Net is gross minus TDS, PF, PT and other deductions plus both additions, for example
         ' 20000 - 1000 - 1800 - 200 - 0 + 500 + 0 = 17500.
         TxtSNet.Text = TxtSTAmt.Value() - TxtSTds.Value() - TxtSpf.Value() - TxtSpt.Value() - TxtSOth.Value() + TxtSAdd1.Value() + TxtSAdd2.Value()
@@ -135,7 +135,7 @@ Partial Public Class CBook
         TxtONet.Text = TxtOTAmt.Value() - TxtOTds.Value()
     End Sub
 
-    Private Sub BtnTBack_Click(sender As Object, e As EventArgs)
+    Private Sub BtnTBack_Click(sender As Object, e As EventArgs) Handles BtnTBack.Click
         PnlTDet.Visible = False
         PnlCashEntry.Visible = True
         PnlCashEntry.BringToFront()

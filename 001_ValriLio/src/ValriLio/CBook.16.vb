@@ -105,7 +105,7 @@ Partial Public Class CBook
     End Function
 #End Region
 
-    Private Sub BtnAutoNo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnAutoNo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAutoNo.Click
 
         PnlAutoNo.Visible = True
         PnlAutoNo.BringToFront()
@@ -119,7 +119,7 @@ Partial Public Class CBook
     ''' "/A" give "R-100/A", "R-101/A" and so on. Entries sharing a date have no fixed order among
     ''' themselves.
     ''' </summary>
-    Private Sub BtnAutoNoOK_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnAutoNoOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAutoNoOK.Click
         Try
             Dim Cmd As OleDbCommand = Nothing
             Dim Dr As OleDbDataReader = Nothing
@@ -151,20 +151,20 @@ Partial Public Class CBook
 
         btnAutoBack_Click(sender, e)
     End Sub
-    Private Sub btnAutoBack_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAutoBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAutoBack.Click
         PnlAutoNo.Visible = False
         PnlGrid.Visible = True
         DGrdLst.Focus()
     End Sub
 
 #Region "PARTY ADDRESS"
-    Private Sub btnPartyAdrBack_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPartyAdrBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPartyAdrBack.Click
         PnlAddDet.SendToBack()
         PnlAddDet.Visible = False
         pnlEntrMain.Enabled = True
     End Sub
 
-    Private Sub btnPartyAddress_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPartyAddress_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPartyAddress.Click
         PnlAddDet.Visible = True
         PnlAddDet.BringToFront()
         pnlEntrMain.Enabled = False
@@ -178,7 +178,7 @@ Partial Public Class CBook
     ''' Puts the cursor on the current party if one is chosen, otherwise on the first row. Cash
     ''' entry stays disabled until the picker closes.
     ''' </summary>
-    Private Sub BtnPartyHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnPartyHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPartyHelp.Click
         If PartyID > 0 Then
             DgRowFocus(DgParty, DgParty.Columns(DgPName.Name).Index, DgParty.Columns(DgPSrNo.Name).Index, PartyID)
         ElseIf DgParty.RowCount > 0 Then
@@ -214,7 +214,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub btnrefBal_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnrefBal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnrefBal.Click
         ' Index 0 of the category list means all categories. Quotes in the category text are
         ' doubled for the SQL literal.
         FillGridData(Tool.structY.Con, "SELECT PARTYNM,TYPE,PARTYPTY,GSTNO,CLBAL,PAREA,PCITY,SRNO FROM BALANCE " &
@@ -229,7 +229,7 @@ Partial Public Class CBook
     ''' Uses the number typed in the box. btnUAGst, Button8, btnUAcc201 and btnUGST21 instead use
     ''' the numbers saved by the last getUpdtStatus call.
     ''' </summary>
-    Private Sub btnUGST_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUGST_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUGST.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             ' This local shadows the PName field set by getUpdtStatus.
             Dim PName As String = xlblName.Text.Trim
@@ -246,7 +246,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub btnUAGst_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUAGst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUAGst.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If GSrNo <> "" Then
                 If MsgBox("EASYGST" & vbNewLine & "Would you like to upload file of '" & PName & "' with number '" & GSrNo & "' ?",
@@ -259,7 +259,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button8.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If ASrNo <> "" Then
                 If MsgBox("Would you like to upload file of '" & PName & "' with number '" & ASrNo & "' ?",
@@ -272,7 +272,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub BtnPNew_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnPNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPNew.Click
         Party.CloseMe = False
         Party.InvFlag = True
         If cmbPcat.SelectedIndex > 0 Then
@@ -284,7 +284,7 @@ Partial Public Class CBook
 
     End Sub
 
-    Private Sub btnUAcc20_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUAcc20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUAcc20.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim PName As String = xlblName.Text.Trim
             Dim ASRNo As String = txtASrno.Text.Trim
@@ -299,7 +299,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub btnUGST20_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUGST20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUGST20.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             Dim PName As String = xlblName.Text.Trim
             Dim GRNo As String = txtGSrno.Text.Trim
@@ -315,7 +315,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub btnUAcc201_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUAcc201_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUAcc201.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If ASrNo <> "" Then
                 If MsgBox("Would you like to upload file of '" & PName & "' with number '" & ASrNo & "' ?",
@@ -328,7 +328,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub btnUGST21_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUGST21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUGST21.Click
         If IsGARROLINFlag Or IsVelvetiaCall Then
             If GSrNo <> "" Then
                 If MsgBox("EASYGST" & vbNewLine & "Would you like to upload file of '" & PName & "' with number '" & GSrNo & "' ?",
@@ -341,7 +341,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub BtnPMod_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnPMod_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPMod.Click
         If Not IsNothing(DgParty.CurrentRow) Then
             Party.CloseMe = False
             Party.InvFlag = True
@@ -351,13 +351,13 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub CmbPCat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbPCat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPcat.SelectedIndexChanged
         FillGridData(Tool.structY.Con, "SELECT PARTYNM,TYPE,PARTYPTY,GSTNO,CLBAL,PAREA,PCITY,SRNO FROM BALANCE " &
                      IIf(cmbPcat.SelectedIndex > 0, " WHERE PARTYPTY='" & cmbPcat.Text.Replace("'", "''") & "'", "") &
                      " ORDER BY PARTYNM", DgParty)
     End Sub
 
-    Private Sub DgParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DgParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgParty.KeyDown
         Try
             If PnlCashEntry.Visible Or PnlGrid.Visible Then
                 ' Enter copies the party into the cash entry box or the grid filter box, depending
@@ -385,7 +385,7 @@ Partial Public Class CBook
     ''' The category is reset only on the cash entry path. After a grid-side pick, the filtered list
     ''' stays as it was.
     ''' </summary>
-    Private Sub BtnPartyBack_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnPartyBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPartyBack.Click
         TxtMSearch.Text = ""
         PnlParty.Visible = False
         If PnlCashEntry.Visible Then
@@ -398,7 +398,7 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub btnfilter_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnfilter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnfilter.Click
         If Not IsNothing(DgParty.CurrentCell) Then
             If TxtMSearch.Text.Trim <> "" Then
                 ' Rows are matched by case-insensitive substring on the current cell's column. An

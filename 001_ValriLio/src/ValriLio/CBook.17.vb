@@ -80,7 +80,7 @@ Partial Public Class CBook
     ''' Each row has its own Try, so a row that rejects the change does not stop the rest from being
     ''' shown.
     ''' </summary>
-    Private Sub btnAll_Click(sender As Object, e As EventArgs)
+    Private Sub btnAll_Click(sender As Object, e As EventArgs) Handles btnAll.Click
         Dim Rowcnt As Integer = DgParty.RowCount
         For k As Integer = 0 To Rowcnt - 1
             Try
@@ -89,7 +89,7 @@ Partial Public Class CBook
             End Try
         Next
     End Sub
-    Private Sub DgParty_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DgParty_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgParty.CellDoubleClick
         ' Cell values are converted implicitly. A value that cannot become an Integer throws here,
         ' before any field after it is set.
         PartyID = DgParty.CurrentRow.Cells(DgPSrNo.Name).Value
@@ -104,7 +104,7 @@ Partial Public Class CBook
         End If
         BtnPartyBack_Click(sender, e)
     End Sub
-    Private Sub BtnAParty_Click(sender As Object, e As EventArgs)
+    Private Sub BtnAParty_Click(sender As Object, e As EventArgs) Handles BtnAParty.Click
         ' With no earlier choice, the first row's name cell is selected. An empty list selects
         ' nothing.
         If PartyID > 0 Then
@@ -120,7 +120,7 @@ Partial Public Class CBook
         DgParty.Focus()
     End Sub
 
-    Private Sub TxtAParty_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TxtAParty_GotFocus(sender As Object, e As EventArgs) Handles TxtAParty.GotFocus
         BtnAParty.Visible = True
         If TxtAParty.Text.Trim = "" Then
             ' Errors from opening the list are swallowed, so the focus event never throws.
@@ -136,12 +136,12 @@ Partial Public Class CBook
         End If
     End Sub
 
-    Private Sub TXTAParty_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub TXTAParty_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtAParty.KeyDown
         ' Space opens the list at any time, even when text is present, unlike the automatic open
         ' on focus.
         If e.KeyCode = Keys.Space Then BtnAParty_Click(sender, e)
     End Sub
-    Private Sub PnlParty_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub PnlParty_VisibleChanged(sender As Object, e As EventArgs) Handles PnlParty.VisibleChanged
         ' HotKeyPress mirrors the list's visibility and is True only while PnlParty is shown.
         HotKeyPress = PnlParty.Visible
     End Sub

@@ -17,7 +17,7 @@ Partial Public Class CBook
     ''' <summary>
     ''' The main window's second toolbar is shown again on every close, whichever branch runs.
     ''' </summary>
-    Private Sub CBook_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub CBook_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         If CloseMe Then
             ' CloseMe is always False after this block, so the menu-reopen block below then
             ' depends only on Tool.ShButton.
@@ -40,7 +40,7 @@ Partial Public Class CBook
     End Sub
 
 
-    Private Sub CBook_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CBook_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         ' Handled is set, but the branches below still run, so Alt combinations typed in TxtREMARK
         ' can still reach them.
         If e.Alt = True And TxtREMARK.Focused Then e.Handled = True

@@ -14,7 +14,7 @@ Partial Public Class CBook
 	''' Column format, database paths, role-based visibility and lookup fields are all set while the
 	''' form is hidden. An error stops the rest of the setup and shows only a message box.
 	''' </summary>
-	Private Sub CBook_Load(sender As Object, e As EventArgs)
+	Private Sub CBook_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' A missing setup entry or column is ignored, and amounts keep their default format.
             If GstTool.GSetupArr(GstTool.GAMT2DEC) = "Y" Then

@@ -3,7 +3,7 @@ Namespace ValriLio
 Partial Public Class CBook
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnGenRunkey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnGenRunkey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenRunkey.Click
 
         Dim xUpdtItemList(12) As Boolean
         Dim xRLastYear As Integer = 2024
@@ -246,7 +246,7 @@ Partial Public Class CBook
 
     End Function
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim xAmt As Double = 0
         Dim xC1 As Boolean = ChkETax.Checked
         Dim xC2 As Boolean = ChkETds.Checked
@@ -298,7 +298,7 @@ Partial Public Class CBook
         CalBillValue()
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim xAmt As Double = 0
         Dim xC1 As Boolean = iChkETax.Checked
         Dim xC2 As Boolean = iChkETds.Checked
@@ -362,13 +362,13 @@ Partial Public Class CBook
         CalBillValue()
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         ' Each LAN node costs 750, so 4 nodes give 3000.
         txtAmt5.Text = txtLANCount.Value * 750
         CalBillValue()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim xAmt As Double = 0
         ' The VAT renewal charge is a flat 1000, or 0 when VAT is not ticked.
         If ChkEVat.Checked Then

@@ -14,7 +14,7 @@ Partial Public Class CBook
     ''' date order, then writes the GSALE header, cash-book link, balances, ledger entry and goods
     ''' lines in that order.
     ''' </summary>
-    Private Sub btnPrepareInvoice_Click(sender As Object, e As EventArgs)
+    Private Sub btnPrepareInvoice_Click(sender As Object, e As EventArgs) Handles btnPrepareInvoice.Click
         Try
 
             ' The invoice data is saved before any check runs, so it is kept even when a check

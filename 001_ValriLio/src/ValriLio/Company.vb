@@ -182,5 +182,64 @@ Partial Public Class Company
     Private Sub BtnMin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMin.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
+
+    Private Sub btnShowPass_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnShowPass.Click, btnShowAPI.Click, btnShoweInvoice.Click, btnShoweWay.Click, btnShowGST.Click, btnShowIT.Click, btnShowTDS.Click
+        Dim xBox As TextBox = TxtPasswdEnt
+        If sender Is btnShowPass Then txtReEntPass.UseSystemPasswordChar = Not txtReEntPass.UseSystemPasswordChar
+        If sender Is btnShowAPI Then xBox = txtAPIPassword
+        If sender Is btnShoweInvoice Then xBox = TxtEIUSRPSWD
+        If sender Is btnShoweWay Then xBox = TxtEPass
+        If sender Is btnShowGST Then xBox = TxtGSTPass
+        If sender Is btnShowIT Then xBox = TxtITPass
+        If sender Is btnShowTDS Then xBox = TxtTDSPass
+        xBox.UseSystemPasswordChar = Not xBox.UseSystemPasswordChar
+    End Sub
+
+    ''' <summary>
+    ''' The list shows all companies, direct companies, groups, the companies of groups, or direct
+    ''' companies and groups (COMPANY.NGRPTYPE, eGrpTyp).
+    ''' </summary>
+    Private Sub RdAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RdAll.CheckedChanged, RdDirCmp.CheckedChanged, RdGroup.CheckedChanged, RdGroupCmp.CheckedChanged, RdDirCmpGrp.CheckedChanged
+        If Not CType(sender, RadioButton).Checked Then Exit Sub
+        Dim xWhere As String = ""
+        If RdDirCmp.Checked Then xWhere = " WHERE NGRPTYPE = " & eGrpTyp.Direct
+        If RdGroup.Checked Then xWhere = " WHERE NGRPTYPE = " & eGrpTyp.Group
+        If RdGroupCmp.Checked Then xWhere = " WHERE NGRPTYPE = " & eGrpTyp.Branch
+        If RdDirCmpGrp.Checked Then xWhere = " WHERE NGRPTYPE <> " & eGrpTyp.Branch
+        cmdstr = "SELECT * FROM Company" & xWhere & " ORDER BY NAME"
+        CmpFillGrid()
+        ChkShowClose_CheckedChanged(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Closed companies (marked X by DisableCtrl: outside their start and close years) are listed
+    ''' only while Show Closed Company is ticked.
+    ''' </summary>
+    Private Sub ChkShowClose_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkShowClose.CheckedChanged
+        DgCmpList.CurrentCell = Nothing
+        For Each xRow As DataGridViewRow In DgCmpList.Rows
+            xRow.Visible = ChkShowClose.Checked Or (xRow.HeaderCell.Value & "") <> "X"
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Clear Query: the list again shows every company of the chosen kind.
+    ''' </summary>
+    Private Sub ChkShowAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkShowAll.CheckedChanged
+        RetQueryStr = ""
+        CmpFillGrid()
+        ChkShowClose_CheckedChanged(sender, e)
+    End Sub
+
+    Private Sub BtnRem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnRem.Click
+        If IsNothing(DgCmpList.CurrentRow) Then Exit Sub
+        Dim xId As Integer = DgCmpList.CurrentRow.Cells(DgSRNO.Name).Value
+        If MsgBox("Remove company " & DgCmpList.CurrentRow.Cells(DgNAME.Name).Value & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Company") <> MsgBoxResult.Yes Then Exit Sub
+        Dim Cmd As New OleDb.OleDbCommand("DELETE FROM Company WHERE SRNO = ?", structM.Con)
+        Cmd.Parameters.AddWithValue("@SRNO", xId)
+        Cmd.ExecuteNonQuery()
+        Cmd.Dispose()
+        CmpFillGrid()
+    End Sub
 End Class
 End Namespace

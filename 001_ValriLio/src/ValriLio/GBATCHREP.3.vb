@@ -214,7 +214,7 @@ Partial Public Class GBATCHREP
         ChkPageBreak.Visible = ChkLotwise.Visible And ChkLotwise.Checked
     End Sub
     '*****************QUERING FOR PARTY NAME
-    Private Sub DgParty_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub DgParty_KeyDown(sender As Object, e As KeyEventArgs) Handles DgParty.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
                 ' Handled stops the grid from also moving to the next row on Enter.
@@ -228,7 +228,7 @@ Partial Public Class GBATCHREP
         End Try
 
     End Sub
-    Private Sub BtnPartyBack_Click(sender As Object, e As EventArgs)
+    Private Sub BtnPartyBack_Click(sender As Object, e As EventArgs) Handles BtnPartyBack.Click
         Dim SelCount As Integer = 0
         Dim PartySingleName As String = ""
         For Lp As Integer = 0 To DgParty.RowCount - 1
@@ -250,14 +250,14 @@ Partial Public Class GBATCHREP
         TxtPartyNm.Enabled = True
         TxtPartyNm.Focus()
     End Sub
-    Private Sub BtnPartyHelp_Click(sender As Object, e As EventArgs)
+    Private Sub BtnPartyHelp_Click(sender As Object, e As EventArgs) Handles BtnPartyHelp.Click
         HlpOpenFlag = True
         PnlParty.Visible = True
         PnlParty.BringToFront()
         TxtPartyNm.Enabled = False
         DgParty.Focus()
     End Sub
-    Private Sub TxtPartyNm_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TxtPartyNm_GotFocus(sender As Object, e As EventArgs) Handles TxtPartyNm.GotFocus
         BtnPartyHelp.Visible = True
         If TxtPartyNm.Text.Trim = "" Then
             Try
@@ -273,7 +273,7 @@ Partial Public Class GBATCHREP
             End Try
         End If
     End Sub
-    Private Sub TxtPartyNm_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub TxtPartyNm_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtPartyNm.KeyDown
 
         If e.KeyCode = Keys.Space Then
 
@@ -284,7 +284,7 @@ Partial Public Class GBATCHREP
             My.Computer.Keyboard.SendKeys("{TAB}")
         End If
     End Sub
-    Private Sub ChkSelAll_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ChkSelAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSelAll.CheckedChanged
         For loopcounter As Integer = 0 To DgParty.RowCount - 1
             DgParty(DgPTick.Name, loopcounter).Value = ChkSelAll.Checked
         Next
@@ -318,7 +318,7 @@ Partial Public Class GBATCHREP
         End Try
     End Sub
 
-    Private Sub btnfilter_Click(sender As Object, e As EventArgs)
+    Private Sub btnfilter_Click(sender As Object, e As EventArgs) Handles btnfilter.Click
         If Not IsNothing(DgParty.CurrentCell) Then
             If TxtMSearch.Text.Trim <> "" Then
                 For LoopCounter1 As Integer = 0 To DgParty.RowCount - 1
@@ -335,7 +335,7 @@ Partial Public Class GBATCHREP
             End If
         End If
     End Sub
-    Private Sub btnAll_Click(sender As Object, e As EventArgs)
+    Private Sub btnAll_Click(sender As Object, e As EventArgs) Handles btnAll.Click
 
         For LoopCounter1 As Integer = 0 To DgParty.RowCount - 1
             Try
@@ -346,7 +346,7 @@ Partial Public Class GBATCHREP
 
     End Sub
     '****************QUERING FOR LOT/DESC CODE STARTS
-    Private Sub BtnBacthBack_Click(sender As Object, e As EventArgs)
+    Private Sub BtnBacthBack_Click(sender As Object, e As EventArgs) Handles BtnBacthBack.Click
         Dim SelCount As Integer = 0
         Dim BatchSingleName As String = ""
         For Lp As Integer = 0 To DgBatch.RowCount - 1
@@ -367,7 +367,7 @@ Partial Public Class GBATCHREP
         TxtHLotDesc.Enabled = True
         TxtHLotDesc.Focus()
     End Sub
-    Private Sub BtnBatchQ_Click(sender As Object, e As EventArgs)
+    Private Sub BtnBatchQ_Click(sender As Object, e As EventArgs) Handles BtnBatchQ.Click
         If Not IsNothing(DgBatch.CurrentCell) Then
             If TxtBatchF.Text.Trim <> "" Then
                 For LoopCounter1 As Integer = 0 To DgBatch.RowCount - 1
@@ -381,7 +381,7 @@ Partial Public Class GBATCHREP
             End If
         End If
     End Sub
-    Private Sub BtnBatchAll_Click(sender As Object, e As EventArgs)
+    Private Sub BtnBatchAll_Click(sender As Object, e As EventArgs) Handles BtnBatchAll.Click
         For LoopCounter1 As Integer = 0 To DgBatch.RowCount - 1
             Try
                 DgBatch.Rows(LoopCounter1).Visible = True
@@ -389,7 +389,7 @@ Partial Public Class GBATCHREP
             End Try
         Next
     End Sub
-    Private Sub ChkBatchAll_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ChkBatchAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBatchAll.CheckedChanged
         Dim LoopCounter As Integer = 0
 
         For loopcounter1 As Integer = 0 To DgBatch.RowCount - 1
@@ -407,7 +407,7 @@ Partial Public Class GBATCHREP
             LblSelBatch.Visible = False
         End If
     End Sub
-    Private Sub BtnHLotDesc_Click(sender As Object, e As EventArgs)
+    Private Sub BtnHLotDesc_Click(sender As Object, e As EventArgs) Handles BtnHLotDesc.Click
         HlpOpenFlag = True
         FillBatchHelp()
         PnlBatchHelp.Visible = True

@@ -35,13 +35,13 @@ Partial Public Class GBATCHREP
 
 #Region " Events "
 
-    Private Sub TxtHLotDesc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtHLotDesc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtHLotDesc.KeyDown
         If e.KeyCode = Keys.Space Then
             BtnHLotDesc_Click(sender, e)
         End If
     End Sub
 
-    Private Sub TxtHLotDesc_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtHLotDesc_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtHLotDesc.GotFocus
         Try
             If TxtHLotDesc.Text.Trim = "" Then
                 ' The flag flips on each empty-field focus, so focus returning after the help
@@ -58,7 +58,7 @@ Partial Public Class GBATCHREP
         End Try
     End Sub
 
-    Private Sub DgBatch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DgBatch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgBatch.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
                 ' Handled stops the grid moving to the next row, so the lot copied is the one that
@@ -71,7 +71,7 @@ Partial Public Class GBATCHREP
         End Try
     End Sub
 
-    Private Sub ChkBatchAll_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ChkBatchAll_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ChkBatchAll.KeyDown
         Call Tool.ContKyDwn(sender, e.KeyCode)
     End Sub
 #End Region

@@ -6,7 +6,7 @@ Partial Public Class GCPDet
     ''' Gives the main window's toolbar back and reopens the menu this form was started from, so the
     ''' user lands where they left off.
     ''' </summary>
-    Private Sub GCPDet_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GCPDet_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         ' GarmFlag picks the garment menu; otherwise the goods consumption menu, where NewEntFlag
         ' picks the vertical or horizontal entry item.
@@ -30,7 +30,7 @@ Partial Public Class GCPDet
     ''' Each function key goes to the first panel in the chain whose condition holds. The main list
     ''' (Pnlgrid) always wins over the detail grids while it is visible.
     ''' </summary>
-    Private Sub GCPDet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GCPDet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             If Pnlgrid.Visible = True Then
                 If BtnNew.Enabled = True Then

@@ -12,7 +12,7 @@ Namespace ValriLio
 Partial Public Class GCPDet
     Inherits System.Windows.Forms.Form
 
-    Private Sub GCPDet_Load(sender As Object, e As EventArgs)
+    Private Sub GCPDet_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Try
             ' The form stays hidden while its captions, lookups and grids are set up. If anything

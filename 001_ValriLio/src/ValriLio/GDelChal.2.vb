@@ -11,7 +11,7 @@ Partial Public Class GDelChal
     ''' Brings back the main window's toolbar and GST dropdown. OutwardFlag picks whether the sales
     ''' or the purchase challan menu entry gets highlighted.
     ''' </summary>
-    Private Sub GDelChal_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GDelChal_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         My.Forms.MDISAcc.ToolStrip2.Visible = True
         My.Forms.MDISAcc.ToolStripGST.ShowDropDown()
         If OutwardFlag Then
@@ -25,7 +25,7 @@ Partial Public Class GDelChal
     ''' the goods lines of the open challan. A key only runs when its button is enabled, so
     ''' shortcuts follow the same rules as the buttons.
     ''' </summary>
-    Private Sub GDelChal_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GDelChal_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             If Pnlgrid.Enabled Then
                 If BtnNew.Enabled Then BtnNew_Click(sender, e)

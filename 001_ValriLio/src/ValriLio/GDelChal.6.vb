@@ -387,10 +387,10 @@ Partial Public Class GDelChal
                             FTEXT += IIf(FTEXT.Trim <> "", "<br>", "") + GstTool.GSetupArr(GstTool.GGNUMBER4) & " : " & mDr("GNUMBER4")
                         End If
 
-                        If GstTool.GSetupArr(GstTool.GGDATE1) <> "" And IsBlankDate(mDr("GDATE1").ToString.Trim, False) = False Then
+                        If GstTool.GSetupArr(GstTool.GGDATE1) <> "" And ToolModule.IsBlankDate(mDr("GDATE1").ToString.Trim, False) = False Then
                             FTEXT += IIf(FTEXT.Trim <> "", "<br>", "") + GstTool.GSetupArr(GstTool.GGDATE1) & " : " & SetDateInShowFormat(mDr("GDATE1"))
                         End If
-                        If GstTool.GSetupArr(GstTool.GGDATE2) <> "" And IsBlankDate(mDr("GDATE2").ToString.Trim, False) = False Then
+                        If GstTool.GSetupArr(GstTool.GGDATE2) <> "" And ToolModule.IsBlankDate(mDr("GDATE2").ToString.Trim, False) = False Then
                             FTEXT += IIf(FTEXT.Trim <> "", "<br>", "") + GstTool.GSetupArr(GstTool.GGDATE2) & " : " & SetDateInShowFormat(mDr("GDATE2"))
                         End If
                         If FTEXT.Trim <> "" Or REMARK1.Trim <> vbCrLf Then

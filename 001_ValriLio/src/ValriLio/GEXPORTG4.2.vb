@@ -7,7 +7,7 @@ Partial Public Class GEXPORTG4
     ''' Returns qty multiplied by every positive size, then divided by PERQ when the packwise setup
     ''' flag is "Y". Example: qty 10, SIZE1 2.5, SIZE2 4, PERQ 20 gives 10 × 2.5 × 4 / 20 = 5.
     ''' </summary>
-    Private Function GetTotalQty(GoodDr As OleDbDataReader) As Double
+    Public Shared Function GetTotalQty(GoodDr As OleDbDataReader) As Double
         ' This read is outside the Try, so a qty that cannot convert throws to the caller.
         Dim TotQty As Double = CDbl(GoodDr!qty)
         ' Any failure in the size or pack steps is swallowed, and TotQty keeps whatever had been
@@ -27,7 +27,7 @@ Partial Public Class GEXPORTG4
     ''' <summary>
     ''' Only these exact upper-case spellings match; any other text returns "".
     ''' </summary>
-    Private Function GetGState(xState As String) As String
+    Public Shared Function GetGState(xState As String) As String
         GetGState = ""
         Select Case xState
             Case "JAMMU & KASHMIR" : GetGState = "01-Jammu & Kashmir"
@@ -85,7 +85,7 @@ Partial Public Class GEXPORTG4
         Shell("explorer " + Tool.REPORTPATH, AppWinStyle.NormalFocus)
     End Sub
 
-    Private Function GetNoteReason(xReasonType As Integer) As String
+    Public Shared Function GetNoteReason(xReasonType As Integer) As String
         ' This value is never returned, because Case Else replaces it with "Others" for 1 and any
         ' unlisted code.
         GetNoteReason = "07-Others"

@@ -2,16 +2,24 @@ Namespace ValriLio
 Partial Public Class GEXPORTG4
     Inherits System.Windows.Forms.Form
 
-    Dim SummaryCNRArr() As Double
-    Dim SummaryDNRArr() As Double
-    Dim SummaryCNURArr() As Double
-    Dim SummaryDNURArr() As Double
-    Dim SummaryB2BArr() As Double
-    Dim SummaryB2CLArr() As Double
-    Dim SummaryImpSArr() As Double
-    Dim SummaryAdvRecArr() As Double
-    Dim SummaryTXOSArr() As Double
-    Dim SummaryB2BRCArr() As Double
+    Dim SummaryCNRArr(8) As Double
+    Dim SummaryDNRArr(8) As Double
+    Dim SummaryCNURArr(8) As Double
+    Dim SummaryDNURArr(8) As Double
+    Dim SummaryB2BArr(7) As Double
+    Dim SummaryB2CLArr(6) As Double
+    Dim SummaryImpSArr(6) As Double
+    Dim SummaryAdvRecArr(6) As Double
+    Dim SummaryTXOSArr(3) As Double
+    Dim SummaryB2BRCArr(7) As Double
+    Dim SummaryCDNRArr(8) As Double
+    Dim SummaryCDNURArr(8) As Double
+    ' Suppliers (GSTIN or state) and bill numbers already counted in a section's summary.
+    Dim SuppArr As ArrayList
+    Dim InvArr As ArrayList
+    ' Set by MDISAcc for the ITC-04 job work export.
+    Public JWFlag As Boolean
+
 
     ''' <summary>
     ''' Every section checkbox shares this one handler, so all of them respond to keys the same way;

@@ -42,13 +42,13 @@ Partial Public Class GEXPORTG4
     Friend WithEvents rdJobRate As RadioButton
     Friend WithEvents rdPurchaseRate As RadioButton
 
-    Private Sub GEXPORTG4_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub GEXPORTG4_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         MDISAcc.GRETURNToolstrip.ShowDropDown()
         MDISAcc.EXPORTTOGSTR4GOVTSHEETToolStripMenuItem.Select()
     End Sub
 
-    Private Sub GEXPORTG4_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GEXPORTG4_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             ' The key is marked handled before closing, so Escape does no further work.
             e.Handled = True
@@ -58,7 +58,8 @@ Partial Public Class GEXPORTG4
         End If
     End Sub
 
-    Private Sub GEXPORTG4_Load(sender As Object, e As EventArgs)
+    Private Sub GEXPORTG4_Load(sender As Object, e As EventArgs) Handles Me.Load
+
         Try
             Me.Hide()
             SetFrmLocation(Me, , , , True)
@@ -169,7 +170,7 @@ Partial Public Class GEXPORTG4
         End Try
     End Sub
 
-    Private Function GetGUnit(xgUnitStr As String) As String
+    Public Shared Function GetGUnit(xgUnitStr As String) As String
         Dim xRetuUnit As String = ""
 
         ' Matching is exact and case-sensitive; any unit not listed returns an empty string.

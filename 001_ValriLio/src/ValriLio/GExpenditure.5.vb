@@ -275,7 +275,7 @@ Partial Public Class GExpenditure
     ''' Index 0 clears the filter. Indices 1-12 are months starting at April (1 gives 4, 10 gives
     ''' 1). Indices 13-16 are the quarters Apr-Jun, Jul-Sep, Oct-Dec and Jan-Mar.
     ''' </summary>
-    Private Sub CboAMonth_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CboAMonth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboAMonth.SelectedIndexChanged
         AMonthCondStr = ""
         If CboAMonth.SelectedIndex > 0 Then
             If CboAMonth.SelectedIndex = 13 Then

@@ -5,7 +5,7 @@ Namespace ValriLio
 Partial Public Class GExpenditure
     Inherits System.Windows.Forms.Form
 
-    Private Sub RdAAllParty_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RdAAllParty_CheckedChanged(sender As Object, e As EventArgs) Handles RdAAllParty.CheckedChanged, RdASelParty.CheckedChanged
         ' Does nothing until cmdstr has been set.
         If cmdstr.Trim = "" Then Exit Sub
         TxtAParty.Enabled = RdASelParty.Checked
@@ -14,7 +14,7 @@ Partial Public Class GExpenditure
         If RdASelParty.Checked And TxtAParty.Text.Trim <> "" Then APartyCondStr = " AND Party = " + TxtAParty.HelpValues(TxtAParty.HelpValues.Length - 1)
         FillGrid()
     End Sub
-    Private Sub btnVerify_Click(sender As Object, e As EventArgs)
+    Private Sub btnVerify_Click(sender As Object, e As EventArgs) Handles btnVerify.Click
         Dim flg As Boolean = False
         Dim i As Integer, mRCnt As Integer = 0, mMinRow As Integer = 0
         ' The button caption holds the mode. "Show All Records" means the list is currently
@@ -111,12 +111,12 @@ Partial Public Class GExpenditure
             DGrdLst("DgDOCNO", mMinRow).Selected = True
         End If
     End Sub
-    Private Sub TxtAParty_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TxtAParty_TextChanged(sender As Object, e As EventArgs) Handles TxtAParty.TextChanged
         APartyCondStr = ""
         If RdASelParty.Checked And TxtAParty.Text.Trim <> "" Then APartyCondStr = " AND Party = " + TxtAParty.HelpValues(TxtAParty.HelpValues.Length - 1)
         FillGrid()
     End Sub
-    Private Sub RdAAllExp_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RdAAllExp_CheckedChanged(sender As Object, e As EventArgs) Handles RdAAllExp.CheckedChanged, RdASelExp.CheckedChanged
         If cmdstr.Trim = "" Then Exit Sub
         TxtAExp.Enabled = RdASelExp.Checked
         AExpCondStr = ""
@@ -124,7 +124,7 @@ Partial Public Class GExpenditure
         If RdASelExp.Checked And TxtAExp.Text.Trim <> "" Then AExpCondStr = " AND EXPENDID = " + TxtAExp.HelpValues(TxtAExp.HelpValues.Length - 1)
         FillGrid()
     End Sub
-    Private Sub btnULed1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnULed1_Click(sender As System.Object, e As System.EventArgs) Handles btnULed1.Click
         If Not IsNothing(DGrdLst.CurrentRow) Then
             Try
                 ' The ledger opens only for rows carrying a party id above zero.
@@ -143,12 +143,12 @@ Partial Public Class GExpenditure
             End Try
         End If
     End Sub
-    Private Sub TxtAExp_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TxtAExp_TextChanged(sender As Object, e As EventArgs) Handles TxtAExp.TextChanged
         AExpCondStr = ""
         If RdASelExp.Checked And TxtAExp.Text.Trim <> "" Then AExpCondStr = " AND EXPENDID = " + TxtAExp.HelpValues(TxtAExp.HelpValues.Length - 1)
         FillGrid()
     End Sub
-    Private Sub CboTAXES1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CboTAXES1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboTAXES1.SelectedIndexChanged
         ' Index 1 shows the excluded-tax panel and locks the tax panel. The totals are
         ' recalculated in between.
         PnlExclTax.Visible = IIf(CboTAXES1.SelectedIndex = 1, True, False)
@@ -173,7 +173,7 @@ Partial Public Class GExpenditure
             If GstTool.GSetupArr(GstTool.GDEFSLPOST) = "Y" And ModifyFlag = False Then chkGSTTakenasCredit.Checked = True
         End If
     End Sub
-    Private Sub TxtTDSRt_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub TxtTDSRt_Leave(sender As System.Object, e As System.EventArgs) Handles TxtTDSRt.Leave
         CalTotAdvance()
     End Sub
     Private Sub DtDATE_Leave(sender As Object, e As EventArgs) Handles DtDATE.Leave

@@ -91,8 +91,8 @@ Partial Public Class GExpenditure
     ''' ReadOnly lets these be assigned only at declaration or inside a constructor of this class.
     ''' Any other assignment will not compile.
     ''' </summary>
-    Public ReadOnly OPTEXPENDITURE As Object
-    Public ReadOnly OPTCAPITALEXPENDITURE As Object
+    Public ReadOnly OPTEXPENDITURE As Integer = 1
+    Public ReadOnly OPTCAPITALEXPENDITURE As Integer = 2
 
     Public PartyTypeID As Integer
 

@@ -4,6 +4,63 @@ Namespace ValriLio
 Partial Public Class GGEXPORT
     Inherits Form
 
+    ''' <summary>
+    ''' ANX-1 of the period: the ticked tables (labels set in Load) of outward supplies and of
+    ''' inward supplies under reverse charge, one row per document and rate, written to
+    ''' REPORTPATH\ANX1_GSTIN_period.csv: table, GSTIN, name, document number, date, value, place
+    ''' of supply, rate, taxable value, IGST, CGST, SGST and cess.
+    ''' </summary>
+    Private Sub ANX1Data()
+        Try
+            Dim Periods As String = IIf(RdQtr.Checked = True, CboQrt.Text, IIf(RdMonthly.Checked = True, CboMonth.Text, "Annual"))
+            Dim FNM As String = REPORTPATH & "\ANX1_" & CompArr(CGSTNO) & "_" & Periods & ".csv"
+            ' Table, check box, book, selection (the GSTR-1 sheet's rules for B2B/B2C/export/SEZ/DE).
+            Dim xTables()() As Object = {
+                New Object() {"3A B2C", Chkb2cl, "GSALE", "ENTFLAG = 1 AND EXFORMAT = 'B2C' AND INVCTYPE <> 3 AND INVCTYPE <> 5 AND INVCTYPE <> 6 AND INVCTYPE <> 7"},
+                New Object() {"3B B2B", Chkb2b, "GSALE", "ENTFLAG = 1 AND EXFORMAT = 'B2B' AND INVCTYPE <> 3 AND INVCTYPE <> 4 AND INVCTYPE <> 5 AND INVCTYPE <> 6 AND INVCTYPE <> 7 AND INVCTYPE <> 8"},
+                New Object() {"3C/3D EXP", Chkexp, "GSALE", "ENTFLAG = 1 AND INVCTYPE = 3"},
+                New Object() {"3E/3F SEZ", Chkcdr, "GSALE", "ENTFLAG = 1 AND INVCTYPE = 8"},
+                New Object() {"3G DE", Chkcdur, "GSALE", "ENTFLAG = 1 AND INVCTYPE = 4"},
+                New Object() {"3H REV", Chkb2cs, "GPURCH", "ENTFLAG = 1 AND CATEGORY = 2 AND INVCTYPE <> 3 AND INVCTYPE <> 8"},
+                New Object() {"3I IMPS", ChkAT, "GPURCH", "ENTFLAG = 1 AND INVCTYPE = 3 AND GOODSYN = 1"},
+                New Object() {"3J IMPG", Chkexmp, "GPURCH", "ENTFLAG = 1 AND INVCTYPE = 3 AND GOODSYN <> 1"},
+                New Object() {"3K IMPGSEZ", ChkHSN, "GPURCH", "ENTFLAG = 1 AND INVCTYPE = 8"},
+                New Object() {"3L ECOM", ChkDoc, "GSALE", "ENTFLAG = 1 AND OPID > 0"}}
+            My.Computer.FileSystem.WriteAllText(FNM, "Table,GSTIN,Name,Document Number,Document Date,Value,Place of Supply,Rate,Taxable Value,Integrated Tax,Central Tax,State/UT Tax,Cess" & vbCrLf, False)
+            Dim xCount As Integer = 0
+            For Each xTable As Object() In xTables
+                If Not (ChkAll.Checked Or CType(xTable(1), CheckBox).Checked) Then Continue For
+                Dim Cmd As New OleDbCommand("SELECT * FROM " & xTable(2) & " WHERE " & xTable(3) & " AND CNCLFLG <> 'Y' ORDER BY DATE,BILL", structY.Con)
+                Dim Dr As OleDbDataReader = Cmd.ExecuteReader
+                While Dr.Read
+                    If CheckEntry(Dr("DATE")) Then
+                        Dim xPartyId As Object = IIf(xTable(0) = "3L ECOM", Dr("OPID"), Dr("PARTY"))
+                        Dim xHead As String = xTable(0) & "," & GetValue(structC.Con, "SELECT GSTNO FROM PARTY WHERE SRNO = " & xPartyId, True).ToString.Trim & "," & GetValue(structC.Con, "SELECT NAME FROM PARTY WHERE SRNO = " & xPartyId, True).ToString.Trim.Replace(",", " ") & "," & Dr("BILL").ToString & "," & GetXLDate(Dr("DATE").ToString) & "," & plbs.Transform(Dr("AMOUNT"), "9999999999.99").Trim & "," & GetGState(Dr("PSTATE").ToString)
+                        Dim xInter As Boolean = (Val(Dr("BTYPE").ToString) = 2)
+                        For Each xItem As Object In GetJsonItems(Dr, IIf(xTable(2) = "GSALE", BILL_OUT, BILL_IN))
+                            Dim xTax As Double = xItem(1) * xItem(0) / 100
+                            My.Computer.FileSystem.WriteAllText(FNM, xHead & "," & plbs.Transform(xItem(0), "99.99").Trim & "," & plbs.Transform(xItem(1), "9999999999.99").Trim & "," & plbs.Transform(IIf(xInter, xTax, 0), "9999999999.99").Trim & "," & plbs.Transform(IIf(xInter, 0, xTax / 2), "9999999999.99").Trim & "," & plbs.Transform(IIf(xInter, 0, xTax / 2), "9999999999.99").Trim & "," & plbs.Transform(xItem(2), "9999999999.99").Trim & vbCrLf, True)
+                            xCount += 1
+                        Next
+                    End If
+                End While
+                Dr.Close() : Cmd.Dispose()
+            Next
+            ' A file holding only its header is removed, which hides the view panel below.
+            If xCount = 0 Then My.Computer.FileSystem.DeleteFile(FNM)
+            If My.Computer.FileSystem.FileExists(FNM) = True Then
+                Try : MsgBox("File genereated successfully ...", MsgBoxStyle.Information) : Catch : End Try
+                LblFileNm.Text = FNM
+                LblFileDate.Text = "File exported on " & Format(Now.Date, "dd/MM/yyyy") & " " & Now.ToShortTimeString
+                PnlView.Visible = True
+            Else
+                PnlView.Visible = False
+            End If
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
     Private Sub ANX2Data()
         Try
             Dim Periods As String = IIf(RdQtr.Checked = True, CboQrt.Text, IIf(RdMonthly.Checked = True, CboMonth.Text, "Annual"))

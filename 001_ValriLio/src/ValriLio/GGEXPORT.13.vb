@@ -249,6 +249,61 @@ Partial Public Class GGEXPORT
         End Try
     End Sub
 
+    ''' <summary>
+    ''' CMP-08 of the chosen quarter: outward supplies, inward supplies under reverse charge and
+    ''' the tax payable (their sum), as value, IGST, CGST, SGST and cess (GetCMP8Data). Written to
+    ''' REPORTPATH\CMP08_GSTIN_quarter as a sheet (template CMP08.xls) or a CSV file.
+    ''' </summary>
+    Private Sub GSTRCMP8Data()
+        Try
+            Dim FNM As String = REPORTPATH & "\CMP08_" & CompArr(CGSTNO) & "_" & CboQrt.Text & IIf(RdExcel.Checked, ".xls", ".csv")
+            Dim OutArr(5) As Double, InArr(5) As Double
+            GetCMP8Data(OutArr, InArr)
+            Dim xRows As New ArrayList
+            xRows.Add(New Object() {1, "Outward supplies (including exempt supplies)", OutArr})
+            xRows.Add(New Object() {2, "Inward supplies attracting reverse charge including import of services", InArr})
+            Dim TotArr(5) As Double
+            For I As Integer = 1 To 5
+                TotArr(I) = OutArr(I) + InArr(I)
+            Next
+            xRows.Add(New Object() {3, "Tax Payable(1 + 2)", TotArr})
+            If My.Computer.FileSystem.FileExists(FNM) Then My.Computer.FileSystem.DeleteFile(FNM)
+            If RdExcel.Checked Then
+                Dim App As New Microsoft.Office.Interop.Excel.Application
+                App.Workbooks.Open(BLANKXLSPATH & "\CMP08.xls")
+                Dim wSh As Microsoft.Office.Interop.Excel.Worksheet = App.Workbooks(1).Worksheets(1)
+                wSh.Cells(1, 2).VALUE = CompArr(CGSTNO) : wSh.Cells(1, 4).VALUE = CurrYear & "-" & Mid(CStr(CurrYear + 1), 3, 2) : wSh.Cells(1, 6).VALUE = CboQrt.Text
+                For R As Integer = 0 To xRows.Count - 1
+                    wSh.Cells(R + 3, 1).VALUE = xRows(R)(0) : wSh.Cells(R + 3, 2).VALUE = xRows(R)(1)
+                    For I As Integer = 1 To 5
+                        wSh.Cells(R + 3, I + 2).VALUE = xRows(R)(2)(I)
+                    Next
+                Next
+                App.Workbooks(1).SaveAs(FNM)
+                App.Workbooks(1).Close() : App.Quit()
+            Else
+                My.Computer.FileSystem.WriteAllText(FNM, "Sr no.,Description,Value,Integrated tax,Central Tax,State/UT tax,Cess" & vbCrLf, False)
+                For Each xRow As Object In xRows
+                    Dim Str1 As String = xRow(0) & "," & xRow(1)
+                    For I As Integer = 1 To 5
+                        Str1 &= "," & plbs.Transform(xRow(2)(I), "9999999999.99").Trim
+                    Next
+                    My.Computer.FileSystem.WriteAllText(FNM, Str1 & vbCrLf, True)
+                Next
+            End If
+            If My.Computer.FileSystem.FileExists(FNM) = True Then
+                Try : MsgBox("File genereated successfully ...", MsgBoxStyle.Information) : Catch : End Try
+                LblFileNm.Text = FNM
+                LblFileDate.Text = "File exported on " & Format(Now.Date, "dd/MM/yyyy") & " " & Now.ToShortTimeString
+                PnlView.Visible = True
+            Else
+                PnlView.Visible = False
+            End If
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
+    End Sub
 
 End Class
+
 End Namespace

@@ -16,7 +16,7 @@ Partial Public Class GGEXPORT
     Friend WithEvents ChkHSNRatewise As System.Windows.Forms.CheckBox
     Friend WithEvents btnGENJson As mySWTOOL.melraRel.MyButton.StylishButton
 
-    Private Sub GGExport_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub GGExport_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         MDISAcc.GRETURNToolstrip.ShowDropDown()
         ' Reselects the menu entry that matches the return type being exported. Any type not
@@ -33,7 +33,7 @@ Partial Public Class GGEXPORT
             MDISAcc.EXPORTGSTR1ToolStripMenuItem.Select()
         End If
     End Sub
-    Private Sub GGExport_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GGExport_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Esc closes the form and F10 runs the export.
         If e.KeyCode = Keys.Escape Then
             e.Handled = True : btn_exit_Click(sender, e)
@@ -41,7 +41,7 @@ Partial Public Class GGEXPORT
             e.Handled = True : BtnImport_Click(sender, e)
         End If
     End Sub
-    Private Sub GGExport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GGExport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Hide()
             Tool.SetFrmLocation(Me, -1, -1, -1, True)
@@ -93,6 +93,32 @@ Partial Public Class GGEXPORT
     Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_exit.Click
         Me.Close()
     End Sub
+
+    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
+        ' With All checked, the single sections are cleared and locked, as in the GSTR-2 panel.
+        For Each xChk As CheckBox In New CheckBox() {Chkb2b, Chkb2cl, Chkb2cs, Chkcdr, Chkcdur, Chkexp, ChkAT, Chkexmp, ChkHSN, ChkDoc}
+            xChk.Enabled = Not ChkAll.Checked
+            If ChkAll.Checked Then xChk.Checked = False
+        Next
+    End Sub
+
+    Private Sub BtnViewFile_Click(sender As Object, e As EventArgs) Handles BtnViewFile.Click
+        If My.Computer.FileSystem.FileExists(LblFileNm.Text) Then
+            If Tool.ExcelPath.Trim = "" Then Tool.SetExcelPath()
+            If Tool.ExcelPath.Trim <> "" Then Shell(Tool.ExcelPath + " """ + LblFileNm.Text + """", AppWinStyle.NormalFocus)
+        Else
+            MsgBox(LblFileNm.Text + " ' file not found !")
+        End If
+    End Sub
+
+    Private Sub btnFileLoc_Click(sender As Object, e As EventArgs) Handles btnFileLoc.Click
+        Shell("explorer " + Tool.REPORTPATH, AppWinStyle.NormalFocus)
+    End Sub
+
+    Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
+        plbs.ViewReport(plbs.PRN_GSTR1, Me, True, False, False)
+    End Sub
+
 
     Private Sub btnGENJson_Click(sender As Object, e As EventArgs) Handles btnGENJson.Click
         Dim xfile As String = GSTR1JsonData()

@@ -6,7 +6,7 @@ Partial Public Class GJobwork
     ''' Reopens the menu dropdown and reselects the item matching this mode, so focus returns to the
     ''' item that opened the form.
     ''' </summary>
-    Private Sub GJobwork_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub GJobwork_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         ' IsButtFlag picks the job work menu; otherwise the GST menu is used.
         If IsButtFlag Then
@@ -29,7 +29,7 @@ Partial Public Class GJobwork
 
         End If
     End Sub
-    Private Sub GJobwork_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GJobwork_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Then
             ' F1 opens the job work detail only while its panel is both shown and usable.
             If PnlJwEnt.Visible And PnlJwEnt.Enabled Then BtnJWF1_Click(sender, e)
@@ -104,7 +104,7 @@ Partial Public Class GJobwork
         End If
 
     End Sub
-    Private Sub GJobwork_Load(sender As Object, e As EventArgs)
+    Private Sub GJobwork_Load(sender As Object, e As EventArgs) Handles Me.Load
         FillGoodsHelp() : FormSkin.DGridSkin(DgGoodsH)
         Try
             ' A missing or unreadable setup entry leaves the default amount format. The error is

@@ -2,7 +2,7 @@ Namespace ValriLio
 Partial Public Class GLOTREP
     Inherits System.Windows.Forms.Form
 
-    Private Sub GLOTREP_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GLOTREP_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing hands the user back to the main window: the toolbar is shown again first,
         ' because the reports dropdown on it is opened next.
         MDISAcc.ToolStrip2.Visible = True
@@ -11,7 +11,7 @@ Partial Public Class GLOTREP
         ' report's entry.
         MDISAcc.GOODSLOTDETAILToolStripMenuItem.Select()
     End Sub
-    Private Sub GLOTREP_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GLOTREP_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F8 Then
             ' PerformClick raises Click only when the print button can be selected, so F8 does
             ' nothing while that button is disabled or hidden.

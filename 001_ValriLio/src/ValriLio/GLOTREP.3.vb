@@ -2,7 +2,7 @@ Namespace ValriLio
 Partial Public Class GLOTREP
     Inherits System.Windows.Forms.Form
 
-    Private Sub GLOTREP_Load(sender As Object, e As EventArgs)
+    Private Sub GLOTREP_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' The form stays hidden while grids, headers and help sources are set up. It is shown
             ' again at the end of the Try.

@@ -5,7 +5,7 @@ Partial Public Class GNINVREP
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub GNINVREP_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub GNINVREP_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Try
 
             ' The form stays hidden while panels are shown, hidden and moved, and is shown only at

@@ -40,7 +40,7 @@ Partial Public Class GNINVREP
     ''' On close, return focus to where the report was opened: the invoice screen, or the matching
     ''' main-menu entry.
     ''' </summary>
-    Private Sub GNINVREP_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GNINVREP_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If FromEntry = True Then
             GNewInvoice.Show()
             ' Cleared so the next close, if opened from the menu, restores the menu instead of the
@@ -88,7 +88,7 @@ Partial Public Class GNINVREP
             End If
         End If
     End Sub
-    Private Sub GNINVREP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GNINVREP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F10 Then
             BtnProceed_Click(sender, e)
         ElseIf e.KeyCode = Keys.Escape Or ((e.Alt) And (e.KeyCode = Keys.F4)) Then

@@ -8,7 +8,7 @@ Partial Public Class GNewInvoice
     ''' Shows the main toolbar again and reopens the GST menu at the supplier invoice item.
     ''' IsButtFlag selects which of the two menu paths is opened.
     ''' </summary>
-    Private Sub GNewInvoice_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub GNewInvoice_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         If IsButtFlag Then
             MDISAcc.ToolStripGST.ShowDropDown()
@@ -25,7 +25,7 @@ Partial Public Class GNewInvoice
     ''' Each key acts on the visible panel first: party panel, then goods panel, then the invoice
     ''' list. So F2 and F3 never reach the list while a lookup panel is open.
     ''' </summary>
-    Private Sub GNewInvoice_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GNewInvoice_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             If PnlParty.Visible Then
                 BtnPMNew_Click(sender, e)
@@ -81,7 +81,7 @@ Partial Public Class GNewInvoice
         End If
     End Sub
 
-    Private Sub GNewInvoice_Load(sender As Object, e As System.EventArgs)
+    Private Sub GNewInvoice_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
         Try
             ' The form stays hidden until setup is complete. If an exception occurs before Show,

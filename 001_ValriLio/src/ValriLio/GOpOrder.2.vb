@@ -14,7 +14,7 @@ Partial Public Class GOpOrder
     ''' Restores the main window's toolbar and reopens the order menu, then selects the
     ''' opening-order item that matches EntType (purchase or sales).
     ''' </summary>
-    Private Sub GOpOrder_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GOpOrder_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         MDISAcc.ToolStripGST.ShowDropDown()
         MDISAcc.ORDERFORMToolStripMenuItem.ShowDropDown()
@@ -28,7 +28,7 @@ Partial Public Class GOpOrder
     ''' Function keys go to the party lookup first, then the goods lookup, and only then to the list
     ''' grid, so F2/F3 act on whichever lookup panel is open.
     ''' </summary>
-    Private Sub GOpOrder_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GOpOrder_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             If PnlParty.Visible = True Then
                 BtnPNew_Click(sender, e)
@@ -84,7 +84,7 @@ Partial Public Class GOpOrder
             btn_exit_Click(sender, e)
         End If
     End Sub
-    Private Sub GOpOrder_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub GOpOrder_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Try
             FormSkin.DGridSkin(DgPartyH)
 

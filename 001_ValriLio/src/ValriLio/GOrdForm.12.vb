@@ -45,10 +45,10 @@ Partial Public Class GOrdForm
     Private Sub ChkGSTMax_CheckedChanged(sender As Object, e As EventArgs) Handles chkGSTMax.CheckedChanged
         If chkGSTMax.Checked = True Then
             If TxtAL1.Text.Trim <> "" Then
-                If TxtAL1.HelpValues.Item(1) = "Y" Then
+                If TxtAL1.HelpValues(1) = "Y" Then
                     TxtALGSTRt1.Text = MaxGRate
                     TxtALGSTRt1.Enabled = False
-                ElseIf TxtAL1.HelpValues.Item(1) = "Y" Then
+                ElseIf TxtAL1.HelpValues(1) = "Y" Then
                     TxtALGSTRt1.Enabled = True
                 Else
                     TxtALGSTRt1.Text = 0
@@ -56,10 +56,10 @@ Partial Public Class GOrdForm
                 End If
             End If
             If TxtAL2.Text.Trim <> "" Then
-                If TxtAL2.HelpValues.Item(1) = "Y" Then
+                If TxtAL2.HelpValues(1) = "Y" Then
                     TxtALGSTRt2.Text = MaxGRate
                     TxtALGSTRt2.Enabled = False
-                ElseIf TxtAL2.HelpValues.Item(1) = "Y" Then
+                ElseIf TxtAL2.HelpValues(1) = "Y" Then
                     TxtALGSTRt2.Enabled = True
                 Else
                     TxtALGSTRt2.Text = 0
@@ -67,10 +67,10 @@ Partial Public Class GOrdForm
                 End If
             End If
             If TxtAL3.Text.Trim <> "" Then
-                If TxtAL3.HelpValues.Item(1) = "Y" Then
+                If TxtAL3.HelpValues(1) = "Y" Then
                     TxtALGSTRt3.Text = MaxGRate
                     TxtALGSTRt3.Enabled = False
-                ElseIf TxtAL3.HelpValues.Item(1) = "Y" Then
+                ElseIf TxtAL3.HelpValues(1) = "Y" Then
                     TxtALGSTRt3.Enabled = True
                 Else
                     TxtALGSTRt3.Text = 0
@@ -78,10 +78,10 @@ Partial Public Class GOrdForm
                 End If
             End If
             If TxtAL4.Text.Trim <> "" Then
-                If TxtAL4.HelpValues.Item(1) = "Y" Then
+                If TxtAL4.HelpValues(1) = "Y" Then
                     TxtALGSTRt4.Text = MaxGRate
                     TxtALGSTRt4.Enabled = False
-                ElseIf TxtAL4.HelpValues.Item(1) = "Y" Then
+                ElseIf TxtAL4.HelpValues(1) = "Y" Then
                     TxtALGSTRt4.Enabled = True
                 Else
                     TxtALGSTRt4.Text = 0
@@ -89,10 +89,10 @@ Partial Public Class GOrdForm
                 End If
             End If
             If TxtAL5.Text.Trim <> "" Then
-                If TxtAL5.HelpValues.Item(1) = "Y" Then
+                If TxtAL5.HelpValues(1) = "Y" Then
                     TxtALGSTRt5.Text = MaxGRate
                     TxtALGSTRt5.Enabled = False
-                ElseIf TxtAL5.HelpValues.Item(1) = "Y" Then
+                ElseIf TxtAL5.HelpValues(1) = "Y" Then
                     TxtALGSTRt5.Enabled = True
                 Else
                     TxtALGSTRt5.Text = 0
@@ -103,27 +103,27 @@ Partial Public Class GOrdForm
             ' Unchecking only unlocks the rate boxes of "Y" charges and keeps the rate they
             ' already show. Other charges stay locked at 0.
             If TxtAL1.Text.Trim <> "" Then
-                If TxtAL1.HelpValues.Item(1) = "Y" Then
+                If TxtAL1.HelpValues(1) = "Y" Then
                     TxtALGSTRt1.Enabled = True
                 End If
             End If
             If TxtAL2.Text.Trim <> "" Then
-                If TxtAL2.HelpValues.Item(1) = "Y" Then
+                If TxtAL2.HelpValues(1) = "Y" Then
                     TxtALGSTRt2.Enabled = True
                 End If
             End If
             If TxtAL3.Text.Trim <> "" Then
-                If TxtAL3.HelpValues.Item(1) = "Y" Then
+                If TxtAL3.HelpValues(1) = "Y" Then
                     TxtALGSTRt3.Enabled = True
                 End If
             End If
             If TxtAL4.Text.Trim <> "" Then
-                If TxtAL4.HelpValues.Item(1) = "Y" Then
+                If TxtAL4.HelpValues(1) = "Y" Then
                     TxtALGSTRt4.Enabled = True
                 End If
             End If
             If TxtAL5.Text.Trim <> "" Then
-                If TxtAL5.HelpValues.Item(1) = "Y" Then
+                If TxtAL5.HelpValues(1) = "Y" Then
                     TxtALGSTRt5.Enabled = True
                 End If
             End If
@@ -139,10 +139,10 @@ Partial Public Class GOrdForm
     ''' </summary>
     Private Sub TxtAL1_Leave(sender As Object, e As EventArgs) Handles TxtAL1.Leave
         If TxtAL1.Text.Trim <> "" Then
-            If TxtAL1.HelpValues.Item(1) = "Y" And chkGSTMax.Checked = True Then
+            If TxtAL1.HelpValues(1) = "Y" And chkGSTMax.Checked = True Then
                 TxtALGSTRt1.Text = MaxGRate
                 TxtALGSTRt1.Enabled = False
-            ElseIf TxtAL1.HelpValues.Item(1) = "Y" Then
+            ElseIf TxtAL1.HelpValues(1) = "Y" Then
                 TxtALGSTRt1.Enabled = True
             Else
                 TxtALGSTRt1.Text = 0
@@ -159,10 +159,10 @@ Partial Public Class GOrdForm
 
     Private Sub TxtAL2_Leave(sender As Object, e As EventArgs) Handles TxtAL2.Leave
         If TxtAL2.Text.Trim <> "" Then
-            If TxtAL2.HelpValues.Item(1) = "Y" And chkGSTMax.Checked = True Then
+            If TxtAL2.HelpValues(1) = "Y" And chkGSTMax.Checked = True Then
                 TxtALGSTRt2.Text = MaxGRate
                 TxtALGSTRt2.Enabled = False
-            ElseIf TxtAL2.HelpValues.Item(1) = "Y" Then
+            ElseIf TxtAL2.HelpValues(1) = "Y" Then
                 TxtALGSTRt2.Enabled = True
             Else
                 TxtALGSTRt2.Text = 0
@@ -179,10 +179,10 @@ Partial Public Class GOrdForm
 
     Private Sub TxtAL3_Leave(sender As Object, e As EventArgs) Handles TxtAL3.Leave
         If TxtAL3.Text.Trim <> "" Then
-            If TxtAL3.HelpValues.Item(1) = "Y" And chkGSTMax.Checked = True Then
+            If TxtAL3.HelpValues(1) = "Y" And chkGSTMax.Checked = True Then
                 TxtALGSTRt3.Text = MaxGRate
                 TxtALGSTRt3.Enabled = False
-            ElseIf TxtAL3.HelpValues.Item(1) = "Y" Then
+            ElseIf TxtAL3.HelpValues(1) = "Y" Then
                 TxtALGSTRt3.Enabled = True
             Else
                 TxtALGSTRt3.Text = 0
@@ -199,10 +199,10 @@ Partial Public Class GOrdForm
 
     Private Sub TxtAL4_Leave(sender As Object, e As EventArgs) Handles TxtAL4.Leave
         If TxtAL4.Text.Trim <> "" Then
-            If TxtAL4.HelpValues.Item(1) = "Y" And chkGSTMax.Checked = True Then
+            If TxtAL4.HelpValues(1) = "Y" And chkGSTMax.Checked = True Then
                 TxtALGSTRt4.Text = MaxGRate
                 TxtALGSTRt4.Enabled = False
-            ElseIf TxtAL4.HelpValues.Item(1) = "Y" Then
+            ElseIf TxtAL4.HelpValues(1) = "Y" Then
                 TxtALGSTRt4.Enabled = True
             Else
                 TxtALGSTRt4.Text = 0
@@ -219,10 +219,10 @@ Partial Public Class GOrdForm
 
     Private Sub TxtAL5_Leave(sender As Object, e As EventArgs) Handles TxtAL5.Leave
         If TxtAL5.Text.Trim <> "" Then
-            If TxtAL5.HelpValues.Item(1) = "Y" And chkGSTMax.Checked = True Then
+            If TxtAL5.HelpValues(1) = "Y" And chkGSTMax.Checked = True Then
                 TxtALGSTRt5.Text = MaxGRate
                 TxtALGSTRt5.Enabled = False
-            ElseIf TxtAL5.HelpValues.Item(1) = "Y" Then
+            ElseIf TxtAL5.HelpValues(1) = "Y" Then
                 TxtALGSTRt5.Enabled = True
             Else
                 TxtALGSTRt5.Text = 0

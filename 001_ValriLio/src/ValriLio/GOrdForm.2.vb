@@ -6,7 +6,7 @@ Partial Public Class GOrdForm
     ''' Restores the main window's GST toolbar and menu so the user lands back on the entry type
     ''' this form was opened for.
     ''' </summary>
-    Private Sub GOrdForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GOrdForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         MDISAcc.ToolStripGST.ShowDropDown()
         ' Only one of the three menu items is selected; any other EntType leaves the dropdown open
@@ -20,7 +20,7 @@ Partial Public Class GOrdForm
     ''' Each function key is routed to the panel in view. The order of the checks is the priority:
     ''' party and goods-head panels first, then the list grid, then the entry panel.
     ''' </summary>
-    Private Sub GOrdForm_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GOrdForm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             If PnlParty.Visible = True Then
                 BtnPNew_Click(sender, e)

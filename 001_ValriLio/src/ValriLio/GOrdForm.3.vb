@@ -8,7 +8,7 @@ Namespace ValriLio
 Partial Public Class GOrdForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub GOrdForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GOrdForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             ' When the setup flag is "Y", the list amount column shows two decimals. Any failure
             ' here is ignored so loading can continue.

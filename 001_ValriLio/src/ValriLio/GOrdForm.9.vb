@@ -421,8 +421,8 @@ Partial Public Class GOrdForm
                             If (GSetupArr(GGNUMBER3) <> "" And Val(LDr("GNUMBER3").ToString.Trim) <> 0) Then Stri1 += IIf(Stri1.Trim <> "", "<br>", "") & GSetupArr(GGNUMBER3) & " : " & LDr("GNUMBER3")
                             If (GSetupArr(GGNUMBER4) <> "" And Val(LDr("GNUMBER4").ToString.Trim) <> 0) Then Stri1 += IIf(Stri1.Trim <> "", "<br>", "") & GSetupArr(GGNUMBER4) & " : " & LDr("GNUMBER4")
 
-                            If GSetupArr(GGDATE1) <> "" And Not IsBlankDate(LDr("GDATE1").ToString.Trim, False) Then Stri1 += IIf(Stri1.Trim <> "", "<br>", "") & GSetupArr(GGDATE1) & " : " & ToolModule.SetDateInShowFormat(LDr("GDATE1"))
-                            If GSetupArr(GGDATE2) <> "" And Not IsBlankDate(LDr("GDATE2").ToString.Trim, False) Then Stri1 += IIf(Stri1.Trim <> "", "<br>", "") & GSetupArr(GGDATE2) & " : " & ToolModule.SetDateInShowFormat(LDr("GDATE2"))
+                            If GSetupArr(GGDATE1) <> "" And Not ToolModule.IsBlankDate(LDr("GDATE1").ToString.Trim, False) Then Stri1 += IIf(Stri1.Trim <> "", "<br>", "") & GSetupArr(GGDATE1) & " : " & ToolModule.SetDateInShowFormat(LDr("GDATE1"))
+                            If GSetupArr(GGDATE2) <> "" And Not ToolModule.IsBlankDate(LDr("GDATE2").ToString.Trim, False) Then Stri1 += IIf(Stri1.Trim <> "", "<br>", "") & GSetupArr(GGDATE2) & " : " & ToolModule.SetDateInShowFormat(LDr("GDATE2"))
 
                             If Stri1.Trim <> "" And Stri1.Trim <> vbCrLf Then STR1 += IIf(STR1.Trim <> "", "<BR>", "") & Stri1
                         Catch

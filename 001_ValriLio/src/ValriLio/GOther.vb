@@ -20,8 +20,9 @@ Partial Public Class GOther
     Friend WithEvents TxtGroup As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox
     Friend WithEvents LblGroup As System.Windows.Forms.Label
     Friend WithEvents btnExcel As System.Windows.Forms.Button
+    Private Gcmdstr As String
 
-    Private Sub GOther_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GOther_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' On closing, the menu the form was opened from is reopened: Garment when GarmFlag is set,
         ' otherwise GST.
         MDISAcc.ToolStrip2.Visible = True
@@ -34,7 +35,7 @@ Partial Public Class GOther
         End If
     End Sub
 
-    Private Sub GOther_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GOther_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             If PnlGoodGrid.Visible Then
                 If BtnGNew.Enabled = True Then BtnGNew_Click(sender, e)
@@ -61,7 +62,7 @@ Partial Public Class GOther
         End If
     End Sub
 
-    Private Sub GOther_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GOther_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             If GSetupArr(GAMT2DEC) = "Y" Then
                 DgGoodsDet.Columns("DgTOTAMT").DefaultCellStyle.Format = "N2"

@@ -59,14 +59,13 @@ Partial Public Class GPSREG
     Dim Dr As OleDb.OleDbDataReader
     Public EntOption As Integer
     ''' <summary>
-    ''' These four are ReadOnly, so only a constructor of this class can assign them. Any other
-    ''' method that tries is rejected by the compiler. Until a constructor sets them they are
-    ''' Nothing.
+    ''' The kinds of register MDISAcc opens through EntOption; 0 is the plain purchase/sale
+    ''' register.
     ''' </summary>
-    Public ReadOnly REP_AGENTWISE As Object
-    Public ReadOnly REP_INVOICEDUEREG As Object
-    Public ReadOnly REP_INVOICEDUELETTER As Object
-    Public ReadOnly REP_MSME As Object
+    Public ReadOnly REP_AGENTWISE As Object = 1
+    Public ReadOnly REP_INVOICEDUEREG As Object = 2
+    Public ReadOnly REP_INVOICEDUELETTER As Object = 3
+    Public ReadOnly REP_MSME As Object = 4
     Public TourFlag As Boolean
     Public IsButtFlag As Boolean
     ''' <summary>
@@ -74,6 +73,19 @@ Partial Public Class GPSREG
     ''' </summary>
     Private HlpOpenFlag As Boolean
 #End Region
+
+    ''' <summary>
+    ''' Appends the report heading's placeholder/value pairs (company, GSTIN, title, period, address)
+    ''' to DataArr; an empty PrdStr gives the financial year.
+    ''' </summary>
+    Public Sub SetReportHead(ByRef DataArr As ArrayList, ByVal xRepTitle As String, Optional ByVal PrnAddress As Boolean = False, Optional ByVal PrdStr As String = "")
+        DataArr.Add(New Object() {"?compname?", CompArr(CNAME)})
+        DataArr.Add(New Object() {"?gstno?", CompArr(CGSTNO)})
+        DataArr.Add(New Object() {"?reptitle?", xRepTitle})
+        DataArr.Add(New Object() {"?period?", IIf(PrdStr = "", "FY " & CurrYear & " - " & (CurrYear + 1), PrdStr)})
+        DataArr.Add(New Object() {"?fulladdress?", CompArr(CADD1) & " " & CompArr(CADD2) & "<br>" & CompArr(CCITY) & ":" & CompArr(CPIN) & " " & IIf(CompArr(CPHONE) <> "", "Phone : " & CompArr(CPHONE) & IIf(CompArr(CFAX) <> "", " Fax :" & CompArr(CFAX), ""), "")})
+    End Sub
+
 
 End Class
 End Namespace

@@ -7,7 +7,7 @@ Namespace ValriLio
 Partial Public Class GPurcSale
     Inherits System.Windows.Forms.Form
 
-    Public ReadOnly OPTCREDITNOTE, OPTDEBITNOTE As Object
+    Public ReadOnly OPTCREDITNOTE As Integer = 4, OPTDEBITNOTE As Integer = 3
 
     ''' <summary>
     ''' Cancels the highlighted invoice only after two confirmations, each defaulting to No.

@@ -3,7 +3,7 @@ Partial Public Class GPurcSale
     Inherits System.Windows.Forms.Form
 
     Dim PrintWithrate As Boolean
-    Public ReadOnly NOCLR, PARTCLR, FULLYCLR
+    Public ReadOnly NOCLR As Integer = 1, PARTCLR As Integer = 2, FULLYCLR As Integer = 3
 #Region "Knock Off Code"
     Private IPcmdstr As String
     Private IPAIDTabID As Integer

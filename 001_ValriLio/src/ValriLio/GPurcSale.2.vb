@@ -11,7 +11,7 @@ Partial Public Class GPurcSale
     ''' first key match wins, and within a key the first panel match wins. Reordering branches
     ''' changes which action a key fires.
     ''' </summary>
-    Private Sub GPurcSale_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GPurcSale_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         With Me
             ' Swallows Alt while the header remark box has focus, but does not return, so the key
             ' tests below still run.

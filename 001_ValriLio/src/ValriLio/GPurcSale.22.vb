@@ -182,7 +182,7 @@ Partial Public Class GPurcSale
         TxtGRemarkE.Focus()
     End Sub
 
-    Private Sub btnSwitch_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnSwitch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSwitch.Click
         If DgGoodsDet.Focused = True Then
             Try
                 ' If anything in this choice throws, focus falls back to the save button.

@@ -238,7 +238,7 @@ Partial Public Class GPurcSale
         ' Setting this lets later party text changes refill the list.
         IsFillGrid = True
         If PartyHelpID > 0 Then
-            DgPartyMast.DgRowFocus(DgPartyMast.Columns(DgPName.Name).Index, DgPartyMast.Columns(DgPSrNo.Name).Index, PartyHelpID)
+            DgRowFocus(DgPartyMast, DgPartyMast.Columns(DgPName.Name).Index, DgPartyMast.Columns(DgPSrNo.Name).Index, PartyHelpID)
         ElseIf DgPartyMast.RowCount > 0 Then
             DgPartyMast.Item(DgPName.Name, 0).Selected = True
         End If
@@ -296,7 +296,7 @@ Partial Public Class GPurcSale
         ' Focus returns to the batch chosen before, if there is one; otherwise the first row is
         ' selected.
         If BatchId > 0 Then
-            DgBatch.DgRowFocus(DgBatch.Columns(DgHBBALNO.Name).Index, DgBatch.Columns(DgHBsrno.Name).Index, BatchId)
+            DgRowFocus(DgBatch, DgBatch.Columns(DgHBBALNO.Name).Index, DgBatch.Columns(DgHBsrno.Name).Index, BatchId)
         ElseIf DgBatch.RowCount > 0 Then
             DgBatch.Item(DgHBBALNO.Name, 0).Selected = True
         End If

@@ -12,7 +12,7 @@ Partial Public Class GPurcSale
     ''' blocks override visibility set by earlier ones, so the order of the blocks decides what is
     ''' finally shown.
     ''' </summary>
-    Private Sub GPurcSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GPurcSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         chkDBManual.Visible = False
 

@@ -24,10 +24,10 @@ Partial Public Class GPurcSale
     Private cmdstr As String
     Public OptionFlag As Integer 'which command button is pressed
     Public JobExpFlag As Boolean
-    Public ReadOnly OPTPURCHASE, OPTSALES
+    Public ReadOnly OPTPURCHASE As Integer = 1, OPTSALES As Integer = 2
 
     Public AnalysisFlag As Integer
-    Public ReadOnly A_AMTPAYREC, A_AMTPAYRECDUE
+    Public ReadOnly A_AMTPAYREC As Integer = 1, A_AMTPAYRECDUE As Integer = 2
 
     'for quick party
     Private xGridRowCnt As Integer
@@ -267,7 +267,7 @@ Partial Public Class GPurcSale
                                         If Not DtUptoIntDate.IsBlankDate("", False) Then
                                             xDays = MyGetDayDiff(rsGrid!Due, DtUptoIntDate.SetDateInSaveFormat, True)
                                         Else
-                                            xDays = myGTOOL.GstTool.MyGetDayDiff(rsGrid!Due, DateTodayStr, True)
+                                            xDays = GstTool.MyGetDayDiff(rsGrid!Due, DateTodayStr, True)
                                         End If
                                         If xDays > 0 Then
                                             ADD_IT = True
@@ -281,7 +281,7 @@ Partial Public Class GPurcSale
                                         If Not DtUptoIntDate.IsBlankDate("", False) Then
                                             xDays = MyGetDayDiff(rsGrid!Due, DtUptoIntDate.SetDateInSaveFormat, True)
                                         Else
-                                            xDays = myGTOOL.GstTool.MyGetDayDiff(rsGrid!Due, DateTodayStr, True)
+                                            xDays = GstTool.MyGetDayDiff(rsGrid!Due, DateTodayStr, True)
                                         End If
                                         If xDays > 0 Then
                                             ADD_IT = False

@@ -308,7 +308,7 @@ Partial Public Class GPurcSale
                         RDR(LCRACC) = PartyID
                         RDR(LREMARK) = TxtREMARK1.Text.Trim
                         RDR(LLINK) = NCASHACID
-                        PostToLedg(RDR, , L_CASH)
+                        PostToLedg(RDR, False, L_CASH)
                         If GSetupArr(GNOTCASHICLR) = "Y" Then
                             'ADDED ON 4/10/2024
                             DBQuery(structY.Con, "UPDATE GSALE SET [STATUS] = " & FULLYCLR & ",[CLRAMT] = " & TxtAMOUNT.Value & ", [PENDAMT] = 0,[STATUSSTR]='F' WHERE [SRNO] = " & PSTabID, , True)
@@ -341,7 +341,7 @@ Partial Public Class GPurcSale
                         RDR(LCRACC) = PURCHACID
                         RDR(LREMARK) = TxtREMARK1.Text.Trim
                         RDR(LLINK) = NCASHACID
-                        PostToLedg(RDR, , L_CASH)
+                        PostToLedg(RDR, False, L_CASH)
                         If GSetupArr(GNOTCASHICLR) = "Y" Then
                             'ADDED ON 4/10/2024
                             DBQuery(structY.Con, "UPDATE GPURCH SET [STATUS] = " & FULLYCLR & ",[CLRAMT] = " & TxtAMOUNT.Value & ", [PENDAMT] = 0,[STATUSSTR]='F' WHERE [SRNO] = " & PSTabID, , True)
@@ -373,7 +373,7 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = PartyID
                                 RDR(LCRACC) = TDSACID
                                 RDR(LAMNT) = TxtTDS.Value
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                             End If
                         ElseIf CboCategory.SelectedIndex = 3 Or CboCategory.SelectedIndex = 4 Then
                             If TxtTDS.Value > 0 And TDSACID > 0 Then
@@ -382,7 +382,7 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = TDSACID
                                 RDR(LCRACC) = PartyID
                                 RDR(LAMNT) = TxtTDS.Value
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                             End If
                             'ADDED ON 7/3/2024
                             If txtTCS.Value > 0 And TCSACID > 0 And CboCategory.SelectedIndex = 4 Then
@@ -391,7 +391,7 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = PartyID
                                 RDR(LCRACC) = TCSACID
                                 RDR(LAMNT) = txtTCS.Value
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                             End If
                             'ADDED UPTO 7/3/2024
                         End If
@@ -409,7 +409,7 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = TDSACID
                                 RDR(LCRACC) = PartyID
                                 RDR(LAMNT) = TxtTDS.Value
-                                PostToLedg(RDR, , L_GPURCHASE)
+                                PostToLedg(RDR, False, L_GPURCHASE)
                             End If
                         ElseIf CboCategory.SelectedIndex = 3 Or CboCategory.SelectedIndex = 4 Then
                             If TxtTDS.Value > 0 And TDSACID > 0 Then
@@ -418,7 +418,7 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = PartyID
                                 RDR(LCRACC) = TDSACID
                                 RDR(LAMNT) = TxtTDS.Value
-                                PostToLedg(RDR, , L_GPURCHASE)
+                                PostToLedg(RDR, False, L_GPURCHASE)
                                 'ADDED ON 12/2/2024
                                 If GetValue(structY.Con, "SELECT AUTOTDSAT FROM BALANCE WHERE SRNO = " & PartyID) = "PE" Then
                                     Dim TDSSECT As String = CboTDSSect.Text
@@ -444,7 +444,7 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = TCSACID
                                 RDR(LCRACC) = PartyID
                                 RDR(LAMNT) = txtTCS.Value
-                                PostToLedg(RDR, , L_GPURCHASE)
+                                PostToLedg(RDR, False, L_GPURCHASE)
                             End If
                             'ADDED UPTO 7/3/2024
                         End If
@@ -460,7 +460,7 @@ Partial Public Class GPurcSale
                             RDR(LDBACC) = PartyID
                             RDR(LCRACC) = TradAccId
                             RDR(LAMNT) = TxtAMOUNT.Value
-                            PostToLedg(RDR, , L_GSALE)
+                            PostToLedg(RDR, False, L_GSALE)
                         Else
                             Dim TOTOCH As Double = 0
                             'ADDED ON 26/8/2020
@@ -487,29 +487,29 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = PartyID
                                 RDR(LCRACC) = TradAccId
                                 RDR(LAMNT) = TxtAmtAftDisc.Value + TOTOCH + (NOICLAIML12 + NOSCLAIML14 + NOCCLAIML13 + NOCSCLAIML15)
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                                 If CboBTYPE.SelectedIndex = 2 Then
                                     If TxtIGST.Value - NOICLAIML12 > 0 Then
                                         RDR(LCRACC) = OUTPUTIGSTAC
                                         RDR(LAMNT) = TxtIGST.Value - NOICLAIML12
-                                        PostToLedg(RDR, , L_GSALE)
+                                        PostToLedg(RDR, False, L_GSALE)
                                     End If
                                 Else
                                     If TxtSGST.Value - NOSCLAIML14 > 0 Then
                                         RDR(LCRACC) = OUTPUTSGSTAC
                                         RDR(LAMNT) = TxtSGST.Value - NOSCLAIML14
-                                        PostToLedg(RDR, , L_GSALE)
+                                        PostToLedg(RDR, False, L_GSALE)
                                     End If
                                     If TxtCGST.Value - NOCCLAIML13 > 0 Then
                                         RDR(LCRACC) = OUTPUTCGSTAC
                                         RDR(LAMNT) = TxtCGST.Value - NOCCLAIML13
-                                        PostToLedg(RDR, , L_GSALE)
+                                        PostToLedg(RDR, False, L_GSALE)
                                     End If
                                 End If
                                 If TxtRCESS.Value - NOCSCLAIML15 > 0 Then
                                     RDR(LCRACC) = OUTPUTCESSAC
                                     RDR(LAMNT) = TxtRCESS.Value - NOCSCLAIML15
-                                    PostToLedg(RDR, , L_GSALE)
+                                    PostToLedg(RDR, False, L_GSALE)
                                 End If
                             Else 'ADDED ON 10/11/2022 MOVED FROM ABOVE ON 27/11/2024 IN OPTSALES OPTDEBITNOTE
                                 PostEntToBal(PartyID, DEBIT, ADDITION, TxtAMOUNT.Value)
@@ -524,29 +524,29 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = PartyID
                                 RDR(LCRACC) = TradAccId
                                 RDR(LAMNT) = TxtAmtAftDisc.Value + TOTOCH
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                                 If CboBTYPE.SelectedIndex = 2 Then
                                     If TxtIGST.Value > 0 Then
                                         RDR(LCRACC) = OUTPUTIGSTAC
                                         RDR(LAMNT) = TxtIGST.Value
-                                        PostToLedg(RDR, , L_GSALE)
+                                        PostToLedg(RDR, False, L_GSALE)
                                     End If
                                 Else
                                     If TxtSGST.Value > 0 Then
                                         RDR(LCRACC) = OUTPUTSGSTAC
                                         RDR(LAMNT) = TxtSGST.Value
-                                        PostToLedg(RDR, , L_GSALE)
+                                        PostToLedg(RDR, False, L_GSALE)
                                     End If
                                     If TxtCGST.Value > 0 Then
                                         RDR(LCRACC) = OUTPUTCGSTAC
                                         RDR(LAMNT) = TxtCGST.Value
-                                        PostToLedg(RDR, , L_GSALE)
+                                        PostToLedg(RDR, False, L_GSALE)
                                     End If
                                 End If
                                 If TxtRCESS.Value > 0 Then
                                     RDR(LCRACC) = OUTPUTCESSAC
                                     RDR(LAMNT) = TxtRCESS.Value
-                                    PostToLedg(RDR, , L_GSALE)
+                                    PostToLedg(RDR, False, L_GSALE)
                                 End If
                             End If
                             If ALTYPE1 > 0 And TxtALAmt1.Value <> 0 Then
@@ -560,7 +560,7 @@ Partial Public Class GPurcSale
                                     RDR(LCRACC) = PartyID
                                 End If
                                 RDR(LAMNT) = ALAMT1SV
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                             End If
                             If ALTYPE2 > 0 And TxtALAmt2.Value <> 0 Then
                                 If TxtALAmt2.Value > 0 Then
@@ -573,7 +573,7 @@ Partial Public Class GPurcSale
                                     RDR(LCRACC) = PartyID
                                 End If
                                 RDR(LAMNT) = ALAMT2SV
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                             End If
                             If ALTYPE3 > 0 And TxtALAmt3.Value <> 0 Then
                                 If TxtALAmt3.Value > 0 Then
@@ -586,7 +586,7 @@ Partial Public Class GPurcSale
                                     RDR(LCRACC) = PartyID
                                 End If
                                 RDR(LAMNT) = ALAMT3SV
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                             End If
                             If ALTYPE4 > 0 And TxtALAmt4.Value <> 0 Then
                                 If TxtALAmt4.Value > 0 Then
@@ -599,7 +599,7 @@ Partial Public Class GPurcSale
                                     RDR(LCRACC) = PartyID
                                 End If
                                 RDR(LAMNT) = ALAMT4SV
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                             End If
                             If ALTYPE5 > 0 And TxtALAmt5.Value <> 0 Then
                                 If TxtALAmt5.Value > 0 Then
@@ -612,7 +612,7 @@ Partial Public Class GPurcSale
                                     RDR(LCRACC) = PartyID
                                 End If
                                 RDR(LAMNT) = ALAMT5SV
-                                PostToLedg(RDR, , L_GSALE)
+                                PostToLedg(RDR, False, L_GSALE)
                             End If
                         End If
                     Case OPTPURCHASE, OPTCREDITNOTE
@@ -630,29 +630,29 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = TradAccId
                                 RDR(LCRACC) = PartyID
                                 RDR(LAMNT) = TxtAmtAftDisc.Value + TxtRNDOFF.Value
-                                PostToLedg(RDR, , L_GPURCHASE)
+                                PostToLedg(RDR, False, L_GPURCHASE)
                                 If CboBTYPE.SelectedIndex = 2 Then
                                     If TxtIGST.Value > 0 Then
                                         RDR(LAMNT) = TxtIGST.Value
                                         RDR(LCRACC) = RC_OUTPUTIGSTAC
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                 Else
                                     If TxtSGST.Value > 0 Then
                                         RDR(LAMNT) = TxtSGST.Value
                                         RDR(LCRACC) = RC_OUTPUTSGSTAC
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                     If TxtCGST.Value > 0 Then
                                         RDR(LAMNT) = TxtCGST.Value
                                         RDR(LCRACC) = RC_OUTPUTCGSTAC
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                 End If
                                 If TxtRCESS.Value > 0 Then
                                     RDR(LAMNT) = TxtRCESS.Value
                                     RDR(LCRACC) = RC_OUTPUTCESSAC
-                                    PostToLedg(RDR, , L_GPURCHASE)
+                                    PostToLedg(RDR, False, L_GPURCHASE)
                                 End If
                             Else
                                 PostEntToBal(TradAccId, DEBIT, ADDITION, TxtAMOUNT.Value)
@@ -660,7 +660,7 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = TradAccId
                                 RDR(LCRACC) = PartyID
                                 RDR(LAMNT) = TxtAMOUNT.Value
-                                PostToLedg(RDR, , L_GPURCHASE)
+                                PostToLedg(RDR, False, L_GPURCHASE)
                             End If
                         Else
                             If OptionFlag = OPTPURCHASE And CboCategory.SelectedIndex = 1 Then 'CHANGED ON 23/6/2023 'PURCHASE OF FIXED ASSET
@@ -680,33 +680,33 @@ Partial Public Class GPurcSale
                                 RDR(LDBACC) = TradAccId
                                 RDR(LCRACC) = PartyID
                                 RDR(LAMNT) = TxtAmtAftDisc.Value
-                                PostToLedg(RDR, , L_GPURCHASE)
+                                PostToLedg(RDR, False, L_GPURCHASE)
                                 If CboBTYPE.SelectedIndex = 2 Then 'IGST TRANSACTION
                                     If TxtIGST.Value > 0 Then
                                         RDR(LAMNT) = TxtIGST.Value
                                         RDR(LDBACC) = INPUTIGSTAC
                                         RDR(LCRACC) = RC_OUTPUTIGSTAC
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                 Else
                                     If TxtSGST.Value > 0 Then
                                         RDR(LAMNT) = TxtSGST.Value
                                         RDR(LDBACC) = INPUTSGSTAC
                                         RDR(LCRACC) = RC_OUTPUTSGSTAC
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                     If TxtCGST.Value > 0 Then
                                         RDR(LAMNT) = TxtCGST.Value
                                         RDR(LDBACC) = INPUTCGSTAC
                                         RDR(LCRACC) = RC_OUTPUTCGSTAC
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                 End If
                                 If TxtRCESS.Value > 0 Then
                                     RDR(LAMNT) = TxtRCESS.Value
                                     RDR(LDBACC) = INPUTCESSAC
                                     RDR(LCRACC) = RC_OUTPUTCESSAC
-                                    PostToLedg(RDR, , L_GPURCHASE)
+                                    PostToLedg(RDR, False, L_GPURCHASE)
                                 End If
                             Else 'CHANGED ON 23/6/2023
                                 'CHANGED ON 4/10/2024 TO PASS AL1,AL2,AL3,AL4 ENTRIES
@@ -732,29 +732,29 @@ Partial Public Class GPurcSale
                                 RDR(LCRACC) = PartyID
                                 RDR(LDBACC) = TradAccId
                                 RDR(LAMNT) = TxtAmtAftDisc.Value + TOTOCH + (NOICLAIML12 + NOSCLAIML14 + NOCCLAIML13 + NOCSCLAIML15)
-                                PostToLedg(RDR, , L_GPURCHASE)
+                                PostToLedg(RDR, False, L_GPURCHASE)
                                 If CboBTYPE.SelectedIndex = 2 Then 'IGST TRANSACTION
                                     If TxtIGST.Value - NOICLAIML12 > 0 Then
                                         RDR(LDBACC) = INPUTIGSTAC
                                         RDR(LAMNT) = TxtIGST.Value - NOICLAIML12
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                 Else
                                     If TxtSGST.Value - NOSCLAIML14 > 0 Then
                                         RDR(LDBACC) = INPUTSGSTAC
                                         RDR(LAMNT) = TxtSGST.Value - NOSCLAIML14
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                     If TxtCGST.Value - NOCCLAIML13 > 0 Then
                                         RDR(LDBACC) = INPUTCGSTAC
                                         RDR(LAMNT) = TxtCGST.Value - NOCCLAIML13
-                                        PostToLedg(RDR, , L_GPURCHASE)
+                                        PostToLedg(RDR, False, L_GPURCHASE)
                                     End If
                                 End If
                                 If TxtRCESS.Value - NOCSCLAIML15 > 0 Then
                                     RDR(LDBACC) = INPUTCESSAC
                                     RDR(LAMNT) = TxtRCESS.Value - NOCSCLAIML15
-                                    PostToLedg(RDR, , L_GPURCHASE)
+                                    PostToLedg(RDR, False, L_GPURCHASE)
                                 End If
                                 If ALTYPE1 > 0 Then
                                     If TxtALAmt1.Value > 0 Then
@@ -767,7 +767,7 @@ Partial Public Class GPurcSale
                                         RDR(LCRACC) = ALTYPE1
                                     End If
                                     RDR(LAMNT) = ALAMT1SV
-                                    PostToLedg(RDR, , L_GPURCHASE)
+                                    PostToLedg(RDR, False, L_GPURCHASE)
                                 End If
                                 If ALTYPE2 > 0 Then
                                     If TxtALAmt2.Value > 0 Then
@@ -780,7 +780,7 @@ Partial Public Class GPurcSale
                                         RDR(LCRACC) = ALTYPE2
                                     End If
                                     RDR(LAMNT) = ALAMT2SV
-                                    PostToLedg(RDR, , L_GPURCHASE)
+                                    PostToLedg(RDR, False, L_GPURCHASE)
                                 End If
                                 If ALTYPE3 > 0 Then
                                     If TxtALAmt3.Value > 0 Then
@@ -793,7 +793,7 @@ Partial Public Class GPurcSale
                                         RDR(LCRACC) = ALTYPE3
                                     End If
                                     RDR(LAMNT) = ALAMT3SV
-                                    PostToLedg(RDR, , L_GPURCHASE)
+                                    PostToLedg(RDR, False, L_GPURCHASE)
                                 End If
                                 If ALTYPE4 > 0 Then
                                     If TxtALAmt4.Value > 0 Then
@@ -806,7 +806,7 @@ Partial Public Class GPurcSale
                                         RDR(LCRACC) = ALTYPE4
                                     End If
                                     RDR(LAMNT) = ALAMT4SV
-                                    PostToLedg(RDR, , L_GPURCHASE)
+                                    PostToLedg(RDR, False, L_GPURCHASE)
                                 End If
                                 If ALTYPE5 > 0 Then
                                     If TxtALAmt5.Value > 0 Then
@@ -819,7 +819,7 @@ Partial Public Class GPurcSale
                                         RDR(LCRACC) = ALTYPE5
                                     End If
                                     RDR(LAMNT) = ALAMT5SV
-                                    PostToLedg(RDR, , L_GPURCHASE)
+                                    PostToLedg(RDR, False, L_GPURCHASE)
                                 End If
                             End If
                         End If
@@ -829,14 +829,14 @@ Partial Public Class GPurcSale
                         PostEntToBal(AgentID, CREDIT, ADDITION, TxtAComm.Value)
                         PostEntToBal(AGCOMMAC, DEBIT, ADDITION, TxtAComm.Value)
                         RDR(LDBACC) = AGCOMMAC : RDR(LCRACC) = AgentID : RDR(LAMNT) = TxtAComm.Value : RDR(LREMARK) = TxtAComm.Value
-                        PostToLedg(RDR, , IIf(OptionFlag = OPTPURCHASE Or OptionFlag = OPTCREDITNOTE, L_GPURCHASE, L_GSALE))
+                        PostToLedg(RDR, False, IIf(OptionFlag = OPTPURCHASE Or OptionFlag = OPTCREDITNOTE, L_GPURCHASE, L_GSALE))
                     End If
                 ElseIf (OptionFlag = OPTCREDITNOTE And RdSaleInv.Checked) Or (OptionFlag = OPTDEBITNOTE And (RdPurcInv.Checked Or RdExpenditure.Checked)) Then
                     If TxtAComm.Value > 0 And AGCOMMAC > 0 And AgentID > 0 Then 'CHECK
                         PostEntToBal(AGCOMMAC, CREDIT, ADDITION, TxtAComm.Value)
                         PostEntToBal(AgentID, DEBIT, ADDITION, TxtAComm.Value)
                         RDR(LDBACC) = AgentID : RDR(LCRACC) = AGCOMMAC : RDR(LAMNT) = TxtAComm.Value : RDR(LREMARK) = TxtAComm.Value
-                        PostToLedg(RDR, , IIf(OptionFlag = OPTPURCHASE Or OptionFlag = OPTCREDITNOTE, L_GPURCHASE, L_GSALE))
+                        PostToLedg(RDR, False, IIf(OptionFlag = OPTPURCHASE Or OptionFlag = OPTCREDITNOTE, L_GPURCHASE, L_GSALE))
                     End If
                 End If
                 'ADDING OF GOODS

@@ -108,7 +108,7 @@ Partial Public Class GPurcSale
         End If
     End Sub
 
-    Private Sub GPurcSale_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GPurcSale_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' This runs before every early exit, so the connection opened in SetEntry is released
             ' on each close path.

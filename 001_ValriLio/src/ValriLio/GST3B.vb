@@ -17,6 +17,65 @@ Partial Public Class GST3B
     Dim CrSalesArr As Double()
     Dim RCPurchArr As Double()
     Dim RCCrPurchArr As Double()
+    Dim IStateValArr(5) As String
+
+    Private Sub GST3B_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ReDim OUTZeroRatedArr(5), OUTNilExmtRatedArr(5), OUTOtherArr(5), OUTNonGSTArr(5), INRevChrArr(5)
+        ReDim SalesArr(5), DbSalesArr(5), CrSalesArr(5), RCPurchArr(5), RCCrPurchArr(5)
+        ReDim ITCImportGds(4), ITCImportSer(4), ITCRevCharge(4), ITCFromISD(4), ITCOther(4), ITCIneligible(4)
+        ReDim TotNilGSTArr(2), TotNonGSTArr(2)
+        MDISAcc.tStripNeMo.Text = LblTitle.Text
+        If CboMonth.SelectedIndex < 0 Then CboMonth.SelectedIndex = 0
+    End Sub
+
+    Private Sub GST3B_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        MDISAcc.ToolStrip2.Visible = True
+        MDISAcc.GRETURNToolstrip.ShowDropDown()
+        MDISAcc.GST3BToolStripMenuItem.Select()
+    End Sub
+
+    Private Sub GST3B_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then e.Handled = True : Me.Close()
+    End Sub
+
+    Private Sub BtnExcel_Click(sender As Object, e As EventArgs) Handles BtnExcel.Click
+        GST3B_Return()
+    End Sub
+
+    Private Sub BtnNExcel_Click(sender As Object, e As EventArgs) Handles BtnNExcel.Click
+        GST3B_NReturn()
+    End Sub
+
+    Private Sub BtnGovt_Click(sender As Object, e As EventArgs) Handles BtnGovt.Click
+        GST3B_GovtReturn()
+    End Sub
+
+    Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles BtnPrint.Click
+        PrintGST3B()
+    End Sub
+
+    Private Sub btn_exit_Click(sender As Object, e As EventArgs) Handles btn_exit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' True when month number xMon (1-12) is the chosen month (CboMonth 0-11 = April..March) or
+    ''' lies in the chosen quarter (12-15 = April-June .. January-March).
+    ''' </summary>
+    Private Function CheckMonth(ByVal xMon As Integer) As Boolean
+        If CboMonth.SelectedIndex < 12 Then Return xMon = CboMonth.SelectedIndex + IIf(CboMonth.SelectedIndex > 8, -8, 4)
+        Dim xFirst As Integer = (CboMonth.SelectedIndex - 12) * 3 + 4
+        If xFirst > 12 Then xFirst -= 12
+        Return xMon >= xFirst And xMon <= xFirst + 2
+    End Function
+
+    ''' <summary>
+    ''' Taxable value of the bill on structY.Dr, with its taxed charges (GSTStatement's rule).
+    ''' </summary>
+    Private Function GetAddLessTaxable() As Double
+        Return GSTStatement.GetAddLessTaxable(structY.Dr)
+    End Function
+
 
     Private Sub CalInwardArr(Optional xAdLs As Integer = 1)
         Dim xAddLess As Double = GetAddLessTaxable()

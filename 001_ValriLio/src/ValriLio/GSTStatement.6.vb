@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Imports mySWTOOL
 Namespace ValriLio
 Partial Module GSTStatement
-    Private Function GetAddLessTaxable(sDr As OleDbDataReader) As Double
+    Friend Function GetAddLessTaxable(sDr As OleDbDataReader) As Double
         Dim Adlamt As Double = 0
         Try
             Adlamt = sDr.Item("AMTAFTDISC")

@@ -4,7 +4,7 @@ Namespace ValriLio
 Partial Public Class JVBook
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnDirectCP2NY_Click(sender As Object, e As EventArgs)
+    Private Sub btnDirectCP2NY_Click(sender As Object, e As EventArgs) Handles btnDirectCP2NY.Click
         Try
             Dim SDATE As String
             Dim NDJVNO As Integer
@@ -158,13 +158,13 @@ Partial Public Class JVBook
                                     ' all ledger entries from one voucher group under it.
                                     dic(LLINK) = JVBookID
 
-                                    NPostToLedg(dic, False, L_JOUR, dbconn)
+                                    PostToLedgCon(dic, False, L_JOUR, structC.Con, dbconn)
 
                                     ' In this branch balances move by each line's amount, and the
                                     ' header amount is never posted. That keeps the total from
                                     ' being counted twice.
-                                    NPostEntToBal(JVDPARTY, DEBIT, ADDITION, jvdr("Amount"), dbconn)
-                                    NPostEntToBal(JVCPARTY, CREDIT, ADDITION, jvdr("Amount"), dbconn)
+                                    PostEntToBalCon(JVDPARTY, DEBIT, ADDITION, jvdr("Amount"), dbconn)
+                                    PostEntToBalCon(JVCPARTY, CREDIT, ADDITION, jvdr("Amount"), dbconn)
 
                                 End While
 
@@ -173,8 +173,8 @@ Partial Public Class JVBook
                             Else
                                 ' With no detail lines, the header amount is posted once to each
                                 ' side, to the balances and to the ledger.
-                                NPostEntToBal(DPARTY, DEBIT, ADDITION, structY.Dr("AMOUNT"), dbconn)
-                                NPostEntToBal(CPARTY, CREDIT, ADDITION, structY.Dr("AMOUNT"), dbconn)
+                                PostEntToBalCon(DPARTY, DEBIT, ADDITION, structY.Dr("AMOUNT"), dbconn)
+                                PostEntToBalCon(CPARTY, CREDIT, ADDITION, structY.Dr("AMOUNT"), dbconn)
 
                                 dic = New Object(9) {}
                                 dic(LDATE) = SDATE
@@ -186,7 +186,7 @@ Partial Public Class JVBook
                                 dic(LREMARK) = structY.Dr("REMARK")
                                 dic(LLINK) = JVBookID
 
-                                NPostToLedg(dic, False, L_JOUR, dbconn)
+                                PostToLedgCon(dic, False, L_JOUR, structC.Con, dbconn)
 
                             End If
 

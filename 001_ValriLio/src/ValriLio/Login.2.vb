@@ -241,7 +241,7 @@ Partial Public Class Login
 
         CheckDatabase(2)
 
-        If My.Computer.FileSystem.FileExists(DATAPATH & "\MASTERS.mdb") Then
+        If My.Computer.FileSystem.FileExists(DATAPATH & "\MASTERS.MDB") Then
             structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
         Else
             MsgBox("DATA MASTER NOT FOUND !", MsgBoxStyle.Information)

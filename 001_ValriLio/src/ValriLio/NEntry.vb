@@ -1747,5 +1747,12 @@ Partial Public Class NEntry
         Next
         Return Strdata
     End Function
+
+    ''' <summary>
+    ''' X / Exit leave the form; with no registration file Login then ends the program.
+    ''' </summary>
+    Private Sub btn_exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_exit.Click, btnCross.Click
+        Me.Close()
+    End Sub
 End Class
 End Namespace

@@ -302,7 +302,7 @@ Partial Public Class OpBalance
         FillGrid(True)
     End Sub
 
-    Private Sub btnGST_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnGST_Click(sender As System.Object, e As System.EventArgs) Handles btnGST.Click
         Dim RemoteFilePath As String = "\\fileserver.example\bbbb\suggestions\temp\GUPLOAD\" & CurrYear
         ' This follows the same two-year pattern, keyed on GSRNO into GUPDT and GUPDTP.
         SetDownloadFlag(structY.Con, "Balance", "GSRNO", "GUPDT", RemoteFilePath)
@@ -311,7 +311,7 @@ Partial Public Class OpBalance
         FillGrid(True)
     End Sub
 
-    Private Sub btnACC_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnACC_Click(sender As System.Object, e As System.EventArgs) Handles btnACC.Click
         Dim RemoteFilePath As String = "\\fileserver.example\bbbb\suggestions\temp\AUPLOAD\" & CurrYear
         ' This follows the same two-year pattern, keyed on ASRNO into AUPDT and AUPDTP.
         SetDownloadFlag(structY.Con, "Balance", "ASRNO", "AUPDT", RemoteFilePath)

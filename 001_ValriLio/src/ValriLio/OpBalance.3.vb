@@ -12,7 +12,7 @@ Partial Public Class OpBalance
     ''' Index 0 leaves the filter empty, meaning no filter on EUPDT. Each filter string starts with
     ''' a space so that it can be joined to the others.
     ''' </summary>
-    Private Sub CboE_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CboE_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboE.SelectedIndexChanged
         cEtaxStr = ""
         If CboE.SelectedIndex = 1 Then
             cEtaxStr = " EUPDT='Y'"
@@ -39,7 +39,7 @@ Partial Public Class OpBalance
         If cmdstr <> "" Or Tool.RetQueryStr <> "" Then FillGrid(False)
     End Sub
 
-    Private Sub cboG_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboG_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboG.SelectedIndexChanged
         cEgstStr = ""
         If cboG.SelectedIndex = 1 Then
             cEgstStr = " GUPDT='Y'"
@@ -61,7 +61,7 @@ Partial Public Class OpBalance
         If cmdstr <> "" Or Tool.RetQueryStr <> "" Then FillGrid(False)
     End Sub
 
-    Private Sub cboA_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboA_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboA.SelectedIndexChanged
         cEaccStr = ""
         If cboA.SelectedIndex = 1 Then
             cEaccStr = " AUPDT='Y'"
@@ -83,7 +83,7 @@ Partial Public Class OpBalance
         If cmdstr <> "" Or Tool.RetQueryStr <> "" Then FillGrid(False)
     End Sub
 
-    Private Sub btnCSV_Click(sender As Object, e As EventArgs)
+    Private Sub btnCSV_Click(sender As Object, e As EventArgs) Handles btnCSV.Click
         Dim fPath As String
         ' With CurrYear 2024 the path ends in "_2024" followed by "24", giving
         ' "…_<CompanyID>_202424".
@@ -99,7 +99,7 @@ Partial Public Class OpBalance
         ProgressBar1.Visible = False
     End Sub
 
-    Private Sub cboAP_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboAP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboAP.SelectedIndexChanged
         cEaccPStr = ""
         If cboA.SelectedIndex = 1 Then
             cEaccPStr = " AUPDTP='Y'"
@@ -113,7 +113,7 @@ Partial Public Class OpBalance
         If cmdstr <> "" Or Tool.RetQueryStr <> "" Then FillGrid(False)
     End Sub
 
-    Private Sub cboGP_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboGP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboGP.SelectedIndexChanged
         cEgstPStr = ""
         If cboG.SelectedIndex = 1 Then
             cEgstPStr = " GUPDTP='Y'"
@@ -127,7 +127,7 @@ Partial Public Class OpBalance
         If cmdstr <> "" Or Tool.RetQueryStr <> "" Then FillGrid(False)
     End Sub
 
-    Private Sub cboEP_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboEP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboEP.SelectedIndexChanged
         cEtaxPStr = ""
         If CboE.SelectedIndex = 1 Then
             cEtaxPStr = " EUPDTP='Y'"
@@ -141,7 +141,7 @@ Partial Public Class OpBalance
         If cmdstr <> "" Or Tool.RetQueryStr <> "" Then FillGrid(False)
     End Sub
 
-    Private Sub btnAreaOK_Click(sender As Object, e As EventArgs)
+    Private Sub btnAreaOK_Click(sender As Object, e As EventArgs) Handles btnAreaOK.Click
         cAreaStr = ""
         ' Index 0 means any area, index 1 means a blank area, and higher indexes match the
         ' selected text.
@@ -155,7 +155,7 @@ Partial Public Class OpBalance
         If cmdstr <> "" Or Tool.RetQueryStr <> "" Then FillGrid(False)
     End Sub
 
-    Private Sub btnCityOk_Click(sender As Object, e As EventArgs)
+    Private Sub btnCityOk_Click(sender As Object, e As EventArgs) Handles btnCityOk.Click
         cCityStr = ""
         If cboCity.SelectedIndex > 1 Then
             cCityStr = " PCITY='" & Replace(cboCity.Text, "'", "''") & "'"
@@ -167,7 +167,7 @@ Partial Public Class OpBalance
         If cmdstr <> "" Or Tool.RetQueryStr <> "" Then FillGrid(False)
     End Sub
 
-    Private Sub btnRefreshList_Click(sender As Object, e As EventArgs)
+    Private Sub btnRefreshList_Click(sender As Object, e As EventArgs) Handles btnRefreshList.Click
         ' Opening balances are refreshed from the party master before the grid is fully rebuilt.
         RefreshPartyMasterinOPBal(ProgressBar1)
         FillGrid(True)

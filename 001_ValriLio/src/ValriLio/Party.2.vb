@@ -221,7 +221,7 @@ Partial Public Class Party
             Dim Defcolumn As Integer() = New Integer() {100, 10}
             ' Outside the common master, the copy-from list leaves out personal-group companies
             ' and the current company itself.
-            FillMultiList(structM.Con, "SELECT NAME,SRNO FROM COMPANY" & IIf(OptionFlag = COMMONMASTER, "", " WHERE  NGRPTYPE<> " & [ENum].COMPGRPTYPE.PERSONAL & " AND SRNO <> " & CompanyID) & " ORDER BY NAME", CboCmpList, Defcolumn, False)
+            FillMultiList(structM.Con, "SELECT NAME,SRNO FROM COMPANY" & IIf(OptionFlag = COMMONMASTER, "", " WHERE  NGRPTYPE<> " & eGrpTyp.Group & " AND SRNO <> " & CompanyID) & " ORDER BY NAME", CboCmpList, Defcolumn, False)
             FillMultiList(structM.Con, "SELECT NAME,SRNO FROM COMPANY ORDER BY NAME", ComboBox1, Defcolumn, False)
             ' Without AllowFlag, print, label and remark buttons are hidden.
             If AllowFlag = False Then BtnPrnt.Visible = False : BtnLabel.Visible = False : BtnRem.Visible = False
@@ -255,7 +255,7 @@ Partial Public Class Party
         Catch
         End Try
         Try
-            pnlGARROLIN1.Visible = (IsGARROLINFlag Or IsGARROLINAccountant) : pnlGARROLIN2.Visible = (IsGARROLINFlag Or IsVelvetiaCall)
+            pnlESPL1.Visible = (IsGARROLINFlag Or IsGARROLINAccountant) : pnlESPL2.Visible = (IsGARROLINFlag Or IsVelvetiaCall)
             btnActPnl.Visible = (IsGARROLINFlag Or IsVelvetiaCall) : btnEQ.Visible = IsGARROLINFlag : btnAQ.Visible = IsGARROLINFlag
             btnGQ.Visible = IsGARROLINFlag : btnAllQClr.Visible = IsGARROLINFlag : lblCnt.Visible = IsGARROLINFlag
             btnUAcc21.Visible = (IsGARROLINFlag Or IsVelvetiaCall) : btnUGST21.Visible = (IsGARROLINFlag Or IsVelvetiaCall) : btnUAcc22.Visible = (IsGARROLINFlag Or IsVelvetiaCall) : btnUGST22.Visible = (IsGARROLINFlag Or IsVelvetiaCall)

@@ -54,14 +54,12 @@ Partial Public Class Party
     ''' </summary>
     Public OptionFlag As Integer
     ''' <summary>
-    ''' ReadOnly fields can be assigned only in a declaration or in a constructor of this class.
-    ''' None of these three has an initializer, so any read before a constructor sets it sees
-    ''' Nothing. As Object, any member access on them is late-bound only where Option Strict allows
-    ''' it, and this file has it On.
+    ''' The three modes of the form: the common master accounts, the company's accounts, and the
+    ''' opening-balance entry.
     ''' </summary>
-    Public ReadOnly COMMONMASTER As Object
-    Public ReadOnly TRANSACTION As Object
-    Public ReadOnly OBALANCEENTRY As Object
+    Public ReadOnly COMMONMASTER As Object = 1
+    Public ReadOnly TRANSACTION As Object = 2
+    Public ReadOnly OBALANCEENTRY As Object = 3
     Private StructCopyP As Tool.MyDatabase
     ''' <summary>
     ''' Class-level String fields start as Nothing, not "". VB's = operator treats Nothing as equal

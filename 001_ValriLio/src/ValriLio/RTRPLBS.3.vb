@@ -2,7 +2,7 @@ Namespace ValriLio
 Partial Public Class RTRPLBS
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly DBBAL, CRBAL, CLBAL, SUBARR, TYPE, CODE, SRNO
+    Private ReadOnly DBBAL = 0, CRBAL = 1, CLBAL = 2, SUBARR = 3, TYPE = 4, CODE = 5, SRNO = 6
 
     ''' <summary>
     ''' Appends one padded text line per shown entry of TArr to MxArr, recursing into sub-arrays. Lv

@@ -43,9 +43,9 @@ Partial Public Class RTRPLBS
     Public Flag As Integer
 
     Private ReportFlag As Integer
-    Public ReadOnly TRADING
-    Public ReadOnly PROLOSS
-    Public ReadOnly BLSHEET
+    Public ReadOnly TRADING = 1
+    Public ReadOnly PROLOSS = 2
+    Public ReadOnly BLSHEET = 3
 
     Private GridView As Boolean
     Private Tar As [Object]
@@ -150,7 +150,7 @@ Partial Public Class RTRPLBS
         Try
             ' GridView is False for printing and True for screen display.
             GridView = False
-            ViewReport(PRN_ANNUALSTATE, Me)
+            ViewReport(PRN_ANNUALSTATE, Me, True, False, False)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try

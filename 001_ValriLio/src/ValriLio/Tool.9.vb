@@ -125,7 +125,7 @@ Partial Module Tool
         ' Any today outside calendar year CurrYear, including January to March of the same
         ' financial year, sets DateToday to the year's last day.
         If xToday.Year <> CurrYear Then
-            DateToday = CDate("03/31/" & (CurrYear + 1))
+            DateToday = NdDate
         Else
             xToday = Now
             DateToday = xToday.Date

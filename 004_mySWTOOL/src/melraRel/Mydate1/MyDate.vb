@@ -150,7 +150,8 @@ Namespace melraRel.Mydate1
         ''' SetDate makes start and end the same day, so the calendar never holds a range.
         ''' </summary>
         Private Sub cal_DateChanged(ByVal sender As Object, ByVal e As DateRangeEventArgs) Handles cal.DateChanged
-            cal.SetDate(cal.SelectionStart)
+            ' Mono raises DateChanged again for an unchanged date, so a single day is left as it is.
+            If cal.SelectionEnd <> cal.SelectionStart Then cal.SetDate(cal.SelectionStart)
         End Sub
 
         Public Property CalOnUp() As Boolean

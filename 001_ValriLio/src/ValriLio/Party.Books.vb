@@ -1,0 +1,451 @@
+Imports System.Data.OleDb
+
+Namespace ValriLio
+Partial Public Class Party
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Party_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LedgerAcc_Load(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the accounts of cmdstr (or of the query the user built) in DgLedger, each column
+    ''' from the field it is bound to.
+    ''' </summary>
+    Private Sub FillGrid()
+        Try
+            Dim xCmd As New OleDbCommand(IIf(RetQueryStr = "", cmdstr, RetQueryStr), StructParty.Con)
+            Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+            DgLedger.Rows.Clear()
+            While xDr.Read
+                DgLedger.Rows.Add(1)
+                UpdtDgRow(DgLedger.RowCount - 1, xDr)
+            End While
+            DisposeCmd(xCmd, xDr, Nothing)
+            xGridRowCnt = DgLedger.RowCount
+            DisableCtrl()
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes one grid row from pDr. Without pDr the row of PartyID is read again, appended
+    ''' after a new save and refreshed in place after a change.
+    ''' </summary>
+    Private Sub UpdtDgRow(ByVal i As Integer, ByVal pDr As OleDbDataReader)
+        Dim xCmd As OleDbCommand = Nothing
+        Try
+            If IsNothing(pDr) Then
+                If ModifyFlag Then
+                    i = DgLedger.CurrentRow.Index
+                Else
+                    DgLedger.Rows.Add(1)
+                    i = DgLedger.RowCount - 1
+                End If
+                xCmd = New OleDbCommand("SELECT * FROM Party WHERE SRNO = ?", StructParty.Con)
+                xCmd.Parameters.AddWithValue("?", PartyID)
+                pDr = xCmd.ExecuteReader
+                pDr.Read()
+                If Not pDr.HasRows Then DisposeCmd(xCmd, pDr, Nothing) : Exit Sub
+            End If
+            For Each xCol As DataGridViewColumn In DgLedger.Columns
+                If xCol.DataPropertyName <> "" Then
+                    Try
+                        Dim xVal = pDr(xCol.DataPropertyName)
+                        DgLedger.Rows(i).Cells(xCol.Index).Value = IIf(IsDBNull(xVal), Nothing, xVal)
+                    Catch
+                    End Try
+                End If
+            Next
+        Catch
+        End Try
+        If Not IsNothing(xCmd) Then
+            DisposeCmd(xCmd, pDr, Nothing)
+            DgLedger.CurrentCell = DgLedger.Rows(i).Cells(DgNAME.Name)
+            DisableCtrl()
+        End If
+    End Sub
+
+    Private Sub DisableCtrl()
+        Dim xHas As Boolean = DgLedger.RowCount > 0
+        BtnMod.Enabled = xHas : BtnRem.Enabled = xHas : BtnPrnt.Enabled = xHas
+        If xHas And rowid < DgLedger.RowCount Then DgLedger.CurrentCell = DgLedger.Rows(rowid).Cells(DgNAME.Name)
+    End Sub
+
+    Private Sub BTNNEW_Click(sender As Object, e As EventArgs) Handles BtnNew.Click
+        Try
+            If LAddParty = False Then MsgBox("You can not add detail !", MsgBoxStyle.Information) : Exit Sub
+            LblNewMod.Text = "NEW"
+            ClearText(Me, pnlEntry)
+            ModifyFlag = False : PartyID = 0 : GgroupId = 0
+            OldAccNAME = "" : OldPType = "" : OldGSTNo = ""
+            If PartyTypeID > 0 Then CboPType.SelectedIndex = PartyTypeID - 1
+            CboBType.SelectedIndex = 0 : TxtOPBAL.Text = "0"
+            cboCountry.Text = "India"
+            DgBankAcc.Rows.Clear()
+            If Not IsNothing(DgLedger.CurrentCell) Then rowid = DgLedger.CurrentCell.RowIndex
+            Pnlgrid.Visible = False : btnULed1.Visible = False
+            pnlEntry.Visible = True : PnlMain.Visible = True : pnlDetail.Visible = False
+            BtnBack.Visible = True : Btnsave.Visible = True
+            TxtAccNAME.Focus()
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        End Try
+    End Sub
+
+    Private Sub btnMod_Click(sender As Object, e As EventArgs) Handles BtnMod.Click
+        If IsNothing(DgLedger.CurrentRow) Then Exit Sub
+        If LModParty = False Then MsgBox("You can not modify detail !", MsgBoxStyle.Information) : Exit Sub
+        LblNewMod.Text = "MODIFY"
+        ModifyFlag = True
+        rowid = DgLedger.CurrentRow.Index
+        Pnlgrid.Visible = False : btnULed1.Visible = False
+        pnlEntry.Visible = True : PnlMain.Visible = True : pnlDetail.Visible = False
+        ShowRecord(Nothing)
+        BtnBack.Visible = True : Btnsave.Visible = True
+        TxtAccNAME.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' An account with entries in the year, or with an opening balance, is not removed.
+    ''' </summary>
+    Private Sub btnRem_Click(sender As Object, e As EventArgs) Handles BtnRem.Click
+        Try
+            If IsNothing(DgLedger.CurrentRow) Then Exit Sub
+            If LDelParty = False Then MsgBox("You can not remove detail !", MsgBoxStyle.Information) : Exit Sub
+            PartyID = DgLedger.CurrentRow.Cells(DgSRNO.Name).Value
+            If OptionFlag <> COMMONMASTER Then
+                If Val(GetValueP(structY.Con, "SELECT COUNT(*) FROM LEDGER WHERE DBACC = ?", PartyID)) > 0 _
+                    Or Val(GetValueP(structY.Con, "SELECT OPBAL FROM BALANCE WHERE SRNO = ?", PartyID)) <> 0 Then
+                    MsgBox("TRANSACTIONS ARE AVAILABLE IN THIS ACCOUNT ! YOU CAN NOT REMOVE IT !", MsgBoxStyle.Information)
+                    DgLedger.Focus() : Exit Sub
+                End If
+            End If
+            If MsgBox("Do you Really Wish to Remove this Account ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Delete Confirmation") = MsgBoxResult.Yes Then
+                DBQueryP(StructParty.Con, "DELETE FROM Party WHERE SRNO = ?", PartyID)
+                If OptionFlag <> COMMONMASTER Then DBQueryP(structY.Con, "DELETE FROM Balance WHERE SRNO = ?", PartyID)
+                rowid = DgLedger.CurrentRow.Index
+                DgLedger.Rows.RemoveAt(rowid)
+                If rowid >= DgLedger.RowCount Then rowid = DgLedger.RowCount - 1
+                If rowid < 0 Then rowid = 0
+                DisableCtrl()
+            End If
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        End Try
+        DgLedger.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the account on screen to PARTY of xPartyCon (a new row when xPartyId is 0) and its
+    ''' year row to BALANCE of xYearCon, and returns its SRNO.
+    ''' </summary>
+    Private Function SavePartyRecord(ByVal xPartyCon As OleDbConnection, ByVal xYearCon As OleDbConnection, ByVal xPartyId As Integer) As Integer
+        If xPartyId <= 0 Then
+            xPartyId = GetNextId(xPartyCon, "Party", -1)
+            DBQuery(xPartyCon, "INSERT INTO PARTY (SRNO) VALUES (" & xPartyId & ")", True, True, " SRNO=" & xPartyId)
+        End If
+        Dim xType As Integer = CboPType.SelectedIndex + 1
+        Dim xDbSide As Integer = Val(TxtDbSch.HelpValues(2) & ""), xCrSide As Integer = Val(TxtCrSch.HelpValues(2) & "")
+        Dim xBankDet As String = ""
+        For Each xRow As DataGridViewRow In DgBankAcc.Rows
+            If xRow.IsNewRow Then Continue For
+            xBankDet &= IIf(xBankDet = "", "", "^") & "~" & xRow.Cells("DgBBanknm").Value & "~" & xRow.Cells("DgBBranch").Value & "~" & xRow.Cells("DGBIFSC").Value & "~" & xRow.Cells("DgBAcNo").Value & "~" & xRow.Cells("DgBAcType").Value
+        Next
+        DBQueryP(xPartyCon, "UPDATE PARTY SET NAME = ?, [TYPE] = ?, PTYPE = ?, DBSIDE = ?, CRSIDE = ?, DBGROUP = ?, CRGROUP = ?, CHNO = ?, PERSON = ?, BUILDNO = ?, ADD1 = ?, ADD2 = ?, AREA = ?, CITY = ?, PIN = ?, STDCODE = ?, PHONE = ?, FAX = ?, TELEX = ?, PAGER = ?, EMAIL = ? WHERE SRNO = ?",
+                 TxtAccNAME.Text.Trim, xType, CboPType.Text, xDbSide, xCrSide, TxtDbSch.Text, TxtCrSch.Text, TxtCHNO.Text.Trim, TxtPERSON.Text, txtbuildno.Text, TxtADD1.Text, TxtADD2.Text, TxtAREA.Text, cbocity.Text, TxtPIN.Text, txtstdcd.Text, TxtPHONE.Text, TxtFAX.Text, TxtTELEX.Text, TxtPAGER.Text, TxtEMAIL.Text, xPartyId)
+        DBQueryP(xPartyCon, "UPDATE PARTY SET PANO = ?, TAN = ?, STDT = ?, STNO = ?, CSTDT = ?, CSTNO = ?, REGKEY = ?, ACTKEY = ?, REMARK = ?, ISCLOSE = ?, CLOSEYR = ?, STATE = ?, CUSTID = ?, GSTNO = ?, GREGID = ?, GREGTYPE = ?, COUNTRY = ?, viewcs = ?, BIFSCD = ?, BRANCH = ?, BANKDET = ?, CHQTMPL = ?, UDYMREGNO = ? WHERE SRNO = ?",
+                 txtPAN.Text.Trim, TxtTAN.Text.Trim, DtSTDT.SetDateInSaveFormat, TxtSTNO.Text, DtCSTDT.SetDateInSaveFormat, TxtCSTNO.Text, TxtREGKEY.Text, TxtACTKEY.Text, TxtREMARK.Text, IIf(cboIsClose.SelectedIndex = 1, "Y", "N"), txtCloseYr.Text, CboState.Text, TxtCustID.Text, TxtGSTIN.Text.Trim, Math.Max(CboGRegType.SelectedIndex, 0), CboGRegType.Text, cboCountry.Text, IIf(ChkViewCS.Checked, "Y", "N"), txtIFSC.Text.Trim, TxtBranch.Text, xBankDet, CboChqTemplete.Text, TxtUdymRegNo.Text.Trim, xPartyId)
+        Try
+            DBQueryP(xPartyCon, "UPDATE PARTY SET AGENT = ?, COMMRT = ?, DUEDAY = ?, DISCRATE = ?, TRANSDET = ?, EXTYPE = ?, CVLIMIT = ?, DTGST = ?, DTGSTCL = ?, SHORTNM = ?, PGROUP = ?, PGROUPID = ?, NTVIEWSINV = ?, BLOASST = ?, DEPRATE = ? WHERE SRNO = ?",
+                     Val(TxtAgentNm.HelpValues(TxtAgentNm.DbFieldNames.Length - 1) & ""), Val(TxtCOMMRT.Text), Val(TxtDueDay.Text), Val(txtDiscount.Text), TxtTranDet.Text, Math.Max(cboExType.SelectedIndex, 0), Val(TxtCVLimit.Text), DtGST.SetDateInSaveFormat, DtGSTClose.SetDateInSaveFormat, txtShortNm.Text, TxtPGroup.Text, GgroupId, IIf(ChkNtViewSInv.Checked, "Y", "N"), Math.Max(cboBloAss.SelectedIndex, 0), Val(cboRat.Text), xPartyId)
+            If OptionFlag <> COMMONMASTER Then
+                DBQueryP(xPartyCon, "UPDATE PARTY SET TTYPE = ?, STDS = ?, TMON = ?, TSSECT = ?, OTDS = ?, TRATE = ?, TSECT = ?, OTDSAC = ? WHERE SRNO = ?",
+                         IIf(ChkTDS.Checked, 1, 0), IIf(ChkSTDS.Checked, 1, 0), Val(TxtMonTDS.Text), Val(TxtSSect.HelpValues(TxtSSect.DbFieldNames.Length - 1) & ""), IIf(ChkOTDS.Checked, 1, 0), Val(TxtTdsRate.Text), Val(TxtOSect.HelpValues(TxtOSect.DbFieldNames.Length - 1) & ""), Val(txtOTDSAc.HelpValues(txtOTDSAc.DbFieldNames.Length - 1) & ""), xPartyId)
+            End If
+            If CurrYear >= 2023 Then
+                DBQueryP(xPartyCon, "UPDATE PARTY SET SBUILDNO = ?, SBUILDNM = ?, SROAD = ?, SAREA = ?, SCITY = ?, SPIN = ?, SSTATE = ?, SGSTNO = ? WHERE SRNO = ?",
+                         txtSbuildno.Text, TxtSADD1.Text, TxtSADD2.Text, TxtSAREA.Text, cboScity.Text, TxtSPIN.Text, CboSState.Text, TxtSGSTIN.Text, xPartyId)
+            End If
+        Catch
+        End Try
+        If OptionFlag = COMMONMASTER Then DBQueryP(xPartyCon, "UPDATE PARTY SET FLAG = ? WHERE SRNO = ?", SchFormat.Frmid, xPartyId)
+        UpdtDBNullField(xPartyCon, "PARTY", " SRNO=" & xPartyId)
+        If Not IsNothing(xYearCon) AndAlso OptionFlag <> COMMONMASTER Then
+            If Val(GetValueP(xYearCon, "SELECT COUNT(*) FROM BALANCE WHERE SRNO = ?", xPartyId)) = 0 Then
+                DBQuery(xYearCon, "INSERT INTO Balance (SRNO) VALUES (" & xPartyId & ")", True, True, " SRNO=" & xPartyId)
+            End If
+            Dim xOpBal As Double = Math.Abs(Val(TxtOPBAL.Text)) * IIf(CboBType.SelectedIndex = 1, -1, 1)
+            DBQueryP(xYearCon, "UPDATE BALANCE SET [TYPE] = ?, PARTYNM = ?, PARTYPTY = ?, PAREA = ?, PCITY = ?, DBNAME = ?, CRNAME = ?, DBID = ?, CRID = ?, GSTNO = ?, GREGTYPE = ?, GREGID = ?, viewcs = ? WHERE SRNO = ?",
+                     xType, TxtAccNAME.Text.Trim, CboPType.Text, TxtAREA.Text, cbocity.Text, TxtDbSch.Text, TxtCrSch.Text, xDbSide, xCrSide, TxtGSTIN.Text.Trim, CboGRegType.Text, Math.Max(CboGRegType.SelectedIndex, 0), IIf(ChkViewCS.Checked, "Y", "N"), xPartyId)
+            If Not LockOpBalance Then
+                DBQueryP(xYearCon, "UPDATE BALANCE SET OPBAL = ?, OPDATE = ?, AUTOTDSAT = ? WHERE SRNO = ?",
+                         xOpBal, DtDate.SetDateInSaveFormat, IIf(RdTdsChqPay.Checked, "CP", IIf(RdTdsPurcExp.Checked, "PE", "")), xPartyId)
+            End If
+            UpdtDBNullField(xYearCon, "BALANCE", " SRNO=" & xPartyId)
+        End If
+        Return xPartyId
+    End Function
+
+    ''' <summary>
+    ''' Copies the schedule (ACCOUNT row) chosen by xCondStr from xSrcCon to xDestCon under the
+    ''' next SRNO there, and returns that SRNO.
+    ''' </summary>
+    Private Function InsertSchedule(ByVal xSrcCon As OleDbConnection, ByVal xDestCon As OleDbConnection, ByVal xCondStr As String) As Integer
+        Dim xId As Integer = 0
+        Dim xCmd As New OleDbCommand("SELECT * FROM ACCOUNT" & xCondStr, xSrcCon)
+        Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+        xDr.Read()
+        If xDr.HasRows Then
+            xId = Val(GetValueP(xDestCon, "SELECT SRNO FROM ACCOUNT WHERE NAME = ?", xDr("NAME").ToString))
+            If xId = 0 Then
+                xId = GetNextId(xDestCon, "ACCOUNT", -1)
+                DBQuery(xDestCon, "INSERT INTO ACCOUNT (SRNO) VALUES (" & xId & ")", True, True, " SRNO=" & xId)
+                For i As Integer = 0 To xDr.FieldCount - 1
+                    If UCase(xDr.GetName(i)) <> "SRNO" And Not IsDBNull(xDr(i)) Then
+                        DBQueryP(xDestCon, "UPDATE ACCOUNT SET [" & xDr.GetName(i) & "] = ? WHERE SRNO = ?", xDr(i), xId)
+                    End If
+                Next
+            End If
+        End If
+        DisposeCmd(xCmd, xDr, Nothing)
+        Return xId
+    End Function
+
+    ''' <summary>
+    ''' One bank account of PARTY.BANKDET: "~name~branch~IFSC~account no.~account type", so the
+    ''' parts stand at 1 to 5.
+    ''' </summary>
+    Private Function GetPartyBankdet(ByVal xStr As String) As String()
+        Dim xArr() As String = Split(xStr & "~~~~~~", "~")
+        Return xArr
+    End Function
+
+    Private Sub TxtGSTIN_Leave(sender As Object, e As EventArgs) Handles TxtGSTIN.Leave
+        TxtGSTIN.Text = UCase(TxtGSTIN.Text.Trim)
+        ' The 3rd to 12th characters of a GSTIN are the PAN, the first two the state code.
+        If TxtGSTIN.Text.Length = 15 Then
+            If txtPAN.Text.Trim = "" Then txtPAN.Text = Mid(TxtGSTIN.Text, 3, 10)
+            If CboState.Text.Trim = "" Then
+                For Each xItem In CboState.Items
+                    If xItem.ToString.StartsWith(Mid(TxtGSTIN.Text, 1, 2)) Then CboState.Text = xItem.ToString : Exit For
+                Next
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lists only the accounts whose debit and credit schedules are the same or missing;
+    ''' pressed again it lists all.
+    ''' </summary>
+    Private Sub btnVerifyGroup_Click(sender As Object, e As EventArgs) Handles btnVerifyGroup.Click
+        If btnVerifyGroup.Text = "Show All" Then
+            btnVerifyGroup.Text = "VERIFY SCHEDULE" : RetQueryStr = ""
+        Else
+            btnVerifyGroup.Text = "Show All"
+            RetQueryStr = "SELECT " & SetQryFld4Grid(DgLedger) & " FROM Party WHERE DBSIDE = CRSIDE OR DBSIDE = 0 OR CRSIDE = 0 ORDER BY Name"
+        End If
+        FillGrid()
+    End Sub
+
+    Private Sub BtnShipDet_Click(sender As Object, e As EventArgs) Handles BtnShipDet.Click
+        PnlShipDet.Visible = True : PnlShipDet.BringToFront() : TxtSADD1.Focus()
+    End Sub
+
+    Private Sub BtnShipBack_Click(sender As Object, e As EventArgs) Handles BtnShipBack.Click
+        PnlShipDet.Visible = False : TxtAccNAME.Focus()
+    End Sub
+
+    Private Sub BtnEAdet_Click(sender As Object, e As EventArgs) Handles BtnEAdet.Click
+        PnlEADet.Visible = True : PnlEADet.BringToFront()
+    End Sub
+
+    Private Sub BtnEADetBack_Click(sender As Object, e As EventArgs) Handles BtnEADetBack.Click
+        PnlEADet.Visible = False
+    End Sub
+
+    Private Sub BtnEGdet_Click(sender As Object, e As EventArgs) Handles BtnEGdet.Click
+        PnlEGDet.Visible = True : PnlEGDet.BringToFront()
+    End Sub
+
+    Private Sub BtnEGDetBack_Click(sender As Object, e As EventArgs) Handles BtnEGDetBack.Click
+        PnlEGDet.Visible = False
+    End Sub
+
+    Private Sub btnMoreInfo_Click(sender As Object, e As EventArgs) Handles btnMoreInfo.Click
+        PnlMain.Visible = False : pnlDetail.Visible = True : pnlDetail.BringToFront()
+    End Sub
+
+    Private Sub BtnDetBack_Click(sender As Object, e As EventArgs) Handles BtnDetBack.Click
+        pnlDetail.Visible = False : PnlMain.Visible = True : TxtAccNAME.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the copy panel: accounts of another company (or of the common master) to copy in.
+    ''' </summary>
+    Private Sub BtnCopy_Click(sender As Object, e As EventArgs) Handles BtnCopy.Click
+        PnlCopyAcc.Visible = True : PnlCopyAcc.BringToFront()
+        Pnlgrid.Visible = False
+        If RdMast.Checked Then RdMast_CheckedChanged(sender, e) Else RdCmp.Checked = True : RdCmp_CheckedChanged(sender, e)
+    End Sub
+
+    Private Sub BtnCopyBack_Click(sender As Object, e As EventArgs) Handles BtnCopyBack.Click, BtnCopyBackM.Click
+        PnlCopyAcc.Visible = False
+        Pnlgrid.Visible = True
+        DgLedger.Focus()
+    End Sub
+
+    Private Sub RdCmp_CheckedChanged(sender As Object, e As EventArgs) Handles RdCmp.CheckedChanged
+        If Not RdCmp.Checked Then Exit Sub
+        CboCmpList.Enabled = True
+        If CboCmpList.SelectedIndex < 0 And CboCmpList.Items.Count > 0 Then CboCmpList.SelectedIndex = 0
+        FillCopyGrid()
+    End Sub
+
+    Private Sub RdMast_CheckedChanged(sender As Object, e As EventArgs) Handles RdMast.CheckedChanged
+        If Not RdMast.Checked Then Exit Sub
+        CboCmpList.Enabled = False
+        FillCopyGrid()
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged, CboCmpList.SelectedIndexChanged
+        If PnlCopyAcc.Visible Then FillCopyGrid()
+    End Sub
+
+    ''' <summary>
+    ''' The accounts to copy: those of the company chosen in CboCmpList (its number stands after
+    ''' column 100 of the item), or of MASTERS.MDB.
+    ''' </summary>
+    Private Sub FillCopyGrid()
+        Try
+            If Not IsNothing(StructCopyP.Con) AndAlso Not StructCopyP.Con Is structM.Con AndAlso Not StructCopyP.Con Is StructParty.Con Then StructCopyP.Con.Close()
+            StructCopyP = New Tool.MyDatabase
+            If RdMast.Checked Then
+                StructCopyP.Con = structM.Con
+            Else
+                Dim xCmpId As Integer = Val(Mid(CboCmpList.Text, 101))
+                If xCmpId <= 0 Then Exit Sub
+                StructCopyP.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\" & xCmpId & "\ACCDATA.MDB;Jet OLEDB:Database Password=" & MstrPswd & ";")
+            End If
+            DgCopy.Rows.Clear()
+            Dim xCmd As New OleDbCommand("SELECT * FROM PARTY ORDER BY NAME", StructCopyP.Con)
+            Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+            While xDr.Read
+                Dim i As Integer = DgCopy.Rows.Add()
+                For Each xCol As DataGridViewColumn In DgCopy.Columns
+                    If xCol.DataPropertyName <> "" Then
+                        Try : DgCopy.Rows(i).Cells(xCol.Index).Value = IIf(IsDBNull(xDr(xCol.DataPropertyName)), Nothing, xDr(xCol.DataPropertyName)) : Catch : End Try
+                    End If
+                Next
+                DgCopy.Rows(i).Cells("dgCMARK").Value = False
+            End While
+            DisposeCmd(xCmd, xDr, Nothing)
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        End Try
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
+        For Each xRow As DataGridViewRow In DgCopy.Rows
+            If xRow.Visible Then xRow.Cells("dgCMARK").Value = CheckBox1.Checked
+        Next
+    End Sub
+
+    Private Sub txtCSearch_TextChanged(sender As Object, e As EventArgs) Handles txtCSearch.TextChanged
+        For Each xRow As DataGridViewRow In DgCopy.Rows
+            If UCase(xRow.Cells(1).Value & "").Contains(UCase(txtCSearch.Text.Trim)) Then
+                DgCopy.CurrentCell = xRow.Cells(1) : Exit For
+            End If
+        Next
+    End Sub
+
+    Private Sub txtCSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCSearch.KeyDown
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down Then DgCopy.Focus()
+    End Sub
+
+    Private Sub DgCopy_KeyDown(sender As Object, e As KeyEventArgs) Handles DgCopy.KeyDown
+        If e.KeyCode = Keys.Escape Then BtnCopyBack_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Space ticks or clears the current account to copy.
+    ''' </summary>
+    Private Sub DgCopy_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DgCopy.KeyPress
+        If e.KeyChar = " "c And Not IsNothing(DgCopy.CurrentRow) Then
+            DgCopy.CurrentRow.Cells("dgCMARK").Value = Not CBool(DgCopy.CurrentRow.Cells("dgCMARK").Value)
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub DgLedger_KeyDown(sender As Object, e As KeyEventArgs) Handles DgLedger.KeyDown
+        If e.KeyCode = Keys.Enter And BtnMod.Enabled Then
+            e.Handled = True : btnMod_Click(sender, e)
+        ElseIf e.KeyCode = Keys.Delete And BtnRem.Enabled Then
+            btnRem_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub Party_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.F2 And Pnlgrid.Visible And BtnNew.Enabled Then
+            BTNNEW_Click(sender, e)
+        ElseIf e.KeyCode = Keys.F3 And Pnlgrid.Visible And BtnMod.Enabled Then
+            btnMod_Click(sender, e)
+        ElseIf e.KeyCode = Keys.F4 And Pnlgrid.Visible And BtnRem.Enabled Then
+            btnRem_Click(sender, e)
+        ElseIf e.KeyCode = Keys.F10 And pnlEntry.Visible Then
+            BTNSAVE_Click(sender, e)
+        ElseIf e.KeyCode = Keys.Escape Then
+            e.Handled = True
+            If pnlEntry.Visible Then BTNBACK_Click(sender, e) Else BTN_EXIT_Click(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Enter moves on to the next field, as on the other entry forms.
+    ''' </summary>
+    Private Sub CboPType_KeyDown(sender As Object, e As KeyEventArgs) Handles CboAcType.KeyDown, CboBType.KeyDown, CboChqTemplete.KeyDown, CboEAIType.KeyDown, CboEGIType.KeyDown, CboGRegType.KeyDown, CboPType.KeyDown, CboSState.KeyDown, CboState.KeyDown,
+        ChkAll.KeyDown, ChkNtViewSInv.KeyDown, ChkOTDS.KeyDown, ChkSTDS.KeyDown, ChkTDS.KeyDown, ChkViewCS.KeyDown, RdTdsChqPay.KeyDown, RdTdsPurcExp.KeyDown, TxtADD1.KeyDown, TxtAREA.KeyDown,
+        TxtGSTIN.KeyDown, TxtPGroup.KeyDown, TxtSADD1.KeyDown, TxtSAREA.KeyDown, TxtSGSTIN.KeyDown, TxtTAN.KeyDown, TxtTranDet.KeyDown, cboBloAss.KeyDown, cboCountry.KeyDown, cboExType.KeyDown,
+        cboIsClose.KeyDown, cboRat.KeyDown, cboScity.KeyDown, cbocity.KeyDown, txtIFSC.KeyDown, txtPAN.KeyDown, txtSuppIFSC.KeyDown
+        ContKyDwn(sender, e.KeyCode)
+    End Sub
+
+    Private Sub CboPType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboPType.SelectedIndexChanged
+        Dim xType As Integer = CboPType.SelectedIndex + 1
+        PnlTDS.Enabled = (xType = T_CUSTOMER Or xType = T_SUPPLIER Or xType = T_EXPENSE Or xType = T_EMPLOYEE)
+        PnlFixAsset.Visible = (xType = T_FIXEDASSET)
+        PnlBankDet.Visible = (xType = T_BANK)
+    End Sub
+
+    Private Sub ChkTDS_CheckedChanged(sender As Object, e As EventArgs) Handles ChkTDS.CheckedChanged, ChkSTDS.CheckedChanged, ChkOTDS.CheckedChanged
+        TxtMonTDS.Enabled = ChkSTDS.Checked : TxtSSect.Enabled = ChkSTDS.Checked
+        TxtTdsRate.Enabled = ChkOTDS.Checked : TxtOSect.Enabled = ChkOTDS.Checked : txtOTDSAc.Enabled = ChkOTDS.Checked
+        PnlTDSEntOpt.Enabled = ChkTDS.Checked
+    End Sub
+
+    Private Sub cboIsClose_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboIsClose.SelectedIndexChanged
+        txtCloseYr.Enabled = (cboIsClose.SelectedIndex = 1)
+        If cboIsClose.SelectedIndex = 1 And Val(txtCloseYr.Text) = 0 Then txtCloseYr.Text = CurrYear
+    End Sub
+
+    Private Sub txtCloseYr_Leave(sender As Object, e As EventArgs) Handles txtCloseYr.Leave
+        txtCloseYr1.Text = Val(txtCloseYr.Text) + 1
+    End Sub
+
+    Private Sub BtnMin_Click(sender As Object, e As EventArgs) Handles BtnMin.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub btnULed1_Click(sender As Object, e As EventArgs) Handles btnULed1.Click
+        If IsNothing(DgLedger.CurrentRow) Then Exit Sub
+        LedgerBook.OptionFlag = LedgerBook.TLEDGERBOOK
+        LedgerBook.Show()
+        LedgerBook.TxtSelAcc.Text = DgLedger.CurrentRow.Cells(DgNAME.Name).Value & ""
+        LedgerBook.SelAcId = DgLedger.CurrentRow.Cells(DgSRNO.Name).Value
+        LedgerBook.SelAcTypeID = DgLedger.CurrentRow.Cells(DgTYPE.Name).Value
+        LedgerBook.BtnProceed_Click(sender, e)
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,2 @@
+' The tests call the import modules, which are Friend.
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("WindowsApplication1.Tests")>
