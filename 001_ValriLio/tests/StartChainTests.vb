@@ -86,11 +86,14 @@ Public Class StartChainTests
         Dim Frm As Company = NewCompany("YEAR OPEN LTD")
         Dim Row As DataGridViewRow = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = "YEAR OPEN LTD")
         Frm.DgCmpList.CurrentCell = Row.Cells(Frm.DgNAME.Name)
+        Dim Said As Integer = Dialogs.Shown.Count
         Frm.BtnProceed.PerformClick()
+        Assert.Equal("", String.Join(" | ", Dialogs.Shown.Skip(Said)))
         Dim Id As Integer = Row.Cells(Frm.DgSRNO.Name).Value
         Assert.Equal(Id, Tool.CompanyID)
         Assert.Equal("YEAR OPEN LTD", Tool.CmpName)
-        Assert.True(File.Exists(Path.Combine(Tool.DATAPATH, Id.ToString, "2024", "ACCYEAR.mdb")), String.Join(" | ", Dialogs.Shown))
+        ' The catalogue names the file ACCYEAR.MDB; the code opens ACCYEAR.mdb (Windows ignores the case).
+        Assert.Contains("ACCYEAR.MDB", Directory.GetFiles(Path.Combine(Tool.DATAPATH, Id.ToString, "2024")).Select(Function(F) Path.GetFileName(F).ToUpper))
         Assert.Equal(ConnectionState.Open, Tool.structY.Con.State)
         Assert.Equal(ConnectionState.Open, Tool.structC.Con.State)
         Assert.True(Global.My.MyProject.Forms.MDISAcc.Visible, String.Join(" | ", Dialogs.Shown))

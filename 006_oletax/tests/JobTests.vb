@@ -2,7 +2,8 @@ Imports oletax
 
 ''' <summary>
 ''' Each job as 001 starts it: oletax.txt names the option and the file, the form imports it into
-''' GSMASTERS.mdb (account mode, assessee 12, AY 2024) and logs it in itLog_2024_12.csv.
+''' GSMASTERS.mdb (account mode, assessee 12, AY 2024; a bulk run into each assessee's own
+''' database) and logs it in itLog_AY_AssId.csv.
 ''' </summary>
 Public Class JobTests
     Implements IDisposable
@@ -77,6 +78,40 @@ Public Class JobTests
         Assert.False(xReader.IsEncrypted)
         Assert.Equal(1, xReader.NumberOfPages)
         Assert.Contains("ITRV,Y,", File.ReadAllText(T.Root & "\ITDATA\12\2024\itLog_2024_12.csv"))
+    End Sub
+
+    <Fact>
+    Public Sub BulkFileRunsEveryAssesseeIntoHisOwnDatabase()
+        ' 001's bulk call: ITO\oletax.exe M 0 "AY" with one record per assessee in UPDTFILE\oletax.txt.
+        Dim xBin As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim xText As String = ""
+        For Each xId As String In {"12", "13"}
+            Directory.CreateDirectory(T.Root & "\DATA\2023\" & xId)
+            File.Copy(T.Root & "\DATA\GSMASTERS.mdb", T.Root & "\DATA\2023\" & xId & "\ASSDATA.mdb")
+            For Each xLine As String In {"1", TestRun.PAN, "pw", xId, TestRun.PAN, "NAME " & xId, "1", TestRun.DOB, "TISDATA", "N", "Y", Data & "\TIS.json", ""}
+                xText &= TestRun.Enc(xLine) & vbCrLf
+            Next
+            xText &= "<end>"
+        Next
+        Directory.CreateDirectory(T.Root & "\UPDTFILE")
+        File.WriteAllText(T.Root & "\UPDTFILE\oletax.txt", xText)
+        File.WriteAllText(xBin & "\SoftPath.Tax", T.Root)
+        File.WriteAllText(xBin & "\itportal.txt", "http://127.0.0.1:9/")
+        Try
+            Dim xInfo As New ProcessStartInfo("mono", """" & Path.Combine(xBin, "oletax.exe") & """ M 0 ""2024""") With {.UseShellExecute = False}
+            xInfo.EnvironmentVariables("LANG") = "en_GB.UTF-8"
+            Using xProc As Process = Process.Start(xInfo)
+                Assert.True(xProc.WaitForExit(60000))
+            End Using
+        Finally
+            File.Delete(xBin & "\SoftPath.Tax")
+            File.Delete(xBin & "\itportal.txt")
+        End Try
+        For Each xId As String In {"12", "13"}
+            Tool.StructY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & T.Root & "\DATA\2023\" & xId & "\ASSDATA.mdb")
+            Assert.Equal("Salary|1", T.Value("SELECT InfCate & '|' & COUNT(*) FROM TISAISMast WHERE OptFlag=7"))
+            Assert.Contains("TISJSON,Y,", File.ReadAllText(T.Root & "\ITDATA\" & xId & "\2024\itLog_2024_" & xId & ".csv"))
+        Next
     End Sub
 
     <Fact>

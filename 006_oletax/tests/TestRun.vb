@@ -5,7 +5,7 @@ Imports oletax
 
 ''' <summary>
 ''' Runs oletax the way 001 starts it, inside the test: the data folder, GSMASTERS.mdb with the
-''' tables the jobs use, oletax.txt in the assessee's update folder, then the form's own Load and
+''' tables of the shipped schema, oletax.txt in the assessee's update folder, then the form's own Load and
 ''' Shown. Message boxes are closed as they open and their titles kept in Messages.
 ''' </summary>
 Public Class TestRun
@@ -18,24 +18,17 @@ Public Class TestRun
         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
         Directory.CreateDirectory(Root & "\DATA")
-        File.WriteAllBytes(Root & "\DATA\GSMASTERS.mdb", {})
+        ' GSMASTERS.MDB as the build ships it in ASUPPORT, from the schema catalogue.
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT", "GSMASTERS.MDB"), Root & "\DATA\GSMASTERS.mdb")
         File.WriteAllText(Root & "\itportal.txt", "http://127.0.0.1:9/")
         Tool.StructYOpenFlag = False
         Tool.StructY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Root & "\DATA\GSMASTERS.mdb")
-        For Each xSql As String In {
-            "CREATE TABLE ATAX(tabid NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,tds16 NUMBER,tds16a NUMBER,tcs27d NUMBER,tottds NUMBER,u1506 NUMBER,u1509 NUMBER,u1512 NUMBER,u1503 NUMBER,u3103 NUMBER,uTotAtx NUMBER,presat NUMBER,SelfInt NUMBER,SelfPenl NUMBER,TDS26QB NUMBER,IsClubbed16 NUMBER,IsClubbed16A NUMBER,IsClubbed27D NUMBER,IsClubbed26QB NUMBER)",
-            "CREATE TABLE TDSDET(tabid NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,type NUMBER,NAME TEXT,addr TEXT,ct TEXT,state TEXT,pcode TEXT,tan TEXT,tcn TEXT,dtpay DATE,a1 NUMBER,a2 NUMBER,a3 NUMBER,a4 NUMBER,a5 NUMBER,eid NUMBER,AdvChqNo TEXT,AdvChqDt DATE,AdvDrwnBnk TEXT,IntOth NUMBER,UTN TEXT,ISBF TEXT,SPAN TEXT,dtpay1 TEXT,AdvChqDt1 TEXT)",
-            "CREATE TABLE TISAISMast(tabid NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,TAFlag NUMBER,OptFlag NUMBER,InfCode TEXT,InfCate TEXT,InfCateCd TEXT,InfSrc TEXT,InfDesc TEXT,ICount NUMBER,ProcVal NUMBER,DeriVal NUMBER,N1 NUMBER,N2 NUMBER,N3 NUMBER,N4 NUMBER,N5 NUMBER,T1 TEXT,T2 TEXT,T3 TEXT,T4 TEXT,T5 TEXT)",
-            "CREATE TABLE TISAISDet(tabid NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,MTabid NUMBER,TAFlag NUMBER,OptFlag NUMBER,PartNM TEXT,InfDesc TEXT,InfSrc TEXT,AmtDesc TEXT,RepVal NUMBER,ProcVal NUMBER,DeriVal NUMBER,N1 NUMBER,N2 NUMBER,N3 NUMBER,N4 NUMBER,N5 NUMBER,T1 TEXT,T2 TEXT,T3 TEXT,T4 TEXT,T5 TEXT,T6 TEXT,T7 TEXT,T8 TEXT,T9 TEXT,T10 TEXT,N6 NUMBER,N7 NUMBER,N8 NUMBER,N9 NUMBER,N10 NUMBER)",
-            "CREATE TABLE RETURNDET(TabId NUMBER PRIMARY KEY,AssId NUMBER,CYEAR NUMBER,FileStatus NUMBER,RetMethod NUMBER,DigSign NUMBER,RetAckNo TEXT,ESubmt NUMBER,ERetDt DATE,ERefNo TEXT,PrevSubDt DATE,PrevRecNo TEXT,RetSubDt DATE,ITRNO TEXT,RetThrough NUMBER,RetThroughT TEXT,RWSTATUS TEXT,ERetDt1 TEXT,PrevSubDt1 TEXT,RetSubDt1 TEXT,ISRETHIST TEXT,ISRHDT TEXT,IS26ASDATA TEXT,IS26ASDT TEXT,IS26AIMP TEXT)",
-            "INSERT INTO RETURNDET(TabId,AssId,CYEAR) VALUES(1,12,2024)"}
-            Tool.DBQuery(Tool.StructY.Con, xSql)
-        Next
+        Tool.DBQuery(Tool.StructY.Con, "INSERT INTO RETURNDET(TabId,AssId,CYEAR) VALUES(1,12,2024)")
         Tool.StructY.CloseConnection(Tool.StructY)
     End Sub
 
     ''' <summary>001's encoding of an oletax.txt line, the inverse of Tool.DeConv2SecText.</summary>
-    Private Shared Function Enc(ByVal s As String) As String
+    Public Shared Function Enc(ByVal s As String) As String
         Dim x As String = ""
         For i As Integer = 0 To s.Length - 1
             x &= Chr(Asc(s(i)) + i + 5)

@@ -108,7 +108,7 @@ Partial Public Class CBook
     End Sub
     Private Sub DGrdLst_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DGrdLst.CellEnter
         ' The query button is off while the dgRCFLAG column is active.
-        If e.ColumnIndex = DGrdLst.Columns("dgRCFLAG").Index Then
+        If e.ColumnIndex = DGrdLst.Columns("DgRCFLAG").Index Then
             BtnQry.Enabled = False
         Else
             BtnQry.Enabled = True

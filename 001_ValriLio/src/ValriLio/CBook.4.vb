@@ -123,7 +123,7 @@ Partial Public Class CBook
 
         ' Colouring, totals and counts all run after this sort and the button refresh, so they see
         ' the final row order.
-        DGrdLst.Sort(DGrdLst.Columns("DgDATE"), System.ComponentModel.ListSortDirection.Ascending)
+        DGrdLst.Sort(DGrdLst.Columns("DgDate"), System.ComponentModel.ListSortDirection.Ascending)
         DisableCtrl()
         If IsGARROLINAccountant Or IsGARROLINAccountant Then Call SetGridColor()
         Dim TotAmt As Double = 0

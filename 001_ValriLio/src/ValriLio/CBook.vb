@@ -255,7 +255,7 @@ Partial Public Class CBook
     ''' start False.
     ''' </summary>
     Public CloseMe As Boolean, QuickEntry As Boolean
-    Public MDICondstr As String
+    Public MDICondstr As String = ""
     ''' <summary>
     ''' These Integer ids start at 0 and keep their value until reassigned. 0 alone cannot tell an
     ''' unset id from a stored one.

@@ -200,7 +200,7 @@ Partial Public Class Company
     ''' companies and groups (COMPANY.NGRPTYPE, eGrpTyp).
     ''' </summary>
     Private Sub RdAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RdAll.CheckedChanged, RdDirCmp.CheckedChanged, RdGroup.CheckedChanged, RdGroupCmp.CheckedChanged, RdDirCmpGrp.CheckedChanged
-        If Not CType(sender, RadioButton).Checked Then Exit Sub
+        If Not CType(sender, RadioButton).Checked Or DgCmpList.ColumnCount = 0 Then Exit Sub
         Dim xWhere As String = ""
         If RdDirCmp.Checked Then xWhere = " WHERE NGRPTYPE = " & eGrpTyp.Direct
         If RdGroup.Checked Then xWhere = " WHERE NGRPTYPE = " & eGrpTyp.Group

@@ -152,7 +152,7 @@ Module ETOLModule
             ' has the helper. Errors from CloseProcess are ignored.
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\oletax.exe") Then
                 Try
-                    Call CloseProcess("oletax")
+                    Call CloseProcessAll("oletax")
                 Catch
                 End Try
                 ' Arguments are mode S, company ID, quoted year and "ACC": company 12 in 2024
@@ -160,7 +160,7 @@ Module ETOLModule
                 Process.Start(Application.StartupPath & "\oletax.exe", "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
             ElseIf My.Computer.FileSystem.FileExists(LanFilePath & "\oletax.exe") Then
                 Try
-                    Call CloseProcess("oletax")
+                    Call CloseProcessAll("oletax")
                 Catch
                 End Try
                 Process.Start(LanFilePath & "\oletax.exe", "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
@@ -231,7 +231,7 @@ Module ETOLModule
             My.Computer.FileSystem.WriteAllText(xTODIR & "\oletax.txt", CurrData, True)
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\ITO\oletax.exe") Then
                 Try
-                    Call CloseProcess("oletax")
+                    Call CloseProcessAll("oletax")
                 Catch
                 End Try
                 ' The bulk helper is in the ITO subfolder and gets mode M, company 0 and the
@@ -239,7 +239,7 @@ Module ETOLModule
                 Process.Start(Application.StartupPath & "\ITO\oletax.exe", "M 0 " & """" & AssYear & """")
             ElseIf My.Computer.FileSystem.FileExists(LanFilePath & "\ITO\oletax.exe") Then
                 Try
-                    Call CloseProcess("oletax")
+                    Call CloseProcessAll("oletax")
                 Catch
                 End Try
                 Process.Start(LanFilePath & "\ITO\oletax.exe", "M 0 " & """" & AssYear & """")
@@ -295,7 +295,7 @@ Module ETOLModule
             End If
         Catch
         Finally
-            MDBTool.DisposeCmd(Cmd, Reader, Nothing)
+            Tool.DisposeCmd(Cmd, Reader, Nothing)
         End Try
 
         If OModalDBOpen Then

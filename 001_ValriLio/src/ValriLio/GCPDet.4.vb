@@ -62,7 +62,7 @@ Partial Public Class GCPDet
     ''' Exit steps back one level at a time: quantity detail, then goods entry, then saving the
     ''' new-layout entry, then the other entry layout, and finally closing the form.
     ''' </summary>
-    Private Sub btn_exit_Click(sender As System.Object, e As System.EventArgs) Handles btn_exit.Click
+    Private Sub btn_exit_Click(sender As System.Object, e As System.EventArgs) Handles btn_exit.Click, BtnExit.Click
         If PnlNEntry.Visible Then
             If PnlQDet.Visible Then
                 BtnQdetBack_Click(sender, e)

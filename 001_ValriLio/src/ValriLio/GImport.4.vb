@@ -15,7 +15,7 @@ Partial Public Class GImport
         Try
             ' Doubles single quotes so a value can sit inside a quoted SQL literal. A Nothing
             ' value becomes an empty string.
-            Dim SqlText As Func(Of Object, String) = Function(v) Replace(v & "", "'", "''")
+            Dim SqlText As Func(Of Object, String) = Function(v) Strings.Replace(v & "", "'", "''")
             ' Val takes only the leading number, so text that is not numeric gives 0. Invariant
             ' culture keeps '.' as the decimal point whatever the Windows locale.
             Dim SqlNum As Func(Of Object, String) = Function(v) Val(v & "").ToString(System.Globalization.CultureInfo.InvariantCulture)

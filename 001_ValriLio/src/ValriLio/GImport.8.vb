@@ -18,7 +18,7 @@ Partial Public Class GImport
             Dim iRecCnt As Integer, itmp(DGrdLst.ColumnCount) As Object
             ' One progress step is taken per grid row, including rows whose import fails, so the
             ' bar always reaches RowCount.
-            PrgBar.ProgressBar1.Maximum = DGrdLst.RowCount : PrgBar.ProgressBar1.Value = 0 : PrgBar.ProgressBar1.Step = 1 : PrgBar.ShowPrgsForm()
+            PrgBar.ProgressBar1.Maximum = DGrdLst.RowCount : PrgBar.ProgressBar1.Value = 0 : PrgBar.ProgressBar1.Step = 1 : PrgBar.ShowPrgsForm("")
             If iOptFlag = "S" Or iOptFlag = "C" Then
                 Dim iFldArr As ArrayList : iFldArr = Nothing
                 ' The map file list is built only while MapFileNmArr is Nothing. Once it is set, a
@@ -228,7 +228,7 @@ Partial Public Class GImport
                         iCESSAMT = Math.Round(iCESSAMT, 2) : iTNET = iTAMT + iCGSTAMT + iSGSTAMT + iIGSTAMT + iCESSAMT
                         ' Whatever CalRndOffVal returns is added to the net and also stored as
                         ' Rndoff. For example, a return of -0.40 on 1180.40 gives AMOUNT 1180.00.
-                        Dim iRndOffVal As Double : iRndOffVal = ConvTextToDecimal(CalRndOffVal(iTNET, 0)) : iTNET = iTNET + iRndOffVal : iTNET = Math.Round(iTNET, 2)
+                        Dim iRndOffVal As Double : iRndOffVal = ConvTextToDecimal(CalRndOffVal(iTNET, 0), 2) : iTNET = iTNET + iRndOffVal : iTNET = Math.Round(iTNET, 2)
                         ' AMOUNT, TAMTTDS and PENDAMT all get the same rounded net, so the whole
                         ' invoice starts out pending.
                         Call DBQuery(structY.Con, "UPDATE " & IIf(iOptFlag = "SI", "GSALE", "GPURCH") & " SET GROSSAMT = " & Math.Round(iB4DISC, 2) & ",DISCAMT = " & Math.Round(iTDISC, 2) & ",AMTAFTDISC = " & Math.Round(iTAMT, 2) & ",CGST = " & Math.Round(iCGSTAMT, 2) & ",SGST = " & _

@@ -57,8 +57,8 @@ Partial Public Class GOpOrder
     ''' ReadOnly lets these be assigned only in their declaration or in a constructor of this class.
     ''' After that the reference cannot change, though the object it points to still can.
     ''' </summary>
-    Public ReadOnly OPTOPSALEORDER As Object
-    Public ReadOnly OPTOPPURCHASEORDER As Object
+    Public ReadOnly OPTOPSALEORDER As Integer = 1
+    Public ReadOnly OPTOPPURCHASEORDER As Integer = 2
     ''' <summary>
     ''' Public, so code outside the form can read or set it. No range is enforced here, and it
     ''' starts at 0.

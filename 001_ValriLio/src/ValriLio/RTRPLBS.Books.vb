@@ -74,26 +74,6 @@ Partial Public Class RTRPLBS
         Return xCol
     End Function
 
-    Private Sub RTRPLBS_Load1(sender As Object, e As EventArgs) Handles MyBase.Load
-        RTRPLBS_Load(sender, e)
-    End Sub
-
-    Private Sub RTRPLBS_KeyDown1(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
-        RTRPLBS_KeyDown(sender, e)
-    End Sub
-
-    Private Sub RTRPLBS_FormClosing1(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        RTRPLBS_FormClosing(sender, e)
-    End Sub
-
-    Private Sub BtnProceed_Click1(sender As Object, e As EventArgs) Handles BtnProceed.Click
-        BtnProceed_Click(sender, e)
-    End Sub
-
-    Private Sub btn_exit_Click1(sender As Object, e As EventArgs) Handles btn_exit.Click
-        btn_exit_Click(sender, e)
-    End Sub
-
     Private Sub chkUptoDate_CheckedChanged(sender As Object, e As EventArgs) Handles chkUptoDate.CheckedChanged
         DtTo.Visible = chkUptoDate.Checked
         If chkUptoDate.Checked And DtTo.IsBlankDate() Then DtTo.Text = "31/03/" & (CurrYear + 1)

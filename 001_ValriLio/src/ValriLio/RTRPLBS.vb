@@ -55,7 +55,7 @@ Partial Public Class RTRPLBS
     ''' When SoftSetup is open, it is re-enabled and the method returns early, so the toolstrip and
     ''' menu selection below are restored only when SoftSetup is not visible.
     ''' </summary>
-    Private Sub RTRPLBS_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub RTRPLBS_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         If SoftSetup.Visible = True Then
             SoftSetup.Enabled = True
@@ -77,7 +77,7 @@ Partial Public Class RTRPLBS
 
     End Sub
 
-    Private Sub RTRPLBS_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub RTRPLBS_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F10 Then
             BtnProceed_Click(sender, e)
         ElseIf e.KeyCode = Keys.F8 Then
@@ -88,7 +88,7 @@ Partial Public Class RTRPLBS
         End If
     End Sub
 
-    Private Sub RTRPLBS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RTRPLBS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The form stays hidden while it is positioned and titled, and is shown again before
             ' the grids are skinned.
@@ -133,7 +133,7 @@ Partial Public Class RTRPLBS
     ''' Each exit steps back one level: from the detail panel to the grid, then from the grid to the
     ''' options panel, and only then closes the form.
     ''' </summary>
-    Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_exit.Click
 
         If PnlDet.Visible = True Then
             BtnDetBack_Click(sender, e)
@@ -157,7 +157,7 @@ Partial Public Class RTRPLBS
     End Sub
 
 
-    Private Sub BtnProceed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnProceed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnProceed.Click
         ' The date is checked only when DtTo is shown and filled in. It must fall between 1 April
         ' of CurrYear and 31 March of the next year.
         If DtTo.Visible Then

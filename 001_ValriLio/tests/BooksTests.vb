@@ -1,0 +1,185 @@
+Imports ValriLio
+
+''' <summary>
+''' The books of a company year, as MDISAcc opens them behind the licence check: ledger accounts
+''' (Party), cash book (CBook), journal vouchers (JVBook), the ledger (LedgerBook) and the balance
+''' sheet (RTRPLBS), each driven through its own buttons on databases CreateDB builds.
+''' </summary>
+Public Class BooksTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private Shared Schedules As New Dictionary(Of String, Integer)
+
+    ''' <summary>
+    ''' A new data folder with company 1, year 2024, its databases open as the program's
+    ''' structM/structC/structY, and the root schedules of the statements in ACCOUNT.
+    ''' </summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Dim Root As String = Path.Combine(Path.GetTempPath(), "ValriLioBooks" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME) VALUES (1,'BOOKS TRADERS')", False)
+        Tool.SetCompArr(1)
+        Dialogs.Watch()
+        Schedules.Clear()
+        For Each Nm As String In {"Asset", "Liabilities", "Trading-Debit", "Trading-Credit", "Expense", "Income"}
+            Schedules(Nm) = Schedules.Count + 1
+            Tool.DBQuery(Tool.structC.Con, "INSERT INTO ACCOUNT (SRNO,NAME,HEAD) VALUES (" & Schedules(Nm) & ",'" & Nm & "',0)", False)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Closes this test's databases and gives the program back the folders and connections it had.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+        Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10)
+    End Sub
+
+    ''' <summary>
+    ''' An account as the program keeps it: its PARTY row and its BALANCE row of the year.
+    ''' </summary>
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String) As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,DBSIDE,CRSIDE) VALUES (" & Id & ",'" & Name & "'," & Type & "," & Schedules(DbSch) & "," & Schedules(CrSch) & ")", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE,DBID,CRID) VALUES (" & Id & ",'" & Name & "'," & Type & "," & Schedules(DbSch) & "," & Schedules(CrSch) & ")", True, True, " SRNO=" & Id)
+        Return Id
+    End Function
+
+    Private Shared Function Bal(ByVal Field As String, ByVal Id As Integer) As Double
+        Return Val(Tool.GetValue(Tool.structY.Con, "SELECT " & Field & " FROM BALANCE WHERE SRNO = " & Id))
+    End Function
+
+    ''' <summary>
+    ''' A journal voucher saved through JVBook's entry panel.
+    ''' </summary>
+    Private Shared Sub PostJV(ByVal Frm As JVBook, ByVal DbId As Integer, ByVal CrId As Integer, ByVal Amount As Double)
+        Frm.BtnNew.PerformClick()
+        Frm.DtDate.Text = "15/06/2024"
+        Frm.TxtDebit.Text = "DR" : Frm.DbAcId = DbId
+        Frm.TxtCredit.Text = "CR" : Frm.CrAcId = CrId
+        Frm.TxtAMOUNT.Text = Amount.ToString
+        Frm.Btnsave.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Party_NewAccountIsSavedToPartyAndBalanceAndListed()
+        Dim Frm As New Party
+        Frm.OptionFlag = Frm.TRANSACTION
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TxtAccNAME.Text = "RENT PAID"
+        Frm.CboPType.SelectedIndex = Transactions.T_EXPENSE - 1
+        Frm.TxtDbSch.SetHelpValue(Schedules("Expense"))
+        Frm.TxtCrSch.SetHelpValue(Schedules("Income"))
+        Frm.TxtOPBAL.Text = "150"
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = 'RENT PAID'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(Schedules("Expense"), CInt(Val(Tool.GetValue(Tool.structC.Con, "SELECT DBSIDE FROM PARTY WHERE SRNO = " & Id))))
+        Assert.Equal("RENT PAID", Tool.GetValue(Tool.structY.Con, "SELECT PARTYNM FROM BALANCE WHERE SRNO = " & Id))
+        Assert.Equal(150.0, Bal("OPBAL", Id))
+        Assert.Contains("RENT PAID", Frm.DgLedger.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(Frm.DgNAME.Name).Value)))
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Party_EmptyNameIsRefusedAndNothingIsSaved()
+        Dim Frm As New Party
+        Frm.OptionFlag = Frm.TRANSACTION
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Dialogs.Shown.Clear()
+        Frm.Btnsave.PerformClick()
+        Application.DoEvents() : Threading.Thread.Sleep(300) : Application.DoEvents()
+        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("ACCOUNT NAME"))
+        Assert.Equal("0", Tool.GetValue(Tool.structC.Con, "SELECT COUNT(*) FROM PARTY"))
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CBook_CashPaymentPostsToBalanceAndLedger()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Dim Frm As New CBook With {.OptionFlag = Transactions.BCHEQUE_CPAID}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TxtCash.SetHelpValue(Cash)
+        Frm.DtDate.Text = "10/05/2024"
+        Dim Row = Frm.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = Rent)
+        Frm.DgParty.CurrentCell = Row.Cells(Frm.DgPName.Name)
+        GetType(CBook).GetMethod("DgParty_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Frm.DgParty, Nothing})
+        Frm.TxtAMOUNT.Text = "500"
+        Frm.Btnsave.PerformClick()
+        Assert.Equal(500.0, Bal("DBBAL", Rent))
+        Assert.Equal(500.0, Bal("CRBAL", Cash))
+        Assert.Equal(-500.0, Bal("CLBAL", Cash))
+        Assert.Equal("500", Tool.GetValue(Tool.structY.Con, "SELECT SUM(AMOUNT) FROM LEDGER WHERE DBACC = " & Rent & " AND ENTTYPE = " & Transactions.L_CASH))
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub JVBook_VoucherDebitsAndCreditsBalance()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Dim Frm As New JVBook
+        Frm.Show()
+        PostJV(Frm, Cash, Capital, 1000)
+        Assert.Equal(1000.0, Bal("DBBAL", Cash))
+        Assert.Equal(1000.0, Bal("CRBAL", Capital))
+        ' Two ledger rows, one for each side, that cancel out.
+        Assert.Equal("2", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM LEDGER WHERE ENTTYPE = " & Transactions.L_JOUR))
+        Assert.Equal(0.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT SUM(AMOUNT) FROM LEDGER WHERE ENTTYPE = " & Transactions.L_JOUR)))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        ' The same account on both sides is refused and nothing more is posted.
+        PostJV(Frm, Cash, Cash, 50)
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM JOUR"))
+        Assert.Equal(1000.0, Bal("DBBAL", Cash))
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LedgerAndBalanceSheetComeFromThePostedEntries()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Jv As New JVBook
+        Jv.Show()
+        PostJV(Jv, Cash, Capital, 1000)
+        PostJV(Jv, Cash, Sales, 300)
+        Jv.Close()
+        ' The general ledger of the cash account.
+        Dim Led As New LedgerBook With {.OptionFlag = 1, .SelAcId = Cash}
+        Led.Show()
+        Led.BtnProceed_Click(Led, EventArgs.Empty)
+        Assert.Equal(2, Led.DgDebit.RowCount)
+        Assert.Contains("1300", Led.LblTotDB.Text)
+        Led.Close()
+        ' The balance sheet: capital and the profit of the sale against the cash.
+        Dim Bs As New RTRPLBS
+        Bs.Flag = Bs.BLSHEET
+        Bs.Show()
+        Bs.RdDblSumm.Checked = True
+        Bs.BtnProceed.PerformClick()
+        Dim Total = Bs.Dg.Rows.Cast(Of DataGridViewRow).Last
+        Assert.Equal("TOTAL", Total.Cells("DgDebDes").Value)
+        Assert.Equal(1300.0, Val(Total.Cells("DgDebAmt").Value))
+        Assert.Equal(1300.0, Val(Total.Cells("DgCredAmt").Value))
+        Bs.Close()
+    End Sub
+End Class

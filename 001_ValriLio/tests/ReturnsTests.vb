@@ -1,0 +1,136 @@
+Imports ValriLio
+Imports Newtonsoft.Json.Linq
+
+''' <summary>
+''' The GST returns and registers computed from the entries of a company's year, through the
+''' forms as MDISAcc opens them (behind the licence check: a company opened as Company's Proceed
+''' opens it).
+''' </summary>
+Public Class ReturnsTests
+
+    Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ValriLioRet" & Guid.NewGuid.ToString("N"))
+    Private Const GSTIN As String = "27AAACR1234A1Z5"
+    Private Const PARTYGSTIN As String = "27AAAPB5678C1Z2"
+
+    Shared Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("en-GB")
+        Dim Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+        Directory.CreateDirectory(Path.Combine(Root, "ADATA"))
+        Tool.EXEPATH = Root
+        Tool.LanFilePath = Root
+        Tool.eSUPPORTPATH = Support
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT"
+        Tool.BLANKXLSPATH = Support & "\XLSFILES"
+        Tool.DATAPATH = Root & "\ADATA"
+        Tool.REPORTPATH = Root & "\ADATA"
+        Tool.UPDTPATH = Root & "\UPATH"
+        GSTOLModule.MAINUPDTPATH = Root & "\UPDTFILE"
+        Directory.CreateDirectory(Tool.UPDTPATH)
+        File.Copy(Path.Combine(Support, "MASTERS.MDB"), Path.Combine(Tool.DATAPATH, "MASTERS.MDB"))
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
+        DateModule.SetSystemDateSeting()
+        Tool.CurrYear = 2024
+        ' The user's Excel, which the exports open their file with.
+        Tool.ExcelPath = "/bin/true"
+        Dialogs.Watch()
+        OpenYear()
+    End Sub
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+    End Sub
+
+    ''' <summary>
+    ''' A new company with its GSTIN, opened for 2024-25 through Company's Proceed, with a
+    ''' registered customer and supplier and these entries: sales of April (1000 at 18% within the
+    ''' state, 500 at 12% to another state) and of May (2000 at 5%), a purchase of April (800 at
+    ''' 18%, input tax claimed).
+    ''' </summary>
+    Private Shared Sub OpenYear()
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = "RETURNS TRADERS"
+        Frm.Btnsave.PerformClick()
+        Dim Row As DataGridViewRow = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = "RETURNS TRADERS")
+        Tool.DBQueryP(Tool.structM.Con, "UPDATE Company SET GSTNO = ? WHERE SRNO = ?", GSTIN, Row.Cells(Frm.DgSRNO.Name).Value)
+        Frm.DgCmpList.CurrentCell = Row.Cells(Frm.DgNAME.Name)
+        Frm.BtnProceed.PerformClick()
+        Global.My.MyProject.Forms.MDISAcc.Hide()
+        AddParty(1, "BHARAT STORES", PARTYGSTIN, "MAHARASHTRA")
+        AddParty(2, "KAVERI SUPPLIERS", "29AABCK4321D1Z8", "KARNATAKA")
+        AddSale(1, "20240410", 101, 1, "MAHARASHTRA", 18, 1000)
+        AddSale(2, "20240420", 102, 1, "KARNATAKA", 12, 500)
+        AddSale(3, "20240505", 103, 1, "MAHARASHTRA", 5, 2000)
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GPURCH (SRNO,[DATE],BILL,PARTY,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT,IPCCLAIM,IPSCLAIM) VALUES (1,'20240415','P1',2,1,1,'B2B',1,1,'N',800,72,72,0,0,944,72,72)")
+        Tool.UpdtDBNullField(Tool.structY.Con, "GPURCH", " SRNO=1")
+    End Sub
+
+    Private Shared Sub AddParty(ByVal Id As Integer, ByVal Name As String, ByVal GstNo As String, ByVal State As String)
+        Tool.DBQueryP(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,GSTNO,GREGID,STATE) VALUES (?,?,?,'1',?)", Id, Name, GstNo, State)
+        Tool.UpdtDBNullField(Tool.structC.Con, "PARTY", " SRNO=" & Id)
+    End Sub
+
+    ''' <summary>
+    ''' A B2B tax invoice of one goods line; another state's place of supply makes it inter-state
+    ''' (BTYPE 2, IGST), the own state intra-state (CGST and SGST halves).
+    ''' </summary>
+    Private Shared Sub AddSale(ByVal Id As Integer, ByVal Dt As String, ByVal Bill As Integer, ByVal Party As Integer, ByVal State As String, ByVal Rate As Double, ByVal Taxable As Double)
+        Dim Inter As Boolean = (State <> "MAHARASHTRA")
+        Dim Tax As Double = Taxable * Rate / 100
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GSALE (SRNO,[DATE],BILL,PARTY,PGSTNO,PSTATE,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,GOODSYN,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT) VALUES (?,?,?,?,?,?,1,1,'B2B',?,1,'N',0,?,?,?,?,0,?)",
+                      Id, Dt, Bill, Party, PARTYGSTIN, State, IIf(Inter, 2, 1), Taxable, IIf(Inter, 0, Tax / 2), IIf(Inter, 0, Tax / 2), IIf(Inter, Tax, 0), Taxable + Tax)
+        Tool.UpdtDBNullField(Tool.structY.Con, "GSALE", " SRNO=" & Id)
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,SLINK,[DATE],QTY,GSTRATE,GROSSWOTAX,CGST,SGST,IGST,CESS) VALUES (?,?,?,?,1,?,?,?,?,?,0)",
+                      Id, Transactions.BILL_OUT, Id, Dt, Rate, Taxable, IIf(Inter, 0, Tax / 2), IIf(Inter, 0, Tax / 2), IIf(Inter, Tax, 0))
+        Tool.UpdtDBNullField(Tool.structY.Con, "GGOODDET", " SRNO=" & Id)
+    End Sub
+
+    <Fact>
+    Public Sub GSTR1Json_HoldsTheMonthsB2BInvoicesWithTheirTaxSplit()
+        Dim Frm As New GGEXPORT
+        Frm.OptionFlag = Frm.OPTGSTR1
+        Frm.Show()
+        Frm.ChkAll.Checked = True
+        Frm.btnGENJson.PerformClick()
+        Dim JsonFile As String = Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_April.json")
+        Assert.True(File.Exists(JsonFile), String.Join(" | ", Dialogs.Shown))
+        Assert.True(File.ReadAllText(JsonFile).Length > 10, String.Join(" | ", Dialogs.Shown))
+        Dim Ret As JObject = JObject.Parse(File.ReadAllText(JsonFile))
+        Assert.Equal(GSTIN, Ret("gstin").ToString)
+        Assert.Equal("042024", Ret("fp").ToString)
+        Dim Invoices As JArray = Ret("b2b")(0)("inv")
+        Assert.Equal(PARTYGSTIN, Ret("b2b")(0)("ctin").ToString)
+        ' The May invoice 103 is not in April's return.
+        Assert.Equal(New String() {"101", "102"}, Invoices.Select(Function(I) I("inum").ToString).ToArray)
+        Dim Intra As JToken = Invoices(0)("itms")(0)("itm_det")
+        Assert.Equal(1000.0, CDbl(Intra("txval")))
+        Assert.Equal(90.0, CDbl(Intra("camt")))
+        Assert.Equal(90.0, CDbl(Intra("samt")))
+        Assert.Null(Intra("iamt"))
+        Assert.Equal("27", Invoices(0)("pos").ToString)
+        Dim Inter As JToken = Invoices(1)("itms")(0)("itm_det")
+        Assert.Equal(60.0, CDbl(Inter("iamt")))
+        Assert.Equal("29", Invoices(1)("pos").ToString)
+        Global.My.MyProject.Forms.JSONCreate.Close()
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GSTR3B_TotalsTheMonthsSalesAndInputTax()
+        Dim Frm As New GST3B
+        Frm.Show()
+        Frm.CboMonth.SelectedIndex = 0
+        Frm.BtnExcel.PerformClick()
+        Dim Book = New Microsoft.Office.Interop.Excel.Application().Workbooks
+        Book.Open(Path.Combine(Tool.REPORTPATH, "GSTR3B.XLS"))
+        Dim Sheet = Book.Item(1).Worksheets(1)
+        ' 3.1(a) outward taxable supplies: taxable, IGST, CGST, SGST, cess of April's sales only.
+        Assert.Equal(New Double() {1500, 60, 90, 90, 0}, Enumerable.Range(6, 5).Select(Function(C) CDbl(Val(Sheet.Cells(8, C).Value & ""))).ToArray)
+        Assert.True(False, String.Join("|", Enumerable.Range(1, 12).Select(Function(C) Sheet.Cells(45, C).Value & "")) & " / " & String.Join("|", Enumerable.Range(1, 12).Select(Function(C) Sheet.Cells(44, C).Value & "")))
+        ' 4(A)(5) all other ITC: the purchase's claimed CGST and SGST.
+        Assert.Equal(New Double() {0, 72, 72}, Enumerable.Range(6, 3).Select(Function(C) CDbl(Val(Sheet.Cells(45, C).Value & ""))).ToArray)
+        Frm.Close()
+    End Sub
+End Class
