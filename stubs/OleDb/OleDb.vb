@@ -13,6 +13,7 @@ Namespace Global.System.Data.OleDb
         Implements Global.System.IDisposable
 
         Friend Inner As Global.Mono.Data.Sqlite.SqliteConnection
+        Friend ReadOnly Readers As New Collections.Generic.List(Of OleDbDataReader)
         Private ReadOnly ConStr As String
 
         Shared Sub New()
@@ -63,7 +64,19 @@ Namespace Global.System.Data.OleDb
             End Using
         End Sub
 
+        ''' <summary>
+        ''' As in Jet, closing the connection closes the readers it gave out. What was written goes
+        ''' into the file itself, so that a copy of the file holds it.
+        ''' </summary>
         Public Sub Close()
+            For Each Reader As OleDbDataReader In Readers.ToArray
+                Reader.Close()
+            Next
+            If State = ConnectionState.Open Then
+                Using Cmd As New Global.Mono.Data.Sqlite.SqliteCommand("PRAGMA wal_checkpoint(PASSIVE);", Inner)
+                    Cmd.ExecuteNonQuery()
+                End Using
+            End If
             If Inner IsNot Nothing Then Inner.Close()
         End Sub
 
@@ -146,7 +159,7 @@ Namespace Global.System.Data.OleDb
         Public Function ExecuteReader() As OleDbDataReader
             Dim Sqls As Collections.Generic.List(Of String) = JetSql.Translate(CommandText)
             Dim Cmd As Global.Mono.Data.Sqlite.SqliteCommand = MakeCommand(Sqls(Sqls.Count - 1))
-            Return New OleDbDataReader(JetSql.Run(Function() Cmd.ExecuteReader()), Cmd)
+            Return New OleDbDataReader(JetSql.Run(Function() Cmd.ExecuteReader()), Cmd, Connection)
         End Function
 
         Public Sub Dispose() Implements Global.System.IDisposable.Dispose
@@ -182,11 +195,14 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly Inner As Global.Mono.Data.Sqlite.SqliteDataReader
         Private ReadOnly InnerCmd As Global.Mono.Data.Sqlite.SqliteCommand
+        Private ReadOnly Owner As OleDbConnection
         Private OnRow As Boolean
 
-        Friend Sub New(ByVal reader As Global.Mono.Data.Sqlite.SqliteDataReader, ByVal cmd As Global.Mono.Data.Sqlite.SqliteCommand)
+        Friend Sub New(ByVal reader As Global.Mono.Data.Sqlite.SqliteDataReader, ByVal cmd As Global.Mono.Data.Sqlite.SqliteCommand, ByVal connection As OleDbConnection)
             Inner = reader
             InnerCmd = cmd
+            Owner = connection
+            Owner.Readers.Add(Me)
         End Sub
 
         Public Function Read() As Boolean
@@ -223,7 +239,7 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' The Jet type of the column's declared type. A computed column has none, so its type
         ''' comes from the value in the current row, whole numbers reading as Int32 like Jet's
-        ''' COUNT, and a NULL SUM, AVG or COUNT reading as Double.
+        ''' COUNT; without a value COUNT reads as Int32 and SUM or AVG as Double.
         ''' </summary>
         Public Function GetFieldType(ByVal ordinal As Integer) As Type
             Dim Declared As Type = JetSql.DeclaredType(Inner.GetDataTypeName(ordinal))
@@ -231,7 +247,8 @@ Namespace Global.System.Data.OleDb
             Dim Value As Object = If(OnRow, Inner.GetValue(ordinal), DBNull.Value)
             If TypeOf Value Is Long OrElse TypeOf Value Is Integer Then Return GetType(Integer)
             If TypeOf Value Is DBNull Then
-                If Text.RegularExpressions.Regex.IsMatch(Inner.GetName(ordinal), "^\s*(SUM|AVG|COUNT)\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase) Then Return GetType(Double)
+                If Text.RegularExpressions.Regex.IsMatch(Inner.GetName(ordinal), "^\s*COUNT\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase) Then Return GetType(Integer)
+                If Text.RegularExpressions.Regex.IsMatch(Inner.GetName(ordinal), "^\s*(SUM|AVG)\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase) Then Return GetType(Double)
                 Return GetType(String)
             End If
             Return Value.GetType
@@ -266,6 +283,7 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             Inner.Close()
             InnerCmd.Dispose()
+            Owner.Readers.Remove(Me)
         End Sub
 
         Public Sub Dispose() Implements Global.System.IDisposable.Dispose
