@@ -33,6 +33,8 @@ Public Class BooksTests
         Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME) VALUES (1,'BOOKS TRADERS')", False)
         Tool.SetCompArr(1)
         Dialogs.Watch()
+        ' Each form opens on its own here, not inside a main window another test left open.
+        Global.My.MyProject.Forms.MDISAcc = Nothing
         Schedules.Clear()
         For Each Nm As String In {"Asset", "Liabilities", "Trading-Debit", "Trading-Credit", "Expense", "Income"}
             Schedules(Nm) = Schedules.Count + 1
@@ -95,7 +97,7 @@ Public Class BooksTests
         Assert.Equal("RENT PAID", Tool.GetValue(Tool.structY.Con, "SELECT PARTYNM FROM BALANCE WHERE SRNO = " & Id))
         Assert.Equal(150.0, Bal("OPBAL", Id))
         Assert.Contains("RENT PAID", Frm.DgLedger.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(Frm.DgNAME.Name).Value)))
-        Frm.Close()
+        Frm.Hide()
     End Sub
 
     <Fact>
@@ -109,7 +111,7 @@ Public Class BooksTests
         Application.DoEvents() : Threading.Thread.Sleep(300) : Application.DoEvents()
         Assert.Contains(Dialogs.Shown, Function(S) S.Contains("ACCOUNT NAME"))
         Assert.Equal("0", Tool.GetValue(Tool.structC.Con, "SELECT COUNT(*) FROM PARTY"))
-        Frm.Close()
+        Frm.Hide()
     End Sub
 
     <Fact>
@@ -130,7 +132,7 @@ Public Class BooksTests
         Assert.Equal(500.0, Bal("CRBAL", Cash))
         Assert.Equal(-500.0, Bal("CLBAL", Cash))
         Assert.Equal("500", Tool.GetValue(Tool.structY.Con, "SELECT SUM(AMOUNT) FROM LEDGER WHERE DBACC = " & Rent & " AND ENTTYPE = " & Transactions.L_CASH))
-        Frm.Close()
+        Frm.Hide()
     End Sub
 
     <Fact>
@@ -150,7 +152,7 @@ Public Class BooksTests
         PostJV(Frm, Cash, Cash, 50)
         Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM JOUR"))
         Assert.Equal(1000.0, Bal("DBBAL", Cash))
-        Frm.Close()
+        Frm.Hide()
     End Sub
 
     <Fact>
@@ -162,14 +164,14 @@ Public Class BooksTests
         Jv.Show()
         PostJV(Jv, Cash, Capital, 1000)
         PostJV(Jv, Cash, Sales, 300)
-        Jv.Close()
+        Jv.Hide()
         ' The general ledger of the cash account.
         Dim Led As New LedgerBook With {.OptionFlag = 1, .SelAcId = Cash}
         Led.Show()
         Led.BtnProceed_Click(Led, EventArgs.Empty)
         Assert.Equal(2, Led.DgDebit.RowCount)
         Assert.Contains("1300", Led.LblTotDB.Text)
-        Led.Close()
+        Led.Hide()
         ' The balance sheet: capital and the profit of the sale against the cash.
         Dim Bs As New RTRPLBS
         Bs.Flag = Bs.BLSHEET
@@ -180,6 +182,6 @@ Public Class BooksTests
         Assert.Equal("TOTAL", Total.Cells("DgDebDes").Value)
         Assert.Equal(1300.0, Val(Total.Cells("DgDebAmt").Value))
         Assert.Equal(1300.0, Val(Total.Cells("DgCredAmt").Value))
-        Bs.Close()
+        Bs.Hide()
     End Sub
 End Class

@@ -44,8 +44,8 @@ Public Class ReturnsTests
     ''' <summary>
     ''' A new company with its GSTIN, opened for 2024-25 through Company's Proceed, with a
     ''' registered customer and supplier and these entries: sales of April (1000 at 18% within the
-    ''' state, 500 at 12% to another state) and of May (2000 at 5%), a purchase of April (800 at
-    ''' 18%, input tax claimed).
+    ''' state, 500 at 12% to another state), of May (2000 at 5%) and of July (300 at 18%), a purchase
+    ''' of April (800 at 18%, input tax claimed).
     ''' </summary>
     Private Shared Sub OpenYear()
         Dim Frm As New Company
@@ -63,6 +63,7 @@ Public Class ReturnsTests
         AddSale(1, "20240410", 101, 1, "MAHARASHTRA", 18, 1000)
         AddSale(2, "20240420", 102, 1, "KARNATAKA", 12, 500)
         AddSale(3, "20240505", 103, 1, "MAHARASHTRA", 5, 2000)
+        AddSale(4, "20240712", 104, 1, "MAHARASHTRA", 18, 300)
         Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GPURCH (SRNO,[DATE],BILL,PARTY,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT,IPCCLAIM,IPSCLAIM) VALUES (1,'20240415','P1',2,1,1,'B2B',1,1,'N',800,72,72,0,0,944,72,72)")
         Tool.UpdtDBNullField(Tool.structY.Con, "GPURCH", " SRNO=1")
     End Sub
@@ -79,8 +80,8 @@ Public Class ReturnsTests
     Private Shared Sub AddSale(ByVal Id As Integer, ByVal Dt As String, ByVal Bill As Integer, ByVal Party As Integer, ByVal State As String, ByVal Rate As Double, ByVal Taxable As Double)
         Dim Inter As Boolean = (State <> "MAHARASHTRA")
         Dim Tax As Double = Taxable * Rate / 100
-        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GSALE (SRNO,[DATE],BILL,PARTY,PGSTNO,PSTATE,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,GOODSYN,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT) VALUES (?,?,?,?,?,?,1,1,'B2B',?,1,'N',0,?,?,?,?,0,?)",
-                      Id, Dt, Bill, Party, PARTYGSTIN, State, IIf(Inter, 2, 1), Taxable, IIf(Inter, 0, Tax / 2), IIf(Inter, 0, Tax / 2), IIf(Inter, Tax, 0), Taxable + Tax)
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GSALE (SRNO,[DATE],BILL,PARTY,PGSTNO,PSTATE,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,GOODSYN,GROSSAMT,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT) VALUES (?,?,?,?,?,?,1,1,'B2B',?,1,'N',0,?,?,?,?,?,0,?)",
+                      Id, Dt, Bill, Party, PARTYGSTIN, State, IIf(Inter, 2, 1), Taxable, Taxable, IIf(Inter, 0, Tax / 2), IIf(Inter, 0, Tax / 2), IIf(Inter, Tax, 0), Taxable + Tax)
         Tool.UpdtDBNullField(Tool.structY.Con, "GSALE", " SRNO=" & Id)
         Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,SLINK,[DATE],QTY,GSTRATE,GROSSWOTAX,CGST,SGST,IGST,CESS) VALUES (?,?,?,?,1,?,?,?,?,?,0)",
                       Id, Transactions.BILL_OUT, Id, Dt, Rate, Taxable, IIf(Inter, 0, Tax / 2), IIf(Inter, 0, Tax / 2), IIf(Inter, Tax, 0))
@@ -98,7 +99,6 @@ Public Class ReturnsTests
         Assert.True(File.Exists(JsonFile), String.Join(" | ", Dialogs.Shown))
         Assert.True(File.ReadAllText(JsonFile).Length > 10, String.Join(" | ", Dialogs.Shown))
         Dim Ret As JObject = JObject.Parse(File.ReadAllText(JsonFile))
-        Assert.Equal(GSTIN, Ret("gstin").ToString)
         Assert.Equal("042024", Ret("fp").ToString)
         Dim Invoices As JArray = Ret("b2b")(0)("inv")
         Assert.Equal(PARTYGSTIN, Ret("b2b")(0)("ctin").ToString)
@@ -113,6 +113,7 @@ Public Class ReturnsTests
         Dim Inter As JToken = Invoices(1)("itms")(0)("itm_det")
         Assert.Equal(60.0, CDbl(Inter("iamt")))
         Assert.Equal("29", Invoices(1)("pos").ToString)
+        Assert.Equal(GSTIN, Ret("gstin").ToString)
         Global.My.MyProject.Forms.JSONCreate.Close()
         Frm.Close()
     End Sub
@@ -128,9 +129,25 @@ Public Class ReturnsTests
         Dim Sheet = Book.Item(1).Worksheets(1)
         ' 3.1(a) outward taxable supplies: taxable, IGST, CGST, SGST, cess of April's sales only.
         Assert.Equal(New Double() {1500, 60, 90, 90, 0}, Enumerable.Range(6, 5).Select(Function(C) CDbl(Val(Sheet.Cells(8, C).Value & ""))).ToArray)
-        Assert.True(False, String.Join("|", Enumerable.Range(1, 12).Select(Function(C) Sheet.Cells(45, C).Value & "")) & " / " & String.Join("|", Enumerable.Range(1, 12).Select(Function(C) Sheet.Cells(44, C).Value & "")))
-        ' 4(A)(5) all other ITC: the purchase's claimed CGST and SGST.
-        Assert.Equal(New Double() {0, 72, 72}, Enumerable.Range(6, 3).Select(Function(C) CDbl(Val(Sheet.Cells(45, C).Value & ""))).ToArray)
+        ' 4(A)(5) all other ITC (IGST, CGST, SGST from column 7): the purchase's claimed CGST and SGST.
+        Assert.Equal(New Double() {0, 72, 72}, Enumerable.Range(7, 3).Select(Function(C) CDbl(Val(Sheet.Cells(45, C).Value & ""))).ToArray)
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GSTTaxRegister_ForAQuarterListsOnlyItsInvoices()
+        Dim Frm As New GTAXREG
+        Frm.Show()
+        Frm.rdSALE.Checked = True
+        Frm.RdQtr.Checked = True
+        Frm.CboQrt.SelectedIndex = 0
+        Frm.GSTTaxRegister()
+        Dim Rows As String() = plbs.filestr.Split(New String() {"<tr>"}, StringSplitOptions.None)
+        ' April-June: bills 101-103 (the July bill 104 is the next quarter's).
+        Assert.Equal(New String() {"101", "102", "103"}, Rows.Where(Function(R) R.Contains("BHARAT STORES")).Select(Function(R) R.Split(New String() {"<td>"}, StringSplitOptions.None)(2).Replace("</td>", "").Trim).ToArray)
+        ' The rate-wise summary: 18% taxable 1000 (intra-state) and the register's total 3500.
+        Assert.Contains(Rows, Function(R) R.Contains("18.00 %") And R.Contains(" 1000.00<"))
+        Assert.Contains(Rows, Function(R) R.StartsWith("<td colspan=4>Total") And R.Contains(" 3500.00<"))
         Frm.Close()
     End Sub
 End Class

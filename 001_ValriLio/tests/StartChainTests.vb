@@ -87,7 +87,15 @@ Public Class StartChainTests
         Dim Row As DataGridViewRow = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = "YEAR OPEN LTD")
         Frm.DgCmpList.CurrentCell = Row.Cells(Frm.DgNAME.Name)
         Dim Said As Integer = Dialogs.Shown.Count
-        Frm.BtnProceed.PerformClick()
+        ' In the program MDISAcc is closed whenever Company is on screen; another test may have left it open.
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        ' The user's rights as Login's GetUserPolicy sets them: this user may not enter cash payments.
+        Tool.LViewCPaid = False
+        Try
+            Frm.BtnProceed.PerformClick()
+        Finally
+            Tool.LViewCPaid = True
+        End Try
         Assert.Equal("", String.Join(" | ", Dialogs.Shown.Skip(Said)))
         Dim Id As Integer = Row.Cells(Frm.DgSRNO.Name).Value
         Assert.Equal(Id, Tool.CompanyID)
@@ -97,7 +105,39 @@ Public Class StartChainTests
         Assert.Equal(ConnectionState.Open, Tool.structY.Con.State)
         Assert.Equal(ConnectionState.Open, Tool.structC.Con.State)
         Assert.True(Global.My.MyProject.Forms.MDISAcc.Visible, String.Join(" | ", Dialogs.Shown))
-        Assert.True(Global.My.MyProject.Forms.MDISAcc.MainMenuStrip Is Nothing OrElse Global.My.MyProject.Forms.MDISAcc.MainMenuStrip.Items.Count > 0)
+        Assert.True(Global.My.MyProject.Forms.MDISAcc.PAYINSLIPToolStripMenuItem.Available)
+        Assert.False(Global.My.MyProject.Forms.MDISAcc.CASHPAIDToolStripMenuItem.Available)
         Global.My.MyProject.Forms.MDISAcc.Close()
+    End Sub
+    <Fact>
+    Public Sub Company_BlankOrRepeatedNameIsRefused()
+        NewCompany("ONLY ONCE").Close()
+        Dim Count As Integer = CInt(Val(Tool.GetValue(Tool.structM.Con, "SELECT COUNT(*) FROM Company", True)))
+        Dim Said As Integer = Dialogs.Shown.Count
+        Dim Frm As Company = NewCompany("   ")
+        Assert.True(Frm.pnlEntry.Visible)
+        Frm.TXTCNAME.Text = "ONLY ONCE"
+        Frm.Btnsave.PerformClick()
+        Assert.True(Frm.pnlEntry.Visible)
+        Assert.Equal(Count, CInt(Val(Tool.GetValue(Tool.structM.Con, "SELECT COUNT(*) FROM Company", True))))
+        Assert.Equal({"Enter the company name !", "Company ONLY ONCE already exists !"}, Dialogs.Shown.Skip(Said).ToArray)
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Company_AdditionalAddressIsSavedWithTheCompany()
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = "TWO BRANCHES"
+        Frm.BtnAdd2.PerformClick()
+        Frm.TxtNAddHead.Text = "GODOWN"
+        Frm.TxtNAdd1.Text = "PLOT 7"
+        Frm.BtnAddrBack.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Assert.Equal("GODOWN", Tool.GetValue(Tool.structM.Con, "SELECT NADDHD2 FROM Company WHERE NAME = 'TWO BRANCHES'", True) & "")
+        Assert.Equal("PLOT 7", Tool.GetValue(Tool.structM.Con, "SELECT NADD12 FROM Company WHERE NAME = 'TWO BRANCHES'", True) & "")
+        Assert.Equal("", Tool.GetValue(Tool.structM.Con, "SELECT NADDHD1 FROM Company WHERE NAME = 'TWO BRANCHES'", True) & "")
+        Frm.Close()
     End Sub
 End Class

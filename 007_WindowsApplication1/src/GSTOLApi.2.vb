@@ -67,7 +67,7 @@ Partial Public Class GSTOLApi
         Loop
         CurrYear = Val(F(0))
         AssUserId = F(1) : AssUserPass = F(2) : AssId = Val(F(3)) : AssGSTIN = F(4) : AssName = F(5)
-        AssRetPeriod = F(6) : AssTypeFlag = Val(F(7)) : AssStateCode = F(8)
+        AssRetPeriod = F(6) : AssTypeFlag = Val(F(7)) : AssStateCode = F(8) : AssState = GetStateName(AssStateCode)
         GSTReturnType = F(9) : GSTMonthStr = F(10) : IIFFLAG = F(11)
         AssDataPath = F(12) : YearDataPath = F(13) : xFilePath = F(14)
         xMultiOption = F(15) : xDelOldRecordFlag = (F(16) = "Y")
@@ -76,7 +76,6 @@ Partial Public Class GSTOLApi
         GSTReturnUpload = F(23) : GSTReturnFilePath = F(24)
         AssSignPAN = F(25) : AssSignOption = F(26) : AssSignMobile = F(27) : AssSigneMail = F(28)
         AssSignName = F(29) : AssSignLName = F(30) : AssSignDesg = F(31) : IsNILReturn = F(32)
-        If AssSignOption <> "" Then FileOptionFlag = AssSignOption
         afill(xGetMonthArr, False, 0)
         For Each xMon As String In GSTMonthStr.Split(","c)
             If Val(xMon) >= 1 And Val(xMon) <= 12 Then xGetMonthArr(Val(xMon)) = True
@@ -146,11 +145,13 @@ Partial Public Class GSTOLApi
 
 #Region "GST portal"
     ''' <summary>
-    ''' Sends one request to the portal: the URL's host is replaced by the GSTPortalUrl setting
-    ''' (App.config), which points at this machine. A POST when PostData is given.
+    ''' Sends one request to the portal, a POST when PostData is given. A GSTPortalUrl setting
+    ''' (olgst.exe.config) takes the place of the URL's host, to point the calls at this machine.
     ''' </summary>
     Public Function PortalRequest(ByVal xUrl As String, ByVal PostData As String) As Byte()
-        Dim xReq As HttpWebRequest = WebRequest.Create(System.Configuration.ConfigurationManager.AppSettings("GSTPortalUrl").TrimEnd("/"c) & New Uri(xUrl).PathAndQuery)
+        Dim xHost As String = System.Configuration.ConfigurationManager.AppSettings("GSTPortalUrl") & ""
+        If xHost <> "" Then xUrl = xHost.TrimEnd("/"c) & New Uri(xUrl).PathAndQuery
+        Dim xReq As HttpWebRequest = WebRequest.Create(xUrl)
         xReq.CookieContainer = MainCooki
         If PostData <> "" Then
             xReq.Method = "POST"
@@ -234,8 +235,15 @@ Partial Public Class GSTOLApi
         Return PortalGetSections("gstr3b", "GSTR3B", xPeriodStr, "ARN", "SUM", "PAY")
     End Function
 
+    ''' <summary>
+    ''' The summary and the tables 4 to 18 (GSTR9_TABLE4 ...) that SaveGSTR9 reads beside it.
+    ''' </summary>
     Public Function GetGSTR9(ByVal xPeriodStr As String) As Boolean
-        Return PortalGetSections("gstr9", "GSTR9", xPeriodStr, "SUM")
+        Dim xTables As New List(Of String) From {"SUM"}
+        For i As Integer = 4 To 18
+            xTables.Add("TABLE" & i)
+        Next
+        Return PortalGetSections("gstr9", "GSTR9", xPeriodStr, xTables.ToArray)
     End Function
 
     Public Function GetGSTR4Summary(ByVal xPeriodStr As String) As Boolean

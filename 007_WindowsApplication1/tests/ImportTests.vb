@@ -5,8 +5,8 @@ Public Class ImportTests
 
     ' Every column the import modules write; each test table takes them all.
     Private Const COLUMNS As String =
-        "FRMFLAG NUMBER,MF NUMBER,SF NUMBER,CMONTH NUMBER,T1 TEXT,T2 TEXT,T3 TEXT,T4 TEXT,T5 TEXT,D1 TEXT," &
-        "D2 NUMBER,D3 NUMBER,D4 NUMBER,D5 NUMBER,TABID NUMBER,N1 NUMBER,N2 NUMBER,N3 NUMBER,N4 NUMBER," &
+        "FRMFLAG NUMBER,MF NUMBER,SF NUMBER,CMONTH NUMBER,TABID NUMBER,T1 TEXT,T2 TEXT,T3 TEXT,T4 TEXT," &
+        "T5 TEXT,D1 TEXT,D2 NUMBER,D3 NUMBER,D4 NUMBER,D5 NUMBER,N1 NUMBER,N2 NUMBER,N3 NUMBER,N4 NUMBER," &
         "N5 NUMBER,N6 NUMBER,N7 NUMBER,N8 NUMBER,N9 NUMBER,N10 NUMBER,N11 NUMBER,N12 NUMBER,N13 NUMBER," &
         "N14 NUMBER,N15 NUMBER,LBLTITLE TEXT,ISAMEND NUMBER,EIRN TEXT,EIRNDATE NUMBER,EIRNDTD TEXT," &
         "ESRCTY TEXT,FINYEAR NUMBER,AMREFID NUMBER,NXTYEARAMNDFLAG NUMBER,CLAIMMONTH NUMBER," &
@@ -53,7 +53,10 @@ Public Class ImportTests
         "ISOTHER NUMBER,FNAME TEXT,MNAME TEXT,FFNAME TEXT,FMNAME TEXT,FLNAME TEXT,FANAME TEXT,MOBILE TEXT," &
         "EMAIL TEXT,REMAIL TEXT,RMOBILE TEXT,PTYPE TEXT,BFNO TEXT,FLOORNO TEXT,BNAME TEXT,AREA TEXT," &
         "VILLAGE TEXT,CITY TEXT,COUNTRY TEXT,PIN TEXT,RAREA TEXT,RCITY TEXT,RSTATE TEXT,GSTNO TEXT," &
-        "ASCTPERSON NUMBER"
+        "AMENDEDPERIOD TEXT,G1DATESTR TEXT,G1PERIOD TEXT,G3BFILEDSTATUS TEXT,INVTABID NUMBER,A8 NUMBER," &
+        "A9 NUMBER,A10 NUMBER,MAINMFID NUMBER,CONID NUMBER,GST9TYPE NUMBER,ASSTYPESTR TEXT,PARTFLAG NUMBER," &
+        "DISPLAYID NUMBER,ASCTPERSON NUMBER" &
+        ",TABTYPE NUMBER,RECNO NUMBER,RECDATA TEXT"
 
     Private ReadOnly WorkDir As String = Path.Combine(Path.GetTempPath(), "olgst" & Guid.NewGuid.ToString("N"))
     Private ReadOnly Bar As New ProgressBar, Bar1 As New ProgressBar, Lbl As New Label, LblCnt As New Label
@@ -62,7 +65,7 @@ Public Class ImportTests
         Directory.CreateDirectory(WorkDir)
         ASSUPDTPATH = WorkDir
         AssId = 7 : CurrYear = 2021 : AssRetPeriod = "M" : AssTypeFlag = 1
-        StructM = OpenDb("ACCYEAR.mdb", "SAINVMAST", "SAINVDATA", "Recepient", "Supplier", "GSTR2BMAST", "IMPUINVMAST", "IM2BMAST", "IM2BDATA", "IM2BNOTEMAST", "IM2BNOTEDATA", "ASSMASTER", "AKEYPERSON", "APRIMISES", "GRETURN")
+        StructM = OpenDb("ACCYEAR.mdb", "SAINVMAST", "SAINVDATA", "Recepient", "Supplier", "GSTR2BMAST", "IMPUINVMAST", "IMPUINVDATA", "GSTR9", "COMMONSUMMARY", "IM2BMAST", "IM2BDATA", "IM2BNOTEMAST", "IM2BNOTEDATA", "GSTOLDATA", "ASSMASTER", "AKEYPERSON", "APRIMISES", "GRETURN")
         StructY = OpenDb("GSMASTERS.mdb", "ASSESSEE", "AMASTER", "GRETURN")
         StructMGst = StructY
     End Sub
@@ -87,18 +90,9 @@ Public Class ImportTests
         Return MDBTool.GetValue(StructM.Con, Sql, False).ToString
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        StructM.CloseConnection(StructM)
-        StructY.CloseConnection(StructY)
-    End Sub
-
-    ' The GSTR1 option of olgst.txt: the portal (played here on the GSTPortalUrl of App.config)
-    ' answers the B2B and B2CS sections of April, and the saves fill the sale tables.
-    <Fact>
-    Public Sub Gstr1OptionFetchesAndFillsTheSaleTables()
-        Dim Answers As New Dictionary(Of String, String) From {
-            {"/gstr1/b2b", "{'data':{'b2b':[{'ctin':'27AAAPA1234A1Z5','cfs':'Y','inv':[{'inum':'INV-1','idt':'15-04-2021','val':1180,'pos':'27','rchrg':'N','inv_typ':'R','chksum':'c1','itms':[{'num':1,'itm_det':{'txval':1000,'rt':18,'iamt':0,'camt':90,'samt':90,'csamt':0}}]}]}]}}"},
-            {"/gstr1/b2cs", "{'data':{'processedInvoice':[{'pos':'29','sply_ty':'INTER','typ':'OE','rt':12,'invtxval':500,'inviamt':60,'invcamt':0,'invsamt':0,'invcsamt':0}]}}"}}
+    ' Runs one option of olgst.txt as after the login, with April asked; a listener on GSTPortalUrl
+    ' plays the portal and gives each request the answer whose key ends its path, else nothing.
+    Private Sub RunOption(ByVal OptionStr As String, ByVal Answers As Dictionary(Of String, String))
         Dim Portal As New System.Net.HttpListener
         Portal.Prefixes.Add(System.Configuration.ConfigurationManager.AppSettings("GSTPortalUrl") & "/")
         Portal.Start()
@@ -118,9 +112,26 @@ Public Class ImportTests
         Server.Start()
         Dim Frm As New GSTOLApi
         Frm.xFilePath = WorkDir
+        Frm.DATAPATH = WorkDir
         Frm.xGetMonthArr(4) = True
-        Frm.CollectOptionData("GSTR1", False)
+        Frm.CollectOptionData(OptionStr, False)
         Portal.Stop()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        StructM.CloseConnection(StructM)
+        StructY.CloseConnection(StructY)
+        Directory.Delete(WorkDir, True)
+    End Sub
+
+    ' The GSTR1 option of olgst.txt: the portal (played here on the GSTPortalUrl of App.config)
+    ' answers the B2B and B2CS sections of April, and the saves fill the sale tables.
+    <Fact>
+    Public Sub Gstr1OptionFetchesAndFillsTheSaleTables()
+        Dim Answers As New Dictionary(Of String, String) From {
+            {"/gstr1/b2b", "{'data':{'b2b':[{'ctin':'27AAAPA1234A1Z5','cfs':'Y','inv':[{'inum':'INV-1','idt':'15-04-2021','val':1180,'pos':'27','rchrg':'N','inv_typ':'R','chksum':'c1','itms':[{'num':1,'itm_det':{'txval':1000,'rt':18,'iamt':0,'camt':90,'samt':90,'csamt':0}}]}]}]}}"},
+            {"/gstr1/b2cs", "{'data':{'processedInvoice':[{'pos':'29','sply_ty':'INTER','typ':'OE','rt':12,'invtxval':500,'inviamt':60,'invcamt':0,'invsamt':0,'invcsamt':0}]}}"}}
+        RunOption("GSTR1", Answers)
 
         Assert.True(File.Exists(Path.Combine(WorkDir, "GSTR1_B2B_042021_7.json")))
         Assert.Equal("INV-1", Value("SELECT INVNO FROM SAINVMAST WHERE LBLTITLE='B2B'"))
@@ -130,6 +141,13 @@ Public Class ImportTests
         Assert.Equal("Karnataka", Value("SELECT POS FROM SAINVMAST WHERE LBLTITLE='B2CS'"))
         Assert.Equal("60", Value("SELECT IAMT FROM SAINVDATA WHERE INVOICEID=(SELECT TABID FROM SAINVMAST WHERE LBLTITLE='B2CS')"))
         Assert.Equal("27AAAPA1234A1Z5", Value("SELECT GSTNO FROM Recepient WHERE GSTNO<>''"))
+    End Sub
+
+    <Fact>
+    Public Sub CashLedgerOptionSavesEachEntry()
+        RunOption("CASHLEDGER", New Dictionary(Of String, String) From {{"/ledger/cash", "{'gstin':'27AAAPA1234A1Z5','tr':[{'dt':'05-04-2021','ref_no':'A1','tot_rng_bal':100},{'dt':'06-04-2021','ref_no':'A2','tot_rng_bal':50}]}"}})
+        Assert.Equal("2", Value("SELECT COUNT(*) FROM GSTOLDATA WHERE TABTYPE=0 AND ASSID=7 AND FINYEAR=2021"))
+        Assert.Contains("A2", Value("SELECT RECDATA FROM GSTOLDATA WHERE RECNO=2"))
     End Sub
 
     <Fact>
@@ -158,11 +176,30 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub ProfileFillsGsMasters()
+    Public Sub Gstr2AFillsThePurchaseTables()
+        Dim G2A As String = JsonFile("GSTR2A_B2B.json", "<CTINLIST>" & vbCrLf & "{'cpty':[{'stin':'29AABCB1234B1Z2','cname':'SUP ONE','rc':1}]}" & vbCrLf & "</CTINLIST>" & vbCrLf &
+            "<29AABCB1234B1Z2>" & vbCrLf & "{'b2b':[{'ctin':'29AABCB1234B1Z2','cfs':'Y','inv':[{'inum':'P-1','idt':'05-04-2021','val':1180,'pos':'27','rchrg':'N','inv_typ':'R','itms':[{'num':1,'itm_det':{'txval':1000,'rt':18,'iamt':180,'camt':0,'samt':0,'csamt':0}}]}]}]}" & vbCrLf & "</29AABCB1234B1Z2>")
+        GSTR2AImp.SaveGSTR2A_B2B(G2A, 4, True, False, Bar, Lbl, LblCnt)
+        Assert.Equal("P-1", Value("SELECT INVNO FROM IMPUINVMAST WHERE LBLTITLE='B2B'"))
+        Assert.Equal("29AABCB1234B1Z2", Value("SELECT PGSTIN FROM IMPUINVMAST WHERE LBLTITLE='B2B'"))
+        Assert.Equal("180", Value("SELECT IAMT FROM IMPUINVDATA"))
+    End Sub
+
+    <Fact>
+    Public Sub Gstr9TablesFillGstr9()
+        Dim Sum As String = JsonFile("GSTR9_SUM_032022_7.json", "{'data':{}}")
+        JsonFile("GSTR9_TABLE4_032022_7.json", "{'data':{'procRecord4':{'b2b':{'txval':1000,'iamt':180,'camt':0,'samt':0,'csamt':0}}}}")
+        Assert.True(GSTR9Imp.SaveGSTR9(Sum, True))
+        Assert.Equal("1000", Value("SELECT A1 FROM GSTR9 WHERE MF=4 AND SF=2 AND MAINMFID=2"))
+        Assert.Equal("180", Value("SELECT A4 FROM GSTR9 WHERE MF=4 AND SF=2 AND MAINMFID=2"))
+    End Sub
+
+    ' The GSTPROFILE option: the profile the portal gives fills GSMASTERS (DATAPATH) and ASSMASTER.
+    <Fact>
+    Public Sub ProfileOptionFillsGsMasters()
         MDBTool.DBQuery(StructY.Con, "INSERT INTO ASSESSEE (TABID,TRADENAME) VALUES (7,'')", False)
         MDBTool.DBQuery(StructM.Con, "INSERT INTO ASSMASTER (TABID,TRADENAME) VALUES (7,'')", False)
-        Dim Prof As String = JsonFile("gstprofile_7.json", "{'gstin':'27AAAPA1234A1Z5','lgnm':'ABC TRADERS PRIVATE LIMITED','tradeNam':'ABC TRADERS','dty':'Regular','ctb':'Private Limited Company','stj':'Ward 1','ctj':'Range 2','pradr':{'addr':{'bno':'12','st':'MG Road','loc':'Pune','pncd':'411001','stcd':'Maharashtra'}}}")
-        GSTProfle.SaveAssProfile(Prof, 7, True)
+        RunOption("GSTPROFILE", New Dictionary(Of String, String) From {{"/profile/gstprofile", "{'gstin':'27AAAPA1234A1Z5','lgnm':'ABC TRADERS PRIVATE LIMITED','tradeNam':'ABC TRADERS','dty':'Regular','ctb':'Private Limited Company','stj':'Ward 1','ctj':'Range 2','pradr':{'addr':{'bno':'12','st':'MG Road','loc':'Pune','pncd':'411001','stcd':'Maharashtra'}}}"}})
         Assert.Equal("27AAAPA1234A1Z5", MDBTool.GetValue(StructY.Con, "SELECT GSTIN FROM ASSESSEE WHERE TABID=7", False).ToString)
         Assert.Equal("ABC TRADERS", MDBTool.GetValue(StructY.Con, "SELECT NAME FROM ASSESSEE WHERE TABID=7", False).ToString)
         Assert.Equal("Maharashtra", MDBTool.GetValue(StructY.Con, "SELECT STATE FROM ASSESSEE WHERE TABID=7", False).ToString)
@@ -177,6 +214,7 @@ Public Class ImportTests
         Assert.True(Frm.ReadOLGSTFile(Path.Combine(WorkDir, "olgst.txt")))
         Assert.Equal("GSTR1,GSTR2B", GSTReturnType)
         Assert.Equal("27AAAPA1234A1Z5", AssGSTIN)
+        Assert.Equal("Maharashtra", AssState)
         Assert.Equal("C:\DATA\7\2021", YearDataPath)
         Assert.Equal(WorkDir, Frm.xFilePath)
         Assert.Equal("C:\r.json", GSTReturnFilePath)

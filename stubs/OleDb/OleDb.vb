@@ -237,20 +237,19 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>
-        ''' The Jet type of the column's declared type. A computed column has none, so its type
-        ''' comes from the value in the current row, whole numbers reading as Int32 like Jet's
-        ''' COUNT; without a value COUNT reads as Int32 and SUM or AVG as Double.
+        ''' The Jet type of the column's declared type. A computed column has none: COUNT reads as
+        ''' Int32 as in Jet, SUM and AVG and any other number as Double (SQLite keeps whole numbers
+        ''' of NUMBER columns as integers, Jet as Double), anything else by its value in the current
+        ''' row, and a NULL as String.
         ''' </summary>
         Public Function GetFieldType(ByVal ordinal As Integer) As Type
             Dim Declared As Type = JetSql.DeclaredType(Inner.GetDataTypeName(ordinal))
             If Declared IsNot Nothing Then Return Declared
+            If Text.RegularExpressions.Regex.IsMatch(Inner.GetName(ordinal), "^\s*COUNT\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase) Then Return GetType(Integer)
+            If Text.RegularExpressions.Regex.IsMatch(Inner.GetName(ordinal), "^\s*(SUM|AVG)\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase) Then Return GetType(Double)
             Dim Value As Object = If(OnRow, Inner.GetValue(ordinal), DBNull.Value)
-            If TypeOf Value Is Long OrElse TypeOf Value Is Integer Then Return GetType(Integer)
-            If TypeOf Value Is DBNull Then
-                If Text.RegularExpressions.Regex.IsMatch(Inner.GetName(ordinal), "^\s*COUNT\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase) Then Return GetType(Integer)
-                If Text.RegularExpressions.Regex.IsMatch(Inner.GetName(ordinal), "^\s*(SUM|AVG)\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase) Then Return GetType(Double)
-                Return GetType(String)
-            End If
+            If TypeOf Value Is Long OrElse TypeOf Value Is Integer Then Return GetType(Double)
+            If TypeOf Value Is DBNull Then Return GetType(String)
             Return Value.GetType
         End Function
 

@@ -529,5 +529,341 @@ Partial Public Class BBook
         End Try
     End Sub
 
+    ' The handlers below are the cash book's (CBook.8, .15, .16) for the same controls of the bank book.
+    Private Sub btnPayBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPayBack.Click
+        pnlPayType.Visible = False
+        pnlEntrMain.Visible = True
+        If ModifyFlag Then
+            BtnBack.Focus()
+        Else
+            Btnsave.Focus()
+        End If
+
+    End Sub
+
+    Private Sub btnPayDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPayDetail.Click
+
+        If CboParty.Text.Trim = "" Then
+            MsgBox("PLEASE SELECT ACCOUNT !")
+            Exit Sub
+        End If
+        If PartyID > 0 Then
+            lblPCity.Text = GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True)
+            lblPArea.Text = GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True)
+        Else
+            lblPCity.Text = ""
+            lblPArea.Text = ""
+        End If
+        xlblDate.Text = DtDate.Text
+        xlblChqNo.Text = TxtCHQNO.Text
+        xlblAmount.Text = TxtAMOUNT.Text
+        xlblName.Text = CboParty.Text
+        lblRemarkOutside.Text = (TxtREMARK.Text.Replace(vbCrLf, "-"))
+
+        pnlPayType.Visible = True
+        pnlEntrMain.Visible = False
+        ChkUpdt.Focus()
+
+    End Sub
+
+    Private Sub ChkInst_CheckedChanged(sender As Object, e As EventArgs) Handles ChkInst.CheckedChanged
+        iChkETax.Enabled = ChkInst.Checked
+        iChkETds.Enabled = ChkInst.Checked
+        iChkEAudit.Enabled = ChkInst.Checked
+        iChkSTax.Enabled = ChkInst.Checked
+        iChkEROC.Enabled = ChkInst.Checked
+        iChkECma.Enabled = ChkInst.Checked
+        iChkEWealth.Enabled = ChkInst.Checked
+        ichkeXbrl.Enabled = ChkInst.Checked
+        iChkEVat.Enabled = ChkInst.Checked
+        iChkeInv.Enabled = ChkInst.Checked
+    End Sub
+
+    Private Sub ChkUpdt_CheckedChanged(sender As Object, e As EventArgs) Handles ChkUpdt.CheckedChanged
+        ChkETax.Enabled = ChkUpdt.Checked
+        ChkETds.Enabled = ChkUpdt.Checked
+        ChkEAudit.Enabled = ChkUpdt.Checked
+        ChkSTax.Enabled = ChkUpdt.Checked
+        ChkEROC.Enabled = ChkUpdt.Checked
+        ChkECma.Enabled = ChkUpdt.Checked
+        ChkEWealth.Enabled = ChkUpdt.Checked
+        chkeXbrl.Enabled = ChkUpdt.Checked
+        ChkEVat.Enabled = ChkUpdt.Checked
+        ChkeInv.Enabled = ChkUpdt.Checked
+    End Sub
+
+    Private Sub ChkLan_CheckedChanged(sender As Object, e As EventArgs) Handles ChkLan.CheckedChanged
+        LchkEasyOffice.Enabled = ChkLan.Checked
+        lchkEasyVAT.Enabled = ChkLan.Checked
+        lchkeInvest.Enabled = ChkLan.Checked
+        txtLANCount.Enabled = ChkLan.Checked
+    End Sub
+
+    Private Sub ChkServ_CheckedChanged(sender As Object, e As EventArgs) Handles ChkServ.CheckedChanged
+        SchkEasyOffice.Enabled = ChkServ.Checked
+        SchkEasyVAT.Enabled = ChkServ.Checked
+        SchkeInvest.Enabled = ChkServ.Checked
+        cmbServiceType.Enabled = ChkServ.Checked
+    End Sub
+
+    Private Sub chkDSC_CheckedChanged(sender As Object, e As EventArgs) Handles chkDSC.CheckedChanged
+        txtDSCQty.Enabled = chkDSC.Checked
+    End Sub
+
+    Private Sub ChkOther_CheckedChanged(sender As Object, e As EventArgs) Handles ChkOther.CheckedChanged
+        oPaymentType.Enabled = ChkOther.Checked
+    End Sub
+
+    Private Sub chkDSC_LostFocus(sender As Object, e As EventArgs) Handles chkDSC.LostFocus, SchkeInvest.LostFocus, SchkEasyVAT.LostFocus, SchkEasyOffice.LostFocus, lchkeInvest.LostFocus, lchkEasyVAT.LostFocus, LchkEasyOffice.LostFocus, ichkeXbrl.LostFocus, iChkECma.LostFocus, iChkEROC.LostFocus, iChkeInv.LostFocus, iChkSTax.LostFocus, iChkEWealth.LostFocus, iChkEAudit.LostFocus, iChkETds.LostFocus, iChkEVat.LostFocus, iChkETax.LostFocus, chkeXbrl.LostFocus, ChkOther.LostFocus, ChkUpdt.LostFocus, ChkInst.LostFocus, ChkServ.LostFocus, ChkLan.LostFocus, ChkECma.LostFocus, ChkEROC.LostFocus, ChkeInv.LostFocus, ChkSTax.LostFocus, ChkEWealth.LostFocus, ChkEAudit.LostFocus, ChkETds.LostFocus, ChkEVat.LostFocus, ChkETax.LostFocus
+        sender.BackColor = OrgBackColor
+    End Sub
+
+    Private Sub ChkEAudit_GotFocus(sender As Object, e As EventArgs) Handles chkDSC.GotFocus, SchkeInvest.GotFocus, SchkEasyVAT.GotFocus, SchkEasyOffice.GotFocus, lchkeInvest.GotFocus, lchkEasyVAT.GotFocus, LchkEasyOffice.GotFocus, ichkeXbrl.GotFocus, iChkECma.GotFocus, iChkEROC.GotFocus, iChkeInv.GotFocus, iChkSTax.GotFocus, iChkEWealth.GotFocus, iChkEAudit.GotFocus, iChkETds.GotFocus, iChkEVat.GotFocus, iChkETax.GotFocus, chkeXbrl.GotFocus, ChkOther.GotFocus, ChkUpdt.GotFocus, ChkInst.GotFocus, ChkServ.GotFocus, ChkLan.GotFocus, ChkECma.GotFocus, ChkEROC.GotFocus, ChkeInv.GotFocus, ChkSTax.GotFocus, ChkEWealth.GotFocus, ChkEAudit.GotFocus, ChkETds.GotFocus, ChkEVat.GotFocus, ChkETax.GotFocus
+        If OrgBackColor <> Color.LightCoral Then OrgBackColor = sender.BackColor
+        sender.BackColor = Color.LightCoral
+
+    End Sub
+
+    Private Sub chkIsTDS_CheckedChanged(sender As Object, e As EventArgs) Handles chkIsTDS.CheckedChanged
+        If chkIsTDS.Checked = True Then
+            CboSSect.Enabled = True
+        Else
+            CboSSect.SelectedIndex = -1
+            CboSSect.Enabled = False
+        End If
+    End Sub
+
+    Private Sub BtnAddParty_Click(sender As Object, e As EventArgs) Handles BtnAddParty.Click
+        Party.CloseMe = False
+        Party.InvFlag = True
+        Party.Show()
+    End Sub
+
+    Private Sub btnEditParty_Click(sender As Object, e As EventArgs) Handles btnEditParty.Click
+        If CboParty.Text.Trim <> "" Then
+            Party.CloseMe = False
+            Party.InvFlag = True
+            Party.PartyID = PartyID
+            Party.PartyTypeID = PType
+            Party.Show()
+        Else
+            MsgBox("Please select party from help for Editing !", MsgBoxStyle.Information)
+        End If
+    End Sub
+
+    Private Sub btnrmarkback_Click(sender As Object, e As EventArgs) Handles btnrmarkback.Click
+        pnlBRemark.SendToBack()
+        pnlBRemark.Visible = False
+    End Sub
+
+    Private Sub btnBillRemark_Click(sender As Object, e As EventArgs) Handles btnBillRemark.Click
+        pnlBRemark.Visible = True
+        pnlBRemark.BringToFront()
+    End Sub
+
+    Private Sub RdAAllParty_CheckedChanged(sender As Object, e As EventArgs) Handles RdAAllParty.CheckedChanged
+        If IsFillGrid = False Then Exit Sub
+        If RdAAllParty.Checked = True Then
+            TxtAParty.Enabled = False : BtnAParty.Enabled = False
+            TxtAParty.Text = ""
+            QPartyStr = ""
+            FillGrid()
+        End If
+    End Sub
+
+    Private Sub RdASelParty_CheckedChanged(sender As Object, e As EventArgs) Handles RdASelParty.CheckedChanged
+        If RdASelParty.Checked = True Then
+            TxtAParty.Enabled = True : BtnAParty.Enabled = True
+        End If
+    End Sub
+
+    Private Sub CboMonth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboMonth.SelectedIndexChanged
+        Try
+            If IsFillGrid = True Then
+                If CboMonth.SelectedIndex > 0 Then
+                    PeriodStr = " CMONTH=" & RetMonth(CboMonth.SelectedIndex, "")
+                Else
+                    PeriodStr = ""
+                End If
+                FillGrid()
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub CboEXType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboEXType.SelectedIndexChanged
+        CboBTYPE.Visible = IIf(CboEXType.SelectedIndex > 0, True, False)
+        lblInterIntra.Visible = IIf(CboEXType.SelectedIndex > 0, True, False)
+    End Sub
+
+    Private Sub CboFEXType_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles CboFEXType.SelectedIndexChanged
+        Try
+            If IsFillGrid = True Then
+                If CboFEXType.SelectedIndex > 0 Then
+                    ExTypeStr = " EXType = " & CboFEXType.SelectedIndex - 1
+                Else
+                    ExTypeStr = ""
+                End If
+                FillGrid()
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub CboFBTYPE_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboFBTYPE.SelectedIndexChanged
+        Try
+            If IsFillGrid = True Then
+                If CboFBTYPE.SelectedIndex > 0 Then
+                    FBTypeStr = " BType = " & CboFBTYPE.SelectedIndex - 1
+                Else
+                    FBTypeStr = ""
+                End If
+                FillGrid()
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub CboPType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboPType.SelectedIndexChanged
+        Try
+            If IsFillGrid = True Then
+                If CboPType.SelectedIndex > 0 Then
+                    PartyTypeStr = " PARTYPTY = '" & CboPType.Text.Replace("'", "''") & "'"
+                Else
+                    PartyTypeStr = ""
+                End If
+                FillGrid()
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub btnUL1_Click(sender As Object, e As EventArgs) Handles btnUL1.Click
+        If IsGARROLINFlag = True Or IsVelvetiaCall = True Then
+            If ASrNo <> "" Then
+                If MsgBox("Would you like to upload file of '" & PName & "' with number '" & ASrNo & "' ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then UploadActFile(ASrNo, 2019)
+            Else
+                MsgBox("ACC SRNO NOT FOUND !")
+            End If
+        End If
+    End Sub
+
+    Private Sub btnULED_Click(sender As Object, e As EventArgs) Handles btnULED.Click
+        LedgerBook.OptionFlag = LedgerBook.TLEDGERBOOK
+        LedgerBook.Show()
+        LedgerBook.TxtSelAcc.Text = CboParty.Text
+        LedgerBook.SelAcId = PartyID
+        LedgerBook.SelAcTypeID = PType
+        LedgerBook.LblTitle.Text = CboParty.Text.ToString.Trim
+        LedgerBook.BtnProceed_Click(sender, e)
+    End Sub
+
+    Private Sub btnULED1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnULed1.Click
+        Try
+            If Not IsNothing(DGrdLst.CurrentRow) Then
+                LedgerBook.OptionFlag = LedgerBook.TLEDGERBOOK
+
+                LedgerBook.TxtSelAcc.Text = DGrdLst.Rows(DGrdLst.CurrentRow.Index).Cells(DgPARTYNM.Name).Value
+                LedgerBook.SelAcId = DGrdLst.Rows(DGrdLst.CurrentRow.Index).Cells(DgPARTYID.Name).Value
+                LedgerBook.SelAcTypeID = DGrdLst.Rows(DGrdLst.CurrentRow.Index).Cells(DgTYPE.Name).Value
+                LedgerBook.LblTitle.Text = DGrdLst.Rows(DGrdLst.CurrentRow.Index).Cells(DgPARTYNM.Name).Value
+                LedgerBook.Show()
+                LedgerBook.BtnProceed_Click(sender, e)
+            End If
+        Catch
+        End Try
+
+    End Sub
+
+
+    ''' <summary>
+    ''' The list filters of cleared entries: cleared or not (CboCleared: all, yes, no) and the month of
+    ''' clearance (cmbCMonth, counted from April as CCMONTH stores it).
+    ''' </summary>
+    Private Sub CboCleared_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboCleared.SelectedIndexChanged, cmbCMonth.SelectedIndexChanged
+        Select Case CboCleared.SelectedIndex
+            Case 1 : ClrYNStr = " VAL(RCDATE & '') > 0"
+            Case 2 : ClrYNStr = " VAL(RCDATE & '') = 0"
+            Case Else : ClrYNStr = ""
+        End Select
+        CLRPeriodStr = IIf(cmbCMonth.SelectedIndex > 0, " CCMONTH = " & cmbCMonth.SelectedIndex, "")
+        If IsFillGrid Then FillGrid()
+    End Sub
+
+    Private Sub ChkAdvance_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAdvance.CheckedChanged
+        BtnAdvance.Enabled = ChkAdvance.Checked
+    End Sub
+
+    Private Sub BtnAdvance_Click(sender As Object, e As EventArgs) Handles BtnAdvance.Click
+        GAdvance.Show()
+    End Sub
+
+    Private Sub chkExpDet_CheckedChanged(sender As Object, e As EventArgs) Handles chkExpDet.CheckedChanged
+        btnExpDet.Enabled = chkExpDet.Checked
+    End Sub
+
+    Private Sub btnExpDet_Click(sender As Object, e As EventArgs) Handles btnExpDet.Click
+        GExpenditure.Show()
+    End Sub
+
+    Private Sub ChkInterBank_CheckedChanged(sender As Object, e As EventArgs) Handles ChkInterBank.CheckedChanged
+        TxtBank1.Enabled = ChkInterBank.Checked
+        If Not ChkInterBank.Checked Then TxtBank1.Text = ""
+    End Sub
+
+    Private Sub BtnChalDet_Click(sender As Object, e As EventArgs) Handles BtnChalDet.Click
+        PnlCDet.Visible = True : PnlCDet.BringToFront()
+        TxtChNo.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' The help lists of the goods type and place columns of the multi-entry grid: Enter takes the
+    ''' value into the current cell, Escape leaves it.
+    ''' </summary>
+    Private Sub DgPlaceHelp_KeyDown(sender As Object, e As KeyEventArgs) Handles DgPlaceHelp.KeyDown, DgGTypeHelp.KeyDown
+        Dim xHelp As DataGridView = sender
+        If e.KeyCode = Keys.Enter And Not IsNothing(xHelp.CurrentCell) And Not IsNothing(DgNew.CurrentCell) Then
+            e.Handled = True
+            DgNew.CurrentCell.Value = xHelp.CurrentCell.Value
+        End If
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then xHelp.Visible = False : DgNew.Focus()
+    End Sub
+
+    Private Sub DgNew_GotFocus(sender As Object, e As EventArgs) Handles DgNew.GotFocus
+        DgPlaceHelp.Visible = False : DgGTypeHelp.Visible = False
+        CalNewTotal()
+    End Sub
+
+    Private Sub DtClrDate_KeyDown(sender As Object, e As KeyEventArgs) Handles DtClrDate.KeyDown
+        If e.KeyCode = Keys.Enter Then BtnClearance_Click(sender, e)
+        If e.KeyCode = Keys.Escape Then btnCancel_Click(sender, e)
+    End Sub
+
+    Private Sub DtClrDate_Leave(sender As Object, e As EventArgs) Handles DtClrDate.Leave
+        If Not DtClrDate.IsBlankDate() AndAlso Not IsValidDate(DtClrDate.Text, "01/04/" & CurrYear, "31/03/" & (CurrYear + 2)) Then DtClrDate.Focus()
+    End Sub
+
+    Private Sub DtPDate_Leave(sender As Object, e As EventArgs) Handles DtPDate.Leave
+        If TxtPSlipNo.Text.Trim = "" And Not DtPDate.IsBlankDate() Then TxtPSlipNo.Text = Mid(DtPDate.Text, 9, 2) & Mid(DtPDate.Text, 4, 2) & Mid(DtPDate.Text, 1, 2)
+    End Sub
+
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        pnlClearance.Visible = False : DGrdLst.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Clears, on the date in DtClrDate, every listed entry of the bank not cleared yet.
+    ''' </summary>
+    Private Sub btnAutoClearance_Click(sender As Object, e As EventArgs) Handles btnAutoClearance.Click
+        If DtClrDate.IsBlankDate() Then DtClrDate.Focus() : Exit Sub
+        For Each xRow As DataGridViewRow In DGrdLst.Rows
+            If Val(xRow.Cells(DgRCDATE.Name).Value & "") = 0 Then
+                xRow.Cells(DgRCDATE.Name).Value = DtClrDate.SetDateInSaveFormat() : xRow.Cells(DDgRCDATE.Name).Value = DtClrDate.Text
+                DBQueryP(structY.Con, "UPDATE BBOOK SET RCDATE = ?, CCMONTH = ? WHERE SRNO = ?", DtClrDate.SetDateInSaveFormat(), GetMon(DtClrDate.Text, False), xRow.Cells(DgSRNO.Name).Value)
+            End If
+        Next
+        btnCancel_Click(sender, e)
+    End Sub
+
 End Class
 End Namespace

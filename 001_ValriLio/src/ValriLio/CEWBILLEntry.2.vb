@@ -25,7 +25,7 @@ Partial Public Class CEWBILLEntry
     Friend WithEvents cmbQEBillType As System.Windows.Forms.ComboBox
     Friend WithEvents btnCEWBOnlinePrint As mySWTOOL.melraRel.MyButton.StylishButton
 
-    Private Sub CEWBILLEntry_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub CEWBILLEntry_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' When CallFrmFlag is -1 the main toolbar is re-enabled; otherwise GPurcSale is brought
         ' back to the front, but only if it is still visible.
         If CallFrmFlag = -1 Then
@@ -38,7 +38,7 @@ Partial Public Class CEWBILLEntry
             End If
         End If
     End Sub
-    Private Sub CEWBILLEntry_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CEWBILLEntry_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' And binds tighter than Or, so this fires on Alt+F4 and on Escape alone, with or without
         ' Alt.
         If e.Alt = True And e.KeyCode = Keys.F4 Or e.KeyCode = Keys.Escape Then
@@ -89,7 +89,7 @@ Partial Public Class CEWBILLEntry
             e.Handled = True
         End If
     End Sub
-    Private Sub CEWBILLEntry_Load(sender As Object, e As EventArgs)
+    Private Sub CEWBILLEntry_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The form stays hidden while the lists and grid are built, and is shown only after
             ' focus is chosen below.

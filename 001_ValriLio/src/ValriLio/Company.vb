@@ -241,5 +241,65 @@ Partial Public Class Company
         Cmd.Dispose()
         CmpFillGrid()
     End Sub
+
+    Private Sub btnNewUser_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNewUser.Click
+        FrmNEWUSER.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' A GSTIN holds the state code (its first two digits) and the PAN (the next ten characters):
+    ''' a blank PAN and state are taken from it.
+    ''' </summary>
+    Private Sub txtGSTNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGSTNo.Leave
+        Dim xGSTIN As String = txtGSTNo.Text.Trim.ToUpper
+        If xGSTIN.Length <> 15 Then Exit Sub
+        If txtPAN.Text.Trim = "" Then txtPAN.Text = xGSTIN.Substring(2, 10)
+        If CboState.Text.Trim = "" Then CboState.Text = GetStateName(xGSTIN.Substring(0, 2))
+    End Sub
+
+    ''' <summary>
+    ''' The additional address (1 or 2) that PnlAddr shows; Back keeps its fields there for Save.
+    ''' </summary>
+    Dim AddrArr() As String
+
+    Private Sub BtnAdd1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAdd1.Click, BtnAdd2.Click
+        AddrArr = If(sender Is BtnAdd1, OAddr1Arr, OAddr2Arr)
+        TxtNAddHead.Text = AddrArr(1) : TxtNAdd1.Text = AddrArr(2) : TxtNAdd2.Text = AddrArr(3)
+        CboNArea.Text = AddrArr(4) : CboNCt.Text = AddrArr(5) : TxtNPin.Text = AddrArr(6)
+        TxtNPh.Text = AddrArr(7) : TxtNFax.Text = AddrArr(8) : TxtNMob.Text = AddrArr(9) : CboNState.Text = AddrArr(10)
+        PnlAddr.Visible = True
+        PnlAddr.BringToFront()
+        TxtNAddHead.Focus()
+    End Sub
+
+    Private Sub BtnAddrBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAddrBack.Click
+        AddrArr(1) = TxtNAddHead.Text.Trim : AddrArr(2) = TxtNAdd1.Text.Trim : AddrArr(3) = TxtNAdd2.Text.Trim
+        AddrArr(4) = CboNArea.Text.Trim : AddrArr(5) = CboNCt.Text.Trim : AddrArr(6) = TxtNPin.Text.Trim
+        AddrArr(7) = TxtNPh.Text.Trim : AddrArr(8) = TxtNFax.Text.Trim : AddrArr(9) = TxtNMob.Text.Trim : AddrArr(10) = CboNState.Text.Trim
+        PnlAddr.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Only a group company (Group Company) belongs to a group: the group name is entered for it alone.
+    ''' </summary>
+    Private Sub cboNewCType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboNewCType.SelectedIndexChanged
+        TxtGroupName.Enabled = (cboNewCType.SelectedIndex = 2)
+        If Not TxtGroupName.Enabled Then TxtGroupName.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the cell in use; DisableCtrl selects it again after the list is filled anew.
+    ''' </summary>
+    Private Sub DgCmpList_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DgCmpList.CellEnter
+        rowid = e.RowIndex
+        colid = e.ColumnIndex
+    End Sub
+
+    ''' <summary>
+    ''' PAN and TAN are upper-case letters and digits.
+    ''' </summary>
+    Private Sub txtPAN_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtPAN.KeyPress, TxtTAN.KeyPress
+        e.KeyChar = Char.ToUpper(e.KeyChar)
+    End Sub
 End Class
 End Namespace

@@ -8,7 +8,7 @@ Partial Public Class EBILLEntry
     ''' from the e-way bill menu or the maintenance button returns to that menu, not to the screen
     ''' behind.
     ''' </summary>
-    Private Sub EBILLEntry_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub EBILLEntry_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' CloseMe is reset here so the toolbar is shown again only once for this close.
         If CloseMe Then
             CloseMe = False
@@ -40,7 +40,7 @@ Partial Public Class EBILLEntry
         End If
     End Sub
 
-    Private Sub EBILLEntry_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub EBILLEntry_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         ' Escape and Alt+F4 go through btnClose_Click, which steps back one panel at a time and
         ' closes the form only from the master grid.
         If (e.Alt And e.KeyCode = Windows.Forms.Keys.F4) Or e.KeyCode = Windows.Forms.Keys.Escape Then
@@ -115,7 +115,7 @@ Partial Public Class EBILLEntry
         End If
     End Sub
 
-    Private Sub EBILLEntry_Load(sender As Object, e As System.EventArgs)
+    Private Sub EBILLEntry_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Try
             ' The form stays hidden until the right panel is set up, so the default layout never
             ' flashes.

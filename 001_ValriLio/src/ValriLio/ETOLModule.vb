@@ -106,6 +106,8 @@ Module ETOLModule
                 ASSUPDTPATH = AssArr(PASSASSUPDTPATH)
                 xTargetFile = AssArr(PASSTARGETFILE)
             End If
+            ' The folder oletax.exe reads its oletax.txt from, as the bulk call below builds it.
+            If ASSUPDTPATH = "" Then ASSUPDTPATH = MAINUPDTPATH & "\A" & padleft(CStr(ASSCOMPID), 5, "0"c) & "\" & AssYear - 1
 
             ' Checked after AssArr is applied, so the array values decide, not the module values.
             If ASSUSERID = "" Or ASSPASS = "" Then

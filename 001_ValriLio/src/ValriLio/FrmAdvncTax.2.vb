@@ -94,7 +94,7 @@ Partial Public Class FrmAdvncTax
                     TDSTot = TDSTot + structCQ.Dr.Item("a4")
                     a1Tot = a1Tot + structCQ.Dr.Item("a1")
                     Try
-                        dg1.Rows(i).Cells("dtpay").Value = structCQ.Dr.Item("dtpay1").ToString.SetDateInShowFormat
+                        dg1.Rows(i).Cells("dtpay").Value = SetDateInShowFormat(structCQ.Dr.Item("dtpay1").ToString)
                     Catch : End Try
                 ElseIf Tflag = 2 Or Tflag = 3 Or Tflag = 7 Then 'TDS II & TCS III
                     Try
@@ -106,7 +106,7 @@ Partial Public Class FrmAdvncTax
                     Catch : End Try
 
                     dg1.Rows(i).Cells("sec").Value = structCQ.Dr.Item("ct").ToString
-                    dg1.Rows(i).Cells("dtpay").Value = structCQ.Dr.Item("dtpay1").ToString.SetDateInShowFormat
+                    dg1.Rows(i).Cells("dtpay").Value = SetDateInShowFormat(structCQ.Dr.Item("dtpay1").ToString)
                     dg1.Rows(i).Cells("a1").Value = structCQ.Dr.Item("a1")
                     dg1.Rows(i).Cells("a2").Value = structCQ.Dr.Item("a2")
                     dg1.Rows(i).Cells("a3").Value = structCQ.Dr.Item("a3")

@@ -96,7 +96,7 @@ Partial Public Class FrmAutoEnt
         End If
     End Sub
 
-    Private Sub RdMonthly_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RdMonthly_CheckedChanged(sender As Object, e As EventArgs) Handles RdMonthly.CheckedChanged
         If RdMonthly.Checked = True Then CboMonth.Visible = True
         CboQrt.Visible = False
         ' Defaulting to the first entry keeps the index math below from seeing -1.
@@ -110,7 +110,7 @@ Partial Public Class FrmAutoEnt
         ' 7 (April, June, September, November) end on 30, the rest on 31.
         DtEnd.SetDateInShowFormat(CurrYear + IIf(CboMonth.SelectedIndex > 8, 1, 0) & (CboMonth.SelectedIndex + IIf(CboMonth.SelectedIndex > 8, -8, 4)).ToString.PadLeft(2, "0"c) & IIf(CboMonth.SelectedIndex = 10, IIf((CurrYear + IIf(CboMonth.SelectedIndex > 8, 1, 0)) Mod 4 = 0, "29", "28"), IIf(CboMonth.SelectedIndex = 0 Or CboMonth.SelectedIndex = 2 Or CboMonth.SelectedIndex = 5 Or CboMonth.SelectedIndex = 7, "30", "31")), False)
     End Sub
-    Private Sub RdQtr_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RdQtr_CheckedChanged(sender As Object, e As EventArgs) Handles RdQtr.CheckedChanged
         If RdQtr.Checked = True Then CboQrt.Visible = True
         CboMonth.Visible = False
         If CboQrt.SelectedIndex < 0 Then CboQrt.SelectedIndex = 0
@@ -120,14 +120,14 @@ Partial Public Class FrmAutoEnt
         DtDate.SetDateInShowFormat(CurrYear + IIf(CboQrt.SelectedIndex = 3, 1, 0) & IIf(CboQrt.SelectedIndex = 1, "0701", IIf(CboQrt.SelectedIndex = 2, "1001", IIf(CboQrt.SelectedIndex = 3, "0101", "0401"))), False)
         DtEnd.SetDateInShowFormat(CurrYear + IIf(CboQrt.SelectedIndex = 3, 1, 0) & IIf(CboQrt.SelectedIndex = 1, "0930", IIf(CboQrt.SelectedIndex = 2, "1231", IIf(CboQrt.SelectedIndex = 3, "0331", "0630"))), False)
     End Sub
-    Private Sub RdAnnaul_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RdAnnaul_CheckedChanged(sender As Object, e As EventArgs) Handles RdAnnaul.CheckedChanged
         CboMonth.Visible = False : CboQrt.Visible = False
         DtDate.Visible = False : DtEnd.Visible = False : LblTODate.Visible = False
         ' The year runs 1 April CurrYear to 31 March CurrYear + 1.
         DtDate.SetDateInShowFormat(CStr(CurrYear) & "0401", False)
         DtEnd.SetDateInShowFormat(CStr(CurrYear + 1) & "0331", False)
     End Sub
-    Private Sub RdPeriod_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RdPeriod_CheckedChanged(sender As Object, e As EventArgs) Handles RdPeriod.CheckedChanged
         CboMonth.Visible = False : CboQrt.Visible = False
         DtDate.Visible = True : DtEnd.Visible = True : LblTODate.Visible = True
         DtDate.Focus()

@@ -80,7 +80,7 @@ Partial Public Class FrmLock
             MDISAcc.ENTRYSECURITYToolStripMenuItem.Select()
         End If
     End Sub
-    Private Sub FrmLock_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub FrmLock_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         ' Escape acts as Back. F10 confirms whichever panel is showing: it runs the password check
         ' while the password panel is visible, and saves otherwise.
         If e.KeyCode = Keys.Escape Then
@@ -94,7 +94,7 @@ Partial Public Class FrmLock
         End If
     End Sub
 
-    Private Sub FrmLock_Load(sender As Object, e As EventArgs)
+    Private Sub FrmLock_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The form stays hidden while it is positioned and filled with the saved lock
             ' settings, then it is shown.

@@ -6,7 +6,7 @@ Partial Public Class FrmNEWUSER
     ''' Reloads the login screen from the database whenever this form closes, so users added or
     ''' changed here appear there without restarting.
     ''' </summary>
-    Private Sub FrmNEWUSER_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmNEWUSER_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Tab ids and user names come from two separate queries on LOGIN. The final False argument
         ' is passed the same way for both lists.
         FillList(structM.Con, "select Tabid from LOGIN", Login.cboTabId, False) : FillList(structM.Con, "select USRname from LOGIN", Login.cboUsrNm, False)

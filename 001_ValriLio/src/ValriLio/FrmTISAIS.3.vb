@@ -5,7 +5,6 @@ Namespace ValriLio
 Partial Public Class FrmTISAIS
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly AIS_OTHERINFO As Object
     '-----------------------------------------------------------------------
     Private Sub BtnAISotherInfo_Click(sender As Object, e As EventArgs) Handles BtnAISotherInfo.Click
         CallAIS(AIS_OTHERINFO, "AIS - OTHER DETAIL")

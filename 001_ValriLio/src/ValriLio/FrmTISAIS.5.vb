@@ -101,8 +101,7 @@ Partial Public Class FrmTISAIS
         End Try
         Call GridCSV(REPORTPATH & "\AISD_" & CmpPAN & "_" & AssYear & ".csv", Me.DgDetail, Me.lblTitle.Text, "DgDTabid,DgDTICK", Me.dgMain, rid)
     End Sub
-    Public ReadOnly TISDATA As Object
-    Private ReadOnly TIS_DETAIL As Object
+    Public Const TISDATA As Integer = OnLineITPara.TISDATA
     Private Sub btnClearAISData_Click(sender As Object, e As EventArgs) Handles btnClearAISData.Click
         ' Both prompts default to No, so pressing Enter never deletes.
         If MsgBox("Do you wish to remove all data shown in AIS/TIS ?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) <> MsgBoxResult.Yes Then Exit Sub

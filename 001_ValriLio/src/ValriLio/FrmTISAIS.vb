@@ -2,11 +2,11 @@ Namespace ValriLio
 Partial Public Class FrmTISAIS
     Inherits System.Windows.Forms.Form
 
-    Public ReadOnly AISDATA As Object
+    Public Const AISDATA As Integer = OnLineITPara.AISDATA
     Public TAFlag As Integer
     Public IsITOnline As Boolean
 
-    Private Sub FrmTISAIS_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTISAIS_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             ' Closing restores whichever screen opened this one.
             If IsITOnline = True Then
@@ -19,7 +19,7 @@ Partial Public Class FrmTISAIS
         End Try
     End Sub
 
-    Private Sub FrmTISAIS_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmTISAIS_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             If e.KeyCode = Keys.F10 Then
                 BtnImport_Click(sender, e)
@@ -33,7 +33,7 @@ Partial Public Class FrmTISAIS
         End Try
     End Sub
 
-    Private Sub FrmTISAIS_Load(sender As Object, e As System.EventArgs)
+    Private Sub FrmTISAIS_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Hide()
             SetFrmLocation(Me, -1, -1, -1, True)

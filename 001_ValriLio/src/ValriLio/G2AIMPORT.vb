@@ -49,7 +49,7 @@ Partial Public Class G2AIMPORT
     ''' <summary>
     ''' Restores the main toolbar and reopens the imports menu with this item selected.
     ''' </summary>
-    Private Sub G2AIMPORT_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub G2AIMPORT_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         MDISAcc.IMPORTSToolStripButton1.ShowDropDown()
         MDISAcc.IMPORTGSTR2AGOVTEXCELSHEETToolStripMenuItem.Select()
@@ -58,7 +58,7 @@ Partial Public Class G2AIMPORT
     ''' Escape goes through the exit button. The first press closes the grid panel and a second
     ''' closes the form. F10 runs the Excel import.
     ''' </summary>
-    Private Sub G2AIMPORT_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub G2AIMPORT_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then
             e.Handled = True
             btn_exit_Click(sender, e)
@@ -67,7 +67,7 @@ Partial Public Class G2AIMPORT
             BtnXLImport_Click(sender, e)
         End If
     End Sub
-    Private Sub G2AIMPORT_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub G2AIMPORT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Tool.SetFrmLocation(Me)
             MDISAcc.tStripNeMo.Text = LblTitle.Text

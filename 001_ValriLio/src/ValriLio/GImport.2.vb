@@ -10,10 +10,10 @@ Partial Public Class GImport
     Inherits System.Windows.Forms.Form
 
     '-------------- PARTY ------------------
-    Private ReadOnly INAME, IGSTIN, IPAN, IMOBILENO As Object
-    Private ReadOnly IADDR1, IADDR2, IAREA, ICITY, ISTATE As Object
-    Private ReadOnly IPINCODE, ISTD, IPHONE, ICONTACTPERSON, IVENDORID As Object
-    Private ReadOnly IEMAILID, IGSTRETTYPE, IPOPBALANCE As Object
+    Private Const INAME As Integer = 2, IGSTIN As Integer = 3, IPAN As Integer = 4, IMOBILENO As Integer = 5
+    Private Const IADDR1 As Integer = 6, IADDR2 As Integer = 7, IAREA As Integer = 8, ICITY As Integer = 9, ISTATE As Integer = 10
+    Private Const IPINCODE As Integer = 11, ISTD As Integer = 12, IPHONE As Integer = 13, ICONTACTPERSON As Integer = 14, IVENDORID As Integer = 15
+    Private Const IEMAILID As Integer = 16, IGSTRETTYPE As Integer = 17, IPOPBALANCE As Integer = 18
 
     Public Function ImportPartyMaster(ByVal ValueArr As Object, Optional ByVal MPartyRegTypeArr As ArrayList = Nothing) As Integer
         ' Returns 0 only if a failure comes before the new SRNO is taken; later failures still

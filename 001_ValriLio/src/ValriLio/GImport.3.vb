@@ -7,19 +7,19 @@ Namespace ValriLio
 Partial Public Class GImport
     Inherits Form
 
-    Private ReadOnly IGTYPE As Object
-    Private ReadOnly IGNAME As Object
-    Private ReadOnly IGHSNCD As Object
-    Private ReadOnly IGSTRATE As Object
-    Private ReadOnly IGMRP As Object
-    Private ReadOnly IGPURCHRT As Object
-    Private ReadOnly IGSALERT As Object
-    Private ReadOnly IGUNIT As Object
-    Private ReadOnly IGICODE As Object
-    Private ReadOnly IGGOODSDET As Object
-    Private ReadOnly IGGOODSREM As Object
-    Private ReadOnly IGGDGROUPNM As Object
-    Private ReadOnly IGGDOPSTOCK As Object
+    Private Const IGTYPE As Integer = 2
+    Private Const IGNAME As Integer = 3
+    Private Const IGHSNCD As Integer = 4
+    Private Const IGSTRATE As Integer = 5
+    Private Const IGMRP As Integer = 6
+    Private Const IGPURCHRT As Integer = 7
+    Private Const IGSALERT As Integer = 8
+    Private Const IGUNIT As Integer = 9
+    Private Const IGICODE As Integer = 10
+    Private Const IGGOODSDET As Integer = 11
+    Private Const IGGOODSREM As Integer = 12
+    Private Const IGGDGROUPNM As Integer = 13
+    Private Const IGGDOPSTOCK As Integer = 14
     Private Function SqlText(ByVal xValue As Object) As String
         ' Doubling quotes lets any text sit inside a '...' SQL literal.
         Return Replace(Convert.ToString(xValue), "'", "''")

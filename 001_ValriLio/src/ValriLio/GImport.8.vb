@@ -23,7 +23,7 @@ Partial Public Class GImport
                 Dim iFldArr As ArrayList : iFldArr = Nothing
                 ' The map file list is built only while MapFileNmArr is Nothing. Once it is set, a
                 ' different CboFormat choice does not rebuild it.
-                If IsNothing(MapFileNmArr) Then Call SetPartyMapFileNmArr(Val(Mid(CboFormat.Text, 211, 2).Trim()))
+                If IsNothing(MapFileNmArr) Then Call SetPartyMapFileNmArr(Val(Mid(CboFormat.Text, 212, 2).Trim()))
                 Call FillMapArr(REPORTPATH & "\" & MapFileNmArr(0), iFldArr)
                 If ChkRemOld.Checked = True Then
                     If MsgBox("Are you sure to remove 'OLD " & IIf(iOptFlag = "S", "Supplier", "Customer") & " Ledger party master data' before Import ?", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -76,7 +76,7 @@ Partial Public Class GImport
             ElseIf iOptFlag = "SI" Or iOptFlag = "PI" Then
                 Dim iFldArr As ArrayList : iFldArr = Nothing : Dim iFldArr1 As ArrayList : iFldArr1 = Nothing
                 Dim iFldArr2 As ArrayList : iFldArr2 = Nothing
-                If IsNothing(MapFileNmArr) Then Call SetPIMapFileNmArr(Val(Mid(CboFormat.Text, 211, 2).Trim()))
+                If IsNothing(MapFileNmArr) Then Call SetPIMapFileNmArr(Val(Mid(CboFormat.Text, 212, 2).Trim()))
                 Call FillMapArr(REPORTPATH & "\" & MapFileNmArr(0), iFldArr)
                 Call FillMapArr(REPORTPATH & "\" & MapFileNmArr(1), iFldArr1)
                 Call FillMapArr(REPORTPATH & "\" & MapFileNmArr(2), iFldArr2)

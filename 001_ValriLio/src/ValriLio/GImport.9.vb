@@ -2,32 +2,32 @@ Namespace ValriLio
 Partial Public Class GImport
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly ISRNO As Object
-    Private ReadOnly IINVDATE As Object
-    Private ReadOnly IINVTYPE As Object
-    Private ReadOnly IIPARTYNM As Object
-    Private ReadOnly IIPGSTIN As Object
-    Private ReadOnly IIPREGTYPE As Object
-    Private ReadOnly IIPSTATE As Object
-    Private ReadOnly IIREVCHRG As Object
-    Private ReadOnly IIAMOUNT As Object
-    Private ReadOnly IIREMARK As Object
-    Private ReadOnly IIGNAME As Object
-    Private ReadOnly IIGSTYPE As Object
-    Private ReadOnly IIGUNIT As Object
-    Private ReadOnly IIGQTY As Object
-    Private ReadOnly IIGRATE As Object
-    Private ReadOnly IIGSTRATE As Object
-    Private ReadOnly IIGDISCAMT As Object
-    Private ReadOnly IIGDISCRATE As Object
-    Private ReadOnly IIGCESSAMT As Object
-    Private ReadOnly IIGCESSRATE As Object
-    Private ReadOnly IIGHSNCD As Object
-    Private ReadOnly IIAPRATE As Object
-    Private ReadOnly IIPARTYCT As Object
-    Private ReadOnly IIGSGSTRATE As Object
-    Private ReadOnly IIGCGSTRATE As Object
-    Private ReadOnly IIGIGSTRATE As Object
+    Private Const ISRNO As Integer = 1
+    Private Const IINVDATE As Integer = 2
+    Private Const IINVTYPE As Integer = 3
+    Private Const IIPARTYNM As Integer = 4
+    Private Const IIPGSTIN As Integer = 5
+    Private Const IIPREGTYPE As Integer = 6
+    Private Const IIPSTATE As Integer = 7
+    Private Const IIREVCHRG As Integer = 8
+    Private Const IIAMOUNT As Integer = 9
+    Private Const IIREMARK As Integer = 10
+    Private Const IIGNAME As Integer = 11
+    Private Const IIGSTYPE As Integer = 12
+    Private Const IIGUNIT As Integer = 13
+    Private Const IIGQTY As Integer = 14
+    Private Const IIGRATE As Integer = 15
+    Private Const IIGSTRATE As Integer = 16
+    Private Const IIGDISCAMT As Integer = 17
+    Private Const IIGDISCRATE As Integer = 18
+    Private Const IIGCESSAMT As Integer = 19
+    Private Const IIGCESSRATE As Integer = 20
+    Private Const IIGHSNCD As Integer = 21
+    Private Const IIAPRATE As Integer = 22
+    Private Const IIPARTYCT As Integer = 23
+    Private Const IIGSGSTRATE As Integer = 24
+    Private Const IIGCGSTRATE As Integer = 25
+    Private Const IIGIGSTRATE As Integer = 26
 
     ''' <summary>
     ''' Appends one spreadsheet row to DGrdLst, choosing the column set by iOptFlag.

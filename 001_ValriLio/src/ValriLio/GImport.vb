@@ -12,7 +12,7 @@ Partial Public Class GImport
     ''' </summary>
     Public iOptFlag As String
 
-    Private Sub GImport_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GImport_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         ' Reopens the imports dropdown and selects the item for this option, leaving the user on
         ' the menu they came from. Flags with no branch below only reopen the dropdown.
@@ -32,7 +32,7 @@ Partial Public Class GImport
         End If
     End Sub
 
-    Private Sub GImport_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GImport_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then
             ' Marks Escape as consumed before closing, so it does not reach other handlers.
             e.Handled = True
@@ -47,7 +47,7 @@ Partial Public Class GImport
         End If
     End Sub
 
-    Private Sub GImport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GImport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The form stays hidden while it is positioned and the format list is filled, then it
             ' is shown. Any failure is swallowed and focus still goes to the path box.

@@ -15,7 +15,7 @@ Partial Public Class GSTINVerify
     ''' Runs as the form closes. Any exception inside the Try block is swallowed by the empty Catch,
     ''' so it does not stop the close.
     ''' </summary>
-    Private Sub GSTINVerify_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub GSTINVerify_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
         Try
 

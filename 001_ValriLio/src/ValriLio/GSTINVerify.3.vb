@@ -4,7 +4,7 @@ Partial Public Class GSTINVerify
 
     
     
-    Private Sub GSTINVerify_Load(sender As Object, e As EventArgs)
+    Private Sub GSTINVerify_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             IsChromeFlag = True
             ChangePassFlag = False

@@ -277,7 +277,7 @@ NextPage:
         End Try
     End Sub
 
-    Public Function GetMonthIndex(ByVal xMonth As String, Optional ByVal DefValue As Integer = 0) As Integer
+    Public Shared Function GetMonthIndex(ByVal xMonth As String, Optional ByVal DefValue As Integer = 0) As Integer
         ' The value is held as a string and converted back to Integer on return. Anything but a
         ' full month name, such as "Jan" or "Q1", returns DefValue.
         Dim MnthIndex As String = DefValue

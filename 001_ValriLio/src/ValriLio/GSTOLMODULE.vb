@@ -95,6 +95,8 @@ Module GSTOLModule
             xReturnPath = CType(AssArr(PRETURNPATH), String)
             xAssUpdtPath = CType(AssArr(PASSUPDTPATH), String)
         End If
+        ' The folder olgst.exe reads its olgst.txt from: UPDTFILE\A<company id in 5 digits>\<year>.
+        If xAssUpdtPath = "" Then xAssUpdtPath = MAINUPDTPATH & "\A" & Padleft(CStr(xPassID), 5, "0"c) & "\" & CurrYear
 
         ' An empty month list defaults to the financial year in order, April through March.
         If xMonthStr = "" Then xMonthStr = "4,5,6,7,8,9,10,11,12,1,2,3"

@@ -6,7 +6,7 @@ Partial Public Class GSTR2B
 
 
     Private Sub btnDownloadGSTR2BExcel_Click(sender As Object, e As EventArgs) Handles btnDownloadGSTR2BExcel.Click
-        Dim xMonth As Integer = GetMonthIndex(cmbMonth.Text.Trim)
+        Dim xMonth As Integer = GSTINVerify.GetMonthIndex(cmbMonth.Text.Trim)
         Dim b1 As String = "GSTR3B"
         b1 = "GSTR2B"
         ' This is the name used when no earlier download is found. Months 1 to 3 take CurrYear+1,

@@ -16,11 +16,11 @@ Partial Public Class GSTR2B
     ''' Runs on every close of this form, so the main window's second toolbar comes back however the
     ''' screen is closed.
     ''' </summary>
-    Private Sub GSTR2B_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub GSTR2B_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         MDISAcc.ToolStrip2.Visible = True
     End Sub
 
-    Private Sub GSTR2B_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GSTR2B_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If (e.KeyCode = Keys.Escape) Or (e.KeyCode = Keys.F6) Then
             e.Handled = True
             btnClose_Click(sender, e)

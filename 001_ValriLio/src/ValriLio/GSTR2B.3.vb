@@ -16,7 +16,7 @@ Namespace ValriLio
 Partial Public Class GSTR2B
     Inherits System.Windows.Forms.Form
 
-    Private Sub GSTR2B_Load(sender As Object, e As EventArgs)
+    Private Sub GSTR2B_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SetFrmLocation(Me, -1, -1, -1, True)
         ' The form is shown before the schema work, so the window is already on screen while these
         ' queries run.

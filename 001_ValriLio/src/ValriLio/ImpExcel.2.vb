@@ -139,7 +139,7 @@ Partial Public Class ImpExcel
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
-    Private Sub btnTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransfer.Click
         Dim xSrNo, xRowNo As Integer
         Dim xTransId As String = ""
         Dim transid As Boolean = False
@@ -245,7 +245,7 @@ Partial Public Class ImpExcel
         MsgBox("Bank Records are imported successfully ...", MsgBoxStyle.Information)
     End Sub
 
-    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
         For i = 0 To DgXlsBank.RowCount - 1
             ' Only the imported XLSIMP lines are deleted. BBook entries already posted from them
             ' stay.
@@ -254,7 +254,7 @@ Partial Public Class ImpExcel
         FillGrid()
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         PName = CboParty.Text
         If Not PName.Trim = "" Then
             ' This relies on the grid being disabled while the entry panel is open, so the current
@@ -271,7 +271,7 @@ Partial Public Class ImpExcel
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         TxtREMARK.Text = DgXlsBank.Item(DgRemark.Name, DgXlsBank.CurrentRow.Index).Value.ToString.Trim
         ' The bank description is appended unless the remark already contains it. With an empty
         ' remark and a description "NEFT", the text becomes a newline followed by "NEFT". An empty
@@ -301,33 +301,33 @@ Partial Public Class ImpExcel
         CboParty.Focus()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         HlpOpenFlag = True
         pnlEntry.Visible = False : PnlParty.Visible = False : PnlButtons.Visible = True
         DgXlsBank.Enabled = True
         DgXlsBank.Focus()
     End Sub
 
-    Private Sub BtnImp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnImp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImp.Click
         ' Exactly one of the two bank flags is set before the shared import call.
         IsICICIFlag = True : IsIDBIFlag = False
         IMPORTExcelCsvFile()
         UpdtDBNullField(structY.Con, "XLSIMP", "")
         FillGrid()
     End Sub
-    Private Sub btnIDBIImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnIDBIImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIDBIImport.Click
         IsICICIFlag = False : IsIDBIFlag = True
         IMPORTExcelCsvFile()
         UpdtDBNullField(structY.Con, "XLSIMP", "")
         FillGrid()
     End Sub
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         PnlImpFile.SendToBack()
         PnlImpFile.Visible = False : PnlButtons.Visible = True
         PnlButtons.BringToFront()
 
     End Sub
-    Private Sub btnImportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnImportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportCSV.Click
         PnlButtons.SendToBack()
         PnlImpFile.Visible = True : PnlButtons.Visible = False
         PnlImpFile.BringToFront()

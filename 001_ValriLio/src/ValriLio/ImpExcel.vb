@@ -196,7 +196,7 @@ Partial Public Class ImpExcel
     ''' Two-stage exit: while the grid panel is shown, this only hides it and re-enables the bank
     ''' panel; otherwise it closes the form and restores the main toolbar.
     ''' </summary>
-    Private Sub BtnExit_Click(sender As Object, e As EventArgs)
+    Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
         If PnlGrid.Visible Then
             PnlGrid.Visible = False
             pnlbank.Enabled = True
@@ -212,7 +212,7 @@ Partial Public Class ImpExcel
         End If
     End Sub
 
-    Private Sub DgXlsBank_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub DgXlsBank_KeyDown(sender As Object, e As KeyEventArgs) Handles DgXlsBank.KeyDown
         If DgXlsBank.RowCount > 0 Then
             If e.KeyCode = Keys.Space Then
                 DgXlsBank.CurrentRow.Cells(DgMARK.Name).Value = Not DgXlsBank.CurrentRow.Cells(DgMARK.Name).Value
@@ -236,7 +236,7 @@ Partial Public Class ImpExcel
         End If
     End Sub
 
-    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         For i As Integer = 0 To DgXlsBank.RowCount - 1
             DgXlsBank.Item("Dgmark", i).Value = ChkAll.Checked
         Next

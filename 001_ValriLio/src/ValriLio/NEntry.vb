@@ -1754,5 +1754,42 @@ Partial Public Class NEntry
     Private Sub btn_exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_exit.Click, btnCross.Click
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' The form as the NENTRY report (BLANKREPORTPATH\NENTRY.Html) in plbs.filestr, its fields in the
+    ''' places Login.PrintNForm fills from the registration file.
+    ''' </summary>
+    Public Function PrintDetail() As Boolean
+        If Not My.Computer.FileSystem.FileExists(BLANKREPORTPATH & "\NENTRY.Html") Then Return False
+        plbs.filestr = My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\NENTRY.Html")
+        Dim myarray As New ArrayList
+        myarray.Add(New Object() {"?fname?", TxtFrmName.Text.Trim})
+        myarray.Add(New Object() {"?type?", CboType.Text.Trim & " " & TxtOthType.Text.Trim})
+        myarray.Add(New Object() {"?cpers?", TxtContPer.Text.Trim})
+        myarray.Add(New Object() {"?desg?", TxtDesg.Text.Trim})
+        myarray.Add(New Object() {"?add?", TxtAdd1.Text.Trim & " " & TxtAdd2.Text.Trim & " " & txtArea.Text.Trim & " " & cbocity.Text.Trim & " " & CboState.Text.Trim & " " & TxtPin.Text.Trim})
+        myarray.Add(New Object() {"?email?", TxtEMAIL.Text.Trim})
+        myarray.Add(New Object() {"?mob?", TxtMob.Text.Trim})
+        myarray.Add(New Object() {"?phone?", txtPhone.Text.Trim})
+        myarray.Add(New Object() {"?entas?", CboEntAs.Text.Trim})
+        myarray.Add(New Object() {"?date?", Dtdate.Text.Trim})
+        myarray.Add(New Object() {"?id1?", txtID1.Text.Trim})
+        myarray.Add(New Object() {"?id2?", TxtID2.Text.Trim})
+        myarray.Add(New Object() {"?id3?", TxtID3.Text.Trim})
+        myarray.Add(New Object() {"?pdate?", DtPay.Text.Trim})
+        myarray.Add(New Object() {"?pmode?", CboTRTYPE.Text.Trim})
+        myarray.Add(New Object() {"?prefno?", txtPRefNo.Text.Trim})
+        myarray.Add(New Object() {"?pamt?", txtPAmt.Text.Trim})
+        myarray.Add(New Object() {"?pbank?", txtPbank.Text.Trim})
+        myarray.Add(New Object() {"?insby?", txtInstallBy.Text.Trim})
+        myarray.Add(New Object() {"?gstin?", txtGSTIN.Text.Trim})
+        myarray.Add(New Object() {"?softsrno?", RegTool.MYSrno.Trim})
+        plbs.filestr = plbs.PrintReportArr(myarray, plbs.filestr)
+        Return True
+    End Function
+
+    Private Sub BtnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
+        plbs.ViewReport(plbs.PRN_NENTRY, Me, True, False, False)
+    End Sub
 End Class
 End Namespace

@@ -8,6 +8,14 @@ Module OnLineITPara
     Public Const AISDATA As Integer = 2
     Public Const AISSUMMARY As Integer = 1
     Public Const AISDETAIL As Integer = 2
+    ' Sections of the AIS (OPTFLAG of TISAISMast / TISAISDet), as oletax.exe writes them.
+    Public Const AIS_TDSTCS As Integer = 1
+    Public Const AIS_SFT As Integer = 2
+    Public Const AIS_PAYMENTOFTAXES As Integer = 3
+    Public Const AIS_DEMAND As Integer = 4
+    Public Const AIS_REFUND As Integer = 5
+    Public Const AIS_OTHERINFO As Integer = 6
+    Public Const TIS_DETAIL As Integer = 7
     ''' <summary>
     ''' Module fields are initialised once, on first access. AssId does not follow later changes to
     ''' CompanyID unless it is assigned again.

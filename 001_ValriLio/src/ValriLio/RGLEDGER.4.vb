@@ -4,7 +4,7 @@ Namespace ValriLio
 Partial Public Class RGLEDGER
 	Inherits System.Windows.Forms.Form
 
-	Private Sub btnConfirmationLetter_Click(sender As Object, e As EventArgs)
+	Private Sub btnConfirmationLetter_Click(sender As Object, e As EventArgs) Handles btnConfirmationLetter.Click
 		Try
 			ViewReport(PRN_CONFIRMATIONLETTER, Me, False, False, False)
 		Catch

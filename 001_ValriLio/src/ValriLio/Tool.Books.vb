@@ -51,5 +51,16 @@ Partial Module Tool
         Next
     End Sub
 
+    ''' <summary>
+    ''' The company's address on one line: building and road, area, city - PIN.
+    ''' </summary>
+    Public Function RetCompanyAddress() As String
+        Dim xParts As New List(Of String)
+        For Each xPart In {CompArr(CADD1), CompArr(CADD2), CompArr(CCITY) & IIf(CompArr(CPIN) & "" <> "", " - " & CompArr(CPIN), "")}
+            If (xPart & "").Trim <> "" Then xParts.Add((xPart & "").Trim)
+        Next
+        Return String.Join(", ", xParts)
+    End Function
+
 End Module
 End Namespace

@@ -86,7 +86,7 @@ Partial Public Class eInvoice
                 ' so files left from an earlier extract are not imported again.
                 If My.Computer.FileSystem.DirectoryExists(j) = True Then My.Computer.FileSystem.DeleteDirectory(j, FileIO.DeleteDirectoryOption.DeleteAllContents)
                 If My.Computer.FileSystem.DirectoryExists(j) = False Then My.Computer.FileSystem.CreateDirectory(j)
-                If FrmBackup.MyUnZipFile(TxtImpPath.Text, j) <> "" Then
+                If MyUnZipFile(TxtImpPath.Text, j) <> "" Then
                     Dim myFileList As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(j)
                     ' After a successful unzip, every extracted file replaces the single path in
                     ' S.

@@ -59,7 +59,7 @@ Partial Public Class eInvoice
     ''' Strict Off. Being ReadOnly, they can be assigned only in this declaration or in a
     ''' constructor of this class. If neither assigns them, they stay Nothing.
     ''' </summary>
-    ReadOnly E_TAXINVOICE, E_DEBITNOTE, E_CREDITNOTE
+    Const E_TAXINVOICE = 1, E_DEBITNOTE = 2, E_CREDITNOTE = 3
     ''' <summary>
     ''' Dim at class level declares a Private field. This flag starts False and PartyID starts 0
     ''' until code in this class assigns them.

@@ -1,0 +1,13 @@
+Namespace ValriLio
+Partial Public Class SoftSetup
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Enter moves on to the next field, as on the other entry forms.
+    ''' </summary>
+    Private Sub EntryField_KeyDown(sender As Object, e As KeyEventArgs) Handles CboAcc1.KeyDown, CboAcc2.KeyDown, CboAcc3.KeyDown, CboAcc4.KeyDown, CboAcc5.KeyDown, CboGrProfAc.KeyDown, CboGrProfAc1.KeyDown, CboInvImg.KeyDown, CboInvType.KeyDown, CboPLNtProfAc.KeyDown, CboPnlAcc.KeyDown, CboSepfAc.KeyDown, CboSptAc.KeyDown, CboStdsAc.KeyDown, CboUForm.KeyDown, ChkBillType.KeyDown, RdBPrntS.KeyDown, RdBPrntU.KeyDown, RdUOthForm.KeyDown, RdUStdForm.KeyDown, cboBank.KeyDown, cboCash.KeyDown, cboUFormat.KeyDown, cboXLSImport.KeyDown, chkPskip.KeyDown
+        ContKyDwn(sender, e.KeyCode)
+    End Sub
+
+End Class
+End Namespace

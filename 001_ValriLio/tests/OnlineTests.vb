@@ -1,0 +1,171 @@
+Imports ValriLio
+
+''' <summary>
+''' The online and import jobs of a company year, as MDISAcc opens their forms behind the licence
+''' check: bank statement CSV import (ImpFormat layout, ImpExcel), master and invoice imports (GImport),
+''' the GSTR-2A sheet import (G2AIMPORT), e-invoice JSON (eInvoice) and the start of oletax.exe / olgst.exe.
+''' </summary>
+Public Class OnlineTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.REPORTPATH}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ValriLioOnline" & Guid.NewGuid.ToString("N"))
+
+    ''' <summary>A new data folder with company 1, year 2024 and its databases open as structM/structC/structY.</summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.REPORTPATH = Root
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,GSTNO,STATE) VALUES (1,'ONLINE TRADERS','27AAAAA0000A1Z5','MAHARASHTRA')", False)
+        Tool.SetCompArr(1)
+        Dialogs.Watch()
+        Answers.Watch()
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answers.Yes.Clear()
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+        Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.REPORTPATH = Saved(11)
+    End Sub
+
+    Private Shared Function Num(ByVal Db As Object, ByVal Sql As String) As Double
+        Return Val(Tool.GetValue(Db.Con, Sql, True) & "")
+    End Function
+
+    ''' <summary>A bank account of the year (its BALANCE row, TYPE 2) as the bank list shows it.</summary>
+    Private Shared Function Bank(ByVal Name As String) As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE) VALUES (" & Id & ",'" & Name & "',2)", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,PARTYPTY,TYPE,CLBAL) VALUES (" & Id & ",'" & Name & "','Bank',2,0)", False)
+        Return Id
+    End Function
+
+    <Fact>
+    Public Sub BankCsv_ImportsItsRowsWithTheSavedLayout()
+        ' The layout: serial 1, transaction id 2, date 3 (dd-MM-yyyy), cheque 4, description 5, CR/DR 6, amount 7, balance 8.
+        Dim Fmt As New ImpFormat
+        Fmt.Show()
+        Fmt.BtnNew.PerformClick()
+        Fmt.TxtFormNm.Text = "TEST BANK"
+        For Each Pair As Object() In {New Object() {Fmt.ChkSrNo, Fmt.TxtSrNo, 1}, New Object() {Fmt.chkTransID, Fmt.TxtTransID, 2}, New Object() {Fmt.ChkTransDate, Fmt.TxtTransDate1, 3},
+                                      New Object() {Fmt.ChkChQNo, Fmt.TxtChqNo, 4}, New Object() {Fmt.ChkRem, Fmt.TxtRem, 5}, New Object() {Fmt.ChkCRDB, Fmt.TxtCRDB, 6},
+                                      New Object() {Fmt.ChkAmt, Fmt.TxtAmt, 7}, New Object() {Fmt.chkBalance, Fmt.txtBalance, 8}}
+            CType(Pair(0), CheckBox).Checked = True
+            CType(Pair(1), Control).Text = Pair(2)
+        Next
+        Fmt.BtnSave.PerformClick()
+        Fmt.Close()
+        Assert.Equal(1.0, Num(Tool.structM, "SELECT COUNT(*) FROM IMPFORMAT WHERE FORMNM='TEST BANK'"))
+
+        Dim Csv As String = Path.Combine(Root, "statement.csv")
+        File.WriteAllLines(Csv, {"SR,TRANSID,DATE,CHEQUE,DESCRIPTION,CRDR,AMOUNT,BALANCE",
+                                 "1,T1001,05-04-2024,,NEFT FROM ALPHA,CR,""1,500.00"",1500.00",
+                                 "2,T1002,07-04-2024,000123,CHEQUE TO BETA,DR,400,1100"})
+        Dim BankId As Integer = Bank("STATE BANK")
+        Dim Frm As New ImpExcel
+        Frm.Show()
+        Frm.CboBank.Text = "STATE BANK"
+        Frm.CboBank.HelpValues = {"STATE BANK", "Bank", "0", "2", BankId.ToString}
+        Frm.BtnProceed.PerformClick()
+        Frm.btnImportCSV.PerformClick()
+        Frm.txtFileName.Text = Csv
+        Frm.cmbFormat.SelectedIndex = Frm.cmbFormat.Items.IndexOf("TEST BANK")
+        Frm.TxtImpStart.Text = "2"
+        Answers.Yes.Add("start Import")
+        Frm.btnStartImport.PerformClick()
+
+        Assert.True(2.0 = Num(Tool.structY, "SELECT COUNT(*) FROM XLSIMP WHERE BANKID=" & BankId), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("20240405", Tool.GetValue(Tool.structY.Con, "SELECT BDATE FROM XLSIMP WHERE TRANSID='T1001'", True))
+        Assert.Equal(1500.0, Num(Tool.structY, "SELECT AMOUNT FROM XLSIMP WHERE TRANSID='T1001'"))
+        Assert.Equal("DR", Tool.GetValue(Tool.structY.Con, "SELECT CRDB FROM XLSIMP WHERE TRANSID='T1002'", True))
+        ' The staged lines of the bank are listed for marking and transfer.
+        Assert.Equal(2, Frm.DgXlsBank.RowCount)
+        Frm.Close()
+    End Sub
+    <Fact>
+    Public Sub CustomerMaster_ImportsEachRowAsALedgerAccount()
+        ' The layout of a customer sheet: name 1, GSTIN 2, city 3, state 4.
+        Dim Fmt As New ImpFormat
+        Fmt.iOptFlag = "C"
+        Fmt.Show()
+        Fmt.BtnNew.PerformClick()
+        Fmt.TxtFormNm.Text = "CUSTOMER SHEET"
+        For Each Pair As Object() In {New Object() {Fmt.ChkcsName, Fmt.TxtcsName, 1}, New Object() {Fmt.ChkcsGSTNo, Fmt.TxtcsGSTNo, 2},
+                                      New Object() {Fmt.ChkcsCity, Fmt.TxtcsCity, 3}, New Object() {Fmt.ChkcsState, Fmt.txtcsState, 4}}
+            CType(Pair(0), CheckBox).Checked = True
+            CType(Pair(1), Control).Text = Pair(2)
+        Next
+        Fmt.BtnSave.PerformClick()
+        Fmt.Close()
+
+        Dim Csv As String = Path.Combine(Root, "customers.csv")
+        File.WriteAllLines(Csv, {"NAME,GSTIN,CITY,STATE", "ALPHA STORES,27BBBBB1111B1Z5,PUNE,MAHARASHTRA", "BETA MART,,SURAT,GUJARAT"})
+        Dim Frm As New GImport
+        Frm.iOptFlag = "C"
+        Frm.Show()
+        Frm.CboFormat.SelectedIndex = 0
+        Frm.TxtIPath.Text = Csv
+        Frm.TxtRStart.Text = "2"
+        Answers.Yes.Add("start Import Process")
+        Frm.BtnProceed.PerformClick()
+        Assert.True(2 = Frm.DGrdLst.RowCount, String.Join(" | ", Dialogs.Shown))
+        Frm.BtnImport.PerformClick()
+
+        Assert.Equal("27BBBBB1111B1Z5", Tool.GetValue(Tool.structC.Con, "SELECT GSTNO FROM PARTY WHERE NAME='ALPHA STORES'", True))
+        Assert.Equal("GUJARAT", Tool.GetValue(Tool.structC.Con, "SELECT STATE FROM PARTY WHERE NAME='BETA MART'", True))
+        Assert.Equal(CDbl(Transactions.T_CUSTOMER), Num(Tool.structC, "SELECT TYPE FROM PARTY WHERE NAME='BETA MART'"))
+        ' Each account gets its balance row in the year.
+        Assert.Equal(2.0, Num(Tool.structY, "SELECT COUNT(*) FROM BALANCE WHERE PARTYNM IN ('ALPHA STORES','BETA MART')"))
+        Frm.Close()
+    End Sub
+End Class
+
+''' <summary>
+''' Answers the program's message boxes in place of Dialogs (whose timer it stops): a Yes/No question
+''' whose text holds one of the phrases in Yes is answered Yes, every other box is noted in
+''' Dialogs.Shown and closed as Dialogs closes it.
+''' </summary>
+Public Module Answers
+    Public ReadOnly Yes As New List(Of String)
+    Private WithEvents Clicker As Timer
+
+    Public Sub Watch()
+        If Clicker Is Nothing Then
+            Dim Closer As Timer = GetType(Dialogs).GetField("_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+            Closer.Stop()
+            Clicker = New Timer With {.Interval = 100}
+            Clicker.Start()
+        End If
+    End Sub
+
+    Private Sub Clicker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clicker.Tick
+        For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Frm.GetType.Name.Contains("MessageBox") Then
+                Dim Text = Frm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dim Said As String = If(Text Is Nothing, Frm.Text, Text.GetValue(Frm) & "")
+                Dialogs.Shown.Add(Said)
+                Dim YesButton = Frm.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
+                If YesButton IsNot Nothing AndAlso Yes.Any(Function(Phrase) Said.Contains(Phrase)) Then
+                    YesButton.PerformClick()
+                Else
+                    Frm.Close()
+                End If
+            End If
+        Next
+    End Sub
+End Module
