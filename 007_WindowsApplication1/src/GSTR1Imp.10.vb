@@ -52,10 +52,10 @@ Partial Module GSTR1Imp
                     ' Single quotes are doubled so the text stays one SQL string literal. Every
                     ' number is rounded to 2 decimals before it goes into the query.
                     strQry = strQry & "T1='" & Replace(xArr(0), "'", "''") & "',T2='" & Replace(xArr(1), "'", "''") & "',T3='" & Replace(xArr(2), "'", "''") & "',"
-                    strQry += "N1=" & myGTOOL.NumTool.GetRoundedVal(xArr(5), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N2=" & myGTOOL.NumTool.GetRoundedVal(xArr(6), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                    strQry += "N3=" & myGTOOL.NumTool.GetRoundedVal(xArr(7), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N4=" & myGTOOL.NumTool.GetRoundedVal(xArr(8), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                    strQry += "N5=" & myGTOOL.NumTool.GetRoundedVal(xArr(9), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N6=" & myGTOOL.NumTool.GetRoundedVal(xArr(10), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                    strQry += "N7=" & myGTOOL.NumTool.GetRoundedVal(xArr(11), 2, myGTOOL.NumTool.RoundType.ExtraExtreme)
+                    strQry += "N1=" & ToolModule.GetRoundedVal(xArr(5), 2, ToolModule.RoundType.ExtraExtreme) & ",N2=" & ToolModule.GetRoundedVal(xArr(6), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                    strQry += "N3=" & ToolModule.GetRoundedVal(xArr(7), 2, ToolModule.RoundType.ExtraExtreme) & ",N4=" & ToolModule.GetRoundedVal(xArr(8), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                    strQry += "N5=" & ToolModule.GetRoundedVal(xArr(9), 2, ToolModule.RoundType.ExtraExtreme) & ",N6=" & ToolModule.GetRoundedVal(xArr(10), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                    strQry += "N7=" & ToolModule.GetRoundedVal(xArr(11), 2, ToolModule.RoundType.ExtraExtreme)
                     strQry = strQry & " WHERE TABID=" & S_ID
                     myGTOOL.MDBTool.DBQuery(StructM.Con, strQry, False)
                 Catch ex As Exception
@@ -65,11 +65,11 @@ Partial Module GSTR1Imp
                 Try
                     strQry = "UPDATE GSTRSUMM SET "
                     strQry = strQry & "T1='" & Replace(xArr(0), "'", "''") & "',T2='" & Replace(xArr(1), "'", "''") & "',"
-                    strQry += "N1=" & myGTOOL.NumTool.GetRoundedVal(xArr(5), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N2=" & myGTOOL.NumTool.GetRoundedVal(xArr(6), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                    strQry += "N3=" & myGTOOL.NumTool.GetRoundedVal(xArr(7), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N4=" & myGTOOL.NumTool.GetRoundedVal(xArr(8), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                    strQry += "N5=" & myGTOOL.NumTool.GetRoundedVal(xArr(9), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N6=" & myGTOOL.NumTool.GetRoundedVal(xArr(10), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                    strQry += "N7=" & myGTOOL.NumTool.GetRoundedVal(xArr(11), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N8=" & myGTOOL.NumTool.GetRoundedVal(xArr(12), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                    strQry += "N9=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N9), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N10=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N10), 2, myGTOOL.NumTool.RoundType.ExtraExtreme)
+                    strQry += "N1=" & ToolModule.GetRoundedVal(xArr(5), 2, ToolModule.RoundType.ExtraExtreme) & ",N2=" & ToolModule.GetRoundedVal(xArr(6), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                    strQry += "N3=" & ToolModule.GetRoundedVal(xArr(7), 2, ToolModule.RoundType.ExtraExtreme) & ",N4=" & ToolModule.GetRoundedVal(xArr(8), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                    strQry += "N5=" & ToolModule.GetRoundedVal(xArr(9), 2, ToolModule.RoundType.ExtraExtreme) & ",N6=" & ToolModule.GetRoundedVal(xArr(10), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                    strQry += "N7=" & ToolModule.GetRoundedVal(xArr(11), 2, ToolModule.RoundType.ExtraExtreme) & ",N8=" & ToolModule.GetRoundedVal(xArr(12), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                    strQry += "N9=" & ToolModule.GetRoundedVal(xArr(S_N9), 2, ToolModule.RoundType.ExtraExtreme) & ",N10=" & ToolModule.GetRoundedVal(xArr(S_N10), 2, ToolModule.RoundType.ExtraExtreme)
                     strQry = strQry & " WHERE TABID=" & S_ID
                     myGTOOL.MDBTool.DBQuery(StructM.Con, strQry, True)
                 Catch ex As Exception
@@ -81,9 +81,9 @@ Partial Module GSTR1Imp
                         Case 1
                             strQry = "UPDATE GSTRSUMM SET "
                             strQry = strQry & "T1='" & Replace(xArr(0), "'", "''") & "',"
-                            strQry += "N1=" & myGTOOL.NumTool.GetRoundedVal(xArr(5), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N2=" & myGTOOL.NumTool.GetRoundedVal(xArr(6), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N3=" & myGTOOL.NumTool.GetRoundedVal(xArr(7), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N4=" & myGTOOL.NumTool.GetRoundedVal(xArr(8), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N5=" & myGTOOL.NumTool.GetRoundedVal(xArr(9), 2, myGTOOL.NumTool.RoundType.ExtraExtreme)
+                            strQry += "N1=" & ToolModule.GetRoundedVal(xArr(5), 2, ToolModule.RoundType.ExtraExtreme) & ",N2=" & ToolModule.GetRoundedVal(xArr(6), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N3=" & ToolModule.GetRoundedVal(xArr(7), 2, ToolModule.RoundType.ExtraExtreme) & ",N4=" & ToolModule.GetRoundedVal(xArr(8), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N5=" & ToolModule.GetRoundedVal(xArr(9), 2, ToolModule.RoundType.ExtraExtreme)
                             strQry = strQry & " WHERE TABID=" & S_ID
                             myGTOOL.MDBTool.DBQuery(StructM.Con, strQry, True)
                         Case 2
@@ -102,7 +102,7 @@ Partial Module GSTR1Imp
                             ' rStr is written without quote doubling, which holds only because it
                             ' is one of the fixed labels above or empty.
                             strQry = strQry & "T1='" & rStr & "',T2='" & Replace(xArr(1), "'", "''") & "',"
-                            strQry += "N1=" & myGTOOL.NumTool.GetRoundedVal(xArr(5), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N2=" & myGTOOL.NumTool.GetRoundedVal(xArr(6), 2, myGTOOL.NumTool.RoundType.ExtraExtreme)
+                            strQry += "N1=" & ToolModule.GetRoundedVal(xArr(5), 2, ToolModule.RoundType.ExtraExtreme) & ",N2=" & ToolModule.GetRoundedVal(xArr(6), 2, ToolModule.RoundType.ExtraExtreme)
                             strQry = strQry & " WHERE TABID=" & S_ID
                             myGTOOL.MDBTool.DBQuery(StructM.Con, strQry, True)
                         Case 3
@@ -110,17 +110,17 @@ Partial Module GSTR1Imp
                             strQry = strQry & "T1='" & Replace(xArr(0), "'", "''") & "',T2='" & Replace(xArr(1), "'", "''") & "',"
                             ' N1 is not set in this case or in Case 4. A new row keeps 0 and an
                             ' existing row keeps its earlier N1.
-                            strQry += "N2=" & myGTOOL.NumTool.GetRoundedVal(xArr(6), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N3=" & myGTOOL.NumTool.GetRoundedVal(xArr(7), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N4=" & myGTOOL.NumTool.GetRoundedVal(xArr(8), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N5=" & myGTOOL.NumTool.GetRoundedVal(xArr(9), 2, myGTOOL.NumTool.RoundType.ExtraExtreme)
+                            strQry += "N2=" & ToolModule.GetRoundedVal(xArr(6), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N3=" & ToolModule.GetRoundedVal(xArr(7), 2, ToolModule.RoundType.ExtraExtreme) & ",N4=" & ToolModule.GetRoundedVal(xArr(8), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N5=" & ToolModule.GetRoundedVal(xArr(9), 2, ToolModule.RoundType.ExtraExtreme)
                             strQry = strQry & " WHERE TABID=" & S_ID
                             myGTOOL.MDBTool.DBQuery(StructM.Con, strQry, True)
                         Case 4
                             strQry = "UPDATE GSTRSUMM SET "
                             strQry = strQry & "T1='" & Replace(xArr(0), "'", "''") & "',"
-                            strQry += "N2=" & myGTOOL.NumTool.GetRoundedVal(xArr(6), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N3=" & myGTOOL.NumTool.GetRoundedVal(xArr(7), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N4=" & myGTOOL.NumTool.GetRoundedVal(xArr(8), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N5=" & myGTOOL.NumTool.GetRoundedVal(xArr(9), 2, myGTOOL.NumTool.RoundType.ExtraExtreme)
+                            strQry += "N2=" & ToolModule.GetRoundedVal(xArr(6), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N3=" & ToolModule.GetRoundedVal(xArr(7), 2, ToolModule.RoundType.ExtraExtreme) & ",N4=" & ToolModule.GetRoundedVal(xArr(8), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N5=" & ToolModule.GetRoundedVal(xArr(9), 2, ToolModule.RoundType.ExtraExtreme)
                             strQry = strQry & " WHERE TABID=" & S_ID
                             myGTOOL.MDBTool.DBQuery(StructM.Con, strQry, True)
                         ' Only these sections write N1 to N15, so xArr needs at least 20 items
@@ -129,14 +129,14 @@ Partial Module GSTR1Imp
                         Case 5, 6, 7
                             strQry = "UPDATE GSTRSUMM SET "
                             strQry = strQry & "T1='" & Replace(xArr(0), "'", "''") & "',T2='" & Replace(xArr(1), "'", "''") & "',"
-                            strQry += "N1=" & myGTOOL.NumTool.GetRoundedVal(xArr(5), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N2=" & myGTOOL.NumTool.GetRoundedVal(xArr(6), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N3=" & myGTOOL.NumTool.GetRoundedVal(xArr(7), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N4=" & myGTOOL.NumTool.GetRoundedVal(xArr(8), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N5=" & myGTOOL.NumTool.GetRoundedVal(xArr(9), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N6=" & myGTOOL.NumTool.GetRoundedVal(xArr(10), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N7=" & myGTOOL.NumTool.GetRoundedVal(xArr(11), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N8=" & myGTOOL.NumTool.GetRoundedVal(xArr(12), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N9=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N9), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N10=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N10), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N11=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N11), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N12=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N12), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N13=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N13), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ",N14=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N14), 2, myGTOOL.NumTool.RoundType.ExtraExtreme) & ","
-                            strQry += "N15=" & myGTOOL.NumTool.GetRoundedVal(xArr(S_N15), 2, myGTOOL.NumTool.RoundType.ExtraExtreme)
+                            strQry += "N1=" & ToolModule.GetRoundedVal(xArr(5), 2, ToolModule.RoundType.ExtraExtreme) & ",N2=" & ToolModule.GetRoundedVal(xArr(6), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N3=" & ToolModule.GetRoundedVal(xArr(7), 2, ToolModule.RoundType.ExtraExtreme) & ",N4=" & ToolModule.GetRoundedVal(xArr(8), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N5=" & ToolModule.GetRoundedVal(xArr(9), 2, ToolModule.RoundType.ExtraExtreme) & ",N6=" & ToolModule.GetRoundedVal(xArr(10), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N7=" & ToolModule.GetRoundedVal(xArr(11), 2, ToolModule.RoundType.ExtraExtreme) & ",N8=" & ToolModule.GetRoundedVal(xArr(12), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N9=" & ToolModule.GetRoundedVal(xArr(S_N9), 2, ToolModule.RoundType.ExtraExtreme) & ",N10=" & ToolModule.GetRoundedVal(xArr(S_N10), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N11=" & ToolModule.GetRoundedVal(xArr(S_N11), 2, ToolModule.RoundType.ExtraExtreme) & ",N12=" & ToolModule.GetRoundedVal(xArr(S_N12), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N13=" & ToolModule.GetRoundedVal(xArr(S_N13), 2, ToolModule.RoundType.ExtraExtreme) & ",N14=" & ToolModule.GetRoundedVal(xArr(S_N14), 2, ToolModule.RoundType.ExtraExtreme) & ","
+                            strQry += "N15=" & ToolModule.GetRoundedVal(xArr(S_N15), 2, ToolModule.RoundType.ExtraExtreme)
                             strQry = strQry & " WHERE TABID=" & S_ID
                             myGTOOL.MDBTool.DBQuery(StructM.Con, strQry, True)
                     End Select

@@ -448,7 +448,7 @@ Partial Module GSTR1Imp
                                                 ' / txval, rounded to 2 places. For example, csamt
                                                 ' 18 on txval 1000 gives 1.8. txval cannot be zero
                                                 ' here because such items were skipped above.
-                                                ITaxVal = GetRoundedVal(GetRoundedVal(ItmDet.Item("csamt"), 2, NumTool.RoundType.Normal) * 100 / GetRoundedVal(ItmDet.Item("txval"), 2, NumTool.RoundType.Normal), 2, NumTool.RoundType.Normal)
+                                                ITaxVal = GetRoundedVal(GetRoundedVal(ItmDet.Item("csamt"), 2, ToolModule.RoundType.Normal) * 100 / GetRoundedVal(ItmDet.Item("txval"), 2, ToolModule.RoundType.Normal), 2, ToolModule.RoundType.Normal)
                                                 ' This is the line value txval + iamt + csamt, so
                                                 ' 1000 + 180 + 18 = 1198. It is written as TGSVAL
                                                 ' and added to ILineTot below.
@@ -473,17 +473,17 @@ Partial Module GSTR1Imp
                                                 Itms += "GSTYPE = 'G',GSID=-1,AUTOCAL=1,"
                                                 Itms += "GSNAME = '',GSCODE = '',"
                                                 Itms += "QTY = 1,UNIT = '',"
-                                                Itms += "RATE = " & GetRoundedVal(Val(ItmDet.Item("csamt")), 2, NumTool.RoundType.Normal) & ",GSVAL=" & GetRoundedVal(Val(ItmDet.Item("txval")), 2, NumTool.RoundType.Normal) & ","
+                                                Itms += "RATE = " & GetRoundedVal(Val(ItmDet.Item("csamt")), 2, ToolModule.RoundType.Normal) & ",GSVAL=" & GetRoundedVal(Val(ItmDet.Item("txval")), 2, ToolModule.RoundType.Normal) & ","
 
-                                                Itms += "NETVAL = " & GetRoundedVal(Val(ItmDet.Item("txval")), 2, NumTool.RoundType.Normal) & ","
+                                                Itms += "NETVAL = " & GetRoundedVal(Val(ItmDet.Item("txval")), 2, ToolModule.RoundType.Normal) & ","
 
                                                 Itms += "GSTRATE=" & ITxval & ",TGSVAL=" & TNETVAL & ","
 
-                                                Itms += "IRATE = " & IIgstAmt & ",IAMT = " & GetRoundedVal(Val(ItmDet.Item("iamt")), 2, NumTool.RoundType.Normal) & ","
+                                                Itms += "IRATE = " & IIgstAmt & ",IAMT = " & GetRoundedVal(Val(ItmDet.Item("iamt")), 2, ToolModule.RoundType.Normal) & ","
 
                                                 Itms += "CRATE = 0,CAMT = 0,SRATE = 0,SAMT = 0,"
 
-                                                Itms += "CERATE = " & ITaxVal & ",CEAMT = " & GetRoundedVal(Val(ItmDet.Item("csamt")), 2, NumTool.RoundType.Normal)
+                                                Itms += "CERATE = " & ITaxVal & ",CEAMT = " & GetRoundedVal(Val(ItmDet.Item("csamt")), 2, ToolModule.RoundType.Normal)
 
                                                 Itms = Itms & " WHERE Tabid = " & ChildTabId
 
@@ -552,7 +552,7 @@ NextItm:
                                 ' INVTOTALVAL with values rounded to 2 places.
                                 Try
                                     Hdr = "UPDATE " & MasterTab & " SET "
-                                    Hdr += "TOTALVAL = " & GetRoundedVal(TNETVAL, 2, NumTool.RoundType.Normal) & ",INVTOTALVAL = " & GetRoundedVal(TNETVAL, 2, NumTool.RoundType.Normal) & ",TADDVAL = " & GetRoundedVal(TRndOff, 2, NumTool.RoundType.Normal) & ""
+                                    Hdr += "TOTALVAL = " & GetRoundedVal(TNETVAL, 2, ToolModule.RoundType.Normal) & ",INVTOTALVAL = " & GetRoundedVal(TNETVAL, 2, ToolModule.RoundType.Normal) & ",TADDVAL = " & GetRoundedVal(TRndOff, 2, ToolModule.RoundType.Normal) & ""
                                     Hdr = Hdr & " WHERE Tabid = " & SaveCount
                                     DBQuery(StructM.Con, Hdr, True)
                                 Catch ex As Exception

@@ -446,37 +446,37 @@ Partial Module GSTR1Imp
 
                                         Try
                                             If IsNothing(NewDetArray(ii).Item("txval")) = False Then
-                                                itxval = NumTool.GetRoundedVal(Val(NewDetArray(ii).Item("txval")), 2, NumTool.RoundType.Normal)
+                                                itxval = ToolModule.GetRoundedVal(Val(NewDetArray(ii).Item("txval")), 2, ToolModule.RoundType.Normal)
                                             End If
                                         Catch ex As Exception
                                         End Try
                                         Try
                                             If IsNothing(NewDetArray(ii).Item("iamt")) = False Then
-                                                iamt = NumTool.GetRoundedVal(Val(NewDetArray(ii).Item("iamt")), 2, NumTool.RoundType.Normal)
+                                                iamt = ToolModule.GetRoundedVal(Val(NewDetArray(ii).Item("iamt")), 2, ToolModule.RoundType.Normal)
                                             End If
                                         Catch ex As Exception
                                         End Try
                                         Try
                                             If IsNothing(NewDetArray(ii).Item("camt")) = False Then
-                                                camt = NumTool.GetRoundedVal(Val(NewDetArray(ii).Item("camt")), 2, NumTool.RoundType.Normal)
+                                                camt = ToolModule.GetRoundedVal(Val(NewDetArray(ii).Item("camt")), 2, ToolModule.RoundType.Normal)
                                             End If
                                         Catch ex As Exception
                                         End Try
                                         Try
                                             If IsNothing(NewDetArray(ii).Item("samt")) = False Then
-                                                samt = NumTool.GetRoundedVal(Val(NewDetArray(ii).Item("samt")), 2, NumTool.RoundType.Normal)
+                                                samt = ToolModule.GetRoundedVal(Val(NewDetArray(ii).Item("samt")), 2, ToolModule.RoundType.Normal)
                                             End If
                                         Catch ex As Exception
                                         End Try
                                         Try
                                             If IsNothing(NewDetArray(ii).Item("csamt")) = False Then
-                                                csamt = NumTool.GetRoundedVal(Val(NewDetArray(ii).Item("csamt")), 2, NumTool.RoundType.Normal)
+                                                csamt = ToolModule.GetRoundedVal(Val(NewDetArray(ii).Item("csamt")), 2, ToolModule.RoundType.Normal)
                                             End If
                                         Catch ex As Exception
                                         End Try
                                         Try
                                             If IsNothing(NewDetArray(ii).Item("rt")) = False Then
-                                                GSTRate = NumTool.GetRoundedVal(Val(NewDetArray(ii).Item("rt")), 2, NumTool.RoundType.Normal)
+                                                GSTRate = ToolModule.GetRoundedVal(Val(NewDetArray(ii).Item("rt")), 2, ToolModule.RoundType.Normal)
                                             End If
                                         Catch ex As Exception
                                         End Try
@@ -498,7 +498,7 @@ Partial Module GSTR1Imp
                                                 ' only when both are positive, which avoids dividing
                                                 ' by zero. For example, csamt 12.5 on itxval 1000
                                                 ' gives 1.25.
-                                                CessRate = NumTool.GetRoundedVal((csamt * 100.0) / itxval, 2, NumTool.RoundType.Normal)
+                                                CessRate = ToolModule.GetRoundedVal((csamt * 100.0) / itxval, 2, ToolModule.RoundType.Normal)
                                             End If
 
                                             ' TGSVAL holds the gross value of the line. NETVAL and
@@ -553,7 +553,7 @@ Partial Module GSTR1Imp
                                         ' The cess rate for an original summary is derived the
                                         ' same way. For example, invcsamt 50 on invtxval 2000
                                         ' gives 2.5.
-                                        CessRate = NumTool.GetRoundedVal(NumTool.GetRoundedVal(RecepientDet("invcsamt"), 2, NumTool.RoundType.Normal) * 100 / NumTool.GetRoundedVal(RecepientDet("invtxval"), 2, NumTool.RoundType.Normal), 2, NumTool.RoundType.Normal)
+                                        CessRate = ToolModule.GetRoundedVal(ToolModule.GetRoundedVal(RecepientDet("invcsamt"), 2, ToolModule.RoundType.Normal) * 100 / ToolModule.GetRoundedVal(RecepientDet("invtxval"), 2, ToolModule.RoundType.Normal), 2, ToolModule.RoundType.Normal)
 
                                         invtxval = Val(RecepientDet("invtxval")) + Val(RecepientDet("inviamt")) + Val(RecepientDet("invcamt")) + Val(RecepientDet("invsamt")) + Val(RecepientDet("invcsamt"))
                                     Catch ex As Exception
@@ -567,13 +567,13 @@ Partial Module GSTR1Imp
                                         sql = sql & "GSTYPE = 'G',GSID=-1,AUTOCAL=1,"
                                         sql = sql & "GSNAME = '',GSCODE = '',"
                                         sql = sql & "QTY = 1,UNIT = '',"
-                                        sql = sql & "RATE = " & NumTool.GetRoundedVal(Val(RecepientDet("invtxval")), 2, NumTool.RoundType.Normal) & ",GSVAL=" & NumTool.GetRoundedVal(Val(RecepientDet("invtxval")), 2, NumTool.RoundType.Normal) & ","
-                                        sql = sql & "NETVAL = " & NumTool.GetRoundedVal(Val(RecepientDet("invtxval")), 2, NumTool.RoundType.Normal) & ","
+                                        sql = sql & "RATE = " & ToolModule.GetRoundedVal(Val(RecepientDet("invtxval")), 2, ToolModule.RoundType.Normal) & ",GSVAL=" & ToolModule.GetRoundedVal(Val(RecepientDet("invtxval")), 2, ToolModule.RoundType.Normal) & ","
+                                        sql = sql & "NETVAL = " & ToolModule.GetRoundedVal(Val(RecepientDet("invtxval")), 2, ToolModule.RoundType.Normal) & ","
                                         sql = sql & "GSTRATE=" & GSTRate & ",TGSVAL=" & invtxval & ","
-                                        sql = sql & "IRATE = " & IGSTRate & ",IAMT = " & NumTool.GetRoundedVal(Val(RecepientDet("inviamt")), 2, NumTool.RoundType.Normal) & ","
-                                        sql = sql & "CRATE = " & CGSTRate & ",CAMT = " & NumTool.GetRoundedVal(Val(RecepientDet("invcamt")), 2, NumTool.RoundType.Normal) & ","
-                                        sql = sql & "SRATE = " & SGSTRate & ",SAMT = " & NumTool.GetRoundedVal(Val(RecepientDet("invsamt")), 2, NumTool.RoundType.Normal) & ","
-                                        sql = sql & "CERATE = " & CessRate & ",CEAMT = " & NumTool.GetRoundedVal(Val(RecepientDet("invcsamt")), 2, NumTool.RoundType.Normal)
+                                        sql = sql & "IRATE = " & IGSTRate & ",IAMT = " & ToolModule.GetRoundedVal(Val(RecepientDet("inviamt")), 2, ToolModule.RoundType.Normal) & ","
+                                        sql = sql & "CRATE = " & CGSTRate & ",CAMT = " & ToolModule.GetRoundedVal(Val(RecepientDet("invcamt")), 2, ToolModule.RoundType.Normal) & ","
+                                        sql = sql & "SRATE = " & SGSTRate & ",SAMT = " & ToolModule.GetRoundedVal(Val(RecepientDet("invsamt")), 2, ToolModule.RoundType.Normal) & ","
+                                        sql = sql & "CERATE = " & CessRate & ",CEAMT = " & ToolModule.GetRoundedVal(Val(RecepientDet("invcsamt")), 2, ToolModule.RoundType.Normal)
                                         sql = sql & " WHERE Tabid = " & InvItemTabId
                                         MDBTool.DBQuery(StructM.Con, sql, True)
                                     Catch ex As Exception
@@ -623,7 +623,7 @@ Partial Module GSTR1Imp
                                 sql = "UPDATE " & InvMastTbl & " SET "
                                 ' Rounded totals overwrite the unrounded values written just
                                 ' above, so this statement must run after that one.
-                                sql += "TOTALVAL = " & NumTool.GetRoundedVal(GSTTotalAmount, 2, NumTool.RoundType.Normal) & ",INVTOTALVAL = " & NumTool.GetRoundedVal(GSTTotalAmount, 2, NumTool.RoundType.Normal) & ",TADDVAL = " & NumTool.GetRoundedVal(Est, 2, NumTool.RoundType.Normal)
+                                sql += "TOTALVAL = " & ToolModule.GetRoundedVal(GSTTotalAmount, 2, ToolModule.RoundType.Normal) & ",INVTOTALVAL = " & ToolModule.GetRoundedVal(GSTTotalAmount, 2, ToolModule.RoundType.Normal) & ",TADDVAL = " & ToolModule.GetRoundedVal(Est, 2, ToolModule.RoundType.Normal)
                                 sql = sql & " WHERE Tabid = " & InvTabId
                                 MDBTool.DBQuery(StructM.Con, sql, True)
                             Catch ex As Exception

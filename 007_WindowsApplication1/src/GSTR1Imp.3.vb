@@ -462,7 +462,7 @@ Partial Module GSTR1Imp
                                                     IgstRate = gstrat
                                                     Stype = "I"
                                                 End If
-                                                CessAdVal = myGTOOL.NumTool.GetRoundedVal(myGTOOL.NumTool.GetRoundedVal(itm_det.Item("csamt"), 2, myGTOOL.NumTool.RoundType.Normal) * 100 / myGTOOL.NumTool.GetRoundedVal(itm_det.Item("txval"), 2, myGTOOL.NumTool.RoundType.Normal), 2, myGTOOL.NumTool.RoundType.Normal)
+                                                CessAdVal = ToolModule.GetRoundedVal(ToolModule.GetRoundedVal(itm_det.Item("csamt"), 2, ToolModule.RoundType.Normal) * 100 / ToolModule.GetRoundedVal(itm_det.Item("txval"), 2, ToolModule.RoundType.Normal), 2, ToolModule.RoundType.Normal)
                                                 tItemVal = Val(ajson_cdnr.Item("val")) + Val(ajson_cdnr.Item("iamt")) + Val(ajson_cdnr.Item("camt")) + Val(ajson_cdnr.Item("samt")) + Val(ajson_cdnr.Item("csamt"))
 
                                             Catch ex As Exception
@@ -513,10 +513,10 @@ Partial Module GSTR1Imp
                                     End Try
 
                                 Next
-                                tCquamt += myGTOOL.NumTool.GetRoundedVal(totItemVal, 2, myGTOOL.NumTool.RoundType.Normal)
+                                tCquamt += ToolModule.GetRoundedVal(totItemVal, 2, ToolModule.RoundType.Normal)
 
 
-                                DiffVal = myGTOOL.NumTool.GetRoundedVal(ajson_cdnr.Item("val"), 2, myGTOOL.NumTool.RoundType.Normal)
+                                DiffVal = ToolModule.GetRoundedVal(ajson_cdnr.Item("val"), 2, ToolModule.RoundType.Normal)
                                 adjItemVal = DiffVal - tCquamt
 
                                 Try
@@ -532,7 +532,7 @@ Partial Module GSTR1Imp
                                 Catch ex As Exception
                                 End Try
 
-                                sql = "UPDATE " & itemTab & " SET TVAL = " & myGTOOL.NumTool.GetRoundedVal(DiffVal, 2, myGTOOL.NumTool.RoundType.Normal) & ",TADDVAL = " & myGTOOL.NumTool.GetRoundedVal(adjItemVal, 2, myGTOOL.NumTool.RoundType.Normal)
+                                sql = "UPDATE " & itemTab & " SET TVAL = " & ToolModule.GetRoundedVal(DiffVal, 2, ToolModule.RoundType.Normal) & ",TADDVAL = " & ToolModule.GetRoundedVal(adjItemVal, 2, ToolModule.RoundType.Normal)
                                 sql &= " WHERE Tabid = " & NextDocId
                                 MDBTool.DBQuery(StructM.Con, sql, False)
 

@@ -305,7 +305,7 @@ Partial Module GSTR1Imp
                                         End If
                                         ' The cess rate is worked out from the amounts: csamt
                                         ' 12.50 on txval 1000.00 gives 12.50 × 100 / 1000 = 1.25.
-                                        dcamt = NumTool.GetRoundedVal((NumTool.GetRoundedVal(itmDetHash("csamt"), 2, NumTool.RoundType.Normal) * 100) / NumTool.GetRoundedVal(itmDetHash("txval"), 2, NumTool.RoundType.Normal), 2, NumTool.RoundType.Normal)
+                                        dcamt = ToolModule.GetRoundedVal((ToolModule.GetRoundedVal(itmDetHash("csamt"), 2, ToolModule.RoundType.Normal) * 100) / ToolModule.GetRoundedVal(itmDetHash("txval"), 2, ToolModule.RoundType.Normal), 2, ToolModule.RoundType.Normal)
 
                                         ' This is the note value plus the line's four tax amounts.
                                         ' For example, val 1180 with iamt 180 and no other tax
@@ -359,8 +359,8 @@ Partial Module GSTR1Imp
 
                             ' TADDVAL is the rounded note value minus the rounded tax sum. For
                             ' example, val 500.00 against jtval 480.00 gives 20.00.
-                            jtval = jtval + NumTool.GetRoundedVal(jtaxsum, 2, NumTool.RoundType.Normal)
-                            jtotamt = NumTool.GetRoundedVal(DetHash3("val"), 2, NumTool.RoundType.Normal)
+                            jtval = jtval + ToolModule.GetRoundedVal(jtaxsum, 2, ToolModule.RoundType.Normal)
+                            jtotamt = ToolModule.GetRoundedVal(DetHash3("val"), 2, ToolModule.RoundType.Normal)
                             jtaddval = jtotamt - jtval
                             Try
                                 StrSql = "UPDATE DBCRNOTE SET "
@@ -379,7 +379,7 @@ Partial Module GSTR1Imp
                             ' This overwrites the unrounded TVAL written just above with the
                             ' 2-decimal value. It sits outside a local handler, so a failure here
                             ' falls to the note's handler.
-                            StrSql = "UPDATE DBCRNOTE SET TVAL = " & NumTool.GetRoundedVal(jtotamt, 2, NumTool.RoundType.Normal) & ",TADDVAL = " & NumTool.GetRoundedVal(jtaddval, 2, NumTool.RoundType.Normal)
+                            StrSql = "UPDATE DBCRNOTE SET TVAL = " & ToolModule.GetRoundedVal(jtotamt, 2, ToolModule.RoundType.Normal) & ",TADDVAL = " & ToolModule.GetRoundedVal(jtaddval, 2, ToolModule.RoundType.Normal)
                             StrSql += " WHERE Tabid = " & cnt
                             MDBTool.DBQuery(StructM.Con, StrSql, False)
                             ' STYPE is written again after the lines because jtype is only set

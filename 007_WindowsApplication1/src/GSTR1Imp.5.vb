@@ -373,7 +373,7 @@ Partial Module GSTR1Imp
                                                 ' The cess rate is cess as a percentage of the
                                                 ' taxable value. For example, csamt 10 on txval 1000
                                                 ' gives 1.00.
-                                                CERts = NumTool.GetRoundedVal(NumTool.GetRoundedVal(jInvItem.Item("csamt"), 2, NumTool.RoundType.Normal) * 100 / NumTool.GetRoundedVal(jInvItem.Item("txval"), 2, NumTool.RoundType.Normal), 2, NumTool.RoundType.Normal)
+                                                CERts = ToolModule.GetRoundedVal(ToolModule.GetRoundedVal(jInvItem.Item("csamt"), 2, ToolModule.RoundType.Normal) * 100 / ToolModule.GetRoundedVal(jInvItem.Item("txval"), 2, ToolModule.RoundType.Normal), 2, ToolModule.RoundType.Normal)
                                                 ' Item total = taxable value + IGST + cess, for
                                                 ' example 1000 + 180 + 10 = 1190. It is left
                                                 ' unrounded.
@@ -393,13 +393,13 @@ Partial Module GSTR1Imp
                                                 ' taxable value, so rate × quantity equals the
                                                 ' value.
                                                 qryStr = qryStr & "QTY = 1,UNIT = '',"
-                                                qryStr += "RATE = " & NumTool.GetRoundedVal(Val(jInvItem.Item("txval")), 2, NumTool.RoundType.Normal) & ",GSVAL=" & NumTool.GetRoundedVal(Val(jInvItem.Item("txval")), 2, NumTool.RoundType.Normal) & ","
-                                                qryStr += "NETVAL = " & NumTool.GetRoundedVal(Val(jInvItem.Item("txval")), 2, NumTool.RoundType.Normal) & ","
+                                                qryStr += "RATE = " & ToolModule.GetRoundedVal(Val(jInvItem.Item("txval")), 2, ToolModule.RoundType.Normal) & ",GSVAL=" & ToolModule.GetRoundedVal(Val(jInvItem.Item("txval")), 2, ToolModule.RoundType.Normal) & ","
+                                                qryStr += "NETVAL = " & ToolModule.GetRoundedVal(Val(jInvItem.Item("txval")), 2, ToolModule.RoundType.Normal) & ","
                                                 qryStr = qryStr & "GSTRATE=" & GRts & ",TGSVAL=" & TAmt & ","
-                                                qryStr += "IRATE = " & IRts & ",IAMT = " & NumTool.GetRoundedVal(Val(jInvItem.Item("iamt")), 2, NumTool.RoundType.Normal) & ","
+                                                qryStr += "IRATE = " & IRts & ",IAMT = " & ToolModule.GetRoundedVal(Val(jInvItem.Item("iamt")), 2, ToolModule.RoundType.Normal) & ","
                                                 qryStr += "CRATE = 0,CAMT = 0,"
                                                 qryStr += "SRATE = 0,SAMT = 0,"
-                                                qryStr += "CERATE = " & CERts & ",CEAMT = " & NumTool.GetRoundedVal(Val(jInvItem.Item("csamt")), 2, NumTool.RoundType.Normal)
+                                                qryStr += "CERATE = " & CERts & ",CEAMT = " & ToolModule.GetRoundedVal(Val(jInvItem.Item("csamt")), 2, ToolModule.RoundType.Normal)
 
                                                 qryStr = qryStr & " WHERE Tabid = " & TabId1
                                                 Call MDBTool.DBQuery(StructM.Con, qryStr, True)
@@ -456,7 +456,7 @@ Partial Module GSTR1Imp
                                 ' block failed.
                                 Try
                                     qryStr = "UPDATE " & ConMain & " SET "
-                                    qryStr = qryStr & "TOTALVAL = " & NumTool.GetRoundedVal(GTInvVal, 2, NumTool.RoundType.Normal) & ",INVTOTALVAL = " & NumTool.GetRoundedVal(GTInvVal, 2, NumTool.RoundType.Normal) & ",TADDVAL = " & NumTool.GetRoundedVal(TAddVal, 2, NumTool.RoundType.Normal)
+                                    qryStr = qryStr & "TOTALVAL = " & ToolModule.GetRoundedVal(GTInvVal, 2, ToolModule.RoundType.Normal) & ",INVTOTALVAL = " & ToolModule.GetRoundedVal(GTInvVal, 2, ToolModule.RoundType.Normal) & ",TADDVAL = " & ToolModule.GetRoundedVal(TAddVal, 2, ToolModule.RoundType.Normal)
                                     qryStr = qryStr & " WHERE Tabid = " & TabId
                                     Call MDBTool.DBQuery(StructM.Con, qryStr, True)
                                 Catch

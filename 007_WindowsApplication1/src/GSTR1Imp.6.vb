@@ -97,9 +97,9 @@ Partial Module GSTR1Imp
                             ' Val reads only the leading number, so missing or non-numeric text
                             ' gives 0, and "1234.567" is read as 1234.567 before GetRoundedVal is
                             ' applied with 2 places.
-                            SQLstr += "A1=" & NumTool.GetRoundedVal(Val(VARSB2C.Item("val")), 2, NumTool.RoundType.Normal) & ",A2=" & NumTool.GetRoundedVal(Val(VARSB2C.Item("txval")), 2, NumTool.RoundType.Normal) & ","
-                            SQLstr += "A3=" & NumTool.GetRoundedVal(Val(VARSB2C.Item("iamt")), 2, NumTool.RoundType.Normal) & ",A4=" & NumTool.GetRoundedVal(Val(VARSB2C.Item("camt")), 2, NumTool.RoundType.Normal) & ","
-                            SQLstr += "A5=" & NumTool.GetRoundedVal(Val(VARSB2C.Item("samt")), 2, NumTool.RoundType.Normal) & ",A6=" & NumTool.GetRoundedVal(Val(VARSB2C.Item("csamt")), 2, NumTool.RoundType.Normal) & ""
+                            SQLstr += "A1=" & ToolModule.GetRoundedVal(Val(VARSB2C.Item("val")), 2, ToolModule.RoundType.Normal) & ",A2=" & ToolModule.GetRoundedVal(Val(VARSB2C.Item("txval")), 2, ToolModule.RoundType.Normal) & ","
+                            SQLstr += "A3=" & ToolModule.GetRoundedVal(Val(VARSB2C.Item("iamt")), 2, ToolModule.RoundType.Normal) & ",A4=" & ToolModule.GetRoundedVal(Val(VARSB2C.Item("camt")), 2, ToolModule.RoundType.Normal) & ","
+                            SQLstr += "A5=" & ToolModule.GetRoundedVal(Val(VARSB2C.Item("samt")), 2, ToolModule.RoundType.Normal) & ",A6=" & ToolModule.GetRoundedVal(Val(VARSB2C.Item("csamt")), 2, ToolModule.RoundType.Normal) & ""
                             SQLstr += " WHERE TABID=" & NewId
                             MDBTool.DBQuery(StructM.Con, SQLstr, True)
 
@@ -107,7 +107,7 @@ Partial Module GSTR1Imp
                                 ' The rate is written in its own statement only when "rt" is
                                 ' present. Otherwise A7 keeps whatever the insert left there.
                                 If Not IsNothing(VARSB2C.Item("rt")) Then
-                                    MDBTool.DBQuery(StructM.Con, "UPDATE COMMONSUMMARY SET A7=" & NumTool.GetRoundedVal(Val(VARSB2C.Item("rt")), 2, NumTool.RoundType.Normal) & " WHERE TABID=" & NewId, False)
+                                    MDBTool.DBQuery(StructM.Con, "UPDATE COMMONSUMMARY SET A7=" & ToolModule.GetRoundedVal(Val(VARSB2C.Item("rt")), 2, ToolModule.RoundType.Normal) & " WHERE TABID=" & NewId, False)
                                 End If
                             Catch ex As Exception
 
@@ -253,8 +253,8 @@ Partial Module GSTR1Imp
 
                     Try
                         SQLstr = "UPDATE COMMONSUMMARY SET "
-                        SQLstr += "A2=" & NumTool.GetRoundedVal(VARSB2C.Item("nil_amt"), 2, NumTool.RoundType.Normal) & ","
-                        SQLstr += "A3=" & NumTool.GetRoundedVal(VARSB2C.Item("expt_amt"), 2, NumTool.RoundType.Normal) & ",A4=" & NumTool.GetRoundedVal(VARSB2C.Item("ngsup_amt"), 2, NumTool.RoundType.Normal)
+                        SQLstr += "A2=" & ToolModule.GetRoundedVal(VARSB2C.Item("nil_amt"), 2, ToolModule.RoundType.Normal) & ","
+                        SQLstr += "A3=" & ToolModule.GetRoundedVal(VARSB2C.Item("expt_amt"), 2, ToolModule.RoundType.Normal) & ",A4=" & ToolModule.GetRoundedVal(VARSB2C.Item("ngsup_amt"), 2, ToolModule.RoundType.Normal)
                         SQLstr += " WHERE TABID=" & NewId
                         MDBTool.DBQuery(StructM.Con, SQLstr, True)
                         CNT10 += 1

@@ -131,9 +131,9 @@ Partial Module GSTR2BImp
                                     tSqlStr += "SUPPLYTYPE='" & IIf(xPOSStateCode = AssStateCode, "S", "I") & "',POS='" & xPOSStateName & "',"
                                     tSqlStr += "ISREVCHARGE = " & IIf(xRcmFlag = "Y", 1, 0) & ",REVCHARGE='" & IIf(xRcmFlag = "Y", "Yes", "No") & "',"
                                     tSqlStr += "GSTRATE = " & Val(itc.Item("rt").ToString()) & ","
-                                    tSqlStr += "TOTALVAL = " & NumTool.GetRoundedVal(xTotVal, 2) & ",NETVAL = " & NumTool.GetRoundedVal(Val(itc.Item("txval"))) & ","
-                                    tSqlStr += "TOTALIGST = " & NumTool.GetRoundedVal(Val(itc.Item("igst"))) & ",TOTALCGST = " & NumTool.GetRoundedVal(Val(itc.Item("cgst"))) & ","
-                                    tSqlStr += "TOTALSGST = " & NumTool.GetRoundedVal(Val(itc.Item("sgst"))) & ",TOTALCESS = " & NumTool.GetRoundedVal(Val(itc.Item("cess"))) & ","
+                                    tSqlStr += "TOTALVAL = " & ToolModule.GetRoundedVal(xTotVal, 2) & ",NETVAL = " & ToolModule.GetRoundedVal(Val(itc.Item("txval"))) & ","
+                                    tSqlStr += "TOTALIGST = " & ToolModule.GetRoundedVal(Val(itc.Item("igst"))) & ",TOTALCGST = " & ToolModule.GetRoundedVal(Val(itc.Item("cgst"))) & ","
+                                    tSqlStr += "TOTALSGST = " & ToolModule.GetRoundedVal(Val(itc.Item("sgst"))) & ",TOTALCESS = " & ToolModule.GetRoundedVal(Val(itc.Item("cess"))) & ","
                                     tSqlStr += "REASON = '" & inv.Item("rsn").ToString.Trim.Replace("'", "''") & "',DIFFRATE=" & Val(inv.Item("diffprcnt")) & ",REFBILLID=" & xPurcId & ","
                                     tSqlStr += "FILERETURNDT=" & DateTool.SetDateInSaveFormat(b2b.Item("supfildt").ToString) & ",FILERETURNDTSTR = '" & b2b.Item("supfildt").ToString.Replace("'", "''") & "',"
                                     tSqlStr += "FILERETURNPERIOD = '" & b2b.Item("supprd").ToString.Replace("'", "''") & "',"
@@ -141,8 +141,8 @@ Partial Module GSTR2BImp
                                     ' into the credit-available columns. Otherwise those columns
                                     ' are zero.
                                     If inv.Item("itcavl").ToString = "Y" Then
-                                        tSqlStr += "ISITC = 'Yes',TAIGST = " & NumTool.GetRoundedVal(Val(itc.Item("igst"))) & ",TACGST = " & NumTool.GetRoundedVal(Val(itc.Item("cgst"))) & ","
-                                        tSqlStr += "TASGST = " & NumTool.GetRoundedVal(Val(itc.Item("sgst"))) & ",TACESS = " & NumTool.GetRoundedVal(Val(itc.Item("cess"))) & ",CREDITTAKENSTATUS='Credit taken in this Period',"
+                                        tSqlStr += "ISITC = 'Yes',TAIGST = " & ToolModule.GetRoundedVal(Val(itc.Item("igst"))) & ",TACGST = " & ToolModule.GetRoundedVal(Val(itc.Item("cgst"))) & ","
+                                        tSqlStr += "TASGST = " & ToolModule.GetRoundedVal(Val(itc.Item("sgst"))) & ",TACESS = " & ToolModule.GetRoundedVal(Val(itc.Item("cess"))) & ",CREDITTAKENSTATUS='Credit taken in this Period',"
                                     Else
                                         tSqlStr += "ISITC = 'No',TAIGST = 0 ,TACGST = 0,TASGST = 0,TACESS = 0,CREDITTAKENSTATUS='Not Eligible',"
                                     End If
@@ -217,9 +217,9 @@ Partial Module GSTR2BImp
                             tSqlStr += "PARTYID = 0,PGSTIN = '',PSTATE = '',PSTATECODE = 0,PNAME = '',GSTRATE = 0, SUPPLYTYPE='I',POS='',"
                             'TAXABLE,IGST,CGST,SGST,CESS,REV CHARGEE
                             tSqlStr += "ISREVCHARGE = " & IIf(xRcmFlag = "Y", 1, 0) & ",REVCHARGE='" & IIf(xRcmFlag = "Y", "Yes", "No") & "',"
-                            tSqlStr += "TOTALVAL = " & NumTool.GetRoundedVal(xTotVal, 2) & ",NETVAL = " & NumTool.GetRoundedVal(Val(b2b.Item("txval"))) & ","
-                            tSqlStr += "TOTALIGST = " & NumTool.GetRoundedVal(Val(b2b.Item("igst"))) & ",TOTALCGST = 0,"
-                            tSqlStr += "TOTALSGST = 0,TOTALCESS = " & NumTool.GetRoundedVal(Val(b2b.Item("cess"))) & ","
+                            tSqlStr += "TOTALVAL = " & ToolModule.GetRoundedVal(xTotVal, 2) & ",NETVAL = " & ToolModule.GetRoundedVal(Val(b2b.Item("txval"))) & ","
+                            tSqlStr += "TOTALIGST = " & ToolModule.GetRoundedVal(Val(b2b.Item("igst"))) & ",TOTALCGST = 0,"
+                            tSqlStr += "TOTALSGST = 0,TOTALCESS = " & ToolModule.GetRoundedVal(Val(b2b.Item("cess"))) & ","
                             tSqlStr += "REASON = '',DIFFRATE=0,REFBILLID=0,"
                             tSqlStr += "FILERETURNDT=" & DateTool.SetDateInSaveFormat(b2b.Item("recdt").ToString) & ",FILERETURNDTSTR = '" & b2b.Item("recdt").ToString.Replace("'", "''") & "',"
                             ' The period is written as month-YY. CurrYear is taken as the year the
@@ -281,9 +281,9 @@ Partial Module GSTR2BImp
                                 tSqlStr += "SUPPLYTYPE='" & IIf(xPOSStateCode = AssStateCode, "S", "I") & "',POS='" & xPOSStateName & "',"
                                 'TAXABLE,IGST,CGST,SGST,CESS,REV CHARGEE
                                 tSqlStr += "ISREVCHARGE = " & IIf(xRcmFlag = "Y", 1, 0) & ",REVCHARGE='" & IIf(xRcmFlag = "Y", "Yes", "No") & "',"
-                                tSqlStr += "TOTALVAL = " & NumTool.GetRoundedVal(xTotVal, 2) & ",NETVAL = " & NumTool.GetRoundedVal(Val(b2b.Item("txval"))) & ","
-                                tSqlStr += "TOTALIGST = " & NumTool.GetRoundedVal(Val(b2b.Item("igst"))) & ",TOTALCGST = 0,"
-                                tSqlStr += "TOTALSGST = 0,TOTALCESS = " & NumTool.GetRoundedVal(Val(b2b.Item("cess"))) & ","
+                                tSqlStr += "TOTALVAL = " & ToolModule.GetRoundedVal(xTotVal, 2) & ",NETVAL = " & ToolModule.GetRoundedVal(Val(b2b.Item("txval"))) & ","
+                                tSqlStr += "TOTALIGST = " & ToolModule.GetRoundedVal(Val(b2b.Item("igst"))) & ",TOTALCGST = 0,"
+                                tSqlStr += "TOTALSGST = 0,TOTALCESS = " & ToolModule.GetRoundedVal(Val(b2b.Item("cess"))) & ","
                                 tSqlStr += "REASON = '',DIFFRATE=0,REFBILLID=0,"
                                 tSqlStr += "FILERETURNDT=" & DateTool.SetDateInSaveFormat(b2b.Item("recdt").ToString) & ",FILERETURNDTSTR = '" & b2b.Item("recdt").ToString.Replace("'", "''") & "',"
                                 tSqlStr += "FILERETURNPERIOD = '" & GetMonthName(CMonth, "", False, 3) & "-" & Mid(IIf(CMonth <= 3, CurrYear + 1, CurrYear), 3, 2) & "',"

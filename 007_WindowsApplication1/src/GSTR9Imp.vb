@@ -161,8 +161,8 @@ Module GSTR9Imp
                                     OptDesc = MDBTool.GetValue(StructM.Con, "SELECT DESCR FROM GSTR9 WHERE MF=" & 4 & " AND SF=" & TabFlag & " AND MAINMFID=0 AND CMONTH=0 AND CONID=" & TabFlag)
                                     If IsNothing(th_hshtable(GetJsonName)) = False Then
                                         HshTable1 = th_hshtable(GetJsonName)
-                                        SAVEGSTR9_RECJSON_IMP(4, TabFlag, xWebAc1, MainTabFlag, OptDesc, IIf(IsNothing(NumTool.GetRoundedVal(HshTable1.Item("txval"))), 0, NumTool.GetRoundedVal(HshTable1.Item("txval"))),
-                                                             NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                        SAVEGSTR9_RECJSON_IMP(4, TabFlag, xWebAc1, MainTabFlag, OptDesc, IIf(IsNothing(ToolModule.GetRoundedVal(HshTable1.Item("txval"))), 0, ToolModule.GetRoundedVal(HshTable1.Item("txval"))),
+                                                             ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                     Else
                                         ' A missing key still saves. All amounts default to 0 and
                                         ' the row is created if absent, so the subrow always
@@ -223,8 +223,8 @@ Module GSTR9Imp
                                     If IsNothing(th_hshtable(GetJsonName)) = False Then
                                         HshTable1 = th_hshtable(GetJsonName)
 
-                                        SAVEGSTR9_RECJSON_IMP(5, TabFlag, xWebAc1, MainTabFlag, OptDesc, NumTool.GetRoundedVal(HshTable1.Item("txval")),
-                                                             NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                        SAVEGSTR9_RECJSON_IMP(5, TabFlag, xWebAc1, MainTabFlag, OptDesc, ToolModule.GetRoundedVal(HshTable1.Item("txval")),
+                                                             ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                     Else
                                         SAVEGSTR9_RECJSON_IMP(5, TabFlag, xWebAc1, MainTabFlag, OptDesc)
                                     End If
@@ -323,7 +323,7 @@ Module GSTR9Imp
                                             ' zeros from the reset at the top.
                                             If IsNothing(th_hshtable(GetJsonName)(GetJsonSubName)) = False Then
                                                 HshTable1 = th_hshtable(GetJsonName)(GetJsonSubName)
-                                                SAVEGSTR9_RECJSON_IMP(6, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                                SAVEGSTR9_RECJSON_IMP(6, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                             Else
                                                 SAVEGSTR9_RECJSON_IMP(6, TabFlag, xWebAc1, MainTabFlag, OptDesc)
                                             End If
@@ -332,7 +332,7 @@ Module GSTR9Imp
                                     Else
                                         If IsNothing(th_hshtable(GetJsonName)) = False Then
                                             HshTable1 = th_hshtable(GetJsonName)
-                                            SAVEGSTR9_RECJSON_IMP(6, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                            SAVEGSTR9_RECJSON_IMP(6, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                         Else
                                             SAVEGSTR9_RECJSON_IMP(6, TabFlag, xWebAc1, MainTabFlag, OptDesc)
                                         End If
@@ -406,23 +406,23 @@ Module GSTR9Imp
                                         ' 8 totals equal the sum of the stored detail rows.
                                         For j = 0 To Arr.Count - 1
                                             HshTable1 = Arr.Item(j)
-                                            Tot_IGST = Tot_IGST + NumTool.GetRoundedVal(HshTable1.Item("iamt"))
-                                            Tot_CGST = Tot_CGST + NumTool.GetRoundedVal(HshTable1.Item("camt"))
-                                            Tot_SGST = Tot_SGST + NumTool.GetRoundedVal(HshTable1.Item("samt"))
-                                            Tot_CESS = Tot_CESS + NumTool.GetRoundedVal(HshTable1.Item("csamt"))
+                                            Tot_IGST = Tot_IGST + ToolModule.GetRoundedVal(HshTable1.Item("iamt"))
+                                            Tot_CGST = Tot_CGST + ToolModule.GetRoundedVal(HshTable1.Item("camt"))
+                                            Tot_SGST = Tot_SGST + ToolModule.GetRoundedVal(HshTable1.Item("samt"))
+                                            Tot_CESS = Tot_CESS + ToolModule.GetRoundedVal(HshTable1.Item("csamt"))
 
                                             ' An entry without "desc" throws here. The outer Catch
                                             ' then ends table 7, and the rows written so far are
                                             ' kept.
-                                            SAVEGSTR9_RECJSON_IMP(MF_23OTHERRVSL, TabFlag, xWebAc1, 0, HshTable1.Item("desc").ToString, 0, NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                            SAVEGSTR9_RECJSON_IMP(MF_23OTHERRVSL, TabFlag, xWebAc1, 0, HshTable1.Item("desc").ToString, 0, ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                         Next
 
                                         SAVEGSTR9_RECJSON_IMP(7, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, Tot_IGST, Tot_CGST, Tot_SGST, Tot_CESS)
                                     Else
                                         If IsNothing(th_hshtable(GetJsonName)) = False Then
                                             HshTable1 = th_hshtable(GetJsonName)
-                                            SAVEGSTR9_RECJSON_IMP(7, TabFlag, xWebAc1, MainTabFlag, OptDesc, NumTool.GetRoundedVal(HshTable1.Item("txval")),
-                                                                 NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                            SAVEGSTR9_RECJSON_IMP(7, TabFlag, xWebAc1, MainTabFlag, OptDesc, ToolModule.GetRoundedVal(HshTable1.Item("txval")),
+                                                                 ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                         Else
                                             SAVEGSTR9_RECJSON_IMP(7, TabFlag, xWebAc1, MainTabFlag, OptDesc)
                                         End If
@@ -476,7 +476,7 @@ Module GSTR9Imp
 
                                     If IsNothing(th_hshtable(GetJsonName)) = False Then
                                         HshTable1 = th_hshtable(GetJsonName)
-                                        SAVEGSTR9_RECJSON_IMP(8, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                        SAVEGSTR9_RECJSON_IMP(8, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                     Else
                                         SAVEGSTR9_RECJSON_IMP(8, TabFlag, xWebAc1, MainTabFlag, OptDesc)
                                     End If
@@ -524,9 +524,9 @@ Module GSTR9Imp
                                         ' By position, txpyble goes to A1, the ITC-paid IGST to
                                         ' A4, CGST to A2, SGST to A3, cess to A5 and txpaid_cash
                                         ' to A6.
-                                        SAVEGSTR9_RECJSON_IMP(9, TabFlag, xWebAc1, MainTabFlag, OptDesc, NumTool.GetRoundedVal(HshTable1.Item("txpyble")),
-                                                         NumTool.GetRoundedVal(HshTable1.Item("tax_paid_itc_iamt")), NumTool.GetRoundedVal(HshTable1.Item("tax_paid_itc_camt")), NumTool.GetRoundedVal(HshTable1.Item("tax_paid_itc_samt")),
-                                                         NumTool.GetRoundedVal(HshTable1.Item("tax_paid_itc_csamt")), NumTool.GetRoundedVal(HshTable1.Item("txpaid_cash")))
+                                        SAVEGSTR9_RECJSON_IMP(9, TabFlag, xWebAc1, MainTabFlag, OptDesc, ToolModule.GetRoundedVal(HshTable1.Item("txpyble")),
+                                                         ToolModule.GetRoundedVal(HshTable1.Item("tax_paid_itc_iamt")), ToolModule.GetRoundedVal(HshTable1.Item("tax_paid_itc_camt")), ToolModule.GetRoundedVal(HshTable1.Item("tax_paid_itc_samt")),
+                                                         ToolModule.GetRoundedVal(HshTable1.Item("tax_paid_itc_csamt")), ToolModule.GetRoundedVal(HshTable1.Item("txpaid_cash")))
                                     Else
                                         SAVEGSTR9_RECJSON_IMP(9, TabFlag, xWebAc1, MainTabFlag, OptDesc)
                                     End If
@@ -583,15 +583,15 @@ Module GSTR9Imp
                                         ' with 0 in A1.
                                         If TabFlag = MF_10TRANSPREV Or TabFlag = MF_11TRANSPREV Then
                                             Try
-                                                SAVEGSTR9_RECJSON_IMP(TabFlag, 1, xWebAc1, MainTabFlag, OptDesc, NumTool.GetRoundedVal(HshTable1.Item("txval")),
-                                                             NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                                SAVEGSTR9_RECJSON_IMP(TabFlag, 1, xWebAc1, MainTabFlag, OptDesc, ToolModule.GetRoundedVal(HshTable1.Item("txval")),
+                                                             ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                             Catch
-                                                SAVEGSTR9_RECJSON_IMP(TabFlag, 1, xWebAc1, MainTabFlag, OptDesc, 0, NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                                SAVEGSTR9_RECJSON_IMP(TabFlag, 1, xWebAc1, MainTabFlag, OptDesc, 0, ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                             End Try
 
 
                                         Else
-                                            SAVEGSTR9_RECJSON_IMP(TabFlag, 1, xWebAc1, MainTabFlag, OptDesc, 0, NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                            SAVEGSTR9_RECJSON_IMP(TabFlag, 1, xWebAc1, MainTabFlag, OptDesc, 0, ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                         End If
 
                                     Else
@@ -635,8 +635,8 @@ Module GSTR9Imp
                                         HshTable1 = th_hshtable(GetJsonName)
                                         ' By position, txpyble goes to A1 and txpaid goes to A2;
                                         ' every other column is 0.
-                                        SAVEGSTR9_RECJSON_IMP(MF_14DIFREFUND, TabFlag, xWebAc1, MainTabFlag, OptDesc, NumTool.GetRoundedVal(HshTable1.Item("txpyble")),
-                                                             0, NumTool.GetRoundedVal(HshTable1.Item("txpaid")), 0, 0, 0, 0, 0)
+                                        SAVEGSTR9_RECJSON_IMP(MF_14DIFREFUND, TabFlag, xWebAc1, MainTabFlag, OptDesc, ToolModule.GetRoundedVal(HshTable1.Item("txpyble")),
+                                                             0, ToolModule.GetRoundedVal(HshTable1.Item("txpaid")), 0, 0, 0, 0, 0)
                                     Else
                                         SAVEGSTR9_RECJSON_IMP(MF_14DIFREFUND, TabFlag, xWebAc1, MainTabFlag, OptDesc)
                                     End If
@@ -683,12 +683,12 @@ Module GSTR9Imp
                                         ' Subrows 5 to 7 also carry intr, pen and fee, which land
                                         ' in A6, A7 and A8.
                                         If TabFlag = 5 Or TabFlag = 6 Or TabFlag = 7 Then
-                                            SAVEGSTR9_RECJSON_IMP(MF_15DEMREFUND, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, NumTool.GetRoundedVal(HshTable1.Item("iamt")),
-                                                             NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")), NumTool.GetRoundedVal(HshTable1.Item("intr")),
-                                                             NumTool.GetRoundedVal(HshTable1.Item("pen")), NumTool.GetRoundedVal(HshTable1.Item("fee")), 0, 0, True)
+                                            SAVEGSTR9_RECJSON_IMP(MF_15DEMREFUND, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, ToolModule.GetRoundedVal(HshTable1.Item("iamt")),
+                                                             ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")), ToolModule.GetRoundedVal(HshTable1.Item("intr")),
+                                                             ToolModule.GetRoundedVal(HshTable1.Item("pen")), ToolModule.GetRoundedVal(HshTable1.Item("fee")), 0, 0, True)
                                         Else
-                                            SAVEGSTR9_RECJSON_IMP(MF_15DEMREFUND, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, NumTool.GetRoundedVal(HshTable1.Item("iamt")),
-                                                             NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")))
+                                            SAVEGSTR9_RECJSON_IMP(MF_15DEMREFUND, TabFlag, xWebAc1, MainTabFlag, OptDesc, 0, ToolModule.GetRoundedVal(HshTable1.Item("iamt")),
+                                                             ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")))
                                         End If
                                     Else
                                         SAVEGSTR9_RECJSON_IMP(MF_15DEMREFUND, TabFlag, xWebAc1, MainTabFlag, OptDesc)
@@ -727,11 +727,11 @@ Module GSTR9Imp
                                         ' Subrow 1 takes only the taxable value. Its tax columns
                                         ' are written as 0 even when the JSON has them.
                                         If TabFlag = 1 Then
-                                            SAVEGSTR9_RECJSON_IMP(MF_16SUPPRECV, TabFlag, xWebAc1, MainTabFlag, OptDesc, NumTool.GetRoundedVal(HshTable1.Item("txval")),
+                                            SAVEGSTR9_RECJSON_IMP(MF_16SUPPRECV, TabFlag, xWebAc1, MainTabFlag, OptDesc, ToolModule.GetRoundedVal(HshTable1.Item("txval")),
                                                              0, 0, 0, 0, 0, 0, 0, 0, 0, True)
                                         Else
-                                            SAVEGSTR9_RECJSON_IMP(MF_16SUPPRECV, TabFlag, xWebAc1, MainTabFlag, OptDesc, NumTool.GetRoundedVal(HshTable1.Item("txval")),
-                                                             NumTool.GetRoundedVal(HshTable1.Item("iamt")), NumTool.GetRoundedVal(HshTable1.Item("camt")), NumTool.GetRoundedVal(HshTable1.Item("samt")), NumTool.GetRoundedVal(HshTable1.Item("csamt")), 0, 0, 0, 0, 0, True)
+                                            SAVEGSTR9_RECJSON_IMP(MF_16SUPPRECV, TabFlag, xWebAc1, MainTabFlag, OptDesc, ToolModule.GetRoundedVal(HshTable1.Item("txval")),
+                                                             ToolModule.GetRoundedVal(HshTable1.Item("iamt")), ToolModule.GetRoundedVal(HshTable1.Item("camt")), ToolModule.GetRoundedVal(HshTable1.Item("samt")), ToolModule.GetRoundedVal(HshTable1.Item("csamt")), 0, 0, 0, 0, 0, True)
                                         End If
 
                                     Else
@@ -811,9 +811,9 @@ Module GSTR9Imp
                                     Try
                                         Query = "UPDATE COMMONSUMMARY SET "
                                         Query = Query & "C1='" & Replace(TaxType, "'", "''") & "',C2='" & Descr & "',"
-                                        Query = Query & "C3='" & Qty & "',A2=" & NumTool.GetRoundedVal(HshTable1("txval")) & ","
-                                        Query = Query & "A3=" & NumTool.GetRoundedVal(HshTable1("iamt")) & ",A4=" & NumTool.GetRoundedVal(HshTable1("camt")) & ","
-                                        Query = Query & "A5=" & NumTool.GetRoundedVal(HshTable1("samt")) & ",A6=" & NumTool.GetRoundedVal(HshTable1("csamt")) & ","
+                                        Query = Query & "C3='" & Qty & "',A2=" & ToolModule.GetRoundedVal(HshTable1("txval")) & ","
+                                        Query = Query & "A3=" & ToolModule.GetRoundedVal(HshTable1("iamt")) & ",A4=" & ToolModule.GetRoundedVal(HshTable1("camt")) & ","
+                                        Query = Query & "A5=" & ToolModule.GetRoundedVal(HshTable1("samt")) & ",A6=" & ToolModule.GetRoundedVal(HshTable1("csamt")) & ","
                                         ' A7 is 0 only for exactly "N" or a missing flag; "Y", "n"
                                         ' or any other text gives 1. The rate is read with Val, so
                                         ' "18" stores 18.
@@ -886,9 +886,9 @@ Module GSTR9Imp
                                     Try
                                         Query = "UPDATE COMMONSUMMARY SET "
                                         Query = Query & "C1='" & Replace(TaxType, "'", "''") & "',C2='" & Descr & "',"
-                                        Query = Query & "C3='" & Qty & "',A2=" & NumTool.GetRoundedVal(HshTable1("txval")) & ","
-                                        Query = Query & "A3=" & NumTool.GetRoundedVal(HshTable1("iamt")) & ",A4=" & NumTool.GetRoundedVal(HshTable1("camt")) & ","
-                                        Query = Query & "A5=" & NumTool.GetRoundedVal(HshTable1("samt")) & ",A6=" & NumTool.GetRoundedVal(HshTable1("csamt")) & ","
+                                        Query = Query & "C3='" & Qty & "',A2=" & ToolModule.GetRoundedVal(HshTable1("txval")) & ","
+                                        Query = Query & "A3=" & ToolModule.GetRoundedVal(HshTable1("iamt")) & ",A4=" & ToolModule.GetRoundedVal(HshTable1("camt")) & ","
+                                        Query = Query & "A5=" & ToolModule.GetRoundedVal(HshTable1("samt")) & ",A6=" & ToolModule.GetRoundedVal(HshTable1("csamt")) & ","
                                         Query = Query & "A7=" & IIf(ItcEligible = "N", 0, 1) & ",A8=" & Val(HshTable1("rt").ToString) & ""
                                         Query = Query & " WHERE TABID=" & NextId
                                         MDBTool.DBQuery(StructM.Con, Query, True)
@@ -967,10 +967,10 @@ NxtStp:
                 If TabId > 0 Then
                     Query = "UPDATE GSTR9 SET C3='" & Option1 & "',"
                     ' Amounts are rounded again here, so callers may pass unrounded totals.
-                    Query = Query & "A1=" & NumTool.GetRoundedVal(A1) & ",A2=" & NumTool.GetRoundedVal(A2) & ",A3=" & NumTool.GetRoundedVal(A3) & ","
-                    Query = Query & "A4=" & NumTool.GetRoundedVal(A4) & ",A5=" & NumTool.GetRoundedVal(A5) & ",A6=" & NumTool.GetRoundedVal(A6) & ","
-                    Query = Query & "A7=" & NumTool.GetRoundedVal(A7) & ",A8=" & NumTool.GetRoundedVal(A8) & ",A9=" & NumTool.GetRoundedVal(A9) & ","
-                    Query = Query & "A10=" & NumTool.GetRoundedVal(A10) & ""
+                    Query = Query & "A1=" & ToolModule.GetRoundedVal(A1) & ",A2=" & ToolModule.GetRoundedVal(A2) & ",A3=" & ToolModule.GetRoundedVal(A3) & ","
+                    Query = Query & "A4=" & ToolModule.GetRoundedVal(A4) & ",A5=" & ToolModule.GetRoundedVal(A5) & ",A6=" & ToolModule.GetRoundedVal(A6) & ","
+                    Query = Query & "A7=" & ToolModule.GetRoundedVal(A7) & ",A8=" & ToolModule.GetRoundedVal(A8) & ",A9=" & ToolModule.GetRoundedVal(A9) & ","
+                    Query = Query & "A10=" & ToolModule.GetRoundedVal(A10) & ""
                     Query = Query & " WHERE TABID=" & TabId
                     MDBTool.DBQuery(StructM.Con, Query, True)
                 End If

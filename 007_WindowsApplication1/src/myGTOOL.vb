@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-' The tool names the import modules call (MDBTool, NumTool). The database helpers take this
+' The tool names the import modules call (MDBTool). The database helpers take this
 ' project's own OleDb connections: the OleDb replacement is compiled into each part, so another
 ' part's helpers cannot take them.
 Namespace Global.myGTOOL
@@ -118,23 +118,5 @@ Namespace Global.myGTOOL
             End Try
             cmd = Nothing : dr = Nothing : con = Nothing
         End Sub
-    End Module
-
-    Public Module NumTool
-        ''' <summary>
-        ''' Normal rounds half away from zero at the given places. ExtraExtreme first rounds off the
-        ''' binary noise of summed amounts (four places further) and then rounds the same way.
-        ''' </summary>
-        Public Enum RoundType
-            Normal
-            ExtraExtreme
-        End Enum
-
-        Public Function GetRoundedVal(ByVal xVal As Object, Optional ByVal Decimals As Integer = 2, Optional ByVal RType As RoundType = RoundType.Normal) As Double
-            Dim Num As Double = 0
-            If Not IsNothing(xVal) AndAlso Not IsDBNull(xVal) Then Num = Val(Convert.ToString(xVal, Globalization.CultureInfo.InvariantCulture))
-            If RType = RoundType.ExtraExtreme Then Num = Math.Round(Num, Decimals + 4, MidpointRounding.AwayFromZero)
-            Return Math.Round(Num, Decimals, MidpointRounding.AwayFromZero)
-        End Function
     End Module
 End Namespace

@@ -90,16 +90,20 @@ Public Module ToolModule
         Return Amt.ToString(IIf(CommaFlag, "#,##0", "0") & IIf(Decimals > 0, "." & New String("0"c, Decimals), ""), Globalization.CultureInfo.InvariantCulture)
     End Function
 
+    ''' <summary>
+    ''' Normal rounds half away from zero at the given places. ExtraExtreme first rounds off the
+    ''' binary noise of summed amounts (four places further) and then rounds the same way.
+    ''' </summary>
     Enum RoundType
         Normal = 0
-        ExtraExtreme = Normal
+        ExtraExtreme = 1
     End Enum
 
-    ''' <summary>
-    ''' AmtVal rounded half away from zero to Decimals places.
-    ''' </summary>
     Public Function GetRoundedVal(ByVal AmtVal As Object, Optional ByVal Decimals As Integer = 2, Optional ByVal RndType As RoundType = RoundType.Normal) As Double
-        Return Math.Round(Val(AmtVal & ""), Decimals, MidpointRounding.AwayFromZero)
+        Dim Num As Double = 0
+        If Not IsNothing(AmtVal) AndAlso Not IsDBNull(AmtVal) Then Num = Val(Convert.ToString(AmtVal, Globalization.CultureInfo.InvariantCulture))
+        If RndType = RoundType.ExtraExtreme Then Num = Math.Round(Num, Decimals + 4, MidpointRounding.AwayFromZero)
+        Return Math.Round(Num, Decimals, MidpointRounding.AwayFromZero)
     End Function
 
     Private ReadOnly WordOnes() As String = {"", "One", "Two", "Three", "Four", "Five", "Six", "Seven", "Eight", "Nine", "Ten", "Eleven", "Twelve", "Thirteen", "Fourteen", "Fifteen", "Sixteen", "Seventeen", "Eighteen", "Nineteen"}
