@@ -799,7 +799,8 @@ Public Class MyTextbox
 
             Else
                 Me.TextAlign = HorizontalAlignment.Left
-                Me.Text = ""
+                ' Mono raises TextChanged for an unchanged Text too; Windows does not.
+                If Me.Text <> "" Then Me.Text = ""
             End If
 
 
@@ -815,7 +816,7 @@ Public Class MyTextbox
             pPhoneval = val
             ' A phone kind also switches myFlag to Numbers. Since myPhone is then not None, that
             ' setter leaves Text empty and left-aligned instead of "0".
-            Me.Text = ""
+            If Me.Text <> "" Then Me.Text = ""
             If myFlag = myFlag1.Numbers Then
             Else
                 If pPhoneval = myPhone1.LandLine Or pPhoneval = myPhone1.Mobile Or pPhoneval = myPhone1.STDCode Then
