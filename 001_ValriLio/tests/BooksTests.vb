@@ -79,6 +79,23 @@ Public Class BooksTests
         Frm.Btnsave.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' A cash payment of 10/05/2024 to the party, saved through CBook's entry panel.
+    ''' </summary>
+    Private Shared Function PayCash(ByVal Cash As Integer, ByVal PartyId As Integer, ByVal Amount As Double) As CBook
+        Dim Frm As New CBook With {.OptionFlag = Transactions.BCHEQUE_CPAID}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TxtCash.SetHelpValue(Cash)
+        Frm.DtDate.Text = "10/05/2024"
+        Dim Row = Frm.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = PartyId)
+        Frm.DgParty.CurrentCell = Row.Cells(Frm.DgPName.Name)
+        GetType(CBook).GetMethod("DgParty_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Frm.DgParty, Nothing})
+        Frm.TxtAMOUNT.Text = Amount.ToString
+        Frm.Btnsave.PerformClick()
+        Return Frm
+    End Function
+
     <Fact>
     Public Sub Party_NewAccountIsSavedToPartyAndBalanceAndListed()
         Dim Frm As New Party
@@ -118,16 +135,7 @@ Public Class BooksTests
     Public Sub CBook_CashPaymentPostsToBalanceAndLedger()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
-        Dim Frm As New CBook With {.OptionFlag = Transactions.BCHEQUE_CPAID}
-        Frm.Show()
-        Frm.BtnNew.PerformClick()
-        Frm.TxtCash.SetHelpValue(Cash)
-        Frm.DtDate.Text = "10/05/2024"
-        Dim Row = Frm.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = Rent)
-        Frm.DgParty.CurrentCell = Row.Cells(Frm.DgPName.Name)
-        GetType(CBook).GetMethod("DgParty_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Frm.DgParty, Nothing})
-        Frm.TxtAMOUNT.Text = "500"
-        Frm.Btnsave.PerformClick()
+        Dim Frm As CBook = PayCash(Cash, Rent, 500)
         Assert.Equal(500.0, Bal("DBBAL", Rent))
         Assert.Equal(500.0, Bal("CRBAL", Cash))
         Assert.Equal(-500.0, Bal("CLBAL", Cash))
@@ -183,5 +191,67 @@ Public Class BooksTests
         Assert.Equal(1300.0, Val(Total.Cells("DgDebAmt").Value))
         Assert.Equal(1300.0, Val(Total.Cells("DgCredAmt").Value))
         Bs.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub RBANKCASH_DailyCashBookListsThePostedPayment()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        PayCash(Cash, Rent, 500).Hide()
+        ' The cash book report of the year, as PrintOpt runs it.
+        Tool.SetParaSetup()
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT"
+        Dim Frm As New RBANKCASH With {.Flag = RBANKCASH.RCASH}
+        Frm.Show()
+        Frm.txtBank.SetHelpValue(Cash)
+        Frm.RdDailyBBook.Checked = True
+        plbs.filestr = ""
+        Frm.R_Bank()
+        Assert.Contains("DAILY CASH BALANCE BOOK", plbs.filestr)
+        ' The payment is listed under its party in the payment column, and closes the day.
+        Assert.Matches("<td>RENT</td><td>-</td><td>\s*500\.00</td>", plbs.filestr)
+        Assert.Matches("Day Closing :\s*500\.00 Cr", plbs.filestr)
+        Assert.DoesNotContain("?part?", plbs.filestr)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub GoodsItems_NewItemIsSavedWithItsStockRowAndListed()
+        Dim Frm As New GoodsItems
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("GOODS NAME"))
+        Frm.TxtName.Text = "STEEL PIPE"
+        Frm.RdFinProd.Checked = True : Frm.RdKgs.Checked = True
+        Frm.TxtSaleRate.Text = "75"
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM GOODS WHERE NAME = 'STEEL PIPE'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(75.0, Val(Tool.GetValue(Tool.structC.Con, "SELECT SALERATE FROM GOODS WHERE SRNO = " & Id)))
+        Assert.Equal("STEEL PIPE", Tool.GetValue(Tool.structY.Con, "SELECT GNAME FROM SUBGOODS WHERE SRNO = " & Id))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Assert.False(Frm.PnlEntry.Visible)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub SubGoods_OpeningStockIsSavedAndValued()
+        Dim Frm As New SubGoods With {.Flag = 1}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TxtGNAME.Text = "CEMENT BAG"
+        Frm.TxtOPBAL.Text = "10" : Frm.TxtOPRATE.Text = "5" : Frm.TxtPURRATE.Text = "6" : Frm.TxtCURSALE.Text = "8"
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM SUBGOODS WHERE GNAME = 'CEMENT BAG'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("CEMENT BAG", Tool.GetValue(Tool.structC.Con, "SELECT NAME FROM GOODS WHERE SRNO = " & Id))
+        ' Balance 10: opening value 10 x 5, stock value 10 x 6, sale value 10 x 8.
+        Assert.Equal(10.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT CURBALQTY FROM SUBGOODS WHERE SRNO = " & Id)))
+        Assert.Equal(50.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT CUROPVAL FROM SUBGOODS WHERE SRNO = " & Id)))
+        Assert.Equal(60.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT CURBALVAL FROM SUBGOODS WHERE SRNO = " & Id)))
+        Assert.Equal(80.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT CURSAVAL FROM SUBGOODS WHERE SRNO = " & Id)))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Frm.Hide()
     End Sub
 End Class

@@ -10,7 +10,7 @@ Public Class DatabaseTests
 
     ''' <summary>
     ''' Runs Body with the program's folders on a new empty data folder (company 1, year 2024), as
-    ''' Login and Company set them, and puts the folders back afterwards.
+    ''' Login and Company set them, and puts the folders back and removes the data folder afterwards.
     ''' </summary>
     Private Shared Sub InNewDataFolder(ByVal Body As Action)
         Dim Saved() As String = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH}
@@ -23,6 +23,7 @@ Public Class DatabaseTests
         Finally
             Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
             Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+            Directory.Delete(Root, True)
         End Try
     End Sub
 

@@ -29,13 +29,18 @@ Public Class OnlineTests
         DateModule.SetSystemDateSeting()
         Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,GSTNO,STATE) VALUES (1,'ONLINE TRADERS','27AAAAA0000A1Z5','MAHARASHTRA')", False)
         Tool.SetCompArr(1)
+        ' The year's settings, as Tool.ChangeYear reads them when the year is opened.
+        Tool.SetParaSetup() : GstTool.SetGSetup()
         Dialogs.Watch()
         Answers.Watch()
         Global.My.MyProject.Forms.MDISAcc = Nothing
+        Dialogs.Shown.Clear()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answers.Yes.Clear()
+        ' A closing import form opens MDISAcc's import menu again (as the program's main window would show it).
+        If Global.My.MyProject.Forms.m_MDISAcc IsNot Nothing Then Global.My.MyProject.Forms.m_MDISAcc.IMPORTSToolStripButton1.HideDropDown()
         Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
         Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
         Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
@@ -94,7 +99,7 @@ Public Class OnlineTests
         Assert.Equal(1500.0, Num(Tool.structY, "SELECT AMOUNT FROM XLSIMP WHERE TRANSID='T1001'"))
         Assert.Equal("DR", Tool.GetValue(Tool.structY.Con, "SELECT CRDB FROM XLSIMP WHERE TRANSID='T1002'", True))
         ' The staged lines of the bank are listed for marking and transfer.
-        Assert.Equal(2, Frm.DgXlsBank.RowCount)
+        Assert.True(2 = Frm.DgXlsBank.RowCount, String.Join(" | ", Dialogs.Shown))
         Frm.Close()
     End Sub
     <Fact>
@@ -133,6 +138,87 @@ Public Class OnlineTests
         Assert.Equal(2.0, Num(Tool.structY, "SELECT COUNT(*) FROM BALANCE WHERE PARTYNM IN ('ALPHA STORES','BETA MART')"))
         Frm.Close()
     End Sub
+    <Fact>
+    Public Sub Gstr2aSheet_MakesAPurchaseBillPerInvoice()
+        ' The department's GSTR-2A workbook (as the Excel stand-in reads it): sheet b2b, data from its 9th row.
+        Dim Book As String = Path.Combine(Root, "GSTR2A.xls")
+        Dim Rows As New List(Of String) From {ChrW(12) & "b2b"}
+        For i As Integer = 1 To 8
+            Rows.Add("heading " & i)
+        Next
+        Rows.Add(String.Join(vbTab, {"24CCCCC2222C1Z5", "GAMMA SUPPLIERS", "G/101", "Regular", "10-May-2024", "1180", "GUJARAT", "N", "18", "1000", "180", "0", "0", "0"}))
+        Rows.Add(String.Join(vbTab, {"27DDDDD3333D1Z5", "DELTA LOCAL", "D-7", "Regular", "12-May-2024", "590", "MAHARASHTRA", "N", "18", "500", "0", "45", "45", "0"}))
+        File.WriteAllLines(Book, Rows)
+        Dim Frm As New G2AIMPORT
+        Frm.Show()
+        Frm.TxtPath.Text = Book
+        Frm.Chkb2b.Checked = True
+        Frm.BtnXLImport.PerformClick()
+
+        Assert.True(1.0 = Num(Tool.structY, "SELECT COUNT(*) FROM GPURCH WHERE BILL='G/101' AND [DATE]='20240510'"), String.Join(" | ", Dialogs.Shown))
+        ' Another state's supplier: IGST on the taxable value; the same state: CGST and SGST halves.
+        Assert.Equal(180.0, Num(Tool.structY, "SELECT IGST FROM GPURCH WHERE BILL='G/101'"))
+        Assert.Equal(1180.0, Num(Tool.structY, "SELECT AMOUNT FROM GPURCH WHERE BILL='G/101'"))
+        Assert.Equal(45.0, Num(Tool.structY, "SELECT CGST FROM GPURCH WHERE BILL='D-7'"))
+        Assert.Equal("27DDDDD3333D1Z5", Tool.GetValue(Tool.structY.Con, "SELECT PGSTNO FROM GPURCH WHERE BILL='D-7'", True))
+        Frm.Close()
+    End Sub
+    <Fact>
+    Public Sub GstOnline_WritesOlgstTxtWhereOlgstReadsIt()
+        ' The company's GST portal login, as Tool.SetCompArr reads it from COMPANY.
+        GSTOLModule.AssUserIdGST = "onlineuser" : GSTOLModule.AssUserPassGST = "secret"
+        GSTOLModule.MAINUPDTPATH = Path.Combine(Root, "UPDTFILE")
+        GSTOLModule.CallOLGSTModule("GSTR2B", "5")
+        ' olgst.exe reads <its folder>\UPDTFILE\A<company id in 5 digits>\<year>\olgst.txt, each line encoded.
+        Dim Txt As String = Path.Combine(Root, "UPDTFILE", "A00001", "2024", "olgst.txt")
+        Assert.True(File.Exists(Txt), String.Join(" | ", Directory.GetFiles(Root, "*", SearchOption.AllDirectories)))
+        Dim Lines() As String = File.ReadAllLines(Txt).Select(Function(L) NEntry.DeConv2SecText(L)).ToArray
+        Assert.Equal({"2024", "onlineuser", "secret", "1", "27AAAAA0000A1Z5"}, Lines.Take(5).ToArray)
+        Assert.Equal("GSTR2B", Lines(9))
+        Assert.Equal("5", Lines(10))
+    End Sub
+    ''' <summary>A sales sheet (invoice S-1: 10 x 100 of STEEL ROD at 18% to a party of this state) imported through GImport.</summary>
+    Private Shared Sub ImportSalesSheet(ByVal Root As String)
+        ' The layout: invoice no 1, date 2, party 3, party GSTIN 4, goods 5, quantity 6, rate 7, GST rate 8.
+        Dim Fmt As New ImpFormat
+        Fmt.iOptFlag = "SI"
+        Fmt.Show()
+        Fmt.BtnNew.PerformClick()
+        Fmt.TxtFormNm.Text = "SALES SHEET"
+        For Each Pair As Object() In {New Object() {Fmt.ChkINo, Fmt.TxtINo, 1}, New Object() {Fmt.ChkIDate, Fmt.TxtIDate, 2}, New Object() {Fmt.ChkIParty, Fmt.TxtIParty, 3},
+                                      New Object() {Fmt.ChkIPGstno, Fmt.TxtIPGstno, 4}, New Object() {Fmt.ChkIGoods, Fmt.TxtIGoods, 5}, New Object() {Fmt.ChkIQty, Fmt.TxtIQty, 6},
+                                      New Object() {Fmt.ChkIGdRate, Fmt.TxtIGdRate, 7}, New Object() {Fmt.ChkIGSTRt, Fmt.TxtIGSTRt, 8}}
+            CType(Pair(0), CheckBox).Checked = True
+            CType(Pair(1), Control).Text = Pair(2)
+        Next
+        Fmt.BtnSave.PerformClick()
+        Fmt.Close()
+
+        Dim Csv As String = Path.Combine(Root, "sales.csv")
+        File.WriteAllLines(Csv, {"INVNO,DATE,PARTY,GSTIN,GOODS,QTY,RATE,GST", "S-1,15/05/2024,EPSILON TRADERS,27EEEEE4444E1Z5,STEEL ROD,10,100,18"})
+        Dim Frm As New GImport
+        Frm.iOptFlag = "SI"
+        Frm.Show()
+        Frm.CboFormat.SelectedIndex = 0
+        Frm.TxtIPath.Text = Csv
+        Frm.TxtRStart.Text = "2"
+        Answers.Yes.Add("start Import Process")
+        Frm.BtnProceed.PerformClick()
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SalesInvoiceSheet_ImportsTheInvoiceWithItsGoodsAndTax()
+        ImportSalesSheet(Root)
+        Assert.True(1.0 = Num(Tool.structY, "SELECT COUNT(*) FROM GSALE WHERE BILL='S-1' AND [DATE]='20240515'"), String.Join(" | ", Dialogs.Shown))
+        Dim Srno As Integer = Num(Tool.structY, "SELECT SRNO FROM GSALE WHERE BILL='S-1'")
+        ' Same state as the company: CGST and SGST halves of 18% on 10 x 100.
+        Assert.Equal(90.0, Num(Tool.structY, "SELECT CGST FROM GSALE WHERE SRNO=" & Srno))
+        Assert.Equal(1180.0, Num(Tool.structY, "SELECT AMOUNT FROM GSALE WHERE SRNO=" & Srno))
+        Assert.Equal("STEEL ROD", Tool.GetValue(Tool.structY.Con, "SELECT GNAME FROM GGOODDET WHERE SLINK=" & Srno, True))
+        Assert.Equal("27EEEEE4444E1Z5", Tool.GetValue(Tool.structC.Con, "SELECT GSTNO FROM PARTY WHERE NAME='EPSILON TRADERS'", True))
+    End Sub
 End Class
 
 ''' <summary>
@@ -161,7 +247,7 @@ Public Module Answers
                 Dialogs.Shown.Add(Said)
                 Dim YesButton = Frm.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
                 If YesButton IsNot Nothing AndAlso Yes.Any(Function(Phrase) Said.Contains(Phrase)) Then
-                    YesButton.PerformClick()
+                    Frm.DialogResult = DialogResult.Yes
                 Else
                     Frm.Close()
                 End If

@@ -79,7 +79,7 @@ Partial Public Class GAGCOMM
             ' Only bills with a non-zero agent commission are listed.
             sql += " AND ACOMM <> 0"
             filestr = My.Computer.FileSystem.ReadAllText(SummaryDetailFile)
-            SetReportHead(HREC, RepHead, False, "")
+            GPSREG.SetReportHead(HREC, RepHead, False, "")
             Dim PSREC As Object = Nothing
             Dim hAmount As String = ""
             If OptAgent.Checked Then
@@ -390,5 +390,146 @@ Partial Public Class GAGCOMM
         Return True
     End Function
 
+    ' The register MDISAcc opens: Transactions.T_SALES or T_PURCHASE.
+    Public Flag As Integer
+    Private HlpOpenFlag As Boolean
+
+    Private Sub GAGCOMM_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            Me.Hide()
+            SetFrmLocation(Me, -1, -1, -1, True)
+            LblTitle.Text = "GST " & IIf(Flag = Transactions.T_PURCHASE, "PURCHASE", "SALES") & " AGENT COMMISSION"
+            TxtAgentNm.DbSourcePath = YEARPATH
+            PnlParty.DbSourceFile = YEARPATH & "\ACCYEAR.MDB"
+            FillGridData(structY.Con, "SELECT PARTYNM,TYPE,PARTYPTY,GSTNO,CLBAL,PAREA,PCITY,SRNO FROM BALANCE WHERE (TYPE = " & IIf(Flag = Transactions.T_PURCHASE, Transactions.T_SUPPLIER, Transactions.T_CUSTOMER) & " OR VIEWCS = 'Y') ORDER BY PARTYNM", DgParty)
+            FormSkin.DGridSkin(DgParty, -1)
+            DtFrom.Text = GetDateInEntryFormat(StDate, True)
+            DtTo.Text = GetDateInEntryFormat(NdDate, True)
+            RdAllP.Checked = True : OptAgent.Checked = True
+            RdSel_CheckedChanged(sender, e)
+            MDISAcc.tStripNeMo.Text = LblTitle.Text
+            Me.Show()
+            RdMonthly.Focus()
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    Private Sub GAGCOMM_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        MDISAcc.ToolStrip2.Visible = True
+        MDISAcc.GREPORTToolStripDropDownButton1.ShowDropDown()
+        If Flag = Transactions.T_PURCHASE Then MDISAcc.AGENTCOMMISSIONREPORTPURCHASEToolStripMenuItem.Select() Else MDISAcc.AGENTCOMMISSIONREPORTToolStripMenuItem.Select()
+    End Sub
+
+    Private Sub btn_exit_Click(sender As Object, e As EventArgs) Handles btn_exit.Click
+        If PnlParty.Visible Then BtnPartyBack_Click(sender, e) Else Me.Close()
+    End Sub
+
+    Private Sub BtnProceed_Click(sender As Object, e As EventArgs) Handles BtnProceed.Click
+        plbs.ViewReport(plbs.PRN_AGENTCOMMISSION, Me, True, False, False)
+    End Sub
+
+    Private Sub Default_KeyDown(sender As Object, e As KeyEventArgs) Handles CboMonth.KeyDown, CboQrt.KeyDown, ChkAgentCitywise.KeyDown, ChkPagebreak.KeyDown, ChkPrnGSTNo.KeyDown, OptAgent.KeyDown, OptCity.KeyDown, OptDate.KeyDown, OptParty.KeyDown, RdAllP.KeyDown, RdAnnaul.KeyDown, RdDetail.KeyDown, RdMonthly.KeyDown, RdPeriod.KeyDown, RdQtr.KeyDown, RdSingleP.KeyDown, RdSummary.KeyDown
+        ContKyDwn(sender, e.KeyCode)
+    End Sub
+
+    Private Sub RdMonthly_CheckedChanged(sender As Object, e As EventArgs) Handles RdMonthly.CheckedChanged, CboMonth.SelectedIndexChanged, RdQtr.CheckedChanged, CboQrt.SelectedIndexChanged, RdAnnaul.CheckedChanged, RdPeriod.CheckedChanged
+        SetPeriodDates(RdMonthly, RdQtr, RdAnnaul, RdPeriod, CboMonth, CboQrt, DtFrom, DtTo, LblTODate)
+    End Sub
+
+    ' Grouping by agent offers the agent's city as a sub-group.
+    Private Sub Opt_CheckedChanged(sender As Object, e As EventArgs) Handles OptAgent.CheckedChanged, OptCity.CheckedChanged, OptDate.CheckedChanged, OptParty.CheckedChanged
+        ChkAgentCitywise.Enabled = OptAgent.Checked
+        If Not OptAgent.Checked Then ChkAgentCitywise.Checked = False
+        ChkPagebreak.Enabled = Not OptDate.Checked
+    End Sub
+
+    Private Sub RdSel_CheckedChanged(sender As Object, e As EventArgs) Handles RdAllP.CheckedChanged, RdSingleP.CheckedChanged
+        TxtPartyNm.Enabled = RdSingleP.Checked : BtnPartyHelp.Enabled = RdSingleP.Checked
+        If RdAllP.Checked Then
+            For I As Integer = 0 To DgParty.RowCount - 1
+                DgParty(DgPTick.Name, I).Value = False
+            Next
+            TxtPartyNm.Text = ""
+        End If
+    End Sub
+
+    Private Sub BtnPartyHelp_Click(sender As Object, e As EventArgs) Handles BtnPartyHelp.Click
+        HlpOpenFlag = True
+        PnlParty.Visible = True
+        PnlParty.BringToFront()
+        TxtPartyNm.Enabled = False
+        DgParty.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the party list: the ticked party's name, or their number, shows in the box.
+    ''' </summary>
+    Private Sub BtnPartyBack_Click(sender As Object, e As EventArgs) Handles BtnPartyBack.Click
+        Dim NoSel As Integer = 0, PartySelect As String = ""
+        For I As Integer = 0 To DgParty.RowCount - 1
+            If DgParty(DgPTick.Name, I).Value = True Then PartySelect = DgParty(DgPName.Name, I).Value.ToString.Trim : NoSel += 1
+        Next
+        PnlParty.Visible = False
+        TxtPartyNm.Text = IIf(NoSel > 1, "Total Selected Party : " & NoSel, PartySelect)
+        TxtPartyNm.Enabled = True
+        TxtPartyNm.Focus()
+    End Sub
+
+    Private Sub DgParty_KeyDown(sender As Object, e As KeyEventArgs) Handles DgParty.KeyDown
+        If e.KeyCode = Keys.Enter And Not IsNothing(DgParty.CurrentRow) Then
+            e.Handled = True
+            DgParty.CurrentRow.Cells(DgPTick.Name).Value = True
+            BtnPartyBack_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub TxtPartyNm_GotFocus(sender As Object, e As EventArgs) Handles TxtPartyNm.GotFocus
+        If TxtPartyNm.Text.Trim = "" Then
+            If HlpOpenFlag = False Then BtnPartyHelp_Click(sender, e) Else HlpOpenFlag = False
+        End If
+    End Sub
+
+    Private Sub TxtPartyNm_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtPartyNm.KeyDown
+        If e.KeyCode = Keys.Space Then
+            e.Handled = True
+            BtnPartyHelp_Click(sender, e)
+        ElseIf e.KeyCode = Keys.Enter Then
+            ContKyDwn(sender, e.KeyCode)
+        End If
+    End Sub
+
+    Private Sub ChkSelAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSelAll.CheckedChanged
+        For I As Integer = 0 To DgParty.RowCount - 1
+            DgParty(DgPTick.Name, I).Value = ChkSelAll.Checked
+        Next
+    End Sub
+
+    ' Index 0 shows every account type; another shows only the accounts of that type.
+    Private Sub CmbPCate_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbPCate.SelectedIndexChanged
+        For I As Integer = 0 To DgParty.RowCount - 1
+            DgParty.Rows(I).Visible = (CmbPCate.SelectedIndex <= 0 OrElse (DgParty(DgPTypeStr.Name, I).Value & "").Trim = CmbPCate.Text.Trim)
+        Next
+    End Sub
+
+
+    Private Sub btnfilter_Click(sender As Object, e As EventArgs) Handles btnfilter.Click
+        If IsNothing(DgParty.CurrentCell) Then Exit Sub
+        If TxtMSearch.Text.Trim = "" Then MsgBox("Enter value for Query !") : Exit Sub
+        For I As Integer = 0 To DgParty.RowCount - 1
+            Try
+                DgParty.Rows(I).Visible = (DgParty.Rows(I).Cells(DgParty.CurrentCell.ColumnIndex).Value.ToString.ToUpper.IndexOf(TxtMSearch.Text.ToUpper) > -1)
+            Catch
+            End Try
+        Next
+    End Sub
+
+    Private Sub btnAll_Click(sender As Object, e As EventArgs) Handles btnAll.Click
+        For I As Integer = 0 To DgParty.RowCount - 1
+            DgParty.Rows(I).Visible = True
+        Next
+    End Sub
+
 End Class
+
 End Namespace

@@ -92,7 +92,7 @@ Partial Public Class GAdvance
             DBQuery(structY.Con, "UPDATE GADVNDET SET " & _
                     "[IGSTRT] = " & TxtIGSTRate.Value & "," & _
                     "[SGSTRT] = " & TxtSGSTRate.Value & "," & _
-                    "[CGSTRT] = " & TxtCGSTRate.Value & " WHERE [SRNO] = " & TabId, EDRINSERT:=False)
+                    "[CGSTRT] = " & TxtCGSTRate.Value & " WHERE [SRNO] = " & TabId, ErrMsgFlag:=False)
             ' A paid advance posts to the input tax accounts, passed as the first AutoJVAccount
             ' argument. A received advance, or a paid one with category index 1, posts to the
             ' output accounts, with the advance account passed first.
@@ -117,7 +117,7 @@ Partial Public Class GAdvance
             End If
             DBQuery(structY.Con, "UPDATE GADVANCE SET IJVid = " & IJVid & ",SJVid = " & SJVid & ",CJVid = " & CJVid & ",CESSJVid = " & CessJVid & ",BCLINK = " & BCLinkId & " WHERE [SRNO] = " & TabId)
             ' Val turns non-numeric rate text into 0.
-            DBQuery(structY.Con, "UPDATE GADVANCE SET APRATE = " & Val(CboAPRate.Text) & " WHERE SRNO = " & TabId, EDRINSERT:=False)
+            DBQuery(structY.Con, "UPDATE GADVANCE SET APRATE = " & Val(CboAPRate.Text) & " WHERE SRNO = " & TabId, ErrMsgFlag:=False)
             ' An empty PaymentType means the form is working on its own list and stays open.
             ' Otherwise it closes after one save.
             If PaymentType = "" Then

@@ -35,7 +35,7 @@ Partial Public Class GAdvance
         End If
     End Sub
 
-    Private Sub RdGd_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RdGd_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdGd.CheckedChanged, RdServ.CheckedChanged, RdUnknown.CheckedChanged
         If RdGd.Checked Then
             LblQTY.Visible = True : TxtQTY.Visible = True
             LblRATE.Visible = True : TxtRATE.Visible = True
@@ -67,7 +67,7 @@ Partial Public Class GAdvance
         End If
     End Sub
 
-    Private Sub CboTAXES1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CboTAXES1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboTAXES1.SelectedIndexChanged
         ' Index 0 shows the tax-exclusive panel, and the total is then recalculated.
         PnlExclTax.Visible = IIf(CboTAXES1.SelectedIndex = 0, True, False)
         CalTotAdvance()

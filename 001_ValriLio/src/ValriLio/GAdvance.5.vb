@@ -219,7 +219,7 @@ Partial Public Class GAdvance
             For ch As Integer = PLLIST.Count To lstno
 
                 PLAR = New Object(14) {}
-                PrintModule.afill(PLAR)
+                PrintModule.afill(PLAR, "")
                 PLLIST.Add(PLAR)
             Next
 

@@ -2,11 +2,11 @@ Namespace ValriLio
 Partial Public Class GAdvance
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnPrintRec_Click(sender As Object, e As EventArgs)
+    Private Sub BtnPrintRec_Click(sender As Object, e As EventArgs) Handles BtnPrintRec.Click
         plbs.ViewReport(CInt(plbs.PRN_GSTRECEIPT), Me, True, False, False)
     End Sub
 
-    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         For i As Integer = 0 To DGrdLst.RowCount - 1
             ' Looks the column up by its Name "DgMARK", so renaming that column makes this line
             ' fail at run time.
@@ -14,7 +14,7 @@ Partial Public Class GAdvance
         Next
     End Sub
 
-    Private Sub CboAPRate_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CboAPRate_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboAPRate.SelectedIndexChanged
         CalTotAdvance()
     End Sub
 

@@ -112,9 +112,9 @@ Partial Public Class GAdvance
     ''' ReadOnly means these can be assigned only in a declaration initializer or a constructor of
     ''' this class. Any later assignment elsewhere will not compile.
     ''' </summary>
-    Public ReadOnly ENTADVANCE_RECEIVED As Object
-    Public ReadOnly ENTADVANCE_PAID As Object
-    Public ReadOnly ENTADVANCE_RECREFUND As Object
+    Public ReadOnly ENTADVANCE_RECEIVED As Integer = 1
+    Public ReadOnly ENTADVANCE_PAID As Integer = 2
+    Public ReadOnly ENTADVANCE_RECREFUND As Integer = 3
     ''' <summary>
     ''' These four IDs are private Integers that start at 0. Only code inside this class can change
     ''' them.

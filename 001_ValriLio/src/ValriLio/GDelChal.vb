@@ -21,7 +21,7 @@ Partial Public Class GDelChal
     ''' <summary>
     ''' A String field starts as Nothing, not as an empty string, until assigned.
     ''' </summary>
-    Private cmdstr As String
+    Private cmdstr As String = ""
     ''' <summary>
     ''' A public field, so any code holding this form can set it. It stays False until something
     ''' assigns it.

@@ -41,7 +41,7 @@ Partial Public Class GExpenditure
     ''' Dim at class level declares a Private field, so this text stays alive between calls on the
     ''' same form instance.
     ''' </summary>
-    Dim cmdstr As String
+    Dim cmdstr As String = ""
 
     ''' <summary>
     ''' Until assigned, a Char field holds ChrW(0), not a space, so comparing it with a letter code

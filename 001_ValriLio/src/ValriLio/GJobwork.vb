@@ -47,7 +47,7 @@ Partial Public Class GJobwork
     ''' or Nothing, and they keep their values between events on that instance. Reopening the form
     ''' as a new instance resets them, but reusing the same instance does not.
     ''' </summary>
-    Dim cmdstr As String
+    Dim cmdstr As String = ""
     Dim JWTabID As Integer
     ''' <summary>
     ''' PartyID, GoodsID and JWPartyid begin at 0 and stay 0 until code assigns them. A 0 read

@@ -44,7 +44,7 @@ Partial Public Class GOrdForm
     Friend WithEvents txtAddLess As mySWTOOL.melraRel.myTextbox1.MyTextbox
     Friend WithEvents BtnAddLs As mySWTOOL.melraRel.MyButton.StylishButton
 
-    Private cmdstr As String
+    Private cmdstr As String = ""
     ''' <summary>
     ''' These three are declared without an As clause, so each is typed Object, which compiles only
     ''' with Option Strict Off. Being ReadOnly, they can be given a value only here or in a

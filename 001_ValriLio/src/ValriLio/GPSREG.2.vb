@@ -84,7 +84,7 @@ Partial Public Class GPSREG
         ' Report types are 1 summary, 2 detail, 3 invoice due, 5 semi-detail, and 4 payment list
         ' when none of the other four options is checked.
         ReportType = IIf(RdSummary.Checked = True, 1, IIf(RdDetail.Checked = True, 2, IIf(RdInvDue.Checked = True, 3, IIf(RdSemiDet.Checked = True, 5, 4))))
-        Str = Tool.BLANKREPORTPATH() & "\GSTREPORT\GREPORT\GPSREG" & IIf(ReportType = 1, "SUM", IIf(ReportType = 5, "SEMI", IIf(ReportType = 2, "DET", IIf(ReportType = 3, "DUE", "PAY")))) & ".HTML"
+        Str = Tool.BLANKREPORTPATH & "\GSTREPORT\GREPORT\GPSREG" & IIf(ReportType = 1, "SUM", IIf(ReportType = 5, "SEMI", IIf(ReportType = 2, "DET", IIf(ReportType = 3, "DUE", "PAY")))) & ".HTML"
         RepTitle = "GST " & IIf(Flag = Transactions.T_PURCHASE, "PURCHASE", "SALES") & " REGISTER : "
         If JobExpFlag = True Then RepTitle = "JOB " & IIf(Flag = Transactions.T_SALES, "OUTWARD", "INWARD") & " REGISTER : "
         RepTitle = RepTitle + IIf(ReportType = 5, "SEMI-DETAIL", IIf(ReportType = 1, "SUMMARY", IIf(ReportType = 2, "WITH GOODS INFORMATION", IIf(ReportType = 3, "INVOICE DUE AMOUNT CHART", "INVOICE PAYMENT LIST"))))
@@ -96,7 +96,7 @@ Partial Public Class GPSREG
         ' The tour detail uses its own template, and its title replaces the whole title built
         ' above.
         If TourFlag = True And RdDetail.Checked Then
-            Str = Tool.BLANKREPORTPATH() & "\GSTREPORT\GREPORT\GPSREGDETTO.HTML"
+            Str = Tool.BLANKREPORTPATH & "\GSTREPORT\GREPORT\GPSREGDETTO.HTML"
             RepTitle = "TOUR TICKET " & IIf(Flag = Transactions.T_SALES, "SALES", "PURCHASE") & " REGISTER"
         End If
 

@@ -73,7 +73,7 @@ Partial Public Class GPSREG
     End Sub
 
 
-    Private Sub DgParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DgParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgParty.KeyDown
         Try
             If e.KeyCode = System.Windows.Forms.Keys.Enter Then
                 e.Handled = True
@@ -92,7 +92,7 @@ Partial Public Class GPSREG
         Catch
         End Try
     End Sub
-    Private Sub BtnPartyBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPartyBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPartyBack.Click
         Dim NoSel As Integer = 0
         Dim PartySelect As String = ""
         For I = 0 To DgParty.RowCount - 1
@@ -126,12 +126,12 @@ Partial Public Class GPSREG
             TxtPartyNm.Focus()
         End If
     End Sub
-    Private Sub CmbPCate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbPCate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbPCate.SelectedIndexChanged
         ' Index 0 means no category filter; single quotes are doubled so a name containing one
         ' does not break the SQL text.
         FillGridData(structY.Con, "SELECT PARTYNM,TYPE,PARTYPTY,GSTNO,CLBAL,PAREA,PCITY,SRNO FROM BALANCE" & IIf(CmbPCate.SelectedIndex > 0, " WHERE PARTYPTY='" & CmbPCate.Text.Replace("'", "''") & "'", "") & " ORDER BY PARTYNM", DgParty)
     End Sub
-    Private Sub BtnPartyHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPartyHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPartyHelp.Click
         ' With select-all ticked, the old party text is cleared before the list opens again.
         If ChkSelAll.Checked = True Then
             TxtPartyNm.Text = ""
@@ -143,14 +143,14 @@ Partial Public Class GPSREG
         TxtPartyNm.Enabled = False
         DgParty.Focus()
     End Sub
-    Private Sub BtnDPartyHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnDPartyHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDPartyHelp.Click
         HlpOpenFlag = True
         PnlParty.Visible = True
         PnlParty.BringToFront()
         TxtDParty.Enabled = False
         DgParty.Focus()
     End Sub
-    Private Sub TxtPartyNm_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtPartyNm_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyNm.GotFocus
         BtnPartyHelp.Visible = True
         If TxtPartyNm.Text.Trim = "" Then
             Try
@@ -166,7 +166,7 @@ Partial Public Class GPSREG
             End Try
         End If
     End Sub
-    Private Sub TxtPartyNm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtPartyNm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyNm.KeyDown
         ' Space opens the party list and Enter moves to the next control.
         If e.KeyCode = Keys.Space Then
             e.Handled = True
@@ -175,7 +175,7 @@ Partial Public Class GPSREG
             My.Computer.Keyboard.SendKeys("{TAB}")
         End If
     End Sub
-    Private Sub TxtDParty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtDParty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDParty.GotFocus
         BtnDPartyHelp.Visible = True
         If TxtDParty.Text.Trim = "" Then
             Try
@@ -189,7 +189,7 @@ Partial Public Class GPSREG
             End Try
         End If
     End Sub
-    Private Sub TxtDParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtDParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtDParty.KeyDown
         If e.KeyCode = Keys.Space Then
             e.Handled = True
             BtnDPartyHelp_Click(sender, e)
@@ -197,7 +197,7 @@ Partial Public Class GPSREG
             My.Computer.Keyboard.SendKeys("{TAB}")
         End If
     End Sub
-    Private Sub ChkSelAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ChkSelAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkSelAll.CheckedChanged
         ' Ticks or unticks every row, hidden rows included.
         For I = 0 To DgParty.RowCount - 1
             DgParty(Me.DgPTick.Name, I).Value = ChkSelAll.Checked
@@ -232,7 +232,7 @@ Partial Public Class GPSREG
         Catch
         End Try
     End Sub
-    Private Sub btnfilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnfilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfilter.Click
         If IsNothing(DgParty.CurrentCell) = False Then
             If TxtMSearch.Text.Trim <> "" Then
                 For I = 0 To DgParty.RowCount - 1
@@ -249,11 +249,11 @@ Partial Public Class GPSREG
             End If
         End If
     End Sub
-    Private Sub RdPSSel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RdPSSel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdPSSel.CheckedChanged
         TxtPartyNm.Enabled = RdPSSel.Checked
         BtnPartyHelp.Enabled = RdPSSel.Checked
     End Sub
-    Private Sub btnAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAll.Click
         For I = 0 To DgParty.RowCount - 1
             Try
                 DgParty.Rows(I).Visible = True

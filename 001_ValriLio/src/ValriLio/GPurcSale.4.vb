@@ -7,7 +7,7 @@ Namespace ValriLio
 Partial Public Class GPurcSale
     Inherits System.Windows.Forms.Form
 
-    Public MDICondstr As String
+    Public MDICondstr As String = ""
     Private BTypeCondStr As String
     Private InvTypeCondStr As String
     Private ExFormatCondStr As String
@@ -31,7 +31,7 @@ Partial Public Class GPurcSale
 
     'for quick party
     Private xGridRowCnt As Integer
-    Private QPartyStr As String
+    Private QPartyStr As String = ""
     Private PartyHelpID As Integer
 
     Public Sub FillGrid(Optional ByVal xYr As Integer = -1)

@@ -184,7 +184,7 @@ Partial Public Class GPurcSale
         Try
             For Each L As Object() In AddLessLines()
                 Dim Ac As mySWTOOL.melraRel.MyHelpTextBox.MyHelpBox = L(0)
-                Cmd.Parameters.AddWithValue("?", IIf(Ac.Text.Trim = "", 0, Val(Ac.HelpValues(Ac.HelpValues.Length - 1))))
+                Cmd.Parameters.AddWithValue("?", If(Ac.Text.Trim = "", 0, Val(Ac.HelpValues(Ac.HelpValues.Length - 1))))
                 For k As Integer = 1 To 5
                     Cmd.Parameters.AddWithValue("?", CType(L(k), mySWTOOL.melraRel.myTextbox1.MyTextbox).Value)
                 Next
@@ -213,6 +213,78 @@ Partial Public Class GPurcSale
         CurreMailAddress = GetValue(structC.Con, "SELECT EMAIL FROM PARTY WHERE SRNO=" & Val("" & DGrdLst.CurrentRow.Cells(DgPARTY.Name).Value), True)
         plbs.ViewReport(plbs.PRN_BILL, Me, False, False, False)
     End Sub
+    ''' <summary>
+    ''' Prints the marked invoices of the list (the current one when none is marked) into plbs.filestr
+    ''' from the GST invoice template: seller, party and place of supply, one row a goods line with
+    ''' its taxable value and CGST / SGST / IGST, and the bill's totals. False when nothing is printed.
+    ''' </summary>
+    Public Function StndBillPrnt(ByVal AddReq As Boolean) As Boolean
+        Dim Rows As New List(Of Integer)
+        For r As Integer = 0 To DGrdLst.RowCount - 1
+            Dim M As Object = DGrdLst.Item(DgMARK.Name, r).Value
+            If M IsNot Nothing AndAlso Not IsDBNull(M) AndAlso CBool(M) Then Rows.Add(r)
+        Next
+        If Rows.Count = 0 And Not IsNothing(DGrdLst.CurrentRow) Then Rows.Add(DGrdLst.CurrentRow.Index)
+        If Rows.Count = 0 Then Return False
+        Dim Template As String = My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\GSTREPORT\GINVOICE.HTML")
+        Dim Pages As New List(Of String)
+        For Each r As Integer In Rows
+            Pages.Add(BillHtml(Val("" & DGrdLst.Item(DgSRNO.Name, r).Value), Template))
+        Next
+        plbs.filestr = String.Join(plbs.PAGEBREAK, Pages)
+        Return True
+    End Function
+
+    ''' <summary>The e-invoice window prints the invoice it shows the same way.</summary>
+    Public Function StndBillPrntFromEinv(ByVal AddReq As Boolean) As Boolean
+        Return StndBillPrnt(AddReq)
+    End Function
+
+    Private Function BillHtml(ByVal BillId As Integer, ByVal Template As String) As String
+        Dim Head As New ArrayList
+        Dim Cmd As New OleDbCommand("SELECT * FROM " & PSTbName & " WHERE SRNO = ?", structY.Con)
+        Cmd.Parameters.AddWithValue("?", BillId)
+        Dim Dr As OleDbDataReader = Cmd.ExecuteReader
+        If Not Dr.Read Then DisposeCmd(Cmd, Dr, Nothing) : Return ""
+        Dim Party As Integer = Val("" & Dr("PARTY"))
+        Head.Add(New Object() {"?compname?", CompArr(CNAME)})
+        Head.Add(New Object() {"?compadd?", String.Join(" ", New String() {"" & CompArr(CADD1), "" & CompArr(CADD2), "" & CompArr(CCITY), "" & CompArr(CSTATE)}).Trim})
+        Head.Add(New Object() {"?gstno?", CompArr(CGSTNO)})
+        Head.Add(New Object() {"?title?", LblTitle.Text})
+        Head.Add(New Object() {"?billno?", Dr("BILL")})
+        Head.Add(New Object() {"?billdate?", ToolModule.SetDateInShowFormat(Dr("DATE").ToString)})
+        Head.Add(New Object() {"?ptitle?", IIf(OptionFlag = OPTPURCHASE Or OptionFlag = OPTCREDITNOTE, "Supplier", "Customer")})
+        Head.Add(New Object() {"?pname?", Dr("PARTYNM")})
+        Head.Add(New Object() {"?padd?", ("" & GetValue(structC.Con, "SELECT ADD1 FROM PARTY WHERE SRNO = " & Party, True) & " " & GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & Party, True)).Trim})
+        Head.Add(New Object() {"?pgstno?", Dr("PGSTNO")})
+        Head.Add(New Object() {"?pstate?", Dr("PSTATE")})
+        Head.Add(New Object() {"?btype?", Dr("BTYPESTR")})
+        For Each F As String() In New String()() {New String() {"?ttaxable?", "AMTAFTDISC"}, New String() {"?tcgst?", "CGST"}, New String() {"?tsgst?", "SGST"}, New String() {"?tigst?", "IGST"},
+                                                 New String() {"?tcess?", "CESS"}, New String() {"?rndoff?", "RNDOFF"}, New String() {"?tamount?", "AMOUNT"}}
+            Head.Add(New Object() {F(0), Format(Val("" & Dr(F(1))), "0.00")})
+        Next
+        Head.Add(New Object() {"?remark?", Dr("REMARK")})
+        DisposeCmd(Cmd, Dr, Nothing)
+        Dim RowStart As Integer = Template.IndexOf("<INVROW>"), RowEnd As Integer = Template.IndexOf("</INVROW>")
+        Dim RowTpl As String = Template.Substring(RowStart + 8, RowEnd - RowStart - 8)
+        Dim Lines As New System.Text.StringBuilder
+        Cmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = ? AND SLINK = ? ORDER BY SRNO", structY.Con)
+        Cmd.Parameters.AddWithValue("?", GFlag) : Cmd.Parameters.AddWithValue("?", BillId)
+        Dr = Cmd.ExecuteReader
+        Dim Sr As Integer = 0
+        While Dr.Read
+            Sr += 1
+            Dim Taxable As Double = Val("" & Dr("GROSSWOTAX"))
+            If Taxable = 0 Then Taxable = Val("" & Dr("GTAXABLE"))
+            Lines.Append(plbs.PrintReportArr(New ArrayList From {
+                New Object() {"?sr?", Sr}, New Object() {"?gname?", Dr("GNAME")}, New Object() {"?hsn?", Dr("GCODE")}, New Object() {"?qty?", Dr("QTY")},
+                New Object() {"?unit?", Dr("UNITSTR")}, New Object() {"?rate?", Format(Val("" & Dr("RATE")), "0.00")}, New Object() {"?taxable?", Format(Taxable, "0.00")},
+                New Object() {"?gstrt?", Dr("GSTRATE")}, New Object() {"?cgst?", Format(Val("" & Dr("CGST")), "0.00")}, New Object() {"?sgst?", Format(Val("" & Dr("SGST")), "0.00")},
+                New Object() {"?igst?", Format(Val("" & Dr("IGST")), "0.00")}, New Object() {"?amount?", Format(Val("" & Dr("AMTWITHTAX")), "0.00")}}, RowTpl))
+        End While
+        DisposeCmd(Cmd, Dr, Nothing)
+        Return plbs.PrintReportArr(Head, Template.Substring(0, RowStart) & Lines.ToString & Template.Substring(RowEnd + 9))
+    End Function
 #End Region
 
 #Region "Totals"
@@ -430,6 +502,7 @@ Partial Public Class GPurcSale
 
     Private Sub btnGoodsBack_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGoodsBack.Click
         PnlGoods.Visible = False
+        PnlGoodEntry.Enabled = True
         If GGridEnt Then DgGoodsDet.Focus() Else TxtGoodsNm.Focus()
     End Sub
 

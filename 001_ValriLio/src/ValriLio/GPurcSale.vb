@@ -51,20 +51,19 @@ Partial Public Class GPurcSale
                 LblGSTRate1.Visible = True : TxtGSTRate1.Visible = True : LblGstPrc1.Visible = True : PnlDbCrNote.Visible = True : DgBILL.HeaderText = "Number" : DgAMOUNT.HeaderText = "Amount" : LblDISCV.Text = "Difference Amount" : DgBTYPESTR.HeaderText = "Type" : LblBTYPE.Text = "Type" : LblTRADACC.Text = "Note For" : DgBOPT.Visible = False : DgTermsDays.Visible = False : DgNDueDays.Visible = False : DgDUE.Visible = False : DgCHDATE.Visible = False : DgCHNO.Visible = False : DgORDDT.Visible = False : DgORDNO.Visible = False : DgINVCTYPE.Visible = False : DgINVCTYPESTR.Visible = False : DgOINVCTYPE.Visible = False : LblFInvType.Visible = False : CboFInvType.Visible = False : TxtInvHelp.DbSourcePath = Tool.YEARPATH : btnPrntChallan.Visible = False : BtnChallanA5.Visible = False
                 DgIBill.Visible = True : DgIDate1.Visible = True
         End Select
-        ' PSTbName is set only for sales and debit notes. Purchase and credit notes keep whatever
-        ' value it already had.
+        ' Sales and debit notes are kept in GSALE, purchases and credit notes in GPURCH.
         Select Case OptionFlag
             Case OPTSALES
                 PSTbName = "GSALE" : LblTitle.Text = "GST SALES INVOICE" : DgTRADACC.HeaderText = "Sales A/c" : DgTRADENM.HeaderText = "Sales A/c" : DgPARTYNM.HeaderText = "Customer" : GFlag = Transactions.BILL_OUT : GType = Transactions.G_OUT : BtnPrintInv.Visible = True
             Case OPTPURCHASE
                 ' This replaces the third item, so CboInvType must already hold at least three
                 ' items.
-                LblTitle.Text = "GST PURCHASE INVOICE" : CboInvType.Items.Item(2) = "Import" : CboInvType.Items.Add("IMPSEZ") : GFlag = Transactions.BILL_IN : GType = Transactions.G_IN : CboFExFormat.Items.Clear() : CboFExFormat.Items.Add("All") : CboFExFormat.Items.Add("B2B") : CboFExFormat.Items.Add("B2BUR") : CboFExFormat.Items.Add("WPAY") : CboFExFormat.Items.Add("WOPAY") : BtnPrintInv.Visible = True
+                PSTbName = "GPURCH" : LblTitle.Text = "GST PURCHASE INVOICE" : CboInvType.Items.Item(2) = "Import" : CboInvType.Items.Add("IMPSEZ") : GFlag = Transactions.BILL_IN : GType = Transactions.G_IN : CboFExFormat.Items.Clear() : CboFExFormat.Items.Add("All") : CboFExFormat.Items.Add("B2B") : CboFExFormat.Items.Add("B2BUR") : CboFExFormat.Items.Add("WPAY") : CboFExFormat.Items.Add("WOPAY") : BtnPrintInv.Visible = True
             Case OPTDEBITNOTE
                 PSTbName = "GSALE" : LblTitle.Text = "GST DEBIT NOTE" : DgTRADACC.HeaderText = "Notes for" : DgPARTYNM.HeaderText = "Party"
                 GFlag = Transactions.RET_PURC : GType = Transactions.G_OUT
             Case OPTCREDITNOTE
-                LblTitle.Text = "GST CREDIT NOTE" : DgTRADACC.HeaderText = "Notes for" : DgPARTYNM.HeaderText = "Party" : GFlag = Transactions.RET_SALE : GType = Transactions.G_IN
+                PSTbName = "GPURCH" : LblTitle.Text = "GST CREDIT NOTE" : DgTRADACC.HeaderText = "Notes for" : DgPARTYNM.HeaderText = "Party" : GFlag = Transactions.RET_SALE : GType = Transactions.G_IN
         End Select
 
         PnlGoods.DbSourceFile = COMPPATH & "\ACCDATA.MDB"

@@ -6,7 +6,7 @@ Partial Public Class GSTKREG
     ''' When ShButton is False, closing reopens the GST report menu and selects the item for the
     ''' current mode, so the keyboard lands back on the entry that opened this form.
     ''' </summary>
-    Private Sub GSTKREG_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GSTKREG_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         If ShButton = False Then
             MDISAcc.GREPORTToolStripDropDownButton1.ShowDropDown()
@@ -18,7 +18,7 @@ Partial Public Class GSTKREG
         End If
     End Sub
 
-    Private Sub GSTKREG_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GSTKREG_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F10 Then
             BtnProceed_Click(sender, e)
         ElseIf e.KeyCode = Keys.Escape Or (e.Alt And e.KeyCode = Keys.F4) Then
@@ -27,7 +27,7 @@ Partial Public Class GSTKREG
         End If
     End Sub
 
-    Private Sub GSTKREG_Load(sender As Object, e As System.EventArgs)
+    Private Sub GSTKREG_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Try
             ' The form stays hidden while its lookups and defaults are set up, and is shown only
             ' at the end.

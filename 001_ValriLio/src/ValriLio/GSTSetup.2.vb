@@ -55,7 +55,7 @@ Partial Public Class GSTSetup
         If TxtAL3.Text.Trim <> "" Then strQuery = strQuery & ",DEFAL3 = " & TxtAL3.HelpValues(TxtAL3.HelpValues.Length - 1) Else strQuery = strQuery & ",DEFAL3 = 0"
         If TxtAL4.Text.Trim <> "" Then strQuery = strQuery & ",DEFAL4 = " & TxtAL4.HelpValues(TxtAL4.HelpValues.Length - 1) Else strQuery = strQuery & ",DEFAL4 = 0"
         If TxtAL5.Text.Trim <> "" Then strQuery = strQuery & ",DEFAL5 = " & TxtAL5.HelpValues(TxtAL5.HelpValues.Length - 1) Else strQuery = strQuery & ",DEFAL5 = 0"
-        DBQuery(structY.Con, strQuery, False, True, "")
+        dBool = DBQuery(structY.Con, strQuery, False, True, "")
         DBQuery(structY.Con, "UPDATE GSETUP SET TEXTINV= '" & IIf(chkTextInv.Checked = True, "Y", "N") & "',TIQTYSTR= '" & TxtCh1.Text.Trim.Replace("'", "''") & "',TIP1STR= '" & TxtCh2.Text.Trim.Replace("'", "''") & "',TIP2STR= '" & TxtCh3.Text.Trim.Replace("'", "''") & "'", False, True, "")
         DBQuery(structY.Con, "UPDATE GSETUP SET SERQTYRT= '" & IIf(chkGSRate.Checked = True, "Y", "N") & "',GOODSQTYRT= '" & IIf(ChkGGRate.Checked = True, "Y", "N") & "',GOODSLEN = " & TxtMaxGLen.Value, False, True, "")
         DBQuery(structY.Con, "UPDATE GSETUP SET AGNNAME= '" & IIf(ChkPrintAgn.Checked = True, "Y", "N") & "',REMBOLD= '" & IIf(chkRemBold.Checked = True, "Y", "N") & "'", False, True, "")
@@ -313,7 +313,11 @@ Partial Public Class GSTSetup
     ''' year (structY), column by column. Nothing is copied when that year has no database.
     ''' </summary>
     Public Sub CopyPreviousYrGSTSETUP()
-        Dim xPrevFile As String = IO.Path.GetDirectoryName(YEARPATH & "") & "\.." & (CurrYear - 1) & "\ACCYEAR.mdb"
+        CopyGSETUP(COMPPATH & "\" & (CurrYear - 1) & "\ACCYEAR.mdb")
+    End Sub
+
+    ''' <summary>Copies the GSETUP row of another year database into the open year.</summary>
+    Private Sub CopyGSETUP(ByVal xPrevFile As String)
         If Not My.Computer.FileSystem.FileExists(xPrevFile) Then Exit Sub
         StructPrev.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & xPrevFile & ";Jet OLEDB:Database Password=" & MstrPswd & ";")
         Try

@@ -14,6 +14,7 @@ Partial Public Class GSubGoods
             Me.Hide()
             SetFrmLocation(Me)
             ReDim HideFlag(10)
+            cmdstr = "SELECT * FROM GSUBGOODS"
             MDISAcc.tStripNeMo.Text = LblTitle.Text
             SetHelpPaths(Me)
             FormSkin.DGridSkin(DGrdLst)
@@ -25,8 +26,9 @@ Partial Public Class GSubGoods
         End Try
     End Sub
 
-    ''' <summary>Lists the year's goods that pass the goods / service, GST rate and group filters.</summary>
+    ''' <summary>Lists the year's goods that pass the goods / service, GST rate and group filters (once the form has loaded).</summary>
     Private Sub FillGrid()
+        If String.IsNullOrEmpty(cmdstr) Then Exit Sub
         Try
             Dim Cond As String = " WHERE 1=1"
             If RdGoods.Checked Then Cond &= " AND GTYPE = 0"
@@ -41,7 +43,7 @@ Partial Public Class GSubGoods
             End While
             DisposeCmd(Cmd, Dr, Nothing)
             DGrdLst.Rows.Clear()
-            Cmd = New OleDbCommand("SELECT * FROM GSUBGOODS", structY.Con)
+            Cmd = New OleDbCommand(cmdstr, structY.Con)
             Dr = Cmd.ExecuteReader
             While Dr.Read
                 Dim G() As Object = Nothing

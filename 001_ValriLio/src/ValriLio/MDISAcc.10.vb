@@ -162,11 +162,6 @@ Partial Public Class MDISAcc
         My.Forms.eInvoice.Show()
     End Sub
 
-    Private Sub IMPORTMASTERFROMEASYGSTToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles IMPORTMASTERFROMEASYGSTToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        My.Forms.EGSTParty.Show()
-    End Sub
 
     Private Sub IMPORTGSTR2AGOVTEXCELSHEETToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles IMPORTGSTR2AGOVTEXCELSHEETToolStripMenuItem.Click
         ShButton = False
@@ -184,14 +179,6 @@ Partial Public Class MDISAcc
 
     Private Sub btnSoftwareVideo_Click(sender As Object, e As EventArgs) Handles btnSoftwareVideo.Click
         Call OpenWebPage("https://www.youtube.com/watch?v=b_ecnPOgI4M", HtmPath, AppWinStyle.NormalNoFocus)
-    End Sub
-    Private Sub SUPPLIERRATECOMPARISIONToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SUPPLIERRATECOMPARISIONToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmRateCmpr.Show()
-    End Sub
-    Private Sub GSTRETURNSUMMARYToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GSTRETURNSUMMARYToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.RetSummary.Show()
     End Sub
 
     Private Sub GSTDUEDATEToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GSTDUEDATEToolStripMenuItem.Click
@@ -219,11 +206,6 @@ Partial Public Class MDISAcc
         My.Forms.FrmAdvncTax.Show()
     End Sub
 
-    Private Sub ANNUALINCOMESTATEMENTAISTISToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ANNUALINCOMESTATEMENTAISTISToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmTISAIS.TAFlag = My.Forms.FrmTISAIS.TISDATA
-        My.Forms.FrmTISAIS.Show()
-    End Sub
 
     Private Sub EINVOICEToolStripMenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles EINVOICEToolStripMenuItem2.Click
         ToolStrip2.Visible = False

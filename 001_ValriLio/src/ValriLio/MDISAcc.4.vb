@@ -80,12 +80,6 @@ Partial Public Class MDISAcc
         Party.Show()
     End Sub
 
-    Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        Schedule.OptionFlag = Schedule.TRANSACTION
-        Schedule.Show()
-    End Sub
 
     Private Sub OPENINGBALANCEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OPENINGBALANCEToolStripMenuItem.Click
         ShButton = False
@@ -187,19 +181,7 @@ Partial Public Class MDISAcc
         RBANKCASH.Show()
     End Sub
 
-    Private Sub JOURNALREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles JOURNALREGISTERToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        RJOUR.Flag = RJOUR.RJVOUCHER
-        RJOUR.Show()
-    End Sub
 
-    Private Sub DAILYACCOUNTBOOKToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DAILYACCOUNTBOOKToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        RJOUR.Flag = RJOUR.RDAILYACC
-        RJOUR.Show()
-    End Sub
 
     Private Sub GEBERALLEDGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GEBERALLEDGERToolStripMenuItem.Click
         ShButton = False
@@ -221,17 +203,7 @@ Partial Public Class MDISAcc
         RPSREG.Show()
     End Sub
 
-    Private Sub VATREGISTERPURCHToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERPURCHToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RVATREG.Flag = Transactions.T_PURCHASE
-        RVATREG.Show()
-    End Sub
 
-    Private Sub VATREGISTERSALESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERSALESToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RVATREG.Flag = Transactions.T_SALES
-        RVATREG.Show()
-    End Sub
 
     Private Sub TRADINGACToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TRADINGACToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -251,10 +223,6 @@ Partial Public Class MDISAcc
         RTRPLBS.Show()
     End Sub
 
-    Private Sub TRIALBALANCEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TRIALBALANCEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RTRIAL.Show()
-    End Sub
 
     Private Sub MONTHLYPURCHASESALESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MONTHLYPURCHASESALESToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -291,17 +259,7 @@ Partial Public Class MDISAcc
         PurcSaleRet.Show()
     End Sub
 
-    Private Sub DEBITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DEBITNOTEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        DCNote.OptionFlag = Transactions.L_DNOTE
-        DCNote.Show()
-    End Sub
 
-    Private Sub CREDITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CREDITNOTEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        DCNote.OptionFlag = Transactions.L_CNOTE
-        DCNote.Show()
-    End Sub
 
     Private Sub STOCKREPORTSTRADERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles STOCKREPORTSTRADERToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -313,20 +271,8 @@ Partial Public Class MDISAcc
         RINTCAL.Show()
     End Sub
 
-    Private Sub ACCOUNTBALANCELISTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ACCOUNTBALANCELISTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RBAL.Show()
-    End Sub
 
-    Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RepMgr.Show()
-    End Sub
 
-    Private Sub PRINTERSETUPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PRINTERSETUPToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        PrintSetup.Show()
-    End Sub
 
     Private Sub CALCULATORToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CALCULATORToolStripMenuItem.Click
         ' Shell starts the process and returns without waiting for it. It throws if CALC cannot be
@@ -334,27 +280,13 @@ Partial Public Class MDISAcc
         Shell("CALC", AppWinStyle.NormalFocus)
     End Sub
 
-    Private Sub MERGEACCOUNTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MERGEACCOUNTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        MergeAcc.Show()
-    End Sub
 
-    Private Sub CFPREVBALANCESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CFPREVBALANCESToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        PrevData.Show()
-    End Sub
 
     Private Sub DATARECTIFIERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DATARECTIFIERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         DataRectify.Show()
     End Sub
 
-    Private Sub SERVICETAXREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SERVICETAXREGISTERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RSTAXREG.Flag = Transactions.T_SALES
-        RSTAXREG.Show()
-
-    End Sub
 
     Private Sub BANKFORINVOICEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BANKFORINVOICEToolStripMenuItem.Click
         BBook.InvoiceOptionFlag = True
@@ -363,22 +295,8 @@ Partial Public Class MDISAcc
         BBook.Show()
     End Sub
 
-    Private Sub MONTHLYBANKSTATEMENTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MONTHLYBANKSTATEMENTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        FrmMon.Flag = FrmMon.RBANK
-        FrmMon.Show()
-    End Sub
 
-    Private Sub MONTHLYCASHSTATEMENTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MONTHLYCASHSTATEMENTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        FrmMon.Flag = FrmMon.RCASH
-        FrmMon.Show()
-    End Sub
 
-    Private Sub SCHEDULETOSCHEDULEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULETOSCHEDULEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        MergeGrp.Show()
-    End Sub
 
     Private Sub IMPORTEXCELICICIBANKToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles IMPORTEXCELICICIBANKToolStripMenuItem.Click
 
@@ -439,12 +357,6 @@ Partial Public Class MDISAcc
 
     End Sub
 
-    Private Sub MAILMERGEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAILMERGEToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        Email.Show()
-
-    End Sub
 
     Private Sub ENTRYSECURITYToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ENTRYSECURITYToolStripMenuItem.Click
         ShButton = False
@@ -467,10 +379,6 @@ Partial Public Class MDISAcc
         ShButton = True
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        SCHEDULESToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         OPENINGBALANCEToolStripMenuItem_Click(sender, e)
@@ -527,23 +435,8 @@ Partial Public Class MDISAcc
         ShButton = True
     End Sub
 
-    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
-        DAILYACCOUNTBOOKToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
 
-    Private Sub TDSDETAILSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TDSDETAILSToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        ' LinkId is reset to 0 on every opening, so no link id left on the shared instance carries
-        ' into this one.
-        MapDet.LinkId = 0
-        MapDet.Show()
-    End Sub
 
-    Private Sub ToolStripButton18_Click(sender As Object, e As EventArgs) Handles ToolStripButton18.Click
-        TDSDETAILSToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
 
     Private Sub ToolStripButton17_Click(sender As Object, e As EventArgs) Handles ToolStripButton17.Click
         Shell("CALC", AppWinStyle.NormalFocus)
@@ -554,16 +447,7 @@ Partial Public Class MDISAcc
         ShButton = True
     End Sub
 
-    Private Sub ToolStripButton14_Click(sender As Object, e As EventArgs) Handles ToolStripButton14.Click
-        MAILMERGEToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
 
-    Private Sub PDFSIGNERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PDFSIGNERToolStripMenuItem.Click
-        ' ShowDialog blocks the main form until PdfSigner closes. The toolbar is not hidden here,
-        ' so the main form does not switch into MDI mode.
-        PdfSigner.ShowDialog()
-    End Sub
 
 
 End Class

@@ -14,25 +14,9 @@ Partial Public Class MDISAcc
 #Region "OUTSTANDING REGISTERS"
 
 #Region "PURCHASE OUTSTANDING REGISTER"
-    ''' <summary>
-    ''' RDUEREG serves both the purchase and the sales register. Flag and title are set on every
-    ''' open so they match the menu entry chosen.
-    ''' </summary>
-    Private Sub PURCHASEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PURCHASEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RDUEREG.Flag = T_PURCHASE
-        RDUEREG.LblTitle.Text = "OUTSTANDING PURCHASE REGISTER"
-        RDUEREG.Show()
-    End Sub
 #End Region
 
 #Region "SALES OUTSTANDING REGISTER"
-    Private Sub SALESToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SALESToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RDUEREG.Flag = T_SALES
-        RDUEREG.LblTitle.Text = "OUTSTANDING SALES REGISTER"
-        RDUEREG.Show()
-    End Sub
 #End Region
 
 #End Region
@@ -90,23 +74,8 @@ Partial Public Class MDISAcc
     Private Sub MASTERDATARECTIFYToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MASTERDATARECTIFYToolStripMenuItem.Click
         DataRectify.CompDatabaseRectify()
     End Sub
-    Private Sub IMPORTMASTERFROMEASYOFFICEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPORTMASTERFROMEASYOFFICEToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        ETAXParty.Show()
-    End Sub
 
-    Private Sub IMPORTMASTERFROMEASYVATToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPORTMASTERFROMEASYVATToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        EVATParty.Show()
-    End Sub
 
-    Private Sub VATCSVRETURNToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VATCSVRETURNToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        CSVFile.Show()
-    End Sub
 #End Region
 
 #End Region
@@ -227,10 +196,6 @@ Partial Public Class MDISAcc
         PrintOpt.Show()
     End Sub
 
-    Private Sub GSTSTATEMENTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GSTSTATEMENTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        REPGST.Show()
-    End Sub
 
     Private Sub GSTSETUPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GSTSETUPToolStripMenuItem.Click
         ToolStrip2.Visible = False

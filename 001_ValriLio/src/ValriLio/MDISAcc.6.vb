@@ -37,17 +37,7 @@ Partial Public Class MDISAcc
         My.Forms.OpBalance.Show()
     End Sub
 
-    Private Sub LEDGERACSCHEDULEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LEDGERACSCHEDULEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmParty.POptType = 0
-        My.Forms.FrmParty.Show()
-    End Sub
 
-    Private Sub GSTSETUPLEDGERACToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTSETUPLEDGERACToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmParty.POptType = 1
-        My.Forms.FrmParty.Show()
-    End Sub
 
     Private Sub ADVANCEPAYMENTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ADVANCEPAYMENTToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -247,21 +237,8 @@ Partial Public Class MDISAcc
         Tool.MyShowToolTip(sender)
     End Sub
 
-    Private Sub btnQry_Click(sender As Object, e As EventArgs) Handles btnQry.Click
-        My.Forms.Query.optFlag = 2
-        My.Forms.Query.Show()
-        My.Forms.Query.BringToFront()
-    End Sub
 
-    Private Sub btnSugg_Click(sender As Object, e As EventArgs) Handles btnSugg.Click
-        My.Forms.Query.optFlag = 1
-        My.Forms.Query.Show()
-        My.Forms.Query.BringToFront()
-    End Sub
 
-    Private Sub btnRefereAFrnd_Click(sender As Object, e As EventArgs) Handles btnRefereAFrnd.Click
-        My.Forms.Friends.Show()
-    End Sub
 
     Private Sub BtnRec_Click(sender As Object, e As EventArgs) Handles btnRec.Click
         ToolStrip2.Visible = False
@@ -299,10 +276,6 @@ Partial Public Class MDISAcc
         My.Forms.GPurcSale.Show()
     End Sub
 
-    Private Sub GSTINVOICEEXPENSEMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTINVOICEEXPENSEMASTERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GADDLS.Show()
-    End Sub
 
     Private Sub JOBDELIVERYCHALLANToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBDELIVERYCHALLANToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -341,10 +314,6 @@ Partial Public Class MDISAcc
         My.Forms.GTAXREG.Show()
     End Sub
 
-    Private Sub GSTGOODSLEDGERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSLEDGERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GSTGDLEDG.Show()
-    End Sub
 
     Private Sub GSTSTOCKREPORT_Click(sender As Object, e As EventArgs) Handles GSTSTOCKREPORT.Click
         ToolStrip2.Visible = False
@@ -361,12 +330,6 @@ Partial Public Class MDISAcc
         My.Forms.GOther.Show()
     End Sub
 
-    Private Sub GOODSGROUPMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSGROUPMASTERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GGROUP.CallFromGGoods = False
-        My.Forms.GGROUP.CallFromMdi = True
-        My.Forms.GGROUP.Show()
-    End Sub
 
     Private Sub EXPORTGSTR1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EXPORTGSTR1ToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -385,10 +348,6 @@ Partial Public Class MDISAcc
         My.Forms.GAGCOMM.Show()
     End Sub
 
-    Private Sub GSTGOODSANALYSISToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSANALYSISToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GGdReport.Show()
-    End Sub
 
     Private Sub GSTOUTSTANDINGSALESToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTOUTSTANDINGSALESToolStripMenuItem.Click
         ToolStrip2.Visible = False

@@ -4,10 +4,6 @@ Namespace ValriLio
 Partial Public Class MDISAcc
     Inherits System.Windows.Forms.Form
 
-    Private Sub PARTYMASTERREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTYMASTERREPORTToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GPrintParty.Show()
-    End Sub
 
     Private Sub GSTPURCHASEREGISTERAGENTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTPURCHASEREGISTERAGENTToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
@@ -30,10 +26,6 @@ Partial Public Class MDISAcc
         GAGCOMM.Show()
     End Sub
 
-    Private Sub GOODSDETAILToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSDETAILToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GGOODSREP.Show()
-    End Sub
 
     Private Sub EXPORTTOGSTR2GOVTSHEETToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EXPORTTOGSTR2GOVTSHEETToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
@@ -41,10 +33,6 @@ Partial Public Class MDISAcc
         GGEXPORT.Show()
     End Sub
 
-    Private Sub ITCREVERSALRECLAIMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ITCREVERSALRECLAIMToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GITCR.Show()
-    End Sub
 
     Private Sub JOBINWARDEXPENSEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBINWARDEXPENSEToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
@@ -92,34 +80,10 @@ Partial Public Class MDISAcc
         GEnvelope.Show()
     End Sub
 
-    Private Sub SUPPLIERINVOICEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SUPPLIERINVOICEREGISTERToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERSUPPLY
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub PAYMENTVOUCHERREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PAYMENTVOUCHERREPORTToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERPAYMENT
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub PAYMENTDUEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PAYMENTDUEREGISTERToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERDUE
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GASetup.Show()
-    End Sub
 
-    Private Sub AGENTCOMMISSIONREPORTToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTToolStripMenuItem1.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.AGENTCOMMISSION
-        GNINVREP.Show()
-    End Sub
 
     Private Sub tagencysupplierinvoice_Click(sender As Object, e As EventArgs) Handles tagencysupplierinvoice.Click
         Me.ToolStrip2.Visible = False
@@ -136,41 +100,10 @@ Partial Public Class MDISAcc
         GPAYCLR.Show()
     End Sub
 
-    Private Sub SUPPLIERINVOCIEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles tSUPPLIERINVOCIEREGISTERToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        ' The toolbar register handlers set IsButtFlag and the menu register handlers leave it
-        ' alone. Once any of these runs, GNINVREP keeps IsButtFlag True for every later report.
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERSUPPLY
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub PAYMENTVOUCHERREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles tPAYMENTVOUCHERREGISTERToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERPAYMENT
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub PAYMENTDUEREGISTERToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tPAYMENTDUEREGISTERToolStripMenuItem1.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERDUE
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub AGENTCOMMISSIONREPORTToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles tAGENTCOMMISSIONREPORTToolStripMenuItem2.Click
-        GNINVREP.IsButtFlag = True
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.AGENTCOMMISSION
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub AGENCYSETUPToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tAGENCYSETUPToolStripMenuItem1.Click
-        Me.ToolStrip2.Visible = False
-        GASetup.IsButtFlag = True
-        GASetup.Show()
-    End Sub
 
     Private Sub JOBOUTWARDENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBOUTWARDENTRYToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
@@ -195,14 +128,6 @@ Partial Public Class MDISAcc
         GJobwork.Show()
     End Sub
 
-    Private Sub garmentGOODSHEADToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles garmentGOODSHEADToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GGROUP.IsButtFlag = True
-        GGROUP.GarmFlag = True
-        GGROUP.CallFromGGoods = False
-        GGROUP.CallFromMdi = True
-        GGROUP.Show()
-    End Sub
 
     Private Sub garmentGOODSENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles garmentGOODSENTRYToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
@@ -274,17 +199,7 @@ Partial Public Class MDISAcc
         GPurcSale.Show()
     End Sub
 
-    Private Sub JOBENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBENTRYToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GJobCard.DetGridFlag = False
-        GJobCard.Show()
-    End Sub
 
-    Private Sub JOBANALYSISToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBANALYSISToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GJobCard.DetGridFlag = True
-        GJobCard.Show()
-    End Sub
 
     Private Sub EXPORTTOITC4GOVTSHEETToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EXPORTTOITC4GOVTSHEETToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
@@ -331,16 +246,7 @@ Partial Public Class MDISAcc
         GPurcSale.Show()
     End Sub
 
-    Private Sub STOCKFORMALAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles STOCKFORMALAToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GFormula.EntType = GFormula.QTYSTOCK
-        GFormula.Show()
-    End Sub
 
-    Private Sub btnStateCode_Click(sender As Object, e As EventArgs) Handles btnStateCode.Click
-        Me.ToolStrip2.Visible = False
-        FrmState.Show()
-    End Sub
 
     Private Sub LblPSCashCr_MouseHover(sender As Object, e As EventArgs) Handles LblPSCashCr.MouseHover
         ' BringToFront keeps the panel above sibling controls. The panel shows only while the
@@ -371,10 +277,6 @@ Partial Public Class MDISAcc
         GCPDet.Show()
     End Sub
 
-    Private Sub PARTYWISEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTYWISEGOODSToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GPartyGoods.Show()
-    End Sub
 
     Private Sub DEBITNOTEToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles DEBITNOTEToolStripMenuItem2.Click
         Me.ToolStrip2.Visible = False

@@ -77,12 +77,6 @@ Partial Public Class MDISAcc
         FrmNotes.Show()
     End Sub
 
-    Private Sub LRREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LRREGISTERToolStripMenuItem.Click
-        GNINVREP.IsButtFlag = True
-        ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.LRREGISTER
-        GNINVREP.Show()
-    End Sub
 
     Private Sub TRANSPORTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TRANSPORTERToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -92,39 +86,10 @@ Partial Public Class MDISAcc
         Party.Show()
     End Sub
 
-    Private Sub MERGEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MERGEGOODSToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GMergeGds.Show()
-    End Sub
 
-    Private Sub INTERESTDUEREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles INTERESTDUEREPORTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.INTERESTDUE
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub AGENTCOMMISSIONREPORTIIToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTIIToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.AGENTINVOICECOMMISSION
-        GNINVREP.Show()
-    End Sub
 
-    ''' <summary>
-    ''' This entry differs from the handler above only in setting IsButtFlag.
-    ''' </summary>
-    Private Sub INTERESTDUEREPORTToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles INTERESTDUEREPORTToolStripMenuItem1.Click
-        ToolStrip2.Visible = False
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.INTERESTDUE
-        GNINVREP.Show()
-    End Sub
 
-    Private Sub AGENTCOMMISSIONREPORTIIToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTIIToolStripMenuItem1.Click
-        ToolStrip2.Visible = False
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.AGENTINVOICECOMMISSION
-        GNINVREP.Show()
-    End Sub
 
     Private Sub EWBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EWBToolStripMenuItem.Click
         ' The logistics and e-way entries clear ShButton, while the ordinary entry screens set it.
@@ -140,14 +105,6 @@ Partial Public Class MDISAcc
         GOther.Show()
     End Sub
 
-    Private Sub BALANCEVERIFIERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BALANCEVERIFIERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        ChkLedger.Show()
-        ' The thread is blocked for half a second between showing ChkLedger and starting the
-        ' check, and no window messages are processed in that time.
-        Threading.Thread.Sleep(500)
-        ChkLedger.CheckBalLedger()
-    End Sub
 
     Private Sub COURIERSALESINVOICEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles COURIERSALESINVOICEToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -157,11 +114,6 @@ Partial Public Class MDISAcc
         GPurcSale.Show()
     End Sub
 
-    Private Sub DEPRECAITIONTOOLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DEPRECAITIONTOOLToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        FrmHavala.HavalaType = FrmHavala.H_DEPRECIATION
-        FrmHavala.Show()
-    End Sub
 
     Private Sub PARTNERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTNERToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -280,11 +232,6 @@ Partial Public Class MDISAcc
         GImport.Show()
     End Sub
 
-    Private Sub VERIFYLEDGERWITHBANKBOOKToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VERIFYLEDGERWITHBANKBOOKToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        ChkLedger.OptFlag = ChkLedger.CHKBANKLEDGER
-        ChkLedger.Show()
-    End Sub
 
     Private Sub EXPORTTOANX1GOVTSHEETToolStripMenuItem_Click(sender As Object, e As EventArgs)
         ToolStrip2.Visible = False
@@ -304,10 +251,6 @@ Partial Public Class MDISAcc
         Shell(Application.StartupPath + "\ChequePrint.exe 3 " & DATAPATH, AppWinStyle.NormalFocus)
     End Sub
 
-    Private Sub PRODUCTIONPLANToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PRODUCTIONPLANToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GProdPlan.Show()
-    End Sub
 
     Private Sub PENDINGPURCHASEORDERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PENDINGPURCHASEORDERToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -341,11 +284,6 @@ Partial Public Class MDISAcc
         PnlGSTSummary.Enabled = True
         PnlGSDet.Visible = False
 
-    End Sub
-    Private Sub btnGSTCalc_Click(sender As Object, e As EventArgs) Handles btnGSTCalc.Click
-        ' A visible calculator is brought forward instead of being shown again.
-        If GSTCalc.Visible Then GSTCalc.Activate() : GSTCalc.BringToFront() : Exit Sub
-        GSTCalc.Show()
     End Sub
 
 #End Region

@@ -53,11 +53,11 @@ Partial Public Class PurcSale
         If DGrdLst.CurrentRow.Cells(DgBOPT.Name).Value > 0 Then
             ' The file name joins bill number, CurrYear and party name; spaces become underscores
             ' and dots are dropped, so "A. B Co" gives "A_B_Co".
-            Me.plbs.PrintFileName = Padl(DGrdLst.CurrentRow.Cells(DgBILL.Name).Value.ToString.Trim, 4, "0"c) & "_" & CurrYear &
+            plbs.PrintFileName = Padl(DGrdLst.CurrentRow.Cells(DgBILL.Name).Value.ToString.Trim, 4, "0"c) & "_" & CurrYear &
                 "_" & DGrdLst.CurrentRow.Cells(DgPARTYNM.Name).Value.ToString.Replace(" ", "_").Replace(".", "")
-            btnView.Visible = If(My.Computer.FileSystem.FileExists(REPORTPATH + "\" + Me.plbs.PrintFileName + ".doc"),
+            btnView.Visible = If(My.Computer.FileSystem.FileExists(REPORTPATH + "\" + plbs.PrintFileName + ".doc"),
                                True, False)
-            btnViewPDF.Visible = If(My.Computer.FileSystem.FileExists(REPORTPATH + "\" + Me.plbs.PrintFileName + ".pdf"),
+            btnViewPDF.Visible = If(My.Computer.FileSystem.FileExists(REPORTPATH + "\" + plbs.PrintFileName + ".pdf"),
                                True, False)
         Else
             btnViewPDF.Visible = False

@@ -139,7 +139,7 @@ Partial Public Class PurcSaleRet
 
     Private Function CheckBill() As Boolean
         CheckBill = False
-        If "".IsBlankDate(DtDATE) Then
+        If DtDATE.IsBlankDate() Then
             MsgBox("PLEASE ENTER TRANSACTION DATE !", MsgBoxStyle.Information, "ERROR") : DtDATE.Focus()
             Exit Function
         ElseIf Not IsValidDate(DtDATE.Text, "01/04/" & CurrYear, "30/06/" & CurrYear + 1) And CurrYear = 2017 Then : DtDATE.Focus() : Exit Function

@@ -22,7 +22,7 @@ Namespace ValriLio
                 CUField As Double,
                 Party
 
-            PrintModule.afill(bbb)
+            PrintModule.afill(bbb, "")
             ' Non-zero only when a party is chosen; the opening-balance block below is printed
             ' only when this is 0, since a book's balance has no meaning for a single party.
             Party = IIf((TxtParty.Text <> ""), PrArr.length - 1, 0)

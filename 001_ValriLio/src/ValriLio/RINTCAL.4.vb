@@ -13,7 +13,7 @@ Partial Public Class RINTCAL
     ''' RScope 1 gives one four-column summary row and RScope 2 gives eight-column detail rows.
     ''' Returns NIR - NIP.
     ''' </summary>
-    Function IntrstCal(ByVal Handle, ByVal AccCode, ByVal AccType, ByVal CombArr, ByVal PrnFlag, ByVal HArr, Optional ByVal RScope = 1, Optional ByRef IntArr = Nothing, Optional ByRef IntArr1 = Nothing, Optional ByRef xClArr() = Nothing)
+    Function IntrstCal(ByVal Handle, ByVal AccCode, ByVal AccType, ByVal CombArr, ByVal PrnFlag, Optional ByVal HArr = Nothing, Optional ByVal RScope = 1, Optional ByRef IntArr = Nothing, Optional ByRef IntArr1 = Nothing, Optional ByRef xClArr() = Nothing)
         Dim OpDC, RESDT, NIR, NIP, EDT, NDY, RNI, i
         Dim FndFlg As Boolean = False
         ' + binds tighter than &, so the year is added first: CurrYear 2023 gives "20240401", not

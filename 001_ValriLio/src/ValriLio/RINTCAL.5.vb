@@ -31,13 +31,13 @@ Partial Public Class RINTCAL
         plbs.PrintLine(Handle, Replicate("_", PRNITM_AMT))
         Return PRNITM_AMT
     End Function
-    Private Sub RINTCAL_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub RINTCAL_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         MDISAcc.toolstripAnnualState.ShowDropDown()
         MDISAcc.INTERESTCALCULATORToolStripMenuItem.Select()
     End Sub
 
-    Private Sub RINTCAL_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub RINTCAL_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F10 Then
             BtnProceed_Click(sender, e)
         ElseIf e.KeyCode = Keys.Escape Or (e.Alt And e.KeyCode = Keys.F4) Then
@@ -47,7 +47,7 @@ Partial Public Class RINTCAL
             btn_exit_Click(sender, e)
         End If
     End Sub
-    Private Sub RINTCAL_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RINTCAL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The form stays hidden until the lookups and grids are set up, and is shown at the
             ' end.

@@ -69,6 +69,6 @@ Partial Public Class SubGoods
     ''' assigned in a constructor of this class. Otherwise they stay Nothing, so code reading them
     ''' must allow for that.
     ''' </summary>
-    Public ReadOnly GOODS_ONLINE, PRICE_LIST
+    Public ReadOnly GOODS_ONLINE = 1, PRICE_LIST = 2
 End Class
 End Namespace

@@ -8,7 +8,7 @@ Namespace ValriLio
 Partial Public Class PurcSaleRet
     Inherits System.Windows.Forms.Form
 
-    Private Sub PurcSaleRet_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub PurcSaleRet_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         ' Puts the main menu back on the matching return item, so the user lands where this screen
         ' was opened from.
@@ -22,7 +22,7 @@ Partial Public Class PurcSaleRet
         End If
     End Sub
 
-    Private Sub PurcSaleRet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PurcSaleRet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' An enabled Pnlgrid means the invoice list is active. Otherwise the keys act on the goods
         ' grid of the open entry, and only while that grid is enabled.
         If e.KeyCode = Keys.F2 Then 'NEW BUTTON
@@ -97,7 +97,7 @@ Partial Public Class PurcSaleRet
     ''' half-configured screen. If any step throws, Me.Show is never reached and the form stays
     ''' hidden after the message.
     ''' </summary>
-    Private Sub PurcSaleRet_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PurcSaleRet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Hide()
             SetFrmLocation(Me)

@@ -1,0 +1,284 @@
+Imports ValriLio
+
+''' <summary>
+''' The GST invoicing forms as MDISAcc opens them behind the licence check: sales and purchase
+''' invoices (GPurcSale) with their tax split, round-off, stock effect and number check, and the
+''' other goods entries, each driven through its own buttons on databases CreateDB builds.
+''' </summary>
+Public Class InvoicingTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.CurrUserType}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private ReadOnly SalesAc, PurcAc, Local, Outside As Integer
+    Private Const Goods As Integer = 1
+
+    ''' <summary>
+    ''' Company 1 of Maharashtra, year 2024, with a sales and a purchase account, a party in the
+    ''' company's state and one outside it, and a goods item at 18% GST, as Login and Company
+    ''' leave the program for the administrator.
+    ''' </summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Dim Root As String = Path.Combine(Path.GetTempPath(), "ValriLioInv" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1"
+        ' The invoice template ships in ASUPPORT\SACCREPORT (copied beside the program, else read where it ships).
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT"
+        If Not File.Exists(Path.Combine(Support, "SACCREPORT", "GSTREPORT", "GINVOICE.HTML")) Then Tool.BLANKREPORTPATH = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "ASUPPORT", "SACCREPORT"))
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,STATE) VALUES (1,'GST TRADERS','MAHARASHTRA')", False)
+        Tool.SetCompArr(1)
+        Tool.SetParaSetup()
+        GstTool.SetGSetup()
+        Dialogs.Watch()
+        Dialogs.Shown.Clear()
+        SalesAc = Account("SALES", Transactions.T_SALES, "")
+        PurcAc = Account("PURCHASE", Transactions.T_PURCHASE, "")
+        Local = Account("LOCAL BUYER", Transactions.T_CUSTOMER, "MAHARASHTRA")
+        Outside = Account("GUJARAT PARTY", Transactions.T_SUPPLIER, "GUJARAT")
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (" & Goods & ",'STEEL ROD',18,0,'G')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (" & Goods & ")", True, True, " SRNO=" & Goods)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+        Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.CurrUserType = Saved(11)
+    End Sub
+
+    ''' <summary>An account as the program keeps it: its PARTY row (with its state) and its BALANCE row.</summary>
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal State As String) As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,STATE) VALUES (" & Id & ",'" & Name & "'," & Type & ",'" & State & "')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE) VALUES (" & Id & ",'" & Name & "'," & Type & ")", True, True, " SRNO=" & Id)
+        Return Id
+    End Function
+
+    Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
+        Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Sub
+
+    ''' <summary>The sales or purchase invoice window as its MDISAcc menu item opens it.</summary>
+    Private Shared Function OpenInvoices(ByVal Sales As Boolean) As GPurcSale
+        Dim Frm As New GPurcSale
+        Frm.OptionFlag = IIf(Sales, Frm.OPTSALES, Frm.OPTPURCHASE)
+        Frm.Show()
+        Return Frm
+    End Function
+
+    ''' <summary>
+    ''' An invoice entered as a user enters it: new, date and number, the party picked from its
+    ''' list, one goods line (quantity x rate) saved from the goods panel (the goods list that
+    ''' reopens for the next line is closed), then the bill saved. Returns the saved bill's SRNO.
+    ''' </summary>
+    Private Function Invoice(ByVal Frm As GPurcSale, ByVal Bill As String, ByVal Party As Integer, ByVal Qty As Double, ByVal Rate As Double) As Integer
+        Dim Sales As Boolean = Frm.OptionFlag = Frm.OPTSALES
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "15/06/2024"
+        Frm.TxtBILL.Text = Bill
+        Frm.TxtTradAcNm.SetHelpValue(IIf(Sales, SalesAc, PurcAc))
+        If Party > 0 Then
+            Frm.PartyID = Party
+            Run(Frm, "ViewPartyDetail")
+            Frm.BtnGNew.PerformClick()
+            Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+            Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+            Frm.TxtQTY.Text = Qty.ToString
+            Frm.TxtRATE.Text = Rate.ToString
+            Frm.BtnGSave.PerformClick()
+            Frm.btnGoodsBack.PerformClick()
+            Frm.BtnGBack.PerformClick()
+        End If
+        Frm.Btnsave.PerformClick()
+        Application.DoEvents()
+        Return Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM " & IIf(Sales, "GSALE", "GPURCH") & " WHERE AMOUNT > 0 AND BILL = '" & Bill & "'"))
+    End Function
+
+    ''' <summary>Runs Act while every Yes/No question the program asks is answered Yes (its Yes button pressed).</summary>
+    Private Shared Sub AnsweringYes(ByVal Act As Action)
+        Dim Yes As New Timer With {.Interval = 10}
+        AddHandler Yes.Tick, Sub()
+                                 For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType.Name.Contains("MessageBox")).ToList
+                                     Dim Btn = Box.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
+                                     If Btn IsNot Nothing Then Btn.PerformClick()
+                                 Next
+                             End Sub
+        ' The shared closer of Dialogs (which answers OK) waits while this one answers Yes.
+        Dim Closer As Timer = GetType(Dialogs).GetField("_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Closer.Stop() : Yes.Start()
+        Try
+            Act()
+        Finally
+            Yes.Stop() : Closer.Start()
+        End Try
+    End Sub
+
+    Private Shared Function Field(ByVal Table As String, ByVal Fld As String, ByVal Id As Integer) As Double
+        Return Val(Tool.GetValue(Tool.structY.Con, "SELECT " & Fld & " FROM " & Table & " WHERE SRNO = " & Id))
+    End Function
+
+    <Fact>
+    Public Sub Sale_WithinTheStateSplitsGSTIntoCGSTAndSGST()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "101", Local, 10, 100)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(1, CInt(Field("GSALE", "BTYPE", Id)))
+        Assert.Equal(1000.0, Field("GSALE", "AMTAFTDISC", Id))
+        Assert.Equal(90.0, Field("GSALE", "CGST", Id))
+        Assert.Equal(90.0, Field("GSALE", "SGST", Id))
+        Assert.Equal(0.0, Field("GSALE", "IGST", Id))
+        Assert.Equal(1180.0, Field("GSALE", "AMOUNT", Id))
+        Assert.Equal("MAHARASHTRA", Tool.GetValue(Tool.structY.Con, "SELECT PSTATE FROM GSALE WHERE SRNO = " & Id))
+        ' The invoice is listed, and its goods line went out of stock.
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Assert.Equal(1180.0, Val(Frm.DGrdLst.Item(Frm.DgAMOUNT.Name, 0).Value))
+        Assert.Equal(10.0, Field("GSUBGOODS", "SALE", Goods))
+        ' Printed: the bill, its party and the CGST / SGST split and total on the invoice.
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgBILL.Name, 0)
+        Assert.True(Frm.StndBillPrnt(True))
+        Assert.Contains("101", plbs.filestr)
+        Assert.Contains("LOCAL BUYER", plbs.filestr)
+        Assert.Contains(">90.00<", plbs.filestr)
+        Assert.Contains("1180.00", plbs.filestr)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_ToAnotherStateChargesIGST()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "102", Outside, 5, 200)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(2, CInt(Field("GSALE", "BTYPE", Id)))
+        Assert.Equal(180.0, Field("GSALE", "IGST", Id))
+        Assert.Equal(0.0, Field("GSALE", "CGST", Id) + Field("GSALE", "SGST", Id))
+        Assert.Equal(1180.0, Field("GSALE", "AMOUNT", Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_TotalIsRoundedToTheRupee()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        ' 3 x 33.33 = 99.99 taxable, 9% CGST and SGST of it 9.00 each: 117.99 is rounded to 118.
+        Dim Id As Integer = Invoice(Frm, "103", Local, 3, 33.33)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Dim Before As Double = Field("GSALE", "AMTAFTDISC", Id) + Field("GSALE", "CGST", Id) + Field("GSALE", "SGST", Id)
+        Assert.Equal(Math.Round(Before, 0, MidpointRounding.AwayFromZero), Field("GSALE", "AMOUNT", Id))
+        Assert.Equal(Math.Round(Field("GSALE", "AMOUNT", Id) - Before, 2), Field("GSALE", "RNDOFF", Id))
+        Assert.NotEqual(0.0, Field("GSALE", "RNDOFF", Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Purchase_AddsToStockAndRemovingItTakesItBack()
+        Dim Frm As GPurcSale = OpenInvoices(False)
+        Dim Id As Integer = Invoice(Frm, "P-7", Outside, 25, 40)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(180.0, Field("GPURCH", "IGST", Id))
+        Assert.Equal(25.0, Field("GSUBGOODS", "PURCHASE", Goods))
+        Assert.Equal(25.0, Field("GSUBGOODS", "CURBALQTY", Goods))
+        ' Removing the invoice (both confirmations answered by the test) reverses the stock.
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgBILL.Name, 0)
+        AnsweringYes(Sub() Frm.BtnRem.PerformClick())
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GPURCH WHERE SRNO = " & Id))
+        Assert.Equal(0.0, Field("GSUBGOODS", "PURCHASE", Goods))
+        Assert.Equal(0, Frm.DGrdLst.RowCount)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_InvoiceNumberIsNotReused()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Assert.True(Invoice(Frm, "104", Local, 1, 100) > 0, String.Join(" | ", Dialogs.Shown))
+        Dialogs.Shown.Clear()
+        Invoice(Frm, "104", Outside, 2, 100)
+        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("Duplicate Invoice number"))
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GSALE WHERE AMOUNT > 0 AND BILL = '104'"))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_WithoutPartyIsRefused()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Invoice(Frm, "105", 0, 0, 0)
+        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("PLEASE SELECT PARTY"))
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GSALE"))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Expenditure_WithinTheStateSplitsGSTAndPostsToLedger()
+        Dim Rent As Integer = Account("OFFICE RENT", Transactions.T_EXPENSE, "")
+        Dim Frm As New GExpenditure With {.OptFlag = 1}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "20/06/2024"
+        Frm.TxtDocNo.Text = "R-1"
+        Frm.TxtExpendAc.SetHelpValue(Rent)
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Run(Frm, "ViewPartyDetail")
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1000"
+        Run(Frm, "CalTotAdvance")
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GEXPENDITURE WHERE DOCNO = 'R-1'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(90.0, Field("GEXPENDITURE", "CAMT", Id))
+        Assert.Equal(90.0, Field("GEXPENDITURE", "SAMT", Id))
+        Assert.Equal(0.0, Field("GEXPENDITURE", "IAMT", Id))
+        Assert.Equal(1180.0, Field("GEXPENDITURE", "TOTAL", Id))
+        Assert.NotEqual("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM LEDGER WHERE ENTTYPE = " & Transactions.L_GEXPENDITURE & " AND LINK = " & Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub OpeningStock_AddsToTheGoodsBalanceAndRemovingTakesItOut()
+        Dim Frm As New GOpGoods
+        Frm.Show()
+        Frm.BtnGNew.PerformClick()
+        Frm.TxtGoods.SetHelpValue(Goods)
+        Frm.TxtQTY.Text = "50"
+        Frm.TxtRATE.Text = "12"
+        Frm.BtnGSave.PerformClick()
+        Frm.BtnGBack.PerformClick()
+        Assert.Equal(50.0, Field("GSUBGOODS", "OPBAL", Goods))
+        Assert.Equal(50.0, Field("GSUBGOODS", "CURBALQTY", Goods))
+        Assert.Equal(1, Frm.DgGoodsDet.RowCount)
+        Assert.Equal(600.0, Val(Frm.DgGoodsDet.Item(Frm.DgGTOTAL.Name, 0).Value))
+        AnsweringYes(Sub() Frm.BtnGRem.PerformClick())
+        Assert.Equal(0.0, Field("GSUBGOODS", "OPBAL", Goods))
+        Assert.Equal(0, Frm.DgGoodsDet.RowCount)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_ModifiedLineChangesTotalsAndStock()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "106", Local, 10, 100)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgBILL.Name, 0)
+        Frm.BtnMod.PerformClick()
+        Assert.Equal(1, Frm.DgGoodsDet.RowCount)
+        Frm.DgGoodsDet.CurrentCell = Frm.DgGoodsDet.Item(Frm.DgGNAME.Name, 0)
+        Frm.BtnGMod.PerformClick()
+        Frm.TxtQTY.Text = "4"
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Assert.Equal(400.0, Field("GSALE", "AMTAFTDISC", Id))
+        Assert.Equal(36.0, Field("GSALE", "CGST", Id))
+        Assert.Equal(472.0, Field("GSALE", "AMOUNT", Id))
+        Assert.Equal(4.0, Field("GSUBGOODS", "SALE", Goods))
+        Assert.Equal(472.0, Val(Frm.DGrdLst.Item(Frm.DgAMOUNT.Name, 0).Value))
+        Frm.Hide()
+    End Sub
+End Class
