@@ -254,4 +254,26 @@ Public Class BooksTests
         Assert.Equal(1, Frm.DGrdLst.RowCount)
         Frm.Hide()
     End Sub
+
+    <Fact>
+    Public Sub PurcSale_SalesInvoicePostsToBalanceAndLedgerAndIsListed()
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Customer As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        Tool.SetParaSetup()
+        Dim Frm As New PurcSale With {.OptionFlag = Transactions.T_SALES}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "20/06/2024" : Frm.TxtBILL.Text = "15"
+        Frm.TxtTradAcNm.SetHelpValue(Sales) : Frm.TxtPartyNm.SetHelpValue(Customer)
+        Frm.CboBTYPE.SelectedIndex = 0
+        Frm.TxtDISCV.Text = "1000" : Frm.CalcTotBillAmt()
+        Frm.Btnsave.PerformClick()
+        Assert.True(Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM SALE") = "1", String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(1000.0, Bal("DBBAL", Customer))
+        Assert.Equal(1000.0, Bal("CRBAL", Sales))
+        Assert.Equal("1000", Tool.GetValue(Tool.structY.Con, "SELECT SUM(AMOUNT) FROM LEDGER WHERE DBACC = " & Customer & " AND ENTTYPE = " & Transactions.L_SALE))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Assert.False(Frm.PnlEntry.Visible)
+        Frm.Hide()
+    End Sub
 End Class

@@ -52,6 +52,27 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub SeteSUPPORTData_CopiesTheShippedAccountGroupsIntoANewDataFolder()
+        InNewDataFolder(
+            Sub()
+                CreateDB.CheckDatabase(2)
+                Dim Saved As Tool.MyDatabase = Tool.structM
+                Tool.structM = Open(Tool.DATAPATH & "\MASTERS.MDB")
+                Try
+                    Tool.SeteSUPPORTData(2)
+                    ' The groups the program looks up by name, each under the group above it.
+                    Dim Debtors As String = Tool.GetValue(Tool.structM.Con, "SELECT SRNO FROM ACCOUNT WHERE NAME='Sundry debtors'", True)
+                    Assert.Equal(Debtors, Tool.GetValue(Tool.structM.Con, "SELECT HEAD FROM ACCOUNT WHERE NAME='Sundry debtors - customer'", True))
+                    Assert.Equal("Current assets", Tool.GetValue(Tool.structM.Con, "SELECT HEADNM FROM ACCOUNT WHERE SRNO=" & Debtors, True))
+                    Assert.StartsWith("B", Tool.GetValue(Tool.structM.Con, "SELECT CODE FROM ACCOUNT WHERE NAME='Sundry creditors'", True))
+                Finally
+                    Tool.structM.Con.Close()
+                    Tool.structM = Saved
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CheckDatabase_AddsTheMissingColumnsOfAnOlderTable()
         InNewDataFolder(
             Sub()

@@ -105,22 +105,26 @@ Public Class InvoicingTests
         Return Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM " & IIf(Sales, "GSALE", "GPURCH") & " WHERE AMOUNT > 0 AND BILL = '" & Bill & "'"))
     End Function
 
-    ''' <summary>Runs Act while every Yes/No question the program asks is answered Yes (its Yes button pressed).</summary>
+    ''' <summary>
+    ''' Runs Act while every Yes/No question the program asks is answered Yes. The test helpers' own
+    ''' answering timers (Dialogs, and any other module's) wait meanwhile and are started again after.
+    ''' </summary>
     Private Shared Sub AnsweringYes(ByVal Act As Action)
+        Dim Others = GetType(InvoicingTests).Assembly.GetTypes.SelectMany(Function(T) T.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)) _
+            .Where(Function(F) F.FieldType Is GetType(Timer)).Select(Function(F) CType(F.GetValue(Nothing), Timer)).Where(Function(T) T IsNot Nothing AndAlso T.Enabled).ToList
         Dim Yes As New Timer With {.Interval = 10}
         AddHandler Yes.Tick, Sub()
                                  For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType.Name.Contains("MessageBox")).ToList
-                                     Dim Btn = Box.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
-                                     If Btn IsNot Nothing Then Btn.PerformClick()
+                                     If Box.Controls.OfType(Of Button).Any(Function(B) B.Text.Replace("&", "") = "Yes") Then Box.DialogResult = DialogResult.Yes
                                  Next
                              End Sub
-        ' The shared closer of Dialogs (which answers OK) waits while this one answers Yes.
-        Dim Closer As Timer = GetType(Dialogs).GetField("_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Closer.Stop() : Yes.Start()
+        Others.ForEach(Sub(T) T.Stop())
+        Yes.Start()
         Try
             Act()
         Finally
-            Yes.Stop() : Closer.Start()
+            Yes.Stop()
+            Others.ForEach(Sub(T) T.Start())
         End Try
     End Sub
 
@@ -279,6 +283,80 @@ Public Class InvoicingTests
         Assert.Equal(472.0, Field("GSALE", "AMOUNT", Id))
         Assert.Equal(4.0, Field("GSUBGOODS", "SALE", Goods))
         Assert.Equal(472.0, Val(Frm.DGrdLst.Item(Frm.DgAMOUNT.Name, 0).Value))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub AdvanceReceived_PostsItsGSTAsVouchersAndRemovingReversesThem()
+        Dim AdvAc As Integer = Account("ADVANCE FROM CUSTOMERS", Transactions.T_OTHER, "")
+        Dim Frm As New GAdvance
+        Frm.EntFlag = Frm.ENTADVANCE_RECEIVED
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "05/07/2024"
+        Frm.TxtDocNo.Text = "A-1"
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Frm.TxtAdvanceAc.SetHelpValue(AdvAc)
+        Frm.RdUnknown.Checked = True
+        Frm.TxtDescr.Text = "ADVANCE FOR STEEL"
+        Frm.CboBTYPE.SelectedIndex = 0
+        Frm.CboTAXES1.SelectedIndex = 1
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1000"
+        Run(Frm, "CalTotAdvance")
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GADVANCE WHERE DOCNO = 'A-1'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(90.0, Field("GADVANCE", "CAMT", Id))
+        Assert.Equal(90.0, Field("GADVANCE", "SAMT", Id))
+        ' One journal voucher for each of CGST and SGST, debiting the advance account.
+        Assert.Equal("2", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM JOUR WHERE ACC = " & AdvAc))
+        Assert.Equal(180.0, Field("BALANCE", "DBBAL", AdvAc))
+        Frm.btn_exit.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgDOCNO.Name, 0)
+        AnsweringYes(Sub() Frm.BtnRem.PerformClick())
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM JOUR"))
+        Assert.Equal(0.0, Field("BALANCE", "DBBAL", AdvAc))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub GoodsOut_TakesTheQuantityOutOfStock()
+        Dim Frm As New GOther
+        Frm.Show()
+        Frm.BtnGNew.PerformClick()
+        Frm.cboType.SelectedIndex = 1
+        Frm.DtDATE.Text = "12/06/2024"
+        Frm.TxtGoodsNm.SetHelpValue(Goods)
+        Frm.TxtQTY.Text = "7"
+        Frm.TxtRATE.Text = "20"
+        Frm.Btnsave.PerformClick()
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GGOODDET WHERE FLAG = " & Transactions.OTH_OUT & " AND GOODS = " & Goods))
+        Assert.Equal(7.0, Field("GSUBGOODS", "OTOUT", Goods))
+        Assert.Equal(-7.0, Field("GSUBGOODS", "CURBALQTY", Goods))
+        Assert.Equal(1, Frm.DgGoodsDet.RowCount)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryChallan_SavesItsGoodsAndMovesThemOut()
+        Dim Frm As New GDelChal With {.OutwardFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "14/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Frm.BtnGNew.PerformClick()
+        Frm.TxtGoodsNm.SetHelpValue(Goods)
+        Frm.TxtQTY.Text = "3"
+        Frm.TxtRATE.Text = "50"
+        Run(Frm, "CalcTotGoodsAmt")
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT MAX(SRNO) FROM GDELCHAL"))
+        Assert.True(Id > 0, "bill=" & Frm.TxtBILL.Text & " party=" & Frm.TxtPartyNm.Text & " date=" & Frm.DtDATE.Text & " rows=" & Frm.DgGoodsDet.RowCount & " vis=" & Frm.PnlEntry.Visible & " " & String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GGOODDET WHERE FLAG = " & Transactions.CHALL_OUT & " AND SLINK = " & Id))
+        Assert.Equal(3.0, Field("GSUBGOODS", "CHOUT", Goods))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
         Frm.Hide()
     End Sub
 End Class

@@ -41,6 +41,8 @@ Public Class OnlineTests
         Answers.Yes.Clear()
         ' A closing import form opens MDISAcc's import menu again (as the program's main window would show it).
         If Global.My.MyProject.Forms.m_MDISAcc IsNot Nothing Then Global.My.MyProject.Forms.m_MDISAcc.IMPORTSToolStripButton1.HideDropDown()
+        Global.My.MyProject.Forms.ImpExcel = Nothing : Global.My.MyProject.Forms.ImpFormat = Nothing
+        Global.My.MyProject.Forms.GImport = Nothing : Global.My.MyProject.Forms.G2AIMPORT = Nothing : Global.My.MyProject.Forms.eInvoice = Nothing
         Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
         Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
         Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
@@ -60,30 +62,42 @@ Public Class OnlineTests
         Return Id
     End Function
 
-    <Fact>
-    Public Sub BankCsv_ImportsItsRowsWithTheSavedLayout()
-        ' The layout: serial 1, transaction id 2, date 3 (dd-MM-yyyy), cheque 4, description 5, CR/DR 6, amount 7, balance 8.
-        Dim Fmt As New ImpFormat
-        Fmt.Show()
+    ''' <summary>The main window as Company's Proceed hands it on (its menus open the forms as the program's own instances).</summary>
+    Private Shared ReadOnly Property Main As MDISAcc
+        Get
+            Return Global.My.MyProject.Forms.MDISAcc
+        End Get
+    End Property
+
+    ''' <summary>Saves an import layout through ImpFormat: each entry is a tick box, its column box and the column number.</summary>
+    Private Shared Sub SaveLayout(ByVal Fmt As ImpFormat, ByVal Name As String, ByVal Columns As Object()())
         Fmt.BtnNew.PerformClick()
-        Fmt.TxtFormNm.Text = "TEST BANK"
-        For Each Pair As Object() In {New Object() {Fmt.ChkSrNo, Fmt.TxtSrNo, 1}, New Object() {Fmt.chkTransID, Fmt.TxtTransID, 2}, New Object() {Fmt.ChkTransDate, Fmt.TxtTransDate1, 3},
-                                      New Object() {Fmt.ChkChQNo, Fmt.TxtChqNo, 4}, New Object() {Fmt.ChkRem, Fmt.TxtRem, 5}, New Object() {Fmt.ChkCRDB, Fmt.TxtCRDB, 6},
-                                      New Object() {Fmt.ChkAmt, Fmt.TxtAmt, 7}, New Object() {Fmt.chkBalance, Fmt.txtBalance, 8}}
-            CType(Pair(0), CheckBox).Checked = True
-            CType(Pair(1), Control).Text = Pair(2)
+        Fmt.TxtFormNm.Text = Name
+        For Each Col As Object() In Columns
+            CType(Col(0), CheckBox).Checked = True
+            CType(Col(1), Control).Text = Col(2)
         Next
         Fmt.BtnSave.PerformClick()
         Fmt.Close()
+    End Sub
+
+    ''' <summary>A bank statement CSV imported through ImpFormat (layout) and ImpExcel (bank STATE BANK) as MDISAcc opens them.</summary>
+    Private Function ImportStatement(ByRef BankId As Integer) As ImpExcel
+        ' The layout: serial 1, transaction id 2, date 3 (dd-MM-yyyy), cheque 4, description 5, CR/DR 6, amount 7, balance 8.
+        Main.IMPORTEXCELSETUPToolStripMenuItem.PerformClick()
+        Dim Fmt As ImpFormat = Global.My.MyProject.Forms.ImpFormat
+        SaveLayout(Fmt, "TEST BANK", {New Object() {Fmt.ChkSrNo, Fmt.TxtSrNo, 1}, New Object() {Fmt.chkTransID, Fmt.TxtTransID, 2}, New Object() {Fmt.ChkTransDate, Fmt.TxtTransDate1, 3},
+                                      New Object() {Fmt.ChkChQNo, Fmt.TxtChqNo, 4}, New Object() {Fmt.ChkRem, Fmt.TxtRem, 5}, New Object() {Fmt.ChkCRDB, Fmt.TxtCRDB, 6},
+                                      New Object() {Fmt.ChkAmt, Fmt.TxtAmt, 7}, New Object() {Fmt.chkBalance, Fmt.txtBalance, 8}})
         Assert.Equal(1.0, Num(Tool.structM, "SELECT COUNT(*) FROM IMPFORMAT WHERE FORMNM='TEST BANK'"))
 
         Dim Csv As String = Path.Combine(Root, "statement.csv")
         File.WriteAllLines(Csv, {"SR,TRANSID,DATE,CHEQUE,DESCRIPTION,CRDR,AMOUNT,BALANCE",
                                  "1,T1001,05-04-2024,,NEFT FROM ALPHA,CR,""1,500.00"",1500.00",
                                  "2,T1002,07-04-2024,000123,CHEQUE TO BETA,DR,400,1100"})
-        Dim BankId As Integer = Bank("STATE BANK")
-        Dim Frm As New ImpExcel
-        Frm.Show()
+        BankId = Bank("STATE BANK")
+        Main.IMPORTEXCELICICIBANKToolStripMenuItem.PerformClick()
+        Dim Frm As ImpExcel = Global.My.MyProject.Forms.ImpExcel
         Frm.CboBank.Text = "STATE BANK"
         Frm.CboBank.HelpValues = {"STATE BANK", "Bank", "0", "2", BankId.ToString}
         Frm.BtnProceed.PerformClick()
@@ -94,6 +108,13 @@ Public Class OnlineTests
         Answers.Yes.Add("start Import")
         Frm.btnStartImport.PerformClick()
 
+        Return Frm
+    End Function
+
+    <Fact>
+    Public Sub BankCsv_ImportsItsRowsWithTheSavedLayout()
+        Dim BankId As Integer
+        Dim Frm As ImpExcel = ImportStatement(BankId)
         Assert.True(2.0 = Num(Tool.structY, "SELECT COUNT(*) FROM XLSIMP WHERE BANKID=" & BankId), String.Join(" | ", Dialogs.Shown))
         Assert.Equal("20240405", Tool.GetValue(Tool.structY.Con, "SELECT BDATE FROM XLSIMP WHERE TRANSID='T1001'", True))
         Assert.Equal(1500.0, Num(Tool.structY, "SELECT AMOUNT FROM XLSIMP WHERE TRANSID='T1001'"))
@@ -102,27 +123,44 @@ Public Class OnlineTests
         Assert.True(2 = Frm.DgXlsBank.RowCount, String.Join(" | ", Dialogs.Shown))
         Frm.Close()
     End Sub
+
+    <Fact>
+    Public Sub BankLines_MarkedWithAPartyArePostedToTheBankBook()
+        Dim BankId As Integer
+        Dim Frm As ImpExcel = ImportStatement(BankId)
+        ' Every line goes to the account named in the entry panel (Button1 opens it for the current line).
+        Dim PartyId As Integer = Bank("SUSPENSE")
+        Frm.DefPartyId = PartyId
+        For Each Row As DataGridViewRow In Frm.DgXlsBank.Rows
+            Frm.DgXlsBank.CurrentCell = Row.Cells(Frm.DgNAME.Name)
+            Frm.Button1.PerformClick()
+            Frm.CboParty.Text = "SUSPENSE"
+            Frm.btnSave.PerformClick()
+            Row.Cells(Frm.DgMARK.Name).Value = True
+        Next
+        Frm.btnTransfer.PerformClick()
+        Assert.True(2.0 = Num(Tool.structY, "SELECT COUNT(*) FROM BBOOK WHERE BANK=" & BankId), String.Join(" | ", Dialogs.Shown))
+        ' A credit line is a receipt into the bank, a debit line a payment out of it.
+        Assert.Equal(1500.0, Num(Tool.structY, "SELECT AMOUNT FROM BBOOK WHERE TRANSID='T1001'"))
+        Assert.Equal(-400.0, Num(Tool.structY, "SELECT AMOUNT FROM BBOOK WHERE TRANSID='T1002'"))
+        Assert.Equal(CDbl(PartyId), Num(Tool.structY, "SELECT PARTY FROM BBOOK WHERE TRANSID='T1002'"))
+        ' Posted lines are not offered again.
+        Frm.btnTransfer.PerformClick()
+        Assert.Equal(2.0, Num(Tool.structY, "SELECT COUNT(*) FROM BBOOK WHERE BANK=" & BankId))
+        Frm.Close()
+    End Sub
     <Fact>
     Public Sub CustomerMaster_ImportsEachRowAsALedgerAccount()
         ' The layout of a customer sheet: name 1, GSTIN 2, city 3, state 4.
-        Dim Fmt As New ImpFormat
-        Fmt.iOptFlag = "C"
-        Fmt.Show()
-        Fmt.BtnNew.PerformClick()
-        Fmt.TxtFormNm.Text = "CUSTOMER SHEET"
-        For Each Pair As Object() In {New Object() {Fmt.ChkcsName, Fmt.TxtcsName, 1}, New Object() {Fmt.ChkcsGSTNo, Fmt.TxtcsGSTNo, 2},
-                                      New Object() {Fmt.ChkcsCity, Fmt.TxtcsCity, 3}, New Object() {Fmt.ChkcsState, Fmt.txtcsState, 4}}
-            CType(Pair(0), CheckBox).Checked = True
-            CType(Pair(1), Control).Text = Pair(2)
-        Next
-        Fmt.BtnSave.PerformClick()
-        Fmt.Close()
-
         Dim Csv As String = Path.Combine(Root, "customers.csv")
         File.WriteAllLines(Csv, {"NAME,GSTIN,CITY,STATE", "ALPHA STORES,27BBBBB1111B1Z5,PUNE,MAHARASHTRA", "BETA MART,,SURAT,GUJARAT"})
-        Dim Frm As New GImport
-        Frm.iOptFlag = "C"
-        Frm.Show()
+        Main.IMPORTCUSTOMERMASTERToolStripMenuItem.PerformClick()
+        Dim Frm As GImport = Global.My.MyProject.Forms.GImport
+        ' The layout of a customer sheet (GImport's Format button): name 1, GSTIN 2, city 3, state 4.
+        Frm.BtnFormat.PerformClick()
+        Dim Fmt As ImpFormat = Global.My.MyProject.Forms.ImpFormat
+        SaveLayout(Fmt, "CUSTOMER SHEET", {New Object() {Fmt.ChkcsName, Fmt.TxtcsName, 1}, New Object() {Fmt.ChkcsGSTNo, Fmt.TxtcsGSTNo, 2},
+                                           New Object() {Fmt.ChkcsCity, Fmt.TxtcsCity, 3}, New Object() {Fmt.ChkcsState, Fmt.txtcsState, 4}})
         Frm.CboFormat.SelectedIndex = 0
         Frm.TxtIPath.Text = Csv
         Frm.TxtRStart.Text = "2"
@@ -149,8 +187,8 @@ Public Class OnlineTests
         Rows.Add(String.Join(vbTab, {"24CCCCC2222C1Z5", "GAMMA SUPPLIERS", "G/101", "Regular", "10-May-2024", "1180", "GUJARAT", "N", "18", "1000", "180", "0", "0", "0"}))
         Rows.Add(String.Join(vbTab, {"27DDDDD3333D1Z5", "DELTA LOCAL", "D-7", "Regular", "12-May-2024", "590", "MAHARASHTRA", "N", "18", "500", "0", "45", "45", "0"}))
         File.WriteAllLines(Book, Rows)
-        Dim Frm As New G2AIMPORT
-        Frm.Show()
+        Main.IMPORTGSTR2AGOVTEXCELSHEETToolStripMenuItem.PerformClick()
+        Dim Frm As G2AIMPORT = Global.My.MyProject.Forms.G2AIMPORT
         Frm.TxtPath.Text = Book
         Frm.Chkb2b.Checked = True
         Frm.BtnXLImport.PerformClick()
@@ -179,26 +217,16 @@ Public Class OnlineTests
     End Sub
     ''' <summary>A sales sheet (invoice S-1: 10 x 100 of STEEL ROD at 18% to a party of this state) imported through GImport.</summary>
     Private Shared Sub ImportSalesSheet(ByVal Root As String)
-        ' The layout: invoice no 1, date 2, party 3, party GSTIN 4, goods 5, quantity 6, rate 7, GST rate 8.
-        Dim Fmt As New ImpFormat
-        Fmt.iOptFlag = "SI"
-        Fmt.Show()
-        Fmt.BtnNew.PerformClick()
-        Fmt.TxtFormNm.Text = "SALES SHEET"
-        For Each Pair As Object() In {New Object() {Fmt.ChkINo, Fmt.TxtINo, 1}, New Object() {Fmt.ChkIDate, Fmt.TxtIDate, 2}, New Object() {Fmt.ChkIParty, Fmt.TxtIParty, 3},
-                                      New Object() {Fmt.ChkIPGstno, Fmt.TxtIPGstno, 4}, New Object() {Fmt.ChkIGoods, Fmt.TxtIGoods, 5}, New Object() {Fmt.ChkIQty, Fmt.TxtIQty, 6},
-                                      New Object() {Fmt.ChkIGdRate, Fmt.TxtIGdRate, 7}, New Object() {Fmt.ChkIGSTRt, Fmt.TxtIGSTRt, 8}}
-            CType(Pair(0), CheckBox).Checked = True
-            CType(Pair(1), Control).Text = Pair(2)
-        Next
-        Fmt.BtnSave.PerformClick()
-        Fmt.Close()
-
         Dim Csv As String = Path.Combine(Root, "sales.csv")
         File.WriteAllLines(Csv, {"INVNO,DATE,PARTY,GSTIN,GOODS,QTY,RATE,GST", "S-1,15/05/2024,EPSILON TRADERS,27EEEEE4444E1Z5,STEEL ROD,10,100,18"})
-        Dim Frm As New GImport
-        Frm.iOptFlag = "SI"
-        Frm.Show()
+        Main.IMPORTGSTSALESINVOICEToolStripMenuItem.PerformClick()
+        Dim Frm As GImport = Global.My.MyProject.Forms.GImport
+        ' The layout (GImport's Format button): invoice no 1, date 2, party 3, party GSTIN 4, goods 5, quantity 6, rate 7, GST rate 8.
+        Frm.BtnFormat.PerformClick()
+        Dim Fmt As ImpFormat = Global.My.MyProject.Forms.ImpFormat
+        SaveLayout(Fmt, "SALES SHEET", {New Object() {Fmt.ChkINo, Fmt.TxtINo, 1}, New Object() {Fmt.ChkIDate, Fmt.TxtIDate, 2}, New Object() {Fmt.ChkIParty, Fmt.TxtIParty, 3},
+                                        New Object() {Fmt.ChkIPGstno, Fmt.TxtIPGstno, 4}, New Object() {Fmt.ChkIGoods, Fmt.TxtIGoods, 5}, New Object() {Fmt.ChkIQty, Fmt.TxtIQty, 6},
+                                        New Object() {Fmt.ChkIGdRate, Fmt.TxtIGdRate, 7}, New Object() {Fmt.ChkIGSTRt, Fmt.TxtIGSTRt, 8}})
         Frm.CboFormat.SelectedIndex = 0
         Frm.TxtIPath.Text = Csv
         Frm.TxtRStart.Text = "2"

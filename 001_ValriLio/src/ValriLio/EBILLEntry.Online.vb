@@ -100,14 +100,14 @@ Partial Public Class EBILLEntry
         End Try
         ' The goods of the invoice, one row each, as EBILLDATA keeps them.
         Dim xItems As New DataTable
-        For Each xCol As String In {"PRODNAME", "NETVAL", "GSTRATE", "IRATE", "IAMT", "CRATE", "CAMT", "SRATE", "SAMT", "CERATE", "CEAMT", "TGSVAL", "TABID", "INVOICEID", "PRODCODE", "PRODUNIT", "QTY", "RATE"}
+        For Each xCol As String In {"PRODNAME", "NETVAL", "GSTRATE", "IRATE", "IAMT", "CRATE", "CAMT", "SRATE", "SAMT", "CERATE", "CEAMT", "TGSVAL", "TABID", "INVOICEID", "PRODCODE", "PRODUNIT", "PRODQTY", "RATE"}
             xItems.Columns.Add(xCol)
         Next
         Try
             Dim GCmd As New OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG=" & IIf(IsSale, Transactions.BILL_OUT, Transactions.BILL_IN) & " AND SLINK=" & xInvId & " ORDER BY SRNO", structY.Con)
             Dim GRd As OleDbDataReader = GCmd.ExecuteReader
             While GRd.Read
-                Dim xTaxable As Double = Val(GRd("AMOUNT").ToString), xRate As Double = Val(GRd("GSTRATE").ToString)
+                Dim xTaxable As Double = Val(GRd("GTAXABLE").ToString), xRate As Double = Val(GRd("GSTRATE").ToString)
                 Dim IsInter As Boolean = (Val(GRd("IGST").ToString) <> 0)
                 xItems.Rows.Add(GRd("GNAME").ToString.Trim, xTaxable, xRate, IIf(IsInter, xRate, 0), Val(GRd("IGST").ToString), IIf(IsInter, 0, xRate / 2), Val(GRd("CGST").ToString),
                                 IIf(IsInter, 0, xRate / 2), Val(GRd("SGST").ToString), 0, Val(GRd("CESS").ToString), xTaxable + Val(GRd("IGST").ToString) + Val(GRd("CGST").ToString) + Val(GRd("SGST").ToString) + Val(GRd("CESS").ToString),
@@ -153,7 +153,8 @@ Partial Public Class EBILLEntry
             "TRANSTYPEID", Math.Max(cmbTransType.SelectedIndex, 0), "TRANSNAME", txtTransName.Text.Trim, "TGSTIN", txtTransGSTIN.Text.Trim,
             "TRANSDOCNO", txtTransDocNo.Text.Trim, "TRANSDOCDATE", Val(SetDateInSaveFormat(dtTransDocDate.Text)), "TRANSDOCDATESTR", dtTransDocDate.Text,
             "TRANSDISTANCE", Val(txtDistance.Text), "VEHICLENO", txtVehicleNo.Text.Trim.Replace(" ", ""), "VEHICLETYPE", IIf(rdVTypeOver.Checked, "O", "R"),
-            "EBILLNO", txtEBillNo.Text.Trim, "EBILLDATESTR", dtEBillDate.Text, "EBILLDATE", Val(SetDateInSaveFormat(dtEBillDate.Text)), "INVTABID", AmTabId, "INVFLAG", IIf(AmTabId > 0, 1, 0)}
+            "EBILLNO", txtEBillNo.Text.Trim, "EBILLDATESTR", dtEBillDate.Text, "EBILLDATE", Val(SetDateInSaveFormat(dtEBillDate.Text)), "INVTABID", AmTabId,
+            "INVFLAG", IIf(AmTabId > 0, IIf(EWBSUPPLYFLAG = EwayBillSupplyFlag.Oneway Or EWBSUPPLYFLAG = EwayBillSupplyFlag.InwardCrNote, "S", "P"), "")}
         Dim SetStr As String = ""
         For i As Integer = 0 To xFlds.Length - 1 Step 2
             SetStr &= IIf(i > 0, ",", "") & xFlds(i) & " = ?"
@@ -164,16 +165,30 @@ Partial Public Class EBILLEntry
         Next
         Cmd.Parameters.AddWithValue("?", TabId)
         Cmd.ExecuteNonQuery() : Cmd.Dispose()
+        ' The transport of the bill is its latest part-B line (the one the JSON reads).
+        If cmbTransType.SelectedIndex > 0 Then
+            Dim xPartB As Integer = Val(GetValue(structY.Con, "SELECT TABID FROM " & PartBTable & " WHERE LSTCHNG=1 AND INVOICEID=" & TabId, True) & "")
+            If xPartB = 0 Then
+                xPartB = GetNextId(structY.Con, PartBTable, -1)
+                DBQuery(structY.Con, "INSERT INTO " & PartBTable & " (TABID,INVOICEID,LSTCHNG,STATUS) VALUES (" & xPartB & "," & TabId & ",1,'Pending')", True, True, "")
+            End If
+            Dim BCmd As New OleDbCommand("UPDATE " & PartBTable & " SET TRANSTYPEID=?,TRANSTYPE=?,VEHICLENO=?,VEHICLETYPE=?,TRANSDOCNO=?,TRANSDOCDATESTR=?,PLACE=?,STATE=? WHERE TABID=?", structY.Con)
+            For Each xVal As Object In New Object() {cmbTransType.SelectedIndex, cmbTransType.SelectedIndex, txtVehicleNo.Text.Trim.Replace(" ", ""), IIf(rdVTypeOver.Checked, "O", "R"),
+                                                     txtTransDocNo.Text.Trim, dtTransDocDate.Text, txtPPlace.Text.Trim, cmbPState.Text, xPartB}
+                BCmd.Parameters.AddWithValue("?", xVal)
+            Next
+            BCmd.ExecuteNonQuery() : BCmd.Dispose()
+        End If
         ' The goods are written again as they stand in the item grid.
         DBQuery(structY.Con, "DELETE FROM " & DataTable & " WHERE INVOICEID=" & TabId, True, True, "")
         For Each xRow As DataGridViewRow In dgItem.Rows
             Dim xId As Integer = GetNextId(structY.Con, DataTable, -1)
-            Dim ICmd As New OleDbCommand("INSERT INTO " & DataTable & " (TABID,INVOICEID,PRODNAME,PRODCODE,PRODUNIT,QTY,NETVAL,GSTRATE,IRATE,IAMT,CRATE,CAMT,SRATE,SAMT,CERATE,CEAMT,TGSVAL) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", structY.Con)
+            Dim ICmd As New OleDbCommand("INSERT INTO " & DataTable & " (TABID,INVOICEID,PRODNAME,PRODCODE,PRODUNIT,PRODQTY,NETVAL,GSTRATE,IRATE,IAMT,CRATE,CAMT,SRATE,SAMT,CERATE,CEAMT,TGSVAL) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", structY.Con)
             ICmd.Parameters.AddWithValue("?", xId) : ICmd.Parameters.AddWithValue("?", TabId)
             For Each xCol As String In {"PRODNAME", "PRODCODE", "PRODUNIT"}
                 ICmd.Parameters.AddWithValue("?", If(dgItem.Columns.Contains(xCol), xRow.Cells(xCol).Value & "", ""))
             Next
-            For Each xCol As String In {"QTY", "NETVAL", "GSTRATE", "IRATE", "IAMT", "CRATE", "CAMT", "SRATE", "SAMT", "CERATE", "CEAMT", "TGSVAL"}
+            For Each xCol As String In {"PRODQTY", "NETVAL", "GSTRATE", "IRATE", "IAMT", "CRATE", "CAMT", "SRATE", "SAMT", "CERATE", "CEAMT", "TGSVAL"}
                 ICmd.Parameters.AddWithValue("?", If(dgItem.Columns.Contains(xCol), Val(xRow.Cells(xCol).Value & ""), 0))
             Next
             ICmd.ExecuteNonQuery() : ICmd.Dispose()

@@ -83,5 +83,43 @@ Partial Public Class FrmTISAIS
     Private Sub BtnAISRefund_Click(sender As Object, e As EventArgs) Handles BtnAISRefund.Click
         CallAIS(AIS_REFUND, "AIS - REFUND DETAIL")
     End Sub
+    ''' <summary>Opens the AIS / TIS of the year chosen (assessment year "2024-25" is AssYear 2024) with the count of each section.</summary>
+    Private Sub btnProceedAY_Click(sender As Object, e As EventArgs) Handles btnProceedAY.Click
+        If Val(Mid(cboAssYear.Text, 1, 4)) > 0 Then AssYear = Val(Mid(cboAssYear.Text, 1, 4))
+        If AssId = 0 Then AssId = CompanyID
+        Dim xCond As String = " FROM TISAISMast WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND OPTFLAG="
+        For Each xPair As Object() In {New Object() {LblTotTDS, AIS_TDSTCS}, New Object() {LblTotSFT, AIS_SFT}, New Object() {LblTotPayTax, AIS_PAYMENTOFTAXES},
+                                       New Object() {LblTotDemand, AIS_DEMAND}, New Object() {LblTotRefund, AIS_REFUND}, New Object() {LblTotOther, AIS_OTHERINFO}, New Object() {LblTISCnt, TIS_DETAIL}}
+            CType(xPair(0), Label).Text = Val(GetValue(structCQ.Con, "SELECT COUNT(*)" & xCond & xPair(1), True) & "")
+        Next
+        cboAssYear.Enabled = False : btnProceedAY.Visible = False
+        PnlAIS.Visible = True : PnlAIS.BringToFront()
+        BtnAISImport.Focus()
+    End Sub
+
+    ''' <summary>Downloads and imports the year's AIS and TIS through oletax.exe, then counts them again.</summary>
+    Private Sub btnQuickDataAISTIS_Click(sender As Object, e As EventArgs) Handles btnQuickDataAISTIS.Click
+        If CallOLEtaxModule("AISDATA,TISDATA", True) Then btnProceedAY_Click(sender, e)
+    End Sub
+
+    Private Sub btnAISPdf_Click(sender As Object, e As EventArgs) Handles btnAISPdf.Click, btnTISPdf.Click
+        ViewAISPdfFile(AssId, GSTOLModule.AssName, GSTOLModule.AssDob, CmpPAN, IIf(sender Is btnTISPdf, TISDATA, AISDETAIL))
+    End Sub
+
+    ''' <summary>The AIS lines of one kind (dividends, or sales of securities / units for capital gain) as a CSV sheet.</summary>
+    Private Sub ExportAISLines(ByVal xLike() As String, ByVal xFile As String, ByVal xTitle As String)
+        Dim xCond As String = String.Join(" OR ", xLike.Select(Function(L) "INFDESC LIKE '%" & L & "%'"))
+        FillGridData(structCQ.Con, "SELECT TABID AS DgDTabid,PARTNM AS [PARTY],INFDESC AS [DESCRIPTION],INFSRC AS [SOURCE],AMTDESC AS [AMOUNT DESCRIPTION],REPVAL AS [REPORTED VALUE],PROCVAL AS [PROCESSED VALUE],DERIVAL AS [DERIVED VALUE] FROM TISAISDet WHERE CYEAR=" &
+                     AssYear & " AND ASSID=" & AssId & " AND (" & xCond & ") ORDER BY TABID", DgDetail)
+        GridCSV(REPORTPATH & "\" & xFile & "_" & CmpPAN & "_" & AssYear & ".csv", DgDetail, xTitle, "DgDTabid")
+    End Sub
+
+    Private Sub btnExportDividend_Click(sender As Object, e As EventArgs) Handles btnExportDividend.Click
+        ExportAISLines({"Dividend"}, "AISDIVIDEND", "AIS - DIVIDEND")
+    End Sub
+
+    Private Sub btnExportCapitalGainSheet_Click(sender As Object, e As EventArgs) Handles btnExportCapitalGainSheet.Click
+        ExportAISLines({"Sale of securities", "Sale of land", "Redemption", "units"}, "AISCAPGAIN", "AIS - CAPITAL GAIN")
+    End Sub
 End Class
 End Namespace

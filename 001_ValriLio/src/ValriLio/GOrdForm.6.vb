@@ -4,7 +4,7 @@ Namespace ValriLio
 Partial Public Class GOrdForm
     Inherits System.Windows.Forms.Form
 
-    Public ReadOnly OPTQUOTATION As Object
+    Public ReadOnly OPTQUOTATION As Integer = 3
     Private Sub ShowRecord()
         Try
             ' This is the SRNO of the selected list row. DTabid is an Integer, so only a number

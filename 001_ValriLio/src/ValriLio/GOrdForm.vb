@@ -50,8 +50,8 @@ Partial Public Class GOrdForm
     ''' with Option Strict Off. Being ReadOnly, they can be given a value only here or in a
     ''' constructor of this class. An assignment anywhere else will not compile.
     ''' </summary>
-    Public ReadOnly OPTSALEORDER
-    Public ReadOnly OPTPURCHASEORDER
+    Public ReadOnly OPTSALEORDER As Integer = 1
+    Public ReadOnly OPTPURCHASEORDER As Integer = 2
     ''' <summary>
     ''' EntType is Public, so code outside the form can set it before the form is shown. It is 0
     ''' until something assigns it.
@@ -94,7 +94,7 @@ Partial Public Class GOrdForm
     ''' is Nothing until an instance is assigned, and calling a member on it before then raises
     ''' NullReferenceException.
     ''' </summary>
-    Private QDetArr As ArrayList
+    Private QDetArr As New ArrayList
     Private HlpOpenFlag As Boolean
     ''' <summary>
     ''' A String field starts as Nothing, not as an empty string. The VB = operator treats Nothing

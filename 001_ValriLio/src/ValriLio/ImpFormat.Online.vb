@@ -179,6 +179,17 @@ Partial Public Class ImpFormat
         End If
     End Sub
 
+    ''' <summary>
+    ''' GImport's Format button disables it while the layouts are edited: it is enabled again with its layout
+    ''' list read anew (as GImport_Load lists them).
+    ''' </summary>
+    Private Sub ImpFormat_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim xImp As GImport = Global.My.MyProject.Forms.m_GImport
+        If xImp Is Nothing OrElse xImp.IsDisposed OrElse xImp.Enabled Then Exit Sub
+        xImp.Enabled = True
+        FillMultiList(structM.Con, "SELECT FORMNM,ISTART,SRNO FROM IMPFORMAT WHERE IOPT = '" & Replace(xImp.iOptFlag, "'", "''") & "' ORDER BY FORMNM", xImp.CboFormat, {200, 5, 2}, False)
+    End Sub
+
     Private Function GetAllControls(ByVal xParent As Control) As List(Of Control)
         Dim xList As New List(Of Control)
         For Each xCtl As Control In xParent.Controls

@@ -237,8 +237,21 @@ Partial Public Class MDISAcc
         Tool.MyShowToolTip(sender)
     End Sub
 
+    Private Sub btnQry_Click(sender As Object, e As EventArgs) Handles btnQry.Click
+        My.Forms.Query.optFlag = 2
+        My.Forms.Query.Show()
+        My.Forms.Query.BringToFront()
+    End Sub
 
+    Private Sub btnSugg_Click(sender As Object, e As EventArgs) Handles btnSugg.Click
+        My.Forms.Query.optFlag = 1
+        My.Forms.Query.Show()
+        My.Forms.Query.BringToFront()
+    End Sub
 
+    Private Sub btnRefereAFrnd_Click(sender As Object, e As EventArgs) Handles btnRefereAFrnd.Click
+        My.Forms.Friends.Show()
+    End Sub
 
     Private Sub BtnRec_Click(sender As Object, e As EventArgs) Handles btnRec.Click
         ToolStrip2.Visible = False

@@ -114,6 +114,11 @@ Partial Public Class MDISAcc
         GPurcSale.Show()
     End Sub
 
+    Private Sub DEPRECAITIONTOOLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DEPRECAITIONTOOLToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        FrmHavala.HavalaType = FrmHavala.H_DEPRECIATION
+        FrmHavala.Show()
+    End Sub
 
     Private Sub PARTNERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTNERToolStripMenuItem.Click
         ToolStrip2.Visible = False

@@ -219,22 +219,6 @@ Partial Public Class MDISAcc
         My.Forms.FrmParty.Show()
     End Sub
 
-    Private Sub btnQry_Click(sender As Object, e As EventArgs) Handles btnQry.Click
-        My.Forms.Query.optFlag = 2
-        My.Forms.Query.Show()
-        My.Forms.Query.BringToFront()
-    End Sub
-
-    Private Sub btnSugg_Click(sender As Object, e As EventArgs) Handles btnSugg.Click
-        My.Forms.Query.optFlag = 1
-        My.Forms.Query.Show()
-        My.Forms.Query.BringToFront()
-    End Sub
-
-    Private Sub btnRefereAFrnd_Click(sender As Object, e As EventArgs) Handles btnRefereAFrnd.Click
-        My.Forms.Friends.Show()
-    End Sub
-
     Private Sub GSTINVOICEEXPENSEMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTINVOICEEXPENSEMASTERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         My.Forms.GADDLS.Show()
@@ -424,12 +408,6 @@ Partial Public Class MDISAcc
         ' check, and no window messages are processed in that time.
         Threading.Thread.Sleep(500)
         ChkLedger.CheckBalLedger()
-    End Sub
-
-    Private Sub DEPRECAITIONTOOLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DEPRECAITIONTOOLToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        FrmHavala.HavalaType = FrmHavala.H_DEPRECIATION
-        FrmHavala.Show()
     End Sub
 
     Private Sub VERIFYLEDGERWITHBANKBOOKToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VERIFYLEDGERWITHBANKBOOKToolStripMenuItem.Click

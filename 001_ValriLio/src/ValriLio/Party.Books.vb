@@ -415,7 +415,6 @@ Partial Public Class Party
         Dim xType As Integer = CboPType.SelectedIndex + 1
         PnlTDS.Enabled = (xType = T_CUSTOMER Or xType = T_SUPPLIER Or xType = T_EXPENSE Or xType = T_EMPLOYEE)
         PnlFixAsset.Visible = (xType = T_FIXEDASSET)
-        PnlBankDet.Visible = (xType = T_BANK)
     End Sub
 
     Private Sub ChkTDS_CheckedChanged(sender As Object, e As EventArgs) Handles ChkTDS.CheckedChanged, ChkSTDS.CheckedChanged, ChkOTDS.CheckedChanged
@@ -445,6 +444,78 @@ Partial Public Class Party
         LedgerBook.SelAcId = DgLedger.CurrentRow.Cells(DgSRNO.Name).Value
         LedgerBook.SelAcTypeID = DgLedger.CurrentRow.Cells(DgTYPE.Name).Value
         LedgerBook.BtnProceed_Click(sender, e)
+    End Sub
+
+    Private BankRowIdx As Integer = -1
+
+    ''' <summary>
+    ''' The bank accounts of the party (saved with it in PARTY.BANKDET): list, new, modify, remove.
+    ''' </summary>
+    Private Sub BtnBankDet_Click(sender As Object, e As EventArgs) Handles BtnBankDet.Click
+        PnlBankDet.Visible = True : PnlBankDet.BringToFront()
+        PnlBankDetEnt.Enabled = False : PnlBankDetGrd.Enabled = True
+        DgBankAcc.Focus()
+    End Sub
+
+    Private Sub BtnBankBack_Click(sender As Object, e As EventArgs) Handles BtnBankBack.Click
+        If PnlBankDetEnt.Enabled Then
+            PnlBankDetEnt.Enabled = False : PnlBankDetGrd.Enabled = True : DgBankAcc.Focus()
+        Else
+            PnlBankDet.Visible = False
+        End If
+    End Sub
+
+    Private Sub BtnBankNew_Click(sender As Object, e As EventArgs) Handles BtnBankNew.Click
+        BankRowIdx = -1
+        TxtBName.Text = "" : TxtBranchNm.Text = "" : txtSuppIFSC.Text = "" : TxtAcNo.Text = "" : CboAcType.SelectedIndex = -1 : TxtBSRCd.Text = "" : TxtMicrCd.Text = ""
+        PnlBankDetEnt.Enabled = True : PnlBankDetGrd.Enabled = False : TxtBName.Focus()
+    End Sub
+
+    Private Sub BtnBankMod_Click(sender As Object, e As EventArgs) Handles BtnBankMod.Click
+        If IsNothing(DgBankAcc.CurrentRow) Then Exit Sub
+        BankRowIdx = DgBankAcc.CurrentRow.Index
+        With DgBankAcc.CurrentRow
+            TxtBName.Text = .Cells("DgBBanknm").Value & "" : TxtBranchNm.Text = .Cells("DgBBranch").Value & "" : txtSuppIFSC.Text = .Cells("DGBIFSC").Value & ""
+            TxtAcNo.Text = .Cells("DgBAcNo").Value & "" : CboAcType.Text = .Cells("DgBAcType").Value & "" : TxtBSRCd.Text = .Cells("DgBBSRCd").Value & "" : TxtMicrCd.Text = .Cells("DgBMICR").Value & ""
+        End With
+        PnlBankDetEnt.Enabled = True : PnlBankDetGrd.Enabled = False : TxtBName.Focus()
+    End Sub
+
+    Private Sub BtnBankRem_Click(sender As Object, e As EventArgs) Handles BtnBankRem.Click
+        If IsNothing(DgBankAcc.CurrentRow) Then Exit Sub
+        If MsgBox("Do you Really Wish to Remove this Bank Account ?", vbYesNo + vbCritical + vbDefaultButton2, "Delete Confirmation") = MsgBoxResult.Yes Then DgBankAcc.Rows.RemoveAt(DgBankAcc.CurrentRow.Index)
+        DgBankAcc.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' The bank account typed in goes into the list (a new row, or the row modified); the bank
+    ''' name and the account number are needed.
+    ''' </summary>
+    Private Sub BtnBankSave_Click(sender As Object, e As EventArgs) Handles BtnBankSave.Click
+        If TxtBName.Text.Trim = "" Then MsgBox("PLEASE ENTER BANK NAME !", MsgBoxStyle.Information) : TxtBName.Focus() : Exit Sub
+        If TxtAcNo.Text.Trim = "" Then MsgBox("PLEASE ENTER ACCOUNT NUMBER !", MsgBoxStyle.Information) : TxtAcNo.Focus() : Exit Sub
+        If BankRowIdx < 0 Then BankRowIdx = DgBankAcc.Rows.Add()
+        With DgBankAcc.Rows(BankRowIdx)
+            .Cells("DgBBanknm").Value = TxtBName.Text.Trim : .Cells("DgBBranch").Value = TxtBranchNm.Text.Trim : .Cells("DGBIFSC").Value = UCase(txtSuppIFSC.Text.Trim)
+            .Cells("DgBAcNo").Value = TxtAcNo.Text.Trim : .Cells("DgBAcType").Value = CboAcType.Text : .Cells("DgBBSRCd").Value = TxtBSRCd.Text.Trim : .Cells("DgBMICR").Value = TxtMicrCd.Text.Trim
+        End With
+        PnlBankDetEnt.Enabled = False : PnlBankDetGrd.Enabled = True : DgBankAcc.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' The city list comes from the help list, and a new city typed in is added to it.
+    ''' </summary>
+    Private Sub cbocity_GotFocus(sender As Object, e As EventArgs) Handles cbocity.GotFocus
+        Dim xText As String = cbocity.Text
+        FillHelpList(cbocity, CITYLIST) : cbocity.Text = xText
+    End Sub
+
+    Private Sub cbocity_LostFocus(sender As Object, e As EventArgs) Handles cbocity.LostFocus
+        If cbocity.Text.Trim <> "" Then AddNewHelpValue(cbocity, CITYLIST)
+    End Sub
+
+    Private Sub cbocity_KeyPress(sender As Object, e As KeyPressEventArgs) Handles cbocity.KeyPress, TxtAREA.KeyPress
+        e.KeyChar = Char.ToUpper(e.KeyChar)
     End Sub
 
 End Class

@@ -79,8 +79,8 @@ Partial Public Class PurcSale
     ''' ReadOnly, only an initializer on this line or a constructor of PurcSale can assign it. After
     ''' construction its value cannot change.
     ''' </summary>
-    Public ReadOnly A_INVOICEANGLE
-    Public ReadOnly A_OUTSTANDING
+    Public ReadOnly A_INVOICEANGLE = 1
+    Public ReadOnly A_OUTSTANDING = 2
     ''' <summary>
     ''' OptionFlag is Public like AnalysisFlag and starts at 0 until assigned.
     ''' </summary>
@@ -90,9 +90,9 @@ Partial Public Class PurcSale
     ''' under Option Strict Off. Each is ReadOnly, so a constructor of this class is the only place
     ''' other than an initializer that can give it a value.
     ''' </summary>
-    Public ReadOnly NOCLR
-    Public ReadOnly PARTCLR
-    Public ReadOnly FULLYCLR
+    Public ReadOnly NOCLR = 1
+    Public ReadOnly PARTCLR = 2
+    Public ReadOnly FULLYCLR = 3
     ''' <summary>
     ''' The As clause applies to both names, so PSTbName is a String as well. Both start as Nothing,
     ''' not an empty string. Concatenation treats Nothing as empty, but calling a member such as

@@ -57,7 +57,7 @@ Partial Public Class PurcSaleRet
     ''' example before the form is shown.
     ''' </summary>
     Public OptionFlag As Integer
-    Private PSTbName As String
+    Private PSTbName As String = "PRET"
     ''' <summary>
     ''' The G-prefixed variables are distinct from the ones above, so assigning one never changes
     ''' its counterpart. For example, setting GModifyFlag leaves ModifyFlag as it was.
