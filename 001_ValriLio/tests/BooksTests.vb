@@ -8,7 +8,7 @@ Imports ValriLio
 Public Class BooksTests
     Implements IDisposable
 
-    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY}
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.SetupArr, Tool.BLANKREPORTPATH}
     Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
     Private Shared Schedules As New Dictionary(Of String, Integer)
 
@@ -50,7 +50,7 @@ Public Class BooksTests
         Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
         Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
         Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
-        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.SetupArr = Saved(11) : Tool.BLANKREPORTPATH = Saved(12)
     End Sub
 
     ''' <summary>
@@ -274,6 +274,43 @@ Public Class BooksTests
         Assert.Equal("1000", Tool.GetValue(Tool.structY.Con, "SELECT SUM(AMOUNT) FROM LEDGER WHERE DBACC = " & Customer & " AND ENTTYPE = " & Transactions.L_SALE))
         Assert.Equal(1, Frm.DGrdLst.RowCount)
         Assert.False(Frm.PnlEntry.Visible)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub FrmAutoEnt_MonthlyCashPaymentsArePostedForThePeriod()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Dim Frm As New FrmAutoEnt
+        Frm.Show()
+        Frm.CboVoucType.SelectedIndex = 0
+        Frm.TxtCash.SetHelpValue(Cash) : Frm.TxtParty.SetHelpValue(Rent)
+        Frm.RdPeriod.Checked = True
+        Frm.DtDate.Text = "01/04/2024" : Frm.DtEnd.Text = "30/06/2024"
+        Frm.TxtFrom.Text = "1" : Frm.CboType.SelectedIndex = 1
+        Frm.TxtAMOUNT.Text = "100" : Frm.TxtVariation.Text = "0"
+        Frm.Btnsave.PerformClick()
+        Assert.Equal(3, Frm.DgRec.RowCount)
+        Assert.Equal("01/06/2024", Frm.DgRec.Rows(2).Cells(Frm.DgDate.Name).Value)
+        Frm.BtnSaveRec.PerformClick()
+        Assert.Equal("3", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM CBOOK WHERE BANK = " & Cash & " AND FLG = " & Transactions.BCHEQUE_CPAID))
+        Assert.Equal(300.0, Bal("DBBAL", Rent))
+        Assert.Equal(300.0, Bal("CRBAL", Cash))
+        Assert.Equal("300", Tool.GetValue(Tool.structY.Con, "SELECT SUM(AMOUNT) FROM LEDGER WHERE DBACC = " & Rent & " AND ENTTYPE = " & Transactions.L_CASH))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub SoftSetup_SavedAccountsBecomeTheYearsSetup()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Frm As New SoftSetup
+        Frm.Show()
+        Frm.cboCash.SelectedIndex = Frm.cboCash.Items.Cast(Of Object).ToList.FindIndex(Function(I) I.ToString.StartsWith("CASH "))
+        Frm.TxtJVNo.Text = "7"
+        Frm.Btnsave.PerformClick()
+        Assert.True(Cash = CInt(Val(Tool.GetValue(Tool.structY.Con, "SELECT CASH FROM PARA"))), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(Cash, CInt(Val(Tool.SetupArr(Tool.SCASHAC) & "")))
+        Assert.Equal(7, CInt(Val(Tool.SetupArr(Tool.SJVNO) & "")))
         Frm.Hide()
     End Sub
 End Class

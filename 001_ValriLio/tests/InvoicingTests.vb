@@ -359,4 +359,84 @@ Public Class InvoicingTests
         Assert.Equal(1, Frm.DGrdLst.RowCount)
         Frm.Hide()
     End Sub
+
+    ''' <summary>
+    ''' An agency invoice (GNewInvoice) billed by the Gujarat supplier to the Maharashtra customer:
+    ''' the customer's state makes it intra-state, so 1000 at 5% carries CGST 25 and SGST 25 and
+    ''' totals 1050; it is saved, listed and removed.
+    ''' </summary>
+    <Fact>
+    Public Sub AgencyInvoice_ValueAtARate_SplitsTheTaxByTheCustomersState()
+        AgencyColumns()
+        Dim Frm As New GNewInvoice
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "10/07/2024"
+        Frm.TxtBILL.Text = "A1"
+        Frm.SetParty(False, Outside)
+        Frm.SetParty(True, Local)
+        Assert.Equal(1, Frm.CboBTYPE.SelectedIndex)
+        Frm.CboGoodsYN.SelectedIndex = 1
+        Frm.TxtDISCV.Text = "1000"
+        Frm.TxtGSTRate1.Text = "5"
+        Frm.CalcInvoice()
+        Assert.Equal(25.0, Frm.TxtTCGST.Value)
+        Assert.Equal(25.0, Frm.TxtTSGST.Value)
+        Assert.Equal(0.0, Frm.TxtTIGST.Value)
+        Assert.Equal(1050.0, Frm.TxtAMOUNT.Value)
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GNINVOICE WHERE INVNO = 'A1'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("1050", Tool.GetValue(Tool.structY.Con, "SELECT AMOUNT FROM GNINVOICE WHERE SRNO = " & Id))
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT BTYPE FROM GNINVOICE WHERE SRNO = " & Id))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Assert.Equal(1050.0, CDbl(Frm.DGrdLst.Item(Frm.DgAMOUNT.Name, 0).Value))
+        AnsweringYes(Sub() Frm.BtnRem.PerformClick())
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GNINVOICE"))
+        Frm.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Goods lines on an agency invoice: 10 of the 18% goods at 100 to the Gujarat party as
+    ''' customer is inter-state, IGST 180, total 1180, and the line is saved with its invoice.
+    ''' </summary>
+    <Fact>
+    Public Sub AgencyInvoice_GoodsLines_InterStateIGST()
+        AgencyColumns()
+        Dim Frm As New GNewInvoice
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "11/07/2024"
+        Frm.TxtBILL.Text = "A2"
+        Frm.SetParty(False, Local)
+        Frm.SetParty(True, Outside)
+        Assert.Equal(2, Frm.CboBTYPE.SelectedIndex)
+        Frm.CboGoodsYN.SelectedIndex = 0
+        Frm.AddGoodsLine(Goods, 10, 100)
+        Frm.CalcInvoice()
+        Assert.Equal(1000.0, Frm.TxtDISCV.Value)
+        Assert.Equal(180.0, Frm.TxtTIGST.Value)
+        Assert.Equal(1180.0, Frm.TxtAMOUNT.Value)
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GNINVOICE WHERE INVNO = 'A2'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GNGOODDET WHERE SLINK = " & Id))
+        Assert.Equal("180", Tool.GetValue(Tool.structY.Con, "SELECT IGST FROM GNGOODDET WHERE SLINK = " & Id))
+        Frm.Close()
+    End Sub
+
+    ''' <summary>TEMPORARY until the catalogue has them (requested 15:07): the agency invoice's columns.</summary>
+    Private Shared Sub AgencyColumns()
+        For Each C In "ADCHRRATE AMTAFTDISC COMMAMT COMMRT DISCAMT DISCRT GOODSYN GROSSAMT GSTRATE NBALES RNDOFF RNDTYPE TDISCAMT TRANSID".Split(" "c)
+            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN " & C & " DOUBLE", False)
+        Next
+        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN COMTYPE TEXT(50)", False)
+        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN MARK BIT", False)
+        For Each C In "CGSTRT SGSTRT IGSTRT DCGST DSGST DIGST GDISC GROSSQTY DEDRT GROSSWOTAX GTAXABLE RATE TAXES".Split(" "c)
+            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNGOODDET ADD COLUMN " & C & " DOUBLE", False)
+        Next
+        For Each C In "GCODE IDATE INVNO TAXESTR UNITSTR".Split(" "c)
+            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNGOODDET ADD COLUMN " & C & " TEXT(100)", False)
+        Next
+    End Sub
 End Class

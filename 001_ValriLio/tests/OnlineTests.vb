@@ -8,7 +8,7 @@ Imports ValriLio
 Public Class OnlineTests
     Implements IDisposable
 
-    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.REPORTPATH}
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.REPORTPATH, Tool.AssYear}
     Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
     Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ValriLioOnline" & Guid.NewGuid.ToString("N"))
 
@@ -47,7 +47,7 @@ Public Class OnlineTests
         Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
         Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
         Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
-        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.REPORTPATH = Saved(11)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.REPORTPATH = Saved(11) : Tool.AssYear = Saved(12)
     End Sub
 
     Private Shared Function Num(ByVal Db As Object, ByVal Sql As String) As Double
@@ -107,7 +107,6 @@ Public Class OnlineTests
         Frm.TxtImpStart.Text = "2"
         Answers.Yes.Add("start Import")
         Frm.btnStartImport.PerformClick()
-
         Return Frm
     End Function
 
@@ -246,6 +245,95 @@ Public Class OnlineTests
         Assert.Equal(1180.0, Num(Tool.structY, "SELECT AMOUNT FROM GSALE WHERE SRNO=" & Srno))
         Assert.Equal("STEEL ROD", Tool.GetValue(Tool.structY.Con, "SELECT GNAME FROM GGOODDET WHERE SLINK=" & Srno, True))
         Assert.Equal("27EEEEE4444E1Z5", Tool.GetValue(Tool.structC.Con, "SELECT GSTNO FROM PARTY WHERE NAME='EPSILON TRADERS'", True))
+    End Sub
+
+    <Fact>
+    Public Sub EInvoice_JsonHoldsTheMarkedInvoiceWithItsItemsAndTax()
+        ImportSalesSheet(Root)
+        Main.EINVOICEToolStripMenuItem.PerformClick()
+        Dim Frm As eInvoice = Global.My.MyProject.Forms.eInvoice
+        Assert.True(1 = Frm.DGrdLst.RowCount, String.Join(" | ", Dialogs.Shown))
+        Frm.DGrdLst.Rows(0).Cells(Frm.DgEMARK.Name).Value = True
+        Frm.BtneInvoice.PerformClick()
+        Dim Json As String = Path.Combine(Tool.REPORTPATH, "24_1_EI.json")
+        Assert.True(File.Exists(Json), String.Join(" | ", Dialogs.Shown))
+        Dim Doc = Newtonsoft.Json.Linq.JArray.Parse(File.ReadAllText(Json))(0)
+        Assert.Equal("S-1", Doc("DocDtls")("No").ToString)
+        Assert.Equal("27EEEEE4444E1Z5", Doc("BuyerDtls")("Gstin").ToString)
+        Assert.Equal("STEEL ROD", Doc("ItemList")(0)("PrdDesc").ToString)
+        Assert.Equal(90.0, CDbl(Doc("ValDtls")("CgstVal")))
+        Assert.Equal(1180.0, CDbl(Doc("ValDtls")("TotInvVal")))
+        Frm.Close()
+    End Sub
+
+    ''' <summary>A GSTR-2B B2B line of May 2024 as olgst.exe's import writes it into GSTR2BMAST.</summary>
+    Private Shared Sub Gstr2bLine(ByVal Id As Integer, ByVal BillNo As String, ByVal Gstin As String)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSTR2BMAST (TABID,ASSID,CMONTH,LBLTITLE,BILLNO,BILLDATE,BILLDATESTR,PGSTIN,PNAME,TOTALVAL,GSTR2BMATCHFLAG,ISAMEND,FINYEAR) VALUES (" &
+                     Id & ",1,5,'B2B','" & BillNo & "',20240510,'10/05/2024','" & Gstin & "','GAMMA SUPPLIERS',1180,'N',0,2024)", False)
+    End Sub
+
+    <Fact>
+    Public Sub Gstr2b_MatchesThePurchaseWithTheSameGstinAndInvoiceNo()
+        ' The purchase invoices of the GST module (IMPUINVMAST) and the department's 2B lines of May.
+        For Each Inv As String() In {New String() {"1", "G/101"}, New String() {"2", "G/102"}}
+            Tool.DBQuery(Tool.structY.Con, "INSERT INTO IMPUINVMAST (TABID,ASSID,CMONTH,LBLTITLE,INVTYPE,ISAMEND,INVNO,INVDATE,INVDATESTR,PGSTIN,PNAME,TOTALVAL,GSTR2BMATCHFLAG,FINYEAR) VALUES (" &
+                         Inv(0) & ",1,5,'B2B','1',0,'" & Inv(1) & "',20240510,'10/05/2024','24CCCCC2222C1Z5','GAMMA SUPPLIERS',1180,'N',2024)", False)
+        Next
+        Gstr2bLine(1, "G/101", "24CCCCC2222C1Z5")
+        Gstr2bLine(2, "G/102", "24ZZZZZ9999Z1Z5")
+        Dim Frm As New GSTR2B
+        Frm.FormFlag2A2B = 2
+        Frm.Show()
+        Frm.cmbMonth.SelectedIndex = Frm.cmbMonth.Items.IndexOf("May")
+        Frm.BtnProceed.PerformClick()
+        Frm.BtnMatchdata.PerformClick()
+        Assert.True("Y" = Tool.GetValue(Tool.structY.Con, "SELECT GSTR2BMATCHFLAG FROM IMPUINVMAST WHERE INVNO='G/101'", True), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("Y", Tool.GetValue(Tool.structY.Con, "SELECT GSTR2BMATCHFLAG FROM GSTR2BMAST WHERE TABID=1", True))
+        Assert.Equal("052024", Tool.GetValue(Tool.structY.Con, "SELECT GSTR2BPERIOD FROM IMPUINVMAST WHERE INVNO='G/101'", True))
+        ' Same invoice number, another GSTIN: not matched.
+        Assert.Equal("N", Tool.GetValue(Tool.structY.Con, "SELECT GSTR2BMATCHFLAG FROM IMPUINVMAST WHERE INVNO='G/102'", True))
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EWayBill_JsonOfASavedInvoiceHoldsItsGoodsTaxAndVehicle()
+        ImportSalesSheet(Root)
+        Dim Srno As Integer = Num(Tool.structY, "SELECT SRNO FROM GSALE WHERE BILL='S-1'")
+        ' As the sales invoice's e-way bill button opens it.
+        Dim Frm As EBILLEntry = Global.My.MyProject.Forms.EBILLEntry
+        Frm.CloseMe = False : Frm.EWBSUPPLYFLAG = EBILLEntry.EWB_OUTWARD : Frm.AmTabId = Srno
+        Frm.Show()
+        Assert.True("S-1" = Frm.txtDocNo.Text, String.Join(" | ", Dialogs.Shown))
+        Frm.cmbTransType.SelectedIndex = 1
+        Frm.txtVehicleNo.Text = "MH12AB1234" : Frm.txtDistance.Text = "120"
+        Frm.btnJsonGenerate.PerformClick()
+        Dim Json As String = Path.Combine(Tool.REPORTPATH, "24_1_EWBULK_27AAAAA0000A1Z5.json")
+        Assert.True(File.Exists(Json), String.Join(" | ", Dialogs.Shown))
+        Dim Bill = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(Json))("billLists")(0)
+        Assert.Equal("S-1", Bill("docNo").ToString)
+        Assert.Equal("27EEEEE4444E1Z5", Bill("toGstin").ToString)
+        Assert.Equal("MH12AB1234", Bill("vehicleNo").ToString)
+        Assert.Equal(90.0, CDbl(Bill("cgstValue")))
+        Assert.Equal("STEEL ROD", Bill("itemList")(0)("productName").ToString, True)
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub IncomeTaxOnline_WritesOletaxTxtWhereOletaxReadsIt()
+        GSTOLModule.MAINUPDTPATH = Path.Combine(Root, "UPDTFILE")
+        GSTOLModule.AssPAN = "AAAPA1234A" : GSTOLModule.AssITPassword = "itpass" : GSTOLModule.AssName = "ONLINE TRADERS"
+        GSTOLModule.AssStatus = "Individual" : GSTOLModule.AssDob = "01/01/1980" : GSTOLModule.ASSUPDTPATH = ""
+        Tool.AssYear = 2024
+        Try
+            ETOLModule.CallOLEtaxModule("AISDATA")
+        Finally
+            Tool.CloseProcessAll("oletax")
+        End Try
+        ' oletax.exe reads <its folder>\UPDTFILE\A<assessee id in 5 digits>\<AY-1>\oletax.txt: 13 encoded lines.
+        Dim Txt As String = Path.Combine(Root, "UPDTFILE", "A00001", "2023", "oletax.txt")
+        Assert.True(File.Exists(Txt), String.Join(" | ", Directory.GetFiles(Root, "*", SearchOption.AllDirectories)))
+        Dim Lines() As String = File.ReadAllLines(Txt).Select(Function(L) NEntry.DeConv2SecText(L)).ToArray
+        Assert.Equal({"1", "AAAPA1234A", "itpass", "1", "AAAPA1234A", "ONLINE TRADERS", "Individual", "01/01/1980", "AISDATA", "N", "Y"}, Lines.Take(11).ToArray)
     End Sub
 End Class
 

@@ -44,8 +44,9 @@ Public Class ReturnsTests
     ''' <summary>
     ''' A new company with its GSTIN, opened for 2024-25 through Company's Proceed, with a
     ''' registered customer and supplier and these entries: sales of April (1000 at 18% within the
-    ''' state, 500 at 12% to another state), of May (2000 at 5%) and of July (300 at 18%), a purchase
-    ''' of April (800 at 18%, input tax claimed).
+    ''' state, 500 at 12% to another state), of May (2000 at 5%) and of July (300 at 18%; and to an
+    ''' unregistered customer 300000 at 12% to another state, 1000 and 500 at 18% within the state), a
+    ''' purchase of April (800 at 18%, input tax claimed).
     ''' </summary>
     Private Shared Sub OpenYear()
         Dim Frm As New Company
@@ -64,6 +65,10 @@ Public Class ReturnsTests
         AddSale(2, "20240420", 102, 1, "KARNATAKA", 12, 500)
         AddSale(3, "20240505", 103, 1, "MAHARASHTRA", 5, 2000)
         AddSale(4, "20240712", 104, 1, "MAHARASHTRA", 18, 300)
+        AddParty(3, "CASH CUSTOMER", "", "MAHARASHTRA")
+        AddSale(5, "20240715", 105, 3, "KARNATAKA", 12, 300000, "B2C")
+        AddSale(6, "20240716", 106, 3, "MAHARASHTRA", 18, 1000, "B2C")
+        AddSale(7, "20240717", 107, 3, "MAHARASHTRA", 18, 500, "B2C")
         Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GPURCH (SRNO,[DATE],BILL,PARTY,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT,IPCCLAIM,IPSCLAIM) VALUES (1,'20240415','P1',2,1,1,'B2B',1,1,'N',800,72,72,0,0,944,72,72)")
         Tool.UpdtDBNullField(Tool.structY.Con, "GPURCH", " SRNO=1")
     End Sub
@@ -77,11 +82,11 @@ Public Class ReturnsTests
     ''' A B2B tax invoice of one goods line; another state's place of supply makes it inter-state
     ''' (BTYPE 2, IGST), the own state intra-state (CGST and SGST halves).
     ''' </summary>
-    Private Shared Sub AddSale(ByVal Id As Integer, ByVal Dt As String, ByVal Bill As Integer, ByVal Party As Integer, ByVal State As String, ByVal Rate As Double, ByVal Taxable As Double)
+    Private Shared Sub AddSale(ByVal Id As Integer, ByVal Dt As String, ByVal Bill As Integer, ByVal Party As Integer, ByVal State As String, ByVal Rate As Double, ByVal Taxable As Double, Optional ByVal Fmt As String = "B2B")
         Dim Inter As Boolean = (State <> "MAHARASHTRA")
         Dim Tax As Double = Taxable * Rate / 100
-        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GSALE (SRNO,[DATE],BILL,PARTY,PGSTNO,PSTATE,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,GOODSYN,GROSSAMT,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT) VALUES (?,?,?,?,?,?,1,1,'B2B',?,1,'N',0,?,?,?,?,?,0,?)",
-                      Id, Dt, Bill, Party, PARTYGSTIN, State, IIf(Inter, 2, 1), Taxable, Taxable, IIf(Inter, 0, Tax / 2), IIf(Inter, 0, Tax / 2), IIf(Inter, Tax, 0), Taxable + Tax)
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GSALE (SRNO,[DATE],BILL,PARTY,PGSTNO,PSTATE,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,GOODSYN,GROSSAMT,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT) VALUES (?,?,?,?,?,?,1,1,?,?,1,'N',0,?,?,?,?,?,0,?)",
+                      Id, Dt, Bill, Party, IIf(Fmt = "B2B", PARTYGSTIN, ""), State, Fmt, IIf(Inter, 2, 1), Taxable, Taxable, IIf(Inter, 0, Tax / 2), IIf(Inter, 0, Tax / 2), IIf(Inter, Tax, 0), Taxable + Tax)
         Tool.UpdtDBNullField(Tool.structY.Con, "GSALE", " SRNO=" & Id)
         Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,SLINK,[DATE],QTY,GSTRATE,GROSSWOTAX,CGST,SGST,IGST,CESS) VALUES (?,?,?,?,1,?,?,?,?,?,0)",
                       Id, Transactions.BILL_OUT, Id, Dt, Rate, Taxable, IIf(Inter, 0, Tax / 2), IIf(Inter, 0, Tax / 2), IIf(Inter, Tax, 0))
@@ -97,7 +102,6 @@ Public Class ReturnsTests
         Frm.btnGENJson.PerformClick()
         Dim JsonFile As String = Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_April.json")
         Assert.True(File.Exists(JsonFile), String.Join(" | ", Dialogs.Shown))
-        Assert.True(File.ReadAllText(JsonFile).Length > 10, String.Join(" | ", Dialogs.Shown))
         Dim Ret As JObject = JObject.Parse(File.ReadAllText(JsonFile))
         Assert.Equal("042024", Ret("fp").ToString)
         Dim Invoices As JArray = Ret("b2b")(0)("inv")
@@ -114,6 +118,49 @@ Public Class ReturnsTests
         Assert.Equal(60.0, CDbl(Inter("iamt")))
         Assert.Equal("29", Invoices(1)("pos").ToString)
         Assert.Equal(GSTIN, Ret("gstin").ToString)
+        Global.My.MyProject.Forms.JSONCreate.Close()
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GSTR1Json_ForAQuarterIsFiledForItsLastMonth()
+        Dim Frm As New GGEXPORT
+        Frm.OptionFlag = Frm.OPTGSTR1
+        Frm.Show()
+        Frm.RdQtr.Checked = True
+        Frm.CboQrt.SelectedIndex = 0
+        Frm.ChkAll.Checked = False
+        Frm.Chkb2b.Checked = True
+        Frm.btnGENJson.PerformClick()
+        Dim Ret As JObject = JObject.Parse(File.ReadAllText(Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_" & Frm.CboQrt.Text & ".json")))
+        Assert.Equal("062024", Ret("fp").ToString)
+        Assert.Equal(New String() {"101", "102", "103"}, Ret("b2b")(0)("inv").Select(Function(I) I("inum").ToString).ToArray)
+        Assert.Null(Ret("hsn"))
+        Global.My.MyProject.Forms.JSONCreate.Close()
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GSTR1Json_PutsOnlyLargeInterStateB2CInvoicesInB2CL()
+        Dim Frm As New GGEXPORT
+        Frm.OptionFlag = Frm.OPTGSTR1
+        Frm.Show()
+        Frm.CboMonth.SelectedIndex = 3
+        Frm.ChkAll.Checked = False
+        Frm.Chkb2cl.Checked = True
+        Frm.Chkb2cs.Checked = True
+        Frm.btnGENJson.PerformClick()
+        Dim Ret As JObject = JObject.Parse(File.ReadAllText(Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_July.json")))
+        ' Above 2,50,000 to another state: listed invoice-wise with IGST.
+        Assert.Equal("29", Ret("b2cl")(0)("pos").ToString)
+        Assert.Equal("105", Ret("b2cl")(0)("inv")(0)("inum").ToString)
+        Assert.Equal(36000.0, CDbl(Ret("b2cl")(0)("inv")(0)("itms")(0)("itm_det")("iamt")))
+        ' The other B2C invoices: one total a supply type, place and rate.
+        Dim Small As JArray = Ret("b2cs")
+        Assert.Equal(1, Small.Count)
+        Assert.Equal("INTRA", Small(0)("sply_ty").ToString)
+        Assert.Equal(1500.0, CDbl(Small(0)("txval")))
+        Assert.Equal(135.0, CDbl(Small(0)("camt")))
         Global.My.MyProject.Forms.JSONCreate.Close()
         Frm.Close()
     End Sub

@@ -428,8 +428,25 @@ Namespace Global.System.Data.OleDb
                 Next
                 Return Result
             End If
-            Result.Add(Unmask(Sql, Literals))
+            Result.Add(Unmask(NameSelectedColumns(Sql), Literals))
             Return Result
+        End Function
+
+        ''' <summary>
+        ''' Jet names a selected column as the query writes it ([Date] gives "Date"), SQLite as the
+        ''' table declares it ("DATE"); a grid bound to the result finds its DataPropertyName by the
+        ''' written name. So each plain column of a SELECT list gets that name with AS.
+        ''' </summary>
+        Private Function NameSelectedColumns(ByVal Sql As String) As String
+            Return Text.RegularExpressions.Regex.Replace(Sql, "(\bSELECT\s+(?:DISTINCT\s+)?)(.*?)(\s+FROM\b)",
+                Function(M)
+                    Dim Items As Collections.Generic.List(Of String) = SplitTop(M.Groups(2).Value)
+                    For I As Integer = 0 To Items.Count - 1
+                        Dim Col As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(Items(I), "^\s*(?:\w+\.)?(?:\[([^\]]+)\]|([A-Za-z_]\w*))\s*$")
+                        If Col.Success Then Items(I) = Items(I).TrimEnd & " AS [" & Col.Groups(1).Value & Col.Groups(2).Value & "]"
+                    Next
+                    Return M.Groups(1).Value & String.Join(",", Items) & M.Groups(3).Value
+                End Function, RxOpt)
         End Function
 
         ''' <summary>

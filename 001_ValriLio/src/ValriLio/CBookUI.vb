@@ -662,7 +662,7 @@ Partial Public Class CBook
         Me.DgBillNo.ReadOnly = True
         Me.DgBillNo.Visible = False
         Me.DgBillNo.Width = 40
-        Me.DgDate.DataPropertyName = "Date"
+        Me.DgDate.DataPropertyName = "DATE"
         Me.DgDate.HeaderText = "Date"
         Me.DgDate.Name = "DgDate"
         Me.DgDate.ReadOnly = True

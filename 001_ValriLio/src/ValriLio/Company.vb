@@ -301,5 +301,19 @@ Partial Public Class Company
     Private Sub txtPAN_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtPAN.KeyPress, TxtTAN.KeyPress
         e.KeyChar = Char.ToUpper(e.KeyChar)
     End Sub
+
+    Private Sub btnQuery_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQuery.Click, btnSuggestion.Click
+        My.Forms.Query.optFlag = IIf(sender Is btnQuery, 2, 1)
+        My.Forms.Query.Show()
+        My.Forms.Query.BringToFront()
+    End Sub
+
+    Private Sub btnRefFrnd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefFrnd.Click
+        My.Forms.Friends.Show()
+    End Sub
+
+    Private Sub btnQuery_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQuery.MouseHover, btnSuggestion.MouseHover, btnRefFrnd.MouseHover
+        Tool.MyShowToolTip(sender)
+    End Sub
 End Class
 End Namespace

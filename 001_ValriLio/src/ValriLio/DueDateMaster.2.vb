@@ -74,7 +74,7 @@ Partial Public Class DueDateMaster
         If dr.Read Then
             For Each xPair As String() In DueDateFields()
                 Try
-                    FindDate(Me, xPair(0)).Text = dr(xPair(1) & "STR").ToString
+                    CType(Me.Controls.Find(xPair(0), True)(0), mySWTOOL.melraRel.Mydate1.MyDate).Text = dr(xPair(1) & "STR").ToString
                 Catch
                 End Try
             Next
@@ -82,18 +82,6 @@ Partial Public Class DueDateMaster
         End If
         DisposeCmd(Cmd, dr, Nothing)
     End Sub
-
-    ''' <summary>
-    ''' The date box of that name on the form's panels.
-    ''' </summary>
-    Private Function FindDate(ByVal xParent As Control, ByVal xName As String) As mySWTOOL.melraRel.Mydate1.MyDate
-        For Each xCtl As Control In xParent.Controls
-            If String.Compare(xCtl.Name, xName, True) = 0 Then Return xCtl
-            Dim xFound As mySWTOOL.melraRel.Mydate1.MyDate = FindDate(xCtl, xName)
-            If Not IsNothing(xFound) Then Return xFound
-        Next
-        Return Nothing
-    End Function
 
     ''' <summary>
     ''' The date boxes and the AMASTER columns they are saved in.
@@ -124,13 +112,13 @@ Partial Public Class DueDateMaster
         For i As Integer = 1 To 12
             Dim xNext As Date = DateSerial(CYear, i + 4, 1)
             Dim xQtrEnd As Boolean = (i Mod 3 = 0)
-            FindDate(Me, "dt1Due" & i).SetDateInShowFormat(IIf(RdQrt.Checked And Not xQtrEnd, "", Format(xNext, "yyyyMM") & IIf(RdQrt.Checked, "13", "11")), False)
-            FindDate(Me, "dt3BDue" & i).SetDateInShowFormat(IIf(RdQrt.Checked And Not xQtrEnd, "", Format(xNext, "yyyyMM") & IIf(RdQrt.Checked, "22", "20")), False)
+            CType(Me.Controls.Find("dt1Due" & i, True)(0), mySWTOOL.melraRel.Mydate1.MyDate).SetDateInShowFormat(IIf(RdQrt.Checked And Not xQtrEnd, "", Format(xNext, "yyyyMM") & IIf(RdQrt.Checked, "13", "11")), False)
+            CType(Me.Controls.Find("dt3BDue" & i, True)(0), mySWTOOL.melraRel.Mydate1.MyDate).SetDateInShowFormat(IIf(RdQrt.Checked And Not xQtrEnd, "", Format(xNext, "yyyyMM") & IIf(RdQrt.Checked, "22", "20")), False)
         Next
         For q As Integer = 1 To 4
             Dim xNext As Date = DateSerial(CYear, q * 3 + 4, 1)
-            FindDate(Me, "dtITC4DueQ" & q).SetDateInShowFormat(Format(xNext, "yyyyMM") & "25", False)
-            FindDate(Me, "dtCmp08DueQ" & q).SetDateInShowFormat(Format(xNext, "yyyyMM") & "18", False)
+            CType(Me.Controls.Find("dtITC4DueQ" & q, True)(0), mySWTOOL.melraRel.Mydate1.MyDate).SetDateInShowFormat(Format(xNext, "yyyyMM") & "25", False)
+            CType(Me.Controls.Find("dtCmp08DueQ" & q, True)(0), mySWTOOL.melraRel.Mydate1.MyDate).SetDateInShowFormat(Format(xNext, "yyyyMM") & "18", False)
         Next
         dt1Due13.SetDateInShowFormat((CYear + 1) & "1231", False)
         dt1Due14.SetDateInShowFormat((CYear + 1) & "1231", False)

@@ -58,7 +58,7 @@ Partial Public Class GBATCHREP
     ''' outside the designer's control list, so the designer does not create or reset them. They
     ''' keep their values between report runs for as long as the form instance lives.
     ''' </summary>
-    Dim Dt() As String
+    Dim Dt(2) As String
     ''' <summary>
     ''' TransArr is declared without New, so it is Nothing until assigned. Calling Add or Count on
     ''' it before then raises a NullReferenceException.
@@ -77,7 +77,6 @@ Partial Public Class GBATCHREP
             SetFrmLocation(Me, -1, -1, -1, True)
             DGridSkin(DgLotDet, -1)
             DGridSkin(DgBatch, -1)
-            ReDim Dt(2)
             PnlGrid.DbSourceFile = YEARPATH & "\ACCYEAR.mdb"
             PnlParty.DbSourceFile = YEARPATH & "\ACCYEAR.MDB"
             TxtGoods.DbSourcePath = COMPPATH

@@ -70,10 +70,10 @@ Partial Public Class GLOTREP
     Friend WithEvents TxtHLotDesc As System.Windows.Forms.TextBox
 
     ''' <summary>
-    ''' Dt is declared without a size and is never assigned here, so it stays Nothing until code
-    ''' elsewhere sets it. Calling Length or indexing it before then throws NullReferenceException.
+    ''' The report's from and to dates in save format (slots 1 and 2), set by GetCondition.
+
     ''' </summary>
-    Dim Dt() As String
+    Dim Dt(2) As String
     ''' <summary>
     ''' TransArr is declared without New, so calling Add before it is instantiated throws. ArrayList
     ''' stores items as Object, so each item read back needs a cast to its real type.

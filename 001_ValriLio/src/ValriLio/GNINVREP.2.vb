@@ -54,35 +54,35 @@ Partial Public Class GNINVREP
                             ' rest, after skipping the 4 characters of "<br>", goes into a plain
                             ' row. Any later "<br>" stays inside the second row.
                             If ChkLastVal.ToLower.IndexOf("<br>") > -1 Then
-                                OutStr += "<tr height=25>" & PrintModule.TdStart(100, tColSpan, 0, "L", 2, "Arial", "E6E6E6", True) + ChkLastVal.Substring(0, ChkLastVal.ToLower.IndexOf("<br>")) & PrintModule.TdEnd() + "</tr>"
-                                OutStr += "<tr height=25>" & PrintModule.TdStart(100, tColSpan, 0, "L", 2, "Arial", "", True) + ChkLastVal.Substring(ChkLastVal.ToLower.IndexOf("<br>") + 4) & PrintModule.TdEnd() + "</tr>"
+                                OutStr += "<tr height=25>" & TdStart(100, tColSpan, 0, "L", 2, "Arial", "E6E6E6", True) + ChkLastVal.Substring(0, ChkLastVal.ToLower.IndexOf("<br>")) & TdEnd() + "</tr>"
+                                OutStr += "<tr height=25>" & TdStart(100, tColSpan, 0, "L", 2, "Arial", "", True) + ChkLastVal.Substring(ChkLastVal.ToLower.IndexOf("<br>") + 4) & TdEnd() + "</tr>"
                             Else
                                 ' A blank title gets a non-breaking space so the row keeps its
                                 ' height.
-                                OutStr += "<tr height=25>" & PrintModule.TdStart(100, tColSpan, 0, "L", 2, "Arial", "", True) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace, ChkLastVal) & PrintModule.TdEnd() + "</tr>"
+                                OutStr += "<tr height=25>" & TdStart(100, tColSpan, 0, "L", 2, "Arial", "", True) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace, ChkLastVal) & TdEnd() + "</tr>"
                             End If
                         End If
                         ' Header cells must follow the same order and the same checkbox conditions
                         ' as the data cells and total rows below, or the columns shift.
                         OutStr &= "<tr>"
-                        If ChkSDate.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Date" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Sr. No." + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Invoice No." + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Invoice Date" + PrintModule.TdEnd()
+                        If ChkSDate.Checked Then OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Date" + TdEnd()
+                        OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Sr. No." + TdEnd()
+                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Invoice No." + TdEnd()
+                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Invoice Date" + TdEnd()
                         If OptSupp.Checked Or OptCustNm.Checked Then
-                            OutStr += PrintModule.TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + IIf(OptCustNm.Checked, "Party Name", "Party Name") + PrintModule.TdEnd()
+                            OutStr += TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + IIf(OptCustNm.Checked, "Party Name", "Party Name") + TdEnd()
                         Else
-                            OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Supplier" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Customer" + PrintModule.TdEnd()
+                            OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Supplier" + TdEnd()
+                            OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Customer" + TdEnd()
                         End If
-                        If ChkGoodsAmt.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Goods Amount" + PrintModule.TdEnd()
-                        If ChkTotTax.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Total Tax" + PrintModule.TdEnd()
-                        If ChkTotCharge.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Additional Charges" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Invoice Amount" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Commission" + PrintModule.TdEnd()
-                        If ChkLRNo.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "LR No." + PrintModule.TdEnd()
-                        If ChkLRDate.Checked Then OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "LR Date" + PrintModule.TdEnd()
-                        If ChkTraNm.Checked Then OutStr += PrintModule.TdStart(10, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Transporter Name" + PrintModule.TdEnd()
+                        If ChkGoodsAmt.Checked Then OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Goods Amount" + TdEnd()
+                        If ChkTotTax.Checked Then OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Total Tax" + TdEnd()
+                        If ChkTotCharge.Checked Then OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Additional Charges" + TdEnd()
+                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Invoice Amount" + TdEnd()
+                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Commission" + TdEnd()
+                        If ChkLRNo.Checked Then OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "LR No." + TdEnd()
+                        If ChkLRDate.Checked Then OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "LR Date" + TdEnd()
+                        If ChkTraNm.Checked Then OutStr += TdStart(10, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Transporter Name" + TdEnd()
                         OutStr &= "</tr>"
                         'Show Data
                         For RecCnt = 0 To TransArr.Count - 1
@@ -91,10 +91,10 @@ Partial Public Class GNINVREP
                             ' first four columns; 4-6 and 7-9 hold the two parties' name, GSTIN
                             ' and place; 10-13 hold goods, tax, charges and invoice amount; 17-18
                             ' the LR values; 25 the transporter; 31 the commission.
-                            If ChkSDate.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(0) + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(1) + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(3) + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(2) + PrintModule.TdEnd()
+                            If ChkSDate.Checked Then OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(0) + TdEnd()
+                            OutStr += TdStart(03, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(1) + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(3) + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(2) + TdEnd()
                             If OptSupp.Checked Or OptCustNm.Checked Then
                                 ' With OptCustNm the single party cell uses fields 4-6, otherwise
                                 ' fields 7-9.
@@ -111,29 +111,29 @@ Partial Public Class GNINVREP
                                     tempBilledAddress += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(RecCnt)(8)) <> "", "<br>", "") & TransArr(RecCnt)(8), "")
                                     tempBilledAddress += IIf(ChkPlace.Checked, IIf(Trim(TransArr(RecCnt)(9)) <> "", "<br>", "") & TransArr(RecCnt)(9), "")
                                 End If
-                                OutStr += PrintModule.TdStart(20, 0, 0, "VTL", i, "Arial") + tempBilledAddress + PrintModule.TdEnd()
+                                OutStr += TdStart(20, 0, 0, "VTL", i, "Arial") + tempBilledAddress + TdEnd()
                             Else
                                 ' In the two-column layout, fields 4-6 always fill the Supplier
                                 ' column and fields 7-9 the Customer column.
                                 tempBilledAddress = TransArr(RecCnt)(4)
                                 tempBilledAddress += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(RecCnt)(5)) <> "", "<br>", "") & TransArr(RecCnt)(5), "")
                                 tempBilledAddress += IIf(ChkPlace.Checked, IIf(Trim(TransArr(RecCnt)(6)) <> "", "<br>", "") & TransArr(RecCnt)(6), "")
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial") + tempBilledAddress + PrintModule.TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial") + tempBilledAddress + TdEnd()
                                 tempBilledAddress = TransArr(RecCnt)(7)
                                 tempBilledAddress += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(RecCnt)(8)) <> "", "<br>", "") & TransArr(RecCnt)(8), "")
                                 tempBilledAddress += IIf(ChkPlace.Checked, IIf(Trim(TransArr(RecCnt)(9)) <> "", "<br>", "") & TransArr(RecCnt)(9), "")
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial") + tempBilledAddress + PrintModule.TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial") + tempBilledAddress + TdEnd()
                             End If
-                            If ChkGoodsAmt.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(10), "999999999999.99").Trim + PrintModule.TdEnd()
-                            If ChkTotTax.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(11), "999999999999.99").Trim + PrintModule.TdEnd()
-                            If ChkTotCharge.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(12), "999999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(13), "999999999999.99").Trim + PrintModule.TdEnd()
+                            If ChkGoodsAmt.Checked Then OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(10), "999999999999.99").Trim + TdEnd()
+                            If ChkTotTax.Checked Then OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(11), "999999999999.99").Trim + TdEnd()
+                            If ChkTotCharge.Checked Then OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(12), "999999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(13), "999999999999.99").Trim + TdEnd()
                             ' Each row's commission comes from field 31, while the total rows
                             ' below show slot 10 plus slot 11 of the totals array.
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(31), "999999999999.99").Trim + PrintModule.TdEnd()
-                            If ChkLRNo.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(17) + PrintModule.TdEnd()
-                            If ChkLRDate.Checked Then OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(18) + PrintModule.TdEnd()
-                            If ChkTraNm.Checked Then OutStr += PrintModule.TdStart(10, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(25) + PrintModule.TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(31), "999999999999.99").Trim + TdEnd()
+                            If ChkLRNo.Checked Then OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(17) + TdEnd()
+                            If ChkLRDate.Checked Then OutStr += TdStart(03, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(18) + TdEnd()
+                            If ChkTraNm.Checked Then OutStr += TdStart(10, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(25) + TdEnd()
                             OutStr &= "</tr>"
                         Next
 
@@ -141,27 +141,27 @@ Partial Public Class GNINVREP
                         ' invoice it would only repeat that row.
                         If TransArr.Count > 1 Then
                             OutStr &= "<tr>"
-                            If ChkSDate.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(03, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                            If ChkSDate.Checked Then OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(03, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
                             If OptSupp.Checked Or OptCustNm.Checked Then
-                                OutStr += PrintModule.TdStart(20, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                OutStr += TdStart(20, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
                             Else
-                                OutStr += PrintModule.TdStart(15, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(15, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                OutStr += TdStart(15, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                OutStr += TdStart(15, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
                             End If
                             ' pgArr slots used in this layout: 2 goods, 3 tax, 4 charges, 5
                             ' invoice amount, and 10 plus 11 for commission.
-                            If ChkGoodsAmt.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(2), "999999999999.99").Trim + PrintModule.TdEnd()
-                            If ChkTotTax.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(3), "999999999999.99").Trim + PrintModule.TdEnd()
-                            If ChkTotCharge.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(4), "999999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(5), "999999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(10) + pgArr(11), "999999999999.99").Trim + PrintModule.TdEnd()
+                            If ChkGoodsAmt.Checked Then OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(2), "999999999999.99").Trim + TdEnd()
+                            If ChkTotTax.Checked Then OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(3), "999999999999.99").Trim + TdEnd()
+                            If ChkTotCharge.Checked Then OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(4), "999999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(5), "999999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(10) + pgArr(11), "999999999999.99").Trim + TdEnd()
 
-                            If ChkLRNo.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            If ChkLRDate.Checked Then OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            If ChkTraNm.Checked Then OutStr += PrintModule.TdStart(10, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                            If ChkLRNo.Checked Then OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            If ChkLRDate.Checked Then OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            If ChkTraNm.Checked Then OutStr += TdStart(10, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                             OutStr &= "</tr>"
                         End If
                         'show Group Total
@@ -169,25 +169,25 @@ Partial Public Class GNINVREP
                             ' The group total row appears only when the caller passes
                             ' pGroupTotArr, and reads the same slots as the party total row.
                             OutStr &= "<tr>"
-                            If ChkSDate.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(03, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            If ChkInvNo.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            If ChkInvDate.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                            If ChkSDate.Checked Then OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(03, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            If ChkInvNo.Checked Then OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            If ChkInvDate.Checked Then OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
                             If OptSupp.Checked Or OptCustNm.Checked Then
-                                OutStr += PrintModule.TdStart(20, 0, 0, "L", i, "Arial", "E6E6E6") + "Group's Total" + PrintModule.TdEnd()
+                                OutStr += TdStart(20, 0, 0, "L", i, "Arial", "E6E6E6") + "Group's Total" + TdEnd()
                             Else
-                                OutStr += PrintModule.TdStart(15, 0, 0, "L", i, "Arial", "E6E6E6") + "Group's Total" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(15, 0, 0, "L", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                OutStr += TdStart(15, 0, 0, "L", i, "Arial", "E6E6E6") + "Group's Total" + TdEnd()
+                                OutStr += TdStart(15, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
                             End If
-                            If ChkGoodsAmt.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(2), "999999999999.99").Trim + PrintModule.TdEnd()
-                            If ChkTotTax.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(3), "999999999999.99").Trim + PrintModule.TdEnd()
-                            If ChkTotCharge.Checked Then OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(4), "999999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(5), "999999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(10) + pGroupTotArr(11), "999999999999.99").Trim + PrintModule.TdEnd()
+                            If ChkGoodsAmt.Checked Then OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(2), "999999999999.99").Trim + TdEnd()
+                            If ChkTotTax.Checked Then OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(3), "999999999999.99").Trim + TdEnd()
+                            If ChkTotCharge.Checked Then OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(4), "999999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(5), "999999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "R", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(10) + pGroupTotArr(11), "999999999999.99").Trim + TdEnd()
 
-                            If ChkLRNo.Checked Then OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            If ChkLRDate.Checked Then OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            If ChkTraNm.Checked Then OutStr += PrintModule.TdStart(10, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                            If ChkLRNo.Checked Then OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            If ChkLRDate.Checked Then OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            If ChkTraNm.Checked Then OutStr += TdStart(10, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                             OutStr &= "</tr>"
                         End If
                         OutStr &= "</table>"
@@ -198,42 +198,42 @@ Partial Public Class GNINVREP
                         ' This title row spans a fixed 15 columns, which is the cell count with
                         ' one party column (4 + 1 + 10 item columns). It is left out when
                         ' OptDateSup or OptDateCust is checked.
-                        If Not OptDateSup.Checked And Not OptDateCust.Checked Then OutStr += "<tr height=25>" & PrintModule.TdStart(100, 15, 0, "L", 2, "Arial", "", True) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace, ChkLastVal) & PrintModule.TdEnd() + "</tr>"
-                        OutStr += "<tr>" + PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Date" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Sr. No." + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Date" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Invoice No." + PrintModule.TdEnd()
+                        If Not OptDateSup.Checked And Not OptDateCust.Checked Then OutStr += "<tr height=25>" & TdStart(100, 15, 0, "L", 2, "Arial", "", True) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace, ChkLastVal) & TdEnd() + "</tr>"
+                        OutStr += "<tr>" + TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Date" + TdEnd()
+                        OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Sr. No." + TdEnd()
+                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Date" + TdEnd()
+                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Invoice No." + TdEnd()
                         ' The two-party layout adds three more columns (LR. No., LR. Date, Fare).
                         ' Every filler and total row below repeats this branch, so any column
                         ' change here must be made in each of them.
                         If OptSupp.Checked Or OptCustNm.Checked Then
-                            OutStr += PrintModule.TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + IIf(OptCustNm.Checked, "Party Name", "Party Name") + PrintModule.TdEnd()
+                            OutStr += TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + IIf(OptCustNm.Checked, "Party Name", "Party Name") + TdEnd()
                         Else
-                            OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Supplier" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Customer" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "LR. No." + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "LR. Date" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Fare" + PrintModule.TdEnd()
+                            OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Supplier" + TdEnd()
+                            OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Customer" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "LR. No." + TdEnd()
+                            OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "LR. Date" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Fare" + TdEnd()
                         End If
-                        OutStr += PrintModule.TdStart(02, 0, 0, "VTC", i, "Arial", "E6E6E6") + "G/S" + PrintModule.TdEnd()
+                        OutStr += TdStart(02, 0, 0, "VTC", i, "Arial", "E6E6E6") + "G/S" + TdEnd()
 
-                        OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Goods/Items" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Qty." + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Rate" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Gross Amt" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Discount" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Taxable Value" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Tax Value" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Additional Charges" + PrintModule.TdEnd()
-                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Amount" + PrintModule.TdEnd()
+                        OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Goods/Items" + TdEnd()
+                        OutStr += TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Qty." + TdEnd()
+                        OutStr += TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Rate" + TdEnd()
+                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Gross Amt" + TdEnd()
+                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Discount" + TdEnd()
+                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Taxable Value" + TdEnd()
+                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Tax Value" + TdEnd()
+                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Additional Charges" + TdEnd()
+                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + "Amount" + TdEnd()
                         OutStr &= "</tr>"
 
                         For RecCnt = 0 To TransArr.Count - 1
                             OutStr &= "<tr>"
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(0) + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(1) + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(2) + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(3) + PrintModule.TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(0) + TdEnd()
+                            OutStr += TdStart(03, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(1) + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(2) + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(3) + TdEnd()
                             If OptSupp.Checked Or OptCustNm.Checked Then
                                 If OptCustNm.Checked Then
                                     tempBilledAddress = TransArr(RecCnt)(4)
@@ -244,35 +244,35 @@ Partial Public Class GNINVREP
                                     tempBilledAddress += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(RecCnt)(8)) <> "", "<br>", "") & TransArr(RecCnt)(8), "")
                                     tempBilledAddress += IIf(ChkPlace.Checked, IIf(Trim(TransArr(RecCnt)(9)) <> "", "<br>", "") & TransArr(RecCnt)(9), "")
                                 End If
-                                OutStr += PrintModule.TdStart(20, 0, 0, "VTL", i, "Arial") + tempBilledAddress + PrintModule.TdEnd()
+                                OutStr += TdStart(20, 0, 0, "VTL", i, "Arial") + tempBilledAddress + TdEnd()
                             Else
                                 tempBilledAddress = TransArr(RecCnt)(4)
                                 tempBilledAddress += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(RecCnt)(5)) <> "", "<br>", "") & TransArr(RecCnt)(5), "")
                                 tempBilledAddress += IIf(ChkPlace.Checked, IIf(Trim(TransArr(RecCnt)(6)) <> "", "<br>", "") & TransArr(RecCnt)(6), "")
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial") + tempBilledAddress + PrintModule.TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial") + tempBilledAddress + TdEnd()
                                 tempBilledAddress = TransArr(RecCnt)(7)
                                 tempBilledAddress += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(RecCnt)(8)) <> "", "<br>", "") & TransArr(RecCnt)(8), "")
                                 tempBilledAddress += IIf(ChkPlace.Checked, IIf(Trim(TransArr(RecCnt)(9)) <> "", "<br>", "") & TransArr(RecCnt)(9), "")
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial") + tempBilledAddress + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(17) + PrintModule.TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial") + tempBilledAddress + TdEnd()
+                                OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(17) + TdEnd()
                                 ' Only the first 5 characters of the LR date are shown.
-                                OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial") + Mid(TransArr(RecCnt)(18), 1, 5) + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(19) + PrintModule.TdEnd()
+                                OutStr += TdStart(03, 0, 0, "VTL", i, "Arial") + Mid(TransArr(RecCnt)(18), 1, 5) + TdEnd()
+                                OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + TransArr(RecCnt)(19) + TdEnd()
                             End If
                             ' Field 16 holds the invoice's item list. With no items, one row shows
                             ' the invoice totals instead: field 10 appears under both Gross Amt
                             ' and Taxable Value, and Discount is left blank.
                             If TransArr(RecCnt)(16).Count = 0 Then
-                                OutStr += PrintModule.TdStart(02, 0, 0, "VTC", i, "Arial") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(10), "999999999999.99").Trim + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(10), "999999999999.99").Trim + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(11), "999999999999.99").Trim + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(12), "999999999999.99").Trim + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(13), "999999999999.99").Trim + PrintModule.TdEnd()
+                                OutStr += TdStart(02, 0, 0, "VTC", i, "Arial") + "" + TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
+                                OutStr += TdStart(07, 0, 0, "VTR", i, "Arial") + "" + TdEnd()
+                                OutStr += TdStart(07, 0, 0, "VTR", i, "Arial") + "" + TdEnd()
+                                OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(10), "999999999999.99").Trim + TdEnd()
+                                OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + "" + TdEnd()
+                                OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(10), "999999999999.99").Trim + TdEnd()
+                                OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(11), "999999999999.99").Trim + TdEnd()
+                                OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(12), "999999999999.99").Trim + TdEnd()
+                                OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(13), "999999999999.99").Trim + TdEnd()
                                 OutStr &= "</tr>"
                             Else
                                 ' pGrand collects this invoice's subtotal: 0 gross, 1 discount, 2
@@ -288,38 +288,38 @@ Partial Public Class GNINVREP
                                     ' header branch for the chosen party layout.
                                     If RScope2 > 0 Then
                                         OutStr &= "<tr>"
-                                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
-                                        OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
-                                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
-                                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
+                                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
+                                        OutStr += TdStart(03, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
+                                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
+                                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
                                         If OptSupp.Checked Or OptCustNm.Checked Then
-                                            OutStr += PrintModule.TdStart(20, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
+                                            OutStr += TdStart(20, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
                                         Else
-                                            OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
-                                            OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
-                                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
-                                            OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
-                                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial") + "" + PrintModule.TdEnd()
+                                            OutStr += TdStart(15, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
+                                            OutStr += TdStart(15, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
+                                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
+                                            OutStr += TdStart(03, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
+                                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial") + "" + TdEnd()
                                         End If
                                     End If
                                     ' Item fields used: 2 G/S, 1 name, 4 qty, 5 rate, 6 gross, 7
                                     ' discount, 8 taxable, 9 tax, 10 amount.
-                                    OutStr += PrintModule.TdStart(02, 0, 0, "VTC", i, "Arial") + TransArr(RecCnt)(16)(RScope2)(2) + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial") & TransArr(RecCnt)(16)(RScope2)(1) + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(4), "999999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(5), "999999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(6), "999999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(7), "999999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(8), "999999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(9), "999999999999.99").Trim + PrintModule.TdEnd()
+                                    OutStr += TdStart(02, 0, 0, "VTC", i, "Arial") + TransArr(RecCnt)(16)(RScope2)(2) + TdEnd()
+                                    OutStr += TdStart(15, 0, 0, "VTL", i, "Arial") & TransArr(RecCnt)(16)(RScope2)(1) + TdEnd()
+                                    OutStr += TdStart(07, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(4), "999999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(07, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(5), "999999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(6), "999999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(7), "999999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(8), "999999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(9), "999999999999.99").Trim + TdEnd()
                                     ' The invoice's charges appear only on its first item line, so
                                     ' a reader sees them once per invoice, matching pGrand(4).
                                     If RScope2 = 0 Then
-                                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(pGrand(4), "999999999999.99").Trim + PrintModule.TdEnd()
+                                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(pGrand(4), "999999999999.99").Trim + TdEnd()
                                     Else
-                                        OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + "" + PrintModule.TdEnd()
+                                        OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + "" + TdEnd()
                                     End If
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(10), "999999999999.99").Trim + PrintModule.TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial") + plbs.Transform(TransArr(RecCnt)(16)(RScope2)(10), "999999999999.99").Trim + TdEnd()
                                     OutStr &= "</tr>"
                                     ' Charges are not added here; they entered pGrand once, before
                                     ' the loop.
@@ -333,29 +333,29 @@ Partial Public Class GNINVREP
                                 ' two or more items.
                                 If TransArr(RecCnt)(16).Count > 1 Then
                                     OutStr &= "<tr>"
-                                    OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                    OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                    OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                    OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                    OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                                     If OptSupp.Checked Or OptCustNm.Checked Then
-                                        OutStr += PrintModule.TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                        OutStr += TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                                     Else
-                                        OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                        OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                        OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                        OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                        OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                        OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                        OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                        OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                                     End If
-                                    OutStr += PrintModule.TdStart(02, 0, 0, "VTC", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(0), "999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(1), "999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(2), "999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(3), "999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(4), "999999999.99").Trim + PrintModule.TdEnd()
-                                    OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(5), "999999999.99").Trim + PrintModule.TdEnd()
+                                    OutStr += TdStart(02, 0, 0, "VTC", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                    OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                    OutStr += TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                    OutStr += TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(0), "999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(1), "999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(2), "999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(3), "999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(4), "999999999.99").Trim + TdEnd()
+                                    OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGrand(5), "999999999.99").Trim + TdEnd()
                                     OutStr &= "</tr>"
                                 End If
                             End If
@@ -364,58 +364,58 @@ Partial Public Class GNINVREP
                         ' as pGrand. These slots are filled by the caller, not here.
                         If TransArr.Count > 1 Then
                             OutStr &= "<tr>"
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                             If OptSupp.Checked Or OptCustNm.Checked Then
-                                OutStr += PrintModule.TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                OutStr += TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                             Else
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                             End If
-                            OutStr += PrintModule.TdStart(02, 0, 0, "VTC", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(0), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(1), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(2), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(3), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(4), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(5), "999999999.99").Trim + PrintModule.TdEnd()
+                            OutStr += TdStart(02, 0, 0, "VTC", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(0), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(1), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(2), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(3), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(4), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pgArr(5), "999999999.99").Trim + TdEnd()
                             OutStr &= "</tr>"
                         End If
                         ' The group total row reads pGroupTotArr slots 0-5 in the same order and
                         ' appears only when the array is passed.
                         If Not IsNothing(pGroupTotArr) Then
                             OutStr &= "<tr>"
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                             If OptSupp.Checked Or OptCustNm.Checked Then
-                                OutStr += PrintModule.TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Group's Total" + PrintModule.TdEnd()
+                                OutStr += TdStart(20, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Group's Total" + TdEnd()
                             Else
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Group's Total" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                                OutStr += PrintModule.TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "Group's Total" + TdEnd()
+                                OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                OutStr += TdStart(03, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                                OutStr += TdStart(05, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
                             End If
-                            OutStr += PrintModule.TdStart(02, 0, 0, "VTC", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(0), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(1), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(2), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(3), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(4), "999999999.99").Trim + PrintModule.TdEnd()
-                            OutStr += PrintModule.TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(5), "999999999.99").Trim + PrintModule.TdEnd()
+                            OutStr += TdStart(02, 0, 0, "VTC", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(15, 0, 0, "VTL", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(07, 0, 0, "VTR", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(0), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(1), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(2), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(3), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(4), "999999999.99").Trim + TdEnd()
+                            OutStr += TdStart(08, 0, 0, "VTR", i, "Arial", "E6E6E6") + plbs.Transform(pGroupTotArr(5), "999999999.99").Trim + TdEnd()
                             OutStr &= "</tr>"
                         End If
                         OutStr &= "</table>"

@@ -14,7 +14,7 @@ Partial Public Class GNINVREP
         TODATE = DtTo.SetDateInSaveFormat()
         ' Each selection array starts with one slot, and slot 0 is never read. The filters use
         ' indexes 1 and up, so a length above 1 means at least one item was picked.
-        Dim SUPID(0), CUSTID(0), TRANSID(0)
+        Dim SUPID() As Double = New Double(0) {}, CUSTID() As Double = New Double(0) {}, TRANSID() As Double = New Double(0) {}
         Dim strFTF, REPNM As String
         Dim FilNam As String
         Dim cmd1 As OleDb.OleDbCommand

@@ -48,23 +48,23 @@ Partial Public Class GNINVREP
                     LrNoLrDateWiseDetail += "<table border=1 width=390 style=""border-collapse: collapse"" bordercolor=""#000000"">"
                     ' A blank ChkLastVal is swapped for a space so the heading cell still renders.
                     ' Colspan 5 matches the five columns below.
-                    LrNoLrDateWiseDetail += "<tr height=25>" & PrintModule.TdStart(100, 5, 0, "L", 2, "Arial", "", True, False, False, 0, 0) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace(0), ChkLastVal) & PrintModule.TdEnd(True, True, False, False, True) + "</tr>"
+                    LrNoLrDateWiseDetail += "<tr height=25>" & TdStart(100, 5, 0, "L", 2, "Arial", "", True, False, False, 0, 0) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace(0), ChkLastVal) & TdEnd(True, True, False, False, True) + "</tr>"
                     LrNoLrDateWiseDetail += "<tr>"
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(20, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR No." + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR Date" + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Bales" + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Supplier" + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Customer" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(20, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR No." + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(10, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR Date" + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(10, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Bales" + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(30, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Supplier" + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(30, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Customer" + TdEnd(True, True, False, False, True)
                     LrNoLrDateWiseDetail += "</tr>"
 
                     For n = 0 To ResultArr.Count - 1
 
                         LrNoLrDateWiseDetail += "<tr>"
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(20, 0, 0, "L", w_char, "Arial", "", True, False, False, 0, 0) + ResultArr(n)(0).ToString + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "L", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(1).ToString + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "R", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(2).ToString + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(3).ToString + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(4).ToString + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(20, 0, 0, "L", w_char, "Arial", "", True, False, False, 0, 0) + ResultArr(n)(0).ToString + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(10, 0, 0, "L", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(1).ToString + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(10, 0, 0, "R", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(2).ToString + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(30, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(3).ToString + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(30, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + ResultArr(n)(4).ToString + TdEnd(True, True, False, False, True)
                         LrNoLrDateWiseDetail += "</tr>"
                         ' The total is the sum of the grouped bales, so it equals the sum of
                         ' column 27 over all TransArr rows.
@@ -76,10 +76,10 @@ Partial Public Class GNINVREP
                         LrNoLrDateWiseDetail += "<tr>"
                         ' Colspan 2 spans LR No. and LR Date, so the bale total sits under the
                         ' Bales column.
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 2, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Transport Totals" + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(10, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + TDOccTotalBale.ToString + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(30, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(30, 2, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Transport Totals" + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(10, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + TDOccTotalBale.ToString + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(30, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(30, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
                         LrNoLrDateWiseDetail += "</tr>"
                     End If
                     LrNoLrDateWiseDetail += "</table>"
@@ -95,30 +95,30 @@ Partial Public Class GNINVREP
                     ' exclusive. With OptTransNm checked there are 9 columns, which matches
                     ' colspan 9.
                     If OptTransNm.Checked Then
-                        LrNoLrDateWiseDetail += "<tr height=25>" & PrintModule.TdStart(100, 9, 0, "L", 2, "Arial", "", True, False, False, 0, 0) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace(0), ChkLastVal) & PrintModule.TdEnd(True, True, False, False, True) + "</tr>"
+                        LrNoLrDateWiseDetail += "<tr height=25>" & TdStart(100, 9, 0, "L", 2, "Arial", "", True, False, False, 0, 0) + IIf(ChkLastVal.Trim = "", PrintModule.HtmlSpace(0), ChkLastVal) & TdEnd(True, True, False, False, True) + "</tr>"
                     End If
                     LrNoLrDateWiseDetail += "<tr>"
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Sr. No." + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR No." + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR Date" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Sr. No." + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR No." + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "LR Date" + TdEnd(True, True, False, False, True)
                     If Not OptTransNm.Checked Then
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Transporter" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Transporter" + TdEnd(True, True, False, False, True)
                     End If
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Supplier" + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice Date" + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice No." + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice Amount" + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Customer" + PrintModule.TdEnd(True, True, False, False, True)
-                    LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "No. of bales" + PrintModule.TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Supplier" + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice Date" + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice No." + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Invoice Amount" + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(15, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "Customer" + TdEnd(True, True, False, False, True)
+                    LrNoLrDateWiseDetail += TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "No. of bales" + TdEnd(True, True, False, False, True)
                     LrNoLrDateWiseDetail += "</tr>"
                     For n = 0 To TransArr.Count - 1
 
                         LrNoLrDateWiseDetail += "<tr>"
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(1) + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(17) + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(18) + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(3, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(1) + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(17) + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(3, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(18) + TdEnd(True, True, False, False, True)
                         If Not OptTransNm.Checked Then
-                            LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(25).ToString + PrintModule.TdEnd(True, True, False, False, True)
+                            LrNoLrDateWiseDetail += TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(25).ToString + TdEnd(True, True, False, False, True)
                         End If
                         strSUP = TransArr(n)(4)
                         ' GSTIN and place each go on their own line only when their option is
@@ -126,38 +126,38 @@ Partial Public Class GNINVREP
                         ' place give "A<br>X", with no empty line.
                         strSUP += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(n)(5)) <> "", "<br>", "") & TransArr(n)(5), "")
                         strSUP += IIf(ChkPlace.Checked, IIf(Trim(TransArr(n)(6)) <> "", "<br>", "") & TransArr(n)(6), "")
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + strSUP + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(2) + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(3) + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "", False, False, False, 0, 0) + plbs.Transform(TransArr(n)(13), "999999999999.99").Trim + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + strSUP + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(2) + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(3) + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(8, 0, 0, "VTR", w_char, "Arial", "", False, False, False, 0, 0) + plbs.Transform(TransArr(n)(13), "999999999999.99").Trim + TdEnd(True, True, False, False, True)
                         ' strSUP is reused for the customer cell from columns 7 to 9, following
                         ' the same rules as the supplier.
                         strSUP = TransArr(n)(7)
                         strSUP += IIf(ChkGSTIN.Checked, IIf(Trim(TransArr(n)(8)) <> "", "<br>", "") & TransArr(n)(8), "")
                         strSUP += IIf(ChkPlace.Checked, IIf(Trim(TransArr(n)(9)) <> "", "<br>", "") & TransArr(n)(9), "")
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + strSUP + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(27).ToString + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(15, 0, 0, "VTL", w_char, "Arial", "", False, False, False, 0, 0) + strSUP + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(8, 0, 0, "VTR", w_char, "Arial", "", False, False, False, 0, 0) + TransArr(n)(27).ToString + TdEnd(True, True, False, False, True)
                         LrNoLrDateWiseDetail += "</tr>"
                     Next n
                     ' Each empty cell here lines up with a column in the header. Any column added
                     ' above needs a matching cell in this row, or the totals drift.
                     If TransArr.Count > 1 Then
                         LrNoLrDateWiseDetail += "<tr>"
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(3, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
                         If Not OptTransNm.Checked Then
-                            LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                            LrNoLrDateWiseDetail += TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
                         End If
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(5, 0, 0, "VTL", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
                         ' The totals in this branch are not summed here. They are read from pgArr
                         ' index 5 (amount) and 8 (bales), which the caller fills, so pgArr is
                         ' needed whenever more than one row is listed.
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + plbs.Transform(pgArr(5), "999999999999.99").Trim + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + PrintModule.TdEnd(True, True, False, False, True)
-                        LrNoLrDateWiseDetail += PrintModule.TdStart(8, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + pgArr(8).ToString.Trim + PrintModule.TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(8, 0, 0, "VTR", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + plbs.Transform(pgArr(5), "999999999999.99").Trim + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(15, 0, 0, "L", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + "" + TdEnd(True, True, False, False, True)
+                        LrNoLrDateWiseDetail += TdStart(8, 0, 0, "R", w_char, "Arial", "E6E6E6", False, False, False, 0, 0) + pgArr(8).ToString.Trim + TdEnd(True, True, False, False, True)
                         LrNoLrDateWiseDetail += "</tr>"
                     End If
                     LrNoLrDateWiseDetail += "</table>"

@@ -33,9 +33,12 @@ Partial Public Class GNINVREP
     Public IsButtFlag As Boolean
     Public RepFlag As Integer
     Public FromEntry As Boolean
-    Public ReadOnly CUSTOMERSUPPLY, CUSTOMERDUE, _
-    CUSTOMERPAYMENT, AGENTCOMMISSION, LRREGISTER, INTERESTDUE, _
-    AGENTINVOICECOMMISSION As Object
+    ' The report kinds, one number each (they were declared without values, so every kind was
+    ' Nothing and every RepFlag test matched): 1 customer slip / sales register, 2 payment due,
+    ' 3 customer payment, 4 agent commission, 5 LR register, 6 interest due, 7 commission by invoice.
+    Public ReadOnly CUSTOMERSUPPLY As Integer = 1, CUSTOMERDUE As Integer = 2,
+    CUSTOMERPAYMENT As Integer = 3, AGENTCOMMISSION As Integer = 4, LRREGISTER As Integer = 5, INTERESTDUE As Integer = 6,
+    AGENTINVOICECOMMISSION As Integer = 7
     ''' <summary>
     ''' On close, return focus to where the report was opened: the invoice screen, or the matching
     ''' main-menu entry.

@@ -238,9 +238,11 @@ Partial Class GNewInvoice
         'DgGoodsDet
         '
         Me.DgGoodsDet.AllowUserToResizeRows = False
-        Me.DgGoodsDet.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DgGoodsDet.BackgroundColor = System.Drawing.Color.White
         Me.DgGoodsDet.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DgGNAME, Me.DgGrossQty, Me.DgDedRt, Me.DgQTY, Me.DgRATEWOTAX, Me.DgGTOTWOTAX, Me.DgGDisc, Me.DgDISCAMT, Me.DgGROSSWOTAX, Me.DgDISCAMTINV, Me.DgGROSSWOTAXInv, Me.DgCGST, Me.DgSGST, Me.DgIGST, Me.DgdCGST, Me.DgdSGST, Me.DgdIGST, Me.DgAMTWITHTAX1, Me.DgGstRate, Me.DgGUnit, Me.DgSGSTRT, Me.DgCGSTRT, Me.DgIGSTRT, Me.DgGTOT1, Me.DgGTAXABLE, Me.DgGRem, Me.DgGGOODS, Me.DgGSRNO})
+        ' Set after the columns are added: Mono's grid sizes every column as each is added and
+        ' fails on the new-row's cells that are not there yet.
+        Me.DgGoodsDet.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DgGoodsDet.Location = New System.Drawing.Point(10, 3)
         Me.DgGoodsDet.MultiSelect = False
         Me.DgGoodsDet.Name = "DgGoodsDet"

@@ -198,16 +198,16 @@ Partial Public Class GNewInvoice
     End Sub
 
     Private Sub btnCustGroup_Click(sender As Object, e As EventArgs) Handles btnCustGroup.Click
-        Me.Enabled = False
-        ' GrpFlag records which group the group screen was opened for: "C" for customer, "S" for
-        ' supplier.
+        ' The party-group screen (CmpGroup) is not in the sources: the customer's group is taken
+        ' again from the customer's party record.
         GrpFlag = "C"
-        CmpGroup.Show()
+        TxtCustGroup.Text = ""
+        ViewCustomerDetail()
     End Sub
     Private Sub btnSuppGroup_Click(sender As Object, e As EventArgs) Handles btnSuppGroup.Click
-        Me.Enabled = False
         GrpFlag = "S"
-        CmpGroup.Show()
+        TxtSuppGroup.Text = ""
+        ViewSupplierDetail()
     End Sub
     Private Sub TxtCustGroup_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtCustGroup.KeyDown
         If e.KeyCode = Keys.Space Then

@@ -206,6 +206,11 @@ Partial Public Class MDISAcc
         My.Forms.FrmAdvncTax.Show()
     End Sub
 
+    Private Sub ANNUALINCOMESTATEMENTAISTISToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ANNUALINCOMESTATEMENTAISTISToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.FrmTISAIS.TAFlag = My.Forms.FrmTISAIS.TISDATA
+        My.Forms.FrmTISAIS.Show()
+    End Sub
 
     Private Sub EINVOICEToolStripMenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles EINVOICEToolStripMenuItem2.Click
         ToolStrip2.Visible = False

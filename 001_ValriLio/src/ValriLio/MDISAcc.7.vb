@@ -80,10 +80,30 @@ Partial Public Class MDISAcc
         GEnvelope.Show()
     End Sub
 
+    Private Sub SUPPLIERINVOICEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SUPPLIERINVOICEREGISTERToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GNINVREP.RepFlag = GNINVREP.CUSTOMERSUPPLY
+        GNINVREP.Show()
+    End Sub
+
+    Private Sub PAYMENTVOUCHERREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PAYMENTVOUCHERREPORTToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GNINVREP.RepFlag = GNINVREP.CUSTOMERPAYMENT
+        GNINVREP.Show()
+    End Sub
+
+    Private Sub PAYMENTDUEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PAYMENTDUEREGISTERToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GNINVREP.RepFlag = GNINVREP.CUSTOMERDUE
+        GNINVREP.Show()
+    End Sub
 
 
-
-
+    Private Sub AGENTCOMMISSIONREPORTToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTToolStripMenuItem1.Click
+        Me.ToolStrip2.Visible = False
+        GNINVREP.RepFlag = GNINVREP.AGENTCOMMISSION
+        GNINVREP.Show()
+    End Sub
 
     Private Sub tagencysupplierinvoice_Click(sender As Object, e As EventArgs) Handles tagencysupplierinvoice.Click
         Me.ToolStrip2.Visible = False
@@ -100,9 +120,35 @@ Partial Public Class MDISAcc
         GPAYCLR.Show()
     End Sub
 
+    Private Sub SUPPLIERINVOCIEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles tSUPPLIERINVOCIEREGISTERToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        ' The toolbar register handlers set IsButtFlag and the menu register handlers leave it
+        ' alone. Once any of these runs, GNINVREP keeps IsButtFlag True for every later report.
+        GNINVREP.IsButtFlag = True
+        GNINVREP.RepFlag = GNINVREP.CUSTOMERSUPPLY
+        GNINVREP.Show()
+    End Sub
 
+    Private Sub PAYMENTVOUCHERREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles tPAYMENTVOUCHERREGISTERToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GNINVREP.IsButtFlag = True
+        GNINVREP.RepFlag = GNINVREP.CUSTOMERPAYMENT
+        GNINVREP.Show()
+    End Sub
 
+    Private Sub PAYMENTDUEREGISTERToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tPAYMENTDUEREGISTERToolStripMenuItem1.Click
+        Me.ToolStrip2.Visible = False
+        GNINVREP.IsButtFlag = True
+        GNINVREP.RepFlag = GNINVREP.CUSTOMERDUE
+        GNINVREP.Show()
+    End Sub
 
+    Private Sub AGENTCOMMISSIONREPORTToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles tAGENTCOMMISSIONREPORTToolStripMenuItem2.Click
+        GNINVREP.IsButtFlag = True
+        Me.ToolStrip2.Visible = False
+        GNINVREP.RepFlag = GNINVREP.AGENTCOMMISSION
+        GNINVREP.Show()
+    End Sub
 
 
     Private Sub JOBOUTWARDENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBOUTWARDENTRYToolStripMenuItem.Click

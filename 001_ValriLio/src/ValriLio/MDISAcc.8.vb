@@ -77,6 +77,12 @@ Partial Public Class MDISAcc
         FrmNotes.Show()
     End Sub
 
+    Private Sub LRREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LRREGISTERToolStripMenuItem.Click
+        GNINVREP.IsButtFlag = True
+        ToolStrip2.Visible = False
+        GNINVREP.RepFlag = GNINVREP.LRREGISTER
+        GNINVREP.Show()
+    End Sub
 
     Private Sub TRANSPORTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TRANSPORTERToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -87,9 +93,34 @@ Partial Public Class MDISAcc
     End Sub
 
 
+    Private Sub INTERESTDUEREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles INTERESTDUEREPORTToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        GNINVREP.RepFlag = GNINVREP.INTERESTDUE
+        GNINVREP.Show()
+    End Sub
 
+    Private Sub AGENTCOMMISSIONREPORTIIToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTIIToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        GNINVREP.RepFlag = GNINVREP.AGENTINVOICECOMMISSION
+        GNINVREP.Show()
+    End Sub
 
+    ''' <summary>
+    ''' This entry differs from the handler above only in setting IsButtFlag.
+    ''' </summary>
+    Private Sub INTERESTDUEREPORTToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles INTERESTDUEREPORTToolStripMenuItem1.Click
+        ToolStrip2.Visible = False
+        GNINVREP.IsButtFlag = True
+        GNINVREP.RepFlag = GNINVREP.INTERESTDUE
+        GNINVREP.Show()
+    End Sub
 
+    Private Sub AGENTCOMMISSIONREPORTIIToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTIIToolStripMenuItem1.Click
+        ToolStrip2.Visible = False
+        GNINVREP.IsButtFlag = True
+        GNINVREP.RepFlag = GNINVREP.AGENTINVOICECOMMISSION
+        GNINVREP.Show()
+    End Sub
 
     Private Sub EWBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EWBToolStripMenuItem.Click
         ' The logistics and e-way entries clear ShButton, while the ordinary entry screens set it.

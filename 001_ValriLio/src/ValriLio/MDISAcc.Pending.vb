@@ -37,12 +37,6 @@ Partial Public Class MDISAcc
         My.Forms.RetSummary.Show()
     End Sub
 
-    Private Sub ANNUALINCOMESTATEMENTAISTISToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ANNUALINCOMESTATEMENTAISTISToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmTISAIS.TAFlag = My.Forms.FrmTISAIS.TISDATA
-        My.Forms.FrmTISAIS.Show()
-    End Sub
-
     ' From MDISAcc.4.vb
     Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
         ShButton = False
@@ -257,63 +251,9 @@ Partial Public Class MDISAcc
         GITCR.Show()
     End Sub
 
-    Private Sub SUPPLIERINVOICEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SUPPLIERINVOICEREGISTERToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERSUPPLY
-        GNINVREP.Show()
-    End Sub
-
-    Private Sub PAYMENTVOUCHERREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PAYMENTVOUCHERREPORTToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERPAYMENT
-        GNINVREP.Show()
-    End Sub
-
-    Private Sub PAYMENTDUEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PAYMENTDUEREGISTERToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERDUE
-        GNINVREP.Show()
-    End Sub
-
     Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
         GASetup.Show()
-    End Sub
-
-    Private Sub AGENTCOMMISSIONREPORTToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTToolStripMenuItem1.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.AGENTCOMMISSION
-        GNINVREP.Show()
-    End Sub
-
-    Private Sub SUPPLIERINVOCIEREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles tSUPPLIERINVOCIEREGISTERToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        ' The toolbar register handlers set IsButtFlag and the menu register handlers leave it
-        ' alone. Once any of these runs, GNINVREP keeps IsButtFlag True for every later report.
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERSUPPLY
-        GNINVREP.Show()
-    End Sub
-
-    Private Sub PAYMENTVOUCHERREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles tPAYMENTVOUCHERREGISTERToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERPAYMENT
-        GNINVREP.Show()
-    End Sub
-
-    Private Sub PAYMENTDUEREGISTERToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tPAYMENTDUEREGISTERToolStripMenuItem1.Click
-        Me.ToolStrip2.Visible = False
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.CUSTOMERDUE
-        GNINVREP.Show()
-    End Sub
-
-    Private Sub AGENTCOMMISSIONREPORTToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles tAGENTCOMMISSIONREPORTToolStripMenuItem2.Click
-        GNINVREP.IsButtFlag = True
-        Me.ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.AGENTCOMMISSION
-        GNINVREP.Show()
     End Sub
 
     Private Sub AGENCYSETUPToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tAGENCYSETUPToolStripMenuItem1.Click
@@ -360,45 +300,9 @@ Partial Public Class MDISAcc
     End Sub
 
     ' From MDISAcc.8.vb
-    Private Sub LRREGISTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LRREGISTERToolStripMenuItem.Click
-        GNINVREP.IsButtFlag = True
-        ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.LRREGISTER
-        GNINVREP.Show()
-    End Sub
-
     Private Sub MERGEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MERGEGOODSToolStripMenuItem.Click
         ToolStrip2.Visible = False
         GMergeGds.Show()
-    End Sub
-
-    Private Sub INTERESTDUEREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles INTERESTDUEREPORTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.INTERESTDUE
-        GNINVREP.Show()
-    End Sub
-
-    Private Sub AGENTCOMMISSIONREPORTIIToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTIIToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GNINVREP.RepFlag = GNINVREP.AGENTINVOICECOMMISSION
-        GNINVREP.Show()
-    End Sub
-
-    ''' <summary>
-    ''' This entry differs from the handler above only in setting IsButtFlag.
-    ''' </summary>
-    Private Sub INTERESTDUEREPORTToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles INTERESTDUEREPORTToolStripMenuItem1.Click
-        ToolStrip2.Visible = False
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.INTERESTDUE
-        GNINVREP.Show()
-    End Sub
-
-    Private Sub AGENTCOMMISSIONREPORTIIToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AGENTCOMMISSIONREPORTIIToolStripMenuItem1.Click
-        ToolStrip2.Visible = False
-        GNINVREP.IsButtFlag = True
-        GNINVREP.RepFlag = GNINVREP.AGENTINVOICECOMMISSION
-        GNINVREP.Show()
     End Sub
 
     Private Sub BALANCEVERIFIERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BALANCEVERIFIERToolStripMenuItem.Click

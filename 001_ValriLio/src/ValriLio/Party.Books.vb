@@ -518,5 +518,83 @@ Partial Public Class Party
         e.KeyChar = Char.ToUpper(e.KeyChar)
     End Sub
 
+    ''' <summary>
+    ''' Ticks (or unticks) every account listed.
+    ''' </summary>
+    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
+        For Each xRow As DataGridViewRow In DgLedger.Rows
+            If xRow.Visible Then xRow.Cells(DgMARK.Name).Value = ChkAll.Checked
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A consumer or an unregistered party has no GSTIN.
+    ''' </summary>
+    Private Sub CboGRegType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboGRegType.SelectedIndexChanged
+        Dim xNoGstin As Boolean = (CboGRegType.SelectedIndex = 2 Or CboGRegType.SelectedIndex = 3)
+        If xNoGstin Then TxtGSTIN.Text = ""
+        TxtGSTIN.Enabled = Not xNoGstin
+    End Sub
+
+    ''' <summary>
+    ''' The name in capitals at the start of each word only.
+    ''' </summary>
+    Private Sub btnCaps1stOnly_Click(sender As Object, e As EventArgs) Handles btnCaps1stOnly.Click
+        TxtAccNAME.Text = StrConv(TxtAccNAME.Text.Trim, VbStrConv.ProperCase)
+    End Sub
+
+    Private Sub BtnShow_Click(sender As Object, e As EventArgs) Handles BtnShow.Click
+        FillCopyGrid()
+    End Sub
+
+    ''' <summary>
+    ''' The debit and credit schedules of the ticked accounts set at once (PnlDBCr).
+    ''' </summary>
+    Private Sub BtnSetDbCr_Click(sender As Object, e As EventArgs) Handles BtnSetDbCr.Click
+        TxtSetDB.DbSourceFile = TxtDbSch.DbSourceFile : TxtSetDB.DbSourcePath = TxtDbSch.DbSourcePath : TxtSetDB.DbCondition = TxtDbSch.DbCondition
+        TxtSetCr.DbSourceFile = TxtCrSch.DbSourceFile : TxtSetCr.DbSourcePath = TxtCrSch.DbSourcePath : TxtSetCr.DbCondition = TxtCrSch.DbCondition
+        PnlDBCr.Visible = True : PnlDBCr.BringToFront() : TxtSetDB.Focus()
+    End Sub
+
+    Private Sub BtnDbCrBack_Click(sender As Object, e As EventArgs) Handles BtnDbCrBack.Click
+        PnlDBCr.Visible = False : DgLedger.Focus()
+    End Sub
+
+    Private Sub BtnSetDBCrOK_Click(sender As Object, e As EventArgs) Handles BtnSetDBCrOK.Click
+        Dim xDb As Integer = Val(TxtSetDB.HelpValues(TxtSetDB.HelpValues.Length - 1) & ""), xCr As Integer = Val(TxtSetCr.HelpValues(TxtSetCr.HelpValues.Length - 1) & "")
+        If xDb = 0 Or xCr = 0 Then MsgBox("PLEASE SELECT DEBIT AND CREDIT SCHEDULE !", MsgBoxStyle.Information) : TxtSetDB.Focus() : Exit Sub
+        For Each xRow As DataGridViewRow In DgLedger.Rows
+            If Not CBool(xRow.Cells(DgMARK.Name).Value) Then Continue For
+            DBQueryP(structParty.Con, "UPDATE PARTY SET DBSIDE = ?, CRSIDE = ? WHERE SRNO = ?", xDb, xCr, xRow.Cells(DgSRNO.Name).Value)
+            If OptionFlag <> COMMONMASTER Then DBQueryP(structY.Con, "UPDATE BALANCE SET DBID = ?, CRID = ? WHERE SRNO = ?", xDb, xCr, xRow.Cells(DgSRNO.Name).Value)
+            xRow.Cells(DgDBSIDE.Name).Value = xDb : xRow.Cells(DgCRSIDE.Name).Value = xCr
+        Next
+        BtnDbCrBack_Click(sender, e)
+    End Sub
+
+    Private Sub BtnLabel_Click(sender As Object, e As EventArgs) Handles BtnLabel.Click
+        ViewReport(PRN_ACCLABELS, Me, True, False, False)
+    End Sub
+
+    ''' <summary>
+    ''' Address labels of the ticked accounts (of all listed when none is ticked), from the
+    ''' ACCLABEL.HTML template (its LABELREC part once per account).
+    ''' </summary>
+    Public Function PrnLabelsList() As String
+        Dim xAny As Boolean = DgLedger.Rows.Cast(Of DataGridViewRow).Any(Function(r) CBool(r.Cells(DgMARK.Name).Value))
+        Dim xRows As New ArrayList, xArr As New ArrayList
+        For Each xRow As DataGridViewRow In DgLedger.Rows
+            If xAny And Not CBool(xRow.Cells(DgMARK.Name).Value) Then Continue For
+            Dim xCmd As New OleDbCommand("SELECT NAME,ADD1,ADD2,AREA,CITY,PIN FROM PARTY WHERE SRNO = ?", StructParty.Con)
+            xCmd.Parameters.AddWithValue("SRNO", xRow.Cells(DgSRNO.Name).Value)
+            Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+            If xDr.Read Then xRows.Add(New Object() {xDr("NAME") & "", xDr("ADD1") & "", xDr("ADD2") & "", xDr("AREA") & "", xDr("CITY") & "", xDr("PIN") & ""})
+            DisposeCmd(xCmd, xDr, Nothing)
+        Next
+        xArr.Add(New Object() {"?compname?", CompArr(CNAME)})
+        xArr.Add(New Object() {"LABELREC", New Object() {xRows, "?name?", "?add1?", "?add2?", "?area?", "?city?", "?pin?"}})
+        Return RBANKCASH.GetReportDetail(xArr, My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\ACCLABEL.HTML"), "", "", False, "")
+    End Function
+
 End Class
 End Namespace

@@ -80,7 +80,7 @@ Partial Module Tool
     ''' <summary>
     ''' One group of an agent- or party-wise report: the block between &lt;PSREC&gt; and
     ''' &lt;/PSREC&gt; of the template (xBlock from GetHtmTableInfo) with the group's name (?name?),
-    ''' its rows in the &lt;PSROW&gt; part (fields xFields(1..) of each row, ?c0?, ?c1? ... when the
+    ''' its rows in the &lt;PSREC1&gt; part (fields xFields(1..) of each row, ?c0?, ?c1? ... when the
     ''' caller names none) and its totals (?t0?, ?t1? ...). The rows, header pairs and totals are
     ''' emptied for the next group; "" when the group has no row.
     ''' </summary>
@@ -91,7 +91,7 @@ Partial Module Tool
         For I As Integer = 1 To xSpec.Length - 1
             xSpec(I) = IIf(IsNothing(xFields) OrElse I >= xFields.Length OrElse IsNothing(xFields(I)), "?c" & (I - 1) & "?", IIf(IsNothing(xFields), "", xFields(I)))
         Next
-        xHead.Add(New Object() {"PSROW", xSpec})
+        xHead.Add(New Object() {"PSREC1", xSpec})
         xHead.Add(New Object() {"?name?", xName})
         For I As Integer = xTot.Length - 1 To 0 Step -1
             xHead.Add(New Object() {"?t" & I & "?", Transform(xTot(I), "9999999999.99").Trim})
