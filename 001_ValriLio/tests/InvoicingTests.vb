@@ -39,6 +39,8 @@ Public Class InvoicingTests
         Tool.SetCompArr(1)
         Tool.SetParaSetup()
         GstTool.SetGSetup()
+        ' The agency setup, as Tool.ChangeYear loads it when the year opens.
+        ATool.SetASetup()
         Dialogs.Watch()
         Dialogs.Shown.Clear()
         SalesAc = Account("SALES", Transactions.T_SALES, "")
@@ -391,6 +393,10 @@ Public Class InvoicingTests
         Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT BTYPE FROM GNINVOICE WHERE SRNO = " & Id))
         Assert.Equal(1, Frm.DGrdLst.RowCount)
         Assert.Equal(1050.0, CDbl(Frm.DGrdLst.Item(Frm.DgAMOUNT.Name, 0).Value))
+        ' Printed from the agency invoice template: the customer and the invoice total.
+        Dim Page As String = Run2(Frm, "PrintInvoice", 0)
+        Assert.Contains("LOCAL BUYER", Page)
+        Assert.True(Page.Contains("1050.00"), Page)
         AnsweringYes(Sub() Frm.BtnRem.PerformClick())
         Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GNINVOICE"))
         Frm.Close()
@@ -425,6 +431,95 @@ Public Class InvoicingTests
         Frm.Close()
     End Sub
 
+    ''' <summary>
+    ''' The customer's payment voucher (GPAYCLR) clearing an agency invoice of 1050 in full: the
+    ''' clearance line is saved with nothing pending, the invoice no longer shows as pending, and
+    ''' removing the voucher takes its line away so the invoice is pending again.
+    ''' </summary>
+    <Fact>
+    Public Sub AgencyPayment_ClearsTheInvoiceAndRemovalReopensIt()
+        AgencyColumns()
+        Dim Inv As New GNewInvoice
+        Inv.Show()
+        Inv.BtnNew.PerformClick()
+        Inv.DtDATE.Text = "10/07/2024"
+        Inv.TxtBILL.Text = "A9"
+        Inv.SetParty(False, Outside)
+        Inv.SetParty(True, Local)
+        Inv.CboGoodsYN.SelectedIndex = 1
+        Inv.TxtDISCV.Text = "1000"
+        Inv.TxtGSTRate1.Text = "5"
+        Inv.Btnsave.PerformClick()
+        Inv.Close()
+        Dim InvId As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GNINVOICE WHERE INVNO = 'A9'"))
+        Assert.True(InvId > 0, String.Join(" | ", Dialogs.Shown))
+
+        Dim Frm As New GPAYCLR
+        Frm.Show()
+        Frm.BtnClrNew.PerformClick()
+        Frm.DtCDate.Text = "20/07/2024"
+        Frm.SetParties(Outside, Local)
+        Frm.TxtCRecAmt.Text = "1050"
+        Frm.ClearInvoice(InvId, -1)
+        Frm.BtnClrDetSave.PerformClick()
+        Dim VId As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT MAX(SRNO) FROM GINVPAID"))
+        Assert.True(VId > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("1050", Tool.GetValue(Tool.structY.Con, "SELECT CLRAMT FROM GINVPAIDDET WHERE IPSRNO = " & VId & " AND INVSRNO = " & InvId))
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT PENDAMT FROM GINVPAIDDET WHERE IPSRNO = " & VId))
+        Assert.True(1 = Frm.DGrdLst.RowCount, "list rows " & Frm.DGrdLst.RowCount)
+        Assert.True(0 = CInt(Run2(Frm, "FillInvoice", True)), "pending after")
+        AnsweringYes(Sub() Frm.BtnClrRem.PerformClick())
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GINVPAIDDET"))
+        Assert.Equal(0, Frm.DGrdLst.RowCount)
+        Frm.SetParties(Outside, Local)
+        Assert.True(1 = CInt(Run2(Frm, "FillInvoice", True)), "pending again")
+        Frm.Close()
+    End Sub
+
+    Private Shared Function Run2(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object) As Object
+        Return Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Function
+
+    ''' <summary>
+    ''' A sale order (GOrdForm) to the party of the company's state: 5 of the 18% goods at 100 is
+    ''' 500, CGST 45 + SGST 45, total 590.
+    ''' </summary>
+    <Fact>
+    Public Sub SaleOrder_GoodsLineIsTaxedAndTheOrderSaved()
+        ' TEMPORARY until the catalogue has them (asked 14:58): the order forms' columns.
+        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GORDFORM ADD COLUMN PARTYAREA TEXT(100)", False)
+        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GORDFORM ADD COLUMN PARTYCT TEXT(100)", False)
+        For Each C In "CGST SGST IGST TOTAL".Split(" "c)
+            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GORDGOODS ADD COLUMN " & C & " DOUBLE", False)
+        Next
+        Dim Frm As New GOrdForm
+        Frm.EntType = Frm.OPTSALEORDER
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtORDDATE.Text = "10/06/2024"
+        Frm.TxtOrdNo.Text = "SO-1"
+        Frm.DgPartyH.CurrentCell = Frm.DgPartyH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = Local).Cells(Frm.DgPName.Name)
+        Run(Frm, "DgPartyH_KeyDown", Frm.DgPartyH, New KeyEventArgs(Keys.Enter))
+        Frm.CboBTYPE.SelectedIndex = 1
+        ' With no goods line yet the goods entry stands open.
+        Frm.DgGoodsH.CurrentCell = Frm.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+        Run(Frm, "DgGoodsH_KeyDown", Frm.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Run(Frm, "TxtGoodsNm_Leave", Frm.TxtGoodsNm, EventArgs.Empty)
+        Frm.TxtQTY.Text = "5"
+        Frm.TxtRATE.Text = "100"
+        Run(Frm, "CalcTotGoodsAmt")
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GOrdForm WHERE ORDNO = 'SO-1'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(CDbl(Frm.OPTSALEORDER), Field("GOrdForm", "ENTFLAG", Id))
+        Assert.Equal(500.0, Field("GOrdForm", "AMOUNT", Id))
+        Assert.Equal(45.0, Field("GOrdForm", "CGST", Id))
+        Assert.Equal(45.0, Field("GOrdForm", "SGST", Id))
+        Assert.Equal(590.0, Field("GOrdForm", "TOTAL", Id))
+        Frm.Hide()
+    End Sub
+
     ''' <summary>TEMPORARY until the catalogue has them (requested 15:07): the agency invoice's columns.</summary>
     Private Shared Sub AgencyColumns()
         For Each C In "ADCHRRATE AMTAFTDISC COMMAMT COMMRT DISCAMT DISCRT GOODSYN GROSSAMT GSTRATE NBALES RNDOFF RNDTYPE TDISCAMT TRANSID".Split(" "c)
@@ -434,6 +529,12 @@ Public Class InvoicingTests
         Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN MARK BIT", False)
         For Each C In "CGSTRT SGSTRT IGSTRT DCGST DSGST DIGST GDISC GROSSQTY DEDRT GROSSWOTAX GTAXABLE RATE TAXES".Split(" "c)
             Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNGOODDET ADD COLUMN " & C & " DOUBLE", False)
+        Next
+        For Each C In "TRECAMT TCDAMT TRDAMT TRGAMT TBCAMT TCOMCHRG TCLRAMT AMOUNT TPENDAMT AGCOMMRT TAGCOMM".Split(" "c)
+            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GINVPAID ADD COLUMN " & C & " DOUBLE", False)
+        Next
+        For Each C In "REMARK CMODE BANKNM CHQNO RGLRNO RGTRNAME".Split(" "c)
+            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GINVPAID ADD COLUMN " & C & " TEXT(100)", False)
         Next
         For Each C In "GCODE IDATE INVNO TAXESTR UNITSTR".Split(" "c)
             Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNGOODDET ADD COLUMN " & C & " TEXT(100)", False)

@@ -348,8 +348,8 @@ Public Module Answers
 
     Public Sub Watch()
         If Clicker Is Nothing Then
-            Dim Closer As Timer = GetType(Dialogs).GetField("_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-            Closer.Stop()
+            Dim Closer = GetType(Dialogs).GetField("_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+            If Closer IsNot Nothing AndAlso Closer.GetValue(Nothing) IsNot Nothing Then CType(Closer.GetValue(Nothing), Timer).Stop()
             Clicker = New Timer With {.Interval = 100}
             Clicker.Start()
         End If

@@ -93,16 +93,24 @@ Public Class ReturnsTests
         Tool.UpdtDBNullField(Tool.structY.Con, "GGOODDET", " SRNO=" & Id)
     End Sub
 
+    ''' <summary>
+    ''' Clicks the MDISAcc menu item and returns the form it opened.
+    ''' </summary>
+    Private Shared Function OpenFromMenu(Of T As Form)(ByVal Item As ToolStripMenuItem) As T
+        Item.PerformClick()
+        Return Application.OpenForms.OfType(Of T).Last
+    End Function
+
     <Fact>
     Public Sub GSTR1Json_HoldsTheMonthsB2BInvoicesWithTheirTaxSplit()
-        Dim Frm As New GGEXPORT
-        Frm.OptionFlag = Frm.OPTGSTR1
-        Frm.Show()
+        Dim Frm As GGEXPORT = OpenFromMenu(Of GGEXPORT)(Global.My.MyProject.Forms.MDISAcc.EXPORTGSTR1ToolStripMenuItem)
         Frm.ChkAll.Checked = True
         Frm.btnGENJson.PerformClick()
         Dim JsonFile As String = Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_April.json")
         Assert.True(File.Exists(JsonFile), String.Join(" | ", Dialogs.Shown))
         Dim Ret As JObject = JObject.Parse(File.ReadAllText(JsonFile))
+        Global.My.MyProject.Forms.JSONCreate.BtnClose.PerformClick()
+        Frm.Close()
         Assert.Equal("042024", Ret("fp").ToString)
         Dim Invoices As JArray = Ret("b2b")(0)("inv")
         Assert.Equal(PARTYGSTIN, Ret("b2b")(0)("ctin").ToString)
@@ -118,39 +126,35 @@ Public Class ReturnsTests
         Assert.Equal(60.0, CDbl(Inter("iamt")))
         Assert.Equal("29", Invoices(1)("pos").ToString)
         Assert.Equal(GSTIN, Ret("gstin").ToString)
-        Global.My.MyProject.Forms.JSONCreate.Close()
-        Frm.Close()
     End Sub
 
     <Fact>
     Public Sub GSTR1Json_ForAQuarterIsFiledForItsLastMonth()
-        Dim Frm As New GGEXPORT
-        Frm.OptionFlag = Frm.OPTGSTR1
-        Frm.Show()
+        Dim Frm As GGEXPORT = OpenFromMenu(Of GGEXPORT)(Global.My.MyProject.Forms.MDISAcc.EXPORTGSTR1ToolStripMenuItem)
         Frm.RdQtr.Checked = True
         Frm.CboQrt.SelectedIndex = 0
         Frm.ChkAll.Checked = False
         Frm.Chkb2b.Checked = True
         Frm.btnGENJson.PerformClick()
         Dim Ret As JObject = JObject.Parse(File.ReadAllText(Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_" & Frm.CboQrt.Text & ".json")))
+        Global.My.MyProject.Forms.JSONCreate.BtnClose.PerformClick()
+        Frm.Close()
         Assert.Equal("062024", Ret("fp").ToString)
         Assert.Equal(New String() {"101", "102", "103"}, Ret("b2b")(0)("inv").Select(Function(I) I("inum").ToString).ToArray)
         Assert.Null(Ret("hsn"))
-        Global.My.MyProject.Forms.JSONCreate.Close()
-        Frm.Close()
     End Sub
 
     <Fact>
     Public Sub GSTR1Json_PutsOnlyLargeInterStateB2CInvoicesInB2CL()
-        Dim Frm As New GGEXPORT
-        Frm.OptionFlag = Frm.OPTGSTR1
-        Frm.Show()
+        Dim Frm As GGEXPORT = OpenFromMenu(Of GGEXPORT)(Global.My.MyProject.Forms.MDISAcc.EXPORTGSTR1ToolStripMenuItem)
         Frm.CboMonth.SelectedIndex = 3
         Frm.ChkAll.Checked = False
         Frm.Chkb2cl.Checked = True
         Frm.Chkb2cs.Checked = True
         Frm.btnGENJson.PerformClick()
         Dim Ret As JObject = JObject.Parse(File.ReadAllText(Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_July.json")))
+        Global.My.MyProject.Forms.JSONCreate.BtnClose.PerformClick()
+        Frm.Close()
         ' Above 2,50,000 to another state: listed invoice-wise with IGST.
         Assert.Equal("29", Ret("b2cl")(0)("pos").ToString)
         Assert.Equal("105", Ret("b2cl")(0)("inv")(0)("inum").ToString)
@@ -161,14 +165,11 @@ Public Class ReturnsTests
         Assert.Equal("INTRA", Small(0)("sply_ty").ToString)
         Assert.Equal(1500.0, CDbl(Small(0)("txval")))
         Assert.Equal(135.0, CDbl(Small(0)("camt")))
-        Global.My.MyProject.Forms.JSONCreate.Close()
-        Frm.Close()
     End Sub
 
     <Fact>
     Public Sub GSTR3B_TotalsTheMonthsSalesAndInputTax()
-        Dim Frm As New GST3B
-        Frm.Show()
+        Dim Frm As GST3B = OpenFromMenu(Of GST3B)(Global.My.MyProject.Forms.MDISAcc.GST3BToolStripMenuItem)
         Frm.CboMonth.SelectedIndex = 0
         Frm.BtnExcel.PerformClick()
         Dim Book = New Microsoft.Office.Interop.Excel.Application().Workbooks
@@ -183,8 +184,7 @@ Public Class ReturnsTests
 
     <Fact>
     Public Sub GSTTaxRegister_ForAQuarterListsOnlyItsInvoices()
-        Dim Frm As New GTAXREG
-        Frm.Show()
+        Dim Frm As GTAXREG = OpenFromMenu(Of GTAXREG)(Global.My.MyProject.Forms.MDISAcc.GSTTAXREGISTERToolStripMenuItem)
         Frm.rdSALE.Checked = True
         Frm.RdQtr.Checked = True
         Frm.CboQrt.SelectedIndex = 0

@@ -4,9 +4,9 @@
 ' connection string is an SQLite database. The Jet SQL that the program writes and SQLite reads
 ' otherwise (#date# literals, ISNULL(x), VAL, UCASE, MID, &, ?, TOP n, DELETE *, UPDATE ... INNER
 ' JOIN ... SET, ALTER COLUMN) is rewritten here, and columns report the .NET types that Jet gives
-' (NUMBER is Double, TEXT is String, YESNO is Boolean, DATETIME is DateTime). Text columns compare
-' without regard to case, as in Jet. The database password is not applied: SQLite here has no
-' encryption.
+' (NUMBER is Double, TEXT is String, YESNO is Boolean, DATETIME is DateTime) under the names the
+' query writes them with. Text columns compare without regard to case, as in Jet. The database
+' password is not applied: SQLite here has no encryption.
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection

@@ -62,14 +62,12 @@ Partial Public Class GPAYCLR
     Dim VPaidTabID As Integer
     Dim IPFlag As Integer
     ''' <summary>
-    ''' A ReadOnly field can be assigned only in its declaration or in a constructor of this class.
-    ''' No initializer is given here, so these three hold Nothing unless a constructor sets them.
-    ''' Because they are typed Object, whatever is stored in them is compared with no compile-time
-    ''' type check.
+    ''' The commission's clearance status (GINVPAID.STATUS): not cleared, partly, fully. They had no
+    ''' values, so every status compared equal; they take the numbers GPurcSale's statuses have.
     ''' </summary>
-    Public ReadOnly NOCLR As Object
-    Public ReadOnly PARTCLR As Object
-    Public ReadOnly FULLYCLR As Object
+    Public ReadOnly NOCLR As Integer = 1
+    Public ReadOnly PARTCLR As Integer = 2
+    Public ReadOnly FULLYCLR As Integer = 3
     ''' <summary>
     ''' SUgroupId and CUgroupId start at 0 like the other integer fields, so 0 is what code sees
     ''' before a party's group has been assigned.

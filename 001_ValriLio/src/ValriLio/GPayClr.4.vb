@@ -400,13 +400,18 @@ Partial Public Class GPAYCLR
             pCmd = New OleDbCommand("SELECT * FROM GNINVOICE WHERE SUPID=" & SupId & " AND CUSTID=" & CustID, structY.Con)
             Dim pDr As OleDbDataReader = pCmd.ExecuteReader()
 
+            Dim Ids As New List(Of Integer)
             While pDr.Read                                 'UPDATE DGVLIST
-                ' Every invoice for this supplier and customer is recalculated.
-                DataRectify.Rct_AgencyPayClrRecord(pDr.Item("SRNO"))
+                Ids.Add(pDr.Item("SRNO"))
             End While
 
             pDr.Close()
             pCmd.Dispose()
+            ' Every invoice for this supplier and customer is recalculated (after the reader is
+            ' closed, as the recalculation writes to the same database).
+            For Each Id In Ids
+                RectifyInvoiceClearance(Id)
+            Next
 
         Catch ex As Exception
             MsgBox(Err.Description)

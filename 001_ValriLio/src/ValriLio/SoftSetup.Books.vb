@@ -125,5 +125,59 @@ Partial Public Class SoftSetup
         PnlInvc.Visible = False
     End Sub
 
+    ''' <summary>
+    ''' The programs the reports open (Excel, Word, PDF reader, browser), kept as Tool.SetExcelPath,
+    ''' SetWordPath, SetPDFPath and SetHTMLPath keep them: a file beside the program.
+    ''' </summary>
+    Private Sub btnPathSetup_Click(sender As Object, e As EventArgs) Handles btnPathSetup.Click
+        txtXLSPath.Text = ExcelPath & "" : txtWPath.Text = WordPath & "" : txtPdfPath.Text = PDFPath & "" : txtIEPath.Text = HtmPath & ""
+        pnlPath.Visible = Not pnlPath.Visible : pnlPath.BringToFront()
+    End Sub
+
+    Private Sub BtnXBrw_Click(sender As Object, e As EventArgs) Handles BtnXBrw.Click, btnWBrw.Click, btnPBrw.Click, btnIeBrw.Click
+        Dim xBox As Object = IIf(sender Is BtnXBrw, txtXLSPath, IIf(sender Is btnWBrw, txtWPath, IIf(sender Is btnPBrw, txtPdfPath, txtIEPath)))
+        Dim xFile As String = IIf(sender Is BtnXBrw, "XPATH.TXT", IIf(sender Is btnWBrw, "WPATH.TXT", IIf(sender Is btnPBrw, "PDFPATH.TXT", "HTMLPATH.TXT")))
+        OpenFilePath.FileName = xBox.Text
+        If OpenFilePath.ShowDialog = DialogResult.Cancel Then Exit Sub
+        xBox.Text = OpenFilePath.FileName
+        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\" & xFile, OpenFilePath.FileName, False)
+        If sender Is BtnXBrw Then ExcelPath = OpenFilePath.FileName Else If sender Is btnWBrw Then WordPath = OpenFilePath.FileName Else If sender Is btnPBrw Then PDFPath = OpenFilePath.FileName Else HtmPath = OpenFilePath.FileName
+    End Sub
+
+    ''' <summary>
+    ''' The image printed on the invoices: a picture file chosen here (TxtIPath).
+    ''' </summary>
+    Private Sub BtnIBrw_Click(sender As Object, e As EventArgs) Handles BtnIBrw.Click
+        OpenFilePath.FileName = TxtIPath.Text
+        If OpenFilePath.ShowDialog <> DialogResult.Cancel Then TxtIPath.Text = OpenFilePath.FileName
+    End Sub
+
+    Private Sub CboInvImg_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboInvImg.SelectedIndexChanged
+        TxtIPath.Enabled = (CboInvImg.SelectedIndex = CboInvImg.Items.Count - 1) : BtnIBrw.Enabled = TxtIPath.Enabled
+    End Sub
+
+    ''' <summary>
+    ''' The annual final statements (PnlDefAcc): trading account, profit and loss account, balance
+    ''' sheet, or trading and profit and loss clubbed (PrnClubFlag), through RTRPLBS.
+    ''' </summary>
+    Private Sub BtnTrad_Click(sender As Object, e As EventArgs) Handles BtnTrad.Click, BtnPnl.Click, BtnBS.Click, BtnClub.Click
+        PrnClubFlag = (sender Is BtnClub)
+        RTRPLBS.Flag = IIf(sender Is BtnPnl, RTRPLBS.PROLOSS, IIf(sender Is BtnBS, RTRPLBS.BLSHEET, RTRPLBS.TRADING))
+        RTRPLBS.Show() : RTRPLBS.BringToFront()
+    End Sub
+
+    Private Sub BtnDefAcBack_Click(sender As Object, e As EventArgs) Handles BtnDefAcBack.Click
+        PnlDefAcc.Visible = False
+        If AnnualFlag Then
+            AnnualFlag = False : PnlMain.Visible = True : Me.Close()
+        Else
+            PnlMain.Visible = True : PnlMain.BringToFront()
+        End If
+    End Sub
+
+    Private Sub BtnJV_Click(sender As Object, e As EventArgs) Handles BtnJV.Click
+        JVBook.Show() : JVBook.BringToFront()
+    End Sub
+
 End Class
 End Namespace
