@@ -313,4 +313,53 @@ Public Class BooksTests
         Assert.Equal(7, CInt(Val(Tool.SetupArr(Tool.SJVNO) & "")))
         Frm.Hide()
     End Sub
+
+    <Fact>
+    Public Sub RSTKREG_GoodsStockDetailListsThePostedGoodsAndTheirBalance()
+        Dim Sub1 As New SubGoods With {.Flag = 1}
+        Sub1.Show()
+        Sub1.BtnNew.PerformClick()
+        Sub1.TxtGNAME.Text = "CEMENT BAG"
+        Sub1.TxtOPBAL.Text = "0" : Sub1.TxtOPRATE.Text = "5" : Sub1.TxtPURRATE.Text = "6" : Sub1.TxtCURSALE.Text = "8"
+        Sub1.Btnsave.PerformClick()
+        Sub1.Hide()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM SUBGOODS WHERE GNAME = 'CEMENT BAG'"))
+        ' A purchase of 12 at 5 and a sale of 5 at 8, as the bills post their goods lines.
+        For Each Row In {New Object() {1, Transactions.BILL_IN, Transactions.G_IN, "20240510", "P-1", 12, 5}, New Object() {2, Transactions.BILL_OUT, Transactions.G_OUT, "20240620", "S-1", 5, 8}}
+            Tool.DBQuery(Tool.structY.Con, "INSERT INTO GOODDET (SRNO,FLAG,TYPE,SLINK,[DATE],GOODS,GNAME,GCODE,PARTY,PARTYNM,REFNO,GREFNO,[COUNT],QTY,RATE,SALEQTY) VALUES (" &
+                Row(0) & "," & Row(1) & "," & Row(2) & ",1,'" & Row(3) & "'," & Id & ",'CEMENT BAG','',1,'RAM TRADERS','" & Row(4) & "','',0," & Row(5) & "," & Row(6) & ",0)", False)
+        Next
+        Tool.SetParaSetup()
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT"
+        Global.My.MyProject.Forms.PrintOpt.RdSpec.Checked = True
+        Dim Frm As New RSTKREG
+        Frm.Show()
+        Frm.TxtGoodsNm.SetHelpValue(Id)
+        Frm.RdGoodStockDet.Checked = True
+        plbs.filestr = ""
+        Frm.R_StkReg()
+        Assert.Contains("PURCHASE &amp; SALES OF GOODS/ITEMS", plbs.filestr)
+        Assert.Matches("Purc\s+10/05\s+RAM TRADERS\s+P-1", plbs.filestr)
+        Assert.Matches("Balance Qty : 7\.000\s+12\.000\s+5\.000\s+60\.00\s+40\.00", plbs.filestr)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DataRectify_LedgerRectifierRepostsTheBankBook()
+        Dim Bank As Integer = Account("STATE BANK", Transactions.T_BANK, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        ' A cheque of 700 paid to RENT, as BBook keeps it (amount signed), not yet in the ledger.
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BBOOK (SRNO,BANK,FLG,[DATE],ADATE,PARTY,PARTYNM,AMOUNT,PAMOUNT,CHQNO,REMARK,CMONTH) VALUES (1," & Bank & "," & Transactions.BCHEQUE_CPAID & ",'20240612','20240612'," & Rent & ",'RENT',-700,700,'123456','',6)", False)
+        Dim Frm As New DataRectify
+        Frm.Show()
+        Frm.rdLedger.Checked = True
+        For Each Chk In {Frm.ChkLCash, Frm.ChkLJour, Frm.ChkLPurc, Frm.ChkLSale, Frm.ChkLCNote, Frm.ChkLDNote, Frm.ChkLInvClrnce, Frm.ChkLTDS, Frm.ChkLExpend, Frm.ChkLAdvance}
+            Chk.Checked = False
+        Next
+        Frm.BtnRectify.PerformClick()
+        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("Data Rectification completed"))
+        Assert.Equal("700", Tool.GetValue(Tool.structY.Con, "SELECT SUM(AMOUNT) FROM LEDGER WHERE DBACC = " & Rent & " AND CRACC = " & Bank & " AND ENTTYPE = " & Transactions.L_BANK))
+        Assert.Equal(700.0, Bal("DBBAL", Rent))
+        Assert.Equal(700.0, Bal("CRBAL", Bank))
+    End Sub
 End Class

@@ -359,6 +359,7 @@ Public Class InvoicingTests
         Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GGOODDET WHERE FLAG = " & Transactions.CHALL_OUT & " AND SLINK = " & Id))
         Assert.Equal(3.0, Field("GSUBGOODS", "CHOUT", Goods))
         Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Assert.DoesNotContain(Dialogs.Shown, Function(D) D.Contains("Empty SQL"))
         Frm.Hide()
     End Sub
 
@@ -375,6 +376,8 @@ Public Class InvoicingTests
         Frm.BtnNew.PerformClick()
         Frm.DtDATE.Text = "10/07/2024"
         Frm.TxtBILL.Text = "A1"
+        Frm.TxtSupNo.Text = "S-77"
+        Frm.DtSupDate.Text = "08/07/2024"
         Frm.SetParty(False, Outside)
         Frm.SetParty(True, Local)
         Assert.Equal(1, Frm.CboBTYPE.SelectedIndex)
@@ -397,6 +400,15 @@ Public Class InvoicingTests
         Dim Page As String = Run2(Frm, "PrintInvoice", 0)
         Assert.Contains("LOCAL BUYER", Page)
         Assert.True(Page.Contains("1050.00"), Page)
+        ' The agency sales register (GNINVREP) for the year lists it under its customer.
+        Dim Rep As New GNINVREP
+        Rep.RepFlag = Rep.CUSTOMERSUPPLY
+        Rep.Show()
+        Rep.RdAnnaul.Checked = True
+        Rep.OptCustNm.Checked = True
+        Rep.PrintAgencyReport()
+        Assert.True(plbs.filestr.Contains("LOCAL BUYER") And plbs.filestr.Contains(">A1<"), plbs.filestr & String.Join(" | ", Dialogs.Shown))
+        Rep.Close()
         AnsweringYes(Sub() Frm.BtnRem.PerformClick())
         Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GNINVOICE"))
         Frm.Close()
@@ -466,10 +478,12 @@ Public Class InvoicingTests
         Assert.True(VId > 0, String.Join(" | ", Dialogs.Shown))
         Assert.Equal("1050", Tool.GetValue(Tool.structY.Con, "SELECT CLRAMT FROM GINVPAIDDET WHERE IPSRNO = " & VId & " AND INVSRNO = " & InvId))
         Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT PENDAMT FROM GINVPAIDDET WHERE IPSRNO = " & VId))
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT PENDAMT FROM GNINVOICE WHERE SRNO = " & InvId))
         Assert.True(1 = Frm.DGrdLst.RowCount, "list rows " & Frm.DGrdLst.RowCount)
         Assert.True(0 = CInt(Run2(Frm, "FillInvoice", True)), "pending after")
         AnsweringYes(Sub() Frm.BtnClrRem.PerformClick())
         Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GINVPAIDDET"))
+        Assert.Equal("1050", Tool.GetValue(Tool.structY.Con, "SELECT PENDAMT FROM GNINVOICE WHERE SRNO = " & InvId))
         Assert.Equal(0, Frm.DGrdLst.RowCount)
         Frm.SetParties(Outside, Local)
         Assert.True(1 = CInt(Run2(Frm, "FillInvoice", True)), "pending again")
@@ -520,12 +534,73 @@ Public Class InvoicingTests
         Frm.Hide()
     End Sub
 
+    ''' <summary>
+    ''' An opening sale order (GOpOrder): 10 of the goods at 50 for the local party is 500; it is
+    ''' saved with its party, quantity and total, listed, and removed.
+    ''' </summary>
+    <Fact>
+    Public Sub OpeningOrder_SavesPartyQuantityAndTotal()
+        ' TEMPORARY until the catalogue has them (asked 14:58): the opening orders' columns.
+        For Each C In "PARTY QTY RATE TOTAL".Split(" "c)
+            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GOPORDER ADD COLUMN " & C & " DOUBLE", False)
+        Next
+        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GOPORDER ADD COLUMN PGSTNO TEXT(20)", False)
+        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GOPORDER ADD COLUMN ROPT TEXT(5)", False)
+        Dim Frm As New GOpOrder
+        Frm.EntType = Frm.OPTOPSALEORDER
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtORDDATE.Text = "01/04/2024"
+        Frm.TxtOrdNo.Text = "OP-1"
+        Run(Frm, "FillPartyHelp")
+        Frm.DgPartyH.CurrentCell = Frm.DgPartyH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = Local).Cells(Frm.DgPName.Name)
+        Run(Frm, "DgPartyH_KeyDown", Frm.DgPartyH, New KeyEventArgs(Keys.Enter))
+        Run(Frm, "FillGoodsHelp")
+        Frm.DgGoodsH.CurrentCell = Frm.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+        Run(Frm, "DgGoodsH_KeyDown", Frm.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Frm.TxtQTY.Text = "10"
+        Frm.TxtRATE.Text = "50"
+        Frm.CalcTotGoodsAmt()
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GOPORDER WHERE ORDNO = 'OP-1'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(CDbl(Local), Field("GOPORDER", "PARTY", Id))
+        Assert.Equal(10.0, Field("GOPORDER", "QTY", Id))
+        Assert.Equal(500.0, Field("GOPORDER", "TOTAL", Id))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        AnsweringYes(Sub() Frm.BtnRem.PerformClick())
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GOPORDER"))
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' The invoice charges master of the GST setup: a new charge at 18% is saved with its own
+    ''' expense account, and its rate can be changed.
+    ''' </summary>
+    <Fact>
+    Public Sub ChargesMaster_AddsAChargeWithItsAccount()
+        Dim M As New GSTSetup.ChargesMaster
+        M.Show()
+        M.Grid.Rows.Add("", "LOADING CHARGES", "18", "Y", "")
+        M.BtnSave_Click(M.BtnSave, EventArgs.Empty)
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM GADDLS WHERE PARTICULAR = 'LOADING CHARGES'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("18", Tool.GetValue(Tool.structC.Con, "SELECT GSTRT FROM GADDLS WHERE SRNO = " & Id))
+        Assert.True(Val(Tool.GetValue(Tool.structC.Con, "SELECT PARTY FROM GADDLS WHERE SRNO = " & Id)) > 0)
+        Dim M2 As New GSTSetup.ChargesMaster
+        M2.Show()
+        M2.Grid.Rows.Cast(Of DataGridViewRow).First(Function(R) "" & R.Cells("PARTICULAR").Value = "LOADING CHARGES").Cells("GSTRT").Value = "12"
+        M2.BtnSave_Click(M2.BtnSave, EventArgs.Empty)
+        Assert.Equal("12", Tool.GetValue(Tool.structC.Con, "SELECT GSTRT FROM GADDLS WHERE SRNO = " & Id))
+    End Sub
+
     ''' <summary>TEMPORARY until the catalogue has them (requested 15:07): the agency invoice's columns.</summary>
     Private Shared Sub AgencyColumns()
-        For Each C In "ADCHRRATE AMTAFTDISC COMMAMT COMMRT DISCAMT DISCRT GOODSYN GROSSAMT GSTRATE NBALES RNDOFF RNDTYPE TDISCAMT TRANSID".Split(" "c)
+        For Each C In "ADCHRRATE AMTAFTDISC COMMAMT COMMRT DISCAMT DISCRT GOODSYN GROSSAMT GSTRATE NBALES RNDOFF RNDTYPE TDISCAMT TRANSID CCGST CSGST CIGST DCGST DSGST DIGST CLRAMT PENDAMT".Split(" "c)
             Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN " & C & " DOUBLE", False)
         Next
         Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN COMTYPE TEXT(50)", False)
+        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN SSTATE TEXT(50)", False)
         Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN MARK BIT", False)
         For Each C In "CGSTRT SGSTRT IGSTRT DCGST DSGST DIGST GDISC GROSSQTY DEDRT GROSSWOTAX GTAXABLE RATE TAXES".Split(" "c)
             Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNGOODDET ADD COLUMN " & C & " DOUBLE", False)

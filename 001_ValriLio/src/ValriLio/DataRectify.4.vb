@@ -3,7 +3,7 @@ Namespace ValriLio
 Partial Public Class DataRectify
     Inherits Form
 
-    Public Function Rct_PsUpDt(ByRef LVal As Integer, Flag As Integer)
+    Public Function Rct_PsUpDt(ByRef LVal As Integer, Optional Flag As Integer = 0)
         Dim PData(9) As Object
         ' Rows are read in SRNO order, so postings follow entry order.
         structY.Cmd = New OleDbCommand("SELECT * FROM [" & IIf(Flag <> 0, "PURCH", "SALE") & "] ORDER BY SRNO", structY.Con)
@@ -36,7 +36,7 @@ Partial Public Class DataRectify
         DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Return True
     End Function
-    Public Function Rct_PsRetUpDt(ByRef LVal As Integer, Flag As Integer)
+    Public Function Rct_PsRetUpDt(ByRef LVal As Integer, Optional Flag As Integer = 0)
         Dim PData(9) As Object
         structY.Cmd = New OleDbCommand("SELECT * FROM [" & IIf(Flag <> 0, "PRET", "SRET") & "] ORDER BY SRNO", structY.Con)
         structY.Dr = structY.Cmd.ExecuteReader

@@ -8,7 +8,7 @@ Partial Public Class DataRectify
     ''' GSALE), skipping cancelled invoices (CNCLFLG 'Y'). An outer error shows a message box, and
     ''' the function returns True either way.
     ''' </summary>
-    Private Function Rct_GPsUpDt(ByRef LVal As Integer, ByVal Flag As Boolean) As Object
+    Private Function Rct_GPsUpDt(ByRef LVal As Integer, Optional ByVal Flag As Boolean = False) As Object
         Try
             ' LARRY holds the fields of one ledger row, indexed by the L* constants. It is reused
             ' for every posting of an invoice and is never cleared, so any field not reassigned

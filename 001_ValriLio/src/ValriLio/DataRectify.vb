@@ -55,7 +55,7 @@ Partial Public Class DataRectify
         btn_exit_Click(sender, e)
     End Sub
 
-    Private Sub DataRectify_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub DataRectify_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         MDISAcc.ToolStrip2.Visible = True
         ' When Tool.ShButton is False, the Tools menu is reopened with the rectifier item
         ' selected.
@@ -65,7 +65,7 @@ Partial Public Class DataRectify
         End If
     End Sub
 
-    Private Sub DataRectify_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub DataRectify_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F10 Then
             BtnRectify_Click(sender, e)
         ElseIf e.KeyCode = Keys.Escape Or e.Alt And e.KeyCode = Keys.F4 Then
@@ -74,7 +74,7 @@ Partial Public Class DataRectify
         End If
     End Sub
 
-    Private Sub DataRectify_Load(sender As Object, e As EventArgs)
+    Private Sub DataRectify_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' The form is placed while hidden, then shown with focus on the first option.
         Me.Hide()
         Tool.SetFrmLocation(Me)

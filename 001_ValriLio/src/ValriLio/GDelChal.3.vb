@@ -13,6 +13,9 @@ Partial Public Class GDelChal
             Dim Delrow As Integer = 0
             Dim Bool As Boolean = False
             Dim MonNo As Integer = 0
+            ' The filter boxes' TextChanged runs while the window is being built, before Load has
+            ' set the list's query: there is no list to fill yet.
+            If RetQueryStr = "" And cmdstr.Trim = "" Then Exit Sub
             If RetQueryStr = "" Then
                 cmd1 = New OleDbCommand(cmdstr, structY.Con)
             Else

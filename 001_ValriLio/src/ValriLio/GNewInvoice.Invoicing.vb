@@ -133,6 +133,13 @@ Partial Public Class GNewInvoice
                 New KeyValuePair(Of String, Object)("TDISCAMT", IIf(Summary, 0, TxtDiscAmtI.Value)),
                 New KeyValuePair(Of String, Object)("AMTAFTINVDISC", Taxable),
                 New KeyValuePair(Of String, Object)("GSTRATE", TxtGSTRate1.Value),
+                New KeyValuePair(Of String, Object)("SSTATE", LblSupState.Text.Trim),
+                New KeyValuePair(Of String, Object)("DCGST", IIf(Summary, 0, TxtdCGST.Value)),
+                New KeyValuePair(Of String, Object)("DSGST", IIf(Summary, 0, TxtdSGST.Value)),
+                New KeyValuePair(Of String, Object)("DIGST", IIf(Summary, 0, TxtdIGST.Value)),
+                New KeyValuePair(Of String, Object)("CCGST", IIf(Summary, 0, TxtcCGST.Value)),
+                New KeyValuePair(Of String, Object)("CSGST", IIf(Summary, 0, TxtcSGST.Value)),
+                New KeyValuePair(Of String, Object)("CIGST", IIf(Summary, 0, TxtcIGST.Value)),
                 New KeyValuePair(Of String, Object)("TCGST", IIf(Summary, 0, TxtTCGST.Value)),
                 New KeyValuePair(Of String, Object)("TSGST", IIf(Summary, 0, TxtTSGST.Value)),
                 New KeyValuePair(Of String, Object)("TIGST", IIf(Summary, 0, TxtTIGST.Value)),
@@ -147,6 +154,11 @@ Partial Public Class GNewInvoice
             Vals.Add(PSTabID)
             If Not DBQueryP(structY.Con, Sql, Vals.ToArray) Then Exit Sub
             UpdtDBNullField(structY.Con, "GNINVOICE", " SRNO=" & PSTabID)
+            ' What payment vouchers have cleared on it, and what is left (the reports read both).
+            Dim Where As String = " FROM GINVPAIDDET WHERE INVSRNO = " & PSTabID
+            Dim Clr As Double = Val(GetValue(structY.Con, "SELECT SUM(CLRAMT)" & Where, True))
+            Dim Ded As Double = Val(GetValue(structY.Con, "SELECT SUM(CDAMT + RGAMT + RDAMT + BCAMT + COMCHRG)" & Where, True))
+            DBQueryP(structY.Con, "UPDATE GNINVOICE SET CLRAMT = ?, PENDAMT = ? WHERE SRNO = ?", Clr, Math.Round(Vals(Cols.FindIndex(Function(C) C.Key = "AMOUNT")) - Clr - Ded, 2), PSTabID)
             SaveGoodsDetail()
             LastInvDate = DtDATE.Text
             UpdtDgRow()

@@ -298,7 +298,7 @@ Partial Public Class GPAYCLR
     End Sub
 
     ''' <summary>{cleared, deducted} on the invoice InvId by the vouchers other than ExceptVoucher.</summary>
-    Private Function ClearedOn(InvId As Integer, ExceptVoucher As Integer) As Double()
+    Private Shared Function ClearedOn(InvId As Integer, ExceptVoucher As Integer) As Double()
         Dim Where As String = " FROM GINVPAIDDET WHERE INVSRNO = " & InvId & " AND IPSRNO <> " & ExceptVoucher
         Return {Val(GetValue(structY.Con, "SELECT SUM(CLRAMT)" & Where, True)),
                 Val(GetValue(structY.Con, "SELECT SUM(CDAMT + RGAMT + RDAMT + BCAMT + COMCHRG)" & Where, True))}
@@ -379,6 +379,14 @@ Partial Public Class GPAYCLR
     ''' from every voucher's lines (the lines of this invoice are brought in step).
     ''' </summary>
     Private Sub RectifyInvoiceClearance(InvId As Integer)
+        RectifyAgencyInvoice(InvId)
+    End Sub
+
+    ''' <summary>
+    ''' The same for any caller (the data rectifier's agency step can use it): the invoice InvId's
+    ''' clearance lines and its CLRAMT / PENDAMT worked out again from every voucher.
+    ''' </summary>
+    Public Shared Sub RectifyAgencyInvoice(InvId As Integer)
         Dim Amount As Double = Val(GetValue(structY.Con, "SELECT AMOUNT FROM GNINVOICE WHERE SRNO = " & InvId, True))
         Dim Done As Double() = ClearedOn(InvId, -1)
         ' Each line's pending amount is the invoice's value less everything cleared or deducted
@@ -396,6 +404,8 @@ Partial Public Class GPAYCLR
             Run -= Val(GetValue(structY.Con, "SELECT CLRAMT + CDAMT + RGAMT + RDAMT + BCAMT + COMCHRG FROM GINVPAIDDET WHERE SRNO = " & L, True))
             DBQuery(structY.Con, "UPDATE GINVPAIDDET SET PENDAMT = " & Math.Round(Run, 2) & " WHERE SRNO = " & L, False, True, "")
         Next
+        ' The invoice keeps its cleared and pending amounts too (the agency reports read them).
+        DBQuery(structY.Con, "UPDATE GNINVOICE SET CLRAMT = " & Done(0) & ", PENDAMT = " & Math.Round(Amount - Done(0) - Done(1), 2) & " WHERE SRNO = " & InvId, False, True, "")
     End Sub
 
     ''' <summary>Sets the voucher's supplier and customer as their lists' Enter does.</summary>

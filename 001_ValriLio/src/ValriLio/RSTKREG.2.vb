@@ -2,7 +2,7 @@ Namespace ValriLio
 Partial Public Class RSTKREG
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly PURCHAMOUNT, SALEAMOUNT
+    Private ReadOnly PURCHAMOUNT As Integer = 1, SALEAMOUNT As Integer = 2
 
     Private Dr As OleDb.OleDbDataReader
 

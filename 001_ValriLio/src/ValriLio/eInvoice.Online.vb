@@ -37,26 +37,37 @@ Partial Public Class eInvoice
         OptFlag = xOptFlag
         LblTitle.Text = "E-INVOICE : " & IIf(OptFlag = E_CREDITNOTE, "CREDIT NOTE", IIf(OptFlag = E_DEBITNOTE, "DEBIT NOTE", "TAX INVOICE"))
         Dim CondStr As String = " WHERE ENTFLAG=" & IIf(OptFlag = E_TAXINVOICE, 1, 2)
+        Dim xParams As New List(Of Object)
         If CboMonth.SelectedIndex > 0 And CboMonth.SelectedIndex < 13 Then
             CondStr &= " AND CMONTH=" & CboMonth.SelectedIndex + IIf(CboMonth.SelectedIndex > 9, -9, 3)
         ElseIf CboMonth.SelectedIndex >= 13 And CboMonth.SelectedIndex <= 16 Then
             Dim xM As Integer = (CboMonth.SelectedIndex - 13) * 3 + 4 : If xM > 12 Then xM -= 12
             CondStr &= " AND CMONTH IN (" & xM & "," & xM + 1 & "," & xM + 2 & ")"
         ElseIf CboMonth.Text = "Date Range" Then
-            CondStr &= " AND [DATE]>='" & DtFrom.SetDateInSaveFormat & "' AND [DATE]<='" & DtTo.SetDateInSaveFormat & "'"
+            CondStr &= " AND [DATE]>=? AND [DATE]<=?" : xParams.Add(DtFrom.SetDateInSaveFormat) : xParams.Add(DtTo.SetDateInSaveFormat)
         ElseIf CboMonth.Text = "Today" Then
-            CondStr &= " AND [DATE]='" & Format(Now.Date, "yyyyMMdd") & "'"
+            CondStr &= " AND [DATE]=?" : xParams.Add(Format(Now.Date, "yyyyMMdd"))
         End If
         If CboFBType.SelectedIndex > 0 Then CondStr &= " AND BTYPE=" & CboFBType.SelectedIndex
         If CboFInvType.SelectedIndex > 0 Then CondStr &= " AND INVCTYPE=" & CboFInvType.SelectedIndex
-        If CboFExFormat.SelectedIndex > 0 Then CondStr &= " AND EXFORMAT='" & CboFExFormat.Text & "'"
-        If CboFPState.SelectedIndex > 0 Then CondStr &= " AND PSTATE='" & CboFPState.Text.Replace("'", "''") & "'"
+        If CboFExFormat.SelectedIndex > 0 Then CondStr &= " AND EXFORMAT=?" : xParams.Add(CboFExFormat.Text)
+        If CboFPState.SelectedIndex > 0 Then CondStr &= " AND PSTATE=?" : xParams.Add(CboFPState.Text)
         If cboFSelected.SelectedIndex > 0 Then CondStr &= " AND EMARK=" & IIf(cboFSelected.SelectedIndex = 1, "TRUE", "FALSE")
         If cboFUploaded.SelectedIndex > 0 Then CondStr &= IIf(cboFUploaded.SelectedIndex = 1, " AND IRN<>''", " AND (IRN='' OR IRN IS NULL)")
         If PartyCondStr <> "" Then CondStr &= " AND PARTY IN (" & PartyCondStr & ")"
         FillGridFlag = False
         DGrdLst.AutoGenerateColumns = False
-        FillGridData(structY.Con, "SELECT * FROM " & CurTable & CondStr & " ORDER BY [DATE],SRNO", DGrdLst)
+        Dim xList As New DataTable
+        Try
+            Dim Cmd As New OleDbCommand("SELECT * FROM " & CurTable & CondStr & " ORDER BY [DATE],SRNO", structY.Con)
+            For Each xVal As Object In xParams
+                Cmd.Parameters.AddWithValue("?", xVal)
+            Next
+            Call (New OleDbDataAdapter(Cmd)).Fill(xList)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
+        DGrdLst.DataSource = xList
         Try
             Dim xDt As DataTable = CType(DGrdLst.DataSource, DataTable)
             If Not xDt.Columns.Contains("DDATE") Then xDt.Columns.Add("DDATE", GetType(String))
