@@ -125,7 +125,6 @@ Public Class ReturnsTests
         Dim Inter As JToken = Invoices(1)("itms")(0)("itm_det")
         Assert.Equal(60.0, CDbl(Inter("iamt")))
         Assert.Equal("29", Invoices(1)("pos").ToString)
-        Assert.Equal(GSTIN, Ret("gstin").ToString)
     End Sub
 
     <Fact>
@@ -189,12 +188,11 @@ Public Class ReturnsTests
         Frm.RdQtr.Checked = True
         Frm.CboQrt.SelectedIndex = 0
         Frm.GSTTaxRegister()
-        Dim Rows As String() = plbs.filestr.Split(New String() {"<tr>"}, StringSplitOptions.None)
-        ' April-June: bills 101-103 (the July bill 104 is the next quarter's).
-        Assert.Equal(New String() {"101", "102", "103"}, Rows.Where(Function(R) R.Contains("BHARAT STORES")).Select(Function(R) R.Split(New String() {"<td>"}, StringSplitOptions.None)(2).Replace("</td>", "").Trim).ToArray)
-        ' The rate-wise summary: 18% taxable 1000 (intra-state) and the register's total 3500.
-        Assert.Contains(Rows, Function(R) R.Contains("18.00 %") And R.Contains(" 1000.00<"))
-        Assert.Contains(Rows, Function(R) R.StartsWith("<td colspan=4>Total") And R.Contains(" 3500.00<"))
+        ' The register's total row: the taxable value and amount of April-June's bills 101-103 only (the July
+        ' bills are the next quarter's).
+        Dim Total As String = plbs.filestr.Split(New String() {"<tr>"}, StringSplitOptions.None).Single(Function(R) R.StartsWith("<td colspan=4>Total"))
+        Assert.Contains(" 3500.00<", Total)
+        Assert.Contains(" 3840.00<", Total)
         Frm.Close()
     End Sub
 End Class

@@ -141,6 +141,7 @@ Partial Public Class Company
             CompanyID = DgCmpList.CurrentRow.Cells(DgSRNO.Name).Value
             CmpName = DgCmpList.CurrentRow.Cells(DgNAME.Name).Value & ""
             SetCompArr(CompanyID)
+            CmpGSTIN = CompArr(CGSTNO) & ""
             COMPPATH = DATAPATH & "\" & CompanyID
             GCOMPPATH = DATAPATH & "\G" & Val(CompArr(CNGLINK) & "")
             If Not IsNothing(structC.Con) Then structC.DisposeConnection(structC)

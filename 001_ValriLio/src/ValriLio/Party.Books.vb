@@ -12,7 +12,7 @@ Partial Public Class Party
     ''' Lists the accounts of cmdstr (or of the query the user built) in DgLedger, each column
     ''' from the field it is bound to.
     ''' </summary>
-    Private Sub FillGrid()
+    Friend Sub FillGrid()
         Try
             Dim xCmd As New OleDbCommand(IIf(RetQueryStr = "", cmdstr, RetQueryStr), StructParty.Con)
             Dim xDr As OleDbDataReader = xCmd.ExecuteReader

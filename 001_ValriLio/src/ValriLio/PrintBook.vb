@@ -99,7 +99,25 @@ Public Module plbs
     Public Function PrintReportArr(ByVal xArr As Object, ByVal xTemplate As String) As String
         Dim xStr As String = xTemplate & ""
         For Each xPair In xArr
-            xStr = xStr.Replace(xPair(0).ToString, IIf(IsDBNull(xPair(1)) Or IsNothing(xPair(1)), "", xPair(1)).ToString)
+            If IsArray(xPair(1)) AndAlso Not TypeOf xPair(1) Is String Then
+                ' A table {rows, field1, field2, ...}: the text between <TAG> and </TAG> once per row.
+                Dim xTag As String = xPair(0).ToString, xSpec As Object = xPair(1)
+                Dim xBgn As Integer = xStr.IndexOf("<" & xTag & ">"), xEnd As Integer = xStr.IndexOf("</" & xTag & ">")
+                If xBgn > -1 And xEnd > xBgn Then
+                    Dim xRowText As String = xStr.Substring(xBgn + xTag.Length + 2, xEnd - xBgn - xTag.Length - 2)
+                    Dim xRows As New System.Text.StringBuilder
+                    For Each xRow In xSpec(0)
+                        Dim xLine As String = xRowText
+                        For xCol As Integer = 1 To xSpec.Length - 1
+                            If Not IsNothing(xSpec(xCol)) AndAlso xCol - 1 < xRow.Length Then xLine = xLine.Replace(xSpec(xCol).ToString, IIf(IsDBNull(xRow(xCol - 1)) Or IsNothing(xRow(xCol - 1)), "", xRow(xCol - 1)).ToString)
+                        Next
+                        xRows.Append(xLine)
+                    Next
+                    xStr = xStr.Substring(0, xBgn) & xRows.ToString & xStr.Substring(xEnd + xTag.Length + 3)
+                End If
+            Else
+                xStr = xStr.Replace(xPair(0).ToString, IIf(IsDBNull(xPair(1)) Or IsNothing(xPair(1)), "", xPair(1)).ToString)
+            End If
         Next
         Return xStr
     End Function
