@@ -358,6 +358,8 @@ Public Module Answers
     Private Sub Clicker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clicker.Tick
         For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToList
             If Frm.GetType.Name.Contains("MessageBox") Then
+                ' A box whose buttons are not made yet is answered on a later tick.
+                If Not Frm.Visible OrElse Not Frm.Controls.OfType(Of Button).Any Then Continue For
                 Dim Text = Frm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Dim Said As String = If(Text Is Nothing, Frm.Text, Text.GetValue(Frm) & "")
                 Dialogs.Shown.Add(Said)
