@@ -76,7 +76,7 @@ Partial Public Class Company
                                     If My.Computer.FileSystem.DirectoryExists(DATAPATH & "\" & CompanyID) = False Then
                                         My.Computer.FileSystem.CreateDirectory(DATAPATH & "\" & CompanyID)
                                         My.Computer.FileSystem.CopyDirectory(DATAPATH & "\G" & DgCmpList.CurrentRow.Cells(DgNGLINK.Name).Value & "\" & CompanyID, DATAPATH & "\" & CompanyID)
-                                        My.Computer.FileSystem.CopyFile(DATAPATH & "\G" & DgCmpList.CurrentRow.Cells(DgNGLINK.Name).Value & "\ACCDATA.MDB", DATAPATH & "\" & CompanyID & "\ACCDATA.MDB", True)
+                                        My.Computer.FileSystem.CopyFile(DATAPATH & "\G" & DgCmpList.CurrentRow.Cells(DgNGLINK.Name).Value & "\ACCDATA.mdb", DATAPATH & "\" & CompanyID & "\ACCDATA.mdb", True)
                                         Try
                                             Dim Tcon As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\" & CompanyID & "\ACCDATA.MDB;Jet OLEDB:Database Password=" & MstrPswd)
                                             Tcon.Open()

@@ -147,6 +147,7 @@ Partial Public Class Company
             If Not IsNothing(structC.Con) Then structC.DisposeConnection(structC)
             CreateDB.CheckDatabase(3)
             structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & COMPPATH & "\ACCDATA.mdb;Jet OLEDB:Database Password=" & MstrPswd)
+            RefreshAccounts(structM.Con, structC.Con, Val(CompArr(SASID) & ""))
             AlterCompanyTable()
             ChangeYear()
             Me.Hide()

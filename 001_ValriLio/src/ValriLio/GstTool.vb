@@ -1581,7 +1581,7 @@ Module GstTool
     Public Function GetPrevYrInvGoodsRate(ByVal xGoodsId As Integer, Optional ByVal xPartyid As Integer = 0, Optional ByVal xGType As Integer = 0) As Double
         Dim RetIRate As Double = 0
         Try
-            If My.Computer.FileSystem.FileExists(GCOMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.MDB") = True Then
+            If My.Computer.FileSystem.FileExists(GCOMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.mdb") = True Then
                 Dim tSerNo As Integer = 0
                 Dim tModIcur As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" & GCOMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & MstrPswd & ";")
                 tModIcur.Open()

@@ -20,7 +20,7 @@ Partial Public Class JVBook
             Dim dic As Object
 
             If Not IsNothing(DGrdLst.CurrentRow) Then
-                If My.Computer.FileSystem.FileExists(GCOMPPATH & "\" & CurrYear + 1 & "\" & "ACCYEAR.MDB") Then
+                If My.Computer.FileSystem.FileExists(GCOMPPATH & "\" & CurrYear + 1 & "\" & "ACCYEAR.mdb") Then
                     If MsgBox("Would you like to copy current JV Entry to Next financial year ?", vbYesNo) = vbYes Then
                         dic = Nothing
                         structY.Cmd = New OleDbCommand("SELECT * FROM JOUR WHERE SRNO = ?", structY.Con)

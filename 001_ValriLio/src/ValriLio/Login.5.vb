@@ -211,7 +211,7 @@ Partial Public Class Login
     ''' </summary>
     Public Sub InsertNewTemplate(ByVal Tempname As String)
         Try
-            If My.Computer.FileSystem.FileExists(eSUPPORTPATH & "\GSMASTERS.mdb") Then
+            If My.Computer.FileSystem.FileExists(eSUPPORTPATH & "\GSMASTERS.MDB") Then
                 ' Quotes are doubled so the name is a valid SQL literal. A result of 0 means the
                 ' template is not present.
                 Dim ID As Integer = GetValue(structCQ.Con, "SELECT TABID FROM CHQTEMPMAST WHERE TEMPLATENAME='" & Tempname.Replace("'", "''") & "'", False)

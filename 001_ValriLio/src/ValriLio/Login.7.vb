@@ -107,7 +107,7 @@ Partial Public Class Login
             Dim FBD As New FolderBrowserDialog
             If FBD.ShowDialog = DialogResult.OK Then
                 Dim CreateDta As Boolean = False
-                If Not My.Computer.FileSystem.FileExists(FBD.SelectedPath & "\ADATA\MASTERS.mdb") Then
+                If Not My.Computer.FileSystem.FileExists(FBD.SelectedPath & "\ADATA\MASTERS.MDB") Then
                     If MsgBox("No Data is available right now !" & vbCrLf & "Would you like to create a new Database ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then CreateDta = True
                 Else
                     CreateDta = True
@@ -127,7 +127,7 @@ Partial Public Class Login
                     If structM.Con.State = ConnectionState.Open Then structM.Con.Close()
                 Catch
                 End Try
-                If My.Computer.FileSystem.FileExists(DATAPATH & "\MASTERS.mdb") Then
+                If My.Computer.FileSystem.FileExists(DATAPATH & "\MASTERS.MDB") Then
                     structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & MstrPswd)
                 Else
                     MsgBox("DATA MASTER FILE NOT FOUND ! PLEASE TRY WITH ANOTHER PATH !", MsgBoxStyle.Information)

@@ -383,7 +383,7 @@ Partial Public Class MDISAcc
                 Try
                     ' Each year lives in its own database; for example, year 2019 reads
                     ' Tool.GCOMPPATH\2019\ACCYEAR.MDB. A year with no such file adds nothing.
-                    If My.Computer.FileSystem.FileExists(Tool.GCOMPPATH & "\" & CurYr & "\ACCYEAR.MDB") Then
+                    If My.Computer.FileSystem.FileExists(Tool.GCOMPPATH & "\" & CurYr & "\ACCYEAR.mdb") Then
                         ' The current year reuses the already open shared connection
                         ' Tool.structY.Con, so that connection must not be closed here.
                         If CurYr = Tool.CurrYear Then
