@@ -362,4 +362,135 @@ Public Class BooksTests
         Assert.Equal(700.0, Bal("DBBAL", Rent))
         Assert.Equal(700.0, Bal("CRBAL", Bank))
     End Sub
+    <Fact>
+    Public Sub RTRIAL_TrialBalanceFiguresComeFromThePostedEntries()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Jv As New JVBook
+        Jv.Show()
+        PostJV(Jv, Cash, Capital, 1000)
+        PostJV(Jv, Cash, Sales, 300)
+        Jv.Hide()
+        Dim Frm As New RTRIAL
+        Frm.Show()
+        Dim Rows = Frm.Dg.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(R) R.Cells(0).Value.ToString, Function(R) R.Cells(1).Value & "/" & R.Cells(2).Value)
+        Assert.Equal("1300.00/", Rows("CASH"))
+        Assert.Equal("/1000.00", Rows("CAPITAL"))
+        Assert.Equal("/300.00", Rows("SALES"))
+        Assert.Equal("1300.00/1300.00", Rows("TOTAL"))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub RBAL_BalanceListShowsOpeningDebitCreditAndClosing()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Tool.DBQuery(Tool.structY.Con, "UPDATE BALANCE SET OPBAL = 200 WHERE SRNO = " & Cash, False)
+        Transactions.UpDtClBal(Cash)
+        Dim Jv As New JVBook
+        Jv.Show()
+        PostJV(Jv, Cash, Capital, 1000)
+        Jv.Hide()
+        Dim Frm As New RBAL
+        Frm.Show()
+        Dim Row = Frm.Dg.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(0).Value = "CASH")
+        Assert.Equal({"200.00", "1000.00", "0.00", "1200.00"}, Enumerable.Range(1, 4).Select(Function(I) Row.Cells(I).Value.ToString))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub RJOUR_JournalRegisterAndDayBookListTheVoucherOnce()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Dim Jv As New JVBook
+        Jv.Show()
+        PostJV(Jv, Cash, Capital, 1000)
+        Jv.Hide()
+        For Each Flag In {RJOUR.RJVOUCHER, RJOUR.RDAILYACC}
+            Dim Frm As New RJOUR With {.Flag = Flag}
+            Frm.Show()
+            Assert.Equal(2, Frm.Dg.RowCount)
+            Assert.Equal("15/06/2024", Frm.Dg.Rows(0).Cells("DgDate").Value)
+            ' The register shows the names the voucher was entered under, the day book those of the ledger.
+            Assert.Equal(If(Flag = RJOUR.RJVOUCHER, "DR|CR", "CASH|CAPITAL") & "|1000.00", Frm.Dg.Rows(0).Cells("DgDebit").Value & "|" & Frm.Dg.Rows(0).Cells("DgCredit").Value & "|" & Frm.Dg.Rows(0).Cells("DgAmount").Value)
+            Frm.Hide()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SoftSetup_AutoJVCarriesTheGrossAndNetProfitAndIsCleared()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim GpTrad As Integer = Account("GROSS PROFIT C/D", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim GpPl As Integer = Account("GROSS PROFIT B/D", Transactions.T_SALES, "Expense", "Income")
+        Dim NpPl As Integer = Account("NET PROFIT", Transactions.T_SALES, "Expense", "Income")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Dim Jv As New JVBook
+        Jv.Show()
+        PostJV(Jv, Cash, Sales, 300)
+        Jv.Hide()
+        Dim Frm As New SoftSetup
+        Frm.Show()
+        For Each Pair In {({Frm.CboGrProfAc, "GROSS PROFIT C/D "}), ({Frm.CboGrProfAc1, "GROSS PROFIT B/D "}), ({Frm.CboPLNtProfAc, "NET PROFIT "}), ({Frm.CboPnlAcc, "CAPITAL "})}
+            Dim Cbo As ComboBox = Pair(0)
+            Cbo.SelectedIndex = Cbo.Items.Cast(Of Object).ToList.FindIndex(Function(I) I.ToString.StartsWith(Pair(1)))
+        Next
+        Frm.RdFRepA.Checked = True
+        Dim Click = Sub(Name As String) GetType(SoftSetup).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Frm, EventArgs.Empty})
+        Click("BtnJVAcc_Click")
+        Assert.True(Bal("DBBAL", GpTrad) = 300, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(300.0, Bal("CRBAL", GpPl))
+        Assert.Equal(300.0, Bal("DBBAL", NpPl))
+        Assert.Equal(300.0, Bal("CRBAL", Capital))
+        Assert.Equal("2", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM JOUR WHERE DJVNO = 'AUTO'"))
+        Click("BtnClrJV_Click")
+        Assert.Equal(0.0, Bal("CRBAL", Capital))
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM LEDGER WHERE ENTTYPE = " & Transactions.L_JOUR & " AND REFNO = 'AUTO'"))
+        Frm.Hide()
+    End Sub
+    <Fact>
+    Public Sub GEnvelope_UserFormatIsSavedAndListed()
+        Dim SavedEnv As String = Tool.UsrEnvPath
+        Tool.UsrEnvPath = Tool.EXEPATH & "\UENVELOP"
+        Try
+            Dim Frm As New GEnvelope
+            Frm.Show()
+            Frm.CboFormat.SelectedIndex = 4
+            Frm.BtnUsrDef.PerformClick()
+            Frm.BtnUNew.PerformClick()
+            Frm.TxtUFormNm.Text = "Window Env"
+            Frm.TxtUDescr.Text = "DL with window"
+            Frm.BtnUSave.PerformClick()
+            Assert.Equal("WINDOW ENV.DOC", Tool.GetValue(Tool.structM.Con, "SELECT FLNAME FROM UENV WHERE FORMNAME = 'WINDOW ENV'"))
+            Assert.Contains(Frm.cboUFormat.Items.Cast(Of Object), Function(I) I.ToString.StartsWith("WINDOW ENV "))
+            Assert.Equal(1, Frm.DgUForm.RowCount)
+            Frm.Hide()
+        Finally
+            Tool.UsrEnvPath = SavedEnv
+        End Try
+    End Sub
+    <Fact>
+    Public Sub GEnvelope_PrintsTheTickedCustomersAddress()
+        Dim SavedPaths() As String = {Tool.REPORTPATH, Tool.WordPath}
+        Tool.REPORTPATH = Tool.EXEPATH & "\REPORT" : Tool.WordPath = "true"
+        Directory.CreateDirectory(Tool.REPORTPATH)
+        Try
+            Dim Id As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+            Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET CITY = 'PUNE', PIN = '411001' WHERE SRNO = " & Id, False)
+            Dim Frm As New GEnvelope
+            Frm.Show()
+            Frm.CboFormat.SelectedIndex = 1
+            Frm.OptCust.Checked = True
+            Frm.DGrdLst.Rows(0).Cells(Frm.DgSel.Name).Value = True
+            Frm.BtnPrint.PerformClick()
+            Dim Text As String = File.ReadAllText(Tool.REPORTPATH & "\ENVELOPEDL.doc")
+            Assert.Contains("RAM TRADERS", Text)
+            Assert.Contains("PUNE -411001", Text)
+            Assert.DoesNotContain("?name?", Text)
+            Frm.Hide()
+        Finally
+            Tool.REPORTPATH = SavedPaths(0) : Tool.WordPath = SavedPaths(1)
+        End Try
+    End Sub
 End Class

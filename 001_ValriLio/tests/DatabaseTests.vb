@@ -135,4 +135,20 @@ Public Class DatabaseTests
                 M.Con.Close()
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub JetSql_DateLiteralAndIsNullUpdateRun()
+        InNewDataFolder(
+            Sub()
+                CreateDB.CheckDatabase(2)
+                Dim G As Tool.MyDatabase = Open(Tool.DATAPATH & "\GSMASTERS.MDB")
+                ' A Jet #date# literal is month first; ISNULL(x) with one argument tests for Null.
+                Assert.True(Tool.DBQuery(G.Con, "INSERT INTO RETURNDET (TABID,ASSID,RETDUEDT) VALUES (5,1,#04/20/2024#)", False))
+                Assert.Equal(New Date(2024, 4, 20), CDate(Tool.GetValue(G.Con, "SELECT RETDUEDT FROM RETURNDET WHERE RETDUEDT = #04/20/2024#")))
+                Assert.True(Tool.DBQuery(G.Con, "UPDATE RETURNDET SET ASSNM = NULL WHERE TABID=5", False))
+                Assert.True(Tool.DBQuery(G.Con, "UPDATE RETURNDET SET ASSNM = 'NO NAME' WHERE ISNULL(ASSNM)", False))
+                Assert.Equal("NO NAME", Tool.GetValue(G.Con, "SELECT ASSNM FROM RETURNDET WHERE TABID=5"))
+                G.Con.Close()
+            End Sub)
+    End Sub
 End Class

@@ -84,7 +84,7 @@ Public Class InvoicingTests
     ''' list, one goods line (quantity x rate) saved from the goods panel (the goods list that
     ''' reopens for the next line is closed), then the bill saved. Returns the saved bill's SRNO.
     ''' </summary>
-    Private Function Invoice(ByVal Frm As GPurcSale, ByVal Bill As String, ByVal Party As Integer, ByVal Qty As Double, ByVal Rate As Double) As Integer
+    Private Function Invoice(ByVal Frm As GPurcSale, ByVal Bill As String, ByVal Party As Integer, ByVal Qty As Double, ByVal Rate As Double, Optional ByVal Item As Integer = Goods) As Integer
         Dim Sales As Boolean = Frm.OptionFlag = Frm.OPTSALES
         Frm.BtnNew.PerformClick()
         Frm.DtDATE.Text = "15/06/2024"
@@ -94,7 +94,7 @@ Public Class InvoicingTests
             Frm.PartyID = Party
             Run(Frm, "ViewPartyDetail")
             Frm.BtnGNew.PerformClick()
-            Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+            Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Item).Cells(Frm.DgHGName.Name)
             Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
             Frm.TxtQTY.Text = Qty.ToString
             Frm.TxtRATE.Text = Rate.ToString
@@ -107,26 +107,13 @@ Public Class InvoicingTests
         Return Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM " & IIf(Sales, "GSALE", "GPURCH") & " WHERE AMOUNT > 0 AND BILL = '" & Bill & "'"))
     End Function
 
-    ''' <summary>
-    ''' Runs Act while every Yes/No question the program asks is answered Yes. The test helpers' own
-    ''' answering timers (Dialogs, and any other module's) wait meanwhile and are started again after.
-    ''' </summary>
+    ''' <summary>Runs Act while every Yes/No question the program asks is answered Yes.</summary>
     Private Shared Sub AnsweringYes(ByVal Act As Action)
-        Dim Others = GetType(InvoicingTests).Assembly.GetTypes.SelectMany(Function(T) T.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)) _
-            .Where(Function(F) F.FieldType Is GetType(Timer)).Select(Function(F) CType(F.GetValue(Nothing), Timer)).Where(Function(T) T IsNot Nothing AndAlso T.Enabled).ToList
-        Dim Yes As New Timer With {.Interval = 10}
-        AddHandler Yes.Tick, Sub()
-                                 For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType.Name.Contains("MessageBox")).ToList
-                                     If Box.Controls.OfType(Of Button).Any(Function(B) B.Text.Replace("&", "") = "Yes") Then Box.DialogResult = DialogResult.Yes
-                                 Next
-                             End Sub
-        Others.ForEach(Sub(T) T.Stop())
-        Yes.Start()
+        Dialogs.YesToAll = True
         Try
             Act()
         Finally
-            Yes.Stop()
-            Others.ForEach(Sub(T) T.Start())
+            Dialogs.YesToAll = False
         End Try
     End Sub
 
@@ -364,13 +351,133 @@ Public Class InvoicingTests
     End Sub
 
     ''' <summary>
+    ''' A stock formula (GFormula as MDISAcc's STOCK FORMULA opens it): a kit is 2 of the goods.
+    ''' With the setup's quantity formula on, a sale of 3 kits takes 6 of the goods out of stock.
+    ''' </summary>
+    <Fact>
+    Public Sub StockFormula_SaleOfAKitTakesItsGoodsOutOfStock()
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1,CONVSALE) VALUES (2,'ROD KIT',18,0,'G','Y')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (2)", True, True, " SRNO=2")
+        Dim Fm As New GFormula With {.EntType = GFormula.QTYSTOCK}
+        Fm.Show()
+        Fm.BtnNew.PerformClick()
+        Fm.CboGoods.SelectedValue = 2
+        Fm.DgDet.Rows.Add(Goods, 2, 50)
+        Fm.BtnSave.PerformClick()
+        Assert.Equal(1, Fm.DGrdLst.RowCount)
+        Fm.Hide()
+        GstTool.GSetupArr(GstTool.GQTYFORMULA) = "Y"
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "301", Local, 3, 100, 2)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(6.0, Field("GSUBGOODS", "SALE", Goods))
+        Assert.Equal(0.0, Field("GSUBGOODS", "SALE", 2))
+        Frm.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The bill clearance window as a cash receipt opens it (CBook): of a sale of 1180, 1000 cleared
+    ''' leaves 180 pending (partly cleared); opened again, the receipt's own 1000 counts as pending
+    ''' and clearing all 1180 clears the invoice in full.
+    ''' </summary>
+    <Fact>
+    Public Sub BillClearance_ReceiptClearsTheInvoicePartlyThenFully()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim InvId As Integer = Invoice(Frm, "401", Local, 10, 100)
+        Frm.Close()
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO CBOOK (SRNO,PARTY,AMOUNT,PAMOUNT) VALUES (1," & Local & ",1180,1180)", True, True, " SRNO=1")
+        Dim Clear = Sub(Amt As Double)
+                        Dim Clr As New GBClrINVOICE With {.BOption = "C", .PartyName = "LOCAL BUYER", .BDate = "20/06/2024", .BAmount = 1180, .PartyID = Local, .BlinkId = 1}
+                        Clr.Show()
+                        Assert.Equal(1, Clr.DgSInv.RowCount)
+                        Assert.Equal(1180.0, Val(Clr.DgSInv.Rows(0).Cells(Clr.DgPending.Name).Value))
+                        Clr.DgSInv.Rows(0).Cells(Clr.DgClr.Name).Value = Amt
+                        Clr.BtnSave.PerformClick()
+                    End Sub
+        Clear(1000)
+        Assert.Equal("1000", Tool.GetValue(Tool.structY.Con, "SELECT AMOUNT FROM IPAID WHERE GFLAG = 'Y' AND BOPT = 2 AND FLAG = 2 AND BLINK = 1 AND SLINK = " & InvId))
+        Assert.Equal(180.0, Field("GSALE", "PENDAMT", InvId))
+        Assert.Equal(2.0, Field("GSALE", "STATUS", InvId))
+        Clear(1180)
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM IPAID WHERE BLINK = 1"))
+        Assert.Equal(1180.0, Field("GSALE", "CLRAMT", InvId))
+        Assert.Equal(0.0, Field("GSALE", "PENDAMT", InvId))
+        Assert.Equal(3.0, Field("GSALE", "STATUS", InvId))
+    End Sub
+
+    ''' <summary>
+    ''' Production by a goods formula (GFormula's master, GCPDet as MDISAcc's new production entry
+    ''' opens it): a kit is made of 2 of the goods, so producing 5 kits adds 5 kits to stock and
+    ''' consumes 10 of the goods.
+    ''' </summary>
+    <Fact>
+    Public Sub Production_ByFormulaConsumesItsGoods()
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (2,'ROD KIT',18,0,'G')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (2)", True, True, " SRNO=2")
+        Dim Fm As New GFormula
+        Fm.Show()
+        Fm.BtnNew.PerformClick()
+        Fm.CboGoods.SelectedValue = 2
+        Fm.DgDet.Rows.Add(Goods, 2, 50)
+        Fm.BtnSave.PerformClick()
+        Fm.Hide()
+        Dim FmId As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GFMMAST WHERE ENTTYPE = 0 AND GOODS = 2"))
+        Assert.True(FmId > 0, String.Join(" | ", Dialogs.Shown))
+        Dim Frm As New GCPDet With {.NewEntFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtNDoc.Text = "25/06/2024"
+        Frm.BtnNNew.PerformClick()
+        Frm.RdProd.Checked = True
+        Frm.ChkNFormula.Checked = True
+        Frm.TxtNFMGoods.SetHelpValue(FmId)
+        Run(Frm, "TxtNFMGoods_Leave", Frm.TxtNFMGoods, EventArgs.Empty)
+        Frm.TxtNQty.Text = "5"
+        Frm.BtnNAdd.PerformClick()
+        Assert.Equal(5.0, Field("GSUBGOODS", "PROD", 2))
+        Assert.Equal(10.0, Field("GSUBGOODS", "CONS", Goods))
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Goods sent out for job work (GJobwork, outward): 4 of the goods at 25 to the local party
+    ''' are saved with the party and the total, listed, and counted out of stock as job work out.
+    ''' </summary>
+    <Fact>
+    Public Sub JobWorkOut_SavesItsGoodsAndSendsThemOut()
+        Dim Frm As New GJobwork With {.OutwardFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "18/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Run(Frm, "TxtPartyNm_Leave", Frm.TxtPartyNm, EventArgs.Empty)
+        Frm.BtnGNew.PerformClick()
+        Run(Frm, "FillGoodsHelp")
+        Frm.DgGoodsH.CurrentCell = Frm.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+        Run(Frm, "DgGoodsH_KeyDown", Frm.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Frm.TxtQTY.Text = "4"
+        Frm.TxtRATE.Text = "25"
+        Frm.CalcTotGoodsAmt()
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT MAX(SRNO) FROM GJOBWORK WHERE ENTFLAG = 0"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(CDbl(Local), Field("GJOBWORK", "PARTY", Id))
+        Assert.Equal(4.0, Field("GJOBWORK", "TQTY", Id))
+        Assert.Equal(100.0, Field("GJOBWORK", "AMOUNT", Id))
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GGOODDET WHERE FLAG = " & Transactions.JOB_OUT & " AND SLINK = " & Id))
+        Assert.Equal(4.0, Field("GSUBGOODS", "JWOUT", Goods))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
     ''' An agency invoice (GNewInvoice) billed by the Gujarat supplier to the Maharashtra customer:
     ''' the customer's state makes it intra-state, so 1000 at 5% carries CGST 25 and SGST 25 and
     ''' totals 1050; it is saved, listed and removed.
     ''' </summary>
     <Fact>
     Public Sub AgencyInvoice_ValueAtARate_SplitsTheTaxByTheCustomersState()
-        AgencyColumns()
         Dim Frm As New GNewInvoice
         Frm.Show()
         Frm.BtnNew.PerformClick()
@@ -420,7 +527,6 @@ Public Class InvoicingTests
     ''' </summary>
     <Fact>
     Public Sub AgencyInvoice_GoodsLines_InterStateIGST()
-        AgencyColumns()
         Dim Frm As New GNewInvoice
         Frm.Show()
         Frm.BtnNew.PerformClick()
@@ -450,7 +556,6 @@ Public Class InvoicingTests
     ''' </summary>
     <Fact>
     Public Sub AgencyPayment_ClearsTheInvoiceAndRemovalReopensIt()
-        AgencyColumns()
         Dim Inv As New GNewInvoice
         Inv.Show()
         Inv.BtnNew.PerformClick()
@@ -500,12 +605,6 @@ Public Class InvoicingTests
     ''' </summary>
     <Fact>
     Public Sub SaleOrder_GoodsLineIsTaxedAndTheOrderSaved()
-        ' TEMPORARY until the catalogue has them (asked 14:58): the order forms' columns.
-        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GORDFORM ADD COLUMN PARTYAREA TEXT(100)", False)
-        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GORDFORM ADD COLUMN PARTYCT TEXT(100)", False)
-        For Each C In "CGST SGST IGST TOTAL".Split(" "c)
-            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GORDGOODS ADD COLUMN " & C & " DOUBLE", False)
-        Next
         Dim Frm As New GOrdForm
         Frm.EntType = Frm.OPTSALEORDER
         Frm.Show()
@@ -540,12 +639,6 @@ Public Class InvoicingTests
     ''' </summary>
     <Fact>
     Public Sub OpeningOrder_SavesPartyQuantityAndTotal()
-        ' TEMPORARY until the catalogue has them (asked 14:58): the opening orders' columns.
-        For Each C In "PARTY QTY RATE TOTAL".Split(" "c)
-            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GOPORDER ADD COLUMN " & C & " DOUBLE", False)
-        Next
-        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GOPORDER ADD COLUMN PGSTNO TEXT(20)", False)
-        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GOPORDER ADD COLUMN ROPT TEXT(5)", False)
         Dim Frm As New GOpOrder
         Frm.EntType = Frm.OPTOPSALEORDER
         Frm.Show()
@@ -574,6 +667,22 @@ Public Class InvoicingTests
     End Sub
 
     ''' <summary>
+    ''' The GST setup window: with the cash memo option off its cash accounts wait; an option
+    ''' ticked and saved (quantity formula) is stored and read again by the program.
+    ''' </summary>
+    <Fact>
+    Public Sub GSTSetup_SavedOptionIsReadAgainByTheProgram()
+        Dim Frm As New GSTSetup
+        Frm.Show()
+        Assert.False(Frm.chkCashMemo.Checked)
+        Assert.False(Frm.CboCashAc.Enabled)
+        Frm.ChkQtyFormula.Checked = True
+        Frm.BtnSaveInvc.PerformClick()
+        Assert.True("Y" = Tool.GetValue(Tool.structY.Con, "SELECT QTYFORMULA FROM GSETUP"), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("Y", GstTool.GSetupArr(GstTool.GQTYFORMULA))
+    End Sub
+
+    ''' <summary>
     ''' The invoice charges master of the GST setup: a new charge at 18% is saved with its own
     ''' expense account, and its rate can be changed.
     ''' </summary>
@@ -592,27 +701,5 @@ Public Class InvoicingTests
         M2.Grid.Rows.Cast(Of DataGridViewRow).First(Function(R) "" & R.Cells("PARTICULAR").Value = "LOADING CHARGES").Cells("GSTRT").Value = "12"
         M2.BtnSave_Click(M2.BtnSave, EventArgs.Empty)
         Assert.Equal("12", Tool.GetValue(Tool.structC.Con, "SELECT GSTRT FROM GADDLS WHERE SRNO = " & Id))
-    End Sub
-
-    ''' <summary>TEMPORARY until the catalogue has them (requested 15:07): the agency invoice's columns.</summary>
-    Private Shared Sub AgencyColumns()
-        For Each C In "ADCHRRATE AMTAFTDISC COMMAMT COMMRT DISCAMT DISCRT GOODSYN GROSSAMT GSTRATE NBALES RNDOFF RNDTYPE TDISCAMT TRANSID CCGST CSGST CIGST DCGST DSGST DIGST CLRAMT PENDAMT".Split(" "c)
-            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN " & C & " DOUBLE", False)
-        Next
-        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN COMTYPE TEXT(50)", False)
-        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN SSTATE TEXT(50)", False)
-        Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNINVOICE ADD COLUMN MARK BIT", False)
-        For Each C In "CGSTRT SGSTRT IGSTRT DCGST DSGST DIGST GDISC GROSSQTY DEDRT GROSSWOTAX GTAXABLE RATE TAXES".Split(" "c)
-            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNGOODDET ADD COLUMN " & C & " DOUBLE", False)
-        Next
-        For Each C In "TRECAMT TCDAMT TRDAMT TRGAMT TBCAMT TCOMCHRG TCLRAMT AMOUNT TPENDAMT AGCOMMRT TAGCOMM".Split(" "c)
-            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GINVPAID ADD COLUMN " & C & " DOUBLE", False)
-        Next
-        For Each C In "REMARK CMODE BANKNM CHQNO RGLRNO RGTRNAME".Split(" "c)
-            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GINVPAID ADD COLUMN " & C & " TEXT(100)", False)
-        Next
-        For Each C In "GCODE IDATE INVNO TAXESTR UNITSTR".Split(" "c)
-            Tool.DBQuery(Tool.structY.Con, "ALTER TABLE GNGOODDET ADD COLUMN " & C & " TEXT(100)", False)
-        Next
     End Sub
 End Class

@@ -1,16 +1,12 @@
 Imports ValriLio
 
-''' <summary>
-''' The online and import jobs of a company year, as MDISAcc opens their forms behind the licence
-''' check: bank statement CSV import (ImpFormat layout, ImpExcel), master and invoice imports (GImport),
-''' the GSTR-2A sheet import (G2AIMPORT), e-invoice JSON (eInvoice) and the start of oletax.exe / olgst.exe.
-''' </summary>
-Public Class OnlineTests
+''' <summary>A company year as Company's Proceed opens it (company 1, year 2024, in a new data folder), for the online and outside-code tests.</summary>
+Public MustInherit Class OnlineCompany
     Implements IDisposable
 
-    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.REPORTPATH, Tool.AssYear}
-    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
-    Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ValriLioOnline" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.REPORTPATH, Tool.AssYear, Tool.BLANKXLSPATH, Tool.xPDFPath, Tool.CmpPAN}
+    Protected Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Protected ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ValriLioOnline" & Guid.NewGuid.ToString("N"))
 
     ''' <summary>A new data folder with company 1, year 2024 and its databases open as structM/structC/structY.</summary>
     Public Sub New()
@@ -32,30 +28,29 @@ Public Class OnlineTests
         ' The year's settings, as Tool.ChangeYear reads them when the year is opened.
         Tool.SetParaSetup() : GstTool.SetGSetup()
         Dialogs.Watch()
-        Answers.Watch()
         Global.My.MyProject.Forms.MDISAcc = Nothing
         Dialogs.Shown.Clear()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Answers.Yes.Clear()
+        Dialogs.Yes.Clear()
         ' A closing import form opens MDISAcc's import menu again (as the program's main window would show it).
         If Global.My.MyProject.Forms.m_MDISAcc IsNot Nothing Then Global.My.MyProject.Forms.m_MDISAcc.IMPORTSToolStripButton1.HideDropDown()
         Global.My.MyProject.Forms.ImpExcel = Nothing : Global.My.MyProject.Forms.ImpFormat = Nothing
-        Global.My.MyProject.Forms.GImport = Nothing : Global.My.MyProject.Forms.G2AIMPORT = Nothing : Global.My.MyProject.Forms.eInvoice = Nothing
+        Global.My.MyProject.Forms.GImport = Nothing : Global.My.MyProject.Forms.G2AIMPORT = Nothing : Global.My.MyProject.Forms.eInvoice = Nothing : Global.My.MyProject.Forms.EBILLEntry = Nothing : Global.My.MyProject.Forms.FrmTISAIS = Nothing
         Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
         Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
         Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
         Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
-        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.REPORTPATH = Saved(11) : Tool.AssYear = Saved(12)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.REPORTPATH = Saved(11) : Tool.AssYear = Saved(12) : Tool.BLANKXLSPATH = Saved(13) : Tool.xPDFPath = Saved(14) : Tool.CmpPAN = Saved(15)
     End Sub
 
-    Private Shared Function Num(ByVal Db As Object, ByVal Sql As String) As Double
+    Protected Shared Function Num(ByVal Db As Object, ByVal Sql As String) As Double
         Return Val(Tool.GetValue(Db.Con, Sql, True) & "")
     End Function
 
     ''' <summary>A bank account of the year (its BALANCE row, TYPE 2) as the bank list shows it.</summary>
-    Private Shared Function Bank(ByVal Name As String) As Integer
+    Protected Shared Function Bank(ByVal Name As String) As Integer
         Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
         Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE) VALUES (" & Id & ",'" & Name & "',2)", False)
         Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,PARTYPTY,TYPE,CLBAL) VALUES (" & Id & ",'" & Name & "','Bank',2,0)", False)
@@ -63,14 +58,14 @@ Public Class OnlineTests
     End Function
 
     ''' <summary>The main window as Company's Proceed hands it on (its menus open the forms as the program's own instances).</summary>
-    Private Shared ReadOnly Property Main As MDISAcc
+    Protected Shared ReadOnly Property Main As MDISAcc
         Get
             Return Global.My.MyProject.Forms.MDISAcc
         End Get
     End Property
 
     ''' <summary>Saves an import layout through ImpFormat: each entry is a tick box, its column box and the column number.</summary>
-    Private Shared Sub SaveLayout(ByVal Fmt As ImpFormat, ByVal Name As String, ByVal Columns As Object()())
+    Protected Shared Sub SaveLayout(ByVal Fmt As ImpFormat, ByVal Name As String, ByVal Columns As Object()())
         Fmt.BtnNew.PerformClick()
         Fmt.TxtFormNm.Text = Name
         For Each Col As Object() In Columns
@@ -80,6 +75,39 @@ Public Class OnlineTests
         Fmt.BtnSave.PerformClick()
         Fmt.Close()
     End Sub
+
+
+    ''' <summary>A sales sheet (invoice S-1: 10 x 100 of STEEL ROD at 18% to a party of this state) imported through GImport.</summary>
+    Protected Shared Sub ImportSalesSheet(ByVal Root As String)
+        Dim Csv As String = Path.Combine(Root, "sales.csv")
+        File.WriteAllLines(Csv, {"INVNO,DATE,PARTY,GSTIN,GOODS,QTY,RATE,GST", "S-1,15/05/2024,EPSILON TRADERS,27EEEEE4444E1Z5,STEEL ROD,10,100,18"})
+        Main.IMPORTGSTSALESINVOICEToolStripMenuItem.PerformClick()
+        Dim Frm As GImport = Global.My.MyProject.Forms.GImport
+        ' The layout (GImport's Format button): invoice no 1, date 2, party 3, party GSTIN 4, goods 5, quantity 6, rate 7, GST rate 8.
+        Frm.BtnFormat.PerformClick()
+        Dim Fmt As ImpFormat = Global.My.MyProject.Forms.ImpFormat
+        SaveLayout(Fmt, "SALES SHEET", {New Object() {Fmt.ChkINo, Fmt.TxtINo, 1}, New Object() {Fmt.ChkIDate, Fmt.TxtIDate, 2}, New Object() {Fmt.ChkIParty, Fmt.TxtIParty, 3},
+                                        New Object() {Fmt.ChkIPGstno, Fmt.TxtIPGstno, 4}, New Object() {Fmt.ChkIGoods, Fmt.TxtIGoods, 5}, New Object() {Fmt.ChkIQty, Fmt.TxtIQty, 6},
+                                        New Object() {Fmt.ChkIGdRate, Fmt.TxtIGdRate, 7}, New Object() {Fmt.ChkIGSTRt, Fmt.TxtIGSTRt, 8}})
+        Frm.CboFormat.SelectedIndex = 0
+        Frm.TxtIPath.Text = Csv
+        Frm.TxtRStart.Text = "2"
+        Dialogs.Yes.Add("start Import Process")
+        Frm.BtnProceed.PerformClick()
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+    End Sub
+
+End Class
+
+''' <summary>
+''' The online and import jobs of a company year, as MDISAcc opens their forms behind the licence
+''' check: bank statement CSV import (ImpFormat layout, ImpExcel), master and invoice imports (GImport),
+''' the GSTR-2A sheet import (G2AIMPORT), e-invoice JSON and the IRP's answer (eInvoice), the e-way bill
+''' JSON (EBILLEntry), the GSTR-2B match (GSTR2B) and the start of oletax.exe / olgst.exe.
+''' </summary>
+Public Class OnlineTests
+    Inherits OnlineCompany
 
     ''' <summary>A bank statement CSV imported through ImpFormat (layout) and ImpExcel (bank STATE BANK) as MDISAcc opens them.</summary>
     Private Function ImportStatement(ByRef BankId As Integer) As ImpExcel
@@ -105,7 +133,7 @@ Public Class OnlineTests
         Frm.txtFileName.Text = Csv
         Frm.cmbFormat.SelectedIndex = Frm.cmbFormat.Items.IndexOf("TEST BANK")
         Frm.TxtImpStart.Text = "2"
-        Answers.Yes.Add("start Import")
+        Dialogs.Yes.Add("start Import")
         Frm.btnStartImport.PerformClick()
         Return Frm
     End Function
@@ -163,7 +191,7 @@ Public Class OnlineTests
         Frm.CboFormat.SelectedIndex = 0
         Frm.TxtIPath.Text = Csv
         Frm.TxtRStart.Text = "2"
-        Answers.Yes.Add("start Import Process")
+        Dialogs.Yes.Add("start Import Process")
         Frm.BtnProceed.PerformClick()
         Assert.True(2 = Frm.DGrdLst.RowCount, String.Join(" | ", Dialogs.Shown))
         Frm.BtnImport.PerformClick()
@@ -214,27 +242,6 @@ Public Class OnlineTests
         Assert.Equal("GSTR2B", Lines(9))
         Assert.Equal("5", Lines(10))
     End Sub
-    ''' <summary>A sales sheet (invoice S-1: 10 x 100 of STEEL ROD at 18% to a party of this state) imported through GImport.</summary>
-    Private Shared Sub ImportSalesSheet(ByVal Root As String)
-        Dim Csv As String = Path.Combine(Root, "sales.csv")
-        File.WriteAllLines(Csv, {"INVNO,DATE,PARTY,GSTIN,GOODS,QTY,RATE,GST", "S-1,15/05/2024,EPSILON TRADERS,27EEEEE4444E1Z5,STEEL ROD,10,100,18"})
-        Main.IMPORTGSTSALESINVOICEToolStripMenuItem.PerformClick()
-        Dim Frm As GImport = Global.My.MyProject.Forms.GImport
-        ' The layout (GImport's Format button): invoice no 1, date 2, party 3, party GSTIN 4, goods 5, quantity 6, rate 7, GST rate 8.
-        Frm.BtnFormat.PerformClick()
-        Dim Fmt As ImpFormat = Global.My.MyProject.Forms.ImpFormat
-        SaveLayout(Fmt, "SALES SHEET", {New Object() {Fmt.ChkINo, Fmt.TxtINo, 1}, New Object() {Fmt.ChkIDate, Fmt.TxtIDate, 2}, New Object() {Fmt.ChkIParty, Fmt.TxtIParty, 3},
-                                        New Object() {Fmt.ChkIPGstno, Fmt.TxtIPGstno, 4}, New Object() {Fmt.ChkIGoods, Fmt.TxtIGoods, 5}, New Object() {Fmt.ChkIQty, Fmt.TxtIQty, 6},
-                                        New Object() {Fmt.ChkIGdRate, Fmt.TxtIGdRate, 7}, New Object() {Fmt.ChkIGSTRt, Fmt.TxtIGSTRt, 8}})
-        Frm.CboFormat.SelectedIndex = 0
-        Frm.TxtIPath.Text = Csv
-        Frm.TxtRStart.Text = "2"
-        Answers.Yes.Add("start Import Process")
-        Frm.BtnProceed.PerformClick()
-        Frm.BtnImport.PerformClick()
-        Frm.Close()
-    End Sub
-
     <Fact>
     Public Sub SalesInvoiceSheet_ImportsTheInvoiceWithItsGoodsAndTax()
         ImportSalesSheet(Root)
@@ -263,6 +270,25 @@ Public Class OnlineTests
         Assert.Equal("STEEL ROD", Doc("ItemList")(0)("PrdDesc").ToString)
         Assert.Equal(90.0, CDbl(Doc("ValDtls")("CgstVal")))
         Assert.Equal(1180.0, CDbl(Doc("ValDtls")("TotInvVal")))
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EInvoiceAnswer_ImportPutsIrnAckAndQrOnTheInvoice()
+        ImportSalesSheet(Root)
+        ' The IRP's answer file: its signed QR names the invoice (number, date, type) in its middle, base64 part.
+        Dim QrData As String = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("{""data"":""{\""DocNo\"":\""S-1\"",\""DocDt\"":\""15/05/2024\"",\""DocTyp\"":\""INV\""}""}"))
+        Dim Answer As String = Path.Combine(Root, "answer.json")
+        File.WriteAllText(Answer, "{""AckNo"":112410000012345,""AckDt"":""2024-05-15 10:30:00"",""Irn"":""a1b2c3"",""SignedQRCode"":""eyJ0eXAiOiJKV1QifQ." & QrData & ".c2ln"",""Status"":""ACT""}")
+        Main.EINVOICEToolStripMenuItem.PerformClick()
+        Dim Frm As eInvoice = Global.My.MyProject.Forms.eInvoice
+        Frm.BtnImport.PerformClick()
+        Frm.RdJson.Checked = True
+        Frm.TxtImpPath.Text = Answer
+        Frm.BtnImportM.PerformClick()
+        Assert.True("a1b2c3" = Tool.GetValue(Tool.structY.Con, "SELECT IRN FROM GSALE WHERE BILL='S-1'", True), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("112410000012345", Tool.GetValue(Tool.structY.Con, "SELECT ACKNO FROM GSALE WHERE BILL='S-1'", True))
+        Assert.StartsWith("eyJ0eXAiOiJKV1QifQ.", Tool.GetValue(Tool.structY.Con, "SELECT SIGNQRCD FROM GSALE WHERE BILL='S-1'", True))
         Frm.Close()
     End Sub
 
@@ -336,40 +362,3 @@ Public Class OnlineTests
         Assert.Equal({"1", "AAAPA1234A", "itpass", "1", "AAAPA1234A", "ONLINE TRADERS", "Individual", "01/01/1980", "AISDATA", "N", "Y"}, Lines.Take(11).ToArray)
     End Sub
 End Class
-
-''' <summary>
-''' Answers the program's message boxes in place of Dialogs (whose timer it stops): a Yes/No question
-''' whose text holds one of the phrases in Yes is answered Yes, every other box is noted in
-''' Dialogs.Shown and closed as Dialogs closes it.
-''' </summary>
-Public Module Answers
-    Public ReadOnly Yes As New List(Of String)
-    Private WithEvents Clicker As Timer
-
-    Public Sub Watch()
-        If Clicker Is Nothing Then
-            Dim Closer = GetType(Dialogs).GetField("_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-            If Closer IsNot Nothing AndAlso Closer.GetValue(Nothing) IsNot Nothing Then CType(Closer.GetValue(Nothing), Timer).Stop()
-            Clicker = New Timer With {.Interval = 100}
-            Clicker.Start()
-        End If
-    End Sub
-
-    Private Sub Clicker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clicker.Tick
-        For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToList
-            If Frm.GetType.Name.Contains("MessageBox") Then
-                ' A box whose buttons are not made yet is answered on a later tick.
-                If Not Frm.Visible OrElse Not Frm.Controls.OfType(Of Button).Any Then Continue For
-                Dim Text = Frm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                Dim Said As String = If(Text Is Nothing, Frm.Text, Text.GetValue(Frm) & "")
-                Dialogs.Shown.Add(Said)
-                Dim YesButton = Frm.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
-                If YesButton IsNot Nothing AndAlso Yes.Any(Function(Phrase) Said.Contains(Phrase)) Then
-                    Frm.DialogResult = DialogResult.Yes
-                Else
-                    Frm.Close()
-                End If
-            End If
-        Next
-    End Sub
-End Module

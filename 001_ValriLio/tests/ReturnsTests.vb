@@ -12,7 +12,13 @@ Public Class ReturnsTests
     Private Const GSTIN As String = "27AAACR1234A1Z5"
     Private Const PARTYGSTIN As String = "27AAAPB5678C1Z2"
 
-    Shared Sub New()
+    Private Shared Opened As Boolean
+
+    ''' <summary>
+    ''' The company's year, opened once, by the class's first test: not in a Shared constructor,
+    ''' which may run while another class's tests still hold the program's connections.
+    ''' </summary>
+    Private Shared Sub OpenCompany()
         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
         Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("en-GB")
         Dim Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
@@ -33,11 +39,12 @@ Public Class ReturnsTests
         Tool.CurrYear = 2024
         ' The user's Excel, which the exports open their file with.
         Tool.ExcelPath = "/bin/true"
-        Dialogs.Watch()
         OpenYear()
     End Sub
 
     Public Sub New()
+        Dialogs.Watch()
+        If Not Opened Then Opened = True : OpenCompany()
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
     End Sub
 
@@ -49,6 +56,8 @@ Public Class ReturnsTests
     ''' purchase of April (800 at 18%, input tax claimed).
     ''' </summary>
     Private Shared Sub OpenYear()
+        ' In the program MDISAcc is closed whenever Company is on screen; another test may have left it open.
+        Global.My.MyProject.Forms.MDISAcc = Nothing
         Dim Frm As New Company
         Frm.Show()
         Frm.BtnNew.PerformClick()
@@ -112,6 +121,7 @@ Public Class ReturnsTests
         Global.My.MyProject.Forms.JSONCreate.BtnClose.PerformClick()
         Frm.Close()
         Assert.Equal("042024", Ret("fp").ToString)
+        Assert.Equal(GSTIN, Ret("gstin").ToString)
         Dim Invoices As JArray = Ret("b2b")(0)("inv")
         Assert.Equal(PARTYGSTIN, Ret("b2b")(0)("ctin").ToString)
         ' The May invoice 103 is not in April's return.
@@ -188,11 +198,35 @@ Public Class ReturnsTests
         Frm.RdQtr.Checked = True
         Frm.CboQrt.SelectedIndex = 0
         Frm.GSTTaxRegister()
-        ' The register's total row: the taxable value and amount of April-June's bills 101-103 only (the July
-        ' bills are the next quarter's).
+        ' The register lists April-June's bills 101-103 only (the July bills are the next quarter's), and
+        ' its total row their taxable value and amount.
+        Dim Bills As String() = Text.RegularExpressions.Regex.Matches(plbs.filestr, "<tr><td>\d\d/\d\d/\d{4}</td><td>(\d+)</td>").Cast(Of Text.RegularExpressions.Match).Select(Function(M) M.Groups(1).Value).ToArray
+        Assert.Equal(New String() {"101", "102", "103"}, Bills)
         Dim Total As String = plbs.filestr.Split(New String() {"<tr>"}, StringSplitOptions.None).Single(Function(R) R.StartsWith("<td colspan=4>Total"))
         Assert.Contains(" 3500.00<", Total)
         Assert.Contains(" 3840.00<", Total)
         Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GSTStatement_OfAMonthGivesItsTaxPayable()
+        ' MDISAcc's designer ships the GST STATEMENT item disabled; its handler opens REPGST.
+        Global.My.MyProject.Forms.MDISAcc.GSTSTATEMENTToolStripMenuItem.Enabled = True
+        Dim Frm As REPGST = OpenFromMenu(Of REPGST)(Global.My.MyProject.Forms.MDISAcc.GSTSTATEMENTToolStripMenuItem)
+        Frm.CboMonth.SelectedIndex = 0
+        Frm.RdDet.Checked = True
+        plbs.filestr = ""
+        GSTStatement.PrintStatement()
+        Frm.Close()
+        Dim Rows As String()() = plbs.filestr.Split(New String() {"<tr"}, StringSplitOptions.None).Select(Function(R) Text.RegularExpressions.Regex.Replace("<tr" & R, "<[^>]*>", "|").Split("|"c).Select(Function(C) C.Trim).Where(Function(C) C <> "").ToArray).ToArray
+        Dim Row = Function(Label As String) Rows.Single(Function(R) R.Length > 0 AndAlso R(0).StartsWith(Label)).Skip(1).ToArray
+        ' Taxable value, SGST, CGST, IGST of April's sales only (May's bill 103 is not in it).
+        Assert.Equal(New String() {"1500.00", "90.00", "90.00", "60.00"}, Row("Total outward supplies").Take(4).ToArray)
+        Assert.Equal(New String() {"72.00", "72.00", "0.00"}, Row("Input tax credit").Skip(1).Take(3).ToArray)
+        ' SGST, CGST, IGST, cess and their total: the output tax less the input tax credit.
+        Assert.Equal(New String() {"18.00", "18.00", "60.00", "0.00", "96.00"}, Row("Tax payable").Take(5).ToArray)
+        ' The detail statement lists the month's bills in its annexures.
+        Assert.Contains("<td>101</td>", plbs.filestr)
+        Assert.DoesNotContain("<td>103</td>", plbs.filestr)
     End Sub
 End Class

@@ -34,10 +34,10 @@ Public Class StartChainTests
         Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
         DateModule.SetSystemDateSeting()
         Tool.CurrYear = 2024
-        Dialogs.Watch()
     End Sub
 
     Public Sub New()
+        Dialogs.Watch()
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
     End Sub
 

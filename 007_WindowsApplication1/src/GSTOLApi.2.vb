@@ -380,9 +380,11 @@ Partial Public Class GSTOLApi
         End Try
     End Function
 
+    ''' <summary>
+    ''' "True" when the portal took the JSON, else "False" (the caller reads it with CBool).
+    ''' </summary>
     Public Function UploadGSTReturn(ByVal xPeriodStr As String, ByVal xReturn As String, ByVal xJsonFile As String) As String
-        Dim xResult As String = PortalAction("upload", xReturn, xPeriodStr, File.ReadAllText(xJsonFile))
-        Return IIf(xResult = "", "False", xResult)
+        Return IIf(PortalAction("upload", xReturn, xPeriodStr, File.ReadAllText(xJsonFile)) = "", "False", "True")
     End Function
 
     Public Function G1_Req2GenerateErrorReport(ByVal xPeriodStr As String, ByVal xReturn As String, ByVal xJsonFile As String, ByVal xFromDt As String, ByVal xToDt As String) As String

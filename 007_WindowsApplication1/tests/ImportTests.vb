@@ -90,9 +90,9 @@ Public Class ImportTests
         Return MDBTool.GetValue(StructM.Con, Sql, False).ToString
     End Function
 
-    ' Runs one option of olgst.txt as after the login, with April asked; a listener on GSTPortalUrl
-    ' plays the portal and gives each request the answer whose key ends its path, else nothing.
-    Private Sub RunOption(ByVal OptionStr As String, ByVal Answers As Dictionary(Of String, String))
+    ' Runs Job while a listener on GSTPortalUrl plays the portal: each request gets the answer whose
+    ' key ends its path, else nothing.
+    Private Sub WithPortal(ByVal Answers As Dictionary(Of String, String), ByVal Job As Action)
         Dim Portal As New System.Net.HttpListener
         Portal.Prefixes.Add(System.Configuration.ConfigurationManager.AppSettings("GSTPortalUrl") & "/")
         Portal.Start()
@@ -110,12 +110,20 @@ Public Class ImportTests
                 End Try
             End Sub)
         Server.Start()
+        Try
+            Job()
+        Finally
+            Portal.Stop()
+        End Try
+    End Sub
+
+    ' Runs one option of olgst.txt as after the login, with April asked.
+    Private Sub RunOption(ByVal OptionStr As String, ByVal Answers As Dictionary(Of String, String))
         Dim Frm As New GSTOLApi
         Frm.xFilePath = WorkDir
         Frm.DATAPATH = WorkDir
         Frm.xGetMonthArr(4) = True
-        Frm.CollectOptionData(OptionStr, False)
-        Portal.Stop()
+        WithPortal(Answers, Sub() Frm.CollectOptionData(OptionStr, False))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -206,20 +214,25 @@ Public Class ImportTests
         Assert.Equal("AAAPA1234A", Value("SELECT PAN FROM ASSMASTER WHERE TABID=7"))
     End Sub
 
+    ' The start: olgst.txt, as CallOLGSTModule writes it, names the assessee, the option (GSTR-2B of
+    ' April) and the return folder; LOGIN signs in at the portal and runs the option into GSTR2BMAST.
     <Fact>
-    Public Sub StartReadsTheFieldsOfOlgstTxt()
-        Dim F() As String = {"2021", "USER1", "PASS1", "7", "27AAAPA1234A1Z5", "ABC", "Q", "1", "27", "GSTR1,GSTR2B", "4,5", "N", "C:\DATA\7", "C:\DATA\7\2021", WorkDir, "Y", "Y", "01/04/2021", "31/05/2021", "Q", "M", "M", "M", "GSTR1", "C:\r.json", "AAAPA1234A", "1", "9999999999", "a@b.c", "A", "B", "DIR", "Y"}
+    Public Sub StartFromOlgstTxtLogsInAndRunsItsOption()
+        Dim F() As String = {"2021", "USER1", "PASS1", "7", "27AAAPA1234A1Z5", "ABC", "Q", "1", "27", "GSTR2B", "4", "N", "C:\DATA\7", "C:\DATA\7\2021", WorkDir, "N", "Y", "01/04/2021", "30/04/2021", "Q", "M", "M", "M", "GSTR1", "C:\r.json", "AAAPA1234A", "1", "9999999999", "a@b.c", "A", "B", "DIR", "Y"}
         File.WriteAllLines(Path.Combine(WorkDir, "olgst.txt"), Array.ConvertAll(F, Function(x) Conv2SecText(x)))
         Dim Frm As New GSTOLApi
         Assert.True(Frm.ReadOLGSTFile(Path.Combine(WorkDir, "olgst.txt")))
-        Assert.Equal("GSTR1,GSTR2B", GSTReturnType)
-        Assert.Equal("27AAAPA1234A1Z5", AssGSTIN)
         Assert.Equal("Maharashtra", AssState)
-        Assert.Equal("C:\DATA\7\2021", YearDataPath)
-        Assert.Equal(WorkDir, Frm.xFilePath)
         Assert.Equal("C:\r.json", GSTReturnFilePath)
+        Assert.Equal("AAAPA1234A", AssSignPAN)
         Assert.Equal("Y", IsNILReturn)
-        Assert.True(Frm.xGetMonthArr(4) And Frm.xGetMonthArr(5) And Not Frm.xGetMonthArr(6))
-        Assert.True(Frm.xDelOldRecordFlag)
+        Assert.True(Frm.xGetMonthArr(4) And Not Frm.xGetMonthArr(5))
+        Dim Login As Button = Frm.Controls.Find("btnLogin", True)(0)
+        WithPortal(New Dictionary(Of String, String) From {
+            {"/services/authenticate", "{'status':1}"},
+            {"/gstr2b", "{'data':{'gstin':'27AAAPA1234A1Z5','rtnprd':'042021','docdata':{'b2b':[{'ctin':'29AABCB1234B1Z2','trdnm':'SUPPLIER ONE','supfildt':'11-05-2021','supprd':'042021','inv':[{'inum':'S-7','typ':'R','dt':'10-04-2021','val':1120,'pos':'27','rev':'N','itcavl':'Y','rsn':'','diffprcnt':1,'srctyp':'','irn':'','irngendate':'','items':[{'num':1,'rt':12,'txval':1000,'igst':120,'cgst':0,'sgst':0,'cess':0}]}]}]}}}"}},
+            Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Login, {EventArgs.Empty}))
+        Assert.True(File.Exists(Path.Combine(WorkDir, "GSTR2B_042021_7.json")))
+        Assert.Equal("S-7", Value("SELECT BILLNO FROM GSTR2BMAST WHERE LBLTITLE='B2B'"))
     End Sub
 End Class

@@ -1695,3 +1695,19 @@ INSERT INTO field1 VALUES
 
 INSERT INTO table1 VALUES (121,3,'YEAR');
 INSERT INTO field1 SELECT fid + 1210000, 121, srno, fname, dtype, dsize, defaultval, keyfield FROM field1 WHERE tid = 120;
+
+-- Columns and the sales item table that the GST online tool (olgst.exe) writes when it imports a
+-- return into the year's tables (GSTR1Imp, GSTR2AImp, GSTR2BImp), the user bill formats'
+-- names that SoftSetup keeps in UFORMS, the formula name (GFMMAST) and the dummy cleared amount
+-- that the data rectification writes in GSALE / GPURCH.
+INSERT INTO field1 VALUES
+(5108,82,46,'ITEMNO','DOUBLE',0,NULL,0),(5109,82,47,'AUTOCAL','DOUBLE',0,NULL,0),
+(5110,83,150,'G1DATESTR','TEXT',255,NULL,0),(5111,83,151,'G1PERIOD','TEXT',255,NULL,0),(5112,83,152,'G3BFILEDSTATUS','TEXT',255,NULL,0),
+(5113,101,3,'NAME','TEXT',255,NULL,0),(5114,101,4,'STATE','TEXT',255,NULL,0),(5115,101,5,'PTYPE','TEXT',255,NULL,0),
+(5116,101,6,'ASCTPERSON','TEXT',255,NULL,0),(5117,101,7,'FLAG','DOUBLE',0,NULL,0),(5118,101,8,'PAN','TEXT',255,NULL,0),
+(5129,117,3,'FORMNAME','TEXT',255,NULL,0),(5130,117,4,'UDESC','TEXT',255,NULL,0),(5131,117,5,'COPYFROM','DOUBLE',0,NULL,0),
+(5132,36,14,'GNAME','TEXT',255,NULL,0),(5133,59,266,'DUMMAMT','DOUBLE',0,NULL,0),(5134,63,266,'DUMMAMT','DOUBLE',0,NULL,0),(5135,64,266,'DUMMAMT','DOUBLE',0,NULL,0),(5136,65,266,'DUMMAMT','DOUBLE',0,NULL,0);
+INSERT INTO field1 SELECT fid + 10, 111, srno, fname, dtype, dsize, defaultval, keyfield FROM field1 WHERE fid BETWEEN 5113 AND 5118;
+
+INSERT INTO table1 VALUES (122,4,'SAINVDATA');
+INSERT INTO field1 SELECT fid + 1220000, 122, srno, fname, dtype, dsize, defaultval, keyfield FROM field1 WHERE tid = 82;

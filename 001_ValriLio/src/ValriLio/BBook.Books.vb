@@ -865,5 +865,42 @@ Partial Public Class BBook
         btnCancel_Click(sender, e)
     End Sub
 
+    ''' <summary>
+    ''' Clears the party's GST invoices against the chosen bank entry (GBClrINVOICE, bank book), as
+    ''' the cash book does against its entries.
+    ''' </summary>
+    Private Sub BtnBClr_Click(sender As Object, e As EventArgs) Handles BtnBClr.Click
+        If IsNothing(DGrdLst.CurrentRow) Then Exit Sub
+        Me.Enabled = False
+        GBClrINVOICE.BOption = "B"
+        GBClrINVOICE.PartyName = DGrdLst.CurrentRow.Cells(DgPARTYNM.Name).Value
+        GBClrINVOICE.ChequeNo = DGrdLst.CurrentRow.Cells(DgCHQNO.Name).Value
+        GBClrINVOICE.BDate = DGrdLst.CurrentRow.Cells(DDgDate.Name).Value
+        GBClrINVOICE.BAmount = DGrdLst.CurrentRow.Cells(DgPAMOUNT.Name).Value
+        GBClrINVOICE.PartyID = DGrdLst.CurrentRow.Cells(DgPARTYID.Name).Value
+        GBClrINVOICE.BankId = DGrdLst.CurrentRow.Cells(DgBANK.Name).Value
+        GBClrINVOICE.BlinkId = DGrdLst.CurrentRow.Cells(DgSRNO.Name).Value
+        GBClrINVOICE.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The entry on screen is saved first, then its invoices are cleared.
+    ''' </summary>
+    Private Sub btnGSTInvClrInside_Click(sender As Object, e As EventArgs) Handles btnGSTInvClrInside.Click
+        If SaveRecord() = True Then
+            ModifyFlag = True
+            Me.Enabled = False
+            GBClrINVOICE.BOption = "B"
+            GBClrINVOICE.PartyName = CboParty.Text
+            GBClrINVOICE.ChequeNo = TxtCHQNO.Text
+            GBClrINVOICE.BDate = DtDate.Text
+            GBClrINVOICE.BAmount = TxtAMOUNT.Text
+            GBClrINVOICE.PartyID = PartyID
+            GBClrINVOICE.BankId = BankID
+            GBClrINVOICE.BlinkId = BBookID
+            GBClrINVOICE.Show()
+        End If
+    End Sub
+
 End Class
 End Namespace

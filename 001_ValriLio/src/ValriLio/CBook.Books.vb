@@ -109,5 +109,38 @@ Partial Public Class CBook
                  IIf(ChkUpdt.Checked, 1, 0), IIf(ChkInst.Checked, 1, 0), IIf(ChkLan.Checked, 1, 0), IIf(ChkServ.Checked, 1, 0), IIf(chkDSC.Checked, 1, 0), IIf(ChkOther.Checked, 1, 0), txtPayRemark.Text, CYear, xCBookID)
     End Sub
 
+    Private Sub BtnBClr_Click(sender As Object, e As EventArgs) Handles BtnBClr.Click
+        If IsNothing(DGrdLst.CurrentRow) Then Exit Sub
+        ' Show is modeless, so this form is disabled while the clearance window works on the
+        ' selected row's values.
+        Me.Enabled = False
+        GBClrINVOICE.BOption = "C"
+        GBClrINVOICE.PartyName = DGrdLst.CurrentRow.Cells(DgPARTYNM.Name).Value
+        GBClrINVOICE.ChequeNo = DGrdLst.CurrentRow.Cells(DgCHQNO.Name).Value
+        GBClrINVOICE.BDate = DGrdLst.CurrentRow.Cells(DDgDate.Name).Value
+        GBClrINVOICE.BAmount = DGrdLst.CurrentRow.Cells(DgPAMOUNT.Name).Value
+        GBClrINVOICE.PartyID = DGrdLst.CurrentRow.Cells(DgPARTYID.Name).Value
+        GBClrINVOICE.BankId = DGrdLst.CurrentRow.Cells(DgBANK.Name).Value
+        GBClrINVOICE.BlinkId = DGrdLst.CurrentRow.Cells(DgSRNO.Name).Value
+        GBClrINVOICE.Show()
+    End Sub
+    Private Sub btnGSTInvClrInside_Click(sender As Object, e As EventArgs) Handles btnGSTInvClrInside.Click
+        ' Clearance opens only after a successful save, and it uses the values on screen instead
+        ' of the grid row.
+        If SaveRecord() = True Then
+            ModifyFlag = True
+            Me.Enabled = False
+            GBClrINVOICE.BOption = "C"
+            GBClrINVOICE.PartyName = TxtParty.Text
+            GBClrINVOICE.ChequeNo = TxtCHQNO.Text
+            GBClrINVOICE.BDate = DtDate.Text
+            GBClrINVOICE.BAmount = TxtAMOUNT.Text
+            GBClrINVOICE.PartyID = PartyID
+            GBClrINVOICE.BankId = CashID
+            GBClrINVOICE.BlinkId = CBookID
+            GBClrINVOICE.Show()
+        End If
+    End Sub
+
 End Class
 End Namespace

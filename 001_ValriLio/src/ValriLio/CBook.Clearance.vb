@@ -2,21 +2,6 @@ Namespace ValriLio
 Partial Public Class CBook
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnBClr_Click(sender As Object, e As EventArgs) Handles BtnBClr.Click
-        If IsNothing(DGrdLst.CurrentRow) Then Exit Sub
-        ' Show is modeless, so this form is disabled while the clearance window works on the
-        ' selected row's values.
-        Me.Enabled = False
-        GBClrINVOICE.BOption = "C"
-        GBClrINVOICE.PartyName = DGrdLst.CurrentRow.Cells(DgPARTYNM.Name).Value
-        GBClrINVOICE.ChequeNo = DGrdLst.CurrentRow.Cells(DgCHQNO.Name).Value
-        GBClrINVOICE.BDate = DGrdLst.CurrentRow.Cells(DDgDate.Name).Value
-        GBClrINVOICE.BAmount = DGrdLst.CurrentRow.Cells(DgPAMOUNT.Name).Value
-        GBClrINVOICE.PartyID = DGrdLst.CurrentRow.Cells(DgPARTYID.Name).Value
-        GBClrINVOICE.BankId = DGrdLst.CurrentRow.Cells(DgBANK.Name).Value
-        GBClrINVOICE.BlinkId = DGrdLst.CurrentRow.Cells(DgSRNO.Name).Value
-        GBClrINVOICE.Show()
-    End Sub
     Private Sub btnOldInvClear_Click(sender As Object, e As EventArgs) Handles btnOldInvClear.Click
         If IsNothing(DGrdLst.CurrentRow) Then Exit Sub
         Me.Enabled = False
@@ -42,23 +27,6 @@ Partial Public Class CBook
         GBNClrINVOICE.BankId = DGrdLst.CurrentRow.Cells(DgBANK.Name).Value
         GBNClrINVOICE.BlinkId = DGrdLst.CurrentRow.Cells(DgSRNO.Name).Value
         GBNClrINVOICE.Show()
-    End Sub
-    Private Sub btnGSTInvClrInside_Click(sender As Object, e As EventArgs) Handles btnGSTInvClrInside.Click
-        ' Clearance opens only after a successful save, and it uses the values on screen instead
-        ' of the grid row.
-        If SaveRecord() = True Then
-            ModifyFlag = True
-            Me.Enabled = False
-            GBClrINVOICE.BOption = "C"
-            GBClrINVOICE.PartyName = TxtParty.Text
-            GBClrINVOICE.ChequeNo = TxtCHQNO.Text
-            GBClrINVOICE.BDate = DtDate.Text
-            GBClrINVOICE.BAmount = TxtAMOUNT.Text
-            GBClrINVOICE.PartyID = PartyID
-            GBClrINVOICE.BankId = CashID
-            GBClrINVOICE.BlinkId = CBookID
-            GBClrINVOICE.Show()
-        End If
     End Sub
 
 End Class

@@ -113,6 +113,7 @@ Partial Public Class Company
 
     Private Sub BtnMod_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMod.Click
         If IsNothing(DgCmpList.CurrentRow) Then Exit Sub
+        If PasswordAsked(AddressOf BtnMod_Click) Then Exit Sub
         ModifyFlag = True
         ShowRecord()
         PnlGrid.Visible = False
@@ -133,15 +134,18 @@ Partial Public Class Company
     ''' <summary>
     ''' Opens the chosen company in the year chosen at Login: its folder DATAPATH\SRNO (a branch
     ''' company keeps its years under its group's folder DATAPATH\G + group), its company database
-    ''' ACCDATA.MDB (structC) and the year (Tool.ChangeYear), then shows MDISAcc.
+    ''' ACCDATA.MDB (structC) and the year (Tool.ChangeYear), then shows MDISAcc. A locked company
+    ''' stays shut; one with a password asks for it first.
     ''' </summary>
     Private Sub BtnProceed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnProceed.Click
         If IsNothing(DgCmpList.CurrentRow) Then Exit Sub
+        If PasswordAsked(AddressOf BtnProceed_Click, True) Then Exit Sub
         Try
             CompanyID = DgCmpList.CurrentRow.Cells(DgSRNO.Name).Value
             CmpName = DgCmpList.CurrentRow.Cells(DgNAME.Name).Value & ""
             SetCompArr(CompanyID)
             CmpGSTIN = CompArr(CGSTNO) & ""
+            CmpPAN = CompArr(CPAN) & ""
             COMPPATH = DATAPATH & "\" & CompanyID
             GCOMPPATH = DATAPATH & "\G" & Val(CompArr(CNGLINK) & "")
             If Not IsNothing(structC.Con) Then structC.DisposeConnection(structC)
@@ -235,6 +239,7 @@ Partial Public Class Company
 
     Private Sub BtnRem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnRem.Click
         If IsNothing(DgCmpList.CurrentRow) Then Exit Sub
+        If PasswordAsked(AddressOf BtnRem_Click) Then Exit Sub
         Dim xId As Integer = DgCmpList.CurrentRow.Cells(DgSRNO.Name).Value
         If MsgBox("Remove company " & DgCmpList.CurrentRow.Cells(DgNAME.Name).Value & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Company") <> MsgBoxResult.Yes Then Exit Sub
         Dim Cmd As New OleDb.OleDbCommand("DELETE FROM Company WHERE SRNO = ?", structM.Con)

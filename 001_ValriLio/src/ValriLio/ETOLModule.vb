@@ -159,13 +159,13 @@ Module ETOLModule
                 End Try
                 ' Arguments are mode S, company ID, quoted year and "ACC": company 12 in 2024
                 ' gives S 12 "2024" "ACC".
-                Process.Start(Application.StartupPath & "\oletax.exe", "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
+                Process.Start(IO.Path.Combine(Application.StartupPath, "oletax.exe"), "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
             ElseIf My.Computer.FileSystem.FileExists(LanFilePath & "\oletax.exe") Then
                 Try
                     Call CloseProcessAll("oletax")
                 Catch
                 End Try
-                Process.Start(LanFilePath & "\oletax.exe", "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
+                Process.Start(IO.Path.Combine(LanFilePath, "oletax.exe"), "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
             Else
                 Return False
             End If

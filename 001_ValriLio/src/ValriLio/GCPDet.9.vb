@@ -95,7 +95,8 @@ Partial Public Class GCPDet
                        "GROSSWOTAX = " & xAmt & "," & _
                        "AMTWITHTAX = " & xAmt & _
                        " WHERE [SRNO] = " & xFmDetTabId, False, True, "")
-
+                    ' Consumed out of stock, as ReverseConsumption takes it back.
+                    UpDtGGOODMast(xRd("GOODS"), xQty, ADDITION, G_OUT, 11)
                 End While
                 xRd.Close()
                 xCmd.Dispose()

@@ -29,14 +29,14 @@ Partial Public Class GEnvelope
     ''' toolbar and reopens the Tools menu with this item selected, so keyboard users land back
     ''' where they started.
     ''' </summary>
-    Private Sub GEnvelope_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub GEnvelope_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         SetAsDefaultOption(True)
         MDISAcc.ToolStrip2.Visible = True
         MDISAcc.toolstripTools.ShowDropDown()
         MDISAcc.ENVELOPEPRINTINGToolStripMenuItem.Select()
     End Sub
 
-    Private Sub GEnvelope_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub GEnvelope_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         ' Escape and Alt+F4 go through btn_exit_Click, so they back out one panel at a time and
         ' only close the form when no inner panel is open.
         If e.KeyCode = Keys.Escape Or (e.Alt And e.KeyCode = Keys.F4) Then
@@ -59,7 +59,7 @@ Partial Public Class GEnvelope
         End If
     End Sub
 
-    Private Sub GEnvelope_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GEnvelope_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form is hidden while it is positioned and its lists are filled, and shown again only
         ' after that.
         Me.Hide() : SetFrmLocation(Me, -1, -1, -1, True) : MDISAcc.tStripNeMo.Text = LblTitle.Text

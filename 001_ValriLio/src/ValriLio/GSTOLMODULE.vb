@@ -191,7 +191,7 @@ Module GSTOLModule
 
         If My.Computer.FileSystem.FileExists(Application.StartupPath & "\olgst.exe") Then
             ' The arguments are the quoted ID, Tool.CurrYear and "ACC".
-            Process.Start(Application.StartupPath & "\olgst.exe", """" & xPassID & """ """ & Tool.CurrYear & """ ""ACC""")
+            Process.Start(IO.Path.Combine(Application.StartupPath, "olgst.exe"), """" & xPassID & """ """ & Tool.CurrYear & """ ""ACC""")
         Else
             Return False
         End If

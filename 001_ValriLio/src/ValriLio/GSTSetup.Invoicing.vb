@@ -12,6 +12,9 @@ Partial Public Class GSTSetup
 
     Private Sub GSTSetup_Load(sender As Object, e As EventArgs) Handles Me.Load
         SetHelpPaths(Me)
+        For Each C As Control In PnlPartyHelpCol.Controls.Cast(Of Control).Concat(PnlGdHelpCol.Controls.Cast(Of Control))
+            If C.Name.EndsWith("W") Then DefWidths(C) = C.Text
+        Next
         For Each P As Control In New Control() {pnlInvoiceEntry, pnlInvPrintOpt, PnlBankOthDet, PnlLogistic, pnlTitleChange, PnlHelpSetup, PnlGarm, PnlCopyOld}
             P.Visible = False
         Next
@@ -35,7 +38,9 @@ Partial Public Class GSTSetup
                 {ChkGGSTRT, {TxtGgstrt, TxtGgstrtT, TxtGgstrtW}}, {ChkGCESSRT, {TxtGcessrt, TxtGcessrtT, TxtGcessrtW}}, {ChkGTYPE, {TxtGTYPE, TxtGTYPET, TxtGTYPEW}},
                 {ChkGDETAIL, {TxtGdetail, TxtGdetailT, TxtGdetailW}}, {ChkPName, {TxtPName, TxtPNameT, TxtPNameW}}, {ChkPType, {TxtPType, TxtPTypeT, TxtPTypeW}},
                 {ChkPgstno, {TxtPGSTNo, TxtPGSTNoT, TxtPGSTNoW}}, {ChkPBal, {TxtPBal, TxtPBalT, TxtPBalW}}, {ChkPArea, {TxtPArea, TxtPAreaT, TxtPAreaW}},
-                {ChkPCity, {TxtPCity, TxtPCityT, TxtPCityW}}, {ChkPState, {TxtPState, TxtPStateT, TxtPStateW}}, {ChkPGSTTYPE, {TxtPGSTTYPE, TxtPGSTTYPET, TxtPGSTTYPEW}}}
+                {ChkPCity, {TxtPCity, TxtPCityT, TxtPCityW}}, {ChkPState, {TxtPState, TxtPStateT, TxtPStateW}}, {ChkPGSTTYPE, {TxtPGSTTYPE, TxtPGSTTYPET, TxtPGSTTYPEW}},
+                {chkCashMemo, {CboCashAc, CboCashSalAc, CboCashPurAc}}, {chkTextInv, {TxtCh1, TxtCh2, TxtCh3}}, {ChkPrnDisc, {CboDiscOpt}}, {ChkPrnGrpGd, {ChkGrpNminNewLn}},
+                {ChkQtyDet, {txtLText1, txtLText2, txtLText3, TxtLNumber1, TxtLDesc1, ChkLPrnQty}}}
         End Get
     End Property
 
@@ -45,7 +50,8 @@ Partial Public Class GSTSetup
             chkCompFont.CheckedChanged, chkTOUR.CheckedChanged, chkJwellary.CheckedChanged, ChkGdHelpCol.CheckedChanged, ChkPartyHelpCol.CheckedChanged,
             chkGName.CheckedChanged, ChkGICODE.CheckedChanged, ChkGHSN.CheckedChanged, ChkGGSTRT.CheckedChanged, ChkGCESSRT.CheckedChanged, ChkGTYPE.CheckedChanged,
             ChkGDETAIL.CheckedChanged, ChkPName.CheckedChanged, ChkPType.CheckedChanged, ChkPgstno.CheckedChanged, ChkPBal.CheckedChanged, ChkPArea.CheckedChanged,
-            ChkPCity.CheckedChanged, ChkPState.CheckedChanged, ChkPGSTTYPE.CheckedChanged
+            ChkPCity.CheckedChanged, ChkPState.CheckedChanged, ChkPGSTTYPE.CheckedChanged, chkCashMemo.CheckedChanged, chkTextInv.CheckedChanged,
+            ChkPrnDisc.CheckedChanged, ChkPrnGrpGd.CheckedChanged, ChkQtyDet.CheckedChanged
         Dim Chk As CheckBox = sender
         Dim Ctls() As Control = Nothing
         If Not Dependents.TryGetValue(Chk, Ctls) Then Exit Sub
@@ -63,6 +69,27 @@ Partial Public Class GSTSetup
     Private Sub ChkPrnICd1_CheckedChanged(sender As Object, e As EventArgs) Handles ChkPrnICd1.CheckedChanged, ChkPrnICd2.CheckedChanged
         If ChkPrnICd1.Checked And sender Is ChkPrnICd1 Then ChkPrnICd2.Checked = False
         If ChkPrnICd2.Checked And sender Is ChkPrnICd2 Then ChkPrnICd1.Checked = False
+    End Sub
+
+    ''' <summary>The help columns' widths as the window is built with them.</summary>
+    Private ReadOnly DefWidths As New Dictionary(Of Control, String)
+
+    ''' <summary>The "Width" heading of a help-column panel puts its columns' widths back to these.</summary>
+    Private Sub LblWidth_Click(sender As Object, e As EventArgs) Handles Label68.Click, Label72.Click
+        For Each C As Control In CType(sender, Control).Parent.Controls
+            If DefWidths.ContainsKey(C) Then C.Text = DefWidths(C)
+        Next
+    End Sub
+
+    ''' <summary>Terms "Text Aligned" print in Courier New (GOrdForm's print): the terms box shows them so.</summary>
+    Private Sub ChkCourier_CheckedChanged(sender As Object, e As EventArgs) Handles ChkQCourier.CheckedChanged, ChkOCourier.CheckedChanged
+        Dim Box As mySWTOOL.melraRel.myTextbox1.MyTextbox = IIf(sender Is ChkQCourier, TxtQTCStr, TxtOTCStr)
+        If CType(sender, CheckBox).Checked Then
+            Box.ActiveFont = New Font("Courier New", 9) : Box.InActiveFont = Box.ActiveFont
+        Else
+            Box.ActiveFont = New Font("Microsoft Sans Serif", 9) : Box.InActiveFont = New Font("Arial", 9)
+        End If
+        Box.Font = Box.InActiveFont
     End Sub
 
     ''' <summary>The second label holds a number or a date, not both.</summary>

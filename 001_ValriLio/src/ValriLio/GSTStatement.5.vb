@@ -78,13 +78,13 @@ Partial Module GSTStatement
 
             Try 'OPENING BALANCE
                 ' Opening stock has no party filter, unlike the sections below.
-                StCmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & OPEN_IN, Con)
+                StCmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & OPEN_IN, structY.Con)
                 StDr = StCmd.ExecuteReader
                 Do While StDr.Read = True
                     Try
                         ' The row's month number picks the slot. In single-month mode it is only
                         ' compared with xMonthId and then replaced by 1.
-                        xMonth = myDate.Month(StDr.Item("Date"))
+                        xMonth = DateModule.Month(StDr.Item("Date"))
                         If xMonthId > 0 Then
                             zAdd = IIf(xMonth = xMonthId, True, False)
                             xMonth = 1 'REEPLACE FOR FILL
@@ -134,11 +134,11 @@ Partial Module GSTStatement
             Try 'SALE
                 ' Only entries with ENTFLAG 1 and CNCLFLG other than 'Y' are read here. The party
                 ' clause is added only when xPartyId is above 0.
-                StCmd = New OleDbCommand("SELECT * FROM GSALE WHERE ENTFLAG = 1 AND CNCLFLG <> 'Y'" & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), Con)
+                StCmd = New OleDbCommand("SELECT * FROM GSALE WHERE ENTFLAG = 1 AND CNCLFLG <> 'Y'" & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), structY.Con)
                 StDr = StCmd.ExecuteReader
                 Do While StDr.Read = True
                     Try
-                        xMonth = myDate.Month(StDr.Item("Date"))
+                        xMonth = DateModule.Month(StDr.Item("Date"))
                         If xMonthId > 0 Then
                             zAdd = IIf(xMonth = xMonthId, True, False)
                             xMonth = 1 'REEPLACE FOR FILL
@@ -238,11 +238,11 @@ Partial Module GSTStatement
             Try 'CREDIT DEBITNOTE
                 ' ENTFLAG 2 rows from GSALE are notes. They are split on INVCTYPESTR, not on
                 ' INVCTYPE.
-                StCmd = New OleDbCommand("SELECT * FROM GSALE WHERE ENTFLAG = 2 AND CNCLFLG <> 'Y'" & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), Con)
+                StCmd = New OleDbCommand("SELECT * FROM GSALE WHERE ENTFLAG = 2 AND CNCLFLG <> 'Y'" & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), structY.Con)
                 StDr = StCmd.ExecuteReader
                 Do While StDr.Read = True
                     Try
-                        xMonth = myDate.Month(StDr.Item("Date"))
+                        xMonth = DateModule.Month(StDr.Item("Date"))
                         If xMonthId > 0 Then
                             zAdd = IIf(xMonth = xMonthId, True, False)
                             xMonth = 1 'REEPLACE FOR FILL
@@ -285,11 +285,11 @@ Partial Module GSTStatement
                 MsgBox("ERRCRNOTE/" & Err.Description)
             End Try
             Try 'PURCHASE
-                StCmd = New OleDbCommand("SELECT * FROM GPURCH WHERE ENTFLAG = 1 AND CNCLFLG <> 'Y'" & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), Con)
+                StCmd = New OleDbCommand("SELECT * FROM GPURCH WHERE ENTFLAG = 1 AND CNCLFLG <> 'Y'" & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), structY.Con)
                 StDr = StCmd.ExecuteReader
                 Do While StDr.Read = True
                     Try
-                        xMonth = myDate.Month(StDr.Item("Date"))
+                        xMonth = DateModule.Month(StDr.Item("Date"))
                         If xMonthId > 0 Then
                             zAdd = IIf(xMonth = xMonthId, True, False)
                             xMonth = 1 'REEPLACE FOR FILL
@@ -424,11 +424,11 @@ Partial Module GSTStatement
             Try 'DEBITNOTE
                 ' ENTFLAG 2 rows from GPURCH are purchase notes. They use RET_PURC for the goods
                 ' detail.
-                StCmd = New OleDbCommand("SELECT * FROM GPURCH WHERE ENTFLAG = 2 AND CNCLFLG <> 'Y'" & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), Con)
+                StCmd = New OleDbCommand("SELECT * FROM GPURCH WHERE ENTFLAG = 2 AND CNCLFLG <> 'Y'" & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), structY.Con)
                 StDr = StCmd.ExecuteReader
                 Do While StDr.Read = True
                     Try
-                        xMonth = myDate.Month(StDr.Item("Date"))
+                        xMonth = DateModule.Month(StDr.Item("Date"))
                         If xMonthId > 0 Then
                             zAdd = IIf(xMonth = xMonthId, True, False)
                             xMonth = 1 'REEPLACE FOR FILL
@@ -471,12 +471,12 @@ Partial Module GSTStatement
             Try 'EXPENDITURE
                 ' Only GEXPENDITURE rows with the OPTEXPENDITURE flag are read. Capital
                 ' expenditure uses the same table with a different flag.
-                StCmd = New OleDbCommand("SELECT * FROM GEXPENDITURE WHERE OPTFLAG = " & GExpenditure.OPTEXPENDITURE & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), Con)
+                StCmd = New OleDbCommand("SELECT * FROM GEXPENDITURE WHERE OPTFLAG = " & GExpenditure.OPTEXPENDITURE & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), structY.Con)
                 StDr = StCmd.ExecuteReader
                 Do While StDr.Read = True
                     Try
                         ' Expenditure rows are dated by DOCDATE, not by Date.
-                        xMonth = myDate.Month(StDr.Item("DOCDATE"))
+                        xMonth = DateModule.Month(StDr.Item("DOCDATE"))
                         If xMonthId > 0 Then
                             zAdd = IIf(xMonth = xMonthId, True, False)
                             xMonth = 1 'REEPLACE FOR FILL
@@ -564,11 +564,11 @@ Partial Module GSTStatement
             End Try
 
             Try 'CAPITAL EXPENDITURE 
-                StCmd = New OleDbCommand("SELECT * FROM GEXPENDITURE WHERE OPTFLAG = " & GExpenditure.OPTCAPITALEXPENDITURE & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), Con)
+                StCmd = New OleDbCommand("SELECT * FROM GEXPENDITURE WHERE OPTFLAG = " & GExpenditure.OPTCAPITALEXPENDITURE & IIf(xPartyId > 0, " AND PARTY=" & xPartyId, ""), structY.Con)
                 StDr = StCmd.ExecuteReader
                 Do While StDr.Read = True
                     Try
-                        xMonth = myDate.Month(StDr.Item("DOCDATE"))
+                        xMonth = DateModule.Month(StDr.Item("DOCDATE"))
                         If xMonthId > 0 Then
                             zAdd = IIf(xMonth = xMonthId, True, False)
                             xMonth = 1 'REEPLACE FOR FILL
@@ -631,11 +631,11 @@ Partial Module GSTStatement
             Try 'ADVANCE 
                 ' No ENTFLAG or cancel filter is applied here. With xPartyId above 0 the only
                 ' clause is WHERE PARTY.
-                StCmd = New OleDbCommand("SELECT * FROM GADVANCE" & IIf(xPartyId > 0, " WHERE PARTY=" & xPartyId, ""), Con)
+                StCmd = New OleDbCommand("SELECT * FROM GADVANCE" & IIf(xPartyId > 0, " WHERE PARTY=" & xPartyId, ""), structY.Con)
                 StDr = StCmd.ExecuteReader
                 Do While StDr.Read = True
                     Try
-                        xMonth = myDate.Month(StDr.Item("DOCDATE"))
+                        xMonth = DateModule.Month(StDr.Item("DOCDATE"))
                         If xMonthId > 0 Then
                             zAdd = IIf(xMonth = xMonthId, True, False)
                             xMonth = 1 'REEPLACE FOR FILL

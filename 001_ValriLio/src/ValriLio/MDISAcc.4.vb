@@ -447,6 +447,35 @@ Partial Public Class MDISAcc
         ShButton = True
     End Sub
 
+    Private Sub JOURNALREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles JOURNALREGISTERToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        RJOUR.Flag = RJOUR.RJVOUCHER
+        RJOUR.Show()
+    End Sub
+
+    Private Sub DAILYACCOUNTBOOKToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DAILYACCOUNTBOOKToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        RJOUR.Flag = RJOUR.RDAILYACC
+        RJOUR.Show()
+    End Sub
+
+    Private Sub TRIALBALANCEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TRIALBALANCEToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RTRIAL.Show()
+    End Sub
+
+    Private Sub ACCOUNTBALANCELISTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ACCOUNTBALANCELISTToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RBAL.Show()
+    End Sub
+
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
+        DAILYACCOUNTBOOKToolStripMenuItem_Click(sender, e)
+        ShButton = True
+    End Sub
+
 
 
 

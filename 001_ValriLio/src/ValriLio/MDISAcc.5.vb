@@ -196,6 +196,11 @@ Partial Public Class MDISAcc
         PrintOpt.Show()
     End Sub
 
+    Private Sub GSTSTATEMENTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GSTSTATEMENTToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        REPGST.Show()
+    End Sub
+
 
     Private Sub GSTSETUPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GSTSETUPToolStripMenuItem.Click
         ToolStrip2.Visible = False

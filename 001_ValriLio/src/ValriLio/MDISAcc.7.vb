@@ -494,5 +494,11 @@ Partial Public Class MDISAcc
             LedgerBook.Show()
         End If
     End Sub
+
+    Private Sub STOCKFORMALAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles STOCKFORMALAToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GFormula.EntType = GFormula.QTYSTOCK
+        GFormula.Show()
+    End Sub
 End Class
 End Namespace

@@ -45,20 +45,6 @@ Partial Public Class MDISAcc
         Schedule.Show()
     End Sub
 
-    Private Sub JOURNALREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles JOURNALREGISTERToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        RJOUR.Flag = RJOUR.RJVOUCHER
-        RJOUR.Show()
-    End Sub
-
-    Private Sub DAILYACCOUNTBOOKToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DAILYACCOUNTBOOKToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        RJOUR.Flag = RJOUR.RDAILYACC
-        RJOUR.Show()
-    End Sub
-
     Private Sub VATREGISTERPURCHToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERPURCHToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RVATREG.Flag = Transactions.T_PURCHASE
@@ -71,11 +57,6 @@ Partial Public Class MDISAcc
         RVATREG.Show()
     End Sub
 
-    Private Sub TRIALBALANCEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TRIALBALANCEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RTRIAL.Show()
-    End Sub
-
     Private Sub DEBITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DEBITNOTEToolStripMenuItem.Click
         ToolStrip2.Visible = False
         DCNote.OptionFlag = Transactions.L_DNOTE
@@ -86,11 +67,6 @@ Partial Public Class MDISAcc
         ToolStrip2.Visible = False
         DCNote.OptionFlag = Transactions.L_CNOTE
         DCNote.Show()
-    End Sub
-
-    Private Sub ACCOUNTBALANCELISTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ACCOUNTBALANCELISTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RBAL.Show()
     End Sub
 
     Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
@@ -195,11 +171,6 @@ Partial Public Class MDISAcc
         CSVFile.Show()
     End Sub
 
-    Private Sub GSTSTATEMENTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GSTSTATEMENTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        REPGST.Show()
-    End Sub
-
     ' From MDISAcc.6.vb
     Private Sub LEDGERACSCHEDULEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LEDGERACSCHEDULEToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -283,12 +254,6 @@ Partial Public Class MDISAcc
         GJobCard.Show()
     End Sub
 
-    Private Sub STOCKFORMALAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles STOCKFORMALAToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GFormula.EntType = GFormula.QTYSTOCK
-        GFormula.Show()
-    End Sub
-
     Private Sub btnStateCode_Click(sender As Object, e As EventArgs) Handles btnStateCode.Click
         Me.ToolStrip2.Visible = False
         FrmState.Show()
@@ -333,11 +298,6 @@ Partial Public Class MDISAcc
     ' From MDISAcc.4.vb
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         SCHEDULESToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
-
-    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
-        DAILYACCOUNTBOOKToolStripMenuItem_Click(sender, e)
         ShButton = True
     End Sub
 

@@ -158,8 +158,8 @@ Partial Public Class Party
         DBQueryP(xPartyCon, "UPDATE PARTY SET PANO = ?, TAN = ?, STDT = ?, STNO = ?, CSTDT = ?, CSTNO = ?, REGKEY = ?, ACTKEY = ?, REMARK = ?, ISCLOSE = ?, CLOSEYR = ?, STATE = ?, CUSTID = ?, GSTNO = ?, GREGID = ?, GREGTYPE = ?, COUNTRY = ?, viewcs = ?, BIFSCD = ?, BRANCH = ?, BANKDET = ?, CHQTMPL = ?, UDYMREGNO = ? WHERE SRNO = ?",
                  txtPAN.Text.Trim, TxtTAN.Text.Trim, DtSTDT.SetDateInSaveFormat, TxtSTNO.Text, DtCSTDT.SetDateInSaveFormat, TxtCSTNO.Text, TxtREGKEY.Text, TxtACTKEY.Text, TxtREMARK.Text, IIf(cboIsClose.SelectedIndex = 1, "Y", "N"), txtCloseYr.Text, CboState.Text, TxtCustID.Text, TxtGSTIN.Text.Trim, Math.Max(CboGRegType.SelectedIndex, 0), CboGRegType.Text, cboCountry.Text, IIf(ChkViewCS.Checked, "Y", "N"), txtIFSC.Text.Trim, TxtBranch.Text, xBankDet, CboChqTemplete.Text, TxtUdymRegNo.Text.Trim, xPartyId)
         Try
-            DBQueryP(xPartyCon, "UPDATE PARTY SET AGENT = ?, COMMRT = ?, DUEDAY = ?, DISCRATE = ?, TRANSDET = ?, EXTYPE = ?, CVLIMIT = ?, DTGST = ?, DTGSTCL = ?, SHORTNM = ?, PGROUP = ?, PGROUPID = ?, NTVIEWSINV = ?, BLOASST = ?, DEPRATE = ? WHERE SRNO = ?",
-                     Val(TxtAgentNm.HelpValues(TxtAgentNm.DbFieldNames.Length - 1) & ""), Val(TxtCOMMRT.Text), Val(TxtDueDay.Text), Val(txtDiscount.Text), TxtTranDet.Text, Math.Max(cboExType.SelectedIndex, 0), Val(TxtCVLimit.Text), DtGST.SetDateInSaveFormat, DtGSTClose.SetDateInSaveFormat, txtShortNm.Text, TxtPGroup.Text, GgroupId, IIf(ChkNtViewSInv.Checked, "Y", "N"), Math.Max(cboBloAss.SelectedIndex, 0), Val(cboRat.Text), xPartyId)
+            DBQueryP(xPartyCon, "UPDATE PARTY SET AGENT = ?, COMMRT = ?, DUEDAY = ?, DISCRATE = ?, TRANSDET = ?, EXTYPE = ?, CVLIMIT = ?, DTGST = ?, DTGSTCL = ?, SHORTNM = ?, PGROUP = ?, PGROUPID = ?, NTVIEWSINV = ?, BLOASST = ?, DEPRATE = ?, TRANSID = ? WHERE SRNO = ?",
+                     Val(TxtAgentNm.HelpValues(TxtAgentNm.DbFieldNames.Length - 1) & ""), Val(TxtCOMMRT.Text), Val(TxtDueDay.Text), Val(txtDiscount.Text), TxtTranDet.Text, Math.Max(cboExType.SelectedIndex, 0), Val(TxtCVLimit.Text), DtGST.SetDateInSaveFormat, DtGSTClose.SetDateInSaveFormat, txtShortNm.Text, TxtPGroup.Text, GgroupId, IIf(ChkNtViewSInv.Checked, "Y", "N"), Math.Max(cboBloAss.SelectedIndex, 0), Val(cboRat.Text), Val(CboTransId.Text), xPartyId)
             If OptionFlag <> COMMONMASTER Then
                 DBQueryP(xPartyCon, "UPDATE PARTY SET TTYPE = ?, STDS = ?, TMON = ?, TSSECT = ?, OTDS = ?, TRATE = ?, TSECT = ?, OTDSAC = ? WHERE SRNO = ?",
                          IIf(ChkTDS.Checked, 1, 0), IIf(ChkSTDS.Checked, 1, 0), Val(TxtMonTDS.Text), Val(TxtSSect.HelpValues(TxtSSect.DbFieldNames.Length - 1) & ""), IIf(ChkOTDS.Checked, 1, 0), Val(TxtTdsRate.Text), Val(TxtOSect.HelpValues(TxtOSect.DbFieldNames.Length - 1) & ""), Val(txtOTDSAc.HelpValues(txtOTDSAc.DbFieldNames.Length - 1) & ""), xPartyId)
@@ -311,6 +311,45 @@ Partial Public Class Party
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged, CboCmpList.SelectedIndexChanged
         If PnlCopyAcc.Visible Then FillCopyGrid()
+        If PnlUpdt.Visible And sender Is ComboBox1 Then FillUpdtParty()
+    End Sub
+
+    Private StructUpdt As Tool.MyDatabase
+
+    ''' <summary>
+    ''' The accounts of the company chosen in ComboBox1 (its number stands after column 103), in
+    ''' ComboBox2 as ShowRecord reads them.
+    ''' </summary>
+    Private Sub FillUpdtParty()
+        Try
+            If Not IsNothing(StructUpdt.Con) Then StructUpdt.Con.Close()
+            ComboBox2.Items.Clear()
+            Dim xCmpId As Integer = Val(Mid(ComboBox1.Text, 104))
+            If xCmpId <= 0 Then Exit Sub
+            StructUpdt = New Tool.MyDatabase
+            StructUpdt.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\" & xCmpId & "\ACCDATA.MDB;Jet OLEDB:Database Password=" & MstrPswd & ";")
+            FillMultiList(StructUpdt.Con, "SELECT NAME,SRNO FROM PARTY ORDER BY NAME", ComboBox2, New Integer() {100, 10}, False)
+            For I As Integer = 0 To ComboBox2.Items.Count - 1
+                If ComboBox2.Items(I).ToString.StartsWith(TxtAccNAME.Text.Trim & " ", StringComparison.OrdinalIgnoreCase) Then ComboBox2.SelectedIndex = I : Exit For
+            Next
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Update Detail: the first press opens the company / party choice; the next takes the details
+    ''' of the chosen party of that company into the account on screen (saved with F10).
+    ''' </summary>
+    Private Sub BtnUpdt_Click(sender As Object, e As EventArgs) Handles BtnUpdt.Click
+        If Not PnlUpdt.Visible Then
+            PnlUpdt.Visible = True : PnlUpdt.BringToFront()
+            If ComboBox1.SelectedIndex < 0 And ComboBox1.Items.Count > 0 Then ComboBox1.SelectedIndex = 0 Else FillUpdtParty()
+            ComboBox1.Focus()
+        ElseIf ComboBox2.SelectedIndex >= 0 Then
+            ShowRecord(StructUpdt.Con)
+            PnlUpdt.Visible = False : TxtAccNAME.Focus()
+        End If
     End Sub
 
     ''' <summary>
@@ -324,7 +363,7 @@ Partial Public Class Party
             If RdMast.Checked Then
                 StructCopyP.Con = structM.Con
             Else
-                Dim xCmpId As Integer = Val(Mid(CboCmpList.Text, 101))
+                Dim xCmpId As Integer = Val(Mid(CboCmpList.Text, 104))
                 If xCmpId <= 0 Then Exit Sub
                 StructCopyP.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\" & xCmpId & "\ACCDATA.MDB;Jet OLEDB:Database Password=" & MstrPswd & ";")
             End If
@@ -595,6 +634,122 @@ Partial Public Class Party
         xArr.Add(New Object() {"LABELREC", New Object() {xRows, "?name?", "?add1?", "?add2?", "?area?", "?city?", "?pin?"}})
         Return RBANKCASH.GetReportDetail(xArr, My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\ACCLABEL.HTML"), "", "", False, "")
     End Function
+
+    ''' <summary>
+    ''' The transporter chosen by name: CboTransId holds the SRNO at the same index (Party.2's lists).
+    ''' </summary>
+    Private Sub TxtTranDet_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TxtTranDet.SelectedIndexChanged
+        If TxtTranDet.SelectedIndex < CboTransId.Items.Count And CboTransId.SelectedIndex <> TxtTranDet.SelectedIndex Then CboTransId.SelectedIndex = TxtTranDet.SelectedIndex
+    End Sub
+
+    Private Sub CboTransId_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboTransId.SelectedIndexChanged
+        If CboTransId.SelectedIndex < TxtTranDet.Items.Count And TxtTranDet.SelectedIndex <> CboTransId.SelectedIndex Then TxtTranDet.SelectedIndex = CboTransId.SelectedIndex
+    End Sub
+
+    ''' <summary>
+    ''' The depreciation rates (income tax) of the chosen block of assets; ShowRecord then picks the saved one.
+    ''' </summary>
+    Private Sub cboBloAss_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboBloAss.SelectedIndexChanged
+        Dim xRates()() As String = {New String() {"5", "10", "40"}, New String() {"10"}, New String() {"15", "30", "40", "45"}, New String() {"25"}, New String() {"20"}}
+        cboRat.Items.Clear()
+        If cboBloAss.SelectedIndex >= 0 And cboBloAss.SelectedIndex < xRates.Length Then cboRat.Items.AddRange(xRates(cboBloAss.SelectedIndex))
+        If cboRat.Items.Count > 0 Then cboRat.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' The rate of the chosen TDS section (its first rate column) when no rate is typed.
+    ''' </summary>
+    Private Sub TxtOSect_Leave(sender As Object, e As EventArgs) Handles TxtOSect.Leave
+        If TxtOSect.Text.Trim <> "" And Val(TxtTdsRate.Text) = 0 Then TxtTdsRate.Text = Val(TxtOSect.HelpValues(2) & "")
+    End Sub
+
+    ''' <summary>
+    ''' A blank country is India; only an Indian party takes a state.
+    ''' </summary>
+    Private Sub cboCountry_Leave(sender As Object, e As EventArgs) Handles cboCountry.Leave
+        If cboCountry.Text.Trim = "" Then cboCountry.Text = "India"
+        CboState.Enabled = (cboCountry.Text.Trim.ToUpper = "INDIA")
+        If Not CboState.Enabled Then CboState.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' The groups already given to accounts: the chosen one goes to TxtPGroup with its code.
+    ''' </summary>
+    Private Sub btnGroup_Click(sender As Object, e As EventArgs) Handles btnGroup.Click
+        Dim xMenu As New ContextMenuStrip
+        Dim xCmd As New OleDbCommand("SELECT DISTINCT PGROUP, PGROUPID FROM PARTY WHERE PGROUP <> '' ORDER BY PGROUP", StructParty.Con)
+        Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+        While xDr.Read
+            Dim xId As Integer = Val(xDr("PGROUPID").ToString), xNm As String = xDr("PGROUP").ToString
+            AddHandler xMenu.Items.Add(xNm).Click, Sub()
+                                                      TxtPGroup.Text = xNm : GgroupId = xId : TxtPGroup.Focus()
+                                                  End Sub
+        End While
+        DisposeCmd(xCmd, xDr, Nothing)
+        If xMenu.Items.Count = 0 Then MsgBox("NO GROUP IS GIVEN TO ANY ACCOUNT !", MsgBoxStyle.Information) : Exit Sub
+        xMenu.Show(btnGroup, 0, btnGroup.Height)
+    End Sub
+
+    ''' <summary>
+    ''' Gives every group name one code (PGROUPID), numbered in name order.
+    ''' </summary>
+    Private Sub btnSetGroupCode_Click(sender As Object, e As EventArgs) Handles btnSetGroupCode.Click
+        Dim xGroups As New List(Of String)
+        Dim xCmd As New OleDbCommand("SELECT DISTINCT PGROUP FROM PARTY WHERE PGROUP <> '' ORDER BY PGROUP", StructParty.Con)
+        Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+        While xDr.Read : xGroups.Add(xDr(0).ToString) : End While
+        DisposeCmd(xCmd, xDr, Nothing)
+        For I As Integer = 0 To xGroups.Count - 1
+            DBQueryP(StructParty.Con, "UPDATE PARTY SET PGROUPID = ? WHERE PGROUP = ?", I + 1, xGroups(I))
+        Next
+        DBQuery(StructParty.Con, "UPDATE PARTY SET PGROUPID = 0 WHERE PGROUP = ''", False, True, "")
+        MsgBox("GROUP CODES ARE SET !", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The listed accounts as a tab separated sheet, opened in the spreadsheet program.
+    ''' </summary>
+    Private Sub btnExcelView_Click(sender As Object, e As EventArgs) Handles btnExcelView.Click
+        Dim xFile As String = IO.Path.Combine(IO.Path.GetTempPath, "LEDGERACCOUNTS.xls")
+        Dim xSb As New System.Text.StringBuilder, xCols = DgLedger.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible And c.Name <> DgMARK.Name).ToList
+        xSb.AppendLine(String.Join(vbTab, xCols.Select(Function(c) c.HeaderText)))
+        For Each xRow As DataGridViewRow In DgLedger.Rows
+            xSb.AppendLine(String.Join(vbTab, xCols.Select(Function(c) xRow.Cells(c.Name).Value & "")))
+        Next
+        IO.File.WriteAllText(xFile, xSb.ToString)
+        ShowXlsFile(xFile)
+    End Sub
+
+    ''' <summary>
+    ''' Checks the form of every listed GSTIN (Tool.ValidateGSTIN) and names the wrong ones.
+    ''' </summary>
+    Private Sub btnGSTNValidation_Click(sender As Object, e As EventArgs) Handles btnGSTNValidation.Click
+        Dim xWrong As New System.Text.StringBuilder
+        For Each xRow As DataGridViewRow In DgLedger.Rows
+            Dim xGSTIN As String = (xRow.Cells(DgGSTNO.Name).Value & "").Trim
+            If xGSTIN = "" Then Continue For
+            Dim xErr As ArrayList = ValidateGSTIN(xGSTIN)
+            If xErr.Count > 0 Then xWrong.AppendLine(xRow.Cells(DgNAME.Name).Value & " : " & xGSTIN & " - " & xErr(0))
+        Next
+        MsgBox(IIf(xWrong.Length = 0, "ALL GSTIN ARE VALID !", "INVALID GSTIN :" & vbCrLf & xWrong.ToString), MsgBoxStyle.Information, "GSTIN Validation")
+    End Sub
+
+    ''' <summary>
+    ''' Verifies the GSTIN of the ticked accounts (or of the current one) on the GST portal: GSTINVerify
+    ''' takes the rows {id, GSTIN, name}.
+    ''' </summary>
+    Private Sub btnVerifyGSTIN_Click(sender As Object, e As EventArgs) Handles btnVerifyGSTIN.Click
+        Dim xArr As New ArrayList
+        For Each xRow As DataGridViewRow In DgLedger.Rows
+            If (xRow.Cells(DgMARK.Name).Value = True Or (xRow Is DgLedger.CurrentRow)) AndAlso (xRow.Cells(DgGSTNO.Name).Value & "").Trim <> "" Then
+                xArr.Add(New Object() {xRow.Cells(DgSRNO.Name).Value, (xRow.Cells(DgGSTNO.Name).Value & "").Trim, xRow.Cells(DgNAME.Name).Value & ""})
+            End If
+        Next
+        If xArr.Count = 0 Then MsgBox("PLEASE SELECT ACCOUNT WITH GSTIN !", MsgBoxStyle.Information) : Exit Sub
+        GSTINVerify.OptionFlag = GSTINVerify.GSTINVERIFY
+        GSTINVerify.UserArr = xArr : GSTINVerify.cArrIndex = 0
+        GSTINVerify.Show()
+    End Sub
 
 End Class
 End Namespace
