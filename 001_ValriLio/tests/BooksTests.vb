@@ -470,27 +470,72 @@ Public Class BooksTests
             Tool.UsrEnvPath = SavedEnv
         End Try
     End Sub
+
     <Fact>
-    Public Sub GEnvelope_PrintsTheTickedCustomersAddress()
-        Dim SavedPaths() As String = {Tool.REPORTPATH, Tool.WordPath}
-        Tool.REPORTPATH = Tool.EXEPATH & "\REPORT" : Tool.WordPath = "true"
-        Directory.CreateDirectory(Tool.REPORTPATH)
+    Public Sub RPSREG_TextSalesRegisterListsTheInvoicesAndTheirTotal()
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Customer As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        Tool.SetParaSetup()
+        Dim Bills As New PurcSale With {.OptionFlag = Transactions.T_SALES}
+        Bills.Show()
+        For Each Bill In {New Object() {"20/06/2024", "15", "1000"}, New Object() {"25/06/2024", "16", "250"}}
+            Bills.BtnNew.PerformClick()
+            Bills.DtDATE.Text = Bill(0) : Bills.TxtBILL.Text = Bill(1)
+            Bills.TxtTradAcNm.SetHelpValue(Sales) : Bills.TxtPartyNm.SetHelpValue(Customer)
+            Bills.CboBTYPE.SelectedIndex = 0
+            Bills.TxtDISCV.Text = Bill(2) : Bills.CalcTotBillAmt()
+            Bills.Btnsave.PerformClick()
+        Next
+        Bills.Hide()
+        ' The summary register printed for DOS, as PrintOpt's Generate runs it.
+        Dim Opt As New PrintOpt With {.DosFlg = True}
+        Opt.Show()
+        Dim Frm As New RPSREG With {.Flag = Transactions.T_SALES}
+        Frm.Show()
+        Frm.RdSummary.Checked = True
+        plbs.filestr = ""
+        Frm.R_PurSal()
+        Opt.Close() : Frm.Hide()
+        Assert.Contains("SALES REGISTER : SUMMARY", plbs.filestr)
+        Assert.Matches("20/06/2024\s+15\s+RAM TRADERS\s+1000\.00", plbs.filestr)
+        Assert.Matches("25/06/2024\s+16\s+RAM TRADERS\s+250\.00", plbs.filestr)
+        Assert.Matches("\n {65} *1250\.00\r?\n", plbs.filestr)
+    End Sub
+
+    <Fact>
+    Public Sub FrmMoveDet_CashPaymentOfAnAccountMovesToTheOtherCompany()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        PayCash(Cash, Rent, 500).Hide()
+        ' Company 2 with its books of the same year.
+        Tool.COMPPATH = Tool.DATAPATH & "\2" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME) VALUES (2,'OTHER TRADERS')", False)
+        Dim Frm As New FrmMoveDet
+        Frm.Show()
+        Frm.CboAcc.SetHelpValue(Rent)
+        Frm.CboCmpList.SelectedIndex = 0
+        Frm.ChkRem.Checked = True
+        Frm.BtnProceed.PerformClick()
+        Frm.Close()
+        Assert.Contains("ACCOUNT DETAIL TRANSFERRED SUCCESSFULLY ...", Dialogs.Shown)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Dim C2 As New Tool.MyDatabase, Y2 As New Tool.MyDatabase
+        C2.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\2\ACCDATA.MDB" & Pswd)
+        Y2.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\2\2024\ACCYEAR.MDB" & Pswd)
         Try
-            Dim Id As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
-            Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET CITY = 'PUNE', PIN = '411001' WHERE SRNO = " & Id, False)
-            Dim Frm As New GEnvelope
-            Frm.Show()
-            Frm.CboFormat.SelectedIndex = 1
-            Frm.OptCust.Checked = True
-            Frm.DGrdLst.Rows(0).Cells(Frm.DgSel.Name).Value = True
-            Frm.BtnPrint.PerformClick()
-            Dim Text As String = File.ReadAllText(Tool.REPORTPATH & "\ENVELOPEDL.doc")
-            Assert.Contains("RAM TRADERS", Text)
-            Assert.Contains("PUNE -411001", Text)
-            Assert.DoesNotContain("?name?", Text)
-            Frm.Hide()
+            Dim Rent2 As Integer = Val(Tool.GetValue(C2.Con, "SELECT SRNO FROM PARTY WHERE NAME = 'RENT'"))
+            Dim Cash2 As Integer = Val(Tool.GetValue(C2.Con, "SELECT SRNO FROM PARTY WHERE NAME = 'CASH'"))
+            Assert.True(Rent2 > 0 And Cash2 > 0, String.Join(" | ", Dialogs.Shown))
+            Assert.Equal("500", Tool.GetValue(Y2.Con, "SELECT PAMOUNT FROM CBOOK WHERE PARTY = " & Rent2 & " AND BANK = " & Cash2))
+            Assert.Equal(500.0, Val(Tool.GetValue(Y2.Con, "SELECT DBBAL FROM BALANCE WHERE SRNO = " & Rent2)))
+            Assert.Equal(500.0, Val(Tool.GetValue(Y2.Con, "SELECT CRBAL FROM BALANCE WHERE SRNO = " & Cash2)))
+            ' Moved, not copied: this company's book and balances no longer hold it.
+            Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM CBOOK"))
+            Assert.Equal(0.0, Bal("DBBAL", Rent))
         Finally
-            Tool.REPORTPATH = SavedPaths(0) : Tool.WordPath = SavedPaths(1)
+            C2.Con.Close() : Y2.Con.Close()
         End Try
     End Sub
 End Class

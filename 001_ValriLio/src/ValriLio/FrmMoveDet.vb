@@ -22,7 +22,7 @@ Partial Public Class FrmMoveDet
             CboCmpList.Focus()
             Exit Sub
         End If
-        COMPID = Val(CboCmpList.Text.SubStr(83, 0).Trim)
+        COMPID = Val(SubStr(CboCmpList.Text, 83, 0).Trim)
         If My.Computer.FileSystem.FileExists(DATAPATH + "\" & COMPID & "\" & CurrYear & "\ACCYEAR.mdb") = True Then
             structCD.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0" _
                     & ";Data Source=" & DATAPATH & "\" & COMPID & "\ACCDATA.mdb;Jet OLEDB:Database Password=" & MstrPswd)
