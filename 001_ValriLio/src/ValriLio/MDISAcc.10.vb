@@ -241,5 +241,20 @@ Partial Public Class MDISAcc
         My.Forms.GPSREG.Show()
     End Sub
 
+    Private Sub SUPPLIERRATECOMPARISIONToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SUPPLIERRATECOMPARISIONToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.FrmRateCmpr.Show()
+    End Sub
+
+    Private Sub IMPORTMASTERFROMEASYGSTToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles IMPORTMASTERFROMEASYGSTToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        My.Forms.EGSTParty.Show()
+    End Sub
+
+    Private Sub GSTRETURNSUMMARYToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GSTRETURNSUMMARYToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.GlobalSummary.Show()
+    End Sub
 End Class
 End Namespace

@@ -530,5 +530,22 @@ Partial Public Class MDISAcc
     End Sub
 
 
+    Private Sub IMPORTMASTERFROMEASYOFFICEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPORTMASTERFROMEASYOFFICEToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        ETAXParty.Show()
+    End Sub
+
+    Private Sub IMPORTMASTERFROMEASYVATToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPORTMASTERFROMEASYVATToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        EVATParty.Show()
+    End Sub
+
+    Private Sub VATCSVRETURNToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VATCSVRETURNToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        CSVFile.Show()
+    End Sub
 End Class
 End Namespace

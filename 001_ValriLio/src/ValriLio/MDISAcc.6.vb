@@ -421,5 +421,9 @@ Partial Public Class MDISAcc
         My.Forms.GOrdForm.Show()
     End Sub
 
+    Private Sub GSTGOODSANALYSISToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSANALYSISToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.GGdReport.Show()
+    End Sub
 End Class
 End Namespace

@@ -500,5 +500,10 @@ Partial Public Class MDISAcc
         GFormula.EntType = GFormula.QTYSTOCK
         GFormula.Show()
     End Sub
+
+    Private Sub PARTYWISEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTYWISEGOODSToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GPartyGoods.Show()
+    End Sub
 End Class
 End Namespace

@@ -393,5 +393,19 @@ Partial Public Class MDISAcc
 
 #End Region
 
+    Private Sub BALANCEVERIFIERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BALANCEVERIFIERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        ChkLedger.Show()
+        ' The thread is blocked for half a second between showing ChkLedger and starting the
+        ' check, and no window messages are processed in that time.
+        Threading.Thread.Sleep(500)
+        ChkLedger.CheckBalLedger()
+    End Sub
+
+    Private Sub VERIFYLEDGERWITHBANKBOOKToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VERIFYLEDGERWITHBANKBOOKToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        ChkLedger.OptFlag = ChkLedger.CHKBANKLEDGER
+        ChkLedger.Show()
+    End Sub
 End Class
 End Namespace

@@ -21,21 +21,6 @@ Partial Public Class MDISAcc
     Inherits System.Windows.Forms.Form
 
     ' From MDISAcc.10.vb
-    Private Sub IMPORTMASTERFROMEASYGSTToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles IMPORTMASTERFROMEASYGSTToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        My.Forms.EGSTParty.Show()
-    End Sub
-
-    Private Sub SUPPLIERRATECOMPARISIONToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SUPPLIERRATECOMPARISIONToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmRateCmpr.Show()
-    End Sub
-
-    Private Sub GSTRETURNSUMMARYToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GSTRETURNSUMMARYToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.RetSummary.Show()
-    End Sub
 
     ' From MDISAcc.4.vb
     Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
@@ -153,24 +138,6 @@ Partial Public Class MDISAcc
         RDUEREG.Show()
     End Sub
 
-    Private Sub IMPORTMASTERFROMEASYOFFICEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPORTMASTERFROMEASYOFFICEToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        ETAXParty.Show()
-    End Sub
-
-    Private Sub IMPORTMASTERFROMEASYVATToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPORTMASTERFROMEASYVATToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        EVATParty.Show()
-    End Sub
-
-    Private Sub VATCSVRETURNToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VATCSVRETURNToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        CSVFile.Show()
-    End Sub
-
     ' From MDISAcc.6.vb
     Private Sub LEDGERACSCHEDULEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LEDGERACSCHEDULEToolStripMenuItem.Click
         ToolStrip2.Visible = False
@@ -199,11 +166,6 @@ Partial Public Class MDISAcc
         My.Forms.GGROUP.CallFromGGoods = False
         My.Forms.GGROUP.CallFromMdi = True
         My.Forms.GGROUP.Show()
-    End Sub
-
-    Private Sub GSTGOODSANALYSISToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSANALYSISToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GGdReport.Show()
     End Sub
 
     ' From MDISAcc.7.vb
@@ -259,30 +221,10 @@ Partial Public Class MDISAcc
         FrmState.Show()
     End Sub
 
-    Private Sub PARTYWISEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTYWISEGOODSToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GPartyGoods.Show()
-    End Sub
-
     ' From MDISAcc.8.vb
     Private Sub MERGEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MERGEGOODSToolStripMenuItem.Click
         ToolStrip2.Visible = False
         GMergeGds.Show()
-    End Sub
-
-    Private Sub BALANCEVERIFIERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BALANCEVERIFIERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        ChkLedger.Show()
-        ' The thread is blocked for half a second between showing ChkLedger and starting the
-        ' check, and no window messages are processed in that time.
-        Threading.Thread.Sleep(500)
-        ChkLedger.CheckBalLedger()
-    End Sub
-
-    Private Sub VERIFYLEDGERWITHBANKBOOKToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VERIFYLEDGERWITHBANKBOOKToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        ChkLedger.OptFlag = ChkLedger.CHKBANKLEDGER
-        ChkLedger.Show()
     End Sub
 
     Private Sub PRODUCTIONPLANToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PRODUCTIONPLANToolStripMenuItem.Click
