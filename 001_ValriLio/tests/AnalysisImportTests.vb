@@ -126,6 +126,11 @@ Public Class AnalysisImportTests
         Assert.StartsWith("TOTAL|", Cells(Frm.Dg.Rows(1)))
         Assert.Contains("GST TRADERS", plbs.filestr)
         Assert.Contains(">90.00<", plbs.filestr)
+        ' Print opens the print options for this report.
+        Frm.BtnPrint.PerformClick()
+        Assert.Equal(plbs.PRN_GDANALYSIS, plbs.SourceReport)
+        Assert.True(Global.My.MyProject.Forms.PrintOpt.Visible)
+        Global.My.MyProject.Forms.PrintOpt = Nothing
     End Sub
 
     <Fact>
