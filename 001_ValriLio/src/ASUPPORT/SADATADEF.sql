@@ -1711,3 +1711,10 @@ INSERT INTO field1 SELECT fid + 10, 111, srno, fname, dtype, dsize, defaultval, 
 
 INSERT INTO table1 VALUES (122,4,'SAINVDATA');
 INSERT INTO field1 SELECT fid + 1220000, 122, srno, fname, dtype, dsize, defaultval, keyfield FROM field1 WHERE tid = 82;
+
+-- h21b
+-- The production plan's lines (GProdPlan, read by the stock register's plan report) and the
+-- voucher number that the agency voucher clearances keep in GVPAID.
+INSERT INTO field1 VALUES
+(5600,58,5,'PDATE','TEXT',255,NULL,0),(5601,58,6,'PLANNO','TEXT',255,NULL,0),(5602,58,7,'EXECNM','TEXT',255,NULL,0),(5603,58,8,'GOODS','DOUBLE',0,NULL,0),
+(5604,58,9,'GNAME','TEXT',255,NULL,0),(5605,72,12,'REFNO','TEXT',255,NULL,0);

@@ -500,5 +500,10 @@ Partial Public Class MDISAcc
         GFormula.EntType = GFormula.QTYSTOCK
         GFormula.Show()
     End Sub
+
+    Private Sub ITCREVERSALRECLAIMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ITCREVERSALRECLAIMToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GITCR.Show()
+    End Sub
 End Class
 End Namespace

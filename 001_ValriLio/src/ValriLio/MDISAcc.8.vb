@@ -393,5 +393,15 @@ Partial Public Class MDISAcc
 
 #End Region
 
+    Private Sub btnGSTCalc_Click(sender As Object, e As EventArgs) Handles btnGSTCalc.Click
+        ' A visible calculator is brought forward instead of being shown again.
+        If GSTCalc.Visible Then GSTCalc.Activate() : GSTCalc.BringToFront() : Exit Sub
+        GSTCalc.Show()
+    End Sub
+
+    Private Sub PRODUCTIONPLANToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PRODUCTIONPLANToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        GProdPlan.Show()
+    End Sub
 End Class
 End Namespace

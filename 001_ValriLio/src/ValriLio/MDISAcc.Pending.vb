@@ -217,10 +217,6 @@ Partial Public Class MDISAcc
         GGOODSREP.Show()
     End Sub
 
-    Private Sub ITCREVERSALRECLAIMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ITCREVERSALRECLAIMToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GITCR.Show()
-    End Sub
 
     Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
@@ -285,16 +281,7 @@ Partial Public Class MDISAcc
         ChkLedger.Show()
     End Sub
 
-    Private Sub PRODUCTIONPLANToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PRODUCTIONPLANToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GProdPlan.Show()
-    End Sub
 
-    Private Sub btnGSTCalc_Click(sender As Object, e As EventArgs) Handles btnGSTCalc.Click
-        ' A visible calculator is brought forward instead of being shown again.
-        If GSTCalc.Visible Then GSTCalc.Activate() : GSTCalc.BringToFront() : Exit Sub
-        GSTCalc.Show()
-    End Sub
     ' From MDISAcc.4.vb
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         SCHEDULESToolStripMenuItem_Click(sender, e)

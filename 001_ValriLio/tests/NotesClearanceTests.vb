@@ -1,0 +1,115 @@
+Imports ValriLio
+
+''' <summary>
+''' Pre-GST debit and credit notes (DCNote), ITC reversals (GITCR), the production plan
+''' (GProdPlan), the GST calculator (GSTCalc) and the pre-GST and agency clearances (ClrINVOICE,
+''' GBNClrINVOICE) of a company year, behind the licence check, on databases CreateDB builds.
+''' </summary>
+Public Class NotesClearanceTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.SetupArr, Tool.BLANKREPORTPATH, Tool.REPORTPATH}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ValriLioNotes" & Guid.NewGuid.ToString("N"))
+
+    ''' <summary>Company 1, year 2024, its databases open as the program's structM/structC/structY.</summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT" : Tool.REPORTPATH = Root
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,GSTNO) VALUES (1,'NOTES TRADERS','27AAACN1234A1Z5')", False)
+        Tool.SetCompArr(1)
+        Dialogs.Watch()
+        Dialogs.Shown.Clear()
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) Not x.GetType.Name.Contains("MessageBox")).ToList : F.Dispose() : Next
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+        Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.SetupArr = Saved(11) : Tool.BLANKREPORTPATH = Saved(12) : Tool.REPORTPATH = Saved(13)
+    End Sub
+
+    ''' <summary>An account as the program keeps it: its PARTY row and its BALANCE row of the year.</summary>
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer) As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQueryP(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE) VALUES (?,?,?)", Id, Name, Type)
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE) VALUES (?,?,?)", Id, Name, Type)
+        Tool.UpdtDBNullField(Tool.structY.Con, "BALANCE", " SRNO=" & Id)
+        Return Id
+    End Function
+
+    Private Shared Function Value(ByVal Sql As String, ParamArray Args() As Object) As Double
+        Return Val(Tool.GetValueP(Tool.structY.Con, Sql, Args))
+    End Function
+
+    <Fact>
+    Public Sub GSTCalc_TaxOnAnAmountAtARate()
+        Dim Frm As New GSTCalc
+        Frm.Show()
+        Frm.TxtAmount.Text = "1000" : Frm.TxtRate.Text = "18"
+        Assert.Equal({"90.00", "90.00", "0.00", "1180.00"}, {Frm.TxtCGST.Text, Frm.TxtSGST.Text, Frm.TxtIGST.Text, Frm.TxtTotal.Text})
+        Frm.ChkInterState.Checked = True
+        Assert.Equal({"0.00", "0.00", "180.00", "1180.00"}, {Frm.TxtCGST.Text, Frm.TxtSGST.Text, Frm.TxtIGST.Text, Frm.TxtTotal.Text})
+    End Sub
+
+    <Fact>
+    Public Sub GITCR_ReversalOfAMonthIsInTheGSTR2Export()
+        Dim Frm As New GITCR
+        Frm.Show()
+        Frm.CboMonth.SelectedIndex = 1
+        ' (b) rule 42(1)(m): central and state tax reversed in May.
+        Frm.DgITC.Rows(1).Cells("DgCAMT").Value = 45 : Frm.DgITC.Rows(1).Cells("DgSAMT").Value = 45
+        Frm.BtnSave.PerformClick()
+        Frm.Close()
+        Dim Exp As New GGEXPORT With {.OptionFlag = 2}
+        Exp.Show()
+        Exp.RdMonthly.Checked = True : Exp.CboMonth.SelectedIndex = 1
+        Exp.RdCSV.Checked = True : Exp.ChkAll2.Checked = True
+        Exp.BtnImport.PerformClick()
+        Dim Lines As String() = File.ReadAllLines(Path.Combine(Root, "ITCRMay_G2.CSV"))
+        Assert.Equal("(b) Amount in terms of rule 42 (1) (m),,0.00,45.00,45.00,0.00", Lines(2))
+        Assert.StartsWith("(a) Amount in terms of rule 37 (2),,", Lines(1))
+        Exp.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GProdPlan_PlanIsSavedAllPendingAndListed()
+        Dim Goods As Integer = Tool.GetNextId(Tool.structC.Con, "GGOODS", -1)
+        Tool.DBQueryP(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME) VALUES (?,'COTTON SHIRT')", Goods)
+        Dim Frm As New GProdPlan
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDate.Text = "15/06/2024" : Frm.TxtPlanNo.Text = "P1" : Frm.TxtExecNm.Text = "RAMESH"
+        Frm.TxtGoodsNm.SetHelpValue(Goods) : Frm.TxtQty.Text = "250"
+        Frm.Btnsave.PerformClick()
+        Assert.Equal("20240615|P1|RAMESH|" & Goods & "|COTTON SHIRT|250|0|250", Tool.GetValue(Tool.structY.Con, "SELECT PDATE & '|' & PLANNO & '|' & EXECNM & '|' & GOODS & '|' & GNAME & '|' & QTY & '|' & CLRQTY & '|' & PENDQTY FROM GPRODPLAN", False))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Assert.False(Frm.PnlEntry.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub GProdPlan_PlanWithoutGoodsIsRefused()
+        Dim Frm As New GProdPlan
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDate.Text = "15/06/2024" : Frm.TxtPlanNo.Text = "P1" : Frm.TxtQty.Text = "10"
+        Frm.Btnsave.PerformClick()
+        Assert.Contains("PLEASE SELECT GOODS FROM THE LIST !", Dialogs.Shown)
+        Assert.Equal(0.0, Value("SELECT COUNT(*) FROM GPRODPLAN"))
+        Assert.True(Frm.PnlEntry.Visible)
+    End Sub
+End Class
