@@ -56,6 +56,58 @@ Public Class NotesClearanceTests
         Return Val(Tool.GetValueP(Tool.structY.Con, Sql, Args))
     End Function
 
+    Private Shared Function Bal(ByVal Field As String, ByVal Id As Integer) As Double
+        Return Value("SELECT " & Field & " FROM BALANCE WHERE SRNO = ?", Id)
+    End Function
+
+    ''' <summary>The note window the MDISAcc menu item opens, with a note of Amount entered and saved.</summary>
+    Private Shared Function Note(ByVal Item As ToolStripMenuItem, ByVal Party As Integer, ByVal Acc As Integer, ByVal Amount As String) As DCNote
+        Item.PerformClick()
+        Dim Frm As DCNote = Application.OpenForms.OfType(Of DCNote).Last
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "12/07/2024" : Frm.TxtNOTE.Text = "D1"
+        If Party > 0 Then Frm.TxtPartyNm.SetHelpValue(Party)
+        Frm.TxtNAccNm.SetHelpValue(Acc) : Frm.TxtAMOUNT.Text = Amount
+        Frm.Btnsave.PerformClick()
+        Return Frm
+    End Function
+
+    <Fact>
+    Public Sub DCNote_DebitNotePostsToBothAccountsAndRemovalTakesItBack()
+        Dim Customer As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER)
+        Dim RateDiff As Integer = Account("RATE DIFFERENCE", Transactions.T_SALES)
+        Dim Frm As DCNote = Note(Global.My.MyProject.Forms.MDISAcc.DEBITNOTEToolStripMenuItem, Customer, RateDiff, "500")
+        Assert.Equal({500.0, 0, 0, 500.0}, {Bal("DBBAL", Customer), Bal("CRBAL", Customer), Bal("DBBAL", RateDiff), Bal("CRBAL", RateDiff)})
+        Assert.Equal(500.0, Value("SELECT AMOUNT FROM LEDGER WHERE ENTTYPE = ? AND DBACC = ? AND CRACC = ?", Transactions.L_DNOTE, Customer, RateDiff))
+        Assert.Equal(-500.0, Value("SELECT AMOUNT FROM LEDGER WHERE ENTTYPE = ? AND DBACC = ? AND CRACC = ?", Transactions.L_DNOTE, RateDiff, Customer))
+        Assert.Equal(1, Frm.DGrdLst.RowCount)
+        ' Modified to 300: the old posting is taken back first.
+        Frm.BtnMod.PerformClick() : Frm.TxtAMOUNT.Text = "300" : Frm.Btnsave.PerformClick()
+        Assert.Equal({300.0, 300.0}, {Bal("DBBAL", Customer), Bal("CRBAL", RateDiff)})
+        Assert.Equal(2.0, Value("SELECT COUNT(*) FROM LEDGER"))
+        Dialogs.Yes.Add("REMOVE THIS NOTE")
+        Frm.BtnRem.PerformClick()
+        Assert.Equal({0.0, 0.0, 0.0}, {Bal("DBBAL", Customer), Bal("CRBAL", RateDiff), Value("SELECT COUNT(*) FROM LEDGER") + Value("SELECT COUNT(*) FROM [NOTE]")})
+    End Sub
+
+    <Fact>
+    Public Sub DCNote_CreditNoteCreditsTheParty()
+        Dim Supplier As Integer = Account("KAVERI MILLS", Transactions.T_SUPPLIER)
+        Dim Discount As Integer = Account("DISCOUNT", Transactions.T_SALES)
+        Note(Global.My.MyProject.Forms.MDISAcc.CREDITNOTEToolStripMenuItem, Supplier, Discount, "250")
+        Assert.Equal({0.0, 250.0, 250.0, 0}, {Bal("DBBAL", Supplier), Bal("CRBAL", Supplier), Bal("DBBAL", Discount), Bal("CRBAL", Discount)})
+        Assert.Equal(250.0, Value("SELECT AMOUNT FROM LEDGER WHERE ENTTYPE = ? AND DBACC = ?", Transactions.L_CNOTE, Discount))
+    End Sub
+
+    <Fact>
+    Public Sub DCNote_NoteWithoutPartyIsRefusedAndNothingPosted()
+        Dim RateDiff As Integer = Account("RATE DIFFERENCE", Transactions.T_SALES)
+        Dim Frm As DCNote = Note(Global.My.MyProject.Forms.MDISAcc.DEBITNOTEToolStripMenuItem, 0, RateDiff, "500")
+        Assert.Contains("PLEASE SELECT PARTY FROM THE LIST !", Dialogs.Shown)
+        Assert.True(Frm.PnlEntry.Visible)
+        Assert.Equal(0.0, Value("SELECT COUNT(*) FROM [NOTE]") + Bal("CRBAL", RateDiff))
+    End Sub
+
     <Fact>
     Public Sub GSTCalc_TaxOnAnAmountAtARate()
         Dim Frm As New GSTCalc

@@ -479,6 +479,18 @@ Partial Public Class MDISAcc
 
 
 
+
+    Private Sub DEBITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DEBITNOTEToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        DCNote.OptionFlag = Transactions.L_DNOTE
+        DCNote.Show()
+    End Sub
+
+    Private Sub CREDITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CREDITNOTEToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        DCNote.OptionFlag = Transactions.L_CNOTE
+        DCNote.Show()
+    End Sub
 End Class
 
 End Namespace

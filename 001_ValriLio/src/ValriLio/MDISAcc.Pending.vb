@@ -57,17 +57,7 @@ Partial Public Class MDISAcc
         RVATREG.Show()
     End Sub
 
-    Private Sub DEBITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DEBITNOTEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        DCNote.OptionFlag = Transactions.L_DNOTE
-        DCNote.Show()
-    End Sub
 
-    Private Sub CREDITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CREDITNOTEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        DCNote.OptionFlag = Transactions.L_CNOTE
-        DCNote.Show()
-    End Sub
 
     Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
         ToolStrip2.Visible = False
