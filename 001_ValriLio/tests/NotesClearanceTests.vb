@@ -108,6 +108,70 @@ Public Class NotesClearanceTests
         Assert.Equal(0.0, Value("SELECT COUNT(*) FROM [NOTE]") + Bal("CRBAL", RateDiff))
     End Sub
 
+    ''' <summary>A cash receipt of 10/08/2024 from the party, saved through CBook's entry panel (left open for the next entry).</summary>
+    Private Shared Function ReceiveCash(ByVal Cash As Integer, ByVal PartyId As Integer, ByVal Amount As Double) As CBook
+        Dim Frm As New CBook With {.OptionFlag = Transactions.BPAYSLIP_CRECEIVED}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TxtCash.SetHelpValue(Cash)
+        Frm.DtDate.Text = "10/08/2024"
+        Dim Row = Frm.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = PartyId)
+        Frm.DgParty.CurrentCell = Row.Cells(Frm.DgPName.Name)
+        GetType(CBook).GetMethod("DgParty_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Frm.DgParty, Nothing})
+        Frm.TxtAMOUNT.Text = Amount.ToString
+        Frm.Btnsave.PerformClick()
+        Return Frm
+    End Function
+
+    <Fact>
+    Public Sub ClrINVOICE_CashReceiptClearsPreGSTInvoicesFullyThenPartly()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH)
+        Dim Customer As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER)
+        For Each Inv In {({1, "15", "20240520", 1000}), ({2, "16", "20240610", 500})}
+            Tool.DBQueryP(Tool.structY.Con, "INSERT INTO SALE (SRNO,BILL,[DATE],PARTY,AMOUNT,DISCOUNT,CLRAMT,INTEREST,DUMMAMT,STATUS) VALUES (?,?,?,?,?,0,0,0,0,1)", Inv(0), Inv(1), Inv(2), Customer, Inv(3))
+            Tool.UpdtDBNullField(Tool.structY.Con, "SALE", " SRNO=" & Inv(0))
+        Next
+        Dim Book As CBook = ReceiveCash(Cash, Customer, 1200)
+        Book.BtnBack.PerformClick()
+        Book.btnOldInvClear.PerformClick()
+        Dim Clr As ClrINVOICE = Application.OpenForms.OfType(Of ClrINVOICE).Last
+        Assert.False(Book.Enabled)
+        Assert.Equal({1000.0, 500.0}, Clr.DgSInv.Rows.Cast(Of DataGridViewRow).Select(Function(R) CDbl(R.Cells(Clr.DgPending.Name).Value)).ToArray)
+        Clr.DgSInv.Rows(0).Cells(Clr.DgClr.Name).Value = 1000 : Clr.DgSInv.Rows(1).Cells(Clr.DgClr.Name).Value = 200
+        Clr.BtnSave.PerformClick()
+        Assert.True(Book.Enabled)
+        Dim CBookId As Integer = Val(Book.DGrdLst.CurrentRow.Cells(Book.DgSRNO.Name).Value)
+        Assert.Equal(1200.0, Value("SELECT SUM(AMOUNT) FROM IPAID WHERE GFLAG <> 'Y' AND BOPT = 2 AND FLAG = 2 AND TYPE = 1 AND BLINK = ?", CBookId))
+        Assert.Equal({1000.0, 3.0, 200.0, 2.0}, {Value("SELECT CLRAMT FROM SALE WHERE SRNO = 1"), Value("SELECT STATUS FROM SALE WHERE SRNO = 1"), Value("SELECT CLRAMT FROM SALE WHERE SRNO = 2"), Value("SELECT STATUS FROM SALE WHERE SRNO = 2")})
+        ' Opened again, the entry shows what it cleared, and clearing less takes the rest back.
+        Book.btnOldInvClear.PerformClick()
+        Clr = Application.OpenForms.OfType(Of ClrINVOICE).Last
+        Assert.Equal({1000.0, 200.0}, Clr.DgSInv.Rows.Cast(Of DataGridViewRow).Select(Function(R) CDbl(R.Cells(Clr.DgClr.Name).Value)).ToArray)
+        Clr.DgSInv.Rows(1).Cells(Clr.DgClr.Name).Value = 0
+        Clr.BtnSave.PerformClick()
+        Assert.Equal({0.0, 1.0, 1.0}, {Value("SELECT CLRAMT FROM SALE WHERE SRNO = 2"), Value("SELECT STATUS FROM SALE WHERE SRNO = 2"), Value("SELECT COUNT(*) FROM IPAID")})
+    End Sub
+
+    <Fact>
+    Public Sub GBNClrINVOICE_CashReceiptClearsTheAgencyVouchersCommission()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH)
+        Dim Supplier As Integer = Account("KAVERI MILLS", Transactions.T_SUPPLIER)
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GINVPAID (SRNO,VCHRNO,IDATE,SUPID,SUPNM,CUSTNM,TAGCOMM,PAGDED,PCLRAMT,PPENDAMT,STATUS) VALUES (1,'V1','20240601',?,'KAVERI MILLS','BHARAT STORES',300,50,0,250,1)", Supplier)
+        Tool.UpdtDBNullField(Tool.structY.Con, "GINVPAID", " SRNO=1")
+        Dim Book As CBook = ReceiveCash(Cash, Supplier, 250)
+        ' The button stands on the entry panel, which stays open for the next entry.
+        Book.btnAgencyVoucherClearance.PerformClick()
+        Dim Clr As GBNClrINVOICE = Application.OpenForms.OfType(Of GBNClrINVOICE).Last
+        Assert.Equal(250.0, CDbl(Clr.DgVchr.Rows(0).Cells(Clr.DgPending.Name).Value))
+        Clr.DgVchr.Rows(0).Cells(Clr.DgClr.Name).Value = 250
+        Clr.BtnSave.PerformClick()
+        Dim CBookId As Integer = Val(Book.DGrdLst.CurrentRow.Cells(Book.DgSRNO.Name).Value)
+        Assert.Equal({250.0, 2.0, Cash}, {Value("SELECT AMOUNT FROM GVPAID WHERE FLAG = 1 AND SLINK = 1 AND BLINK = ?", CBookId), Value("SELECT BOPT FROM GVPAID"), Value("SELECT BOPTID FROM GVPAID")})
+        ' The commission of 300, less 50 deducted, is cleared in full.
+        Assert.Equal({250.0, 0.0, 3.0}, {Value("SELECT PCLRAMT FROM GINVPAID"), Value("SELECT PPENDAMT FROM GINVPAID"), Value("SELECT STATUS FROM GINVPAID")})
+        Assert.True(Book.Enabled)
+    End Sub
+
     <Fact>
     Public Sub GSTCalc_TaxOnAnAmountAtARate()
         Dim Frm As New GSTCalc
