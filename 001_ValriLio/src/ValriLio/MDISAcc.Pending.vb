@@ -57,8 +57,6 @@ Partial Public Class MDISAcc
         RVATREG.Show()
     End Sub
 
-
-
     Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RepMgr.Show()
@@ -207,7 +205,6 @@ Partial Public Class MDISAcc
         GGOODSREP.Show()
     End Sub
 
-
     Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
         GASetup.Show()
@@ -270,8 +267,6 @@ Partial Public Class MDISAcc
         ChkLedger.OptFlag = ChkLedger.CHKBANKLEDGER
         ChkLedger.Show()
     End Sub
-
-
     ' From MDISAcc.4.vb
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         SCHEDULESToolStripMenuItem_Click(sender, e)
