@@ -501,9 +501,15 @@ Partial Public Class MDISAcc
         GFormula.Show()
     End Sub
 
+<<<<<<< HEAD
     Private Sub PARTYWISEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTYWISEGOODSToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
         GPartyGoods.Show()
+=======
+    Private Sub ITCREVERSALRECLAIMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ITCREVERSALRECLAIMToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GITCR.Show()
+>>>>>>> h21b
     End Sub
 End Class
 End Namespace

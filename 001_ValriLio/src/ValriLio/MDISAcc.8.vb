@@ -393,6 +393,7 @@ Partial Public Class MDISAcc
 
 #End Region
 
+<<<<<<< HEAD
     Private Sub BALANCEVERIFIERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BALANCEVERIFIERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         ChkLedger.Show()
@@ -406,6 +407,17 @@ Partial Public Class MDISAcc
         ToolStrip2.Visible = False
         ChkLedger.OptFlag = ChkLedger.CHKBANKLEDGER
         ChkLedger.Show()
+=======
+    Private Sub btnGSTCalc_Click(sender As Object, e As EventArgs) Handles btnGSTCalc.Click
+        ' A visible calculator is brought forward instead of being shown again.
+        If GSTCalc.Visible Then GSTCalc.Activate() : GSTCalc.BringToFront() : Exit Sub
+        GSTCalc.Show()
+    End Sub
+
+    Private Sub PRODUCTIONPLANToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PRODUCTIONPLANToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        GProdPlan.Show()
+>>>>>>> h21b
     End Sub
 End Class
 End Namespace

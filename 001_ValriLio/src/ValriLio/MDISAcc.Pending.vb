@@ -42,18 +42,6 @@ Partial Public Class MDISAcc
         RVATREG.Show()
     End Sub
 
-    Private Sub DEBITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DEBITNOTEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        DCNote.OptionFlag = Transactions.L_DNOTE
-        DCNote.Show()
-    End Sub
-
-    Private Sub CREDITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CREDITNOTEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        DCNote.OptionFlag = Transactions.L_CNOTE
-        DCNote.Show()
-    End Sub
-
     Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RepMgr.Show()
@@ -179,11 +167,6 @@ Partial Public Class MDISAcc
         GGOODSREP.Show()
     End Sub
 
-    Private Sub ITCREVERSALRECLAIMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ITCREVERSALRECLAIMToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GITCR.Show()
-    End Sub
-
     Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
         GASetup.Show()
@@ -227,16 +210,6 @@ Partial Public Class MDISAcc
         GMergeGds.Show()
     End Sub
 
-    Private Sub PRODUCTIONPLANToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PRODUCTIONPLANToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GProdPlan.Show()
-    End Sub
-
-    Private Sub btnGSTCalc_Click(sender As Object, e As EventArgs) Handles btnGSTCalc.Click
-        ' A visible calculator is brought forward instead of being shown again.
-        If GSTCalc.Visible Then GSTCalc.Activate() : GSTCalc.BringToFront() : Exit Sub
-        GSTCalc.Show()
-    End Sub
     ' From MDISAcc.4.vb
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         SCHEDULESToolStripMenuItem_Click(sender, e)
