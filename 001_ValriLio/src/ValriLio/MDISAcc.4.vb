@@ -479,6 +479,11 @@ Partial Public Class MDISAcc
 
 
 
+    Private Sub MERGEACCOUNTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MERGEACCOUNTToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        MergeAcc.Show()
+    End Sub
+
 End Class
 
 End Namespace

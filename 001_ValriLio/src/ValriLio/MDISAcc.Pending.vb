@@ -79,11 +79,6 @@ Partial Public Class MDISAcc
         PrintSetup.Show()
     End Sub
 
-    Private Sub MERGEACCOUNTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MERGEACCOUNTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        MergeAcc.Show()
-    End Sub
-
     Private Sub CFPREVBALANCESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CFPREVBALANCESToolStripMenuItem.Click
         ToolStrip2.Visible = False
         PrevData.Show()

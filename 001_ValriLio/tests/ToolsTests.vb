@@ -1,0 +1,137 @@
+Imports ValriLio
+
+''' <summary>
+''' The tools of MDISAcc's Tools menu as it opens them behind the licence check: merging an account
+''' (MergeAcc), a schedule (MergeGrp) and goods (GMergeGds), carrying the previous year's balances
+''' forward (PrevData), the report manager (RepMgr), the printer codes (PrintSetup), signing a PDF
+''' (PdfSigner) and the mail merge (Email), each driven through its own buttons on entries the
+''' forms make.
+''' </summary>
+Public Class ToolsTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.GCOMPPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.REPORTPATH, Tool.CurrUserType}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private Shared ReadOnly Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+    Private ReadOnly Root As String
+    Private Shared Schedules As New Dictionary(Of String, Integer)
+
+    ''' <summary>
+    ''' A new data folder with company 1 and its year 2024 open as the program's structM/structC/
+    ''' structY (the previous year 2023 listed in its YEAR table), and the root schedules of the
+    ''' statements in ACCOUNT (codes A, B for the balance sheet, as the carry-forward reads them).
+    ''' </summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Root = Path.Combine(Path.GetTempPath(), "ValriLioTools" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.GCOMPPATH = Tool.COMPPATH
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1"
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3)
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        OpenYear(2024)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,EMAIL) VALUES (1,'TOOLS TRADERS','tools@example.com')", False)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO [YEAR] ([YEAR]) VALUES (2023)", False)
+        Tool.SetCompArr(1)
+        Tool.SetParaSetup() : GstTool.SetGSetup() : ATool.SetASetup()
+        Dialogs.Watch()
+        Dialogs.Shown.Clear()
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Schedules.Clear()
+        For Each Nm As String In {"Asset", "Liabilities", "Expense", "Income", "Debtors"}
+            Schedules(Nm) = Schedules.Count + 1
+            Tool.DBQuery(Tool.structC.Con, "INSERT INTO ACCOUNT (SRNO,NAME,CODE,HEAD) VALUES (" & Schedules(Nm) & ",'" & Nm & "','" & IIf(Nm = "Liabilities", "B", Nm.Substring(0, 1)) & "',0)", False)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dialogs.Yes.Clear()
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5) : Tool.GCOMPPATH = Saved(6)
+        Tool.CurrYear = Saved(7) : Tool.CompanyID = Saved(8)
+        Tool.structM = Saved(9) : Tool.structC = Saved(10) : Tool.structY = Saved(11) : Tool.REPORTPATH = Saved(12) : Tool.CurrUserType = Saved(13)
+    End Sub
+
+    ''' <summary>Year xYear of company 1 made and open as structY, as Tool.ChangeYear opens it.</summary>
+    Private Shared Sub OpenYear(ByVal xYear As Integer)
+        If Tool.structY.Con IsNot Nothing Then Tool.structY.Con.Close()
+        Tool.YEARPATH = Tool.COMPPATH & "\" & xYear
+        CreateDB.CheckDatabase(4)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+    End Sub
+
+    ''' <summary>An account as the program keeps it: its PARTY row and its BALANCE row of the open year.</summary>
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String, Optional ByVal Email As String = "") As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,DBSIDE,CRSIDE,DBGROUP,CRGROUP,EMAIL) VALUES (" & Id & ",'" & Name & "'," & Type & "," & Schedules(DbSch) & "," & Schedules(CrSch) & ",'" & DbSch & "','" & CrSch & "','" & Email & "')", False)
+        Balance(Id)
+        Return Id
+    End Function
+
+    ''' <summary>The BALANCE row of account xId in the open year.</summary>
+    Private Shared Sub Balance(ByVal xId As Integer)
+        Dim Db As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT DBSIDE FROM PARTY WHERE SRNO = " & xId)), Cr As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT CRSIDE FROM PARTY WHERE SRNO = " & xId))
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE,DBID,CRID) SELECT " & xId & ",'" & Tool.GetValue(Tool.structC.Con, "SELECT NAME FROM PARTY WHERE SRNO = " & xId) & "',0," & Db & "," & Cr, True, True, " SRNO=" & xId)
+    End Sub
+
+    Private Shared Function Bal(ByVal Field As String, ByVal Id As Integer) As Double
+        Return Val(Tool.GetValue(Tool.structY.Con, "SELECT " & Field & " FROM BALANCE WHERE SRNO = " & Id))
+    End Function
+
+    ''' <summary>A journal voucher of 15/06 of the open year saved through JVBook's entry panel.</summary>
+    Private Shared Sub PostJV(ByVal DbId As Integer, ByVal CrId As Integer, ByVal Amount As Double)
+        Dim Frm As New JVBook
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDate.Text = "15/06/" & Tool.CurrYear
+        Frm.TxtDebit.Text = "DR" : Frm.DbAcId = DbId
+        Frm.TxtCredit.Text = "CR" : Frm.CrAcId = CrId
+        Frm.TxtAMOUNT.Text = Amount.ToString
+        Frm.Btnsave.PerformClick()
+        Frm.Close()
+    End Sub
+
+    ''' <summary>Waits for the message boxes the last click raised to be answered.</summary>
+    Private Shared Sub Settle()
+        Application.DoEvents() : Threading.Thread.Sleep(300) : Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub MergeAcc_TheAccountLeftHoldsBothAccountsEntries()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Dim RentPaid As Integer = Account("RENT PAID", Transactions.T_EXPENSE, "Expense", "Income")
+        PostJV(Rent, Cash, 300) : PostJV(RentPaid, Cash, 200)
+        Dim Frm As New MergeAcc
+        Frm.Show()
+        Frm.TxtFromAc.SetHelpValue(Rent) : Frm.TxtToAc.SetHelpValue(RentPaid)
+        Dialogs.Yes.Add("continue")
+        Frm.BtnMerge.PerformClick()
+        Frm.Close()
+        Assert.Contains("Account Has been Merged !", Dialogs.Shown)
+        Assert.Equal("2", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM JOUR WHERE ACC = " & RentPaid))
+        Assert.Equal("2", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM LEDGER WHERE DBACC = " & RentPaid))
+        Assert.Equal(500.0, Bal("DBBAL", RentPaid))
+        Assert.Equal(0.0, Bal("DBBAL", Rent))
+    End Sub
+
+    <Fact>
+    Public Sub MergeAcc_AnAccountIntoItselfIsRefused()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        PostJV(Rent, Cash, 300)
+        Dim Frm As New MergeAcc
+        Frm.Show()
+        Frm.TxtFromAc.SetHelpValue(Rent) : Frm.TxtToAc.SetHelpValue(Rent)
+        Frm.BtnMerge.PerformClick()
+        Settle()
+        Frm.Close()
+        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("SHOULD NOT BE SAME"))
+        Assert.Equal(300.0, Bal("DBBAL", Rent))
+    End Sub
+End Class
