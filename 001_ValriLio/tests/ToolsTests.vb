@@ -134,4 +134,68 @@ Public Class ToolsTests
         Assert.Contains(Dialogs.Shown, Function(S) S.Contains("SHOULD NOT BE SAME"))
         Assert.Equal(300.0, Bal("DBBAL", Rent))
     End Sub
+
+    <Fact>
+    Public Sub MergeGrp_TheSchedulesAccountsMoveToTheOther()
+        Dim Buyer As Integer = Account("BUYER", Transactions.T_CUSTOMER, "Debtors", "Liabilities")
+        Dim Dealer As Integer = Account("DEALER", Transactions.T_CUSTOMER, "Debtors", "Debtors")
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Frm As New MergeGrp
+        Frm.Show()
+        Frm.TxtFromSch.SetHelpValue(Schedules("Debtors")) : Frm.TxtToSch.SetHelpValue(Schedules("Asset"))
+        Dialogs.Yes.Add("move the accounts")
+        Frm.BtnMerge.PerformClick()
+        Frm.Close()
+        Assert.Contains("2 ACCOUNT(S) MOVED TO Asset", Dialogs.Shown)
+        Assert.Equal("0", Tool.GetValue(Tool.structC.Con, "SELECT COUNT(*) FROM PARTY WHERE DBSIDE = " & Schedules("Debtors") & " OR CRSIDE = " & Schedules("Debtors")))
+        Assert.Equal("Asset", Tool.GetValue(Tool.structC.Con, "SELECT CRGROUP FROM PARTY WHERE SRNO = " & Dealer))
+        Assert.Equal(CDbl(Schedules("Asset")), Bal("DBID", Buyer))
+        Assert.Equal(CDbl(Schedules("Liabilities")), Bal("CRID", Buyer))
+        Assert.Equal("Liabilities", Tool.GetValue(Tool.structC.Con, "SELECT CRGROUP FROM PARTY WHERE SRNO = " & Cash))
+    End Sub
+
+    <Fact>
+    Public Sub MergeGrp_WithoutASchedulePickedNothingMoves()
+        Dim Buyer As Integer = Account("BUYER", Transactions.T_CUSTOMER, "Debtors", "Liabilities")
+        Dim Frm As New MergeGrp
+        Frm.Show()
+        Frm.TxtToSch.SetHelpValue(Schedules("Asset"))
+        Frm.BtnMerge.PerformClick()
+        Settle()
+        Frm.Close()
+        Assert.Contains("SELECT BOTH SCHEDULES !", Dialogs.Shown)
+        Assert.Equal(CDbl(Schedules("Debtors")), Bal("DBID", Buyer))
+    End Sub
+
+    ''' <summary>Opening stock of xQty at 12 for goods xGoods, saved through GOpGoods.</summary>
+    Private Shared Sub OpeningStock(ByVal xGoods As Integer, ByVal xQty As Double)
+        Dim Frm As New GOpGoods
+        Frm.Show()
+        Frm.BtnGNew.PerformClick()
+        Frm.TxtGoods.SetHelpValue(xGoods)
+        Frm.TxtQTY.Text = xQty.ToString
+        Frm.TxtRATE.Text = "12"
+        Frm.BtnGSave.PerformClick()
+        Frm.BtnGBack.PerformClick()
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GMergeGds_TheGoodsLeftHoldsBothGoodsLinesAndStock()
+        For Each G In {"1,'STEEL ROD'", "2,'STEEL BAR'"}
+            Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (" & G & ",18,0,'G')", False)
+            Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (" & G.Split(","c)(0) & ")", True, True, " SRNO=" & G.Split(","c)(0))
+        Next
+        OpeningStock(1, 50) : OpeningStock(2, 20)
+        Dim Frm As New GMergeGds
+        Frm.Show()
+        Frm.TxtFromGds.SetHelpValue(1) : Frm.TxtToGds.SetHelpValue(2)
+        Dialogs.Yes.Add("Do you wish to merge")
+        Frm.BtnMerge.PerformClick()
+        Frm.Close()
+        Assert.Contains("GOODS MERGED INTO STEEL BAR", Dialogs.Shown)
+        Assert.Equal("2", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GGOODDET WHERE GOODS = 2 AND GNAME = 'STEEL BAR'"))
+        Assert.Equal("70", Tool.GetValue(Tool.structY.Con, "SELECT CURBALQTY FROM GSUBGOODS WHERE SRNO = 2"))
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT CURBALQTY FROM GSUBGOODS WHERE SRNO = 1"))
+    End Sub
 End Class

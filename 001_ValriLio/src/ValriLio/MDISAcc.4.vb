@@ -484,6 +484,11 @@ Partial Public Class MDISAcc
         MergeAcc.Show()
     End Sub
 
+    Private Sub SCHEDULETOSCHEDULEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULETOSCHEDULEToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        MergeGrp.Show()
+    End Sub
+
 End Class
 
 End Namespace

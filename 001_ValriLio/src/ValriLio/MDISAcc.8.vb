@@ -393,5 +393,10 @@ Partial Public Class MDISAcc
 
 #End Region
 
+    Private Sub MERGEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MERGEGOODSToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        GMergeGds.Show()
+    End Sub
+
 End Class
 End Namespace

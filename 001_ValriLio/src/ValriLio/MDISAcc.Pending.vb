@@ -103,11 +103,6 @@ Partial Public Class MDISAcc
         FrmMon.Show()
     End Sub
 
-    Private Sub SCHEDULETOSCHEDULEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULETOSCHEDULEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        MergeGrp.Show()
-    End Sub
-
     Private Sub MAILMERGEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAILMERGEToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
@@ -260,11 +255,6 @@ Partial Public Class MDISAcc
     End Sub
 
     ' From MDISAcc.8.vb
-    Private Sub MERGEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MERGEGOODSToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GMergeGds.Show()
-    End Sub
-
     Private Sub BALANCEVERIFIERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BALANCEVERIFIERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         ChkLedger.Show()
