@@ -198,4 +198,37 @@ Public Class ToolsTests
         Assert.Equal("70", Tool.GetValue(Tool.structY.Con, "SELECT CURBALQTY FROM GSUBGOODS WHERE SRNO = 2"))
         Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT CURBALQTY FROM GSUBGOODS WHERE SRNO = 1"))
     End Sub
+
+    <Fact>
+    Public Sub PrevData_LastYearsClosingBalancesBecomeThisYearsOpening()
+        ' 2023: capital brought in as cash, and rent paid from it, through journal vouchers.
+        Tool.CurrYear = 2023 : OpenYear(2023)
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        PostJV(Cash, Capital, 1000) : PostJV(Rent, Cash, 300)
+        Tool.CurrYear = 2024 : OpenYear(2024)
+        For Each Id In {Cash, Capital, Rent} : Balance(Id) : Next
+        Dim Frm As New PrevData
+        Frm.Show()
+        Dialogs.Yes.AddRange({"previous year balances", "CLOSING BALANCES", "account's closing balance"})
+        Frm.BtnProceed.PerformClick()
+        Assert.Equal(700.0, Bal("OPBAL", Cash))
+        Assert.Equal(700.0, Bal("CLBAL", Cash))
+        Assert.Equal(-1000.0, Bal("OPBAL", Capital))
+        ' An expense account starts the year empty.
+        Assert.Equal(0.0, Bal("OPBAL", Rent))
+    End Sub
+
+    <Fact>
+    Public Sub PrevData_WithoutAPreviousYearNothingIsCarried()
+        Tool.DBQuery(Tool.structC.Con, "DELETE FROM [YEAR]", False)
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Frm As New PrevData
+        Frm.Show()
+        Frm.BtnProceed.PerformClick()
+        Settle()
+        Assert.Contains("PREVIOUS YEAR IS NOT AVAILABLE !", Dialogs.Shown)
+        Assert.Equal(0.0, Bal("OPBAL", Cash))
+    End Sub
 End Class

@@ -132,8 +132,9 @@ Partial Public Class Company
     End Sub
 
     ''' <summary>
-    ''' Opens the chosen company in the year chosen at Login: its folder DATAPATH\SRNO (a branch
-    ''' company keeps its years under its group's folder DATAPATH\G + group), its company database
+    ''' Opens the chosen company in the year chosen at Login: its folder DATAPATH\SRNO, which is
+    ''' also GCOMPPATH, the folder of its years (a branch company keeps its years under its group's
+    ''' folder DATAPATH\G + group), its company database
     ''' ACCDATA.MDB (structC) and the year (Tool.ChangeYear), then shows MDISAcc. A locked company
     ''' stays shut; one with a password asks for it first.
     ''' </summary>
@@ -147,7 +148,7 @@ Partial Public Class Company
             CmpGSTIN = CompArr(CGSTNO) & ""
             CmpPAN = CompArr(CPAN) & ""
             COMPPATH = DATAPATH & "\" & CompanyID
-            GCOMPPATH = DATAPATH & "\G" & Val(CompArr(CNGLINK) & "")
+            GCOMPPATH = IIf(Val(CompArr(CNGRPTYPE) & "") = eGrpTyp.Branch, DATAPATH & "\G" & Val(CompArr(CNGLINK) & ""), COMPPATH)
             If Not IsNothing(structC.Con) Then structC.DisposeConnection(structC)
             CreateDB.CheckDatabase(3)
             structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & COMPPATH & "\ACCDATA.mdb;Jet OLEDB:Database Password=" & MstrPswd)

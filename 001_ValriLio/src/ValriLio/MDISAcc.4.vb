@@ -489,6 +489,11 @@ Partial Public Class MDISAcc
         MergeGrp.Show()
     End Sub
 
+    Private Sub CFPREVBALANCESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CFPREVBALANCESToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        PrevData.Show()
+    End Sub
+
 End Class
 
 End Namespace

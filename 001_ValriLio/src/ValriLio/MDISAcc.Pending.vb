@@ -79,11 +79,6 @@ Partial Public Class MDISAcc
         PrintSetup.Show()
     End Sub
 
-    Private Sub CFPREVBALANCESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CFPREVBALANCESToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        PrevData.Show()
-    End Sub
-
     Private Sub SERVICETAXREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SERVICETAXREGISTERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RSTAXREG.Flag = Transactions.T_SALES
