@@ -231,4 +231,21 @@ Public Class ToolsTests
         Assert.Contains("PREVIOUS YEAR IS NOT AVAILABLE !", Dialogs.Shown)
         Assert.Equal(0.0, Bal("OPBAL", Cash))
     End Sub
+
+    <Fact>
+    Public Sub RepMgr_ListsAWrittenReportShowsAndDeletesIt()
+        Tool.REPORTPATH = Root & "\REPORTS"
+        Directory.CreateDirectory(Tool.REPORTPATH)
+        File.WriteAllText(Tool.REPORTPATH & "\TRIALBAL.html", "<html>TRIAL BALANCE</html>")
+        Dim Frm As New RepMgr
+        Frm.Show()
+        Assert.Equal("TRIALBAL.html", Frm.DgFiles.Item("DgFile", 0).Value)
+        Frm.BtnView.PerformClick()
+        Assert.Contains("TRIAL BALANCE", Frm.TxtView.Text)
+        Dialogs.Yes.Add("delete TRIALBAL.html")
+        Frm.BtnDelete.PerformClick()
+        Frm.Close()
+        Assert.False(File.Exists(Tool.REPORTPATH & "\TRIALBAL.html"))
+        Assert.Equal(0, Frm.DgFiles.RowCount)
+    End Sub
 End Class

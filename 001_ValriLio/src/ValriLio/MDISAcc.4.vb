@@ -494,6 +494,11 @@ Partial Public Class MDISAcc
         PrevData.Show()
     End Sub
 
+    Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RepMgr.Show()
+    End Sub
+
 End Class
 
 End Namespace

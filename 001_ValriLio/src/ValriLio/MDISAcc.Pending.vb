@@ -69,11 +69,6 @@ Partial Public Class MDISAcc
         DCNote.Show()
     End Sub
 
-    Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RepMgr.Show()
-    End Sub
-
     Private Sub PRINTERSETUPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PRINTERSETUPToolStripMenuItem.Click
         ToolStrip2.Visible = False
         PrintSetup.Show()
