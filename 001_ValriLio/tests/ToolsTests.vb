@@ -248,4 +248,28 @@ Public Class ToolsTests
         Assert.False(File.Exists(Tool.REPORTPATH & "\TRIALBAL.html"))
         Assert.Equal(0, Frm.DgFiles.RowCount)
     End Sub
+
+    <Fact>
+    Public Sub PrintSetup_SavedCodesBecomeThePrintersCodes()
+        Dim Frm As New PrintSetup
+        Frm.Show()
+        Frm.DgCodes.Item("DgC1", 1).Value = "27" : Frm.DgCodes.Item("DgC2", 1).Value = "69"
+        Frm.DgCodes.Item("DgC1", 2).Value = "27" : Frm.DgCodes.Item("DgC2", 2).Value = "70"
+        Frm.BtnSave.PerformClick()
+        Frm.Close()
+        Assert.Equal("69", Tool.GetValue(Tool.structM.Con, "SELECT BON2 FROM PRINTER"))
+        Assert.Equal(Chr(27) & "E", mySWTOOL.PrintModule.Boldon)
+        Assert.Equal(Chr(27) & "F", mySWTOOL.PrintModule.BoldOff)
+        ' Opened again, the form shows what was saved.
+        Dim Again As New PrintSetup
+        Again.Show()
+        Assert.Equal("70", Again.DgCodes.Item("DgC2", 2).Value)
+        ' A code that is no character code is refused and nothing changes.
+        Again.DgCodes.Item("DgC2", 2).Value = "300"
+        Again.BtnSave.PerformClick()
+        Settle()
+        Again.Close()
+        Assert.Contains("PRINTER CODE SHOULD BE A NUMBER FROM 0 TO 255 !", Dialogs.Shown)
+        Assert.Equal("70", Tool.GetValue(Tool.structM.Con, "SELECT BOFF2 FROM PRINTER"))
+    End Sub
 End Class

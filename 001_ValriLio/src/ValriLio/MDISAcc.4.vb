@@ -499,6 +499,11 @@ Partial Public Class MDISAcc
         RepMgr.Show()
     End Sub
 
+    Private Sub PRINTERSETUPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PRINTERSETUPToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        PrintSetup.Show()
+    End Sub
+
 End Class
 
 End Namespace

@@ -69,11 +69,6 @@ Partial Public Class MDISAcc
         DCNote.Show()
     End Sub
 
-    Private Sub PRINTERSETUPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PRINTERSETUPToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        PrintSetup.Show()
-    End Sub
-
     Private Sub SERVICETAXREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SERVICETAXREGISTERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RSTAXREG.Flag = Transactions.T_SALES
