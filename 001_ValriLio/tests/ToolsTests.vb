@@ -272,4 +272,46 @@ Public Class ToolsTests
         Assert.Contains("PRINTER CODE SHOULD BE A NUMBER FROM 0 TO 255 !", Dialogs.Shown)
         Assert.Equal("70", Tool.GetValue(Tool.structM.Con, "SELECT BOFF2 FROM PRINTER"))
     End Sub
+
+    <Fact>
+    Public Sub Email_OneMailPerChosenAccountInThePickupFolder()
+        Dim Pickup As String = Root & "\PICKUP"
+        Directory.CreateDirectory(Pickup)
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO SOFTSETUP (TABID,EMAILID,SMTPHOST,EDELTYPE,EMAILSPEDIRNM) VALUES (1,'accounts@example.com','localhost',1,'" & Pickup & "')", False)
+        Account("BUYER", Transactions.T_CUSTOMER, "Debtors", "Liabilities", "buyer@example.com")
+        Account("DEALER", Transactions.T_CUSTOMER, "Debtors", "Liabilities", "dealer@example.com")
+        Account("AGENT", Transactions.T_CUSTOMER, "Debtors", "Liabilities", "agent@example.com")
+        Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Frm As New Email
+        Frm.Show()
+        Assert.Equal(3, Frm.DgParty.RowCount)
+        For Each Row As DataGridViewRow In Frm.DgParty.Rows
+            Row.Cells("DgTick").Value = Row.Cells("DgName").Value <> "DEALER"
+        Next
+        Frm.TxtSubject.Text = "Balance confirmation"
+        Frm.TxtBody.Text = "Dear Sir, please confirm your balance with <COMPANYNAME>."
+        Frm.BtnSend.PerformClick()
+        Frm.Close()
+        Assert.Contains(Dialogs.Shown, Function(S) S.StartsWith("2 OF 2 MAIL(S) SENT"))
+        Dim Mails = Directory.GetFiles(Pickup).Select(Function(F) File.ReadAllText(F)).ToList
+        Assert.Equal(2, Mails.Count)
+        Assert.Single(Mails, Function(M) M.Contains("buyer@example.com"))
+        Assert.Single(Mails, Function(M) M.Contains("agent@example.com"))
+        Assert.All(Mails, Sub(M) Assert.Contains("TOOLS TRADERS", M))
+    End Sub
+
+    <Fact>
+    Public Sub Email_WithNoAccountTickedNothingIsSent()
+        Dim Pickup As String = Root & "\PICKUP"
+        Directory.CreateDirectory(Pickup)
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO SOFTSETUP (TABID,EMAILID,SMTPHOST,EDELTYPE,EMAILSPEDIRNM) VALUES (1,'accounts@example.com','localhost',1,'" & Pickup & "')", False)
+        Account("BUYER", Transactions.T_CUSTOMER, "Debtors", "Liabilities", "buyer@example.com")
+        Dim Frm As New Email
+        Frm.Show()
+        Frm.BtnSend.PerformClick()
+        Settle()
+        Frm.Close()
+        Assert.Contains("SELECT THE ACCOUNTS TO MAIL !", Dialogs.Shown)
+        Assert.Empty(Directory.GetFiles(Pickup))
+    End Sub
 End Class

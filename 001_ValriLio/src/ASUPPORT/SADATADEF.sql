@@ -1711,3 +1711,11 @@ INSERT INTO field1 SELECT fid + 10, 111, srno, fname, dtype, dsize, defaultval, 
 
 INSERT INTO table1 VALUES (122,4,'SAINVDATA');
 INSERT INTO field1 SELECT fid + 1220000, 122, srno, fname, dtype, dsize, defaultval, keyfield FROM field1 WHERE tid = 82;
+
+-- h22b
+-- The e-mail settings that eMailModule.GetEmailSetupValue reads from SOFTSETUP (TABID 1): sender,
+-- password, SMTP host and port, default-setting, delivery-method (1: the pickup folder
+-- EMAILSPEDIRNM) and SSL flags.
+INSERT INTO field1 VALUES
+(5800,108,2,'EMAILID','TEXT',255,NULL,0),(5801,108,3,'EMAILPWD','TEXT',255,NULL,0),(5802,108,4,'SMTPHOST','TEXT',255,NULL,0),(5803,108,5,'SMTPPORT','DOUBLE',0,NULL,0),
+(5804,108,6,'EDEFSET','DOUBLE',0,NULL,0),(5805,108,7,'EDELTYPE','DOUBLE',0,NULL,0),(5806,108,8,'ESSL','DOUBLE',0,NULL,0),(5807,108,9,'EMAILSPEDIRNM','TEXT',255,NULL,0);

@@ -504,6 +504,13 @@ Partial Public Class MDISAcc
         PrintSetup.Show()
     End Sub
 
+    Private Sub MAILMERGEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAILMERGEToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        Email.Show()
+
+    End Sub
+
 End Class
 
 End Namespace

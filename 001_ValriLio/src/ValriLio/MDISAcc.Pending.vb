@@ -88,13 +88,6 @@ Partial Public Class MDISAcc
         FrmMon.Show()
     End Sub
 
-    Private Sub MAILMERGEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAILMERGEToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        Email.Show()
-
-    End Sub
-
     Private Sub TDSDETAILSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TDSDETAILSToolStripMenuItem.Click
         ToolStrip2.Visible = False
         ' LinkId is reset to 0 on every opening, so no link id left on the shared instance carries

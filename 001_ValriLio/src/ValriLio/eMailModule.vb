@@ -41,8 +41,8 @@ Module eMailModule
         ' PickupDirectoryFromIis.
         smtp.DeliveryMethod = EmailDelMethod
         ' SmtpClient.Send throws when SSL is on with pickup-folder delivery, so SSL is forced off
-        ' here.
-        If smtp.DeliveryMethod = SmtpDeliveryMethod.PickupDirectoryFromIis Then
+        ' here; the folder is the one the settings name.
+        If smtp.DeliveryMethod = SmtpDeliveryMethod.SpecifiedPickupDirectory Then
             smtp.PickupDirectoryLocation = EmailSpeDirNm
             smtp.EnableSsl = False
         Else
