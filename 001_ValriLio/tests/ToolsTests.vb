@@ -314,4 +314,68 @@ Public Class ToolsTests
         Assert.Contains("SELECT THE ACCOUNTS TO MAIL !", Dialogs.Shown)
         Assert.Empty(Directory.GetFiles(Pickup))
     End Sub
+
+    ''' <summary>
+    ''' The signer's certificate file that stands in for the signing token: an RSA key with its
+    ''' self-made certificate valid up to xNotAfter, as PKCS#12 under the password "token".
+    ''' </summary>
+    Private Function Certificate(ByVal xNotAfter As Date) As String
+        Dim Keys As New Org.BouncyCastle.Crypto.Generators.RsaKeyPairGenerator
+        Keys.Init(New Org.BouncyCastle.Crypto.KeyGenerationParameters(New Org.BouncyCastle.Security.SecureRandom, 2048))
+        Dim Pair = Keys.GenerateKeyPair
+        Dim Gen As New Org.BouncyCastle.X509.X509V3CertificateGenerator
+        Dim Name As New Org.BouncyCastle.Asn1.X509.X509Name("CN=TOOLS TRADERS")
+        Gen.SetSerialNumber(Org.BouncyCastle.Math.BigInteger.One) : Gen.SetIssuerDN(Name) : Gen.SetSubjectDN(Name)
+        Gen.SetNotBefore(xNotAfter.AddYears(-2)) : Gen.SetNotAfter(xNotAfter) : Gen.SetPublicKey(Pair.Public)
+        Dim Cert = Gen.Generate(New Org.BouncyCastle.Crypto.Operators.Asn1SignatureFactory("SHA256WithRSA", Pair.Private))
+        Dim Store = New Org.BouncyCastle.Pkcs.Pkcs12StoreBuilder().Build()
+        Store.SetKeyEntry("signer", New Org.BouncyCastle.Pkcs.AsymmetricKeyEntry(Pair.Private), {New Org.BouncyCastle.Pkcs.X509CertificateEntry(Cert)})
+        Dim Pfx As String = Path.Combine(Root, "signer" & xNotAfter.Year & ".pfx")
+        Using Fs As New FileStream(Pfx, FileMode.Create)
+            Store.Save(Fs, "token".ToCharArray, New Org.BouncyCastle.Security.SecureRandom)
+        End Using
+        Return Pfx
+    End Function
+
+    ''' <summary>A one-page PDF, as the program's reports are saved.</summary>
+    Private Function Pdf() As String
+        Dim File As String = Path.Combine(Root, "bill.pdf")
+        Using Fs As New FileStream(File, FileMode.Create), Doc As New iTextSharp.text.Document
+            iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, Fs)
+            Doc.Open() : Doc.Add(New iTextSharp.text.Paragraph("TAX INVOICE 1")) : Doc.Close()
+        End Using
+        Return File
+    End Function
+
+    <Fact>
+    Public Sub PdfSigner_SignedPdfCarriesASignatureThePackageVerifies()
+        Dim Frm As New PdfSigner
+        Frm.Show()
+        Frm.TxtPdf.Text = Pdf() : Frm.TxtCert.Text = Certificate(Today.AddYears(1)) : Frm.TxtPassword.Text = "token"
+        Frm.TxtReason.Text = "Approved"
+        Frm.BtnSign.PerformClick()
+        Frm.Close()
+        Assert.Equal(Path.Combine(Root, "bill_SIGNED.pdf"), Frm.TxtOutput.Text)
+        Assert.True(File.Exists(Frm.TxtOutput.Text), String.Join(" | ", Dialogs.Shown))
+        Using Reader As New iTextSharpBridge.PackagePdfReader(Frm.TxtOutput.Text, Nothing)
+            Dim Names = Reader.AcroFields.GetSignatureNames()
+            Assert.Equal(1, Names.Count)
+            Dim Pkcs7 = Reader.AcroFields.VerifySignature(Names(0))
+            Assert.True(Pkcs7.Verify())
+            Assert.Equal("Approved", Pkcs7.Reason)
+            Assert.Contains("TOOLS TRADERS", Pkcs7.SigningCertificate.SubjectDN.ToString)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PdfSigner_AnExpiredCertificateIsRefused()
+        Dim Frm As New PdfSigner
+        Frm.Show()
+        Frm.TxtPdf.Text = Pdf() : Frm.TxtCert.Text = Certificate(Today.AddYears(-1)) : Frm.TxtPassword.Text = "token"
+        Frm.BtnSign.PerformClick()
+        Settle()
+        Frm.Close()
+        Assert.Contains(Dialogs.Shown, Function(S) S.StartsWith("THE CERTIFICATE EXPIRED ON"))
+        Assert.False(File.Exists(Frm.TxtOutput.Text))
+    End Sub
 End Class

@@ -511,6 +511,12 @@ Partial Public Class MDISAcc
 
     End Sub
 
+    Private Sub PDFSIGNERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PDFSIGNERToolStripMenuItem.Click
+        ' ShowDialog blocks the main form until PdfSigner closes. The toolbar is not hidden here,
+        ' so the main form does not switch into MDI mode.
+        PdfSigner.ShowDialog()
+    End Sub
+
 End Class
 
 End Namespace

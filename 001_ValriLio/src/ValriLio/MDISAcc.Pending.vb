@@ -96,12 +96,6 @@ Partial Public Class MDISAcc
         MapDet.Show()
     End Sub
 
-    Private Sub PDFSIGNERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PDFSIGNERToolStripMenuItem.Click
-        ' ShowDialog blocks the main form until PdfSigner closes. The toolbar is not hidden here,
-        ' so the main form does not switch into MDI mode.
-        PdfSigner.ShowDialog()
-    End Sub
-
     ' From MDISAcc.5.vb
     ''' <summary>
     ''' RDUEREG serves both the purchase and the sales register. Flag and title are set on every
