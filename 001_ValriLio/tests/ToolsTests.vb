@@ -113,7 +113,7 @@ Public Class ToolsTests
         Dialogs.Yes.Add("continue")
         Frm.BtnMerge.PerformClick()
         Frm.Close()
-        Assert.Contains("Account Has been Merged !", Dialogs.Shown)
+        Assert.True(Dialogs.Shown.Contains("Account Has been Merged !"), String.Join(" | ", Dialogs.Shown))
         Assert.Equal("2", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM JOUR WHERE ACC = " & RentPaid))
         Assert.Equal("2", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM LEDGER WHERE DBACC = " & RentPaid))
         Assert.Equal(500.0, Bal("DBBAL", RentPaid))
@@ -213,6 +213,8 @@ Public Class ToolsTests
         Frm.Show()
         Dialogs.Yes.AddRange({"previous year balances", "CLOSING BALANCES", "account's closing balance"})
         Frm.BtnProceed.PerformClick()
+        ' BalCrForward gives the Tools menu back open at its item, as after a menu choice; closed here.
+        Global.My.MyProject.Forms.MDISAcc.toolstripTools.HideDropDown()
         Assert.Equal(700.0, Bal("OPBAL", Cash))
         Assert.Equal(700.0, Bal("CLBAL", Cash))
         Assert.Equal(-1000.0, Bal("OPBAL", Capital))
