@@ -200,6 +200,21 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub GMergeGds_GoodsIntoItselfIsRefused()
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (1,'STEEL ROD',18,0,'G')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (1)", True, True, " SRNO=1")
+        OpeningStock(1, 50)
+        Dim Frm As New GMergeGds
+        Frm.Show()
+        Frm.TxtFromGds.SetHelpValue(1) : Frm.TxtToGds.SetHelpValue(1)
+        Frm.BtnMerge.PerformClick()
+        Settle()
+        Frm.Close()
+        Assert.Contains("MERGE GOODS AND INTO GOODS SHOULD NOT BE SAME !", Dialogs.Shown)
+        Assert.Equal("50", Tool.GetValue(Tool.structY.Con, "SELECT CURBALQTY FROM GSUBGOODS WHERE SRNO = 1"))
+    End Sub
+
+    <Fact>
     Public Sub PrevData_LastYearsClosingBalancesBecomeThisYearsOpening()
         ' 2023: capital brought in as cash, and rent paid from it, through journal vouchers.
         Tool.CurrYear = 2023 : OpenYear(2023)
