@@ -57,6 +57,13 @@ Public Class ToolsTests
         Tool.structM = Saved(9) : Tool.structC = Saved(10) : Tool.structY = Saved(11) : Tool.REPORTPATH = Saved(12) : Tool.CurrUserType = Saved(13)
     End Sub
 
+    ''' <summary>The main window as Company's Proceed hands it on: its Tools menu opens the forms as the program's own instances.</summary>
+    Private Shared ReadOnly Property Main As MDISAcc
+        Get
+            Return Global.My.MyProject.Forms.MDISAcc
+        End Get
+    End Property
+
     ''' <summary>Year xYear of company 1 made and open as structY, as Tool.ChangeYear opens it.</summary>
     Private Shared Sub OpenYear(ByVal xYear As Integer)
         If Tool.structY.Con IsNot Nothing Then Tool.structY.Con.Close()
@@ -107,8 +114,8 @@ Public Class ToolsTests
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
         Dim RentPaid As Integer = Account("RENT PAID", Transactions.T_EXPENSE, "Expense", "Income")
         PostJV(Rent, Cash, 300) : PostJV(RentPaid, Cash, 200)
-        Dim Frm As New MergeAcc
-        Frm.Show()
+        Main.MERGEACCOUNTToolStripMenuItem.PerformClick()
+        Dim Frm As MergeAcc = Global.My.MyProject.Forms.MergeAcc
         Frm.TxtFromAc.SetHelpValue(Rent) : Frm.TxtToAc.SetHelpValue(RentPaid)
         Dialogs.Yes.Add("continue")
         Frm.BtnMerge.PerformClick()
@@ -140,8 +147,8 @@ Public Class ToolsTests
         Dim Buyer As Integer = Account("BUYER", Transactions.T_CUSTOMER, "Debtors", "Liabilities")
         Dim Dealer As Integer = Account("DEALER", Transactions.T_CUSTOMER, "Debtors", "Debtors")
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
-        Dim Frm As New MergeGrp
-        Frm.Show()
+        Main.SCHEDULETOSCHEDULEToolStripMenuItem.PerformClick()
+        Dim Frm As MergeGrp = Global.My.MyProject.Forms.MergeGrp
         Frm.TxtFromSch.SetHelpValue(Schedules("Debtors")) : Frm.TxtToSch.SetHelpValue(Schedules("Asset"))
         Dialogs.Yes.Add("move the accounts")
         Frm.BtnMerge.PerformClick()
@@ -187,8 +194,8 @@ Public Class ToolsTests
             Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (" & G.Split(","c)(0) & ")", True, True, " SRNO=" & G.Split(","c)(0))
         Next
         OpeningStock(1, 50) : OpeningStock(2, 20)
-        Dim Frm As New GMergeGds
-        Frm.Show()
+        Main.MERGEGOODSToolStripMenuItem.PerformClick()
+        Dim Frm As GMergeGds = Global.My.MyProject.Forms.GMergeGds
         Frm.TxtFromGds.SetHelpValue(1) : Frm.TxtToGds.SetHelpValue(2)
         Dialogs.Yes.Add("Do you wish to merge")
         Frm.BtnMerge.PerformClick()
@@ -224,12 +231,12 @@ Public Class ToolsTests
         PostJV(Cash, Capital, 1000) : PostJV(Rent, Cash, 300)
         Tool.CurrYear = 2024 : OpenYear(2024)
         For Each Id In {Cash, Capital, Rent} : Balance(Id) : Next
-        Dim Frm As New PrevData
-        Frm.Show()
+        Main.CFPREVBALANCESToolStripMenuItem.PerformClick()
+        Dim Frm As PrevData = Global.My.MyProject.Forms.PrevData
         Dialogs.Yes.AddRange({"previous year balances", "CLOSING BALANCES", "account's closing balance"})
         Frm.BtnProceed.PerformClick()
         ' BalCrForward gives the Tools menu back open at its item, as after a menu choice; closed here.
-        Global.My.MyProject.Forms.MDISAcc.toolstripTools.HideDropDown()
+        Main.toolstripTools.HideDropDown()
         Assert.Equal(700.0, Bal("OPBAL", Cash))
         Assert.Equal(700.0, Bal("CLBAL", Cash))
         Assert.Equal(-1000.0, Bal("OPBAL", Capital))
@@ -254,8 +261,8 @@ Public Class ToolsTests
         Tool.REPORTPATH = Root & "\REPORTS"
         Directory.CreateDirectory(Tool.REPORTPATH)
         File.WriteAllText(Tool.REPORTPATH & "\TRIALBAL.html", "<html>TRIAL BALANCE</html>")
-        Dim Frm As New RepMgr
-        Frm.Show()
+        Main.REPORTMANAGERToolStripMenuItem.PerformClick()
+        Dim Frm As RepMgr = Global.My.MyProject.Forms.RepMgr
         Assert.Equal("TRIALBAL.html", Frm.DgFiles.Item("DgFile", 0).Value)
         Frm.BtnView.PerformClick()
         Assert.Contains("TRIAL BALANCE", Frm.TxtView.Text)
@@ -268,8 +275,8 @@ Public Class ToolsTests
 
     <Fact>
     Public Sub PrintSetup_SavedCodesBecomeThePrintersCodes()
-        Dim Frm As New PrintSetup
-        Frm.Show()
+        Main.PRINTERSETUPToolStripMenuItem.PerformClick()
+        Dim Frm As PrintSetup = Global.My.MyProject.Forms.PrintSetup
         Frm.DgCodes.Item("DgC1", 1).Value = "27" : Frm.DgCodes.Item("DgC2", 1).Value = "69"
         Frm.DgCodes.Item("DgC1", 2).Value = "27" : Frm.DgCodes.Item("DgC2", 2).Value = "70"
         Frm.BtnSave.PerformClick()
@@ -299,8 +306,8 @@ Public Class ToolsTests
         Account("DEALER", Transactions.T_CUSTOMER, "Debtors", "Liabilities", "dealer@example.com")
         Account("AGENT", Transactions.T_CUSTOMER, "Debtors", "Liabilities", "agent@example.com")
         Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
-        Dim Frm As New Email
-        Frm.Show()
+        Main.MAILMERGEToolStripMenuItem.PerformClick()
+        Dim Frm As Email = Global.My.MyProject.Forms.Email
         Assert.Equal(3, Frm.DgParty.RowCount)
         For Each Row As DataGridViewRow In Frm.DgParty.Rows
             Row.Cells("DgTick").Value = Row.Cells("DgName").Value <> "DEALER"
