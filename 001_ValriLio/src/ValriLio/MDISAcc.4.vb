@@ -491,6 +491,45 @@ Partial Public Class MDISAcc
         DCNote.OptionFlag = Transactions.L_CNOTE
         DCNote.Show()
     End Sub
+
+    Private Sub MERGEACCOUNTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MERGEACCOUNTToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        MergeAcc.Show()
+    End Sub
+
+    Private Sub SCHEDULETOSCHEDULEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULETOSCHEDULEToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        MergeGrp.Show()
+    End Sub
+
+    Private Sub CFPREVBALANCESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CFPREVBALANCESToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        PrevData.Show()
+    End Sub
+
+    Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RepMgr.Show()
+    End Sub
+
+    Private Sub PRINTERSETUPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PRINTERSETUPToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        PrintSetup.Show()
+    End Sub
+
+    Private Sub MAILMERGEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAILMERGEToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        Email.Show()
+
+    End Sub
+
+    Private Sub PDFSIGNERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PDFSIGNERToolStripMenuItem.Click
+        ' ShowDialog blocks the main form until PdfSigner closes. The toolbar is not hidden here,
+        ' so the main form does not switch into MDI mode.
+        PdfSigner.ShowDialog()
+    End Sub
+
 End Class
 
 End Namespace

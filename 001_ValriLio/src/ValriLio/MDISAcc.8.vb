@@ -393,7 +393,6 @@ Partial Public Class MDISAcc
 
 #End Region
 
-<<<<<<< HEAD
     Private Sub BALANCEVERIFIERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BALANCEVERIFIERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         ChkLedger.Show()
@@ -407,7 +406,8 @@ Partial Public Class MDISAcc
         ToolStrip2.Visible = False
         ChkLedger.OptFlag = ChkLedger.CHKBANKLEDGER
         ChkLedger.Show()
-=======
+    End Sub
+
     Private Sub btnGSTCalc_Click(sender As Object, e As EventArgs) Handles btnGSTCalc.Click
         ' A visible calculator is brought forward instead of being shown again.
         If GSTCalc.Visible Then GSTCalc.Activate() : GSTCalc.BringToFront() : Exit Sub
@@ -417,7 +417,12 @@ Partial Public Class MDISAcc
     Private Sub PRODUCTIONPLANToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PRODUCTIONPLANToolStripMenuItem.Click
         ToolStrip2.Visible = False
         GProdPlan.Show()
->>>>>>> h21b
     End Sub
+
+    Private Sub MERGEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MERGEGOODSToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        GMergeGds.Show()
+    End Sub
+
 End Class
 End Namespace

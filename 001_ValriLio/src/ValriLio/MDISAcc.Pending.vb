@@ -21,7 +21,6 @@ Partial Public Class MDISAcc
     Inherits System.Windows.Forms.Form
 
     ' From MDISAcc.10.vb
-
     ' From MDISAcc.4.vb
     Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
         ShButton = False
@@ -40,26 +39,6 @@ Partial Public Class MDISAcc
         ToolStrip2.Visible = False
         RVATREG.Flag = Transactions.T_SALES
         RVATREG.Show()
-    End Sub
-
-    Private Sub REPORTMANAGERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles REPORTMANAGERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RepMgr.Show()
-    End Sub
-
-    Private Sub PRINTERSETUPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PRINTERSETUPToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        PrintSetup.Show()
-    End Sub
-
-    Private Sub MERGEACCOUNTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MERGEACCOUNTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        MergeAcc.Show()
-    End Sub
-
-    Private Sub CFPREVBALANCESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CFPREVBALANCESToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        PrevData.Show()
     End Sub
 
     Private Sub SERVICETAXREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SERVICETAXREGISTERToolStripMenuItem.Click
@@ -81,30 +60,12 @@ Partial Public Class MDISAcc
         FrmMon.Show()
     End Sub
 
-    Private Sub SCHEDULETOSCHEDULEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULETOSCHEDULEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        MergeGrp.Show()
-    End Sub
-
-    Private Sub MAILMERGEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAILMERGEToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        Email.Show()
-
-    End Sub
-
     Private Sub TDSDETAILSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TDSDETAILSToolStripMenuItem.Click
         ToolStrip2.Visible = False
         ' LinkId is reset to 0 on every opening, so no link id left on the shared instance carries
         ' into this one.
         MapDet.LinkId = 0
         MapDet.Show()
-    End Sub
-
-    Private Sub PDFSIGNERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PDFSIGNERToolStripMenuItem.Click
-        ' ShowDialog blocks the main form until PdfSigner closes. The toolbar is not hidden here,
-        ' so the main form does not switch into MDI mode.
-        PdfSigner.ShowDialog()
     End Sub
 
     ' From MDISAcc.5.vb
@@ -205,11 +166,6 @@ Partial Public Class MDISAcc
     End Sub
 
     ' From MDISAcc.8.vb
-    Private Sub MERGEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MERGEGOODSToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        GMergeGds.Show()
-    End Sub
-
     ' From MDISAcc.4.vb
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         SCHEDULESToolStripMenuItem_Click(sender, e)
