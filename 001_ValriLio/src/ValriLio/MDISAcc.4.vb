@@ -530,6 +530,11 @@ Partial Public Class MDISAcc
         PdfSigner.ShowDialog()
     End Sub
 
+
+    Private Sub ToolStripButton14_Click(sender As Object, e As EventArgs) Handles ToolStripButton14.Click
+        MAILMERGEToolStripMenuItem_Click(sender, e)
+        ShButton = True
+    End Sub
 End Class
 
 End Namespace
