@@ -688,7 +688,7 @@ Public Class InvoicingTests
     ''' </summary>
     <Fact>
     Public Sub ChargesMaster_AddsAChargeWithItsAccount()
-        Dim M As New GSTSetup.ChargesMaster
+        Dim M As New GADDLS
         M.Show()
         M.Grid.Rows.Add("", "LOADING CHARGES", "18", "Y", "")
         M.BtnSave_Click(M.BtnSave, EventArgs.Empty)
@@ -696,7 +696,7 @@ Public Class InvoicingTests
         Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
         Assert.Equal("18", Tool.GetValue(Tool.structC.Con, "SELECT GSTRT FROM GADDLS WHERE SRNO = " & Id))
         Assert.True(Val(Tool.GetValue(Tool.structC.Con, "SELECT PARTY FROM GADDLS WHERE SRNO = " & Id)) > 0)
-        Dim M2 As New GSTSetup.ChargesMaster
+        Dim M2 As New GADDLS
         M2.Show()
         M2.Grid.Rows.Cast(Of DataGridViewRow).First(Function(R) "" & R.Cells("PARTICULAR").Value = "LOADING CHARGES").Cells("GSTRT").Value = "12"
         M2.BtnSave_Click(M2.BtnSave, EventArgs.Empty)

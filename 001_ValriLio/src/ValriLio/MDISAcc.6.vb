@@ -421,5 +421,9 @@ Partial Public Class MDISAcc
         My.Forms.GOrdForm.Show()
     End Sub
 
+    Private Sub GSTINVOICEEXPENSEMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTINVOICEEXPENSEMASTERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.GADDLS.Show()
+    End Sub
 End Class
 End Namespace

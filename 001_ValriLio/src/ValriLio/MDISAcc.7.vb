@@ -500,5 +500,10 @@ Partial Public Class MDISAcc
         GFormula.EntType = GFormula.QTYSTOCK
         GFormula.Show()
     End Sub
+
+    Private Sub btnStateCode_Click(sender As Object, e As EventArgs) Handles btnStateCode.Click
+        Me.ToolStrip2.Visible = False
+        FrmState.Show()
+    End Sub
 End Class
 End Namespace

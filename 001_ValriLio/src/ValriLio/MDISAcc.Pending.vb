@@ -184,11 +184,6 @@ Partial Public Class MDISAcc
         My.Forms.FrmParty.Show()
     End Sub
 
-    Private Sub GSTINVOICEEXPENSEMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTINVOICEEXPENSEMASTERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GADDLS.Show()
-    End Sub
-
     Private Sub GSTGOODSLEDGERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSLEDGERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         My.Forms.GSTGDLEDG.Show()
@@ -252,11 +247,6 @@ Partial Public Class MDISAcc
         Me.ToolStrip2.Visible = False
         GJobCard.DetGridFlag = True
         GJobCard.Show()
-    End Sub
-
-    Private Sub btnStateCode_Click(sender As Object, e As EventArgs) Handles btnStateCode.Click
-        Me.ToolStrip2.Visible = False
-        FrmState.Show()
     End Sub
 
     Private Sub PARTYWISEGOODSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTYWISEGOODSToolStripMenuItem.Click

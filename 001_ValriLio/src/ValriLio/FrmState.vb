@@ -1,7 +1,5 @@
-Imports App.Forms
-
-Namespace DataEntry
-Public Class StateGridForm
+Namespace ValriLio
+Public Class FrmState
 
     Public Sub New()
         MyBase.New()
@@ -15,7 +13,7 @@ Public Class StateGridForm
 
     Private Sub SelectLocation_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing always restores the main menu panel.
-        Global.App.Forms2.MainForm.Instance.MenuPanel.Visible = True
+        MDISAcc.ToolStrip2.Visible = True
     End Sub
     Private Sub SelectLocation_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
@@ -23,17 +21,17 @@ Public Class StateGridForm
         End If
     End Sub
     Private Sub SelectLocation_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        DataHelpers.ArrangeChildForm(Me, -1, -1, -1, True)
-        ScreenScaler.ScaleGridColumns(Me.StateGrid, -1.0)
+        SetFrmLocation(Me, -1, -1, -1, True)
+        DGridSkin(Me.StateGrid, -1)
         Try
             Dim i As Integer = 0
-            ' Element 0 of UniqueStates is skipped, so with Length 5, rows 0 to 3 show entries 1
-            ' to 4. UniqueStatesCode must be at least as long; if it is shorter or missing, the
+            ' Element 0 of StateArr is skipped, so with Length 5, rows 0 to 3 show entries 1
+            ' to 4. StateCode must be at least as long; if it is shorter or missing, the
             ' loop ends in the Catch.
-            For i = 0 To DataHelpers.UniqueStates.Length - 2
+            For i = 0 To StateArr.Length - 2
                 StateGrid.Rows.Add(1)
-                StateGrid.Item(StateNameColumn.Name, i).Value = DataHelpers.UniqueStates(i + 1)
-                StateGrid.Item(StateCodeColumn.Name, i).Value = DataHelpers.UniqueStatesCode(i + 1)
+                StateGrid.Item(StateNameColumn.Name, i).Value = StateArr(i + 1)
+                StateGrid.Item(StateCodeColumn.Name, i).Value = StateCode(i + 1)
             Next
         Catch
         End Try

@@ -1,6 +1,6 @@
-Namespace DataEntry
+Namespace ValriLio
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Class StateGridForm
+Partial Class FrmState
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "

@@ -1,0 +1,122 @@
+Imports ValriLio
+
+''' <summary>
+''' The masters MDISAcc, Company and Party open (goods groups, schedules, invoice charges, states,
+''' ledger account setup, agency setup, TDS details), each driven through its own buttons and
+''' grids on databases CreateDB builds, behind the licence check.
+''' </summary>
+Public Class MastersTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.CurrUserType}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private ReadOnly SalesAc, Local As Integer
+    Private Const Goods As Integer = 1
+
+    ''' <summary>Company 1 of Maharashtra, year 2024, with a sales account, a party and a goods item at 18%.</summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Dim Root As String = Path.Combine(Path.GetTempPath(), "ValriLioMst" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1"
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,STATE) VALUES (1,'GST TRADERS','MAHARASHTRA')", False)
+        Tool.SetCompArr(1)
+        Tool.SetParaSetup()
+        GstTool.SetGSetup()
+        ATool.SetASetup()
+        Dialogs.Watch()
+        Dialogs.Shown.Clear()
+        SalesAc = Account("SALES", Transactions.T_SALES, "")
+        Local = Account("LOCAL BUYER", Transactions.T_CUSTOMER, "MAHARASHTRA")
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (" & Goods & ",'SHIRT',18,0,'G')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (" & Goods & ")", True, True, " SRNO=" & Goods)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+        Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.CurrUserType = Saved(11)
+    End Sub
+
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal State As String) As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,STATE) VALUES (" & Id & ",'" & Name & "'," & Type & ",'" & State & "')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE) VALUES (" & Id & ",'" & Name & "'," & Type & ")", True, True, " SRNO=" & Id)
+        Return Id
+    End Function
+
+    Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
+        Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Sub
+
+    ''' <summary>A sales invoice opened as its menu item opens it, new, with its party and 10 of the goods at 100 on its goods panel.</summary>
+    Private Function NewSale(ByVal Bill As String) As GPurcSale
+        Dim Frm As New GPurcSale
+        Frm.OptionFlag = Frm.OPTSALES
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "15/06/2024"
+        Frm.TxtBILL.Text = Bill
+        Frm.TxtTradAcNm.SetHelpValue(SalesAc)
+        Frm.PartyID = Local
+        Run(Frm, "ViewPartyDetail")
+        Frm.BtnGNew.PerformClick()
+        Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+        Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+        Frm.TxtQTY.Text = "10"
+        Frm.TxtRATE.Text = "100"
+        Return Frm
+    End Function
+
+    Private Shared Function Sale(ByVal Bill As String, ByVal Fld As String) As String
+        Return Tool.GetValue(Tool.structY.Con, "SELECT " & Fld & " FROM GSALE WHERE BILL = '" & Bill & "'") & ""
+    End Function
+
+    ''' <summary>
+    ''' A charge added in the GST invoice expense master (with its own expense account) is offered
+    ''' among an invoice's add/less charges and saved with the bill.
+    ''' </summary>
+    <Fact>
+    Public Sub GADDLS_ChargeAddedIsOfferedOnAGSTInvoice()
+        Dim M As New GADDLS
+        M.Show()
+        M.Grid.Rows.Add("", "FREIGHT", "18", "Y", "")
+        M.BtnSave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM GADDLS WHERE PARTICULAR = 'FREIGHT'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.True(Val(Tool.GetValue(Tool.structC.Con, "SELECT PARTY FROM GADDLS WHERE SRNO = " & Id)) > 0)
+        Dim Frm As GPurcSale = NewSale("201")
+        Frm.BtnGSave.PerformClick()
+        Frm.btnGoodsBack.PerformClick()
+        Frm.BtnGBack.PerformClick()
+        Frm.TxtAL1.SetHelpValue(Id)
+        Assert.Equal("FREIGHT", Frm.TxtAL1.Text)
+        Frm.TxtALAmt1.Text = "100"
+        Frm.Btnsave.PerformClick()
+        Assert.True(Id = CInt(Val(Sale("201", "AL1"))), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(100.0, Val(Sale("201", "ALAMT1")))
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>The state list (MDISAcc's SC button) shows each state with its GST state code.</summary>
+    <Fact>
+    Public Sub FrmState_ListsStatesWithTheirCodes()
+        Dim Frm As New FrmState
+        Frm.Show()
+        Dim Row As DataGridViewRow = Frm.StateGrid.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.StateNameColumn.Name).Value = "MAHARASHTRA")
+        Assert.Equal("27", Row.Cells(Frm.StateCodeColumn.Name).Value)
+        Assert.Equal(Tool.StateArr.Length - 1, Frm.StateGrid.RowCount)
+        Frm.Close()
+    End Sub
+End Class
