@@ -109,6 +109,59 @@ Public Class MastersTests
         Frm.Hide()
     End Sub
 
+    ''' <summary>
+    ''' A goods group saved in the goods group master is offered on a sales invoice's goods line
+    ''' (with the GST setup asking for groups) and saved with the line.
+    ''' </summary>
+    <Fact>
+    Public Sub GGROUP_GroupSavedIsChosenOnAGoodsLine()
+        Dim G As New GGROUP With {.CallFromMdi = True}
+        G.Show()
+        G.BtnNew.PerformClick()
+        G.TxtGName.Text = "COTTON WEAR" : G.TxtGCode.Text = "6205" : G.TxtGSTRate.Text = "5"
+        G.BtnSave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM GGROUP WHERE GNAME = 'COTTON WEAR'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("6205", G.DGrdLst.Rows(0).Cells("DgGCODE").Value)
+        G.Close()
+        Dim S As New GSTSetup
+        S.Show()
+        S.ChkGGrpReq.Checked = True
+        S.BtnSaveInvc.PerformClick()
+        S.Close()
+        Dim Frm As GPurcSale = NewSale("301")
+        Assert.True(Frm.TxtGroup.Visible)
+        Frm.TxtGroup.SetHelpValue(Id)
+        Assert.Equal("COTTON WEAR", Frm.TxtGroup.Text)
+        Frm.BtnGSave.PerformClick()
+        Assert.Equal(Id, CInt(Val(Tool.GetValue(Tool.structY.Con, "SELECT GGROUP FROM GGOODDET WHERE GOODS = " & Goods))))
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' The garment goods group keeps its size heads; a group without a name is refused with the
+    ''' form's own message, and a group used on a goods line is not removed.
+    ''' </summary>
+    <Fact>
+    Public Sub GGROUP_GarmentHeadsSavedNamelessRefusedUsedKept()
+        Dim G As New GGROUP With {.GarmFlag = True, .IsButtFlag = True, .CallFromMdi = True}
+        G.Show()
+        G.BtnNew.PerformClick()
+        Assert.True(G.TxtGQ(1).Visible)
+        G.BtnSave.PerformClick()
+        Assert.Contains("PLEASE ENTER GROUP NAME !", Dialogs.Shown)
+        Assert.Equal("0", Tool.GetValue(Tool.structC.Con, "SELECT COUNT(*) FROM GGROUP") & "")
+        G.TxtGName.Text = "KIDS" : G.TxtGQ(1).Text = "S" : G.TxtGQ(2).Text = "M"
+        G.BtnSave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM GGROUP WHERE GNAME = 'KIDS'"))
+        Assert.Equal("M", Tool.GetValue(Tool.structC.Con, "SELECT GQ2 FROM GGROUP WHERE SRNO = " & Id))
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GGOODDET (SRNO,GGROUP) VALUES (1," & Id & ")", False)
+        G.BtnRem.PerformClick()
+        Assert.Contains("GROUP IS USED IN GOODS ENTRIES ! YOU CAN NOT REMOVE IT !", Dialogs.Shown)
+        Assert.Equal(1, G.DGrdLst.RowCount)
+        G.Close()
+    End Sub
+
     ''' <summary>The state list (MDISAcc's SC button) shows each state with its GST state code.</summary>
     <Fact>
     Public Sub FrmState_ListsStatesWithTheirCodes()

@@ -425,5 +425,12 @@ Partial Public Class MDISAcc
         ToolStrip2.Visible = False
         My.Forms.GADDLS.Show()
     End Sub
+
+    Private Sub GOODSGROUPMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSGROUPMASTERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.GGROUP.CallFromGGoods = False
+        My.Forms.GGROUP.CallFromMdi = True
+        My.Forms.GGROUP.Show()
+    End Sub
 End Class
 End Namespace

@@ -505,5 +505,14 @@ Partial Public Class MDISAcc
         Me.ToolStrip2.Visible = False
         FrmState.Show()
     End Sub
+
+    Private Sub garmentGOODSHEADToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles garmentGOODSHEADToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GGROUP.IsButtFlag = True
+        GGROUP.GarmFlag = True
+        GGROUP.CallFromGGoods = False
+        GGROUP.CallFromMdi = True
+        GGROUP.Show()
+    End Sub
 End Class
 End Namespace

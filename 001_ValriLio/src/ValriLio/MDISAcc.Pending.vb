@@ -189,13 +189,6 @@ Partial Public Class MDISAcc
         My.Forms.GSTGDLEDG.Show()
     End Sub
 
-    Private Sub GOODSGROUPMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSGROUPMASTERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GGROUP.CallFromGGoods = False
-        My.Forms.GGROUP.CallFromMdi = True
-        My.Forms.GGROUP.Show()
-    End Sub
-
     Private Sub GSTGOODSANALYSISToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSANALYSISToolStripMenuItem.Click
         ToolStrip2.Visible = False
         My.Forms.GGdReport.Show()
@@ -226,15 +219,6 @@ Partial Public Class MDISAcc
         Me.ToolStrip2.Visible = False
         GASetup.IsButtFlag = True
         GASetup.Show()
-    End Sub
-
-    Private Sub garmentGOODSHEADToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles garmentGOODSHEADToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GGROUP.IsButtFlag = True
-        GGROUP.GarmFlag = True
-        GGROUP.CallFromGGoods = False
-        GGROUP.CallFromMdi = True
-        GGROUP.Show()
     End Sub
 
     Private Sub JOBENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBENTRYToolStripMenuItem.Click
