@@ -162,6 +162,55 @@ Public Class MastersTests
         G.Close()
     End Sub
 
+    ''' <summary>The six head schedules as the standard format has them, in the company's ACCDATA.</summary>
+    Private Shared Sub HeadSchedules()
+        For Each H As Object() In {New Object() {1, "Asset", "A", 1, 1}, New Object() {2, "Liabilities", "B", 2, 2}, New Object() {3, "Trading-Debit", "C", 3, 1},
+                                   New Object() {4, "Trading-Credit", "D", 4, 2}, New Object() {5, "Expense", "E", 5, 1}, New Object() {6, "Income", "F", 6, 2}}
+            Tool.DBQuery(Tool.structC.Con, "INSERT INTO ACCOUNT (SRNO,NAME,CODE,HEAD,HEADNM,TYPE,SIDE,FLAG) VALUES (" & H(0) & ",'" & H(1) & "','" & H(2) & "',0,''," & H(3) & "," & H(4) & ",1)", False)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A schedule made through Schedule (opened by Party's schedule button) under a head takes the
+    ''' head's side, type and code; an account set to it keeps it, and renaming the schedule renames
+    ''' it in the account and its balance; a schedule holding an account is not removed.
+    ''' </summary>
+    <Fact>
+    Public Sub Schedule_AccountsScheduleIsSetThroughSchedule()
+        HeadSchedules()
+        Dim P As New Party
+        P.OptionFlag = P.TRANSACTION
+        P.Show()
+        P.BtnNew.PerformClick()
+        P.btnSch.PerformClick()
+        Dim S As Schedule = Application.OpenForms.OfType(Of Schedule).Single
+        Assert.Equal(S.TRANSACTION, S.OptionFlag)
+        S.BtnNew.PerformClick()
+        S.TxtName.Text = "OFFICE EXPENSES" : S.CboHead.Text = "Expense"
+        S.BtnSave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM ACCOUNT WHERE NAME = 'OFFICE EXPENSES'"))
+        Assert.True(Id > 6, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("E01", Tool.GetValue(Tool.structC.Con, "SELECT CODE FROM ACCOUNT WHERE SRNO = " & Id))
+        Assert.Equal("1|5|5", Tool.GetValue(Tool.structC.Con, "SELECT SIDE & '|' & TYPE & '|' & HEAD FROM ACCOUNT WHERE SRNO = " & Id))
+        P.TxtAccNAME.Text = "STATIONERY"
+        P.CboPType.SelectedIndex = Transactions.T_EXPENSE - 1
+        P.TxtDbSch.SetHelpValue(Id)
+        P.TxtCrSch.SetHelpValue(6)
+        P.Btnsave.PerformClick()
+        Dim Ac As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = 'STATIONERY'"))
+        Assert.Equal(Id, CInt(Val(Tool.GetValue(Tool.structC.Con, "SELECT DBSIDE FROM PARTY WHERE SRNO = " & Ac))))
+        S.DGrdLst.CurrentCell = S.DGrdLst.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DgSRNO").Value = Id).Cells("DgNAME")
+        S.BtnMod.PerformClick()
+        S.TxtName.Text = "PRINTING AND STATIONERY"
+        S.BtnSave.PerformClick()
+        Assert.Equal("PRINTING AND STATIONERY", Tool.GetValue(Tool.structC.Con, "SELECT DBGROUP FROM PARTY WHERE SRNO = " & Ac))
+        Assert.Equal("PRINTING AND STATIONERY", Tool.GetValue(Tool.structY.Con, "SELECT DBNAME FROM BALANCE WHERE SRNO = " & Ac))
+        S.DGrdLst.CurrentCell = S.DGrdLst.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DgSRNO").Value = Id).Cells("DgNAME")
+        S.BtnRem.PerformClick()
+        Assert.Contains("ACCOUNTS OR SCHEDULES ARE UNDER THIS SCHEDULE ! YOU CAN NOT REMOVE IT !", Dialogs.Shown)
+        S.Close() : P.Hide()
+    End Sub
+
     ''' <summary>The state list (MDISAcc's SC button) shows each state with its GST state code.</summary>
     <Fact>
     Public Sub FrmState_ListsStatesWithTheirCodes()

@@ -203,6 +203,13 @@ Partial Public Class Company
         Party.BringToFront()
     End Sub
 
+    ''' <summary>Schedules: the common master schedules of the account format chosen last.</summary>
+    Private Sub BtnSched_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSched.Click
+        Schedule.OptionFlag = Schedule.COMMONMASTER
+        Schedule.Show()
+        Schedule.BringToFront()
+    End Sub
+
     ''' <summary>
     ''' Rectify Dataset: the master database's empty fields are given their blank values
     ''' (DataRectify.MastDatabaseRectify).

@@ -479,6 +479,17 @@ Partial Public Class MDISAcc
 
 
 
+    Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        Schedule.OptionFlag = Schedule.TRANSACTION
+        Schedule.Show()
+    End Sub
+
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+        SCHEDULESToolStripMenuItem_Click(sender, e)
+        ShButton = True
+    End Sub
 End Class
 
 End Namespace

@@ -38,13 +38,6 @@ Partial Public Class MDISAcc
     End Sub
 
     ' From MDISAcc.4.vb
-    Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        Schedule.OptionFlag = Schedule.TRANSACTION
-        Schedule.Show()
-    End Sub
-
     Private Sub VATREGISTERPURCHToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERPURCHToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RVATREG.Flag = Transactions.T_PURCHASE
@@ -270,11 +263,6 @@ Partial Public Class MDISAcc
         GSTCalc.Show()
     End Sub
     ' From MDISAcc.4.vb
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        SCHEDULESToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
-
     Private Sub ToolStripButton18_Click(sender As Object, e As EventArgs) Handles ToolStripButton18.Click
         TDSDETAILSToolStripMenuItem_Click(sender, e)
         ShButton = True

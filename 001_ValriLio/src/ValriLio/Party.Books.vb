@@ -188,6 +188,12 @@ Partial Public Class Party
         Return xPartyId
     End Function
 
+    ''' <summary>The schedules of this list's accounts (common master or the company's), over this window.</summary>
+    Private Sub btnSch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSch.Click
+        Schedule.OptionFlag = IIf(OptionFlag = COMMONMASTER, Schedule.COMMONMASTER, Schedule.TRANSACTION)
+        Schedule.Show(Me)
+    End Sub
+
     ''' <summary>
     ''' Copies the schedule (ACCOUNT row) chosen by xCondStr from xSrcCon to xDestCon under the
     ''' next SRNO there, and returns that SRNO.
