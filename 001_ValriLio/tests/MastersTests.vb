@@ -211,6 +211,27 @@ Public Class MastersTests
         S.Close() : P.Hide()
     End Sub
 
+    ''' <summary>
+    ''' The agency setup keeps the agency invoice's titles and summary choice for the year: saved,
+    ''' they are the program's agency settings and the setup shows them when it opens again.
+    ''' </summary>
+    <Fact>
+    Public Sub GASetup_SavedSettingsAreTheAgencyInvoiceSettings()
+        Dim A As New GASetup With {.IsButtFlag = True}
+        A.Show()
+        A.TxtInvTitle.Text = "AGENCY BILL" : A.TxtCustTitle.Text = "BUYER" : A.ChkSummary.Checked = True
+        A.BtnSave.PerformClick()
+        Assert.Equal("AGENCY BILL", ATool.ASetupArr(ATool.AINVTITLE))
+        Assert.Equal("Y", ATool.ASetupArr(ATool.ANEWINVSUMMARY))
+        ATool.SetASetup()
+        Assert.Equal("BUYER", ATool.ASetupArr(ATool.ACUSTTITLE))
+        Dim A2 As New GASetup
+        A2.Show()
+        Assert.Equal("AGENCY BILL", A2.TxtInvTitle.Text)
+        Assert.True(A2.ChkSummary.Checked)
+        A2.Close()
+    End Sub
+
     ''' <summary>The state list (MDISAcc's SC button) shows each state with its GST state code.</summary>
     <Fact>
     Public Sub FrmState_ListsStatesWithTheirCodes()

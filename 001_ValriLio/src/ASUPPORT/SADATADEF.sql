@@ -1711,3 +1711,10 @@ INSERT INTO field1 SELECT fid + 10, 111, srno, fname, dtype, dsize, defaultval, 
 
 INSERT INTO table1 VALUES (122,4,'SAINVDATA');
 INSERT INTO field1 SELECT fid + 1220000, 122, srno, fname, dtype, dsize, defaultval, keyfield FROM field1 WHERE tid = 82;
+
+-- h21a
+-- The agency invoice setup that GASetup keeps and ATool.SetASetup reads (one row a year).
+INSERT INTO table1 VALUES (145,4,'ASETUP');
+INSERT INTO field1 VALUES
+(5500,145,1,'SRNO','DOUBLE',0,NULL,1),(5501,145,2,'INVTITLE','TEXT',255,NULL,0),(5502,145,3,'CUSTTITLE','TEXT',255,NULL,0),
+(5503,145,4,'SUPPTITLE','TEXT',255,NULL,0),(5504,145,5,'INVTC','TEXT',255,NULL,0),(5505,145,6,'NEWINVSUMMARY','TEXT',1,NULL,0);

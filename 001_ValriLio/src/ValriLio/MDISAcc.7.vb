@@ -514,5 +514,16 @@ Partial Public Class MDISAcc
         GGROUP.CallFromMdi = True
         GGROUP.Show()
     End Sub
+
+    Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GASetup.Show()
+    End Sub
+
+    Private Sub AGENCYSETUPToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tAGENCYSETUPToolStripMenuItem1.Click
+        Me.ToolStrip2.Visible = False
+        GASetup.IsButtFlag = True
+        GASetup.Show()
+    End Sub
 End Class
 End Namespace

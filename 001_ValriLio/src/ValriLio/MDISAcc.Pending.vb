@@ -203,17 +203,6 @@ Partial Public Class MDISAcc
         GITCR.Show()
     End Sub
 
-    Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GASetup.Show()
-    End Sub
-
-    Private Sub AGENCYSETUPToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tAGENCYSETUPToolStripMenuItem1.Click
-        Me.ToolStrip2.Visible = False
-        GASetup.IsButtFlag = True
-        GASetup.Show()
-    End Sub
-
     Private Sub JOBENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBENTRYToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
         GJobCard.DetGridFlag = False
