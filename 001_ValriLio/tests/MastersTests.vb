@@ -232,6 +232,30 @@ Public Class MastersTests
         A2.Close()
     End Sub
 
+    ''' <summary>
+    ''' The TDS details are listed by quarter; for a TDS challan's bank entry (LinkId) the unpaid
+    ''' deductions are offered, and the ticked one is linked to it with the entry's challan.
+    ''' </summary>
+    <Fact>
+    Public Sub MapDet_ListsTDSByQuarterAndLinksDeductionsToAChallan()
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO TDSDET (SRNO,PNAME,SECT,PAYAMT,PAYDATE,TDSAMT,LINK) VALUES (1,'RAM CONTRACTORS','194C',50000,'20240615',500,0)", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO TDSDET (SRNO,PNAME,SECT,PAYAMT,PAYDATE,TDSAMT,LINK) VALUES (2,'SHYAM AGENCY','194H',20000,'20240810',1000,0)", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BBOOK (SRNO,CHNO,CHDATE,BSRCD) VALUES (7,'00123','20240707','0510002')", False)
+        Dim M As New MapDet
+        M.Show()
+        Assert.Equal(2, M.DGrdLst.RowCount)
+        M.CboQtr.SelectedIndex = 1
+        Assert.Equal("RAM CONTRACTORS", M.DGrdLst.Rows.Cast(Of DataGridViewRow).Single.Cells("DgPNAME").Value)
+        Assert.Equal("Total TDS : 500.00", M.LblTotal.Text)
+        M.Close()
+        Dim C As New MapDet With {.LinkId = 7}
+        C.Show()
+        C.DGrdLst.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DgSRNO").Value = 1).Cells("DgMARK").Value = True
+        C.BtnSave.PerformClick()
+        Assert.Equal("7|00123", Tool.GetValue(Tool.structY.Con, "SELECT LINK & '|' & CHNO FROM TDSDET WHERE SRNO = 1"))
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT LINK FROM TDSDET WHERE SRNO = 2") & "")
+    End Sub
+
     ''' <summary>The state list (MDISAcc's SC button) shows each state with its GST state code.</summary>
     <Fact>
     Public Sub FrmState_ListsStatesWithTheirCodes()

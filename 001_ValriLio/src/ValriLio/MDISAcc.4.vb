@@ -490,6 +490,19 @@ Partial Public Class MDISAcc
         SCHEDULESToolStripMenuItem_Click(sender, e)
         ShButton = True
     End Sub
+
+    Private Sub TDSDETAILSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TDSDETAILSToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        ' LinkId is reset to 0 on every opening, so no link id left on the shared instance carries
+        ' into this one.
+        MapDet.LinkId = 0
+        MapDet.Show()
+    End Sub
+
+    Private Sub ToolStripButton18_Click(sender As Object, e As EventArgs) Handles ToolStripButton18.Click
+        TDSDETAILSToolStripMenuItem_Click(sender, e)
+        ShButton = True
+    End Sub
 End Class
 
 End Namespace

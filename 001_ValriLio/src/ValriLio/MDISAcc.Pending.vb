@@ -113,14 +113,6 @@ Partial Public Class MDISAcc
 
     End Sub
 
-    Private Sub TDSDETAILSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TDSDETAILSToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        ' LinkId is reset to 0 on every opening, so no link id left on the shared instance carries
-        ' into this one.
-        MapDet.LinkId = 0
-        MapDet.Show()
-    End Sub
-
     Private Sub PDFSIGNERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PDFSIGNERToolStripMenuItem.Click
         ' ShowDialog blocks the main form until PdfSigner closes. The toolbar is not hidden here,
         ' so the main form does not switch into MDI mode.
@@ -252,11 +244,6 @@ Partial Public Class MDISAcc
         GSTCalc.Show()
     End Sub
     ' From MDISAcc.4.vb
-    Private Sub ToolStripButton18_Click(sender As Object, e As EventArgs) Handles ToolStripButton18.Click
-        TDSDETAILSToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
-
     Private Sub ToolStripButton14_Click(sender As Object, e As EventArgs) Handles ToolStripButton14.Click
         MAILMERGEToolStripMenuItem_Click(sender, e)
         ShButton = True
