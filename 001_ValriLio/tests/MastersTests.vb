@@ -256,6 +256,38 @@ Public Class MastersTests
         Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT LINK FROM TDSDET WHERE SRNO = 2") & "")
     End Sub
 
+    ''' <summary>
+    ''' The ledger accounts by schedule: an account's schedules changed in the grid are saved to
+    ''' the account and its balance, and the account is then listed under its schedule.
+    ''' </summary>
+    <Fact>
+    Public Sub FrmParty_SchedulesChangedInTheGridAreSaved()
+        HeadSchedules()
+        Dim F As New FrmParty With {.POptType = 0}
+        F.Show()
+        Dim Row = F.DgLedger.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DgSRNO").Value = Local)
+        Row.Cells("DgDBSIDE").Value = 1 : Row.Cells("DgCRSIDE").Value = 2
+        F.BtnSave.PerformClick()
+        Assert.Equal("1|Asset|2|Liabilities", Tool.GetValue(Tool.structC.Con, "SELECT DBSIDE & '|' & DBGROUP & '|' & CRSIDE & '|' & CRGROUP FROM PARTY WHERE SRNO = " & Local))
+        Assert.Equal("Liabilities", Tool.GetValue(Tool.structY.Con, "SELECT CRNAME FROM BALANCE WHERE SRNO = " & Local))
+        F.CboSchedule.Text = "Asset"
+        Assert.Equal("LOCAL BUYER", F.DgLedger.Rows.Cast(Of DataGridViewRow).Single.Cells("DgNAME").Value)
+        F.Close()
+    End Sub
+
+    ''' <summary>The GST setup of the ledger accounts: registration type and GSTIN saved to the account and its balance.</summary>
+    <Fact>
+    Public Sub FrmParty_GSTSetupOfAnAccountIsSaved()
+        Dim F As New FrmParty With {.POptType = 1}
+        F.Show()
+        Dim Row = F.DgLedger.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DgSRNO").Value = Local)
+        Row.Cells("DgGREGTYPE").Value = "Regular" : Row.Cells("DgGSTNO").Value = "27aaapl1234c1z5"
+        F.BtnSave.PerformClick()
+        Assert.Equal("Regular|1|27AAAPL1234C1Z5|MAHARASHTRA", Tool.GetValue(Tool.structC.Con, "SELECT GREGTYPE & '|' & GREGID & '|' & GSTNO & '|' & STATE FROM PARTY WHERE SRNO = " & Local))
+        Assert.Equal("27AAAPL1234C1Z5", Tool.GetValue(Tool.structY.Con, "SELECT GSTNO FROM BALANCE WHERE SRNO = " & Local))
+        F.Close()
+    End Sub
+
     ''' <summary>The state list (MDISAcc's SC button) shows each state with its GST state code.</summary>
     <Fact>
     Public Sub FrmState_ListsStatesWithTheirCodes()

@@ -432,5 +432,17 @@ Partial Public Class MDISAcc
         My.Forms.GGROUP.CallFromMdi = True
         My.Forms.GGROUP.Show()
     End Sub
+
+    Private Sub LEDGERACSCHEDULEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LEDGERACSCHEDULEToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.FrmParty.POptType = 0
+        My.Forms.FrmParty.Show()
+    End Sub
+
+    Private Sub GSTSETUPLEDGERACToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTSETUPLEDGERACToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.FrmParty.POptType = 1
+        My.Forms.FrmParty.Show()
+    End Sub
 End Class
 End Namespace

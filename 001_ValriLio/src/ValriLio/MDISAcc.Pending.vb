@@ -157,18 +157,6 @@ Partial Public Class MDISAcc
     End Sub
 
     ' From MDISAcc.6.vb
-    Private Sub LEDGERACSCHEDULEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LEDGERACSCHEDULEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmParty.POptType = 0
-        My.Forms.FrmParty.Show()
-    End Sub
-
-    Private Sub GSTSETUPLEDGERACToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTSETUPLEDGERACToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmParty.POptType = 1
-        My.Forms.FrmParty.Show()
-    End Sub
-
     Private Sub GSTGOODSLEDGERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSLEDGERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         My.Forms.GSTGDLEDG.Show()
