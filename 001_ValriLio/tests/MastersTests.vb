@@ -34,6 +34,7 @@ Public Class MastersTests
         GstTool.SetGSetup()
         ATool.SetASetup()
         Dialogs.Watch()
+        Global.My.MyProject.Forms.MDISAcc = Nothing
         Dialogs.Shown.Clear()
         SalesAc = Account("SALES", Transactions.T_SALES, "")
         Local = Account("LOCAL BUYER", Transactions.T_CUSTOMER, "MAHARASHTRA")
@@ -42,6 +43,8 @@ Public Class MastersTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' A closing garment or agency master opens its toolbar menu again (as the main window would show it).
+        If Global.My.MyProject.Forms.m_MDISAcc IsNot Nothing Then Global.My.MyProject.Forms.m_MDISAcc.tGarment.HideDropDown() : Global.My.MyProject.Forms.m_MDISAcc.tAGENCY.HideDropDown()
         Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
         Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
         Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
@@ -55,6 +58,13 @@ Public Class MastersTests
         Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE) VALUES (" & Id & ",'" & Name & "'," & Type & ")", True, True, " SRNO=" & Id)
         Return Id
     End Function
+
+    ''' <summary>The main window as Company's Proceed hands it on (its menus open the forms as the program's own instances).</summary>
+    Private Shared ReadOnly Property Main As MDISAcc
+        Get
+            Return Global.My.MyProject.Forms.MDISAcc
+        End Get
+    End Property
 
     Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
         Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
@@ -89,8 +99,8 @@ Public Class MastersTests
     ''' </summary>
     <Fact>
     Public Sub GADDLS_ChargeAddedIsOfferedOnAGSTInvoice()
-        Dim M As New GADDLS
-        M.Show()
+        Main.GSTINVOICEEXPENSEMASTERToolStripMenuItem.PerformClick()
+        Dim M As GADDLS = Global.My.MyProject.Forms.GADDLS
         M.Grid.Rows.Add("", "FREIGHT", "18", "Y", "")
         M.BtnSave.PerformClick()
         Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM GADDLS WHERE PARTICULAR = 'FREIGHT'"))
@@ -115,8 +125,8 @@ Public Class MastersTests
     ''' </summary>
     <Fact>
     Public Sub GGROUP_GroupSavedIsChosenOnAGoodsLine()
-        Dim G As New GGROUP With {.CallFromMdi = True}
-        G.Show()
+        Main.GOODSGROUPMASTERToolStripMenuItem.PerformClick()
+        Dim G As GGROUP = Global.My.MyProject.Forms.GGROUP
         G.BtnNew.PerformClick()
         G.TxtGName.Text = "COTTON WEAR" : G.TxtGCode.Text = "6205" : G.TxtGSTRate.Text = "5"
         G.BtnSave.PerformClick()
@@ -144,8 +154,8 @@ Public Class MastersTests
     ''' </summary>
     <Fact>
     Public Sub GGROUP_GarmentHeadsSavedNamelessRefusedUsedKept()
-        Dim G As New GGROUP With {.GarmFlag = True, .IsButtFlag = True, .CallFromMdi = True}
-        G.Show()
+        Main.garmentGOODSHEADToolStripMenuItem.PerformClick()
+        Dim G As GGROUP = Global.My.MyProject.Forms.GGROUP
         G.BtnNew.PerformClick()
         Assert.True(G.TxtGQ(1).Visible)
         G.BtnSave.PerformClick()
@@ -217,16 +227,16 @@ Public Class MastersTests
     ''' </summary>
     <Fact>
     Public Sub GASetup_SavedSettingsAreTheAgencyInvoiceSettings()
-        Dim A As New GASetup With {.IsButtFlag = True}
-        A.Show()
+        Main.tAGENCYSETUPToolStripMenuItem1.PerformClick()
+        Dim A As GASetup = Global.My.MyProject.Forms.GASetup
         A.TxtInvTitle.Text = "AGENCY BILL" : A.TxtCustTitle.Text = "BUYER" : A.ChkSummary.Checked = True
         A.BtnSave.PerformClick()
         Assert.Equal("AGENCY BILL", ATool.ASetupArr(ATool.AINVTITLE))
         Assert.Equal("Y", ATool.ASetupArr(ATool.ANEWINVSUMMARY))
         ATool.SetASetup()
         Assert.Equal("BUYER", ATool.ASetupArr(ATool.ACUSTTITLE))
-        Dim A2 As New GASetup
-        A2.Show()
+        Main.AGENCYSETUPToolStripMenuItem.PerformClick()
+        Dim A2 As GASetup = Global.My.MyProject.Forms.GASetup
         Assert.Equal("AGENCY BILL", A2.TxtInvTitle.Text)
         Assert.True(A2.ChkSummary.Checked)
         A2.Close()
@@ -241,8 +251,8 @@ Public Class MastersTests
         Tool.DBQuery(Tool.structY.Con, "INSERT INTO TDSDET (SRNO,PNAME,SECT,PAYAMT,PAYDATE,TDSAMT,LINK) VALUES (1,'RAM CONTRACTORS','194C',50000,'20240615',500,0)", False)
         Tool.DBQuery(Tool.structY.Con, "INSERT INTO TDSDET (SRNO,PNAME,SECT,PAYAMT,PAYDATE,TDSAMT,LINK) VALUES (2,'SHYAM AGENCY','194H',20000,'20240810',1000,0)", False)
         Tool.DBQuery(Tool.structY.Con, "INSERT INTO BBOOK (SRNO,CHNO,CHDATE,BSRCD) VALUES (7,'00123','20240707','0510002')", False)
-        Dim M As New MapDet
-        M.Show()
+        Main.TDSDETAILSToolStripMenuItem.PerformClick()
+        Dim M As MapDet = Global.My.MyProject.Forms.MapDet
         Assert.Equal(2, M.DGrdLst.RowCount)
         M.CboQtr.SelectedIndex = 1
         Assert.Equal("RAM CONTRACTORS", M.DGrdLst.Rows.Cast(Of DataGridViewRow).Single.Cells("DgPNAME").Value)
@@ -263,8 +273,8 @@ Public Class MastersTests
     <Fact>
     Public Sub FrmParty_SchedulesChangedInTheGridAreSaved()
         HeadSchedules()
-        Dim F As New FrmParty With {.POptType = 0}
-        F.Show()
+        Main.LEDGERACSCHEDULEToolStripMenuItem.PerformClick()
+        Dim F As FrmParty = Global.My.MyProject.Forms.FrmParty
         Dim Row = F.DgLedger.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DgSRNO").Value = Local)
         Row.Cells("DgDBSIDE").Value = 1 : Row.Cells("DgCRSIDE").Value = 2
         F.BtnSave.PerformClick()
@@ -278,8 +288,8 @@ Public Class MastersTests
     ''' <summary>The GST setup of the ledger accounts: registration type and GSTIN saved to the account and its balance.</summary>
     <Fact>
     Public Sub FrmParty_GSTSetupOfAnAccountIsSaved()
-        Dim F As New FrmParty With {.POptType = 1}
-        F.Show()
+        Main.GSTSETUPLEDGERACToolStripMenuItem.PerformClick()
+        Dim F As FrmParty = Global.My.MyProject.Forms.FrmParty
         Dim Row = F.DgLedger.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DgSRNO").Value = Local)
         Row.Cells("DgGREGTYPE").Value = "Regular" : Row.Cells("DgGSTNO").Value = "27aaapl1234c1z5"
         F.BtnSave.PerformClick()
