@@ -120,6 +120,28 @@ Public Class MastersTests
     End Sub
 
     ''' <summary>
+    ''' A goods group made through the goods master's group button is offered in its group list
+    ''' and kept as the goods item's group.
+    ''' </summary>
+    <Fact>
+    Public Sub GGROUP_GroupSavedIsChosenOnAGoodsItem()
+        Dim Gd As New GGoods With {.GoodsId = Goods}
+        Gd.Show()
+        Gd.BtnGroup.PerformClick()
+        Dim G As GGROUP = Global.My.MyProject.Forms.GGROUP
+        Assert.True(G.Visible And G.CallFromGGoods)
+        G.BtnNew.PerformClick()
+        G.TxtGName.Text = "SHIRTING" : G.TxtGSTRate.Text = "5"
+        G.BtnSave.PerformClick()
+        G.Close()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM GGROUP WHERE GNAME = 'SHIRTING'"))
+        Gd.CboGroup.Text = "SHIRTING"
+        Gd.BtnSave.PerformClick()
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(Id, CInt(Val(Tool.GetValue(Tool.structC.Con, "SELECT GGROUP FROM GGOODS WHERE SRNO = " & Goods))))
+    End Sub
+
+    ''' <summary>
     ''' A goods group saved in the goods group master is offered on a sales invoice's goods line
     ''' (with the GST setup asking for groups) and saved with the line.
     ''' </summary>

@@ -58,6 +58,8 @@ Public Class GGROUP
     End Sub
 
     Private Sub GGROUP_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' Opened from the goods master: its group list takes the groups made here.
+        If CallFromGGoods And Not IsNothing(Owner) Then CType(Owner, GGoods).FillGroups()
         If CallFromMdi Then
             MDISAcc.ToolStrip2.Visible = True
             ' From the garment toolbar menu, that menu opens again.
