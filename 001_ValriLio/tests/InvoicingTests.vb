@@ -687,7 +687,7 @@ Public Class InvoicingTests
     ''' expense account, and its rate can be changed.
     ''' </summary>
     <Fact>
-    Public Sub ChargesMaster_AddsAChargeWithItsAccount()
+    Public Sub GADDLS_AddsAChargeWithItsAccount()
         Dim M As New GADDLS
         M.Show()
         M.Grid.Rows.Add("", "LOADING CHARGES", "18", "Y", "")

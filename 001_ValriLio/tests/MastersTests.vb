@@ -94,8 +94,8 @@ Public Class MastersTests
     End Function
 
     ''' <summary>
-    ''' A charge added in the GST invoice expense master (with its own expense account) is offered
-    ''' among an invoice's add/less charges and saved with the bill.
+    ''' A charge added in the GST invoice expense master is offered among an invoice's add/less
+    ''' charges and saved with the bill.
     ''' </summary>
     <Fact>
     Public Sub GADDLS_ChargeAddedIsOfferedOnAGSTInvoice()
@@ -105,7 +105,6 @@ Public Class MastersTests
         M.BtnSave.PerformClick()
         Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM GADDLS WHERE PARTICULAR = 'FREIGHT'"))
         Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
-        Assert.True(Val(Tool.GetValue(Tool.structC.Con, "SELECT PARTY FROM GADDLS WHERE SRNO = " & Id)) > 0)
         Dim Frm As GPurcSale = NewSale("201")
         Frm.BtnGSave.PerformClick()
         Frm.btnGoodsBack.PerformClick()
@@ -241,6 +240,32 @@ Public Class MastersTests
         S.BtnRem.PerformClick()
         Assert.Contains("ACCOUNTS OR SCHEDULES ARE UNDER THIS SCHEDULE ! YOU CAN NOT REMOVE IT !", Dialogs.Shown)
         S.Close() : P.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' The common master schedules (Company's Schedules button) are those of the chosen account
+    ''' format in MASTERS.MDB: only its rows are listed, and a new one is made in that format there.
+    ''' </summary>
+    <Fact>
+    Public Sub Schedule_CommonMasterKeepsTheFormatsSchedules()
+        Dim Fmt As Integer = SchFormat.Frmid
+        Try
+            SchFormat.Frmid = 2
+            Tool.DBQuery(Tool.structM.Con, "INSERT INTO ACCOUNT (SRNO,NAME,CODE,HEAD,HEADNM,TYPE,SIDE,FLAG) VALUES (1,'Asset','A',0,'',1,1,1)", False)
+            Tool.DBQuery(Tool.structM.Con, "INSERT INTO ACCOUNT (SRNO,NAME,CODE,HEAD,HEADNM,TYPE,SIDE,FLAG) VALUES (2,'Asset','A',0,'',1,1,2)", False)
+            Dim S As New Schedule
+            S.OptionFlag = S.COMMONMASTER
+            S.Show()
+            Assert.Equal(1, S.DGrdLst.RowCount)
+            S.BtnNew.PerformClick()
+            S.TxtName.Text = "Vehicles" : S.CboHead.Text = "Asset"
+            S.BtnSave.PerformClick()
+            Assert.Equal("2|2|A01", Tool.GetValue(Tool.structM.Con, "SELECT FLAG & '|' & HEAD & '|' & CODE FROM ACCOUNT WHERE NAME = 'Vehicles'"))
+            Assert.Equal("0", Tool.GetValue(Tool.structC.Con, "SELECT COUNT(*) FROM ACCOUNT") & "")
+            S.Close()
+        Finally
+            SchFormat.Frmid = Fmt
+        End Try
     End Sub
 
     ''' <summary>
