@@ -816,6 +816,13 @@ Partial Public Class BBook
         TxtChNo.Focus()
     End Sub
 
+    ''' <summary>Mapping with TDS entry: the TDS deductions that this saved challan payment pays (MapDet).</summary>
+    Private Sub BtnMap_Click(sender As Object, e As EventArgs) Handles BtnMap.Click
+        If BBookID = 0 Then Exit Sub
+        MapDet.LinkId = BBookID
+        MapDet.Show(Me)
+    End Sub
+
     ''' <summary>
     ''' The help lists of the goods type and place columns of the multi-entry grid: Enter takes the
     ''' value into the current cell, Escape leaves it.

@@ -5,8 +5,9 @@ Namespace ValriLio
 ''' The TDS details of the year (TDSDET: the deductee, PAN, section, amount paid and TDS of each
 ''' deduction that the bank and cash books, purchases and expenditure write, with the challan it
 ''' was paid by), which no file of the program holds. They are listed by quarter for the TDS
-''' return. With LinkId, the bank book entry of a TDS challan (TDSDET.LINK, whose challan the book
-''' copies onto its linked rows), the deductions not yet paid and those of that challan are listed
+''' return (MDISAcc's TDS DETAILS). With LinkId, the bank book entry of a TDS challan whose
+''' "Mapping with TDS entry" button opens it (TDSDET.LINK, whose challan the book copies onto its
+''' linked rows), the deductions not yet paid and those of that challan are listed
 ''' with a tick, and Save links the ticked ones to it (with the entry's challan) and frees the others.
 ''' </summary>
 Public Class MapDet
