@@ -157,7 +157,6 @@ Public Class Schedule
                 DBQueryP(structY.Con, "UPDATE BALANCE SET CRNAME = ? WHERE CRID = ?", xName, SchId)
             End If
         End If
-        UpdtDBNullField(Con, "ACCOUNT", " SRNO=" & SchId)
         BtnBack.PerformClick()
     End Sub
 
