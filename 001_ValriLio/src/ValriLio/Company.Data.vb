@@ -203,8 +203,9 @@ Partial Public Class Company
         Party.BringToFront()
     End Sub
 
-    ''' <summary>Schedules: the common master schedules of the account format chosen last.</summary>
+    ''' <summary>Schedules: the common master schedules of the listed company's account format.</summary>
     Private Sub BtnSched_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSched.Click
+        If Not IsNothing(DgCmpList.CurrentRow) Then SchFormat.Frmid = Val(GetValue(structM.Con, "SELECT ASID FROM Company WHERE SRNO = " & Val(DgCmpList.CurrentRow.Cells(DgSRNO.Name).Value & ""), True) & "")
         Schedule.OptionFlag = Schedule.COMMONMASTER
         Schedule.Show()
         Schedule.BringToFront()
