@@ -535,6 +535,31 @@ Partial Public Class MDISAcc
         MAILMERGEToolStripMenuItem_Click(sender, e)
         ShButton = True
     End Sub
+
+    Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
+        ShButton = False
+        ToolStrip2.Visible = False
+        Schedule.OptionFlag = Schedule.TRANSACTION
+        Schedule.Show()
+    End Sub
+
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+        SCHEDULESToolStripMenuItem_Click(sender, e)
+        ShButton = True
+    End Sub
+
+    Private Sub TDSDETAILSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TDSDETAILSToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        ' LinkId is reset to 0 on every opening, so no link id left on the shared instance carries
+        ' into this one.
+        MapDet.LinkId = 0
+        MapDet.Show()
+    End Sub
+
+    Private Sub ToolStripButton18_Click(sender As Object, e As EventArgs) Handles ToolStripButton18.Click
+        TDSDETAILSToolStripMenuItem_Click(sender, e)
+        ShButton = True
+    End Sub
 End Class
 
 End Namespace

@@ -425,5 +425,29 @@ Partial Public Class MDISAcc
         ToolStrip2.Visible = False
         My.Forms.GGdReport.Show()
     End Sub
+
+    Private Sub GSTINVOICEEXPENSEMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTINVOICEEXPENSEMASTERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.GADDLS.Show()
+    End Sub
+
+    Private Sub GOODSGROUPMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSGROUPMASTERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.GGROUP.CallFromGGoods = False
+        My.Forms.GGROUP.CallFromMdi = True
+        My.Forms.GGROUP.Show()
+    End Sub
+
+    Private Sub LEDGERACSCHEDULEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LEDGERACSCHEDULEToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.FrmParty.POptType = 0
+        My.Forms.FrmParty.Show()
+    End Sub
+
+    Private Sub GSTSETUPLEDGERACToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTSETUPLEDGERACToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.FrmParty.POptType = 1
+        My.Forms.FrmParty.Show()
+    End Sub
 End Class
 End Namespace

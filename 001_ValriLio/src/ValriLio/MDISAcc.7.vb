@@ -510,5 +510,30 @@ Partial Public Class MDISAcc
         Me.ToolStrip2.Visible = False
         GITCR.Show()
     End Sub
+
+    Private Sub btnStateCode_Click(sender As Object, e As EventArgs) Handles btnStateCode.Click
+        Me.ToolStrip2.Visible = False
+        FrmState.Show()
+    End Sub
+
+    Private Sub garmentGOODSHEADToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles garmentGOODSHEADToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GGROUP.IsButtFlag = True
+        GGROUP.GarmFlag = True
+        GGROUP.CallFromGGoods = False
+        GGROUP.CallFromMdi = True
+        GGROUP.Show()
+    End Sub
+
+    Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GASetup.Show()
+    End Sub
+
+    Private Sub AGENCYSETUPToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tAGENCYSETUPToolStripMenuItem1.Click
+        Me.ToolStrip2.Visible = False
+        GASetup.IsButtFlag = True
+        GASetup.Show()
+    End Sub
 End Class
 End Namespace

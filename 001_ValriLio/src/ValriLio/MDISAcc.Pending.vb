@@ -22,13 +22,6 @@ Partial Public Class MDISAcc
 
     ' From MDISAcc.10.vb
     ' From MDISAcc.4.vb
-    Private Sub SCHEDULESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULESToolStripMenuItem.Click
-        ShButton = False
-        ToolStrip2.Visible = False
-        Schedule.OptionFlag = Schedule.TRANSACTION
-        Schedule.Show()
-    End Sub
-
     Private Sub VATREGISTERPURCHToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERPURCHToolStripMenuItem.Click
         ToolStrip2.Visible = False
         RVATREG.Flag = Transactions.T_PURCHASE
@@ -60,14 +53,6 @@ Partial Public Class MDISAcc
         FrmMon.Show()
     End Sub
 
-    Private Sub TDSDETAILSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TDSDETAILSToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        ' LinkId is reset to 0 on every opening, so no link id left on the shared instance carries
-        ' into this one.
-        MapDet.LinkId = 0
-        MapDet.Show()
-    End Sub
-
     ' From MDISAcc.5.vb
     ''' <summary>
     ''' RDUEREG serves both the purchase and the sales register. Flag and title are set on every
@@ -88,33 +73,9 @@ Partial Public Class MDISAcc
     End Sub
 
     ' From MDISAcc.6.vb
-    Private Sub LEDGERACSCHEDULEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LEDGERACSCHEDULEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmParty.POptType = 0
-        My.Forms.FrmParty.Show()
-    End Sub
-
-    Private Sub GSTSETUPLEDGERACToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTSETUPLEDGERACToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.FrmParty.POptType = 1
-        My.Forms.FrmParty.Show()
-    End Sub
-
-    Private Sub GSTINVOICEEXPENSEMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTINVOICEEXPENSEMASTERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GADDLS.Show()
-    End Sub
-
     Private Sub GSTGOODSLEDGERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSLEDGERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         My.Forms.GSTGDLEDG.Show()
-    End Sub
-
-    Private Sub GOODSGROUPMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSGROUPMASTERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GGROUP.CallFromGGoods = False
-        My.Forms.GGROUP.CallFromMdi = True
-        My.Forms.GGROUP.Show()
     End Sub
 
     ' From MDISAcc.7.vb
@@ -126,26 +87,6 @@ Partial Public Class MDISAcc
     Private Sub GOODSDETAILToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSDETAILToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
         GGOODSREP.Show()
-    End Sub
-
-    Private Sub AGENCYSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AGENCYSETUPToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GASetup.Show()
-    End Sub
-
-    Private Sub AGENCYSETUPToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles tAGENCYSETUPToolStripMenuItem1.Click
-        Me.ToolStrip2.Visible = False
-        GASetup.IsButtFlag = True
-        GASetup.Show()
-    End Sub
-
-    Private Sub garmentGOODSHEADToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles garmentGOODSHEADToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GGROUP.IsButtFlag = True
-        GGROUP.GarmFlag = True
-        GGROUP.CallFromGGoods = False
-        GGROUP.CallFromMdi = True
-        GGROUP.Show()
     End Sub
 
     Private Sub JOBENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBENTRYToolStripMenuItem.Click
@@ -160,22 +101,7 @@ Partial Public Class MDISAcc
         GJobCard.Show()
     End Sub
 
-    Private Sub btnStateCode_Click(sender As Object, e As EventArgs) Handles btnStateCode.Click
-        Me.ToolStrip2.Visible = False
-        FrmState.Show()
-    End Sub
-
     ' From MDISAcc.8.vb
     ' From MDISAcc.4.vb
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        SCHEDULESToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
-
-    Private Sub ToolStripButton18_Click(sender As Object, e As EventArgs) Handles ToolStripButton18.Click
-        TDSDETAILSToolStripMenuItem_Click(sender, e)
-        ShButton = True
-    End Sub
-
 End Class
 End Namespace
