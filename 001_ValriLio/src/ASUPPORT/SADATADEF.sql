@@ -1711,3 +1711,10 @@ INSERT INTO field1 SELECT fid + 10, 111, srno, fname, dtype, dsize, defaultval, 
 
 INSERT INTO table1 VALUES (122,4,'SAINVDATA');
 INSERT INTO field1 SELECT fid + 1220000, 122, srno, fname, dtype, dsize, defaultval, keyfield FROM field1 WHERE tid = 82;
+
+-- h20b
+-- The year's job cards that GJobCard (MDISAcc's JOB ENTRY / JOB ANALYSIS) keeps and lists.
+INSERT INTO table1 VALUES (140,4,'JOBCARD');
+INSERT INTO field1 VALUES
+(5400,140,1,'SRNO','DOUBLE',0,NULL,0),(5401,140,2,'DATE','TEXT',255,NULL,0),(5402,140,3,'PARTY','DOUBLE',0,NULL,0),(5403,140,4,'PARTYNM','TEXT',255,NULL,0),
+(5404,140,5,'JOB','TEXT',255,NULL,0),(5405,140,6,'AMOUNT','DOUBLE',0,NULL,0),(5406,140,7,'STATUS','TEXT',255,NULL,0),(5407,140,8,'REMARK','TEXT',255,NULL,0);
