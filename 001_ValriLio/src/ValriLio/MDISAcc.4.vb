@@ -479,6 +479,37 @@ Partial Public Class MDISAcc
 
 
 
+    Private Sub VATREGISTERPURCHToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERPURCHToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RVATREG.Flag = Transactions.T_PURCHASE
+        RVATREG.Show()
+    End Sub
+
+    Private Sub VATREGISTERSALESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERSALESToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RVATREG.Flag = Transactions.T_SALES
+        RVATREG.Show()
+    End Sub
+
+    Private Sub SERVICETAXREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SERVICETAXREGISTERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RSTAXREG.Flag = Transactions.T_SALES
+        RSTAXREG.Show()
+
+    End Sub
+
+    Private Sub MONTHLYBANKSTATEMENTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MONTHLYBANKSTATEMENTToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        FrmMon.Flag = FrmMon.RBANK
+        FrmMon.Show()
+    End Sub
+
+    Private Sub MONTHLYCASHSTATEMENTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MONTHLYCASHSTATEMENTToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        FrmMon.Flag = FrmMon.RCASH
+        FrmMon.Show()
+    End Sub
+
 End Class
 
 End Namespace

@@ -530,5 +530,23 @@ Partial Public Class MDISAcc
     End Sub
 
 
+    ''' <summary>
+    ''' RDUEREG serves both the purchase and the sales register. Flag and title are set on every
+    ''' open so they match the menu entry chosen.
+    ''' </summary>
+    Private Sub PURCHASEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PURCHASEToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RDUEREG.Flag = T_PURCHASE
+        RDUEREG.LblTitle.Text = "OUTSTANDING PURCHASE REGISTER"
+        RDUEREG.Show()
+    End Sub
+
+    Private Sub SALESToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SALESToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        RDUEREG.Flag = T_SALES
+        RDUEREG.LblTitle.Text = "OUTSTANDING SALES REGISTER"
+        RDUEREG.Show()
+    End Sub
+
 End Class
 End Namespace

@@ -421,5 +421,10 @@ Partial Public Class MDISAcc
         My.Forms.GOrdForm.Show()
     End Sub
 
+    Private Sub GSTGOODSLEDGERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSLEDGERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.GSTGDLEDG.Show()
+    End Sub
+
 End Class
 End Namespace

@@ -500,5 +500,27 @@ Partial Public Class MDISAcc
         GFormula.EntType = GFormula.QTYSTOCK
         GFormula.Show()
     End Sub
+    Private Sub PARTYMASTERREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTYMASTERREPORTToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GPrintParty.Show()
+    End Sub
+
+    Private Sub GOODSDETAILToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSDETAILToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GGOODSREP.Show()
+    End Sub
+
+    Private Sub JOBENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBENTRYToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GJobCard.DetGridFlag = False
+        GJobCard.Show()
+    End Sub
+
+    Private Sub JOBANALYSISToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBANALYSISToolStripMenuItem.Click
+        Me.ToolStrip2.Visible = False
+        GJobCard.DetGridFlag = True
+        GJobCard.Show()
+    End Sub
+
 End Class
 End Namespace

@@ -45,18 +45,6 @@ Partial Public Class MDISAcc
         Schedule.Show()
     End Sub
 
-    Private Sub VATREGISTERPURCHToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERPURCHToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RVATREG.Flag = Transactions.T_PURCHASE
-        RVATREG.Show()
-    End Sub
-
-    Private Sub VATREGISTERSALESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VATREGISTERSALESToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RVATREG.Flag = Transactions.T_SALES
-        RVATREG.Show()
-    End Sub
-
     Private Sub DEBITNOTEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DEBITNOTEToolStripMenuItem.Click
         ToolStrip2.Visible = False
         DCNote.OptionFlag = Transactions.L_DNOTE
@@ -89,25 +77,6 @@ Partial Public Class MDISAcc
         PrevData.Show()
     End Sub
 
-    Private Sub SERVICETAXREGISTERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SERVICETAXREGISTERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RSTAXREG.Flag = Transactions.T_SALES
-        RSTAXREG.Show()
-
-    End Sub
-
-    Private Sub MONTHLYBANKSTATEMENTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MONTHLYBANKSTATEMENTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        FrmMon.Flag = FrmMon.RBANK
-        FrmMon.Show()
-    End Sub
-
-    Private Sub MONTHLYCASHSTATEMENTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MONTHLYCASHSTATEMENTToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        FrmMon.Flag = FrmMon.RCASH
-        FrmMon.Show()
-    End Sub
-
     Private Sub SCHEDULETOSCHEDULEToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SCHEDULETOSCHEDULEToolStripMenuItem.Click
         ToolStrip2.Visible = False
         MergeGrp.Show()
@@ -135,24 +104,6 @@ Partial Public Class MDISAcc
     End Sub
 
     ' From MDISAcc.5.vb
-    ''' <summary>
-    ''' RDUEREG serves both the purchase and the sales register. Flag and title are set on every
-    ''' open so they match the menu entry chosen.
-    ''' </summary>
-    Private Sub PURCHASEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PURCHASEToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RDUEREG.Flag = T_PURCHASE
-        RDUEREG.LblTitle.Text = "OUTSTANDING PURCHASE REGISTER"
-        RDUEREG.Show()
-    End Sub
-
-    Private Sub SALESToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SALESToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        RDUEREG.Flag = T_SALES
-        RDUEREG.LblTitle.Text = "OUTSTANDING SALES REGISTER"
-        RDUEREG.Show()
-    End Sub
-
     Private Sub IMPORTMASTERFROMEASYOFFICEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPORTMASTERFROMEASYOFFICEToolStripMenuItem.Click
         ShButton = False
         ToolStrip2.Visible = False
@@ -189,11 +140,6 @@ Partial Public Class MDISAcc
         My.Forms.GADDLS.Show()
     End Sub
 
-    Private Sub GSTGOODSLEDGERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSLEDGERToolStripMenuItem.Click
-        ToolStrip2.Visible = False
-        My.Forms.GSTGDLEDG.Show()
-    End Sub
-
     Private Sub GOODSGROUPMASTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSGROUPMASTERToolStripMenuItem.Click
         ToolStrip2.Visible = False
         My.Forms.GGROUP.CallFromGGoods = False
@@ -207,16 +153,6 @@ Partial Public Class MDISAcc
     End Sub
 
     ' From MDISAcc.7.vb
-    Private Sub PARTYMASTERREPORTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PARTYMASTERREPORTToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GPrintParty.Show()
-    End Sub
-
-    Private Sub GOODSDETAILToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GOODSDETAILToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GGOODSREP.Show()
-    End Sub
-
     Private Sub ITCREVERSALRECLAIMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ITCREVERSALRECLAIMToolStripMenuItem.Click
         Me.ToolStrip2.Visible = False
         GITCR.Show()
@@ -240,18 +176,6 @@ Partial Public Class MDISAcc
         GGROUP.CallFromGGoods = False
         GGROUP.CallFromMdi = True
         GGROUP.Show()
-    End Sub
-
-    Private Sub JOBENTRYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBENTRYToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GJobCard.DetGridFlag = False
-        GJobCard.Show()
-    End Sub
-
-    Private Sub JOBANALYSISToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JOBANALYSISToolStripMenuItem.Click
-        Me.ToolStrip2.Visible = False
-        GJobCard.DetGridFlag = True
-        GJobCard.Show()
     End Sub
 
     Private Sub btnStateCode_Click(sender As Object, e As EventArgs) Handles btnStateCode.Click
