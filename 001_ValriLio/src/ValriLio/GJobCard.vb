@@ -126,9 +126,11 @@ Public Class GJobCard
     Public Sub PrintJobCard()
         FillJobs()
         Dim xRows As New List(Of String()), xTot As Double
-        For Each xRow As DataGridViewRow In DgJobs.Rows
-            xRows.Add(Enumerable.Range(0, 7).Select(Function(I) xRow.Cells(I).Value & "").ToArray)
-            xTot += Val(xRow.Cells("DgAMOUNT").Value & "")
+        For R As Integer = 0 To DgJobs.RowCount - 1
+            Dim xRow(6) As String
+            For I As Integer = 0 To 6 : xRow(I) = DgJobs.Rows(R).Cells(I).Value & "" : Next
+            xRows.Add(xRow)
+            xTot += Val(xRow(3))
         Next
         plbs.filestr = RepForm.Report({"JOB CARD : " & CboShow.Text}, {"DATE", "PARTY", "JOB", "AMOUNT", "STATUS", "DAYS", "REMARK"}, {10, 24, 30, -12, 10, -5, 20},
                                      xRows, {"", "TOTAL : " & xRows.Count & " JOBS", "", Format(xTot, "0.00"), "", "", ""})

@@ -110,7 +110,7 @@ Friend Module RepForm
             Next
             Return xOut.Append("</table></body></html>").ToString
         End If
-        Dim xLine = Function(xRow As String()) String.Join(" ", Enumerable.Range(0, xCols.Length).Select(Function(I) IIf(xWid(I) < 0, Left(xRow(I), -xWid(I)).PadLeft(-xWid(I)), Left(xRow(I), xWid(I)).PadRight(xWid(I))))).TrimEnd
+        Dim xLine = Function(xRow As String()) String.Join(" ", Enumerable.Range(0, xCols.Length).Select(Function(I) If(xWid(I) < 0, Left(xRow(I), -xWid(I)).PadLeft(-xWid(I)), Left(xRow(I), xWid(I)).PadRight(xWid(I))))).TrimEnd
         Dim xRule As String = New String("-"c, xWid.Sum(Function(x) Math.Abs(x)) + xWid.Length - 1)
         For Each xH In xHeads : xOut.AppendLine(xH.PadLeft((xRule.Length + xH.Length) \ 2)) : Next
         xOut.AppendLine(xRule).AppendLine(xLine(xCols)).AppendLine(xRule)
