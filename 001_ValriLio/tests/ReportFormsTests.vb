@@ -166,6 +166,18 @@ Public Class ReportFormsTests
         Assert.Matches("June 2024\s+500\.00 Cr\s+800\.00\s+0\.00\s+300\.00 Dr", plbs.filestr)
         Assert.Matches("March 2025\s+300\.00 Dr", plbs.filestr)
         Assert.Matches("TOTAL\s+0\.00\s+800\.00\s+500\.00\s+300\.00 Dr", plbs.filestr)
+        ' Opened from PrintOpt, which writes this report as HTML (RdSpec), it is an HTML table.
+        plbs.SourceReport = plbs.PRN_MONTHLYBK
+        Dim Opt As New PrintOpt
+        Opt.Show()
+        Opt.RdSpec.Checked = True
+        Rep = New FrmMon With {.Flag = FrmMon.RCASH}
+        Rep.Show()
+        Rep.TxtAcc.SetHelpValue(Cash)
+        Rep.Mnth_BRep()
+        Rep.Close() : Opt.Close()
+        Assert.StartsWith("<html>", plbs.filestr)
+        Assert.Contains("<td>June 2024</td><td align=""right"">500.00 Cr</td><td align=""right"">800.00</td><td align=""right"">0.00</td><td align=""right"">300.00 Dr</td>", plbs.filestr)
     End Sub
 
     <Fact>
