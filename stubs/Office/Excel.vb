@@ -47,6 +47,13 @@ Namespace Microsoft.Office.Interop.Excel
             Return book
         End Function
 
+        ''' <summary>A new workbook of one empty sheet.</summary>
+        Public Function Add() As Workbook
+            Dim book As New Workbook(Me, Nothing)
+            _list.Add(book)
+            Return book
+        End Function
+
         Public Sub Close()
             _list.Clear()
         End Sub
@@ -65,6 +72,7 @@ Namespace Microsoft.Office.Interop.Excel
         Friend Sub New(ByVal books As Workbooks, ByVal fullName As String)
             _books = books
             _fullName = fullName
+            If fullName Is Nothing Then Worksheets.Add(Me, "Sheet1") : Return
             Dim csv = fullName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase)
             Dim sheet As Worksheet = Nothing
             Dim row = 0

@@ -154,14 +154,15 @@ Public Module plbs
     ''' <summary>
     ''' Opens the print options (PrintOpt) of report xReport for the form xSrcForm that asks for it:
     ''' as a dialog over that form when xShowOpt is set, else as a window of its own. xDirectMail
-    ''' sends the report by e-mail; xSkipPrnOpt prints it without asking for the options.
+    ''' sends the report by e-mail; xSkipPrnOpt prints it without asking for the options. A dialog is
+    ''' disposed once closed, so that the next report starts on fresh options.
     ''' </summary>
     Public Sub ViewReport(ByVal xReport As Integer, ByVal xSrcForm As Form, ByVal xShowOpt As Boolean, ByVal xDirectMail As Boolean, ByVal xSkipPrnOpt As Boolean)
         SourceReport = xReport
         PrintOpt.SrcForm = xSrcForm
         PrintOpt.DirectMailFlag = xDirectMail
         PrintOpt.SkipPrnOpt = xSkipPrnOpt
-        If xShowOpt Then PrintOpt.ShowDialog() Else PrintOpt.Show()
+        If xShowOpt Then PrintOpt.ShowDialog() : PrintOpt.Dispose() Else PrintOpt.Show()
     End Sub
 End Module
 End Namespace

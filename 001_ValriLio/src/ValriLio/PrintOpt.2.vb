@@ -14,7 +14,7 @@ Partial Public Class PrintOpt
     ''' returning False hides the wait label and progress bar and leaves before any file or preview
     ''' step.
     ''' </summary>
-    Private Sub BtnGnrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnGnrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGnrt.Click
         ' A page length of 0 falls back to 75 before it is copied into plbs.PageLength.
         TxtPgLen.Text = CStr(IIf(TxtPgLen.Value = 0, 75, TxtPgLen.Value))
         plbs.PageLength = CInt(TxtPgLen.Value)

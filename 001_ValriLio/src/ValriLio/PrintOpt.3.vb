@@ -22,7 +22,7 @@ Partial Public Class PrintOpt
         OLECMDEXECOPT_SHOWHELP = 3
     End Enum
 
-    Private Sub WORDVIEW_Click(sender As Object, e As EventArgs)
+    Private Sub WORDVIEW_Click(sender As Object, e As EventArgs) Handles WordView.Click
         Try
             Dim WordFile As String = ""
             If Not My.Computer.FileSystem.DirectoryExists(YEARPATH & "\WORDVIEW") Then
@@ -102,11 +102,11 @@ Partial Public Class PrintOpt
             BtnExit_Click(OptBack, Nothing)
         End If
     End Sub
-    Private Sub OptView_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub OptView_MouseClick(sender As Object, e As MouseEventArgs) Handles OptView.MouseClick, OptPrint.MouseClick, OptEmail.MouseClick, OptCopy.MouseClick, OptExport.MouseClick, PdfView.MouseClick, OptBack.MouseClick
         doClick()
     End Sub
 
-    Private Sub BtnEPad_MouseHover(sender As Object, e As EventArgs)
+    Private Sub BtnEPad_MouseHover(sender As Object, e As EventArgs) Handles OptView.MouseHover, OptPrint.MouseHover, OptEmail.MouseHover, OptCopy.MouseHover, OptExport.MouseHover, WordView.MouseHover, OptBack.MouseHover
         MyPrnShowToolTip(sender)
     End Sub
     Sub MyPrnShowToolTip(ByRef pCntrl As Object)
@@ -172,7 +172,7 @@ Partial Public Class PrintOpt
         End If
     End Sub
 
-    Private Sub BtnSendMail_Click(sender As Object, e As EventArgs)
+    Private Sub BtnSendMail_Click(sender As Object, e As EventArgs) Handles BtnSendMail.Click
         ' A recipient address is required; without one, focus returns to the address box.
         If TxtCC.Text.Trim <> "" Then
             SendEmail(TxtCC.Text, TxtAttach.Text, TxtEmailSub.Text, TxtEmailDesc.Text, True, "")
@@ -182,11 +182,11 @@ Partial Public Class PrintOpt
         End If
     End Sub
 
-    Private Sub btneMail_Click(sender As Object, e As EventArgs)
+    Private Sub btneMail_Click(sender As Object, e As EventArgs) Handles btneMail.Click
         BtnMail_Click(sender, e)
     End Sub
 
-    Private Sub BtnEmailBack_Click(sender As Object, e As EventArgs)
+    Private Sub BtnEmailBack_Click(sender As Object, e As EventArgs) Handles BtnEmailBack.Click
         PnlEmail.Visible = False
         ' Back returns to the special print panel unless the e-mail option is selected, in which
         ' case it returns to the option panel.
@@ -201,13 +201,13 @@ Partial Public Class PrintOpt
         End If
     End Sub
 
-    Private Sub BtnHelp_Click(sender As Object, e As EventArgs)
+    Private Sub BtnHelp_Click(sender As Object, e As EventArgs) Handles BtnHelp.Click
         ' This form stays disabled while the mail info window is open.
         Enabled = False
         Mailinfo.Show()
     End Sub
 
-    Private Sub btnPreview_Click(sender As Object, e As EventArgs)
+    Private Sub btnPreview_Click(sender As Object, e As EventArgs) Handles btnPreview.Click
         If WebBrowser2.Visible = True Then
             WebBrowser2.SendToBack()
             WebBrowser2.Visible = False
@@ -221,14 +221,14 @@ Partial Public Class PrintOpt
         End If
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         ' Zoom in steps of 20 percent, capped at 200.
         wZoom += 20
         If wZoom > 200 Then wZoom = 200
         Zoom(wZoom)
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         wZoom -= 20
         ' Zoom out stops at 100 percent.
         If wZoom < 100 Then wZoom = 100
@@ -296,7 +296,7 @@ Partial Public Class PrintOpt
         End If
     End Sub
 
-    Private Sub CboInvType_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CboInvType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboInvType.SelectedIndexChanged
         CboCustInv.Visible = IIf(CboInvType.SelectedIndex = 16, True, False)
         If CboInvType.SelectedIndex <> 16 Then txtUDNo.Visible = False
         ' Ensures a customer format is selected, the first entry by default.
@@ -338,14 +338,14 @@ Partial Public Class PrintOpt
         ChkPTaxOpt.Visible = IIf(CboInvType.SelectedIndex = 0 Or CboInvType.SelectedIndex = 2, True, False)
     End Sub
 
-    Private Sub btnSetup_Click(sender As Object, e As EventArgs)
+    Private Sub btnSetup_Click(sender As Object, e As EventArgs) Handles btnSetup.Click
         ' The print flag is set before the setup form is shown, while this form is hidden.
         Hide()
         GSTSetup.PrintFlag = True
         GSTSetup.Show()
     End Sub
 
-    Private Sub CboCustInv_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CboCustInv_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboCustInv.SelectedIndexChanged
         ' "OTHER" is matched case-insensitively and shows the user-defined number box. C014 and
         ' C015 reload the half-page line count.
         If CboCustInv.Text.ToUpper = "OTHER" Then

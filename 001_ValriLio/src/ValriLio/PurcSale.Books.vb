@@ -349,5 +349,42 @@ Partial Public Class PurcSale
         If My.Computer.FileSystem.FileExists(xFile) Then Process.Start(xFile) Else MsgBox("PDF file is not available !", MsgBoxStyle.Information)
     End Sub
 
+    ''' <summary>
+    ''' The delivery challans of the marked bills (the current bill, CurrBillRecrod, when none is
+    ''' marked) in plbs.filestr as an HTML page, one a page: the company (with AddReq), challan number
+    ''' and date, the party and its address, and the goods with their quantities.
+    ''' </summary>
+    Public Function ChallanPrint(ByVal AddReq As Boolean) As Boolean
+        Dim xRows = Enumerable.Range(0, DGrdLst.RowCount).Where(Function(R) TypeOf DGrdLst(DgMARK.Name, R).Value Is Boolean AndAlso DGrdLst(DgMARK.Name, R).Value).ToList
+        If xRows.Count = 0 And CurrBillRecrod < DGrdLst.RowCount Then xRows.Add(CurrBillRecrod)
+        Dim xPages As New List(Of String)
+        For Each xRow As Integer In xRows
+            Dim xCmd As New OleDbCommand("SELECT * FROM SALE WHERE SRNO = ?", structY.Con)
+            xCmd.Parameters.AddWithValue("?", Val(DGrdLst(DgSRNO.Name, xRow).Value & ""))
+            Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+            If xDr.Read Then
+                Dim xParty As Integer = Val(xDr("PARTY") & "")
+                Dim xPage As String = IIf(AddReq, "<h2 align=""center"">" & CompArr(CNAME) & "</h2><p align=""center"">" & CompArr(CADD1) & " " & CompArr(CADD2) & " " & CompArr(CCITY) & "</p>", "") &
+                    "<h3 align=""center"">DELIVERY CHALLAN</h3><p>Challan No. : " & xDr("BILL") & " &nbsp; Date : " & ToolModule.SetDateInShowFormat(xDr("DATE") & "") & "<br>To : " &
+                    GetValue(structC.Con, "SELECT NAME FROM PARTY WHERE SRNO = " & xParty, True) & " " & GetValue(structC.Con, "SELECT ADD1 FROM PARTY WHERE SRNO = " & xParty, True) & " " &
+                    GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & xParty, True) & "</p><table border=""1"" cellspacing=""0""><tr><th>No.</th><th>GOODS</th><th>QUANTITY</th></tr>"
+                Dim xGCmd As New OleDbCommand("SELECT * FROM GOODDET WHERE FLAG = ? AND SLINK = ? ORDER BY SRNO", structY.Con)
+                xGCmd.Parameters.AddWithValue("?", Transactions.BILL_OUT)
+                xGCmd.Parameters.AddWithValue("?", xDr("SRNO"))
+                Dim xGDr As OleDbDataReader = xGCmd.ExecuteReader
+                Dim xNo As Integer = 0
+                While xGDr.Read
+                    xNo += 1
+                    xPage &= "<tr><td>" & xNo & "</td><td>" & xGDr("GNAME") & "</td><td align=""right"">" & Transform(xGDr("QTY"), "99999999.999") & "</td></tr>"
+                End While
+                DisposeCmd(xGCmd, xGDr, Nothing)
+                xPages.Add(xPage & "</table><p><br>Receiver's Signature</p>")
+            End If
+            DisposeCmd(xCmd, xDr, Nothing)
+        Next
+        plbs.filestr = "<html><body>" & String.Join(PAGEBREAK, xPages) & "</body></html>"
+        Return xPages.Count > 0
+    End Function
+
 End Class
 End Namespace

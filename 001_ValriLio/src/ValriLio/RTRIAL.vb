@@ -19,7 +19,7 @@ Public Class RTRIAL
         Dg.SetBounds(3, 32, 634, 400) : Dg.AllowUserToAddRows = False : Dg.ReadOnly = True : Dg.RowHeadersVisible = False
         Dg.Columns.Add("DgPARTYNM", "ACCOUNT") : Dg.Columns.Add("DgDebit", "DEBIT") : Dg.Columns.Add("DgCredit", "CREDIT")
         Dg.Columns(0).Width = 380 : Dg.Columns(1).Width = 120 : Dg.Columns(2).Width = 120
-        BtnProceed.SetBounds(3, 438, 100, 30) : BtnProceed.Text = "&Refresh"
+        BtnProceed.SetBounds(3, 438, 100, 30) : BtnProceed.Text = "&Proceed"
         btn_exit.SetBounds(537, 438, 100, 30) : btn_exit.Text = "E&xit"
         ClientSize = New System.Drawing.Size(640, 472)
         Controls.AddRange(New Control() {LblTitle, Dg, BtnProceed, btn_exit})
@@ -32,24 +32,29 @@ Public Class RTRIAL
     End Sub
 
     ''' <summary>
-    ''' Lists the accounts whose closing balance is not nil, debit (positive) or credit, and the totals.
+    ''' Lists the accounts whose closing balance is not nil, debit (positive) or credit, and the totals,
+    ''' and leaves them as the report in plbs.filestr for PrintOpt.
     ''' </summary>
     Public Sub R_Trial()
         Dim xDb As Double = 0, xCr As Double = 0
+        Dim xRows As New List(Of String())
         Dg.Rows.Clear()
         Dim xCmd As New OleDbCommand("SELECT PARTYNM, CLBAL FROM BALANCE WHERE CLBAL <> 0 ORDER BY PARTYNM", structY.Con)
         Dim xDr As OleDbDataReader = xCmd.ExecuteReader
         While xDr.Read
             Dim xBal As Double = Math.Round(Val(xDr("CLBAL").ToString), 2)
-            Dg.Rows.Add(xDr("PARTYNM").ToString, IIf(xBal > 0, Format(xBal, "0.00"), ""), IIf(xBal < 0, Format(-xBal, "0.00"), ""))
+            xRows.Add(New String() {xDr("PARTYNM").ToString, IIf(xBal > 0, Format(xBal, "0.00"), ""), IIf(xBal < 0, Format(-xBal, "0.00"), "")})
+            Dg.Rows.Add(xRows.Last)
             If xBal > 0 Then xDb += xBal Else xCr -= xBal
         End While
         DisposeCmd(xCmd, xDr, Nothing)
-        Dg.Rows.Add("TOTAL", Format(xDb, "0.00"), Format(xCr, "0.00"))
+        Dim xTot As String() = {"TOTAL", Format(xDb, "0.00"), Format(xCr, "0.00")}
+        Dg.Rows.Add(xTot)
+        plbs.filestr = RepForm.Report({"TRIAL BALANCE AS ON 31/03/" & (CurrYear + 1)}, {"ACCOUNT", "DEBIT", "CREDIT"}, {40, -14, -14}, xRows, xTot)
     End Sub
 
     Private Sub BtnProceed_Click(sender As Object, e As EventArgs) Handles BtnProceed.Click
-        R_Trial()
+        ViewReport(PRN_TRIALBAL, Me, True, False, False)
     End Sub
 
     Private Sub btn_exit_Click(sender As Object, e As EventArgs) Handles btn_exit.Click

@@ -40,9 +40,9 @@ Module eMailModule
         ' The stored integer maps to SmtpDeliveryMethod: 0 Network, 1 SpecifiedPickupDirectory, 2
         ' PickupDirectoryFromIis.
         smtp.DeliveryMethod = EmailDelMethod
-        ' SmtpClient.Send throws when SSL is on with pickup-folder delivery, so SSL is forced off
-        ' here.
-        If smtp.DeliveryMethod = SmtpDeliveryMethod.PickupDirectoryFromIis Then
+        ' Delivery into a pickup folder (EmailSpeDirNm) needs SSL off: SmtpClient.Send throws
+        ' otherwise.
+        If smtp.DeliveryMethod <> SmtpDeliveryMethod.Network Then
             smtp.PickupDirectoryLocation = EmailSpeDirNm
             smtp.EnableSsl = False
         Else
