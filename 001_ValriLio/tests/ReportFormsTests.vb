@@ -8,7 +8,7 @@ Imports ValriLio
 Public Class ReportFormsTests
     Implements IDisposable
 
-    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.CurrUserType, Tool.SetupArr}
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.CurrUserType, Tool.SetupArr, Tool.REPORTPATH}
     Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
     Private ReadOnly Schedules As New Dictionary(Of String, Integer)
 
@@ -23,7 +23,7 @@ Public Class ReportFormsTests
         Directory.CreateDirectory(Root)
         Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support
         Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
-        Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1"
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1" : Tool.REPORTPATH = ""
         CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
         Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
         Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
@@ -48,7 +48,7 @@ Public Class ReportFormsTests
         Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
         Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
         Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
-        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.CurrUserType = Saved(11) : Tool.SetupArr = Saved(12)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.CurrUserType = Saved(11) : Tool.SetupArr = Saved(12) : Tool.REPORTPATH = Saved(13)
     End Sub
 
     ''' <summary>An account as the program keeps it: its PARTY row and its BALANCE row of the year.</summary>
@@ -111,15 +111,37 @@ Public Class ReportFormsTests
     <Fact>
     Public Sub RVATREG_VatSalesRegisterTotalsTheBillsVat()
         Bills(Transactions.T_SALES, {"20/06/2024", "21", "1000", 0, 1, "5", ""}, {"22/06/2024", "22", "400", 0, 1, "12.5", ""}).Hide()
-        Dim Rep As New RVATREG With {.Flag = Transactions.T_SALES}
+        ' As MDISAcc opens it; its Proceed opens the print options, whose Generate and View (a timer
+        ' of this thread answers the modal dialog) show the register.
+        Dim Rep As RVATREG = Global.My.MyProject.Forms.RVATREG
+        Rep.Flag = Transactions.T_SALES
         Rep.Show()
-        plbs.filestr = ""
-        Rep.R_VAT()
+        Dim Viewed As String = "", Failure As Exception = Nothing
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               Dim Opt As PrintOpt = Application.OpenForms("PrintOpt")
+                               If Opt Is Nothing OrElse Not Opt.Visible Then Return
+                               T.Stop()
+                               Try
+                                   Opt.RdDos.Checked = True
+                                   Opt.BtnGnrt.PerformClick()
+                                   Opt.OptView.Checked = True : Opt.doClick()
+                                   Viewed = Opt.RtbDosView.Text
+                               Catch ex As Exception
+                                   Failure = ex
+                               Finally
+                                   Opt.OptBack.Checked = True : Opt.doClick()
+                               End Try
+                           End Sub
+        T.Start()
+        Rep.BtnProceed.PerformClick()
         Rep.Close()
-        Assert.Contains("VAT SALES REGISTER", plbs.filestr)
-        Assert.Matches("20/06/2024 21\s+RAM TRADERS\s+1000\.00\s+5\.00\s+50\.00\s+1050\.00", plbs.filestr)
-        Assert.Matches("22/06/2024 22\s+RAM TRADERS\s+400\.00\s+12\.50\s+50\.00\s+450\.00", plbs.filestr)
-        Assert.Matches("TOTAL\s+1400\.00\s+100\.00\s+1500\.00", plbs.filestr)
+        Assert.Null(Failure)
+        Assert.Contains("VAT SALES REGISTER", Viewed)
+        Assert.Matches("20/06/2024 21\s+RAM TRADERS\s+1000\.00\s+5\.00\s+50\.00\s+1050\.00", Viewed)
+        Assert.Matches("22/06/2024 22\s+RAM TRADERS\s+400\.00\s+12\.50\s+50\.00\s+450\.00", Viewed)
+        Assert.Matches("TOTAL\s+1400\.00\s+100\.00\s+1500\.00", Viewed)
+        Assert.True(File.Exists(Path.Combine(Tool.DATAPATH, "SALEVATREG.rep")))
     End Sub
 
     <Fact>
