@@ -449,5 +449,10 @@ Partial Public Class MDISAcc
         My.Forms.FrmParty.POptType = 1
         My.Forms.FrmParty.Show()
     End Sub
+
+    Private Sub GSTGOODSLEDGERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GSTGOODSLEDGERToolStripMenuItem.Click
+        ToolStrip2.Visible = False
+        My.Forms.GSTGDLEDG.Show()
+    End Sub
 End Class
 End Namespace
