@@ -342,7 +342,7 @@ Public Class JsonValidate
                             Try
                                 ' Marker rows have an empty line field, so CInt throws and nothing
                                 ' is highlighted for them.
-                                dgJson.Rows(CInt(ErrPart(0).Replace("""", "")) - 1).DefaultCellStyle.BackColor = Color.MistyRose
+                                JsonRow(CInt(ErrPart(0).Replace("""", ""))).DefaultCellStyle.BackColor = Color.MistyRose
                             Catch ex2 As Exception
 
                             End Try
@@ -436,6 +436,17 @@ Public Class JsonValidate
         End If
     End Sub
 
+    ''' <summary>
+    ''' The grid row of a line of the reflowed text. FillGrid drops blank lines, so the row
+    ''' headers, not the row indexes, keep the line numbers; Nothing when no row has it.
+    ''' </summary>
+    Function JsonRow(ByVal LineNo As Integer) As DataGridViewRow
+        For Each Row As DataGridViewRow In dgJson.Rows
+            If Row.HeaderCell.Value = LineNo.ToString Then Return Row
+        Next
+        Return Nothing
+    End Function
+
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
         Me.Close()
     End Sub
@@ -447,7 +458,7 @@ Public Class JsonValidate
                 ' nothing.
                 Dim LineNo As Integer = Val(dgErrList.Rows(e.RowIndex).Cells("cdgLine").Value)
                 If LineNo <> 0 Then
-                    dgJson.Rows(LineNo - 1).Selected = True
+                    JsonRow(LineNo).Selected = True
                     dgJson.Focus()
                 End If
             End If

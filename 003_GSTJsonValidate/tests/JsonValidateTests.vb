@@ -77,6 +77,27 @@ Public Class JsonValidateTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Window_ErrorInsideArrayMarksItsOwnLine()
+        ' The error is in the second invoice: the blank line before "}," is dropped from the grid.
+        Dim outDir = Path.Combine(Path.GetTempPath(), "gstjv-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(outDir)
+        Using form As New JsonValidate
+            form.Show()
+            Find(Of TextBox)(form, "txtJsonFile").Text = Path.Combine(DataDir, "array.json")
+            Find(Of TextBox)(form, "txtSchemaFile").Text = Path.Combine(DataDir, "schema.json")
+            Find(Of TextBox)(form, "txtErrorPath").Text = outDir
+            Find(Of Button)(form, "btnValidate").PerformClick()
+
+            Dim errGrid = Find(Of DataGridView)(form, "dgErrList")
+            Assert.Equal("15", errGrid.Rows(0).Cells("cdgLine").Value)
+            Dim jsonGrid = Find(Of DataGridView)(form, "dgJson")
+            Dim marked = jsonGrid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.DefaultCellStyle.BackColor = Drawing.Color.MistyRose).ToList()
+            Assert.Single(marked)
+            Assert.Equal("""val"":""abc""", marked(0).Cells("cdgLineText").Value.ToString.Trim)
+        End Using
+    End Sub
+
     Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function
