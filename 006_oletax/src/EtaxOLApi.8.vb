@@ -31,10 +31,10 @@ Partial Public Class EtaxOLApi
         Catch
         End Try
 
-        ' The year connection holds the tables of every assessee and year (GSMASTERS.mdb, as in
+        ' The year connection holds the tables of every assessee and year (GSMASTERS.MDB, as in
         ' 001); outside account mode the assessee's own database is opened as well.
-        If Not StructYOpenFlag And My.Computer.FileSystem.FileExists(DATAPATH & "\GSMASTERS.mdb") Then
-            StructY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\GSMASTERS.mdb;Jet OLEDB:Database Password=" & MYPassWord & ";")
+        If Not StructYOpenFlag And My.Computer.FileSystem.FileExists(DATAPATH & "\GSMASTERS.MDB") Then
+            StructY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\GSMASTERS.MDB;Jet OLEDB:Database Password=" & MYPassWord & ";")
             StructYOpenFlag = (StructY.Con.State = ConnectionState.Open)
         End If
         If Not isAccountFlag And My.Computer.FileSystem.FileExists(ASSPATH & "\ASSDATA.mdb") Then

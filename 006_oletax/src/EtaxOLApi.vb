@@ -190,6 +190,8 @@ Partial Public Class EtaxOLApi
         DATAPATH = SERVERPATH & "\DATA"
         YEARPATH = SERVERPATH & "\DATA\" & CurrYear
         TXTDATAPATH = DATAPATH & "\TXTDATA"
+        ' Started by the accounting program: GSMASTERS is the one it keeps in its data folder.
+        If isAccountFlag Then DATAPATH = AccDataPath(EOEXEPATH, SERVERPATH)
         If isMultiAss = False And AssId > 0 Then
             ' The year folder uses AssYear - 1, the same value as CurrYear. Multi mode and a
             ' zero id share the common update folder.

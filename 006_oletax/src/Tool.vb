@@ -392,6 +392,15 @@ Public Module Tool
     End Function
 
     ''' <summary>
+    ''' The data folder of the accounting program, as its Login sets DATAPATH: the first line of
+    ''' DataPath.Tax beside the program, else ADATA under its server path. Its GSMASTERS.MDB is there.
+    ''' </summary>
+    Public Function AccDataPath(ByVal xExePath As String, ByVal xServerPath As String) As String
+        If Not My.Computer.FileSystem.FileExists(xExePath & "\DataPath.Tax") Then Return xServerPath & "\ADATA"
+        Return System.IO.File.ReadAllLines(xExePath & "\DataPath.Tax")(0).Trim
+    End Function
+
+    ''' <summary>
     ''' Reverses the string; empty input gives "". Nothing throws at pKey.Length.
     ''' </summary>
     Public Function RevNumber(pKey As String) As String

@@ -2,7 +2,7 @@ Imports oletax
 
 ''' <summary>
 ''' Each job as 001 starts it: oletax.txt names the option and the file, the form imports it into
-''' GSMASTERS.mdb (account mode, assessee 12, AY 2024; a bulk run into each assessee's own
+''' 001's ADATA\GSMASTERS.MDB (account mode, assessee 12, AY 2024; a bulk run into each assessee's own
 ''' database) and logs it in itLog_AY_AssId.csv.
 ''' </summary>
 Public Class JobTests
@@ -87,7 +87,7 @@ Public Class JobTests
         Dim xText As String = ""
         For Each xId As String In {"12", "13"}
             Directory.CreateDirectory(T.Root & "\DATA\2023\" & xId)
-            File.Copy(T.Root & "\DATA\GSMASTERS.mdb", T.Root & "\DATA\2023\" & xId & "\ASSDATA.mdb")
+            File.Copy(T.Root & "\ADATA\GSMASTERS.MDB", T.Root & "\DATA\2023\" & xId & "\ASSDATA.mdb")
             For Each xLine As String In {"1", TestRun.PAN, "pw", xId, TestRun.PAN, "NAME " & xId, "1", TestRun.DOB, "TISDATA", "N", "Y", Data & "\TIS.json", ""}
                 xText &= TestRun.Enc(xLine) & vbCrLf
             Next

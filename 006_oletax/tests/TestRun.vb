@@ -4,7 +4,7 @@ Imports oletax
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs oletax the way 001 starts it, inside the test: the data folder, GSMASTERS.mdb with the
+''' Runs oletax the way 001 starts it, inside the test: 001's data folder ADATA, GSMASTERS.MDB with the
 ''' tables of the shipped schema, oletax.txt in the assessee's update folder, then the form's own Load and
 ''' Shown. Message boxes are closed as they open and their titles kept in Messages.
 ''' </summary>
@@ -17,12 +17,12 @@ Public Class TestRun
     Public Sub New()
         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
-        Directory.CreateDirectory(Root & "\DATA")
-        ' GSMASTERS.MDB as the build ships it in ASUPPORT, from the schema catalogue.
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT", "GSMASTERS.MDB"), Root & "\DATA\GSMASTERS.mdb")
+        Directory.CreateDirectory(Root & "\ADATA")
+        ' GSMASTERS.MDB as the build ships it in ASUPPORT, from the schema catalogue, and 001's Login copies it.
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT", "GSMASTERS.MDB"), Root & "\ADATA\GSMASTERS.MDB")
         File.WriteAllText(Root & "\itportal.txt", "http://127.0.0.1:9/")
         Tool.StructYOpenFlag = False
-        Tool.StructY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Root & "\DATA\GSMASTERS.mdb")
+        Tool.StructY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Root & "\ADATA\GSMASTERS.MDB")
         Tool.DBQuery(Tool.StructY.Con, "INSERT INTO RETURNDET(TabId,AssId,CYEAR) VALUES(1,12,2024)")
         Tool.StructY.CloseConnection(Tool.StructY)
     End Sub

@@ -39,7 +39,7 @@ Partial Public Class GSTOLApi
         End Try
         SERVERPATH = Application.StartupPath
         MAINUPDTPATH = SERVERPATH & "\UPDTFILE"
-        DATAPATH = SERVERPATH & "\DATA"
+        DATAPATH = oletax.Tool.AccDataPath(SERVERPATH, SERVERPATH)
         ASSUPDTPATH = MAINUPDTPATH & "\A" & ToolModule.Padleft(AssId, 5, "0"c) & "\" & CurrYear
         If Not ReadOLGSTFile(ASSUPDTPATH & "\olgst.txt") Then
             MsgBox("Invalid Source ...", MsgBoxStyle.Critical, "GST ONLINE TOOL")
@@ -92,8 +92,8 @@ Partial Public Class GSTOLApi
             StructM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & YearDataPath & "\ACCYEAR.mdb;Jet OLEDB:Database Password=" & MYAccPassWord & ";")
             StructMOpenFlag = StructM.Con.State = ConnectionState.Open
         End If
-        If My.Computer.FileSystem.FileExists(DATAPATH & "\GSMASTERS.mdb") Then
-            StructY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\GSMASTERS.mdb;Jet OLEDB:Database Password=" & MYPassWord & ";")
+        If My.Computer.FileSystem.FileExists(DATAPATH & "\GSMASTERS.MDB") Then
+            StructY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\GSMASTERS.MDB;Jet OLEDB:Database Password=" & MYPassWord & ";")
             StructYOpenFlag = StructY.Con.State = ConnectionState.Open
         End If
     End Sub

@@ -553,12 +553,12 @@ Partial Public Class GSTOLApi
                     If LogOFlag Then LogOut()
                 Case "GSTPROFILE"
                     GetProfile()
-                    If My.Computer.FileSystem.FileExists(DATAPATH & "\GSMASTERS.mdb") Then
+                    If My.Computer.FileSystem.FileExists(DATAPATH & "\GSMASTERS.MDB") Then
                         Try
                             ' This opens a Jet OLEDB connection to the password-protected
                             ' GSMASTERS.mdb. Nothing is saved unless the connection actually
                             ' opens, and any failure in this block is swallowed.
-                            StructMGst.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\GSMASTERS.mdb;Jet OLEDB:Database Password=" & MYPassWord & ";")
+                            StructMGst.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\GSMASTERS.MDB;Jet OLEDB:Database Password=" & MYPassWord & ";")
                             If StructMGst.Con.State = ConnectionState.Open Then
                                 xFileName = xFilePath & "\gstprofile_" & AssId & ".json"
                                 If My.Computer.FileSystem.FileExists(xFileName) Then

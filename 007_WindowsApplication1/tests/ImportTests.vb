@@ -66,7 +66,7 @@ Public Class ImportTests
         ASSUPDTPATH = WorkDir
         AssId = 7 : CurrYear = 2021 : AssRetPeriod = "M" : AssTypeFlag = 1
         StructM = OpenDb("ACCYEAR.mdb", "SAINVMAST", "SAINVDATA", "Recepient", "Supplier", "GSTR2BMAST", "IMPUINVMAST", "IMPUINVDATA", "GSTR9", "COMMONSUMMARY", "IM2BMAST", "IM2BDATA", "IM2BNOTEMAST", "IM2BNOTEDATA", "GSTOLDATA", "ASSMASTER", "AKEYPERSON", "APRIMISES", "GRETURN")
-        StructY = OpenDb("GSMASTERS.mdb", "ASSESSEE", "AMASTER", "GRETURN")
+        StructY = OpenDb("GSMASTERS.MDB", "ASSESSEE", "AMASTER", "GRETURN")
         StructMGst = StructY
     End Sub
 
