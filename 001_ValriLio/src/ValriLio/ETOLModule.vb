@@ -185,6 +185,9 @@ Module ETOLModule
                         If xCount > WaitCount Then Exit Do
                     End If
                 Loop
+                ' The files oletax.exe logged for this assessee and year (itLog_<AY>_<id>.csv in its
+                ' ITDATA folder) go to OnLineITPara.
+                CollectOFArrData(LanFilePath & "\ITDATA\" & ASSCOMPID & "\" & AssYear & "\itLog_" & AssYear & "_" & ASSCOMPID & ".csv")
             End If
 
         Else
