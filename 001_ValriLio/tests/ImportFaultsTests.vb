@@ -64,4 +64,47 @@ Public Class ImportFaultsTests
                        Frm.Close()
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ReturnDetProceed_ShowsTheDateOfEachCollectedItem()
+        ItAssessee()
+        WithOletax(Sub()
+                       ImportTis().Close()
+                       Main.ONLINEDATACOLLECTIONToolStripMenuItem.PerformClick()
+                       Dim Frm As FrmReturnDet = Global.My.MyProject.Forms.FrmReturnDet
+                       Frm.cboAssYear.Text = "2024-25"
+                       Frm.btnProceedAY.PerformClick()
+                       Assert.True(Frm.pnlOLTool.Visible)
+                       Assert.True(Frm.lblTISDatad.Visible And Frm.btnTISData.Visible)
+                       Assert.Equal(Date.Today.ToString("dd/MM/yyyy"), Frm.lblTISDatad.Text)
+                       ' Nothing else was collected.
+                       Assert.False(Frm.lblRSd.Visible Or Frm.btnITRV.Visible)
+                       Frm.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AdvanceTaxProceed_LoadsTheYearsTaxAndPad()
+        ItAssessee()
+        ' The year's totals and one advance-tax instalment (type 4, paid 10/09/2023), as oletax.exe saves Form 26AS.
+        Tool.DBQuery(Tool.structCQ.Con, "INSERT INTO ATAX (TABID,CYEAR,ASSID,TDS16,TDS16A,TCS27D,TOTTDS,UTOTATX,PRESAT) VALUES (1,2024,1,60000,2000,0,62000,15000,0)", False)
+        Tool.DBQuery(Tool.structCQ.Con, "INSERT INTO TDSDET (TABID,CYEAR,ASSID,TYPE,A1,DTPAY1,BSRCD,CHNO) VALUES (1,2024,1,4,15000,'20230910','0510001','00042')", False)
+        Try
+            Main.FORM26ASToolStripMenuItem.PerformClick()
+            Dim Frm As FrmAdvncTax = Global.My.MyProject.Forms.FrmAdvncTax
+            Frm.cboAssYear.Text = "2024-25"
+            Frm.btnProceedAY.PerformClick()
+            Assert.True(Frm.pnlMain.Visible)
+            Assert.Equal("60000", Frm.txtT16.Text)
+            Assert.Equal("62000", Frm.lblTotTds.Text)
+            ' F6: the advance-tax pad lists the instalment in its period (16/06 to 15/09).
+            Frm.btnTadvTxF5.PerformClick()
+            Assert.True(Frm.pnlAdvTxPad.Visible)
+            Assert.Equal(1, Frm.dg2.Rows.Count)
+            Assert.Equal("15000", Frm.lblU159.Text)
+            Frm.Close()
+        Finally
+            Tool.structCQ.Con.Close()
+        End Try
+    End Sub
 End Class

@@ -228,7 +228,7 @@ Partial Public Class FrmAdvncTax
         End If
     End Sub
 
-    Private Sub btnExitM_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnExitM_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExitM.Click
         ' In offline mode the first exit only hides the main panel and unlocks the year choice. A
         ' second exit, or any exit when online, closes the form.
         If pnlMain.Visible = True And Me.IsITOnline = False Then
@@ -242,7 +242,7 @@ Partial Public Class FrmAdvncTax
         Me.Close()
     End Sub
 
-    Private Sub btnTadvTxF5_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnTadvTxF5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTadvTxF5.Click
         ' Type 4 marks the advance tax pad. The Pad4 column is hidden for it.
         Tflag = 4
         SATVisibleLBL(True)
@@ -254,7 +254,7 @@ Partial Public Class FrmAdvncTax
         SATFillGrid()
     End Sub
 
-    Private Sub btnexit2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnexit2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnexit2.Click
         pnlAdvTxPad.Visible = False
         pnlEntry.BringToFront()
         pnlEntry.Visible = True
@@ -276,7 +276,7 @@ Partial Public Class FrmAdvncTax
         End If
     End Sub
 
-    Private Sub btnremov2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnremov2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnremov2.Click
         Try
             If dg2.RowCount < 1 Then Exit Sub
             If MsgBox("DO YOU WISH TO REMOVE RECORD ? ", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Delete Message") = MsgBoxResult.Yes Then
@@ -346,11 +346,11 @@ Partial Public Class FrmAdvncTax
         End Try
     End Sub
 
-    Private Sub dg1_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub dg1_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dg1.CellEnter
         ClearSearchTB(e, TxtSearch, TxtSearch1)
     End Sub
 
-    Private Sub dg1_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
+    Private Sub dg1_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dg1.CellMouseClick
         ' A RowIndex of -1 is a header click and is ignored.
         If e.RowIndex < 0 Then Exit Sub
 
@@ -363,7 +363,7 @@ Partial Public Class FrmAdvncTax
         End If
     End Sub
 
-    Private Sub dg1_CellMouseDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
+    Private Sub dg1_CellMouseDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dg1.CellMouseDoubleClick
         If e.RowIndex < 0 Then Exit Sub
 
         If dg1.Rows(e.RowIndex).Cells("Mark").Value = False Then _
@@ -371,7 +371,7 @@ Partial Public Class FrmAdvncTax
         Else dg1.Rows(e.RowIndex).Cells("Mark").Value = False
     End Sub
 
-    Private Sub Dg1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Dg1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles dg1.KeyDown
         ' Navigation keys clear the incremental search text so the next search starts fresh.
         If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.PageDown Or e.KeyCode = Keys.PageUp Then
             TxtSearch1.Text = ""
@@ -386,7 +386,7 @@ Partial Public Class FrmAdvncTax
         End If
     End Sub
 
-    Private Sub Dg2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Dg2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles dg2.KeyDown
         If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.PageDown Or e.KeyCode = Keys.PageUp Then TxtSearch.Text = ""
     End Sub
 End Class

@@ -6,6 +6,20 @@ Namespace ValriLio
 Partial Public Class FrmAdvncTax
     Inherits System.Windows.Forms.Form
 
+    Private Sub FrmAdvncTax_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The open year, as FrmTISAIS shows it: AssYear 2024 is "2024-25".
+        cboAssYear.Text = AssYear & "-" & Val(Mid(AssYear, 3, 2)) + 1
+    End Sub
+
+    ''' <summary>Opens the tax details of the assessment year chosen ("2024-25" is AssYear 2024): the TDS / TCS totals, the self-assessment tax and the advance-tax break-up.</summary>
+    Private Sub btnProceedAY_Click(sender As Object, e As EventArgs) Handles btnProceedAY.Click
+        If Val(Mid(cboAssYear.Text, 1, 4)) = 0 Then cboAssYear.Focus() : Exit Sub
+        AssYear = Val(Mid(cboAssYear.Text, 1, 4))
+        cboAssYear.Enabled = False : btnProceedAY.Enabled = False
+        pnlMain.Visible = True
+        ATAXShowrecord()
+    End Sub
+
     ''' <summary>Shows or hides the instalment break-up (it belongs to the advance-tax pad only).</summary>
     Private Sub SATVisibleLBL(ByVal xFlag As Boolean)
         For Each xLbl As Label In New Label() {lblU156, lblU159, lblU1512, lblU153, lblU313, lblUtot}
