@@ -185,7 +185,7 @@ Public Class PrintOptTests
     End Sub
 
     <Fact>
-    Public Sub TrialBalance_CopyAndExportWriteTheReport()
+    Public Sub TrialBalance_CopyExportAndPdfWriteTheReport()
         Dim Copy As String = Path.Combine(Root, "trial-copy")
         Dim Exported As String = ""
         TrialBalance(Sub(Opt)
@@ -195,6 +195,7 @@ Public Class PrintOptTests
                          Opt.CmbFlTy.Text = "XLS"
                          Choose(Opt, Opt.OptExport)
                          Exported = Tool.REPORTPATH & "\EXPORT\TRIALBAL.XLS"
+                         Choose(Opt, Opt.PdfView)
                      End Sub)
         Assert.True(File.Exists(Copy & ".txt"), String.Join(" | ", Dialogs.Shown))
         Assert.Matches("CASH\s+1300\.00", File.ReadAllText(Copy & ".txt"))
@@ -202,6 +203,7 @@ Public Class PrintOptTests
         Dim Sheet As String = File.ReadAllText(Exported)
         Assert.Contains("CASH" & vbTab & "1300.00", Sheet)
         Assert.Contains("TOTAL" & vbTab & "1300.00" & vbTab & "1300.00", Sheet)
+        Assert.StartsWith("%PDF", File.ReadAllText(Tool.REPORTPATH & "\TRIALBAL.PDF"))
     End Sub
 
     <Fact>

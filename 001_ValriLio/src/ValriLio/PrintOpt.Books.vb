@@ -281,6 +281,7 @@ Partial Public Class PrintOpt
         TxtAttach.Text = LblFlName.Text
         If TxtEmailSub.Text.Trim = "" Then TxtEmailSub.Text = CompArr(CNAME) & " : " & Path.ChangeExtension(FileName(LblFlName.Text), Nothing)
         If BillReports.Contains(SourceReport) And TxtEmailDesc.Text.Trim = "" Then TxtEmailDesc.Text = MailBodyofInvoice
+        If BillReports.Contains(SourceReport) And TxtCC.Text.Trim = "" Then TxtCC.Text = CurreMailAddress
         PnlSpcPrnt.Visible = False
         PnlEmail.Visible = True : PnlEmail.BringToFront()
         TxtCC.Focus()
