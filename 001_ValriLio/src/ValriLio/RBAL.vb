@@ -20,7 +20,7 @@ Public Class RBAL
         Dg.Columns.Add("DgPARTYNM", "ACCOUNT") : Dg.Columns.Add("DgOPBAL", "OPENING") : Dg.Columns.Add("DgDBBAL", "DEBIT")
         Dg.Columns.Add("DgCRBAL", "CREDIT") : Dg.Columns.Add("DgCLBAL", "CLOSING")
         Dg.Columns(0).Width = 300
-        BtnProceed.SetBounds(3, 438, 100, 30) : BtnProceed.Text = "&Refresh"
+        BtnProceed.SetBounds(3, 438, 100, 30) : BtnProceed.Text = "&Proceed"
         btn_exit.SetBounds(657, 438, 100, 30) : btn_exit.Text = "E&xit"
         ClientSize = New System.Drawing.Size(760, 472)
         Controls.AddRange(New Control() {LblTitle, Dg, BtnProceed, btn_exit})
@@ -33,10 +33,12 @@ Public Class RBAL
     End Sub
 
     ''' <summary>
-    ''' Lists every account that has an opening balance or an entry, and the totals.
+    ''' Lists every account that has an opening balance or an entry, and the totals, and leaves them as
+    ''' the report in plbs.filestr for PrintOpt.
     ''' </summary>
     Public Sub R_Bal()
         Dim xTot(3) As Double
+        Dim xRows As New List(Of String())
         Dg.Rows.Clear()
         Dim xCmd As New OleDbCommand("SELECT PARTYNM, OPBAL, DBBAL, CRBAL, CLBAL FROM BALANCE WHERE OPBAL <> 0 OR DBBAL <> 0 OR CRBAL <> 0 ORDER BY PARTYNM", structY.Con)
         Dim xDr As OleDbDataReader = xCmd.ExecuteReader
@@ -47,13 +49,16 @@ Public Class RBAL
                 xTot(I) += xAmt : xRow.Add(Format(xAmt, "0.00"))
             Next
             Dg.Rows.Add(xRow.ToArray)
+            xRows.Add(xRow.Select(Function(x) x.ToString).ToArray)
         End While
         DisposeCmd(xCmd, xDr, Nothing)
-        Dg.Rows.Add("TOTAL", Format(xTot(0), "0.00"), Format(xTot(1), "0.00"), Format(xTot(2), "0.00"), Format(xTot(3), "0.00"))
+        Dim xTotRow As String() = {"TOTAL", Format(xTot(0), "0.00"), Format(xTot(1), "0.00"), Format(xTot(2), "0.00"), Format(xTot(3), "0.00")}
+        Dg.Rows.Add(xTotRow)
+        plbs.filestr = RepForm.Report({"ACCOUNT BALANCE LIST"}, {"ACCOUNT", "OPENING", "DEBIT", "CREDIT", "CLOSING"}, {36, -14, -14, -14, -14}, xRows, xTotRow)
     End Sub
 
     Private Sub BtnProceed_Click(sender As Object, e As EventArgs) Handles BtnProceed.Click
-        R_Bal()
+        ViewReport(PRN_ACCBAL, Me, True, False, False)
     End Sub
 
     Private Sub btn_exit_Click(sender As Object, e As EventArgs) Handles btn_exit.Click

@@ -24,7 +24,7 @@ Public Class RJOUR
         Dg.Columns.Add("DgDate", "DATE") : Dg.Columns.Add("DgRefNo", "NO.") : Dg.Columns.Add("DgDebit", "DEBIT A/C")
         Dg.Columns.Add("DgCredit", "CREDIT A/C") : Dg.Columns.Add("DgAmount", "AMOUNT") : Dg.Columns.Add("DgRemark", "REMARK")
         Dg.Columns("DgDebit").Width = 200 : Dg.Columns("DgCredit").Width = 200
-        BtnProceed.SetBounds(3, 438, 100, 30) : BtnProceed.Text = "&Refresh"
+        BtnProceed.SetBounds(3, 438, 100, 30) : BtnProceed.Text = "&Proceed"
         btn_exit.SetBounds(757, 438, 100, 30) : btn_exit.Text = "E&xit"
         ClientSize = New System.Drawing.Size(860, 472)
         Controls.AddRange(New Control() {LblTitle, Dg, BtnProceed, btn_exit})
@@ -33,11 +33,11 @@ Public Class RJOUR
 
     Private Sub RJOUR_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SetFrmLocation(Me, -1, -1, -1, True)
-        BtnProceed_Click(sender, e)
+        If Flag = RDAILYACC Then R_Roker() Else MakeJourRep()
     End Sub
 
     Private Sub BtnProceed_Click(sender As Object, e As EventArgs) Handles BtnProceed.Click
-        If Flag = RDAILYACC Then R_Roker() Else MakeJourRep()
+        ViewReport(IIf(Flag = RDAILYACC, PRN_DAILYBOOK, PRN_JOUR), Me, True, False, False)
     End Sub
 
     ''' <summary>
@@ -56,18 +56,23 @@ Public Class RJOUR
         FillRows("SELECT [DATE], REFNO, DPARTYNM, CPARTYNM, AMOUNT, REMARK FROM LEDGER WHERE AMOUNT > 0 ORDER BY [DATE], SRNO")
     End Sub
 
+    ''' <summary>The rows of xSql and their total, also left as the report in plbs.filestr for PrintOpt.</summary>
     Private Sub FillRows(ByVal xSql As String)
         Dim xTot As Double = 0
+        Dim xRows As New List(Of String())
         Dg.Rows.Clear()
         Dim xCmd As New OleDbCommand(xSql, structY.Con)
         Dim xDr As OleDbDataReader = xCmd.ExecuteReader
         While xDr.Read
             Dim xAmt As Double = Math.Round(Val(xDr(4).ToString), 2)
-            Dg.Rows.Add(SetDateInShowFormat(xDr(0).ToString), xDr(1).ToString, xDr(2).ToString, xDr(3).ToString, Format(xAmt, "0.00"), xDr(5).ToString)
+            xRows.Add(New String() {SetDateInShowFormat(xDr(0).ToString), xDr(1).ToString, xDr(2).ToString, xDr(3).ToString, Format(xAmt, "0.00"), xDr(5).ToString})
+            Dg.Rows.Add(xRows.Last)
             xTot += xAmt
         End While
         DisposeCmd(xCmd, xDr, Nothing)
-        Dg.Rows.Add("", "", "", "TOTAL", Format(xTot, "0.00"), "")
+        Dim xTotRow As String() = {"", "", "", "TOTAL", Format(xTot, "0.00"), ""}
+        Dg.Rows.Add(xTotRow)
+        plbs.filestr = RepForm.Report({LblTitle.Text}, {"DATE", "NO.", "DEBIT A/C", "CREDIT A/C", "AMOUNT", "REMARK"}, {10, 8, 30, 30, -14, 20}, xRows, xTotRow)
     End Sub
 
     Private Sub btn_exit_Click(sender As Object, e As EventArgs) Handles btn_exit.Click
