@@ -14,22 +14,21 @@ Partial Public Class PrintOpt
 
     ' The reports whose routine also writes a text (DOS / WINDOW) form; the others print HTML only.
     Private ReadOnly TextReports() As Integer = {PRN_PURCHSALEREG, PRN_BANKCASH, PRN_ANNUALSTATE, PRN_STOCKREG, PRN_INTCAL, PRN_TRIALBAL, PRN_ACCBAL,
-        PRN_PSDUE, PRN_VATREG, PRN_STAXREG, PRN_BRECEIPTPAY, PRN_SLIP}
+        PRN_JOUR, PRN_DAILYBOOK, PRN_PSDUE, PRN_VATREG, PRN_STAXREG, PRN_JOBCARD, PRN_GOODSREPORT, PRN_PARTYMASTER, PRN_BRECEIPTPAY, PRN_SLIP}
     ' The bills, challans and order forms, which have the invoice print options (PnlGBill).
     Private ReadOnly BillReports() As Integer = {PRN_BILL, PRN_BILLEI, PRN_GCHALLAN, PRN_DELCHALLAN, PRN_JOBCHALLAN, PRN_GSTORDERFORM, PRN_GSTPERFORMA}
     Private PgSet As PageSettings
 
     Private Sub PrintOpt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The saved setup, one value a line from column 26 (as SetDefPrintOption writes it): DOS page
-        ' length, top, left and printer characters (0 on), WINDOW page length, top, left, the default
-        ' format (0 DOS, 1 WINDOW, 2 SPECIAL) and the PDF printer.
+        ' length, top, left and printer characters (0 on), WINDOW page length, top, left and the default
+        ' format (0 DOS, 1 WINDOW, 2 SPECIAL).
         Dim xDef As Integer = 2
         Try
             Dim xSet() As String = File.ReadAllLines(DATAPATH & "\PrnFile.mdb")
             Dim xVal = Function(I As Integer) CInt(Val(Mid(xSet(I), 26)))
             DosPgLen = xVal(1) : DosTop = xVal(2) : DosLeft = xVal(3) : DosChr = xVal(5) = 0
             WinPgLen = xVal(8) : WinTop = xVal(9) : WinLeft = xVal(10) : xDef = xVal(11)
-            If xSet.Length > 13 Then PDFPrinterNm = Mid(xSet(13), 26).Trim
         Catch
         End Try
         Dim xText As Boolean = TextReports.Contains(SourceReport)
@@ -397,7 +396,7 @@ Partial Public Class PrintOpt
 
     ''' <summary>
     ''' The keys of each panel (as their captions say): F10 generate / print / save, F6 back, the F-keys
-    ''' of the outputs, Esc back from a view; in the DOS view Ctrl+F search, F3 search on, Alt+L line.
+    ''' of the outputs, Esc back from a view or the mail; in the DOS view Ctrl+F search, F3 search on, Alt+L line.
     ''' </summary>
     Private Sub PrintOpt_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If PnlDosView.Visible And PnlDosView.Enabled Then
@@ -423,6 +422,8 @@ Partial Public Class PrintOpt
             If e.KeyCode = Keys.F10 Then BrnWnPrnt.PerformClick() Else If e.KeyCode = Keys.F6 Then BtnWnBack.PerformClick()
         ElseIf PnlFile.Visible Then
             If e.KeyCode = Keys.F10 Then BtnFlSave.PerformClick() Else If e.KeyCode = Keys.F6 Then BtnFlBack.PerformClick()
+        ElseIf PnlEmail.Visible Then
+            If e.KeyCode = Keys.Escape Then BtnEmailBack.PerformClick()
         ElseIf PnlSel.Visible Then
             Dim xOpt As RadioButton = Nothing
             Select Case e.KeyCode
