@@ -129,7 +129,11 @@ Public Class AnalysisImportTests
         ' Print opens the print options for this report.
         Frm.BtnPrint.PerformClick()
         Assert.Equal(plbs.PRN_GDANALYSIS, plbs.SourceReport)
-        Assert.True(Global.My.MyProject.Forms.PrintOpt.Visible)
+        Dim Opt As PrintOpt = Global.My.MyProject.Forms.PrintOpt
+        Assert.True(Opt.Visible)
+        ' Its Generate writes the analysis through the dispatch.
+        Opt.BtnGnrt.PerformClick()
+        Assert.Contains(">90.00<", File.ReadAllText(Opt.LblFlName.Text))
         Global.My.MyProject.Forms.PrintOpt = Nothing
     End Sub
 

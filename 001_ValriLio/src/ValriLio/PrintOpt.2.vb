@@ -350,6 +350,18 @@ Partial Public Class PrintOpt
                     plbs.PrintFileName = "STAXVATSUMMARY"
                     RdSpec.Checked = True
                     RPSREG.Mnth_P_SRep()
+                Case plbs.PRN_GDANALYSIS
+                    RdSpec.Checked = True : plbs.PrintFileName = "GDANALYSIS"
+                    GGdReport.R_GdAnalysis()
+                Case plbs.PRN_RATECMPR
+                    RdSpec.Checked = True : plbs.PrintFileName = "RATECMPR"
+                    FrmRateCmpr.R_RateCmpr()
+                Case plbs.PRN_PARTYGOODS
+                    RdSpec.Checked = True : plbs.PrintFileName = "PARTYGOODS"
+                    GPartyGoods.R_PartyGoods()
+                Case plbs.PRN_CHKLEDGER
+                    RdSpec.Checked = True : plbs.PrintFileName = "CHKLEDGER"
+                    If ChkLedger.OptFlag = ChkLedger.CHKBANKLEDGER Then ChkLedger.CheckBankLedger() Else ChkLedger.CheckBalLedger()
             End Select
 
         Catch
