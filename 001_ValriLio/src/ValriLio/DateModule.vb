@@ -256,11 +256,7 @@ Module DateModule
                 xDate = MyDate
                 If DtFrmt = True Then
                     If Not MMddyyyy Then
-                        If MyDate.Day < 12 Then
-                            xDate = Tool.Padl(MyDate.Day, 2, "0"c) & "/" & Tool.Padl(MyDate.Month, 2, "0"c) & "/" & Tool.Padl(MyDate.Year, 4, "0"c)
-                        Else
-                            xDate = Tool.Padl(MyDate.Month, 2, "0"c) & "/" & Tool.Padl(MyDate.Day, 2, "0"c) & "/" & Tool.Padl(MyDate.Year, 4, "0"c)
-                        End If
+                        xDate = Tool.Padl(MyDate.Day, 2, "0"c) & "/" & Tool.Padl(MyDate.Month, 2, "0"c) & "/" & Tool.Padl(MyDate.Year, 4, "0"c)
                     Else
                         xDate = Format(xDate, "dd/MM/yyyy")
                     End If

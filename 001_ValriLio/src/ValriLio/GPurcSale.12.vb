@@ -187,7 +187,7 @@ Partial Public Class GPurcSale
             ' again.
             If Not GModifyFlag Then
                 GDetTabID = GetNextId(structY.Con, "GGOODDET")
-                DBQuery(structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,TYPE,SLINK) VALUES (" & GDetTabID & "," & GFlag & "," & GType & "," & PSTabID & ")", True, False, " SRNO=" & GDetTabID)
+                DBQuery(structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,TYPE,SLINK) VALUES (" & GDetTabID & "," & GFlag & "," & GType & "," & PSTabID & ")", True, True, " SRNO=" & GDetTabID)
             Else
                 GoodsReverseEff(GDetTabID, False)
                 Type = GetValue(structY.Con, "SELECT STKFORM FROM GGOODDET WHERE SRNO = " & GDetTabID)

@@ -1,0 +1,166 @@
+Imports ValriLio
+
+''' <summary>
+''' Reports, returns, imports and online forms of issue 23, each run on entries the test makes
+''' through the forms, with the report routines called as PrintOpt's dispatch calls them.
+''' </summary>
+Public Class ReportFaultsTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.CurrUserType, Tool.BLANKREPORTPATH, Tool.REPORTPATH}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private ReadOnly Root As String
+    Private ReadOnly SalesAc, PurcAc, Local, Supplier As Integer
+    Private Const Goods As Integer = 1
+
+    ''' <summary>
+    ''' Company 1 of Maharashtra (GSTIN 27AAAAA0000A1Z5), year 2024, with a sales and a purchase
+    ''' account, a customer and a registered supplier in the state and a goods item at 18% GST.
+    ''' </summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Root = Path.Combine(Path.GetTempPath(), "ValriLioRep" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1"
+        Tool.StDate = #4/1/2024# : Tool.NdDate = #3/31/2025#
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT" : Tool.REPORTPATH = Root
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,STATE,GSTNO) VALUES (1,'GST TRADERS','MAHARASHTRA','27AAAAA0000A1Z5')", False)
+        Tool.SetCompArr(1)
+        Tool.SetParaSetup()
+        GstTool.SetGSetup()
+        ATool.SetASetup()
+        Dialogs.Watch()
+        Dialogs.Shown.Clear()
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        SalesAc = Account("SALES", Transactions.T_SALES, "", "")
+        PurcAc = Account("PURCHASE", Transactions.T_PURCHASE, "", "")
+        Local = Account("LOCAL BUYER", Transactions.T_CUSTOMER, "MAHARASHTRA", "")
+        Supplier = Account("RAM SUPPLIERS", Transactions.T_SUPPLIER, "MAHARASHTRA", "27BBBBB1111B1Z5")
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (" & Goods & ",'STEEL ROD',18,0,'G')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO,GNAME) VALUES (" & Goods & ",'STEEL ROD')", True, True, " SRNO=" & Goods)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+        Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.CurrUserType = Saved(11)
+        Tool.BLANKREPORTPATH = Saved(12) : Tool.REPORTPATH = Saved(13)
+    End Sub
+
+    ''' <summary>An account as the program keeps it: its PARTY row (state, GSTIN) and its BALANCE row.</summary>
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal State As String, ByVal GSTNo As String) As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,STATE,GSTNO) VALUES (" & Id & ",'" & Name & "'," & Type & ",'" & State & "','" & GSTNo & "')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE) VALUES (" & Id & ",'" & Name & "'," & Type & ")", True, True, " SRNO=" & Id)
+        Return Id
+    End Function
+
+    Private Shared Function Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object) As Object
+        Return Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Function
+
+    ''' <summary>
+    ''' A GST invoice entered through GPurcSale as a user enters it: new, date and number, the
+    ''' party, one goods line (quantity x rate) from the goods panel, then saved. Returns its SRNO.
+    ''' </summary>
+    Private Function Invoice(ByVal Sales As Boolean, ByVal Bill As String, ByVal Dt As String, ByVal Party As Integer, ByVal Qty As Double, ByVal Rate As Double) As Integer
+        Dim Frm As New GPurcSale
+        Frm.OptionFlag = IIf(Sales, Frm.OPTSALES, Frm.OPTPURCHASE)
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = Dt
+        Frm.TxtBILL.Text = Bill
+        Frm.TxtTradAcNm.SetHelpValue(IIf(Sales, SalesAc, PurcAc))
+        Frm.PartyID = Party
+        Run(Frm, "ViewPartyDetail")
+        Frm.BtnGNew.PerformClick()
+        Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+        Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+        Frm.TxtQTY.Text = Qty.ToString
+        Frm.TxtRATE.Text = Rate.ToString
+        Frm.BtnGSave.PerformClick()
+        Frm.btnGoodsBack.PerformClick()
+        Frm.BtnGBack.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Application.DoEvents()
+        Frm.Close()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM " & IIf(Sales, "GSALE", "GPURCH") & " WHERE AMOUNT > 0 AND BILL = '" & Bill & "'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Return Id
+    End Function
+
+    <Fact>
+    Public Sub GSTKREG_StockRegisterListsThePurchaseFromItsTemplate()
+        Invoice(False, "P-7", "10/05/2024", Supplier, 12, 50)
+        Dim Frm As New GSTKREG
+        Frm.Show()
+        Frm.RdGIOReg.Checked = True
+        plbs.filestr = ""
+        Frm.R_StkReg()
+        Frm.Close()
+        ' The period the window opens with is written day first, as the program writes dates.
+        Assert.Contains("GST STOCK REGISTER From 01/04/2024 to 31/03/2025", plbs.filestr)
+        Assert.Matches("<td>10/05/2024</td><td>Purc</td><td>STEEL ROD</td><td>RAM SUPPLIERS</td><td>27BBBBB1111B1Z5</td><td>P-7</td><td>\s*12\.?0*</td><td>\s*50\.00</td><td>\s*600\.00</td>", plbs.filestr)
+        Assert.DoesNotContain("?dt?", plbs.filestr)
+    End Sub
+
+    <Fact>
+    Public Sub GBATCHREP_BatchRegisterListsThePurchaseAndSale()
+        Invoice(False, "P-8", "10/05/2024", Supplier, 12, 50)
+        Invoice(True, "S-1", "12/05/2024", Local, 5, 80)
+        Dim Frm As New GBATCHREP
+        Frm.Show()
+        plbs.filestr = ""
+        Dialogs.Shown.Clear()
+        Frm.PrintBatchDetail()
+        Frm.Close()
+        File.WriteAllText("/tmp/h23/out.html", plbs.filestr & vbLf & String.Join(" | ", Dialogs.Shown))
+        Assert.Empty(Dialogs.Shown)
+        Assert.Contains("GST BATCH REGISTER", plbs.filestr)
+        Assert.Matches("<td>Purc</td><td>P-8</td><td>10/05/2024</td><td>RAM SUPPLIERS</td><td>STEEL ROD</td><td></td><td>12\.00</td><td></td>", plbs.filestr)
+        Assert.Matches("<td>Sale</td><td>S-1</td><td>12/05/2024</td><td>LOCAL BUYER</td><td>STEEL ROD</td><td></td><td></td><td>5\.00</td>", plbs.filestr)
+    End Sub
+
+    <Fact>
+    Public Sub GLOTREP_LotRegisterReadsItsTemplate()
+        Dim Frm As New GLOTREP
+        Frm.Show()
+        Frm.PrintLotDetail()
+        Frm.Close()
+        Assert.Empty(Dialogs.Shown)
+        Assert.Contains("GST LOT REGISTER", plbs.filestr)
+    End Sub
+
+    <Fact>
+    Public Sub RINTCAL_InterestChartOfAPartyWithADebit()
+        Dim Jv As New JVBook
+        Jv.Show()
+        Jv.BtnNew.PerformClick()
+        Jv.DtDate.Text = "15/06/2024"
+        Jv.TxtDebit.Text = "DR" : Jv.DbAcId = Local
+        Jv.TxtCredit.Text = "CR" : Jv.CrAcId = SalesAc
+        Jv.TxtAMOUNT.Text = "10000"
+        Jv.Btnsave.PerformClick()
+        Jv.Close()
+        Global.My.MyProject.Forms.PrintOpt.RdSpec.Checked = True
+        Dim Frm As New RINTCAL
+        Frm.Show()
+        Frm.TxtParty.SetHelpValue(Local)
+        plbs.filestr = ""
+        Frm.R_Intrest()
+        Frm.Close()
+        Assert.Contains("INTEREST CHART", plbs.filestr)
+        Assert.Matches("<td>LOCAL BUYER\s*</td><td>\s*[1-9][0-9.]*</td><td></td>", plbs.filestr)
+    End Sub
+End Class
