@@ -100,6 +100,19 @@ Public Class ReportFaultsTests
         Return Id
     End Function
 
+    ''' <summary>A journal voucher of 15/06/2024 saved through JVBook's entry panel.</summary>
+    Private Shared Sub Journal(ByVal DbId As Integer, ByVal CrId As Integer, ByVal Amount As Double)
+        Dim Jv As New JVBook
+        Jv.Show()
+        Jv.BtnNew.PerformClick()
+        Jv.DtDate.Text = "15/06/2024"
+        Jv.TxtDebit.Text = "DR" : Jv.DbAcId = DbId
+        Jv.TxtCredit.Text = "CR" : Jv.CrAcId = CrId
+        Jv.TxtAMOUNT.Text = Amount.ToString
+        Jv.Btnsave.PerformClick()
+        Jv.Close()
+    End Sub
+
     <Fact>
     Public Sub GSTKREG_StockRegisterListsThePurchaseFromItsTemplate()
         Invoice(False, "P-7", "10/05/2024", Supplier, 12, 50)
@@ -144,15 +157,7 @@ Public Class ReportFaultsTests
 
     <Fact>
     Public Sub RINTCAL_InterestChartOfAPartyWithADebit()
-        Dim Jv As New JVBook
-        Jv.Show()
-        Jv.BtnNew.PerformClick()
-        Jv.DtDate.Text = "15/06/2024"
-        Jv.TxtDebit.Text = "DR" : Jv.DbAcId = Local
-        Jv.TxtCredit.Text = "CR" : Jv.CrAcId = SalesAc
-        Jv.TxtAMOUNT.Text = "10000"
-        Jv.Btnsave.PerformClick()
-        Jv.Close()
+        Journal(Local, SalesAc, 10000)
         Global.My.MyProject.Forms.PrintOpt.RdSpec.Checked = True
         Dim Frm As New RINTCAL
         Frm.Show()
@@ -162,5 +167,20 @@ Public Class ReportFaultsTests
         Frm.Close()
         Assert.Contains("INTEREST CHART", plbs.filestr)
         Assert.Matches("<td>LOCAL BUYER\s*</td><td>\s*[1-9][0-9.]*</td><td></td>", plbs.filestr)
+    End Sub
+
+    <Fact>
+    Public Sub RGLEDGER_LedgerOfAllAccountsAndOfOneListsTheEntries()
+        Journal(Local, SalesAc, 2500)
+        Dim Frm As New RGLEDGER
+        Frm.Show()
+        Frm.R_GLedg(-1)
+        Assert.Contains("GENERAL LEDGER", plbs.filestr)
+        Assert.Matches("A/c : LOCAL BUYER[\s\S]*<td>15/06/2024</td><td>[^<]*</td><td>SALES\s*</td><td>\s*2500\.00</td><td>-</td>", plbs.filestr)
+        Assert.Contains("A/c : SALES", plbs.filestr)
+        Frm.R_GLedg(SalesAc)
+        Frm.Close()
+        Assert.DoesNotContain("A/c : LOCAL BUYER", plbs.filestr)
+        Assert.Matches("A/c : SALES[\s\S]*<td>LOCAL BUYER\s*</td><td>-</td><td>\s*2500\.00</td>", plbs.filestr)
     End Sub
 End Class
