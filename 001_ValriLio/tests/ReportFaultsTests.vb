@@ -7,7 +7,7 @@ Imports ValriLio
 Public Class ReportFaultsTests
     Implements IDisposable
 
-    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.CurrUserType, Tool.BLANKREPORTPATH, Tool.REPORTPATH}
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.CurrUserType, Tool.BLANKREPORTPATH, Tool.REPORTPATH, Tool.BLANKXLSPATH}
     Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
     Private ReadOnly Root As String
     Private ReadOnly SalesAc, PurcAc, Local, Supplier As Integer
@@ -26,7 +26,7 @@ Public Class ReportFaultsTests
         Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
         Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1"
         Tool.StDate = #4/1/2024# : Tool.NdDate = #3/31/2025#
-        Tool.BLANKREPORTPATH = Support & "\SACCREPORT" : Tool.REPORTPATH = Root
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT" : Tool.REPORTPATH = Root : Tool.BLANKXLSPATH = Support & "\XLSFILES"
         CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
         Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
         Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
@@ -55,7 +55,7 @@ Public Class ReportFaultsTests
         Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
         Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
         Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.CurrUserType = Saved(11)
-        Tool.BLANKREPORTPATH = Saved(12) : Tool.REPORTPATH = Saved(13)
+        Tool.BLANKREPORTPATH = Saved(12) : Tool.REPORTPATH = Saved(13) : Tool.BLANKXLSPATH = Saved(14)
     End Sub
 
     ''' <summary>An account as the program keeps it: its PARTY row (state, GSTIN) and its BALANCE row.</summary>
@@ -138,7 +138,6 @@ Public Class ReportFaultsTests
         Dialogs.Shown.Clear()
         Frm.PrintBatchDetail()
         Frm.Close()
-        File.WriteAllText("/tmp/h23/out.html", plbs.filestr & vbLf & String.Join(" | ", Dialogs.Shown))
         Assert.Empty(Dialogs.Shown)
         Assert.Contains("GST BATCH REGISTER", plbs.filestr)
         Assert.Matches("<td>Purc</td><td>P-8</td><td>10/05/2024</td><td>RAM SUPPLIERS</td><td>STEEL ROD</td><td></td><td>12\.00</td><td></td>", plbs.filestr)
@@ -182,5 +181,20 @@ Public Class ReportFaultsTests
         Frm.Close()
         Assert.DoesNotContain("A/c : LOCAL BUYER", plbs.filestr)
         Assert.Matches("A/c : SALES[\s\S]*<td>LOCAL BUYER\s*</td><td>-</td><td>\s*2500\.00</td>", plbs.filestr)
+    End Sub
+
+    <Fact>
+    Public Sub GExport_InvoicesGoIntoTheReturnWorkbook()
+        Invoice(True, "S-21", "12/05/2024", Local, 3, 100)
+        Dim Frm As New GExport
+        Frm.Show()
+        Frm.RdAnnaul.Checked = True
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+        Assert.True(File.Exists(Path.Combine(Root, "EASYGST_INVOICE.XLS")), String.Join(" | ", Dialogs.Shown))
+        Dim Book As New Microsoft.Office.Interop.Excel.Application
+        Book.Workbooks.Open(Path.Combine(Root, "EASYGST_INVOICE.XLS"))
+        Dim Sheet = Book.Workbooks.Item(1).Worksheets(2)
+        Assert.Equal("S-21", CStr(Sheet.Cells(5, 2).Value))
     End Sub
 End Class
