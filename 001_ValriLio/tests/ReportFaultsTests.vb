@@ -197,4 +197,25 @@ Public Class ReportFaultsTests
         Dim Sheet = Book.Workbooks.Item(1).Worksheets(2)
         Assert.Equal("S-21", CStr(Sheet.Cells(5, 2).Value))
     End Sub
+
+    <Fact>
+    Public Sub GEXPORTG4_QuarterPurchasesGoIntoTheGSTR4Workbook()
+        Invoice(False, "P-41", "10/05/2024", Supplier, 4, 250)
+        ' The registered supplier's invoice is of type B2B (GPurcSale's type list does not offer it yet).
+        Tool.DBQuery(Tool.structY.Con, "UPDATE GPURCH SET EXFORMAT = 'B2B'")
+        Dim Frm As New GEXPORTG4
+        Frm.Show()
+        Frm.RdExcel.Checked = True : Frm.ChkAll2.Checked = True
+        Frm.CboQuarter.SelectedIndex = 0
+        Frm.BtnExport4.PerformClick()
+        Frm.Close()
+        Dim Fl As String = Path.Combine(Root, "GSTR4GOV_" & Frm.CboQuarter.Text & ".xls")
+        Assert.True(File.Exists(Fl), String.Join(" | ", Dialogs.Shown))
+        Dim Book As New Microsoft.Office.Interop.Excel.Application
+        Book.Workbooks.Open(Fl)
+        Dim Sheet = Book.Workbooks.Item(1).Worksheets("4-A&B(B2B)")
+        Assert.Equal("27BBBBB1111B1Z5", CStr(Sheet.Cells(7, 2).Value))
+        Assert.Equal("P-41", CStr(Sheet.Cells(7, 3).Value))
+        Assert.Equal("1000.00", CStr(Sheet.Cells(7, 10).Value))
+    End Sub
 End Class
