@@ -218,4 +218,36 @@ Public Class ReportFaultsTests
         Assert.Equal("P-41", CStr(Sheet.Cells(7, 3).Value))
         Assert.Equal("1000.00", CStr(Sheet.Cells(7, 10).Value))
     End Sub
+
+    <Fact>
+    Public Sub ImpExcel_QuotedAmountWithACommaKeepsTheLaterColumns()
+        ' The bank layout (ImpFormat): transaction id 1, date 2 (dd-MM-yyyy), description 3, amount 4, CR/DR 5, balance 6.
+        Dim Fmt As New ImpFormat
+        Fmt.Show()
+        Fmt.BtnNew.PerformClick()
+        Fmt.TxtFormNm.Text = "QUOTED BANK"
+        For Each Col In {New Object() {Fmt.chkTransID, Fmt.TxtTransID, 1}, New Object() {Fmt.ChkTransDate, Fmt.TxtTransDate1, 2}, New Object() {Fmt.ChkRem, Fmt.TxtRem, 3},
+                         New Object() {Fmt.ChkAmt, Fmt.TxtAmt, 4}, New Object() {Fmt.ChkCRDB, Fmt.TxtCRDB, 5}, New Object() {Fmt.chkBalance, Fmt.txtBalance, 6}}
+            CType(Col(0), CheckBox).Checked = True : CType(Col(1), Control).Text = Col(2)
+        Next
+        Fmt.BtnSave.PerformClick()
+        Fmt.Close()
+        Dim Csv As String = Path.Combine(Root, "quoted.csv")
+        File.WriteAllLines(Csv, {"TRANSID,DATE,DESCRIPTION,AMOUNT,CRDR,BALANCE", "T7,05-04-2024,NEFT FROM ALPHA,""25,000.00"",CR,""25,000.00"""})
+        Dim Frm As New ImpExcel
+        Frm.Show()
+        Frm.CboBank.Text = "LOCAL BUYER"
+        Frm.CboBank.HelpValues = {"LOCAL BUYER", "Bank", "0", "2", Local.ToString}
+        Frm.BtnProceed.PerformClick()
+        Frm.btnImportCSV.PerformClick()
+        Frm.txtFileName.Text = Csv
+        Frm.cmbFormat.SelectedIndex = Frm.cmbFormat.Items.IndexOf("QUOTED BANK")
+        Frm.TxtImpStart.Text = "2"
+        Dialogs.Yes.Add("start Import")
+        Frm.btnStartImport.PerformClick()
+        Frm.Close()
+        Assert.Equal("CR", Tool.GetValue(Tool.structY.Con, "SELECT CRDB FROM XLSIMP WHERE TRANSID='T7'", True))
+        Assert.Equal("25000", Tool.GetValue(Tool.structY.Con, "SELECT AMOUNT FROM XLSIMP WHERE TRANSID='T7'", True))
+        Assert.Equal("25000", Tool.GetValue(Tool.structY.Con, "SELECT BALANCE FROM XLSIMP WHERE TRANSID='T7'", True))
+    End Sub
 End Class

@@ -31,7 +31,7 @@ Partial Public Class ImpExcel
         Dim xArray() As String = Nothing
         Dim TotalRecord, i As Integer
 
-        Dim xDescribe, xHead, xTail, xTA As String
+        Dim xDescribe, xTA As String
 
         xTA = ""
         OpenFileDialog1.Filter = "CSV File (*.csv)|*.csv|All Files (*.*)|*.*"
@@ -51,15 +51,13 @@ Partial Public Class ImpExcel
             For d = i To ar.Length - 1
                 Try
                     Try
-                        ' A line starting with a quote is left as is. Otherwise commas inside the
-                        ' quoted tail are dropped, except a comma right after a closing quote,
-                        ' which stays a separator. Example: 1,abc,"1,234.50",x becomes
-                        ' 1,abc,1234.50,x.
+                        ' A line starting with a quote is left as is. Otherwise commas inside
+                        ' quoted fields are dropped with the quotes. Example: 1,abc,"1,234.50",x
+                        ' becomes 1,abc,1234.50,x.
                         If ar(d).IndexOf("""") > 0 Then
-                            xHead = ar(d).Substring(0, ar(d).IndexOf(""""))
-                            xTail = ar(d).Substring(ar(d).IndexOf("""") + 1).Replace(""",", """,""")
-                            xTail = xTail.Replace(",", "").Replace("""""", ",").Replace("""", "")
-                            ar(d) = xHead & xTail
+                            Dim xPart() As String = ar(d).Split(""""c)
+                            For q As Integer = 1 To xPart.Length - 1 Step 2 : xPart(q) = xPart(q).Replace(",", "") : Next
+                            ar(d) = String.Join("", xPart)
                         End If
                     Catch ex As Exception
 

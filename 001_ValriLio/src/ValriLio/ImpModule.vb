@@ -113,15 +113,13 @@ Module ImpModule
                 For R = iRow To ex1.Length - 1
                     Try
                         Try
-                            ' A quote at position 0 is not handled. Text after the first quote is
-                            ' rewritten: commas not directly after a closing quote are dropped and
-                            ' the quotes are removed. For example, 1,"1,234.50",CR becomes
-                            ' 1,1234.50,CR.
+                            ' A quote at position 0 is not handled. Commas inside quoted fields are
+                            ' dropped and the quotes are removed. For example, 1,"1,234.50",CR
+                            ' becomes 1,1234.50,CR.
                             If ex1(R).IndexOf("""") > 0 Then
-                                Dim Pfx As String = ex1(R).Substring(0, ex1(R).IndexOf(""""))
-                                Dim iSfx As String = ex1(R).Substring(ex1(R).IndexOf("""") + 1).Replace(""",", """,""")
-                                iSfx = iSfx.Replace(",", "").Replace("""""", ",").Replace("""", "")
-                                ex1(R) = Pfx & iSfx
+                                Dim iPart() As String = ex1(R).Split(""""c)
+                                For q As Integer = 1 To iPart.Length - 1 Step 2 : iPart(q) = iPart(q).Replace(",", "") : Next
+                                ex1(R) = String.Join("", iPart)
                             End If
                         Catch
                         End Try
