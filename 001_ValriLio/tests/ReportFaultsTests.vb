@@ -250,4 +250,33 @@ Public Class ReportFaultsTests
         Assert.Equal("25000", Tool.GetValue(Tool.structY.Con, "SELECT AMOUNT FROM XLSIMP WHERE TRANSID='T7'", True))
         Assert.Equal("25000", Tool.GetValue(Tool.structY.Con, "SELECT BALANCE FROM XLSIMP WHERE TRANSID='T7'", True))
     End Sub
+
+    <Fact>
+    Public Sub GImport_CustomerWithoutOpeningBalanceImportsSilently()
+        Dim Csv As String = Path.Combine(Root, "customers.csv")
+        File.WriteAllLines(Csv, {"NAME,GSTIN", "ALPHA STORES,27CCCCC2222C1Z5", "BETA MART,"})
+        Dim Frm As GImport = Global.My.MyProject.Forms.GImport
+        Frm.iOptFlag = "C"
+        Frm.Show()
+        ' The layout of the sheet (GImport's Format button): name 1, GSTIN 2, no opening balance.
+        Frm.BtnFormat.PerformClick()
+        Dim Fmt As ImpFormat = Global.My.MyProject.Forms.ImpFormat
+        Fmt.BtnNew.PerformClick()
+        Fmt.TxtFormNm.Text = "CUSTOMERS"
+        Fmt.ChkcsName.Checked = True : Fmt.TxtcsName.Text = "1"
+        Fmt.ChkcsGSTNo.Checked = True : Fmt.TxtcsGSTNo.Text = "2"
+        Fmt.BtnSave.PerformClick()
+        Fmt.Close()
+        Frm.CboFormat.SelectedIndex = 0
+        Frm.TxtIPath.Text = Csv
+        Frm.TxtRStart.Text = "2"
+        Dialogs.Yes.Add("start Import Process")
+        Frm.BtnProceed.PerformClick()
+        Dialogs.Shown.Clear()
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+        Assert.DoesNotContain(Dialogs.Shown, Function(S) S.Contains("Conversion"))
+        Assert.True(Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME='BETA MART'", True)) > 0)
+        Assert.Equal("27CCCCC2222C1Z5", Tool.GetValue(Tool.structC.Con, "SELECT GSTNO FROM PARTY WHERE NAME='ALPHA STORES'", True))
+    End Sub
 End Class

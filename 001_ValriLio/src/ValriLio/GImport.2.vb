@@ -64,7 +64,7 @@ Partial Public Class GImport
                 DBQuery(structY.Con, "UPDATE Balance SET PARTYNM = '" & SqlText(ValueArr(INAME)) & "',PARTYPTY = '" & IIf(iOptFlag = "S" Or iOptFlag = "PI", "Supplier", "Customer") & "',TYPE = " & IIf(iOptFlag = "S" Or iOptFlag = "PI", Transactions.T_SUPPLIER, Transactions.T_CUSTOMER) & ",GSTNO = '" & SqlText(ValueArr(IGSTIN)) & "',GREGTYPE='" & REGTYPESt & "',GREGID = " & REGTYPE & ",PAREA='" & SqlText(ValueArr(IAREA)) & "',PCITY='" & SqlText(ValueArr(ICITY)) & "',DBNAME = '" & DBGR & "', CRNAME = '" & CRGR & "',DBID = " & DBSIDE & ", CRID = " & CRSIDE & " WHERE SRNO = " & ImportPartyMaster, True, True, "")
                 ' The opening date is 1 April of CurrYear. Invariant culture writes 1234.5, never
                 ' 1234,5, whatever the locale.
-                If ValueArr(IPOPBALANCE) <> 0 Then DBQuery(structY.Con, "UPDATE Balance SET OPDATE='" & CurrYear & "0401',OPBAL=" & CDbl(ValueArr(IPOPBALANCE)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE SRNO=" & ImportPartyMaster, False, True, "")
+                If Val(ValueArr(IPOPBALANCE)) <> 0 Then DBQuery(structY.Con, "UPDATE Balance SET OPDATE='" & CurrYear & "0401',OPBAL=" & CDbl(ValueArr(IPOPBALANCE)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE SRNO=" & ImportPartyMaster, False, True, "")
             End If
         Catch
             MsgBox(Err.Description)
