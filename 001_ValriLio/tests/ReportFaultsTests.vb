@@ -279,4 +279,18 @@ Public Class ReportFaultsTests
         Assert.True(Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME='BETA MART'", True)) > 0)
         Assert.Equal("27CCCCC2222C1Z5", Tool.GetValue(Tool.structC.Con, "SELECT GSTNO FROM PARTY WHERE NAME='ALPHA STORES'", True))
     End Sub
+
+    <Fact>
+    Public Sub DataRectify_DatabaseRectifyFindsEveryTableItNames()
+        Dim Frm As New DataRectify
+        Frm.Show()
+        Frm.rdVerifyDataSet.Checked = True
+        Frm.BtnRectify.PerformClick()
+        ' The master and company data rectify, as Company's and MDISAcc's rectify items run them.
+        Frm.MastDatabaseRectify()
+        Frm.CompDatabaseRectify()
+        Frm.Close()
+        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("Data Rectification completed"))
+        Assert.DoesNotContain(Dialogs.Shown, Function(S) S.Contains("no such table"))
+    End Sub
 End Class

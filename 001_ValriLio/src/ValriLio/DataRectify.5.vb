@@ -60,8 +60,8 @@ Partial Public Class DataRectify
     Public Sub DatabaseRectify()
         Try
 
-            Dim ArrTable() As String = {"ACCOUNT", "BALANCE", "BBOOK", "CBOOK", "DEFUFORM", "GOODDET", "GORD", "IPAID", "JOUR", "JOURM", "LEDGER", _
-                                    "LOCKSETUP", "NOTE", "ORDER", "PARA", "PRET", "PROD", "PRODSUB", "PURCH", "SALE", "SRET", "SUBGOODS", "TDSDET", "UFORMS", "XLSIMP", _
+            Dim ArrTable() As String = {"BALANCE", "BBOOK", "CBOOK", "GOODDET", "IPAID", "JOUR", "JOURM", "LEDGER", _
+                                    "LOCKSETUP", "NOTE", "ORDER", "PARA", "PRET", "PRODSUB", "PURCH", "SALE", "SRET", "SUBGOODS", "TDSDET", "UFORMS", "XLSIMP", _
                                     "GDELCHAL", "GFMMAST", "GFMDET", "GCPDET", "GJOBWORK", "GSALE", "GPURCH", "GSUBGOODS", "GGOODDET", "GADVANCE", "GADVNDET", _
                                      "GEXPENDITURE", "GSETUP", "GOrdForm", "GOrdGoods"}
             Dim i As Integer = 0
@@ -92,7 +92,7 @@ Partial Public Class DataRectify
         Try
 
             Dim ArrTable() As String = {"ACCFORMAT", "ACCOUNT", "COMPANY", "HELPLIST", "IMPFORMAT", _
-                                                "LOGIN", "MAILINFO", "PARTY", "PRINTER", "REASON", "SCHDEF", "SOFTSETUP"}
+                                                "LOGIN", "PARTY", "PRINTER", "SCHDEF", "SOFTSETUP"}
             Dim i As Integer = 0
             ' As in DatabaseRectify, a failure here is swallowed and the remaining tables are
             ' skipped.
@@ -117,8 +117,8 @@ Partial Public Class DataRectify
     Public Sub CompDatabaseRectify()
         Try
 
-            Dim ArrTable() As String = {"ACCOUNT", "COMPANY", "FDBF", "FORM1", "FORM2", "GOODS", "LETTER", "PARTY", _
-                                        "SCHDEF", "SETUP", "YEAR", "GGOODS", "GADDLS", "GGROUP"}
+            Dim ArrTable() As String = {"ACCOUNT", "COMPANY", "GOODS", "PARTY", _
+                                        "SCHDEF", "YEAR", "GGOODS", "GADDLS", "GGROUP"}
             Dim i As Integer = 0
             ' A failure here skips the remaining tables and leaves the progress form open, with no
             ' message.
