@@ -293,4 +293,26 @@ Public Class ReportFaultsTests
         Assert.Contains(Dialogs.Shown, Function(S) S.Contains("Data Rectification completed"))
         Assert.DoesNotContain(Dialogs.Shown, Function(S) S.Contains("no such table"))
     End Sub
+
+    <Fact>
+    Public Sub FrmTISAIS_ImportPassesTheCompanyAsAssesseeToOletax()
+        GSTOLModule.MAINUPDTPATH = Path.Combine(Root, "UPDTFILE") : GSTOLModule.ASSUPDTPATH = ""
+        GSTOLModule.AssPAN = "AAAPA1234A" : GSTOLModule.AssITPassword = "itpass"
+        Tool.AssYear = 2024
+        Dim Json As String = Path.Combine(Root, "ais.json")
+        File.WriteAllText(Json, "{}")
+        Dim Frm As New FrmTISAIS
+        Frm.Show()
+        Frm.txtPath.Text = Json
+        Try
+            Run(Frm, "BtnImport_Click", Frm.BtnImport, EventArgs.Empty)
+        Finally
+            Tool.CloseProcessAll("oletax")
+            Frm.Close()
+        End Try
+        ' oletax.exe reads <its folder>\UPDTFILE\A<assessee id in 5 digits>\<AY-1>\oletax.txt; line 4 is the assessee id.
+        Dim Txt As String = Path.Combine(Root, "UPDTFILE", "A00001", "2023", "oletax.txt")
+        Assert.True(File.Exists(Txt), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("1", NEntry.DeConv2SecText(File.ReadAllLines(Txt)(3)))
+    End Sub
 End Class

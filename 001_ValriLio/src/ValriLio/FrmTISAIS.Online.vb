@@ -53,6 +53,7 @@ Partial Public Class FrmTISAIS
         If Not My.Computer.FileSystem.FileExists(txtPath.Text) Then
             MsgBox("Please select the JSON file !", MsgBoxStyle.Information) : btnBrowse.Focus() : Exit Sub
         End If
+        If AssId = 0 Then AssId = CompanyID
         Dim AssArr(ETOLModule.PASSARRLEN) As Object
         AssArr(ETOLModule.PASSUSERID) = GSTOLModule.AssPAN : AssArr(ETOLModule.PASSUSERPASS) = GSTOLModule.AssITPassword
         AssArr(ETOLModule.PASSID) = AssId : AssArr(ETOLModule.PASSPAN) = GSTOLModule.AssPAN : AssArr(ETOLModule.PASSNAME) = GSTOLModule.AssName
