@@ -315,4 +315,20 @@ Public Class ReportFaultsTests
         Assert.True(File.Exists(Txt), String.Join(" | ", Dialogs.Shown))
         Assert.Equal("1", NEntry.DeConv2SecText(File.ReadAllLines(Txt)(3)))
     End Sub
+
+    <Fact>
+    Public Sub GSTR2B_ProceedOpensTheMonthWithoutSqlErrors()
+        ' The department's 2B line of May, as olgst.exe's import writes it into GSTR2BMAST.
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSTR2BMAST (TABID,ASSID,CMONTH,CMONTHSTR,LBLTITLE,BILLNO,BILLDATE,BILLDATESTR,PGSTIN,PNAME,TOTALVAL,GSTR2BMATCHFLAG,ISAMEND,FINYEAR) VALUES (1,1,5,'May','B2B','G/101',20240510,'10/05/2024','27BBBBB1111B1Z5','RAM SUPPLIERS',1180,'N',0,2024)", False)
+        Dim Frm As New GSTR2B
+        Frm.FormFlag2A2B = 2
+        Frm.Show()
+        Frm.cmbMonth.SelectedIndex = Frm.cmbMonth.Items.IndexOf("May")
+        Dialogs.Shown.Clear()
+        Frm.BtnProceed.PerformClick()
+        Dim Shown As Boolean = Frm.PnlMain.Visible
+        Frm.Close()
+        Assert.Empty(Dialogs.Shown)
+        Assert.True(Shown)
+    End Sub
 End Class

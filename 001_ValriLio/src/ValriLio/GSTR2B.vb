@@ -90,7 +90,7 @@ Partial Public Class GSTR2B
     Private HelpGridCol As Boolean
     Private cmdHelpStr As String
     Private RetHelpQueryStr As String
-    Private Mastertable As String
+    Private Mastertable As String = "GSTR2BMAST"
     Private XcurrBtn As Button
     Private RetQry As String
     Private Cmonth As Integer
