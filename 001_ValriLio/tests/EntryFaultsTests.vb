@@ -1,0 +1,85 @@
+Imports ValriLio
+
+''' <summary>
+''' Entry faults of a company opened as a user opens it behind the licence check: Company → New →
+''' Proceed → MDISAcc, then the forms its menu items open, on entries made through those forms.
+''' </summary>
+Public Class EntryFaultsTests
+
+    Public Sub New()
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(StartChainTests).TypeHandle)
+        Dialogs.Watch()
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+        ' Login's own setup of the masters (the default account format among them).
+        Run(New Login, "GetLoginValue")
+    End Sub
+
+    Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
+        Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Sub
+
+    Private Shared ReadOnly Property Main As MDISAcc
+        Get
+            Return Global.My.MyProject.Forms.MDISAcc
+        End Get
+    End Property
+
+    Private Shared Sub Menu(ByVal Item As ToolStripMenuItem)
+        Item.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A new company in the standard account format, opened with Proceed.</summary>
+    Private Shared Function Opened(ByVal Name As String) As Company
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = Name
+        Frm.TxtASFormat.DbSourcePath = Tool.DATAPATH
+        Frm.TxtASFormat.SetHelpValue(1)
+        Frm.Btnsave.PerformClick()
+        Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = Name).Cells(Frm.DgNAME.Name)
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Frm.BtnProceed.PerformClick()
+        Return Frm
+    End Function
+
+    Private Shared Function Group(ByVal Name As String) As Integer
+        Return Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM ACCOUNT WHERE NAME = '" & Name & "'"))
+    End Function
+
+    ''' <summary>An account saved through Ledger Accounts (Party) under the given groups; returns its SRNO.</summary>
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String) As Integer
+        Menu(Main.LedgerAccounToolStripMenuItem)
+        Dim Frm As Party = Global.My.MyProject.Forms.Party
+        Frm.BtnNew.PerformClick()
+        Frm.TxtAccNAME.Text = Name
+        Frm.CboPType.SelectedIndex = Type - 1
+        Frm.TxtDbSch.SetHelpValue(Group(DbSch))
+        Frm.TxtCrSch.SetHelpValue(Group(CrSch))
+        Frm.Btnsave.PerformClick()
+        Frm.BtnBack.PerformClick()
+        Frm.Hide()
+        Return Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = '" & Name & "'"))
+    End Function
+
+    <Fact>
+    Public Sub CBook_ListShowsTheEntriesDates()
+        Dim Frm As Company = Opened("CASH DATES LTD")
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Menu(Main.CASHPAIDToolStripMenuItem)
+        Dim Book As CBook = Global.My.MyProject.Forms.CBook
+        Book.BtnNew.PerformClick()
+        Book.TxtCash.SetHelpValue(Cash)
+        Book.DtDate.Text = "10/05/2024"
+        Book.DgParty.CurrentCell = Book.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Book.DgPSrNo.Name).Value & "") = Rent).Cells(Book.DgPName.Name)
+        Run(Book, "DgParty_CellDoubleClick", Book.DgParty, Nothing)
+        Book.TxtAMOUNT.Text = "500"
+        Book.Btnsave.PerformClick()
+        Assert.Equal({"10/05/2024"}, Book.DGrdLst.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells(Book.DDgDate.Name).Value & "").ToArray)
+        Book.Hide()
+        Main.Close()
+        Frm.Close()
+    End Sub
+End Class
