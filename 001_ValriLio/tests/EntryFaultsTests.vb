@@ -82,4 +82,19 @@ Public Class EntryFaultsTests
         Main.Close()
         Frm.Close()
     End Sub
+
+    <Fact>
+    Public Sub Company_NewStartsWithEmptyFields()
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = "FIRST PAN LTD" : Frm.txtPAN.Text = "AABCF1234F" : Frm.cbocity.Text = "PUNE"
+        Frm.Btnsave.PerformClick()
+        Frm.BtnNew.PerformClick()
+        Assert.Equal({"", "", ""}, {Frm.TXTCNAME.Text, Frm.txtPAN.Text.Trim, Frm.cbocity.Text})
+        Frm.TXTCNAME.Text = "SECOND PAN LTD"
+        Frm.Btnsave.PerformClick()
+        Assert.Equal("", Tool.GetValue(Tool.structM.Con, "SELECT ITCA FROM Company WHERE NAME = 'SECOND PAN LTD'", True) & "")
+        Frm.Close()
+    End Sub
 End Class

@@ -101,9 +101,7 @@ Partial Public Class Company
 
     Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnNew.Click
         ModifyFlag = False
-        For Each xCtrl As Control In pnlEntry.Controls
-            If TypeOf xCtrl Is TextBox Then xCtrl.Text = ""
-        Next
+        ClearText(Me, pnlEntry)
         PrintModule.afill(OAddr1Arr, "", 0)
         PrintModule.afill(OAddr2Arr, "", 0)
         PnlGrid.Visible = False
