@@ -29,6 +29,10 @@ Public Class EntryFaultsTests
         Application.DoEvents()
     End Sub
 
+    Private Shared Sub Choose(ByVal Frm As Company, ByVal Name As String)
+        Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = Name).Cells(Frm.DgNAME.Name)
+    End Sub
+
     ''' <summary>A new company in the standard account format, opened with Proceed.</summary>
     Private Shared Function Opened(ByVal Name As String) As Company
         Dim Frm As New Company
@@ -38,7 +42,7 @@ Public Class EntryFaultsTests
         Frm.TxtASFormat.DbSourcePath = Tool.DATAPATH
         Frm.TxtASFormat.SetHelpValue(1)
         Frm.Btnsave.PerformClick()
-        Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = Name).Cells(Frm.DgNAME.Name)
+        Choose(Frm, Name)
         Global.My.MyProject.Forms.MDISAcc = Nothing
         Frm.BtnProceed.PerformClick()
         Return Frm
@@ -95,6 +99,32 @@ Public Class EntryFaultsTests
         Frm.TXTCNAME.Text = "SECOND PAN LTD"
         Frm.Btnsave.PerformClick()
         Assert.Equal("", Tool.GetValue(Tool.structM.Con, "SELECT ITCA FROM Company WHERE NAME = 'SECOND PAN LTD'", True) & "")
+        Frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Company_ModifiedIsSavedAndARefusedSaveCanBeLeft()
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = "MOVED WORKS"
+        Frm.Btnsave.PerformClick()
+        Choose(Frm, "MOVED WORKS")
+        Frm.BtnMod.PerformClick()
+        Frm.TXTADD1.Text = "NEW ROAD"
+        Frm.Btnsave.PerformClick()
+        Assert.Equal("NEW ROAD", Tool.GetValue(Tool.structM.Con, "SELECT ADD1 FROM Company WHERE NAME = 'MOVED WORKS'", True) & "")
+        Assert.False(Frm.pnlEntry.Visible)
+        Choose(Frm, "MOVED WORKS")
+        Frm.BtnMod.PerformClick()
+        Frm.TXTCNAME.Text = ""
+        Frm.Btnsave.PerformClick()
+        ' The form takes input again once the refusal's message box is gone.
+        Application.DoEvents() : Threading.Thread.Sleep(300) : Application.DoEvents()
+        Assert.True(Frm.pnlEntry.Visible)
+        Frm.BtnBack.PerformClick()
+        Assert.False(Frm.pnlEntry.Visible)
+        Assert.Equal("MOVED WORKS", Tool.GetValue(Tool.structM.Con, "SELECT NAME FROM Company WHERE ADD1 = 'NEW ROAD'", True) & "")
         Frm.Close()
     End Sub
 End Class

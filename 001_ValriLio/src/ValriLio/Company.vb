@@ -106,6 +106,7 @@ Partial Public Class Company
         PrintModule.afill(OAddr2Arr, "", 0)
         PnlGrid.Visible = False
         pnlEntry.Visible = True
+        Btnsave.Visible = True : BtnBack.Visible = True
         TXTCNAME.Focus()
     End Sub
 
@@ -116,6 +117,7 @@ Partial Public Class Company
         ShowRecord()
         PnlGrid.Visible = False
         pnlEntry.Visible = True
+        Btnsave.Visible = True : BtnBack.Visible = True
         TXTCNAME.Focus()
     End Sub
 
