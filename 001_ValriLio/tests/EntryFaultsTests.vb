@@ -24,6 +24,14 @@ Public Class EntryFaultsTests
         End Get
     End Property
 
+    ''' <summary>
+    ''' Ends the test's MDISAcc with its windows, disposed (their closing would reach the next
+    ''' test's MDISAcc).
+    ''' </summary>
+    Private Shared Sub CloseMain()
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+    End Sub
+
     Private Shared Sub Menu(ByVal Item As ToolStripMenuItem)
         Item.PerformClick()
         Application.DoEvents()
@@ -33,12 +41,15 @@ Public Class EntryFaultsTests
         Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = Name).Cells(Frm.DgNAME.Name)
     End Sub
 
-    ''' <summary>A new company in the standard account format, opened with Proceed.</summary>
+    ''' <summary>A new company of Maharashtra (GSTIN 27...) in the standard account format, opened with Proceed.</summary>
     Private Shared Function Opened(ByVal Name As String) As Company
         Dim Frm As New Company
         Frm.Show()
         Frm.BtnNew.PerformClick()
         Frm.TXTCNAME.Text = Name
+        Frm.txtGSTNo.Text = "27AABCW1234F1Z5"
+        Run(Frm, "txtGSTNo_Leave", Frm.txtGSTNo, EventArgs.Empty)
+        ' The format box lists the formats of the data folder's MASTERS.MDB.
         Frm.TxtASFormat.DbSourcePath = Tool.DATAPATH
         Frm.TxtASFormat.SetHelpValue(1)
         Frm.Btnsave.PerformClick()
@@ -53,7 +64,7 @@ Public Class EntryFaultsTests
     End Function
 
     ''' <summary>An account saved through Ledger Accounts (Party) under the given groups; returns its SRNO.</summary>
-    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String) As Integer
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String, Optional ByVal State As String = "") As Integer
         Menu(Main.LedgerAccounToolStripMenuItem)
         Dim Frm As Party = Global.My.MyProject.Forms.Party
         Frm.BtnNew.PerformClick()
@@ -61,9 +72,9 @@ Public Class EntryFaultsTests
         Frm.CboPType.SelectedIndex = Type - 1
         Frm.TxtDbSch.SetHelpValue(Group(DbSch))
         Frm.TxtCrSch.SetHelpValue(Group(CrSch))
+        Frm.CboState.Text = State
         Frm.Btnsave.PerformClick()
         Frm.BtnBack.PerformClick()
-        Frm.Hide()
         Return Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = '" & Name & "'"))
     End Function
 
@@ -82,8 +93,7 @@ Public Class EntryFaultsTests
         Book.TxtAMOUNT.Text = "500"
         Book.Btnsave.PerformClick()
         Assert.Equal({"10/05/2024"}, Book.DGrdLst.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells(Book.DDgDate.Name).Value & "").ToArray)
-        Book.Hide()
-        Main.Close()
+        CloseMain()
         Frm.Close()
     End Sub
 
@@ -125,6 +135,40 @@ Public Class EntryFaultsTests
         Frm.BtnBack.PerformClick()
         Assert.False(Frm.pnlEntry.Visible)
         Assert.Equal("MOVED WORKS", Tool.GetValue(Tool.structM.Con, "SELECT NAME FROM Company WHERE ADD1 = 'NEW ROAD'", True) & "")
+        Frm.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A sale order to a party of another state: the party's Leave makes it an inter-state bill and
+    ''' the goods line takes the goods' sale rate, so 5 at 100 is taxed IGST 90 at 18%.
+    ''' </summary>
+    <Fact>
+    Public Sub GOrdForm_InterStateOrderIsTaxedIGST()
+        Dim Frm As Company = Opened("ORDER WORKS")
+        Dim Buyer As Integer = Account("SURAT BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities", "GUJARAT")
+        Menu(Main.GOODSMASTERToolStripMenuItem)
+        Dim Item As GGoods = Global.My.MyProject.Forms.GGoods
+        Item.TxtName.Text = "NUT" : Item.txtRate1.Text = "18" : Item.txtRate.Text = "100"
+        Item.BtnSave.PerformClick()
+        Menu(Main.SALEToolStripMenuItem)
+        Dim Ord As GOrdForm = Global.My.MyProject.Forms.GOrdForm
+        Ord.BtnNew.PerformClick()
+        Ord.DtORDDATE.Text = "10/06/2024"
+        Ord.TxtOrdNo.Text = "SO-9"
+        Ord.DgPartyH.CurrentCell = Ord.DgPartyH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Ord.DgPSrNo.Name).Value & "") = Buyer).Cells(Ord.DgPName.Name)
+        Run(Ord, "DgPartyH_KeyDown", Ord.DgPartyH, New KeyEventArgs(Keys.Enter))
+        Run(Ord, "TxtPartyNm_Leave", Ord.TxtPartyNm, EventArgs.Empty)
+        Ord.DgGoodsH.CurrentCell = Ord.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Ord.DgHGSrNo.Name).Value & "") = Item.GoodsId).Cells(Ord.DgHGName.Name)
+        Run(Ord, "DgGoodsH_KeyDown", Ord.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Run(Ord, "TxtGoodsNm_Leave", Ord.TxtGoodsNm, EventArgs.Empty)
+        Ord.TxtQTY.Text = "5"
+        Run(Ord, "CalcTotGoodsAmt")
+        Ord.BtnGSave.PerformClick()
+        Ord.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GOrdForm WHERE ORDNO = 'SO-9'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal({"500", "90", "0", "0"}, {"AMOUNT", "IGST", "CGST", "SGST"}.Select(Function(F) Tool.GetValue(Tool.structY.Con, "SELECT " & F & " FROM GOrdForm WHERE SRNO = " & Id) & "").ToArray)
+        CloseMain()
         Frm.Close()
     End Sub
 End Class
