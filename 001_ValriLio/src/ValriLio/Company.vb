@@ -101,13 +101,12 @@ Partial Public Class Company
 
     Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnNew.Click
         ModifyFlag = False
-        For Each xCtrl As Control In pnlEntry.Controls
-            If TypeOf xCtrl Is TextBox Then xCtrl.Text = ""
-        Next
+        ClearText(Me, pnlEntry)
         PrintModule.afill(OAddr1Arr, "", 0)
         PrintModule.afill(OAddr2Arr, "", 0)
         PnlGrid.Visible = False
         pnlEntry.Visible = True
+        Btnsave.Visible = True : BtnBack.Visible = True
         TXTCNAME.Focus()
     End Sub
 
@@ -118,6 +117,7 @@ Partial Public Class Company
         ShowRecord()
         PnlGrid.Visible = False
         pnlEntry.Visible = True
+        Btnsave.Visible = True : BtnBack.Visible = True
         TXTCNAME.Focus()
     End Sub
 
