@@ -48,8 +48,9 @@ Partial Public Class MDISAcc
         PnlButtons.Visible = ToolStrip2.Visible
         ' The main form is an MDI container only while the toolbar is hidden, which is while a
         ' child form is open. Showing the toolbar turns that off and hides nothing else, so
-        ' PnlButtons must be kept in step on the line above.
-        Me.IsMdiContainer = Not ToolStrip2.Visible
+        ' PnlButtons must be kept in step on the line above. A child that is still closing keeps
+        ' it a container (Mono fails to drop the container while it holds a child).
+        If Not ToolStrip2.Visible OrElse MdiChildren.Length = 0 Then Me.IsMdiContainer = Not ToolStrip2.Visible
 
         ' This check runs after the If block, so it applies whether the toolbar is being shown or
         ' hidden, and it overrides the tAGENCY enabling above. All three tests must hold. Day 20
