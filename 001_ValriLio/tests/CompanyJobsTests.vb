@@ -10,6 +10,12 @@ Public Class CompanyJobsTests
         Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(StartChainTests).TypeHandle)
         Dialogs.Watch()
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+        ' Login's own setup of the masters (the default account format among them).
+        Run(New Login, "GetLoginValue")
+    End Sub
+
+    Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
+        Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
     End Sub
 
     Private Shared ReadOnly Property Main As MDISAcc
@@ -18,13 +24,15 @@ Public Class CompanyJobsTests
         End Get
     End Property
 
-    ''' <summary>A new company made through Company's entry panel and opened with Proceed.</summary>
-    Private Shared Function Opened(ByVal Name As String, Optional ByVal Fill As Action(Of Company) = Nothing) As Company
+    ''' <summary>A new company of Maharashtra (GSTIN 27...) in the standard account format, opened with Proceed.</summary>
+    Private Shared Function Opened(ByVal Name As String) As Company
         Dim Frm As New Company
         Frm.Show()
         Frm.BtnNew.PerformClick()
         Frm.TXTCNAME.Text = Name
-        If Fill IsNot Nothing Then Fill(Frm)
+        Frm.txtGSTNo.Text = "27AABCW1234F1Z5"
+        Run(Frm, "txtGSTNo_Leave", Frm.txtGSTNo, EventArgs.Empty)
+        Frm.TxtASFormat.SetHelpValue(1)
         Frm.Btnsave.PerformClick()
         Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = Name).Cells(Frm.DgNAME.Name)
         Global.My.MyProject.Forms.MDISAcc = Nothing
@@ -35,6 +43,79 @@ Public Class CompanyJobsTests
     Private Shared Sub Menu(ByVal Item As ToolStripMenuItem)
         Item.PerformClick()
         Application.DoEvents()
+    End Sub
+
+    Private Shared Function Group(ByVal Name As String) As Integer
+        Return Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM ACCOUNT WHERE NAME = '" & Name & "'"))
+    End Function
+
+    ''' <summary>An account saved through Ledger Accounts (Party) under the given groups; returns its SRNO.</summary>
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String, Optional ByVal State As String = "") As Integer
+        Menu(Main.LedgerAccounToolStripMenuItem)
+        Dim Frm As Party = Global.My.MyProject.Forms.Party
+        Frm.BtnNew.PerformClick()
+        Frm.TxtAccNAME.Text = Name
+        Frm.CboPType.SelectedIndex = Type - 1
+        Frm.TxtDbSch.SetHelpValue(Group(DbSch))
+        Frm.TxtCrSch.SetHelpValue(Group(CrSch))
+        Frm.CboState.Text = State
+        Frm.Btnsave.PerformClick()
+        Frm.Close()
+        Return Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = '" & Name & "'"))
+    End Function
+
+    ''' <summary>A goods item at 18% GST saved through the goods master; returns its SRNO.</summary>
+    Private Shared Function Goods(ByVal Name As String) As Integer
+        Menu(Main.GOODSMASTERToolStripMenuItem)
+        Dim Frm As GGoods = Global.My.MyProject.Forms.GGoods
+        Frm.TxtName.Text = Name : Frm.txtRate1.Text = "18"
+        Frm.BtnSave.PerformClick()
+        Return Frm.GoodsId
+    End Function
+
+    ''' <summary>
+    ''' A sales or purchase invoice entered through its menu item: date, number, trade account,
+    ''' party, one goods line of Qty x Rate; returns the saved bill's SRNO.
+    ''' </summary>
+    Private Shared Function Invoice(ByVal Sales As Boolean, ByVal Bill As String, ByVal TradAc As Integer, ByVal PartyId As Integer, ByVal Item As Integer, ByVal Qty As Double, ByVal Rate As Double) As Integer
+        Menu(IIf(Sales, Main.SALESINVOICEToolStripMenuItem1, Main.PURCHASEINVOICEToolStripMenuItem1))
+        Dim Frm As GPurcSale = Global.My.MyProject.Forms.GPurcSale
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "15/06/2024"
+        Frm.TxtBILL.Text = Bill
+        Frm.TxtTradAcNm.SetHelpValue(TradAc)
+        Frm.PartyID = PartyId
+        Run(Frm, "ViewPartyDetail")
+        Frm.BtnGNew.PerformClick()
+        Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Item).Cells(Frm.DgHGName.Name)
+        Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+        Frm.TxtQTY.Text = Qty.ToString
+        Frm.TxtRATE.Text = Rate.ToString
+        Frm.BtnGSave.PerformClick()
+        Frm.btnGoodsBack.PerformClick()
+        Frm.BtnGBack.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Application.DoEvents()
+        Frm.Close()
+        Return Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM " & IIf(Sales, "GSALE", "GPURCH") & " WHERE BILL = '" & Bill & "'"))
+    End Function
+
+    Private Shared Function Sale(ByVal Fld As String, ByVal Id As Integer) As Double
+        Return Val(Tool.GetValue(Tool.structY.Con, "SELECT " & Fld & " FROM GSALE WHERE SRNO = " & Id))
+    End Function
+
+    <Fact>
+    Public Sub Company_StateFromTheGSTINAndFormatMakeAccountsAndSameStateTax()
+        Dim Frm As Company = Opened("STATE WORKS")
+        Assert.Equal("MAHARASHTRA", Tool.CompArr(Tool.CSTATE) & "")
+        Dim Buyer As Integer = Account("PUNE BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities", "MAHARASHTRA")
+        Assert.True(Buyer > 0, String.Join(" | ", Dialogs.Shown))
+        Dim SalesAc As Integer = Account("GST SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Id As Integer = Invoice(True, "S-1", SalesAc, Buyer, Goods("BOLT"), 10, 100)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal({90.0, 90.0, 0.0}, {Sale("CGST", Id), Sale("SGST", Id), Sale("IGST", Id)})
+        Main.Close()
+        Frm.Close()
     End Sub
 
     <Fact>

@@ -72,6 +72,10 @@ Partial Public Class Company
         ReDim OAddr1Arr(10)
         ReDim OAddr2Arr(10)
         lblFinYear.Text = CurrYear & " - " & (CurrYear + 1)
+        FillStateList(CboState) : FillStateList(CboNState)
+        FillHelpList(cbocity, CITYLIST) : FillHelpList(CboNCt, CITYLIST)
+        FillHelpList(txtArea, AREALIST) : FillHelpList(CboNArea, AREALIST)
+        TxtASFormat.DbSourcePath = DATAPATH
         cmdstr = "SELECT * FROM Company ORDER BY NAME"
         CmpFillGrid()
         pnlEntry.Visible = False
