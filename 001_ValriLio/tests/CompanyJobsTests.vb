@@ -119,6 +119,32 @@ Public Class CompanyJobsTests
     End Sub
 
     <Fact>
+    Public Sub BankBook_ListsTheBanksProceedsAndSavesAReceipt()
+        Dim Frm As Company = Opened("BANKING LTD")
+        Dim Bank As Integer = Account("CITY BANK", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Buyer As Integer = Account("NASIK BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities", "MAHARASHTRA")
+        Menu(Main.PAYINSLIPToolStripMenuItem)
+        Dim Book As BBook = Global.My.MyProject.Forms.BBook
+        Book.CboBank.SetHelpValue(Bank)
+        Assert.Equal("CITY BANK", Book.CboBank.Text)
+        Dim Said As Integer = Dialogs.Shown.Count
+        Book.BtnProceed.PerformClick()
+        Assert.True(Book.DGrdLst.Visible, String.Join(" | ", Dialogs.Shown.Skip(Said)))
+        Assert.Equal("All", Book.CboCleared.Text)
+        Book.BtnNew.PerformClick()
+        Book.DtDate.Text = "20/06/2024"
+        Book.DgParty.CurrentCell = Book.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Book.DgPSrNo.Name).Value & "") = Buyer).Cells(Book.DgPName.Name)
+        Run(Book, "DgParty_CellDoubleClick", Book.DgParty, Nothing)
+        Book.TxtAMOUNT.Text = "1050"
+        Book.Btnsave.PerformClick()
+        Assert.Equal("1050", Tool.GetValue(Tool.structY.Con, "SELECT AMOUNT FROM BBOOK WHERE BANK = " & Bank & " AND PARTY = " & Buyer) & "")
+        Assert.Equal(1050.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT DBBAL FROM BALANCE WHERE SRNO = " & Bank)))
+        Book.Close()
+        Main.Close()
+        Frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub ClosingAWindow_LeavesMDISAccAndItsCompanyOpen()
         Dim Frm As Company = Opened("WINDOWS LTD")
         Menu(Main.CASHPAIDToolStripMenuItem)

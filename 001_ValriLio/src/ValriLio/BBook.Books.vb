@@ -32,6 +32,7 @@ Partial Public Class BBook
         Label74.SetBounds(380, 42, 50, 18) : Label74.Text = "Month" : CboMonth.SetBounds(430, 40, 100, 21)
         Label73.SetBounds(535, 42, 50, 18) : Label73.Text = "Cleared" : CboCleared.SetBounds(585, 40, 60, 21)
         Label75.SetBounds(650, 42, 50, 18) : Label75.Text = "Clr.Mon" : cmbCMonth.SetBounds(700, 40, 90, 21)
+        CboCleared.Items.AddRange({"All", "Yes", "No"}) : cmbCMonth.Items.AddRange({"All", "April", "May", "June", "July", "August", "September", "October", "November", "December", "January", "February", "March"})
         LblTYPE.SetBounds(6, 66, 40, 18) : LblTYPE.Text = "Type" : CboPType.SetBounds(46, 64, 120, 21)
         Label78.SetBounds(170, 66, 50, 18) : Label78.Text = "B.Type" : CboFBTYPE.SetBounds(220, 64, 100, 21)
         Label74.Visible = True : CboFEXType.SetBounds(325, 64, 100, 21) : btnRefreshType.SetBounds(430, 64, 25, 21)
