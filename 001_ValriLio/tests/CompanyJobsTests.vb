@@ -144,6 +144,34 @@ Public Class CompanyJobsTests
         Frm.Close()
     End Sub
 
+    Private Shared Function Bal(ByVal Fld As String, ByVal Id As Integer) As Double
+        Return Val(Tool.GetValue(Tool.structY.Con, "SELECT " & Fld & " FROM BALANCE WHERE SRNO = " & Id))
+    End Function
+
+    ''' <summary>
+    ''' A new year posts the whole invoice value to the sales account, as GST SETUP's option "Post
+    ''' Total Invoice Value to Sales A/c" stands until the year has a setup; with the option off the
+    ''' taxable value goes to the sales account and the tax to the output tax accounts.
+    ''' </summary>
+    <Fact>
+    Public Sub Invoice_TaxGoesToTheTaxAccountsUnlessTheTotalIsPostedToSales()
+        Dim Frm As Company = Opened("TAXED LTD")
+        Dim Buyer As Integer = Account("THANE BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities", "MAHARASHTRA")
+        Dim SalesAc As Integer = Account("GST SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Item As Integer = Goods("NUT")
+        Invoice(True, "S-1", SalesAc, Buyer, Item, 10, 100)
+        Assert.Equal({1180.0, 0.0}, {Bal("CRBAL", SalesAc), Bal("CRBAL", GstTool.OUTPUTCGSTAC)})
+        Menu(Main.GSTSETUPToolStripMenuItem)
+        Dim Setup As GSTSetup = Global.My.MyProject.Forms.GSTSetup
+        Assert.True(Setup.chkSPost.Checked)
+        Setup.chkSPost.Checked = False
+        Setup.BtnSaveInvc.PerformClick()
+        Invoice(True, "S-2", SalesAc, Buyer, Item, 10, 100)
+        Assert.Equal({2180.0, 90.0, 90.0, 2360.0}, {Bal("CRBAL", SalesAc), Bal("CRBAL", GstTool.OUTPUTCGSTAC), Bal("CRBAL", GstTool.OUTPUTSGSTAC), Bal("DBBAL", Buyer)})
+        Main.Close()
+        Frm.Close()
+    End Sub
+
     <Fact>
     Public Sub ClosingAWindow_LeavesMDISAccAndItsCompanyOpen()
         Dim Frm As Company = Opened("WINDOWS LTD")
