@@ -6,12 +6,15 @@ Imports ValriLio
 ''' </summary>
 Public Class CompanyJobsTests
 
+    Private Shared LoggedIn As Boolean
+
     Public Sub New()
         Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(StartChainTests).TypeHandle)
         Dialogs.Watch()
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
-        ' Login's own setup of the masters (the default account format among them).
-        Run(New Login, "GetLoginValue")
+        ' Login's own setup of the masters (the default account format among them), once.
+        If Not LoggedIn Then Run(New Login, "GetLoginValue")
+        LoggedIn = True
     End Sub
 
     Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
@@ -40,6 +43,15 @@ Public Class CompanyJobsTests
         Return Frm
     End Function
 
+    ''' <summary>Back to Company, as EXIT does, with any menu a closed window dropped down shut first.</summary>
+    Private Shared Sub Finish(ByVal Frm As Company)
+        For Each Item As ToolStripDropDownItem In Main.ToolStrip2.Items.OfType(Of ToolStripDropDownItem)
+            Item.HideDropDown()
+        Next
+        Main.Close()
+        Frm.Close()
+    End Sub
+
     Private Shared Sub Menu(ByVal Item As ToolStripMenuItem)
         Item.PerformClick()
         Application.DoEvents()
@@ -50,7 +62,7 @@ Public Class CompanyJobsTests
     End Function
 
     ''' <summary>An account saved through Ledger Accounts (Party) under the given groups; returns its SRNO.</summary>
-    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String, Optional ByVal State As String = "") As Integer
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String, Optional ByVal State As String = "", Optional ByVal GSTIN As String = "") As Integer
         Menu(Main.LedgerAccounToolStripMenuItem)
         Dim Frm As Party = Global.My.MyProject.Forms.Party
         Frm.BtnNew.PerformClick()
@@ -59,6 +71,8 @@ Public Class CompanyJobsTests
         Frm.TxtDbSch.SetHelpValue(Group(DbSch))
         Frm.TxtCrSch.SetHelpValue(Group(CrSch))
         Frm.CboState.Text = State
+        Frm.TxtGSTIN.Text = GSTIN
+        If GSTIN <> "" Then Run(Frm, "TxtGSTIN_Leave", Frm.TxtGSTIN, EventArgs.Empty)
         Frm.Btnsave.PerformClick()
         Frm.Close()
         Return Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = '" & Name & "'"))
@@ -114,8 +128,7 @@ Public Class CompanyJobsTests
         Dim Id As Integer = Invoice(True, "S-1", SalesAc, Buyer, Goods("BOLT"), 10, 100)
         Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
         Assert.Equal({90.0, 90.0, 0.0}, {Sale("CGST", Id), Sale("SGST", Id), Sale("IGST", Id)})
-        Main.Close()
-        Frm.Close()
+        Finish(Frm)
     End Sub
 
     <Fact>
@@ -140,8 +153,7 @@ Public Class CompanyJobsTests
         Assert.Equal("1050", Tool.GetValue(Tool.structY.Con, "SELECT AMOUNT FROM BBOOK WHERE BANK = " & Bank & " AND PARTY = " & Buyer) & "")
         Assert.Equal(1050.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT DBBAL FROM BALANCE WHERE SRNO = " & Bank)))
         Book.Close()
-        Main.Close()
-        Frm.Close()
+        Finish(Frm)
     End Sub
 
     Private Shared Function Bal(ByVal Fld As String, ByVal Id As Integer) As Double
@@ -168,8 +180,38 @@ Public Class CompanyJobsTests
         Setup.BtnSaveInvc.PerformClick()
         Invoice(True, "S-2", SalesAc, Buyer, Item, 10, 100)
         Assert.Equal({2180.0, 90.0, 90.0, 2360.0}, {Bal("CRBAL", SalesAc), Bal("CRBAL", GstTool.OUTPUTCGSTAC), Bal("CRBAL", GstTool.OUTPUTSGSTAC), Bal("DBBAL", Buyer)})
-        Main.Close()
-        Frm.Close()
+        Finish(Frm)
+    End Sub
+
+    <Fact>
+    Public Sub Party_StateComesFromTheGSTINAndAMalformedGSTINIsWarned()
+        Dim Frm As Company = Opened("REGISTERED LTD")
+        Dim Said As Integer = Dialogs.Shown.Count
+        Dim Good As Integer = Account("SURAT MILLS", Transactions.T_SUPPLIER, "Sundry debtors - customer", "Liabilities", GSTIN:="24AAACS1234K1Z2")
+        Assert.True("GUJARAT" = Tool.GetValue(Tool.structC.Con, "SELECT STATE FROM PARTY WHERE SRNO = " & Good) & "", String.Join(" | ", Dialogs.Shown.Skip(Said)))
+        Account("BAD NUMBER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities", "GUJARAT", "24ABC12")
+        Assert.Contains(Dialogs.Shown.Skip(Said), Function(S) S.Contains("Minimum length must be 15"))
+        Finish(Frm)
+    End Sub
+
+    <Fact>
+    Public Sub B2BInvoice_IsInGSTR1sB2BSection()
+        Dim Frm As Company = Opened("RETURNS LTD")
+        Dim Buyer As Integer = Account("MUMBAI DEALER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities", GSTIN:="27AAACM1234K1Z9")
+        Dim SalesAc As Integer = Account("GST SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Id As Integer = Invoice(True, "B-1", SalesAc, Buyer, Goods("PIPE"), 2, 500)
+        Assert.Equal("B2B", Tool.GetValue(Tool.structY.Con, "SELECT EXFORMAT FROM GSALE WHERE SRNO = " & Id) & "")
+        Menu(Main.EXPORTGSTR1ToolStripMenuItem)
+        Dim Gstr1 As GGEXPORT = Application.OpenForms.OfType(Of GGEXPORT).Last
+        Gstr1.CboMonth.SelectedIndex = 2
+        Gstr1.ChkAll.Checked = True
+        Gstr1.btnGENJson.PerformClick()
+        Global.My.MyProject.Forms.JSONCreate.BtnClose.PerformClick()
+        Gstr1.Close()
+        Dim Ret = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(Path.Combine(Tool.REPORTPATH, "GSTR1_27AABCW1234F1Z5_June.json")))
+        Assert.Equal("27AAACM1234K1Z9", Ret("b2b")(0)("ctin").ToString)
+        Assert.Equal("B-1", Ret("b2b")(0)("inv")(0)("inum").ToString)
+        Finish(Frm)
     End Sub
 
     <Fact>
@@ -180,10 +222,11 @@ Public Class CompanyJobsTests
         Assert.True(Book.Visible, String.Join(" | ", Dialogs.Shown))
         Book.Close()
         Application.DoEvents()
+        Assert.True(Book.IsDisposed)
+        Assert.True(Main.toolstripTransactions.DropDown.Visible)
         Assert.True(Main.Visible)
         Assert.True(Main.ToolStrip2.Visible)
         Assert.Equal(ConnectionState.Open, Tool.structY.Con.State)
-        Main.Close()
-        Frm.Close()
+        Finish(Frm)
     End Sub
 End Class

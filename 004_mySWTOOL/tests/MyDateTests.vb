@@ -20,6 +20,7 @@ Public Class MyDateTests
         ''' <summary>Runs the check done when focus leaves the box; False keeps focus in it.</summary>
         Public Function Check(ByVal Entry As String) As Boolean
             Text = Entry
+            Focus()
             Dim e As New System.ComponentModel.CancelEventArgs
             OnValidating(e)
             Return Not e.Cancel

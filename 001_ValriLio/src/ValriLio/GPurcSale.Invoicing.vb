@@ -650,6 +650,12 @@ Partial Public Class GPurcSale
         ' Export (2) and SEZ (7, 9) supplies are inter-state; export and deemed export take the export format.
         LblExpFormat.Visible = CboInvType.SelectedIndex = 2 Or CboInvType.SelectedIndex = 3
         CboExpFormat.Visible = LblExpFormat.Visible
+        ' The two export formats for those, B2B / B2C for any other invoice.
+        Dim xExport As Boolean = CboInvType.SelectedIndex = 2 Or CboInvType.SelectedIndex = 3
+        If xExport = CboExpFormat.Items.Contains("B2B") Then
+            CboExpFormat.Items.Clear()
+            CboExpFormat.Items.AddRange(IIf(xExport, {"Supply Meant For Export On Payment Of IGST", "Supply Meant For Export Under Bond Or Letter Of Undertaking Without Payment Of IGST"}, {"B2B", "B2C"}))
+        End If
         If Not ShowRecordFlag And (CboInvType.SelectedIndex = 2 Or CboInvType.SelectedIndex = 7) And CboBTYPE.SelectedIndex = 1 Then CboBTYPE.SelectedIndex = 2
     End Sub
 

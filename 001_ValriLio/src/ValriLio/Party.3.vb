@@ -205,7 +205,7 @@ Partial Public Class Party
                         Dim Msg As New ArrayList
                         Msg = ValidateGSTIN(TxtGSTIN.Text.Trim)
                         ' GSTIN format messages are shown but never stop the save.
-                        If Msg.Count > 0 Then WriteErrText(strMsg, TxtAccNAME.Text, "GSTIN", TxtGSTIN.Text, Msg) : MsgBox(strMsg.Replace("", vbNewLine), MsgBoxStyle.Information)
+                        If Msg.Count > 0 Then WriteErrText(strMsg, TxtAccNAME.Text, "GSTIN", TxtGSTIN.Text, Msg) : MsgBox(strMsg.Replace(",", vbNewLine), MsgBoxStyle.Information)
                     End If
                 Catch : End Try
                 Dim appID As Integer = 0

@@ -227,11 +227,7 @@ Partial Public Class Party
         ' The 3rd to 12th characters of a GSTIN are the PAN, the first two the state code.
         If TxtGSTIN.Text.Length = 15 Then
             If txtPAN.Text.Trim = "" Then txtPAN.Text = Mid(TxtGSTIN.Text, 3, 10)
-            If CboState.Text.Trim = "" Then
-                For Each xItem In CboState.Items
-                    If xItem.ToString.StartsWith(Mid(TxtGSTIN.Text, 1, 2)) Then CboState.Text = xItem.ToString : Exit For
-                Next
-            End If
+            If CboState.Text.Trim = "" Then CboState.Text = GetStateName(Mid(TxtGSTIN.Text, 1, 2))
         End If
     End Sub
 

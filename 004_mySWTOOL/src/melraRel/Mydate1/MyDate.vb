@@ -512,11 +512,12 @@ Namespace melraRel.Mydate1
         ''' </summary>
         ''' <summary>
         ''' Mono's MaskedTextBox never raises TypeValidationCompleted, so there the box parses its
-        ''' own text and runs the same check when focus leaves it.
+        ''' own text and runs the same check when focus leaves it. Mono also validates every box of
+        ''' a form that closes, where Windows validates only the one holding focus.
         ''' </summary>
         Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
             MyBase.OnValidating(e)
-            If Not IsNothing(Type.GetType("Mono.Runtime")) Then
+            If Not IsNothing(Type.GetType("Mono.Runtime")) AndAlso ContainsFocus Then
                 Dim Dt As Date
                 Dim Ok As Boolean = Date.TryParseExact(Me.Text, "dd" & DateSep & "MM" & DateSep & "yyyy", fInfo, Globalization.DateTimeStyles.None, Dt)
                 Dim te As New TypeValidationEventArgs(GetType(System.DateTime), Ok, IIf(Ok, Dt, Nothing), "")
