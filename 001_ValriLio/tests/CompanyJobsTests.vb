@@ -43,12 +43,15 @@ Public Class CompanyJobsTests
         Return Frm
     End Function
 
-    ''' <summary>Back to Company, as EXIT does, with any menu a closed window dropped down shut first.</summary>
+    ''' <summary>
+    ''' Leaves the company: its menus shut and MDISAcc put aside (closing it would close the
+    ''' connections that the next test's company opens again).
+    ''' </summary>
     Private Shared Sub Finish(ByVal Frm As Company)
         For Each Item As ToolStripDropDownItem In Main.ToolStrip2.Items.OfType(Of ToolStripDropDownItem)
             Item.HideDropDown()
         Next
-        Main.Close()
+        Main.Hide()
         Frm.Close()
     End Sub
 
@@ -211,6 +214,83 @@ Public Class CompanyJobsTests
         Dim Ret = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(Path.Combine(Tool.REPORTPATH, "GSTR1_27AABCW1234F1Z5_June.json")))
         Assert.Equal("27AAACM1234K1Z9", Ret("b2b")(0)("ctin").ToString)
         Assert.Equal("B-1", Ret("b2b")(0)("inv")(0)("inum").ToString)
+        Finish(Frm)
+    End Sub
+
+    ''' <summary>A cash payment to the party saved through CASH PAID (CBook); returns the open window.</summary>
+    Private Shared Function PayCash(ByVal Cash As Integer, ByVal PartyId As Integer, ByVal Dt As String) As CBook
+        Menu(Main.CASHPAIDToolStripMenuItem)
+        Dim Book As CBook = Global.My.MyProject.Forms.CBook
+        Book.BtnNew.PerformClick()
+        Book.TxtCash.SetHelpValue(Cash)
+        Book.DtDate.Text = Dt
+        Book.DgParty.CurrentCell = Book.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Book.DgPSrNo.Name).Value & "") = PartyId).Cells(Book.DgPName.Name)
+        Run(Book, "DgParty_CellDoubleClick", Book.DgParty, Nothing)
+        Book.TxtAMOUNT.Text = "250"
+        Book.Btnsave.PerformClick()
+        Return Book
+    End Function
+
+    <Fact>
+    Public Sub CashBook_ListsTheDatesOfItsEntries()
+        Dim Frm As Company = Opened("CASH DATES LTD")
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Dim Book As CBook = PayCash(Cash, Rent, "10/05/2024")
+        Book.BtnBack.PerformClick()
+        Assert.Equal(1, Book.DGrdLst.RowCount)
+        Assert.Equal("10/05/2024", Book.DGrdLst(Book.DDgDate.Name, 0).Value & "")
+        Book.Close()
+        Finish(Frm)
+    End Sub
+
+    <Fact>
+    Public Sub EntryLock_IsKeptWhenTheCompanyIsOpenedAgain()
+        Dim Frm As Company = Opened("LOCKED MONTHS LTD")
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        ' The entry security asks for an administrator's password.
+        Dim Users As New FrmNEWUSER
+        Users.Show()
+        Users.btnnew.PerformClick()
+        Users.txtUsrNm.Text = "ADMIN" : Users.txtPwd.Text = "LOCKKEY" : Users.cboUsrType.SelectedIndex = 0
+        Users.btnISave.PerformClick()
+        ' Closing it goes back to Login, as a change of users needs.
+        Users.Dispose()
+        Menu(Main.ENTRYSECURITYToolStripMenuItem)
+        Dim Lock As FrmLock = Global.My.MyProject.Forms.FrmLock
+        Lock.TxtPass.Text = "LOCKKEY"
+        Lock.BtnProceed.PerformClick()
+        Lock.ChkCPay5.Checked = True
+        Lock.BtnOk.PerformClick()
+        Finish(Frm)
+        ' A new start of the program: no lock is known until the company is opened.
+        Array.Clear(Tool.LockSetupArr, 0, Tool.LockSetupArr.Length)
+        Frm = New Company
+        Frm.Show()
+        Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = "LOCKED MONTHS LTD").Cells(Frm.DgNAME.Name)
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Frm.BtnProceed.PerformClick()
+        Dim Said As Integer = Dialogs.Shown.Count
+        PayCash(Cash, Rent, "10/05/2024").Close()
+        Assert.Contains("You can not insert record in this month !", Dialogs.Shown.Skip(Said))
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM CBOOK") & "")
+        Finish(Frm)
+    End Sub
+
+    <Fact>
+    Public Sub SupplierMenu_SavesASupplier()
+        Dim Frm As Company = Opened("SUPPLIED LTD")
+        Menu(Main.SUPPLIERToolStripMenuItem)
+        Dim Accounts As Party = Global.My.MyProject.Forms.Party
+        Accounts.BtnNew.PerformClick()
+        Accounts.TxtAccNAME.Text = "RAW MATERIAL CO"
+        Accounts.TxtDbSch.SetHelpValue(Group("Sundry debtors - customer"))
+        Accounts.TxtCrSch.SetHelpValue(Group("Liabilities"))
+        Accounts.CboState.Text = "MAHARASHTRA"
+        Accounts.Btnsave.PerformClick()
+        Accounts.Close()
+        Assert.Equal(Transactions.T_SUPPLIER.ToString, Tool.GetValue(Tool.structC.Con, "SELECT TYPE FROM PARTY WHERE NAME = 'RAW MATERIAL CO'") & "")
         Finish(Frm)
     End Sub
 

@@ -131,6 +131,8 @@ Partial Public Class CBook
         ' give 150.5.
         For xRow As Integer = 0 To DGrdLst.RowCount - 1
             TotAmt += Val(DGrdLst.Item(DgAMOUNT.Name, xRow).Value)
+            ' The list shows each stored date (DgDate) in the display form.
+            DGrdLst.Item(DDgDate.Name, xRow).Value = DtDate.SetDateInShowFormat(DGrdLst.Item(DgDate.Name, xRow).Value & "", True)
         Next
         TxtTotAmt.Text = TotAmt
 

@@ -117,6 +117,7 @@ Partial Module Tool
         Call SetParaSetup()
         Call SetGSetup()
         Call SetASetup()
+        Call SetLockSetup()
         Dim xTab As String = "[YEAR]"
         ' Registers the year in the company database only once.
         If GetValue(structC.Con, "SELECT COUNT([YEAR]) FROM " & xTab & " WHERE " & xTab & " = " & CurrYear, True) = 0 Then DBQuery(structC.Con, "INSERT INTO " & xTab & " VALUES (FALSE," & CurrYear & ",'','','')", True, True, "")
