@@ -49,8 +49,6 @@ Public Class EntryFaultsTests
         Frm.TXTCNAME.Text = Name
         Frm.txtGSTNo.Text = "27AABCW1234F1Z5"
         Run(Frm, "txtGSTNo_Leave", Frm.txtGSTNo, EventArgs.Empty)
-        ' The format box lists the formats of the data folder's MASTERS.MDB.
-        Frm.TxtASFormat.DbSourcePath = Tool.DATAPATH
         Frm.TxtASFormat.SetHelpValue(1)
         Frm.Btnsave.PerformClick()
         Choose(Frm, Name)

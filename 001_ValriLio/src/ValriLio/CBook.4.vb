@@ -120,10 +120,6 @@ Partial Public Class CBook
         End If
 
         SetDllGridFld(PnlGrid, PnlGrid.DbSourceFile, queryStr, MstrPswd)
-        ' The shown date comes from the saved DATE, as UpdtDgRow sets it.
-        For Each xRow As DataGridViewRow In DGrdLst.Rows
-            xRow.Cells(DDgDate.Name).Value = DtDate.SetDateInShowFormat(xRow.Cells(DgDate.Name).Value & "", True)
-        Next
 
         ' Colouring, totals and counts all run after this sort and the button refresh, so they see
         ' the final row order.
