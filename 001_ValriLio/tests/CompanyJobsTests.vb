@@ -295,6 +295,27 @@ Public Class CompanyJobsTests
     End Sub
 
     <Fact>
+    Public Sub Company_IsModifiedAndSavedAndANewOneStartsBlank()
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = "CHANGING LTD" : Frm.txtPAN.Text = "AABCC1234D" : Frm.cbocity.Text = "PUNE"
+        Frm.Btnsave.PerformClick()
+        Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = "CHANGING LTD").Cells(Frm.DgNAME.Name)
+        Frm.BtnMod.PerformClick()
+        Assert.Equal("PUNE", Frm.cbocity.Text)
+        Frm.TXTADD1.Text = "STATION ROAD"
+        Frm.Btnsave.PerformClick()
+        Assert.False(Frm.pnlEntry.Visible)
+        Assert.Equal("STATION ROAD", Tool.GetValue(Tool.structM.Con, "SELECT ADD1 FROM Company WHERE NAME = 'CHANGING LTD'", True) & "")
+        Frm.BtnNew.PerformClick()
+        Assert.Equal({"", ""}, {Frm.txtPAN.Text.Trim, Frm.cbocity.Text})
+        Frm.BtnBack.PerformClick()
+        Assert.True(Frm.PnlGrid.Visible)
+        Frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub ClosingAWindow_LeavesMDISAccAndItsCompanyOpen()
         Dim Frm As Company = Opened("WINDOWS LTD")
         Menu(Main.CASHPAIDToolStripMenuItem)

@@ -105,13 +105,15 @@ Partial Public Class Company
 
     Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnNew.Click
         ModifyFlag = False
+        ' The typed boxes (PAN and TAN are masked) and the typed lists (city, area) start blank.
         For Each xCtrl As Control In pnlEntry.Controls
-            If TypeOf xCtrl Is TextBox Then xCtrl.Text = ""
+            If TypeOf xCtrl Is TextBoxBase OrElse (TypeOf xCtrl Is ComboBox AndAlso CType(xCtrl, ComboBox).DropDownStyle = ComboBoxStyle.DropDown) Then xCtrl.Text = ""
         Next
         PrintModule.afill(OAddr1Arr, "", 0)
         PrintModule.afill(OAddr2Arr, "", 0)
         PnlGrid.Visible = False
         pnlEntry.Visible = True
+        BtnBack.Visible = True : Btnsave.Visible = True
         TXTCNAME.Focus()
     End Sub
 
@@ -122,6 +124,7 @@ Partial Public Class Company
         ShowRecord()
         PnlGrid.Visible = False
         pnlEntry.Visible = True
+        BtnBack.Visible = True : Btnsave.Visible = True
         TXTCNAME.Focus()
     End Sub
 
