@@ -316,6 +316,33 @@ Public Class CompanyJobsTests
     End Sub
 
     <Fact>
+    Public Sub SaleOrder_ToAnotherStateIsTaxedIGST()
+        Dim Frm As Company = Opened("ORDERS LTD")
+        Dim Buyer As Integer = Account("AHMEDABAD BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities", "GUJARAT")
+        Dim Item As Integer = Goods("VALVE")
+        Menu(Main.SALEToolStripMenuItem)
+        Dim Order As GOrdForm = Global.My.MyProject.Forms.GOrdForm
+        Order.BtnNew.PerformClick()
+        Order.DtORDDATE.Text = "10/06/2024"
+        Order.TxtOrdNo.Text = "SO-9"
+        Order.DgPartyH.CurrentCell = Order.DgPartyH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Order.DgPSrNo.Name).Value & "") = Buyer).Cells(Order.DgPName.Name)
+        Run(Order, "DgPartyH_KeyDown", Order.DgPartyH, New KeyEventArgs(Keys.Enter))
+        Run(Order, "TxtPartyNm_Leave", Order.TxtPartyNm, EventArgs.Empty)
+        Order.DgGoodsH.CurrentCell = Order.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Order.DgHGSrNo.Name).Value & "") = Item).Cells(Order.DgHGName.Name)
+        Run(Order, "DgGoodsH_KeyDown", Order.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Run(Order, "TxtGoodsNm_Leave", Order.TxtGoodsNm, EventArgs.Empty)
+        Order.TxtQTY.Text = "5"
+        Order.TxtRATE.Text = "100"
+        Run(Order, "CalcTotGoodsAmt")
+        Order.BtnGSave.PerformClick()
+        Order.Btnsave.PerformClick()
+        Dim Id As String = Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GOrdForm WHERE ORDNO = 'SO-9'") & ""
+        Assert.Equal({"90", "0"}, {Tool.GetValue(Tool.structY.Con, "SELECT IGST FROM GOrdForm WHERE SRNO = " & Id) & "", Tool.GetValue(Tool.structY.Con, "SELECT CGST FROM GOrdForm WHERE SRNO = " & Id) & ""})
+        Order.Close()
+        Finish(Frm)
+    End Sub
+
+    <Fact>
     Public Sub ClosingAWindow_LeavesMDISAccAndItsCompanyOpen()
         Dim Frm As Company = Opened("WINDOWS LTD")
         Menu(Main.CASHPAIDToolStripMenuItem)

@@ -46,7 +46,7 @@ Partial Public Class GOrdForm
             ' A party whose state differs from the company state gets bill type index 2 (out of
             ' state), otherwise index 1. This runs only for new entries, so a saved order's bill
             ' type is kept.
-            If StateCD <> CompArr(CSTATE) Then CboBTYPE.SelectedIndex = 2 Else : CboBTYPE.SelectedIndex = 1       'Out of State 
+            CboBTYPE.SelectedIndex = IIf(StateCD <> CompArr(CSTATE), 2, 1)       'Out of State 
         End If
     End Sub
 
