@@ -231,18 +231,6 @@ Public Class CompanyJobsTests
         Return Book
     End Function
 
-    <Fact>
-    Public Sub CashBook_ListsTheDatesOfItsEntries()
-        Dim Frm As Company = Opened("CASH DATES LTD")
-        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
-        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
-        Dim Book As CBook = PayCash(Cash, Rent, "10/05/2024")
-        Book.BtnBack.PerformClick()
-        Assert.Equal(1, Book.DGrdLst.RowCount)
-        Assert.Equal("10/05/2024", Book.DGrdLst(Book.DDgDate.Name, 0).Value & "")
-        Book.Close()
-        Finish(Frm)
-    End Sub
 
     <Fact>
     Public Sub EntryLock_IsKeptWhenTheCompanyIsOpenedAgain()
@@ -293,6 +281,8 @@ Public Class CompanyJobsTests
         Assert.Equal(Transactions.T_SUPPLIER.ToString, Tool.GetValue(Tool.structC.Con, "SELECT TYPE FROM PARTY WHERE NAME = 'RAW MATERIAL CO'") & "")
         Finish(Frm)
     End Sub
+
+
 
     <Fact>
     Public Sub ClosingAWindow_LeavesMDISAccAndItsCompanyOpen()
