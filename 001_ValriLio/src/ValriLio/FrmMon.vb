@@ -43,7 +43,7 @@ Public Class FrmMon
     ''' </summary>
     Public Sub Mnth_BRep()
         Dim xAcc As New List(Of Object())
-        Dim xId As Integer = IIf(TxtAcc.Text.Trim = "" Or IsNothing(TxtAcc.HelpValues), 0, Val(TxtAcc.HelpValues(TxtAcc.DbFieldNames.Length - 1) & ""))
+        Dim xId As Integer = If(TxtAcc.Text.Trim = "" OrElse IsNothing(TxtAcc.HelpValues), 0, Val(TxtAcc.HelpValues(TxtAcc.DbFieldNames.Length - 1) & ""))
         Dim xCmd As New OleDbCommand("SELECT SRNO, PARTYNM, OPBAL FROM BALANCE WHERE " & IIf(xId > 0, "SRNO = ?", "TYPE = ?") & " ORDER BY PARTYNM", structY.Con)
         xCmd.Parameters.AddWithValue("@A", IIf(xId > 0, xId, IIf(Flag = RBANK, Transactions.T_BANK, Transactions.T_CASH)))
         Dim xDr As OleDbDataReader = xCmd.ExecuteReader
