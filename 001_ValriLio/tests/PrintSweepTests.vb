@@ -1,0 +1,141 @@
+Imports ValriLio
+
+''' <summary>
+''' Reports of PrintOpt's dispatch that failed to generate when tried from MDISAcc as a user does:
+''' each opened by its menu item, its Proceed (or Print) opening the print options, whose Generate
+''' writes the report of entries made through the forms.
+''' </summary>
+Public Class PrintSweepTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.REPORTPATH, Tool.BLANKREPORTPATH}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ValriLioSweep" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly Schedules As New Dictionary(Of String, Integer)
+
+    ''' <summary>
+    ''' Company 1 of Maharashtra, year 2024, with the root schedules of the statements, as Login and
+    ''' Company leave the program; reports go to the data folder.
+    ''' </summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support : Tool.REPORTPATH = ""
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1"
+        ' The report templates ship in ASUPPORT\SACCREPORT (beside the program, else where they ship).
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT"
+        If Not File.Exists(Path.Combine(Support, "SACCREPORT", "ACCSTD.Html")) Then Tool.BLANKREPORTPATH = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "ASUPPORT", "SACCREPORT"))
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,STATE) VALUES (1,'SWEEP TRADERS','MAHARASHTRA')", False)
+        Tool.SetCompArr(1)
+        Tool.SetParaSetup()
+        GstTool.SetGSetup()
+        Dialogs.Watch()
+        Dialogs.Shown.Clear()
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        ' Mono's failure to paint a drop-down menu of the window behind a dialog would close every
+        ' window with no handler (PrintOptTests lets it pass the same way).
+        RemoveHandler Application.ThreadException, AddressOf PaintFailure
+        AddHandler Application.ThreadException, AddressOf PaintFailure
+        For Each Nm As String In {"Asset", "Liabilities", "Trading-Debit", "Trading-Credit", "Expense", "Income"}
+            Schedules(Nm) = Schedules.Count + 1
+            Tool.DBQuery(Tool.structC.Con, "INSERT INTO ACCOUNT (SRNO,NAME,HEAD) VALUES (" & Schedules(Nm) & ",'" & Nm & "',0)", False)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' The windows a test opened go with it, as in PrintOptTests.
+        Application.DoEvents()
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            F.Dispose()
+        Next
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+        Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.REPORTPATH = Saved(11) : Tool.BLANKREPORTPATH = Saved(12)
+    End Sub
+
+    Private Shared Sub PaintFailure(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+    End Sub
+
+    Private Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String) As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,DBSIDE,CRSIDE,STATE) VALUES (" & Id & ",'" & Name & "'," & Type & "," & Schedules(DbSch) & "," & Schedules(CrSch) & ",'MAHARASHTRA')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE,DBID,CRID) VALUES (" & Id & ",'" & Name & "'," & Type & "," & Schedules(DbSch) & "," & Schedules(CrSch) & ")", True, True, " SRNO=" & Id)
+        Return Id
+    End Function
+
+    ''' <summary>Capital of 1000 brought in cash, as a journal voucher saved through JVBook.</summary>
+    Private Sub CapitalInCash()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Dim Jv As New JVBook
+        Jv.Show()
+        Jv.BtnNew.PerformClick()
+        Jv.DtDate.Text = "15/06/2024"
+        Jv.TxtDebit.Text = "CASH" : Jv.DbAcId = Cash
+        Jv.TxtCredit.Text = "CAPITAL" : Jv.CrAcId = Capital
+        Jv.TxtAMOUNT.Text = "1000"
+        Jv.Btnsave.PerformClick()
+        Jv.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Clicks Button, whose report opens the print options as a dialog: a timer of this thread
+    ''' generates the report there and leaves with Back. Returns the file Generate wrote.
+    ''' </summary>
+    Private Function Generate(ByVal Button As Button) As String
+        Dim Written As String = "", Failure As Exception = Nothing
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               Dim Opt As PrintOpt = Application.OpenForms("PrintOpt")
+                               If Opt Is Nothing OrElse Not Opt.Visible Then Return
+                               T.Stop()
+                               Try
+                                   Opt.BtnGnrt.PerformClick()
+                                   Written = File.ReadAllText(Opt.LblFlName.Text)
+                               Catch ex As Exception
+                                   Failure = ex
+                               Finally
+                                   Opt.OptBack.Checked = True : Opt.doClick()
+                               End Try
+                           End Sub
+        T.Start()
+        Button.PerformClick()
+        Assert.True(Failure Is Nothing, Failure?.ToString & String.Join(" | ", Dialogs.Shown))
+        Return Text.RegularExpressions.Regex.Replace(Written, "(&nbsp;)+", " ")
+    End Function
+
+    <Fact>
+    Public Sub RTRPLBS_BalanceSheetPrintedFromItsTemplate()
+        CapitalInCash()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.BALANCESHEETToolStripMenuItem.PerformClick()
+        Dim Frm As RTRPLBS = Global.My.MyProject.Forms.RTRPLBS
+        Frm.BtnProceed.PerformClick()
+        Dim Sheet As String = Generate(Frm.BtnPrint)
+        Assert.Contains("SWEEP TRADERS", Sheet)
+        Assert.Contains("BALANCE SHEET", Sheet)
+        Assert.Matches("CAPITAL\s*1000\.00", Sheet)
+        Assert.Matches("CASH\s*1000\.00", Sheet)
+    End Sub
+
+    <Fact>
+    Public Sub FrmMon_MonthlyCashStatementOfEveryCashAccount()
+        CapitalInCash()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.MONTHLYCASHSTATEMENTToolStripMenuItem.PerformClick()
+        ' No account picked: every cash account of the year.
+        Dim Statement As String = Generate(Global.My.MyProject.Forms.FrmMon.BtnProceed)
+        Assert.Contains("MONTHLY CASH STATEMENT", Statement)
+        Assert.Matches("June 2024</td><td[^>]*>0\.00</td><td[^>]*>1000\.00</td><td[^>]*>0\.00</td><td[^>]*>1000\.00 Dr", Statement)
+    End Sub
+End Class
