@@ -89,11 +89,12 @@ Public Class PrintSweepTests
     End Sub
 
     ''' <summary>
-    ''' Clicks Button, whose report opens the print options as a dialog: a timer of this thread
-    ''' generates the report there and leaves with Back. Returns the file Generate wrote.
+    ''' Clicks Button, whose report opens the print options (as a dialog or a window of its own): a
+    ''' timer of this thread generates the report there and leaves with Back. Returns the file
+    ''' Generate wrote.
     ''' </summary>
     Private Function Generate(ByVal Button As Button) As String
-        Dim Written As String = "", Failure As Exception = Nothing
+        Dim Written As String = "", Failure As Exception = Nothing, Done As Boolean = False
         Dim T As New Timer With {.Interval = 200}
         AddHandler T.Tick, Sub()
                                Dim Opt As PrintOpt = Application.OpenForms("PrintOpt")
@@ -105,11 +106,16 @@ Public Class PrintSweepTests
                                Catch ex As Exception
                                    Failure = ex
                                Finally
+                                   Done = True
                                    Opt.OptBack.Checked = True : Opt.doClick()
                                End Try
                            End Sub
         T.Start()
         Button.PerformClick()
+        Dim Waited = Diagnostics.Stopwatch.StartNew
+        While Not Done AndAlso Waited.ElapsedMilliseconds < 5000
+            Application.DoEvents()
+        End While
         Assert.True(Failure Is Nothing, Failure?.ToString & String.Join(" | ", Dialogs.Shown))
         Return Text.RegularExpressions.Regex.Replace(Written, "(&nbsp;)+", " ")
     End Function
@@ -137,5 +143,31 @@ Public Class PrintSweepTests
         Dim Statement As String = Generate(Global.My.MyProject.Forms.FrmMon.BtnProceed)
         Assert.Contains("MONTHLY CASH STATEMENT", Statement)
         Assert.Matches("June 2024</td><td[^>]*>0\.00</td><td[^>]*>1000\.00</td><td[^>]*>0\.00</td><td[^>]*>1000\.00 Dr", Statement)
+    End Sub
+
+    <Fact>
+    Public Sub FrmHavala_DepreciationStatementOfAFixedAsset()
+        ' The year's setup row, as a year opened by Company holds it.
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO PARA (DEPRAC) VALUES (0)", False)
+        Tool.SetParaSetup()
+        Dim Furniture As Integer = Account("FURNITURE", Transactions.T_OTHER, "Asset", "Liabilities")
+        Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET PTYPE = 'Fixed Asset', DEPRATE = 10, BLOASST = 1 WHERE SRNO = " & Furniture, False)
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        ' Furniture of 10000 bought in June, a journal voucher saved through JVBook.
+        Dim Jv As New JVBook
+        Jv.Show()
+        Jv.BtnNew.PerformClick()
+        Jv.DtDate.Text = "15/06/2024"
+        Jv.TxtDebit.Text = "FURNITURE" : Jv.DbAcId = Furniture
+        Jv.TxtCredit.Text = "CAPITAL" : Jv.CrAcId = Capital
+        Jv.TxtAMOUNT.Text = "10000"
+        Jv.Btnsave.PerformClick()
+        Jv.Close()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.DEPRECAITIONTOOLToolStripMenuItem.PerformClick()
+        Dim Statement As String = Generate(Global.My.MyProject.Forms.FrmHavala.BtnProceed)
+        Assert.Contains("DEPRECIATION STATEMENT", Statement)
+        ' Bought before October: a full year at 10%, 1000, leaving 9000.
+        Assert.Matches("<td>FURNITURE</td><td>10 %</td><td>0</td><td>10000</td><td>0</td><td>0</td><td>10000</td><td>1000</td><td>0</td><td>1000</td><td>9000</td>", Statement)
     End Sub
 End Class
