@@ -52,6 +52,7 @@ Public Class PrintSweepTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' The windows a test opened go with it, as in PrintOptTests.
+        Dialogs.Yes.Clear()
         Application.DoEvents()
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             F.Dispose()
@@ -169,5 +170,62 @@ Public Class PrintSweepTests
         Assert.Contains("DEPRECIATION STATEMENT", Statement)
         ' Bought before October: a full year at 10%, 1000, leaving 9000.
         Assert.Matches("<td>FURNITURE</td><td>10 %</td><td>0</td><td>10000</td><td>0</td><td>0</td><td>10000</td><td>1000</td><td>0</td><td>1000</td><td>9000</td>", Statement)
+    End Sub
+
+    <Fact>
+    Public Sub GAdvance_AdvanceReceiptPrintedFromItsTemplate()
+        GstTool.SetGSetup()
+        Dim Buyer As Integer = Account("LOCAL BUYER", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        Dim Advances As Integer = Account("ADVANCE FROM CUSTOMERS", Transactions.T_OTHER, "Asset", "Liabilities")
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.ADVANCERECEIVEDToolStripMenuItem.PerformClick()
+        Dim Frm As GAdvance = Global.My.MyProject.Forms.GAdvance
+        ' An advance of 1000 at 18% received from a buyer of the company's state.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "05/07/2024"
+        Frm.TxtDocNo.Text = "A-1"
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Frm.TxtAdvanceAc.SetHelpValue(Advances)
+        Frm.RdUnknown.Checked = True
+        Frm.TxtDescr.Text = "ADVANCE FOR STEEL"
+        Frm.CboBTYPE.SelectedIndex = 0
+        Frm.CboTAXES1.SelectedIndex = 1
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1000"
+        Frm.GetType.GetMethod("CalTotAdvance", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Nothing)
+        Frm.Btnsave.PerformClick()
+        Frm.btn_exit.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgDOCNO.Name, 0)
+        ' No receipt marked: the current one is printed.
+        Dialogs.Yes.Add("Do you wish to generate selected advance receipt")
+        Dim Voucher As String = Generate(Frm.BtnPrintRec)
+        Assert.Contains("RECEIPT VOUCHER", Voucher)
+        Assert.Contains("<td>LOCAL BUYER<br>", Voucher)
+        Assert.Matches("<td>1</td><td>ADVANCE FOR STEEL</td><td>[^<]*</td><td>1000\.000</td><td>\s*9\.00</td><td>\s*90\.00</td><td>\s*9\.00</td><td>\s*90\.00</td>", Voucher)
+        Assert.Matches("Amount :\s*1180\.00", Voucher)
+    End Sub
+
+    <Fact>
+    Public Sub PurcSale_PreGstBillPrintedFromItsTemplate()
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Buyer As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        ' A sale of 1000 with VAT at 5%, saved through PurcSale (the window the print options print from).
+        Dim Frm As PurcSale = Global.My.MyProject.Forms.PurcSale
+        Frm.OptionFlag = Transactions.T_SALES
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "20/06/2024" : Frm.TxtBILL.Text = "15"
+        Frm.TxtTradAcNm.SetHelpValue(Sales) : Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Frm.CboBTYPE.SelectedIndex = 0 : Frm.CboTAXES.SelectedIndex = 1
+        Frm.TxtDISCV.Text = "1000" : Frm.TxtLSTP.Text = "5"
+        Frm.CalcTotBillAmt()
+        Frm.Btnsave.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        ' No bill marked: the current one is printed.
+        Dialogs.Yes.Add("Do you wish to generate Invoice for current selected Record")
+        Dim Bill As String = Generate(Frm.BtnPrintInv)
+        Assert.Contains("RAM TRADERS", Bill)
+        Assert.Contains("Bill No. 15<br>Date 20/06/2024", Bill)
+        Assert.Matches("<td colspan=6>Total</td><td>\s*1050\.00</td>", Bill)
     End Sub
 End Class
