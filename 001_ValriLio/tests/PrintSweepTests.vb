@@ -228,4 +228,72 @@ Public Class PrintSweepTests
         Assert.Contains("Bill No. 15<br>Date 20/06/2024", Bill)
         Assert.Matches("<td colspan=6>Total</td><td>\s*1050\.00</td>", Bill)
     End Sub
+
+    ''' <summary>A goods item at 18% GST, with its stock row of the year, and a buyer of the company's state.</summary>
+    Private Function GoodsAndBuyer() As Integer
+        GstTool.SetGSetup()
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (1,'STEEL ROD',18,0,'G')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (1)", True, True, " SRNO=1")
+        Return Account("LOCAL BUYER", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+    End Function
+
+    Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
+        Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Sub
+
+    <Fact>
+    Public Sub GDelChal_DeliveryChallanPrintedWithItsTotals()
+        Dim Buyer As Integer = GoodsAndBuyer()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.DELIVERYCHALLANToolStripMenuItem.PerformClick()
+        Dim Frm As GDelChal = Global.My.MyProject.Forms.GDelChal
+        ' 3 of the goods at 50 sent to the buyer.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "14/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Frm.BtnGNew.PerformClick()
+        Frm.TxtGoodsNm.SetHelpValue(1)
+        Frm.TxtQTY.Text = "3"
+        Frm.TxtRATE.Text = "50"
+        Run(Frm, "CalcTotGoodsAmt")
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        ' The list as the window loads it (a row added by the save lacks its SRNO until then).
+        Run(Frm, "FillGrid")
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        Dialogs.Yes.Add("Do you wish to generate challan for current record")
+        Dim Challan As String = Generate(Frm.BtnChallan)
+        Assert.Contains("<td>LOCAL BUYER<br>", Challan)
+        Assert.Contains("Challan No. 0001<br>Date 14/06/2024", Challan)
+        Assert.Matches("<td>1\.</td><td>STEEL ROD<BR></td><td></td><td>\s*3</td><td></td><td>\s*50\.</td><td>\s*150\.00</td>", Challan)
+        Assert.Matches("<td colspan=3>Total</td><td>\s*3</td><td></td><td></td><td>\s*150\.00</td>", Challan)
+    End Sub
+
+    <Fact>
+    Public Sub GJobwork_JobWorkChallanPrintedFromItsTemplate()
+        Dim Buyer As Integer = GoodsAndBuyer()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.JOBDELIVERYCHALLANToolStripMenuItem.PerformClick()
+        Dim Frm As GJobwork = Global.My.MyProject.Forms.GJobwork
+        ' 4 of the goods at 25 sent out for job work.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "18/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Run(Frm, "TxtPartyNm_Leave", Frm.TxtPartyNm, EventArgs.Empty)
+        Frm.BtnGNew.PerformClick()
+        Run(Frm, "FillGoodsHelp")
+        Frm.DgGoodsH.CurrentCell = Frm.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = 1).Cells(Frm.DgHGName.Name)
+        Run(Frm, "DgGoodsH_KeyDown", Frm.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Frm.TxtQTY.Text = "4"
+        Frm.TxtRATE.Text = "25"
+        Frm.CalcTotGoodsAmt()
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        Dialogs.Yes.Add("Do you wish to generate challan for current record")
+        Dim Challan As String = Generate(Frm.BtnChallan)
+        Assert.Contains("JOB WORK CHALLAN", Challan)
+        Assert.Contains("Challan No. 0001<br>Date 18/06/2024", Challan)
+        Assert.Matches("<td colspan=2>Total</td><td>\s*4</td><td></td><td></td><td>\s*100\.00</td>", Challan)
+    End Sub
 End Class

@@ -588,23 +588,23 @@ Partial Public Class GDelChal
             ' A column total prints only when it is positive. Otherwise its placeholder is
             ' cleared.
             If D1 > 0 Then
-                filestr = filestr.Replace("?tval1?", Transform(D1, "999999999999").Trim)
+                rest = rest.Replace("?tval1?", Transform(D1, "999999999999").Trim)
             Else
-                filestr = filestr.Replace("?tval1?", "")
+                rest = rest.Replace("?tval1?", "")
             End If
             If D2 > 0 Then
-                filestr = filestr.Replace("?tval2?", Transform(D2, "999999999999").Trim)
+                rest = rest.Replace("?tval2?", Transform(D2, "999999999999").Trim)
             Else
-                filestr = filestr.Replace("?tval2?", "")
+                rest = rest.Replace("?tval2?", "")
             End If
 
             ' The total quantity uses PRQ, the largest decimals of any item.
             If PRQ > 0 Then
-                filestr = filestr.Replace("?tqty?", Transform(TOTQTY2, "99999999." & Replicate("9", PRQ)))
+                rest = rest.Replace("?tqty?", Transform(TOTQTY2, "99999999." & Replicate("9", PRQ)))
             Else
-                filestr = filestr.Replace("?tqty?", Transform(TOTQTY2, "999999999999"))
+                rest = rest.Replace("?tqty?", Transform(TOTQTY2, "999999999999"))
             End If
-            filestr = filestr.Replace("?ttval?", Transform(structY.Dr("AMOUNT"), "9999999999.99"))
+            rest = rest.Replace("?ttval?", Transform(structY.Dr("AMOUNT"), "9999999999.99"))
             Gst.Add(New Object() {"?rem?", structY.Dr("remark")})
             ' The main copy uses the same selection as the second copy, without the C suffix.
             ' FORMAT1_3 and FORMAT2_3 are always removed.

@@ -156,6 +156,7 @@ Partial Public Class PrintOpt
                         GTAXREG.GSTTaxRegister(False)
                     End If
                 Case plbs.PRN_DELCHALLAN
+                    plbs.PrintFileName = "DELCHALLAN"
                     If Not GDelChal.ChallanPrint() Then
                         LblWait.SendToBack()
                         LblWait.Visible = False
@@ -163,6 +164,7 @@ Partial Public Class PrintOpt
                         Exit Sub
                     End If
                 Case plbs.PRN_JOBCHALLAN
+                    plbs.PrintFileName = "JOBCHALLAN"
                     If Not GJobwork.ChallanPrint() Then
                         LblWait.SendToBack()
                         LblWait.Visible = False
