@@ -52,7 +52,7 @@ Public Class PrintSweepTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' The windows a test opened go with it, as in PrintOptTests.
-        Dialogs.Yes.Clear()
+        Dialogs.Yes.Clear() : Dialogs.YesToAll = False
         Application.DoEvents()
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             F.Dispose()
@@ -295,5 +295,33 @@ Public Class PrintSweepTests
         Assert.Contains("JOB WORK CHALLAN", Challan)
         Assert.Contains("Challan No. 0001<br>Date 18/06/2024", Challan)
         Assert.Matches("<td colspan=2>Total</td><td>\s*4</td><td></td><td></td><td>\s*100\.00</td>", Challan)
+    End Sub
+
+    <Fact>
+    Public Sub GExpenditure_ExpenditureVoucherPrintedFromItsTemplate()
+        Dim Buyer As Integer = GoodsAndBuyer()
+        Dim Rent As Integer = Account("OFFICE RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.EXPENDITUREDETAILToolStripMenuItem.PerformClick()
+        Dim Frm As GExpenditure = Global.My.MyProject.Forms.GExpenditure
+        ' Rent of 1000 at 18% within the state.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "20/06/2024"
+        Frm.TxtDocNo.Text = "R-1"
+        Frm.TxtExpendAc.SetHelpValue(Rent)
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Run(Frm, "ViewPartyDetail")
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1000"
+        Run(Frm, "CalTotAdvance")
+        Frm.Btnsave.PerformClick()
+        Frm.btn_exit.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        ' No voucher marked: the current one is printed.
+        Dialogs.YesToAll = True
+        Dim Voucher As String = Generate(Frm.btnPrintReceipt)
+        Assert.Contains("E X P E N D I T U R E", Voucher)
+        Assert.Contains("No. R-1<br>Date 20/06/2024", Voucher)
+        Assert.Matches("<td colspan=3>Total</td><td>\s*1000\.00</td><td></td><td>\s*90\.00</td><td></td><td>\s*90\.00</td>", Voucher)
     End Sub
 End Class

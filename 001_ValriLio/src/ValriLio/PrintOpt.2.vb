@@ -179,6 +179,7 @@ Partial Public Class PrintOpt
                         Exit Sub
                     End If
                 Case plbs.PRN_GSTEXPENDITURE
+                    plbs.PrintFileName = "GEXPENDITURE"
                     If GExpenditure.PrintReceipt() = False Then
                         LblWait.SendToBack()
                         LblWait.Visible = False
