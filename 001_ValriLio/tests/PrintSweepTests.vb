@@ -324,4 +324,14 @@ Public Class PrintSweepTests
         Assert.Contains("No. R-1<br>Date 20/06/2024", Voucher)
         Assert.Matches("<td colspan=3>Total</td><td>\s*1000\.00</td><td></td><td>\s*90\.00</td><td></td><td>\s*90\.00</td>", Voucher)
     End Sub
+
+    <Fact>
+    Public Sub RBANKCASH_BankBookWithoutABankAsksForIt()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.BANKBOOKToolStripMenuItem.PerformClick()
+        Global.My.MyProject.Forms.RBANKCASH.BtnProceed.PerformClick()
+        Application.DoEvents()
+        Assert.Contains("PLEASE SELECT THE BANK A/C !", Dialogs.Shown)
+        Assert.Null(Application.OpenForms("PrintOpt"))
+    End Sub
 End Class

@@ -179,7 +179,7 @@ Partial Public Class RBANKCASH
     End Function
 
     Private Sub BtnProceed_Click(sender As Object, e As EventArgs) Handles BtnProceed.Click
-        If Val(txtBank.HelpValues(txtBank.DbFieldNames.Length - 1) & "") = 0 Or txtBank.Text.Trim = "" Then
+        If txtBank.Text.Trim = "" OrElse Val(txtBank.HelpValues(txtBank.DbFieldNames.Length - 1) & "") = 0 Then
             MsgBox("PLEASE SELECT THE " & UCase(LblBANK.Text) & " !", MsgBoxStyle.Information) : txtBank.Focus() : Exit Sub
         End If
         If RdSingleP.Checked And TxtParty.Text.Trim = "" Then MsgBox("PLEASE SELECT THE PARTY !", MsgBoxStyle.Information) : BtnPartyHelp.Focus() : Exit Sub
