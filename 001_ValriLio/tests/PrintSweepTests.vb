@@ -52,6 +52,7 @@ Public Class PrintSweepTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' The windows a test opened go with it, as in PrintOptTests.
+        Dialogs.Yes.Clear() : Dialogs.YesToAll = False
         Application.DoEvents()
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             F.Dispose()
@@ -169,5 +170,168 @@ Public Class PrintSweepTests
         Assert.Contains("DEPRECIATION STATEMENT", Statement)
         ' Bought before October: a full year at 10%, 1000, leaving 9000.
         Assert.Matches("<td>FURNITURE</td><td>10 %</td><td>0</td><td>10000</td><td>0</td><td>0</td><td>10000</td><td>1000</td><td>0</td><td>1000</td><td>9000</td>", Statement)
+    End Sub
+
+    <Fact>
+    Public Sub GAdvance_AdvanceReceiptPrintedFromItsTemplate()
+        GstTool.SetGSetup()
+        Dim Buyer As Integer = Account("LOCAL BUYER", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        Dim Advances As Integer = Account("ADVANCE FROM CUSTOMERS", Transactions.T_OTHER, "Asset", "Liabilities")
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.ADVANCERECEIVEDToolStripMenuItem.PerformClick()
+        Dim Frm As GAdvance = Global.My.MyProject.Forms.GAdvance
+        ' An advance of 1000 at 18% received from a buyer of the company's state.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "05/07/2024"
+        Frm.TxtDocNo.Text = "A-1"
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Frm.TxtAdvanceAc.SetHelpValue(Advances)
+        Frm.RdUnknown.Checked = True
+        Frm.TxtDescr.Text = "ADVANCE FOR STEEL"
+        Frm.CboBTYPE.SelectedIndex = 0
+        Frm.CboTAXES1.SelectedIndex = 1
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1000"
+        Frm.GetType.GetMethod("CalTotAdvance", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Nothing)
+        Frm.Btnsave.PerformClick()
+        Frm.btn_exit.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgDOCNO.Name, 0)
+        ' No receipt marked: the current one is printed.
+        Dialogs.Yes.Add("Do you wish to generate selected advance receipt")
+        Dim Voucher As String = Generate(Frm.BtnPrintRec)
+        Assert.Contains("RECEIPT VOUCHER", Voucher)
+        Assert.Contains("<td>LOCAL BUYER<br>", Voucher)
+        Assert.Matches("<td>1</td><td>ADVANCE FOR STEEL</td><td>[^<]*</td><td>1000\.000</td><td>\s*9\.00</td><td>\s*90\.00</td><td>\s*9\.00</td><td>\s*90\.00</td>", Voucher)
+        Assert.Matches("Amount :\s*1180\.00", Voucher)
+    End Sub
+
+    <Fact>
+    Public Sub PurcSale_PreGstBillPrintedFromItsTemplate()
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Buyer As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        ' A sale of 1000 with VAT at 5%, saved through PurcSale (the window the print options print from).
+        Dim Frm As PurcSale = Global.My.MyProject.Forms.PurcSale
+        Frm.OptionFlag = Transactions.T_SALES
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "20/06/2024" : Frm.TxtBILL.Text = "15"
+        Frm.TxtTradAcNm.SetHelpValue(Sales) : Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Frm.CboBTYPE.SelectedIndex = 0 : Frm.CboTAXES.SelectedIndex = 1
+        Frm.TxtDISCV.Text = "1000" : Frm.TxtLSTP.Text = "5"
+        Frm.CalcTotBillAmt()
+        Frm.Btnsave.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        ' No bill marked: the current one is printed.
+        Dialogs.Yes.Add("Do you wish to generate Invoice for current selected Record")
+        Dim Bill As String = Generate(Frm.BtnPrintInv)
+        Assert.Contains("RAM TRADERS", Bill)
+        Assert.Contains("Bill No. 15<br>Date 20/06/2024", Bill)
+        Assert.Matches("<td colspan=6>Total</td><td>\s*1050\.00</td>", Bill)
+    End Sub
+
+    ''' <summary>A goods item at 18% GST, with its stock row of the year, and a buyer of the company's state.</summary>
+    Private Function GoodsAndBuyer() As Integer
+        GstTool.SetGSetup()
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (1,'STEEL ROD',18,0,'G')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (1)", True, True, " SRNO=1")
+        Return Account("LOCAL BUYER", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+    End Function
+
+    Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
+        Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Sub
+
+    <Fact>
+    Public Sub GDelChal_DeliveryChallanPrintedWithItsTotals()
+        Dim Buyer As Integer = GoodsAndBuyer()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.DELIVERYCHALLANToolStripMenuItem.PerformClick()
+        Dim Frm As GDelChal = Global.My.MyProject.Forms.GDelChal
+        ' 3 of the goods at 50 sent to the buyer.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "14/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Frm.BtnGNew.PerformClick()
+        Frm.TxtGoodsNm.SetHelpValue(1)
+        Frm.TxtQTY.Text = "3"
+        Frm.TxtRATE.Text = "50"
+        Run(Frm, "CalcTotGoodsAmt")
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        ' The list as the window loads it (a row added by the save lacks its SRNO until then).
+        Run(Frm, "FillGrid")
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        Dialogs.Yes.Add("Do you wish to generate challan for current record")
+        Dim Challan As String = Generate(Frm.BtnChallan)
+        Assert.Contains("<td>LOCAL BUYER<br>", Challan)
+        Assert.Contains("Challan No. 0001<br>Date 14/06/2024", Challan)
+        Assert.Matches("<td>1\.</td><td>STEEL ROD<BR></td><td></td><td>\s*3</td><td></td><td>\s*50\.</td><td>\s*150\.00</td>", Challan)
+        Assert.Matches("<td colspan=3>Total</td><td>\s*3</td><td></td><td></td><td>\s*150\.00</td>", Challan)
+    End Sub
+
+    <Fact>
+    Public Sub GJobwork_JobWorkChallanPrintedFromItsTemplate()
+        Dim Buyer As Integer = GoodsAndBuyer()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.JOBDELIVERYCHALLANToolStripMenuItem.PerformClick()
+        Dim Frm As GJobwork = Global.My.MyProject.Forms.GJobwork
+        ' 4 of the goods at 25 sent out for job work.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "18/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Run(Frm, "TxtPartyNm_Leave", Frm.TxtPartyNm, EventArgs.Empty)
+        Frm.BtnGNew.PerformClick()
+        Run(Frm, "FillGoodsHelp")
+        Frm.DgGoodsH.CurrentCell = Frm.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = 1).Cells(Frm.DgHGName.Name)
+        Run(Frm, "DgGoodsH_KeyDown", Frm.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Frm.TxtQTY.Text = "4"
+        Frm.TxtRATE.Text = "25"
+        Frm.CalcTotGoodsAmt()
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        Dialogs.Yes.Add("Do you wish to generate challan for current record")
+        Dim Challan As String = Generate(Frm.BtnChallan)
+        Assert.Contains("JOB WORK CHALLAN", Challan)
+        Assert.Contains("Challan No. 0001<br>Date 18/06/2024", Challan)
+        Assert.Matches("<td colspan=2>Total</td><td>\s*4</td><td></td><td></td><td>\s*100\.00</td>", Challan)
+    End Sub
+
+    <Fact>
+    Public Sub GExpenditure_ExpenditureVoucherPrintedFromItsTemplate()
+        Dim Buyer As Integer = GoodsAndBuyer()
+        Dim Rent As Integer = Account("OFFICE RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.EXPENDITUREDETAILToolStripMenuItem.PerformClick()
+        Dim Frm As GExpenditure = Global.My.MyProject.Forms.GExpenditure
+        ' Rent of 1000 at 18% within the state.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "20/06/2024"
+        Frm.TxtDocNo.Text = "R-1"
+        Frm.TxtExpendAc.SetHelpValue(Rent)
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Run(Frm, "ViewPartyDetail")
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1000"
+        Run(Frm, "CalTotAdvance")
+        Frm.Btnsave.PerformClick()
+        Frm.btn_exit.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        ' No voucher marked: the current one is printed.
+        Dialogs.YesToAll = True
+        Dim Voucher As String = Generate(Frm.btnPrintReceipt)
+        Assert.Contains("E X P E N D I T U R E", Voucher)
+        Assert.Contains("No. R-1<br>Date 20/06/2024", Voucher)
+        Assert.Matches("<td colspan=3>Total</td><td>\s*1000\.00</td><td></td><td>\s*90\.00</td><td></td><td>\s*90\.00</td>", Voucher)
+    End Sub
+
+    <Fact>
+    Public Sub RBANKCASH_BankBookWithoutABankAsksForIt()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.BANKBOOKToolStripMenuItem.PerformClick()
+        Global.My.MyProject.Forms.RBANKCASH.BtnProceed.PerformClick()
+        Application.DoEvents()
+        Assert.Contains("PLEASE SELECT THE BANK A/C !", Dialogs.Shown)
+        Assert.Null(Application.OpenForms("PrintOpt"))
     End Sub
 End Class
