@@ -326,6 +326,42 @@ Public Class PrintSweepTests
     End Sub
 
     <Fact>
+    Public Sub GGEXPORT_GSTR1PrintedForTheYearAndAMonth()
+        Dim Buyer As Integer = GoodsAndBuyer()
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        ' Sales of June entered through the invoice window: 2 x 500 at 18% to the buyer while
+        ' unregistered (B2C), then 1 x 200 once it has its GSTIN (B2B).
+        Dim Inv As New GPurcSale
+        Inv.OptionFlag = Inv.OPTSALES
+        Inv.Show()
+        For Each Sale As Object() In {New Object() {"7", 2, ""}, New Object() {"8", 1, "27AAAPB5678C1Z2"}}
+            Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET GSTNO='" & Sale(2) & "' WHERE SRNO=" & Buyer, False)
+            Inv.BtnNew.PerformClick()
+            Inv.DtDATE.Text = "15/06/2024" : Inv.TxtBILL.Text = Sale(0)
+            Inv.TxtTradAcNm.SetHelpValue(Sales)
+            Inv.PartyID = Buyer
+            Run(Inv, "ViewPartyDetail")
+            Inv.BtnGNew.PerformClick()
+            Inv.DgGoods.CurrentCell = Inv.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Inv.DgHGSrNo.Name).Value & "") = 1).Cells(Inv.DgHGName.Name)
+            Run(Inv, "GoodsSelection", Inv.DgGoods, EventArgs.Empty)
+            Inv.TxtQTY.Text = Sale(1).ToString : Inv.TxtRATE.Text = IIf(Sale(1) = 2, "500", "200")
+            Inv.BtnGSave.PerformClick() : Inv.btnGoodsBack.PerformClick() : Inv.BtnGBack.PerformClick()
+            Inv.Btnsave.PerformClick()
+        Next
+        Inv.Close()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.EXPORTGSTR1ToolStripMenuItem.PerformClick()
+        Dim Frm As GGEXPORT = Global.My.MyProject.Forms.GGEXPORT
+        For Each Period As RadioButton In {Frm.RdAnnaul, Frm.RdMonthly}
+            Period.Checked = True : Frm.CboMonth.SelectedIndex = 2
+            Dim Ret As String = Generate(Frm.btnPrint)
+            Assert.Contains("GSTR-1 : " & IIf(Period Is Frm.RdAnnaul, "Annual", "June"), Ret)
+            Assert.Contains("<td>B2B</td><td align=right>1</td><td align=right>200.00</td><td align=right>0.00</td><td align=right>18.00</td><td align=right>18.00</td>", Ret)
+            Assert.Contains("<td>B2CS</td><td align=right>0</td><td align=right>1000.00</td><td align=right>0.00</td><td align=right>90.00</td><td align=right>90.00</td>", Ret)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub RBANKCASH_BankBookWithoutABankAsksForIt()
         Global.My.MyProject.Forms.MDISAcc.Show()
         Global.My.MyProject.Forms.MDISAcc.BANKBOOKToolStripMenuItem.PerformClick()
