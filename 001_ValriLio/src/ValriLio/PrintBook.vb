@@ -109,6 +109,8 @@ Public Module plbs
                     For Each xRow In xSpec(0)
                         Dim xLine As String = xRowText
                         For xCol As Integer = 1 To xSpec.Length - 1
+                            ' A cell {text, True} is a heading or total line: its text is printed.
+                            If xCol - 1 < xRow.Length AndAlso IsArray(xRow(xCol - 1)) Then xRow(xCol - 1) = xRow(xCol - 1)(0)
                             If Not IsNothing(xSpec(xCol)) AndAlso xCol - 1 < xRow.Length Then xLine = xLine.Replace(xSpec(xCol).ToString, IIf(IsDBNull(xRow(xCol - 1)) Or IsNothing(xRow(xCol - 1)), "", xRow(xCol - 1)).ToString)
                         Next
                         xRows.Append(xLine)
