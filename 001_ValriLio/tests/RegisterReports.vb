@@ -120,7 +120,7 @@ Public Class RegisterReportsTests
             Application.DoEvents()
         End While
         Assert.True(Failure Is Nothing, Failure?.ToString & String.Join(" | ", Dialogs.Shown))
-        File.WriteAllText("/tmp/h29b_" & Now.Ticks & ".out", Written) : Return Written
+        Return Written
     End Function
 
     <Fact>
@@ -164,5 +164,81 @@ Public Class RegisterReportsTests
             Next
             Frm.Close()
         Next
+    End Sub
+
+    <Fact>
+    Public Sub RINTCAL_RGLEDGER_InterestDetailAndConfirmationLetterOfAJournal()
+        Journal(Buyer, SalesAc, 10000)
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        Mdi.INTERESTCALCULATORToolStripMenuItem.PerformClick()
+        Dim Frm As RINTCAL = Global.My.MyProject.Forms.RINTCAL
+        Frm.RdCustomer.Checked = True
+        Frm.TxtParty.SetHelpValue(Buyer)
+        Frm.RdClDetail.Checked = True
+        Dim Chart As String = Generate(Frm.BtnProceed)
+        Frm.Close()
+        Assert.Contains("INTEREST CALCULATION", Chart)
+        Assert.Contains("A/c : LOCAL BUYER", Chart)
+        ' 10000 due from 15/06/2024 to 31/03/2025: 290 days at 1.5% a 30-day month, 1450.00.
+        Assert.Matches("<td>15/06/2024</td><td>\s*10000\.00d</td><td>15/06/2024</td><td>31/03/2025</td><td>\s*10000\.00d</td><td>290</td><td>\s*1450\.00</td>", Chart)
+        Assert.DoesNotMatch("\?[a-z0-9]+\?", Chart)
+        Mdi.GEBERALLEDGERToolStripMenuItem.PerformClick()
+        Dim Led As RGLEDGER = Global.My.MyProject.Forms.RGLEDGER
+        Led.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Led.DgPName.Name).Value = "LOCAL BUYER").Cells(Led.DgPTick.Name).Value = True
+        Dim Letter As String = Generate(Led.btnConfirmationLetter)
+        Led.Close()
+        Assert.Contains("<b>LOCAL BUYER</b>", Letter)
+        Assert.Matches("<td>15/06/2024</td><td>[^<]*</td><td>SALES\s*</td><td>\s*10000\.00</td><td>-</td><td>\s*10000\.00db</td>", Letter)
+        Assert.Contains("balance of Rs. 10000 (", Letter)
+        Assert.DoesNotMatch("\?[a-z0-9]+\?", Letter)
+    End Sub
+
+    <Fact>
+    Public Sub RPSREG_ServiceTaxVatAndCombinedMonthlySummaries()
+        ' A pre-GST sale of 1000 with VAT at 5%, saved through PurcSale.
+        Dim Bill As PurcSale = Global.My.MyProject.Forms.PurcSale
+        Bill.OptionFlag = Transactions.T_SALES
+        Bill.Show()
+        Bill.BtnNew.PerformClick()
+        Bill.DtDATE.Text = "20/06/2024" : Bill.TxtBILL.Text = "15"
+        Bill.TxtTradAcNm.SetHelpValue(SalesAc) : Bill.TxtPartyNm.SetHelpValue(Buyer)
+        Bill.CboBTYPE.SelectedIndex = 0 : Bill.CboTAXES.SelectedIndex = 1
+        Bill.TxtDISCV.Text = "1000" : Bill.TxtLSTP.Text = "5"
+        Bill.CalcTotBillAmt()
+        Bill.Btnsave.PerformClick()
+        Bill.Close()
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        For Each Item As ToolStripMenuItem In {Mdi.SERVICETAXSUMMARYToolStripMenuItem, Mdi.VATSUMMARYToolStripMenuItem, Mdi.VATSERVICETAXSUMMARYToolStripMenuItem}
+            Dim Summary As String = Generate(Item)
+            Assert.Contains("PURCHASE & SALES (MONTHLY SUMMARY)", Summary)
+            Assert.DoesNotMatch("\?[a-z0-9]+\?", Summary)
+            If Item Is Mdi.SERVICETAXSUMMARYToolStripMenuItem Then
+                Assert.Matches("<td>June</td><td[^>]*>0</td><td[^>]*>1050</td><td[^>]*>0</td><td[^>]*>0</td><td[^>]*>0</td></tr>", Summary)
+            ElseIf Item Is Mdi.VATSUMMARYToolStripMenuItem Then
+                Assert.Matches("<td>June</td><td[^>]*>0</td><td[^>]*>1050</td><td[^>]*>0</td><td[^>]*>50</td><td[^>]*>50</td></tr>", Summary)
+            Else
+                Assert.Matches("<td>June</td><td[^>]*>0</td><td[^>]*>1050</td><td[^>]*>0</td><td[^>]*>0</td><td[^>]*>0</td><td[^>]*>50</td><td[^>]*>0</td><td[^>]*>50</td></tr>", Summary)
+            End If
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RINTCAL_SupplierChartInWindowFormat()
+        Journal(PurcAc, Supplier, 6000)
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        Mdi.INTERESTCALCULATORToolStripMenuItem.PerformClick()
+        Dim Frm As RINTCAL = Global.My.MyProject.Forms.RINTCAL
+        Frm.RdSupplier.Checked = True
+        Frm.TxtParty.SetHelpValue(Supplier)
+        Dialogs.Shown.Clear()
+        Dim Chart As String = Generate(Frm.BtnProceed, True)
+        Frm.Close()
+        Assert.Empty(Dialogs.Shown)
+        Assert.Contains("INTEREST CHART", Chart)
+        ' 6000 owed from 15/06/2024: 290 days at 1.5% a 30-day month, 870.00 payable.
+        Assert.Matches("RAM SUPPLIERS\s+-\s+870\.00", Chart)
     End Sub
 End Class

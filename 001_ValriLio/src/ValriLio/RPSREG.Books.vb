@@ -57,13 +57,13 @@ Partial Public Class RPSREG
 
     ''' <summary>
     ''' Adds the invoice in Dr to the month of its date: amount (slots 1 purchase, 2 sales), service
-    ''' tax (5, 6) and VAT/CST (9, 10), with the year totals in 3, 4, 7, 8, 11, 12.
+    ''' tax (5, 6) and VAT/CST (9, 10, the bill's LSTA), with the year totals in 3, 4, 7, 8, 11, 12.
     ''' </summary>
     Private Sub AddToPsArr(ByRef Arr As Object, ByVal xType As Integer)
         Dim xMon As Integer = Val(Mid(Dr("DATE") & "", 5, 2))
         If xMon < 1 Or xMon > 12 Then Exit Sub
         Dim xSide As Integer = IIf(xType = Transactions.T_PURCHASE, 0, 1)
-        Dim xAmt As Double = Val(Dr("AMOUNT") & ""), xTax As Double = Val(Dr("TAX") & "")
+        Dim xAmt As Double = Val(Dr("AMOUNT") & ""), xTax As Double = Val(Dr("LSTA") & "")
         Dim xSTax As Double = Val(Dr("S2") & "") + Val(Dr("S4") & "") + Val(Dr("S6") & "") + Val(Dr("S8") & "") + Val(Dr("S10") & "")
         Arr(1 + xSide)(xMon) += xAmt : Arr(3 + xSide) += xAmt
         Arr(5 + xSide)(xMon) += xSTax : Arr(7 + xSide) += xSTax
