@@ -215,6 +215,7 @@ Public Class RegisterReportsTests
             Dim Summary As String = Generate(Item)
             Assert.Contains("PURCHASE & SALES (MONTHLY SUMMARY)", Summary)
             Assert.DoesNotMatch("\?[a-z0-9]+\?", Summary)
+            Assert.DoesNotContain("System.String[]", Summary)
             If Item Is Mdi.SERVICETAXSUMMARYToolStripMenuItem Then
                 Assert.Matches("<td>June</td><td[^>]*>0</td><td[^>]*>1050</td><td[^>]*>0</td><td[^>]*>0</td><td[^>]*>0</td></tr>", Summary)
             ElseIf Item Is Mdi.VATSUMMARYToolStripMenuItem Then
