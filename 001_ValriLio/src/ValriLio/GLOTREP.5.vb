@@ -171,6 +171,10 @@ Partial Public Class GLOTREP
             Else
                 filestr = My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\GSTREPORT\GREPORT\GLOTINOUT.HTML")
                 filestr = filestr.Replace("?dstr?", GSetupArr(GLOTDESC))
+                ' The rows carry the lot's second text and its number in ?cval1? and ?cval3?, so
+                ' their captions head those columns and the plain heading row is left out.
+                plotdtlmst = GetHtmTableInfo("<LOTDET>", "</LOTDET>", filestr)
+                filestr = (plotdtlmst(2) & plotdtlmst(3)).Replace("?ctext1?", GSetupArr(GLTEXT2)).Replace("?ctext3?", GSetupArr(GLNUMB1))
 
                 ' plotArr refers to the same list as TransArr, so the totals row below is also
                 ' added to TransArr.
