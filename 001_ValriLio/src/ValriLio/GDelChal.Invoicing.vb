@@ -7,12 +7,13 @@ Partial Public Class GDelChal
 
     ''' <summary>Fills row i of the challan list from pDr; without a reader, the row of challan DTabid (added when not listed).</summary>
     Private Sub UpdtDgRow(Optional ByVal i As Integer = 0, Optional ByVal pDr As OleDbDataReader = Nothing)
-        Dim Cmd As OleDbCommand = Nothing
+        ' The new list row's CellEnter sets DTabid from that empty row: the saved challan's id is kept first.
+        Dim Cmd As OleDbCommand = Nothing : Dim tabid = DTabid
         Try
             If IsNothing(pDr) Then
-                i = GridRowOf(DGrdLst, DgSRNO.Name, DTabid)
+                i = GridRowOf(DGrdLst, DgSRNO.Name, tabid)
                 rowid = i
-                Cmd = New OleDbCommand("SELECT * FROM GDELCHAL WHERE SRNO = " & DTabid, structY.Con)
+                Cmd = New OleDbCommand("SELECT * FROM GDELCHAL WHERE SRNO = " & tabid, structY.Con)
                 pDr = Cmd.ExecuteReader
                 pDr.Read()
             End If

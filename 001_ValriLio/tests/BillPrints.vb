@@ -1,0 +1,130 @@
+Imports ValriLio
+
+''' <summary>
+''' The prints of bills, challans, orders and vouchers, each through its form's own print button and
+''' PrintOpt's Generate, reading the entry's figures in the file written.
+''' </summary>
+Public Class BillPrintsTests
+    Implements IDisposable
+
+    Private ReadOnly Saved() As Object = {Tool.EXEPATH, Tool.LanFilePath, Tool.eSUPPORTPATH, Tool.DATAPATH, Tool.COMPPATH, Tool.YEARPATH, Tool.CurrYear, Tool.CompanyID, Tool.structM, Tool.structC, Tool.structY, Tool.REPORTPATH, Tool.BLANKREPORTPATH, Tool.CurrUserType}
+    Private Shared ReadOnly Support As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT")
+    Private ReadOnly SalesAc, Local, Outside As Integer
+    Private Const Goods As Integer = 1
+
+    ''' <summary>
+    ''' Company 1 of Maharashtra, year 2024, a sales account, a buyer of the company's state and a
+    ''' party of Gujarat, and a goods item at 18%, as Login and Company leave the program.
+    ''' </summary>
+    Public Sub New()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "sShortDate", "dd/MM/yyyy")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Dim Root As String = Path.Combine(Path.GetTempPath(), "ValriLioBill" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Root)
+        Tool.EXEPATH = Root : Tool.LanFilePath = Root : Tool.eSUPPORTPATH = Support : Tool.REPORTPATH = ""
+        Tool.DATAPATH = Root & "\ADATA" : Tool.COMPPATH = Tool.DATAPATH & "\1" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
+        Tool.CurrYear = 2024 : Tool.CompanyID = 1 : Tool.CurrUserType = "1"
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT"
+        If Not File.Exists(Path.Combine(Support, "SACCREPORT", "GSTREPORT", "GINVOICE.HTML")) Then Tool.BLANKREPORTPATH = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "ASUPPORT", "SACCREPORT"))
+        CreateDB.CheckDatabase(2) : CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
+        Dim Pswd As String = ";Jet OLEDB:Database Password=" & RegTool.MstrPswd
+        Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.MDB" & Pswd)
+        Tool.structC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.COMPPATH & "\ACCDATA.MDB" & Pswd)
+        Tool.structY.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.YEARPATH & "\ACCYEAR.MDB" & Pswd)
+        DateModule.SetSystemDateSeting()
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,STATE) VALUES (1,'BILL TRADERS','MAHARASHTRA')", False)
+        Tool.SetCompArr(1)
+        Tool.SetParaSetup()
+        GstTool.SetGSetup()
+        ATool.SetASetup()
+        Dialogs.Watch()
+        Dialogs.Shown.Clear()
+        SalesAc = Account("SALES", Transactions.T_SALES, "")
+        Local = Account("LOCAL BUYER", Transactions.T_CUSTOMER, "MAHARASHTRA")
+        Outside = Account("GUJARAT PARTY", Transactions.T_SUPPLIER, "GUJARAT")
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (" & Goods & ",'STEEL ROD',18,0,'G')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (" & Goods & ")", True, True, " SRNO=" & Goods)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dialogs.Yes.Clear() : Dialogs.YesToAll = False
+        Application.DoEvents()
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            F.Dispose()
+        Next
+        Tool.structM.Con.Close() : Tool.structC.Con.Close() : Tool.structY.Con.Close()
+        Tool.EXEPATH = Saved(0) : Tool.LanFilePath = Saved(1) : Tool.eSUPPORTPATH = Saved(2)
+        Tool.DATAPATH = Saved(3) : Tool.COMPPATH = Saved(4) : Tool.YEARPATH = Saved(5)
+        Tool.CurrYear = Saved(6) : Tool.CompanyID = Saved(7)
+        Tool.structM = Saved(8) : Tool.structC = Saved(9) : Tool.structY = Saved(10) : Tool.REPORTPATH = Saved(11) : Tool.BLANKREPORTPATH = Saved(12) : Tool.CurrUserType = Saved(13)
+    End Sub
+
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal State As String) As Integer
+        Dim Id As Integer = Tool.GetNextId(Tool.structC.Con, "PARTY", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,STATE) VALUES (" & Id & ",'" & Name & "'," & Type & ",'" & State & "')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO BALANCE (SRNO,PARTYNM,TYPE) VALUES (" & Id & ",'" & Name & "'," & Type & ")", True, True, " SRNO=" & Id)
+        Return Id
+    End Function
+
+    Private Shared Function Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object) As Object
+        Return Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Function
+
+    ''' <summary>
+    ''' Clicks Button, whose print opens the print options: a timer of this thread sets them with
+    ''' Steps, generates the print and leaves with Back. Returns the file's name and its text.
+    ''' </summary>
+    Private Function Generate(ByVal Button As Button, Optional ByVal Steps As Action(Of PrintOpt) = Nothing) As String()
+        Dim Written() As String = {"", ""}, Failure As Exception = Nothing, Done As Boolean = False
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               Dim Opt As PrintOpt = Application.OpenForms("PrintOpt")
+                               If Opt Is Nothing OrElse Not Opt.Visible Then Return
+                               T.Stop()
+                               Try
+                                   Opt.BtnGnrt.PerformClick()
+                                   Written(0) = Opt.LblFlName.Text
+                                   Written(1) = File.ReadAllText(Opt.LblFlName.Text)
+                                   If Steps IsNot Nothing Then Steps(Opt)
+                               Catch ex As Exception
+                                   Failure = ex
+                               Finally
+                                   Done = True
+                                   Opt.OptBack.Checked = True : Opt.doClick()
+                               End Try
+                           End Sub
+        T.Start()
+        Button.PerformClick()
+        Dim Waited = Diagnostics.Stopwatch.StartNew
+        While Not Done AndAlso Waited.ElapsedMilliseconds < 5000
+            Application.DoEvents()
+        End While
+        Assert.True(Failure Is Nothing, Failure?.ToString & String.Join(" | ", Dialogs.Shown))
+        Written(1) = Text.RegularExpressions.Regex.Replace(Written(1), "(&nbsp;)+", " ")
+        Return Written
+    End Function
+
+    <Fact>
+    Public Sub GDelChal_ChallanPrintsItsPartyAndGoods()
+        Dim Frm As GDelChal = Global.My.MyProject.Forms.GDelChal
+        Frm.OutwardFlag = True
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "14/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Frm.BtnGNew.PerformClick()
+        Frm.TxtGoodsNm.SetHelpValue(Goods)
+        Frm.TxtQTY.Text = "3"
+        Frm.TxtRATE.Text = "50"
+        Run(Frm, "CalcTotGoodsAmt")
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgSRNO.Name, 0)
+        Dialogs.Yes.Add("generate challan for current record")
+        Dim Printed() As String = Generate(Frm.BtnChallan)
+        Assert.EndsWith("DELCHALLAN.html", Printed(0))
+        Assert.Contains("LOCAL BUYER", Printed(1))
+        Assert.Contains("STEEL ROD", Printed(1))
+        Assert.Contains("150.00", Printed(1))
+    End Sub
+End Class
