@@ -127,4 +127,35 @@ Public Class BillPrintsTests
         Assert.Contains("STEEL ROD", Printed(1))
         Assert.Contains("150.00", Printed(1))
     End Sub
+    ''' <summary>A sale order of 5 at 100 at 18% printed in its second format: its own file, the goods line, the GST and the total.</summary>
+    <Fact>
+    Public Sub GOrdForm_OrderPrintsItsLinesAndTax()
+        Dim Frm As GOrdForm = Global.My.MyProject.Forms.GOrdForm
+        Frm.EntType = Frm.OPTSALEORDER
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtORDDATE.Text = "10/06/2024"
+        Frm.TxtOrdNo.Text = "SO-1"
+        Frm.DgPartyH.CurrentCell = Frm.DgPartyH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = Local).Cells(Frm.DgPName.Name)
+        Run(Frm, "DgPartyH_KeyDown", Frm.DgPartyH, New KeyEventArgs(Keys.Enter))
+        Frm.CboBTYPE.SelectedIndex = 1
+        Frm.DgGoodsH.CurrentCell = Frm.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+        Run(Frm, "DgGoodsH_KeyDown", Frm.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Run(Frm, "TxtGoodsNm_Leave", Frm.TxtGoodsNm, EventArgs.Empty)
+        Frm.TxtQTY.Text = "5"
+        Frm.TxtRATE.Text = "100"
+        Run(Frm, "CalcTotGoodsAmt")
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgSRNO.Name, 0)
+        Frm.cmbPrintFormat.SelectedIndex = 1
+        Dialogs.Yes.Add("generate order for current record")
+        Dim Printed() As String = Generate(Frm.BtnChallan)
+        Assert.EndsWith("GORDFORM.html", Printed(0))
+        Assert.Contains("SALES ORDER", Printed(1))
+        Assert.Contains("SO-1", Printed(1))
+        Assert.Matches("STEEL ROD</td>.*>\s*500\.00<", Printed(1))
+        Assert.Matches("CGST[^<]*</td><td[^>]*><B>\s*45\.00", Printed(1))
+        Assert.Contains("590.00", Printed(1))
+    End Sub
 End Class

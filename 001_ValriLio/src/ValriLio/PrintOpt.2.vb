@@ -100,6 +100,7 @@ Partial Public Class PrintOpt
                         Exit Sub
                     End If
                 Case plbs.PRN_GSTORDERFORM, plbs.PRN_GSTPERFORMA
+                    plbs.PrintFileName = "GORDFORM"
                     If Not GOrdForm.ChallanPrint() Then
                         LblWait.SendToBack()
                         LblWait.Visible = False
