@@ -158,4 +158,36 @@ Public Class BillPrintsTests
         Assert.Matches("CGST[^<]*</td><td[^>]*><B>\s*45\.00", Printed(1))
         Assert.Contains("590.00", Printed(1))
     End Sub
+
+    ''' <summary>An agency invoice of 1050 cleared in full by the customer's payment voucher, whose print lists the invoice and the amount received.</summary>
+    <Fact>
+    Public Sub GPAYCLR_VoucherPrintsTheInvoiceItClears()
+        Dim Inv As New GNewInvoice
+        Inv.Show()
+        Inv.BtnNew.PerformClick()
+        Inv.DtDATE.Text = "10/07/2024"
+        Inv.TxtBILL.Text = "A9"
+        Inv.SetParty(False, Outside)
+        Inv.SetParty(True, Local)
+        Inv.CboGoodsYN.SelectedIndex = 1
+        Inv.TxtDISCV.Text = "1000"
+        Inv.TxtGSTRate1.Text = "5"
+        Inv.Btnsave.PerformClick()
+        Inv.Close()
+        Dim Frm As GPAYCLR = Global.My.MyProject.Forms.GPAYCLR
+        Frm.Show()
+        Frm.BtnClrNew.PerformClick()
+        Frm.DtCDate.Text = "20/07/2024"
+        Frm.SetParties(Outside, Local)
+        Frm.TxtCRecAmt.Text = "1050"
+        Frm.ClearInvoice(Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GNINVOICE WHERE INVNO = 'A9'")), -1)
+        Frm.BtnClrDetSave.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgCVoucherNo.Name, 0)
+        Dialogs.Yes.Add("print current record")
+        Dim Printed() As String = Generate(Frm.BtnPrintInv)
+        Assert.EndsWith("NINVCLR.html", Printed(0))
+        Assert.Contains("LOCAL BUYER", Printed(1))
+        Assert.Matches("<td>A9</td><td>10/07/2024</td><td[^>]*>1050\.00</td><td[^>]*>0\.00</td><td[^>]*>1050\.00</td><td[^>]*>0\.00</td>", Printed(1))
+        Assert.Matches("Received</b></td><td[^>]*><b>1050\.00", Printed(1))
+    End Sub
 End Class

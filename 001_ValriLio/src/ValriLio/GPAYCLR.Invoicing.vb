@@ -416,31 +416,35 @@ Partial Public Class GPAYCLR
 #End Region
 
 #Region "Print"
-    ''' <summary>The payment voucher of list row i as an HTML page: header, parties and its invoice lines.</summary>
+    ''' <summary>
+    ''' The payment voucher of list row i filled into the template GNINVCLR.HTML, read into filestr (whose
+    ''' tail PrintDetail adds): header, parties and its invoice lines, up to the template's "</body>".
+    ''' </summary>
     Private Function PrintInvoice(ByVal i As Integer) As String
         Dim R As DataGridViewRow = DGrdLst.Rows(i)
-        Dim Id As Integer = Val(R.Cells(DgCSrNo.Name).Value & "")
-        Dim S As New System.Text.StringBuilder
-        S.Append("<table width=100% border=1 cellspacing=0 cellpadding=3 style='font-family:Arial;font-size:10pt'>")
-        S.Append("<tr><td colspan=6 align=center><b>" & CompArr(CNAME) & "</b><br>CUSTOMER PAYMENT VOUCHER</td></tr>")
-        S.Append("<tr><td>Voucher No.</td><td>" & R.Cells(DgCVoucherNo.Name).Value & "</td><td>Date</td><td>" & R.Cells(DgCDate.Name).Value & "</td><td>Mode</td><td>" & R.Cells(DgCMode.Name).Value & "</td></tr>")
-        S.Append("<tr><td>Customer</td><td colspan=2>" & R.Cells(DgCCustNm.Name).Value & "</td><td>Supplier</td><td colspan=2>" & R.Cells(DgCSupNm.Name).Value & "</td></tr>")
-        S.Append("<tr><th>Invoice No.</th><th>Date</th><th>Invoice Amt</th><th>Deductions</th><th>Cleared</th><th>Pending</th></tr>")
+        Dim PhArr As New ArrayList, Lines As New ArrayList
+        filestr = My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\GSTREPORT\GNINVCLR.HTML")
+        PhArr.Add({"?compname?", CompArr(CNAME)})
+        PhArr.Add({"?vno?", R.Cells(DgCVoucherNo.Name).Value & ""})
+        PhArr.Add({"?vdt?", R.Cells(DgCDate.Name).Value & ""})
+        PhArr.Add({"?mode?", R.Cells(DgCMode.Name).Value & ""})
+        PhArr.Add({"?cname?", R.Cells(DgCCustNm.Name).Value & ""})
+        PhArr.Add({"?sname?", R.Cells(DgCSupNm.Name).Value & ""})
+        PhArr.Add({"?recamt?", Format(Val(R.Cells(DgCRECAmt.Name).Value & ""), "0.00")})
+        PhArr.Add({"?rem?", R.Cells(DgCREMARK.Name).Value & ""})
         Try
-            Dim Cmd As New OleDbCommand("SELECT * FROM GINVPAIDDET WHERE IPSRNO = " & Id & " ORDER BY SRNO", structY.Con)
+            Dim Cmd As New OleDbCommand("SELECT * FROM GINVPAIDDET WHERE IPSRNO = " & Val(R.Cells(DgCSrNo.Name).Value & "") & " ORDER BY SRNO", structY.Con)
             Dim Dr As OleDbDataReader = Cmd.ExecuteReader
             While Dr.Read
                 Dim Ded As Double = Val(Dr("CDAMT") & "") + Val(Dr("RGAMT") & "") + Val(Dr("RDAMT") & "") + Val(Dr("BCAMT") & "") + Val(Dr("COMCHRG") & "")
-                S.Append("<tr><td>" & Dr("INVNO").ToString & "</td><td>" & mySWTOOL.melraRel.ToolModule.SetDateInShowFormat(Dr("INVDATE").ToString) & "</td><td align=right>" &
-                         Format(Val(Dr("INVAMT") & ""), "0.00") & "</td><td align=right>" & Format(Ded, "0.00") & "</td><td align=right>" & Format(Val(Dr("CLRAMT") & ""), "0.00") &
-                         "</td><td align=right>" & Format(Val(Dr("PENDAMT") & ""), "0.00") & "</td></tr>")
+                Lines.Add(New Object() {Dr("INVNO").ToString, mySWTOOL.melraRel.ToolModule.SetDateInShowFormat(Dr("INVDATE").ToString), Format(Val(Dr("INVAMT") & ""), "0.00"),
+                                        Format(Ded, "0.00"), Format(Val(Dr("CLRAMT") & ""), "0.00"), Format(Val(Dr("PENDAMT") & ""), "0.00")})
             End While
             DisposeCmd(Cmd, Dr, Nothing)
         Catch
         End Try
-        S.Append("<tr><td colspan=4 align=right><b>Received</b></td><td colspan=2 align=right><b>" & Format(Val(R.Cells(DgCRECAmt.Name).Value & ""), "0.00") & "</b></td></tr>")
-        S.Append("<tr><td colspan=6>" & R.Cells(DgCREMARK.Name).Value & "</td></tr></table>")
-        Return S.ToString
+        PhArr.Add({"DETAIL", New Object() {Lines, "?invno?", "?invdt?", "?invamt?", "?ded?", "?clramt?", "?pendamt?"}})
+        Return plbs.PrintReportArr(PhArr, filestr.Substring(0, filestr.IndexOf("</body>")))
     End Function
 #End Region
 
