@@ -190,4 +190,51 @@ Public Class BillPrintsTests
         Assert.Matches("<td>A9</td><td>10/07/2024</td><td[^>]*>1050\.00</td><td[^>]*>0\.00</td><td[^>]*>1050\.00</td><td[^>]*>0\.00</td>", Printed(1))
         Assert.Matches("Received</b></td><td[^>]*><b>1050\.00", Printed(1))
     End Sub
+
+    ''' <summary>
+    ''' A sale bill entered as a user enters it (10 of the goods at 100 to the buyer of the company's
+    ''' state), with Agent the agent and Commission its rate. Returns the bill's form.
+    ''' </summary>
+    Private Function SaleBill(ByVal Bill As String, Optional ByVal Agent As Integer = 0, Optional ByVal Commission As Double = 0) As GPurcSale
+        Dim Frm As GPurcSale = Global.My.MyProject.Forms.GPurcSale
+        Frm.OptionFlag = Frm.OPTSALES
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "15/06/2024"
+        Frm.TxtBILL.Text = Bill
+        Frm.TxtTradAcNm.SetHelpValue(SalesAc)
+        Frm.PartyID = Local
+        Run(Frm, "ViewPartyDetail")
+        If Agent > 0 Then Frm.TxtAgentNm.SetHelpValue(Agent)
+        Frm.BtnGNew.PerformClick()
+        Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+        Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+        Frm.TxtQTY.Text = "10"
+        Frm.TxtRATE.Text = "100"
+        Frm.BtnGSave.PerformClick()
+        Frm.btnGoodsBack.PerformClick()
+        Frm.BtnGBack.PerformClick()
+        Frm.TxtACommRt.Text = Commission.ToString
+        Run(Frm, "TxtACommRt_Leave", Frm.TxtACommRt, EventArgs.Empty)
+        Frm.Btnsave.PerformClick()
+        Application.DoEvents()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgBILL.Name, 0)
+        Return Frm
+    End Function
+
+    ''' <summary>Bill 105 with an agent at 2%: the sales agent commission report lists it under the agent, with its commission of 20.</summary>
+    <Fact>
+    Public Sub GAGCOMM_CommissionReportListsTheAgentsBill()
+        Dim Agent As Integer = Account("RAVI AGENT", Transactions.T_OTHER, "MAHARASHTRA")
+        SaleBill("105", Agent, 2)
+        Assert.Equal("20", Tool.GetValue(Tool.structY.Con, "SELECT ACOMM FROM GSALE WHERE BILL = '105'"))
+        Dim Frm As GAGCOMM = Global.My.MyProject.Forms.GAGCOMM
+        Frm.Flag = Transactions.T_SALES
+        Frm.Show()
+        Dim Printed() As String = Generate(Frm.BtnProceed)
+        Assert.EndsWith("GAGNCOMM.html", Printed(0))
+        Assert.DoesNotContain("?c0?", Printed(1))
+        Assert.Contains("RAVI AGENT", Printed(1))
+        Assert.Matches("<td>15/06/2024</td><td>105\s*</td><td>LOCAL BUYER</td>.*<td>1180\.00</td><td>1000\.00</td><td>2\.00</td><td>20\.00</td>", Printed(1))
+    End Sub
 End Class

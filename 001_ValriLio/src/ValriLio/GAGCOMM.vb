@@ -374,6 +374,8 @@ Partial Public Class GAGCOMM
             hAmount += IIf(hAmount.Trim = "", "", IIf(Me.ChkPagebreak.Checked, PAGEBREAK, "<br>")) & _
                 AgentPartyWiseDetail(Repdet, HREC, pREC, LastBreakFld, PSREC, HSummarydetail, HAMT)
 
+            ' The <PSREC> block is the pattern of each group, not a part of the report: it goes once the groups are in.
+            If Not IsNothing(PSREC(1)) Then filestr = filestr.Replace(PSREC(1) & "</PSREC>", "")
             filestr = filestr.Replace("?repstr?", hAmount)
 
             Try
