@@ -237,4 +237,27 @@ Public Class BillPrintsTests
         Assert.Contains("RAVI AGENT", Printed(1))
         Assert.Matches("<td>15/06/2024</td><td>105\s*</td><td>LOCAL BUYER</td>.*<td>1180\.00</td><td>1000\.00</td><td>2\.00</td><td>20\.00</td>", Printed(1))
     End Sub
+
+    ''' <summary>
+    ''' With DOS saved as the default format and the options of a report with a text form left open
+    ''' in DOS mode, a GST bill (which has no text form) is not offered in DOS mode: PrintOpt starts
+    ''' afresh in the HTML form, and Generate writes the bill's figures in it.
+    ''' </summary>
+    <Fact>
+    Public Sub GPurcSale_BillWithoutTextFormIsNotOfferedInDosMode()
+        File.WriteAllLines(Tool.DATAPATH & "\PrnFile.mdb", File.ReadAllLines(Tool.eSUPPORTPATH & "\PrnFile.mdb").Select(Function(L) If(L.StartsWith("Defualt Printer"), L.Substring(0, 25) & "0", L)))
+        Dim Frm As GPurcSale = SaleBill("101")
+        plbs.ViewReport(plbs.PRN_TRIALBAL, Frm, False, False, False)
+        CType(Application.OpenForms("PrintOpt"), PrintOpt).RdDos.Checked = True
+        Frm.BtnPrintInv.PerformClick()
+        Dim Opt As PrintOpt = Application.OpenForms("PrintOpt")
+        Assert.False(Opt.RdDos.Visible)
+        Assert.True(Opt.RdSpec.Checked)
+        Opt.BtnGnrt.PerformClick()
+        Dim Bill As String = File.ReadAllText(Opt.LblFlName.Text)
+        Opt.OptBack.Checked = True : Opt.doClick()
+        Assert.EndsWith(".html", Opt.LblFlName.Text)
+        Assert.Contains("LOCAL BUYER", Bill)
+        Assert.Contains("1180.00", Bill)
+    End Sub
 End Class

@@ -155,9 +155,11 @@ Public Module plbs
     ''' Opens the print options (PrintOpt) of report xReport for the form xSrcForm that asks for it:
     ''' as a dialog over that form when xShowOpt is set, else as a window of its own. xDirectMail
     ''' sends the report by e-mail; xSkipPrnOpt prints it without asking for the options. A dialog is
-    ''' disposed once closed, so that the next report starts on fresh options.
+    ''' disposed once closed, and options left open for another report are closed, so that the next
+    ''' report starts on fresh options (the formats its routine writes).
     ''' </summary>
     Public Sub ViewReport(ByVal xReport As Integer, ByVal xSrcForm As Form, ByVal xShowOpt As Boolean, ByVal xDirectMail As Boolean, ByVal xSkipPrnOpt As Boolean)
+        If PrintOpt.Visible Then PrintOpt.Close()
         SourceReport = xReport
         PrintOpt.SrcForm = xSrcForm
         PrintOpt.DirectMailFlag = xDirectMail
