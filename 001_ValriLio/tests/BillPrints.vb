@@ -260,4 +260,16 @@ Public Class BillPrintsTests
         Assert.Contains("LOCAL BUYER", Bill)
         Assert.Contains("1180.00", Bill)
     End Sub
+
+    ''' <summary>The goods challan of a sale bill of 10 at 100, printed with its rates: its own file, the party and the goods line.</summary>
+    <Fact>
+    Public Sub GPurcSale_ChallanWithRatePrintsTheBillsGoods()
+        Dim Frm As GPurcSale = SaleBill("102")
+        Dialogs.Yes.Add("generate challan for current record")
+        Dim Printed() As String = Generate(Frm.BtnChalwithRate)
+        Assert.EndsWith("GCHALLAN.html", Printed(0))
+        Assert.Contains("LOCAL BUYER", Printed(1))
+        Assert.Contains("Invoice No. 102", Printed(1))
+        Assert.Matches("STEEL ROD</td><td></td><td>10</td><td></td><td>\s*100\.</td><td>\s*1000\.00</td>", Printed(1))
+    End Sub
 End Class

@@ -173,6 +173,7 @@ Partial Public Class PrintOpt
                         Exit Sub
                     End If
                 Case plbs.PRN_GCHALLAN
+                    plbs.PrintFileName = "GCHALLAN"
                     If Not GPurcSale.ChallanPrint() Then
                         LblWait.SendToBack()
                         LblWait.Visible = False
