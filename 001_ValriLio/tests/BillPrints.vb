@@ -272,4 +272,30 @@ Public Class BillPrintsTests
         Assert.Contains("Invoice No. 102", Printed(1))
         Assert.Matches("STEEL ROD</td><td></td><td>10</td><td></td><td>\s*100\.</td><td>\s*1000\.00</td>", Printed(1))
     End Sub
+
+    ''' <summary>A cash receipt of 500 from the buyer, saved through CBook, printed as its receipt voucher: the party, the amount and its words.</summary>
+    <Fact>
+    Public Sub CBook_ReceiptVoucherPrintsThePartyAndAmount()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "")
+        Dim Frm As CBook = Global.My.MyProject.Forms.CBook
+        Frm.OptionFlag = Transactions.BPAYSLIP_CRECEIVED
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TxtCash.SetHelpValue(Cash)
+        Frm.DtDate.Text = "10/08/2024"
+        Frm.DgParty.CurrentCell = Frm.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = Local).Cells(Frm.DgPName.Name)
+        Run(Frm, "DgParty_CellDoubleClick", Frm.DgParty, Nothing)
+        Frm.TxtAMOUNT.Text = "500"
+        Frm.Btnsave.PerformClick()
+        ' Back from the next entry, which the save leaves open, to the list.
+        While Frm.PnlCashEntry.Visible
+            Frm.btn_exit.PerformClick()
+        End While
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgSRNO.Name, 0)
+        Dim Printed() As String = Generate(Frm.BtnPrintRec)
+        Assert.EndsWith("CRECEIPT.html", Printed(0))
+        Assert.Contains("CASH RECEIPT", Printed(1))
+        Assert.Contains("Received from : <b>LOCAL BUYER</b>", Printed(1))
+        Assert.Matches("Rs\. <b>\s*500\.00</b> \(Rupees Five Hundred Only\)", Printed(1))
+    End Sub
 End Class
