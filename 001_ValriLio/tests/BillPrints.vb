@@ -298,4 +298,19 @@ Public Class BillPrintsTests
         Assert.Contains("Received from : <b>LOCAL BUYER</b>", Printed(1))
         Assert.Matches("Rs\. <b>\s*500\.00</b> \(Rupees Five Hundred Only\)", Printed(1))
     End Sub
+
+    ''' <summary>The registration form's Print (F8) on its first screen: the firm, its contact and GSTIN in the NENTRY file.</summary>
+    <Fact>
+    Public Sub NEntry_PrintWritesTheFormsFields()
+        Dim Frm As NEntry = Global.My.MyProject.Forms.NEntry
+        Frm.Show()
+        Frm.TxtFrmName.Text = "BILL TRADERS"
+        Frm.TxtContPer.Text = "ASHA"
+        Frm.txtGSTIN.Text = "27AAAAA0000A1Z5"
+        Dim Printed() As String = Generate(Frm.BtnPrint)
+        Assert.EndsWith("NENTRY.html", Printed(0))
+        Assert.Contains("<td>Firm name</td><td>BILL TRADERS</td>", Printed(1))
+        Assert.Contains("<td>ASHA, </td>", Printed(1))
+        Assert.Contains("27AAAAA0000A1Z5", Printed(1))
+    End Sub
 End Class
