@@ -27,8 +27,8 @@ Partial Public Class Company
         CpyDetFileName = UPDTDIR & "\U"
 
         ' The custom invoice folder sits under the LAN file path and is also the logo source
-        ' below.
-        Tool.CustomiseInvPath = Tool.LanFilePath & "\" & "USRBILL"
+        ' below; the user-defined invoice formats of SOFTWARE SETUP (UsrBillPath) are kept in it.
+        Tool.CustomiseInvPath = Tool.LanFilePath & "\" & "USRBILL" : Tool.UsrBillPath = Tool.CustomiseInvPath
         'WORKING PATCH START FOR LOGO' 
         If Not My.Computer.FileSystem.FileExists(Tool.REPORTPATH & "\" & "LOGO1.PNG") Then
             ' Copy the logo only when the reports folder has none. Overwrite is off, and a failed
