@@ -71,10 +71,10 @@ Public Class BillPrintsTests
     End Function
 
     ''' <summary>
-    ''' Clicks Button, whose print opens the print options: a timer of this thread sets them with
-    ''' Steps, generates the print and leaves with Back. Returns the file's name and its text.
+    ''' Clicks Button, whose print opens the print options: a timer of this thread generates the
+    ''' print there and leaves with Back. Returns the file's name and its text.
     ''' </summary>
-    Private Function Generate(ByVal Button As Button, Optional ByVal Steps As Action(Of PrintOpt) = Nothing) As String()
+    Private Function Generate(ByVal Button As Button) As String()
         Dim Written() As String = {"", ""}, Failure As Exception = Nothing, Done As Boolean = False
         Dim T As New Timer With {.Interval = 200}
         AddHandler T.Tick, Sub()
@@ -85,7 +85,6 @@ Public Class BillPrintsTests
                                    Opt.BtnGnrt.PerformClick()
                                    Written(0) = Opt.LblFlName.Text
                                    Written(1) = File.ReadAllText(Opt.LblFlName.Text)
-                                   If Steps IsNot Nothing Then Steps(Opt)
                                Catch ex As Exception
                                    Failure = ex
                                Finally
@@ -99,6 +98,7 @@ Public Class BillPrintsTests
         While Not Done AndAlso Waited.ElapsedMilliseconds < 5000
             Application.DoEvents()
         End While
+        T.Dispose()
         Assert.True(Failure Is Nothing, Failure?.ToString & String.Join(" | ", Dialogs.Shown))
         Written(1) = Text.RegularExpressions.Regex.Replace(Written(1), "(&nbsp;)+", " ")
         Return Written
