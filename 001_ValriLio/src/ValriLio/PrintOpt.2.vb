@@ -100,6 +100,7 @@ Partial Public Class PrintOpt
                         Exit Sub
                     End If
                 Case plbs.PRN_GSTORDERFORM, plbs.PRN_GSTPERFORMA
+                    plbs.PrintFileName = "GORDFORM"
                     If Not GOrdForm.ChallanPrint() Then
                         LblWait.SendToBack()
                         LblWait.Visible = False
@@ -172,6 +173,7 @@ Partial Public Class PrintOpt
                         Exit Sub
                     End If
                 Case plbs.PRN_GCHALLAN
+                    plbs.PrintFileName = "GCHALLAN"
                     If Not GPurcSale.ChallanPrint() Then
                         LblWait.SendToBack()
                         LblWait.Visible = False
