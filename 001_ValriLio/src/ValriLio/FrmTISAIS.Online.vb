@@ -6,11 +6,14 @@ Namespace ValriLio
 Partial Public Class FrmTISAIS
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>Shows the rows of one AIS section (or the TIS categories) of this year and assessee.</summary>
+    ''' <summary>
+    ''' Shows the rows of one AIS section (or the TIS categories) of this year and assessee, as oletax.exe
+    ''' imports them: every row under AISDATA, the section in OPTFLAG.
+    ''' </summary>
     Private Sub CallAIS(ByVal xOptFlag As Integer, ByVal xTitle As String)
         OptFlag = xOptFlag
         If xTitle <> "" Then lblTitle.Text = xTitle
-        Dim CondStr As String = " WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND TAFLAG=" & TAFlag & " AND OPTFLAG=" & OptFlag
+        Dim CondStr As String = " WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND TAFLAG=" & AISDATA & " AND OPTFLAG=" & OptFlag
         If CboInfoCd.SelectedIndex > 0 Then CondStr &= " AND INFCATE='" & CboInfoCd.Text.Replace("'", "''") & "'"
         FillGridData(structCQ.Con, "SELECT TABID AS DgMTabid,INFCATE AS [INFORMATION CATEGORY],INFCODE AS [CODE],INFDESC AS [DESCRIPTION],INFSRC AS [SOURCE],ICOUNT AS [COUNT],PROCVAL AS [PROCESSED VALUE],DERIVAL AS [DERIVED VALUE] FROM TISAISMast" & CondStr & " ORDER BY TABID", dgMain)
         Try

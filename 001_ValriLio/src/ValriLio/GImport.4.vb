@@ -89,7 +89,7 @@ Partial Public Class GImport
                 If ValueArr(IIPARTYNM) <> "" Then
                     PARTY = GetValue(structC.Con, "SELECT SRNO FROM PARTY WHERE " & IIf(ValueArr(IIPGSTIN) <> "", "GSTNO = '" & SqlText(ValueArr(IIPGSTIN)) & "'", "NAME = '" & SqlText(ValueArr(IIPARTYNM)) & "'") & " AND TYPE=" & IIf(iOptFlag = "SI", Transactions.T_CUSTOMER, Transactions.T_SUPPLIER), True)
                     If PARTY = 0 Then
-                        Dim bArr(17) As Object
+                        Dim bArr(IPOPBALANCE) As Object
                         PrintModule.afill(bArr, "", 0)
                         bArr(INAME) = ValueArr(IIPARTYNM)
                         bArr(IGSTIN) = ValueArr(IIPGSTIN)
@@ -155,7 +155,7 @@ Partial Public Class GImport
                 Try
                     GOODS = GetValue(structC.Con, "SELECT SRNO FROM GGOODS WHERE NAME = '" & SqlText(ValueArr(IIGNAME)) & "'", True)
                     If GOODS = 0 Then
-                        Dim arrExp(12) As Object
+                        Dim arrExp(IGGDOPSTOCK) As Object
                         PrintModule.afill(arrExp, "", 0)
                         arrExp(ISRNO) = 1
                         arrExp(IGTYPE) = IIf(Mid(ValueArr(IIGSTYPE), 1, 1) = "S", "Service", "Goods")

@@ -28,11 +28,11 @@ Public Class RepMgr
         Return IIf(REPORTPATH.Trim = "", DATAPATH, REPORTPATH)
     End Function
 
-    ''' <summary>The files of the report folder, newest first.</summary>
+    ''' <summary>The reports of the report folder (PrintOpt's Generate names them .rep, .html, .doc or .pdf), newest first.</summary>
     Public Sub FillGrid()
         DgFiles.Rows.Clear()
         If Not IO.Directory.Exists(ReportFolder) Then Exit Sub
-        For Each xFile In New IO.DirectoryInfo(ReportFolder).GetFiles().OrderByDescending(Function(F) F.LastWriteTime)
+        For Each xFile In New IO.DirectoryInfo(ReportFolder).GetFiles().Where(Function(F) {".REP", ".HTML", ".DOC", ".PDF"}.Contains(F.Extension.ToUpper)).OrderByDescending(Function(F) F.LastWriteTime)
             DgFiles.Rows.Add(xFile.Name, xFile.LastWriteTime.ToString("dd/MM/yyyy HH:mm"), xFile.Length)
         Next
     End Sub

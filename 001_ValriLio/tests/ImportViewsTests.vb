@@ -1,0 +1,95 @@
+Imports ValriLio
+
+''' <summary>
+''' The purchase-invoice import, the report manager, the AIS view and the GSTR-1 CSV sheets of
+''' issue 30, each through the form's own buttons as MDISAcc opens it, on a company year the test makes.
+''' </summary>
+Public Class ImportViewsTests
+    Inherits OnlineCompany
+
+    <Fact>
+    Public Sub PurchaseInvoiceSheet_NewPartyAndGoodsImportWithoutAnIndexBox()
+        Dim Csv As String = Path.Combine(Root, "purchases.csv")
+        File.WriteAllLines(Csv, {"INVNO,DATE,PARTY,GSTIN,GOODS,QTY,RATE,GST", "P-1,15/05/2024,ZETA SUPPLIERS,27ZZZZZ9999Z1Z5,COPPER WIRE,4,250,18"})
+        Main.IMPORTGSTPURCHASEINVOICEToolStripMenuItem.PerformClick()
+        Dim Frm As GImport = Global.My.MyProject.Forms.GImport
+        Frm.BtnFormat.PerformClick()
+        Dim Fmt As ImpFormat = Global.My.MyProject.Forms.ImpFormat
+        SaveLayout(Fmt, "PURCHASE SHEET", {New Object() {Fmt.ChkINo, Fmt.TxtINo, 1}, New Object() {Fmt.ChkIDate, Fmt.TxtIDate, 2}, New Object() {Fmt.ChkIParty, Fmt.TxtIParty, 3},
+                                           New Object() {Fmt.ChkIPGstno, Fmt.TxtIPGstno, 4}, New Object() {Fmt.ChkIGoods, Fmt.TxtIGoods, 5}, New Object() {Fmt.ChkIQty, Fmt.TxtIQty, 6},
+                                           New Object() {Fmt.ChkIGdRate, Fmt.TxtIGdRate, 7}, New Object() {Fmt.ChkIGSTRt, Fmt.TxtIGSTRt, 8}})
+        Frm.CboFormat.SelectedIndex = 0
+        Frm.TxtIPath.Text = Csv
+        Frm.TxtRStart.Text = "2"
+        Dialogs.Yes.Add("start Import Process")
+        Frm.BtnProceed.PerformClick()
+        Dialogs.Shown.Clear()
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+        Assert.False(Dialogs.Shown.Any(Function(S) S.Contains("Index")), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(1.0, Num(Tool.structY, "SELECT COUNT(*) FROM GPURCH WHERE BILL='P-1'"))
+        Assert.Equal("27ZZZZZ9999Z1Z5", Tool.GetValue(Tool.structC.Con, "SELECT GSTNO FROM PARTY WHERE NAME='ZETA SUPPLIERS'", True))
+        Assert.True(Num(Tool.structC, "SELECT SRNO FROM GGOODS WHERE NAME='COPPER WIRE'") > 0)
+    End Sub
+
+    <Fact>
+    Public Sub RepMgr_ListsOnlyTheReportsInTheDataFolder()
+        Tool.REPORTPATH = ""
+        File.WriteAllText(Tool.DATAPATH & "\TRIALBAL.rep", "TRIAL BALANCE")
+        Main.REPORTMANAGERToolStripMenuItem.PerformClick()
+        Dim Frm As RepMgr = Global.My.MyProject.Forms.RepMgr
+        Dim Names = Frm.DgFiles.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("DgFile").Value.ToString).ToArray
+        Frm.Close()
+        Assert.Equal({"TRIALBAL.rep"}, Names)
+    End Sub
+
+    <Fact>
+    Public Sub AisTdsTcsView_ShowsTheRowsOletaxImported()
+        Tool.DBQuery(Tool.structM.Con, "UPDATE COMPANY SET ITCA='AAAPA1234A',ITPASS='itpass',DOBT='01/01/1980',ITSTATUS='Individual' WHERE SRNO=1", False)
+        Tool.SetCompArr(1)
+        GSTOLModule.MAINUPDTPATH = Path.Combine(Root, "UPDTFILE")
+        Tool.structCQ.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\GSMASTERS.mdb")
+        Dim Bin As String = AppDomain.CurrentDomain.BaseDirectory
+        For Each Name As String In {"oletax.exe", "oletax.exe.config", "mySWTOOL.dll", "Newtonsoft.Json.dll", "Mono.Data.Sqlite.dll"}
+            If File.Exists(Path.Combine(Bin, Name)) Then File.Copy(Path.Combine(Bin, Name), Path.Combine(Root, Name))
+        Next
+        File.WriteAllText(Path.Combine(Root, "itportal.txt"), "http://127.0.0.1:9/")
+        Environment.SetEnvironmentVariable("LANG", "en_GB.UTF-8")
+        Dim Json As String = Path.Combine(Root, "AIS.json")
+        File.WriteAllText(Json, "{'partB':{'sections':[{'sectionKey':'tdsTcs','elements':[{'l2':{'columnData':[['TDS-194A','Interest from deposits','Interest','STATE BANK','1','5000','INT','5000']]}," &
+                                "'l1':{'columnData':[['STATE BANK','Interest from deposits','STATE BANK','5000','5000','5000','Amount','Q1']]}}]}]}}".Replace("'", Chr(34)))
+        Try
+            Main.ANNUALINCOMESTATEMENTAISTISToolStripMenuItem.PerformClick()
+            Dim Frm As FrmTISAIS = Global.My.MyProject.Forms.FrmTISAIS
+            Frm.cboAssYear.Text = "2024-25"
+            Frm.btnProceedAY.PerformClick()
+            Frm.BtnAISImport.PerformClick()
+            Frm.RdAIS1.Checked = True
+            Frm.txtPath.Text = Json
+            Frm.BtnImport.PerformClick()
+            Frm.BtnAISTDSTCS.PerformClick()
+            Dim Main1 As Integer = Frm.dgMain.RowCount, Det As Integer = Frm.DgDetail.RowCount
+            Frm.Close()
+            Assert.True(1 = Main1, String.Join(" | ", Dialogs.Shown))
+            Assert.Equal(1, Det)
+        Finally
+            Tool.CloseProcessAll("oletax")
+            Tool.structCQ.Con.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Gstr1CsvSheet_HsnAndDocumentsHoldTheSale()
+        ImportSalesSheet(Root)
+        Main.EXPORTGSTR1ToolStripMenuItem.PerformClick()
+        Dim Frm As GGEXPORT = Global.My.MyProject.Forms.GGEXPORT
+        Frm.RdMonthly.Checked = True : Frm.CboMonth.SelectedIndex = 1
+        Frm.RdCSV.Checked = True
+        Frm.ChkAll.Checked = True
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+        Dim Hsn As String = File.ReadAllText(Path.Combine(Root, "HSN_May.csv")), Docs As String = File.ReadAllText(Path.Combine(Root, "DOCS_May.csv"))
+        Assert.Contains("1000", Hsn)
+        Assert.Matches("Invoices for outward supply,S-1,S-1,1,0", Docs)
+    End Sub
+End Class
