@@ -98,8 +98,9 @@ Public Class JsonValidate
             ' The text is reflowed before parsing because the parser records line numbers against
             ' this text. Error LineNumber values therefore point at lines of this layout, not of
             ' the file on disk. Every comma, brace and bracket is split, including those inside
-            ' string values.
-            Jsonstring = Jsonstring.Replace(vbCrLf, "")
+            ' string values. The file's own line breaks (CRLF, LF or CR) go first, as the parser
+            ' counts each of them as a line.
+            Jsonstring = Jsonstring.Replace(vbCr, "").Replace(vbLf, "")
             Jsonstring = Jsonstring.Replace("{", "{" & vbCrLf)
             Jsonstring = Jsonstring.Replace("[", "[" & vbCrLf)
             Jsonstring = Jsonstring.Replace(",", "," & vbCrLf)
@@ -423,8 +424,9 @@ Public Class JsonValidate
             Try
 
                 ' Drops rows that are blank after trimming, such as the empty pieces left by the
-                ' doubled breaks before "}," and "],".
-                For i = 0 To dgJson.Rows.Count - 1
+                ' doubled breaks before "}," and "],". From the last row up, so that a removal
+                ' skips none.
+                For i = dgJson.Rows.Count - 1 To 0 Step -1
                     If dgJson.Rows(i).Cells("cdgLineText").Value.ToString.Trim = "" Then
                         dgJson.Rows.RemoveAt(i)
                     End If

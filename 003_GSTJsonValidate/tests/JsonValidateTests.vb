@@ -98,6 +98,26 @@ Public Class JsonValidateTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Window_FileWithItsOwnLinesMarksTheArrayErrorAndShowsNoBlankRow()
+        ' Lines ended by LF alone, and an empty array before a comma (two blank pieces in a row).
+        Dim outDir = Path.Combine(Path.GetTempPath(), "gstjv-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(outDir)
+        Using form As New JsonValidate
+            form.Show()
+            Find(Of TextBox)(form, "txtJsonFile").Text = Path.Combine(DataDir, "lines.json")
+            Find(Of TextBox)(form, "txtSchemaFile").Text = Path.Combine(DataDir, "schema.json")
+            Find(Of TextBox)(form, "txtErrorPath").Text = outDir
+            Find(Of Button)(form, "btnValidate").PerformClick()
+
+            Dim rows = Find(Of DataGridView)(form, "dgJson").Rows.Cast(Of DataGridViewRow)().ToList()
+            Dim marked = rows.Where(Function(r) r.DefaultCellStyle.BackColor = Drawing.Color.MistyRose).ToList()
+            Assert.Single(marked)
+            Assert.Equal("""val"": ""abc""", marked(0).Cells("cdgLineText").Value.ToString.Trim)
+            Assert.DoesNotContain(rows, Function(r) r.Cells("cdgLineText").Value.ToString.Trim = "" OrElse r.Cells("cdgLineText").Value.ToString.Contains(vbLf))
+        End Using
+    End Sub
+
     Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function
