@@ -80,16 +80,36 @@ Public Class ImportViewsTests
 
     <Fact>
     Public Sub Gstr1CsvSheet_HsnAndDocumentsHoldTheSale()
-        ImportSalesSheet(Root)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1,GCODE) VALUES (1,'STEEL ROD',18,0,'G','7214')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO,GNAME) VALUES (1,'STEEL ROD')", True, True, " SRNO=1")
+        Dim Buyer As Integer = Bank("LOCAL BUYER"), Sales As Integer = Bank("SALES")
+        Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET TYPE=" & Transactions.T_CUSTOMER & ",STATE='MAHARASHTRA',GSTNO='27AAAPB5678C1Z2' WHERE SRNO=" & Buyer, False)
+        Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET TYPE=" & Transactions.T_SALES & " WHERE SRNO=" & Sales, False)
+        Dim Inv As New GPurcSale
+        Inv.OptionFlag = Inv.OPTSALES
+        Inv.Show()
+        Inv.BtnNew.PerformClick()
+        Inv.DtDATE.Text = "15/05/2024" : Inv.TxtBILL.Text = "7"
+        Inv.TxtTradAcNm.SetHelpValue(Sales)
+        Inv.PartyID = Buyer
+        Inv.GetType.GetMethod("ViewPartyDetail", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Inv, Nothing)
+        Inv.BtnGNew.PerformClick()
+        Inv.DgGoods.CurrentCell = Inv.DgGoods.Rows(0).Cells(Inv.DgHGName.Name)
+        Inv.GetType.GetMethod("GoodsSelection", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Inv, {Inv.DgGoods, EventArgs.Empty})
+        Inv.TxtQTY.Text = "2" : Inv.TxtRATE.Text = "500"
+        Inv.BtnGSave.PerformClick() : Inv.btnGoodsBack.PerformClick() : Inv.BtnGBack.PerformClick()
+        Inv.Btnsave.PerformClick()
+        Inv.Close()
         Main.EXPORTGSTR1ToolStripMenuItem.PerformClick()
         Dim Frm As GGEXPORT = Global.My.MyProject.Forms.GGEXPORT
-        Frm.RdMonthly.Checked = True : Frm.CboMonth.SelectedIndex = 1
+        Frm.CboMonth.SelectedIndex = 1
         Frm.RdCSV.Checked = True
         Frm.ChkAll.Checked = True
         Frm.BtnImport.PerformClick()
         Frm.Close()
-        Dim Hsn As String = File.ReadAllText(Path.Combine(Root, "HSN_May.csv")), Docs As String = File.ReadAllText(Path.Combine(Root, "DOCS_May.csv"))
-        Assert.Contains("1000", Hsn)
-        Assert.Matches("Invoices for outward supply,S-1,S-1,1,0", Docs)
+        ' Closing the export opens MDISAcc's GST return menu again, as the main window shows it.
+        Main.GRETURNToolstrip.HideDropDown()
+        Assert.Contains("7214,STEEL ROD,,2,1180.00,18.00,1000.00,0.00,90.00,90.00,0.00", File.ReadAllText(Path.Combine(Root, "HSN_May.csv")))
+        Assert.Contains("Invoices for outward supply,7,7,1,0,", File.ReadAllText(Path.Combine(Root, "DOCS_May.csv")))
     End Sub
 End Class
