@@ -8,7 +8,7 @@ Partial Public Class FrmTISAIS
     '-----------------------------------------------------------------------
     Private Sub BtnAISotherInfo_Click(sender As Object, e As EventArgs) Handles BtnAISotherInfo.Click
         CallAIS(AIS_OTHERINFO, "AIS - OTHER DETAIL")
-        Call Tool.FillList(Tool.structCQ.Con, "SELECT DISTINCT InfCate FROM TISAISMast WHERE CYEAR=" & Tool.AssYear & " AND ASSID=" & AssId & " AND TAFlag=" & TAFlag & " AND OptFlag=" & AIS_OTHERINFO, CboInfoCd, False)
+        Call Tool.FillList(Tool.structCQ.Con, "SELECT DISTINCT InfCate FROM TISAISMast WHERE CYEAR=" & Tool.AssYear & " AND ASSID=" & AssId & " AND TAFlag=" & AISDATA & " AND OptFlag=" & AIS_OTHERINFO, CboInfoCd, False)
         ' Inserted after filling so All stays at index 0, above the distinct categories loaded for
         ' this year, taxpayer and flags.
         Call CboInfoCd.Items.Insert(0, "All")

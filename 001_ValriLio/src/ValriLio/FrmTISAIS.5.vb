@@ -126,7 +126,7 @@ Partial Public Class FrmTISAIS
 
     Public Sub btnTIS_Click(sender As Object, e As EventArgs) Handles btnTIS.Click
         Call CallAIS(TIS_DETAIL, "TIS - INFORMATION CATEGORY DETAIL")
-        FillList(structCQ.Con, "SELECT DISTINCT InfCate FROM TISAISMast WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND TAFlag=" & TAFlag & " AND OptFlag=" & OptFlag, CboInfoCd, False)
+        FillList(structCQ.Con, "SELECT DISTINCT InfCate FROM TISAISMast WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND TAFlag=" & AISDATA & " AND OptFlag=" & OptFlag, CboInfoCd, False)
         ' Inserted after the fill so "All" is first and selected.
         CboInfoCd.Items.Insert(0, "All")
         CboInfoCd.SelectedIndex = 0
