@@ -68,10 +68,10 @@ Public Class ImportViewsTests
             Frm.txtPath.Text = Json
             Frm.BtnImport.PerformClick()
             Frm.BtnAISTDSTCS.PerformClick()
-            Dim Main1 As Integer = Frm.dgMain.RowCount, Det As Integer = Frm.DgDetail.RowCount
+            Dim Rows As Integer = Frm.dgMain.RowCount, Details As Integer = Frm.DgDetail.RowCount
             Frm.Close()
-            Assert.True(1 = Main1, String.Join(" | ", Dialogs.Shown))
-            Assert.Equal(1, Det)
+            Assert.True(1 = Rows, String.Join(" | ", Dialogs.Shown))
+            Assert.Equal(1, Details)
         Finally
             Tool.CloseProcessAll("oletax")
             Tool.structCQ.Con.Close()
@@ -82,6 +82,7 @@ Public Class ImportViewsTests
     Public Sub Gstr1CsvSheet_HsnAndDocumentsHoldTheSale()
         Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1,GCODE) VALUES (1,'STEEL ROD',18,0,'G','7214')", False)
         Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO,GNAME) VALUES (1,'STEEL ROD')", True, True, " SRNO=1")
+        ' Two accounts with their balance rows, made a registered customer of the state and a sales account.
         Dim Buyer As Integer = Bank("LOCAL BUYER"), Sales As Integer = Bank("SALES")
         Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET TYPE=" & Transactions.T_CUSTOMER & ",STATE='MAHARASHTRA',GSTNO='27AAAPB5678C1Z2' WHERE SRNO=" & Buyer, False)
         Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET TYPE=" & Transactions.T_SALES & " WHERE SRNO=" & Sales, False)
