@@ -104,6 +104,14 @@ Public Class ImportViewsTests
         Main.EXPORTGSTR1ToolStripMenuItem.PerformClick()
         Dim Frm As GGEXPORT = Global.My.MyProject.Forms.GGEXPORT
         Frm.CboMonth.SelectedIndex = 1
+        ' The sheet holds the sections; it leaves no CSV file behind.
+        Tool.BLANKXLSPATH = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ASUPPORT", "XLSFILES")
+        Frm.RdExcel.Checked = True
+        Frm.ChkAll.Checked = True
+        Frm.BtnImport.PerformClick()
+        Console.WriteLine("DBG " & String.Join(" | ", Directory.GetFiles(Root)) & " :: " & String.Join(" | ", Dialogs.Shown) & " RP=" & Tool.REPORTPATH)
+        Assert.NotEmpty(Directory.GetFiles(Root, "GSTR1_*.xls"))
+        Assert.False(File.Exists(Path.Combine(Root, "HSN_May.csv")) OrElse File.Exists(Path.Combine(Root, "DOCS_May.csv")))
         Frm.RdCSV.Checked = True
         Frm.ChkAll.Checked = True
         Frm.BtnImport.PerformClick()

@@ -1526,7 +1526,7 @@ Partial Public Class GGEXPORT
 
                         End Try
 
-                        My.Computer.FileSystem.WriteAllText(HSNCSFILE, CSFILE & vbCrLf, True)
+                        If Not RdExcel.Checked Then My.Computer.FileSystem.WriteAllText(HSNCSFILE, CSFILE & vbCrLf, True)
                         ROW += 1
                     Next
                     Try
@@ -1721,7 +1721,7 @@ Partial Public Class GGEXPORT
                                 CSFILE &= DOC(II) & ","
                             End If
                         Next
-                        My.Computer.FileSystem.WriteAllText(DOCSCSFILE, CSFILE & vbCrLf, True)
+                        If Not RdExcel.Checked Then My.Computer.FileSystem.WriteAllText(DOCSCSFILE, CSFILE & vbCrLf, True)
                         ROW += 1
                     Next
                     Try
