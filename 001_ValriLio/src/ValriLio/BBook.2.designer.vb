@@ -444,7 +444,7 @@ Partial Class BBook
 		Me.TxtOTdsA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
 		Me.TxtOTdsA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
 		Me.TxtOTdsA.DbHelpSize = New System.Drawing.Size(0, 0)
-		Me.TxtOTdsA.DbSourceFile = "ACCYEAR.MDB"
+		Me.TxtOTdsA.DbSourceFile = "ACCYEAR.mdb"
 		Me.TxtOTdsA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
 		Me.TxtOTdsA.DbTableName = "BALANCE"
 		Me.TxtOTdsA.DecimalsPlaces = CType(0, Short)
@@ -694,7 +694,7 @@ Partial Class BBook
 		Me.TxtSAdd1A.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
 		Me.TxtSAdd1A.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
 		Me.TxtSAdd1A.DbHelpSize = New System.Drawing.Size(0, 0)
-		Me.TxtSAdd1A.DbSourceFile = "ACCYEAR.MDB"
+		Me.TxtSAdd1A.DbSourceFile = "ACCYEAR.mdb"
 		Me.TxtSAdd1A.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
 		Me.TxtSAdd1A.DbTableName = "BALANCE"
 		Me.TxtSAdd1A.DecimalsPlaces = CType(0, Short)
@@ -744,7 +744,7 @@ Partial Class BBook
 		Me.TxtSAdd2A.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
 		Me.TxtSAdd2A.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
 		Me.TxtSAdd2A.DbHelpSize = New System.Drawing.Size(0, 0)
-		Me.TxtSAdd2A.DbSourceFile = "ACCYEAR.MDB"
+		Me.TxtSAdd2A.DbSourceFile = "ACCYEAR.mdb"
 		Me.TxtSAdd2A.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
 		Me.TxtSAdd2A.DbTableName = "BALANCE"
 		Me.TxtSAdd2A.DecimalsPlaces = CType(0, Short)
@@ -900,7 +900,7 @@ Partial Class BBook
 		Me.TxtSTDSA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
 		Me.TxtSTDSA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
 		Me.TxtSTDSA.DbHelpSize = New System.Drawing.Size(0, 0)
-		Me.TxtSTDSA.DbSourceFile = "ACCYEAR.MDB"
+		Me.TxtSTDSA.DbSourceFile = "ACCYEAR.mdb"
 		Me.TxtSTDSA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
 		Me.TxtSTDSA.DbTableName = "BALANCE"
 		Me.TxtSTDSA.DecimalsPlaces = CType(0, Short)

@@ -111,7 +111,7 @@ Partial Public Class BBook
             PnlGrid.DbSourceFile = YEARPATH & "\ACCYEAR.MDB"
             PnlGrid.DbPassword = MstrPswd
             FormSkin.DGridSkin(DGrdLst, -1)
-            CboBank.DbSourcePath = YEARPATH : CboBank.DbSourceFile = "ACCYEAR.MDB" : CboBank.DbTableName = "BALANCE" : CboBank.DbCondition = "TYPE=2"
+            CboBank.DbSourcePath = YEARPATH : CboBank.DbSourceFile = "ACCYEAR.mdb" : CboBank.DbTableName = "BALANCE" : CboBank.DbCondition = "TYPE=2"
             TxtBank1.DbSourcePath = YEARPATH
 
             ' The order matters. BTNBACK_Click first hides the entry panel, so BtnMBack_Click then

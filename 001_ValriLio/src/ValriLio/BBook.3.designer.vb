@@ -16,7 +16,7 @@ Partial Class BBook
         Me.TxtSOthA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSOthA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSOthA.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSOthA.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSOthA.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSOthA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.DBMDB
         Me.TxtSOthA.DbTableName = "BALANCE"
         Me.TxtSOthA.DecimalsPlaces = CType(0, Short)
@@ -106,7 +106,7 @@ Partial Class BBook
         Me.TxtSPTA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSPTA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSPTA.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSPTA.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSPTA.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSPTA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.DBMDB
         Me.TxtSPTA.DbTableName = "BALANCE"
         Me.TxtSPTA.DecimalsPlaces = CType(0, Short)
@@ -156,7 +156,7 @@ Partial Class BBook
         Me.TxtSPFA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSPFA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSPFA.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSPFA.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSPFA.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSPFA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.DBMDB
         Me.TxtSPFA.DbTableName = "BALANCE"
         Me.TxtSPFA.DecimalsPlaces = CType(0, Short)

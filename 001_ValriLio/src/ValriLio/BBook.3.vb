@@ -237,6 +237,12 @@ Partial Public Class BBook
 
         ' The query always ends in ORDER BY DATE, CHQTYPE, SRNO after all the filters.
         SetDllGridFld(PnlGrid, PnlGrid.DbSourceFile, queryStr, MstrPswd)  'sets datagridview
+        ' The list shows each stored date in the display form, as UpdtDgRow sets it.
+        For Each xRow As DataGridViewRow In DGrdLst.Rows
+            xRow.Cells(DDgDate.Name).Value = DtDate.SetDateInShowFormat(xRow.Cells(DgDATE.Name).Value & "", True)
+            xRow.Cells(DDgRCDATE.Name).Value = DtClrDate.SetDateInShowFormat(xRow.Cells(DgRCDATE.Name).Value & "", True)
+            xRow.Cells(DDgADATE.Name).Value = DtADate.SetDateInShowFormat(xRow.Cells(DgADATE.Name).Value & "", True)
+        Next
 
 
         DisableCtrl()

@@ -667,7 +667,7 @@ Partial Class BBook
         Me.TxtGoodsNm7.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm7.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm7.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm7.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm7.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm7.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCESS
         Me.TxtGoodsNm7.DbTableName = "GGOODS"
         Me.TxtGoodsNm7.DecimalsPlaces = CType(0, Short)

@@ -84,7 +84,7 @@ Partial Class BBook
         Me.TxtGoodsNm5.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm5.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm5.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm5.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm5.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm5.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtGoodsNm5.DbTableName = "GGOODS"
         Me.TxtGoodsNm5.DecimalsPlaces = CType(0, Short)
@@ -252,7 +252,7 @@ Partial Class BBook
         Me.TxtGoodsNm4.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm4.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm4.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm4.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm4.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm4.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtGoodsNm4.DbTableName = "GGOODS"
         Me.TxtGoodsNm4.DecimalsPlaces = CType(0, Short)
@@ -420,7 +420,7 @@ Partial Class BBook
         Me.TxtGoodsNm3.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm3.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm3.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm3.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm3.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm3.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtGoodsNm3.DbTableName = "GGOODS"
         Me.TxtGoodsNm3.DecimalsPlaces = CType(0, Short)
@@ -588,7 +588,7 @@ Partial Class BBook
         Me.TxtGoodsNm2.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm2.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm2.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm2.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm2.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm2.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtGoodsNm2.DbTableName = "GGOODS"
         Me.TxtGoodsNm2.DecimalsPlaces = CType(0, Short)
@@ -756,7 +756,7 @@ Partial Class BBook
         Me.TxtGoodsNm1.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm1.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm1.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm1.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm1.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm1.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtGoodsNm1.DbTableName = "GGOODS"
         Me.TxtGoodsNm1.DecimalsPlaces = CType(0, Short)

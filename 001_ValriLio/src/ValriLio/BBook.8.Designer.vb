@@ -166,7 +166,7 @@ Partial Class BBook
         Me.txtBanke.DbFieldWidth = New Integer() {400, 150, 120, 50, 50}
         Me.txtBanke.DbGridHeadText = New String() {"BANK A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.txtBanke.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.txtBanke.DbSourceFile = "ACCYEAR.MDB"
+        Me.txtBanke.DbSourceFile = "ACCYEAR.mdb"
         Me.txtBanke.DbSourceType = mySWTOOL.melraRel.DbSrcTy.SQL
         Me.txtBanke.DbTableName = "BALANCE"
         Me.txtBanke.DecimalsPlaces = CType(0, Short)

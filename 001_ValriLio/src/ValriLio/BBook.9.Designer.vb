@@ -187,7 +187,7 @@ Partial Class BBook
         Me.TxtBank1.DbFieldWidth = New Integer() {500, 150, 120, 0, 0}
         Me.TxtBank1.DbGridHeadText = New String() {"Bank A/c", "A/c TYPE", "Balance", "Type", "Srno"}
         Me.TxtBank1.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtBank1.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtBank1.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtBank1.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.TxtBank1.DbTableName = "BALANCE"
         Me.TxtBank1.DecimalsPlaces = CType(0, Short)

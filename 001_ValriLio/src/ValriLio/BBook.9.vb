@@ -84,8 +84,8 @@ Partial Public Class BBook
     End Sub
 
     Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGrdLst.CellEnter
-        ' The query button is off while the cursor is in the dgRCFLAG column.
-        If e.ColumnIndex = DGrdLst.Columns("dgRCFLAG").Index Then BtnQry.Enabled = False Else BtnQry.Enabled = True
+        ' The query button is off while the cursor is in the DgRCFLAG column.
+        If e.ColumnIndex = DGrdLst.Columns("DgRCFLAG").Index Then BtnQry.Enabled = False Else BtnQry.Enabled = True
         Try
             ' With no current row this throws, and the buttons keep their last state. They are
             ' enabled only for customer and supplier rows.

@@ -5,6 +5,8 @@ Partial Public Class CBook
     Inherits System.Windows.Forms.Form
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
+        ' The list is emptied and filled as the book opens: only a company picked is opened.
+        If ComboBox1.SelectedIndex = -1 Then Exit Sub
         ' The company serial number is read from the displayed text starting at character 104; Val
         ' returns 0 if the text is shorter or not numeric there.
         Dim struc As Integer = Val(Mid(ComboBox1.Text, 104))

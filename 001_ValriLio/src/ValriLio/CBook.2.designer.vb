@@ -41,7 +41,7 @@ Partial Class CBook
         Me.TxtGoodsNm7.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm7.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm7.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm7.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm7.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm7.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Microsoft_Access
         Me.TxtGoodsNm7.DbTableName = "GGOODS"
         Me.TxtGoodsNm7.DecimalsPlaces = CType(0, Short)
@@ -834,7 +834,7 @@ Partial Class CBook
         Me.TxtGoodsNm6.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm6.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm6.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm6.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm6.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm6.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Microsoft_Access
         Me.TxtGoodsNm6.DbTableName = "GGOODS"
         Me.TxtGoodsNm6.DecimalsPlaces = CType(0, Short)

@@ -438,7 +438,7 @@ Partial Class CBook
         Me.TxtGoodsNm5.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm5.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm5.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm5.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm5.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm5.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MSAccess_
         Me.TxtGoodsNm5.DbTableName = "GGOODS"
         Me.TxtGoodsNm5.DecimalsPlaces = CType(0, Short)
@@ -606,7 +606,7 @@ Partial Class CBook
         Me.TxtGoodsNm4.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm4.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm4.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm4.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm4.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm4.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MSAccess_
         Me.TxtGoodsNm4.DbTableName = "GGOODS"
         Me.TxtGoodsNm4.DecimalsPlaces = CType(0, Short)
@@ -774,7 +774,7 @@ Partial Class CBook
         Me.TxtGoodsNm3.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm3.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm3.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm3.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm3.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm3.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MSAccess_
         Me.TxtGoodsNm3.DbTableName = "GGOODS"
         Me.TxtGoodsNm3.DecimalsPlaces = CType(0, Short)

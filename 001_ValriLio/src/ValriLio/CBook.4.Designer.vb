@@ -84,7 +84,7 @@ Partial Class CBook
         Me.TxtGoodsNm2.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm2.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm2.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm2.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm2.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm2.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access2000
         Me.TxtGoodsNm2.DbTableName = "GGOODS"
         Me.TxtGoodsNm2.DecimalsPlaces = CType(0, Short)
@@ -252,7 +252,7 @@ Partial Class CBook
         Me.TxtGoodsNm1.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm1.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm1.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm1.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm1.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm1.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access2000
         Me.TxtGoodsNm1.DbTableName = "GGOODS"
         Me.TxtGoodsNm1.DecimalsPlaces = CType(0, Short)

@@ -534,7 +534,7 @@ Partial Class CBook
         Me.TxtCash.DbFieldWidth = New Integer() {400, 150, 120, 50, 50}
         Me.TxtCash.DbGridHeadText = New String() {"CASH A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.TxtCash.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtCash.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtCash.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtCash.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtCash.DbTableName = "BALANCE"
         Me.TxtCash.DecimalsPlaces = CType(0, Short)

@@ -553,7 +553,7 @@ Partial Class CBook
         Me.TxtOTdsA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtOTdsA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtOTdsA.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtOTdsA.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtOTdsA.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtOTdsA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MSAccess
         Me.TxtOTdsA.DbTableName = "BALANCE"
         Me.TxtOTdsA.DecimalsPlaces = CType(0, Short)
@@ -773,7 +773,7 @@ Partial Class CBook
         Me.TxtSAdd1A.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSAdd1A.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSAdd1A.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSAdd1A.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSAdd1A.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSAdd1A.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MSAccess
         Me.TxtSAdd1A.DbTableName = "BALANCE"
         Me.TxtSAdd1A.DecimalsPlaces = CType(0, Short)

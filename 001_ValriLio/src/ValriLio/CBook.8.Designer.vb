@@ -14,7 +14,7 @@ Partial Class CBook
         Me.TxtSAdd2A.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSAdd2A.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSAdd2A.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSAdd2A.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSAdd2A.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSAdd2A.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb_file
         Me.TxtSAdd2A.DbTableName = "BALANCE"
         Me.TxtSAdd2A.DecimalsPlaces = CType(0, Short)
@@ -170,7 +170,7 @@ Partial Class CBook
         Me.TxtSTDSA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSTDSA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSTDSA.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSTDSA.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSTDSA.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSTDSA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb_file
         Me.TxtSTDSA.DbTableName = "BALANCE"
         Me.TxtSTDSA.DecimalsPlaces = CType(0, Short)
@@ -220,7 +220,7 @@ Partial Class CBook
         Me.TxtSOthA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSOthA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSOthA.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSOthA.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSOthA.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSOthA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb_file
         Me.TxtSOthA.DbTableName = "BALANCE"
         Me.TxtSOthA.DecimalsPlaces = CType(0, Short)
@@ -310,7 +310,7 @@ Partial Class CBook
         Me.TxtSPTA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSPTA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSPTA.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSPTA.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSPTA.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSPTA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb_file
         Me.TxtSPTA.DbTableName = "BALANCE"
         Me.TxtSPTA.DecimalsPlaces = CType(0, Short)
@@ -360,7 +360,7 @@ Partial Class CBook
         Me.TxtSPFA.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtSPFA.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtSPFA.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSPFA.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSPFA.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSPFA.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb_file
         Me.TxtSPFA.DbTableName = "BALANCE"
         Me.TxtSPFA.DecimalsPlaces = CType(0, Short)

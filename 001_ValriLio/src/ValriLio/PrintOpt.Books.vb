@@ -182,7 +182,7 @@ Partial Public Class PrintOpt
             If RdDos.Checked Then
                 Dim xPort As String = IIf(RdOther.Checked, TxtOthPrnt.Text.Trim, "LPT1")
                 For I As Integer = 1 To CInt(TxtNCopy.Value)
-                    My.Computer.FileSystem.WriteAllText(xPort, String.Join(DOSPAGEBREAK, SelPages(xText)) & DOSPAGEBREAK, True)
+                    My.Computer.FileSystem.WriteAllText(xPort, String.Join(DOSPAGEBREAK, SelPages(xText)) & DOSPAGEBREAK, True, New System.Text.UTF8Encoding(False))
                 Next
             Else
                 Dim xDoc As PrintDocument = TextDocument(SelPages(PlainText(xText)))

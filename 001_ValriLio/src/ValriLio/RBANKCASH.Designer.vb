@@ -337,7 +337,7 @@ Partial Class RBANKCASH
         Me.txtBank.DbFieldWidth = New Integer() {400, 150, 120, 1, 1}
         Me.txtBank.DbGridHeadText = New String() {"BANK A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.txtBank.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.txtBank.DbSourceFile = "ACCYEAR.MDB"
+        Me.txtBank.DbSourceFile = "ACCYEAR.mdb"
         Me.txtBank.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCYEAR
         Me.txtBank.DbTableName = "BALANCE"
         Me.txtBank.DecimalsPlaces = CType(0, Short)

@@ -96,7 +96,7 @@ Partial Public Class RTRPLBS
 
         i = 0
         Dg.Rows.Clear()
-        Dg.AlternatingRowsDefaultCellStyle = Nothing
+        Dg.AlternatingRowsDefaultCellStyle = New DataGridViewCellStyle
         Dg.ColumnHeadersVisible = False
         Select Case Flag
             Case TRADING

@@ -37,7 +37,7 @@ Partial Public Class RTRPLBS
                     End Select
                     ZArr = ZArr(ArrId)(SUBARR)
                     DgDet.Rows.Clear()
-                    DgDet.AlternatingRowsDefaultCellStyle = Nothing
+                    DgDet.AlternatingRowsDefaultCellStyle = New DataGridViewCellStyle
                     LblDetText.Text = GetValue(structC.Con, "SELECT NAME FROM ACCOUNT WHERE SRNO = " & dgrcnt, True)
                     For J = 0 To ZArr.Count - 1
                         Select Case Flag

@@ -137,8 +137,9 @@ Partial Module Tool
 
 
             structY.Dr = structY.Cmd.ExecuteReader
-            ' Read runs before HasRows. On an empty table both are false and LockSetupArr keeps
-            ' its earlier values.
+            ' A year without a LOCKSETUP row has no month locked: the locks of a year opened
+            ' before are cleared first.
+            Array.Clear(LockSetupArr, 0, LockSetupArr.Length)
             structY.Dr.Read()
             If structY.Dr.HasRows Then
                 ' LockSetupArr is indexed (month 1-12, voucher column 1-7), and index 0 of each

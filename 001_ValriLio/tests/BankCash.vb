@@ -1,0 +1,157 @@
+Imports ValriLio
+
+''' <summary>
+''' The bank and cash books, their reports, the statements and the entry locks of a company opened
+''' as a user opens it behind the licence check (Company → New → Proceed → MDISAcc), on entries
+''' made through the forms its menu items open.
+''' </summary>
+Public Class BankCashTests
+
+    Private Shared LoggedIn As Boolean
+
+    Public Sub New()
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(StartChainTests).TypeHandle)
+        Dialogs.Watch()
+        Dialogs.Shown.Clear()
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+        If Not LoggedIn Then Run(New Login, "GetLoginValue")
+        LoggedIn = True
+        ' Mono's paint of a window already closed would close every window with no handler (as in PrintSweepTests).
+        RemoveHandler Application.ThreadException, AddressOf PaintFailure
+        AddHandler Application.ThreadException, AddressOf PaintFailure
+    End Sub
+
+    Private Shared Sub PaintFailure(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+    End Sub
+
+    Private Shared Sub Run(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object)
+        Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
+    End Sub
+
+    Private Shared ReadOnly Property Main As MDISAcc
+        Get
+            Return Global.My.MyProject.Forms.MDISAcc
+        End Get
+    End Property
+
+    Private Shared Sub Menu(ByVal Item As ToolStripMenuItem)
+        Item.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A new company in the standard account format, opened with Proceed for the year Year.</summary>
+    Private Shared Function Opened(ByVal Name As String, Optional ByVal Year As Integer = 2024) As Company
+        Tool.CurrYear = Year
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = Name
+        Frm.txtGSTNo.Text = "27AABCW1234F1Z5"
+        Run(Frm, "txtGSTNo_Leave", Frm.txtGSTNo, EventArgs.Empty)
+        Frm.TxtASFormat.SetHelpValue(1)
+        Frm.Btnsave.PerformClick()
+        Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = Name).Cells(Frm.DgNAME.Name)
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Frm.BtnProceed.PerformClick()
+        Return Frm
+    End Function
+
+    ''' <summary>Leaves the company: its menus shut, its windows closed and MDISAcc put aside.</summary>
+    Private Shared Sub Finish(ByVal Frm As Company)
+        For Each Item As ToolStripDropDownItem In Main.ToolStrip2.Items.OfType(Of ToolStripDropDownItem)
+            Item.HideDropDown()
+        Next
+        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot Main AndAlso x IsNot Frm AndAlso Not x.GetType.Name.Contains("MessageBox")).ToList : F.Close() : Next
+        Main.Hide()
+        Frm.Close()
+        Tool.CurrYear = 2024
+    End Sub
+
+    Private Shared Function Group(ByVal Name As String) As Integer
+        Return Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM ACCOUNT WHERE NAME = '" & Name & "'"))
+    End Function
+
+    ''' <summary>An account saved through Ledger Accounts (Party) under the given groups; returns its SRNO.</summary>
+    Private Shared Function Account(ByVal Name As String, ByVal Type As Integer, ByVal DbSch As String, ByVal CrSch As String) As Integer
+        Menu(Main.LedgerAccounToolStripMenuItem)
+        Dim Frm As Party = Global.My.MyProject.Forms.Party
+        Frm.BtnNew.PerformClick()
+        Frm.TxtAccNAME.Text = Name
+        Frm.CboPType.SelectedIndex = Type - 1
+        Frm.TxtDbSch.SetHelpValue(Group(DbSch))
+        Frm.TxtCrSch.SetHelpValue(Group(CrSch))
+        Frm.CboState.Text = "MAHARASHTRA"
+        Frm.Btnsave.PerformClick()
+        Frm.Close()
+        Return Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = '" & Name & "'"))
+    End Function
+
+    ''' <summary>
+    ''' The bank book of its menu item, on the bank picked in its bank list (the help window of
+    ''' CboBank, as a double click picks it), proceeded to its list.
+    ''' </summary>
+    Private Shared Function BankBook(ByVal Item As ToolStripMenuItem, ByVal Bank As Integer) As BBook
+        Menu(Item)
+        Dim Book As BBook = Global.My.MyProject.Forms.BBook
+        Book.CboBank.HlpBtn.PerformClick()
+        Application.DoEvents()
+        Dim Help As DataGridView = Book.CboBank.HlpFrm.Controls("GrdHlp")
+        Help.CurrentCell = Help.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Help.ColumnCount - 1).Value = Bank).Cells(0)
+        Book.CboBank.GrdRowSel()
+        Book.BtnProceed.PerformClick()
+        Return Book
+    End Function
+
+    ''' <summary>A bank entry of the party (type "No" of the TDS panel) saved through the entry panel, then picked in the list.</summary>
+    Private Shared Function Entry(ByVal Book As BBook, ByVal PartyId As Integer, ByVal Amount As Double) As DataGridViewRow
+        Book.BtnNew.PerformClick()
+        Book.DtDate.Text = "20/06/2024"
+        Book.DgParty.CurrentCell = Book.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Book.DgPSrNo.Name).Value & "") = PartyId).Cells(Book.DgPName.Name)
+        Run(Book, "DgParty_CellDoubleClick", Book.DgParty, Nothing)
+        Book.TxtAMOUNT.Text = Amount.ToString
+        Book.TxtCHQNO.Text = "004512" : Book.RdNo.Checked = True
+        Book.Btnsave.PerformClick()
+        Book.BtnBack.PerformClick()
+        Dim Row As DataGridViewRow = Book.DGrdLst.Rows.Cast(Of DataGridViewRow).Last
+        Book.DGrdLst.CurrentCell = Row.Cells(Book.DgPARTYNM.Name)
+        Return Row
+    End Function
+
+    ''' <summary>
+    ''' Items 1 and 2 of issue 27: the bank list lists the bank; the book's list shows the saved
+    ''' entries, and the one picked there is cleared against a pre-GST sale (ClrINVOICE) and, as a
+    ''' TDS challan, mapped to the deduction it pays (MapDet).
+    ''' </summary>
+    <Fact>
+    Public Sub BBook_PickedEntryIsClearedAndMapped()
+        Dim Frm As Company = Opened("BANK BOOK LTD")
+        Dim Bank As Integer = Account("CITY BANK", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Buyer As Integer = Account("NASIK BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities")
+        Dim Builder As Integer = Account("PUNE BUILDERS", Transactions.T_SUPPLIER, "Sundry debtors - customer", "Liabilities")
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO SALE (SRNO,BILL,[DATE],PARTY,AMOUNT,DISCOUNT,CLRAMT,INTEREST,DUMMAMT,STATUS) VALUES (1,'15','20240520',?,1000,0,0,0,0,1)", Buyer)
+        Tool.UpdtDBNullField(Tool.structY.Con, "SALE", " SRNO=1")
+        Dim Book As BBook = BankBook(Main.PAYINSLIPToolStripMenuItem, Bank)
+        Assert.Equal("CITY BANK", Book.CboBank.Text)
+        Dim Row As DataGridViewRow = Entry(Book, Buyer, 600)
+        Assert.Equal({"20/06/2024", "NASIK BUYER", "600"}, {Row.Cells(Book.DDgDate.Name).Value & "", Row.Cells(Book.DgPARTYNM.Name).Value & "", Row.Cells(Book.DgPAMOUNT.Name).Value & ""})
+        Assert.True(Book.DgPARTYNM.Visible And Book.DgPAMOUNT.Visible)
+        Book.btnOldInvClear.PerformClick()
+        Dim Clr As ClrINVOICE = Application.OpenForms.OfType(Of ClrINVOICE).Last
+        Clr.DgSInv.Rows(0).Cells(Clr.DgClr.Name).Value = 600
+        Clr.BtnSave.PerformClick()
+        Assert.Equal(Row.Cells(Book.DgSRNO.Name).Value & "|600", Tool.GetValue(Tool.structY.Con, "SELECT BLINK & '|' & AMOUNT FROM IPAID"))
+        Assert.Equal("600", Tool.GetValue(Tool.structY.Con, "SELECT CLRAMT FROM SALE") & "")
+        Book.Close()
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO TDSDET (SRNO,PNAME,SECT,PAYAMT,PAYDATE,TDSAMT,LINK) VALUES (1,'PUNE BUILDERS','194C',50000,'20240615',500,0)", False)
+        Book = BankBook(Main.CHEQUEENTRYToolStripMenuItem, Bank)
+        Row = Entry(Book, Builder, 500)
+        Book.BtnMod.PerformClick()
+        Book.BtnChalDet.PerformClick()
+        Book.BtnMap.PerformClick()
+        Dim Map As MapDet = Global.My.MyProject.Forms.MapDet
+        Map.DGrdLst.Rows(0).Cells("DgMARK").Value = True
+        Map.BtnSave.PerformClick()
+        Assert.Equal(Row.Cells(Book.DgSRNO.Name).Value & "", Tool.GetValue(Tool.structY.Con, "SELECT LINK FROM TDSDET") & "")
+        Finish(Frm)
+    End Sub
+End Class
