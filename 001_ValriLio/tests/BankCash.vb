@@ -154,4 +154,86 @@ Public Class BankCashTests
         Assert.Equal(Row.Cells(Book.DgSRNO.Name).Value & "", Tool.GetValue(Tool.structY.Con, "SELECT LINK FROM TDSDET") & "")
         Finish(Frm)
     End Sub
+    ''' <summary>A journal voucher saved through JOURNAL VOUCHER (JVBook).</summary>
+    Private Shared Sub Voucher(ByVal DbId As Integer, ByVal CrId As Integer, ByVal Amount As Double)
+        Menu(Main.JOURNALVOUCHERToolStripMenuItem)
+        Dim Jv As JVBook = Global.My.MyProject.Forms.JVBook
+        Jv.BtnNew.PerformClick()
+        Jv.DtDate.Text = "15/06/2024"
+        Jv.TxtDebit.Text = "DR" : Jv.DbAcId = DbId
+        Jv.TxtCredit.Text = "CR" : Jv.CrAcId = CrId
+        Jv.TxtAMOUNT.Text = Amount.ToString
+        Jv.Btnsave.PerformClick()
+        Jv.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Clicks Button, whose report opens the print options: a timer of this thread generates the
+    ''' report there in the format Format (DOS, WINDOW or SPECIAL) and leaves with Back. Returns the
+    ''' file Generate wrote.
+    ''' </summary>
+    Private Shared Function Generate(ByVal Button As Button, ByVal Format As String) As String
+        Dim Written As String = "", Failure As Exception = Nothing, Done As Boolean = False
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               Dim Opt As PrintOpt = Application.OpenForms("PrintOpt")
+                               If Opt Is Nothing OrElse Not Opt.Visible Then Return
+                               T.Stop()
+                               Try
+                                   Opt.RdDos.Checked = Format = "DOS" : Opt.RdWin.Checked = Format = "WINDOW" : Opt.RdSpec.Checked = Format = "SPECIAL"
+                                   Opt.BtnGnrt.PerformClick()
+                                   Written = File.ReadAllText(Opt.LblFlName.Text)
+                               Catch ex As Exception
+                                   Failure = ex
+                               Finally
+                                   Done = True
+                                   Opt.OptBack.Checked = True : Opt.doClick()
+                               End Try
+                           End Sub
+        T.Start()
+        Button.PerformClick()
+        Dim Waited = Diagnostics.Stopwatch.StartNew
+        While Not Done AndAlso Waited.ElapsedMilliseconds < 5000
+            Application.DoEvents()
+        End While
+        Assert.True(Failure Is Nothing, Failure?.ToString & String.Join(" | ", Dialogs.Shown))
+        Return Written
+    End Function
+
+    <Fact>
+    Public Sub TryStatements()
+        Dim Frm As Company = Opened("STATEMENTS LTD")
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
+        Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
+        Dim Purchase As Integer = Account("PURCHASE", Transactions.T_PURCHASE, "Trading-Debit", "Trading-Credit")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Console.WriteLine("STDATE " & Tool.StDate.ToString("yyyy-MM-dd") & " " & Tool.NdDate.ToString("yyyy-MM-dd") & " fmt " & DateModule.DefDateFormat & " culture " & Threading.Thread.CurrentThread.CurrentCulture.Name)
+        Voucher(Cash, Sales, 2000) : Voucher(Purchase, Cash, 400) : Voucher(Rent, Cash, 300)
+        For Each Item In {Main.TRADINGACToolStripMenuItem, Main.PROFITLOSSACToolStripMenuItem, Main.BALANCESHEETToolStripMenuItem}
+            Menu(Item)
+            Dim St As RTRPLBS = Global.My.MyProject.Forms.RTRPLBS
+            St.BtnProceed.PerformClick()
+            Console.WriteLine("GRID " & Item.Text & ": " & String.Join(" ; ", St.Dg.Rows.Cast(Of DataGridViewRow).Select(Function(R) String.Join(",", R.Cells.Cast(Of DataGridViewCell).Where(Function(C) C.Visible).Select(Function(C) C.Value & "")))))
+            Try
+                Using Bmp As New Drawing.Bitmap(St.Dg.Width, St.Dg.Height)
+                    St.Dg.DrawToBitmap(Bmp, New Drawing.Rectangle(0, 0, Bmp.Width, Bmp.Height))
+                End Using
+                Console.WriteLine("PAINT OK")
+                St.Dg.AlternatingRowsDefaultCellStyle = Nothing
+                Using Bmp As New Drawing.Bitmap(St.Dg.Width, St.Dg.Height)
+                    St.Dg.DrawToBitmap(Bmp, New Drawing.Rectangle(0, 0, Bmp.Width, Bmp.Height))
+                End Using
+                Console.WriteLine("PAINT NOTHING OK")
+            Catch ex As Exception
+                Console.WriteLine("PAINT FAIL " & ex.Message)
+            End Try
+            For Each V In {St.RdStdSingle, St.RdDblSumm, St.RdDblDet}
+                V.Checked = True
+                St.BtnProceed.PerformClick()
+                Console.WriteLine("PRINT " & V.Text & ":" & vbLf & Generate(St.BtnPrint, "DOS"))
+            Next
+            St.Close()
+        Next
+        Finish(Frm)
+    End Sub
 End Class

@@ -290,7 +290,8 @@ Module DateModule
                 If Val(Mid(TxtDate, 1, 2)) > 12 Then
                     tDate = CDate(TxtDate)
                 Else
-                    tDate = CDate(Mid(TxtDate, 4, 2) & DateSepChar & Mid(TxtDate, 1, 2) & DateSepChar & Mid(TxtDate, 7, 4))
+                    ' The day, month and year by their places in dd/MM/yyyy, whatever order CDate's culture reads.
+                    tDate = DateSerial(Val(Mid(TxtDate, 7, 4)), Val(Mid(TxtDate, 4, 2)), Val(Mid(TxtDate, 1, 2)))
                 End If
             End If
         Catch Ex As Exception

@@ -165,8 +165,8 @@ Partial Public Class RTRPLBS
         Dim xDepth As Integer = 1, xDb As Double, xCr As Double
         Dim xDbArr As ArrayList = SideArr("Expense", xDb, xDepth)
         Dim xCrArr As ArrayList = SideArr("Income", xCr, xDepth)
-        If xGP > 0 Then xCrArr.Insert(0, TextNode("Gross Profit b/d", xGP))
-        If xGP < 0 Then xDbArr.Insert(0, TextNode("Gross Loss b/d", xGP))
+        If xGP > 0 Then xCrArr.Insert(0, TextNode("Gross Profit b/d", -xGP))
+        If xGP < 0 Then xDbArr.Insert(0, TextNode("Gross Loss b/d", -xGP))
         Dim xDbTot As Double = xDb + Math.Max(-xGP, 0), xCrTot As Double = -xCr + Math.Max(xGP, 0)
         Dim xNP As Double = Math.Round(xCrTot - xDbTot, 2)
         If Not xCalcOnly Then
@@ -204,21 +204,32 @@ Partial Public Class RTRPLBS
     Private Sub ShowStatement(ByVal RView As Integer, ByVal xDepth As Integer, ByVal xDbArr As ArrayList, ByVal xCrArr As ArrayList, ByVal xDbTot As Double, ByVal xCrTot As Double)
         DbArrM = xDbArr : CrArrM = xCrArr
         Tar(1) = xDbTot : Tar(2) = xCrTot
-        If Not GridView Then
-            PrintPTArr(Handle, RView, xDepth, xDbArr, xCrArr, xDbTot, xCrTot, Flag)
-            Exit Sub
-        End If
-        Dg.Rows.Clear()
-        Dg.ColumnHeadersVisible = True
         Select Case Flag
             Case TRADING : DgDebDes.HeaderText = "DEBIT" : DgCredDes.HeaderText = "CREDIT"
             Case PROLOSS : DgDebDes.HeaderText = "EXPENSES" : DgCredDes.HeaderText = "INCOMES"
             Case BLSHEET : DgDebDes.HeaderText = "LIABILITIES" : DgCredDes.HeaderText = "ASSETS"
         End Select
+        ' The single column view lists both sides one under the other, on screen and in print.
+        Dim xJnt As New ArrayList
+        For Each xNode In xDbArr : xJnt.Add(CodedNode(xNode, DgDebDes.HeaderText)) : Next
+        For Each xNode In xCrArr : xJnt.Add(CodedNode(xNode, DgCredDes.HeaderText)) : Next
+        If Not GridView Then
+            ' The text print goes through a file number, as PrintLine writes it, then into filestr
+            ' after the headings that PrintArray puts there.
+            Dim xFile As String = IO.Path.GetTempFileName, xNo As Integer = FreeFile()
+            FileOpen(xNo, xFile, OpenMode.Output)
+            Try
+                PrintPTArr(xNo, RView, xDepth, IIf(RView = 1, xJnt, xDbArr), xCrArr, xDbTot, xCrTot, Flag)
+            Finally
+                FileClose(xNo)
+                filestr &= My.Computer.FileSystem.ReadAllText(xFile)
+                IO.File.Delete(xFile)
+            End Try
+            Exit Sub
+        End If
+        Dg.Rows.Clear()
+        Dg.ColumnHeadersVisible = True
         If RView = 1 Then
-            Dim xJnt As New ArrayList
-            For Each xNode In xDbArr : xJnt.Add(CodedNode(xNode, DgDebDes.HeaderText)) : Next
-            For Each xNode In xCrArr : xJnt.Add(CodedNode(xNode, DgCredDes.HeaderText)) : Next
             ViewVertAcc(xJnt)
             Exit Sub
         End If
