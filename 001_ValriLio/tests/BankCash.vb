@@ -236,4 +236,30 @@ Public Class BankCashTests
         Next
         Finish(Frm)
     End Sub
+    <Fact>
+    Public Sub TryBankCash()
+        Dim Frm As Company = Opened("BANK REPORT LTD")
+        Dim Bank As Integer = Account("CITY BANK", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
+        Dim Buyer As Integer = Account("NASIK BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities")
+        Dim Book As BBook = BankBook(Main.PAYINSLIPToolStripMenuItem, Bank)
+        Entry(Book, Buyer, 600)
+        Book.Close()
+        Voucher(Cash, Buyer, 250)
+        For Each Item In {Main.BANKBOOKToolStripMenuItem, Main.CASHBOOKToolStripMenuItem}
+            Menu(Item)
+            Dim R As RBANKCASH = Global.My.MyProject.Forms.RBANKCASH
+            R.txtBank.SetHelpValue(IIf(Item Is Main.BANKBOOKToolStripMenuItem, Bank, Cash))
+            For Each V In {R.RdDailyBBook, R.RdBankStat}
+                V.Checked = True
+                For Each Fmt In {"DOS", "WINDOW"}
+                    Dim Said As Integer = Dialogs.Shown.Count
+                    Dim Txt As String = Generate(R.BtnProceed, Fmt)
+                    Console.WriteLine("REP " & Item.Text & " " & V.Text & " " & Fmt & ": " & String.Join(" | ", Dialogs.Shown.Skip(Said)) & vbLf & Txt)
+                Next
+            Next
+            R.Close()
+        Next
+        Finish(Frm)
+    End Sub
 End Class

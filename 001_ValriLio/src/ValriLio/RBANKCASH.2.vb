@@ -226,7 +226,7 @@ Namespace ValriLio
             If Flag = RBANK Then
                 ' Matching the code as either BANK or Party also picks up entries where this bank
                 ' is the counterparty.
-                cmdstr = "SELECT * FROM BBOOK WHERE ([BANK] = " & Val(BCode) & " OR [Party] = " & Val(BCode) & ")" & IIf(tmpfoot = 0, "", " AND [PARTY] = " & Val(PrArr(1)))
+                cmdstr = "SELECT * FROM BBOOK WHERE ([BANK] = " & Val(BCode) & " OR [Party] = " & Val(BCode) & ")" & If(tmpfoot = 0, "", " AND [PARTY] = " & Val(PrArr(1)))
                 Select Case RScope
                     Case Is < 6
                         cmdstr = cmdstr & " AND VAL([Date]) <= " & Val(UDate2)
@@ -241,7 +241,7 @@ Namespace ValriLio
                 ' totals.
                 cmdstr = cmdstr & " ORDER BY DATE,BANK,FLG,SLIPNO"
             Else
-                cmdstr = "SELECT * FROM CBOOK WHERE [BANK] = " & Val(BCode) & IIf(tmpfoot = 0, "", " AND [PARTY] = " & Val(PrArr(1))) & " AND VAL([Date]) <= " & Val(UDate2) & " ORDER BY BANK,DATE,FLG"
+                cmdstr = "SELECT * FROM CBOOK WHERE [BANK] = " & Val(BCode) & If(tmpfoot = 0, "", " AND [PARTY] = " & Val(PrArr(1))) & " AND VAL([Date]) <= " & Val(UDate2) & " ORDER BY BANK,DATE,FLG"
             End If
 
             structY.Cmd = New OleDbCommand(cmdstr, structY.Con)

@@ -350,7 +350,7 @@ ByVal HLn As Object, ByRef Page As Object, ByVal Flag As Object, ByRef Dflag As 
                 Dim WeekDay As Date = GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(SVar(CCDATE), True))
 
                 Str3 = PrintModule.BoldOn + PrintModule.UnderOn + Padc(WeekdayName(CInt(WeekDay.DayOfWeek) + 1, False, FirstDayOfWeek.System) + " " + Padl(DateModule.Day(SVar(CCDATE)), 2, "0") + ", " + _
-        MonthName(DateModule.Month(SVar(CCDATE)) - 1, False), Len(HLn(9))) + PrintModule.UnderOff + PrintModule.BoldOff
+        MonthName(DateModule.Month(SVar(CCDATE)), False), Len(HLn(9))) + PrintModule.UnderOff + PrintModule.BoldOff
                 plbs.PrintLine(SVar(FHANDLE), Str3)
                 Crow += 1
                 plbs.PrintLine(SVar(FHANDLE), Replicate(" ", Len(HLn(9))))
