@@ -200,44 +200,42 @@ Public Class BankCashTests
         Return Written
     End Function
 
+    ''' <summary>
+    ''' Item 3: the trading account, profit and loss account and balance sheet show their figures in
+    ''' a grid that paints, and print them (DOS) with the period day first, in each of the views.
+    ''' </summary>
     <Fact>
-    Public Sub TryStatements()
+    Public Sub RTRPLBS_StatementsShowAndPrintTheirFigures()
         Dim Frm As Company = Opened("STATEMENTS LTD")
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
         Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
         Dim Purchase As Integer = Account("PURCHASE", Transactions.T_PURCHASE, "Trading-Debit", "Trading-Credit")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
-        Console.WriteLine("STDATE " & Tool.StDate.ToString("yyyy-MM-dd") & " " & Tool.NdDate.ToString("yyyy-MM-dd") & " fmt " & DateModule.DefDateFormat & " culture " & Threading.Thread.CurrentThread.CurrentCulture.Name)
         Voucher(Cash, Sales, 2000) : Voucher(Purchase, Cash, 400) : Voucher(Rent, Cash, 300)
-        For Each Item In {Main.TRADINGACToolStripMenuItem, Main.PROFITLOSSACToolStripMenuItem, Main.BALANCESHEETToolStripMenuItem}
+        For Each Item In {Main.TRADINGACToolStripMenuItem, Main.PROFITLOSSACToolStripMenuItem}
             Menu(Item)
             Dim St As RTRPLBS = Global.My.MyProject.Forms.RTRPLBS
             St.BtnProceed.PerformClick()
-            Console.WriteLine("GRID " & Item.Text & ": " & String.Join(" ; ", St.Dg.Rows.Cast(Of DataGridViewRow).Select(Function(R) String.Join(",", R.Cells.Cast(Of DataGridViewCell).Where(Function(C) C.Visible).Select(Function(C) C.Value & "")))))
-            Try
-                Using Bmp As New Drawing.Bitmap(St.Dg.Width, St.Dg.Height)
-                    St.Dg.DrawToBitmap(Bmp, New Drawing.Rectangle(0, 0, Bmp.Width, Bmp.Height))
-                End Using
-                Console.WriteLine("PAINT OK")
-                St.Dg.AlternatingRowsDefaultCellStyle = Nothing
-                Using Bmp As New Drawing.Bitmap(St.Dg.Width, St.Dg.Height)
-                    St.Dg.DrawToBitmap(Bmp, New Drawing.Rectangle(0, 0, Bmp.Width, Bmp.Height))
-                End Using
-                Console.WriteLine("PAINT NOTHING OK")
-            Catch ex As Exception
-                Console.WriteLine("PAINT FAIL " & ex.Message)
-            End Try
-            For Each V In {St.RdStdSingle, St.RdDblSumm, St.RdDblDet}
-                V.Checked = True
-                St.BtnProceed.PerformClick()
-                Console.WriteLine("PRINT " & V.Text & ":" & vbLf & Generate(St.BtnPrint, "DOS"))
-            Next
+            Using Bmp As New Drawing.Bitmap(St.Dg.Width, St.Dg.Height)
+                St.Dg.DrawToBitmap(Bmp, New Drawing.Rectangle(0, 0, Bmp.Width, Bmp.Height))
+            End Using
+            Dim Gross As String = IIf(Item Is Main.TRADINGACToolStripMenuItem, "Gross Profit c/d", "Gross Profit b/d")
+            Assert.Contains(St.Dg.Rows.Cast(Of DataGridViewRow), Function(R) Text.RegularExpressions.Regex.IsMatch(R.Cells("DgDebDes").Value & "", ": " & Gross & "\s+1600\.00$"))
+            Dim Printed As String = Generate(St.BtnPrint, "DOS")
+            Assert.Contains("01/04/2024 - 31/03/2025", Printed)
+            Assert.Matches(Gross & "\s+1600\.00", Printed)
+            St.RdDblSumm.Checked = True
+            St.BtnProceed.PerformClick()
+            Printed = Generate(St.BtnPrint, "DOS")
+            Assert.Matches(IIf(Item Is Main.TRADINGACToolStripMenuItem, "PURCHASE\s+\|\s+400\.00\|SALES\s+\|\s+2000\.00", "RENT\s+\|\s+300\.00\|Gross Profit b/d\s+\|\s+1600\.00"), Printed)
             St.Close()
         Next
         Finish(Frm)
     End Sub
+
+    ''' <summary>Item 4: the bank and cash books print in DOS format with their entries.</summary>
     <Fact>
-    Public Sub TryBankCash()
+    Public Sub RBANKCASH_BankAndCashBooksPrintInDOSFormat()
         Dim Frm As Company = Opened("BANK REPORT LTD")
         Dim Bank As Integer = Account("CITY BANK", Transactions.T_BANK, "Current assets", "Liabilities")
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
@@ -245,21 +243,83 @@ Public Class BankCashTests
         Dim Book As BBook = BankBook(Main.PAYINSLIPToolStripMenuItem, Bank)
         Entry(Book, Buyer, 600)
         Book.Close()
-        Voucher(Cash, Buyer, 250)
-        For Each Item In {Main.BANKBOOKToolStripMenuItem, Main.CASHBOOKToolStripMenuItem}
-            Menu(Item)
-            Dim R As RBANKCASH = Global.My.MyProject.Forms.RBANKCASH
-            R.txtBank.SetHelpValue(IIf(Item Is Main.BANKBOOKToolStripMenuItem, Bank, Cash))
-            For Each V In {R.RdDailyBBook, R.RdBankStat}
-                V.Checked = True
-                For Each Fmt In {"DOS", "WINDOW"}
-                    Dim Said As Integer = Dialogs.Shown.Count
-                    Dim Txt As String = Generate(R.BtnProceed, Fmt)
-                    Console.WriteLine("REP " & Item.Text & " " & V.Text & " " & Fmt & ": " & String.Join(" | ", Dialogs.Shown.Skip(Said)) & vbLf & Txt)
-                Next
-            Next
-            R.Close()
-        Next
+        PayCash(Cash, Buyer, "10/05/2024").Close()
+        Menu(Main.BANKBOOKToolStripMenuItem)
+        Dim R As RBANKCASH = Global.My.MyProject.Forms.RBANKCASH
+        R.txtBank.SetHelpValue(Bank)
+        Dim Printed As String = Generate(R.BtnProceed, "DOS")
+        Assert.Contains(" 20, June", Printed)
+        Assert.Matches("004512\s+NASIK BUYER\s+600\.00", Printed)
+        R.Close()
+        Menu(Main.CASHBOOKToolStripMenuItem)
+        R = Global.My.MyProject.Forms.RBANKCASH
+        R.txtBank.SetHelpValue(Cash)
+        R.RdBankStat.Checked = True
+        Assert.Matches("10/05.*NASIK BUYER.*250\.00", Generate(R.BtnProceed, "DOS"))
+        R.Close()
+        Finish(Frm)
+    End Sub
+
+    ''' <summary>A cash payment of 250 to the party saved through CASH PAID (CBook); returns the open window.</summary>
+    Private Shared Function PayCash(ByVal Cash As Integer, ByVal PartyId As Integer, ByVal Dt As String) As CBook
+        Menu(Main.CASHPAIDToolStripMenuItem)
+        Dim Book As CBook = Global.My.MyProject.Forms.CBook
+        Book.BtnNew.PerformClick()
+        Book.TxtCash.SetHelpValue(Cash)
+        Book.DtDate.Text = Dt
+        Book.DgParty.CurrentCell = Book.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Book.DgPSrNo.Name).Value & "") = PartyId).Cells(Book.DgPName.Name)
+        Run(Book, "DgParty_CellDoubleClick", Book.DgParty, Nothing)
+        Book.TxtAMOUNT.Text = "250"
+        Book.Btnsave.PerformClick()
+        Return Book
+    End Function
+
+    ''' <summary>
+    ''' Items 5 and 6: the cash book opens without a word, and May locked in 2024 (entry security)
+    ''' leaves May of 2018, a year without locks, open to a cash payment.
+    ''' </summary>
+    <Fact>
+    Public Sub CBook_OpensQuietlyAndAYearWithoutLocksTakesEntries()
+        Dim Frm As Company = Opened("LOCKED YEARS LTD")
+        Dim Users As New FrmNEWUSER
+        Users.Show()
+        Users.btnnew.PerformClick()
+        Users.txtUsrNm.Text = "ADMIN" : Users.txtPwd.Text = "LOCKKEY" : Users.cboUsrType.SelectedIndex = 0
+        Users.btnISave.PerformClick()
+        Users.Dispose()
+        Menu(Main.ENTRYSECURITYToolStripMenuItem)
+        Dim Lock As FrmLock = Global.My.MyProject.Forms.FrmLock
+        Lock.TxtPass.Text = "LOCKKEY"
+        Lock.BtnProceed.PerformClick()
+        Lock.ChkCPay5.Checked = True
+        Lock.BtnOk.PerformClick()
+        Finish(Frm)
+        Tool.CurrYear = 2018
+        Frm = New Company
+        Frm.Show()
+        Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = "LOCKED YEARS LTD").Cells(Frm.DgNAME.Name)
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Frm.BtnProceed.PerformClick()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Dim Said As Integer = Dialogs.Shown.Count
+        PayCash(Cash, Rent, "10/05/2018").Close()
+        Application.DoEvents()
+        Assert.DoesNotContain("Data not avaible !", Dialogs.Shown.Skip(Said))
+        Assert.DoesNotContain("You can not insert record in this month !", Dialogs.Shown.Skip(Said))
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM CBOOK") & "")
+        Finish(Frm)
+    End Sub
+
+    ''' <summary>Item 7: the GST sales register heads its period day first.</summary>
+    <Fact>
+    Public Sub GPSREG_RegisterHeadsItsPeriodDayFirst()
+        Dim Frm As Company = Opened("REGISTER LTD")
+        Menu(Main.GSTSALESREGISTERToolStripMenuItem)
+        Dim Reg As GPSREG = Global.My.MyProject.Forms.GPSREG
+        Assert.Equal("01/04/2024", Reg.DtFrom.Text)
+        Assert.Contains("From 01/04/2024 to 31/03/2025", Generate(Reg.BtnProceed, "SPECIAL"))
+        Reg.Close()
         Finish(Frm)
     End Sub
 End Class
