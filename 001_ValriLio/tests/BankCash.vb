@@ -302,6 +302,8 @@ Public Class BankCashTests
         Frm.BtnProceed.PerformClick()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        ' Another company for the cash book's list of companies to move an entry to.
+        Tool.DBQueryP(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME) VALUES (?,'OTHER LTD')", Tool.GetNextId(Tool.structM.Con, "COMPANY", -1))
         Dim Said As Integer = Dialogs.Shown.Count
         PayCash(Cash, Rent, "10/05/2018").Close()
         Application.DoEvents()
