@@ -16,7 +16,8 @@ Public Class BankCashTests
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
         If Not LoggedIn Then Run(New Login, "GetLoginValue")
         LoggedIn = True
-        ' Mono's paint of a window already closed would close every window with no handler (as in PrintSweepTests).
+        ' Mono paints the help window of a help box once more after a pick closes it; with no handler
+        ' that error would close every window (PrintSweepTests lets such paint errors pass the same way).
         RemoveHandler Application.ThreadException, AddressOf PaintFailure
         AddHandler Application.ThreadException, AddressOf PaintFailure
     End Sub
@@ -39,9 +40,9 @@ Public Class BankCashTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>A new company in the standard account format, opened with Proceed for the year Year.</summary>
-    Private Shared Function Opened(ByVal Name As String, Optional ByVal Year As Integer = 2024) As Company
-        Tool.CurrYear = Year
+    ''' <summary>A new company in the standard account format, opened with Proceed for 2024.</summary>
+    Private Shared Function Opened(ByVal Name As String) As Company
+        Tool.CurrYear = 2024
         Dim Frm As New Company
         Frm.Show()
         Frm.BtnNew.PerformClick()
