@@ -152,7 +152,13 @@ Public Class BankCashTests
         Dim Map As MapDet = Global.My.MyProject.Forms.MapDet
         Map.DGrdLst.Rows(0).Cells("DgMARK").Value = True
         Map.BtnSave.PerformClick()
-        Assert.Equal(Row.Cells(Book.DgSRNO.Name).Value & "", Tool.GetValue(Tool.structY.Con, "SELECT LINK FROM TDSDET") & "")
+        Dim Id As String = Row.Cells(Book.DgSRNO.Name).Value & ""
+        Assert.Equal(Id, Tool.GetValue(Tool.structY.Con, "SELECT LINK FROM TDSDET") & "")
+        ' The entry modified is saved and its row shows the change.
+        Map.Close()
+        Book.TxtREMARK.Text = "TDS OF JUNE"
+        Book.Btnsave.PerformClick()
+        Assert.Equal("TDS OF JUNE", Book.DGrdLst.Rows.Cast(Of DataGridViewRow).Single(Function(R) R.Cells(Book.DgSRNO.Name).Value & "" = Id).Cells(Book.DgREMARK.Name).Value & "")
         Finish(Frm)
     End Sub
     ''' <summary>A journal voucher saved through JOURNAL VOUCHER (JVBook).</summary>
