@@ -255,7 +255,7 @@ Public Class BankCashTests
         Dim R As RBANKCASH = Global.My.MyProject.Forms.RBANKCASH
         R.txtBank.SetHelpValue(Bank)
         Dim Printed As String = Generate(R.BtnProceed, "DOS")
-        Assert.Contains(" 20, June", Printed)
+        Assert.Contains("Thursday 20, June", Printed)
         Assert.Matches("004512\s+NASIK BUYER\s+600\.00", Printed)
         R.Close()
         Menu(Main.CASHBOOKToolStripMenuItem)

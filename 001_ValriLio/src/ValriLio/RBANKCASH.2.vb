@@ -210,7 +210,7 @@ Namespace ValriLio
                 String2 = "| "
                 String2 = String2 + dtoc(StDate, True)
                 String2 = String2 + " | "
-                String2 = String2 + Padr(WeekdayName(StDate.DayOfWeek + 1, False, FirstDayOfWeek.System), 15)
+                String2 = String2 + Padr(WeekdayName(StDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday), 15)
                 String2 = String2 + " |              |  o/p Balance | "
                 ' The amount is printed unsigned, with Db or Cr after it; a zero balance shows as
                 ' Cr.
@@ -307,7 +307,7 @@ Namespace ValriLio
                 String1 = "| "
                 String1 = String1 + DtFrom.SetDateInShowFormat(Form8s(CCDATE), True)
                 String1 = String1 + " | "
-                String1 = String1 + Padr(WeekdayName(oDate.DayOfWeek + 1, False, FirstDayOfWeek.System), 15)
+                String1 = String1 + Padr(WeekdayName(oDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday), 15)
                 String1 = String1 + " | "
                 String1 = String1 + Transform(Form8s(DATEDB), "999999999.99")
                 String1 = String1 + " | "

@@ -300,8 +300,8 @@ Partial Public Class RBANKCASH
                                 Catch
                                     SDate = DateModule.GetDateStrInSysFormat(OkToPrint(CCDATE))
                                 End Try
-                                ' DayOfWeek counts from 0 and WeekdayName from 1, hence the +1.
-                                DayArrList.Add("<b>" & WeekdayName(SDate.DayOfWeek + 1) & " " & _
+                                ' DayOfWeek counts from Sunday as 0 and WeekdayName from Sunday as 1, hence the +1.
+                                DayArrList.Add("<b>" & WeekdayName(SDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday) & " " & _
                                                        Padl(DateModule.Day(OkToPrint(CCDATE)), 2, "0") & ", " & _
                                                        MonthName(DateModule.Month(OkToPrint(CCDATE))) & "</b>")
                                 TempResult(0) = DayArrList
@@ -393,7 +393,7 @@ Partial Public Class RBANKCASH
                                         Dim SDate As Date = DateModule.GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(OkToPrint(CCDATE), True))
                                         Result1 = New Object(Result1.Length - 1) {}
                                         Result1(0) = DtFrom.SetDateInShowFormat(OkToPrint(CCDATE), True) : Result1(1) = ""
-                                        Result1(2) = WeekdayName(SDate.DayOfWeek + 1)
+                                        Result1(2) = WeekdayName(SDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday)
                                         Result1(3) = Transform(OkToPrint(DATEDB), "999999999.99")
                                         Result1(4) = Transform(OkToPrint(DATECR), "999999999.99")
                                         Result1(5) = Transform(OkToPrint(BALTOT), "999999999.99") + IIf(OkToPrint(BALTOT) > 0, " Db", " Cr")
@@ -599,7 +599,7 @@ Partial Public Class RBANKCASH
                     If OkToPrint(CCDATE).ToString.Trim <> "" Then
                         Dim SDate As Date = DateModule.GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(OkToPrint(CCDATE), True))
                         Try
-                            DayArrList.Add("<b>" & WeekdayName(SDate.DayOfWeek + 1) & " " & _
+                            DayArrList.Add("<b>" & WeekdayName(SDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday) & " " & _
                                                    Padl(DateModule.Day(OkToPrint(CCDATE)), 2, "0") & ", " & _
                                                    MonthName(DateModule.Month(OkToPrint(CCDATE))) & "</b>")
                         Catch
@@ -640,7 +640,7 @@ Partial Public Class RBANKCASH
                     Dim SDate As Date = DateModule.GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(OkToPrint(CCDATE), True))
                     Result1 = New Object(Result1.Length - 1) {}
                     Result1(0) = DtFrom.SetDateInShowFormat(OkToPrint(CCDATE), True) : Result1(1) = ""
-                    Result1(2) = WeekdayName(SDate.DayOfWeek + 1)
+                    Result1(2) = WeekdayName(SDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday)
                     Result1(3) = Transform(OkToPrint(DATEDB), "999999999.99")
                     Result1(4) = Transform(OkToPrint(DATECR), "999999999.99")
                     Result1(5) = Transform(OkToPrint(BALTOT), "999999999.99") + IIf(OkToPrint(BALTOT) > 0, " Db", " Cr")

@@ -145,7 +145,7 @@ ByVal HLn As Object, ByRef Page As Object, ByVal Flag As Object, ByRef Dflag As 
                         BPrnLine = "| "
                         BPrnLine = BPrnLine + DtFrom.SetDateInShowFormat(SVar(CCDATE), True) ' Current Date Show
                         BPrnLine = BPrnLine + " | "
-                        BPrnLine = BPrnLine + Padr(WeekdayName(CInt(tmpDate.DayOfWeek) + 1, False, FirstDayOfWeek.System), 15, " ")
+                        BPrnLine = BPrnLine + Padr(WeekdayName(CInt(tmpDate.DayOfWeek) + 1, False, FirstDayOfWeek.Sunday), 15, " ")
                         BPrnLine = BPrnLine + " | "
                         BPrnLine = BPrnLine + plbs.Transform(SVar(DATEDB), "999999999.99")
                         BPrnLine = BPrnLine + " | "
@@ -349,7 +349,7 @@ ByVal HLn As Object, ByRef Page As Object, ByVal Flag As Object, ByRef Dflag As 
             If (RScope = 1) And Not Dflag Then        ' PRINT ONLY DATE IF DATE CHANGED(SHOW ALL VCH UNDER 1ST VCH DATE)
                 Dim WeekDay As Date = GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(SVar(CCDATE), True))
 
-                Str3 = PrintModule.BoldOn + PrintModule.UnderOn + Padc(WeekdayName(CInt(WeekDay.DayOfWeek) + 1, False, FirstDayOfWeek.System) + " " + Padl(DateModule.Day(SVar(CCDATE)), 2, "0") + ", " + _
+                Str3 = PrintModule.BoldOn + PrintModule.UnderOn + Padc(WeekdayName(CInt(WeekDay.DayOfWeek) + 1, False, FirstDayOfWeek.Sunday) + " " + Padl(DateModule.Day(SVar(CCDATE)), 2, "0") + ", " + _
         MonthName(DateModule.Month(SVar(CCDATE)), False), Len(HLn(9))) + PrintModule.UnderOff + PrintModule.BoldOff
                 plbs.PrintLine(SVar(FHANDLE), Str3)
                 Crow += 1
