@@ -210,7 +210,7 @@ Namespace ValriLio
                 String2 = "| "
                 String2 = String2 + dtoc(StDate, True)
                 String2 = String2 + " | "
-                String2 = String2 + Padr(WeekdayName(StDate.DayOfWeek + 1, False, FirstDayOfWeek.System), 15)
+                String2 = String2 + Padr(WeekdayName(StDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday), 15)
                 String2 = String2 + " |              |  o/p Balance | "
                 ' The amount is printed unsigned, with Db or Cr after it; a zero balance shows as
                 ' Cr.
@@ -226,7 +226,7 @@ Namespace ValriLio
             If Flag = RBANK Then
                 ' Matching the code as either BANK or Party also picks up entries where this bank
                 ' is the counterparty.
-                cmdstr = "SELECT * FROM BBOOK WHERE ([BANK] = " & Val(BCode) & " OR [Party] = " & Val(BCode) & ")" & IIf(tmpfoot = 0, "", " AND [PARTY] = " & Val(PrArr(1)))
+                cmdstr = "SELECT * FROM BBOOK WHERE ([BANK] = " & Val(BCode) & " OR [Party] = " & Val(BCode) & ")" & If(tmpfoot = 0, "", " AND [PARTY] = " & Val(PrArr(1)))
                 Select Case RScope
                     Case Is < 6
                         cmdstr = cmdstr & " AND VAL([Date]) <= " & Val(UDate2)
@@ -241,7 +241,7 @@ Namespace ValriLio
                 ' totals.
                 cmdstr = cmdstr & " ORDER BY DATE,BANK,FLG,SLIPNO"
             Else
-                cmdstr = "SELECT * FROM CBOOK WHERE [BANK] = " & Val(BCode) & IIf(tmpfoot = 0, "", " AND [PARTY] = " & Val(PrArr(1))) & " AND VAL([Date]) <= " & Val(UDate2) & " ORDER BY BANK,DATE,FLG"
+                cmdstr = "SELECT * FROM CBOOK WHERE [BANK] = " & Val(BCode) & If(tmpfoot = 0, "", " AND [PARTY] = " & Val(PrArr(1))) & " AND VAL([Date]) <= " & Val(UDate2) & " ORDER BY BANK,DATE,FLG"
             End If
 
             structY.Cmd = New OleDbCommand(cmdstr, structY.Con)
@@ -307,7 +307,7 @@ Namespace ValriLio
                 String1 = "| "
                 String1 = String1 + DtFrom.SetDateInShowFormat(Form8s(CCDATE), True)
                 String1 = String1 + " | "
-                String1 = String1 + Padr(WeekdayName(oDate.DayOfWeek + 1, False, FirstDayOfWeek.System), 15)
+                String1 = String1 + Padr(WeekdayName(oDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday), 15)
                 String1 = String1 + " | "
                 String1 = String1 + Transform(Form8s(DATEDB), "999999999.99")
                 String1 = String1 + " | "
