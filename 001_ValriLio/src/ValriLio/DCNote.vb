@@ -39,7 +39,7 @@ Public Class DCNote
         Next
         DGrdLst.Columns("DgPARTYNM").Width = 200 : DGrdLst.Columns("DgNACCNM").Width = 160
         For Each H In {TxtPartyNm, TxtNAccNm}
-            H.DbSourceFile = "ACCYEAR.MDB" : H.DbSourceType = mySWTOOL.melraRel.DbSrcTy.YEARPATH : H.DbTableName = "BALANCE"
+            H.DbSourceFile = "ACCYEAR.mdb" : H.DbSourceType = mySWTOOL.melraRel.DbSrcTy.YEARPATH : H.DbTableName = "BALANCE"
             H.DbFieldNames = New String() {"PARTYNM", "PARTYPTY", "CLBAL", "SRNO"}
             H.DbFieldWidth = New Integer() {300, 150, 120, 50}
             H.DbGridHeadText = New String() {"ACCOUNT", "A/C TYPE", "BALANCE", "SRNO"}

@@ -402,7 +402,7 @@ Partial Class EBILLEntry
         Me.txtTransName.DbFieldWidth = New Integer() {350, 120, 150, 1, 1}
         Me.txtTransName.DbGridHeadText = New String() {"Agent A/c", "A/c Type", "GSTIN", "Type", "Srno"}
         Me.txtTransName.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.txtTransName.DbSourceFile = "ACCYEAR.MDB"
+        Me.txtTransName.DbSourceFile = "ACCYEAR.mdb"
         Me.txtTransName.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessTy
         Me.txtTransName.DbTableName = "BALANCE"
         Me.txtTransName.DecimalsPlaces = CType(0, Short)

@@ -499,7 +499,7 @@ Partial Class FrmAutoEnt
         Me.TxtParty.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         Me.TxtParty.DbGridHeadText = New String() {"Account", "A/c Type", "Balance", "Area", "Type", "Srno"}
         Me.TxtParty.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtParty.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtParty.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtParty.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Ms_Acess
         Me.TxtParty.DbTableName = "BALANCE"
         Me.TxtParty.DecimalsPlaces = CType(0, Short)
@@ -549,7 +549,7 @@ Partial Class FrmAutoEnt
         Me.TxtCash.DbFieldWidth = New Integer() {400, 150, 120, 50, 50}
         Me.TxtCash.DbGridHeadText = New String() {"Cash A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtCash.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtCash.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtCash.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtCash.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Ms_Acess
         Me.TxtCash.DbTableName = "BALANCE"
         Me.TxtCash.DecimalsPlaces = CType(0, Short)
@@ -959,7 +959,7 @@ Partial Class FrmAutoEnt
         Me.TxtAgentNm.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtAgentNm.DbGridHeadText = New String() {"Agent A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Ms_Acess
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)
@@ -1108,7 +1108,7 @@ Partial Class FrmAutoEnt
         Me.TxtGoodsNm.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         Me.TxtGoodsNm.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         Me.TxtGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Ms_Acess2
         Me.TxtGoodsNm.DbTableName = "GGOODS"
         Me.TxtGoodsNm.DecimalsPlaces = CType(0, Short)

@@ -14,7 +14,7 @@ Public Class FrmMon
     Public Const RBANK As Integer = 1, RCASH As Integer = 2
     Public Flag As Integer
     Friend LblTitle As New Label
-    Friend TxtAcc As New MyHelpBox With {.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCYEAR, .DbSourceFile = "ACCYEAR.MDB", .DbTableName = "BALANCE",
+    Friend TxtAcc As New MyHelpBox With {.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCYEAR, .DbSourceFile = "ACCYEAR.mdb", .DbTableName = "BALANCE",
         .DbFieldNames = New String() {"PARTYNM", "PARTYPTY", "CLBAL", "TYPE", "SRNO"}, .DbFieldWidth = New Integer() {400, 150, 120, 1, 1}, .DbGridHeadText = New String() {"A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}}
     Friend WithEvents BtnProceed As New Button, btn_exit As New Button
     Private ReadOnly cmnth() As String = {"", "January", "February", "March", "April", "May", "June", "July", "August", "September", "October", "November", "December"}

@@ -25,7 +25,7 @@ Partial Public Class FrmMoveDet
         Dim xLbl1 As New Label With {.Text = "Account", .Location = New Point(12, 18), .AutoSize = True}
         Dim xLbl2 As New Label With {.Text = "Move to company", .Location = New Point(12, 52), .AutoSize = True}
         CboAcc.Location = New Point(130, 15) : CboAcc.Size = New Size(410, 22)
-        CboAcc.DbSourceFile = "ACCYEAR.MDB" : CboAcc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccYear : CboAcc.DbTableName = "BALANCE"
+        CboAcc.DbSourceFile = "ACCYEAR.mdb" : CboAcc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccYear : CboAcc.DbTableName = "BALANCE"
         CboAcc.DbFieldNames = New String() {"PARTYNM", "PARTYPTY", "CLBAL", "SRNO"}
         CboAcc.DbFieldWidth = New Integer() {300, 150, 120, 50}
         CboAcc.DbGridHeadText = New String() {"ACCOUNT", "A/C TYPE", "BALANCE", "SRNO"}

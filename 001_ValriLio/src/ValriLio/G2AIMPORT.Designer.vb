@@ -240,7 +240,7 @@ Partial Class G2AIMPORT
         Me.TxtTradAcNm.DbFieldWidth = New Integer() {400, 150, 120, 100, 50, 50}
         Me.TxtTradAcNm.DbGridHeadText = New String() {"ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "TYPE", "SRNO"}
         Me.TxtTradAcNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTradAcNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.SqlServer
         Me.TxtTradAcNm.DbTableName = "BALANCE"
         Me.TxtTradAcNm.DecimalsPlaces = CType(0, Short)

@@ -440,7 +440,7 @@ Partial Class GAdvance
         Me.TxtAdvanceAc.DbFieldWidth = New Integer() {250, 80, 100, 1, 1}
         Me.TxtAdvanceAc.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtAdvanceAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAdvanceAc.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAdvanceAc.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAdvanceAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.DBACC
         Me.TxtAdvanceAc.DbTableName = "BALANCE"
         Me.TxtAdvanceAc.DecimalsPlaces = CType(0, Short)
@@ -846,7 +846,7 @@ Partial Class GAdvance
         Me.TxtGoodsNm.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         Me.TxtGoodsNm.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         Me.TxtGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.DBGOOD
         Me.TxtGoodsNm.DbTableName = "GGOODS"
         Me.TxtGoodsNm.DecimalsPlaces = CType(0, Short)
@@ -1506,7 +1506,7 @@ Partial Class GAdvance
         Me.TxtPartyNm.DbFieldWidth = New Integer() {250, 80, 120, 100, 1, 1}
         Me.TxtPartyNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.DBACC
         Me.TxtPartyNm.DbTableName = "BALANCE"
         Me.TxtPartyNm.DecimalsPlaces = CType(0, Short)

@@ -771,7 +771,7 @@ Partial Class GCPDet
         Me.TxtPGoodsNm.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         Me.TxtPGoodsNm.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         Me.TxtPGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtPGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtPGoodsNm.DbSourceType = CType(3, mySWTOOL.melraRel.DbSrcTy)
         Me.TxtPGoodsNm.DbTableName = "GGOODS"
         Me.TxtPGoodsNm.DecimalsPlaces = CType(0, Short)

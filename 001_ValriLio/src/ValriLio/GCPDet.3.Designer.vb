@@ -681,7 +681,7 @@ Partial Class GCPDet
         TxtGroup.DbFieldWidth = New Integer() {250, 100, 80, 1}
         TxtGroup.DbGridHeadText = New String() {"Group Name", "Group Code", "GST Rate", "Srno"}
         TxtGroup.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtGroup.DbSourceFile = "ACCDATA.MDB"
+        TxtGroup.DbSourceFile = "ACCDATA.mdb"
         TxtGroup.DbSourceType = mySWTOOL.melraRel.DbSrcTy.gtld
         TxtGroup.DbTableName = "GGROUP"
         TxtGroup.DecimalsPlaces = CType(0, Short)
@@ -870,7 +870,7 @@ Partial Class GCPDet
         TxtNFMGoods.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         TxtNFMGoods.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         TxtNFMGoods.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtNFMGoods.DbSourceFile = "ACCYEAR.MDB"
+        TxtNFMGoods.DbSourceFile = "ACCYEAR.mdb"
         TxtNFMGoods.DbSourceType = mySWTOOL.melraRel.DbSrcTy.mdb
         TxtNFMGoods.DbTableName = "GFMMAST"
         TxtNFMGoods.DecimalsPlaces = CType(0, Short)

@@ -301,7 +301,7 @@ Partial Class GCPDet
         Me.TxtNGoods.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         Me.TxtNGoods.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         Me.TxtNGoods.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtNGoods.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtNGoods.DbSourceFile = "ACCDATA.mdb"
         Me.TxtNGoods.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtNGoods.DbTableName = "GGOODS"
         Me.TxtNGoods.DecimalsPlaces = CType(0, Short)
@@ -408,7 +408,7 @@ Partial Class GCPDet
         Me.TxtMedBatch.DbFieldWidth = New Integer(-1) {}
         Me.TxtMedBatch.DbGridHeadText = New String(-1) {}
         Me.TxtMedBatch.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtMedBatch.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtMedBatch.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtMedBatch.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessYear
         Me.TxtMedBatch.DbTableName = "GGOODDET"
         Me.TxtMedBatch.DecimalsPlaces = CType(0, Short)

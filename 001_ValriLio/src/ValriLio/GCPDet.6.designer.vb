@@ -196,7 +196,7 @@ Partial Class GCPDet
         Me.TxtLPurcDet.DbFieldWidth = New Integer() {100, 60, 100, 100, 100, 70, 1, 1, 1}
         Me.TxtLPurcDet.DbGridHeadText = New String() {"Description", "Quantity", "T1", "T2", "T3", "N1", "SGSRNO", "GSRNO", "SRNO"}
         Me.TxtLPurcDet.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtLPurcDet.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtLPurcDet.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtLPurcDet.DbSourceType = mySWTOOL.melraRel.DbSrcTy.LOCALDB
         Me.TxtLPurcDet.DbTableName = "GQTYDET"
         Me.TxtLPurcDet.DecimalsPlaces = CType(0, Short)

@@ -357,7 +357,7 @@ Partial Class GCPDet
         Me.TxtGoodsNm.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         Me.TxtGoodsNm.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         Me.TxtGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtGoodsNm.DbTableName = "GGOODS"
         Me.TxtGoodsNm.DecimalsPlaces = CType(0, Short)
@@ -863,7 +863,7 @@ Partial Class GCPDet
         Me.TxtPFMGoodsNm.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         Me.TxtPFMGoodsNm.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         Me.TxtPFMGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPFMGoodsNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPFMGoodsNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPFMGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessYear
         Me.TxtPFMGoodsNm.DbTableName = "GFMMAST"
         Me.TxtPFMGoodsNm.DecimalsPlaces = CType(0, Short)

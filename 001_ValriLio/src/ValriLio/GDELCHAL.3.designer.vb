@@ -123,7 +123,7 @@ Partial Class GDelChal
         TxtPartyNm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         TxtPartyNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.SourceMsAccess
         TxtPartyNm.DbTableName = "BALANCE"
         TxtPartyNm.DecimalsPlaces = CType(0, Short)

@@ -29,7 +29,7 @@ Partial Class GDelChal
         Me.TxtTradAcNm.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtTradAcNm.DbGridHeadText = New String() {"Trading A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtTradAcNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTradAcNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MDB
         Me.TxtTradAcNm.DbTableName = "BALANCE"
         Me.TxtTradAcNm.DecimalsPlaces = CType(0, Short)
@@ -108,7 +108,7 @@ Partial Class GDelChal
         Me.TxtAgentNm.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtAgentNm.DbGridHeadText = New String() {"Agent A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MDB
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)
@@ -233,7 +233,7 @@ Partial Class GDelChal
         Me.TxtMedBatch.DbFieldWidth = New Integer(-1) {}
         Me.TxtMedBatch.DbGridHeadText = New String(-1) {}
         Me.TxtMedBatch.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtMedBatch.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtMedBatch.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtMedBatch.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MDB
         Me.TxtMedBatch.DbTableName = "GGOODDET"
         Me.TxtMedBatch.DecimalsPlaces = CType(0, Short)
@@ -446,7 +446,7 @@ Partial Class GDelChal
         Me.TxtGoodsNm.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         Me.TxtGoodsNm.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         Me.TxtGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.DataMDB
         Me.TxtGoodsNm.DbTableName = "GGOODS"
         Me.TxtGoodsNm.DecimalsPlaces = CType(0, Short)

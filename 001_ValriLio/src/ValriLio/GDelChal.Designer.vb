@@ -447,7 +447,7 @@ Partial Class GDelChal
         Me.txtFBook.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.txtFBook.DbGridHeadText = New String() {"Trading A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.txtFBook.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.txtFBook.DbSourceFile = "ACCYEAR.MDB"
+        Me.txtFBook.DbSourceFile = "ACCYEAR.mdb"
         Me.txtFBook.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.txtFBook.DbTableName = "BALANCE"
         Me.txtFBook.DecimalsPlaces = CType(0, Short)
@@ -533,7 +533,7 @@ Partial Class GDelChal
         Me.TxtAParty.DbFieldWidth = New Integer() {250, 80, 120, 100, 1, 1}
         Me.TxtAParty.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtAParty.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAParty.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAParty.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAParty.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtAParty.DbTableName = "BALANCE"
         Me.TxtAParty.DecimalsPlaces = CType(0, Short)

@@ -339,7 +339,7 @@ Partial Class GExpenditure
         Me.TxtTDSAc.DbFieldWidth = New Integer() {350, 120, 1}
         Me.TxtTDSAc.DbGridHeadText = New String() {"TDS A/c", "Balance", "Srno"}
         Me.TxtTDSAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTDSAc.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTDSAc.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTDSAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtTDSAc.DbTableName = "BALANCE"
         Me.TxtTDSAc.DecimalsPlaces = CType(0, Short)
@@ -1324,7 +1324,7 @@ Partial Class GExpenditure
         Me.TxtExpendAc.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtExpendAc.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtExpendAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtExpendAc.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtExpendAc.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtExpendAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtExpendAc.DbTableName = "BALANCE"
         Me.TxtExpendAc.DecimalsPlaces = CType(0, Short)
@@ -1530,7 +1530,7 @@ Partial Class GExpenditure
         Me.TxtPartyNm.DbFieldWidth = New Integer() {250, 80, 120, 100, 1, 1}
         Me.TxtPartyNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtPartyNm.DbTableName = "BALANCE"
         Me.TxtPartyNm.DecimalsPlaces = CType(0, Short)
@@ -1724,7 +1724,7 @@ Partial Class GExpenditure
         Me.TxtAParty.DbFieldWidth = New Integer() {250, 80, 120, 100, 1, 1}
         Me.TxtAParty.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtAParty.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAParty.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAParty.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAParty.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtAParty.DbTableName = "BALANCE"
         Me.TxtAParty.DecimalsPlaces = CType(0, Short)
@@ -1786,7 +1786,7 @@ Partial Class GExpenditure
         Me.TxtAExp.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtAExp.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtAExp.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAExp.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAExp.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAExp.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtAExp.DbTableName = "BALANCE"
         Me.TxtAExp.DecimalsPlaces = CType(0, Short)
@@ -2631,7 +2631,7 @@ Partial Class GExpenditure
         Me.TxtClrBank1.DbFieldWidth = New Integer() {500, 150, 120, 0, 0}
         Me.TxtClrBank1.DbGridHeadText = New String() {"Bank A/c", "A/c TYPE", "Balance", "Type", "Srno"}
         Me.TxtClrBank1.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtClrBank1.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtClrBank1.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtClrBank1.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtClrBank1.DbTableName = "BALANCE"
         Me.TxtClrBank1.DecimalsPlaces = CType(0, Short)

@@ -464,7 +464,7 @@ Partial Class GJobwork
         Me.TxtOWDetail.DbFieldWidth = New Integer(-1) {}
         Me.TxtOWDetail.DbGridHeadText = New String(-1) {}
         Me.TxtOWDetail.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtOWDetail.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtOWDetail.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtOWDetail.DbSourceType = Global.mySWTOOL.melraRel.DbSrcTy.ms_Access
         Me.TxtOWDetail.DbTableName = "GJOBWORK"
         Me.TxtOWDetail.DecimalsPlaces = CType(0, Short)
@@ -599,7 +599,7 @@ Partial Class GJobwork
         Me.TxtJWParty.DbFieldWidth = New Integer() {250, 80, 120, 100, 1, 1}
         Me.TxtJWParty.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtJWParty.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtJWParty.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtJWParty.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtJWParty.DbSourceType = Global.mySWTOOL.melraRel.DbSrcTy.ms_Access
         Me.TxtJWParty.DbTableName = "BALANCE"
         Me.TxtJWParty.DecimalsPlaces = CType(0, Short)

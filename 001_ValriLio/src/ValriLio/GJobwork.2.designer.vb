@@ -222,7 +222,7 @@ Partial Class GJobwork
         Me.TxtMedBatch.DbFieldWidth = New Integer(-1) {}
         Me.TxtMedBatch.DbGridHeadText = New String(-1) {}
         Me.TxtMedBatch.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtMedBatch.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtMedBatch.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtMedBatch.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDB
         Me.TxtMedBatch.DbTableName = "GGOODDET"
         Me.TxtMedBatch.DecimalsPlaces = CType(0, Short)
@@ -871,7 +871,7 @@ Partial Class GJobwork
         Me.TxtPartyNm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         Me.TxtPartyNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDB
         Me.TxtPartyNm.DbTableName = "BALANCE"
         Me.TxtPartyNm.DecimalsPlaces = CType(0, Short)

@@ -408,7 +408,7 @@ Partial Class GJobwork
         Me.TxtAParty.DbFieldWidth = New Integer() {250, 80, 120, 100, 1, 1}
         Me.TxtAParty.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtAParty.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAParty.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAParty.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAParty.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MSAccess
         Me.TxtAParty.DbTableName = "BALANCE"
         Me.TxtAParty.DecimalsPlaces = CType(0, Short)

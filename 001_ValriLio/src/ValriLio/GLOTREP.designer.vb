@@ -163,7 +163,7 @@ Partial Class GLOTREP
         Me.TxtGoods.DbFieldWidth = New Integer() {300, 100, 100, 50, 150, 50, 50, 50}
         Me.TxtGoods.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST @", "Detail", "Type", "UType", "Srno"}
         Me.TxtGoods.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoods.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoods.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoods.DbSourceType = mySWTOOL.melraRel.DbSrcTy.OleDbAccess97
         Me.TxtGoods.DbTableName = "GGOODS"
         Me.TxtGoods.DecimalsPlaces = CType(0, Short)

@@ -343,7 +343,7 @@ Partial Class GNINVREP
         Me.TxtCustGrp.DbFieldWidth = New Integer() {400, 50}
         Me.TxtCustGrp.DbGridHeadText = New String() {"GROUP NAME", "GROUP ID"}
         Me.TxtCustGrp.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtCustGrp.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtCustGrp.DbSourceFile = "ACCDATA.mdb"
         Me.TxtCustGrp.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ADODB_JET_DATA
         Me.TxtCustGrp.DbTableName = "PARTY"
         Me.TxtCustGrp.DecimalsPlaces = CType(0, Short)
@@ -429,7 +429,7 @@ Partial Class GNINVREP
         Me.TxtCustNm.DbFieldWidth = New Integer() {20, 400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtCustNm.DbGridHeadText = New String() {"T", "ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtCustNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtCustNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtCustNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtCustNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ADODB_JET_YEAR
         Me.TxtCustNm.DbTableName = "BALANCE"
         Me.TxtCustNm.DecimalsPlaces = CType(0, Short)
@@ -693,7 +693,7 @@ Partial Class GNINVREP
         Me.txtTransNm.DbFieldWidth = New Integer() {20, 400, 150, 120, 100, 50, 50, 50, 50}
         Me.txtTransNm.DbGridHeadText = New String() {"T", "ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.txtTransNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.txtTransNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.txtTransNm.DbSourceFile = "ACCYEAR.mdb"
         Me.txtTransNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ADODB_JET_YEAR
         Me.txtTransNm.DbTableName = "BALANCE"
         Me.txtTransNm.DecimalsPlaces = CType(0, Short)
@@ -1189,7 +1189,7 @@ Partial Class GNINVREP
         Me.TxtSuppGrp.DbFieldWidth = New Integer() {400, 50}
         Me.TxtSuppGrp.DbGridHeadText = New String() {"GROUP NAME", "GROUP ID"}
         Me.TxtSuppGrp.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSuppGrp.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtSuppGrp.DbSourceFile = "ACCDATA.mdb"
         Me.TxtSuppGrp.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ADODB_JET_DATA
         Me.TxtSuppGrp.DbTableName = "PARTY"
         Me.TxtSuppGrp.DecimalsPlaces = CType(0, Short)
@@ -1275,7 +1275,7 @@ Partial Class GNINVREP
         Me.TxtSuppNm.DbFieldWidth = New Integer() {20, 400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtSuppNm.DbGridHeadText = New String() {"T", "ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtSuppNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSuppNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSuppNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSuppNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ADODB_JET_YEAR
         Me.TxtSuppNm.DbTableName = "BALANCE"
         Me.TxtSuppNm.DecimalsPlaces = CType(0, Short)

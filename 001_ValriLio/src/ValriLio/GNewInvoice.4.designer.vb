@@ -383,7 +383,7 @@ Partial Class GNewInvoice
         Me.TxtFTranNm.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtFTranNm.DbGridHeadText = New String() {"Transporter A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtFTranNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtFTranNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtFTranNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtFTranNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb
         Me.TxtFTranNm.DbTableName = "BALANCE"
         Me.TxtFTranNm.DecimalsPlaces = CType(0, Short)
@@ -466,7 +466,7 @@ Partial Class GNewInvoice
         Me.TxtFCustNm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         Me.TxtFCustNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtFCustNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtFCustNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtFCustNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtFCustNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb
         Me.TxtFCustNm.DbTableName = "BALANCE"
         Me.TxtFCustNm.DecimalsPlaces = CType(0, Short)
@@ -981,7 +981,7 @@ Partial Class GNewInvoice
         Me.TxtFSupnm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         Me.TxtFSupnm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtFSupnm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtFSupnm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtFSupnm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtFSupnm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb
         Me.TxtFSupnm.DbTableName = "BALANCE"
         Me.TxtFSupnm.DecimalsPlaces = CType(0, Short)

@@ -645,7 +645,7 @@ Partial Class GNewInvoice
         Me.TxtRepCustNm.DbFieldWidth = New Integer() {400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtRepCustNm.DbGridHeadText = New String() {"ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtRepCustNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtRepCustNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtRepCustNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtRepCustNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MDB
         Me.TxtRepCustNm.DbTableName = "BALANCE"
         Me.TxtRepCustNm.DecimalsPlaces = CType(0, Short)

@@ -522,7 +522,7 @@ Partial Class GNewInvoice
         Me.TxtSubAgentNm.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtSubAgentNm.DbGridHeadText = New String() {"Agent A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtSubAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSubAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSubAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSubAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Ms_Access
         Me.TxtSubAgentNm.DbTableName = "BALANCE"
         Me.TxtSubAgentNm.DecimalsPlaces = CType(0, Short)

@@ -1262,7 +1262,7 @@ Partial Class GOpGoods
         Me.TxtGoods.DbFieldWidth = New Integer() {300, 100, 100, 50, 150, 50, 50, 50}
         Me.TxtGoods.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST @", "Detail", "Type", "UType", "Srno"}
         Me.TxtGoods.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoods.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoods.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoods.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess2007
         Me.TxtGoods.DbTableName = "GGOODS"
         Me.TxtGoods.DecimalsPlaces = CType(0, Short)
@@ -2018,7 +2018,7 @@ Partial Class GOpGoods
         Me.TxtLPurcDet.DbFieldWidth = New Integer() {100, 60, 100, 100, 100, 70, 1, 1, 1}
         Me.TxtLPurcDet.DbGridHeadText = New String() {"Description", "Quantity", "T1", "T2", "T3", "N1", "SGSRNO", "GSRNO", "SRNO"}
         Me.TxtLPurcDet.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtLPurcDet.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtLPurcDet.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtLPurcDet.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.TxtLPurcDet.DbTableName = "GQTYDET"
         Me.TxtLPurcDet.DecimalsPlaces = CType(0, Short)
@@ -2104,7 +2104,7 @@ Partial Class GOpGoods
         Me.TxtGroup.DbFieldWidth = New Integer() {250, 100, 80, 1}
         Me.TxtGroup.DbGridHeadText = New String() {"Group Name", "Group Code", "GST Rate", "Srno"}
         Me.TxtGroup.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGroup.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGroup.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGroup.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess2007
         Me.TxtGroup.DbTableName = "GGROUP"
         Me.TxtGroup.DecimalsPlaces = CType(0, Short)

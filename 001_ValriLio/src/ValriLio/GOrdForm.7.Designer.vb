@@ -492,7 +492,7 @@ Partial Class GOrdForm
         Me.TxtAL5.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL5.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL5.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL5.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL5.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL5.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDb
         Me.TxtAL5.DbTableName = "GADDLS"
         Me.TxtAL5.DecimalsPlaces = CType(0, Short)
@@ -591,7 +591,7 @@ Partial Class GOrdForm
         Me.TxtAL4.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL4.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL4.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL4.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL4.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL4.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDb
         Me.TxtAL4.DbTableName = "GADDLS"
         Me.TxtAL4.DecimalsPlaces = CType(0, Short)
@@ -690,7 +690,7 @@ Partial Class GOrdForm
         Me.TxtAL3.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL3.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL3.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL3.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL3.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL3.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDb
         Me.TxtAL3.DbTableName = "GADDLS"
         Me.TxtAL3.DecimalsPlaces = CType(0, Short)
@@ -789,7 +789,7 @@ Partial Class GOrdForm
         Me.TxtAL2.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL2.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL2.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL2.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL2.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL2.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDb
         Me.TxtAL2.DbTableName = "GADDLS"
         Me.TxtAL2.DecimalsPlaces = CType(0, Short)

@@ -39,7 +39,7 @@ Partial Class GOrdForm
         Me.TxtAL1.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL1.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL1.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL1.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL1.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL1.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtAL1.DbTableName = "GADDLS"
         Me.TxtAL1.DecimalsPlaces = CType(0, Short)

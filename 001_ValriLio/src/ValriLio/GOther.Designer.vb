@@ -1225,7 +1225,7 @@ Partial Class GOther
         Me.TxtPartyNm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         Me.TxtPartyNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.mMdb
         Me.TxtPartyNm.DbTableName = "BALANCE"
         Me.TxtPartyNm.DecimalsPlaces = CType(0, Short)
@@ -1496,7 +1496,7 @@ Partial Class GOther
         Me.TxtGoodsNm.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
         Me.TxtGoodsNm.DbGridHeadText = New String() {"Goods", "Code", "Type", "GST %", "Cess %", "Detail", "Type", "UType", "Srno"}
         Me.TxtGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.mMdb_Bd
         Me.TxtGoodsNm.DbTableName = "GGOODS"
         Me.TxtGoodsNm.DecimalsPlaces = CType(0, Short)
@@ -1546,7 +1546,7 @@ Partial Class GOther
         Me.TxtGroup.DbFieldWidth = New Integer() {250, 100, 80, 1}
         Me.TxtGroup.DbGridHeadText = New String() {"Group Name", "Group Code", "GST Rate", "Srno"}
         Me.TxtGroup.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGroup.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGroup.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGroup.DbSourceType = mySWTOOL.melraRel.DbSrcTy.mMdb_Bd
         Me.TxtGroup.DbTableName = "GGROUP"
         Me.TxtGroup.DecimalsPlaces = CType(0, Short)

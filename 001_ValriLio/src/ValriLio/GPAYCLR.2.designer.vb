@@ -401,7 +401,7 @@ Partial Class GPAYCLR
         Me.TxtCCustNm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         Me.TxtCCustNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtCCustNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtCCustNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtCCustNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtCCustNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Acc
         Me.TxtCCustNm.DbTableName = "BALANCE"
         Me.TxtCCustNm.DecimalsPlaces = CType(0, Short)
@@ -451,7 +451,7 @@ Partial Class GPAYCLR
         Me.TxtCSupnm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         Me.TxtCSupnm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtCSupnm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtCSupnm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtCSupnm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtCSupnm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Acc
         Me.TxtCSupnm.DbTableName = "BALANCE"
         Me.TxtCSupnm.DecimalsPlaces = CType(0, Short)

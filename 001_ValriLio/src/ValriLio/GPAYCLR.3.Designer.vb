@@ -243,7 +243,7 @@ Partial Class GPAYCLR
         TxtFCustNm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         TxtFCustNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         TxtFCustNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtFCustNm.DbSourceFile = "ACCYEAR.MDB"
+        TxtFCustNm.DbSourceFile = "ACCYEAR.mdb"
         TxtFCustNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         TxtFCustNm.DbTableName = "BALANCE"
         TxtFCustNm.DecimalsPlaces = CType(0, Short)
@@ -304,7 +304,7 @@ Partial Class GPAYCLR
         TxtFSupnm.DbFieldWidth = New Integer() {250, 60, 120, 120, 1, 1}
         TxtFSupnm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         TxtFSupnm.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtFSupnm.DbSourceFile = "ACCYEAR.MDB"
+        TxtFSupnm.DbSourceFile = "ACCYEAR.mdb"
         TxtFSupnm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         TxtFSupnm.DbTableName = "BALANCE"
         TxtFSupnm.DecimalsPlaces = CType(0, Short)

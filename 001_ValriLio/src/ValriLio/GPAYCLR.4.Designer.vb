@@ -245,7 +245,7 @@ Partial Class GPAYCLR
         Me.TxtClrBank.DbFieldWidth = New Integer() {70, 80, 80, 100, 1}
         Me.TxtClrBank.DbGridHeadText = New String() {"Cheque No.", "Date", "Amount", "Remark", "S"}
         Me.TxtClrBank.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtClrBank.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtClrBank.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtClrBank.DbSourceType = mySWTOOL.melraRel.DbSrcTy.myAccess
         Me.TxtClrBank.DbTableName = "BBOOK"
         Me.TxtClrBank.DecimalsPlaces = CType(0, Short)

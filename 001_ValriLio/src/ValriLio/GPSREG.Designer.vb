@@ -486,7 +486,7 @@ Partial Class GPSREG
         Me.TxtTradAcNm.DbFieldWidth = New Integer() {400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtTradAcNm.DbGridHeadText = New String() {"ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtTradAcNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTradAcNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.TxtTradAcNm.DbTableName = "BALANCE"
         Me.TxtTradAcNm.DecimalsPlaces = CType(0, Short)
@@ -536,7 +536,7 @@ Partial Class GPSREG
         Me.TxtAgentNm.DbFieldWidth = New Integer() {20, 400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtAgentNm.DbGridHeadText = New String() {"T", "ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)
@@ -1088,7 +1088,7 @@ Partial Class GPSREG
         Me.TxtDAgent.DbFieldWidth = New Integer() {20, 400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtDAgent.DbGridHeadText = New String() {"T", "ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtDAgent.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtDAgent.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtDAgent.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtDAgent.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.TxtDAgent.DbTableName = "BALANCE"
         Me.TxtDAgent.DecimalsPlaces = CType(0, Short)

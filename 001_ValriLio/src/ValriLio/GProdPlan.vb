@@ -35,7 +35,7 @@ Public Class GProdPlan
         Next
         DGrdLst.Columns("DgSRNO").Visible = False
         DGrdLst.Columns("DgGNAME").Width = 220
-        TxtGoodsNm.DbSourceFile = "ACCDATA.MDB" : TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.COMPPATH : TxtGoodsNm.DbTableName = "GGOODS"
+        TxtGoodsNm.DbSourceFile = "ACCDATA.mdb" : TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.COMPPATH : TxtGoodsNm.DbTableName = "GGOODS"
         TxtGoodsNm.DbFieldNames = New String() {"NAME", "GCODE", "SRNO"}
         TxtGoodsNm.DbFieldWidth = New Integer() {340, 100, 50}
         TxtGoodsNm.DbGridHeadText = New String() {"GOODS", "CODE", "SRNO"}

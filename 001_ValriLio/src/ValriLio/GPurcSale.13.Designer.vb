@@ -479,7 +479,7 @@ Partial Class GPurcSale
         Me.TxtSPartyNm.DbFieldWidth = New Integer() {350, 120, 120, 50, 50}
         Me.TxtSPartyNm.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtSPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtSPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtSPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MSAccess
         Me.TxtSPartyNm.DbTableName = "BALANCE"
         Me.TxtSPartyNm.DecimalsPlaces = CType(0, Short)

@@ -248,7 +248,7 @@ Partial Class GPurcSale
         Me.TxtAL5.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL5.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL5.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL5.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL5.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL5.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccData
         Me.TxtAL5.DbTableName = "GADDLS"
         Me.TxtAL5.DecimalsPlaces = CType(0, Short)
@@ -347,7 +347,7 @@ Partial Class GPurcSale
         Me.TxtAL4.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL4.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL4.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL4.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL4.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL4.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccData
         Me.TxtAL4.DbTableName = "GADDLS"
         Me.TxtAL4.DecimalsPlaces = CType(0, Short)
@@ -446,7 +446,7 @@ Partial Class GPurcSale
         Me.TxtAL3.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL3.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL3.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL3.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL3.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL3.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccData
         Me.TxtAL3.DbTableName = "GADDLS"
         Me.TxtAL3.DecimalsPlaces = CType(0, Short)
@@ -545,7 +545,7 @@ Partial Class GPurcSale
         Me.TxtAL2.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL2.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL2.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL2.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL2.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL2.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccData
         Me.TxtAL2.DbTableName = "GADDLS"
         Me.TxtAL2.DecimalsPlaces = CType(0, Short)
@@ -663,7 +663,7 @@ Partial Class GPurcSale
         Me.TxtAL1.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         Me.TxtAL1.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         Me.TxtAL1.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAL1.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAL1.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAL1.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccData
         Me.TxtAL1.DbTableName = "GADDLS"
         Me.TxtAL1.DecimalsPlaces = CType(0, Short)

@@ -366,7 +366,7 @@ Partial Class GPurcSale
         Me.TxtOWDetail.DbFieldWidth = New Integer(-1) {}
         Me.TxtOWDetail.DbGridHeadText = New String(-1) {}
         Me.TxtOWDetail.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtOWDetail.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtOWDetail.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtOWDetail.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.TxtOWDetail.DbTableName = "GJOBWORK"
         Me.TxtOWDetail.DecimalsPlaces = CType(0, Short)

@@ -653,7 +653,7 @@ Partial Class GPurcSale
         Me.TxtTCSAc.DbFieldWidth = New Integer() {350, 120, 1}
         Me.TxtTCSAc.DbGridHeadText = New String() {"TDS A/c", "Balance", "Srno"}
         Me.TxtTCSAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTCSAc.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTCSAc.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTCSAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Office
         Me.TxtTCSAc.DbTableName = "BALANCE"
         Me.TxtTCSAc.DecimalsPlaces = CType(0, Short)

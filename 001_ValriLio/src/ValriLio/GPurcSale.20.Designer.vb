@@ -207,7 +207,7 @@ Partial Public Class GPurcSale
         Me.TxtClrBank1.DbFieldWidth = New Integer() {500, 150, 120, 0, 0}
         Me.TxtClrBank1.DbGridHeadText = New String() {"Bank A/c", "A/c TYPE", "Balance", "Type", "Srno"}
         Me.TxtClrBank1.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtClrBank1.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtClrBank1.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtClrBank1.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtClrBank1.DbTableName = "BALANCE"
         Me.TxtClrBank1.DecimalsPlaces = CType(0, Short)

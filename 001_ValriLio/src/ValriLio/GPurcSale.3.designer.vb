@@ -99,7 +99,7 @@ Partial Class GPurcSale
         Me.TxtAgCommAc.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtAgCommAc.DbGridHeadText = New String() {"Agent A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtAgCommAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgCommAc.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgCommAc.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgCommAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtAgCommAc.DbTableName = "BALANCE"
         Me.TxtAgCommAc.DecimalsPlaces = CType(0, Short)
@@ -189,7 +189,7 @@ Partial Class GPurcSale
         Me.TxtTDSAc.DbFieldWidth = New Integer() {350, 120, 1}
         Me.TxtTDSAc.DbGridHeadText = New String() {"TDS A/c", "Balance", "Srno"}
         Me.TxtTDSAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTDSAc.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTDSAc.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTDSAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtTDSAc.DbTableName = "BALANCE"
         Me.TxtTDSAc.DecimalsPlaces = CType(0, Short)

@@ -980,7 +980,7 @@ Partial Public Class GPurcSale
             'REM =======================================================================================
             TxtAgCommAc.DbSourcePath = COMPPATH
             TxtAgCommAc.DbTableName = "PARTY"
-            TxtAgCommAc.DbSourceFile = "ACCDATA.MDB"
+            TxtAgCommAc.DbSourceFile = "ACCDATA.mdb"
             TxtAgCommAc.DbCondition = " TYPE = " & T_EXPENSE & " OR TYPE = " & T_INCOME
 
             TxtAgCommAc.DbFieldNames = New String() { _
@@ -997,7 +997,7 @@ Partial Public Class GPurcSale
             'REM ========================================================================================
             TxtTDSAc.DbSourcePath = COMPPATH
 
-            TxtTDSAc.DbSourceFile = "ACCDATA.MDB"
+            TxtTDSAc.DbSourceFile = "ACCDATA.mdb"
             TxtTDSAc.DbTableName = "PARTY"
 
             TxtTDSAc.DbCondition = " TYPE = " & T_TDS
@@ -1013,7 +1013,7 @@ Partial Public Class GPurcSale
 
             TxtTCSAc.DbSourcePath = COMPPATH
 
-            TxtTCSAc.DbSourceFile = "ACCDATA.MDB"
+            TxtTCSAc.DbSourceFile = "ACCDATA.mdb"
             TxtTCSAc.DbTableName = "PARTY"
 
             TxtTCSAc.DbCondition = " TYPE = " & T_TDS

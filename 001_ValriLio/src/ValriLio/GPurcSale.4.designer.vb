@@ -535,7 +535,7 @@ Partial Class GPurcSale
         Me.TxtTradAcNm.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtTradAcNm.DbGridHeadText = New String() {"Trading A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtTradAcNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTradAcNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.TxtTradAcNm.DbTableName = "BALANCE"
         Me.TxtTradAcNm.DecimalsPlaces = CType(0, Short)
@@ -597,7 +597,7 @@ Partial Class GPurcSale
         Me.TxtAgentNm.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         Me.TxtAgentNm.DbGridHeadText = New String() {"Agent A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)

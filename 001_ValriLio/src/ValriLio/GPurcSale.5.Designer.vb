@@ -812,7 +812,7 @@ Partial Class GPurcSale
         Me.TxteOpName.DbFieldWidth = New Integer() {350, 120, 100, 1}
         Me.TxteOpName.DbGridHeadText = New String() {"Operator", "A/c Type", "Type", "Srno"}
         Me.TxteOpName.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxteOpName.DbSourceFile = "ACCDATA.MDB"
+        Me.TxteOpName.DbSourceFile = "ACCDATA.mdb"
         Me.TxteOpName.DbSourceType = mySWTOOL.melraRel.DbSrcTy.OleSrc
         Me.TxteOpName.DbTableName = "PARTY"
         Me.TxteOpName.DecimalsPlaces = CType(0, Short)

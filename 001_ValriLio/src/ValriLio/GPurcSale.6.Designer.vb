@@ -161,7 +161,7 @@ Partial Class GPurcSale
         TxtInvHelp.DbFieldWidth = New Integer() {100, 75, 100, 120, 100, 1, 1}
         TxtInvHelp.DbGridHeadText = New String() {"Invoice No.", "Date", "Amount", "Party", "City", "party", "btype", "Srno"}
         TxtInvHelp.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtInvHelp.DbSourceFile = "ACCYEAR.MDB"
+        TxtInvHelp.DbSourceFile = "ACCYEAR.mdb"
         TxtInvHelp.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MDB
         TxtInvHelp.DbTableName = "GPURCH"
         TxtInvHelp.DecimalsPlaces = CType(0, Short)
@@ -381,7 +381,7 @@ Partial Class GPurcSale
         TxtOrderHelp.DbFieldWidth = New Integer() {}
         TxtOrderHelp.DbGridHeadText = New String() {}
         TxtOrderHelp.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtOrderHelp.DbSourceFile = "ACCYEAR.MDB"
+        TxtOrderHelp.DbSourceFile = "ACCYEAR.mdb"
         TxtOrderHelp.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MDB
         TxtOrderHelp.DbTableName = "GOrdForm"
         TxtOrderHelp.DecimalsPlaces = CType(0, Short)

@@ -177,7 +177,7 @@ Partial Class GPurcSale
         Me.TxtQDetail.DbFieldWidth = New Integer(-1) {}
         Me.TxtQDetail.DbGridHeadText = New String(-1) {}
         Me.TxtQDetail.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtQDetail.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtQDetail.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtQDetail.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MS_ACCESS
         Me.TxtQDetail.DbTableName = "GOrdForm"
         Me.TxtQDetail.DecimalsPlaces = CType(0, Short)

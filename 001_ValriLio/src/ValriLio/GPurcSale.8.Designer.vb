@@ -591,7 +591,7 @@ Partial Class GPurcSale
         Me.TxtGroup.DbFieldWidth = New Integer() {250, 100, 80, 1}
         Me.TxtGroup.DbGridHeadText = New String() {"Group Name", "Group Code", "GST Rate", "Srno"}
         Me.TxtGroup.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGroup.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGroup.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGroup.DbSourceType = mySWTOOL.melraRel.DbSrcTy.LOCALCMPDB
         Me.TxtGroup.DbTableName = "GGROUP"
         Me.TxtGroup.DecimalsPlaces = CType(0, Short)

@@ -495,7 +495,7 @@ Partial Class GSTKREG
         Me.TxtGroup.DbFieldWidth = New Integer() {250, 100, 80, 1}
         Me.TxtGroup.DbGridHeadText = New String() {"Group Name", "Group Code", "GST Rate", "Srno"}
         Me.TxtGroup.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGroup.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGroup.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGroup.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtGroup.DbTableName = "GGROUP"
         Me.TxtGroup.DecimalsPlaces = CType(0, Short)

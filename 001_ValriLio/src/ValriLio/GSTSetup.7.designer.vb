@@ -39,7 +39,7 @@ Partial Class GSTSetup
         TxtAL1.DbFieldWidth = New Integer() {150, 120, 50, 30, 40, 1, 1}
         TxtAL1.DbGridHeadText = New String() {"Particulars", "A/c Name", "A/c Type", "GST Applicable?", "GST @", "PARTY", "Srno"}
         TxtAL1.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtAL1.DbSourceFile = "ACCDATA.MDB"
+        TxtAL1.DbSourceFile = "ACCDATA.mdb"
         TxtAL1.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessTy
         TxtAL1.DbTableName = "GADDLS"
         TxtAL1.DecimalsPlaces = CType(0, Short)
@@ -408,7 +408,7 @@ Partial Class GSTSetup
         TxtTCSAc.DbFieldWidth = New Integer() {350, 120, 1}
         TxtTCSAc.DbGridHeadText = New String() {"TDS A/c", "Balance", "Srno"}
         TxtTCSAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtTCSAc.DbSourceFile = "ACCYEAR.MDB"
+        TxtTCSAc.DbSourceFile = "ACCYEAR.mdb"
         TxtTCSAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.BalanceTy
         TxtTCSAc.DbTableName = "BALANCE"
         TxtTCSAc.DecimalsPlaces = CType(0, Short)
@@ -469,7 +469,7 @@ Partial Class GSTSetup
         TxtTDSAc.DbFieldWidth = New Integer() {350, 120, 1}
         TxtTDSAc.DbGridHeadText = New String() {"TDS A/c", "Balance", "Srno"}
         TxtTDSAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtTDSAc.DbSourceFile = "ACCYEAR.MDB"
+        TxtTDSAc.DbSourceFile = "ACCYEAR.mdb"
         TxtTDSAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.BalanceTy
         TxtTDSAc.DbTableName = "BALANCE"
         TxtTDSAc.DecimalsPlaces = CType(0, Short)
@@ -756,7 +756,7 @@ Partial Class GSTSetup
         TxtAgCommAc.DbFieldWidth = New Integer() {350, 120, 120, 1, 1}
         TxtAgCommAc.DbGridHeadText = New String() {"Agent A/c", "A/c Type", "Balance", "Type", "Srno"}
         TxtAgCommAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtAgCommAc.DbSourceFile = "ACCYEAR.MDB"
+        TxtAgCommAc.DbSourceFile = "ACCYEAR.mdb"
         TxtAgCommAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.BalanceTy
         TxtAgCommAc.DbTableName = "BALANCE"
         TxtAgCommAc.DecimalsPlaces = CType(0, Short)

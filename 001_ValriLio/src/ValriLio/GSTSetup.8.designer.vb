@@ -338,7 +338,7 @@ Partial Class GSTSetup
         TxtIParty.DbFieldWidth = New Integer() {400, 150, 120, 120, 50, 50}
         TxtIParty.DbGridHeadText = New String() {"Party A/c", "A/c Type", "Balance", "Area", "Type", "Srno"}
         TxtIParty.DbHelpSize = New System.Drawing.Size(0, 0)
-        TxtIParty.DbSourceFile = "ACCYEAR.MDB"
+        TxtIParty.DbSourceFile = "ACCYEAR.mdb"
         TxtIParty.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccDb
         TxtIParty.DbTableName = "BALANCE"
         TxtIParty.DecimalsPlaces = CType(0, Short)

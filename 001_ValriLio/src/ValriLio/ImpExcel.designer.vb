@@ -899,7 +899,7 @@ Partial Class ImpExcel
         Me.CboBank.DbFieldWidth = New Integer() {400, 150, 120, 50, 50}
         Me.CboBank.DbGridHeadText = New String() {"BANK A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.CboBank.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.CboBank.DbSourceFile = "ACCYEAR.MDB"
+        Me.CboBank.DbSourceFile = "ACCYEAR.mdb"
         Me.CboBank.DbSourceType = mySWTOOL.melraRel.DbSrcTy.MsAccess
         Me.CboBank.DbTableName = "BALANCE"
         Me.CboBank.DecimalsPlaces = CType(0, Short)

@@ -291,7 +291,7 @@ Partial Class InvSummary
         Me.TxtAgentNm.DbFieldWidth = New Integer() {20, 400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtAgentNm.DbGridHeadText = New String() {"T", "ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)
@@ -876,7 +876,7 @@ Partial Class InvSummary
         Me.TxtInv.DbFieldWidth = New Integer() {100, 75, 100, 120, 100, 1, 1}
         Me.TxtInv.DbGridHeadText = New String() {"Invoice No.", "Date", "Amount", "Party", "City", "party", "btype", "Srno"}
         Me.TxtInv.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtInv.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtInv.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtInv.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb
         Me.TxtInv.DbTableName = "GPURCH"
         Me.TxtInv.DecimalsPlaces = CType(0, Short)
@@ -1005,7 +1005,7 @@ Partial Class InvSummary
         Me.TxtGroup.DbFieldWidth = New Integer() {250, 100, 80, 1}
         Me.TxtGroup.DbGridHeadText = New String() {"Group Name", "Group Code", "GST Rate", "Srno"}
         Me.TxtGroup.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGroup.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGroup.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGroup.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Mdb2000
         Me.TxtGroup.DbTableName = "GGROUP"
         Me.TxtGroup.DecimalsPlaces = CType(0, Short)

@@ -54,7 +54,7 @@ Partial Public Class LedgerBook
         Me.MyPnlDGrdLst1.SetBounds(0, 32, 800, 40) : Me.MyPnlDGrdLst1.Name = "MyPnlDGrdLst1"
         Me.LblBANK.SetBounds(5, 10, 90, 20) : Me.LblBANK.Text = "A/C NAME"
         Me.TxtSelAcc.SetBounds(100, 8, 350, 21) : Me.TxtSelAcc.Name = "TxtSelAcc"
-        Me.TxtSelAcc.DbSourceFile = "ACCYEAR.MDB" : Me.TxtSelAcc.DbTableName = "BALANCE"
+        Me.TxtSelAcc.DbSourceFile = "ACCYEAR.mdb" : Me.TxtSelAcc.DbTableName = "BALANCE"
         Me.TxtSelAcc.DbFieldNames = New String() {"PARTYNM", "PARTYPTY", "CLBAL", "TYPE", "SRNO"}
         Me.TxtSelAcc.DbFieldWidth = New Integer() {300, 120, 100, 1, 1}
         Me.TxtSelAcc.DbGridHeadText = New String() {"A/C NAME", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}

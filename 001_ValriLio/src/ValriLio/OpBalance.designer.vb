@@ -492,7 +492,7 @@ Partial Class OpBalance
         Me.TxtSetCr.DbFieldWidth = New Integer() {260, 160, 50}
         Me.TxtSetCr.DbGridHeadText = New String() {"Credit Schedule", "Head", "Srno"}
         Me.TxtSetCr.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSetCr.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtSetCr.DbSourceFile = "ACCDATA.mdb"
         Me.TxtSetCr.DbSourceType = CType(2, mySWTOOL.melraRel.DbSrcTy)
         Me.TxtSetCr.DbTableName = "ACCOUNT"
         Me.TxtSetCr.DecimalsPlaces = CType(0, Short)
@@ -564,7 +564,7 @@ Partial Class OpBalance
         Me.TxtSetDB.DbFieldWidth = New Integer() {260, 160, 50}
         Me.TxtSetDB.DbGridHeadText = New String() {"Debit Schedule", "Head", "Srno"}
         Me.TxtSetDB.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtSetDB.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtSetDB.DbSourceFile = "ACCDATA.mdb"
         Me.TxtSetDB.DbSourceType = CType(2, mySWTOOL.melraRel.DbSrcTy)
         Me.TxtSetDB.DbTableName = "ACCOUNT"
         Me.TxtSetDB.DecimalsPlaces = CType(0, Short)

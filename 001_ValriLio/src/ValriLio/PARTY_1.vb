@@ -778,7 +778,7 @@ Partial Public Class Party
         Me.txtOTDSAc.DbFieldWidth = New Integer() {260, 160, 1}
         Me.txtOTDSAc.DbGridHeadText = New String() {"NAME", "HEAD", "SRNO"}
         Me.txtOTDSAc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.txtOTDSAc.DbSourceFile = "ACCDATA.MDB"
+        Me.txtOTDSAc.DbSourceFile = "ACCDATA.mdb"
         Me.txtOTDSAc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCESS
         Me.txtOTDSAc.DbTableName = "ACCOUNT"
         Me.txtOTDSAc.DecimalsPlaces = CType(0, Short)

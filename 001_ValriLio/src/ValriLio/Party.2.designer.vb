@@ -875,7 +875,7 @@ Partial Class Party
         Me.TxtAgentNm.DbFieldWidth = New Integer(4) {350, 120, 120, 1, 1}
         Me.TxtAgentNm.DbGridHeadText = New String(4) {"Agent A/c", "A/c Type", "Balance", "Type", "Srno"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.mdb
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)

@@ -247,7 +247,7 @@ Partial Public Class Party
         Try
             ' Registration numbers and dates are shown only for years before 2021.
             pnlRegNosDate.Visible = IIf(CurrYear >= 2021, False, True)
-            txtOTDSAc.DbSourcePath = COMPPATH : txtOTDSAc.DbSourceFile = "ACCDATA.MDB"
+            txtOTDSAc.DbSourcePath = COMPPATH : txtOTDSAc.DbSourceFile = "ACCDATA.mdb"
             txtOTDSAc.DbTableName = "PARTY" : txtOTDSAc.DbCondition = " TYPE = " & T_TDS
             ' SRNO gets zero width, so only the name shows while the id stays in the lookup.
             txtOTDSAc.DbFieldNames = New String() {"NAME", "SRNO"} : txtOTDSAc.DbFieldWidth = New Integer() {350 * DGCELLWIDTHRATIO, 0 * DGCELLWIDTHRATIO}

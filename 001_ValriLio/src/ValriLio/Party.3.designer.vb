@@ -421,7 +421,7 @@ Partial Class Party
         Me.TxtCrSch.DbFieldWidth = New Integer() {260, 160, 50}
         Me.TxtCrSch.DbGridHeadText = New String() {"NAME", "HEAD", "SRNO"}
         Me.TxtCrSch.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtCrSch.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtCrSch.DbSourceFile = "ACCDATA.mdb"
         Me.TxtCrSch.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtCrSch.DbTableName = "ACCOUNT"
         Me.TxtCrSch.DecimalsPlaces = CType(0, Short)
@@ -756,7 +756,7 @@ Partial Class Party
         Me.TxtDbSch.DbFieldWidth = New Integer() {260, 160, 1}
         Me.TxtDbSch.DbGridHeadText = New String() {"NAME", "HEAD", "SRNO"}
         Me.TxtDbSch.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtDbSch.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtDbSch.DbSourceFile = "ACCDATA.mdb"
         Me.TxtDbSch.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtDbSch.DbTableName = "ACCOUNT"
         Me.TxtDbSch.DecimalsPlaces = CType(0, Short)

@@ -592,7 +592,7 @@ Partial Class PurcSale
         Me.TxtPartyNm.DbFieldWidth = New Integer() {350, 120, 120, 50, 50}
         Me.TxtPartyNm.DbGridHeadText = New String() {"PARTY A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessSrc
         Me.TxtPartyNm.DbTableName = "BALANCE"
         Me.TxtPartyNm.DecimalsPlaces = CType(0, Short)
@@ -641,7 +641,7 @@ Partial Class PurcSale
         Me.TxtTradAcNm.DbFieldWidth = New Integer() {350, 120, 120, 50, 50}
         Me.TxtTradAcNm.DbGridHeadText = New String() {"AGENT A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.TxtTradAcNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTradAcNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessSrc
         Me.TxtTradAcNm.DbTableName = "BALANCE"
         Me.TxtTradAcNm.DecimalsPlaces = CType(0, Short)
@@ -690,7 +690,7 @@ Partial Class PurcSale
         Me.TxtAgentNm.DbFieldWidth = New Integer() {350, 120, 120, 50, 50}
         Me.TxtAgentNm.DbGridHeadText = New String() {"AGENT A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessSrc
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)

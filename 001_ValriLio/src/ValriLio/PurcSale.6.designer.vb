@@ -467,7 +467,7 @@ Partial Class PurcSale
         Me.TxtGoodsNm.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
         Me.TxtGoodsNm.DbTableName = "GOODS"
         Me.TxtGoodsNm.DecimalsPlaces = CType(0, Short)

@@ -268,7 +268,7 @@ Partial Class PurcSaleRet
         Me.TxtTradAcNm.DbFieldWidth = New Integer() {350, 120, 100, 50, 50}
         Me.TxtTradAcNm.DbGridHeadText = New String() {"AGENT A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.TxtTradAcNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTradAcNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDb
         Me.TxtTradAcNm.DbTableName = "BALANCE"
         Me.TxtTradAcNm.DecimalsPlaces = CType(0, Short)
@@ -317,7 +317,7 @@ Partial Class PurcSaleRet
         Me.TxtAgentNm.DbFieldWidth = New Integer() {350, 120, 100, 50, 50}
         Me.TxtAgentNm.DbGridHeadText = New String() {"AGENT A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDb
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)
@@ -366,7 +366,7 @@ Partial Class PurcSaleRet
         Me.TxtPartyNm.DbFieldWidth = New Integer() {350, 120, 100, 50, 50}
         Me.TxtPartyNm.DbGridHeadText = New String() {"PARTY A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}
         Me.TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDb
         Me.TxtPartyNm.DbTableName = "BALANCE"
         Me.TxtPartyNm.DecimalsPlaces = CType(0, Short)
@@ -1309,7 +1309,7 @@ Partial Class PurcSaleRet
         Me.TxtGoodsNm.DbFieldWidth = New Integer() {350, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessDataDb
         Me.TxtGoodsNm.DbTableName = "GOODS"
         Me.TxtGoodsNm.DecimalsPlaces = CType(0, Short)

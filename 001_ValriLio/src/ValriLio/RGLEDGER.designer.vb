@@ -507,7 +507,7 @@ Partial Class RGLEDGER
         Me.TxtAccSch.DbFieldWidth = New Integer() {300, 160, 1}
         Me.TxtAccSch.DbGridHeadText = New String() {"NAME", "HEAD", "SRNO"}
         Me.TxtAccSch.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAccSch.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtAccSch.DbSourceFile = "ACCDATA.mdb"
         Me.TxtAccSch.DbSourceType = CType(2, mySWTOOL.melraRel.DbSrcTy)
         Me.TxtAccSch.DbTableName = "ACCOUNT"
         Me.TxtAccSch.DecimalsPlaces = CType(0, Short)

@@ -766,7 +766,7 @@ Partial Class RINTCAL
         Me.TxtParty.DbFieldWidth = New Integer() {400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtParty.DbGridHeadText = New String() {"ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtParty.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtParty.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtParty.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtParty.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessMDb
         Me.TxtParty.DbTableName = "BALANCE"
         Me.TxtParty.DecimalsPlaces = CType(0, Short)
@@ -1021,7 +1021,7 @@ Partial Class RINTCAL
         Me.TxtIPAcc.DbFieldWidth = New Integer() {200, 80, 120, 100, 1, 1}
         Me.TxtIPAcc.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtIPAcc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtIPAcc.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtIPAcc.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtIPAcc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessMDb
         Me.TxtIPAcc.DbTableName = "BALANCE"
         Me.TxtIPAcc.DecimalsPlaces = CType(0, Short)
@@ -1119,7 +1119,7 @@ Partial Class RINTCAL
         Me.TxtIRAcc.DbFieldWidth = New Integer() {200, 80, 120, 100, 1, 1}
         Me.TxtIRAcc.DbGridHeadText = New String() {"Party A/c", "A/c Type", "GST No.", "Balance", "Type", "Srno"}
         Me.TxtIRAcc.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtIRAcc.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtIRAcc.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtIRAcc.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccessMDb
         Me.TxtIRAcc.DbTableName = "BALANCE"
         Me.TxtIRAcc.DecimalsPlaces = CType(0, Short)

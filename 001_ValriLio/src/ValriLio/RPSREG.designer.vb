@@ -145,7 +145,7 @@ Partial Class RPSREG
         Me.TxtTradAcNm.DbFieldWidth = New Integer() {400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtTradAcNm.DbGridHeadText = New String() {"ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtTradAcNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtTradAcNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtTradAcNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccYear
         Me.TxtTradAcNm.DbTableName = "BALANCE"
         Me.TxtTradAcNm.DecimalsPlaces = CType(0, Short)
@@ -194,7 +194,7 @@ Partial Class RPSREG
         Me.TxtAgentNm.DbFieldWidth = New Integer() {20, 400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtAgentNm.DbGridHeadText = New String() {"T", "ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtAgentNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtAgentNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtAgentNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccYear
         Me.TxtAgentNm.DbTableName = "BALANCE"
         Me.TxtAgentNm.DecimalsPlaces = CType(0, Short)
@@ -243,7 +243,7 @@ Partial Class RPSREG
         Me.TxtPartyNm.DbFieldWidth = New Integer() {20, 400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtPartyNm.DbGridHeadText = New String() {"T", "ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.AccYear
         Me.TxtPartyNm.DbTableName = "BALANCE"
         Me.TxtPartyNm.DecimalsPlaces = CType(0, Short)

@@ -138,7 +138,7 @@ Partial Class RSTKREG
         Me.TxtGoodsNm.DbFieldWidth = New Integer() {340, 100, 100, 150, 50, 50, 50}
         Me.TxtGoodsNm.DbGridHeadText = New String() {"GOODS", "CODE", "TYPE", "DETAIL", "TYPE", "UTYPE", "SRNO"}
         Me.TxtGoodsNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.MDB"
+        Me.TxtGoodsNm.DbSourceFile = "ACCDATA.mdb"
         Me.TxtGoodsNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCESS
         Me.TxtGoodsNm.DbTableName = "GOODS"
         Me.TxtGoodsNm.DecimalsPlaces = CType(0, Short)
@@ -187,7 +187,7 @@ Partial Class RSTKREG
         Me.TxtPartyNm.DbFieldWidth = New Integer() {400, 150, 120, 100, 50, 50, 50, 50}
         Me.TxtPartyNm.DbGridHeadText = New String() {"ACCOUNT", "A/C TYPE", "BALANCE", "AREA", "E-SRNO", "V-SRNO", "TYPE", "SRNO"}
         Me.TxtPartyNm.DbHelpSize = New System.Drawing.Size(0, 0)
-        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.MDB"
+        Me.TxtPartyNm.DbSourceFile = "ACCYEAR.mdb"
         Me.TxtPartyNm.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCYEAR
         Me.TxtPartyNm.DbTableName = "BALANCE"
         Me.TxtPartyNm.DecimalsPlaces = CType(0, Short)
