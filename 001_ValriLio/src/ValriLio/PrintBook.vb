@@ -3,7 +3,7 @@ Namespace ValriLio
 ''' The print book of the reports: a report reads its HTML template into filestr, fills the
 ''' ?name? fields with PrintReportArr, formats figures with Transform, and tells PrintOpt through
 ''' SourceReport (one of the PRN_ codes) which report it prints. Crow, Page and PageLength count
-''' the lines and pages of the text (DOS) printouts, which PrintLine writes to an open file number.
+''' the lines and pages of the text (DOS) printouts, which PrintLine and PrintArray add to filestr.
 ''' </summary>
 Public Module plbs
     Public Const PRN_ACCBAL As Integer = 1
@@ -147,10 +147,11 @@ Public Module plbs
     End Function
 
     ''' <summary>
-    ''' Writes one line of a text printout to the file opened under xFileNo.
+    ''' Adds one line of a text printout to filestr, after the headings PrintArray put there; the
+    ''' handle the reports pass (their window's) names no file.
     ''' </summary>
-    Public Sub PrintLine(ByVal xFileNo As Integer, ByVal xText As String)
-        FileSystem.PrintLine(xFileNo, xText)
+    Public Sub PrintLine(ByVal xHandle As Object, ByVal xText As String)
+        filestr &= xText & vbCrLf
     End Sub
 
     ''' <summary>

@@ -68,16 +68,10 @@ Partial Public Class RBANKCASH
         Dim SScope As Boolean = ChkRunBal.Checked And (RScope = 2 Or RScope = 6)
         Dim xPrnOpt As PrintOpt = Application.OpenForms("PrintOpt")
         If Not IsNothing(xPrnOpt) AndAlso xPrnOpt.DosFlg Then
-            ' The text book goes through a file number, as PrintLine writes it, then into filestr.
-            Dim xFile As String = IO.Path.GetTempFileName, xNo As Integer = FreeFile()
-            FileOpen(xNo, xFile, OpenMode.Output)
             For Cnt As Integer = 1 To BankArr.Length - 1
                 PrnOpFlg = True
-                R_Bank_Gen(BankArr(Cnt), Flag, xNo, RScope, SScope, ChkRemarks.Checked, DtFrom.SetDateInSaveFormat, DtTo.SetDateInSaveFormat, PrArr)
+                R_Bank_Gen(BankArr(Cnt), Flag, Handle, RScope, SScope, ChkRemarks.Checked, DtFrom.SetDateInSaveFormat, DtTo.SetDateInSaveFormat, PrArr)
             Next
-            FileClose(xNo)
-            plbs.filestr &= My.Computer.FileSystem.ReadAllText(xFile)
-            IO.File.Delete(xFile)
         Else
             SpecBankState(BankArr, Flag, 0, RScope, SScope, ChkRemarks.Checked, CurrYear & "0401", (CurrYear + 1) & "0331", PrArr)
         End If

@@ -34,13 +34,7 @@ Partial Public Class RINTCAL
             tType = 4 : PartySt(0) = 0 : PartySt(1) = 0
         End If
         ' The flag argument follows pType: False for summary (1), True for detailed (2).
-        ' The text chart (DOS / WINDOW) goes through a file number, as PrintLine writes it, then into filestr.
-        Dim xFile As String = IO.Path.GetTempFileName, xNo As Integer = FreeFile()
-        FileOpen(xNo, xFile, OpenMode.Output)
-        Party = StIntGet(xNo, PartySt, IIf(pType = 1, False, True), pType, tType)
-        FileClose(xNo)
-        filestr &= My.Computer.FileSystem.ReadAllText(xFile)
-        IO.File.Delete(xFile)
+        Party = StIntGet(Me.Handle, PartySt, IIf(pType = 1, False, True), pType, tType)
         Return True
     End Function
 #End Region

@@ -39,17 +39,10 @@ Partial Public Class RPSREG
         Dim PsArr As Object() = {Nothing, If(IsNothing(TxtTradAcNm.HelpValues), 0, Val(TxtTradAcNm.HelpValues(TxtTradAcNm.DbFieldNames.Length - 1) & ""))}
         Dim xPrnOpt As PrintOpt = Application.OpenForms("PrintOpt")
         If Not IsNothing(xPrnOpt) AndAlso xPrnOpt.DosFlg Then
-            ' The text register (R_Pur_Sal) goes through a file number, as PrintLine writes it, then
-            ' into filestr; it filters on the first party and agent picked.
-            Dim xFile As String = IO.Path.GetTempFileName
-            PrnHandle = FreeFile()
-            FileOpen(PrnHandle, xFile, OpenMode.Output)
+            ' The text register (R_Pur_Sal) filters on the first party and agent picked.
             Dim MArr As Object = IIf(TxtPartyNm.HelpIDArr.Length > 1, TxtPartyNm.HelpIDArr, New Object() {Nothing, 0})
             Dim AgArr As Object = IIf(TxtAgentNm.HelpIDArr.Length > 1, TxtAgentNm.HelpIDArr, New Object() {Nothing, 0})
             R_Pur_Sal(MArr, Flag, PrnHandle, RScope, DtFrom.SetDateInSaveFormat, DtTo.SetDateInSaveFormat, Val(TxtIntrRate.Text), IIf(Val(TxtIntDay.Text) > 0, Val(TxtIntDay.Text), 365), AgArr, Val(TxtInvDueDay.Text), PsArr)
-            FileClose(PrnHandle)
-            plbs.filestr &= My.Computer.FileSystem.ReadAllText(xFile)
-            IO.File.Delete(xFile)
             Exit Sub
         End If
         SpecPurSalReg(Nothing, Flag, 0, RScope, DtFrom.SetDateInSaveFormat, DtTo.SetDateInSaveFormat, Val(TxtIntrRate.Text), IIf(Val(TxtIntDay.Text) > 0, Val(TxtIntDay.Text), 365), Nothing, Val(TxtInvDueDay.Text), PsArr)

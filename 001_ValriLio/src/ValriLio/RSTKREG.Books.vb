@@ -69,13 +69,9 @@ Partial Public Class RSTKREG
     ''' the lots) for the HTML print: the text report of PrnPagSRegs in STKPAGS.Html.
     ''' </summary>
     Private Function SpecPrnPagSRegs(ByVal Handle, ByVal MArr, ByVal PArr, ByVal Dt, ByVal RType)
-        Dim xFile As String = IO.Path.GetTempFileName, xNo As Integer = FreeFile()
         filestr = ""
-        FileOpen(xNo, xFile, OpenMode.Output)
-        Dim RetVal = PrnPagSRegs(xNo, MArr, PArr, Dt, RType)
-        FileClose(xNo)
-        Dim xText As String = filestr & My.Computer.FileSystem.ReadAllText(xFile)
-        IO.File.Delete(xFile)
+        Dim RetVal = PrnPagSRegs(Handle, MArr, PArr, Dt, RType)
+        Dim xText As String = filestr
         Dim HDRROW As New ArrayList
         RPSREG.SetReportHead(HDRROW, IIf(RType = 4, "PURCHASE & SALES OF GOODS/ITEMS", IIf(RType = 5, "PURCHASE AGAINST SALES REGISTER", "GOODS/ITEMS BALANCE DETAIL")), False, "", False, False)
         HDRROW.Add(New Object() {"?rep?", Net.WebUtility.HtmlEncode(xText.Replace(DOSPAGEBREAK, ""))})

@@ -214,17 +214,7 @@ Partial Public Class RTRPLBS
         For Each xNode In xDbArr : xJnt.Add(CodedNode(xNode, DgDebDes.HeaderText)) : Next
         For Each xNode In xCrArr : xJnt.Add(CodedNode(xNode, DgCredDes.HeaderText)) : Next
         If Not GridView Then
-            ' The text print goes through a file number, as PrintLine writes it, then into filestr
-            ' after the headings that PrintArray puts there.
-            Dim xFile As String = IO.Path.GetTempFileName, xNo As Integer = FreeFile()
-            FileOpen(xNo, xFile, OpenMode.Output)
-            Try
-                PrintPTArr(xNo, RView, xDepth, IIf(RView = 1, xJnt, xDbArr), xCrArr, xDbTot, xCrTot, Flag)
-            Finally
-                FileClose(xNo)
-                filestr &= My.Computer.FileSystem.ReadAllText(xFile)
-                IO.File.Delete(xFile)
-            End Try
+            PrintPTArr(Handle, RView, xDepth, IIf(RView = 1, xJnt, xDbArr), xCrArr, xDbTot, xCrTot, Flag)
             Exit Sub
         End If
         Dg.Rows.Clear()
