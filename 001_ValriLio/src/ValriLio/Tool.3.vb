@@ -295,7 +295,7 @@ Partial Module Tool
             Dim Frm As Form = MyFrm
             If MDISAcc.Visible Then Frm.BeginInvoke(New MethodInvoker(Sub()
                                                                          Try
-                                                                             If Not Frm.IsDisposed Then Frm.MdiParent = MDISAcc
+                                                                             If Not Frm.IsDisposed Then Frm.MdiParent = MDISAcc : Frm.Activate()
                                                                          Catch
                                                                          End Try
                                                                      End Sub))
