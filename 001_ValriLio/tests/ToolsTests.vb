@@ -252,6 +252,8 @@ Public Class ToolsTests
         Frm.Show()
         Frm.BtnProceed.PerformClick()
         Settle()
+        ' BalCrForward gives the Tools menu back open at its item, as after a menu choice; closed here.
+        Main.toolstripTools.HideDropDown()
         Assert.Contains("PREVIOUS YEAR IS NOT AVAILABLE !", Dialogs.Shown)
         Assert.Equal(0.0, Bal("OPBAL", Cash))
     End Sub

@@ -64,5 +64,9 @@ Public Class GITCR
         If e.KeyCode = Keys.F10 Then BtnSave.PerformClick()
         If e.KeyCode = Keys.Escape Then Close()
     End Sub
+
+    Private Sub GITCR_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        MDISAcc.ToolStrip2.Visible = True
+    End Sub
 End Class
 End Namespace

@@ -132,5 +132,9 @@ Public Class GProdPlan
             Close()
         End If
     End Sub
+
+    Private Sub GProdPlan_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        MDISAcc.ToolStrip2.Visible = True
+    End Sub
 End Class
 End Namespace

@@ -1086,7 +1086,7 @@ Module GstTool
                 If GSetupArr(GTRANSTITLE) = "" Then GSetupArr(GTRANSTITLE) = "Transport(F1)"
                 If GSetupArr(GCUSTTITLE) = "" Then GSetupArr(GCUSTTITLE) = "Details of Receiver (Billed to)"
                 If GSetupArr(GSUPPTITLE) = "" Then GSetupArr(GSUPPTITLE) = "Details of Consignee (Shipped to)"
-                If GSetupArr(GADDROPT) = "" Then GSetupArr(GADDROPT) = 0
+                If GSetupArr(GADDROPT) & "" = "" Then GSetupArr(GADDROPT) = 0
                 If GSetupArr(GLPADADDR) = "" Then GSetupArr(GLPADADDR) = "N"
                 If GSetupArr(GLOTDESC) = "" Then GSetupArr(GLOTDESC) = "Description" '06/08/2018
                 If GSetupArr(GLPRNQTY) = "" Then GSetupArr(GLPRNQTY) = "N" '08/08/2018

@@ -1,0 +1,118 @@
+Imports ValriLio
+
+''' <summary>
+''' Closing MDISAcc's windows on a company opened as a user opens it behind the licence check
+''' (Company → New → Proceed → MDISAcc): MDISAcc, its year and its toolbar keep working, and an
+''' existing year opens again without an error box.
+''' </summary>
+Public Class WindowCloseTests
+
+    Public Sub New()
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(StartChainTests).TypeHandle)
+        Dialogs.Watch()
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+        GetType(Login).GetMethod("GetLoginValue", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New Login, Nothing)
+    End Sub
+
+    Private Shared ReadOnly Property Main As MDISAcc
+        Get
+            Return Global.My.MyProject.Forms.MDISAcc
+        End Get
+    End Property
+
+    ''' <summary>A new company in the standard account format, opened with Proceed (its year made and set up).</summary>
+    Private Shared Function Opened(ByVal Name As String) As Company
+        Dim Frm As New Company
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TXTCNAME.Text = Name
+        Frm.TxtASFormat.SetHelpValue(1)
+        Frm.Btnsave.PerformClick()
+        Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = Name).Cells(Frm.DgNAME.Name)
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Frm.BtnProceed.PerformClick()
+        If Global.My.MyProject.Forms.SoftSetup.Visible Then Global.My.MyProject.Forms.SoftSetup.Close()
+        Pump()
+        Return Frm
+    End Function
+
+    ''' <summary>Ends the test's MDISAcc with its windows, disposed, and Company.</summary>
+    Private Shared Sub Finish(ByVal Frm As Company)
+        For Each Item As ToolStripDropDownItem In Main.ToolStrip2.Items.OfType(Of ToolStripDropDownItem)
+            Item.HideDropDown()
+        Next
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Frm.Close()
+    End Sub
+
+    Private Shared Sub Pump()
+        For I As Integer = 1 To 10
+            Application.DoEvents() : Threading.Thread.Sleep(30)
+        Next
+    End Sub
+
+    ''' <summary>Esc as the user presses it on the window (its KeyDown, the form previewing the keys).</summary>
+    Private Shared Sub Esc(ByVal Frm As Form)
+        Frm.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {New KeyEventArgs(Keys.Escape)})
+        Pump()
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAWindowLeavesNoneOfItAndKeepsTheYearOpen()
+        Dim Frm As Company = Opened("CLOSING WORKS")
+        Dim Errors As New List(Of String)
+        Dim OnError As Threading.ThreadExceptionEventHandler = Sub(s, e) Errors.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, OnError
+        Try
+            Dim Book As CBook = Global.My.MyProject.Forms.CBook, Windows As New List(Of IntPtr)
+            AddHandler Book.HandleCreated, Sub() Windows.Add(Book.Handle)
+            Main.CASHPAIDToolStripMenuItem.PerformClick()
+            Pump()
+            Assert.Same(Main, Book.MdiParent)
+            Esc(Book)
+            Assert.True(Book.IsDisposed)
+            ' Every window the form had is gone with it: none is left on MDISAcc to be painted.
+            Assert.Empty(Windows.Where(Function(W) Control.FromHandle(W) IsNot Nothing))
+            Main.PAYINSLIPToolStripMenuItem.PerformClick()
+            Pump()
+            Assert.True(Global.My.MyProject.Forms.BBook.Visible)
+            Esc(Global.My.MyProject.Forms.BBook)
+            Assert.Empty(Errors)
+            Assert.True(Main.Visible And Not Main.IsDisposed)
+            Assert.Equal(ConnectionState.Open, Tool.structY.Con.State)
+        Finally
+            RemoveHandler Application.ThreadException, OnError
+            Finish(Frm)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnExistingYearOpensAgainWithoutABox()
+        Dim Frm As Company = Opened("AGAIN WORKS")
+        Dim Said As Integer = Dialogs.Shown.Count
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Frm.BtnProceed.PerformClick()
+        Pump()
+        Assert.Equal("", String.Join(" | ", Dialogs.Shown.Skip(Said)))
+        Assert.Equal(5002.0, CDbl(Tool.SetupArr(Tool.PLGROSSPROFLOSSACC)))
+        Finish(Frm)
+    End Sub
+
+    <Fact>
+    Public Sub TheToolbarComesBackAndTheGSTCalculatorWorks()
+        Dim Frm As Company = Opened("TOOLBAR WORKS")
+        For Each Item In {Main.PRODUCTIONPLANToolStripMenuItem, Main.ITCREVERSALRECLAIMToolStripMenuItem}
+            Item.PerformClick()
+            Assert.False(Main.ToolStrip2.Visible)
+            Esc(Application.OpenForms.Cast(Of Form).Last(Function(F) TypeOf F Is GProdPlan Or TypeOf F Is GITCR))
+            Assert.True(Main.ToolStrip2.Visible And Main.btnGSTCalc.Visible)
+        Next
+        Main.btnGSTCalc.PerformClick()
+        Dim Calc As GSTCalc = Global.My.MyProject.Forms.GSTCalc
+        Assert.True(Calc.Visible)
+        Calc.TxtAmount.Text = "1000" : Calc.TxtRate.Text = "18"
+        Assert.Equal({"90.00", "90.00", "0.00", "1180.00"}, {Calc.TxtCGST.Text, Calc.TxtSGST.Text, Calc.TxtIGST.Text, Calc.TxtTotal.Text})
+        Calc.Close()
+        Finish(Frm)
+    End Sub
+End Class
