@@ -89,6 +89,8 @@ Public Class WindowCloseTests
     <Fact>
     Public Sub AnExistingYearOpensAgainWithoutABox()
         Dim Frm As Company = Opened("AGAIN WORKS")
+        ' The row SOFTWARE SETUP made holds numbers where the catalogue's columns are numbers.
+        Assert.NotEqual("text", Tool.GetValue(Tool.structY.Con, "SELECT typeof(GRPNLAC1) FROM PARA", True))
         Dim Said As Integer = Dialogs.Shown.Count
         Global.My.MyProject.Forms.MDISAcc = Nothing
         Frm.BtnProceed.PerformClick()
