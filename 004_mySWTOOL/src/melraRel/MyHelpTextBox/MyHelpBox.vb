@@ -342,6 +342,9 @@ Namespace melraRel.MyHelpTextBox
                 ' Assigning to the WithEvents field rewires the Load and LostFocus handlers to the
                 ' new form, so HlpFrm_Load runs again for it.
                 If HlpFrm.IsDisposed = True Then HlpFrm = New Form
+                ' The styles HlpFrm_Load gives it, set before its window is made: changed inside Load,
+                ' Mono builds the window again and the first one stays on screen after the list closes.
+                HlpFrm.FormBorderStyle = FormBorderStyle.FixedSingle : HlpFrm.ControlBox = False : HlpFrm.ShowInTaskbar = False
                 HlpFrm.Show()
             End If
         End Sub
