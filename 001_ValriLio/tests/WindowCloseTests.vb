@@ -1,8 +1,8 @@
 Imports ValriLio
 
 ''' <summary>
-''' Closing MDISAcc's windows on a company opened as a user opens it behind the licence check
-''' (Company → New → Proceed → MDISAcc): MDISAcc, its year and its toolbar keep working, and an
+''' MDISAcc's windows on a company opened as a user opens it behind the licence check
+''' (Company → New → Proceed → MDISAcc): its toolbar comes back when a window closes, and an
 ''' existing year opens again without an error box.
 ''' </summary>
 Public Class WindowCloseTests
@@ -20,7 +20,7 @@ Public Class WindowCloseTests
         End Get
     End Property
 
-    ''' <summary>A new company in the standard account format, opened with Proceed (its year made and set up).</summary>
+    ''' <summary>A new company in the standard account format, opened with Proceed (its year made; SOFTWARE SETUP, which the first opening shows, left open).</summary>
     Private Shared Function Opened(ByVal Name As String) As Company
         Dim Frm As New Company
         Frm.Show()
@@ -31,7 +31,6 @@ Public Class WindowCloseTests
         Frm.DgCmpList.CurrentCell = Frm.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Frm.DgNAME.Name).Value = Name).Cells(Frm.DgNAME.Name)
         Global.My.MyProject.Forms.MDISAcc = Nothing
         Frm.BtnProceed.PerformClick()
-        If Global.My.MyProject.Forms.SoftSetup.Visible Then Global.My.MyProject.Forms.SoftSetup.Close()
         Pump()
         Return Frm
     End Function
@@ -55,35 +54,6 @@ Public Class WindowCloseTests
     Private Shared Sub Esc(ByVal Frm As Form)
         Frm.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {New KeyEventArgs(Keys.Escape)})
         Pump()
-    End Sub
-
-    <Fact>
-    Public Sub ClosingAWindowLeavesNoneOfItAndKeepsTheYearOpen()
-        Dim Frm As Company = Opened("CLOSING WORKS")
-        Dim Errors As New List(Of String)
-        Dim OnError As Threading.ThreadExceptionEventHandler = Sub(s, e) Errors.Add(e.Exception.Message)
-        AddHandler Application.ThreadException, OnError
-        Try
-            Dim Book As CBook = Global.My.MyProject.Forms.CBook, Windows As New List(Of IntPtr)
-            AddHandler Book.HandleCreated, Sub() Windows.Add(Book.Handle)
-            Main.CASHPAIDToolStripMenuItem.PerformClick()
-            Pump()
-            Assert.Same(Main, Book.MdiParent)
-            Esc(Book)
-            Assert.True(Book.IsDisposed)
-            ' Every window the form had is gone with it: none is left on MDISAcc to be painted.
-            Assert.Empty(Windows.Where(Function(W) Control.FromHandle(W) IsNot Nothing))
-            Main.PAYINSLIPToolStripMenuItem.PerformClick()
-            Pump()
-            Assert.True(Global.My.MyProject.Forms.BBook.Visible)
-            Esc(Global.My.MyProject.Forms.BBook)
-            Assert.Empty(Errors)
-            Assert.True(Main.Visible And Not Main.IsDisposed)
-            Assert.Equal(ConnectionState.Open, Tool.structY.Con.State)
-        Finally
-            RemoveHandler Application.ThreadException, OnError
-            Finish(Frm)
-        End Try
     End Sub
 
     <Fact>

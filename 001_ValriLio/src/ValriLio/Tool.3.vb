@@ -289,16 +289,7 @@ Partial Module Tool
                               Optional LoadFrmFlg2 As Integer = -1, Optional LoadFrmFlg3 As Integer = -1, Optional IsFormatGrid As Boolean = True)
         Try
             FormSkin.Form_Skin(MyFrm, IsFormatGrid)
-            ' The form becomes MDISAcc's child once its Load is over: made a child inside Load, its
-            ' window is built again under Mono and the first one stays on MDISAcc, still the form's,
-            ' so that after the form closes every paint or mouse move there fails on the disposed form.
-            Dim Frm As Form = MyFrm
-            If MDISAcc.Visible Then Frm.BeginInvoke(New MethodInvoker(Sub()
-                                                                         Try
-                                                                             If Not Frm.IsDisposed Then Frm.MdiParent = MDISAcc : Frm.Activate()
-                                                                         Catch
-                                                                         End Try
-                                                                     End Sub))
+            If MDISAcc.Visible Then MyFrm.MdiParent = MDISAcc
         Catch
         End Try
         MyFrm.Left = 0
