@@ -87,4 +87,26 @@ Public Class WindowCloseTests
         Calc.Close()
         Finish(Frm)
     End Sub
+
+    ''' <summary>A window closed with Esc leaves nothing behind on MDISAcc to paint, so the next one opens with no fault, and the year stays open.</summary>
+    <Fact>
+    Public Sub AClosedWindowLeavesTheYearOpen()
+        Dim Frm As Company = Opened("CLOSE WORKS")
+        Application.OpenForms.OfType(Of SoftSetup).Single.Close()
+        Dim Failed As New List(Of String)
+        Dim Failure As Threading.ThreadExceptionEventHandler = Sub(s, e) Failed.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, Failure
+        For Each Item In {Main.CASHRECEIVEDToolStripMenuItem, Main.CASHPAIDToolStripMenuItem}
+            Item.PerformClick()
+            Pump()
+            Esc(Application.OpenForms.OfType(Of CBook).Last)
+            ' The mouse then passes over where the window stood.
+            Cursor.Position = Main.PointToScreen(New Drawing.Point(Main.ClientSize.Width \ 2, Main.ClientSize.Height \ 2))
+            Pump()
+        Next
+        RemoveHandler Application.ThreadException, Failure
+        Assert.Equal("", String.Join(" | ", Failed))
+        Assert.True(Main.Visible And Tool.structY.Con.State = ConnectionState.Open)
+        Finish(Frm)
+    End Sub
 End Class
