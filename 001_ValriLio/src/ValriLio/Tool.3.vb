@@ -283,35 +283,29 @@ Partial Module Tool
 
     ''' <summary>
     ''' Skin or MDI parent errors are ignored. The form is still placed at the left edge, level with
-    ''' ToolStrip2. Load runs while Mono is still making the form's first window, so the MDI parent,
-    ''' which makes the window anew, is set once Load is over (else that first window stays on
-    ''' MDISAcc after the form closes), and Load does not run again for the new window.
+    ''' ToolStrip2. Load runs while Mono is still making the form's first window: the MDI parent
+    ''' makes the window anew, and the first one's making then hands the form that first window
+    ''' back, so the new one, which shows the form, is given back to it once Load is over (else it
+    ''' stays on MDISAcc after the form closes).
     ''' </summary>
     Public Sub SetFrmLocation(ByRef MyFrm As System.Windows.Forms.Form, Optional LoadFrmFlg1 As Integer = -1, _
                               Optional LoadFrmFlg2 As Integer = -1, Optional LoadFrmFlg3 As Integer = -1, Optional IsFormatGrid As Boolean = True)
         Try
             FormSkin.Form_Skin(MyFrm, IsFormatGrid)
-            Dim Frm As Form = MyFrm
-            If MDISAcc.Visible Then Frm.BeginInvoke(Sub() SetMdiChild(Frm))
+            If MDISAcc.Visible And MyFrm.MdiParent Is Nothing Then
+                MyFrm.MdiParent = MDISAcc
+                Dim Frm As Form = MyFrm, Made As IntPtr = MyFrm.Handle
+                Frm.BeginInvoke(Sub() SetMdiWindow(Frm, Made))
+            End If
         Catch
         End Try
         MyFrm.Left = 0
         MyFrm.Top = MDISAcc.ToolStrip2.Top
     End Sub
 
-    Private Sub SetMdiChild(ByVal Frm As Form)
-        If Frm.IsDisposed OrElse Not MDISAcc.Visible Then Exit Sub
-        Dim Events As System.ComponentModel.EventHandlerList = GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Frm)
-        Dim LoadKey As Object = GetType(Form).GetField("LoadEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Dim OnLoad As [Delegate] = Events(LoadKey)
-        Events(LoadKey) = Nothing
-        Try
-            Frm.MdiParent = MDISAcc
-        Finally
-            Events(LoadKey) = OnLoad
-        End Try
-        Frm.Left = 0
-        Frm.Top = MDISAcc.ToolStrip2.Top
+    Private Sub SetMdiWindow(ByVal Frm As Form, ByVal Made As IntPtr)
+        Dim Window As NativeWindow = GetType(Control).GetField("window", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Frm)
+        If Not Frm.IsDisposed AndAlso Window.Handle <> Made Then Window.AssignHandle(Made)
     End Sub
 
     ''' <summary>
