@@ -62,6 +62,25 @@ Partial Public Class MDISAcc
 
     End Sub
 
+    ''' <summary>
+    ''' The windows open while the toolbar is hidden give it back, as the shipped forms' closing does,
+    ''' when the last of them closes (a message box or dialog gives it back to its caller).
+    ''' </summary>
+    Private Sub WatchWindows(sender As Object, e As EventArgs) Handles Me.MdiChildActivate, ToolStrip2.VisibleChanged
+        If Visible And Not ToolStrip2.Visible Then BeginInvoke(New MethodInvoker(AddressOf HookWindows))
+    End Sub
+
+    Private Sub HookWindows()
+        For Each Frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F IsNot Me And F.Visible And Not F.Modal).ToList
+            RemoveHandler Frm.FormClosed, AddressOf WindowClosed
+            AddHandler Frm.FormClosed, AddressOf WindowClosed
+        Next
+    End Sub
+
+    Private Sub WindowClosed(sender As Object, e As FormClosedEventArgs)
+        If Not Application.OpenForms.Cast(Of Form).Any(Function(F) F IsNot Me And F IsNot sender And F.Visible) Then ToolStrip2.Visible = True
+    End Sub
+
     Private Sub EXIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EXIToolStripMenuItem.Click
         ' Only a Yes answer closes the form. No leaves everything as it was.
         If MsgBox("Are you sure you wish to quit from Company ?", vbYesNo, "EXIT FROM COMPANY") = vbYes Then

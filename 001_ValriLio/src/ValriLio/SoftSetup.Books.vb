@@ -50,6 +50,7 @@ Partial Public Class SoftSetup
     Private Sub SoftSetup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             SetFrmLocation(Me, -1, -1, -1, True)
+            DtToday.Text = Format(DateToday, "dd/MM/yyyy")
             For Each xPair In AccountBoxes()
                 FillMultiList(structY.Con, "SELECT PARTYNM,SRNO FROM BALANCE ORDER BY PARTYNM", xPair(0), New Integer() {100, 10}, True)
             Next

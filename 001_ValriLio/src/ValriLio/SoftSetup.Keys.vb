@@ -9,5 +9,12 @@ Partial Public Class SoftSetup
         ContKyDwn(sender, e.KeyCode)
     End Sub
 
+    ''' <summary>
+    ''' Esc is the Exit button's key (its caption), whether or not the button is shown.
+    ''' </summary>
+    Private Sub SoftSetup_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then BtnExit_Click(sender, e)
+    End Sub
+
 End Class
 End Namespace

@@ -12,7 +12,7 @@ Partial Public Class PurcSaleRet
         MDISAcc.ToolStrip2.Visible = True
         ' Puts the main menu back on the matching return item, so the user lands where this screen
         ' was opened from.
-        If ShButton = False Then 'FROM VCH ENTRY WINDOW
+        If ShButton = False And MDISAcc.toolstripMaintenance.Available Then 'FROM VCH ENTRY WINDOW; a GST year hides the menu
             MDISAcc.toolstripMaintenance.ShowDropDown()
             If OptionFlag = T_PURCHASERETURN Then
                 MDISAcc.PURCHASERETURNToolStripMenuItem.Select()
