@@ -117,7 +117,7 @@ Partial Public Class GPurcSale
             Call CalLabelTotal()
             Call DisableCtrl()
 
-            If CurrUserType <> 1 Then
+            If Val(CurrUserType) <> 1 Then
                 Try
                     For xCnt As Integer = 0 To Me.DGrdLst.RowCount - 1
                         ' One PARTY lookup runs for every row. Parties flagged Y are hidden from
@@ -339,7 +339,7 @@ Partial Public Class GPurcSale
                 Call DisableCtrl()
                 '09/12/2006
 
-                If CurrUserType <> 1 Then
+                If Val(CurrUserType) <> 1 Then
                     Try
                         For rowCnt = 0 To Me.DGrdLst.RowCount - 1
                             If GetValue(structC.Con, "SELECT NTVIEWSINV FROM PARTY WHERE SRNO = " & DGrdLst.Item("DgParty", rowCnt).Value, True) = "Y" Then

@@ -286,7 +286,9 @@ Partial Module Tool
     ''' ToolStrip2. Load runs while Mono is still making the form's first window: the MDI parent
     ''' makes the window anew, and the first one's making then hands the form that first window
     ''' back, so the new one, which shows the form, is given back to it once Load is over (else it
-    ''' stays on MDISAcc after the form closes).
+    ''' stays on MDISAcc after the form closes). A Load that lets messages through (GPurcSale shows
+    ''' itself in its Load) runs that step while the new one is still the form's: the form then
+    ''' makes a third window at its first message, and the new one, left behind, is destroyed.
     ''' </summary>
     Public Sub SetFrmLocation(ByRef MyFrm As System.Windows.Forms.Form, Optional LoadFrmFlg1 As Integer = -1, _
                               Optional LoadFrmFlg2 As Integer = -1, Optional LoadFrmFlg3 As Integer = -1, Optional IsFormatGrid As Boolean = True)
@@ -296,6 +298,7 @@ Partial Module Tool
                 MyFrm.MdiParent = MDISAcc
                 Dim Frm As Form = MyFrm, Made As IntPtr = MyFrm.Handle
                 Frm.BeginInvoke(Sub() SetMdiWindow(Frm, Made))
+                AddHandler Frm.HandleCreated, Sub() Frm.BeginInvoke(Sub() SetMdiWindow(Frm, Made))
             End If
         Catch
         End Try
@@ -305,7 +308,13 @@ Partial Module Tool
 
     Private Sub SetMdiWindow(ByVal Frm As Form, ByVal Made As IntPtr)
         Dim Window As NativeWindow = GetType(Control).GetField("window", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Frm)
-        If Not Frm.IsDisposed AndAlso Window.Handle <> Made Then Window.AssignHandle(Made)
+        If Window.Handle = Made OrElse NativeWindow.FromHandle(Made) IsNot Window Then Exit Sub
+        If Not Frm.IsDisposed AndAlso NativeWindow.FromHandle(Window.Handle) IsNot Window Then
+            Window.AssignHandle(Made)
+        Else
+            DirectCast(GetType(NativeWindow).GetField("window_collection", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Hashtable).Remove(Made)
+            GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("DestroyWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Made})
+        End If
     End Sub
 
     ''' <summary>
