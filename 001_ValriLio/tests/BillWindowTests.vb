@@ -66,7 +66,7 @@ Public Class BillWindowTests
 
     ''' <summary>
     ''' Every window the sales invoice window makes is gone once it is closed with Esc, so the mouse
-    ''' passing over where it stood reaches no closed form.
+    ''' passing over MDISAcc reaches no closed form.
     ''' </summary>
     <Fact>
     Public Sub AClosedInvoiceWindowLeavesNoWindowOnMDISAcc()
@@ -79,11 +79,14 @@ Public Class BillWindowTests
         AddHandler Application.ThreadException, Failure
         Main.SALESINVOICEToolStripMenuItem1.PerformClick()
         Pump()
-        Dim Stood As Drawing.Rectangle = Bill.RectangleToScreen(Bill.ClientRectangle)
         Bill.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bill, {New KeyEventArgs(Keys.Escape)})
         Pump()
         Assert.True(Bill.IsDisposed)
-        Cursor.Position = New Drawing.Point(Stood.Left + Stood.Width \ 2, Stood.Top + Stood.Height \ 2)
+        ' The mouse then passes down MDISAcc, over where the window stood.
+        For Y As Integer = 0 To Main.ClientSize.Height Step 10
+            Cursor.Position = Main.PointToScreen(New Drawing.Point(Main.ClientSize.Width * 3 \ 4, Y))
+            Application.DoEvents()
+        Next
         Pump()
         RemoveHandler Application.ThreadException, Failure
         Assert.Equal("", String.Join(" | ", Failed))
