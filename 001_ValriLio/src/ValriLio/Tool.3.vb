@@ -288,7 +288,8 @@ Partial Module Tool
     ''' back, so the new one, which shows the form, is given back to it once Load is over (else it
     ''' stays on MDISAcc after the form closes). A Load that lets messages through (GPurcSale shows
     ''' itself in its Load) runs that step while the new one is still the form's: the form then
-    ''' makes a third window at its first message, and the new one, left behind, is destroyed.
+    ''' makes a third window at its first message, and the new one, left behind, is unbound from
+    ''' the form (else destroying it destroys the form's window too) and destroyed.
     ''' </summary>
     Public Sub SetFrmLocation(ByRef MyFrm As System.Windows.Forms.Form, Optional LoadFrmFlg1 As Integer = -1, _
                               Optional LoadFrmFlg2 As Integer = -1, Optional LoadFrmFlg3 As Integer = -1, Optional IsFormatGrid As Boolean = True)
