@@ -1740,3 +1740,6 @@ INSERT INTO field1 VALUES
 -- h27
 -- The LINK of a bank book entry, which BBook reads back into its list row (UpdtDgRow) as the cash book does.
 INSERT INTO field1 VALUES (6270,15,136,'LINK','DOUBLE',0,NULL,0);
+-- i35
+-- The MARK of an order or quotation (GORDFORM), which GOrdForm reads back into its list row as the bills' lists do.
+INSERT INTO field1 VALUES (7350,54,76,'MARK','BOOLEAN',0,NULL,0);

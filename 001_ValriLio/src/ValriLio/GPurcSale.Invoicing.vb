@@ -216,7 +216,8 @@ Partial Public Class GPurcSale
     ''' <summary>
     ''' Prints the marked invoices of the list (the current one when none is marked) into plbs.filestr
     ''' from the GST invoice template: seller, party and place of supply, one row a goods line with
-    ''' its taxable value and CGST / SGST / IGST, and the bill's totals. False when nothing is printed.
+    ''' its taxable value and CGST / SGST / IGST, one row an add/less charge with its tax, and the
+    ''' bill's totals. False when nothing is printed.
     ''' </summary>
     Public Function StndBillPrnt(ByVal AddReq As Boolean) As Boolean
         Dim Rows As New List(Of Integer)
@@ -259,7 +260,18 @@ Partial Public Class GPurcSale
         Head.Add(New Object() {"?pgstno?", Dr("PGSTNO")})
         Head.Add(New Object() {"?pstate?", Dr("PSTATE")})
         Head.Add(New Object() {"?btype?", Dr("BTYPESTR")})
-        For Each F As String() In New String()() {New String() {"?ttaxable?", "AMTAFTDISC"}, New String() {"?tcgst?", "CGST"}, New String() {"?tsgst?", "SGST"}, New String() {"?tigst?", "IGST"},
+        ' The add/less charges (AL1-AL5) as rows of their own; the total's taxable value takes them in.
+        Dim Charges As New List(Of Object()), TotAL As Double = 0
+        For k As Integer = 1 To 5
+            Dim Amt As Double = Val("" & Dr("ALAMT" & k)), Tax() As Double = {Val("" & Dr("ALCGST" & k)), Val("" & Dr("ALSGST" & k)), Val("" & Dr("ALIGST" & k))}
+            If Val("" & Dr("AL" & k)) = 0 Or Amt = 0 Then Continue For
+            TotAL += Amt
+            Charges.Add(New Object() {GetValue(structC.Con, "SELECT PARTICULAR FROM GADDLS WHERE SRNO = " & Val("" & Dr("AL" & k)), True), Format(Amt, "0.00"), Dr("ALGRT" & k),
+                                      Format(Tax(0), "0.00"), Format(Tax(1), "0.00"), Format(Tax(2), "0.00"), Format(Amt + Tax.Sum, "0.00")})
+        Next
+        Head.Add(New Object() {"ALROW", New Object() {Charges, "?alname?", "?altaxable?", "?algstrt?", "?alcgst?", "?alsgst?", "?aligst?", "?alamount?"}})
+        Head.Add(New Object() {"?ttaxable?", Format(Val("" & Dr("AMTAFTDISC")) + TotAL, "0.00")})
+        For Each F As String() In New String()() {New String() {"?tcgst?", "CGST"}, New String() {"?tsgst?", "SGST"}, New String() {"?tigst?", "IGST"},
                                                  New String() {"?tcess?", "CESS"}, New String() {"?rndoff?", "RNDOFF"}, New String() {"?tamount?", "AMOUNT"}}
             Head.Add(New Object() {F(0), Format(Val("" & Dr(F(1))), "0.00")})
         Next

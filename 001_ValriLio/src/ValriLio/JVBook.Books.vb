@@ -507,7 +507,7 @@ Partial Public Class JVBook
     Private Sub BtnUNew_Click(sender As Object, e As EventArgs) Handles BtnUNew.Click
         AddFlag = True
         TxtAcc1.Text = "" : TxtAmt.Text = "0" : txtRemark1.Text = "" : DetAcID = 0 : lblClosingBal.Text = ""
-        PnlUEnt.Visible = True : PnlUEnt.BringToFront() : PnlUGrd.Enabled = False
+        PnlUEnt.Visible = True : PnlUEnt.Enabled = True : PnlUEnt.BringToFront() : PnlUGrd.Enabled = False
         TxtAcc1.Focus()
     End Sub
 
@@ -518,7 +518,7 @@ Partial Public Class JVBook
         TxtAcc1.Text = r.Cells(DgAcc1.Name).Value & "" : TxtAmt.Text = Val(r.Cells(DgAmt.Name).Value & "")
         DetAcID = Val(r.Cells(DGACID.Name).Value & "") : DetAcType = Val(r.Cells(DgACCTYPE1.Name).Value & "") : DetAcTypeStr = r.Cells(DgACTYPE1STR.Name).Value & ""
         txtRemark1.Text = r.Cells(DgRem1.Name).Value & ""
-        PnlUEnt.Visible = True : PnlUEnt.BringToFront() : PnlUGrd.Enabled = False
+        PnlUEnt.Visible = True : PnlUEnt.Enabled = True : PnlUEnt.BringToFront() : PnlUGrd.Enabled = False
         TxtAmt.Focus()
     End Sub
 

@@ -12,7 +12,7 @@ Namespace ValriLio
 Partial Public Class PrintOpt
     Inherits System.Windows.Forms.Form
 
-    ' The reports whose routine also writes a text (DOS / WINDOW) form; the others print HTML only.
+    ' The reports whose routine also writes a text (DOS / WINDOW) form (PurcSale's bill too); the others print HTML only.
     Private ReadOnly TextReports() As Integer = {PRN_PURCHSALEREG, PRN_BANKCASH, PRN_ANNUALSTATE, PRN_STOCKREG, PRN_INTCAL, PRN_TRIALBAL, PRN_ACCBAL,
         PRN_JOUR, PRN_DAILYBOOK, PRN_PSDUE, PRN_VATREG, PRN_STAXREG, PRN_JOBCARD, PRN_GOODSREPORT, PRN_PARTYMASTER, PRN_BRECEIPTPAY, PRN_SLIP}
     ' The bills, challans and order forms, which have the invoice print options (PnlGBill).
@@ -31,7 +31,7 @@ Partial Public Class PrintOpt
             WinPgLen = xVal(8) : WinTop = xVal(9) : WinLeft = xVal(10) : xDef = xVal(11)
         Catch
         End Try
-        Dim xText As Boolean = TextReports.Contains(SourceReport)
+        Dim xText As Boolean = TextReports.Contains(SourceReport) OrElse (SourceReport = PRN_BILL AndAlso TypeOf SrcForm Is PurcSale)
         RdDos.Visible = xText : RdWin.Visible = xText : Label15.Visible = xText : Label17.Visible = xText
         If xText And xDef = 0 Then
             RdDos.Checked = True

@@ -53,6 +53,8 @@ Partial Public Class PurcSale
             If Val(structY.Dr("INVCTYPE").ToString) = 4 Then btyp4 = True
             Dim SBCCess As String = "SBC"
             Dim KKcess As String = "KKC"
+            ' The text form (PrintLine, into filestr) goes on from the bills before it, not from the template read below.
+            Dim TextBills As String = filestr
             ' A customised template takes precedence over the type-specific ones. It also switches
             ' the cess labels to the long names that the placeholder matching looks for.
             If SetupArr(SCUSTOMISEINV) And My.Computer.FileSystem.DirectoryExists(CustomiseInvPath) Then
@@ -516,6 +518,7 @@ Partial Public Class PurcSale
                 ' replaced directly are no longer present.
                 LoopStr = PrintReportArr(SPTModify, LoopStr)
             Else
+                filestr = TextBills
                 If AddReq = True Then
                     ' With both strings set, the name is centred in 39 columns instead of 78.
                     If DwidthOn <> "" And DwidthOff <> "" Then

@@ -323,14 +323,14 @@ Partial Public Class SoftSetup
 
     Private Sub BtnUNew_Click(sender As Object, e As EventArgs) Handles BtnUNew.Click
         UFormSrNo = 0 : TxtUFormNm.Text = "" : TxtUDescr.Text = "" : RdUStdForm.Checked = True
-        PnlUEnt.Visible = True : PnlUEnt.BringToFront() : PnlUGrd.Enabled = False : TxtUFormNm.Focus()
+        PnlUEnt.Visible = True : PnlUEnt.Enabled = True : PnlUEnt.BringToFront() : PnlUGrd.Enabled = False : TxtUFormNm.Focus()
     End Sub
 
     Private Sub BtnUMod_Click(sender As Object, e As EventArgs) Handles BtnUMod.Click
         If IsNothing(DgUForm.CurrentRow) Then Exit Sub
         UFormSrNo = Val(DgUForm.CurrentRow.Cells(DgDSrno.Name).Value & "")
         TxtUFormNm.Text = DgUForm.CurrentRow.Cells(DgFormNm.Name).Value & "" : TxtUDescr.Text = DgUForm.CurrentRow.Cells(DgDesc.Name).Value & ""
-        PnlUEnt.Visible = True : PnlUEnt.BringToFront() : PnlUGrd.Enabled = False : TxtUDescr.Focus()
+        PnlUEnt.Visible = True : PnlUEnt.Enabled = True : PnlUEnt.BringToFront() : PnlUGrd.Enabled = False : TxtUDescr.Focus()
     End Sub
 
     Private Sub BtnUEntBack_Click(sender As Object, e As EventArgs) Handles BtnUEntBack.Click
