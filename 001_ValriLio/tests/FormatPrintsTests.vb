@@ -170,7 +170,7 @@ Public Class FormatPrintsTests
         Assert.EndsWith("GORDFORM.html", Printed(0))
         Assert.Contains("SO-1", Printed(1))
         Assert.Contains("590.00", Printed(1))
-        Assert.DoesNotContain(Dialogs.Shown, Function(S) S.Contains("B#"))
+        Assert.Single(Dialogs.Shown)
     End Sub
 
     ''' <summary>A GST bill of 1000 at 18% with FREIGHT 100 at 12%: the charge's line (100, 6 + 6, 112) and a total whose lines add up to 1292.</summary>
