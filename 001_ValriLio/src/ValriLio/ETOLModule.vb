@@ -152,6 +152,7 @@ Module ETOLModule
 
             ' Tries the application folder first, then LanFilePath, and returns False if neither
             ' has the helper. Errors from CloseProcess are ignored.
+            Dim xProc As Process = Nothing
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\oletax.exe") Then
                 Try
                     Call CloseProcessAll("oletax")
@@ -159,13 +160,13 @@ Module ETOLModule
                 End Try
                 ' Arguments are mode S, company ID, quoted year and "ACC": company 12 in 2024
                 ' gives S 12 "2024" "ACC".
-                Process.Start(IO.Path.Combine(Application.StartupPath, "oletax.exe"), "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
+                xProc = Process.Start(IO.Path.Combine(Application.StartupPath, "oletax.exe"), "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
             ElseIf My.Computer.FileSystem.FileExists(LanFilePath & "\oletax.exe") Then
                 Try
                     Call CloseProcessAll("oletax")
                 Catch
                 End Try
-                Process.Start(IO.Path.Combine(LanFilePath, "oletax.exe"), "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
+                xProc = Process.Start(IO.Path.Combine(LanFilePath, "oletax.exe"), "S " & ASSCOMPID & " " & """" & AssYear & """ ""ACC""")
             Else
                 Return False
             End If
@@ -173,12 +174,11 @@ Module ETOLModule
             If WaitFlag Then
                 Dim xCount As Integer = 0
                 Do While True
-                    ' Polls every 2 seconds on the calling thread. The loop ends when no "oletax"
-                    ' process remains, or after WaitCount + 1 polls with it still running: the
+                    ' Polls every 2 seconds on the calling thread. The loop ends when the oletax.exe
+                    ' started above has ended, or after WaitCount + 1 polls with it still running: the
                     ' default 1000 gives about 1001 × 2 = 2002 seconds.
                     System.Threading.Thread.Sleep(2000)
-                    Dim ehallP() = System.Diagnostics.Process.GetProcessesByName("oletax")
-                    If ehallP.Length = 0 Then
+                    If xProc Is Nothing OrElse xProc.HasExited Then
                         Exit Do
                     Else
                         xCount = xCount + 1

@@ -61,7 +61,7 @@ Partial Public Class GImport
             Try
                 ' Only the first quoted field on a line is rewritten, and only when the quote is
                 ' not the first character. Commas inside it become spaces so GetCSVValue keeps it
-                ' as one field: a,"1,200.00",b becomes a,1 200.00,b.
+                ' as one field: a,"1,200.00",b becomes a,1 200.00,b, which Val reads as 1200.
                 If rowlines(iCnt).IndexOf("""") > 0 Then
                     tmpstr = rowlines(iCnt).Substring(0, rowlines(iCnt).IndexOf(""""))
                     tmpstr2 = rowlines(iCnt).Substring(

@@ -43,7 +43,7 @@ Partial Public Class GImport
                         itmp(IPINCODE) = DGrdLst.Item("PPIN", iRecCnt).Value : itmp(ISTD) = DGrdLst.Item("PSTD", iRecCnt).Value
                         itmp(IPHONE) = DGrdLst.Item("PPHONE", iRecCnt).Value : itmp(ICONTACTPERSON) = DGrdLst.Item("PCPERSON", iRecCnt).Value
                         itmp(IVENDORID) = DGrdLst.Item("PVID", iRecCnt).Value : itmp(IEMAILID) = DGrdLst.Item("PEMAIL", iRecCnt).Value
-                        itmp(IGSTRETTYPE) = DGrdLst.Item("PGSTRTYPE", iRecCnt).Value : itmp(IPOPBALANCE) = DGrdLst.Item("POPBALANCE", iRecCnt).Value
+                        itmp(IGSTRETTYPE) = DGrdLst.Item("PGSTRTYPE", iRecCnt).Value : itmp(IPOPBALANCE) = Val(DGrdLst.Item("POPBALANCE", iRecCnt).Value)
                         Call ImportPartyMaster(itmp, iFldArr)
                     Catch : End Try
                     PrgBar.ShowProgress()
@@ -68,7 +68,7 @@ Partial Public Class GImport
                         itmp(IGPURCHRT) = Val(DGrdLst.Item("GPURCRT", iRecCnt).Value) : itmp(IGSALERT) = Val(DGrdLst.Item("GSALERT", iRecCnt).Value)
                         itmp(IGUNIT) = DGrdLst.Item("GUNIT", iRecCnt).Value : itmp(IGICODE) = DGrdLst.Item("GICODE", iRecCnt).Value
                         itmp(IGGOODSDET) = DGrdLst.Item("GGOODSDET", iRecCnt).Value : itmp(IGGOODSREM) = DGrdLst.Item("GGOODSREM", iRecCnt).Value
-                        itmp(IGGDGROUPNM) = DGrdLst.Item("GGDGROUPNM", iRecCnt).Value : itmp(IGGDOPSTOCK) = DGrdLst.Item("GGDOPSTOCK", iRecCnt).Value
+                        itmp(IGGDGROUPNM) = DGrdLst.Item("GGDGROUPNM", iRecCnt).Value : itmp(IGGDOPSTOCK) = Val(DGrdLst.Item("GGDOPSTOCK", iRecCnt).Value)
                         Call ImportGoodsMaster(itmp)
                     Catch : End Try
                     PrgBar.ShowProgress()

@@ -189,9 +189,10 @@ Module GSTOLModule
             Return False
         End Try
 
+        Dim xProc As Process = Nothing
         If My.Computer.FileSystem.FileExists(Application.StartupPath & "\olgst.exe") Then
             ' The arguments are the quoted ID, Tool.CurrYear and "ACC".
-            Process.Start(IO.Path.Combine(Application.StartupPath, "olgst.exe"), """" & xPassID & """ """ & Tool.CurrYear & """ ""ACC""")
+            xProc = Process.Start(IO.Path.Combine(Application.StartupPath, "olgst.exe"), """" & xPassID & """ """ & Tool.CurrYear & """ ""ACC""")
         Else
             Return False
         End If
@@ -207,8 +208,8 @@ Module GSTOLModule
             Dim xCount As Integer = 0
             Do While True
                 System.Threading.Thread.Sleep(20)
-                ' The check is by process name, so any running olgst process prolongs the wait.
-                If Process.GetProcessesByName("olgst").Length = 0 Then Exit Do
+                ' The wait ends when the olgst.exe started above has ended.
+                If xProc Is Nothing OrElse xProc.HasExited Then Exit Do
                 xCount += 1
                 If xCount > WaitTime Then Exit Do
             Loop
