@@ -66,7 +66,12 @@ Public Class ImportViewsTests
             Frm.BtnAISImport.PerformClick()
             Frm.RdAIS1.Checked = True
             Frm.txtPath.Text = Json
+            ' oletax.exe ends with its own message box once the AIS is saved, and 001 waits until the tool
+            ' has ended: its user, played here, closes it once both rows stand in GSMASTERS.MDB.
+            Dim User As New Threading.Thread(Sub() EndOletaxOnce("SELECT (SELECT COUNT(*) FROM TISAISMast WHERE CYEAR=2024 AND ASSID=1) * (SELECT COUNT(*) FROM TISAISDet WHERE CYEAR=2024 AND ASSID=1)"))
+            User.Start()
             Frm.BtnImport.PerformClick()
+            User.Join()
             Frm.BtnAISTDSTCS.PerformClick()
             Dim Rows As Integer = Frm.dgMain.RowCount, Details As Integer = Frm.DgDetail.RowCount
             Frm.Close()
@@ -120,5 +125,22 @@ Public Class ImportViewsTests
         Main.GRETURNToolstrip.HideDropDown()
         Assert.Contains("7214,STEEL ROD,,2,1180.00,18.00,1000.00,0.00,90.00,90.00,0.00", File.ReadAllText(Path.Combine(Root, "HSN_May.csv")))
         Assert.Contains("Invoices for outward supply,7,7,1,0,", File.ReadAllText(Path.Combine(Root, "DOCS_May.csv")))
+    End Sub
+
+    ''' <summary>Ends the oletax.exe started from this test's folder once Saved (a count in GSMASTERS.MDB) is not 0; gives up after a minute.</summary>
+    Private Sub EndOletaxOnce(ByVal Saved As String)
+        Dim Until As Date = Date.Now.AddMinutes(1), Oletax As Diagnostics.Process = Nothing
+        Do While Oletax Is Nothing And Date.Now < Until
+            Threading.Thread.Sleep(200)
+            Try
+                Oletax = Diagnostics.Process.GetProcesses.FirstOrDefault(Function(P) File.Exists("/proc/" & P.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & P.Id & "/cmdline").Contains(Path.Combine(Root, "oletax.exe")))
+            Catch
+            End Try
+        Loop
+        ' 001 uses GSMASTERS.MDB only once the wait is over.
+        Do While Oletax IsNot Nothing AndAlso Val(Tool.GetValue(Tool.structCQ.Con, Saved, False) & "") = 0 And Date.Now < Until
+            Threading.Thread.Sleep(200)
+        Loop
+        If Oletax IsNot Nothing Then Oletax.Kill()
     End Sub
 End Class
