@@ -266,7 +266,7 @@ Partial Public Class GPurcSale
             Dim Amt As Double = Val("" & Dr("ALAMT" & k)), Tax() As Double = {Val("" & Dr("ALCGST" & k)), Val("" & Dr("ALSGST" & k)), Val("" & Dr("ALIGST" & k))}
             If Val("" & Dr("AL" & k)) = 0 Or Amt = 0 Then Continue For
             TotAL += Amt
-            Charges.Add(New Object() {GetValue(structC.Con, "SELECT PARTICULAR FROM GADDLS WHERE SRNO = " & Val("" & Dr("AL" & k)), True), Format(Amt, "0.00"), Dr("ALGRT" & k),
+            Charges.Add(New Object() {GetValueP(structC.Con, "SELECT PARTICULAR FROM GADDLS WHERE SRNO = ?", Val("" & Dr("AL" & k))), Format(Amt, "0.00"), Dr("ALGRT" & k),
                                       Format(Tax(0), "0.00"), Format(Tax(1), "0.00"), Format(Tax(2), "0.00"), Format(Amt + Tax.Sum, "0.00")})
         Next
         Head.Add(New Object() {"ALROW", New Object() {Charges, "?alname?", "?altaxable?", "?algstrt?", "?alcgst?", "?alsgst?", "?aligst?", "?alamount?"}})
