@@ -5,8 +5,9 @@ Partial Public Class CBook
     Inherits System.Windows.Forms.Form
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        ' The list is emptied and filled as the book opens: only a company picked is opened.
-        If ComboBox1.SelectedIndex = -1 Then Exit Sub
+        ' The list is emptied and filled as the book opens, and New sets it to its first item with
+        ' the panel hidden: only a company picked in the move panel is opened.
+        If ComboBox1.SelectedIndex = -1 Or Not PnlMove2OCompany.Visible Then Exit Sub
         ' The company serial number is read from the displayed text starting at character 104; Val
         ' returns 0 if the text is shorter or not numeric there.
         Dim struc As Integer = Val(Mid(ComboBox1.Text, 104))
@@ -54,6 +55,8 @@ Partial Public Class CBook
     Private Sub btnMovetoOtherComp_Click(sender As Object, e As EventArgs) Handles btnMovetoOtherComp.Click
         PnlMove2OCompany.BringToFront()
         PnlMove2OCompany.Visible = True
+        ' No company is taken as picked until one is picked here.
+        ComboBox1.SelectedIndex = -1
         PnlMove2OCompany.Enabled = True
         PnlMove2OCompany.Focus()
         ' The grid stays disabled while the panel is open; moving back re-enables it.

@@ -41,7 +41,7 @@ Public Class GADDLS
             Dim Id As Integer = Val("" & R.Cells("SRNO").Value)
             Dim Apli As String = IIf(("" & R.Cells("GAPLI").Value).Trim.ToUpper.StartsWith("N"), "N", "Y")
             If Id <= 0 Then
-                Id = Company.InsertDefAddLess(Name, Apli, Name & " a/c", 6, "Expense", False)
+                Id = Company.InsertDefAddLess(Name, Apli, Name & " a/c", 6, "Expense", True)
                 R.Cells("SRNO").Value = Id
                 R.Cells("PARTYNM").Value = GetValue(structC.Con, "SELECT PARTYNM FROM GADDLS WHERE SRNO = " & Id, True)
             End If

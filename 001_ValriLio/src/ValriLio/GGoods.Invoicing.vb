@@ -88,6 +88,8 @@ Public Class GGoods
         If Val("" & GetValue(structY.Con, "SELECT COUNT(SRNO) FROM GSUBGOODS WHERE SRNO = " & GoodsId, False)) = 0 Then
             DBQuery(structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (" & GoodsId & ")", True, True, " SRNO=" & GoodsId)
         End If
+        ' The year's row keeps the goods' name, rate and type, as the GSTR-2A import writes them.
+        DBQueryP(structY.Con, "UPDATE GSUBGOODS SET GNAME = ?, GSTRATE = ?, GTYPE = ?, GTYPESTR = ? WHERE SRNO = ?", TxtName.Text.Trim, Val(txtRate1.Text), 0, "G", GoodsId)
         Close()
     End Sub
 

@@ -94,6 +94,7 @@ Partial Public Class GSubGoods
         For Each Id As Integer In Ids
             If Val("" & GetValue(structY.Con, "SELECT COUNT(SRNO) FROM GSUBGOODS WHERE SRNO = " & Id, False)) = 0 Then
                 DBQuery(structY.Con, "INSERT INTO GSUBGOODS (SRNO) VALUES (" & Id & ")", True, True, " SRNO=" & Id)
+                DBQueryP(structY.Con, "UPDATE GSUBGOODS SET GNAME = ?, GSTRATE = ?, GTYPE = ?, GTYPESTR = ? WHERE SRNO = ?", GetValueP(structC.Con, "SELECT NAME FROM GGOODS WHERE SRNO = ?", Id) & "", Val("" & GetValueP(structC.Con, "SELECT GSTRT FROM GGOODS WHERE SRNO = ?", Id)), 0, "G", Id)
             End If
         Next
         UpdtGSubGoodsBalVal(0)

@@ -205,6 +205,11 @@ Partial Public Class JVBook
         Else
             xTotal = Math.Abs(TxtAMOUNT.Value)
         End If
+        ' The journal's column of the month lock is 5; a month outside 1 to 12 skips the check.
+        Dim LockMonth As Integer = DateModule.Month(DtDate.Text)
+        If LockMonth >= 1 And LockMonth <= 12 Then
+            If LockSetupArr(LockMonth, 5) = 1 Then MsgBox("You can not insert record in this month !", MsgBoxStyle.Information) : Return False
+        End If
         If DtDate.IsBlankDate("", False) Then
             MsgBox("PLEASE ENTER TRANSACTION DATE !", MsgBoxStyle.Information, "ERROR") : DtDate.Focus() : Return False
         ElseIf Not DateModule.IsValidDate(DtDate.Text, "01/04/" & CurrYear, "31/03/" & (CurrYear + 1)) Then
@@ -288,6 +293,10 @@ Partial Public Class JVBook
             If LDelJV = False Then MsgBox("You can not remove detail !", MsgBoxStyle.Information) : Exit Sub
             If Val(DGrdLst.CurrentRow.Cells(DgBCSRNO.Name).Value & "") > 0 Then
                 MsgBox("Entry is from Different Source (BANK or CASH)" & vbCrLf & vbCrLf & "YOU ARE NOT ALLOWED TO DELETE IT !", MsgBoxStyle.OkOnly) : Exit Sub
+            End If
+            Dim LMonth As Integer = DateModule.Month(CStr(DGrdLst.CurrentRow.Cells(DDgDATE.Name).Value))
+            If LMonth >= 1 And LMonth <= 12 Then
+                If LockSetupArr(LMonth, 5) = 1 Then MsgBox("You can not remove record in this month !", MsgBoxStyle.Information) : Exit Sub
             End If
             If MsgBox("Do you Really Wish to Remove this Record ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Delete Confirmation") = MsgBoxResult.Yes Then
                 JVBookID = DGrdLst.CurrentRow.Cells(DgSRNO.Name).Value
