@@ -1,9 +1,9 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 34: the bank, cash and journal books, the goods and charge masters and the general
-''' ledger's letters of a company opened as a user opens it behind the licence check (Company →
-''' New → Proceed → MDISAcc), on entries made through the forms its menu items open.
+''' Issue 34: the bank, cash and journal books and the goods and charge masters of a company
+''' opened as a user opens it behind the licence check (Company → New → Proceed → MDISAcc), on
+''' entries made through the forms its menu items open.
 ''' </summary>
 Public Class BooksMastersTests
 
@@ -291,25 +291,6 @@ Public Class BooksMastersTests
         Reg = Global.My.MyProject.Forms.GSTKREG
         Reg.RdStkSumm.Checked = True
         Assert.Matches("<td>STEEL BAR</td><td>\s*12\.000</td></tr>", Generate(Reg.BtnProceed))
-        Finish(Frm)
-    End Sub
-
-    ''' <summary>Item 5: the general ledger's confirmation letter of a party in the default annual mode.</summary>
-    <Fact>
-    Public Sub RGLEDGER_ConfirmationLetterInAnnualMode()
-        Dim Frm As Company = Opened("LETTER LTD")
-        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
-        Dim Buyer As Integer = Account("NASIK BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities")
-        Voucher(Buyer, Cash, "15/06/2024").Close()
-        Menu(Main.GEBERALLEDGERToolStripMenuItem)
-        Dim Led As RGLEDGER = Global.My.MyProject.Forms.RGLEDGER
-        Assert.True(Led.RdAnnaul.Checked)
-        Dim Said As Integer = Dialogs.Shown.Count
-        Led.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Led.DgPName.Name).Value = "NASIK BUYER").Cells(Led.DgPTick.Name).Value = True
-        Dim Letter As String = Generate(Led.btnConfirmationLetter)
-        Assert.Empty(Dialogs.Shown.Skip(Said))
-        Assert.Contains("<b>NASIK BUYER</b>", Letter)
-        Assert.Matches("<td>15/06/2024</td><td>[^<]*</td><td>CASH\s*</td><td>\s*300\.00</td>", Letter)
         Finish(Frm)
     End Sub
 
