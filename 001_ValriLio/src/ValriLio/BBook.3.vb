@@ -125,7 +125,8 @@ Partial Public Class BBook
             Call DisableCtrl()
             ' The sort by date puts an added or changed row in its date position.
             DGrdLst.Sort(DGrdLst.Columns("DgDATE"), System.ComponentModel.ListSortDirection.Ascending)
-            ' The sort makes the list's rows anew from its data: the shown dates are set again as the list's fill sets them.
+            ' The sort makes the list's rows anew from its data, without the shown dates: they are set
+            ' again as the list's fill sets them.
             For Each xRow As DataGridViewRow In DGrdLst.Rows
                 xRow.Cells(DDgDate.Name).Value = DtDate.SetDateInShowFormat(xRow.Cells(DgDATE.Name).Value & "", True)
                 xRow.Cells(DDgRCDATE.Name).Value = DtClrDate.SetDateInShowFormat(xRow.Cells(DgRCDATE.Name).Value & "", True)
