@@ -27,7 +27,7 @@ Partial Public Class GCPDet
             mys.Cells(2, "C").VALUE = CompArr(CNAME)
             mys.Cells(3, "F").VALUE = CurrYear & "-" & Val(Mid(CurrYear, 3, 2) + 1)
 
-            If GSetupArr(GTIQUANTITY) <> "" Then mys.Cells(4, "E").VALUE = GSetupArr(GTIQUANTITY)
+            If GSetupArr(GTIQUANTITY) <> "" Then mys.Cells(4, "D").VALUE = GSetupArr(GTIQUANTITY)
 
             For J = 0 To DgNGrid.RowCount - 1
                 Try

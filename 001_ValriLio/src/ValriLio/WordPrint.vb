@@ -30,7 +30,7 @@ Module WordPrint
                 xLine.Cells(2).Range.Text = PurcSale.DGrdLst(xCol.Name, xRow).FormattedValue & ""
             End If
         Next
-        WDOC.SaveAs(IIf(REPORTPATH = "", Application.StartupPath, REPORTPATH) & "\BILL" & (xRow + 1) & IIf(IsPdfFlag, ".pdf", ".doc"), IIf(IsPdfFlag, 17, 0))
+        WDOC.SaveAs(IIf(REPORTPATH = "", Application.StartupPath, REPORTPATH) & "\" & plbs.PrintFileName & IIf(IsPdfFlag, ".pdf", ".doc"), IIf(IsPdfFlag, 17, 0))
         WDOC.Close()
     End Sub
 End Module

@@ -45,7 +45,7 @@ Partial Module WordPrint
                 Prnted = 1
             End If
 
-            If IsPdfFlag Then PrintOpt.LblFlName.Text = REPORTPATH & "\" & plbs.PrintFileName & ".pdf" Else PrintOpt.LblFlName.Text = REPORTPATH & "\" & plbs.PrintFileName & ".doc"
+            PrintOpt.LblFlName.Text = IIf(REPORTPATH = "", System.Windows.Forms.Application.StartupPath, REPORTPATH) & "\" & plbs.PrintFileName & IIf(IsPdfFlag, ".pdf", ".doc")
             If Prnted = 0 Then MsgBox("Please select Bill from the list !", MsgBoxStyle.Information)
             ' Close errors are ignored so that Quit still runs and the Word process ends.
             Try
