@@ -117,11 +117,11 @@ Partial Public Class RGLEDGER
                             'OpBal 
                             row = DR("OpBal")
                             OPBalDate = GetValue(structY.Con, "SELECT OPDATE FROM BALANCE WHERE SRNO=" & AccId, False)
-                            OPBalDate = DtFrom.SetDateInShowFormat(OPBalDate)
+                            OPBalDate = DtFrom.SetDateInShowFormat(OPBalDate, True)
                         Else
 
                             row = LedgerBook.GetOpClBalDt(Str(1), AccId)
-                            OPBalDate = DtFrom.SetDateInShowFormat(Str(1))
+                            OPBalDate = DtFrom.SetDateInShowFormat(Str(1), True)
                         End If
                         Dim ClubGrpArr As New ArrayList, CoLGRs As String = ""
                         If chkClubGroup.Checked = True Then
