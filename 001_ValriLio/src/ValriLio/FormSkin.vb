@@ -1,14 +1,18 @@
 Namespace ValriLio
 Module FormSkin
     Dim WidthRatio, HeightRatio As Double
+    ' The forms already scaled: Mono raises Load again when SetFrmLocation makes a form an MDI child.
+    ReadOnly Skinned As New Runtime.CompilerServices.ConditionalWeakTable(Of Form, Form)
 
     ''' <summary>
-    ''' Scales a form once from an 800×600 design size. Calling it again on the same form multiplies
-    ''' sizes again. Nothing changes unless the working area is larger in both directions.
+    ''' Scales a form once from an 800×600 design size. Calling it again on the same form changes
+    ''' nothing. Nothing changes unless the working area is larger in both directions.
     ''' </summary>
     Public Sub Form_Skin(ByRef myform As Form, Optional IsFormatGrid As Boolean = True)
         Try
-
+            Dim Done As Form = Nothing
+            If Skinned.TryGetValue(myform, Done) Then Exit Sub
+            Skinned.Add(myform, myform)
 
             ' Both sides must exceed the base. A 1024×560 working area leaves the form at design
             ' size, and screens are never scaled down.
@@ -19,6 +23,8 @@ Module FormSkin
                 WidthRatio = My.Computer.Screen.WorkingArea.Width / 800
                 HeightRatio = My.Computer.Screen.WorkingArea.Height / 600
 
+                ' The font's autoscaling from the 6×13 design font (Mono's is 7×14) is undone first.
+                If myform.AutoScaleMode = AutoScaleMode.Font Then myform.Scale(New SizeF(6 / myform.AutoScaleDimensions.Width, 13 / myform.AutoScaleDimensions.Height))
                 myform.Width *= WidthRatio
                 myform.Height *= HeightRatio
                 ' Only direct children are passed here, because formatcntrl recurses into nested
