@@ -94,6 +94,8 @@ Partial Public Class EBILLEntry
                 txtVehicleNo.Text = Rd("VEHICLENO").ToString.Trim
                 cmbTransType.SelectedIndex = IIf(txtVehicleNo.Text <> "", 1, 0)
                 TxtRndof.Text = Val(Rd("RNDOFF").ToString)
+                ' The bill's charges (add/less 1-5) with their tax go as the other value, so the total is the bill's.
+                TxtTAdd.Text = Enumerable.Range(1, 5).Sum(Function(i) Val(Rd("ALAMT" & i).ToString) + Val(Rd("ALIGST" & i).ToString) + Val(Rd("ALCGST" & i).ToString) + Val(Rd("ALSGST" & i).ToString))
             End If
             DisposeCmd(Cmd, Rd)
         Catch

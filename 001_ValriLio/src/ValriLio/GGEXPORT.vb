@@ -223,9 +223,9 @@ Partial Public Class GGEXPORT
                         Next
                     End If
 
-                    ' GSTR-1 rows have five slots, with slot 4 holding the state. Other returns
-                    ' get twelve slots for the tax columns summed below.
-                    Dim Arr(IIf(OptionFlag = OPTGSTR1, 4, 11)) As Object
+                    ' GSTR-1 rows have six slots, as the B2CS rows, with slot 4 holding the state.
+                    ' Other returns get twelve slots for the tax columns summed below.
+                    Dim Arr(IIf(OptionFlag = OPTGSTR1, 5, 11)) As Object
                     ' After a For loop runs to the end without Exit For, idx equals DataArr.Count.
                     ' That is how "no matching row" is detected, and it also covers an empty
                     ' DataArr, where the loop never runs. A match found with Exit For keeps idx on

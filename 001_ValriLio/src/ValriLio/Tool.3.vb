@@ -312,6 +312,8 @@ Partial Module Tool
         If Window.Handle = Made OrElse NativeWindow.FromHandle(Made) IsNot Window Then Exit Sub
         If Not Frm.IsDisposed AndAlso NativeWindow.FromHandle(Window.Handle) IsNot Window Then
             Window.AssignHandle(Made)
+            ' Made's window goes back to the place the form holds among the MDI windows (on top when it is the active one).
+            GetType(Control).GetMethod("UpdateZOrder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, Nothing)
         Else
             DirectCast(GetType(NativeWindow).GetField("window_collection", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Hashtable).Remove(Made)
             GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("DestroyWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Made})
