@@ -153,7 +153,7 @@ Partial Public Class CBook
 
             PostToLedg(LedgerRow, False, L_CASH)
             LastPartyID = PartyID
-            LastDate = DtDate.Text
+            LastDate = DtDate.SetDateInSaveFormat
             If IsGARROLINAccountant Or IsGARROLINFlag Or IsVelvetiaCall Then
                 'modify Sale table
                 If zZ1 Then

@@ -115,7 +115,7 @@ Partial Public Class Party
                                     TxtSSect.Text = ""
                             Else
                                 TxtMonTDS.Text = ""
-                                TxtSSect.Text = ""
+                                TxtSSect.Text = "" : TxtSSect.SetHelpValue(0)
                             End If
 
                             ChkOTDS.Checked = IIf(Val(DR("OTDS").ToString) = 1, True, False)
@@ -133,8 +133,8 @@ Partial Public Class Party
                                 End Try
                             Else
                                 TxtTdsRate.Text = ""
-                                TxtOSect.Text = ""
-                                txtOTDSAc.Text = ""
+                                TxtOSect.Text = "" : TxtOSect.SetHelpValue(0)
+                                txtOTDSAc.Text = "" : txtOTDSAc.SetHelpValue(0)
                             End If
                         Catch
                         End Try
@@ -195,7 +195,7 @@ Partial Public Class Party
                         ChkViewCS.Checked = IIf(DR("viewcs").ToString = "Y", True, False)
                         ' The agent is cleared first so that an agent of 0 does not leave the
                         ' previous record's name showing.
-                        TxtAgentNm.Text = ""
+                        TxtAgentNm.Text = "" : TxtAgentNm.SetHelpValue(0)
                         If DR("AGENT") > 0 Then _
                             TxtAgentNm.SetHelpValue(DR("AGENT"))
                     Catch
