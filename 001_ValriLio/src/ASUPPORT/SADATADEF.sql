@@ -1743,3 +1743,11 @@ INSERT INTO field1 VALUES (6270,15,136,'LINK','DOUBLE',0,NULL,0);
 -- i35
 -- The MARK of an order or quotation (GORDFORM), which GOrdForm reads back into its list row as the bills' lists do.
 INSERT INTO field1 VALUES (7350,54,76,'MARK','BOOLEAN',0,NULL,0);
+-- i40
+-- The pre-GST purchase return's own fields, which PurcSaleRet writes on saving and reads back into
+-- its list (as the sales return's SRET holds them), and the MARK of a job work voucher, which
+-- GJobwork reads back into its list row as the orders' list does.
+INSERT INTO field1 VALUES
+(7400,97,10,'STATUS','DOUBLE',0,NULL,0),(7401,97,11,'DATE','TEXT',255,NULL,0),(7402,97,12,'BILL','TEXT',255,NULL,0),(7403,97,13,'AMOUNT','DOUBLE',0,NULL,0),
+(7404,97,14,'CH_BILL','DOUBLE',0,NULL,0),(7405,97,15,'REMARK','TEXT',255,NULL,0),(7406,97,16,'REMARK1','TEXT',255,NULL,0),(7407,97,17,'LINK','DOUBLE',0,NULL,0),
+(7408,46,24,'MARK','BOOLEAN',0,NULL,0);

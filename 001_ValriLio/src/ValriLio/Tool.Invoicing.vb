@@ -17,8 +17,8 @@ Partial Module Tool
 
     ''' <summary>
     ''' Fills row i of a list grid from the record pDr: each column takes the field its
-    ''' DataPropertyName names; a name that is no field but a "D" before one (DDATE, DDUE) shows
-    ''' that field as a date.
+    ''' DataPropertyName names; a name that is no field, or an empty one, but a "D" before one
+    ''' (DDATE, DDUE) shows that field as a date.
     ''' </summary>
     Public Sub FillDgRowFromRecord(ByVal Grid As DataGridView, ByVal i As Integer, ByVal pDr As OleDbDataReader)
         For Each Col As DataGridViewColumn In Grid.Columns
@@ -26,6 +26,7 @@ Partial Module Tool
             If Fld = "" Then Continue For
             Try
                 Grid.Item(Col.Index, i).Value = pDr(Fld)
+                If pDr(Fld).ToString = "" Then Throw New IndexOutOfRangeException(Fld)
             Catch
                 Try
                     If Fld.StartsWith("D", StringComparison.OrdinalIgnoreCase) Then Grid.Item(Col.Index, i).Value = ToolModule.SetDateInShowFormat(pDr(Fld.Substring(1)).ToString)
