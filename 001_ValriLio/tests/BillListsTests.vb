@@ -2,7 +2,7 @@ Imports ValriLio
 
 ''' <summary>
 ''' The lists of the bill windows as MDISAcc opens them behind the licence check: the pre-GST
-''' purchase return (PurcSaleRet), the GST sales invoices (GPurcSale) and the job work vouchers
+''' purchase and sales returns (PurcSaleRet), the GST sales invoices (GPurcSale) and the job work vouchers
 ''' (GJobwork), each entry saved through its own buttons on databases CreateDB builds, and listed
 ''' right after saving and again when the window is opened anew.
 ''' </summary>
@@ -89,6 +89,29 @@ Public Class BillListsTests
         Again.Show()
         Assert.Equal({"20/06/2024", "PR-1", "300"}, Row(Again.DGrdLst, Cols))
         Again.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A sales return with its remarks, saved through its window: the list row holds them, and
+    ''' Modify, which takes them from the row, saves them again.
+    ''' </summary>
+    <Fact>
+    Public Sub SalesReturn_RemarksListedAndKeptByModify()
+        Dim RetAc As Integer = Account("SALES RETURN", Transactions.T_SALESRETURN)
+        Dim Buyer As Integer = Account("LOCAL BUYER", Transactions.T_CUSTOMER)
+        Dim Frm As New PurcSaleRet With {.OptionFlag = Transactions.T_SALESRETURN}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "22/06/2024" : Frm.TxtBILL.Text = "SR-1"
+        Frm.TxtTradAcNm.SetHelpValue(RetAc) : Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Frm.TxtAMOUNT.Text = "200" : Frm.TxtREMARK.Text = "DAMAGED" : Frm.TxtREMARK1.Text = "LOT 7"
+        Frm.Btnsave.PerformClick()
+        Assert.Equal({"DAMAGED", "LOT 7"}, Row(Frm.DGrdLst, Frm.DgREMARK.Name, Frm.DgREMARK1.Name))
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgBILL.Name, 0)
+        Frm.BtnMod.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Assert.Equal("DAMAGED|LOT 7", Tool.GetValue(Tool.structY.Con, "SELECT REMARK & '|' & REMARK1 FROM SRET WHERE PARTY = " & Buyer))
+        Frm.Close()
     End Sub
 
     ''' <summary>
