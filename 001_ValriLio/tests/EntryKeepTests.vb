@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 39 items 1 and 2: what an entry keeps, in a company opened as a user opens it behind the
+''' Issue 39 items 1 and 2 and issue 45 item 1: what an entry keeps and shows, in a company opened as a user opens it behind the
 ''' licence check (Company → New → Proceed → MDISAcc), through the windows its menu items open.
 ''' </summary>
 Public Class EntryKeepTests
@@ -58,18 +58,7 @@ Public Class EntryKeepTests
     ''' </summary>
     <Fact>
     Public Sub CBookNextDateAndPartyModifyWithoutAgent()
-        Tool.CurrYear = 2024
-        Dim Cmp As New Company
-        Cmp.Show()
-        Cmp.BtnNew.PerformClick()
-        Cmp.TXTCNAME.Text = "ENTRY KEEP LTD"
-        Cmp.txtGSTNo.Text = "27AABCK1234F1Z5"
-        Run(Cmp, "txtGSTNo_Leave", Cmp.txtGSTNo, EventArgs.Empty)
-        Cmp.TxtASFormat.SetHelpValue(1)
-        Cmp.Btnsave.PerformClick()
-        Cmp.DgCmpList.CurrentCell = Cmp.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Cmp.DgNAME.Name).Value = "ENTRY KEEP LTD").Cells(Cmp.DgNAME.Name)
-        Global.My.MyProject.Forms.MDISAcc = Nothing
-        Cmp.BtnProceed.PerformClick()
+        Dim Cmp As Company = Opened("ENTRY KEEP LTD", "27AABCK1234F1Z5")
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
         Dim Ram As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities")
 
@@ -98,6 +87,50 @@ Public Class EntryKeepTests
         Frm.Btnsave.PerformClick()
         Assert.Equal("30|RAMT|1|B-12", Tool.GetValue(Tool.structC.Con, "SELECT DUEDAY & '|' & SHORTNM & '|' & TTYPE & '|' & SBUILDNO FROM PARTY WHERE SRNO = " & Ram) & "")
 
+        Finish(Cmp)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 45 item 1: New of CASH PAID and of CHEQUE ENTRY (the bank book) opens the entry with Save in
+    ''' reach: at Save's place the entry panel lies on top, not the payment-type panel pnlPayType.
+    ''' </summary>
+    <Fact>
+    Public Sub CashAndBankBookNewShowTheEntryAtSave()
+        Dim Cmp As Company = Opened("PAY TYPE LTD", "27AABCP1234F1Z5")
+        Dim Bank As Integer = Account("CITY BANK", Transactions.T_BANK, "Current assets", "Liabilities")
+        Menu(Main.CASHPAIDToolStripMenuItem)
+        Dim Cash As CBook = Global.My.MyProject.Forms.CBook
+        Cash.BtnNew.PerformClick()
+        Assert.Same(Cash.pnlEntrMain, Cash.PnlCashEntry.GetChildAtPoint(Cash.pnlEntrMain.Location + CType(Cash.Btnsave.Location, Drawing.Size), GetChildAtPointSkip.Invisible))
+        Cash.Close()
+        Menu(Main.CHEQUEENTRYToolStripMenuItem)
+        Dim Book As BBook = Global.My.MyProject.Forms.BBook
+        Book.CboBank.SetHelpValue(Bank)
+        Book.BtnProceed.PerformClick()
+        Book.BtnNew.PerformClick()
+        Assert.Same(Book.pnlEntrMain, Book.PnlPaySlip.GetChildAtPoint(Book.pnlEntrMain.Location + CType(Book.Btnsave.Location, Drawing.Size), GetChildAtPointSkip.Invisible))
+        Finish(Cmp)
+    End Sub
+
+    ''' <summary>A new company (year 2024) opened with Proceed, as a user opens it behind the licence check.</summary>
+    Private Shared Function Opened(ByVal Name As String, ByVal GstNo As String) As Company
+        Tool.CurrYear = 2024
+        Dim Cmp As New Company
+        Cmp.Show()
+        Cmp.BtnNew.PerformClick()
+        Cmp.TXTCNAME.Text = Name
+        Cmp.txtGSTNo.Text = GstNo
+        Run(Cmp, "txtGSTNo_Leave", Cmp.txtGSTNo, EventArgs.Empty)
+        Cmp.TxtASFormat.SetHelpValue(1)
+        Cmp.Btnsave.PerformClick()
+        Cmp.DgCmpList.CurrentCell = Cmp.DgCmpList.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(Cmp.DgNAME.Name).Value = Name).Cells(Cmp.DgNAME.Name)
+        Global.My.MyProject.Forms.MDISAcc = Nothing
+        Cmp.BtnProceed.PerformClick()
+        Return Cmp
+    End Function
+
+    ''' <summary>Closes the test's windows, hides its MDISAcc and closes Company.</summary>
+    Private Shared Sub Finish(ByVal Cmp As Company)
         For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot Main AndAlso x IsNot Cmp AndAlso Not x.GetType.Name.Contains("MessageBox")).ToList : F.Close() : Next
         Main.Hide()
         Cmp.Close()

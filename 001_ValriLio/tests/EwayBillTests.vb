@@ -152,6 +152,32 @@ Public Class EwayBillTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>
+    ''' Issue 45 items 2 and 3: the e-way bill of bill 106 (4 KGS of goods of HSN 7214 at 100 and 12%,
+    ''' FREIGHT 100 at 18%), saved and then reopened and saved again, keeps its goods' quantity, HSN
+    ''' and unit; each time the box under GOODS VALUE shows 400, TAXABLE VALUE 400 and TOTAL VALUE 566.
+    ''' </summary>
+    <Fact>
+    Public Sub EwayBillSavedAgainKeepsItsGoodsAndShowsTotalsUnderTheirHeadings()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY AGAIN", SalesAc)
+        Tool.DBQueryP(Tool.structC.Con, "UPDATE GGOODS SET GCODE = ?, UTYPESTR = ? WHERE SRNO = ?", "7214", "KGS", Goods)
+        Dim Party As Integer = Account("KAVERI TRADERS", Transactions.T_CUSTOMER, "KARNATAKA", "29AABCK4321D1Z8")
+        Dim Bill As GPurcSale = SalesList()
+        SaveBill(Bill, "106", SalesAc, Party, 4, 100)
+        For Each Time As Integer In {1, 2}
+            Dim Ewb As EBILLEntry = EwayBill(Bill)
+            Dim Under = Function(L As Label) L.Parent.Controls.OfType(Of TextBox).Where(Function(T) T.Top > L.Top AndAlso Math.Abs(T.Left - L.Left) < 10).OrderBy(Function(T) T.Top).First.Text
+            Assert.Equal("GOODS VALUE 400|TAXABLE VALUE 400|TOTAL VALUE 566", String.Join("|", {Ewb.lblTGs, Ewb.LblTNetVal, Ewb.LblTval}.Select(Function(L) L.Text & " " & Under(L))))
+            Ewb.BtnSave.PerformClick()
+            Ewb.Close()
+            Pump()
+        Next
+        Assert.Equal("1|4|7214|KGS", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) & '|' & MAX(PRODQTY) & '|' & MAX(PRODCODE) & '|' & MAX(PRODUNIT) FROM EBILLDATA"))
+        Bill.Close()
+        Finish(Frm)
+    End Sub
+
     Private Declare Function XOpenDisplay Lib "libX11" (ByVal Name As IntPtr) As IntPtr
     Private Declare Function XCloseDisplay Lib "libX11" (ByVal Display As IntPtr) As Integer
     Private Declare Function XQueryTree Lib "libX11" (ByVal Display As IntPtr, ByVal Window As IntPtr, ByRef Root As IntPtr, ByRef Parent As IntPtr, ByRef Children As IntPtr, ByRef Count As Integer) As Integer

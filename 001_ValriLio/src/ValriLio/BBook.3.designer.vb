@@ -581,6 +581,7 @@ Partial Class BBook
         Me.pnlPayType.Name = "pnlPayType"
         Me.pnlPayType.Size = New System.Drawing.Size(784, 409)
         Me.pnlPayType.TabIndex = 106
+        Me.pnlPayType.Visible = False
         '
         'btnUG24clr
         '

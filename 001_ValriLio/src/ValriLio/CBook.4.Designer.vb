@@ -499,6 +499,7 @@ Partial Class CBook
         Me.pnlPayType.Name = "pnlPayType"
         Me.pnlPayType.Size = New System.Drawing.Size(784, 435)
         Me.pnlPayType.TabIndex = 280
+        Me.pnlPayType.Visible = False
         '
         'btnUG24clr
         '

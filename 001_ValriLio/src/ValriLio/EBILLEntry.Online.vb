@@ -58,7 +58,11 @@ Partial Public Class EBILLEntry
             DisposeCmd(Cmd, Rd)
         Catch
         End Try
-        FillGridData(structY.Con, cmdDstr & " WHERE INVOICEID=" & TabId & " ORDER BY TABID", dgItem)
+        ' The goods with their quantity, HSN and unit, which the save writes back.
+        Dim DCmd As New OleDbCommand("SELECT PRODNAME,NETVAL,GSTRATE,IRATE,IAMT,CRATE,CAMT,SRATE,SAMT,CERATE,CEAMT,TGSVAL,TABID,INVOICEID,PRODCODE,PRODUNIT,PRODQTY FROM " & DataTable & " WHERE INVOICEID = ? ORDER BY TABID", structY.Con)
+        DCmd.Parameters.AddWithValue("?", TabId)
+        Dim xItems As New DataTable : Call New OleDbDataAdapter(DCmd).Fill(xItems) : DCmd.Dispose()
+        dgItem.DataSource = xItems
         CalcTotal()
     End Sub
 
@@ -129,9 +133,8 @@ Partial Public Class EBILLEntry
             xTot(0) += Val(xRow.Cells("NETVAL").Value & "") : xTot(1) += Val(xRow.Cells("IAMT").Value & "")
             xTot(2) += Val(xRow.Cells("CAMT").Value & "") : xTot(3) += Val(xRow.Cells("SAMT").Value & "") : xTot(4) += Val(xRow.Cells("CEAMT").Value & "")
         Next
-        txtTval.Text = xTot(0) : txtTIGST.Text = xTot(1) : txtTCGST.Text = xTot(2) : txtTSGST.Text = xTot(3) : txtTCESS.Text = xTot(4)
-        TxtTGsVal.Text = xTot(0) + xTot(1) + xTot(2) + xTot(3) + xTot(4)
-        TxtTNetVal.Text = Val(TxtTGsVal.Text) + Val(TxtTAdd.Text) + Val(TxtRndof.Text)
+        TxtTGsVal.Text = xTot(0) : TxtTNetVal.Text = xTot(0) : txtTIGST.Text = xTot(1) : txtTCGST.Text = xTot(2) : txtTSGST.Text = xTot(3) : txtTCESS.Text = xTot(4)
+        txtTval.Text = xTot(0) + xTot(1) + xTot(2) + xTot(3) + xTot(4) + Val(TxtTAdd.Text) + Val(TxtRndof.Text)
         LblCount.Text = dgItem.RowCount
     End Sub
 
@@ -150,8 +153,8 @@ Partial Public Class EBILLEntry
             "PPIN", txtPPin.Text.Trim, "PSTATE", cmbPState.Text, "PSTATECODE", GetStateCode(cmbPState.Text), "DISPATCHSTATE", IIf(cmbDispatchState.SelectedIndex > 0, cmbDispatchState.Text, cmbPState.Text),
             "CNAME", txtCName.Text.Trim, "CGSTIN", txtCGSTIN.Text.Trim, "CADD1", txtCAdd1.Text.Trim, "CADD2", txtCAdd2.Text.Trim, "CCITY", txtCPlace.Text.Trim,
             "CPIN", txtCPin.Text.Trim, "CSTATE", cmbCState.Text, "CSTATECODE", GetStateCode(cmbCState.Text), "SHIPSTATE", IIf(cmbShipState.SelectedIndex > 0, cmbShipState.Text, cmbCState.Text),
-            "GOODSVAL", Val(txtTval.Text), "NETVAL", Val(txtTval.Text), "TOTALIGST", Val(txtTIGST.Text), "TOTALCGST", Val(txtTCGST.Text), "TOTALSGST", Val(txtTSGST.Text),
-            "TOTALCESS", Val(txtTCESS.Text), "TADDVAL", Val(TxtTAdd.Text), "RNDOF", Val(TxtRndof.Text), "TOTALVAL", Val(TxtTNetVal.Text), "GSCOUNT", dgItem.RowCount,
+            "GOODSVAL", Val(TxtTGsVal.Text), "NETVAL", Val(TxtTNetVal.Text), "TOTALIGST", Val(txtTIGST.Text), "TOTALCGST", Val(txtTCGST.Text), "TOTALSGST", Val(txtTSGST.Text),
+            "TOTALCESS", Val(txtTCESS.Text), "TADDVAL", Val(TxtTAdd.Text), "RNDOF", Val(TxtRndof.Text), "TOTALVAL", Val(txtTval.Text), "GSCOUNT", dgItem.RowCount,
             "TRANSTYPEID", Math.Max(cmbTransType.SelectedIndex, 0), "TRANSNAME", txtTransName.Text.Trim, "TGSTIN", txtTransGSTIN.Text.Trim,
             "TRANSDOCNO", txtTransDocNo.Text.Trim, "TRANSDOCDATE", Val(SetDateInSaveFormat(dtTransDocDate.Text)), "TRANSDOCDATESTR", dtTransDocDate.Text,
             "TRANSDISTANCE", Val(txtDistance.Text), "VEHICLENO", txtVehicleNo.Text.Trim.Replace(" ", ""), "VEHICLETYPE", IIf(rdVTypeOver.Checked, "O", "R"),
@@ -340,12 +343,12 @@ Partial Public Class EBILLEntry
 
     Private Sub TotalChanged(sender As Object, e As EventArgs) Handles TxtTAdd.Leave, TxtRndof.Leave, CmbRounded.SelectedIndexChanged
         If CmbRounded.SelectedIndex > 0 And CmbRounded.SelectedIndex < 4 Then
-            Dim xGross As Double = Val(TxtTGsVal.Text) + Val(TxtTAdd.Text)
+            Dim xGross As Double = Val(TxtTNetVal.Text) + Val(txtTIGST.Text) + Val(txtTCGST.Text) + Val(txtTSGST.Text) + Val(txtTCESS.Text) + Val(TxtTAdd.Text)
             Dim xRound As Double = Select3(CmbRounded.SelectedIndex, Math.Round(xGross), Math.Ceiling(xGross), Math.Floor(xGross))
             TxtRndof.Text = Math.Round(xRound - xGross, 2)
         End If
         TxtRndof.Enabled = (CmbRounded.SelectedIndex = 4)
-        TxtTNetVal.Text = Val(TxtTGsVal.Text) + Val(TxtTAdd.Text) + Val(TxtRndof.Text)
+        CalcTotal()
     End Sub
 
     Private Function Select3(ByVal xIdx As Integer, ByVal x1 As Double, ByVal x2 As Double, ByVal x3 As Double) As Double
