@@ -11,6 +11,14 @@ Partial Public Class FrmReturnDet
         cboAssYear.Text = AssYear & "-" & Val(Mid(AssYear, 3, 2)) + 1
     End Sub
 
+    Private Sub BtnExt_Click(sender As Object, e As EventArgs) Handles BtnExt.Click
+        Me.Close()
+    End Sub
+
+    Private Sub FrmReturnDet_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.Escape Then Me.Close()
+    End Sub
+
     ''' <summary>Opens the assessment year chosen ("2024-25" is AssYear 2024) with the date of each item collected for it.</summary>
     Private Sub btnProceedAY_Click(sender As Object, e As EventArgs) Handles btnProceedAY.Click
         If Val(Mid(cboAssYear.Text, 1, 4)) = 0 Then cboAssYear.Focus() : Exit Sub

@@ -98,6 +98,7 @@ Partial Public Class LedgerBook
         Me.PnlParty.Controls.AddRange(New Control() {Label58, CmbPCate, TxtMSearch, BtnPartyBack})
         Me.ClientSize = New System.Drawing.Size(800, 517)
         Me.Controls.AddRange(New Control() {PnlParty, PnlGrid, MyPnlDGrdLst1, btn_exit, LblTitle})
+        Me.FormBorderStyle = FormBorderStyle.None
         Me.KeyPreview = True
         Me.Name = "LedgerBook"
         Me.Text = "LEDGER BOOK"
@@ -176,6 +177,10 @@ Partial Public Class LedgerBook
 
     Private Sub btn_exit_Click(sender As Object, e As EventArgs) Handles btn_exit.Click, BtnBack.Click
         Me.Close()
+    End Sub
+
+    Private Sub LedgerBook_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
 
     Private Sub BtnPartyBack_Click(sender As Object, e As EventArgs) Handles BtnPartyBack.Click

@@ -53,9 +53,11 @@ Partial Public Class Party
                 btnCaps1stOnly.Visible = True
                 ' Order matters: pnlEntry is sized from the new form height, the grid panel copies
                 ' it, then DgLedger leaves room for the button panel plus a 5 px gap, and the
-                ' buttons sit 5 px below the grid.
-                Height = 517
-                pnlEntry.Height = Bottom - pnlEntry.Top
+                ' buttons sit 5 px below the grid. 517 is in the 6×13 design font that Form_Skin scales
+                ' from, and is set once: Mono raises Load again when SetFrmLocation makes the form an
+                ' MDI child, after Form_Skin has scaled it.
+                If MdiParent Is Nothing Then Height = 517 * AutoScaleDimensions.Height / 13
+                pnlEntry.Height = Height - pnlEntry.Top
                 Pnlgrid.Height = pnlEntry.Height
                 DgLedger.Height = pnlEntry.Height - PnlButtons.Height - 5
                 PnlButtons.Top = DgLedger.Bottom + 5
