@@ -3,7 +3,9 @@ Imports ValriLio
 ''' <summary>
 ''' Issue 40's pre-GST bill in Word and the production sheet's headings, each through its form's
 ''' own button: the print options' Word output of an old sale bill is the file View shows, and the
-''' production entry's Excel sheet heads the quantity and rate columns with their titles.
+''' production entry's Excel sheet heads the quantity and rate columns with their titles; issue 45's
+''' old bills' amounts in their list, ticked bills in one Word file and the monthly purchase / sales
+''' report.
 ''' </summary>
 Public Class WordSheetTests
     Implements IDisposable
@@ -143,5 +145,70 @@ Public Class WordSheetTests
         Dim Sheet() As String = File.ReadAllLines(Root & "\PRODCONS.XLS")
         Assert.Equal({"No.", "Goods", "Unit", "Pieces", "Rate", "Amount"}, Sheet(3).Split(vbTab).Take(6))
         Assert.Matches("^1\tSTEEL ROD\t[^\t]*\t10\t50\t500", Sheet(4))
+    End Sub
+
+    ''' <summary>
+    ''' Clicks Item, whose report opens the print options; a timer of this thread sets the format
+    ''' there (Format), generates and leaves with Back. Returns the file Generate wrote.
+    ''' </summary>
+    Private Shared Function Generate(ByVal Item As Object, ByVal Format As Action(Of PrintOpt)) As String
+        Dim Written As String = "", Failure As Exception = Nothing, Done As Boolean = False
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               Dim Opt As PrintOpt = Application.OpenForms("PrintOpt")
+                               If Opt Is Nothing OrElse Not Opt.Visible Then Return
+                               T.Stop()
+                               Try
+                                   Format(Opt)
+                                   Opt.BtnGnrt.PerformClick()
+                                   Written = File.ReadAllText(Opt.LblFlName.Text)
+                               Catch ex As Exception
+                                   Failure = ex
+                               Finally
+                                   Done = True
+                                   Opt.OptBack.Checked = True : Opt.doClick()
+                               End Try
+                           End Sub
+        T.Start()
+        Item.PerformClick()
+        Dim Waited = Diagnostics.Stopwatch.StartNew
+        While Not Done AndAlso Waited.ElapsedMilliseconds < 5000
+            Application.DoEvents()
+        End While
+        T.Dispose()
+        Assert.True(Done AndAlso Failure Is Nothing, Failure?.ToString & String.Join(" | ", Dialogs.Shown))
+        Return Written
+    End Function
+
+    ''' <summary>
+    ''' Issue 45: two old sale bills of 1600 and 1700 saved through the bill window. The list shows
+    ''' each bill's amounts; both ticked and printed to Word, the one file the print options name
+    ''' holds both bills with their amounts; the PRE-GST monthly purchase / sales report (SPECIAL)
+    ''' shows June's sales and no placeholder.
+    ''' </summary>
+    <Fact>
+    Public Sub PurcSale_AmountsListedTickedBillsInOneWordFileAndMonthlyReportFilled()
+        Dim Bills As PurcSale = Global.My.MyProject.Forms.PurcSale
+        Bills.OptionFlag = Transactions.T_SALES
+        Bills.Show()
+        For Each No In {"16", "17"}
+            Bills.BtnNew.PerformClick()
+            Bills.DtDATE.Text = "20/06/2024" : Bills.TxtBILL.Text = No
+            Bills.TxtTradAcNm.SetHelpValue(SalesAc) : Bills.TxtPartyNm.SetHelpValue(Local)
+            Bills.CboBTYPE.SelectedIndex = 0
+            Bills.TxtDISCV.Text = No & "00" : Bills.CalcTotBillAmt()
+            Bills.Btnsave.PerformClick()
+        Next
+        Dim Rows = Bills.DGrdLst.Rows.Cast(Of DataGridViewRow).OrderBy(Function(R) R.Cells(Bills.DgBILL.Name).Value.ToString).ToList
+        Assert.Equal({1600.0, 1700.0}, Rows.Select(Function(R) Val(R.Cells(Bills.DgAMOUNT.Name).FormattedValue)))
+        Assert.Equal({1600.0, 1700.0}, Rows.Select(Function(R) Val(R.Cells(Bills.DgAMTAFTDISC.Name).FormattedValue)))
+        Rows.ForEach(Sub(R) R.Cells(Bills.DgMARK.Name).Value = True)
+        Dim Word As String = Generate(Bills.BtnPrintInv, Sub(Opt) Opt.rdWord.Checked = True)
+        Assert.Matches("(?s)Invoice No\.\t16\s.*Bill Amount\t1600\b.*Invoice No\.\t17\s.*Bill Amount\t1700\b", Word)
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        Dim Report As String = Generate(Mdi.MONTHLYPURCHASESALESToolStripMenuItem, Sub(Opt) Opt.RdSpec.Checked = True)
+        Assert.Matches("<td[^>]*>June</td><td[^>]*>0</td><td[^>]*>3300</td>", Report)
+        Assert.DoesNotContain("?", Report)
     End Sub
 End Class

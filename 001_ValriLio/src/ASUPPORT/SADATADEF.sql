@@ -1753,3 +1753,10 @@ INSERT INTO field1 VALUES
 (7408,46,24,'MARK','BOOLEAN',0,NULL,0);
 -- The sales return's LINK, which its list reads before the remarks, as PRET's above.
 INSERT INTO field1 VALUES (7409,109,232,'LINK','DOUBLE',0,NULL,0);
+-- i45
+-- The pre-GST purchase's and sale's DELDT, EXCISEV, LSTV, MILLREF and LINK, which PurcSale reads into
+-- its list row (UpdtDgRow) before the bill's amounts, as its grid's columns hold them.
+INSERT INTO field1 VALUES
+(7460,100,86,'DELDT','TEXT',255,NULL,0),(7461,100,87,'EXCISEV','DOUBLE',0,NULL,0),(7462,100,88,'LSTV','DOUBLE',0,NULL,0),(7463,100,89,'MILLREF','TEXT',255,NULL,0),
+(7464,100,90,'LINK','DOUBLE',0,NULL,0),(7465,104,86,'DELDT','TEXT',255,NULL,0),(7466,104,87,'EXCISEV','DOUBLE',0,NULL,0),(7467,104,88,'LSTV','DOUBLE',0,NULL,0),
+(7468,104,89,'MILLREF','TEXT',255,NULL,0),(7469,104,90,'LINK','DOUBLE',0,NULL,0);

@@ -100,7 +100,7 @@ Partial Public Class GPSREG
                 Case PRN_STAXVATSUMMARY
                     j = My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\MONTHSUMM.Html")
                 Case Else
-                    j = My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\PURCMONTH.Html")
+                    j = My.Computer.FileSystem.ReadAllText(BLANKREPORTPATH & "\GSTREPORT\GREPORT\PURCMONTH.Html")
             End Select
 
             Dim tot(11) As Double

@@ -14,12 +14,12 @@ Module WordPrint
     Private CWTable As Microsoft.Office.Interop.Word.Table
 
     ''' <summary>
-    ''' Writes the bill of row xRow of PurcSale's list into a Word document in REPORTPATH: the company
-    ''' name, then each visible column of the row as a line of the table (AddReq also keeps the
-    ''' address columns). IsPdfFlag saves it as a PDF file (format 17), else as a document.
+    ''' Adds the bill of row xRow of PurcSale's list to the Word document WordBillPrnt opened and
+    ''' saves it in REPORTPATH: the company name, then each visible column of the row as a line of the
+    ''' table (AddReq also keeps the address columns). IsPdfFlag saves it as a PDF file (format 17),
+    ''' else as a document.
     ''' </summary>
     Private Sub PrintWordBill(ByVal AddReq As Boolean, ByVal xRow As Integer, ByVal IsPdfFlag As Boolean)
-        WDOC = D.Add()
         WRange = WDOC.Range
         WRange.Text = CmpName
         CWTable = WDOC.Tables(1)
@@ -31,7 +31,6 @@ Module WordPrint
             End If
         Next
         WDOC.SaveAs(IIf(REPORTPATH = "", Application.StartupPath, REPORTPATH) & "\" & plbs.PrintFileName & IIf(IsPdfFlag, ".pdf", ".doc"), IIf(IsPdfFlag, 17, 0))
-        WDOC.Close()
     End Sub
 End Module
 End Namespace

@@ -22,7 +22,7 @@ Partial Module WordPrint
 
         Try
             W = New Microsoft.Office.Interop.Word.Application
-            D = W.Documents
+            D = W.Documents : WDOC = D.Add()
             PurcSale.PrnClubTax = IIf(SetupArr(SCLUBINV) = 1, True, False)
             If Not IsSingleInvoce Then
                 For i = 0 To PurcSale.DGrdLst.RowCount - 1
