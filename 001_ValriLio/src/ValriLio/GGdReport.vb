@@ -84,7 +84,7 @@ End Module
 ''' </summary>
 Friend Module RepLayoutTool
     Public Sub RepLayout(ByVal xFrm As Form, ByVal xLbl As Label, ByVal xTitle As String, ByVal xDg As DataGridView, ByVal xCols As String(), ByVal xTop As Integer, ByVal ParamArray xBtns() As Button)
-        Dim xW As Integer = Math.Max(640, 100 * xCols.Length + 120)
+        Dim xW As Integer = Math.Min(760, Math.Max(640, 100 * xCols.Length + 120))
         xLbl.SetBounds(0, 0, xW, 30) : xLbl.Text = xTitle : xLbl.TextAlign = ContentAlignment.MiddleCenter
         xLbl.Font = New System.Drawing.Font("Arial", 12.0!, FontStyle.Bold)
         xDg.SetBounds(3, 32 + xTop, xW - 6, 400) : xDg.AllowUserToAddRows = False : xDg.ReadOnly = True : xDg.RowHeadersVisible = False

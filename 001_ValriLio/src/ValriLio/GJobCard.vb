@@ -30,13 +30,13 @@ Public Class GJobCard
     Public Sub New()
         RepForm.Lay(Me, LblTitle, New Object() {"Date", DtDate, "Party", TxtParty, "Job", TxtJob, "Amount", TxtAmount, "Status", CboStatus, "Remark", TxtRemark, "Show", CboShow}, BtnProceed, btn_exit)
         CboStatus.Items.AddRange(Status) : CboShow.Items.Add("ALL") : CboShow.Items.AddRange(Status)
-        DgJobs.SetBounds(465, 40, 600, ClientSize.Height - 50) : DgJobs.AllowUserToAddRows = False : DgJobs.ReadOnly = True : DgJobs.RowHeadersVisible = False
+        DgJobs.SetBounds(465, 40, 290, ClientSize.Height - 50) : DgJobs.AllowUserToAddRows = False : DgJobs.ReadOnly = True : DgJobs.RowHeadersVisible = False
         DgJobs.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         For Each xCol In {"DATE", "PARTY", "JOB", "AMOUNT", "STATUS", "DAYS", "REMARK", "SRNO"} : DgJobs.Columns.Add("Dg" & xCol, xCol) : Next
         DgJobs.Columns("DgSRNO").Visible = False
         BtnNew.SetBounds(120, BtnProceed.Top, 70, 30) : Btnsave.SetBounds(195, BtnProceed.Top, 70, 30) : BtnRem.SetBounds(270, BtnProceed.Top, 70, 30)
         Controls.AddRange(New Control() {DgJobs, BtnNew, Btnsave, BtnRem})
-        ClientSize = New System.Drawing.Size(1070, ClientSize.Height)
+        ClientSize = New System.Drawing.Size(760, ClientSize.Height)
         LblTitle.Width = ClientSize.Width
     End Sub
 

@@ -22,7 +22,7 @@ Public Class GMergeGds
         FormBorderStyle = FormBorderStyle.FixedDialog : StartPosition = FormStartPosition.CenterScreen
         Dim Y As Integer = 15
         For Each Box As MyHelpTextBox.MyHelpBox In {TxtFromGds, TxtToGds}
-            Box.Location = New Point(150, Y) : Box.Size = New Size(390, 22)
+            Box.Location = New Point(150, Y) : Box.Size = New Size(330, 22)
             Box.DbSourceType = DbSrcTy.COMPPATH : Box.DbSourceFile = "ACCDATA.mdb" : Box.DbTableName = "GGOODS"
             Box.DbFieldNames = New String() {"NAME", "GCODE", "SRNO"}
             Box.DbFieldWidth = New Integer() {280, 100, 1}

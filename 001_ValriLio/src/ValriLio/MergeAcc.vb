@@ -16,7 +16,7 @@ Public Class MergeAcc
         FormBorderStyle = FormBorderStyle.FixedDialog : StartPosition = FormStartPosition.CenterScreen
         Dim Y As Integer = 15
         For Each Box As MyHelpTextBox.MyHelpBox In {TxtFromAc, TxtToAc}
-            Box.Location = New Point(150, Y) : Box.Size = New Size(390, 22)
+            Box.Location = New Point(150, Y) : Box.Size = New Size(330, 22)
             Box.DbSourceType = DbSrcTy.AccYear : Box.DbSourceFile = "ACCYEAR.mdb" : Box.DbTableName = "BALANCE"
             Box.DbFieldNames = New String() {"PARTYNM", "PARTYPTY", "CLBAL", "SRNO"}
             Box.DbFieldWidth = New Integer() {280, 150, 120, 1}

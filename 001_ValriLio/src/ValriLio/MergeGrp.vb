@@ -17,7 +17,7 @@ Public Class MergeGrp
         FormBorderStyle = FormBorderStyle.FixedDialog : StartPosition = FormStartPosition.CenterScreen
         Dim Y As Integer = 15
         For Each Box As MyHelpTextBox.MyHelpBox In {TxtFromSch, TxtToSch}
-            Box.Location = New Point(150, Y) : Box.Size = New Size(390, 22)
+            Box.Location = New Point(150, Y) : Box.Size = New Size(330, 22)
             Box.DbSourceType = DbSrcTy.COMPPATH : Box.DbSourceFile = "ACCDATA.mdb" : Box.DbTableName = "ACCOUNT"
             Box.DbFieldNames = New String() {"NAME", "HEADNM", "SRNO"}
             Box.DbFieldWidth = New Integer() {260, 160, 1}

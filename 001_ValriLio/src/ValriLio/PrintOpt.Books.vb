@@ -49,7 +49,7 @@ Partial Public Class PrintOpt
         PnlPrnSel.Visible = True : PnlPrnSel.BringToFront()
         PnlGBill.Visible = BillReports.Contains(SourceReport)
         If PnlGBill.Visible Then
-            PnlPrnSel.Left = PnlGBill.Right + 6
+            PnlGBill.Left = (PnlMain.Width - PnlGBill.Width - PnlPrnSel.Width - 6) \ 2 : PnlPrnSel.Left = PnlGBill.Right + 6
             If CboInvType.SelectedIndex = -1 Then CboInvType.SelectedIndex = 0
             ChkOrg.Checked = True
         End If

@@ -18,15 +18,15 @@ Public Class RJOUR
     Friend LblTitle As New Label
 
     Public Sub New()
-        LblTitle.SetBounds(0, 0, 860, 30) : LblTitle.TextAlign = ContentAlignment.MiddleCenter
+        LblTitle.SetBounds(0, 0, 760, 30) : LblTitle.TextAlign = ContentAlignment.MiddleCenter
         LblTitle.Font = New System.Drawing.Font("Arial", 12.0!, FontStyle.Bold)
-        Dg.SetBounds(3, 32, 854, 400) : Dg.AllowUserToAddRows = False : Dg.ReadOnly = True : Dg.RowHeadersVisible = False
+        Dg.SetBounds(3, 32, 754, 400) : Dg.AllowUserToAddRows = False : Dg.ReadOnly = True : Dg.RowHeadersVisible = False
         Dg.Columns.Add("DgDate", "DATE") : Dg.Columns.Add("DgRefNo", "NO.") : Dg.Columns.Add("DgDebit", "DEBIT A/C")
         Dg.Columns.Add("DgCredit", "CREDIT A/C") : Dg.Columns.Add("DgAmount", "AMOUNT") : Dg.Columns.Add("DgRemark", "REMARK")
         Dg.Columns("DgDebit").Width = 200 : Dg.Columns("DgCredit").Width = 200
         BtnProceed.SetBounds(3, 438, 100, 30) : BtnProceed.Text = "&Proceed"
-        btn_exit.SetBounds(757, 438, 100, 30) : btn_exit.Text = "E&xit"
-        ClientSize = New System.Drawing.Size(860, 472)
+        btn_exit.SetBounds(657, 438, 100, 30) : btn_exit.Text = "E&xit"
+        ClientSize = New System.Drawing.Size(760, 472)
         Controls.AddRange(New Control() {LblTitle, Dg, BtnProceed, btn_exit})
         KeyPreview = True
     End Sub
