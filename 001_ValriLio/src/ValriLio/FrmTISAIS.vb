@@ -45,6 +45,7 @@ Partial Public Class FrmTISAIS
             Catch
 
             End Try
+            Me.Show()
         Catch
             MsgBox(Err.Description)
         End Try

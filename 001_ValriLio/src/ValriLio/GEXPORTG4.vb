@@ -84,6 +84,7 @@ Partial Public Class GEXPORTG4
             Else
                 CboQuarter.SelectedIndex = 0
             End If
+            Me.Show()
         Catch
         End Try
     End Sub

@@ -87,6 +87,7 @@ Partial Public Class GGEXPORT
             CboMonth.Focus()
             ' Index 0 is April. For years before 2018, index 3 (July) is preselected.
             If CurrYear >= 2018 Then CboMonth.SelectedIndex = 0 Else CboMonth.SelectedIndex = 3
+            Me.Show()
         Catch
         End Try
     End Sub
