@@ -52,6 +52,44 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub LoginStartSteps_AddTheirColumnsToANewDataFolderOnce()
+        InNewDataFolder(
+            Sub()
+                ' As Login's Load leaves a new data folder: the shipped masters, CheckDatabase(2), structM, structCQ, UPATH.
+                Dim Saved() As Object = {Tool.structM, Tool.structCQ, Tool.UPDTPATH, Tool.UsrEnvPath}
+                Directory.CreateDirectory(Tool.DATAPATH)
+                File.Copy(Support & "\MASTERS.MDB", Tool.DATAPATH & "\MASTERS.MDB")
+                File.Copy(Support & "\GSMASTERS.MDB", Tool.DATAPATH & "\GSMASTERS.MDB")
+                CreateDB.CheckDatabase(2)
+                Tool.structM = Open(Tool.DATAPATH & "\MASTERS.MDB") : Tool.structCQ = Open(Tool.DATAPATH & "\GSMASTERS.MDB")
+                Tool.UPDTPATH = Tool.EXEPATH & "\UPATH" : Tool.UsrEnvPath = Tool.EXEPATH & "\UENVELOP"
+                Directory.CreateDirectory(Tool.UPDTPATH) : Directory.CreateDirectory(Tool.UsrEnvPath)
+                Dialogs.Watch()
+                Dim Said As Integer = Dialogs.Shown.Count
+                Try
+                    ' The first start and a second one.
+                    For Each Start As Integer In {1, 2}
+                        Using Frm As New Login
+                            GetType(Login).GetMethod("GetLoginValue", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, Nothing)
+                        End Using
+                    Next
+                    ' Login.6.vb's N25 step adds NGRPTSTR with NGRPTYPE and NGLINK, then once more alone: the one box a
+                    ' first start still shows comes from Login's code, which stays as it is. A second start shows none.
+                    Assert.Equal({"ERR/TOOL/013" & vbCrLf & "Field 'NGRPTSTR' already exists in table." & vbCrLf & Tool.DATAPATH & "\MASTERS.MDB"}, Dialogs.Shown.Skip(Said).ToArray)
+                    For Each Sql As String In {"UPDATE COMPANY SET STATE='', GSTNO='', GGROUP=0, NADDHD2='', NICKNM='', NGRPTSTR='', UDYMREGNO='', DOBT=''",
+                                               "UPDATE LOGIN SET DASHOPT='N', IDUEREG='N'", "UPDATE GGROUP SET UPARTY='Y'", "UPDATE SCHDEF SET ECDBDEF=0, TRCRDEF=0",
+                                               "UPDATE PRINTER SET APASSWD=''", "INSERT INTO GNOTEDET (SRNO) VALUES (1)"}
+                        Assert.True(Tool.DBQuery(Tool.structM.Con, Sql, False), Sql)
+                    Next
+                    Assert.Equal("Y", Tool.GetValue(Tool.structM.Con, "SELECT CHK5 FROM IMPFORMAT WHERE IOPT = 'G'", False))
+                Finally
+                    Tool.structM.Con.Close() : Tool.structCQ.Con.Close()
+                    Tool.structM = Saved(0) : Tool.structCQ = Saved(1) : Tool.UPDTPATH = Saved(2) : Tool.UsrEnvPath = Saved(3)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SeteSUPPORTData_CopiesTheShippedAccountGroupsIntoANewDataFolder()
         InNewDataFolder(
             Sub()

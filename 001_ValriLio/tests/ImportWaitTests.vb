@@ -20,7 +20,7 @@ Public Class ImportWaitTests
         Frm.BtnFormat.PerformClick()
         Dim Fmt As ImpFormat = Global.My.MyProject.Forms.ImpFormat
         SaveLayout(Fmt, "SUPPLIER SHEET", {New Object() {Fmt.ChkcsName, Fmt.TxtcsName, 1}, New Object() {Fmt.chkPOpBal, Fmt.txtPOpBal, 2}})
-        Frm.CboFormat.SelectedIndex = 0
+        Frm.CboFormat.SelectedIndex = Frm.CboFormat.FindString("SUPPLIER SHEET")
         Frm.TxtIPath.Text = Csv
         Frm.TxtRStart.Text = "2"
         Dialogs.Yes.Add("start Import Process")

@@ -35,6 +35,7 @@ Public Class ReturnsTests
         Directory.CreateDirectory(Tool.UPDTPATH)
         File.Copy(Path.Combine(Support, "MASTERS.MDB"), Path.Combine(Tool.DATAPATH, "MASTERS.MDB"))
         Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
+        LoginStart.StartSteps()
         DateModule.SetSystemDateSeting()
         Tool.CurrYear = 2024
         ' The user's Excel, which the exports open their file with.

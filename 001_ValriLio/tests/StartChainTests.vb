@@ -34,6 +34,7 @@ Public Class StartChainTests
         Tool.structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
         DateModule.SetSystemDateSeting()
         Tool.CurrYear = 2024
+        LoginStart.StartSteps()
     End Sub
 
     Public Sub New()
@@ -141,3 +142,19 @@ Public Class StartChainTests
         Frm.Close()
     End Sub
 End Class
+
+''' <summary>The data folder through Login's start, for the classes that make their own.</summary>
+Public Module LoginStart
+    ''' <summary>
+    ''' Login's one-time start steps (AlterMasterTable, as GetLoginValue runs them, with Login's UPATH)
+    ''' on the data folder open as structM: a first start adds the columns and tables the shipped masters leave to them.
+    ''' </summary>
+    Public Sub StartSteps()
+        Dialogs.Watch()
+        Tool.UPDTPATH = Tool.LanFilePath & "\UPATH"
+        Directory.CreateDirectory(Tool.UPDTPATH)
+        Using Frm As New Login
+            GetType(Login).GetMethod("AlterMasterTable", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, Nothing)
+        End Using
+    End Sub
+End Module
