@@ -73,9 +73,8 @@ Public Class DatabaseTests
                             GetType(Login).GetMethod("GetLoginValue", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, Nothing)
                         End Using
                     Next
-                    ' Login.6.vb's N25 step adds NGRPTSTR with NGRPTYPE and NGLINK, then once more alone: the one box a
-                    ' first start still shows comes from Login's code, which stays as it is. A second start shows none.
-                    Assert.Equal({"ERR/TOOL/013" & vbCrLf & "Field 'NGRPTSTR' already exists in table." & vbCrLf & Tool.DATAPATH & "\MASTERS.MDB"}, Dialogs.Shown.Skip(Said).ToArray)
+                    ' Neither start shows a box.
+                    Assert.Empty(Dialogs.Shown.Skip(Said))
                     For Each Sql As String In {"UPDATE COMPANY SET STATE='', GSTNO='', GGROUP=0, NADDHD2='', NICKNM='', NGRPTSTR='', UDYMREGNO='', DOBT=''",
                                                "UPDATE LOGIN SET DASHOPT='N', IDUEREG='N'", "UPDATE GGROUP SET UPARTY='Y'", "UPDATE SCHDEF SET ECDBDEF=0, TRCRDEF=0",
                                                "UPDATE PRINTER SET APASSWD=''", "INSERT INTO GNOTEDET (SRNO) VALUES (1)"}

@@ -138,7 +138,6 @@ Partial Public Class Login
             DBQuery(structM.Con, "ALTER TABLE Company ADD COLUMN NGRPTYPE NUMBER,NGRPTSTR TEXT,NGLINK NUMBER", , True)
             ' The blanking UPDATE runs before the three labelling ones. A row whose NGRPTYPE is
             ' not 0, 1 or 2, or is NULL, keeps an empty NGRPTSTR.
-            DBQuery(structM.Con, "ALTER TABLE Company ADD COLUMN NGRPTSTR TEXT", , True)
             DBQuery(structM.Con, "UPDATE Company SET NGRPTSTR='' where ISNULL(NGRPTSTR)", , True)
             DBQuery(structM.Con, "UPDATE Company SET NGRPTSTR='Direct Company' where NGRPTYPE=0", , True)
             DBQuery(structM.Con, "UPDATE Company SET NGRPTSTR='Group' where NGRPTYPE=1", , True)
