@@ -81,6 +81,8 @@ Public Class OutsideCodeTests
 
     ''' <summary>Answers the next file dialog whose title starts with Title: types FileName and presses Open.</summary>
     Private Shared Sub ChooseFile(ByVal Title As String, ByVal FileName As String)
+        ' The dialog opens in the Desktop folder, which Windows always has; Mono refuses Open while it is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         Dim Answer As New Timer With {.Interval = 100}
         AddHandler Answer.Tick, Sub()
                                     Dim Dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Visible AndAlso F.Text.StartsWith(Title))
