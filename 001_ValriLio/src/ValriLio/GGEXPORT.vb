@@ -47,6 +47,9 @@ Partial Public Class GGEXPORT
             Tool.SetFrmLocation(Me, -1, -1, -1, True)
             ' JSON generation is offered only for GSTR-1, and only from 2023 onward.
             btnGENJson.Visible = CBool(IIf(CurrYear >= 2023 And OptionFlag = OPTGSTR1, True, False))
+            ' Index 0 is April. For years before 2018, index 3 (July) is preselected. Its change
+            ' hides the quarter list, so it comes before the period chosen below.
+            If CurrYear >= 2018 Then CboMonth.SelectedIndex = 0 Else CboMonth.SelectedIndex = 3
             Select Case OptionFlag
                 Case OPTANX1
                     pnlGST1.Visible = True : PnlGST2.Visible = False : LblTitle.Text = "EXPORT ANX-1 DATA" : btnPrint.Visible = False
@@ -81,12 +84,10 @@ Partial Public Class GGEXPORT
                     RdMonthly.Enabled = False : CboMonth.Enabled = False : RdAnnaul.Enabled = False : RdPeriod.Enabled = False : DtFrom.Enabled = False : DtTo.Enabled = False : RdQtr.Checked = True
             End Select
             MDISAcc.tStripNeMo.Text = LblTitle.Text
-            ' GSTR-9 keeps the annual choice made above. Every other return type is switched to
-            ' monthly here.
-            If OptionFlag <> OPTGSTR9 Then RdMonthly.Checked = True
+            ' GSTR-9 and the GSTR-4 annual return keep the annual choice made above, CMP-08 its
+            ' quarter. Every other return type is switched to monthly here.
+            If Not (RdAnnaul.Checked Or RdQtr.Checked) Then RdMonthly.Checked = True
             CboMonth.Focus()
-            ' Index 0 is April. For years before 2018, index 3 (July) is preselected.
-            If CurrYear >= 2018 Then CboMonth.SelectedIndex = 0 Else CboMonth.SelectedIndex = 3
             Me.Show()
         Catch
         End Try

@@ -97,7 +97,7 @@ Public Class GJobCard
     Private Sub Btnsave_Click(sender As Object, e As EventArgs) Handles Btnsave.Click
         If DtDate.IsBlankDate() Then MsgBox("PLEASE ENTER THE DATE !", MsgBoxStyle.Information) : DtDate.Focus() : Exit Sub
         If TxtJob.Text.Trim = "" Then MsgBox("PLEASE ENTER THE JOB !", MsgBoxStyle.Information) : TxtJob.Focus() : Exit Sub
-        Dim xParty As Integer = IIf(TxtParty.Text.Trim = "" Or IsNothing(TxtParty.HelpValues), 0, Val(TxtParty.HelpValues(TxtParty.DbFieldNames.Length - 1) & ""))
+        Dim xParty As Integer = If(TxtParty.Text.Trim = "" OrElse IsNothing(TxtParty.HelpValues), 0, Val(TxtParty.HelpValues(TxtParty.DbFieldNames.Length - 1) & ""))
         If JobId = 0 Then
             JobId = GetNextId(structY.Con, "JOBCARD", -1)
             DBQueryP(structY.Con, "INSERT INTO JOBCARD (SRNO) VALUES (?)", JobId)
