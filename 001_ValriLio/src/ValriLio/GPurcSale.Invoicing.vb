@@ -789,10 +789,9 @@ Partial Public Class GPurcSale
         rowid = e.RowIndex : colid = e.ColumnIndex
     End Sub
 
-    ''' <summary>A click on the mark column ticks or clears the row for printing.</summary>
-    Private Sub DGrdLst_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DGrdLst.MouseClick
-        If IsNothing(DGrdLst.CurrentCell) Then Exit Sub
-        If DGrdLst.CurrentCell.ColumnIndex = DgMARK.Index Then DGrdLst.CurrentCell.Value = Not (DGrdLst.CurrentCell.Value IsNot Nothing AndAlso Not IsDBNull(DGrdLst.CurrentCell.Value) AndAlso CBool(DGrdLst.CurrentCell.Value))
+    ''' <summary>A click on the mark column's box keeps the tick it set or cleared, for printing.</summary>
+    Private Sub DGrdLst_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGrdLst.CellContentClick
+        If e.ColumnIndex = DgMARK.Index Then DGrdLst.EndEdit()
     End Sub
 
     Private Sub DgGoods_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DgGoods.KeyDown

@@ -52,6 +52,9 @@ Partial Public Class PrintOpt
             PnlGBill.Left = (PnlMain.Width - PnlGBill.Width - PnlPrnSel.Width - 6) \ 2 : PnlPrnSel.Left = PnlGBill.Right + 6
             If CboInvType.SelectedIndex = -1 Then CboInvType.SelectedIndex = 0
             ChkOrg.Checked = True
+            ' The bills Generate prints: those ticked in the list's mark column, else the current one.
+            Dim xList As DataGridView = SrcForm.Controls.Find("DGrdLst", True)(0)
+            LblTotInv.Text = Math.Max(1, xList.Rows.Cast(Of DataGridViewRow).Count(Function(R) TypeOf R.Cells("DgMARK").Value Is Boolean AndAlso R.Cells("DgMARK").Value))
         End If
         lblHead.Text = "PRINT MANAGER"
         LblFlName.Text = ""
