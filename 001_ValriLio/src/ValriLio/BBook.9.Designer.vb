@@ -1015,6 +1015,30 @@ Partial Class BBook
         Me.CboBank.AllowsSpaces = True
         Me.CboBank.AllowType = False
         Me.CboBank.AlphaCase = mySWTOOL.melraRel.myTextbox1.MyTextbox.AlphabetCase.Lower
+        Me.CboBank.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CboBank.Location = New System.Drawing.Point(75, 8)
+        Me.CboBank.Name = "CboBank"
+        Me.CboBank.Size = New System.Drawing.Size(350, 21)
+        Me.CboBank.TabIndex = 1
+        '
+        'BtnProceed
+        '
+        Me.BtnProceed.Location = New System.Drawing.Point(470, 6)
+        Me.BtnProceed.Name = "BtnProceed"
+        Me.BtnProceed.Size = New System.Drawing.Size(80, 25)
+        Me.BtnProceed.TabIndex = 2
+        Me.BtnProceed.Text = "Proceed"
+        Me.BtnProceed.UseVisualStyleBackColor = True
+        '
+        'LblBANK
+        '
+        Me.LblBANK.AutoSize = True
+        Me.LblBANK.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblBANK.Location = New System.Drawing.Point(6, 10)
+        Me.LblBANK.Name = "LblBANK"
+        Me.LblBANK.Size = New System.Drawing.Size(54, 15)
+        Me.LblBANK.TabIndex = 0
+        Me.LblBANK.Text = "Bank A/c"
     End Sub
 
 End Class

@@ -276,6 +276,7 @@ Partial Public Class EBILLEntry
         TxtCRate.Text = xRow.Cells("CRATE").Value & "" : TxtCAmt.Text = xRow.Cells("CAMT").Value & ""
         TxtSRate.Text = xRow.Cells("SRATE").Value & "" : TxtSAmt.Text = xRow.Cells("SAMT").Value & ""
         TxtCeRate.Text = xRow.Cells("CERATE").Value & "" : TxtCeAmt.Text = xRow.Cells("CEAMT").Value & ""
+        txtGscode.Text = xRow.Cells("PRODCODE").Value & "" : txtUnit.SelectedIndex = Math.Max(txtUnit.FindString(xRow.Cells("PRODUNIT").Value & ""), 0) : txtQuantity.Text = xRow.Cells("PRODQTY").Value & ""
         PnlCEntry.Visible = True : PnlCEntry.BringToFront()
         txtGsname.Focus()
     End Sub
@@ -308,16 +309,17 @@ Partial Public Class EBILLEntry
         Dim xItems As DataTable = TryCast(dgItem.DataSource, DataTable)
         If xItems Is Nothing Then
             xItems = New DataTable
-            For Each xCol As String In {"PRODNAME", "NETVAL", "GSTRATE", "IRATE", "IAMT", "CRATE", "CAMT", "SRATE", "SAMT", "CERATE", "CEAMT", "TGSVAL", "TABID", "INVOICEID"}
+            For Each xCol As String In {"PRODNAME", "NETVAL", "GSTRATE", "IRATE", "IAMT", "CRATE", "CAMT", "SRATE", "SAMT", "CERATE", "CEAMT", "TGSVAL", "TABID", "INVOICEID", "PRODCODE", "PRODUNIT", "PRODQTY"}
                 xItems.Columns.Add(xCol)
             Next
             dgItem.DataSource = xItems
         End If
-        Dim xRow As DataRow = IIf(ItemRow >= 0 And ItemRow < xItems.Rows.Count, xItems.Rows(Math.Max(ItemRow, 0)), xItems.NewRow)
+        Dim xRow As DataRow = If(ItemRow >= 0 And ItemRow < xItems.Rows.Count, xItems.Rows(Math.Max(ItemRow, 0)), xItems.NewRow)
         xRow("PRODNAME") = txtGsname.Text.Trim : xRow("NETVAL") = Val(txtNetVal.Text) : xRow("GSTRATE") = Val(TxtGSTRate.Text)
         xRow("IRATE") = Val(TxtIRate.Text) : xRow("IAMT") = Val(TxtIAmt.Text) : xRow("CRATE") = Val(TxtCRate.Text) : xRow("CAMT") = Val(TxtCAmt.Text)
         xRow("SRATE") = Val(TxtSRate.Text) : xRow("SAMT") = Val(TxtSAmt.Text) : xRow("CERATE") = Val(TxtCeRate.Text) : xRow("CEAMT") = Val(TxtCeAmt.Text)
         xRow("TGSVAL") = Val(TxtCGsVal.Text)
+        xRow("PRODCODE") = txtGscode.Text.Trim : xRow("PRODUNIT") = txtUnit.Text.Trim : xRow("PRODQTY") = Val(txtQuantity.Text)
         If xRow.RowState = DataRowState.Detached Then xItems.Rows.Add(xRow)
         btnDBack_Click(sender, e)
         CalcTotal()
