@@ -276,7 +276,7 @@ Partial Public Class EBILLEntry
         TxtCRate.Text = xRow.Cells("CRATE").Value & "" : TxtCAmt.Text = xRow.Cells("CAMT").Value & ""
         TxtSRate.Text = xRow.Cells("SRATE").Value & "" : TxtSAmt.Text = xRow.Cells("SAMT").Value & ""
         TxtCeRate.Text = xRow.Cells("CERATE").Value & "" : TxtCeAmt.Text = xRow.Cells("CEAMT").Value & ""
-        txtGscode.Text = xRow.Cells("PRODCODE").Value & "" : txtUnit.SelectedIndex = Math.Max(txtUnit.FindString(xRow.Cells("PRODUNIT").Value & ""), 0) : txtQuantity.Text = xRow.Cells("PRODQTY").Value & ""
+        txtGscode.Text = xRow.Cells("PRODCODE").Value & "" : txtUnit.SelectedIndex = If(xRow.Cells("PRODUNIT").Value & "" = "", -1, txtUnit.FindString(xRow.Cells("PRODUNIT").Value & "")) : txtQuantity.Text = xRow.Cells("PRODQTY").Value & ""
         PnlCEntry.Visible = True : PnlCEntry.BringToFront()
         txtGsname.Focus()
     End Sub
