@@ -15,6 +15,77 @@ Public Class MyHelpBoxTests
         End Sub
     End Class
 
+    ''' <summary>A window message handled as the message loop hands it on (its faults reach the test).</summary>
+    Private Shared Sub Send(ByVal Ctl As Control, ByVal Msg As Integer, ByVal WParam As Integer, ByVal LParam As Integer)
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ctl, New Object() {Message.Create(Ctl.Handle, Msg, New IntPtr(WParam), New IntPtr(LParam))})
+    End Sub
+
+    ''' <summary>
+    ''' A key as Mono hands on the X server's: the key down and its character to the control that holds
+    ''' the keys (none: the key is lost), the key up to the one that holds them when it comes.
+    ''' </summary>
+    Private Shared Sub Key(ByVal Code As Keys, ByVal Ch As Char)
+        Dim XplatUI As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim KeyTo = Function() Control.FromHandle(XplatUI.GetMethod("GetFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing))
+        Dim Down As Control = KeyTo()
+        Assert.NotNull(Down)
+        Send(Down, &H100, Code, 0)                                  ' WM_KEYDOWN
+        If Not Down.IsDisposed Then Send(Down, &H102, AscW(Ch), 0) ' WM_CHAR
+        If KeyTo() IsNot Nothing Then Send(KeyTo(), &H101, Code, 0) ' WM_KEYUP
+    End Sub
+
+    ''' <summary>A left click (or double click) in the middle of a cell.</summary>
+    Private Shared Sub Click(ByVal Grd As DataGridView, ByVal Col As Integer, ByVal Row As Integer, Optional ByVal Twice As Boolean = False)
+        Dim R = Grd.GetCellDisplayRectangle(Col, Row, False)
+        Dim At As Integer = (R.Top + R.Height \ 2) << 16 Or (R.Left + R.Width \ 2)
+        Send(Grd, &H201, 1, At) : Send(Grd, &H202, 0, At)     ' WM_LBUTTONDOWN, WM_LBUTTONUP
+        If Twice Then Send(Grd, &H203, 1, At) : Send(Grd, &H202, 0, At)     ' WM_LBUTTONDBLCLK
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function CityBox(ByVal ParamArray Fields() As String) As HelpBox
+        Dim Hb As New HelpBox
+        Hb.DbSourceType = DbSrcTy.DATAPATH
+        Hb.DbSourcePath = MakeMasters()
+        Hb.DbFieldNames = Fields
+        Hb.Focus()
+        Return Hb
+    End Function
+
+    <Fact>
+    Public Sub SpaceOpensTheList_ALetterSearches_AClickStays_ADoubleClickPicks()
+        Dim Hb As HelpBox = CityBox("NAME", "CODE", "SRNO")
+        Key(Keys.Space, " "c)
+        Assert.True(Hb.HlpFrm.Visible)
+        Key(Keys.B, "B"c)
+        Assert.Equal("BARODA", Hb.GrdHlp.CurrentRow.Cells(0).Value)
+        Click(Hb.GrdHlp, 0, 1)
+        Assert.True(Hb.HlpFrm.Visible)
+        Click(Hb.GrdHlp, 0, 2, True)
+        Assert.Equal("SURAT", Hb.Text)
+        Assert.Equal(New Double() {0, 1}, Hb.HelpIDArr)
+        Assert.True(Hb.HlpFrm.IsDisposed)
+        ' The keys are the box's again: Space opens the list once more.
+        Key(Keys.Space, " "c)
+        Assert.True(Hb.HlpFrm.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub TickList_SpaceOrAClickTicksOnce_EnterPicksTheTicked()
+        Dim Hb As HelpBox = CityBox("MARK", "NAME", "SRNO")
+        Using Con As New Global.Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(Hb.DbSourcePath, "MASTERS.MDB")), Cmd As New Global.Mono.Data.Sqlite.SqliteCommand("ALTER TABLE HELPLIST ADD COLUMN MARK YESNO DEFAULT 0", Con)
+            Con.Open() : Cmd.ExecuteNonQuery()
+        End Using
+        Hb.Press(Keys.F1)
+        Hb.GrdHlp.CurrentCell = Hb.GrdHlp(0, 0)
+        Key(Keys.Space, " "c)
+        Click(Hb.GrdHlp, 0, 2)
+        Assert.Equal(New Object() {True, False, True}, New Object() {Hb.GrdHlp(0, 0).Value, Hb.GrdHlp(0, 1).Value, Hb.GrdHlp(0, 2).Value})
+        Key(Keys.Enter, ChrW(13))
+        ' AHMEDABAD and SURAT, the list sorted by name.
+        Assert.Equal(New Double() {0, 2, 1}, Hb.HelpIDArr)
+    End Sub
+
     <Fact>
     Public Sub F1_ListsTheTableAndThePickedRowFillsTheBox()
         Dim Hb As New HelpBox

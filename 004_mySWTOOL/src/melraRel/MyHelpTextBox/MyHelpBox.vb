@@ -335,6 +335,9 @@ Namespace melraRel.MyHelpTextBox
             ' This is cleared before loading because SetHelpShow only sets it to True.
             HasTickCol = False
             SetHelpShow(GrdHlp)
+            ' A key or a click starts no cell edit, whose box would take the focus and close the
+            ' list: typing searches, a double click picks, and Space or a click ticks a tick box.
+            GrdHlp.ReadOnly = True
             If GrdHlp.RowCount = 0 Then
                 MsgBox("DATA NOT AVAILABLE !", MsgBoxStyle.Information, "VALRILIO")
                 Me.Focus()
@@ -480,8 +483,14 @@ Namespace melraRel.MyHelpTextBox
 
             ClearSearchTB(e, TxtSearch, Nothing)
         End Sub
+        ' The grid is read-only, so a click on a tick box ticks it here, as Space does.
+        Private Sub GrdHlp_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrdHlp.CellMouseClick
+            If HasTickCol And e.ColumnIndex = 0 And e.RowIndex >= 0 Then GrdHlp_KeyDown(sender, New KeyEventArgs(Keys.Space))
+        End Sub
         Private Sub GrdHlp_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdHlp.DoubleClick
-            GrdRowSel()
+            ' Mono's grid still reads the mouse position after this event, so the pick, which closes
+            ' the list and disposes the grid, waits until the event is done.
+            BeginInvoke(New MethodInvoker(AddressOf GrdRowSel))
         End Sub
 
         Public Sub GrdRowSel()
@@ -690,10 +699,12 @@ Namespace melraRel.MyHelpTextBox
                         End If
                     End If
                     ' Closing a modeless shown form disposes it, which is why HlpBtn_Click checks
-                    ' IsDisposed and creates a new form. On Mono the grid loses focus while the form
-                    ' is being disposed, which brings this call back; the form closes only once.
-                    If Not HlpFrm.Disposing Then HlpFrm.Close()
+                    ' IsDisposed and creates a new form. The box takes the focus first: on Mono a
+                    ' closed form that held the focus leaves the keys with no control, and the box,
+                    ' which thinks it has the focus, takes none. The grid losing the focus brings this
+                    ' call back, which closes the form; a closed form's Close does nothing.
                     Me.Focus()
+                    If Not HlpFrm.Disposing Then HlpFrm.Close()
                 End If
             Catch ex As Exception
             End Try
