@@ -76,14 +76,48 @@ Public Class MyHelpBoxTests
         Using Con As New Global.Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(Hb.DbSourcePath, "MASTERS.MDB")), Cmd As New Global.Mono.Data.Sqlite.SqliteCommand("ALTER TABLE HELPLIST ADD COLUMN MARK YESNO DEFAULT 0", Con)
             Con.Open() : Cmd.ExecuteNonQuery()
         End Using
+        Hb.DbHelpSize = New Drawing.Size(300, 0)      ' the ticks and the names side by side
         Hb.Press(Keys.F1)
-        Hb.GrdHlp.CurrentCell = Hb.GrdHlp(0, 0)
+        ' A letter searches the names, not the ticks.
+        Key(Keys.B, "B"c)
         Key(Keys.Space, " "c)
         Click(Hb.GrdHlp, 0, 2)
-        Assert.Equal(New Object() {True, False, True}, New Object() {Hb.GrdHlp(0, 0).Value, Hb.GrdHlp(0, 1).Value, Hb.GrdHlp(0, 2).Value})
+        Assert.Equal(New Object() {False, True, True}, New Object() {Hb.GrdHlp(0, 0).Value, Hb.GrdHlp(0, 1).Value, Hb.GrdHlp(0, 2).Value})
         Key(Keys.Enter, ChrW(13))
-        ' AHMEDABAD and SURAT, the list sorted by name.
-        Assert.Equal(New Double() {0, 2, 1}, Hb.HelpIDArr)
+        ' BARODA and SURAT, the list sorted by name.
+        Assert.Equal(New Double() {0, 3, 1}, Hb.HelpIDArr)
+    End Sub
+
+    <Fact>
+    Public Sub EnterPicksTheTopRowShown_AndTheListOpensOnThePickTheBoxHolds()
+        Dim Hb As HelpBox = CityBox("NAME", "CODE", "SRNO")
+        Key(Keys.Space, " "c)
+        Key(Keys.Enter, ChrW(13))
+        Assert.Equal("AHMEDABAD", Hb.Text)
+        Key(Keys.Space, " "c)
+        Key(Keys.B, "B"c)
+        Key(Keys.Enter, ChrW(13))
+        Key(Keys.Space, " "c)
+        Assert.Equal("BARODA", Hb.GrdHlp.CurrentRow.Cells(0).Value)
+        Key(Keys.S, "S"c) : Key(Keys.U, "U"c)
+        Key(Keys.Enter, ChrW(13))
+        Assert.Equal("SURAT", Hb.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AListLongerThanItsWindow_StaysOpenWhileItsScrollBarsAndSearchBoxAreClicked()
+        Dim Hb As HelpBox = CityBox("NAME", "CODE", "SRNO")
+        Hb.DbHelpSize = New Drawing.Size(0, 80)
+        Key(Keys.Space, " "c) : Application.DoEvents()
+        For Each Ctl As Control In New Control() {Hb.TxtSearch, Hb.GrdHlp.Controls.OfType(Of VScrollBar).First, Hb.GrdHlp.Controls.OfType(Of HScrollBar).First}
+            Assert.True(Ctl.Visible)
+            Send(Ctl, &H201, 1, 5 << 16 Or 5) : Send(Ctl, &H202, 0, 5 << 16 Or 5)
+            Application.DoEvents()
+            Assert.True(Hb.HlpFrm.Visible)
+        Next
+        ' The focus outside the list closes it.
+        Hb.Focus() : Application.DoEvents()
+        Assert.True(Hb.HlpFrm.IsDisposed)
     End Sub
 
     <Fact>

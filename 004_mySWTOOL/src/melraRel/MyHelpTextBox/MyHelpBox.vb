@@ -452,25 +452,24 @@ Namespace melraRel.MyHelpTextBox
             If GrdHlp.RowCount > 0 Then
                 Try
                     ' The last HelpValues entry is the previous key. When it is above 0, its text
-                    ' goes into the search box so the previous record can be found again.
+                    ' goes into the search box, which searches the key column entered here, so the
+                    ' previous record can be found again.
                     If CDbl(HelpValues(HelpValues.Length - 1)) > 0 Then
                         GrdHlp.Sort(GrdHlp.Columns(GrdHlp.ColumnCount - 1), System.ComponentModel.ListSortDirection.Ascending)
-                        GrdHlp(GrdHlp.ColumnCount - 1, 0).Selected = True
+                        GrdHlp.CurrentCell = GrdHlp(GrdHlp.ColumnCount - 1, 0)
                         TxtSearch.Text = HelpValues(HelpValues.Length - 1)
                     End If
                 Catch ex As Exception
                 End Try
 
+                ' The sort uses column 1 when column 0 is the tick box. This sort replaces the
+                ' key sort above. The list opens on the row found there, else on its top row, with
+                ' the current cell in the names, which the letters typed then search (entering
+                ' another column empties the search box).
                 Try
-                    ' The sort uses column 1 when column 0 is the tick box. This sort replaces the
-                    ' key sort above.
-                    If HasTickCol Then
-                        GrdHlp.Sort(GrdHlp.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
-                        GrdHlp(1, IIf(CDbl(HelpValues(HelpValues.Length - 1)) > 0, GrdHlp.CurrentRow.Index, 0)).Selected = True
-                    Else
-                        GrdHlp.Sort(GrdHlp.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
-                        GrdHlp(0, IIf(CDbl(HelpValues(HelpValues.Length - 1)) > 0, GrdHlp.CurrentRow.Index, 0)).Selected = True
-                    End If
+                    Dim NmCol As Integer = IIf(HasTickCol, 1, 0)
+                    GrdHlp.Sort(GrdHlp.Columns(NmCol), System.ComponentModel.ListSortDirection.Ascending)
+                    GrdHlp.CurrentCell = GrdHlp(NmCol, IIf(TxtSearch.Text <> "", GrdHlp.CurrentRow.Index, 0))
                 Catch ex As Exception
                     GrdHlp(0, 0).Selected = True
 
@@ -675,23 +674,19 @@ Namespace melraRel.MyHelpTextBox
         End Sub
 
         Private Sub HlpFrm_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles HlpFrm.LostFocus, GrdHlp.LostFocus, TxtSearch.LostFocus
+            ' On Mono a click on the grid's scroll bar gives the bar the focus: the grid takes it back
+            ' once the click is done, so its keys still search, move and pick (Windows gives the bar none).
+            If Not IsNothing(HlpFrm.ActiveControl) AndAlso HlpFrm.ActiveControl.Parent Is GrdHlp Then BeginInvoke(New MethodInvoker(AddressOf GrdHlp.Focus))
             CloseHelpForm()
         End Sub
 
         Private Sub CloseHelpForm(Optional ByVal CloseFrm As Boolean = False)
             Try
-                Dim GotFocus As Boolean = False
-
-                Try
-                    ' ChkAll is Nothing when there is no tick column. The Catch repeats the test
-                    ' without it.
-                    GotFocus = (HlpFrm.Focused = False And TxtSearch.Focused = False And GrdHlp.Focused = False And ChkAll.Focused = False)
-                Catch ex As Exception
-                    GotFocus = (HlpFrm.Focused = False And TxtSearch.Focused = False And GrdHlp.Focused = False)
-                End Try
-
                 ' A LostFocus closes the popup only when none of its own controls holds focus, so
-                ' moving between the grid and the search box keeps it open.
+                ' moving between the grid, its scroll bars and the search box keeps it open. The
+                ' control that takes the focus is not yet Focused on Mono while the other loses it.
+                Dim GotFocus As Boolean = Not HlpFrm.ContainsFocus
+
                 If CloseFrm Or GotFocus Then
                     If HasTickCol And CloseFrm Then
                         If HelpIDArr.Length <= 0 Then
