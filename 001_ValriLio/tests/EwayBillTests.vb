@@ -178,6 +178,38 @@ Public Class EwayBillTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>
+    ''' Issue 54 item 1: e-way bills 101, 103 and 104, 101 stored as ticked before; in the E-WAY BILL
+    ''' list 103 and 104 ticked in the Tick boxes: Prepare EWB JSON (Bulk) holds those two alone.
+    ''' </summary>
+    <Fact>
+    Public Sub BulkJsonHoldsTheBillsTickedInTheList()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY TICKS", SalesAc)
+        Dim Party As Integer = Account("KAVERI TRADERS", Transactions.T_CUSTOMER, "KARNATAKA", "29AABCK4321D1Z8")
+        Dim Bill As GPurcSale = SalesList()
+        For Each No As String In {"101", "103", "104"}
+            SaveBill(Bill, No, SalesAc, Party, 2)
+            Dim Ewb As EBILLEntry = EwayBill(Bill)
+            Ewb.BtnSave.PerformClick()
+            Ewb.Close()
+            Pump()
+        Next
+        Bill.Close()
+        Tool.DBQueryP(Tool.structY.Con, "UPDATE EBILLMAST SET CHK = 1 WHERE DOCNO = ?", "101")
+        Main.EWAYBILLToolStripMenuItem.PerformClick()
+        Pump()
+        Dim List As EBILLEntry = Application.OpenForms.OfType(Of EBILLEntry).Single
+        For Each Row As DataGridViewRow In List.dgMGrid.Rows
+            If {"103", "104"}.Contains(Row.Cells("DOCNO").Value.ToString.Trim) Then Row.Cells("CHK1").Value = True
+        Next
+        List.btnEWBJson.PerformClick()
+        List.Close()
+        Dim Json = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(EWayModule.GetAssEWBPath("EWBULK")))
+        Assert.Equal("103|104", String.Join("|", Json("billLists").Select(Function(B) B("docNo").ToString)))
+        Finish(Frm)
+    End Sub
+
     Private Declare Function XOpenDisplay Lib "libX11" (ByVal Name As IntPtr) As IntPtr
     Private Declare Function XCloseDisplay Lib "libX11" (ByVal Display As IntPtr) As Integer
     Private Declare Function XQueryTree Lib "libX11" (ByVal Display As IntPtr, ByVal Window As IntPtr, ByRef Root As IntPtr, ByRef Parent As IntPtr, ByRef Children As IntPtr, ByRef Count As Integer) As Integer

@@ -377,17 +377,18 @@ Partial Public Class EBILLEntry
         If Me.Visible Then FillGridDetails()
     End Sub
 
-    ''' <summary>Stores the ticks of the list (CHK) that the JSON is made from.</summary>
+    ''' <summary>Stores the ticks of the list (its Tick boxes, CHK1) in CHK, that the JSON is made from: CHK cleared on every bill, then set for the ticked rows.</summary>
     Private Sub SaveTicks()
         dgMGrid.EndEdit()
+        DBQuery(structY.Con, "UPDATE " & MasterTable & " SET CHK=0", True, True, "")
         For Each xRow As DataGridViewRow In dgMGrid.Rows
-            DBQuery(structY.Con, "UPDATE " & MasterTable & " SET CHK=" & IIf(Val(xRow.Cells("CHK").Value & "") <> 0 Or xRow.Cells("CHK").Value & "" = "True", 1, 0) & " WHERE TABID=" & Val(xRow.Cells("TABID").Value & ""), True, True, "")
+            If xRow.Cells("CHK1").Value & "" = "True" Then DBQueryP(structY.Con, "UPDATE " & MasterTable & " SET CHK=1 WHERE TABID=?", Val(xRow.Cells("TABID").Value & ""))
         Next
     End Sub
 
     Private Sub chkTickAll_CheckedChanged(sender As Object, e As EventArgs) Handles chkTickAll.CheckedChanged
         For Each xRow As DataGridViewRow In dgMGrid.Rows
-            xRow.Cells("CHK").Value = IIf(chkTickAll.Checked, 1, 0)
+            xRow.Cells("CHK1").Value = chkTickAll.Checked
         Next
     End Sub
 
@@ -558,9 +559,15 @@ Partial Public Class EBILLEntry
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Grid_CellMouseDoubleClick(sender, New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
-        ElseIf e.KeyCode = Keys.Space And sender Is dgMGrid AndAlso dgMGrid.CurrentRow IsNot Nothing Then
-            dgMGrid.CurrentRow.Cells("CHK").Value = IIf(Val(dgMGrid.CurrentRow.Cells("CHK").Value & "") <> 0 Or dgMGrid.CurrentRow.Cells("CHK").Value & "" = "True", 0, 1)
+        ElseIf e.KeyCode = Keys.Space And sender Is dgMGrid AndAlso dgMGrid.CurrentRow IsNot Nothing AndAlso dgMGrid.CurrentCell.OwningColumn.Name <> "CHK1" Then
+            ' Space ticks the row's Tick box (on the box itself the grid ticks it).
+            dgMGrid.CurrentRow.Cells("CHK1").Value = dgMGrid.CurrentRow.Cells("CHK1").Value & "" <> "True"
         End If
+    End Sub
+
+    ''' <summary>In the list only the Tick boxes take a change: Space or a letter types into no other cell.</summary>
+    Private Sub dgMGrid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles dgMGrid.CellBeginEdit
+        e.Cancel = (dgMGrid.Columns(e.ColumnIndex).Name <> "CHK1")
     End Sub
 
     Private Sub Grid_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgMGrid.KeyPress, dgBGrid.KeyPress, dgItem.KeyPress

@@ -15,7 +15,7 @@ Public Class GJobCard
     Public DetGridFlag As Boolean
     Friend LblTitle As New Label
     Friend DtDate As New MyDate
-    Friend TxtParty As New MyHelpBox With {.DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCYEAR, .DbSourceFile = "ACCYEAR.mdb", .DbTableName = "BALANCE",
+    Friend TxtParty As New MyHelpBox With {.ReadOnly = True, .DbSourceType = mySWTOOL.melraRel.DbSrcTy.ACCYEAR, .DbSourceFile = "ACCYEAR.mdb", .DbTableName = "BALANCE",
         .DbFieldNames = New String() {"PARTYNM", "PARTYPTY", "CLBAL", "TYPE", "SRNO"}, .DbFieldWidth = New Integer() {400, 150, 120, 1, 1}, .DbGridHeadText = New String() {"A/C", "A/C TYPE", "BALANCE", "TYPE", "SRNO"}}
     Friend TxtJob As New TextBox, TxtAmount As New TextBox, TxtRemark As New TextBox
     Friend CboStatus As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
