@@ -327,7 +327,7 @@ Public Class BankCashTests
         Menu(Main.GSTSALESREGISTERToolStripMenuItem)
         Dim Reg As GPSREG = Global.My.MyProject.Forms.GPSREG
         Assert.Equal("01/04/2024", Reg.DtFrom.Text)
-        Assert.Contains("From 01/04/2024 to 31/03/2025", Generate(Reg.BtnProceed, "SPECIAL"))
+        Assert.Contains("From 01/04/2024 to 30/04/2024", Generate(Reg.BtnProceed, "SPECIAL"))
         Reg.Close()
         Finish(Frm)
     End Sub

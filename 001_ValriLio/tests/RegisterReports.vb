@@ -125,14 +125,15 @@ Public Class RegisterReportsTests
         Return Written
     End Function
 
-    <Fact>
-    Public Sub GPSREG_DetailDueAndPaymentListAndTourDetailOfASale()
-        ' 5 of the goods at 80 sold to the buyer through the GST invoice window: 400 + 72 GST.
+    ''' <summary>
+    ''' 5 of the goods at 80 sold to the buyer through the GST invoice window: 400 + 72 GST.
+    ''' </summary>
+    Private Sub Sale(ByVal Dated As String, ByVal Bill As String)
         Dim Inv As New GPurcSale
         Inv.OptionFlag = Inv.OPTSALES
         Inv.Show()
         Inv.BtnNew.PerformClick()
-        Inv.DtDATE.Text = "10/05/2024" : Inv.TxtBILL.Text = "S-1"
+        Inv.DtDATE.Text = Dated : Inv.TxtBILL.Text = Bill
         Inv.TxtTradAcNm.SetHelpValue(SalesAc)
         Inv.PartyID = Buyer
         Run(Inv, "ViewPartyDetail")
@@ -143,6 +144,29 @@ Public Class RegisterReportsTests
         Inv.BtnGSave.PerformClick() : Inv.btnGoodsBack.PerformClick() : Inv.BtnGBack.PerformClick()
         Inv.Btnsave.PerformClick()
         Inv.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Issue 58: the register opens on Monthly, April, and prints April's bills at once (Mono
+    ''' raised its Load again and put the year back in From / To).
+    ''' </summary>
+    <Fact>
+    Public Sub GPSREG_OpensOnTheMonthItShowsAndPrintsIt()
+        Sale("10/04/2024", "S-1") : Sale("10/05/2024", "S-2")
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        Mdi.GSTSALESREGISTERToolStripMenuItem.PerformClick()
+        Dim Frm As GPSREG = Global.My.MyProject.Forms.GPSREG
+        Assert.Equal({"April", "01/04/2024", "30/04/2024"}, {Frm.CboMonth.Text, Frm.DtFrom.Text, Frm.DtTo.Text})
+        Dim Reg As String = Generate(Frm.BtnProceed)
+        Frm.Close()
+        Assert.Contains("S-1", Reg)
+        Assert.DoesNotContain("S-2", Reg)
+    End Sub
+
+    <Fact>
+    Public Sub GPSREG_DetailDueAndPaymentListAndTourDetailOfASale()
+        Sale("10/05/2024", "S-1")
         Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
         Mdi.Show()
         For Each Tour As Boolean In {False, True}

@@ -94,7 +94,9 @@ Partial Public Class GPSREG
             LblTitle.Text = IIf(TourFlag, "TOUR TICKET ", IIf(JobExpFlag, "JOB ", "GST ")) & IIf(Flag = Transactions.T_PURCHASE, "PURCHASE", "SALES") & IIf(EntOption = REP_MSME, " MSME DUE REGISTER", IIf(EntOption = REP_INVOICEDUELETTER, " DUE INVOICE LETTER", IIf(EntOption = REP_INVOICEDUEREG, " INVOICE DUE REGISTER", " REGISTER")))
             CboRepType.SelectedIndex = IIf(EntOption = REP_AGENTWISE, 1, 0)
             If EntOption = REP_INVOICEDUEREG Then RdInvDue.Checked = True Else RdSummary.Checked = True
-            RdMonthly.Checked = True
+            ' Mono raises Load again inside Show, with RdMonthly already checked: the month is set
+            ' again over the year set above.
+            RdMonthly.Checked = True : RdMonthly_CheckedChanged(sender, e)
             MDISAcc.tStripNeMo.Text = LblTitle.Text
             Me.Show()
             RdMonthly.Focus()
