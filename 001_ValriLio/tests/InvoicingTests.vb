@@ -211,6 +211,22 @@ Public Class InvoicingTests
     End Sub
 
     <Fact>
+    Public Sub Sale_PartyListReopensOnThePartyPickedAndEnterKeepsIt()
+        Dim Retail As Integer = Account("RETAIL BUYER", Transactions.T_CUSTOMER, "MAHARASHTRA")
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Frm.BtnNew.PerformClick()
+        Frm.PartyID = Local
+        Run(Frm, "ViewPartyDetail")
+        ' The list's current row is elsewhere, as the grid's own Enter leaves it after a pick.
+        Frm.DgPartyMast.CurrentCell = Frm.DgPartyMast.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = Retail).Cells(Frm.DgPName.Name)
+        Frm.BtnPartyHelp.PerformClick()
+        Run(Frm, "DgPartyMast_KeyDown", Frm.DgPartyMast, New KeyEventArgs(Keys.Enter))
+        Assert.Equal(Local, Frm.PartyID)
+        Assert.Equal("LOCAL BUYER", Frm.TxtPartyNm.Text)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub Expenditure_WithinTheStateSplitsGSTAndPostsToLedger()
         Dim Rent As Integer = Account("OFFICE RENT", Transactions.T_EXPENSE, "")
         Dim Frm As New GExpenditure With {.OptFlag = 1}

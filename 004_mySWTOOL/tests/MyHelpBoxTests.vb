@@ -70,12 +70,18 @@ Public Class MyHelpBoxTests
         Assert.True(Hb.HlpFrm.Visible)
     End Sub
 
-    <Fact>
-    Public Sub TickList_SpaceOrAClickTicksOnce_EnterPicksTheTicked()
+    ''' <summary>The cities with a tick column (MARK) before their names.</summary>
+    Private Shared Function TickBox() As HelpBox
         Dim Hb As HelpBox = CityBox("MARK", "NAME", "SRNO")
         Using Con As New Global.Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(Hb.DbSourcePath, "MASTERS.MDB")), Cmd As New Global.Mono.Data.Sqlite.SqliteCommand("ALTER TABLE HELPLIST ADD COLUMN MARK YESNO DEFAULT 0", Con)
             Con.Open() : Cmd.ExecuteNonQuery()
         End Using
+        Return Hb
+    End Function
+
+    <Fact>
+    Public Sub TickList_SpaceOrAClickTicksOnce_EnterPicksTheTicked()
+        Dim Hb As HelpBox = TickBox()
         Hb.DbHelpSize = New Drawing.Size(300, 0)      ' the ticks and the names side by side
         Hb.Press(Keys.F1)
         ' A letter searches the names, not the ticks.
@@ -86,6 +92,17 @@ Public Class MyHelpBoxTests
         Key(Keys.Enter, ChrW(13))
         ' BARODA and SURAT, the list sorted by name.
         Assert.Equal(New Double() {0, 3, 1}, Hb.HelpIDArr)
+    End Sub
+
+    <Fact>
+    Public Sub TickList_NarrowerThanItsColumns_OpensWithItsTickBoxesShown()
+        Dim Hb As HelpBox = TickBox()
+        Hb.DbHelpSize = New Drawing.Size(200, 0)      ' the names column cut at the right
+        Hb.Press(Keys.F1)
+        Assert.Equal(Hb.GrdHlp.Columns(0).Width, Hb.GrdHlp.GetCellDisplayRectangle(0, 0, False).Width)
+        ' Space ticks the box of the row shown highlighted, once.
+        Key(Keys.Space, " "c)
+        Assert.Equal(New Object() {True, False, False}, New Object() {Hb.GrdHlp(0, 0).Value, Hb.GrdHlp(0, 1).Value, Hb.GrdHlp(0, 2).Value})
     End Sub
 
     <Fact>

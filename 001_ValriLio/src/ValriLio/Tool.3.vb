@@ -99,8 +99,8 @@ Partial Module Tool
 
     Public Sub DgRowFocus(ByRef dgview As DataGridView, FocusCol As Integer, SrchColId As Integer, ByRef TxtBx As String)
 
-        ' Only the first row whose search cell equals the text exactly is selected, and it is made
-        ' visible if hidden. Blank text does nothing.
+        ' Only the first row whose search cell equals the text exactly becomes the current row, so
+        ' Enter picks it, and it is made visible if hidden. Blank text does nothing.
         If TxtBx.Trim <> "" Then
             Dim i As Integer
             Dim StrGrd As String = ""
@@ -117,7 +117,7 @@ Partial Module Tool
                             End If
                         Catch
                         End Try
-                        dgview.Item(FocusCol, i).Selected = True
+                        dgview.CurrentCell = dgview.Item(FocusCol, i)
                         Exit Sub
                     End If
                     'showing matched rows in datagridview end

@@ -464,12 +464,13 @@ Namespace melraRel.MyHelpTextBox
 
                 ' The sort uses column 1 when column 0 is the tick box. This sort replaces the
                 ' key sort above. The list opens on the row found there, else on its top row, with
-                ' the current cell in the names, which the letters typed then search (entering
-                ' another column empties the search box).
+                ' the current cell in its first column, so a tick list's boxes are in sight, and the
+                ' letters typed search the names (entering another column empties the search box).
                 Try
                     Dim NmCol As Integer = IIf(HasTickCol, 1, 0)
                     GrdHlp.Sort(GrdHlp.Columns(NmCol), System.ComponentModel.ListSortDirection.Ascending)
-                    GrdHlp.CurrentCell = GrdHlp(NmCol, IIf(TxtSearch.Text <> "", GrdHlp.CurrentRow.Index, 0))
+                    GrdHlp.CurrentCell = GrdHlp(0, IIf(TxtSearch.Text <> "", GrdHlp.CurrentRow.Index, 0))
+                    ClearSearchTB(New DataGridViewCellEventArgs(NmCol, 0), TxtSearch)
                 Catch ex As Exception
                     GrdHlp(0, 0).Selected = True
 
