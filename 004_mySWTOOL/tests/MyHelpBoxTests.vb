@@ -95,6 +95,20 @@ Public Class MyHelpBoxTests
     End Sub
 
     <Fact>
+    Public Sub TickList_ATickIsKeptInItsTable_TheListOpenedAgainShowsIt()
+        Dim Hb As HelpBox = TickBox()
+        Hb.Press(Keys.F1)
+        Key(Keys.Space, " "c)
+        Key(Keys.Enter, ChrW(13))
+        Hb.Press(Keys.F1)
+        Assert.Equal(True, Hb.GrdHlp(0, 0).Value)
+        Click(Hb.GrdHlp, 0, 2)
+        Key(Keys.Enter, ChrW(13))
+        ' AHMEDABAD, ticked before, and SURAT.
+        Assert.Equal(New Double() {0, 2, 1}, Hb.HelpIDArr)
+    End Sub
+
+    <Fact>
     Public Sub TickList_NarrowerThanItsColumns_OpensWithItsTickBoxesShown()
         Dim Hb As HelpBox = TickBox()
         Hb.DbHelpSize = New Drawing.Size(200, 0)      ' the names column cut at the right

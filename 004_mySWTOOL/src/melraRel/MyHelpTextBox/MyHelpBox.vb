@@ -718,6 +718,7 @@ Namespace melraRel.MyHelpTextBox
                             ' are only changed on screen.
                             GrdHlp.CurrentRow.Cells(0).Value = Not GrdHlp.CurrentRow.Cells(0).Value
                             If Val(GrdHlp.CurrentRow.Cells(GrdHlp.ColumnCount - 1).Value) > 0 Then
+                                If Me.HelpKeyField.Trim = "" Then HelpKeyField = Me.DbFieldNames(Me.DbFieldNames.Length - 1)
                                 Dim odb As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Me.DbSourcePath & "\" & Me.DbSourceFile & ";Jet OLEDB:Database Password=" & MstrPswd & ";")
                                 Dim OCmd As New OleDb.OleDbCommand
                                 odb.Open()
