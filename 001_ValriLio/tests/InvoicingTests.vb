@@ -227,6 +227,20 @@ Public Class InvoicingTests
     End Sub
 
     <Fact>
+    Public Sub Sale_PartyListOpenedWithNoPartyPicksTheTopRowOnEnter()
+        Account("RETAIL BUYER", Transactions.T_CUSTOMER, "MAHARASHTRA")
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Frm.BtnNew.PerformClick()
+        ' The list's current row is below the top one, as the last bill's pick left it.
+        Frm.DgPartyMast.CurrentCell = Frm.DgPartyMast.Item(Frm.DgPName.Name, Frm.DgPartyMast.RowCount - 1)
+        Frm.BtnPartyHelp.PerformClick()
+        Run(Frm, "DgPartyMast_KeyDown", Frm.DgPartyMast, New KeyEventArgs(Keys.Enter))
+        Assert.Equal(Local, Frm.PartyID)
+        Assert.Equal("LOCAL BUYER", Frm.TxtPartyNm.Text)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub Expenditure_WithinTheStateSplitsGSTAndPostsToLedger()
         Dim Rent As Integer = Account("OFFICE RENT", Transactions.T_EXPENSE, "")
         Dim Frm As New GExpenditure With {.OptFlag = 1}

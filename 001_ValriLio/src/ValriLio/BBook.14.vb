@@ -215,8 +215,8 @@ Partial Public Class BBook
     End Sub
     Private Sub BtnAParty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAParty.Click
         If PartyID > 0 Then DgRowFocus(DgParty, DgParty.Columns(DgPName.Name).Index, DgParty.Columns(DgPSrNo.Name).Index, PartyID)
-        ' After the stored party is focused, the name cell of the first row is selected.
-        If DgParty.RowCount > 0 Then DgParty.Item(DgPName.Name, 0).Selected = True
+        ' With no stored party, the name cell of the first row is the current one.
+        If PartyID = 0 And DgParty.RowCount > 0 Then DgParty.CurrentCell = DgParty.Item(DgPName.Name, 0)
         ' PnlGrid is disabled while the picker is shown so that keys go to the party grid.
         PnlParty.Visible = True : PnlParty.BringToFront() : PnlGrid.Enabled = False : DgParty.Focus()
     End Sub

@@ -110,7 +110,7 @@ Partial Public Class CBook
         If PartyID > 0 Then
             DgRowFocus(DgParty, DgParty.Columns(DgPName.Name).Index, DgParty.Columns(DgPSrNo.Name).Index, PartyID)
         Else
-            If DgParty.RowCount > 0 Then DgParty(DgPName.Name, 0).Selected = True
+            If DgParty.RowCount > 0 Then DgParty.CurrentCell = DgParty(DgPName.Name, 0)
         End If
         PnlParty.Visible = True
         PnlParty.BringToFront()

@@ -12,7 +12,7 @@ Partial Public Class GJobwork
             Tool.DgRowFocus(DgGoodsH, DgGoodsH.Columns(DgHGName.Name).Index, DgGoodsH.Columns(DgHGSrNo.Name).Index, GoodsID)
         Else
             If DgGoodsH.RowCount > 0 Then
-                DgGoodsH.Item(DgHGName.Name, 0).Selected = True
+                DgGoodsH.CurrentCell = DgGoodsH.Item(DgHGName.Name, 0)
                 DgGoodsH.Focus()
             Else
                 BtnGoodsNew.Focus()

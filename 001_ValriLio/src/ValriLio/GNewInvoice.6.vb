@@ -143,7 +143,7 @@ Partial Public Class GNewInvoice
         If xSrno > 0 Then
             DgRowFocus(DgPartyMast, DgPartyMast.Columns(DgPName.Name).Index, DgPartyMast.Columns(DgPSrNo.Name).Index, xSrno)
         ElseIf DgPartyMast.RowCount > 0 Then
-            DgPartyMast.Item(DgPName.Name, 0).Selected = True
+            DgPartyMast.CurrentCell = DgPartyMast.Item(DgPName.Name, 0)
         End If
         If PartyTypeID = Transactions.T_CUSTOMER Then
             lblhelphead.Text = "CUSTOMER MASTER"

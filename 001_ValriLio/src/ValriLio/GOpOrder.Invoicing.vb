@@ -29,7 +29,7 @@ Partial Public Class GOpOrder
         If PartyID > 0 Then
             DgRowFocus(DgPartyH, DgPartyH.Columns(DgPName.Name).Index, DgPartyH.Columns(DgPSrNo.Name).Index, PartyID)
         ElseIf DgPartyH.RowCount > 0 Then
-            DgPartyH.Item(DgPName.Name, 0).Selected = True
+            DgPartyH.CurrentCell = DgPartyH.Item(DgPName.Name, 0)
         End If
         PnlParty.Visible = True
         PnlParty.BringToFront()
@@ -123,7 +123,7 @@ Partial Public Class GOpOrder
         If GoodsID > 0 Then
             DgRowFocus(DgGoodsH, DgGoodsH.Columns(DgHGName.Name).Index, DgGoodsH.Columns(DgHGSrNo.Name).Index, GoodsID)
         ElseIf DgGoodsH.RowCount > 0 Then
-            DgGoodsH.Item(DgHGName.Name, 0).Selected = True
+            DgGoodsH.CurrentCell = DgGoodsH.Item(DgHGName.Name, 0)
         End If
         PnlGoodsH.Visible = True
         PnlGoodsH.BringToFront()

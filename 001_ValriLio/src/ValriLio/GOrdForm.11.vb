@@ -202,11 +202,12 @@ Partial Public Class GOrdForm
             Tool.DgRowFocus(DgPartyH, DgPartyH.Columns(DgPName.Name).Index, DgPartyH.Columns(DgPSrNo.Name).Index, PartyID)
         Else
             If DgPartyH.RowCount > 0 Then
-                DgPartyH.Item(DgPName.Name, 0).Selected = True
+                DgPartyH.CurrentCell = DgPartyH.Item(DgPName.Name, 0)
             End If
         End If
         PnlParty.Visible = True
         PnlParty.BringToFront()
+        TxtMSearch.Text = ""
         PnlEntry.Enabled = False
         DgPartyH.Focus()
     End Sub
@@ -318,7 +319,7 @@ Partial Public Class GOrdForm
             Tool.DgRowFocus(DgGoodsH, DgGoodsH.Columns(DgHGName.Name).Index, DgGoodsH.Columns(DgHGSrNo.Name).Index, GoodsID)
         Else
             If DgGoodsH.RowCount > 0 Then
-                DgGoodsH.Item(DgHGName.Name, 0).Selected = True
+                DgGoodsH.CurrentCell = DgGoodsH.Item(DgHGName.Name, 0)
                 DgGoodsH.Focus()
             Else
                 BtnGoodsNew.Focus()
@@ -451,7 +452,7 @@ Partial Public Class GOrdForm
             Tool.DgRowFocus(DgPartyH, DgPartyH.Columns(DgPName.Name).Index, DgPartyH.Columns(DgPSrNo.Name).Index, PartyID)
         Else
             If DgPartyH.RowCount > 0 Then
-                DgPartyH.Item(DgPName.Name, 0).Selected = True
+                DgPartyH.CurrentCell = DgPartyH.Item(DgPName.Name, 0)
             End If
         End If
         PnlParty.Visible = True

@@ -304,7 +304,7 @@ Partial Public Class GPurcSale
         If PartyID > 0 Then
             DgRowFocus(Me.DgPartyMast, Me.DgPartyMast.Columns(DgPName.Name).Index, Me.DgPartyMast.Columns(DgPSrNo.Name).Index, PartyID)
         ElseIf Me.DgPartyMast.RowCount > 0 Then
-            Me.DgPartyMast.Item(DgPName.Name, 0).Selected = True
+            Me.DgPartyMast.CurrentCell = Me.DgPartyMast.Item(DgPName.Name, 0)
         End If
         PnlParty.Visible = True
         PnlParty.BringToFront()

@@ -240,7 +240,7 @@ Partial Public Class GPurcSale
         If PartyHelpID > 0 Then
             DgRowFocus(DgPartyMast, DgPartyMast.Columns(DgPName.Name).Index, DgPartyMast.Columns(DgPSrNo.Name).Index, PartyHelpID)
         ElseIf DgPartyMast.RowCount > 0 Then
-            DgPartyMast.Item(DgPName.Name, 0).Selected = True
+            DgPartyMast.CurrentCell = DgPartyMast.Item(DgPName.Name, 0)
         End If
         PnlParty.Visible = True
         PnlParty.BringToFront()
@@ -298,7 +298,7 @@ Partial Public Class GPurcSale
         If BatchId > 0 Then
             DgRowFocus(DgBatch, DgBatch.Columns(DgHBBALNO.Name).Index, DgBatch.Columns(DgHBsrno.Name).Index, BatchId)
         ElseIf DgBatch.RowCount > 0 Then
-            DgBatch.Item(DgHBBALNO.Name, 0).Selected = True
+            DgBatch.CurrentCell = DgBatch.Item(DgHBBALNO.Name, 0)
         End If
     End Sub
 

@@ -112,7 +112,7 @@ Partial Public Class GPurcSale
         If GoodsID > 0 Then
             DgRowFocus(DgGoods, DgGoods.Columns(DgHGName.Name).Index, DgGoods.Columns(DgHGSrNo.Name).Index, GoodsID)
         ElseIf DgGoods.RowCount > 0 Then
-            DgGoods.Item(DgHGName.Name, 0).Selected = True
+            DgGoods.CurrentCell = DgGoods.Item(DgHGName.Name, 0)
         End If
         PnlGoods.Visible = True
         PnlGoods.BringToFront()
