@@ -128,7 +128,7 @@ Public Class RegisterReportsTests
     ''' <summary>
     ''' 5 of the goods at 80 sold to the buyer through the GST invoice window: 400 + 72 GST.
     ''' </summary>
-    Private Sub Sale(ByVal Dated As String, ByVal Bill As String)
+    Private Sub Sale(ByVal Dated As String, ByVal Bill As String, Optional ByVal Agent As Integer = 0)
         Dim Inv As New GPurcSale
         Inv.OptionFlag = Inv.OPTSALES
         Inv.Show()
@@ -137,6 +137,7 @@ Public Class RegisterReportsTests
         Inv.TxtTradAcNm.SetHelpValue(SalesAc)
         Inv.PartyID = Buyer
         Run(Inv, "ViewPartyDetail")
+        If Agent > 0 Then Inv.TxtAgentNm.SetHelpValue(Agent)
         Inv.BtnGNew.PerformClick()
         Inv.DgGoods.CurrentCell = Inv.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Inv.DgHGSrNo.Name).Value & "") = 1).Cells(Inv.DgHGName.Name)
         Run(Inv, "GoodsSelection", Inv.DgGoods, EventArgs.Empty)
@@ -190,6 +191,44 @@ Public Class RegisterReportsTests
             Next
             Frm.Close()
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Issue 62: each agent's group of the agent-wise register ends on a row with the agent's name
+    ''' and the group's totals (it printed the unsplit register's ?tamt? ... and no name).
+    ''' </summary>
+    <Fact>
+    Public Sub GPSREG_AgentWiseRegisterNamesAndTotalsEachAgent()
+        Dim Ram As Integer = Account("RAM AGENT", Transactions.T_AGENT), Shah As Integer = Account("SHAH AGENT", Transactions.T_AGENT)
+        Sale("10/05/2024", "106", Ram) : Sale("11/05/2024", "107", Ram) : Sale("12/05/2024", "105", Shah)
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        Mdi.GSTSALEREGISTERAGEToolStripMenuItem.PerformClick()
+        Dim Frm As GPSREG = Global.My.MyProject.Forms.GPSREG
+        Frm.CboMonth.Text = "May"
+        Dim Reg As String = Generate(Frm.BtnProceed)
+        Frm.Close()
+        Assert.DoesNotMatch("\?[a-z0-9]+\?", Reg)
+        Assert.Matches("<td>106</td>[\s\S]*<td>107</td>.*\s*<APDET><tr><td colspan=4><b>AGENT : RAM AGENT</b></td><td>944\.00</td>[\s\S]*<td>105</td>.*\s*<APDET><tr><td colspan=4><b>AGENT : SHAH AGENT</b></td><td>472\.00</td>", Reg)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 62: the MSME register shows its "as on" date for the user to set, and counts each
+    ''' bill's days to it.
+    ''' </summary>
+    <Fact>
+    Public Sub GPSREG_MSMERegisterCountsDaysToTheDateSet()
+        Sale("10/04/2024", "S-1")
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        Mdi.SALESMSMEDUEREGISTERToolStripMenuItem.PerformClick()
+        Dim Frm As GPSREG = Global.My.MyProject.Forms.GPSREG
+        Assert.True(Frm.dtMSMEason.Visible And Frm.LblMSMEason.Visible)
+        Frm.dtMSMEason.Text = "30/06/2024"
+        Dim Reg As String = Generate(Frm.BtnPrintDue)
+        Frm.Close()
+        Assert.Contains("AS ON 30/06/2024", Reg)
+        Assert.Matches("<td>10/04/2024</td><td>S-1</td>.*<td>25/05/2024</td><td>81</td><td>-36</td>", Reg)
     End Sub
 
     <Fact>

@@ -86,9 +86,12 @@ Partial Public Class GPSREG
             PnlParty.DbSourceFile = YEARPATH & "\ACCYEAR.MDB"
             FillPartyHelp()
             DtFrom.Text = GetDateInEntryFormat(StDate, True) : DtTo.Text = GetDateInEntryFormat(NdDate, True)
-            ' The due letter and the MSME register have option panels of their own.
+            ' The due letter and the MSME register have option panels of their own; the MSME
+            ' register counts its days to the "as on" date, today's unless the user sets another.
             PnlDueLetter.Visible = (EntOption = REP_INVOICEDUELETTER Or EntOption = REP_MSME)
             PnlMSME.Visible = (EntOption = REP_MSME)
+            LblMSMEason.Visible = (EntOption = REP_MSME) : dtMSMEason.Visible = (EntOption = REP_MSME)
+            dtMSMEason.Text = GetDateInEntryFormat(DateToday, True)
             pnlEnt.Visible = Not PnlDueLetter.Visible
             If PnlDueLetter.Visible Then PnlDueLetter.BringToFront()
             LblTitle.Text = IIf(TourFlag, "TOUR TICKET ", IIf(JobExpFlag, "JOB ", "GST ")) & IIf(Flag = Transactions.T_PURCHASE, "PURCHASE", "SALES") & IIf(EntOption = REP_MSME, " MSME DUE REGISTER", IIf(EntOption = REP_INVOICEDUELETTER, " DUE INVOICE LETTER", IIf(EntOption = REP_INVOICEDUEREG, " INVOICE DUE REGISTER", " REGISTER")))

@@ -96,8 +96,9 @@ Partial Module Tool
         For I As Integer = xTot.Length - 1 To 0 Step -1
             xHead.Add(New Object() {"?t" & I & "?", Transform(xTot(I), "9999999999.99").Trim})
         Next
-        ' Columns the report kind does not fill (summary rows are shorter than detail rows) stay blank.
-        Dim xStr As String = Text.RegularExpressions.Regex.Replace(PrintReportArr(xHead, Mid(xBlock(1), "<PSREC>".Length + 1)), "\?[ct]\d+\?", "")
+        ' Columns the report kind does not fill (summary rows are shorter than detail rows) stay blank;
+        ' a TOTROW part, the total of the report unsplit (the GST register's), is left out.
+        Dim xStr As String = Text.RegularExpressions.Regex.Replace(PrintReportArr(xHead, Mid(xBlock(1), "<PSREC>".Length + 1)), "\?[ct]\d+\?|<TOTROW>[\s\S]*?</TOTROW>", "")
 
         xRows = New ArrayList : xHead = New ArrayList
         afill(xTot, 0.0, 0)
