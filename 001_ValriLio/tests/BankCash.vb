@@ -161,6 +161,32 @@ Public Class BankCashTests
         Assert.Equal("TDS OF JUNE", Book.DGrdLst.Rows.Cast(Of DataGridViewRow).Single(Function(R) R.Cells(Book.DgSRNO.Name).Value & "" = Id).Cells(Book.DgREMARK.Name).Value & "")
         Finish(Frm)
     End Sub
+
+    ''' <summary>Item 3 of issue 62: the pay-in-slip's New keeps its bank, so the multi-entry grid opens on it and takes input, and the slip prints it.</summary>
+    <Fact>
+    Public Sub BBook_NewKeepsItsBank()
+        Dim Frm As Company = Opened("PAY SLIP LTD")
+        Dim Bank As Integer = Account("SBI", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Buyer As Integer = Account("NASIK BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities")
+        Dim Book As BBook = BankBook(Main.PAYINSLIPToolStripMenuItem, Bank)
+        Entry(Book, Buyer, 600)
+        Assert.Equal("SBI", Book.CboBank.Text)
+        ' The party list opened from a single entry and left leaves the multi-entry grid open to input.
+        Book.BtnNew.PerformClick() : Book.BtnPartyHelp.PerformClick() : Book.BtnPartyBack.PerformClick() : Book.BtnBack.PerformClick()
+        Book.btnMultiEntry.PerformClick()
+        Assert.True(Book.PnlMNew.Visible And Book.PnlMNew.Enabled)
+        ' The slip in the special layout, its cheques-per-page box answered with its 12.
+        Dim Answer As New Timer With {.Interval = 100}
+        AddHandler Answer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(F) F.Text = "CHEQUE PER PAGE").ToList.ForEach(Sub(F) F.AcceptButton.PerformClick())
+        Answer.Start()
+        Book.BtnMEBack.PerformClick() : Book.btnSlipPrint.PerformClick() : Book.BtnSlpPrint.PerformClick() : Application.DoEvents()
+        Dim Opt As PrintOpt = Global.My.MyProject.Forms.PrintOpt
+        Opt.RdSpec.Checked = True : Opt.BtnGnrt.PerformClick()
+        Answer.Stop()
+        Assert.Contains("BANK : SBI", File.ReadAllText(Opt.LblFlName.Text))
+        Finish(Frm)
+    End Sub
+
     ''' <summary>A journal voucher saved through JOURNAL VOUCHER (JVBook).</summary>
     Private Shared Sub Voucher(ByVal DbId As Integer, ByVal CrId As Integer, ByVal Amount As Double)
         Menu(Main.JOURNALVOUCHERToolStripMenuItem)

@@ -65,6 +65,7 @@ Partial Public Class BBook
             rowid = DGrdLst.RowCount : colid = DGrdLst.Columns(DDgDate.Name).Index
             BBookID = 0 : PartyID = 0 : PType = 0 : PTypeStr = "" : xBillId = 0 : xBillNo = ""
             ModifyFlag = False : InsertFlag = False
+            If BankID > 0 Then If QuickEntry Then txtBanke.SetHelpValue(BankID) Else CboBank.SetHelpValue(BankID)
             DtDate.SetDateInShowFormat(DateTodayStr, False)
             TxtAMOUNT.Text = "0"
             PnlPaySlip.Visible = True : PnlPaySlip.BringToFront()
@@ -152,7 +153,7 @@ Partial Public Class BBook
         DgNew.Rows.Add(1)
         DgNew.Item(DgNDate.Name, 0).Value = DateTodayStr
         LblTotal.Text = "0"
-        PnlMNew.Visible = True : PnlMNew.BringToFront()
+        PnlMNew.Visible = True : PnlMNew.Enabled = True : PnlMNew.BringToFront()
         PnlGrid.Enabled = False : btnULed1.Visible = False
         DgNew.Focus()
     End Sub
@@ -212,10 +213,9 @@ Partial Public Class BBook
 
     Private Sub BtnSlpPrint_Click(sender As Object, e As EventArgs) Handles BtnSlpPrint.Click
         If TxtPSlipNo.Text.Trim = "" Then MsgBox("PLEASE ENTER SLIP NO. !", MsgBoxStyle.Information) : TxtPSlipNo.Focus() : Exit Sub
-        Dim xCond As String = " AND SLIPNO = '" & Replace(TxtPSlipNo.Text.Trim, "'", "''") & "'"
-        PrintFileName = "SLIP" & TxtPSlipNo.Text
-        filestr = ""
-        If Slip_Printing(xCond) Then ViewReport(PRN_BANKCASH, Me, False, False, True)
+        ' The print manager's slip report (PRN_SLIP) writes the slip through Slip_Printing(BBook.Tag).
+        Tag = " AND SLIPNO = '" & Replace(TxtPSlipNo.Text.Trim, "'", "''") & "'"
+        ViewReport(PRN_SLIP, Me, False, False, True)
     End Sub
 
     Private Sub BtnSlpBack_Click(sender As Object, e As EventArgs) Handles BtnSlpBack.Click
