@@ -357,4 +357,35 @@ Public Class BankCashTests
         Reg.Close()
         Finish(Frm)
     End Sub
+
+    ''' <summary>
+    ''' Item 1 of issue 65: a row of the pay-in-slip's multi-entry grid, on the working date, whose
+    ''' party is picked from the list (Enter) and whose amount is then typed, is saved as an entry of
+    ''' the bank on that date.
+    ''' </summary>
+    <Fact>
+    Public Sub BBook_MultiEntryRowIsSavedOnItsDate()
+        Dim Frm As Company = Opened("MULTI SLIP LTD")
+        Dim Bank As Integer = Account("SBI", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Buyer As Integer = Account("NASIK BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities")
+        Dim Working As String = Tool.DateTodayStr
+        Tool.DateTodayStr = "20240620"
+        Try
+            Dim Book As BBook = BankBook(Main.PAYINSLIPToolStripMenuItem, Bank)
+            Book.btnMultiEntry.PerformClick()
+            Book.DgNew.CurrentCell = Book.DgNew(Book.DgNChqNo.Name, 0)
+            Run(Book, "DgNew_KeyDown", Book.DgNew, New KeyEventArgs(Keys.Enter))
+            Book.DgParty.CurrentCell = Book.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Book.DgPSrNo.Name).Value & "") = Buyer).Cells(Book.DgPName.Name)
+            Run(Book, "DgParty_KeyDown", Book.DgParty, New KeyEventArgs(Keys.Enter))
+            Book.DgNew.CurrentCell = Book.DgNew(Book.DgNAmt.Name, 0)
+            Book.DgNew.BeginEdit(True) : Book.DgNew.EditingControl.Text = "750" : Book.DgNew.EndEdit()
+            Book.BtnMESave.PerformClick()
+            Assert.Equal($"20240620|{Buyer}|750", Tool.GetValue(Tool.structY.Con, "SELECT [DATE] & '|' & PARTY & '|' & PAMOUNT FROM BBOOK WHERE BANK = " & Bank) & "")
+            ' The list shows it, and the book stays on its bank for the next slip.
+            Assert.Equal({"20/06/2024", "NASIK BUYER", "SBI"}, {Book.DGrdLst.Rows(0).Cells(Book.DDgDate.Name).Value & "", Book.DGrdLst.Rows(0).Cells(Book.DgPARTYNM.Name).Value & "", Book.CboBank.Text})
+        Finally
+            Tool.DateTodayStr = Working
+        End Try
+        Finish(Frm)
+    End Sub
 End Class

@@ -209,7 +209,7 @@ Partial Public Class BBook
             ' Selecting the amount cell puts the cursor there for the next entry after the party
             ' is filled in.
             DgNew.CurrentRow.Cells(DgNAmt.Name).Selected = True
-            Me.TxtMSearch.Text = "" : CType(Me.PnlParty, Control).Visible = False
+            Me.TxtMSearch.Text = "" : CType(Me.PnlParty, Control).Visible = False : PnlMNew.Enabled = True
             DgNew.Focus()
         End If
     End Sub

@@ -26,8 +26,12 @@ Partial Public Class BBook
         Me.DGrdLst.SetBounds(3, 112, 789, 290)
         Me.PnlButtons.SetBounds(3, 405, 789, 70)
         Me.PnlButtons.Controls.AddRange(New Control() {BtnNew, BtnMod, BtnRem, BtnQry, BtnPrnt, BtnMBack, BtnPrintRec, btnSlipPrint, BtnBClr, BtnPrintChq, BtnPendingInv, btnClrRecty, btnMultiEntry, btnMMod, btnOldInvClear})
-        BtnPrintChq.SetBounds(3, 2, 70, 63) : BtnPendingInv.SetBounds(76, 2, 70, 63) : btnClrRecty.SetBounds(149, 2, 70, 63)
-        btnMultiEntry.SetBounds(222, 2, 70, 63) : btnMMod.SetBounds(222, 2, 70, 63) : btnOldInvClear.SetBounds(149, 2, 70, 63)
+        ' Print Cheque shows in cheque mode beside ChequePrint.exe (Load); the buttons with no job stay hidden.
+        BtnPrintChq.SetBounds(3, 2, 70, 63) : BtnPrintChq.Text = "Print" & vbCrLf & "Cheque" : BtnPrintChq.Visible = False
+        BtnPendingInv.Visible = False : btnClrRecty.Visible = False : btnMMod.Visible = False
+        btnMultiEntry.SetBounds(222, 2, 70, 63) : btnMultiEntry.Text = "Multi" & vbCrLf & "Entry"
+        ' The old invoice clearance lies under the GST invoice clearance, as in the cash book.
+        btnOldInvClear.SetBounds(294, 44, 73, 21) : btnOldInvClear.Text = "Old Invoice Clearance" : btnOldInvClear.Font = New Font("Arial", 6.0!)
         ' The filter row of the list panel.
         RdAAllParty.SetBounds(6, 40, 60, 20) : RdAAllParty.Text = "All"
         RdASelParty.SetBounds(70, 40, 70, 20) : RdASelParty.Text = "Party"
@@ -151,7 +155,7 @@ Partial Public Class BBook
         If CboBank.Text.Trim = "" Then MsgBox("PLEASE SELECT BANK FROM THE LIST !", MsgBoxStyle.Information) : CboBank.Focus() : Exit Sub
         DgNew.Rows.Clear()
         DgNew.Rows.Add(1)
-        DgNew.Item(DgNDate.Name, 0).Value = DateTodayStr
+        DgNew.Item(DgNDate.Name, 0).Value = SetDateInShowFormat(DateTodayStr)
         LblTotal.Text = "0"
         PnlMNew.Visible = True : PnlMNew.Enabled = True : PnlMNew.BringToFront()
         PnlGrid.Enabled = False : btnULed1.Visible = False
@@ -190,6 +194,7 @@ Partial Public Class BBook
             If Val(DgNew.Item(DgNAmt.Name, i).Value & "") = 0 Or Val(DgNew.Item(DgNPartyId.Name, i).Value & "") = 0 Then Continue For
             ClearText(Me, Nothing)
             BBookID = 0 : ModifyFlag = False : InsertFlag = False
+            If BankID > 0 Then If QuickEntry Then txtBanke.SetHelpValue(BankID) Else CboBank.SetHelpValue(BankID)
             DtDate.Text = DgNew.Item(DgNDate.Name, i).Value & ""
             TxtCHQNO.Text = DgNew.Item(DgNChqNo.Name, i).Value & ""
             PartyID = Val(DgNew.Item(DgNPartyId.Name, i).Value & "")
