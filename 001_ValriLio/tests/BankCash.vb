@@ -357,4 +357,16 @@ Public Class BankCashTests
         Reg.Close()
         Finish(Frm)
     End Sub
+
+    ''' <summary>Item 2 of issue 65: Print Receipt on a saved pay-in-slip entry opens the print manager on the bank receipt, written with the entry's party, amount, cheque number and bank.</summary>
+    <Fact>
+    Public Sub BBook_PrintReceiptWritesTheEntrysReceipt()
+        Dim Frm As Company = Opened("BANK RECEIPT LTD")
+        Dim Bank As Integer = Account("CITY BANK", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Buyer As Integer = Account("NASIK BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities")
+        Dim Book As BBook = BankBook(Main.PAYINSLIPToolStripMenuItem, Bank)
+        Entry(Book, Buyer, 600)
+        Assert.Matches("Received from : NASIK BUYER<br>Rs\.\s+600\.00 .*<br>By cheque no\. 004512 on CITY BANK", Generate(Book.BtnPrintRec, "SPECIAL"))
+        Finish(Frm)
+    End Sub
 End Class

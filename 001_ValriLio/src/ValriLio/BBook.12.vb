@@ -300,7 +300,7 @@ Partial Public Class BBook
         DBQuery(structY.Con, "UPDATE BBOOK SET RCFLAG = " & ChkAll.Checked, True, True, "")
     End Sub
 
-    Private Sub btnDscRcpt_Click(sender As Object, e As EventArgs) Handles btnDscRcpt.Click
+    Private Sub btnDscRcpt_Click(sender As Object, e As EventArgs) Handles btnDscRcpt.Click, BtnPrintRec.Click
         DscRcptFlag = True
         plbs.ViewReport(plbs.PRN_BRECEIPTPAY, Me, True, False, False)
     End Sub

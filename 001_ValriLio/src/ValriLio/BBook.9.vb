@@ -169,6 +169,8 @@ Partial Public Class BBook
                     Catch
                     End Try
                 End If
+            ElseIf e.KeyCode = Keys.F7 Then
+                If BtnPrintRec.Enabled Then btnDscRcpt_Click(sender, e)
             ElseIf e.KeyCode = Keys.Return Then
                 If BtnMod.Enabled Then e.Handled = True : btnMod_Click(sender, e)
             ElseIf e.KeyCode = Keys.Space Then
