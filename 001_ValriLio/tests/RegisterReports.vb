@@ -307,4 +307,25 @@ Public Class RegisterReportsTests
         ' 6000 owed from 15/06/2024: 290 days at 1.5% a 30-day month, 870.00 payable.
         Assert.Matches("RAM SUPPLIERS\s+-\s+870\.00", Chart)
     End Sub
+
+    ''' <summary>
+    ''' Issue 66: agents ticked with no trade account picked give the bills of those agents only,
+    ''' with their totals (the query had a second WHERE: an SQL error and no bills).
+    ''' </summary>
+    <Fact>
+    Public Sub GPSREG_AgentsTickedWithoutTradeAccountGiveOnlyTheirBills()
+        Dim Shah As Integer = Account("SHAH AGENT", Transactions.T_AGENT), Mehta As Integer = Account("MEHTA", Transactions.T_AGENT), Joshi As Integer = Account("JOSHI", Transactions.T_AGENT)
+        Sale("10/05/2024", "101", Shah) : Sale("11/05/2024", "102", Mehta) : Sale("12/05/2024", "103", Joshi)
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        Mdi.GSTSALESREGISTERToolStripMenuItem.PerformClick()
+        Dim Frm As GPSREG = Global.My.MyProject.Forms.GPSREG
+        Frm.CboMonth.Text = "May"
+        Frm.TxtAgentNm.HelpIDArr = {0, Shah, Joshi}
+        Dim Reg As String = Generate(Frm.BtnProceed)
+        Frm.Close()
+        Assert.Empty(Dialogs.Shown)
+        Assert.Matches("<td>101</td>[\s\S]*<td>103</td>[\s\S]*<td colspan=4>Total</td><td>\s*944\.00</td>", Reg)
+        Assert.DoesNotContain("<td>102</td>", Reg)
+    End Sub
 End Class

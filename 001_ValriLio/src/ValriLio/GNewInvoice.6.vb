@@ -158,6 +158,7 @@ Partial Public Class GNewInvoice
         DgPartyMast.BackgroundColor = PnlParty.BackColor
         PnlParty.Visible = True
         PnlParty.BringToFront()
+        TxtPMSearch.Text = ""
         ' The entry panel stays disabled until BtnPMBack_Click re-enables it, so only the lookup
         ' takes input.
         PnlEntry.Enabled = False

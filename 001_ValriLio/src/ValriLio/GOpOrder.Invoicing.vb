@@ -33,6 +33,7 @@ Partial Public Class GOpOrder
         End If
         PnlParty.Visible = True
         PnlParty.BringToFront()
+        TxtMSearch.Text = ""
         PnlEntry.Enabled = False
         DgPartyH.Focus()
     End Sub

@@ -138,7 +138,7 @@ Partial Public Class GPSREG
         Dim GAMT As Double = 0
         Dim CAMT As Double = 0
         Dim ColCount As Integer = 0
-        Dim WHERE As Boolean = False
+        Dim WHERE As Boolean = True
         ' Cancelled invoices (CNCLFLG = 'Y') are always excluded.
         Dim CheckWhere As String = "SELECT * FROM G" & IIf(Flag = Transactions.T_PURCHASE, "PURCH", "SALE") & " WHERE CNCLFLG <> 'Y'"
         If TxtTradAcNm.Text.Trim <> "" Then
