@@ -15,6 +15,9 @@ Public Class MyDateTests
             Dim Frm As New Form
             Frm.Controls.Add(Me)
             Frm.Show()
+            ' Set as the forms' designer code sets them, mask first.
+            Mask = "00/00/0000"
+            TextMaskFormat = MaskFormat.IncludePromptAndLiterals
         End Sub
 
         ''' <summary>Runs the check done when focus leaves the box; False keeps focus in it.</summary>

@@ -99,17 +99,15 @@ Namespace melraRel.Mydate1
             cal.Name = "cal1"
             mycalvisible = False
 
-            Me.TextMaskFormat = MaskFormat.IncludePromptAndLiterals
-
             Mask = "00" & DateSep & "00" & DateSep & "0000"
+
+            ' Set after Mask: Mono's Mask starts a new provider that leaves the prompts out of Text.
+            Me.TextMaskFormat = MaskFormat.IncludePromptAndLiterals
 
             ' This is the text of an empty box. IncludePromptAndLiterals keeps the '_' prompts and
             ' the separators, so blank checks compare the trimmed Text with this string.
             DtFormat = "__" & DateSep & "__" & DateSep & "____"
             Text = ""
-            ' Mono's MaskedTextBox leaves the prompts out of Text ("  /  /"), so the empty text is
-            ' taken from the box itself.
-            DtFormat = Trim(Text)
 
             BtnShowCal.Size = New Size(30, Me.Height)
 
