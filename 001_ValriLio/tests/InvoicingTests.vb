@@ -83,9 +83,10 @@ Public Class InvoicingTests
     ''' <summary>
     ''' An invoice entered as a user enters it: new, date and number, the party picked from its
     ''' list, one goods line (quantity x rate) saved from the goods panel (the goods list that
-    ''' reopens for the next line is closed), then the bill saved. Returns the saved bill's SRNO.
+    ''' reopens for the next line is closed), then the bill saved; Pick sets the boxes the user
+    ''' sets after the party. Returns the saved bill's SRNO.
     ''' </summary>
-    Private Function Invoice(ByVal Frm As GPurcSale, ByVal Bill As String, ByVal Party As Integer, ByVal Qty As Double, ByVal Rate As Double, Optional ByVal Item As Integer = Goods) As Integer
+    Private Function Invoice(ByVal Frm As GPurcSale, ByVal Bill As String, ByVal Party As Integer, ByVal Qty As Double, ByVal Rate As Double, Optional ByVal Item As Integer = Goods, Optional ByVal Pick As Action = Nothing) As Integer
         Dim Sales As Boolean = Frm.OptionFlag = Frm.OPTSALES
         Frm.BtnNew.PerformClick()
         Frm.DtDATE.Text = "15/06/2024"
@@ -94,6 +95,7 @@ Public Class InvoicingTests
         If Party > 0 Then
             Frm.PartyID = Party
             Run(Frm, "ViewPartyDetail")
+            If Pick IsNot Nothing Then Pick()
             Frm.BtnGNew.PerformClick()
             Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Item).Cells(Frm.DgHGName.Name)
             Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
@@ -237,6 +239,41 @@ Public Class InvoicingTests
         Run(Frm, "DgPartyMast_KeyDown", Frm.DgPartyMast, New KeyEventArgs(Keys.Enter))
         Assert.Equal(Local, Frm.PartyID)
         Assert.Equal("LOCAL BUYER", Frm.TxtPartyNm.Text)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_PlaceOfSupplyPickedAfterThePartyIsKept()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "106", Local, 4, 100, Pick:=Sub()
+                                                                         Frm.cboPplace.Text = "UTTAR PRADESH"
+                                                                         Run(Frm, "cboPplace_Leave", Frm.cboPplace, EventArgs.Empty)
+                                                                     End Sub)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("UTTAR PRADESH", Tool.GetValue(Tool.structY.Con, "SELECT PSTATE FROM GSALE WHERE SRNO = " & Id))
+        Assert.Equal(72.0, Field("GSALE", "IGST", Id))
+        ' The next bill to the party, with no place picked, takes the party's state again.
+        Id = Invoice(Frm, "107", Local, 4, 100)
+        Assert.Equal("MAHARASHTRA", Tool.GetValue(Tool.structY.Con, "SELECT PSTATE FROM GSALE WHERE SRNO = " & Id))
+        Assert.Equal(36.0, Field("GSALE", "CGST", Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_NewAfterABillLetsTheTypeBePickedForAPartyWithNoState()
+        Dim Abroad As Integer = Account("LONDON BUYER", Transactions.T_CUSTOMER, "")
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Assert.True(Invoice(Frm, "108", Local, 2, 100) > 0, String.Join(" | ", Dialogs.Shown))
+        Frm.BtnNew.PerformClick()
+        Assert.Equal("0", Frm.lblTotQty.Text)
+        ' An export bill with no place of supply, its type picked by the user in the Type box.
+        Dim Id As Integer = Invoice(Frm, "109", Abroad, 4, 100, Pick:=Sub()
+                                                                          Frm.CboInvType.SelectedIndex = 2
+                                                                          Assert.True(Frm.CboBTYPE.Enabled)
+                                                                          Frm.CboBTYPE.SelectedIndex = 2
+                                                                      End Sub)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(72.0, Field("GSALE", "IGST", Id))
         Frm.Hide()
     End Sub
 

@@ -427,7 +427,7 @@ Partial Class GNewInvoice
         Me.BtnSuppHelp.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.BtnSuppHelp.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BtnSuppHelp.ImageKey = "(none)"
-        Me.BtnSuppHelp.Location = New System.Drawing.Point(401, 92)
+        Me.BtnSuppHelp.Location = New System.Drawing.Point(401, 64)
         Me.BtnSuppHelp.Margin = New System.Windows.Forms.Padding(0)
         Me.BtnSuppHelp.Name = "BtnSuppHelp"
         Me.BtnSuppHelp.Size = New System.Drawing.Size(36, 21)
@@ -443,7 +443,7 @@ Partial Class GNewInvoice
         Me.BtnCustHelp.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.BtnCustHelp.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BtnCustHelp.ImageKey = "(none)"
-        Me.BtnCustHelp.Location = New System.Drawing.Point(401, 64)
+        Me.BtnCustHelp.Location = New System.Drawing.Point(401, 92)
         Me.BtnCustHelp.Margin = New System.Windows.Forms.Padding(0)
         Me.BtnCustHelp.Name = "BtnCustHelp"
         Me.BtnCustHelp.Size = New System.Drawing.Size(36, 21)

@@ -197,6 +197,8 @@ Partial Public Class GPurcSale
             BtnGRem.Enabled = False
             ' The bill-level discount can be typed only while there are no goods lines.
             TxtDISCV.ReadOnly = False
+            CboBTYPE.Enabled = True
+            lblTotQty.Text = 0
         Else
             ' The bill type stays editable after lines exist only for purchases.
             If OptionFlag = OPTPURCHASE Then

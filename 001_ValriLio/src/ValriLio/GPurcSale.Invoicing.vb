@@ -456,9 +456,12 @@ Partial Public Class GPurcSale
 #End Region
 
 #Region "Party and goods"
+    ' The party whose state ViewPartyDetail last put in the place of supply.
+    Private PlacePartyID As Integer
     ''' <summary>
-    ''' Shows the selected party (PartyID): name, GSTIN, place of supply; on a new entry the bill
-    ''' type follows the party's state, intra-state for the company's own state and inter-state
+    ''' Shows the selected party (PartyID): name, GSTIN, place of supply; on a new entry a party
+    ''' newly picked puts its state in the place of supply, a place picked after it stays, and the
+    ''' bill type follows the place, intra-state for the company's own state and inter-state
     ''' otherwise.
     ''' </summary>
     Private Sub ViewPartyDetail()
@@ -469,10 +472,9 @@ Partial Public Class GPurcSale
             LblPGstNo.Text = ("" & GetValue(structC.Con, "SELECT GSTNO FROM PARTY WHERE SRNO = " & PartyID, True)).Trim
             Dim PState As String = ("" & GetValue(structC.Con, "SELECT STATE FROM PARTY WHERE SRNO = " & PartyID, True)).Trim
             If Not ModifyFlag Then
-                If PState <> "" Then
-                    cboPplace.Text = PState
-                    CboBTYPE.SelectedIndex = IIf(PState = ("" & CompArr(CSTATE)).Trim, 1, 2)
-                End If
+                If PState <> "" And (PartyID <> PlacePartyID Or cboPplace.Text.Trim = "") Then cboPplace.Text = PState
+                PlacePartyID = PartyID
+                If cboPplace.Text.Trim <> "" Then CboBTYPE.SelectedIndex = IIf(cboPplace.Text.Trim = ("" & CompArr(CSTATE)).Trim, 1, 2)
                 If CboExpFormat.Items.Contains("B2B") Then CboExpFormat.Text = IIf(LblPGstNo.Text = "", "B2C", "B2B")
                 Dim Days As Integer = Val("" & GetValue(structC.Con, "SELECT CRDAYS FROM PARTY WHERE SRNO = " & PartyID, False))
                 If Days > 0 Then TxtNDays.Text = Days
