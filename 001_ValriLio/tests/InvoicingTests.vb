@@ -96,19 +96,24 @@ Public Class InvoicingTests
             Frm.PartyID = Party
             Run(Frm, "ViewPartyDetail")
             If Pick IsNot Nothing Then Pick()
-            Frm.BtnGNew.PerformClick()
-            Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Item).Cells(Frm.DgHGName.Name)
-            Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
-            Frm.TxtQTY.Text = Qty.ToString
-            Frm.TxtRATE.Text = Rate.ToString
-            Frm.BtnGSave.PerformClick()
-            Frm.btnGoodsBack.PerformClick()
-            Frm.BtnGBack.PerformClick()
+            GoodsLine(Frm, Item, Qty, Rate)
         End If
         Frm.Btnsave.PerformClick()
         Application.DoEvents()
         Return Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM " & IIf(Sales, "GSALE", "GPURCH") & " WHERE AMOUNT > 0 AND BILL = '" & Bill & "'"))
     End Function
+
+    ''' <summary>One goods line (quantity x rate) saved from the goods panel, the goods list that reopens for the next line closed.</summary>
+    Private Shared Sub GoodsLine(ByVal Frm As GPurcSale, ByVal Item As Integer, ByVal Qty As Double, ByVal Rate As Double)
+        Frm.BtnGNew.PerformClick()
+        Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Item).Cells(Frm.DgHGName.Name)
+        Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+        Frm.TxtQTY.Text = Qty.ToString
+        Frm.TxtRATE.Text = Rate.ToString
+        Frm.BtnGSave.PerformClick()
+        Frm.btnGoodsBack.PerformClick()
+        Frm.BtnGBack.PerformClick()
+    End Sub
 
     ''' <summary>Runs Act while every Yes/No question the program asks is answered Yes.</summary>
     Private Shared Sub AnsweringYes(ByVal Act As Action)
@@ -274,6 +279,24 @@ Public Class InvoicingTests
                                                                       End Sub)
         Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
         Assert.Equal(72.0, Field("GSALE", "IGST", Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_RemovingTheLastGoodsLineLeavesABillOfNoValue()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "110", Local, 1, 500, Pick:=Sub()
+                                                                        GoodsLine(Frm, Goods, 2, 350)
+                                                                        AnsweringYes(Sub() Frm.BtnGRem.PerformClick())
+                                                                        Assert.Equal(0.0, Frm.TxtAMOUNT.Value)
+                                                                        Assert.Equal(0.0, Frm.TxtCGST.Value + Frm.TxtSGST.Value + Frm.TxtIGST.Value)
+                                                                        Dialogs.Shown.Clear()
+                                                                        Frm.Btnsave.PerformClick()
+                                                                        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("INVALID INVOICE AMOUNT"))
+                                                                    End Sub)
+        ' The bill saved holds only the line added after the removal.
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(590.0, Field("GSALE", "AMOUNT", Id))
         Frm.Hide()
     End Sub
 

@@ -264,9 +264,11 @@ Partial Public Class GPurcSale
                         DBQuery(structY.Con, "DELETE FROM GGOODDET WHERE SRNO = " & Me.GDetTabID & "", True, True, "")
                     End If
                     ' The grid row is removed in both modes. Totals are recalculated only after
-                    ' removal, so the removed line no longer counts.
+                    ' removal, so the removed line no longer counts; with the last line gone the
+                    ' bill's values are those of a bill with no lines.
                     Me.Growid = DgGoodsDet.CurrentRow.Index
                     DgGoodsDet.Rows.RemoveAt(Me.Growid)
+                    If DgGoodsDet.Rows.Count <= 0 Then TxtDISCV.Text = 0 : TxtDISCA.Text = 0 : TxtCGST.Text = 0 : TxtSGST.Text = 0 : TxtIGST.Text = 0 : TxtRCESS.Text = 0
                     CalcTotBillAmt()
                     DisableCtrlG()
 
