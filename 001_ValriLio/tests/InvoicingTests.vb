@@ -774,6 +774,37 @@ Public Class InvoicingTests
     End Sub
 
     ''' <summary>
+    ''' The GST setup's account lists hold the company's accounts: a sales account and, with the
+    ''' cash memo ticked, a cash account picked and saved are stored, shown picked when the window
+    ''' opens again, and a cash invoice then posts its receipt to that cash account.
+    ''' </summary>
+    <Fact>
+    Public Sub GSTSetup_AccountsPickedAreSavedShownAgainAndTakenByACashInvoice()
+        Dim CashAc As Integer = Account("CASH", Transactions.T_CASH, "")
+        Dim Frm As New GSTSetup
+        Frm.Show()
+        Dim Pick = Sub(Cbo As ComboBox, Name As String) Cbo.SelectedIndex = Cbo.Items.Cast(Of String).ToList.FindIndex(Function(S) S.StartsWith(Name & " "))
+        Pick(Frm.CboAcc2, "SALES")
+        Frm.chkCashMemo.Checked = True
+        Pick(Frm.CboCashAc, "CASH")
+        Frm.BtnSaveInvc.PerformClick()
+        Assert.Equal(SalesAc, Val(Tool.GetValue(Tool.structY.Con, "SELECT SALEAC FROM GSETUP")))
+        Assert.Equal(CashAc, Val(Tool.GetValue(Tool.structY.Con, "SELECT CASHAC FROM GSETUP")))
+        Frm.Close()
+        Dim Again As New GSTSetup
+        Again.Show()
+        Assert.StartsWith("SALES ", Again.CboAcc2.Text)
+        Assert.StartsWith("CASH ", Again.CboCashAc.Text)
+        Again.Close()
+        Dim Sale As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Sale, "107", Local, 1, 500, Pick:=Sub() Sale.ChkPCash.Checked = True)
+        Dim Receipt As Integer = Field("GSALE", "CLINK", Id)
+        Assert.True(Receipt > 0)
+        Assert.Equal(CashAc, Field("CBOOK", "BANK", Receipt))
+        Assert.Equal(590, Field("CBOOK", "AMOUNT", Receipt))
+    End Sub
+
+    ''' <summary>
     ''' The invoice charges master of the GST setup: a new charge at 18% is saved with its own
     ''' expense account, and its rate can be changed.
     ''' </summary>

@@ -18,6 +18,10 @@ Partial Public Class GSTSetup
         For Each P As Control In New Control() {pnlInvoiceEntry, pnlInvPrintOpt, PnlBankOthDet, PnlLogistic, pnlTitleChange, PnlHelpSetup, PnlGarm, PnlCopyOld}
             P.Visible = False
         Next
+        ' The account lists hold each account's SRNO from column 80, where ShowRecord and Save read it.
+        For Each Cbo As ComboBox In New ComboBox() {CboAcc1, CboAcc2, CboAcc3, CboAcc4, CboAdvAc, CboJobExp, CboCashAc, CboCashSalAc, CboCashPurAc, CboTourAc}
+            FillMultiList(structY.Con, "SELECT PARTYNM,SRNO FROM BALANCE ORDER BY PARTYNM", Cbo, {77, 10}, True)
+        Next
         ShowRecord()
         For Each Chk As CheckBox In Dependents.Keys
             Option_CheckedChanged(Chk, EventArgs.Empty)
