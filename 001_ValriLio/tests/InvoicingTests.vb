@@ -758,6 +758,50 @@ Public Class InvoicingTests
     End Sub
 
     ''' <summary>
+    ''' Goods entry in tabular format (GST setup): the grid's blank new row is no line, so the Type
+    ''' box stays open; F3 on its name cell opens the goods list and the goods picked fill the row
+    ''' it added; a quantity and rate typed into the row's cells work out the line, and Save writes
+    ''' the bill and its line with the stock.
+    ''' </summary>
+    <Fact>
+    Public Sub GridEntry_SaleLineTypedInTheGridIsSavedWithItsTaxes()
+        GstTool.GSetupArr(GstTool.GINVGRIDENTRY) = "Y"
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim G As DataGridView = Frm.DgGoodsDet
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "15/06/2024"
+        Frm.TxtBILL.Text = "120"
+        Frm.TxtTradAcNm.SetHelpValue(SalesAc)
+        Frm.PartyID = Local
+        Run(Frm, "ViewPartyDetail")
+        Assert.True(Frm.CboBTYPE.Enabled)
+        G.CurrentCell = G.Item(Frm.DgGNAME.Name, G.RowCount - 1)
+        Run(Frm, "btnGMod_Click", G, EventArgs.Empty)
+        Frm.DgGoods.CurrentCell = Frm.DgGoods.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = Goods).Cells(Frm.DgHGName.Name)
+        Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+        For Each C As String() In {New String() {Frm.DgQTY.Name, "4"}, New String() {Frm.DgRATEWOTAX.Name, "250"}}
+            G.CurrentCell = G.Item(C(0), 0)
+            G.BeginEdit(True)
+            G.EditingControl.Text = C(1)
+            G.EndEdit()
+        Next
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GSALE WHERE BILL = '120'"))
+        Assert.True(Field("GSALE", "AMOUNT", Id) > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(1000.0, Field("GSALE", "AMTAFTDISC", Id))
+        Assert.Equal(90.0, Field("GSALE", "CGST", Id))
+        Assert.Equal(90.0, Field("GSALE", "SGST", Id))
+        Assert.Equal(1180.0, Field("GSALE", "AMOUNT", Id))
+        Dim Line As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GGOODDET WHERE SLINK = " & Id & " AND GOODS = " & Goods))
+        Assert.Equal(4.0, Field("GGOODDET", "QTY", Line))
+        Assert.Equal(250.0, Field("GGOODDET", "RATE", Line))
+        Assert.Equal(1000.0, Field("GGOODDET", "GTAXABLE", Line))
+        Assert.Equal(180.0, Field("GGOODDET", "CGST", Line) + Field("GGOODDET", "SGST", Line))
+        Assert.Equal(4.0, Field("GSUBGOODS", "SALE", Goods))
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
     ''' The GST setup window: with the cash memo option off its cash accounts wait; an option
     ''' ticked and saved (quantity formula) is stored and read again by the program.
     ''' </summary>

@@ -192,8 +192,10 @@ Partial Public Class GPurcSale
     ''' grid.
     ''' </summary>
     Private Sub DisableCtrlG()
-        If DgGoodsDet.Rows.Count <= 0 Then
-            BtnGMod.Enabled = False
+        ' The grid entry's blank new row is no goods line; there F3 still opens the goods list.
+        Dim Lines As Integer = DgGoodsDet.Rows.Count - IIf(DgGoodsDet.AllowUserToAddRows, 1, 0)
+        If Lines <= 0 Then
+            BtnGMod.Enabled = GGridEnt
             BtnGRem.Enabled = False
             ' The bill-level discount can be typed only while there are no goods lines.
             TxtDISCV.ReadOnly = False
@@ -217,8 +219,8 @@ Partial Public Class GPurcSale
                 DgGoodsDet.Item(Gcolid, Growid).Selected = True
             End If
         End If
-        lblGCount.Text = DgGoodsDet.RowCount
-        If DgGoodsDet.RowCount > 0 Then
+        lblGCount.Text = Lines
+        If Lines > 0 Then
             Dim i As Double = 0
             Try
                 For j As Int32 = 0 To DgGoodsDet.RowCount - 1

@@ -200,12 +200,12 @@ Partial Public Class GPurcSale
                         DgRowFocus(DgGoods, DgGoods.Columns(DgHGName.Name).Index, DgGoods.Columns(DgHGSrNo.Name).Index, DgGoodsDet.CurrentRow.Cells(DgGGOODS.Name).Value)
                     Else
                         If DgGoods.RowCount > 0 Then
-                            ' On the last grid row a blank row is appended and selection stays on
-                            ' the row being filled. With 5 rows and current index 4, adding one
-                            ' gives 6 rows, and RowCount - 2 selects index 4 again.
+                            ' On the grid's new row a blank row is added before it and becomes the
+                            ' current row, which the goods picked fill. With 5 rows and current index
+                            ' 4, adding one gives 6 rows, and RowCount - 2 is index 4 again.
                             If DgGoodsDet.CurrentRow.Index = DgGoodsDet.RowCount - 1 Then
                                 DgGoodsDet.Rows.Add(1)
-                                DgGoodsDet.Item(DgGNAME.Name, DgGoodsDet.RowCount - 2).Selected = True
+                                DgGoodsDet.CurrentCell = DgGoodsDet.Item(DgGNAME.Name, DgGoodsDet.RowCount - 2)
                             Else
                                 TxtMSearch.Text = ""
                                 DgGoods.Item(DgHGName.Name, 0).Selected = True
@@ -264,11 +264,12 @@ Partial Public Class GPurcSale
                         DBQuery(structY.Con, "DELETE FROM GGOODDET WHERE SRNO = " & Me.GDetTabID & "", True, True, "")
                     End If
                     ' The grid row is removed in both modes. Totals are recalculated only after
-                    ' removal, so the removed line no longer counts; with the last line gone the
-                    ' bill's values are those of a bill with no lines.
+                    ' removal, so the removed line no longer counts; with the last line gone (the
+                    ' grid entry's blank new row is no line) the bill's values are those of a bill
+                    ' with no lines.
                     Me.Growid = DgGoodsDet.CurrentRow.Index
                     DgGoodsDet.Rows.RemoveAt(Me.Growid)
-                    If DgGoodsDet.Rows.Count <= 0 Then TxtDISCV.Text = 0 : TxtDISCA.Text = 0 : TxtCGST.Text = 0 : TxtSGST.Text = 0 : TxtIGST.Text = 0 : TxtRCESS.Text = 0
+                    If DgGoodsDet.Rows.Count - IIf(DgGoodsDet.AllowUserToAddRows, 1, 0) <= 0 Then TxtDISCV.Text = 0 : TxtDISCA.Text = 0 : TxtCGST.Text = 0 : TxtSGST.Text = 0 : TxtIGST.Text = 0 : TxtRCESS.Text = 0
                     CalcTotBillAmt()
                     DisableCtrlG()
 

@@ -230,6 +230,13 @@ Partial Public Class GPurcSale
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, "GoodsReverseEff")
         End Try
+        ' A saved line removed from the grid (F4 drops only its grid row) is deleted; its quantity
+        ' was taken back out above.
+        Dim Kept As New List(Of Object) From {GFlag, PSTabID, 0}
+        For I As Integer = 0 To DgGoodsDet.RowCount - 2 : Kept.Add(Val("" & DgGoodsDet.Item(DgGSRNO.Name, I).Value)) : Next
+        Dim DelCmd As New OleDbCommand("DELETE FROM GGOODDET WHERE FLAG = ? AND SLINK = ? AND SRNO NOT IN (" & String.Join(",", Enumerable.Repeat("?", Kept.Count - 2)) & ")", structY.Con)
+        For Each V As Object In Kept : DelCmd.Parameters.AddWithValue("?", V) : Next
+        DelCmd.ExecuteNonQuery() : DelCmd.Dispose()
 
         ' Stops at RowCount - 2, so the last grid row is never saved.
         For I As Integer = 0 To DgGoodsDet.RowCount - 2

@@ -507,6 +507,7 @@ Partial Public Class GPurcSale
             DgGoodsDet.CurrentRow.Cells(DgGNAME.Name).Value = DgGoods.CurrentRow.Cells(DgHGName.Name).Value
             DgGoodsDet.CurrentRow.Cells(DgGstRate.Name).Value = DgGoods.CurrentRow.Cells(DgHGstRate.Name).Value
             DgGoodsDet.CurrentRow.Cells(DgGCessRt.Name).Value = DgGoods.CurrentRow.Cells(DgHCESSRT.Name).Value
+            DgGoodsDet_CellEndEdit(DgGoodsDet, New DataGridViewCellEventArgs(DgGNAME.Index, DgGoodsDet.CurrentRow.Index))
         Else
             ViewGoodsDet()
         End If
@@ -821,7 +822,7 @@ Partial Public Class GPurcSale
     Private Sub DgGoodsDet_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DgGoodsDet.CellEndEdit
         If Not GGridEnt Then Exit Sub
         Dim R As DataGridViewRow = DgGoodsDet.Rows(e.RowIndex)
-        Dim Qty As Double = Val("" & R.Cells(DgQTY.Name).Value), Rate As Double = Val("" & R.Cells(DgRATE.Name).Value)
+        Dim Qty As Double = Val("" & R.Cells(DgQTY.Name).Value), Rate As Double = Val("" & R.Cells(DgRATEWOTAX.Name).Value)
         Dim Gross As Double = Math.Round(Qty * Rate, 2)
         If Val("" & R.Cells(DgGDisc.Name).Value) <> 0 Then R.Cells(DgDISCAMT.Name).Value = Math.Round(Gross * Val("" & R.Cells(DgGDisc.Name).Value) / 100, 2)
         Dim Taxable As Double = Gross - Val("" & R.Cells(DgDISCAMT.Name).Value)
@@ -830,11 +831,12 @@ Partial Public Class GPurcSale
         Dim I As Double = Math.Round(Taxable * IRt / 100, 2), C As Double = Math.Round(Taxable * CRt / 100, 2)
         Dim Ce As Double = Math.Round(Taxable * Val("" & R.Cells(DgGCessRt.Name).Value) / 100, 2)
         R.Cells(DgGTOT1.Name).Value = Gross : R.Cells(DgGTAXABLE.Name).Value = Taxable : R.Cells(DgGROSSWOTAX.Name).Value = Taxable
-        R.Cells(DgRATEWOTAX.Name).Value = Rate : R.Cells(DgTAXES1.Name).Value = 2
+        R.Cells(DgRATE.Name).Value = Rate : R.Cells(DgGTOTWOTAX.Name).Value = Gross : R.Cells(DgTAXES1.Name).Value = 2
         R.Cells(DgIGSTRT.Name).Value = IRt : R.Cells(DgCGSTRT.Name).Value = CRt : R.Cells(DgSGSTRT.Name).Value = CRt
         R.Cells(DgIGST.Name).Value = I : R.Cells(DgCGST.Name).Value = C : R.Cells(DgSGST.Name).Value = C : R.Cells(DgGCess.Name).Value = Ce
         R.Cells(DgAMTWITHTAX1.Name).Value = Taxable + I + C + C + Ce
         CalcTotBillAmt()
+        DisableCtrlG()
     End Sub
 
     Private Sub DgIPaid_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DgIPaid.CellEnter
