@@ -206,6 +206,7 @@ Partial Public Class GPurcSale
                             If DgGoodsDet.CurrentRow.Index = DgGoodsDet.RowCount - 1 Then
                                 DgGoodsDet.Rows.Add(1)
                                 DgGoodsDet.CurrentCell = DgGoodsDet.Item(DgGNAME.Name, DgGoodsDet.RowCount - 2)
+                                TxtMSearch.Text = ""
                             Else
                                 TxtMSearch.Text = ""
                                 DgGoods.Item(DgHGName.Name, 0).Selected = True
