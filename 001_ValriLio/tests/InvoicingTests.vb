@@ -793,4 +793,42 @@ Public Class InvoicingTests
         M2.BtnSave_Click(M2.BtnSave, EventArgs.Empty)
         Assert.Equal("12", Tool.GetValue(Tool.structC.Con, "SELECT GSTRT FROM GADDLS WHERE SRNO = " & Id))
     End Sub
+
+    ''' <summary>
+    ''' The logistic module: a format and its captions set in the GST setup's logistic panel, which
+    ''' its button opens whatever the format, are saved and shown again; a sales bill of the module
+    ''' shows the captioned boxes (an uncaptioned one stays hidden) and stores what is typed in them.
+    ''' </summary>
+    <Fact>
+    Public Sub LogisticSale_FormatSetInGSTSetupShowsAndStoresTheShipmentBoxes()
+        Dim Setup As New GSTSetup
+        Setup.Show()
+        Setup.btnLogisticDetail.PerformClick()
+        Assert.True(Setup.PnlLogistic.Visible)
+        Setup.CboLogistic.SelectedIndex = 1
+        Setup.TxtLCText1.Text = "SHIPMENT REF" : Setup.TxtLCNum1.Text = "PIECES"
+        Setup.btnLogisticBack.PerformClick()
+        Setup.BtnSaveInvc.PerformClick()
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT LOGISTFLG FROM GSETUP"))
+        Dim Again As New GSTSetup
+        Again.Show()
+        Assert.Equal(1, Again.CboLogistic.SelectedIndex)
+        Assert.Equal("SHIPMENT REF", Again.TxtLCText1.Text)
+        Again.Close()
+        Dim Frm As New GPurcSale With {.Logisticflag = True}
+        Frm.OptionFlag = Frm.OPTSALES
+        Frm.Show()
+        Dim Id As Integer = Invoice(Frm, "L1", Local, 2, 100, Pick:=Sub()
+                                                                      Frm.BtnOrdDet.PerformClick()
+                                                                      Assert.True(Frm.TxtShipRefNo.Visible)
+                                                                      Assert.Equal("SHIPMENT REF", Frm.Label133.Text)
+                                                                      Assert.False(Frm.TxtMawbNo.Visible)
+                                                                      Frm.TxtShipRefNo.Text = "SR-77" : Frm.TxtPieces.Text = "12"
+                                                                      Frm.BtnBackExp.PerformClick()
+                                                                  End Sub)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("SR-77", Tool.GetValue(Tool.structY.Con, "SELECT EXNO FROM GSALE WHERE SRNO = " & Id))
+        Assert.Equal(12.0, Field("GSALE", "NPACK", Id))
+        Frm.Hide()
+    End Sub
 End Class

@@ -110,10 +110,6 @@ Partial Public Class GSTSetup
         TxtOthInvc.Enabled = CboInvType.Text = "Other"
     End Sub
 
-    Private Sub CboLogistic_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboLogistic.SelectedIndexChanged
-        btnLogisticDetail.Enabled = CboLogistic.SelectedIndex > 0
-    End Sub
-
     Private Sub CboTaxInv2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboTaxInv2.SelectedIndexChanged
         btnTitleChange.Enabled = CboTaxInv2.SelectedIndex >= 0
     End Sub
@@ -193,6 +189,11 @@ Partial Public Class GSTSetup
             If P.Visible Then ClosePanel(P) : Exit Sub
         Next
         Close()
+    End Sub
+
+    ''' <summary>F10 saves, as its button says (the window previews keys).</summary>
+    Private Sub GSTSetup_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.F10 Then BtnSaveInvc.PerformClick()
     End Sub
 
     Private Sub BtnSaveInvc_Click(sender As Object, e As EventArgs) Handles BtnSaveInvc.Click
