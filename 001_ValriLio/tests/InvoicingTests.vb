@@ -774,6 +774,55 @@ Public Class InvoicingTests
     End Sub
 
     ''' <summary>
+    ''' With goods sizes and rate per quantity on in the GST setup, a goods line is worth its rate
+    ''' times the quantity times each size, per the Per value (2 x 3 x 4 at 100 per 10 is 240, a line
+    ''' without sizes 2 at 100 per 10 is 20) at a rate without tax of 100, and reopening the line shows
+    ''' that value again. With the options off the Per value left in its box is not used: 2 at 100
+    ''' is 200.
+    ''' </summary>
+    <Fact>
+    Public Sub Sale_GoodsLineValueTakesItsSizesAndRatePerQuantity()
+        Dim Setup As New GSTSetup
+        Setup.Show()
+        Setup.ChkSize.Checked = True : Setup.ChkPerQty.Checked = True : Setup.TxtPerQty.Text = "10"
+        Setup.BtnSaveInvc.PerformClick()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "111", Local, 2, 100, Pick:=Sub()
+                                                                         Frm.BtnGNew.PerformClick()
+                                                                         Frm.DgGoods.CurrentCell = Frm.DgGoods.Item(Frm.DgHGName.Name, 0)
+                                                                         Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+                                                                         Frm.TxtQTY.Text = "2" : Frm.TxtRATE.Text = "100" : Frm.TxtSize1.Text = "3" : Frm.TxtSize2.Text = "4"
+                                                                         Frm.BtnGSave.PerformClick()
+                                                                         Frm.btnGoodsBack.PerformClick()
+                                                                         Frm.BtnGBack.PerformClick()
+                                                                     End Sub)
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        For Each Expected As Double() In {New Double() {3, 240, 21.6}, New Double() {0, 20, 1.8}}
+            Dim Sql As String = " FROM GGOODDET WHERE SLINK = " & Id & " AND SIZE1 = " & Expected(0)
+            Assert.Equal(Expected(1), Val(Tool.GetValue(Tool.structY.Con, "SELECT GTOT1" & Sql)))
+            Assert.Equal(Expected(1), Val(Tool.GetValue(Tool.structY.Con, "SELECT GTAXABLE" & Sql)))
+            Assert.Equal(Expected(2), Val(Tool.GetValue(Tool.structY.Con, "SELECT CGST" & Sql)))
+            Assert.Equal(Expected(2), Val(Tool.GetValue(Tool.structY.Con, "SELECT SGST" & Sql)))
+            Assert.Equal(100.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT RATEWOTAX" & Sql)))
+        Next
+        Assert.Equal(260.0, Field("GSALE", "AMTAFTDISC", Id))
+        Assert.Equal(23.4, Field("GSALE", "CGST", Id))
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgBILL.Name, 0)
+        Frm.BtnMod.PerformClick()
+        Frm.DgGoodsDet.CurrentCell = Frm.DgGoodsDet.Item(Frm.DgGNAME.Name, 0)
+        Frm.BtnGMod.PerformClick()
+        Assert.Equal(240.0, Frm.TxtGTOTAL.Value)
+        Frm.Hide()
+        Setup.ChkSize.Checked = False : Setup.ChkPerQty.Checked = False
+        Setup.BtnSaveInvc.PerformClick()
+        Dim Plain As GPurcSale = OpenInvoices(True)
+        Id = Invoice(Plain, "112", Local, 2, 100)
+        Assert.Equal(200.0, Field("GSALE", "AMTAFTDISC", Id))
+        Assert.Equal(18.0, Field("GSALE", "CGST", Id))
+        Plain.Hide()
+    End Sub
+
+    ''' <summary>
     ''' The invoice charges master of the GST setup: a new charge at 18% is saved with its own
     ''' expense account, and its rate can be changed.
     ''' </summary>

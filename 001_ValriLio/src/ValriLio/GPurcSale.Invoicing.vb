@@ -314,14 +314,21 @@ Partial Public Class GPurcSale
     ''' Works out the goods line in the entry panel: gross (rate x quantity, or rate from value),
     ''' discount, taxable value (tax taken out first when the rate includes tax), and CGST + SGST at
     ''' half the rate each for an intra-state bill or IGST at the full rate for an inter-state one.
+    ''' The quantity is taken as the exports take it (GEXPORTG4.GetTotalQty): times each size above
+    ''' 0, divided by the Per value when the rate is per quantity (GPERQ).
     ''' </summary>
     Public Sub CalcTotGoodsAmt()
+        Dim Qty As Double = TxtQTY.Value
+        For Each Size As mySWTOOL.melraRel.myTextbox1.MyTextbox In {TxtSize1, TxtSize2, TxtSize3}
+            If Size.Value > 0 Then Qty *= Size.Value
+        Next
+        If GSetupArr(GPERQ) = "Y" And TxtPerQty.Value > 0 Then Qty /= TxtPerQty.Value
         If RdValue.Checked Then
             TxtGTOTAL.Enabled = True : TxtRATE.Enabled = False
-            TxtRATE.Text = IIf(TxtQTY.Value = 0, 0, Math.Round(TxtGTOTAL.Value / TxtQTY.Value, TxtRATE.DecimalsPlaces))
+            TxtRATE.Text = IIf(Qty = 0, 0, Math.Round(TxtGTOTAL.Value / Qty, TxtRATE.DecimalsPlaces))
         Else
             TxtRATE.Enabled = True : TxtGTOTAL.Enabled = False
-            TxtGTOTAL.Text = Math.Round(TxtRATE.Value * TxtQTY.Value, 2)
+            TxtGTOTAL.Text = Math.Round(TxtRATE.Value * Qty, 2)
         End If
         If ChkFree.Checked Then TxtRATE.Text = 0 : TxtGTOTAL.Text = 0
         If TxtGDISC.Value <> 0 Then TxtDiscAmt.Text = Math.Round(TxtGTOTAL.Value * TxtGDISC.Value / 100, 2)
@@ -342,7 +349,7 @@ Partial Public Class GPurcSale
         TxtSGSTAmt.Text = RoundTax(Taxable * TxtSGSTRate.Value / 100)
         TxtIGSTAmt.Text = RoundTax(Taxable * TxtIGSTRate.Value / 100)
         TxtCessAmt.Text = RoundTax(Taxable * CRate / 100)
-        TxtIntrTaxRt1.Text = IIf(TxtQTY.Value = 0, 0, Math.Round(Taxable / TxtQTY.Value, 2))
+        TxtIntrTaxRt1.Text = IIf(Qty = 0, 0, Math.Round(Taxable / Qty, 2))
         TxtIntrTaxAmt1.Text = Taxable
         TxtAmtTax1.Text = Taxable + TxtCGSTAmt.Value + TxtSGSTAmt.Value + TxtIGSTAmt.Value + TxtCessAmt.Value
     End Sub
@@ -552,6 +559,7 @@ Partial Public Class GPurcSale
                     RdValue.Checked = structY.Dr("ROPT").ToString = "V"
                     RdRate.Checked = Not RdValue.Checked
                     TxtQTY.Text = structY.Dr("QTY")
+                    TxtSize1.Text = "" & structY.Dr("SIZE1") : TxtSize2.Text = "" & structY.Dr("SIZE2") : TxtSize3.Text = "" & structY.Dr("SIZE3") : TxtPerQty.Text = "" & structY.Dr("PERQ")
                     TxtRATE.Text = structY.Dr("RATE")
                     TxtGTOTAL.Text = structY.Dr("GTOT1")
                     TxtGDISC.Text = structY.Dr("GDISC")
