@@ -16,8 +16,8 @@ Partial Public Class Cmp08ReportForm
             _dataReader = _dbCommand.ExecuteReader
             _dataReader.Read()
             If _dataReader.HasRows Then
-                ' Any failure reading a column leaves the remaining fields unfilled and shows no
-                ' message. Fields already assigned above the failing one keep their new values.
+                ' Any failure reading a column leaves the remaining fields unfilled and shows an
+                ' error message. Fields already assigned above the failing one keep their new values.
                 Try
                     ' This overwrites the SelectedPeriodIndex set by the mode combo with the saved
                     ' value. When no row exists, the value chosen in OnModeSelectedIndexChanged is
@@ -104,6 +104,7 @@ Partial Public Class Cmp08ReportForm
                     CType(DtCmp08DueQ3, MaskedTextBox).Text = _dataReader(StringTable.GetCachedString9405()).ToString
                     CType(DtCmp08DueQ4, MaskedTextBox).Text = _dataReader(StringTable.GetCachedString9406()).ToString
                 Catch
+                    MsgBox(StringTable.GetCachedString9407() & Err.Description, MsgBoxStyle.Critical)
                 End Try
             Else
                 ' No saved row for this quarter and assessment, so the form shows computed
