@@ -67,7 +67,7 @@ Public Class ConditionRateForm
             Dim tot(3) As Double
             COQuery = New Data.OleDb.OleDbCommand(StringTable.StringAt7290() & ConditionId, DataHelpers.ConnectionHolder2.connectionString)
             Dim COReader = COQuery.ExecuteReader()
-
+            Try
             While COReader.Read
                 Me.DgCondGridRt.Rows.Add(1)
                 Rowno1 = Me.DgCondGridRt.Rows.Count - 1
@@ -93,8 +93,10 @@ Public Class ConditionRateForm
                 tot(2) += Me.DgCondGridRt.Item(Me.DgCoRtShort.Name, Rowno1).Value
                 tot(3) += Me.DgCondGridRt.Item(Me.DgCoRtTot.Name, Rowno1).Value
             End While
-            COReader.Close()
-            COQuery.Dispose()
+            Finally
+                COReader.Close()
+                COQuery.Dispose()
+            End Try
             Me.DgCondGridRt.Rows.Add(1)
             Rowno1 = Me.DgCondGridRt.Rows.Count - 1
             Me.DgCondGridRt.Item(Me.DgCoRtGName.Name, Rowno1).Value = StringTable.GetString8640()
