@@ -75,7 +75,8 @@ Partial Public Class ContainerForm
             ' The lookup uses SecondSelectedRecordId, not the typed text. A number typed without
             ' picking from the list reads whatever id was picked last, or 0.
             Dim dr As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.GetString8842() & CStr(Me.SecondSelectedRecordId), DataHelpers.ConnectionHolder.connectionString)
-            Dim dt As OleDb.OleDbDataReader
+            Dim dt As OleDb.OleDbDataReader = Nothing
+            Try
             dt = dr.ExecuteReader
             dt.Read()
 
@@ -92,9 +93,11 @@ Partial Public Class ContainerForm
                 ShowDetails()
             End If
 
-            ' This line is reached only if nothing above threw, so an exception leaves the command
-            ' and reader open.
+            ' This line runs even if something above threw, so the command and reader are always
+            ' closed.
+            Finally
             Call DataHelpers.CloseConnection(dr, dt, Nothing)
+            End Try
         End If
     End Sub
 
@@ -402,7 +405,7 @@ Partial Public Class ContainerForm
     End Sub
 
     Private Sub OnSecondGridEnterKey(sender As Object, e As System.Windows.Forms.KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso IsNothing(dgPONumberList.CurrentRow) = False Then
             SecondSelectedRecordId = dgPONumberList.CurrentRow.Cells(dgPONumberListA.Name).Value
             txtPONumber.Text = dgPONumberList.CurrentRow.Cells(dgPONumberListB.Name).Value
 

@@ -353,16 +353,20 @@ Partial Public Class GOpOrder
         If Trim(TxtGoodsNm.Text) <> "" Then
             ' Goods are read through structC.Con, while orders use structY.Con.
             Dim Cmd As OleDbCommand = New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & GoodsID, structC.Con)
-            Dim Dr As OleDbDataReader = Cmd.ExecuteReader : Dr.Read()
-            If Dr.HasRows Then
-                TxtQTY.DecimalsPlaces = Dr.Item("QTYDEC")
-                TxtRATE.DecimalsPlaces = Dr.Item("RATEDEC")
-                ' The default sale or purchase rate is filled in only for new orders, so an edited
-                ' order keeps its stored rate.
-                If Not ModifyFlag Then TxtRATE.Text = IIf(EntType = OPTOPSALEORDER, Dr.Item("SALERATE").ToString, Dr.Item("PURCRATE").ToString)
-                CalcTotGoodsAmt()
-            End If
-            DisposeCmd(Cmd, Dr, Nothing)
+            Dim Dr As OleDbDataReader = Nothing
+            Try
+                Dr = Cmd.ExecuteReader : Dr.Read()
+                If Dr.HasRows Then
+                    TxtQTY.DecimalsPlaces = Dr.Item("QTYDEC")
+                    TxtRATE.DecimalsPlaces = Dr.Item("RATEDEC")
+                    ' The default sale or purchase rate is filled in only for new orders, so an edited
+                    ' order keeps its stored rate.
+                    If Not ModifyFlag Then TxtRATE.Text = IIf(EntType = OPTOPSALEORDER, Dr.Item("SALERATE").ToString, Dr.Item("PURCRATE").ToString)
+                    CalcTotGoodsAmt()
+                End If
+            Finally
+                DisposeCmd(Cmd, Dr, Nothing)
+            End Try
         End If
     End Sub
 

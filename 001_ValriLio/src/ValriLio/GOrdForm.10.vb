@@ -53,29 +53,33 @@ Partial Public Class GOrdForm
     Private Sub TxtGoodsNm_Leave(sender As Object, e As EventArgs) Handles TxtGoodsNm.Leave
         If TxtGoodsNm.Text.Trim <> "" Then
             Dim Cmd As New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & GoodsID, structC.Con)
-            Dim DR As OleDbDataReader = Cmd.ExecuteReader : DR.Read()
-            If DR.HasRows Then
-                ' Quantity and rate decimal places follow the chosen goods item.
-                TxtQTY.DecimalsPlaces = DR.Item("QTYDEC") : TxtRATE.DecimalsPlaces = DR.Item("RATEDEC") : LblUnit.Text = DR.Item("UTYPESTR").ToString
-                Try
-                    ' Quotations look up the GST rate by quotation date, other orders by order
-                    ' date. The default rate is filled only for new entries, so edited rates
-                    ' survive. Sale orders and quotations use SALERATE, purchases use PURCRATE.
-                    If EntType = OPTQUOTATION Then
-                        LblGSTRate.Text = GetGSTRate(DR.Item("SRNO"), DtQDATE.SetDateInSaveFormat)
-                        If ModifyFlag = False Then TxtRATE.Text = DR.Item("SALERATE")
-                    Else
-                        LblGSTRate.Text = GetGSTRate(DR.Item("SRNO"), DtORDDATE.SetDateInSaveFormat)
-                        If ModifyFlag = False Then
-                            If EntType = OPTSALEORDER Then TxtRATE.Text = DR.Item("SALERATE") Else TxtRATE.Text = DR.Item("PURCRATE")
+            Dim DR As OleDbDataReader = Nothing
+            Try
+                DR = Cmd.ExecuteReader : DR.Read()
+                If DR.HasRows Then
+                    ' Quantity and rate decimal places follow the chosen goods item.
+                    TxtQTY.DecimalsPlaces = DR.Item("QTYDEC") : TxtRATE.DecimalsPlaces = DR.Item("RATEDEC") : LblUnit.Text = DR.Item("UTYPESTR").ToString
+                    Try
+                        ' Quotations look up the GST rate by quotation date, other orders by order
+                        ' date. The default rate is filled only for new entries, so edited rates
+                        ' survive. Sale orders and quotations use SALERATE, purchases use PURCRATE.
+                        If EntType = OPTQUOTATION Then
+                            LblGSTRate.Text = GetGSTRate(DR.Item("SRNO"), DtQDATE.SetDateInSaveFormat)
+                            If ModifyFlag = False Then TxtRATE.Text = DR.Item("SALERATE")
+                        Else
+                            LblGSTRate.Text = GetGSTRate(DR.Item("SRNO"), DtORDDATE.SetDateInSaveFormat)
+                            If ModifyFlag = False Then
+                                If EntType = OPTSALEORDER Then TxtRATE.Text = DR.Item("SALERATE") Else TxtRATE.Text = DR.Item("PURCRATE")
+                            End If
                         End If
-                    End If
-                Catch
-                End Try
-                CalcTotGoodsAmt()
-            End If
-            ' The command and reader are disposed whether or not the goods row was found.
-            DisposeCmd(Cmd, DR, Nothing)
+                    Catch
+                    End Try
+                    CalcTotGoodsAmt()
+                End If
+            Finally
+                ' The command and reader are disposed whether or not the goods row was found.
+                DisposeCmd(Cmd, DR, Nothing)
+            End Try
         End If
     End Sub
 

@@ -436,7 +436,7 @@ Partial Public Class GOrdForm
     End Sub
 
     Private Sub DgGoodsH_KeyDown(sender As Object, e As KeyEventArgs) Handles DgGoodsH.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter And Not IsNothing(DgGoodsH.CurrentRow) Then
             GoodsID = DgGoodsH.CurrentRow.Cells(DgHGSrNo.Name).Value
             TxtGoodsNm.Text = DgGoodsH.CurrentRow.Cells(DgHGName.Name).Value
             BtnGoodsBack_Click(sender, e)
