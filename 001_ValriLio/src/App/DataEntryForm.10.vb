@@ -51,8 +51,8 @@ Partial Public Class DataEntryForm
         Dim matchId As Integer
         Dim rate As Double
         Dim total As Double, share As Double
-        Dim detailCommand As OleDb.OleDbCommand
-        Dim detailReader As OleDb.OleDbDataReader
+        Dim detailCommand As OleDb.OleDbCommand = Nothing
+        Dim detailReader As OleDb.OleDbDataReader = Nothing
         Dim values As Double()
 
 
@@ -125,6 +125,8 @@ Partial Public Class DataEntryForm
                     ' An error only shows a message and the loop goes on to the next row. Shares
                     ' already applied stay applied, and a nonzero matchId still skips the direct
                     ' application.
+                    If detailReader IsNot Nothing Then detailReader.Close()
+                    If detailCommand IsNot Nothing Then detailCommand.Dispose()
                     MsgBox(Err.Description)
                 End Try
 
@@ -144,8 +146,8 @@ Partial Public Class DataEntryForm
                     Try
                         If HideDetails Then
                             ' These ten columns are read only when details are hidden. A value
-                            ' that cannot convert to Double raises an error that is swallowed
-                            ' below, so nothing is saved for that row.
+                            ' that cannot convert to Double raises an error that is reported
+                            ' below, and nothing is saved for that row.
                             values = {DataHelpers.Db.Reader.Item(StringTable.StringAt7291), DataHelpers.Db.Reader.Item(StringTable.StringAt7292), DataHelpers.Db.Reader.Item(StringTable.StringAt7293), DataHelpers.Db.Reader.Item(StringTable.StringAt7294), DataHelpers.Db.Reader.Item(StringTable.StringAt7295), DataHelpers.Db.Reader.Item(StringTable.StringAt7296), DataHelpers.Db.Reader.Item(StringTable.StringAt7297), DataHelpers.Db.Reader.Item(StringTable.StringAt7298), DataHelpers.Db.Reader.Item(StringTable.StringAt7299), DataHelpers.Db.Reader.Item(StringTable.StringAt7300)}
                             If CurrentMode = CategoryTransfer Then
                                 ImportModule.SaveAdjustedValues(DataHelpers.Db.Reader.Item(StringTable.GetStringSlot2440), values, BalanceTools.Choice11, IIf(_cycle = BalanceTools.Choice88, StringTable.StringAt7301(), StringTable.StringAt7302()))
@@ -156,7 +158,7 @@ Partial Public Class DataEntryForm
                             End If
                         End If
                     Catch ex As Exception
-
+                        MsgBox(Err.Description)
                     End Try
                 End If
 
@@ -183,9 +185,10 @@ Partial Public Class DataEntryForm
                 End Try
 
             Loop
-            DataHelpers.CloseResources(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical, StringTable.StringAt7305())
+        Finally
+            DataHelpers.CloseResources(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         End Try
     End Sub
 

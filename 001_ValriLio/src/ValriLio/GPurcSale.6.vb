@@ -69,6 +69,8 @@ Partial Public Class GPurcSale
         Dim xvarx As String
 
         Dim xDGSQTY As Integer = 0
+        Dim cmdt As OleDbCommand = Nothing
+        Dim drt As OleDbDataReader = Nothing
 
 
         Try
@@ -119,9 +121,8 @@ Partial Public Class GPurcSale
                                     ' below never divides by zero.
                                     If xFmlQty = 0 Then xFmlQty = 1
                                     xFmlChildQty = 0
-                                    Dim cmdt As OleDbCommand = Nothing
                                     cmdt = New OleDbCommand("SELECT * FROM GFMDET WHERE FMLINK = " & xDGSQTY, structY.Con)
-                                    Dim drt As OleDbDataReader = cmdt.ExecuteReader()
+                                    drt = cmdt.ExecuteReader()
                                     While drt.Read
 
                                         ' For example, a formula of quantity 2 with a child of 4,
@@ -140,6 +141,7 @@ Partial Public Class GPurcSale
                 Catch
                     ' The error is only shown, and whatever xDGSQTY holds at that point still
                     ' decides whether the normal route runs.
+                    DisposeCmd(cmdt, drt, Nothing)
                     MsgBox(Err.Description)
                 End Try
 
@@ -180,6 +182,7 @@ Partial Public Class GPurcSale
                             End If
                         End If
                     Catch
+                        MsgBox(Err.Description)
                     End Try
                 End If
                 ' Lot reversal ignores xDGSQTY, so it also runs for rows that took a formula
@@ -204,11 +207,11 @@ Partial Public Class GPurcSale
 
             End While
 
-            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
-
         Catch
             ' An error outside the inner handlers stops processing of the remaining rows.
             MsgBox(Err.Description, MsgBoxStyle.Critical, "GoodsReverseEff")
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
 
 
