@@ -133,18 +133,16 @@ Partial Public Class DataEntryForm
             If (cb_DlvyOdr.SelectedIndex = 7 Or cb_DlvyOdr.SelectedIndex = 9) And cb_DlvyMth.SelectedIndex = 1 Then
                 If MsgBox(StringTable.StringAt7330(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     cb_DlvyMth.SelectedIndex = 2
-                    ValidateEntry = True
                 End If
             End If
             If cb_DlvyOdr.SelectedIndex = 2 And cb_DlvyMth.SelectedIndex = 1 Then
                 If MsgBox(StringTable.StringAt7331(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     cb_DlvyMth.SelectedIndex = 2
-                    ValidateEntry = True
                 End If
             End If
             If IncludeMatches Then
                 If txt_Extra1.Text.Trim = StringTable.BlankText() And (DateHelper.IsBlankDateValue(dt_Extra.Text) Or txt_Extra2.Text.Trim = StringTable.BlankText()) Then
-                    If MsgBox(StringTable.StringAt7332(), MsgBoxStyle.Information, StringTable.GetString1067()) = MsgBoxResult.Yes Then
+                    If MsgBox(StringTable.StringAt7332(), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, StringTable.GetString1067()) = MsgBoxResult.Yes Then
                         ctl_Extra.Focus()
                         ValidateEntry = False
                     End If

@@ -147,13 +147,11 @@ Partial Public Class GPurcSale
             If (CboInvType.SelectedIndex = 7 Or CboInvType.SelectedIndex = 9) And CboBTYPE.SelectedIndex = 1 Then
                 If MsgBox("IN CASE OF 'SEZ' PLEASE SELECT 'INTERSTATE'" & vbCrLf & vbCrLf & "DO YOU WISH TO SELECT INTERSTATE ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     CboBTYPE.SelectedIndex = 2
-                    Result = True
                 End If
             End If
             If CboInvType.SelectedIndex = 2 And CboBTYPE.SelectedIndex = 1 Then
                 If MsgBox("IN CASE OF 'EXPORT OR IMPORT' PLEASE SELECT 'INTERSTATE'" & vbCrLf & vbCrLf & "DO YOU WISH TO SELECT INTERSTATE ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     CboBTYPE.SelectedIndex = 2
-                    Result = True
                 End If
             End If
             If JobExpFlag Then
