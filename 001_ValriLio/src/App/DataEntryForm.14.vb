@@ -33,12 +33,6 @@ Partial Class DataEntryForm
             If secondStatus = StringTable.GetString1018() Then MsgBox(StringTable.LocalizedText7580(), MsgBoxStyle.Information) : Exit Sub
             If fourthStatus = StringTable.GetString1018() Then MsgBox(StringTable.LocalizedText7581(), MsgBoxStyle.Information) : Exit Sub
         End If
-        ' The items grid is cleared before the checks below run. A refusal or a declined prompt
-        ' after this point leaves the grid empty.
-        Try
-            GetItemsGrid.Rows.Clear()
-        Catch
-        End Try
         Try
             If (CurrentMode = ModeSummary And Not DataHelpers.CanEditSummary) Or (CurrentMode = AdminRole And Not DataHelpers.CanEditAdmin) Then MsgBox(StringTable.LocalizedText7582(), vbInformation) : DataGrid1.Focus() : Exit Sub
             Dim entryMonth As Integer = DateHelper.ParseMonth(DataGrid1.CurrentRow.Cells(GetTextColumn20.Name).Value)
@@ -69,6 +63,12 @@ Partial Class DataEntryForm
                 Catch
                 End Try
             End If
+            ' The items grid is cleared only after every check above has passed, so a refusal
+            ' or a declined prompt leaves it as it was.
+            Try
+                GetItemsGrid.Rows.Clear()
+            Catch
+            End Try
             _editingExisting = True : IsDirty = True
             Label1.ForeColor = Color.Maroon
             ' Keeps the cell position for later. With no current cell, the previous values stay.
@@ -141,7 +141,9 @@ Partial Class DataEntryForm
                     End If
                 End If
             End If
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        End Try
         ' A closed-month exit returns before this line, but focus was already set earlier.
         DataGrid1.Focus()
     End Sub
