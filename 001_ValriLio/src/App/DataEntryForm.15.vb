@@ -443,6 +443,7 @@ Namespace App
                         ' no link, or a failed lookup, does not show the previous record's linked
                         ' data.
                         GetHelpBox.Text = StringTable.EmptyValue()
+                        GetComboBox1.Text = StringTable.EmptyValue()
                         GetComboBox2.Text = StringTable.EmptyValue()
                         GetTextBox22.Text = StringTable.EmptyValue()
                         GetTextBox12.Text = StringTable.EmptyValue()
@@ -460,32 +461,38 @@ Namespace App
                                 ' reader is opened while the main reader is still open.
                                 Dim command As New OleDbCommand(CStr(StringTable.LazyString2191() & DataHelpers.ConnectionHolder2.Reader.Item(StringTable.CachedText1317())), DataHelpers.ConnectionHolder2.connectionString)
                                 Dim reader As OleDbDataReader = command.ExecuteReader()
-                                reader.Read()
-                                If reader.HasRows Then
-                                    GetHelpBox.SetHelpValue(CInt(reader.Item(StringTable.CachedString793())))
-                                    GetTextBox22.Text = CStr(reader.Item(StringTable.CachedString725()))
-                                    GetTextBox12.Text = CStr(reader.Item(StringTable.CachedString730()))
-                                    GetTextBox32.Text = reader.Item(StringTable.CachedString767()).ToString().Trim()
-                                End If
-                                command.Dispose()
-                                reader.Close()
+                                Try
+                                    reader.Read()
+                                    If reader.HasRows Then
+                                        GetHelpBox.SetHelpValue(CInt(reader.Item(StringTable.CachedString793())))
+                                        GetTextBox22.Text = CStr(reader.Item(StringTable.CachedString725()))
+                                        GetTextBox12.Text = CStr(reader.Item(StringTable.CachedString730()))
+                                        GetTextBox32.Text = reader.Item(StringTable.CachedString767()).ToString().Trim()
+                                    End If
+                                Finally
+                                    command.Dispose()
+                                    reader.Close()
+                                End Try
                             Else
                                 GetRadioButton2.Checked = True
                                 Dim command2 As New OleDbCommand(CStr(StringTable.CachedText1248() & DataHelpers.ConnectionHolder2.Reader.Item(StringTable.CachedText1317())), DataHelpers.ConnectionHolder2.connectionString)
                                 Dim reader2 As OleDbDataReader = command2.ExecuteReader()
-                                reader2.Read()
-                                If reader2.HasRows Then
-                                    GetHelpBox.SetHelpValue(CInt(reader2.Item(StringTable.CachedString793())))
-                                    ' Only this query fills the two combo boxes. After the first
-                                    ' query, GetComboBox2 stays at EmptyValue.
-                                    GetComboBox1.Text = CStr(reader2.Item(StringTable.CachedString763()))
-                                    GetComboBox2.Text = CStr(reader2.Item(StringTable.CachedString765()))
-                                    GetTextBox22.Text = CStr(reader2.Item(StringTable.CachedString725()))
-                                    GetTextBox12.Text = CStr(reader2.Item(StringTable.CachedString730()))
-                                    GetTextBox32.Text = reader2.Item(StringTable.CachedString767()).ToString().Trim()
-                                End If
-                                command2.Dispose()
-                                reader2.Close()
+                                Try
+                                    reader2.Read()
+                                    If reader2.HasRows Then
+                                        GetHelpBox.SetHelpValue(CInt(reader2.Item(StringTable.CachedString793())))
+                                        ' Only this query fills the two combo boxes. After the first
+                                        ' query, GetComboBox2 stays at EmptyValue.
+                                        GetComboBox1.Text = CStr(reader2.Item(StringTable.CachedString763()))
+                                        GetComboBox2.Text = CStr(reader2.Item(StringTable.CachedString765()))
+                                        GetTextBox22.Text = CStr(reader2.Item(StringTable.CachedString725()))
+                                        GetTextBox12.Text = CStr(reader2.Item(StringTable.CachedString730()))
+                                        GetTextBox32.Text = reader2.Item(StringTable.CachedString767()).ToString().Trim()
+                                    End If
+                                Finally
+                                    command2.Dispose()
+                                    reader2.Close()
+                                End Try
                             End If
                         End If
                     Catch
@@ -521,12 +528,16 @@ Namespace App
                     Catch
                     End Try
                 End If
-                ' Runs whether or not a row was found, but not after an error above.
+                ' Runs whether or not a row was found. After an error above, the Catch runs it.
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
             Catch
                 ' Any error not caught by an inner Try ends the fill here. Err.Description and
                 ' Err.Source are shown, and the steps below still run.
                 MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+                Try
+                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+                Catch
+                End Try
             End Try
             Try
                 ' LoadRecords runs even after a failed or empty load, and its errors are ignored.

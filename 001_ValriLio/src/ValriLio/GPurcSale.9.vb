@@ -437,32 +437,38 @@ Namespace ValriLio
                                 Dim DrX As OleDbDataReader
                                 CmdX = New OleDbCommand("SELECT * FROM CBOOK WHERE SRNO = " & Structy.Dr("BLINK"), Structy.Con)
                                 DrX = CmdX.ExecuteReader()
-                                DrX.Read()
-                                If DrX.HasRows = True Then
-                                    TxtClrBank1.SetHelpValue(DrX("BANK"))
-                                    TxtCHQNO.Text = DrX("CHQNO")
-                                    TxtClrAmt1.Text = DrX("PAMOUNT")
-                                    txtclrRem.Text = DrX("REMARK").ToString.Trim 'added on 20190704
-                                End If
-                                CmdX.Dispose()
-                                DrX.Close()
+                                Try
+                                    DrX.Read()
+                                    If DrX.HasRows = True Then
+                                        TxtClrBank1.SetHelpValue(DrX("BANK"))
+                                        TxtCHQNO.Text = DrX("CHQNO")
+                                        TxtClrAmt1.Text = DrX("PAMOUNT")
+                                        txtclrRem.Text = DrX("REMARK").ToString.Trim 'added on 20190704
+                                    End If
+                                Finally
+                                    CmdX.Dispose()
+                                    DrX.Close()
+                                End Try
                             Else
                                 RdNBank.Checked = True
                                 Dim CmdX As OleDbCommand
                                 Dim DrX As OleDbDataReader
                                 CmdX = New OleDbCommand("SELECT * FROM BBOOK WHERE SRNO = " & Structy.Dr("BLINK"), Structy.Con)
                                 DrX = CmdX.ExecuteReader()
-                                DrX.Read()
-                                If DrX.HasRows = True Then
-                                    TxtClrBank1.SetHelpValue(DrX("BANK"))
-                                    TxtOBANK.Text = DrX("OBANK")
-                                    cboOcity.Text = DrX("OCITY")
-                                    TxtCHQNO.Text = DrX("CHQNO")
-                                    TxtClrAmt1.Text = DrX("PAMOUNT")
-                                    txtclrRem.Text = DrX("REMARK").ToString.Trim 'added on 20190704
-                                End If
-                                CmdX.Dispose()
-                                DrX.Close()
+                                Try
+                                    DrX.Read()
+                                    If DrX.HasRows = True Then
+                                        TxtClrBank1.SetHelpValue(DrX("BANK"))
+                                        TxtOBANK.Text = DrX("OBANK")
+                                        cboOcity.Text = DrX("OCITY")
+                                        TxtCHQNO.Text = DrX("CHQNO")
+                                        TxtClrAmt1.Text = DrX("PAMOUNT")
+                                        txtclrRem.Text = DrX("REMARK").ToString.Trim 'added on 20190704
+                                    End If
+                                Finally
+                                    CmdX.Dispose()
+                                    DrX.Close()
+                                End Try
                             End If
                         End If
                     Catch
@@ -498,6 +504,7 @@ Namespace ValriLio
                 DisposeCmd(Structy.Cmd, Structy.Dr, Nothing)
             Catch ex As Exception
                 MsgBox(Err.Description, vbCritical, Err.Source)
+                DisposeCmd(Structy.Cmd, Structy.Dr, Nothing)
             End Try
             Try
                 ' Runs even when the record failed to load. Errors from the grid fill are ignored.
