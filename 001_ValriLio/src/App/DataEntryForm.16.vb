@@ -99,7 +99,7 @@ Partial Public Class DataEntryForm
                         For c = 0 To Me.DataGrid1.RowCount - 1
                             ' Val reads a leading number and ignores the rest, so "12abc" adds 12
                             ' and "abc" adds 0.
-                            total = total + Val(Me.DataGrid1.Item(Me.DataGrid1.CurrentCell.ColumnIndex, c).Value)
+                            If Not IsDBNull(Me.DataGrid1.Item(Me.DataGrid1.CurrentCell.ColumnIndex, c).Value) Then total = total + Val(Me.DataGrid1.Item(Me.DataGrid1.CurrentCell.ColumnIndex, c).Value)
                         Next c
                         MsgBox(Localization.StringTable.LazyString2192 + Me.DataGrid1.Columns(Me.DataGrid1.CurrentCell.ColumnIndex).HeaderText + Localization.StringTable.CachedText1521 + CStr(total))
                     Catch ex As Exception

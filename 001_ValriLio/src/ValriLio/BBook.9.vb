@@ -163,7 +163,7 @@ Partial Public Class BBook
                     Try
                         For I = 0 To DGrdLst.RowCount - 1
                             ' Val reads only a leading number, so text cells add 0 to the total.
-                            Ans += Val(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, I).Value)
+                            If Not IsDBNull(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, I).Value) Then Ans += Val(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, I).Value)
                         Next
                         MsgBox("TOTAL Of " & DGrdLst.Columns(DGrdLst.CurrentCell.ColumnIndex).HeaderText & " :  " & Ans)
                     Catch

@@ -32,7 +32,7 @@ Partial Public Class CBook
                             For k = 0 To DGrdLst.RowCount - 1
                                 ' Val counts non-numeric cells as 0. Any error ends the total
                                 ' without a message.
-                                TTot += Val(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, k).Value)
+                                If Not IsDBNull(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, k).Value) Then TTot += Val(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, k).Value)
                             Next
                             MsgBox("TOTAL OF " + DGrdLst.Columns(DGrdLst.CurrentCell.ColumnIndex).HeaderText + " : " & TTot)
                         Catch ex As Exception

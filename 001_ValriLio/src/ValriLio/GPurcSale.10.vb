@@ -69,7 +69,7 @@ Partial Public Class GPurcSale
                     For intCnt = 0 To DGrdLst.RowCount - 1
                         ' Val reads non-numeric text as 0, so cells "12", "x" and "3.5" total
                         ' 15.5.
-                        ntot = ntot + Val(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, intCnt).Value)
+                        If Not IsDBNull(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, intCnt).Value) Then ntot = ntot + Val(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, intCnt).Value)
                     Next
                     MsgBox("TOTAL OF " + DGrdLst.Columns(DGrdLst.CurrentCell.ColumnIndex).HeaderText + " : " & ntot)
                 Catch

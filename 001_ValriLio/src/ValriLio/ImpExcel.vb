@@ -221,7 +221,7 @@ Partial Public Class ImpExcel
                         For i = 0 To DgXlsBank.RowCount - 1
                             ' Val reads only the leading number, so text counts as 0 and 1,234
                             ' counts as 1.
-                            xTotal += Val(DgXlsBank.Item(DgXlsBank.CurrentCell.ColumnIndex, i).Value)
+                            If Not IsDBNull(DgXlsBank.Item(DgXlsBank.CurrentCell.ColumnIndex, i).Value) Then xTotal += Val(DgXlsBank.Item(DgXlsBank.CurrentCell.ColumnIndex, i).Value)
                         Next
                         MsgBox("TOTAL OF " & DgXlsBank.Columns(DgXlsBank.CurrentCell.ColumnIndex).HeaderText & " : " & xTotal, vbOKOnly)
                     Catch ex As Exception

@@ -72,7 +72,7 @@ Partial Public Class PurcSale
                     Try
                         For i = 0 To DGrdLst.RowCount - 1
                             ' Cells with no numeric value count as 0 in the column total.
-                            ValTot += Val(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, i).Value)
+                            If Not IsDBNull(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, i).Value) Then ValTot += Val(DGrdLst.Item(DGrdLst.CurrentCell.ColumnIndex, i).Value)
                         Next
                         MsgBox("TOTAL OF " & DGrdLst.Columns(DGrdLst.CurrentCell.ColumnIndex).HeaderText & " : " & ValTot)
                     Catch
