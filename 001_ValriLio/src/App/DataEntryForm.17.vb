@@ -27,6 +27,7 @@ Partial Public Class DataEntryForm
         Dim Ltotprezzi3 As Double
         Dim LTotNoOpere As Double
         Dim LTotCeco As Double
+        Dim LSharesRecomputed As Boolean = False
 
         ' Grid sums run only in calculation mode 0 or without a default selection. Otherwise the
         ' totals already in the textboxes are used as they stand.
@@ -61,6 +62,7 @@ Partial Public Class DataEntryForm
             '10.04.2023
             Me.SingleShareTextbox.Text = LTotNoOpere
             Me.ExtraCostTextbox.Text = LTotCeco
+            LSharesRecomputed = True
 
             If _isReady Then
                 ' Adds GetErrorTextbox2 to the AIU sum only after the form is ready.
@@ -82,6 +84,7 @@ Partial Public Class DataEntryForm
             ' 100. In split mode, the second and third shares get 50 each. The fields are locked
             ' while computed this way and unlocked otherwise.
             If LremovOtherAIU > 0 And Me.CalcModeCombo.SelectedIndex = 1 Then
+                LSharesRecomputed = True
                 If Me.SplitModeCombo.SelectedIndex = 2 Then
                     Me.SingleShareTextbox.Enabled = False
                     Me.SingleShareTextbox.Text = ConvTextToDecimal(LTotal * LremovOtherAIU / 100, Me.DecimalsTextbox1.DecimalsPlaces, False, False)
@@ -313,11 +316,14 @@ Partial Public Class DataEntryForm
         Me.GetCountTextbox.Text = Me.GetTextBox08.Text
 
 
-        ' The VAT is shown inside the share fields only after those fields were added to LTotal.
-        ' It reaches LTotal once, through the sum of the three VAT totals below.
-        Me.SingleShareTextbox.Text = Me.SingleShareTextbox.Value + LpOpSc
-        Me.ThirdShareTextbox.Text = Me.ThirdShareTextbox.Value + LpNoSc
-        Me.SecondShareTextbox.Text = Me.SecondShareTextbox.Value + LOrOmIV
+        ' When the shares were recomputed above, the VAT is shown inside the share fields only
+        ' after those fields were added to LTotal. It reaches LTotal once, through the sum of the
+        ' three VAT totals below.
+        If LSharesRecomputed Then
+            Me.SingleShareTextbox.Text = Me.SingleShareTextbox.Value + LpOpSc
+            Me.ThirdShareTextbox.Text = Me.ThirdShareTextbox.Value + LpNoSc
+            Me.SecondShareTextbox.Text = Me.SecondShareTextbox.Value + LOrOmIV
+        End If
 
         LTotal += Me.GetTextBox08.Value
         LTotal += LpOpSc + LpNoSc + LOrOmIV
