@@ -190,12 +190,12 @@ Partial Public Class DataEntryForm
         End If
     End Sub
     Public Sub LoadRecords()
+        Dim command As System.Data.OleDb.OleDbCommand = Nothing
+        Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
 
         Try
 
-            Dim command As System.Data.OleDb.OleDbCommand = Nothing
             Dim bindingSource As New System.Windows.Forms.BindingSource
-            Dim reader As System.Data.OleDb.OleDbDataReader
             Dim rowIndex As Integer = 0
             command = New System.Data.OleDb.OleDbCommand(BaseQuery + StringTable.StringAt7263 & CurrentId, DataHelpers.ConnectionHolder2.connectionString)
 
@@ -218,6 +218,9 @@ Partial Public Class DataEntryForm
             Me.UpdateControlStates2()
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.LocalizedText7687)
+        Finally
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If command IsNot Nothing Then command.Dispose()
         End Try
 
     End Sub

@@ -161,10 +161,10 @@ Partial Public Class GPurcSale
     End Sub
 
     Public Sub FillGoodsGrid()
+        Dim Cmd As OleDb.OleDbCommand = Nothing
+        Dim pDr As OleDb.OleDbDataReader = Nothing
         Try
-            Dim Cmd As OleDb.OleDbCommand = Nothing
             Dim BS As New BindingSource
-            Dim pDr As OleDb.OleDbDataReader
             Dim pRowCount As Int32 = 0
 
             ' The reader is opened before the grid is cleared, so a failing query leaves the old
@@ -185,6 +185,7 @@ Partial Public Class GPurcSale
             DisableCtrlG()
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GOODS")
+            DisposeCmd(Cmd, pDr, Nothing)
         End Try
     End Sub
     ''' <summary>
