@@ -24,9 +24,9 @@ Partial Public Class DataEntryForm
         If Not IsDirty Then
           CurrentId = DataHelpers.NextId(DataHelpers.ConnectionHolder2.connectionString, _documentCode, -1)
           Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3705() & _documentCode & StringTable.StringAt7341() & CurrentId & StringTable.GetString1076() &
-                                          _currentUser & StringTable.GetString1076() & _viewMode & StringTable.StringAt7342() & Textbox1.Text.Trim & StringTable.GetString1129(), True, True, StringTable.GetString1077() & CurrentId)
+                                          _currentUser & StringTable.GetString1076() & _viewMode & StringTable.StringAt7342() & Textbox1.Text.Trim.Replace("'", "''") & StringTable.GetString1129(), True, True, StringTable.GetString1077() & CurrentId)
           Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _documentCode & StringTable.StringAt7343() & DatePicker1.SetDateInSaveFormat() & StringTable.QueryPart01() &
-                                          _comboIndex & StringTable.QueryPart02() & RecordId & StringTable.StringAt7345() & LookupHelpBox.Text & StringTable.QueryPart03() & GetQuantityTextbox.Text & StringTable.GetString1107() & CurrentId, False, True, StringTable.EmptyText())
+                                          _comboIndex & StringTable.QueryPart02() & RecordId & StringTable.StringAt7345() & LookupHelpBox.Text.Replace("'", "''") & StringTable.QueryPart03() & GetQuantityTextbox.Text.Replace("'", "''") & StringTable.GetString1107() & CurrentId, False, True, StringTable.EmptyText())
           Try
             Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _documentCode & StringTable.LocalizedText7688() &
                                             LookupHelpBox.HelpValues(LookupHelpBox.HelpValues.Length - 2) & StringTable.GetString1046() & CurrentId, False, True, StringTable.EmptyText())
@@ -97,7 +97,7 @@ Partial Public Class DataEntryForm
               End If
             Else
               If GetRemarksBox.Text.Trim <> StringTable.EmptyText() Then
-                If Val(DataHelpers.GetScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7705() & _recordCount & StringTable.LocalizedText7706() & GetRemarksBox.Text.Trim & StringTable.GetString1059() &
+                If Val(DataHelpers.GetScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7705() & _recordCount & StringTable.LocalizedText7706() & GetRemarksBox.Text.Trim.Replace("'", "''") & StringTable.GetString1059() &
                                              IIf(IsBrowsing, StringTable.StringAt7324() & NextSequence, StringTable.EmptyText()), True)) > 0 Then
                   If MsgBox(StringTable.GetString1059() & GetRemarksBox.Text & StringTable.GetText3657() & ImportModule.RecordValues(ImportModule.Setting02) & StringTable.LocalizedText7707() & StringTable.CachedText1528() & StringTable.CachedText1528() &
                             StringTable.LocalizedText7708() & ImportModule.RecordValues(ImportModule.Setting02) & StringTable.CachedText1490(), MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
@@ -129,6 +129,7 @@ Partial Public Class DataEntryForm
               Call DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
             End If
           Catch
+            Call DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
           End Try
           If Val(GetCaption29.Text) + limits(1) - GetEntry15.Value() < 0 Then
             shortageText &= StringTable.LocalizedText7710() & GetCaption18.Text & StringTable.LocalizedText7711() & GetCaption29.Text & StringTable.LocalizedText7712() & GetEntry15.Value() & StringTable.CachedText1528()
@@ -174,7 +175,7 @@ Partial Public Class DataEntryForm
           adjustState = DataHelpers.GetScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7714() & NextSequence, False)
         End If
 
-        Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.QueryPart06() & DatePicker1.SetDateInSaveFormat() & StringTable.QueryPart07() & Textbox1.Text.Trim & StringTable.GetString1087() & RecordId &
+        Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.QueryPart06() & DatePicker1.SetDateInSaveFormat() & StringTable.QueryPart07() & Textbox1.Text.Trim.Replace("'", "''") & StringTable.GetString1087() & RecordId &
           StringTable.LocalizedText7715() & HelpIndex & StringTable.LocalizedText7716() & _recordCount & StringTable.QueryPart08() & GetAmountTextbox.Text & StringTable.QueryPart09() &
           DataHelpers.GetScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.QueryPart10() & _recordCount, True) & StringTable.GetString1094() & StringTable.LocalizedText7717() &
           DataHelpers.GetScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.LocalizedText7718() & _recordCount, True) & StringTable.LocalizedText7719() & UnitValueBox.Value() & StringTable.GetString1076() &
@@ -185,8 +186,8 @@ Partial Public Class DataEntryForm
           StringTable.QueryPart21() & PriceBox3.Value() & StringTable.QueryPart22() & PriceBox2.Value() & StringTable.QueryPart23() & PriceBox1.Value() & StringTable.LocalizedText7723() & PriceBox4.Value() & StringTable.GetString1076() &
           StringTable.QueryPart24() & ExtraValueBox1.Value() & StringTable.QueryPart25() & ExtraValueBox2.Value() & StringTable.QueryPart26() & ExtraValueBox3.Value() & StringTable.EmptyText() &
           StringTable.GetString1100() & NextSequence, True, True, StringTable.EmptyText())
-        Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.QueryPart27() & DescriptionBox.Text.Trim &
-                                        IIf(InputTextbox.Text.Trim <> StringTable.EmptyText(), StringTable.CachedText1528() & InputTextbox.Text.Trim, StringTable.EmptyText()) & StringTable.CachedText1460() & NextSequence, False, True, StringTable.EmptyText())
+        Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.QueryPart27() & DescriptionBox.Text.Trim.Replace("'", "''") &
+                                        IIf(InputTextbox.Text.Trim <> StringTable.EmptyText(), StringTable.CachedText1528() & InputTextbox.Text.Trim.Replace("'", "''"), StringTable.EmptyText()) & StringTable.CachedText1460() & NextSequence, False, True, StringTable.EmptyText())
         Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7724() & IIf(GetRadioButton5.Checked, StringTable.CachedText1442(), StringTable.CachedText1438()) & StringTable.CachedText1460() & NextSequence, False, True, StringTable.EmptyText())
         If CurrentMode = ModeSummary Then
           Select Case DataHelpers.GetScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.LocalizedText7725() & _recordCount, False)
@@ -207,7 +208,7 @@ Partial Public Class DataEntryForm
                                             StringTable.LocalizedText7735() & PriceBox4.Value() & StringTable.GetString1100() & NextSequence, False, True, StringTable.EmptyText())
           End If
         End If
-        Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7736() & GetRemarksBox.Text.Trim & StringTable.LocalizedText7737() & GetTextBox09.Text.Trim & StringTable.GetString1107() & NextSequence, False, True, StringTable.EmptyText())
+        Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7736() & GetRemarksBox.Text.Trim.Replace("'", "''") & StringTable.LocalizedText7737() & GetTextBox09.Text.Trim.Replace("'", "''") & StringTable.GetString1107() & NextSequence, False, True, StringTable.EmptyText())
         Try
           If ImportModule.RecordValues(ImportModule.Setting03) = StringTable.GetString1018() Then
             Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7738() &
@@ -278,9 +279,9 @@ Partial Public Class DataEntryForm
           Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7778() & GetTextBox42.Value() & StringTable.GetString1121() & NextSequence, False, True, StringTable.EmptyText())
         End If
         If Not HideDetails Then
-          Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7779() & GetTextBox11.Text.Trim & StringTable.LocalizedText7780() & GetTextBox10.Text.Trim & StringTable.LocalizedText7781() & GetTextBox092.Text.Trim &
-                                          StringTable.LocalizedText7782() & GetTextBox082.Text.Trim & StringTable.LocalizedText7783() & GetTextBox032.Text.Trim & StringTable.LocalizedText7784() & GetTextBox022.Text.Trim &
-                                          StringTable.LocalizedText7785() & DetailTextbox1.Text.Trim & StringTable.LocalizedText7786() & DetailTextbox2.Text.Trim & StringTable.LocalizedText7787() & GetTextBox072.Value() &
+          Call DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7779() & GetTextBox11.Text.Trim.Replace("'", "''") & StringTable.LocalizedText7780() & GetTextBox10.Text.Trim.Replace("'", "''") & StringTable.LocalizedText7781() & GetTextBox092.Text.Trim.Replace("'", "''") &
+                                          StringTable.LocalizedText7782() & GetTextBox082.Text.Trim.Replace("'", "''") & StringTable.LocalizedText7783() & GetTextBox032.Text.Trim.Replace("'", "''") & StringTable.LocalizedText7784() & GetTextBox022.Text.Trim.Replace("'", "''") &
+                                          StringTable.LocalizedText7785() & DetailTextbox1.Text.Trim.Replace("'", "''") & StringTable.LocalizedText7786() & DetailTextbox2.Text.Trim.Replace("'", "''") & StringTable.LocalizedText7787() & GetTextBox072.Value() &
                                           StringTable.LocalizedText7788() & GetTextBox062.Value() & StringTable.LocalizedText7789() & GetTextBox052.Value() & StringTable.LocalizedText7790() & GetTextBox042.Value() &
                                           StringTable.LocalizedText7791() & DetailDatePicker1.SetDateInSaveFormat() & StringTable.LocalizedText7792() & DetailDatePicker2.SetDateInSaveFormat() & StringTable.GetString1135() & NextSequence, False, True, StringTable.EmptyText())
           If GetPanel14.Visible Then

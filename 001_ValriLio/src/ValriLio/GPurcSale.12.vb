@@ -164,6 +164,7 @@ Partial Public Class GPurcSale
                         DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                     End If
                 Catch
+                    DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                 End Try
                 ' Each size whose stock plus old quantity minus the entered quantity is below zero
                 ' is listed. The user may still continue.
