@@ -102,10 +102,10 @@ Partial Public Class DataEntryForm
         _editingExisting = False
         IsDirty = False
         _amountValue = 0
-        CurrentMode = CInt(AdminRole)
         IncludeMatches = False
         IsEditMode = False
         AdminRole = 1
+        CurrentMode = CInt(AdminRole)
         ModeSummary = 2
         CategoryExpense = 3
         CategoryTransfer = 4
