@@ -256,6 +256,7 @@ Partial Public Class DataEntryForm
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' Focus returns to the grid whether the delete ran, was refused or failed.
         DataGrid2.Focus()
