@@ -96,7 +96,7 @@ Partial Public Class DataEntryForm
                 DetailBox19.Text = DataGrid2.CurrentRow.Cells(GridColumn22.Name).Value
 
                 Try
-                    If DataGrid2.CurrentRow.Cells(GridColumn23.Name).Value.ToString.Trim <> StringTable.EmptyText Or DataGrid2.CurrentRow.Cells(GridColumn23.Name).Value.ToString.Trim <> StringTable.CachedText1528 Then
+                    If DataGrid2.CurrentRow.Cells(GridColumn23.Name).Value.ToString.Trim <> StringTable.EmptyText And DataGrid2.CurrentRow.Cells(GridColumn23.Name).Value.ToString.Trim <> StringTable.CachedText1528 Then
                         ' Text containing the marker is split on carriage return, and its two
                         ' parts go to the two boxes. With no second part, tach(1) throws and the
                         ' box stays empty from the clearing above.
@@ -116,9 +116,10 @@ Partial Public Class DataEntryForm
                 ' Each inner Try groups related assignments. A failing read, such as a null column
                 ' cast straight to Text, skips only the rest of its own group and leaves those
                 ' fields with their previous values.
+                Dim dmPhieuCan As New OleDbCommand(BaseQuery & StringTable.GetCachedString7822 & NextSequence, DataHelpers.ConnectionHolder2.connectionString)
+                Dim mPhieuCan As OleDbDataReader = Nothing
                 Try 'Gán giá trị trong phiếu cân
-                    Dim dmPhieuCan As New OleDbCommand(BaseQuery & StringTable.GetCachedString7822 & NextSequence, DataHelpers.ConnectionHolder2.connectionString)
-                    Dim mPhieuCan As OleDbDataReader = dmPhieuCan.ExecuteReader
+                    mPhieuCan = dmPhieuCan.ExecuteReader
                     mPhieuCan.Read()
                     If mPhieuCan.HasRows Then
                         Try
@@ -303,7 +304,7 @@ Partial Public Class DataEntryForm
 
                         End Try
                         ' ReloadGrid and LoadRows run while mPhieuCan is still open. It is closed
-                        ' only at 321.
+                        ' only when this block ends.
                         If DataHelpers.TargetObject(DataHelpers.SettingKey) = StringTable.GetString1018 And CurrentMode = ModeSummary Then
                             ReloadGrid()
                         End If
@@ -376,9 +377,14 @@ Partial Public Class DataEntryForm
 
                         End Try
                     End If
-                    Call DataHelpers.CloseResources(dmPhieuCan, mPhieuCan, Nothing)
                 Catch
-
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+                Finally
+                    If mPhieuCan IsNot Nothing Then
+                        Call DataHelpers.CloseResources(dmPhieuCan, mPhieuCan, Nothing)
+                    Else
+                        dmPhieuCan.Dispose()
+                    End If
                 End Try
             End If
         Catch

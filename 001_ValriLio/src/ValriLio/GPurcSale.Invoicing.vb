@@ -581,6 +581,7 @@ Partial Public Class GPurcSale
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, "Goods")
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         If Not CourierFlag Then CalcTotGoodsAmt()
     End Sub
