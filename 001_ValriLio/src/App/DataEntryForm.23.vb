@@ -120,7 +120,7 @@ Partial Public Class DataEntryForm
                     End If
 
                     If HighlightEmptyThird = True And (RecordValues(PriceModeKey) = 2 Or RecordValues(PriceModeKey) = 3) Then
-                        amount = amount * NotesTextbox.Value
+                        amount = IIf(NotesTextbox.Value = 0.0, 0, amount / NotesTextbox.Value)
                     ElseIf RecordValues(PackFactorKey) = StringTable.GetString1018() And Not NotesTextbox.Value = 0.0 Then
                         amount = amount * NotesTextbox.Value
                     End If
@@ -351,7 +351,7 @@ Partial Public Class DataEntryForm
                     CessAmountTextbox.Text = CStr(cessAmount)
                     ' This uses the unrounded taxAmount, so the rounding adjustments above change
                     ' the tax fields but not the taxable amount.
-                    TaxableAmountTextbox.Text = ConvTextToDecimal((NetAmountTextbox.Value - taxAmount), TaxableAmountTextbox.DecimalsPlaces, False, False)
+                    TaxableAmountTextbox.Text = ConvTextToDecimal((grossAmount - taxAmount), TaxableAmountTextbox.DecimalsPlaces, False, False)
                     NetUnitPriceTextbox.Text = ConvTextToDecimal(unitPriceExTax, NetUnitPriceTextbox.DecimalsPlaces, False, False)
                 Else
                     TaxableAmountTextbox.Text = CStr(netAmount)
