@@ -65,7 +65,7 @@ Namespace App
             DataHelpers.SelectedRowIndex = DataGrid1.CurrentRow.Index : DataHelpers.SelectedCode = DataHelpers.LookupScalar(DataHelpers.DataConnection.ConnectionString, StringTable.CodeQueryText() & DataGrid1.CurrentRow.Cells(GetColumn32.Name).Value, True)
             DataHelpers.SelectedName = DataGrid1.CurrentRow.Cells(GetTextColumn222.Name).Value.ToString()
             Try : DataHelpers.SelectedDestination = DataHelpers.LookupScalar(DataHelpers.Db.connectionString, "中轉目的地" & _documentCode & "／名稱" & DataGrid1.CurrentRow.Cells(GetColumn35.Name).Value, True).ToString.Trim
-            Catch : End Try
+            Catch : DataHelpers.SelectedDestination = StringTable.DefaultText() : End Try
             If DataHelpers.SelectedDestination.Trim = StringTable.DefaultText() Then DataHelpers.SelectedDestination = DataGrid1.CurrentRow.Cells(GetTextColumn21.Name).Value.ToString.Trim
             ReportHelpers.ShowReportForm(ReportHelpers.Slot4, Me, False, False, False)
         End Sub
@@ -99,7 +99,7 @@ Namespace App
                 End If
             End If
             If ExportOptionsForm.AppendCheckBox.Checked And result.Trim <> StringTable.DefaultText() Then
-                result &= StringTable.CachedText1528() & ReportHelpers.OutputBuffer.Substring(ReportHelpers.OutputBuffer.IndexOf(StringTable.GetCachedString7872()))
+                result &= StringTable.CachedText1528() & ReportHelpers.OutputBuffer.Substring(Math.Max(0, ReportHelpers.OutputBuffer.IndexOf(StringTable.GetCachedString7872())))
                 ReportHelpers.OutputBuffer = result
             End If
             Return True
@@ -133,6 +133,7 @@ Namespace App
                 End If
             Catch
                 MsgBox(Err.Description)
+                Return False
             End Try
             Return True
         End Function
@@ -197,6 +198,7 @@ Namespace App
 
                 End If
             Catch
+                Button4.Enabled = False : Button5.Enabled = False : ActionButton.Enabled = False
             End Try
         End Sub
     End Class
