@@ -16,7 +16,7 @@ Partial Public Class DataEntryForm
         Else
 
             Dim monthIndex As Integer
-            monthIndex = DateHelper.ParseMonth(DataGrid1.CurrentRow.Cells(GetTextColumn20.Name).Value)
+            If IsNothing(DataGrid1.CurrentRow) = False Then monthIndex = DateHelper.ParseMonth(DataGrid1.CurrentRow.Cells(GetTextColumn20.Name).Value)
 
             If monthIndex >= 1 And monthIndex <= 12 Then
                 If CurrentMode = BalanceTools.Choice33 Then
@@ -166,6 +166,7 @@ Partial Public Class DataEntryForm
                                 Dim slot As Integer
                                 accountId = 0
                                 For slot = 1 To 5
+                                  Try
                                     If DataHelpers.Db.reader(StringTable.GetStringSlot2484 & slot) > 0 Then
                                         accountId = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2485 & DataHelpers.Db.reader(StringTable.GetStringSlot2484 & slot), True)
                                         If accountId > 0 Then
@@ -182,6 +183,8 @@ Partial Public Class DataEntryForm
                                             BalanceTools.WriteRecord(entry, False, BalanceTools.Choice75)
                                         End If
                                     End If
+                                  Catch
+                                  End Try
                                 Next
                             Catch
                             End Try
@@ -283,6 +286,7 @@ Partial Public Class DataEntryForm
                                     Dim slot2 As Integer
                                     accountId2 = 0
                                     For slot2 = 1 To 5
+                                      Try
                                         If DataHelpers.Db.reader(StringTable.GetStringSlot2484 & slot2) > 0 Then
                                             accountId2 = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2485 & DataHelpers.Db.reader(StringTable.GetStringSlot2484 & slot2), True)
                                             If accountId2 > 0 Then
@@ -299,6 +303,8 @@ Partial Public Class DataEntryForm
                                                 BalanceTools.WriteRecord(entry, False, BalanceTools.Choice74)
                                             End If
                                         End If
+                                      Catch
+                                      End Try
                                     Next
                                 Catch
                                 End Try
@@ -367,7 +373,7 @@ Partial Public Class DataEntryForm
                             Try
                                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString8600 & DataHelpers.Db.reader(StringTable.CachedText6226) & StringTable.GetString8601 & DataHelpers.Db.reader(StringTable.StringAt7291) & StringTable.LocalizedText7766 & DataHelpers.Db.reader(StringTable.StringAt7292) & StringTable.LocalizedText7767 & DataHelpers.Db.reader(StringTable.StringAt7293) & StringTable.LocalizedText7768 & DataHelpers.Db.reader(StringTable.StringAt7294) & StringTable.LocalizedText7769 & DataHelpers.Db.reader(StringTable.StringAt7295) & StringTable.LocalizedText7770 & DataHelpers.Db.reader(StringTable.StringAt7296) & StringTable.LocalizedText7771 & DataHelpers.Db.reader(StringTable.StringAt7297) & StringTable.LocalizedText7772 & DataHelpers.Db.reader(StringTable.StringAt7298) & StringTable.LocalizedText7773 & DataHelpers.Db.reader(StringTable.StringAt7299) & StringTable.LocalizedText7774 & DataHelpers.Db.reader(StringTable.StringAt7300) & StringTable.LocalizedText7775 & DataHelpers.Db.reader(StringTable.GetCachedString7840) & StringTable.LocalizedText7776 & DataHelpers.Db.reader(StringTable.GetCachedString7841) & StringTable.LocalizedText7777 & DataHelpers.Db.reader(StringTable.GetCachedString7842) & StringTable.GetString1121 & NextSequence, False, True, StringTable.LogTag)
 
-                                Dim amounts() As Double = {CDbl(DataHelpers.Db.reader(StringTable.StringAt7291)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7292)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7293)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7294)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7295)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7296)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7297)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7298)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7299)), CDbl(DataHelpers.Db.reader(StringTable.StringAt7300))}
+                                Dim amounts() As Double = {Val(DataHelpers.Db.reader(StringTable.StringAt7291).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7292).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7293).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7294).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7295).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7296).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7297).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7298).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7299).ToString), Val(DataHelpers.Db.reader(StringTable.StringAt7300).ToString)}
 
                                 ImportModule.SaveAdjustedValues(DataHelpers.Db.reader(StringTable.SqlFragment75), amounts, BalanceTools.Choice11, IIf(_cycle = BalanceTools.Choice80 Or _cycle = BalanceTools.Choice88, StringTable.CachedText1210, StringTable.CachedText1437))
 
@@ -400,6 +406,10 @@ Partial Public Class DataEntryForm
 
             Catch ex As Exception
                 MsgBox(Err.Description, vbInformation)
+                Try
+                    DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                Catch
+                End Try
                 Exit Sub
             End Try
 

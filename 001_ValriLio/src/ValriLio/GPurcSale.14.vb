@@ -9,7 +9,7 @@ Partial Public Class GPurcSale
             DGrdLst.Focus()
             Exit Sub
         End If
-        MName = DateModule.Month(DGrdLst.CurrentRow.Cells(DDgDATE.Name).Value)
+        If Not IsNothing(DGrdLst.CurrentRow) Then MName = DateModule.Month(DGrdLst.CurrentRow.Cells(DDgDATE.Name).Value)
         If MName >= 1 And MName <= 12 Then
             If OptionFlag = T_PURCHASE Then
                 If LockSetupArr(MName, 6) = 1 Then
@@ -134,6 +134,7 @@ Partial Public Class GPurcSale
                         Try
                             Dim IntAccount As Integer = 0
                             For i = 1 To 5
+                              Try
                                 If structY.Dr("AL" & i) > 0 Then
                                     IntAccount = GetValue(structC.Con, "SELECT PARTY FROM GADDLS WHERE SRNO = " & structY.Dr("AL" & i), True)
                                     If IntAccount > 0 Then
@@ -150,6 +151,8 @@ Partial Public Class GPurcSale
                                         PostToLedg(LArr, False, L_GSALE)
                                     End If
                                 End If
+                              Catch
+                              End Try
                             Next i
                         Catch
                         End Try
@@ -232,6 +235,7 @@ Partial Public Class GPurcSale
                             Try
                                 Dim IntAccount As Integer = 0
                                 For i = 1 To 5
+                                  Try
                                     If structY.Dr("AL" & i) > 0 Then
                                         IntAccount = GetValue(structC.Con, "SELECT PARTY FROM GADDLS WHERE SRNO = " & structY.Dr("AL" & i), True)
                                         If IntAccount > 0 Then
@@ -248,6 +252,8 @@ Partial Public Class GPurcSale
                                             PostToLedg(LArr, False, L_GPURCHASE)
                                         End If
                                     End If
+                                  Catch
+                                  End Try
                                 Next i
                             Catch
                             End Try
@@ -302,7 +308,7 @@ Partial Public Class GPurcSale
                         End Try
                         Try
                             DBQuery(structY.Con, "UPDATE GGOODDET SET GGROUP = " & structY.Dr!GGROUP & ",GQ1 = " & structY.Dr!GQ1 & ",GQ2 = " & structY.Dr!GQ2 & ",GQ3 = " & structY.Dr!GQ3 & ",GQ4 = " & structY.Dr!GQ4 & ",GQ5 = " & structY.Dr!GQ5 & ",GQ6 = " & structY.Dr!GQ6 & ",GQ7 = " & structY.Dr!GQ7 & ",GQ8 = " & structY.Dr!GQ8 & ",GQ9 = " & structY.Dr!GQ9 & ",GQ10= " & structY.Dr!GQ10 & ",GMRP = " & structY.Dr!GMRP & ",GDISRT= " & structY.Dr!GDISRT & ",GNETMRP = " & structY.Dr!GNETMRP & " WHERE SRNO=" & GDetTabID, False, True, "")
-                            Dim TmpArr() As Double = {structY.Dr!GQ1, structY.Dr!GQ2, structY.Dr!GQ3, structY.Dr!GQ4, structY.Dr!GQ5, structY.Dr!GQ6, structY.Dr!GQ7, structY.Dr!GQ8, structY.Dr!GQ9, structY.Dr!GQ10}
+                            Dim TmpArr() As Double = {Val(structY.Dr!GQ1.ToString), Val(structY.Dr!GQ2.ToString), Val(structY.Dr!GQ3.ToString), Val(structY.Dr!GQ4.ToString), Val(structY.Dr!GQ5.ToString), Val(structY.Dr!GQ6.ToString), Val(structY.Dr!GQ7.ToString), Val(structY.Dr!GQ8.ToString), Val(structY.Dr!GQ9.ToString), Val(structY.Dr!GQ10.ToString)}
                             UpDtGGOODMastGarment(structY.Dr!GOODS, TmpArr, ADDITION, IIf(GFlag = BILL_IN Or GFlag = RET_SALE, "P", "S"))
                         Catch
                         End Try
@@ -326,6 +332,7 @@ Partial Public Class GPurcSale
 
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
     End Sub
 
