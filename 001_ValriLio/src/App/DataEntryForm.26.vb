@@ -331,6 +331,7 @@ Partial Public Class DataEntryForm
                 End If
                 Forms.DataHelpers.DataConnection.Command = New OleDbCommand(Localization.StringTable.GetString8629 & id & Localization.StringTable.CachedText1495, Forms.DataHelpers.DataConnection.Connection)
                 Forms.DataHelpers.DataConnection.Reader = Forms.DataHelpers.DataConnection.Command.ExecuteReader()
+                Try
                 Do While Forms.DataHelpers.DataConnection.Reader.Read
                     Forms.DataHelpers.RunCommand(Forms.DataHelpers.DataConnection.Connection, Localization.StringTable.GetString8630 & Forms.DataHelpers.DataConnection.Reader(Localization.StringTable.GetString8631), False, True, Localization.StringTable.BlankText)
                     ' The second per-row command runs only in the GetString1018 mode and only for
@@ -341,7 +342,9 @@ Partial Public Class DataEntryForm
                         End If
                     End If
                 Loop
-                Forms.DataHelpers.CloseReader(Forms.DataHelpers.DataConnection.Command, Forms.DataHelpers.DataConnection.Reader, Nothing)
+                Finally
+                    Forms.DataHelpers.CloseReader(Forms.DataHelpers.DataConnection.Command, Forms.DataHelpers.DataConnection.Reader, Nothing)
+                End Try
                 ' The filter restarts from baseCondition each time, so repeated calls do not stack
                 ' clauses.
                 box.DbCondition = baseCondition

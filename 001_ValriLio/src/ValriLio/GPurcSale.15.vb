@@ -14,6 +14,7 @@ Partial Public Class GPurcSale
                 If GSetupArr(GGROUPREQ) = "Y" Then DBQuery(structC.Con, "UPDATE GGROUP SET PLINK=0", False, True, "")
                 structC.Cmd = New OleDbCommand("SELECT * FROM GPGOODS WHERE PLINK=" & xPartyId & " ORDER BY SRNO", structC.Con)
                 structC.Dr = structC.Cmd.ExecuteReader
+                Try
                 Do While structC.Dr.Read
                     DBQuery(structC.Con, "UPDATE GGOODS SET PLINK=1 WHERE SRNO=" & structC.Dr("GLINK"), False, True, "")
                     If GSetupArr(GGROUPREQ) = "Y" Then
@@ -24,7 +25,9 @@ Partial Public Class GPurcSale
                         End If
                     End If
                 Loop
-                DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+                Finally
+                    DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+                End Try
 
                 ' Starts again from xOldCond on every call, so repeated calls do not append
                 ' PLINK=1 more than once.
