@@ -287,7 +287,7 @@ Partial Public Class DataEntryForm
                 ' Widths are multiplied by ScaleFactor, so 100 becomes 150 at a factor of 1.5. The
                 ' trailing columns get width 1, which keeps them out of sight while their values
                 ' stay available in HelpValues.
-                SetTextBox52.DbFieldWidth = {100 * DataHelpers.ScaleFactor, 75 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 120 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 1, 1, 1}
+                SetTextBox52.DbFieldWidth = {100 * DataHelpers.ScaleFactor, 75 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 120 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 1, 1, 1, 1}
                 SetTextBox52.DbGridHeadText = {StringTable.GetString8643, StringTable.HeaderText1, StringTable.HeaderText2, StringTable.LazyString2009, StringTable.HeaderText3, StringTable.CachedText6034, StringTable.GetString857, StringTable.GetString8644, StringTable.CachedText6029, StringTable.CachedText6030, StringTable.GetString8642, StringTable.HeaderText4}
                 ' A positive RecordId limits the lookup to that record. Otherwise the lookup is
                 ' unrestricted.

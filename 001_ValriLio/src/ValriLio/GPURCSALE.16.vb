@@ -41,7 +41,7 @@ Partial Public Class GPurcSale
                                                         "PARTY", "BTYPE", "EXPENDID", "SRNO"}
                 TxtInvHelp.DbFieldWidth = New Integer() {100 * DGCELLWIDTHRATIO, 75 * DGCELLWIDTHRATIO, 100 * DGCELLWIDTHRATIO, _
                                                          100 * DGCELLWIDTHRATIO, 100 * DGCELLWIDTHRATIO, 100 * DGCELLWIDTHRATIO, _
-                                                         120 * DGCELLWIDTHRATIO, 100 * DGCELLWIDTHRATIO, 1, 1, 1}
+                                                         120 * DGCELLWIDTHRATIO, 100 * DGCELLWIDTHRATIO, 1, 1, 1, 1}
                 TxtInvHelp.DbGridHeadText = New String() {"Document No.", "Date", "Amount", "Party", "City", _
                                                           "Expenditure", "Category", _
                                                           "ExType", "party", "btype", "EXPENDID", "Srno"}
