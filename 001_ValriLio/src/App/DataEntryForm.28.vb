@@ -53,7 +53,7 @@ Partial Public Class DataEntryForm
         ' If no row is ticked, the user may export the current row instead. Declining clears the
         ' buffer and returns False.
         If lc = 0 Then
-            If MsgBox(Localization.StringTable.GetString8665, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox(Localization.StringTable.GetString8665, MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso Me.DataGrid1.CurrentRow IsNot Nothing Then
                 lJ += Me.BuildReport(Me.DataGrid1.CurrentRow.Index)
             Else
                 lJ = Localization.StringTable.EmptyText
@@ -64,8 +64,8 @@ Partial Public Class DataEntryForm
 
         If Forms2.MainForm.OptionsForm.AppendCheck.Checked And lJ.Trim() <> Localization.StringTable.EmptyText Then
             lJ = lJ & Localization.StringTable.CachedText1528 & Forms.ReportHelpers.OutputBuffer.Substring(Forms.ReportHelpers.OutputBuffer.IndexOf(Localization.StringTable.GetCachedString7872))
-            Forms.ReportHelpers.OutputBuffer = lJ
         End If
+        Forms.ReportHelpers.OutputBuffer = lJ
 
         Return True
     End Function

@@ -250,7 +250,7 @@ Partial Public Class GJobwork
 
         ' Nothing was marked. Declining clears the output and returns False.
         If pageBreak = 0 Then
-            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to generate challan for current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to generate challan for current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso DGrdLst.CurrentRow IsNot Nothing Then
                 tmpStr += PrintChallan(DGrdLst.CurrentRow.Index)
             Else
                 tmpStr = ""
@@ -263,8 +263,8 @@ Partial Public Class GJobwork
             ' filestr must contain "</body>" here. Its tail is appended so the joined challans
             ' close the document.
             tmpStr += vbCrLf & filestr.Substring(filestr.IndexOf("</body>"))
-            filestr = tmpStr
         End If
+        filestr = tmpStr
         Return True
     End Function
 End Class

@@ -97,7 +97,7 @@ Partial Public Class GNewInvoice
         ' RecCnt stays 0 only when no row was marked. Declining the prompt clears the output and
         ' returns False.
         If RecCnt = 0 Then
-            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to generate invoice for current record ?", vbYesNo) = MsgBoxResult.Yes Then
+            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to generate invoice for current record ?", vbYesNo) = MsgBoxResult.Yes AndAlso DGrdLst.CurrentRow IsNot Nothing Then
                 ChkStr += PrintInvoice(DGrdLst.CurrentRow.Index)
             Else
                 ChkStr = ""
@@ -109,8 +109,8 @@ Partial Public Class GNewInvoice
             ' The closing markup from "</body>" onward in filestr is appended, so the joined
             ' invoices end with it.
             ChkStr += vbCrLf & filestr.Substring(filestr.IndexOf("</body>"))
-            filestr = ChkStr
         End If
+        filestr = ChkStr
         Return True
     End Function
 

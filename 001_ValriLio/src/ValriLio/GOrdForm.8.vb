@@ -221,7 +221,7 @@ Partial Public Class GOrdForm
             End Try
         Next
         If pgbrk = 0 Then
-            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to generate order for current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to generate order for current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso DGrdLst.CurrentRow IsNot Nothing Then
                 ' Needs a current row in DGrdLst.
                 Fstr += PrintForm(DGrdLst.CurrentRow.Index)
             Else
@@ -237,8 +237,8 @@ Partial Public Class GOrdForm
             ' IndexOf returns -1. Everything from that tag onward is appended after the joined
             ' documents.
             Fstr += vbCrLf & plbs.filestr.Substring(plbs.filestr.IndexOf("</body>"))
-            plbs.filestr = Fstr
         End If
+        plbs.filestr = Fstr
         Return True
     End Function
 End Class

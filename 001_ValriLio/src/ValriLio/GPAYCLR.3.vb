@@ -262,7 +262,7 @@ Partial Public Class GPAYCLR
         ' If no rows are marked, the user may print the current row. Declining clears the output
         ' and returns False.
         If cntr = 0 Then
-            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to print current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to print current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso DGrdLst.CurrentRow IsNot Nothing Then
                 Prnt += PrintInvoice(DGrdLst.CurrentRow.Index)
             Else
                 Prnt = ""
@@ -274,8 +274,8 @@ Partial Public Class GPAYCLR
             ' The output is closed with the tail of filestr from "</body>" onward. filestr must
             ' contain that tag here, or Substring throws.
             Prnt = Prnt & vbCrLf & filestr.Substring(filestr.IndexOf("</body>"))
-            filestr = Prnt
         End If
+        filestr = Prnt
         Return True
     End Function
 End Class

@@ -276,9 +276,9 @@ Partial Public Class GPurcSale
         Next
 
         ' sw stays 0 when no row was marked. The user may then print the current row instead, and
-        ' declining is the only path that returns False.
+        ' declining (or having no current row) is the only path that returns False.
         If sw = 0 Then
-            If MsgBox("You have not selected any record !" & vbCrLf & "Do you wish to generate challan for current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("You have not selected any record !" & vbCrLf & "Do you wish to generate challan for current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso Me.DGrdLst.CurrentRow IsNot Nothing Then
                 PrtCstr = PrtCstr + PrintChallan(Me.DGrdLst.CurrentRow.Index)
             Else : PrtCstr = "" : filestr = "" : Return False : End If
         End If
@@ -287,8 +287,8 @@ Partial Public Class GPurcSale
             ' filestr must contain "</body>" here, since IndexOf returns -1 otherwise and
             ' Substring throws.
             PrtCstr = PrtCstr & vbCrLf & filestr.Substring(filestr.IndexOf("</body>"))
-            filestr = PrtCstr
         End If
+        filestr = PrtCstr
         Return True
     End Function
 End Class

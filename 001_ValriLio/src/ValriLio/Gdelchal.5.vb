@@ -275,7 +275,7 @@ Partial Public Class GDelChal
         ' If nothing was marked, the current row can be printed instead. Declining clears the
         ' output and returns False.
         If xChk = 0 Then
-            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to generate challan for current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("you have not selected any record !" & vbCrLf & "Do you wish to generate challan for current record ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso DGrdLst.CurrentRow IsNot Nothing Then
                 alldata = alldata & PrintChallan(DGrdLst.CurrentRow.Index)
             Else : alldata = "" : plbs.FileStr = "" : Return False
             End If
@@ -284,8 +284,8 @@ Partial Public Class GDelChal
             ' In this print mode the text of FileStr from "</body>" onward is appended to close
             ' the combined document.
             alldata = alldata & vbCrLf & plbs.FileStr.Substring(plbs.FileStr.IndexOf("</body>"))
-            plbs.FileStr = alldata
         End If
+        plbs.FileStr = alldata
         Return True
     End Function
 
