@@ -296,6 +296,7 @@ Partial Public Class DataEntryForm
             ' HideDetails appends Text8246 to the query in place of CachedText1495.
             Dim lineCommand As New OleDb.OleDbCommand(StringTable.Text8257 & sectionType & StringTable.Text8258 & recordId & IIf(HideDetails, StringTable.Text8246, StringTable.CachedText1495), DataHelpers.ConnectionHolder2.connectionString)
             Dim lineReader As OleDb.OleDbDataReader = lineCommand.ExecuteReader
+            Try
             While lineReader.Read
                 ' Two lookups run for every line, keyed by the item in GetStringSlot2440: one
                 ' gives the amount decimals and one the quantity decimals.
@@ -385,13 +386,17 @@ Partial Public Class DataEntryForm
                         ' GetString1018. A failure drops this line's sub-entries but keeps the
                         ' line.
                         Dim subCommand As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.Text8280 & lineReader(StringTable.Text84) & StringTable.Text8281, DataHelpers.ConnectionHolder2.connectionString), subReader As OleDb.OleDbDataReader = subCommand.ExecuteReader
+                        Try
                         Do While subReader.Read
                             subText &= IIf(subText.Trim <> StringTable.Text0, StringTable.Text1583, StringTable.Text0) & RecordValues(Field179) & StringTable.GetString8683 & subReader(StringTable.Text6942).ToString.Trim & StringTable.Text1580 & RecordValues(Field57) & StringTable.GetString8683 & subReader(StringTable.Text6945).ToString.Trim & StringTable.Text194
                             If RecordValues(Field174) <> StringTable.Text0 And subReader(StringTable.GetString4654).ToString.Trim <> StringTable.Text0 Then subText &= IIf(subText.Trim <> StringTable.Text0, StringTable.Text1583, StringTable.Text0) + RecordValues(Field174) & StringTable.GetString8683 & subReader(StringTable.GetString4654).ToString.Trim
                             If RecordValues(Field175) <> StringTable.Text0 And subReader(StringTable.Text6952).ToString.Trim <> StringTable.Text0 Then subText &= IIf(subText.Trim <> StringTable.Text0, StringTable.Text1583, StringTable.Text0) + RecordValues(Field175) & StringTable.GetString8683 & subReader(StringTable.Text6952).ToString.Trim
                             If RecordValues(Field176) <> StringTable.Text0 And subReader(StringTable.Text6955).ToString.Trim <> StringTable.Text0 Then subText &= IIf(subText.Trim <> StringTable.Text0, StringTable.Text1583, StringTable.Text0) + RecordValues(Field176) & StringTable.GetString8683 & subReader(StringTable.Text6955).ToString.Trim
                             If RecordValues(Field177) <> StringTable.Text0 And subReader(StringTable.Text6958) <> 0 Then subText &= IIf(subText.Trim <> StringTable.Text0, StringTable.Text1583, StringTable.Text0) + RecordValues(Field177) & StringTable.GetString8683 & subReader(StringTable.Text6958).ToString.Trim
-                        Loop : subCommand.Dispose() : subReader.Close()
+                        Loop
+                        Finally
+                            subCommand.Dispose() : subReader.Close()
+                        End Try
                         ' A separator is added after the sub-entries so later text does not run
                         ' into them.
                         If subText.Trim <> StringTable.Text0 Then noteText &= IIf(noteText.Trim = StringTable.Text0, StringTable.Text0, StringTable.Text1569) & subText & StringTable.Text1569
@@ -456,7 +461,9 @@ Partial Public Class DataEntryForm
                     totalAmount += lineReader(StringTable.GetStringSlot2452) : lineNumber += 1
                 Catch : End Try
             End While
-            DataHelpers.DisposeAll(lineCommand, lineReader, Nothing)
+            Finally
+                DataHelpers.DisposeAll(lineCommand, lineReader, Nothing)
+            End Try
             ' The limit is the form's row count minus the rows already built. The padding loop
             ' then adds rows from rowList.Count through rowLimit inclusive. For example,
             ' RowCountBox = 20 with 5 rows gives rowLimit = 15 and adds 11 empty rows, for 16 in

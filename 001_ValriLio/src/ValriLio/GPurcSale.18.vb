@@ -325,6 +325,7 @@ Partial Public Class GPurcSale
             ' get more than one heading.
             Dim DetCmd As New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE Flag = " & i & " And  SLink = " & j & IIf(GarmFlag, " ORDER BY GGROUP,SRNO", " ORDER BY SRNO"), Tool.structY.Con)
             Dim DetDr As OleDb.OleDbDataReader = DetCmd.ExecuteReader
+            Try
             While DetDr.Read
 
                 ' Decimal places come from the item master for each line, so each line's quantity
@@ -430,6 +431,7 @@ Partial Public Class GPurcSale
 
                         Dr2 = Cmd2.ExecuteReader
 
+                        Try
                         While Dr2.Read
                             GLotDesc += IIf(GLotDesc.Trim <> "", "<br>", "")
                             GLotDesc += GstTool.GSetupArr(GstTool.GLOTDESC) & "  " & Dr2("QDESC").ToString.Trim & " (" & GstTool.GSetupArr(GstTool.GTIQUANTITY) & "  " & Dr2("QVAL").ToString.Trim & ")"
@@ -442,8 +444,10 @@ Partial Public Class GPurcSale
 
 
                         End While
-                        Cmd2.Dispose()
-                        Dr2.Close()
+                        Finally
+                            Cmd2.Dispose()
+                            Dr2.Close()
+                        End Try
                         If GLotDesc.Trim <> "" Then BillRemark += IIf(BillRemark.Trim = "", "", "<BR>") + GLotDesc + "<BR>"
                     Catch
                     End Try
@@ -506,8 +510,10 @@ Partial Public Class GPurcSale
                 End Try
 
             End While
-            Dim xCon As OleDb.OleDbConnection = Nothing
-            Tool.DisposeCmd(DetCmd, DetDr, xCon)
+            Finally
+                Dim xCon As OleDb.OleDbConnection = Nothing
+                Tool.DisposeCmd(DetCmd, DetDr, xCon)
+            End Try
             ' Padding target: blank rows are added until the table holds totpages + 1 entries, and
             ' none are added when it already has more. With 15 adjust lines and 4 item rows,
             ' totpages is 11, cntt runs from 4 to 11, and 8 blank rows are added for 12 in all.
