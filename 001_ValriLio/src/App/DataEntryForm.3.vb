@@ -35,15 +35,16 @@ Partial Public Class DataEntryForm
         _viewMode = 1
 
         Try
-            ' Any error opening the connection is ignored and loading continues.
+            ' Any error opening the connection is shown and loading continues.
             _connectionHolder.Connection = New OleDbConnection(StringTable.GetString1037 & DataHelpers.DataFolder & StringTable.ConnectionPart & StatusFiles.TitleText & StringTable.ConnectionSuffix)
             _connectionHolder.Connection.Open()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
 
 
-        DataHelpers.FillComboBox(_connectionHolder.Connection, StringTable.CategoryListQuery, GetCategoryCombo3, False)
+        If _connectionHolder.Connection IsNot Nothing AndAlso _connectionHolder.Connection.State = System.Data.ConnectionState.Open Then DataHelpers.FillComboBox(_connectionHolder.Connection, StringTable.CategoryListQuery, GetCategoryCombo3, False)
 
         GetPanel13.Enabled = True
         GetPanel23.Enabled = False

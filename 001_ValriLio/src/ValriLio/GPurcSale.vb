@@ -14,13 +14,13 @@ Partial Public Class GPurcSale
         ' This is the default entry type. Debit and credit notes switch it to 2 below.
         EntType = 1
         Try
-            ' Failure to open is ignored, and the section list below is filled from this
-            ' connection either way.
+            ' Failure to open is shown, and the section list below is then left empty.
             StructNPAY.Con = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.eSUPPORTPATH & "\TSECTION.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
             StructNPAY.Con.Open()
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
-        Tool.FillList(StructNPAY.Con, "SELECT DISTINCT SECNAME FROM NPAY WHERE TTYPE=0 ORDER BY SECNAME", CboTDSSect, False)
+        If Not IsNothing(StructNPAY.Con) AndAlso StructNPAY.Con.State = ConnectionState.Open Then Tool.FillList(StructNPAY.Con, "SELECT DISTINCT SECNAME FROM NPAY WHERE TTYPE=0 ORDER BY SECNAME", CboTDSSect, False)
 
         ' BtnOrdDet is a tab stop only when GORDFOCUS is exactly "N". ChkPCash stays disabled
         ' unless GCASHAUTO is 1.
