@@ -24,8 +24,10 @@ Partial Public Class DataEntryForm
                 connection.Open()
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical) : Exit Sub
         End Try
 
+        Try
         Forms.DataHelpers.ConnectionHolder2.Command = New OleDbCommand(Localization.StringTable.GetCachedString2947 & _documentCode & Localization.StringTable.GetString1046 & CurrentId, connection)
         Forms.DataHelpers.ConnectionHolder2.Reader = Forms.DataHelpers.ConnectionHolder2.Command.ExecuteReader
         Forms.DataHelpers.ConnectionHolder2.Reader.Read()
@@ -81,9 +83,11 @@ Partial Public Class DataEntryForm
         Me.DetailOverlay.Visible = True : Me.DetailOverlay.BringToFront()
         Call Me.LoadGrid(connection)
 
-        Try
-            If period <> Forms.DataHelpers.currentPeriod And period > 0 Then connection.Close()
-        Catch
+        Finally
+            Try
+                If period <> Forms.DataHelpers.currentPeriod And period > 0 Then connection.Close()
+            Catch
+            End Try
         End Try
     End Sub
 
@@ -135,12 +139,17 @@ Partial Public Class DataEntryForm
                             Try
                                 Dim command As New OleDbCommand(Localization.StringTable.GetString8742 & CurrentId2 & Localization.StringTable.GetString8743, Forms.DataHelpers.ConnectionHolder2.connectionString)
                                 Dim reader As OleDbDataReader = command.ExecuteReader
-                                reader.Read()
-                                If reader.HasRows Then
-                                    ' The text chosen depends on whether StringAt6497 equals 2.
-                                    Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.CachedText1268 & IIf(reader(Localization.StringTable.StringAt6497) = 2, Localization.StringTable.GetString8744, Localization.StringTable.OtherTypeText) & Localization.StringTable.GetString8745() & reader(Localization.StringTable.CachedText1317), False, True, Localization.StringTable.BlankText)
-                                End If
-                                Forms.DataHelpers.CloseReader(command, reader, Nothing)
+                                Dim updateText As String = Nothing
+                                Try
+                                    reader.Read()
+                                    If reader.HasRows Then
+                                        ' The text chosen depends on whether StringAt6497 equals 2.
+                                        updateText = Localization.StringTable.CachedText1268 & IIf(reader(Localization.StringTable.StringAt6497) = 2, Localization.StringTable.GetString8744, Localization.StringTable.OtherTypeText) & Localization.StringTable.GetString8745() & reader(Localization.StringTable.CachedText1317)
+                                    End If
+                                Finally
+                                    Forms.DataHelpers.CloseReader(command, reader, Nothing)
+                                End Try
+                                If Not IsNothing(updateText) Then Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, updateText, False, True, Localization.StringTable.BlankText)
                             Catch
                             End Try
 
@@ -207,6 +216,7 @@ Partial Public Class DataEntryForm
             Dim binding As New BindingSource, reader As OleDbDataReader, rowIndex As Integer = 0 : Dim typeOneTotal, typeTwoTotal As Double
             command = New OleDbCommand(_baseFilter & Localization.StringTable.GetString8748 & CurrentId & Localization.StringTable.CachedText1267, connection)
             reader = command.ExecuteReader()
+            Try
             Me.EntriesGrid.Rows.Clear()
             While reader.Read
                 ' The row is added here because FillGridRow does not add one when it receives a
@@ -219,7 +229,10 @@ Partial Public Class DataEntryForm
 
                 rowIndex += 1
             End While
-            reader.Close() : command.Dispose() : Call UpdateButtonStates()
+            Finally
+                reader.Close() : command.Dispose()
+            End Try
+            Call UpdateButtonStates()
             Try
                 ' This replaces the document date read above with the first entry's date.
                 If Me.EntriesGrid.RowCount > 0 Then Me.GetDate.Text = Me.EntriesGrid.Item(DateColumn.Name, 0).Value

@@ -40,7 +40,9 @@ Partial Public Class GPurcSale
                 ConnectTo.Open()
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical) : Exit Sub
         End Try
+        Try
         structY.Cmd = New OleDb.OleDbCommand("SELECT * FROM " & PSTbName & " WHERE SRNO = " & PSTabID, ConnectTo)
         structY.Dr = structY.Cmd.ExecuteReader()
         structY.Dr.Read()
@@ -91,11 +93,13 @@ Partial Public Class GPurcSale
         PnlClrDetail.Visible = True
         PnlClrDetail.BringToFront()
         FillIPAIDGrid(ConnectTo)
-        Try
-            If YearCode <> CurrYear And YearCode > 0 Then
-                ConnectTo.Close()
-            End If
-        Catch
+        Finally
+            Try
+                If YearCode <> CurrYear And YearCode > 0 Then
+                    ConnectTo.Close()
+                End If
+            Catch
+            End Try
         End Try
     End Sub
 
@@ -217,6 +221,7 @@ Partial Public Class GPurcSale
                                           " AND GFLAG = 'Y' AND SLINK = " & _
                                           PSTabID & " ORDER BY DATE DESC", YrCon)
             mDr = mCmd.ExecuteReader
+            Try
             DgIPaid.Rows.Clear()
             Do While mDr.Read
                 ' The row is added here because UpdtDgIPaid adds none when given a reader.
@@ -229,8 +234,10 @@ Partial Public Class GPurcSale
                 End If
                 i += 1
             Loop
-            mDr.Close()
-            mCmd.Dispose()
+            Finally
+                mDr.Close()
+                mCmd.Dispose()
+            End Try
             DisableCtrlIP()
             Try
                 If DgIPaid.RowCount > 0 Then
