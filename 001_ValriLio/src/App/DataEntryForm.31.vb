@@ -33,9 +33,10 @@ Partial Public Class DataEntryForm
                                 CurrentId2 = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7543(), -1)
                                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8763() & CurrentId2 & StringTable.GetString1076() & ParentId & StringTable.GetString1076() & CurrentId & StringTable.bT(), True, True, StringTable.GetString1077() & CurrentId2)
                             Else
+                                Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
                                 Try
                                     Dim command As New System.Data.OleDb.OleDbCommand(StringTable.GetString8764() & CurrentId2, DataHelpers.ConnectionHolder2.connectionString)
-                                    Dim reader As System.Data.OleDb.OleDbDataReader = command.ExecuteReader
+                                    reader = command.ExecuteReader
                                     reader.Read()
                                     If reader.HasRows Then
                                         previousAmount = reader(StringTable.CachedString732())
@@ -47,6 +48,9 @@ Partial Public Class DataEntryForm
                                     Dim connection As System.Data.OleDb.OleDbConnection = Nothing
                                     DataHelpers.ExecuteNonQuery(command, reader, connection)
                                 Catch
+                                    Throw
+                                Finally
+                                    If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
                                 End Try
                             End If
                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7547() & GetQuantityTextbox.Text.Replace("'", "''") & StringTable.GetString1090() & DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.agpu, StringTable.GetString8767() & RecordId, True) & StringTable.GetString1094() & StringTable.GetString8768() & IIf(OptionRadio1.Checked, OptionRadio1.Text, IIf(OptionRadio2.Checked, OptionRadio2.Text, OptionRadio3.Text)) & StringTable.GetString1094() & StringTable.GetString8769() & IIf(OptionRadio1.Checked, 1, IIf(OptionRadio2.Checked, 2, 3)) & StringTable.GetString1076() & StringTable.GetString8770() & dateTextBox1.SetDateInSaveFormat & StringTable.GetString8771() & AmountBox.Value & StringTable.GetString1076() & StringTable.GetString1097() & NarrationTextbox.Text.Trim.Replace("'", "''") & StringTable.GetString1059() & StringTable.GetString1100() & CurrentId2, True, True, StringTable.A())
@@ -60,10 +64,10 @@ Partial Public Class DataEntryForm
                                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8775() & AccountHelpBox.HelpValues(AccountHelpBox.HelpValues.Length - 1) & StringTable.GetString1100() & CurrentId2, False, True, StringTable.A())
                                 If FirstTypeRadio.Checked Then
                                     balance = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8776() & AccountHelpBox.HelpValues(AccountHelpBox.HelpValues.Length - 1), False)
-                                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LazyString1966() & IIf(AmountBox.Value >= balance, StringTable.CachedText1208(), IIf(AmountBox.Value > 0, StringTable.CachedText1210(), StringTable.GetString1102())) & StringTable.LazyString1967() & Math.Min(IIf(AmountBox.Value >= balance, 0, balance - AmountBox.Value), 0) & StringTable.GetString1046() & AccountHelpBox.HelpValues(AccountHelpBox.HelpValues.Length - 1), False, True, StringTable.A())
+                                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LazyString1966() & IIf(AmountBox.Value >= balance, StringTable.CachedText1208(), IIf(AmountBox.Value > 0, StringTable.CachedText1210(), StringTable.GetString1102())) & StringTable.LazyString1967() & Math.Max(IIf(AmountBox.Value >= balance, 0, balance - AmountBox.Value), 0) & StringTable.GetString1046() & AccountHelpBox.HelpValues(AccountHelpBox.HelpValues.Length - 1), False, True, StringTable.A())
                                 ElseIf SecondTypeRadio.Checked Then
                                     balance = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8777() & AccountHelpBox.HelpValues(AccountHelpBox.HelpValues.Length - 1), False)
-                                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8778() & IIf(AmountBox.Value >= balance, StringTable.CachedText1208(), IIf(AmountBox.Value > 0, StringTable.CachedText1210(), StringTable.GetString1102())) & StringTable.LazyString1967() & Math.Min(IIf(AmountBox.Value >= balance, 0, balance - AmountBox.Value), 0) & StringTable.GetString1046() & AccountHelpBox.HelpValues(AccountHelpBox.HelpValues.Length - 1), False, True, StringTable.A())
+                                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8778() & IIf(AmountBox.Value >= balance, StringTable.CachedText1208(), IIf(AmountBox.Value > 0, StringTable.CachedText1210(), StringTable.GetString1102())) & StringTable.LazyString1967() & Math.Max(IIf(AmountBox.Value >= balance, 0, balance - AmountBox.Value), 0) & StringTable.GetString1046() & AccountHelpBox.HelpValues(AccountHelpBox.HelpValues.Length - 1), False, True, StringTable.A())
                                 End If
                             Else
                                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8779() & CurrentId2, False, True, StringTable.A())
@@ -112,6 +116,7 @@ Partial Public Class DataEntryForm
             Case 2 : OptionRadio2.Checked = True
             Case Else : OptionRadio3.Checked = True
         End Select
+        Dim previousConnection As System.Data.OleDb.OleDbConnection = Nothing
         Try
             AccountHelpBox.Text = StringTable.A()
             Dim connection As System.Data.OleDb.OleDbConnection = DataHelpers.ConnectionHolder2.connectionString
@@ -120,6 +125,7 @@ Partial Public Class DataEntryForm
                 If Val(GetComboBox4.Text) <> DataHelpers.currentPeriod Then
                     connection = New System.Data.OleDb.OleDbConnection(StringTable.LazyString1955() & DataHelpers.PreviousBasePath & StringTable.GetString1043() & Val(GetComboBox4.Text) & StringTable.LazyString1956() & StatusFiles.TitleText & StringTable.Sc())
                     connection.Open()
+                    previousConnection = connection
                 End If
             End If
             Dim command As New System.Data.OleDb.OleDbCommand(StringTable.GetString8781() & CurrentId2, connection)
@@ -153,6 +159,8 @@ Partial Public Class DataEntryForm
                 If Val(GetComboBox4.Text) <> DataHelpers.currentPeriod Then connection.Close()
             End If
         Catch
+        Finally
+            If previousConnection IsNot Nothing Then previousConnection.Close()
         End Try
     End Sub
 
