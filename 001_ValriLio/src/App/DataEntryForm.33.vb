@@ -19,9 +19,9 @@ Partial Public Class DataEntryForm
     Inherits Form
 
     Private Sub LoadRecords2()
+        Dim cmd As OleDbCommand = Nothing
+        Dim Dr As OleDbDataReader = Nothing
         Try
-            Dim cmd As OleDbCommand = Nothing
-            Dim Dr As OleDbDataReader
             Dim Rowindex As Integer = 0
             ' The query text is built by splicing values between StringTable pieces in this order:
             ' a flag that is 1 when CurrentMode equals AdminRole and 0 otherwise, then RecordId,
@@ -67,6 +67,9 @@ Partial Public Class DataEntryForm
             ' A failure partway leaves any rows already added and the previous search button state
             ' as they were.
             MsgBox(Err.Description, vbCritical)
+        Finally
+            If Dr IsNot Nothing Then Dr.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
         ' Focus moves to the grid whether or not loading succeeded.
         ItemsGrid.Focus()

@@ -13,10 +13,10 @@ Partial Public Class GPurcSale
     ''' loaded.
     ''' </summary>
     Private Sub FillDCDetail()
+        Dim AcmdDel As OleDbCommand = Nothing
+        Dim ARdoDel As OleDbDataReader = Nothing
         Try
 
-            Dim AcmdDel As OleDbCommand = Nothing
-            Dim ARdoDel As OleDbDataReader
             Dim rcntd As Integer = 0
             ' OleDb binds the ? markers by position, not by name, so the three AddWithValue calls
             ' must stay in the order ENTFLAG, PARTY, SLINK.
@@ -60,6 +60,9 @@ Partial Public Class GPurcSale
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Finally
+            If ARdoDel IsNot Nothing Then ARdoDel.Close()
+            If AcmdDel IsNot Nothing Then AcmdDel.Dispose()
         End Try
         ' Runs even after an error, so focus always returns to the grid.
         DgDCDet.Focus()
