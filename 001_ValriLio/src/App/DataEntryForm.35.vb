@@ -28,10 +28,13 @@ Partial Public Class DataEntryForm
                           vbYesNo) = MsgBoxResult.Yes Then
                     Dim connection As OleDb.OleDbConnection = New OleDb.OleDbConnection(StringTable.LazyString1955 & databasePath & StringTable.LazyString1956 & StatusFiles.TitleText & StringTable.ConnectionTail)
                     connection.Open()
-                    readings(1) = Val(DataHelpers.QueryValue(connection, StringTable.GetString8830 & DataHelpers.RunCounter & StringTable.GetCachedString2840 & DataGrid1.CurrentRow.Cells(StringTable.CachedString773).Value, True)) '前棒
-                    readings(2) = Val(DataHelpers.QueryValue(connection, StringTable.GetString8831 & DataHelpers.RunCounter & StringTable.GetCachedString2840 & DataGrid1.CurrentRow.Cells(StringTable.CachedString773).Value, True)) '後棒
-                    GetTextbox7.Text = GetTextbox7.Value + Math.Round(readings(2) - readings(1), 0) '累加
-                    connection.Close()
+                    Try
+                        readings(1) = Val(DataHelpers.QueryValue(connection, StringTable.GetString8830 & DataHelpers.RunCounter & StringTable.GetCachedString2840 & DataGrid1.CurrentRow.Cells(StringTable.CachedString773).Value, True)) '前棒
+                        readings(2) = Val(DataHelpers.QueryValue(connection, StringTable.GetString8831 & DataHelpers.RunCounter & StringTable.GetCachedString2840 & DataGrid1.CurrentRow.Cells(StringTable.CachedString773).Value, True)) '後棒
+                        GetTextbox7.Text = GetTextbox7.Value + Math.Round(readings(2) - readings(1), 0) '累加
+                    Finally
+                        connection.Close()
+                    End Try
                 End If
             End If
         Catch '找不到檔案就不用累加
@@ -176,10 +179,13 @@ Partial Public Class DataEntryForm
         Try
             DataHelpers.Db.Command = New OleDb.OleDbCommand(StringTable.SelectText & _cycle & StringTable.StringAt7263 & CurrentId, DataHelpers.Db.connectionString)
             DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader
-            While DataHelpers.Db.Reader.Read
-                ImportModule.ApplyAdjustment(DataHelpers.Db.Reader(StringTable.GetStringSlot2440), DataHelpers.Db.Reader(StringTable.GetStringSlot2452), BalanceTools.Choice12, DataHelpers.Db.Reader(StringTable.FieldText), GetStatusCode())
-            End While
-            DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+            Try
+                While DataHelpers.Db.Reader.Read
+                    ImportModule.ApplyAdjustment(DataHelpers.Db.Reader(StringTable.GetStringSlot2440), DataHelpers.Db.Reader(StringTable.GetStringSlot2452), BalanceTools.Choice12, DataHelpers.Db.Reader(StringTable.FieldText), GetStatusCode())
+                End While
+            Finally
+                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+            End Try
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.StringAt7305)
         End Try
@@ -212,6 +218,7 @@ Partial Public Class DataEntryForm
                     ImportModule.ApplyAdjustment(_recordCount, DataGrid2(DetailColumn03.Name, rowIndex).Value, BalanceTools.Choice11, _endMonth, GetStatusCode())
                 End If
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.StringAt7305)
             End Try
         Next
         SetControlsEnabled(True)

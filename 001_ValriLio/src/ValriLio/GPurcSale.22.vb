@@ -223,10 +223,13 @@ Partial Public Class GPurcSale
             ' each quantity under its stored Type.
             structY.Cmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID, structY.Con)
             structY.Dr = structY.Cmd.ExecuteReader
-            While structY.Dr.Read
-                UpDtGGOODMast(structY.Dr("Goods"), structY.Dr("Qty"), SUBTRACT, structY.Dr("Type"), GetGoodsFldType)
-            End While
-            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+            Try
+                While structY.Dr.Read
+                    UpDtGGOODMast(structY.Dr("Goods"), structY.Dr("Qty"), SUBTRACT, structY.Dr("Type"), GetGoodsFldType)
+                End While
+            Finally
+                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+            End Try
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, "GoodsReverseEff")
         End Try
@@ -298,6 +301,7 @@ Partial Public Class GPurcSale
                     UpDtGGOODMast(GoodsID, DgGoodsDet.Item(DgQTY.Name, I).Value, ADDITION, GType, GetGoodsFldType)
                 End If
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, "GoodsReverseEff")
             End Try
         Next
 
