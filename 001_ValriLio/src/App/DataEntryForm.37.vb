@@ -126,7 +126,8 @@ Partial Public Class DataEntryForm
                 RecalculateTotals()
                 _amountA = GetInfoTextbox.Value
                 _amountB = GetErrorTextbox2.Value
-            Catch
+            Catch ex As Exception
+                MsgBox(Err.Description)
             End Try
         End If
     End Sub
