@@ -326,7 +326,7 @@ Partial Public Class DataEntryForm
         Next
 
         If Lo = 0 Then
-            If MsgBox(StringTable.GetString8868(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If DataGrid1.CurrentRow IsNot Nothing AndAlso MsgBox(StringTable.GetString8868(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ' With nothing ticked, the current row can be used instead.
                 Lp += BuildReportText(DataGrid1.CurrentRow.Index)
             Else
