@@ -55,6 +55,7 @@ Namespace App
                             If GetRadioButton13.Checked Or DataGrid1(GetCheckBoxColumn1.Name, ln_row).Value = True Then
                                 DataGrid1(GetColumn54.Name, ln_row).Value = StringTable.BaseText()
                                 ld_Tmp_BookAmt = New Double(4) {}
+                                ld_F1_ADJM_BM_TOTAMT = 0
                                 DataHelpers.Db.command = New OleDb.OleDbCommand(StringTable.GetCachedString2947() & _documentCode & StringTable.GetString1046() & DataGrid1(GetColumn35.Name, ln_row).Value, DataHelpers.Db.connectionString)
                                 DataHelpers.Db.reader = DataHelpers.Db.command.ExecuteReader()
                                 Do While DataHelpers.Db.reader.Read()    '逐筆掃描
@@ -202,6 +203,7 @@ Namespace App
                                             End If
                                         End If
                                     Catch ex As Exception
+                                        MsgBox(Err.Description)
                                     End Try
                                     Try
                                         If ls_BM_CUSNO <> StringTable.BaseText() And Not (ls_BM_CUSNO.Length = 15) Then
@@ -323,6 +325,7 @@ Namespace App
                             If GetRadioButton13.Checked Or DataGrid1(GetCheckBoxColumn1.Name, ln_row).Value = True Then
                                 DataGrid1(GetColumn54.Name, ln_row).Value = StringTable.BaseText()
                                 ld_Tmp_BookAmt = New Double(4) {}
+                                ld_F1_ADJM_BM_TOTAMT = 0
                                 DataHelpers.Db.command = New OleDb.OleDbCommand(StringTable.GetCachedString2947() & _documentCode & StringTable.GetString1046() & DataGrid1(GetColumn35.Name, ln_row).Value, DataHelpers.Db.connectionString)
                                 DataHelpers.Db.reader = DataHelpers.Db.command.ExecuteReader()
                                 Do While DataHelpers.Db.reader.Read()    '逐筆掃描
@@ -470,6 +473,7 @@ Namespace App
                                             End If
                                         End If
                                     Catch ex As Exception
+                                        MsgBox(Err.Description)
                                     End Try
                                     Try
                                         If ls_BM_CUSNO <> StringTable.BaseText() And Not (ls_BM_CUSNO.Length = 15) Then

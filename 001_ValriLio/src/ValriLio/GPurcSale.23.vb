@@ -79,6 +79,7 @@ Partial Public Class GPurcSale
                         ' ReDim gives a fresh zeroed array, so claims from the previous invoice do
                         ' not carry over.
                         ReDim TotAlotVal(4)
+                        GTOTAL = 0
                         structY.Cmd = New OleDbCommand("SELECT * FROM " & PSTbName & " WHERE SRNO = " & DGrdLst.Item(DgSRNO.Name, i).Value, structY.Con)
                         structY.Dr = structY.Cmd.ExecuteReader
 
@@ -261,6 +262,7 @@ Partial Public Class GPurcSale
                                     End If
                                 End If
                             Catch Ex As Exception
+                                MsgBox(Err.Description)
                             End Try
 
                             ' GSTIN_LENGTH_MISMATCH flag
@@ -368,8 +370,8 @@ Partial Public Class GPurcSale
                         DisableCtrl()
 
                         Try
-                            ' GTOTAL comes from the last header row read. Zero means its goods
-                            ' lines summed to nothing.
+                            ' GTOTAL comes from the header row read. Zero means its goods lines summed to
+                            ' nothing, or that no header row was found.
                             If GTOTAL = 0 Then
                                 DGrdLst.Item(DgBILL.Name, i).Style.BackColor = Color.Red
                                 DGrdLst.Item(DgErr.Name, i).Value = "Y" & " - GOODS ENTRY IS NOT AVAILABLE"
@@ -406,6 +408,7 @@ Partial Public Class GPurcSale
                     If rdAllV.Checked Or DGrdLst.Item(DgMARK.Name, i).Value = True Then
                         DGrdLst.Item(DgErr.Name, i).Value = ""
                         ReDim TotAlotVal(4)
+                        GTOTAL = 0
                         structY.Cmd = New OleDbCommand("SELECT * FROM " & PSTbName & " WHERE SRNO = " & DGrdLst.Item(DgSRNO.Name, i).Value, structY.Con)
                         structY.Dr = structY.Cmd.ExecuteReader
 
@@ -543,6 +546,7 @@ Partial Public Class GPurcSale
                                     End If
                                 End If
                             Catch Ex As Exception
+                                MsgBox(Err.Description)
                             End Try
 
                             ' GSTIN_LENGTH_MISMATCH flag
