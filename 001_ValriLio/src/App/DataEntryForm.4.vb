@@ -52,7 +52,7 @@ Partial Public Class DataEntryForm
                     BeginEdit(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If Me.GridPanel.Enabled Then
                 If Me.DataGrid1.Rows.Count > 0 And Button5.Enabled Then
                     DeleteRecord(sender, e)

@@ -65,7 +65,7 @@ Partial Public Class CBook
                     btnMod_Click(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 And BtnRem.Visible Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt And BtnRem.Visible Then
             If DGrdLst.Rows.Count > 0 And BtnRem.Enabled Then
                 btnRem_Click(sender, e)
             End If

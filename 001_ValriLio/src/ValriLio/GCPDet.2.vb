@@ -70,7 +70,7 @@ Partial Public Class GCPDet
                     BtnNMod_Click(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If Pnlgrid.Visible = True Then
                 If DGrdLst.Rows.Count > 0 And BtnRem.Enabled = True Then
                     BtnRem_Click(sender, e)

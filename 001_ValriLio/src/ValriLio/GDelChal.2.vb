@@ -43,7 +43,7 @@ Partial Public Class GDelChal
                     If DgGoodsDet.Rows.Count > 0 And BtnGMod.Enabled Then BtnGMod_Click(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If Pnlgrid.Enabled Then
                 If DGrdLst.Rows.Count > 0 And BtnRem.Enabled Then BtnRem_Click(sender, e)
             Else

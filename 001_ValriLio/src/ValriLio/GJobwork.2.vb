@@ -55,7 +55,7 @@ Partial Public Class GJobwork
             ElseIf PnlEntry.Visible Then
                 If DgGoodsDet.Rows.Count > 0 And BtnGMod.Enabled Then BtnGMod_Click(sender, e)
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If Pnlgrid.Enabled Then
                 If DGrdLst.Rows.Count > 0 And BtnRem.Enabled Then BtnRem_Click(sender, e)
             ElseIf PnlJWDet.Visible Then

@@ -46,7 +46,7 @@ Partial Public Class GNewInvoice
                     btnMod_Click(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If Pnlgrid.Enabled Then
                 If DGrdLst.Rows.Count > 0 And BtnRem.Enabled Then
                     btnRem_Click(sender, e)

@@ -50,7 +50,7 @@ Partial Public Class GOpOrder
                     BtnMod_Click(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
 
             If Pnlgrid.Enabled = True Then
                 If DGrdLst.Rows.Count > 0 And BtnRem.Enabled Then

@@ -52,7 +52,7 @@ Partial Public Class GOrdForm
                     If DgGoodsDet.Rows.Count > 0 And BtnGMod.Enabled Then BtnGMod_Click(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If Pnlgrid.Enabled = True Then
                 If DGrdLst.Rows.Count > 0 And BtnRem.Enabled = True Then BtnRem_Click(sender, e)
             ElseIf PnlEntry.Visible = True Then

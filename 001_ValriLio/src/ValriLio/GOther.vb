@@ -45,7 +45,7 @@ Partial Public Class GOther
                 ' F3 and F4 act only when there is a row to modify or remove.
                 If CBool(DgGoodsDet.Rows.Count > 0) And BtnGMod.Enabled = True Then BtnGMod_Click(sender, e)
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If PnlGoodGrid.Visible Then
                 If CBool(DgGoodsDet.Rows.Count > 0) And BtnGRem.Enabled = True Then BtnGRem_Click(sender, e)
             End If

@@ -43,7 +43,7 @@ Partial Public Class GPurcSale
                 ElseIf PnlClrDetGrid.Enabled = True Then
                     If DgIPaid.Rows.Count > 0 And BtnClrMod.Enabled = True Then Call BtnClrMod_Click(sender, e)
                 End If
-            ElseIf e.KeyCode = Keys.F4 Then
+            ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
                 If Pnlgrid.Enabled = True Then
                     If DGrdLst.Rows.Count > 0 And BtnRem.Enabled = True Then Call .btnRem_Click(sender, e)
                 ElseIf PnlEntry.Visible = True Then

@@ -45,7 +45,7 @@ Partial Public Class PurcSaleRet
                     btnGMod_Click(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then 'DELETE BUTTON
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then 'DELETE BUTTON
             If Pnlgrid.Enabled = True Then
                 If DGrdLst.Rows.Count > 0 And BtnRem.Enabled = True Then
                     btnRem_Click(sender, e)
