@@ -81,7 +81,9 @@ Partial Public Class DataEntryForm
             Next
             My.Forms.ProgressForm.Close()
             MsgBox(StringTable.GetString8907() & IIf(errorCount > 0, errorCount & StringTable.GetString8908(), StringTable.DefaultText()), MsgBoxStyle.Information)
-        Catch
+        Catch ex As Exception
+            My.Forms.ProgressForm.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -185,7 +187,9 @@ Partial Public Class DataEntryForm
                     result += parts(3)
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Return StringTable.DefaultText()
         End Try
         result = ReportHelpers.RenderTableList(fields, result)
         Return result

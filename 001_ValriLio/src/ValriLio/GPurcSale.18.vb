@@ -854,9 +854,9 @@ Partial Public Class GPurcSale
             End If
 
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Return ""
         End Try
-        ' This runs even after an exception in the Try block, so a failure part-way still returns
-        ' the HTML built so far, together with the m_arr entries gathered up to that point.
         BillNo = PLBS.PrintReportArr(m_arr, BillNo)
         Return BillNo
     End Function
