@@ -23,11 +23,12 @@ Partial Public Class DataEntryForm
             GetEntryGrid().Rows.Clear()
             If RecordId > 0 Then
                 Dim cmd As OleDbCommand = Nothing
-                Dim reader As OleDbDataReader
+                Dim reader As OleDbDataReader = Nothing
                 ' Tracked apart from the reader because skipped records add no row. After the
                 ' clear it always equals the index of the newest row.
                 Dim rowIndex As Integer = 0
                 cmd = New OleDbCommand(StringTable.GetString8923(), DataHelpers.ConnectionHolder2.connectionString)
+                Try
                 reader = cmd.ExecuteReader
                 While reader.Read
                     ' Runs one extra command per record read, keyed by that record's key field.
@@ -50,8 +51,10 @@ Partial Public Class DataEntryForm
                     End If
 
                 End While
-                reader.Close()
+                Finally
+                If reader IsNot Nothing Then reader.Close()
                 cmd.Dispose()
+                End Try
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
