@@ -192,9 +192,9 @@ Partial Public Class DataEntryForm
                 Else
                     GetTextBox13().Enabled = True
                 End If
-                ' The net is updated only when the price strictly exceeds the discount: 200 − 30 =
-                ' 170. When the two are equal, the net and prices are not recalculated.
-                If GetTextBox122().Value > GetTextBox13().Value Then
+                ' The net is updated only when the price is at least the discount: 200 − 30 =
+                ' 170. When the two are equal, the net becomes zero and prices are recalculated.
+                If GetTextBox122().Value >= GetTextBox13().Value Then
                     Me.Textbox8().Text = Math.Round(GetTextBox122().Value - GetTextBox13().Value, GetTextBox122().DecimalsPlaces)
                     RecalculatePrices()
                 End If

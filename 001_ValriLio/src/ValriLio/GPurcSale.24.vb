@@ -188,9 +188,9 @@ Partial Public Class GPurcSale
                     TxtDedVal1.Enabled = True
                 End If
 
-                ' Net quantity, e.g. 100 − 2.5 = 97.5. It is written only when the gross exceeds
-                ' the deduction.
-                If TxtQty1.Value() > TxtDedVal1.Value() Then
+                ' Net quantity, e.g. 100 − 2.5 = 97.5. It is written only when the gross is at
+                ' least the deduction, so a full deduction makes it 0.
+                If TxtQty1.Value() >= TxtDedVal1.Value() Then
                     TxtQTY.Text = Math.Round((TxtQty1.Value() - TxtDedVal1.Value()), TxtQty1.DecimalsPlaces)
                     CalcTotGoodsAmt()
                 End If
