@@ -118,7 +118,8 @@ Partial Public Class DataEntryForm
 
                         Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.Db.connectionString, Localization.StringTable.SqlPart03 & DatePicker1.SetDateInSaveFormat & Localization.StringTable.SqlPart04 & Textbox1.Text.Trim.Replace("'", "''") & Localization.StringTable.GetString1087 & reader.Item(Localization.StringTable.LazyString2009) & Localization.StringTable.GetString8800 & Localization.StringTable.GetString8581 & reader.Item(Localization.StringTable.ColumnName01) & Localization.StringTable.SqlPart05 & reader.Item(Localization.StringTable.CachedText6064).ToString.Trim & Localization.StringTable.SqlPart06 & reader.Item(Localization.StringTable.ColumnName02).ToString & Localization.StringTable.GetString1094 & Localization.StringTable.LocalizedText7717 & reader.Item(Localization.StringTable.CachedText6071).ToString & Localization.StringTable.LocalizedText7719 & reader.Item(Localization.StringTable.GetStringSlot2502) & Localization.StringTable.GetString1076 & Localization.StringTable.SqlPart07 & reader.Item(Localization.StringTable.ColumnName03).ToString & Localization.StringTable.SqlPart08 & reader.Item(Localization.StringTable.GetString3955) & Localization.StringTable.SqlPart09 & reader.Item(Localization.StringTable.GetStringSlot2462) & Localization.StringTable.SqlPart10 & reader.Item(Localization.StringTable.GetStringSlot2463) & Localization.StringTable.GetString1076 & Localization.StringTable.GetString8802 & Localization.StringTable.GetString8591 & secondRate & Localization.StringTable.SqlPart11 & firstRate & Localization.StringTable.SqlPart12 & singleRate & Localization.StringTable.LocalizedText7722 & extraPercent & Localization.StringTable.GetString1076 & Localization.StringTable.SqlPart13 & secondTax & Localization.StringTable.SqlPart14 & firstTax & Localization.StringTable.SqlPart15 & singleTax & Localization.StringTable.LocalizedText7723 & extraAmount & Localization.StringTable.GetString8816 & reader.Item(Localization.StringTable.GetStringSlot2462) & Localization.StringTable.SqlPart16 & reader.Item(Localization.StringTable.GetStringSlot2463) & Localization.StringTable.SqlPart17 & (reader.Item(Localization.StringTable.GetStringSlot2463) + singleTax + firstTax + secondTax + extraAmount) & Localization.StringTable.GetString8821 & Localization.StringTable.GetString1100 & NextSequence, True, True, Localization.StringTable.DefaultText)
                         DataEntry.ImportModule.ApplyAdjustment(reader.Item(Localization.StringTable.GetStringSlot2440), reader.Item(Localization.StringTable.GetString8814), Forms.BalanceTools.Choice11, _endMonth, Nothing)
-                    Catch
+                    Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End Try
                 End While
                 reader.Close()
@@ -160,11 +161,13 @@ Partial Public Class DataEntryForm
                     RecordDetailForm.Show()
                     RecordDetailForm.LoadEntry(sender, e)
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         End If
     End Sub
     Private Sub OpenSettingsForm(ByVal sender As Object, ByVal e As System.EventArgs)
+        If IsNothing(DataGrid1.CurrentRow) Then Exit Sub
         Forms.DataHelpers.RefreshOnClose = False
         SettingsForm.AllowEdit = False
         Select Case CurrentMode

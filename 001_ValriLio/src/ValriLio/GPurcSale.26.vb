@@ -170,7 +170,7 @@ Partial Public Class GPurcSale
                 Dim Rea As OleDbDataReader = Com.ExecuteReader
                 Dim CGSTRT, SGSTRT, SGSTAMT, IGSTRT, CGSTAMT1, IGSTAMT1, GCESSAMT, CESSRT As Double
                 While Rea.Read
-                    ' If a row fails, it is skipped silently and the remaining quotation rows are
+                    ' If a row fails, its error is shown and the remaining quotation rows are
                     ' still copied.
                     Try
                         ' Index 2 charges the whole rate as IGST. Any other index splits it into
@@ -203,7 +203,7 @@ Partial Public Class GPurcSale
                         ' Stock is added only after both writes for the row succeed.
                         UpDtGGOODMast(Rea!Goods, Rea!qty, ADDITION, GType, Nothing)
                     Catch
-
+                        MsgBox(Err.Description, MsgBoxStyle.Critical)
                     End Try
                 End While
                 Rea.Close()
@@ -248,11 +248,13 @@ Partial Public Class GPurcSale
                     LedgerBook.BtnProceed_Click(sender, e)
                 End If
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
         End If
     End Sub
 
     Private Sub btnEWB_Click(sender As Object, e As EventArgs) Handles btnEWB.Click
+        If IsNothing(DGrdLst.CurrentRow) Then Exit Sub
         ShButton = False
         EBILLEntry.CloseMe = False
         Select Case OptionFlag
@@ -265,7 +267,6 @@ Partial Public Class GPurcSale
             Case OPTDEBITNOTE
                 EBILLEntry.EWBSUPPLYFLAG = 3
         End Select
-        ' A row must be selected in DGrdLst.
         EBILLEntry.AmTabId = DGrdLst.CurrentRow.Cells(DgSRNO.Name).Value
         EBILLEntry.Show()
     End Sub
