@@ -49,7 +49,9 @@ Partial Public Class DataEntryForm
                 canWrite = True
             End If
 
-        Catch
+        Catch ex As System.Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
 
@@ -93,10 +95,10 @@ Partial Public Class DataEntryForm
                         End If
 
                         DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString,
-                        StringTable.GetString9003() & DirectCast(GetTextBox22(), TextBox).Text & StringTable.GetString1087() & RecordId & StringTable.GetString1088() & AltIndex & StringTable.GetString1089() & DirectCast(GetQuantityTextbox(), TextBox).Text & StringTable.GetString1090() &
+                        StringTable.GetString9003() & DirectCast(GetTextBox22(), TextBox).Text.Replace("'", "''") & StringTable.GetString1087() & RecordId & StringTable.GetString1088() & AltIndex & StringTable.GetString1089() & DirectCast(GetQuantityTextbox(), TextBox).Text.Replace("'", "''") & StringTable.GetString1090() &
                             IIf(AltIndex = BalanceTools.Choice38, StringTable.GetString847(), StringTable.GetString838()) &
                         StringTable.GetString1094() & StringTable.GetString1142() & GetTextBox12().Value & StringTable.GetString1092() & GetTextBox12().Value &
-                            StringTable.GetString1076() & StringTable.GetString1095() & GetComboBox1().Text.Trim() & StringTable.GetString1096() & GetComboBox2().Text.Trim() & StringTable.RemarkFieldText() & DirectCast(GetTextBox32(), TextBox).Text.Trim() &
+                            StringTable.GetString1076() & StringTable.GetString1095() & GetComboBox1().Text.Trim().Replace("'", "''") & StringTable.GetString1096() & GetComboBox2().Text.Trim().Replace("'", "''") & StringTable.RemarkFieldText() & DirectCast(GetTextBox32(), TextBox).Text.Trim().Replace("'", "''") &
                             StringTable.GetString1094() & StringTable.GetString9004() & kindCode & StringTable.GetString1159() & GetTypeComboBox().SelectedIndex - 1 & StringTable.EmptyText() & StringTable.GetString1100() & entryId,
                         False, True, StringTable.EmptyText())
 
@@ -148,14 +150,14 @@ Partial Public Class DataEntryForm
 
                         DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString,
                             StringTable.GetString9005() &
-                            DirectCast(GetTextBox22(), TextBox).Text &
+                            DirectCast(GetTextBox22(), TextBox).Text.Replace("'", "''") &
                             StringTable.GetString1087() & RecordId & StringTable.GetString1088() & AltIndex & StringTable.GetString1089() &
-                            DirectCast(GetQuantityTextbox(), TextBox).Text & StringTable.GetString1090() &
+                            DirectCast(GetQuantityTextbox(), TextBox).Text.Replace("'", "''") & StringTable.GetString1090() &
                             IIf(AltIndex = BalanceTools.Choice38, StringTable.GetString847(), StringTable.GetString838()) &
                             StringTable.GetString1094() & StringTable.GetString1142() & GetTextBox12().Value &
                             StringTable.GetString1092() & GetTextBox12().Value &
                             StringTable.GetString1076() & StringTable.GetString1097() &
-                            DirectCast(GetTextBox32(), TextBox).Text.Trim() &
+                            DirectCast(GetTextBox32(), TextBox).Text.Trim().Replace("'", "''") &
                             StringTable.GetString1094() & StringTable.GetString9004() & kindCode &
                             StringTable.GetString1159() & GetTypeComboBox().SelectedIndex - 1 &
                             StringTable.EmptyText() &
@@ -196,12 +198,12 @@ Partial Public Class DataEntryForm
                                 StringTable.LocalizedText7544() & CurrentId2 & StringTable.GetString1076() & ParentId & StringTable.GetString1076() & CurrentId & StringTable.GetString1076() & IIf(GetRadioButton2().Checked, 1, 2) & StringTable.GetString1076() & helpValue & StringTable.GetString1076() & entryId & StringTable.LocalizedText7546(),
                             False, True, StringTable.GetString1077() & CurrentId2)
 
-                        DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.SummaryFieldText() & DirectCast(Me.Textbox1, TextBox).Text.Trim() & StringTable.LocalizedText7552() & DirectCast(Me.DatePicker1, MaskedTextBox).Text & StringTable.GetString1107() & CurrentId2,
+                        DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.SummaryFieldText() & DirectCast(Me.Textbox1, TextBox).Text.Trim().Replace("'", "''") & StringTable.LocalizedText7552() & DirectCast(Me.DatePicker1, MaskedTextBox).Text & StringTable.GetString1107() & CurrentId2,
                             False, True, StringTable.EmptyText())
                     End If
 
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString,
-                            StringTable.LocalizedText7547() & DirectCast(GetReferenceTextbox(), TextBox).Text & StringTable.GetString1090() & IIf(AltIndex = BalanceTools.Choice38, StringTable.GetString847(), StringTable.GetString838()) _
+                            StringTable.LocalizedText7547() & DirectCast(GetReferenceTextbox(), TextBox).Text.Replace("'", "''") & StringTable.GetString1090() & IIf(AltIndex = BalanceTools.Choice38, StringTable.GetString847(), StringTable.GetString838()) _
                                     & StringTable.GetString9009() & Me.DatePicker1.SetDateInSaveFormat() & StringTable.LocalizedText7549() & GetTextBox12().Value _
                                     & StringTable.GetString1100() & CurrentId2 _
                                     , False, True, StringTable.EmptyText())

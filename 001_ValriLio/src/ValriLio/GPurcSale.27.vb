@@ -53,6 +53,8 @@ Partial Public Class GPurcSale
             End If
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
         If CheckBox1.Checked = True Then ' Said that the Invoice amount will receive.....
