@@ -101,7 +101,7 @@ Partial Public Class DataEntryForm
                      Me.DateFilterMode = Me.ClosedStatusValue)) Then
                     keepRow = False
                 Else
-                    If Me.DateFilterMode = Me.ClosedStatusValue Or Me.DateFilterMode = Me.ClosedStatusValue Then
+                    If Me.DateFilterMode = Me.ActiveStatusValue Or Me.DateFilterMode = Me.ClosedStatusValue Then
                         If Me.GetScaleCombo.SelectedIndex = 1 Or Me.DateFilterMode = Me.ClosedStatusValue Then
                             ' An empty date cell leaves keepRow True, so undated rows stay
                             ' visible.
@@ -482,16 +482,17 @@ Partial Public Class DataEntryForm
                         DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
                     End If
                 Catch
+                    DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
                 End Try
                 ' Reset here so the balance part does not reuse the day count of the last payment
                 ' row.
                 days = 0
 
-                ' When fully paid, the span is plain integer subtraction of toDate and fromDate,
-                ' not GetDateDifference, and it stays 0 when toDate is not set.
+                ' When fully paid, the span is GetDateDifference from fromDate to toDate, and it
+                ' stays 0 when toDate is not set.
                 If paidAmount = totalAmount Then
                     If toDate > 0 Then
-                        days = toDate - fromDate
+                        days = mySWTOOL.melraRel.ToolModule.GetDateDifference(fromDate, toDate, True)
                     End If
                 Else
                     ' An empty date picker gives Val 0, so the cutoff falls back to today. If the
@@ -510,10 +511,10 @@ Partial Public Class DataEntryForm
                 If balanceAmount > 0 Then
                     result += (balanceAmount * days * Me.GetAmountBox.Value / (Me.GetDescriptionBox.Value * 100))
                 End If
-                ' The paid amount is charged over toDate - fromDate on top of the per-payment rows
-                ' summed above.
+                ' The paid amount is charged over the days from fromDate to toDate on top of the
+                ' per-payment rows summed above.
                 If toDate > 0 Then
-                    days = toDate - fromDate
+                    days = mySWTOOL.melraRel.ToolModule.GetDateDifference(fromDate, toDate, True)
                     If days > 0 Then
                         result += (paidAmount * days * Me.GetAmountBox.Value / (Me.GetDescriptionBox.Value * 100))
                     End If

@@ -635,7 +635,7 @@ Partial Public Class GPSREG
 
                                 If DataReaderOldDb.Item("ClrAmt") = DataReaderOldDb.Item("Amount") Then
                                     If DataReaderOldDb.Item("DelDate") <> "" Then
-                                        DueAmount = DataReaderOldDb.Item("DelDate") - DataReaderOldDb.Item("Due")
+                                        DueAmount = mySWTOOL.melraRel.ToolModule.GetDateDifference(DataReaderOldDb.Item("Due"), DataReaderOldDb.Item("DelDate"), True)
                                     End If
                                 Else
                                     If Val(Tool.DateTodayStr) > Val(DataReaderOldDb.Item("Due")) Then
@@ -658,7 +658,7 @@ Partial Public Class GPSREG
                                         {"Due Amount", Transform(SQR, "99999999.99"), "D", Transform(intr, "99999"), Transform(PayAmt, "9999999.99")})
                                     End If
                                     If DataReaderOldDb.Item("DelDate") <> "" Then
-                                        intr = DataReaderOldDb.Item("DelDate") - DataReaderOldDb.Item("Due")
+                                        intr = mySWTOOL.melraRel.ToolModule.GetDateDifference(DataReaderOldDb.Item("Due"), DataReaderOldDb.Item("DelDate"), True)
                                     Else
                                         intr = 0
                                     End If
@@ -891,7 +891,7 @@ Partial Public Class GPSREG
 
                                     If CmdO.Item("ClrAmt") = CmdO.Item("Amount") Then
                                         If CmdO.Item("DelDate") <> "" Then
-                                            DueAmount = CmdO.Item("DelDate") - CmdO.Item("Due")
+                                            DueAmount = mySWTOOL.melraRel.ToolModule.GetDateDifference(CmdO.Item("Due"), CmdO.Item("DelDate"), True)
                                         End If
                                     Else
                                         If Val(Tool.DateTodayStr) > Val(CmdO.Item("Due")) Then
@@ -914,7 +914,7 @@ Partial Public Class GPSREG
                                             {"Due Amount", Transform(SQR, "99999999.99"), "D", Transform(intr, "99999"), Transform(PayAmt, "9999999.99")})
                                         End If
                                         If CmdO.Item("DelDate") <> "" Then
-                                            intr = CmdO.Item("DelDate") - CmdO.Item("Due")
+                                            intr = mySWTOOL.melraRel.ToolModule.GetDateDifference(CmdO.Item("Due"), CmdO.Item("DelDate"), True)
                                         Else
                                             intr = 0
                                         End If
@@ -1391,7 +1391,7 @@ Partial Public Class GPSREG
                         ' due keeps the 0 set at the start of the row.
                         If structY.Dr("ClrAmt") = structY.Dr("Amount") Then
                             If structY.Dr("DelDate") <> "" Then
-                                DueAmount = structY.Dr("DelDate") - structY.Dr("Due")
+                                DueAmount = mySWTOOL.melraRel.ToolModule.GetDateDifference(structY.Dr("Due"), structY.Dr("DelDate"), True)
                             End If
                         Else
                             If Val(Tool.DateTodayStr) > Val(structY.Dr("Due")) Then
@@ -1420,7 +1420,7 @@ Partial Public Class GPSREG
                             ' Interest for late clearing is added on the cleared amount for the
                             ' days from Due to DelDate, and this part is not rounded.
                             If structY.Dr("DelDate") <> "" Then
-                                intr = structY.Dr("DelDate") - structY.Dr("Due")
+                                intr = mySWTOOL.melraRel.ToolModule.GetDateDifference(structY.Dr("Due"), structY.Dr("DelDate"), True)
                             Else
                                 intr = 0
                             End If
@@ -1637,7 +1637,7 @@ Partial Public Class GPSREG
 
                         If DataReaderOldDb.Item("ClrAmt") = DataReaderOldDb.Item("Amount") Then
                             If DataReaderOldDb.Item("DelDate") <> "" Then
-                                DueAmount = DataReaderOldDb.Item("DelDate") - DataReaderOldDb.Item("Due")
+                                DueAmount = mySWTOOL.melraRel.ToolModule.GetDateDifference(DataReaderOldDb.Item("Due"), DataReaderOldDb.Item("DelDate"), True)
                             End If
                         Else
                             If Val(Tool.DateTodayStr) > Val(DataReaderOldDb.Item("Due")) Then
@@ -1660,7 +1660,7 @@ Partial Public Class GPSREG
                                 {"Due Amount", Transform(SQR, "99999999.99"), "D", Transform(intr, "99999"), Transform(PayAmt, "9999999.99")})
                             End If
                             If DataReaderOldDb.Item("DelDate") <> "" Then
-                                intr = DataReaderOldDb.Item("DelDate") - DataReaderOldDb.Item("Due")
+                                intr = mySWTOOL.melraRel.ToolModule.GetDateDifference(DataReaderOldDb.Item("Due"), DataReaderOldDb.Item("DelDate"), True)
                             Else
                                 intr = 0
                             End If

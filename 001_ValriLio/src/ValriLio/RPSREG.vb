@@ -300,7 +300,7 @@ Partial Public Class RPSREG
                         ' Otherwise they run to today, but only once the due date has passed.
                         If structY.Dr("ClrAmt") = structY.Dr("Amount") Then
                             If structY.Dr("DelDate") <> "" Then
-                                Diffrence = structY.Dr("DelDate") - structY.Dr("Due")
+                                Diffrence = GetDateDifference(structY.Dr("Due"), structY.Dr("DelDate"), True)
                             End If
                         Else
                             If Val(DateTodayStr) > Val(structY.Dr("Due")) Then
@@ -327,7 +327,7 @@ Partial Public Class RPSREG
                             ' When there is a clearing date after the due date, interest on the
                             ' cleared amount for those days is added too.
                             If structY.Dr("DelDate") <> "" Then
-                                DueDays = structY.Dr("DelDate") - structY.Dr("Due")
+                                DueDays = GetDateDifference(structY.Dr("Due"), structY.Dr("DelDate"), True)
                             Else
                                 DueDays = 0
                             End If
