@@ -95,8 +95,8 @@ Namespace App
             Try
                 If DirectCast(Me.GetAmountTextbox, TextBox).Text.Trim() = Localization.StringTable.EmptyText() Then
                     If Me.IsEntryPanelOpen = False Then
-                        Me.IsEntryPanelOpen = True
                         Me.RunSearch(sender, e)
+                        Me.IsEntryPanelOpen = True
                     Else
                         Me.IsEntryPanelOpen = False
                     End If
