@@ -321,7 +321,7 @@ Partial Public Class DataEntryForm
                 GetHelpBox12.DbCondition = StringTable.StringAt7185
 
                 GetLabel134.Text = ImportModule.RecordValues(ImportModule.ProjectCaption)
-                If Me.Label17.Text.Trim = StringTable.EmptyText Then Me.Label17.Text = StringTable.CachedText6067
+                If GetLabel134.Text.Trim = StringTable.EmptyText Then GetLabel134.Text = StringTable.CachedText6067
 
                 GetLabel112.Text = ImportModule.RecordValues(ImportModule.LookupCodeCaption)
 
@@ -781,7 +781,7 @@ Partial Public Class DataEntryForm
             DispatchHelpBox.DbSourcePath = DataHelpers.CurrentPath
             DispatchHelpBox.DbFieldNames = {StringTable.CachedString725, StringTable.CachedString723, StringTable.CachedString730, StringTable.CachedString767,
                                  StringTable.KeyField}
-            DispatchHelpBox.DbFieldWidth = New Integer(0 To 6) {70 * DataHelpers.ScaleFactor, 80 * DataHelpers.ScaleFactor, 80 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 1, 1}
+            DispatchHelpBox.DbFieldWidth = New Integer(0 To 4) {70 * DataHelpers.ScaleFactor, 80 * DataHelpers.ScaleFactor, 80 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 1}
             DispatchHelpBox.DbGridHeadText = {StringTable.StringAt7217, StringTable.NumberHeader, StringTable.TypeHeader, StringTable.DescriptionHeader,
                                  StringTable.HiddenHeader}
             GetHelpBox05.DbSourcePath = DataHelpers.BasePath

@@ -296,7 +296,7 @@ Partial Public Class GPurcSale
 
                 LblLQty.Text = GstTool.GSetupArr(GTIQUANTITY)
 
-                If LblQTY.Text.Trim = "" Then LblQTY.Text = "Quantity" '26-Sep-2007
+                If LblLQty.Text.Trim = "" Then LblLQty.Text = "Quantity" '26-Sep-2007
                 lblLotPrompt.Text = GstTool.GSetupArr(GLOTDESC)
 
                 DgLQty.HeaderText = GstTool.GSetupArr(GTIQUANTITY)
@@ -878,7 +878,7 @@ Partial Public Class GPurcSale
                         CInt(70 * DGCELLWIDTHRATIO), _
                         CInt(80 * DGCELLWIDTHRATIO), _
                         CInt(80 * DGCELLWIDTHRATIO), CInt(100 * DGCELLWIDTHRATIO), _
-                        CInt(100 * DGCELLWIDTHRATIO), 1, 1}
+                        1}
 
             TxtClrBank.DbGridHeadText = New String() {"Refr. No.", "Date", "Amount", "Remark", "Srno"}
             'REM ======================================================================================AdditionLedger
