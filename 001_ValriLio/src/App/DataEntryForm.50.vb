@@ -19,6 +19,7 @@ Partial Public Class DataEntryForm
         If _recordCount > 0 Then
             Dim cmd As New OleDbCommand(StringTable.GetString8842 & _recordCount, DataHelpers.ConnectionHolder.connection)
             Dim dr As OleDbDataReader = cmd.ExecuteReader
+            Try
             ' The Read result is not used; HasRows decides below. With no row, every field keeps
             ' its current value.
             dr.Read()
@@ -411,10 +412,12 @@ Partial Public Class DataEntryForm
                 ' Runs last so every field filled above feeds the recalculation.
                 RecalculatePrices()
             End If
+            Finally
             Dim cn As OleDbConnection = Nothing
             ' Runs whether or not a row was found. Nothing is passed for the connection, so the
             ' shared ConnectionHolder connection is not handed to the release call.
             DataHelpers.ReleaseResources(cmd, dr, cn)
+            End Try
         End If
     End Sub
 
