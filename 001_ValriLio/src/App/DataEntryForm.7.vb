@@ -50,6 +50,7 @@ Partial Public Class DataEntryForm
                     Exit Sub
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
                 Exit Sub
             End Try
         End If
@@ -119,6 +120,7 @@ Partial Public Class DataEntryForm
                         End If
                     Next
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
             End If
 
@@ -151,6 +153,7 @@ Partial Public Class DataEntryForm
                     foxDBComnd = New OleDbCommand(DataHelpers.baseCommandText, foxDBConnect)
                 End If
                 foxDBRead = foxDBComnd.ExecuteReader()
+                Try
                 DataGrid1.Rows.Clear()
                 While foxDBRead.Read()
                     bOk = True
@@ -179,6 +182,7 @@ Partial Public Class DataEntryForm
                                 bOk = IIf(orderCrNo = (Me.cmbMoth.SelectedIndex + IIf((Me.cmbMoth.SelectedIndex - 1) > 8, -9, 3)), True, False)
                             End If
                         Catch
+                            bOk = False
                         End Try
                     End If
                     If bOk And Me.cmbColor.SelectedIndex > 0 Then
@@ -218,6 +222,7 @@ Partial Public Class DataEntryForm
                         Try
                             bOk = IIf((foxDBRead.Item(StringTable.CachedString784) = SelectedRowIndex) Or (foxDBRead.Item(StringTable.JobNumberText).ToString.Trim = GetInputTextbox.Text.Trim), True, False)
                         Catch
+                            bOk = False
                         End Try
                     End If
                     If bOk And (DateFilterMode > 0) Then
@@ -303,7 +308,9 @@ Partial Public Class DataEntryForm
                         orderRept += 1
                     End If
                 End While
+                Finally
                 foxDBRead.Close()
+                End Try
                 foxDBComnd.Dispose()
 
                 CalculateTotals()

@@ -39,7 +39,7 @@ Partial Public Class GPurcSale
         Dim ConOpen As Boolean = False
         ' The current year (or -1) uses the shared structY connection, which must not be closed
         ' here. Any other positive year opens its own connection. A year of 0 or below, or a
-        ' failed open, leaves the grid unchanged without any message.
+        ' failed open, leaves the grid unchanged; a failed open also shows the error.
         If xYr = -1 Or xYr = CurrYear Then
             xYr = CurrYear
             conRGRID = structY.Con
@@ -58,6 +58,7 @@ Partial Public Class GPurcSale
                     Exit Sub
                 End If
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
                 Exit Sub
             End Try
         End If
@@ -164,6 +165,7 @@ Partial Public Class GPurcSale
                 rsGrid = xcmd.ExecuteReader
                 ' The grid is cleared only after the reader opens. If the query fails, the catch
                 ' shows a message and the previous rows stay on screen.
+                Try
                 DGrdLst.Rows.Clear()
 
                 While rsGrid.Read
@@ -198,6 +200,7 @@ Partial Public Class GPurcSale
                                              IIf(CboMonth.SelectedIndex - 1 > 8, -9, 3), True, False)
                             End If
                         Catch 'Incase dATE IS NULL
+                            ADD_IT = False
                         End Try
                     End If
                     If ADD_IT And CboFBType.SelectedIndex > 0 Then ADD_IT = IIf(rsGrid!btype = CboFBType.SelectedIndex, True, False)
@@ -239,9 +242,10 @@ Partial Public Class GPurcSale
                         If ADD_IT And .rdSelectPartyInvoice.Checked And (PartyHelpID > 0 Or .txtAInvParty.Text.Trim <> "") Then
                             Try
                                 ' A row matches on either the party id or the typed party name. If
-                                ' the comparison throws, the row is kept.
+                                ' the comparison throws, the row is left out.
                                 ADD_IT = IIf(rsGrid!PARTY = PartyHelpID Or rsGrid!PARTYNM.ToString.Trim = .txtAInvParty.Text.Trim, True, False)
                             Catch
+                                ADD_IT = False
                             End Try
                         End If
                     End With
@@ -330,8 +334,9 @@ Partial Public Class GPurcSale
                         rowCnt = rowCnt + 1
                     End If
                 End While
-
+                Finally
                 rsGrid.Close()
+                End Try
                 xcmd.Dispose()
 
                 'Added 20/11/2002
