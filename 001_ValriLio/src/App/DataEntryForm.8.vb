@@ -106,8 +106,8 @@ Partial Public Class DataEntryForm
                     If _columnsReordered Then
                         FormatRowAndFilter(rowIndex)
                     End If
-                    ' A row that fails part-way keeps the additions already made for it, so some
-                    ' totals can include the row and others not.
+                    ' A row that fails part-way stops the calculation, so no totals with only
+                    ' part of that row are shown.
                     Try
 
 
@@ -134,6 +134,7 @@ Partial Public Class DataEntryForm
 
                         End If
                     Catch
+                        Throw
                     End Try
                 Next
 
