@@ -182,13 +182,13 @@ Partial Public Class DataEntryForm
                             fee3 = Val(DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt7266() & _cycle & StringTable.StringAt7263 & CurrentId & StringTable.StringAt7264, False))
                             fee4 = Val(DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt7267() & _cycle & StringTable.StringAt7263 & CurrentId & StringTable.StringAt7264, False))
                             BalanceTools.WriteAmountLine(secondaryAccount, BalanceTools.Choice13, BalanceTools.Choice12, DataGrid1.CurrentRow.Cells(GetTextColumn25.Name).Value)
-                            ' If the sum throws, the fallback at 151 posts Column09 alone,
-                            ' dropping Column27 and the fees. Example: 100 + 5 + (1+2+3+4) = 115
-                            ' normally, or 100 after the fallback.
+                            ' If the sum throws, the fallback at 151 posts Column09 plus the
+                            ' fees, dropping Column27. Example: 100 + 5 + (1+2+3+4) = 115
+                            ' normally, or 110 after the fallback.
                             Try
                                 BalanceTools.WriteAmountLine(primaryAccount, BalanceTools.BackupPrefix, BalanceTools.Choice12, DataGrid1.CurrentRow.Cells(GetColumn09.Name).Value + DataGrid1.CurrentRow.Cells(GetColumn27.Name).Value + (fee1 + fee2 + fee3 + fee4))
                             Catch
-                                BalanceTools.WriteAmountLine(primaryAccount, BalanceTools.BackupPrefix, BalanceTools.Choice12, DataGrid1.CurrentRow.Cells(GetColumn09.Name).Value)
+                                BalanceTools.WriteAmountLine(primaryAccount, BalanceTools.BackupPrefix, BalanceTools.Choice12, DataGrid1.CurrentRow.Cells(GetColumn09.Name).Value + (fee1 + fee2 + fee3 + fee4))
                             End Try
                             If DataGrid1.CurrentRow.Cells(GetColumn30.Name).Value = 2 Then
                                 ' Each fee is taken from its own column: fee1 from Column12, fee2

@@ -133,10 +133,10 @@ Partial Public Class GPurcSale
                             Dim CCLAIM As Double = Val(GetValue(structY.Con, "SELECT SUM(TCCLAIM) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID & " AND ITCVAL = 4", False))
                             Dim TcsCESS As Double = Val(GetValue(structY.Con, "SELECT SUM(TCSCLAIM) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID & " AND ITCVAL = 4", False))
                             Call PostEntToBal(CRDRID, DEBIT, SUBTRACT, DGrdLst.CurrentRow.Cells(DgAMOUNT.Name).Value)
-                            ' If this sum cannot be formed, only AMTAFTDISC is reversed, without
-                            ' RNDOFF and the claims.
+                            ' If this sum cannot be formed, AMTAFTDISC and the claims are
+                            ' reversed, without RNDOFF.
                             Try : Call PostEntToBal(PARTYID, CREDIT, SUBTRACT, DGrdLst.CurrentRow.Cells(DgAMTAFTDISC.Name).Value + DGrdLst.CurrentRow.Cells(DgRNDOFF.Name).Value + (ICLAIM + SCLAIM + CCLAIM + TcsCESS))
-                            Catch ex As Exception : Call PostEntToBal(PARTYID, CREDIT, SUBTRACT, DGrdLst.CurrentRow.Cells(DgAMTAFTDISC.Name).Value) : End Try
+                            Catch ex As Exception : Call PostEntToBal(PARTYID, CREDIT, SUBTRACT, DGrdLst.CurrentRow.Cells(DgAMTAFTDISC.Name).Value + (ICLAIM + SCLAIM + CCLAIM + TcsCESS)) : End Try
                             ' BTYPE 2 uses IGST alone; any other value splits into SGST and CGST.
                             ' Cess is reversed in both cases.
                             If DGrdLst.CurrentRow.Cells(DgBTYPE.Name).Value = 2 Then
