@@ -238,6 +238,8 @@ Partial Public Class DataEntryForm
             DataHelpers.CloseReader(cmd, myReader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information)
+            If myReader IsNot Nothing AndAlso Not myReader.IsClosed Then myReader.Close()
+            cmd.Dispose()
         End Try
 
         Return cPackID
@@ -311,6 +313,8 @@ Partial Public Class DataEntryForm
             Me.UpdateButtonStates2()
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
+            If DataHelpers.ConnectionHolder2.reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder2.reader.IsClosed Then DataHelpers.ConnectionHolder2.reader.Close()
         End Try
 
     End Sub

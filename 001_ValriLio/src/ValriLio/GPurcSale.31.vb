@@ -183,7 +183,10 @@ Partial Public Class GPurcSale
             Loop
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             DisableCtrlGdCom()
-        Catch : End Try
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+        End Try
     End Sub
     ''' <summary>
     ''' The rate box is locked whenever at least one slab exists, so that the rate always comes from
