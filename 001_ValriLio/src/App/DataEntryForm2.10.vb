@@ -17,7 +17,12 @@ Namespace App
 
             ' Untyped deserialization gives a late-bound object. It is Nothing when the text is
             ' empty or holds no value, which leads to the message at the end of this method.
-            Dim obj = Newtonsoft.Json.JsonConvert.DeserializeObject(rettxt)
+            Dim obj As Object = Nothing
+            Try
+                obj = Newtonsoft.Json.JsonConvert.DeserializeObject(rettxt)
+            Catch ex As Newtonsoft.Json.JsonException
+                obj = Nothing
+            End Try
             If Not IsNothing(obj) Then
                 ' Every field is read through CallByName, using the member named by
                 ' GetStringSlot2363 with the field key as its argument. Only a status equal to
@@ -71,10 +76,13 @@ Namespace App
 
                             End Try
 
-                            ' This read has no Try around it. If the field is absent, the
-                            ' exception leaves TryLoadFromJson, and the panel display and
-                            ' RestoreFormState below do not run.
-                            PrimaryText = CallByName(tuhd, StringTable.GetStringSlot2363(), CallType.Get, StringTable.StringAt12261()).ToString()
+                            ' If the field is absent, PrimaryText stays empty and the panel
+                            ' display and RestoreFormState below still run.
+                            Try
+                                PrimaryText = CallByName(tuhd, StringTable.GetStringSlot2363(), CallType.Get, StringTable.StringAt12261()).ToString()
+                            Catch ex As Exception
+
+                            End Try
 
                             ' The IsNothing guards leave PhoneText and NoteText at their earlier
                             ' values when the reply omits them.
