@@ -277,7 +277,7 @@ Partial Public Class DataEntryForm2
                 End Try
             Else
                 RowActionButton1.Enabled = False
-                RowActionButton2.Enabled = True
+                RowActionButton2.Enabled = False
             End If
             DataGridView1.Focus()
         End If
