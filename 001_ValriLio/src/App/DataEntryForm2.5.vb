@@ -98,15 +98,16 @@ Partial Public Class DataEntryForm2
                     End Try
 
                     Try
-                        GetDetailCombo1().Text = gauaLeitor(StringTable.RecordColumn20())
-                        CType(GetDetailTextBox9(), TextBox).Text = gauaLeitor(StringTable.RecordColumn21())
-                        CType(GetDetailTextBox10(), TextBox).Text = gauaLeitor(StringTable.RecordColumn22())
+                        GetDetailCombo1().Text = gauaLeitor(StringTable.RecordColumn20()).ToString
+                        CType(GetDetailTextBox9(), TextBox).Text = gauaLeitor(StringTable.RecordColumn21()).ToString
+                        CType(GetDetailTextBox10(), TextBox).Text = gauaLeitor(StringTable.RecordColumn22()).ToString
+                        GetDetailDate1().SetDateInShowFormat(gauaLeitor(StringTable.RecordColumn24()).ToString, False)
 
 
                         If CType(GetDetailTextBox6(), TextBox).Text.Trim <> StringTable.BlankText() Then
                             Try
 
-                                CType(Me.GetDetailTextBox7(), TextBox).Text = gauaLeitor(StringTable.RecordColumn22())
+                                CType(Me.GetDetailTextBox7(), TextBox).Text = gauaLeitor(StringTable.RecordColumn22()).ToString
                                 CType(GetDetailMaskedBox(), MaskedTextBox).Text = CType(GetDetailDate1(), MaskedTextBox).Text
                             Catch
 
@@ -114,14 +115,13 @@ Partial Public Class DataEntryForm2
                         End If
 
 
-                        CType(GetDetailTextBox11(), TextBox).Text = gauaLeitor(StringTable.StringAt12495())
+                        CType(GetDetailTextBox11(), TextBox).Text = gauaLeitor(StringTable.StringAt12495()).ToString
 
-                        GetNatureCheckBox1().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()), 1, 1) = StringTable.CachedText1434(), True, False)
-                        GetNatureCheckBox2().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()), 2, 1) = StringTable.CachedText1416(), True, False)
-                        GetNatureCheckBox3().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()), 3, 1) = StringTable.CachedText1436(), True, False)
-                        GetNatureCheckBox4().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()), 4, 1) = StringTable.CachedString700(), True, False)
-                        GetNatureCheckBox5().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()), 5, 1) = StringTable.GetCachedString11417(), True, False)
-                        GetDetailDate1().SetDateInShowFormat(gauaLeitor(StringTable.RecordColumn24()), False)
+                        GetNatureCheckBox1().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()).ToString, 1, 1) = StringTable.CachedText1434(), True, False)
+                        GetNatureCheckBox2().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()).ToString, 2, 1) = StringTable.CachedText1416(), True, False)
+                        GetNatureCheckBox3().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()).ToString, 3, 1) = StringTable.CachedText1436(), True, False)
+                        GetNatureCheckBox4().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()).ToString, 4, 1) = StringTable.CachedString700(), True, False)
+                        GetNatureCheckBox5().Checked = IIf(Mid(gauaLeitor(StringTable.NatureColumn()).ToString, 5, 1) = StringTable.GetCachedString11417(), True, False)
 
 
                     Catch
