@@ -26,6 +26,9 @@ Partial Public Class DataEntryForm2
                     Dset =
                         Split(aLines(i).Replace(StringTable.CachedText1528, StringTable.EmptyString).Replace(StringTable.GetString9137, StringTable.EmptyString),
                               StringTable.GetString1076)
+                    For j As Integer = 0 To Dset.Length - 1
+                        Dset(j) = Dset(j).ToString.Replace("'", "''")
+                    Next
                     If Dset.Length > 20 Then
                         If Trim(Dset(1)) <> StringTable.EmptyString Then
                             BNumS = BNumS + 1
