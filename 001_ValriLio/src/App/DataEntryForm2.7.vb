@@ -36,10 +36,10 @@ Partial Public Class DataEntryForm2
                         Try : Me.ImportProgressBar.Value += 1 : Catch : End Try
 
                         Try
-                            ' The full path is split, so parts(0) still holds the folder. A name
-                            ' needs at least five segments to be processed; shorter ones are
-                            ' skipped without being counted.
-                            parts = Split(files(fileIndex), StringTable.CachedText1435)
+                            ' Only the file name is split, so the folder path cannot add
+                            ' segments. A name needs at least five segments to be processed;
+                            ' shorter ones are skipped without being counted.
+                            parts = Split(IO.Path.GetFileName(files(fileIndex)), StringTable.CachedText1435)
                             If parts.Length >= 5 Then
                                 ' Reduces the first segment to its last path element, which is the
                                 ' lookup key.
@@ -166,6 +166,7 @@ Partial Public Class DataEntryForm2
                                         ' The date segment is third from the end, or second from
                                         ' the end for CachedText1436.
                                         dateIndex = parts.Length - 3 : If category = StringTable.CachedText1436 Then dateIndex = parts.Length - 2
+                                        trailingNumber = 0
                                         Try
                                             ' A date is only taken when the segment has more than
                                             ' seven characters.
@@ -176,7 +177,7 @@ Partial Public Class DataEntryForm2
                                                 ' Takes the last four characters, converted to
                                                 ' Integer. With "31122020" this gives 2020. Text
                                                 ' that is not numeric throws here, and the Catch
-                                                ' leaves the values as they are.
+                                                ' leaves trailingNumber at 0.
                                                 trailingNumber = Mid(parts(dateIndex), parts(dateIndex).Length - 3)
                                             Else
                                                 dateText = StringTable.A
