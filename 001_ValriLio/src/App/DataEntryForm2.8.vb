@@ -81,7 +81,7 @@ Partial Public Class DataEntryForm2
                 Try
                     unmarkedRow = GetCheckBox5.Checked And dtG_Main.Item(StringTable.CopyFlagColumn(), iRow).Value <> StringTable.GetString1018()
                 Catch
-                    unmarkedRow = True
+                    unmarkedRow = GetCheckBox5.Checked
                 End Try
                 Try
                     markedRow = GetCheckBox3.Checked And dtG_Main.Item(StringTable.CopyFlagColumn(), iRow).Value = StringTable.GetString1018()
@@ -189,7 +189,10 @@ Partial Public Class DataEntryForm2
                             Try
                                 year6 = 0
                                 If reader(StringTable.LinkColumn2()) <> StringTable.DefaultText() Then
-                                    year6 = CInt(reader(StringTable.StringAt12496()))
+                                    Try
+                                        year6 = CInt(reader(StringTable.StringAt12496()))
+                                    Catch
+                                    End Try
                                     If year6 = 0 Then
                                         Try
                                             year6 = CInt(IIf(reader(StringTable.LinkYearColumn2()).ToString() = StringTable.GetString1018(), 2025, 2024))
@@ -270,6 +273,7 @@ Partial Public Class DataEntryForm2
 
             DataHelpers.RunProgram(filePath)
         Catch
+            MsgBox(Err.Description)
         End Try
 
         pgB_Export.Visible = False
@@ -343,7 +347,7 @@ Partial Public Class DataEntryForm2
                                     If Not iRow = jRow Then
                                         If dtG_Main.Item(keyColumn, jRow).Value = dtG_Main.Item(keyColumn, iRow).Value Then
                                             matchCount += 1
-                                            If matchCount > 1 Then
+                                            If matchCount > 0 Then
                                                 flag = StringTable.GetString1018()
                                                 duplicates.Add(dtG_Main.Item(keyColumn, iRow).Value)
                                                 Exit For
