@@ -79,6 +79,7 @@ Partial Public Class DataEntryForm2
                     DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.GetCachedText12598, False, True, StringTable.EmptyText)
                     command = New OleDb.OleDbCommand(StringTable.GetCachedText12599 & BalanceTools.Choice29, DataHelpers.DataConnection.connectionString)
                     reader = command.ExecuteReader
+                    Try
                     While reader.Read
                         ' The progress bar and label updates are wrapped so that exceeding Maximum
                         ' or a bad name value cannot stop the scan.
@@ -107,6 +108,7 @@ Partial Public Class DataEntryForm2
                                     konta = New OleDb.OleDbConnection(StringTable.GetCachedText12602 & tival & StringTable.GetString1044 & StatusFiles.TitleText)
                                     konta.Open()
                                 End If
+                                Try
                                 ' The Choice60 check wins. The Choice61 check runs only when
                                 ' Choice60 finds nothing, so each year is tagged at most once.
                                 If Val(DataHelpers.LookupScalar(konta, StringTable.GetCachedText12603 & reader(StringTable.RecordIdField) & StringTable.GetCachedText12604 & BalanceTools.Choice60, True)) > 0 Then
@@ -117,7 +119,9 @@ Partial Public Class DataEntryForm2
                                     kontaba(x - 17) = True
                                 End If
 
-                                If StringTable.GetString4795 & x <> DataHelpers.RunCounter Then konta.Close()
+                                Finally
+                                    If StringTable.GetString4795 & x <> DataHelpers.RunCounter Then konta.Close()
+                                End Try
                             End If
                         Next
 
@@ -127,6 +131,7 @@ Partial Public Class DataEntryForm2
                             If Not kontaba(1) Or Not kontaba(2) Or Not kontaba(3) Or Not kontaba(4) Or Not kontaba(5) Or Not kontaba(6) Or Not kontaba(7) Then
                                 DataHelpers.Accessor.Command = New OleDb.OleDbCommand(StringTable.GetCachedText12605 & DataHelpers.FolderId & StringTable.GetCachedText12606 & DataHelpers.SettingsStore(DataHelpers.ActiveSettingKey), DataHelpers.Accessor.connectionString)
                                 DataHelpers.Accessor.Reader = DataHelpers.Accessor.Command.ExecuteReader
+                                Try
                                 While DataHelpers.Accessor.Reader.Read
                                     For x As Integer = 24 To 18 Step -1
                                         tival = DataHelpers.BasePath & StringTable.GetString1043 & DataHelpers.Accessor.Reader(StringTable.GetStringSlot2343) & StringTable.GetCachedText12600 & x
@@ -149,7 +154,9 @@ Partial Public Class DataEntryForm2
                                         End If
                                     Next
                                 End While
-                                DataHelpers.CloseReader(DataHelpers.Accessor.Command, DataHelpers.Accessor.Reader, Nothing)
+                                Finally
+                                    DataHelpers.CloseReader(DataHelpers.Accessor.Command, DataHelpers.Accessor.Reader, Nothing)
+                                End Try
                             End If
                         End If
 
@@ -157,7 +164,9 @@ Partial Public Class DataEntryForm2
                         ' entries keeps whatever value it had before.
                         If konda <> StringTable.EmptyText Then DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.GetCachedText12609 & konda & StringTable.GetString1135 & reader(StringTable.RecordKeyField), False, True, StringTable.EmptyText)
                     End While
-                    DataHelpers.CloseReader(command, reader, Nothing)
+                    Finally
+                        DataHelpers.CloseReader(command, reader, Nothing)
+                    End Try
                     MsgBox(StringTable.GetCachedText12610, MsgBoxStyle.Information)
                 Catch ex As Exception
                     MsgBox(Err.Description)
