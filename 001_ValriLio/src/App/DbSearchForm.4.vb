@@ -179,7 +179,8 @@ Partial Public Class DbSearchForm
                         End If
                     End If
                 Catch ex As Exception
-
+                    AppHost.ProgressWindow.Close()
+                    Throw
                 End Try
                 AppHost.ProgressWindow.StepUp()
             Next

@@ -242,7 +242,8 @@ Partial Public Class G2AIMPORT
                         End If
                     End If
                 Catch ex As Exception
-
+                    PrgBar.Close()
+                    Throw
                 End Try
                 PrgBar.ShowProgress()
             Next
