@@ -9,20 +9,27 @@ Partial Public Class DbSearchForm
 #Region "Method"
 
     Private Sub LoadRecords()
+        Dim Thecommand As OleDbCommand = Nothing
+        Dim Thereader As OleDbDataReader = Nothing
         Try
             ' Cleared first so a reload replaces the entries rather than appending duplicates.
             Me.ListBoxAlarm.Items.Clear()
-            Dim Thecommand As OleDbCommand = New OleDbCommand(CStr(StringTable.StringEntry10853() & BalanceTools.Choice31 & StringTable.LazyString1934()), DataHelpers.ConnectionHolder2.connectionString)
-            Dim Thereader As OleDbDataReader = Thecommand.ExecuteReader()
+            Thecommand = New OleDbCommand(CStr(StringTable.StringEntry10853() & BalanceTools.Choice31 & StringTable.LazyString1934()), DataHelpers.ConnectionHolder2.connectionString)
+            Thereader = Thecommand.ExecuteReader()
             While (Thereader.Read())
                 ' The subject is padded to width 100 with spaces so every start value begins at
                 ' the same offset.
                 Me.ListBoxAlarm.Items.Add(TextFormatter.AddSpace(Thereader(StringTable.Subject()).ToString(), 100, " "c) & Thereader(StringTable.Start()))
             End While
-            Dim Theconnection As OleDbConnection = Nothing
-            DataHelpers.CloseConnection(Thecommand, Thereader, Theconnection)
-        Catch
-
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            If Thereader IsNot Nothing Then
+                Dim Theconnection As OleDbConnection = Nothing
+                DataHelpers.CloseConnection(Thecommand, Thereader, Theconnection)
+            ElseIf Thecommand IsNot Nothing Then
+                Thecommand.Dispose()
+            End If
         End Try
     End Sub
 #End Region
