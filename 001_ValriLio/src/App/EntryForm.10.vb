@@ -85,7 +85,8 @@ Partial Public Class EntryForm
                 End If
                 ApplyRowColors(PntGrdView)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         If IsNothing(GLclDbCmd) = False Then
             UpdateControlState()

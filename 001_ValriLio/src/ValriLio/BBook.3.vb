@@ -115,6 +115,7 @@ Partial Public Class BBook
 
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
 
 
