@@ -134,20 +134,20 @@ Partial Public Class EntryForm
                     EntryDateBox.SetDateInSaveFormat &
                     StringTable.GetString1085 &
                     DueDateBox.SetDateInSaveFormat &
-                    StringTable.GetString1086 & ReferenceBox.Text.Trim &
+                    StringTable.GetString1086 & ToSqlLiteral(ReferenceBox.Text.Trim) &
                     StringTable.GetString1087 & CurrentCode &
                     StringTable.GetString1088 & CurrentNumber &
-                    StringTable.GetString1089 & GetTextBox2.Text &
+                    StringTable.GetString1089 & ToSqlLiteral(GetTextBox2.Text) &
                     StringTable.GetString1090 & CurrentText &
                     StringTable.GetString1091 & AmountBox.Value() &
                     StringTable.GetString1092 &
                     IIf(Mode = BalanceTools.Choice02, -1, 1) * AmountBox.Value() &
-                    StringTable.GetString1093 & DescriptionBox.Text.Trim &
+                    StringTable.GetString1093 & ToSqlLiteral(DescriptionBox.Text.Trim) &
                     StringTable.GetString1094 &
                     StringTable.GetString1095 & SecondComboBox.Text.Trim &
                     StringTable.GetString1096 & FirstComboBox.Text.Trim &
                     StringTable.GetString1094 &
-                    StringTable.GetString1097 & RemarksBox.Text.Trim &
+                    StringTable.GetString1097 & ToSqlLiteral(RemarksBox.Text.Trim) &
                     StringTable.GetString1098 & HandlerComboBox.Text &
                     StringTable.GetString1099 &
                     (HandlerComboBox.SelectedIndex + 1) &
@@ -181,7 +181,7 @@ Partial Public Class EntryForm
                         StringTable.GetString1110 &
                         InputTextOne.Text &
                         StringTable.GetString1111 &
-                        ReferenceBox.Text &
+                        ToSqlLiteral(ReferenceBox.Text) &
                         StringTable.GetString1112 &
                         EntryDateBox.SetDateInSaveFormat &
                         StringTable.GetString1113 &
@@ -266,7 +266,7 @@ Partial Public Class EntryForm
                         StringTable.GetString1076 &
                         workscore &
                         StringTable.GetString1160 &
-                        ReferenceBox.Text.Trim &
+                        ToSqlLiteral(ReferenceBox.Text.Trim) &
                         StringTable.GetString1129,
                         True, True, StringTable.GetString1077 & iniSc)
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString,
@@ -280,17 +280,17 @@ Partial Public Class EntryForm
                         DueDateBox.SetDateInSaveFormat &
                         StringTable.GetString1087 & CurrentCode &
                         StringTable.GetString1088 & CurrentNumber &
-                        StringTable.GetString1089 & GetTextBox2.Text &
+                        StringTable.GetString1089 & ToSqlLiteral(GetTextBox2.Text) &
                         StringTable.GetString1090 & CurrentText &
                         StringTable.GetString1091 & AmountBox.Value() &
                         StringTable.GetString1092 &
                         IIf(workscore = BalanceTools.Choice02, -1, 1) * AmountBox.Value() &
-                        StringTable.GetString1093 & DescriptionBox.Text.Trim &
+                        StringTable.GetString1093 & ToSqlLiteral(DescriptionBox.Text.Trim) &
                         StringTable.GetString1094 &
                         StringTable.GetString1095 & SecondComboBox.Text.Trim &
                         StringTable.GetString1096 & FirstComboBox.Text.Trim &
                         StringTable.GetString1094 &
-                        StringTable.GetString1097 & RemarksBox.Text.Trim &
+                        StringTable.GetString1097 & ToSqlLiteral(RemarksBox.Text.Trim) &
                         StringTable.GetString1098 & HandlerComboBox.Text &
                         StringTable.GetString1099 &
                         (HandlerComboBox.SelectedIndex + 1) &
@@ -388,7 +388,7 @@ Partial Public Class EntryForm
                           StringTable.GetString1092 &
                           IIf(Mode = BalanceTools.Choice01, -1, 1) * AmountBox.Value() &
                           StringTable.GetString1093 &
-                          DescriptionBox.Text.Trim &
+                          ToSqlLiteral(DescriptionBox.Text.Trim) &
                           StringTable.GetString1094 &
                           StringTable.GetString1095 &
                           SecondComboBox.Text.Trim &
@@ -396,7 +396,7 @@ Partial Public Class EntryForm
                           FirstComboBox.Text.Trim &
                           StringTable.GetString1094 &
                           StringTable.GetString1097 &
-                          RemarksBox.Text.Trim &
+                          ToSqlLiteral(RemarksBox.Text.Trim) &
                           StringTable.GetString1059 &
                           StringTable.GetString1100 &
                           lastInnerWork,
@@ -425,7 +425,7 @@ Partial Public Class EntryForm
                                     StringTable.GetString1151 &
                                     CurrentCode &
                                     StringTable.GetString1152 &
-                                    GetTextBox2.Text &
+                                    ToSqlLiteral(GetTextBox2.Text) &
                                     StringTable.GetString1153 &
                                     accountName &
                                     StringTable.GetString1154 &
@@ -457,6 +457,7 @@ Partial Public Class EntryForm
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Information, StringTable.GetString1156)
+            Return False
         End Try
 
         Return True

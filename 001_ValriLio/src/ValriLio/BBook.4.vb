@@ -75,9 +75,8 @@ Partial Public Class BBook
                     Exit Function
                 End If
             End With
-            ' From here on, IsSaved stays True. If a later step throws, the error is caught below
-            ' and the function still returns True, unless a cancelled-cheque prompt returns False
-            ' first.
+            ' From here on, IsSaved is True, unless a cancelled-cheque prompt returns False first or
+            ' a later step throws.
             IsSaved = True
             '========================================================================
             'MAKING PAYMENT ON ACCOUNT PARTY FALSE
@@ -333,6 +332,7 @@ Partial Public Class BBook
             AddNewHelpValue(cboOcity, BANKBRANCHLIST)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information, "Error")
+            IsSaved = False
         End Try
         SaveRecord = IsSaved
 

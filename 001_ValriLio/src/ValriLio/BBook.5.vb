@@ -288,6 +288,7 @@ Partial Public Class BBook
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Information, "Error")
+            Return False
         End Try
         Return True
     End Function
