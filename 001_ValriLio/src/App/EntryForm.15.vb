@@ -53,6 +53,7 @@ Partial Public Class EntryForm
                                 tempCommand = New OleDb.OleDbCommand(StringTable.CachedText1240 & STATUS_ROOM, DataHelpers.ConnectionHolder2.connectionString)
                                 Dim Temp_OleDbDataReader As OleDb.OleDbDataReader
                                 Temp_OleDbDataReader = tempCommand.ExecuteReader
+                                Try
                                 Temp_OleDbDataReader.Read()
                                 ' HasRows reports whether the result has any rows, independent of
                                 ' what Read returned, so an empty result skips both amount lines.
@@ -60,17 +61,22 @@ Partial Public Class EntryForm
                                     BalanceTools.WriteAmountLine(Temp_OleDbDataReader(StringTable.CachedString648), BalanceTools.Choice13, BalanceTools.Choice12, Temp_OleDbDataReader(StringTable.CachedString732))
                                     BalanceTools.WriteAmountLine(Temp_OleDbDataReader(StringTable.CachedText1241), BalanceTools.BackupPrefix, BalanceTools.Choice12, Temp_OleDbDataReader(StringTable.CachedString732))
                                 End If
-                                DataHelpers.CloseReader(tempCommand, Temp_OleDbDataReader, Nothing)
+                                Finally
+                                    DataHelpers.CloseReader(tempCommand, Temp_OleDbDataReader, Nothing)
+                                End Try
                             ElseIf tempROOM_END = 1 Then
                                 Dim tempCommand As OleDb.OleDbCommand
                                 tempCommand = New OleDb.OleDbCommand(StringTable.CachedText1242 & STATUS_ROOM & StringTable.CachedText1243 & tempROOM_START, DataHelpers.ConnectionHolder2.connectionString)
                                 Dim Temp_OleDbDataReader As OleDb.OleDbDataReader
                                 Temp_OleDbDataReader = tempCommand.ExecuteReader
+                                Try
                                 While Temp_OleDbDataReader.Read
                                     BalanceTools.WriteAmountLine(Temp_OleDbDataReader(StringTable.CachedString648), BalanceTools.Choice13, BalanceTools.Choice12, Temp_OleDbDataReader(StringTable.CachedString732))
                                     BalanceTools.WriteAmountLine(Temp_OleDbDataReader(StringTable.CachedText1241), BalanceTools.BackupPrefix, BalanceTools.Choice12, Temp_OleDbDataReader(StringTable.CachedString732))
                                 End While
-                                DataHelpers.CloseReader(tempCommand, Temp_OleDbDataReader, Nothing)
+                                Finally
+                                    DataHelpers.CloseReader(tempCommand, Temp_OleDbDataReader, Nothing)
+                                End Try
                                 DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1244 & STATUS_ROOM & StringTable.CachedText1243 & tempROOM_START, True, True, StringTable.ErrorCaption)
                             End If
                             BalanceTools.WriteStatus(BalanceTools.Choice62, STATUS_ROOM)
@@ -83,6 +89,7 @@ Partial Public Class EntryForm
                         End If
                     End If
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.CachedText1251)
                 End Try
 
                 Try
@@ -96,6 +103,7 @@ Partial Public Class EntryForm
                         ' below releases them.
                         DataHelpers.ConnectionHolder2.command = New OleDb.OleDbCommand(StringTable.CachedText1248 & TRAN_GROUP_ID, DataHelpers.ConnectionHolder2.connectionString)
                         DataHelpers.ConnectionHolder2.reader = DataHelpers.ConnectionHolder2.command.ExecuteReader
+                        Try
                         DataHelpers.ConnectionHolder2.reader.Read()
                         If DataHelpers.ConnectionHolder2.reader.HasRows Then
                             FLAG_HAVE_ROOM = DataHelpers.ConnectionHolder2.reader(StringTable.CachedString789)
@@ -119,14 +127,16 @@ Partial Public Class EntryForm
                         Else
                             DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1250 & _pageIndex, False, True, StringTable.ErrorCaption)
                         End If
-                        DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
+                        Finally
+                            DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
+                        End Try
                     End If
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.CachedText1251)
                 End Try
             End If
         Catch ex As Exception
-            ' Failures inside the inner Try blocks never reach here; only errors in the main
-            ' reversal steps show this message.
+            ' Failures inside the inner Try blocks never reach here; they show their own message.
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.CachedText1251)
         End Try
 
@@ -210,10 +220,13 @@ Partial Public Class EntryForm
                                 MAIN_COMMAND = New OleDb.OleDbCommand(StringTable.CachedText1265 & IIf(Mode = BalanceTools.Choice01, 2, 1) & StringTable.CachedText1266 & _pageIndex & StringTable.CachedText1267, DataHelpers.ConnectionHolder2.connectionString)
                                 Dim MAIN_Temp_OleDbDataReader As OleDb.OleDbDataReader
                                 MAIN_Temp_OleDbDataReader = MAIN_COMMAND.ExecuteReader
+                                Try
                                 While MAIN_Temp_OleDbDataReader.Read
                                     DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & IIf(Mode = BalanceTools.Choice01, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.CachedText1271 & MAIN_Temp_OleDbDataReader.Item(StringTable.IdField) & StringTable.CachedText1272 & MAIN_Temp_OleDbDataReader.Item(StringTable.IdField) & StringTable.GetString1046 & MAIN_Temp_OleDbDataReader.Item(StringTable.CachedText1273), True, True, StringTable.ErrorCaption)
                                 End While
-                                DataHelpers.CloseReader(MAIN_COMMAND, MAIN_Temp_OleDbDataReader, Nothing)
+                                Finally
+                                    DataHelpers.CloseReader(MAIN_COMMAND, MAIN_Temp_OleDbDataReader, Nothing)
+                                End Try
                                 ' This runs only after the reader is closed and every row has been
                                 ' handled in the loop.
                                 DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1274 & IIf(Mode = BalanceTools.Choice01, 2, 1) & StringTable.CachedText1266 & _pageIndex, True, True, StringTable.ErrorCaption)
@@ -227,10 +240,13 @@ Partial Public Class EntryForm
                                 PARTNER_COMMAND = New OleDb.OleDbCommand(StringTable.CachedText1275 & IIf(Mode = BalanceTools.Choice01, 2, 1) & StringTable.CachedText1266 & _pageIndex & StringTable.CachedText1267, DataHelpers.ConnectionHolder2.connectionString)
                                 Dim PARTNER_Temp_OleDbDataReader As OleDb.OleDbDataReader
                                 PARTNER_Temp_OleDbDataReader = PARTNER_COMMAND.ExecuteReader
+                                Try
                                 While PARTNER_Temp_OleDbDataReader.Read
                                     DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & IIf(Mode = BalanceTools.Choice01, StringTable.CachedText1276, StringTable.CachedText1277) & StringTable.CachedText1271 & PARTNER_Temp_OleDbDataReader.Item(StringTable.IdField) & StringTable.GetString1046 & PARTNER_Temp_OleDbDataReader.Item(StringTable.CachedText1273), True, True, StringTable.ErrorCaption)
                                 End While
-                                DataHelpers.CloseReader(PARTNER_COMMAND, PARTNER_Temp_OleDbDataReader, Nothing)
+                                Finally
+                                    DataHelpers.CloseReader(PARTNER_COMMAND, PARTNER_Temp_OleDbDataReader, Nothing)
+                                End Try
                                 DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1278 & IIf(Mode = BalanceTools.Choice01, 2, 1) & StringTable.CachedText1266 & _pageIndex, True, True, StringTable.ErrorCaption)
                             Catch
                             End Try

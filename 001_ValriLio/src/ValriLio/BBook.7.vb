@@ -45,21 +45,27 @@ Partial Public Class BBook
                         If pcash_type = 2 Then
                             Cmd = New OleDbCommand("SELECT * FROM JOUR WHERE SRNO = " & Jour_SRNO, structY.Con)
                             Dr = Cmd.ExecuteReader
-                            ' If no JOUR row exists, HasRows is false and no balance is touched.
-                            Dr.Read()
-                            If Dr.HasRows Then
-                                PostEntToBal(Dr("ACC"), DEBIT, SUBTRACT, Dr("AMOUNT"))
-                                PostEntToBal(Dr("CRACC"), CREDIT, SUBTRACT, Dr("AMOUNT"))
-                            End If
-                            DisposeCmd(Cmd, Dr, Nothing)
+                            Try
+                                ' If no JOUR row exists, HasRows is false and no balance is touched.
+                                Dr.Read()
+                                If Dr.HasRows Then
+                                    PostEntToBal(Dr("ACC"), DEBIT, SUBTRACT, Dr("AMOUNT"))
+                                    PostEntToBal(Dr("CRACC"), CREDIT, SUBTRACT, Dr("AMOUNT"))
+                                End If
+                            Finally
+                                DisposeCmd(Cmd, Dr, Nothing)
+                            End Try
                         ElseIf pcash_type = 1 Then
                             Cmd = New OleDbCommand("SELECT * FROM JOURM WHERE JLINK = " & Jour_SRNO & " OR JLINK = " & Jour_SRNO1, structY.Con)
                             Dr = Cmd.ExecuteReader
-                            Do While Dr.Read
-                                PostEntToBal(Dr("ACC"), DEBIT, SUBTRACT, Dr("AMOUNT"))
-                                PostEntToBal(Dr("CRACC"), CREDIT, SUBTRACT, Dr("AMOUNT"))
-                            Loop
-                            DisposeCmd(Cmd, Dr, Nothing)
+                            Try
+                                Do While Dr.Read
+                                    PostEntToBal(Dr("ACC"), DEBIT, SUBTRACT, Dr("AMOUNT"))
+                                    PostEntToBal(Dr("CRACC"), CREDIT, SUBTRACT, Dr("AMOUNT"))
+                                Loop
+                            Finally
+                                DisposeCmd(Cmd, Dr, Nothing)
+                            End Try
                             DBQuery(structY.Con, "DELETE FROM JourM WHERE JLINK = " & Jour_SRNO & " OR JLINK = " & Jour_SRNO1, True, True, "")
                         End If
                         LedgBackEff(L_JOUR, Jour_SRNO)
@@ -68,6 +74,7 @@ Partial Public Class BBook
                     End If
                 End If
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, "BBookReverseEff")
             End Try
             Try
                 ' BLINK names a paired bank entry, which is reversed using its own flag and
@@ -105,6 +112,8 @@ Partial Public Class BBook
                     DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                 End If
             Catch
+                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                MsgBox(Err.Description, MsgBoxStyle.Critical, "BBookReverseEff")
             End Try
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, "BBookReverseEff")
@@ -163,10 +172,13 @@ Partial Public Class BBook
                                 ' payments.
                                 Dim Cmd As OleDbCommand = New OleDbCommand("SELECT * FROM IPAID WHERE GFLAG = 'Y' AND BOPT=1 AND FLAG = " & IIf(OptionFlag = BPAYSLIP_CRECEIVED, 2, 1) & " AND BLINK = " & BBookID & " ORDER BY DATE DESC", structY.Con)
                                 Dim Dr As OleDbDataReader = Cmd.ExecuteReader
-                                Do While Dr.Read
-                                    DBQuery(structY.Con, "UPDATE " & IIf(OptionFlag = BPAYSLIP_CRECEIVED, "GSALE", "GPURCH") & " SET [CLRAMT] = CLRAMT - " & Dr("Amount") & ",PENDAMT = PENDAMT + " & Dr("Amount") & " WHERE SRNO = " & Dr("SLINK"), True, True, "")
-                                Loop
-                                DisposeCmd(Cmd, Dr, Nothing)
+                                Try
+                                    Do While Dr.Read
+                                        DBQuery(structY.Con, "UPDATE " & IIf(OptionFlag = BPAYSLIP_CRECEIVED, "GSALE", "GPURCH") & " SET [CLRAMT] = CLRAMT - " & Dr("Amount") & ",PENDAMT = PENDAMT + " & Dr("Amount") & " WHERE SRNO = " & Dr("SLINK"), True, True, "")
+                                    Loop
+                                Finally
+                                    DisposeCmd(Cmd, Dr, Nothing)
+                                End Try
                                 ' The IPAID rows are deleted only after the reader has been
                                 ' disposed, so the loop above sees every row.
                                 DBQuery(structY.Con, "DELETE FROM IPAID WHERE GFLAG = 'Y' AND BOPT=1 AND FLAG = " & IIf(OptionFlag = BPAYSLIP_CRECEIVED, 2, 1) & " AND BLINK = " & BBookID, True, True, "")
@@ -176,10 +188,13 @@ Partial Public Class BBook
                                 ' PENDAMT is left unchanged.
                                 Dim Cmd As OleDbCommand = New OleDbCommand("SELECT * FROM IPAID WHERE GFLAG <> 'Y' AND BOPT=1 AND FLAG = " & IIf(OptionFlag = BPAYSLIP_CRECEIVED, 2, 1) & " AND BLINK = " & BBookID & " ORDER BY DATE DESC", structY.Con)
                                 Dim Dr As OleDbDataReader = Cmd.ExecuteReader
-                                Do While Dr.Read
-                                    DBQuery(structY.Con, "UPDATE " & IIf(OptionFlag = BPAYSLIP_CRECEIVED, "SALE", "PURCH") & " SET [CLRAMT] = CLRAMT - " & Dr("Amount") & " WHERE SRNO = " & Dr("SLINK"), True, True, "")
-                                Loop
-                                DisposeCmd(Cmd, Dr, Nothing)
+                                Try
+                                    Do While Dr.Read
+                                        DBQuery(structY.Con, "UPDATE " & IIf(OptionFlag = BPAYSLIP_CRECEIVED, "SALE", "PURCH") & " SET [CLRAMT] = CLRAMT - " & Dr("Amount") & " WHERE SRNO = " & Dr("SLINK"), True, True, "")
+                                    Loop
+                                Finally
+                                    DisposeCmd(Cmd, Dr, Nothing)
+                                End Try
                                 DBQuery(structY.Con, "DELETE FROM IPAID WHERE GFLAG <> 'Y' AND BOPT=1 AND FLAG = " & IIf(OptionFlag = BPAYSLIP_CRECEIVED, 2, 1) & " AND BLINK = " & BBookID, True, True, "")
                             Catch : End Try
                             ' The grid row is removed only after all database work, because
