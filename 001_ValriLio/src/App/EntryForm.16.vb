@@ -61,8 +61,8 @@ Partial Class EntryForm
                 ' The Math member is resolved by name at run time, so the cell's runtime type
                 ' picks the overload. If it cannot be bound, it throws and the rest of this Try,
                 ' including the change handler call, is skipped.
-                LevelTextbox.Text = CStr(NewLateBinding.LateGet(Nothing, GetType(Math), StringTable.CachedText1280(), New Object() {MainGrid.Rows(idx).Cells(LevelColumn.Name).Value}, Nothing, Nothing, Nothing))
-                RatingTextbox.Text = MainGrid.Rows(idx).Cells(RatingColumn.Name).Value
+                LevelTextbox.Text = If(MainGrid.Rows(idx).Cells(LevelColumn.Name).Value Is Nothing OrElse IsDBNull(MainGrid.Rows(idx).Cells(LevelColumn.Name).Value), StringTable.GetText(), CStr(NewLateBinding.LateGet(Nothing, GetType(Math), StringTable.CachedText1280(), New Object() {MainGrid.Rows(idx).Cells(LevelColumn.Name).Value}, Nothing, Nothing, Nothing)))
+                RatingTextbox.Text = Convert.ToString(MainGrid.Rows(idx).Cells(RatingColumn.Name).Value)
                 If Mode = BalanceTools.Choice01 Then GroupTextbox.Text = MainGrid.Rows(idx).Cells(GroupColumn.Name).Value.ToString
                 SecondComboBox.Text = MainGrid.Rows(idx).Cells(WeightColumn.Name).Value
                 FirstComboBox.Text = MainGrid.Rows(idx).Cells(ScoreColumn.Name).Value
@@ -255,21 +255,20 @@ Partial Class EntryForm
                     End Try
 
                     Try
-                        ' Each object is converted implicitly to Boolean, and a DBNull throws.
-                        ' Everything after the failing assignment in this Try keeps the previous
-                        ' row's value, so a column that is often null should not sit early in the
-                        ' list.
-                        Option2.Checked = DataHelpers.Db.Reader(StringTable.CachedText1320())
-                        CheckBoxSix.Checked = DataHelpers.Db.Reader(StringTable.CachedText1321())
-                        CheckBoxFour.Checked = DataHelpers.Db.Reader(StringTable.CachedText1322())
-                        CheckBoxThree.Checked = DataHelpers.Db.Reader(StringTable.CachedText1323())
-                        Option9.Checked = DataHelpers.Db.Reader(StringTable.CachedText1324())
-                        Option7.Checked = DataHelpers.Db.Reader(StringTable.CachedText1325())
-                        Option6.Checked = DataHelpers.Db.Reader(StringTable.CachedText1326())
-                        CheckBoxTwo.Checked = DataHelpers.Db.Reader(StringTable.CachedText1327())
-                        Flag17.Checked = DataHelpers.Db.Reader(StringTable.CachedText1328())
-                        Option8.Checked = DataHelpers.Db.Reader(StringTable.CachedString422())
-                        CheckBoxFive.Checked = DataHelpers.Db.Reader(StringTable.CachedString376())
+                        ' Each object is converted to Boolean, and a DBNull leaves its box
+                        ' unchecked. Everything after a failing assignment in this Try keeps the
+                        ' previous row's value.
+                        Option2.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1320())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1320()))
+                        CheckBoxSix.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1321())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1321()))
+                        CheckBoxFour.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1322())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1322()))
+                        CheckBoxThree.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1323())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1323()))
+                        Option9.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1324())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1324()))
+                        Option7.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1325())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1325()))
+                        Option6.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1326())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1326()))
+                        CheckBoxTwo.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1327())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1327()))
+                        Flag17.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedText1328())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedText1328()))
+                        Option8.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedString422())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedString422()))
+                        CheckBoxFive.Checked = Not IsDBNull(DataHelpers.Db.Reader(StringTable.CachedString376())) AndAlso CBool(DataHelpers.Db.Reader(StringTable.CachedString376()))
                     Catch ex As Exception
 
                     End Try
@@ -406,43 +405,43 @@ Partial Class EntryForm
                         End Try
 
                         Try
-                            TextBox18.Text = DataHelpers.Db.Reader(StringTable.CachedText1365())
-                            TextBox17.Text = DataHelpers.Db.Reader(StringTable.CachedText1366())
-                            TextBox19.Text = DataHelpers.Db.Reader(StringTable.CachedText1367())
-                            TextBox30.Text = DataHelpers.Db.Reader(StringTable.CachedText1368())
-                            TextBox15.Text = DataHelpers.Db.Reader(StringTable.CachedText1369())
-                            TextBox14.Text = DataHelpers.Db.Reader(StringTable.CachedText1370())
-                            TextBox16.Text = DataHelpers.Db.Reader(StringTable.CachedText1371())
-                            TextBox29.Text = DataHelpers.Db.Reader(StringTable.CachedText1372())
-                            TextBox12.Text = DataHelpers.Db.Reader(StringTable.CachedText1373())
-                            TextBox11.Text = DataHelpers.Db.Reader(StringTable.CachedText1374())
-                            TextBox13.Text = DataHelpers.Db.Reader(StringTable.CachedText1375())
-                            TextBox28.Text = DataHelpers.Db.Reader(StringTable.CachedText1376())
-                            TextBox09.Text = DataHelpers.Db.Reader(StringTable.CachedText1377())
-                            TextBox08.Text = DataHelpers.Db.Reader(StringTable.CachedText1378())
-                            TextBox10.Text = DataHelpers.Db.Reader(StringTable.CachedText1379())
-                            TextBox27.Text = DataHelpers.Db.Reader(StringTable.CachedText1380())
-                            TextBox06.Text = DataHelpers.Db.Reader(StringTable.CachedText1381())
-                            TextBox05.Text = DataHelpers.Db.Reader(StringTable.CachedText1382())
-                            TextBox07.Text = DataHelpers.Db.Reader(StringTable.CachedText1383())
-                            TextBox26.Text = DataHelpers.Db.Reader(StringTable.CachedText1384())
-                            EighthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1385())
-                            SeventhTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1386())
-                            NinthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1387())
-                            TextBox25.Text = DataHelpers.Db.Reader(StringTable.CachedText1388())
-                            TextBox04.Text = DataHelpers.Db.Reader(StringTable.CachedText1389())
-                            TextBox03.Text = DataHelpers.Db.Reader(StringTable.GetString801())
-                            SixthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1389())
-                            FourthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1390())
-                            FifthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1391())
-                            TenthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1392())
-                            TextBox02.Text = DataHelpers.Db.Reader(StringTable.CachedText1393())
-                            TextBox01.Text = DataHelpers.Db.Reader(StringTable.CachedText1394())
-                            TextBox24.Text = DataHelpers.Db.Reader(StringTable.CachedText1395())
-                            TextBox23.Text = DataHelpers.Db.Reader(StringTable.CachedText1396())
-                            TextBox22.Text = DataHelpers.Db.Reader(StringTable.CachedText1397())
-                            TextBox21.Text = DataHelpers.Db.Reader(StringTable.CachedText1398())
-                            TextBox20.Text = DataHelpers.Db.Reader(StringTable.CachedText1399())
+                            TextBox18.Text = DataHelpers.Db.Reader(StringTable.CachedText1365()).ToString
+                            TextBox17.Text = DataHelpers.Db.Reader(StringTable.CachedText1366()).ToString
+                            TextBox19.Text = DataHelpers.Db.Reader(StringTable.CachedText1367()).ToString
+                            TextBox30.Text = DataHelpers.Db.Reader(StringTable.CachedText1368()).ToString
+                            TextBox15.Text = DataHelpers.Db.Reader(StringTable.CachedText1369()).ToString
+                            TextBox14.Text = DataHelpers.Db.Reader(StringTable.CachedText1370()).ToString
+                            TextBox16.Text = DataHelpers.Db.Reader(StringTable.CachedText1371()).ToString
+                            TextBox29.Text = DataHelpers.Db.Reader(StringTable.CachedText1372()).ToString
+                            TextBox12.Text = DataHelpers.Db.Reader(StringTable.CachedText1373()).ToString
+                            TextBox11.Text = DataHelpers.Db.Reader(StringTable.CachedText1374()).ToString
+                            TextBox13.Text = DataHelpers.Db.Reader(StringTable.CachedText1375()).ToString
+                            TextBox28.Text = DataHelpers.Db.Reader(StringTable.CachedText1376()).ToString
+                            TextBox09.Text = DataHelpers.Db.Reader(StringTable.CachedText1377()).ToString
+                            TextBox08.Text = DataHelpers.Db.Reader(StringTable.CachedText1378()).ToString
+                            TextBox10.Text = DataHelpers.Db.Reader(StringTable.CachedText1379()).ToString
+                            TextBox27.Text = DataHelpers.Db.Reader(StringTable.CachedText1380()).ToString
+                            TextBox06.Text = DataHelpers.Db.Reader(StringTable.CachedText1381()).ToString
+                            TextBox05.Text = DataHelpers.Db.Reader(StringTable.CachedText1382()).ToString
+                            TextBox07.Text = DataHelpers.Db.Reader(StringTable.CachedText1383()).ToString
+                            TextBox26.Text = DataHelpers.Db.Reader(StringTable.CachedText1384()).ToString
+                            EighthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1385()).ToString
+                            SeventhTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1386()).ToString
+                            NinthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1387()).ToString
+                            TextBox25.Text = DataHelpers.Db.Reader(StringTable.CachedText1388()).ToString
+                            TextBox04.Text = DataHelpers.Db.Reader(StringTable.CachedText1389()).ToString
+                            TextBox03.Text = DataHelpers.Db.Reader(StringTable.GetString801()).ToString
+                            SixthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1389()).ToString
+                            FourthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1390()).ToString
+                            FifthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1391()).ToString
+                            TenthTextBox.Text = DataHelpers.Db.Reader(StringTable.CachedText1392()).ToString
+                            TextBox02.Text = DataHelpers.Db.Reader(StringTable.CachedText1393()).ToString
+                            TextBox01.Text = DataHelpers.Db.Reader(StringTable.CachedText1394()).ToString
+                            TextBox24.Text = DataHelpers.Db.Reader(StringTable.CachedText1395()).ToString
+                            TextBox23.Text = DataHelpers.Db.Reader(StringTable.CachedText1396()).ToString
+                            TextBox22.Text = DataHelpers.Db.Reader(StringTable.CachedText1397()).ToString
+                            TextBox21.Text = DataHelpers.Db.Reader(StringTable.CachedText1398()).ToString
+                            TextBox20.Text = DataHelpers.Db.Reader(StringTable.CachedText1399()).ToString
                         Catch ex As Exception
 
                         End Try

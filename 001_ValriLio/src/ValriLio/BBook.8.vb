@@ -39,8 +39,8 @@ Partial Public Class BBook
                     PTypeStr = DGrdLst.Rows(xRowId).Cells(DgPARTYPTY.Name).Value
                 End If
                 ' Shows the magnitude only, so a grid value of -1500 appears as 1500.
-                TxtAMOUNT.Text = Abs(DGrdLst.Rows(xRowId).Cells(DgPAMOUNT.Name).Value)
-                TxtREMARK.Text = DGrdLst.Rows(xRowId).Cells(DgREMARK.Name).Value
+                TxtAMOUNT.Text = If(DGrdLst.Rows(xRowId).Cells(DgPAMOUNT.Name).Value Is Nothing OrElse IsDBNull(DGrdLst.Rows(xRowId).Cells(DgPAMOUNT.Name).Value), "", Abs(DGrdLst.Rows(xRowId).Cells(DgPAMOUNT.Name).Value))
+                TxtREMARK.Text = Convert.ToString(DGrdLst.Rows(xRowId).Cells(DgREMARK.Name).Value)
                 If OptionFlag = BPAYSLIP_CRECEIVED Then
                     TxtSLIPNO.Text = DGrdLst.Rows(xRowId).Cells(DgSLIPNO.Name).Value.ToString
                 End If
@@ -201,19 +201,19 @@ Partial Public Class BBook
                     Catch
                     End Try
                     Try
-                        ' These values are assigned directly as booleans, so the first null or
-                        ' missing column stops the rest of this group.
-                        ChkUpdt.Checked = structY.Dr("SOFTUPDATE")
-                        ChkETax.Checked = structY.Dr("EASYTAX")
-                        ChkETds.Checked = structY.Dr("ETDSR")
-                        ChkEAudit.Checked = structY.Dr("EASYAUDIT")
-                        ChkSTax.Checked = structY.Dr("SERVTAX")
-                        ChkEROC.Checked = structY.Dr("EASYROC")
-                        ChkECma.Checked = structY.Dr("EASYCMA")
-                        ChkEWealth.Checked = structY.Dr("EASYWEALTH")
-                        chkeXbrl.Checked = structY.Dr("EASYXBRL")
-                        ChkeInv.Checked = structY.Dr("EINVEST")
-                        ChkEVat.Checked = structY.Dr("EASYVAT")
+                        ' A null leaves its box unchecked; a missing column stops the rest of
+                        ' this group.
+                        ChkUpdt.Checked = Not IsDBNull(structY.Dr("SOFTUPDATE")) AndAlso CBool(structY.Dr("SOFTUPDATE"))
+                        ChkETax.Checked = Not IsDBNull(structY.Dr("EASYTAX")) AndAlso CBool(structY.Dr("EASYTAX"))
+                        ChkETds.Checked = Not IsDBNull(structY.Dr("ETDSR")) AndAlso CBool(structY.Dr("ETDSR"))
+                        ChkEAudit.Checked = Not IsDBNull(structY.Dr("EASYAUDIT")) AndAlso CBool(structY.Dr("EASYAUDIT"))
+                        ChkSTax.Checked = Not IsDBNull(structY.Dr("SERVTAX")) AndAlso CBool(structY.Dr("SERVTAX"))
+                        ChkEROC.Checked = Not IsDBNull(structY.Dr("EASYROC")) AndAlso CBool(structY.Dr("EASYROC"))
+                        ChkECma.Checked = Not IsDBNull(structY.Dr("EASYCMA")) AndAlso CBool(structY.Dr("EASYCMA"))
+                        ChkEWealth.Checked = Not IsDBNull(structY.Dr("EASYWEALTH")) AndAlso CBool(structY.Dr("EASYWEALTH"))
+                        chkeXbrl.Checked = Not IsDBNull(structY.Dr("EASYXBRL")) AndAlso CBool(structY.Dr("EASYXBRL"))
+                        ChkeInv.Checked = Not IsDBNull(structY.Dr("EINVEST")) AndAlso CBool(structY.Dr("EINVEST"))
+                        ChkEVat.Checked = Not IsDBNull(structY.Dr("EASYVAT")) AndAlso CBool(structY.Dr("EASYVAT"))
                     Catch
                     End Try
                     Try
@@ -348,49 +348,49 @@ Partial Public Class BBook
 
 
                         Try
-                            txtAmt1.Text = structY.Dr("GAMT1")
-                            txtTaxAmt1.Text = structY.Dr("GTAXAMT1")
-                            txtTotAmt1.Text = structY.Dr("GTOTAMT1")
-                            txtGCat1.Text = structY.Dr("GCAT1")
+                            txtAmt1.Text = structY.Dr("GAMT1").ToString
+                            txtTaxAmt1.Text = structY.Dr("GTAXAMT1").ToString
+                            txtTotAmt1.Text = structY.Dr("GTOTAMT1").ToString
+                            txtGCat1.Text = structY.Dr("GCAT1").ToString
 
-                            txtAmt2.Text = structY.Dr("GAMT2")
-                            txtTaxAmt2.Text = structY.Dr("GTAXAMT2")
-                            txtTotAmt2.Text = structY.Dr("GTOTAMT2")
-                            txtGCat2.Text = structY.Dr("GCAT2")
+                            txtAmt2.Text = structY.Dr("GAMT2").ToString
+                            txtTaxAmt2.Text = structY.Dr("GTAXAMT2").ToString
+                            txtTotAmt2.Text = structY.Dr("GTOTAMT2").ToString
+                            txtGCat2.Text = structY.Dr("GCAT2").ToString
 
-                            txtAmt3.Text = structY.Dr("GAMT3")
-                            txtTaxAmt3.Text = structY.Dr("GTAXAMT3")
-                            txtTotAmt3.Text = structY.Dr("GTOTAMT3")
-                            txtGCat3.Text = structY.Dr("GCAT3")
+                            txtAmt3.Text = structY.Dr("GAMT3").ToString
+                            txtTaxAmt3.Text = structY.Dr("GTAXAMT3").ToString
+                            txtTotAmt3.Text = structY.Dr("GTOTAMT3").ToString
+                            txtGCat3.Text = structY.Dr("GCAT3").ToString
 
-                            txtAmt4.Text = structY.Dr("GAMT4")
-                            txtTaxAmt4.Text = structY.Dr("GTAXAMT4")
-                            txtTotAmt4.Text = structY.Dr("GTOTAMT4")
-                            txtGCat4.Text = structY.Dr("GCAT4")
+                            txtAmt4.Text = structY.Dr("GAMT4").ToString
+                            txtTaxAmt4.Text = structY.Dr("GTAXAMT4").ToString
+                            txtTotAmt4.Text = structY.Dr("GTOTAMT4").ToString
+                            txtGCat4.Text = structY.Dr("GCAT4").ToString
 
-                            txtAmt5.Text = structY.Dr("GAMT5")
-                            txtTaxAmt5.Text = structY.Dr("GTAXAMT5")
-                            txtTotAmt5.Text = structY.Dr("GTOTAMT5")
-                            txtGCat5.Text = structY.Dr("GCAT5")
+                            txtAmt5.Text = structY.Dr("GAMT5").ToString
+                            txtTaxAmt5.Text = structY.Dr("GTAXAMT5").ToString
+                            txtTotAmt5.Text = structY.Dr("GTOTAMT5").ToString
+                            txtGCat5.Text = structY.Dr("GCAT5").ToString
 
-                            txtAmt6.Text = structY.Dr("GAMT6")
-                            txtTaxAmt6.Text = structY.Dr("GTAXAMT6")
-                            txtTotAmt6.Text = structY.Dr("GTOTAMT6")
-                            txtGCat6.Text = structY.Dr("GCAT6")
+                            txtAmt6.Text = structY.Dr("GAMT6").ToString
+                            txtTaxAmt6.Text = structY.Dr("GTAXAMT6").ToString
+                            txtTotAmt6.Text = structY.Dr("GTOTAMT6").ToString
+                            txtGCat6.Text = structY.Dr("GCAT6").ToString
 
-                            txtGross.Text = structY.Dr("GGROSS")
-                            txtDiscount.Text = structY.Dr("GDISC")
-                            txtAfterDisc.Text = structY.Dr("GGROSS")
-                            txtTotTax.Text = structY.Dr("TOTTAX")
-                            txtGLess.Text = structY.Dr("GLESS")
-                            txtGAdd.Text = structY.Dr("GADD")
-                            txtRndOff.Text = structY.Dr("GRNDOFF")
-                            txtNet.Text = structY.Dr("GNETAMT")
-                            txtStax.Text = structY.Dr("STAX")
-                            txtSCess.Text = structY.Dr("SECESS")
-                            txtSShe.Text = structY.Dr("SSHE")
-                            txtVat.Text = structY.Dr("VAT")
-                            txtAVat.Text = structY.Dr("AVAT")
+                            txtGross.Text = structY.Dr("GGROSS").ToString
+                            txtDiscount.Text = structY.Dr("GDISC").ToString
+                            txtAfterDisc.Text = structY.Dr("GGROSS").ToString
+                            txtTotTax.Text = structY.Dr("TOTTAX").ToString
+                            txtGLess.Text = structY.Dr("GLESS").ToString
+                            txtGAdd.Text = structY.Dr("GADD").ToString
+                            txtRndOff.Text = structY.Dr("GRNDOFF").ToString
+                            txtNet.Text = structY.Dr("GNETAMT").ToString
+                            txtStax.Text = structY.Dr("STAX").ToString
+                            txtSCess.Text = structY.Dr("SECESS").ToString
+                            txtSShe.Text = structY.Dr("SSHE").ToString
+                            txtVat.Text = structY.Dr("VAT").ToString
+                            txtAVat.Text = structY.Dr("AVAT").ToString
                         Catch
                         End Try
                         Try
