@@ -65,6 +65,7 @@ Partial Public Class EntryForm
         DataHelpers.Db.Command = New OleDbCommand(StringTable.CachedText1484() & srchByCol, DataHelpers.Db.connectionString)
         DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader()
 
+        Try
         Do While DataHelpers.Db.Reader.Read()
             dNo = DataHelpers.PadText(kM & StringTable.CachedText1457(), 5, " "c)
             kM += 1
@@ -102,7 +103,9 @@ Partial Public Class EntryForm
             End If
         Loop
 
-        DataHelpers.CloseCommand(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+        Finally
+            DataHelpers.CloseCommand(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+        End Try
 
         ''''INSERT SEPERATOR LINE, TOT QTAMT INWORD and TOT QT AMT
         ReportHelpers.WriteLine(DataHelpers.RepeatText(StringTable.CachedText1480(), 78))
@@ -137,7 +140,7 @@ Partial Public Class EntryForm
             Dim tg As String
 
             tg = StringTable.CachedText1491() & BalanceTools.Choice01 & StringTable.GetString1049() & RecordId & StringTable.CachedText1492() & GetEntryDate().SetDateInSaveFormat() & StringTable.CachedText1493() & _
-                    GetPartyNameBox().Text & StringTable.GetString1059()
+                    GetPartyNameBox().Text.Replace("'", "''") & StringTable.GetString1059()
 
             tg += IIf(GetPartyTypeCombo().SelectedIndex <= 0, StringTable.EmptyText(), StringTable.CachedText1494() & GetPartyTypeCombo().SelectedIndex) & _
                     StringTable.CachedText1495()
@@ -247,6 +250,8 @@ Partial Public Class EntryForm
                         End If
                         rowNo += 1
                     Catch ex As Exception
+                        DataHelpers.CloseCommand(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+                        Throw
                     End Try
                 Loop
                 DataHelpers.CloseCommand(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
@@ -290,6 +295,8 @@ Partial Public Class EntryForm
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            result = StringTable.EmptyText()
         End Try
         Return result
     End Function
