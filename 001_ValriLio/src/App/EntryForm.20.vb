@@ -72,9 +72,9 @@ Partial Public Class EntryForm
             Else
                 TRNSTATUS = StringTable.NormalStatus
             End If
-            WriteDB(SqlCnnObj, StringTable.HeaderPart01 & GetDateBox1.SetDateInSaveFormat() & StringTable.HeaderPart02 & pTRNCOMLNO & StringTable.HeaderPart03 & RecordValues(OwnerIdIndex).ToString() & StringTable.HeaderPart04 & CurrentCode & StringTable.HeaderPart05 & pSTAFF_NAME & StringTable.HeaderPart06 & GetTextBox2.Text.Replace("'", "''") & StringTable.HeaderPart07 &
-                ReadSrcDB(DataConnection.connectionString, StringTable.GetString1144 & CurrentCode, True) & StringTable.GetString1094 & StringTable.HeaderPart08 &
-                ReadSrcDB(DataConnection.connectionString, StringTable.GetString1145 & CurrentCode, True) & StringTable.GetString1094 & StringTable.HeaderPart09 & TRNCAUSE & StringTable.GetString1094 & StringTable.HeaderPart10 &
+            WriteDB(SqlCnnObj, StringTable.HeaderPart01 & GetDateBox1.SetDateInSaveFormat() & StringTable.HeaderPart02 & pTRNCOMLNO & StringTable.HeaderPart03 & RecordValues(OwnerIdIndex).ToString() & StringTable.HeaderPart04 & CurrentCode & StringTable.HeaderPart05 & Replace(pSTAFF_NAME, "'", "''") & StringTable.HeaderPart06 & GetTextBox2.Text.Replace("'", "''") & StringTable.HeaderPart07 &
+                Replace(ReadSrcDB(DataConnection.connectionString, StringTable.GetString1144 & CurrentCode, True), "'", "''") & StringTable.GetString1094 & StringTable.HeaderPart08 &
+                Replace(ReadSrcDB(DataConnection.connectionString, StringTable.GetString1145 & CurrentCode, True), "'", "''") & StringTable.GetString1094 & StringTable.HeaderPart09 & Replace(TRNCAUSE, "'", "''") & StringTable.GetString1094 & StringTable.HeaderPart10 &
                 IIf(TRNCAUSE.ToString.Trim.ToUpper = StringTable.MatchCategoryValue, 1, 2) & StringTable.HeaderPart11 &
                 IIf(TRNCAUSE.ToString.Trim.ToUpper = StringTable.MatchCategoryValue, StringTable.CachedString552, StringTable.CachedString553) & StringTable.GetString1094 & StringTable.HeaderPart12 & TRNSTATUS & StringTable.HeaderPart13 &
                 Forms2.MainForm.Current.StartDateBox.SetDateInSaveFormat() & StringTable.GetString1094 & StringTable.HeaderPart14 & StringTable.EmptyText & StringTable.HeaderPart15 &
