@@ -56,9 +56,9 @@ Partial Public Class EntryForm
             End If
         End If
 
-        DataHelpers.ExecSQLNonQuery(ConnectionDB, StringTable.CachedText1728() & Payh.SetDateInSaveFormat() & StringTable.CachedText1729() & EndTypeName & StringTable.GetString1087() & CurrentCode & StringTable.CachedText1730() & EndNumber & StringTable.CachedText1731() & EndNumberName & StringTable.CachedText1732() & DataHelpers.ExecSQLScalar(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1733() & EndNumber, True) & StringTable.GetString1094() & StringTable.CachedText1734() & _
-                        StringTable.CachedText1735() & GetTextBox2.Text & StringTable.CachedText1736() & EndBase & StringTable.CachedText1737() & EndPrice & StringTable.CachedText1738() & Endtotal & StringTable.GetString1076() & StringTable.CachedText1739() & 0 & StringTable.CachedText1702() & 0 & StringTable.CachedText1740() & Endtotal & StringTable.CachedText1741() & StringTable.CachedText1742() & Endvat1 & StringTable.CachedText1743() & Endvat2 & StringTable.CachedText1744() & Endvat3 & StringTable.CachedText1745() & StringTable.CachedText1746() & Endvatamt1 & StringTable.CachedText1747() & Endvatamt2 & StringTable.CachedText1748() & Endvatamt3 & StringTable.CachedText1749() & StringTable.CachedText1750() & EndPrice & StringTable.CachedText1751() & Endtotal & StringTable.CachedText1752() & (Endtotal + GetVatAmt) & StringTable.CachedString0() & StringTable.GetString1100() & checkance, True, True, StringTable.CachedString0())
-        DataHelpers.ExecSQLNonQuery(ConnectionDB, StringTable.CachedText1753() & EndUnit & StringTable.CachedText1460() & checkance, False, True, StringTable.CachedString0())
+        DataHelpers.ExecSQLNonQuery(ConnectionDB, StringTable.CachedText1728() & Payh.SetDateInSaveFormat() & StringTable.CachedText1729() & ToSqlLiteral(EndTypeName) & StringTable.GetString1087() & CurrentCode & StringTable.CachedText1730() & EndNumber & StringTable.CachedText1731() & ToSqlLiteral(EndNumberName) & StringTable.CachedText1732() & DataHelpers.ExecSQLScalar(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1733() & EndNumber, True) & StringTable.GetString1094() & StringTable.CachedText1734() & _
+                        StringTable.CachedText1735() & ToSqlLiteral(GetTextBox2.Text) & StringTable.CachedText1736() & EndBase & StringTable.CachedText1737() & EndPrice & StringTable.CachedText1738() & Endtotal & StringTable.GetString1076() & StringTable.CachedText1739() & 0 & StringTable.CachedText1702() & 0 & StringTable.CachedText1740() & Endtotal & StringTable.CachedText1741() & StringTable.CachedText1742() & Endvat1 & StringTable.CachedText1743() & Endvat2 & StringTable.CachedText1744() & Endvat3 & StringTable.CachedText1745() & StringTable.CachedText1746() & Endvatamt1 & StringTable.CachedText1747() & Endvatamt2 & StringTable.CachedText1748() & Endvatamt3 & StringTable.CachedText1749() & StringTable.CachedText1750() & EndPrice & StringTable.CachedText1751() & Endtotal & StringTable.CachedText1752() & (Endtotal + GetVatAmt) & StringTable.CachedString0() & StringTable.GetString1100() & checkance, True, True, StringTable.CachedString0())
+        DataHelpers.ExecSQLNonQuery(ConnectionDB, StringTable.CachedText1753() & ToSqlLiteral(EndUnit) & StringTable.CachedText1460() & checkance, False, True, StringTable.CachedString0())
         DataHelpers.ExecSQLNonQuery(ConnectionDB, StringTable.CachedText1754() & checkance, False, True, StringTable.CachedString0())
         DataHelpers.ExecSQLNonQuery(ConnectionDB, StringTable.CachedText1755() & checkance, False, True, StringTable.CachedString0())
         DataHelpers.ExecSQLNonQuery(ConnectionDB, StringTable.CachedText1756() & EndDiscount & StringTable.GetString1100() & checkance, True, True, StringTable.CachedString0())
@@ -207,14 +207,14 @@ Partial Public Class EntryForm
     End Sub
 
     Private Sub SaveInvoice(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1771() & ReferenceTextbox.Text & StringTable.CachedText1772() & TypeComboBox.Text.Trim & StringTable.CachedText1773() & NotesTextbox.Text.Trim & StringTable.CachedText1774() & CategoryComboBox.Text.Trim & StringTable.CachedText1775() & StatusComboBox.Text.Trim & StringTable.CachedText1776() & AmountTextbox.Text.Trim & StringTable.CachedText1777() & DiscountTextbox.Text & StringTable.CachedText1778() & UnitPriceTextbox.Text.Trim & StringTable.CachedText1779() & ItemTextbox.Text.Trim & StringTable.CachedText1780() & PhoneTextbox.Text.Trim & StringTable.GetString1135() & CurrentCode, True, True, StringTable.CachedString0())
+        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1771() & ToSqlLiteral(ReferenceTextbox.Text) & StringTable.CachedText1772() & ToSqlLiteral(TypeComboBox.Text.Trim) & StringTable.CachedText1773() & ToSqlLiteral(NotesTextbox.Text.Trim) & StringTable.CachedText1774() & ToSqlLiteral(CategoryComboBox.Text.Trim) & StringTable.CachedText1775() & ToSqlLiteral(StatusComboBox.Text.Trim) & StringTable.CachedText1776() & ToSqlLiteral(AmountTextbox.Text.Trim) & StringTable.CachedText1777() & ToSqlLiteral(DiscountTextbox.Text) & StringTable.CachedText1778() & ToSqlLiteral(UnitPriceTextbox.Text.Trim) & StringTable.CachedText1779() & ToSqlLiteral(ItemTextbox.Text.Trim) & StringTable.CachedText1780() & ToSqlLiteral(PhoneTextbox.Text.Trim) & StringTable.GetString1135() & CurrentCode, True, True, StringTable.CachedString0())
         DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1781() & TextBox18.Text & StringTable.GetString1135() & CurrentCode, False, True, StringTable.CachedString0())
-        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1782() & CustomerTextbox.Text & StringTable.CachedText1783() & AddressTextbox.Text & StringTable.CachedText1460() & CurrentCode, True, True, StringTable.CachedString0())
-        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1784() & TextBox20.Text & StringTable.CachedText1785() & TextBox17.Text & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
-        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1786() & GetTxtGSTIN.Text.Trim & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
+        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1782() & ToSqlLiteral(CustomerTextbox.Text) & StringTable.CachedText1783() & ToSqlLiteral(AddressTextbox.Text) & StringTable.CachedText1460() & CurrentCode, True, True, StringTable.CachedString0())
+        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1784() & ToSqlLiteral(TextBox20.Text) & StringTable.CachedText1785() & ToSqlLiteral(TextBox17.Text) & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
+        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1786() & ToSqlLiteral(GetTxtGSTIN.Text.Trim) & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
         DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedText1787() & GetDtGST.SetDateInSaveFormat() & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
-        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1788() & GetTxtGSTIN.Text & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
-        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1789() & CustomerTextbox.Text & StringTable.CachedText1790() & TextBox20.Text & StringTable.CachedText1791() & TextBox17.Text & StringTable.CachedText1792() & CategoryComboBox.Text & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
+        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1788() & ToSqlLiteral(GetTxtGSTIN.Text) & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
+        DataHelpers.ExecSQLNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1789() & ToSqlLiteral(CustomerTextbox.Text) & StringTable.CachedText1790() & ToSqlLiteral(TextBox20.Text) & StringTable.CachedText1791() & ToSqlLiteral(TextBox17.Text) & StringTable.CachedText1792() & ToSqlLiteral(CategoryComboBox.Text) & StringTable.CachedText1460() & CurrentCode, False, True, StringTable.CachedString0())
         MsgBox(StringTable.CachedText1793() & GetTextBox2.Text & StringTable.CachedText1794(), MsgBoxStyle.Information)
         HidePanel(sender, e)
     End Sub
@@ -285,7 +285,7 @@ Partial Public Class EntryForm
 
     Private Sub OnQuantityChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         LastNameTextbox.Text = GetEntryTextbox.Value
-        MiddleNameTextbox.Text = TotalTextbox.Value / GetEntryTextbox.Value
+        If GetEntryTextbox.Value <> 0 Then MiddleNameTextbox.Text = TotalTextbox.Value / GetEntryTextbox.Value
         FirstNameTextbox.Text = LastNameTextbox.Value * MiddleNameTextbox.Value
     End Sub
 
@@ -376,7 +376,7 @@ Partial Public Class EntryForm
                 End If
             End If
         Catch
-
+            If DataHelpers.ConnectionHolder.Reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder.Reader.IsClosed Then DataHelpers.Closecmd(DataHelpers.ConnectionHolder.Command, DataHelpers.ConnectionHolder.Reader, Nothing)
         End Try
     End Sub
 

@@ -311,8 +311,7 @@ Partial Public Class BBook
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         txtQty7.Text = txtDSCQty.Value
-        ' txtDSCQty must be non-zero for the rate to be meaningful.
-        txtRate7.Text = TxtAMOUNT.Value / txtDSCQty.Value
+        If txtDSCQty.Value <> 0 Then txtRate7.Text = TxtAMOUNT.Value / txtDSCQty.Value
         txtAmt7.Text = txtQty7.Value * txtRate7.Value
     End Sub
 
@@ -362,6 +361,7 @@ Partial Public Class BBook
                 DisposeCmd(structC.Cmd, structC.Dr, Nothing)
             End If
         Catch
+            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
         End Try
     End Sub
 
