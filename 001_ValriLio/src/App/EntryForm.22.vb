@@ -106,7 +106,7 @@ Partial Public Class EntryForm
                                 sourceCode = CurrentCode
                                 entryId = DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1810(), -1)
                                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1811() & CStr(entryId) & StringTable.GetString194(), True, True, StringTable.GetString1077() & CStr(entryId))
-                                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1812() & CStr(entryId) & StringTable.GetString1813() & CStr(entryId) & StringTable.GetString1814() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1815() & CStr(entryNumber) & StringTable.GetString1816() & CStr(sourceCode) & StringTable.GetString1817() & CStr(sourceNumber) & StringTable.GetString1818() & CStr(total) & StringTable.GetString1819() & sourceText & StringTable.GetString1820() & sourceName & StringTable.GetString1821() & RemarkBox.Text.Trim() & StringTable.GetString1822() & CStr(entryId), True, True, StringTable.EmptyValue())
+                                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1812() & CStr(entryId) & StringTable.GetString1813() & CStr(entryId) & StringTable.GetString1814() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1815() & CStr(entryNumber) & StringTable.GetString1816() & CStr(sourceCode) & StringTable.GetString1817() & CStr(sourceNumber) & StringTable.GetString1818() & CStr(total) & StringTable.GetString1819() & ToSqlLiteral(sourceText) & StringTable.GetString1820() & ToSqlLiteral(sourceName) & StringTable.GetString1821() & ToSqlLiteral(RemarkBox.Text.Trim()) & StringTable.GetString1822() & CStr(entryId), True, True, StringTable.EmptyValue())
                                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1823() & CStr(_pageIndex) & StringTable.GetString1100() & CStr(entryId), False, True, StringTable.EmptyValue())
                                 BalanceTools.WriteAmountLine(sourceCode, CInt(BalanceTools.Choice13), CInt(BalanceTools.Choice11), total)
                                 SaveChangeLog(GetTextBox2(), HelpBoxThree, InputTextSix.Value, entryId, CInt(BalanceTools.BackupPrefix), entryNumber)
@@ -124,14 +124,14 @@ Partial Public Class EntryForm
                                 targetCode = CurrentCode
                                 secondEntryId = DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1810(), -1)
                                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1811() & CStr(secondEntryId) & StringTable.GetString194(), True, True, StringTable.GetString1077() & CStr(secondEntryId))
-                                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1812() & CStr(secondEntryId) & StringTable.GetString1813() & CStr(secondEntryId) & StringTable.GetString1814() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1815() & CStr(entryNumber) & StringTable.GetString1824() & CStr(targetCode) & StringTable.GetString1825() & CStr(targetNumber) & StringTable.GetString1092() & CStr(total) & StringTable.GetString1826() & targetText & StringTable.GetString1827() & targetName & StringTable.GetString1828() & RemarkBox.Text.Trim() & StringTable.GetString1829() & CStr(secondEntryId), True, True, StringTable.EmptyValue())
+                                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1812() & CStr(secondEntryId) & StringTable.GetString1813() & CStr(secondEntryId) & StringTable.GetString1814() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1815() & CStr(entryNumber) & StringTable.GetString1824() & CStr(targetCode) & StringTable.GetString1825() & CStr(targetNumber) & StringTable.GetString1092() & CStr(total) & StringTable.GetString1826() & ToSqlLiteral(targetText) & StringTable.GetString1827() & ToSqlLiteral(targetName) & StringTable.GetString1828() & ToSqlLiteral(RemarkBox.Text.Trim()) & StringTable.GetString1829() & CStr(secondEntryId), True, True, StringTable.EmptyValue())
                                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1823() & CStr(_pageIndex) & StringTable.GetString1100() & CStr(secondEntryId), False, True, StringTable.EmptyValue())
                                 BalanceTools.WriteAmountLine(targetCode, CInt(BalanceTools.BackupPrefix), CInt(BalanceTools.Choice11), total)
                                 SaveChangeLog(GetTextBox2(), HelpBoxOne, InputTextThree.Value, secondEntryId, CInt(BalanceTools.Choice13), entryNumber)
                                 SaveChangeLog(GetTextBox2(), HelpBoxTwo, InputTextFour.Value, secondEntryId, CInt(BalanceTools.Choice13), entryNumber)
                             End If
                         End If
-                        If headerId > 0 Then DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1830() & GetTextBox2().Text & StringTable.GetString1831() & headerValue & StringTable.GetString1832() & CStr(CurrentCode) & StringTable.GetString1833() & ReferenceBox.Text & StringTable.GetString1834() & CStr(InputTextSeven.Value) & StringTable.GetString1835() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1836() & CStr(InputTextSix.Value) & StringTable.GetString1046() & CStr(headerId), False, True, StringTable.EmptyValue())
+                        If headerId > 0 Then DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1830() & ToSqlLiteral(GetTextBox2().Text) & StringTable.GetString1831() & ToSqlLiteral(headerValue) & StringTable.GetString1832() & CStr(CurrentCode) & StringTable.GetString1833() & ToSqlLiteral(ReferenceBox.Text) & StringTable.GetString1834() & CStr(InputTextSeven.Value) & StringTable.GetString1835() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1836() & CStr(InputTextSix.Value) & StringTable.GetString1046() & CStr(headerId), False, True, StringTable.EmptyValue())
                     ElseIf RadioThird.Checked = True Then
                         total = TransferAmountBox.Value
                         If HelpBoxSeven.Text <> StringTable.EmptyValue() And total > 0 Then
@@ -145,7 +145,7 @@ Partial Public Class EntryForm
                             targetCode = CInt(HelpBoxSeven.HelpValues(HelpBoxSeven.DbFieldNames.Length - 1))
                             entryId = DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1810(), -1)
                             DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1811() & CStr(entryId) & StringTable.GetString194(), True, True, StringTable.GetString1077() & CStr(entryId))
-                            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1812() & CStr(entryId) & StringTable.GetString1813() & CStr(entryId) & StringTable.GetString1814() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1815() & CStr(entryNumber) & StringTable.GetString1824() & CStr(targetCode) & StringTable.GetString1837() & CStr(sourceCode) & StringTable.GetString1817() & CStr(sourceNumber) & StringTable.GetString1838() & CStr(targetNumber) & StringTable.GetString1092() & CStr(total) & StringTable.GetString1819() & sourceText & StringTable.GetString1820() & sourceName & StringTable.GetString1839() & targetText & StringTable.GetString1827() & targetName & StringTable.GetString1828() & RemarkBox.Text.Trim() & StringTable.GetString1840() & CStr(entryId), True, True, StringTable.EmptyValue())
+                            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1812() & CStr(entryId) & StringTable.GetString1813() & CStr(entryId) & StringTable.GetString1814() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1815() & CStr(entryNumber) & StringTable.GetString1824() & CStr(targetCode) & StringTable.GetString1837() & CStr(sourceCode) & StringTable.GetString1817() & CStr(sourceNumber) & StringTable.GetString1838() & CStr(targetNumber) & StringTable.GetString1092() & CStr(total) & StringTable.GetString1819() & ToSqlLiteral(sourceText) & StringTable.GetString1820() & ToSqlLiteral(sourceName) & StringTable.GetString1839() & ToSqlLiteral(targetText) & StringTable.GetString1827() & ToSqlLiteral(targetName) & StringTable.GetString1828() & ToSqlLiteral(RemarkBox.Text.Trim()) & StringTable.GetString1840() & CStr(entryId), True, True, StringTable.EmptyValue())
                             DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1823() & CStr(_pageIndex) & StringTable.GetString1100() & CStr(entryId), False, True, StringTable.EmptyValue())
                             BalanceTools.WriteAmountLine(sourceCode, CInt(BalanceTools.Choice13), CInt(BalanceTools.Choice11), total)
                             BalanceTools.WriteAmountLine(targetCode, CInt(BalanceTools.BackupPrefix), CInt(BalanceTools.Choice11), total)
@@ -161,7 +161,7 @@ Partial Public Class EntryForm
                             record(BalanceTools.Choice59) = entryId
                             BalanceTools.WriteRecord(record, False, CInt(BalanceTools.Choice62))
                         End If
-                        If headerId > 0 Then DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1830() & GetTextBox2().Text & StringTable.GetString1831() & headerValue & StringTable.GetString1832() & CStr(CurrentCode) & StringTable.GetString1833() & ComboSelect.Text & StringTable.GetString1834() & CStr(SelectedAmountBox.Value) & StringTable.GetString1835() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1836() & CStr(TransferAmountBox.Value) & StringTable.GetString1046() & CStr(headerId), False, True, StringTable.EmptyValue())
+                        If headerId > 0 Then DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1830() & ToSqlLiteral(GetTextBox2().Text) & StringTable.GetString1831() & ToSqlLiteral(headerValue) & StringTable.GetString1832() & CStr(CurrentCode) & StringTable.GetString1833() & ToSqlLiteral(ComboSelect.Text) & StringTable.GetString1834() & CStr(SelectedAmountBox.Value) & StringTable.GetString1835() & EntryDateBox.SetDateInSaveFormat() & StringTable.GetString1836() & CStr(TransferAmountBox.Value) & StringTable.GetString1046() & CStr(headerId), False, True, StringTable.EmptyValue())
                     End If
 
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, CStr(StringTable.GetString1841() & IIf(RadioSecond.Checked, 1, IIf(RadioThird.Checked, 2, 0)) &
@@ -179,7 +179,7 @@ Partial Public Class EntryForm
                         StringTable.GetString1853() & SelectedAmountBox.Value &
                         StringTable.GetString1854() & TransferAmountBox.Value &
                         StringTable.GetString1855() & FallbackValueBox.Value &
-                        StringTable.GetString1856() & ComboSelect.Text &
+                        StringTable.GetString1856() & ToSqlLiteral(ComboSelect.Text) &
                         StringTable.GetString1857() & Val(HelpBoxOne.HelpValues(HelpBoxOne.HelpValues.Length - 1)) &
                         StringTable.GetString1858() & Val(HelpBoxTwo.HelpValues(HelpBoxTwo.HelpValues.Length - 1)) &
                         StringTable.GetString1859() & InputTextThree.Value &
@@ -199,17 +199,18 @@ Partial Public Class EntryForm
                         StringTable.GetString1853() & SelectedAmountBox.Value &
                         StringTable.GetString1854() & TransferAmountBox.Value &
                         StringTable.GetString1855() & FallbackValueBox.Value &
-                        StringTable.GetString1856() & ComboSelect.Text &
+                        StringTable.GetString1856() & ToSqlLiteral(ComboSelect.Text) &
                         StringTable.GetString1865() & InputTextThree.Value &
                         StringTable.GetString1860() & InputTextFour.Value &
                         StringTable.GetString1866() & _pageIndex), False, True, StringTable.EmptyValue())
                 End If
-                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1867() & ReferenceBox.Text & StringTable.GetString1107() & CStr(_pageIndex), False, True, StringTable.EmptyValue())
+                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1867() & ToSqlLiteral(ReferenceBox.Text) & StringTable.GetString1107() & CStr(_pageIndex), False, True, StringTable.EmptyValue())
                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1868() & CStr(FirstExtraBox.Value) & StringTable.GetString1100() & CStr(_pageIndex), False, True, StringTable.EmptyValue())
                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1869() & CStr(SecondExtraBox.Value) & StringTable.GetString1100() & CStr(_pageIndex), False, True, StringTable.EmptyValue())
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub

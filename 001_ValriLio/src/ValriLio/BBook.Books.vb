@@ -462,6 +462,7 @@ Partial Public Class BBook
                 DBQuery(structY.Con, "UPDATE BBook SET TRATE = " & Me.TxtTdsRate.Value & " WHERE [SRNO] = " & Me.BBookID, False, True, "")
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -220,6 +220,7 @@ Partial Public Class CBook
                 DBQuery(structY.Con, "UPDATE CBook SET TRATE = " & Me.TxtTdsRate.Value & " WHERE [SRNO] = " & Me.CBookID, False, True, "")
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 
