@@ -76,7 +76,9 @@ Partial Public Class EntryForm
                 record(BalanceTools.Choice59) = refId
                 BalanceTools.WriteRecord(record, False, BalanceTools.Choice62)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
+            Return -1
         End Try
     End Function
 
@@ -384,7 +386,7 @@ Partial Public Class EntryForm
         ' The entered date is used only when DateBox1 holds exactly 10 characters and does not
         ' contain CachedText1435. Otherwise the import uses GetString1070 followed by RunCounter.
         If CType(DateBox1, MaskedTextBox).Text.Trim.Length = 10 And CType(DateBox1, MaskedTextBox).Text.IndexOf(StringTable.CachedText1435) = -1 Then
-            DataHelpers.ImportDatedRecords(CType(EntryDateBox, MaskedTextBox).Text)
+            DataHelpers.ImportDatedRecords(CType(DateBox1, MaskedTextBox).Text)
         Else
             DataHelpers.ImportDatedRecords(StringTable.GetString1070 & DataHelpers.RunCounter)
         End If

@@ -523,6 +523,8 @@ Partial Public Class BBook
                 PostToLedg(LedgVals, False, L_JOUR)
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Return -1
         End Try
     End Function
 

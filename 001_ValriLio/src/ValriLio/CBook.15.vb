@@ -77,6 +77,8 @@ Partial Public Class CBook
                 PostToLedg(LedgVals, False, L_JOUR)
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Return -1
         End Try
     End Function
 
@@ -128,10 +130,10 @@ Partial Public Class CBook
         End If
     End Sub
     Private Sub InvoiceDate_TextChanged(sender As Object, e As EventArgs) Handles InvoiceDate.TextChanged, InvoiceDate.LostFocus
-        ' DtDate sets the rate only when InvoiceDate holds a full 10-character date with no '_'
-        ' mask placeholder left; otherwise the rate for 01/04 of CurrYear applies.
+        ' InvoiceDate sets the rate only when it holds a full 10-character date with no '_' mask
+        ' placeholder left; otherwise the rate for 01/04 of CurrYear applies.
         If InvoiceDate.Text.Trim.Length = 10 And InvoiceDate.Text.IndexOf("_") = -1 Then
-            SetServRate(DtDate.Text)
+            SetServRate(InvoiceDate.Text)
         Else
             SetServRate("01/04/" & CurrYear)
         End If
