@@ -127,7 +127,7 @@ Partial Public Class EntryForm
                         End If
                     End If
 
-                    DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1084() & values(1) & StringTable.GetString1085() & values(1) & StringTable.GetString1094() & StringTable.SqlFieldPart1() & values(2) & StringTable.GetString1087() & CurrentCode & StringTable.GetString1088() & CurrentNumber & StringTable.SqlFieldPart2() & StringTable.SqlFieldPart3() & values(3) & StringTable.GetString1090() & rateText & StringTable.GetString1094() & StringTable.GetString1142() _
+                    DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1084() & values(1) & StringTable.GetString1085() & values(1) & StringTable.GetString1094() & StringTable.SqlFieldPart1() & Replace(CStr(values(2)), "'", "''") & StringTable.GetString1087() & CurrentCode & StringTable.GetString1088() & CurrentNumber & StringTable.SqlFieldPart2() & StringTable.SqlFieldPart3() & Replace(CStr(values(3)), "'", "''") & StringTable.GetString1090() & Replace(rateText, "'", "''") & StringTable.GetString1094() & StringTable.GetString1142() _
                         & values(4) & StringTable.GetString1092() & IIf(Mode = BalanceTools.Choice02, -1, 1) * values(4) & StringTable.GetString1093() & refCode & StringTable.GetString1094() & StringTable.GetString1095() & values(6) & StringTable.GetString1096() & values(7) & StringTable.GetString1094() & StringTable.GetString1097() _
                         & values(5) & StringTable.SqlFieldPart4() & StringTable.GetString1100() & _pageIndex, True, True, StringTable.EmptyText())
 
@@ -164,7 +164,7 @@ Partial Public Class EntryForm
                                 Dim sourceId As Integer = _pageIndex
                                 Dim newId As Integer = DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1138(), -1)
                                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1139() & CStr(newId) & StringTable.GetString1076() & CStr(CurrentCode) & StringTable.GetString1076() & IIf(Mode = BalanceTools.Choice01, BalanceTools.Choice04, BalanceTools.Choice03) & StringTable.SqlValuesEnd(), True, True, StringTable.GetString1077() & CStr(newId))
-                                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1140() & values(1) & StringTable.GetString1085() & values(1) & StringTable.GetString1094() & StringTable.SqlFieldPart5() & sourceId & StringTable.GetString1087() & RecordId & StringTable.GetString1088() & CurrentNumber & StringTable.SqlFieldPart2() & StringTable.SqlFieldPart3() & DirectCast(HelpBox, TextBox).Text & StringTable.GetString1090() & HelpBox.HelpValues(1) & StringTable.GetString1094() & StringTable.GetString1142() _
+                                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1140() & values(1) & StringTable.GetString1085() & values(1) & StringTable.GetString1094() & StringTable.SqlFieldPart5() & sourceId & StringTable.GetString1087() & RecordId & StringTable.GetString1088() & CurrentNumber & StringTable.SqlFieldPart2() & StringTable.SqlFieldPart3() & Replace(DirectCast(HelpBox, TextBox).Text, "'", "''") & StringTable.GetString1090() & HelpBox.HelpValues(1) & StringTable.GetString1094() & StringTable.GetString1142() _
                                     & values(4) & StringTable.GetString1092() & IIf(Mode = BalanceTools.Choice01, -1, 1) * values(4) & StringTable.GetString1093() & refCode & StringTable.GetString1094() & StringTable.GetString1095() & values(6) & StringTable.GetString1096() & values(7) & StringTable.GetString1094() & StringTable.GetString1097() _
                                     & values(5) & StringTable.GetString1059() & StringTable.GetString1100() & newId, True, True, StringTable.EmptyText())
                                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1143() & CStr(monthNo) & StringTable.GetString1100() & CStr(newId), False, True, StringTable.EmptyText())
@@ -181,6 +181,7 @@ Partial Public Class EntryForm
             CancelEdit2(sender, e)
 
         Catch ex As Exception
+            Forms2.MainForm.GetProgressForm().Close()
             MsgBox(Err.Description)
         End Try
     End Sub
