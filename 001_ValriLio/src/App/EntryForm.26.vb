@@ -367,6 +367,7 @@ Partial Public Class EntryForm
                 If .GetGrid13.RowCount > 1 Then
                     If MsgBox(StringTable.LazyString1945(), vbYesNo) = vbYes Then
                         .GetGrid13.Rows.RemoveAt(.GetGrid13.CurrentRow.Index)
+                        Call .UpdateTotal()
                     End If
                 End If
             Catch
