@@ -108,6 +108,7 @@ Partial Public Class EntryForm
                             ExecuteNonQuery(Db.connectionString, StringTable.CachedText1461 & monthValue & StringTable.GetString1046 & GetRecordGrid.Item(StringTable.CachedString773, rowIndex).Value, False, True, StringTable.BlankText)
                         End If
                     Catch
+                        Throw
                     End Try
                 End If
             Next
@@ -156,6 +157,7 @@ Partial Public Class EntryForm
                                 End If
                             End If
                         Catch
+                            MsgBox(Err.Description)
                         End Try
                     ElseIf GetEntryPanel.Visible Then
                         GetTextBox3.Text = GetGrid15.CurrentRow.Cells(GetColumn2.Name).Value
@@ -194,6 +196,7 @@ Partial Public Class EntryForm
                 End If
             End If
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
     Private Sub HidePanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -315,6 +318,7 @@ Partial Public Class EntryForm
                         If Not IsBlankDateValue(GetDateEntry.Text) Then monthValue = GetMon(GetDateEntry.Text, False)
                         ExecuteNonQuery(Db.connectionString, StringTable.CachedText1461 & monthValue & StringTable.GetString1046 & GetRecordGrid.CurrentRow.Cells(GetOffsetColumn.Name).Value, False, True, StringTable.BlankText)
                     Catch
+                        MsgBox(Err.Description)
                     End Try
                     HideDateEditor(sender, e)
                 End If
