@@ -66,10 +66,8 @@ Partial Public Class EntryForm
                 End If
             End If
             '▲----- F4
-        ElseIf fd.KeyCode = Keys.F4 And GetRemoveButton().Visible Then
-            ' Alt+F4 also lands in this branch while the remove button is visible, because the F4
-            ' test ignores Alt; the Escape branch below only sees Alt+F4 when the remove button is
-            ' hidden.
+        ElseIf fd.KeyCode = Keys.F4 And Not fd.Alt And GetRemoveButton().Visible Then
+            ' Alt+F4 never lands in this branch; the Escape branch below handles it.
             If GetEditorPanel().Visible And GetSubmitButton().Visible Then
                 SubmitRecordClick(fc, fd)
             Else
