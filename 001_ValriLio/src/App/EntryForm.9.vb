@@ -280,9 +280,10 @@ Partial Public Class EntryForm
             MyBase.Show()
             Me.BringToFront()
             GetCheckBox2.Visible = IIf(Mode = BalanceTools.Choice02, True, False)
-            ' Both panels follow the same setting, and they are hidden only when it equals the
-            ' reference value used elsewhere in this method.
-            DetailPanel.Visible = IIf(ImportModule.RecordValues(CInt(ImportModule.HideDetailsIndex)) = StringTable.GetString1018(), False, True)
+            ' Both panels follow the same setting, and they are hidden when it equals the
+            ' reference value used elsewhere in this method. DetailPanel also stays hidden in
+            ' Choice02 mode.
+            DetailPanel.Visible = IIf(ImportModule.RecordValues(CInt(ImportModule.HideDetailsIndex)) = StringTable.GetString1018() Or Mode = BalanceTools.Choice02, False, True)
             NotesPanel.Visible = IIf(ImportModule.RecordValues(CInt(ImportModule.HideDetailsIndex)) = StringTable.GetString1018(), False, True)
             RemarksBox.TabStop = IIf(ImportModule.RecordValues(CInt(ImportModule.TabStopIndex)) = StringTable.GetString1018(), True, False)
             ' This needs at least one item in ThirdComboBox. On an empty list it throws, and the

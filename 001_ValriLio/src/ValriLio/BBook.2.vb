@@ -270,8 +270,9 @@ Partial Public Class BBook
             Tool.FillStateList(CboState)
             Show() : BringToFront()
             chkExpDet.Visible = IIf(OptionFlag = BCHEQUE_CPAID, True, False)
-            ' When GBRECONDATE is "Y", the reconciliation date label and picker are hidden.
-            LblRecOn.Visible = IIf(GSetupArr(GBRECONDATE) = "Y", False, True)
+            ' When GBRECONDATE is "Y", the reconciliation date label and picker are hidden. The
+            ' label also stays hidden in cheque mode.
+            LblRecOn.Visible = IIf(GSetupArr(GBRECONDATE) = "Y" Or OptionFlag = BCHEQUE_CPAID, False, True)
             DtADate.Visible = IIf(GSetupArr(GBRECONDATE) = "Y", False, True)
             TxtREMARK.TabStop = IIf(GSetupArr(GREMFOCUS) = "Y", True, False)
             ' This throws if cboCurrYear has no items, which ends the load through the outer
