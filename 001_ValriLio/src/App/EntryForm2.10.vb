@@ -110,10 +110,10 @@ Partial Public Class EntryForm2
 
                 SetButtonsEnabled()
             End If
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
         End Try
-        ' Errors above are swallowed, and focus returns to the grid either way.
+        ' Errors above are reported, and focus returns to the grid either way.
         EntryGrid.Focus()
     End Sub
 

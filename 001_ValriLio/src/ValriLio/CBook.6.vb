@@ -96,6 +96,7 @@ Partial Public Class CBook
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         DGrdLst.Focus()
     End Sub
