@@ -20,14 +20,15 @@ Partial Public Class EntryForm2
             DatePicker.Text = EntryGrid.Rows(rowIndex).Cells(GetBarcodeColumn.Name).Value
             AmountTextBox.Text = EntryGrid.Rows(rowIndex).Cells(GetSupplierColumn.Name).Value
             HelpBox.SetHelpValue(EntryGrid.Rows(rowIndex).Cells(GetBankColumn.Name).Value)
-            GetLocationTextBox.Text = EntryGrid.CurrentRow.Cells(GetLocationColumn.Name).Value
-            Remark = EntryGrid.CurrentRow.Cells(GetGroupColumn.Name).Value
+            GetLocationTextBox.Text = EntryGrid.Rows(rowIndex).Cells(GetLocationColumn.Name).Value
+            Remark = EntryGrid.Rows(rowIndex).Cells(GetGroupColumn.Name).Value
             NoteTextBox.Text = EntryGrid.Rows(rowIndex).Cells(GetStatusColumn.Name).Value
             ReferenceTextBox.Text = EntryGrid.Rows(rowIndex).Cells(GetSerialColumn.Name).Value
             ReferenceLabel.Text = HelpBox.Text
             GetFifthComboBox.Text = EntryGrid.Rows(rowIndex).Cells(GetModelColumn.Name).Value
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            Exit Sub
         End Try
         Try
             PreviousCount = 0
@@ -149,25 +150,25 @@ Partial Public Class EntryForm2
                             GetValueHelpBox.Text = StringTable.DefaultString()
                             GetNameHelpBox.Text = StringTable.DefaultString()
                             GetNameHelpBox2.Text = StringTable.DefaultString()
-                            If DataHelpers.Db.reader.Item(StringTable.CachedText1358()) > 0 Then
+                            If Val(DataHelpers.Db.reader.Item(StringTable.CachedText1358()).ToString) > 0 Then
                                 GetMemoHelpBox.SetHelpValue(DataHelpers.Db.reader.Item(StringTable.CachedText1358()))
                             End If
-                            If DataHelpers.Db.reader.Item(StringTable.CachedText1359()) > 0 Then
+                            If Val(DataHelpers.Db.reader.Item(StringTable.CachedText1359()).ToString) > 0 Then
                                 GetFilterHelpBox.SetHelpValue(DataHelpers.Db.reader.Item(StringTable.CachedText1359()))
                             End If
-                            If DataHelpers.Db.reader.Item(StringTable.CachedText1360()) > 0 Then
+                            If Val(DataHelpers.Db.reader.Item(StringTable.CachedText1360()).ToString) > 0 Then
                                 GetCodeHelpBox.SetHelpValue(DataHelpers.Db.reader.Item(StringTable.CachedText1360()))
                             End If
-                            If DataHelpers.Db.reader.Item(StringTable.CachedText1361()) > 0 Then
+                            If Val(DataHelpers.Db.reader.Item(StringTable.CachedText1361()).ToString) > 0 Then
                                 GetPathHelpBox.SetHelpValue(DataHelpers.Db.reader.Item(StringTable.CachedText1361()))
                             End If
-                            If DataHelpers.Db.reader.Item(StringTable.CachedText1362()) > 0 Then
+                            If Val(DataHelpers.Db.reader.Item(StringTable.CachedText1362()).ToString) > 0 Then
                                 GetValueHelpBox.SetHelpValue(DataHelpers.Db.reader.Item(StringTable.CachedText1362()))
                             End If
-                            If DataHelpers.Db.reader.Item(StringTable.CachedText1363()) > 0 Then
+                            If Val(DataHelpers.Db.reader.Item(StringTable.CachedText1363()).ToString) > 0 Then
                                 GetNameHelpBox.SetHelpValue(DataHelpers.Db.reader.Item(StringTable.CachedText1363()))
                             End If
-                            If DataHelpers.Db.reader.Item(StringTable.CachedText1364()) > 0 Then
+                            If Val(DataHelpers.Db.reader.Item(StringTable.CachedText1364()).ToString) > 0 Then
                                 GetNameHelpBox2.SetHelpValue(DataHelpers.Db.reader.Item(StringTable.CachedText1364()))
                             End If
                             GetDescriptionTextBox.Text = DataHelpers.Db.reader.Item(StringTable.CachedText1365())
