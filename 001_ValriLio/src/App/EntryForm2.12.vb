@@ -82,6 +82,7 @@ Partial Public Class EntryForm2
             Dim ary As Object() = New Object(24) {}
             Dim tag_Ary As Object() = New Object(ary.Length) {}
             Dim req_Ary As New ArrayList
+            Dim tpl_ary As New ArrayList
 
             tag_Ary(1) = StringTable.CachedText1538()
             tag_Ary(2) = StringTable.CachedText1539()
@@ -157,6 +158,9 @@ Partial Public Class EntryForm2
                     xmlContent_Sb = My.Computer.FileSystem.ReadAllText(xml_Sb)
                     ds_count = 1
                     Me.LoadRecords(lv_ary, inc)
+                    While tpl_ary.Count < lv_ary.Count
+                        tpl_ary.Add(xmlContent_Sb)
+                    End While
 
                 End If
 
@@ -200,7 +204,7 @@ Partial Public Class EntryForm2
             For k As Integer = 0 To lv_ary.Count - 1
 
                 ' 所有資料都放這
-                accountInfo_Sb_XML = accountInfo_Sb_XML + xmlContent_Sb + StringTable.CachedText1567()
+                accountInfo_Sb_XML = accountInfo_Sb_XML + If(k < tpl_ary.Count, CStr(tpl_ary(k)), xmlContent_Sb) + StringTable.CachedText1567()
 
                 If ind Then
 
@@ -208,7 +212,7 @@ Partial Public Class EntryForm2
 
                 Else
 
-                    If k / 2 <> 0 Then
+                    If k Mod 2 <> 0 Then
 
                         accountInfo_Sb_XML = accountInfo_Sb_XML + IIf(k < lv_ary.Count - 1, ReportHelpers.DefaultSlot, StringTable.BaseText())
 
@@ -225,6 +229,8 @@ Partial Public Class EntryForm2
             Next
 
         Catch
+
+            Return Nothing
 
         End Try
 
@@ -324,6 +330,8 @@ Partial Public Class EntryForm2
 
             Catch
 
+                If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
+
             End Try
         End While
 
@@ -333,7 +341,9 @@ Partial Public Class EntryForm2
 
     Public Function GenerateReport() As Boolean
         My.Forms.MainForm.SummaryOption.Checked = True
-        ReportHelpers.OutputBuffer = BuildReportText()
+        Dim report_Text As String = BuildReportText()
+        If report_Text Is Nothing Then Return False
+        ReportHelpers.OutputBuffer = report_Text
         Return True
     End Function
 

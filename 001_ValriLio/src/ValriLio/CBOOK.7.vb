@@ -104,6 +104,7 @@ Partial Public Class CBook
             Dim FileName As String = ""
             Dim GstFlg As Boolean = False
             Dim Str As String = ""
+            Dim StrArr As New ArrayList
 
             Dim ReadFlg As Integer = 0
             Dim k As Integer = 0
@@ -127,11 +128,11 @@ Partial Public Class CBook
                             End If
                         End If
                     End If
-                    ' Str keeps only the last template read, and every slip in the loop is
-                    ' rendered with it.
+                    ' Each slip keeps the template of its own row.
                     Str = My.Computer.FileSystem.ReadAllText(FileName)
                     ReadFlg = 1
                     PrintReceipt(TransArr, k)
+                    While StrArr.Count < TransArr.Count : StrArr.Add(Str) : End While
                 End If
                 If DscRcptFlag Then Exit For
             Next
@@ -159,7 +160,7 @@ Partial Public Class CBook
             For h As Integer = 0 To TransArr.Count - 1
                 ' The template is appended before the replacements run. Copies already in
                 ' ReportHTML have no placeholders left, so only the new copy is filled.
-                ReportHTML = ReportHTML & Str & vbCrLf & "<br> <br>"
+                ReportHTML = ReportHTML & If(h < StrArr.Count, CStr(StrArr(h)), Str) & vbCrLf & "<br> <br>"
                 If NewCopy Then
                     ReportHTML = ReportHTML + IIf(h < TransArr.Count - 1, PAGEBREAK, "")
                 Else
@@ -254,6 +255,7 @@ Partial Public Class CBook
 
                 TransArr.Add(TotArr)
             Catch ex As Exception
+                DisposeCmd(structC.Cmd, structC.Dr, Nothing)
             End Try
         End While
         DisposeCmd(structY.Cmd, structY.Dr, Nothing)
