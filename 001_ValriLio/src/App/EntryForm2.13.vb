@@ -114,12 +114,13 @@ Partial Public Class EntryForm2
     End Sub
 
     ''' <summary>
-    ''' The guard stops the stored color from being overwritten once it equals the highlight color.
+    ''' The guard skips saving when the control already shows the highlight color.
     ''' Otherwise ApplyStoredColor would restore LightCoral instead of the original.
     ''' </summary>
     Private Sub SaveColorState(sender As Object, e As EventArgs)
-        If _highlightColor <> Color.LightCoral Then
-            _highlightColor = CType(CallByName(sender, StringTable.CachedText1529(), CallType.Get), Color)
+        Dim currentColor As Color = CType(CallByName(sender, StringTable.CachedText1529(), CallType.Get), Color)
+        If currentColor <> Color.LightCoral Then
+            _highlightColor = currentColor
         End If
         CallByName(sender, StringTable.CachedText1529(), CallType.Set, Color.LightCoral)
     End Sub

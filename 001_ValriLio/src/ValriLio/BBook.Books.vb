@@ -631,7 +631,7 @@ Partial Public Class BBook
     End Sub
 
     Private Sub ChkEAudit_GotFocus(sender As Object, e As EventArgs) Handles chkDSC.GotFocus, SchkeInvest.GotFocus, SchkEasyVAT.GotFocus, SchkEasyOffice.GotFocus, lchkeInvest.GotFocus, lchkEasyVAT.GotFocus, LchkEasyOffice.GotFocus, ichkeXbrl.GotFocus, iChkECma.GotFocus, iChkEROC.GotFocus, iChkeInv.GotFocus, iChkSTax.GotFocus, iChkEWealth.GotFocus, iChkEAudit.GotFocus, iChkETds.GotFocus, iChkEVat.GotFocus, iChkETax.GotFocus, chkeXbrl.GotFocus, ChkOther.GotFocus, ChkUpdt.GotFocus, ChkInst.GotFocus, ChkServ.GotFocus, ChkLan.GotFocus, ChkECma.GotFocus, ChkEROC.GotFocus, ChkeInv.GotFocus, ChkSTax.GotFocus, ChkEWealth.GotFocus, ChkEAudit.GotFocus, ChkETds.GotFocus, ChkEVat.GotFocus, ChkETax.GotFocus
-        If OrgBackColor <> Color.LightCoral Then OrgBackColor = sender.BackColor
+        If sender.BackColor <> Color.LightCoral Then OrgBackColor = sender.BackColor
         sender.BackColor = Color.LightCoral
 
     End Sub
