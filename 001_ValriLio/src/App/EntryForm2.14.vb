@@ -12,7 +12,7 @@ Partial Public Class EntryForm2
         Try
             SaveEntries(sender, e)
             If GetAmountTextBox().Value() <> Math.Round(GetAmountTextBox().Value(), 0) Then
-                If MsgBox(StringTable.RoundingPromptStart & GetAmountTextBox().Value() & StringTable.RoundingPromptEnd, vbYesNo + vbQuestion + vbCritical + vbDefaultButton2) = vbNo Then
+                If MsgBox(StringTable.RoundingPromptStart & GetAmountTextBox().Value() & StringTable.RoundingPromptEnd, vbYesNo + vbQuestion + vbDefaultButton2) = vbNo Then
                     GetFirstComboBox().Focus()
                     Exit Sub
                 End If

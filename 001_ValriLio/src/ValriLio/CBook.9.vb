@@ -24,7 +24,7 @@ Partial Public Class CBook
             If txtNet.Value <> Math.Round(txtNet.Value, 0) Then
                 ' Answering No stops here and moves focus to the rounding type, so the user can
                 ' round the net value and try again.
-                If MsgBox("Net Invoice value " & txtNet.Value & " is not rounded off ! Would you like to Continue ?", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
+                If MsgBox("Net Invoice value " & txtNet.Value & " is not rounded off ! Would you like to Continue ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
                     cboRndType.Focus() : Exit Sub
                 End If
             End If
