@@ -206,6 +206,21 @@ Public Class InvoicingTests
         Assert.Contains(Dialogs.Shown, Function(S) S.Contains("Duplicate Invoice number"))
         Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GSALE WHERE AMOUNT > 0 AND BILL = '104'"))
         Frm.Hide()
+        ' An export bill left within the state: answering Yes to the inter-state question still refuses the number.
+        Frm = OpenInvoices(True)
+        Dialogs.Shown.Clear()
+        Dialogs.Yes.Add("DO YOU WISH TO SELECT INTERSTATE")
+        Try
+            Invoice(Frm, "104", Local, 3, 100, Pick:=Sub()
+                                                         Frm.CboInvType.SelectedIndex = 2
+                                                         Frm.CboBTYPE.SelectedIndex = 1
+                                                     End Sub)
+        Finally
+            Dialogs.Yes.Clear()
+        End Try
+        Assert.Contains(Dialogs.Shown, Function(S) S.Contains("EXPORT OR IMPORT"))
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GSALE WHERE AMOUNT > 0 AND BILL = '104'"))
+        Frm.Hide()
     End Sub
 
     <Fact>
