@@ -128,6 +128,10 @@ Public Class EwayBillTests
         Dim Frm As Company = Opened("EWAY TWO", SalesAc)
         Dim Party As Integer = Account("KAVERI TRADERS", Transactions.T_CUSTOMER, "KARNATAKA", "29AABCK4321D1Z8")
         Dim Bill As GPurcSale = SalesList()
+        ' With no bill in the list the button opens no e-way bill and raises no error.
+        Bill.btnEWB.PerformClick()
+        Pump()
+        Assert.Empty(Application.OpenForms.OfType(Of EBILLEntry))
         SaveBill(Bill, "102", SalesAc, Party, 2)
         Dim Said As Integer = Dialogs.Shown.Count
         For Each No As String In {"102", "110"}
