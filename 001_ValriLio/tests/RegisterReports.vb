@@ -191,6 +191,14 @@ Public Class RegisterReportsTests
             Next
             Frm.Close()
         Next
+        ' A bill cleared in the month after its due date counts the days between them: 20, not
+        ' the 89 of 20240604 - 20240515.
+        Tool.DBQuery(Tool.structY.Con, "UPDATE GSALE SET DUE = '20240515', DELDATE = '20240604', CLRAMT = AMOUNT, PENDAMT = 0", False)
+        Mdi.GSTSALESREGISTERToolStripMenuItem.PerformClick()
+        Dim Pay As GPSREG = Global.My.MyProject.Forms.GPSREG
+        Pay.RdAnnaul.Checked = True : Pay.RdInvPay.Checked = True
+        Assert.Matches("<td>15/05/2024</td><td>\s*20</td>", Generate(Pay.BtnProceed))
+        Pay.Close()
     End Sub
 
     ''' <summary>
