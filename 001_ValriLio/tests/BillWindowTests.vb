@@ -65,23 +65,25 @@ Public Class BillWindowTests
     End Sub
 
     ''' <summary>
-    ''' Every window the sales invoice window makes is gone once it is closed with Esc, so the mouse
-    ''' passing over MDISAcc reaches no closed form.
+    ''' Every window the sales invoice window makes is gone once it is closed with Esc, or with
+    ''' Alt+F4 (which the F4 Remove key took), so the mouse passing over MDISAcc reaches no closed form.
     ''' </summary>
     <Fact>
     Public Sub AClosedInvoiceWindowLeavesNoWindowOnMDISAcc()
         Dim Frm As Company = Opened("BILL WINDOW")
-        Dim Bill As GPurcSale = Global.My.MyProject.Forms.GPurcSale
         Dim Made As New List(Of IntPtr)
-        AddHandler Bill.HandleCreated, Sub() Made.Add(Bill.Handle)
         Dim Failed As New List(Of String)
         Dim Failure As Threading.ThreadExceptionEventHandler = Sub(s, e) Failed.Add(e.Exception.Message)
         AddHandler Application.ThreadException, Failure
-        Main.SALESINVOICEToolStripMenuItem1.PerformClick()
-        Pump()
-        Bill.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bill, {New KeyEventArgs(Keys.Escape)})
-        Pump()
-        Assert.True(Bill.IsDisposed)
+        For Each Key As Keys In {Keys.Escape, Keys.Alt Or Keys.F4}
+            Dim Bill As GPurcSale = Global.My.MyProject.Forms.GPurcSale
+            AddHandler Bill.HandleCreated, Sub() Made.Add(Bill.Handle)
+            Main.SALESINVOICEToolStripMenuItem1.PerformClick()
+            Pump()
+            Bill.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bill, {New KeyEventArgs(Key)})
+            Pump()
+            Assert.True(Bill.IsDisposed)
+        Next
         ' The mouse then passes down MDISAcc, over where the window stood.
         For Y As Integer = 0 To Main.ClientSize.Height Step 10
             Cursor.Position = Main.PointToScreen(New Drawing.Point(Main.ClientSize.Width * 3 \ 4, Y))
