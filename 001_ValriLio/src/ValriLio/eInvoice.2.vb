@@ -14,10 +14,11 @@ Partial Public Class eInvoice
     ''' </summary>
     Private Function GetCSVFile(ByVal xXlPath As String) As String
         Dim CSVF As String = ""
+        Dim xXl As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim xWb As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim xWs As Microsoft.Office.Interop.Excel.Worksheet = Nothing
         Try
-            Dim xXl As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.ApplicationClass
-            Dim xWb As Microsoft.Office.Interop.Excel.Workbook = Nothing
-            Dim xWs As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+            xXl = New Microsoft.Office.Interop.Excel.ApplicationClass
             xXl.Workbooks.Open(TxtImpPath.Text)
             xWb = xXl.Workbooks(1)
             xWs = xWb.Worksheets(1)
@@ -27,11 +28,33 @@ Partial Public Class eInvoice
                 My.Computer.FileSystem.DeleteFile(CSVF)
             End If
             xWs.SaveAs(CSVF, Microsoft.Office.Interop.Excel.XlFileFormat.xlCSV)
-            xWb.Close(False)
-            xXl.Quit()
         Catch ex As Exception
+        Finally
+            Try
+                If xWb IsNot Nothing Then xWb.Close(False)
+            Catch
+            End Try
+            Try
+                If xXl IsNot Nothing Then xXl.Quit()
+            Catch
+            End Try
         End Try
         Return CSVF
+    End Function
+
+    Private Function SplitCsvLine(ByVal xLine As String) As String()
+        Try
+            Using xParser As New Microsoft.VisualBasic.FileIO.TextFieldParser(New StringReader(xLine))
+                xParser.SetDelimiters(",")
+                xParser.HasFieldsEnclosedInQuotes = True
+                xParser.TrimWhiteSpace = False
+                Dim xFields() As String = xParser.ReadFields()
+                If xFields Is Nothing Then Return New String() {""}
+                Return xFields
+            End Using
+        Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
+            Return Split(xLine, ",")
+        End Try
     End Function
 
     Private Sub BtnImportBack_Click(sender As Object, e As EventArgs) Handles BtnImportBack.Click
@@ -126,6 +149,7 @@ Partial Public Class eInvoice
                                 ' 4, so '=' is appended. For example, a 10-character segment gets
                                 ' 2 '=' to reach 12.
                                 Dim l As [String]() = itemdetail(2).Split("."c)
+                                l(1) = l(1).Replace("-"c, "+"c).Replace("_"c, "/"c)
                                 If l(1).Length Mod 4 > 0 Then l(1) = padright(l(1), l(1).Length + (4 - l(1).Length Mod 4), "="c)
                                 itemdetail(11) = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(l(1)))
                             Catch
@@ -144,6 +168,7 @@ Partial Public Class eInvoice
                             Try
                                 gsptooleInvoice.API_CERTIPATH = IIf(gsptooleInvoice.SandBoxFlag, "E:\einv_sandbox.cer", eSUPPORTPATH + "\certificate_Publickey" + ".cer")
                                 Dim l1 As [String]() = itemdetail(8).Split("."c)
+                                l1(1) = l1(1).Replace("-"c, "+"c).Replace("_"c, "/"c)
                                 If l1(1).Length Mod 4 > 0 Then l1(1) = padright(l1(1), l1(1).Length + (4 - l1(1).Length Mod 4), "="c)
                                 itemdetail(12) = System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(l1(1)))
                             Catch
@@ -193,6 +218,7 @@ Partial Public Class eInvoice
                     End If
 
                 Catch
+                    MsgBox(S(I) & vbCrLf & Err.Description)
                 End Try
                 ' This is outside the Try, so the bar advances one step per file even when that
                 ' file fails.
@@ -245,7 +271,7 @@ Partial Public Class eInvoice
         ' The count starts at 1 to skip the header line. The total reported later also excludes
         ' it.
         For Cntr As Integer = 1 To CntrLines.Length - 1
-            Dim ItmElm() As String = Split(CntrLines(Cntr), ",")
+            Dim ItmElm() As String = SplitCsvLine(CntrLines(Cntr))
             ' Any-case "CREDIT NOTE" goes to purchases. ENTFLAG is 1 only for exactly "Tax
             ' Invoice". The buyer GSTIN must also match PGSTNo.
             xSrno = GetValue(structY.Con, "SELECT SRNO FROM " & IIf(ItmElm(XDocType).ToUpper = "CREDIT NOTE", "GPURCH", "GSALE") & " WHERE ENTFLAG=" & IIf(ItmElm(XDocType) = "Tax Invoice", "1", "2") & " AND (BILL='" & SqlStr(ItmElm(XDocInfo)) & "' OR BILL='" &
@@ -290,7 +316,11 @@ Partial Public Class eInvoice
     Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles BtnPrint.Click
         ' The file name is prefilled from the current grid row. When it is empty, focus goes to
         ' Browse.
-        TxtPrintFileName.Text = DGrdLst.CurrentRow.Cells("DgEIFlName").Value
+        If DGrdLst.CurrentRow Is Nothing Then
+            TxtPrintFileName.Text = ""
+        Else
+            TxtPrintFileName.Text = DGrdLst.CurrentRow.Cells("DgEIFlName").Value
+        End If
         Pnlgrid.Enabled = False
         PnlPrint.Visible = True
         PnlPrint.BringToFront()
