@@ -149,7 +149,7 @@ Partial Public Class eInvoice
     Private Sub BtneInvoiceCan_Click(sender As Object, e As EventArgs) Handles BtneInvoiceCan.Click
         SaveMarks()
         Dim xFile As String = eInvCancelJSONFileNew("CNCLFLG='Y'", False)
-        MsgBox("e-Invoice cancel JSON file created :" & vbCrLf & xFile, MsgBoxStyle.Information)
+        If xFile <> "" Then MsgBox("e-Invoice cancel JSON file created :" & vbCrLf & xFile, MsgBoxStyle.Information)
         FillGrid(OptFlag)
     End Sub
 

@@ -51,6 +51,10 @@ Module eInvoiceJson
         ' record, the record number. Company 5 and record 17 give "yy_5_17_EI.json".
         Dim xFileName As String = REPORTPATH & "\" & Mid(CurrYear.ToString, 3, 2) & "_" & CompanyID & IIf(InvTabId > 0, "_" & InvTabId.ToString, "") & "_EI.json"
         Try
+            If My.Computer.FileSystem.FileExists(REPORTPATH & "\EIERR.txt") Then My.Computer.FileSystem.DeleteFile(REPORTPATH & "\EIERR.txt")
+        Catch
+        End Try
+        Try
             ' A file left over from an earlier run is removed first. If the delete fails, the
             ' StreamWriter below still overwrites it.
             If My.Computer.FileSystem.FileExists(xFileName) Then My.Computer.FileSystem.DeleteFile(xFileName)
@@ -100,6 +104,9 @@ GetJsonExit:
                 xAddStr = Space(LevelId * 2)
                 xAddStr = IIf(ReadJSonFlag, xAddStr, xAddStr.Trim)
                 sw.Write(xAddStr & "]" & IIf(ReadJSonFlag, vbNewLine, ""))
+            Else
+                sw.Write("]" & IIf(ReadJSonFlag, vbNewLine, ""))
+                xFileName = ""
             End If
             sw.Close()
         Catch ex As Exception
@@ -196,6 +203,9 @@ GetJsonExit:
                     JsonVal.Write(xAddStr & """Version"":""1.1""," & IIf(ReadJSonFlag, vbNewLine, ""))
 
                     If xDr("irn").ToString.Trim <> "" Then JsonVal.Write(xAddStr & """Irn"":""" & xDr("irn").ToString.Trim & """," & IIf(ReadJSonFlag, vbNewLine, ""))
+                    JsonVal.Flush()
+                    Dim xBlockPos As Long = JsonVal.BaseStream.Position
+                    Dim xBlockLevel As Integer = LevelId
                     Try
                         JsonVal.Write(xAddStr & """TranDtls"":{" & IIf(ReadJSonFlag, vbNewLine, ""))
                         LevelId = LevelId + 1
@@ -218,6 +228,13 @@ GetJsonExit:
                         xAddStr = IIf(ReadJSonFlag, xAddStr, xAddStr.Trim)
                         JsonVal.Write(xAddStr & "}," & IIf(ReadJSonFlag, vbNewLine, ""))
                     Catch
+                        MsgBox(Err.Description)
+                        JsonVal.Flush()
+                        JsonVal.BaseStream.SetLength(xBlockPos)
+                        JsonVal.BaseStream.Position = xBlockPos
+                        LevelId = xBlockLevel
+                        xAddStr = Space(LevelId * 2)
+                        xAddStr = IIf(ReadJSonFlag, xAddStr, xAddStr.Trim)
                     End Try
 
                     Try
@@ -288,7 +305,7 @@ GetJsonExit:
                         End If
                         ' Ph uses the mobile number when one is set and falls back to the phone
                         ' number. The comma after it depends only on whether Em follows.
-                        If Trim(CompArr(CMOBILE)) <> "" Or CompArr(CPHONE) <> "" Then JsonVal.Write(xAddStr & """Ph"":""" & IIf(Trim(CompArr(CMOBILE)) <> "", CompArr(CMOBILE), CompArr(CPHONE)) & """" & IIf(Trim(CompArr(CEMAIL)) <> "", ",", "") & IIf(ReadJSonFlag, vbNewLine, ""))
+                        If Trim(CompArr(CMOBILE)) <> "" Or Trim(CompArr(CPHONE)) <> "" Then JsonVal.Write(xAddStr & """Ph"":""" & IIf(Trim(CompArr(CMOBILE)) <> "", CompArr(CMOBILE), CompArr(CPHONE)) & """" & IIf(Trim(CompArr(CEMAIL)) <> "", ",", "") & IIf(ReadJSonFlag, vbNewLine, ""))
                         If Trim(CompArr(CEMAIL)) <> "" Then JsonVal.Write(xAddStr & """Em"":""" & CompArr(CEMAIL) & """" & IIf(ReadJSonFlag, vbNewLine, ""))
                         LevelId = LevelId - 1
                         xAddStr = Space(LevelId * 2)
@@ -693,8 +710,9 @@ GetJsonExit:
         Catch
 
         End Try
+        Dim sw As StreamWriter = Nothing
         Try
-            Dim sw As New StreamWriter(xFileName)
+            sw = New StreamWriter(xFileName)
             Dim LevelId As Integer = 0
             Dim Inv_Cancel_Count As Integer = 0
             Dim xAddStr As String = ""
@@ -792,10 +810,15 @@ GetJsonExit:
                 xAddStr = Space(LevelId * 2)
                 xAddStr = IIf(ReadJSonFlag, xAddStr, xAddStr.Trim)
                 sw.Write(xAddStr & "]}" & IIf(ReadJSonFlag, vbNewLine, ""))
+            Else
+                sw.Write(xAddStr & """Canceldtls"":[]" & IIf(ReadJSonFlag, vbNewLine, ""))
+                sw.Write("}" & IIf(ReadJSonFlag, vbNewLine, ""))
             End If
             sw.Close()
         Catch ex As Exception
             MsgBox(Err.Description)
+            If sw IsNot Nothing Then sw.Close()
+            xFileName = ""
         End Try
 
 
