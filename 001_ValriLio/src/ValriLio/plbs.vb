@@ -56,6 +56,14 @@ Partial Module WordPrint
             W = Nothing
         Catch ex As Exception
             MsgBox("WORD/9002/" & Err.Description)
+        Finally
+            If W IsNot Nothing Then
+                Try
+                    W.Quit(False)
+                Catch
+                End Try
+                W = Nothing
+            End If
         End Try
         Return True
     End Function
