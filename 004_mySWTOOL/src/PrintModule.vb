@@ -239,6 +239,10 @@ Public Module PrintModule
 
     End Function
 
+    Private Function HtmlText(ByVal Txt As String) As String
+        Return Txt.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace("""", "&quot;").Replace("'", "&#39;")
+    End Function
+
     ''' <summary>
     ''' Runs in two calls. With PrntFlg False it builds SetPrntArr, HeadArr and the HTML page in
     ''' OutStr. With PrntFlg True it only writes OutStr to a file, so the build call must come
@@ -255,8 +259,7 @@ Public Module PrintModule
         Dim Ytec As Integer = 0
         Dim AddFlg As Boolean = True
         ' Above 88 characters, lines are wrapped in 12-pitch codes for landscape or condensed
-        ' codes for portrait. At 88 or less, OnMode and OffMode keep whatever an earlier call set,
-        ' and are empty if none did.
+        ' codes for portrait. At 88 or less, OnMode and OffMode are empty.
         If Val(PrintColSet.LblStrLen.Text) > 88 Then
             If PrintColSet.ChkLandscap.Checked Then
                 OnMode = Pitch12On
@@ -265,6 +268,9 @@ Public Module PrintModule
                 OnMode = CompOn
                 OffMode = CompOff
             End If
+        Else
+            OnMode = ""
+            OffMode = ""
         End If
         If PrntFlg = False Then
             Try
@@ -425,7 +431,7 @@ Public Module PrintModule
                 OutStr = OutStr & "<div class=Section1 align=center >"
                 OutStr = OutStr & "<SPAN ID=oSpan ContentEditable=?editflag?>"
 
-                Font = "Times New Romans"
+                Font = "'Times New Roman'"
 
                 OutStr = OutStr & "<FONT face=" & Font & " size=2>"
                 OutStr = OutStr & "<B>" & RepHead1 + "</B> <Br>"
@@ -451,12 +457,13 @@ Public Module PrintModule
 
                 OutStr = OutStr & "<tr>"
 
-                ' Heading cells depend only on a heading being present, not on the selected flag.
+                ' Heading cells follow the same selected and visible rules as the data cells.
                 ' Alignment here, and in the row loop, is looked up by grid column position, not
                 ' by name, so ColSelArr must follow the grid's column order.
                 For i = 0 To ColSelArr.Length - 1
 
-                    If IsNothing(ColSelArr(i)(2)) = False Then
+                    Dim SelHd As Boolean = (ColSelArr(i)(1) = True) OrElse (RowHd AndAlso i = 1 AndAlso ColSelArr(0)(1) = True)
+                    If SelHd AndAlso ((RowHd AndAlso i = 0) OrElse GrdNm.Columns(CStr(ColSelArr(i)(0))).Visible = True) Then
                         Allign = "R"
                         If GrdNm.Columns(i).DefaultCellStyle.Alignment <> DataGridViewContentAlignment.MiddleRight Then
                             Allign = "L"
@@ -491,7 +498,7 @@ Public Module PrintModule
                                 If RowHd = True And x = 0 Then
                                     PrintValue = PrintValue + TdStart(0, 0, 0, CStr(Allign), 1, Font, "#EDEDE7")
 
-                                    PrintValue = PrintValue & "<B>" & ToolModule.Padright(IIf(IsNothing(GrdNm.Rows.Item(i).HeaderCell.Value) = False, GrdNm.Rows.Item(i).HeaderCell.Value, " "), CType(ColSelArr(x)(3), Integer), " ") & "</B>"
+                                    PrintValue = PrintValue & "<B>" & HtmlText(ToolModule.Padright(IIf(IsNothing(GrdNm.Rows.Item(i).HeaderCell.Value) = False, GrdNm.Rows.Item(i).HeaderCell.Value, " "), CType(ColSelArr(x)(3), Integer), " ")) & "</B>"
 
                                     PrintValue = PrintValue & TdEnd(True, True)
 
@@ -518,7 +525,7 @@ Public Module PrintModule
                                             End If
                                         Else
                                             ' Text is cut to the column width in characters.
-                                            PrintValue = PrintValue & Mid(GrdNm.Item(CulNm1, i).Value.ToString, 1, ColSelArr(x)(3))
+                                            PrintValue = PrintValue & HtmlText(Mid(GrdNm.Item(CulNm1, i).Value.ToString, 1, ColSelArr(x)(3)))
                                         End If
                                     End If
                                     PrintValue = PrintValue & TdEnd(True, True)
