@@ -98,23 +98,23 @@ Public Class SpcPrntView
 
     Private Sub BtnSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSaveAs.Click
         If Me.WebBrsPrnt.Url.AbsolutePath.Trim <> "" Then
-            If My.Computer.FileSystem.FileExists(Me.WebBrsPrnt.Url.AbsolutePath.Trim) = True Then
+            If My.Computer.FileSystem.FileExists(Me.WebBrsPrnt.Url.LocalPath.Trim) = True Then
                 Dim Sav As New SaveFileDialog()
                 Sav.InitialDirectory = Application.StartupPath
-                Sav.FileName = My.Computer.FileSystem.GetFileInfo(Me.WebBrsPrnt.Url.AbsolutePath).Name
+                Sav.FileName = My.Computer.FileSystem.GetFileInfo(Me.WebBrsPrnt.Url.LocalPath).Name
                 If Sav.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    My.Computer.FileSystem.CopyFile(Me.WebBrsPrnt.Url.AbsolutePath, Sav.FileName, True)
+                    My.Computer.FileSystem.CopyFile(Me.WebBrsPrnt.Url.LocalPath, Sav.FileName, True)
                 End If
             End If
         End If
     End Sub
 
     Private Sub BtnExptExl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExptExl.Click
-        If My.Computer.FileSystem.FileExists(Me.WebBrsPrnt.Url.AbsolutePath.Trim) = True Then
+        If My.Computer.FileSystem.FileExists(Me.WebBrsPrnt.Url.LocalPath.Trim) = True Then
             ' The name comes from today's day, month and year in that order. A second export on
             ' the same day overwrites the file, because CopyFile is called with overwrite True.
             Dim ExlFleNm As String = Application.StartupPath + "\ExlFiles\" + Padleft(Today.Day, 2, "0"c) + Padleft(Today.Month, 2, "0"c) + Padleft(Today.Year, 2, "0"c) + ".xls"
-            My.Computer.FileSystem.CopyFile(Me.WebBrsPrnt.Url.AbsolutePath, ExlFleNm, True)
+            My.Computer.FileSystem.CopyFile(Me.WebBrsPrnt.Url.LocalPath, ExlFleNm, True)
             If MsgBox("Would you like to show Excel File !", MsgBoxStyle.YesNo, "VALRILIO") = MsgBoxResult.Yes Then
                 Try
                     Call Shell("Explorer.Exe " + ExlFleNm, AppWinStyle.NormalFocus)
