@@ -255,6 +255,7 @@ Namespace melraRel.MyHelpTextBox
                                             Next
                                             AddRowCnt += 1
                                         Catch ex As Exception
+                                            AddRowCnt = GrdHlp.Rows.Count
                                         End Try
                                     Loop Until OleDbReader1.Read() = False
                                 End If
@@ -681,6 +682,8 @@ Namespace melraRel.MyHelpTextBox
             CloseHelpForm()
         End Sub
 
+        Private RowSelOnClose As Boolean = False
+
         Private Sub CloseHelpForm(Optional ByVal CloseFrm As Boolean = False)
             Try
                 ' A LostFocus closes the popup only when none of its own controls holds focus, so
@@ -690,8 +693,10 @@ Namespace melraRel.MyHelpTextBox
 
                 If CloseFrm Or GotFocus Then
                     If HasTickCol And CloseFrm Then
-                        If HelpIDArr.Length <= 0 Then
+                        If HelpIDArr.Length <= 1 And Not RowSelOnClose AndAlso GrdHlp.Rows.Cast(Of DataGridViewRow).Any(Function(Rw) True.Equals(Rw.Cells(0).Value)) Then
+                            RowSelOnClose = True
                             GrdRowSel()
+                            RowSelOnClose = False
                         End If
                     End If
                     ' Closing a modeless shown form disposes it, which is why HlpBtn_Click checks
@@ -722,6 +727,7 @@ Namespace melraRel.MyHelpTextBox
                                 Dim odb As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Me.DbSourcePath & "\" & Me.DbSourceFile & ";Jet OLEDB:Database Password=" & MstrPswd & ";")
                                 Dim OCmd As New OleDb.OleDbCommand
                                 odb.Open()
+                                Try
                                 OCmd = New OleDb.OleDbCommand("UPDATE " & Me.DbTableName & " SET [" & GrdHlp.Columns(0).DataPropertyName & "] = ? WHERE " & Me.HelpKeyField & " = ?", odb)
                                 ' OLE DB binds ? placeholders by position, not by name, so these
                                 ' two AddWithValue calls must stay in this order.
@@ -729,7 +735,9 @@ Namespace melraRel.MyHelpTextBox
                                 OCmd.Parameters.AddWithValue("@KeyValue", Val(GrdHlp.CurrentRow.Cells(GrdHlp.ColumnCount - 1).Value))
                                 OCmd.ExecuteNonQuery()
                                 OCmd.Dispose()
-                                odb.Close()
+                                Finally
+                                    odb.Close()
+                                End Try
                             End If
                         End If
                     Catch ex As Exception
@@ -782,14 +790,18 @@ Namespace melraRel.MyHelpTextBox
                 Dim odb As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Me.DbSourcePath & "\" & Me.DbSourceFile & ";Jet OLEDB:Database Password=" & MstrPswd & ";")
                 Dim OCmd As New OleDb.OleDbCommand
                 odb.Open()
-                ' This UPDATE has no WHERE clause, so it sets the tick column on every row of
-                ' DbTableName, including rows the grid does not show. ChkAll.Checked concatenates
-                ' into the text as True or False.
-                OCmd = New OleDb.OleDbCommand("UPDATE " & Me.DbTableName & " SET [" & GrdHlp.Columns(0).DataPropertyName & "] = " &
-                                              ChkAll.Checked, odb)
-                OCmd.ExecuteNonQuery()
-                OCmd.Dispose()
-                odb.Close()
+                Try
+                    ' This UPDATE is limited by DbCondition in the same way as the shown list, so
+                    ' rows outside that list keep their tick. ChkAll.Checked concatenates
+                    ' into the text as True or False.
+                    OCmd = New OleDb.OleDbCommand("UPDATE " & Me.DbTableName & " SET [" & GrdHlp.Columns(0).DataPropertyName & "] = " &
+                                                  ChkAll.Checked &
+                                                  IIf(Me.DbCondition.Trim = "", "", IIf(Me.DbCondition.ToUpper.IndexOf("WHERE") = -1, " WHERE ", "") & Me.DbCondition), odb)
+                    OCmd.ExecuteNonQuery()
+                    OCmd.Dispose()
+                Finally
+                    odb.Close()
+                End Try
             Catch ex As Exception
             End Try
         End Sub
