@@ -112,19 +112,24 @@ Public Class MyPnlDGrdLst
         ' flag is reset at the end, so every later rebuild needs it set again.
         If Me.DesignMode = True And DesignChngOn Then
 
+            Dim OldCtls(Me.Controls.Count - 1) As Control
+            Me.Controls.CopyTo(OldCtls, 0)
+            For Each OldCtl As Control In OldCtls
+                Me.Container.Remove(OldCtl)
+            Next
             Me.Controls.Clear()
 
             ' When the file is missing, the existing child controls are still cleared and the flag
             ' still resets, which leaves the panel empty.
             If My.Computer.FileSystem.FileExists(DbSourcePath) Then
-                Dim OleLoaCnn As OleDbConnection
+                Dim OleLoaCnn As OleDbConnection = Nothing
                 Dim OleCmd As OleDb.OleDbCommand
                 Dim Oledr As OleDbDataReader
                 Dim FieldNames As String = ""
 
                 Try
                     OleLoaCnn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" _
-                                & DbSourcePath & ";Jet OLEDB:Database Password=" & MstrPswd & ";")
+                                & DbSourcePath & ";Jet OLEDB:Database Password=" & DbPassword & ";")
 
                     OleLoaCnn.Open()
                     OleCmd = New OleDbCommand
@@ -267,9 +272,15 @@ Public Class MyPnlDGrdLst
                         Me.Container.Add(BtnPrnt, "BtnPrnt")
                         Me.Container.Add(BtnExit, "BtnExit")
 
-                    Catch
+                    Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical, "VALRILIO")
                     End Try
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "VALRILIO")
+                Finally
+                    If Not IsNothing(OleLoaCnn) Then
+                        OleLoaCnn.Dispose()
+                    End If
                 End Try
             End If
 
@@ -296,7 +307,7 @@ Public Class MyPnlDGrdLst
         If DGrdLst.Rows.Count > 0 Then
             Try
                 DGrdLst.Item(e.ColumnIndex, 0).Selected = True
-                Dim VDtColName As String = DGrdLst.Columns(DGrdLst.CurrentCell.ColumnIndex).Name
+                Dim VDtColName As String = DGrdLst.Columns(e.ColumnIndex).Name
                 ' The clicked column's name minus its first character names a sibling column. For
                 ' example, "VDate" sorts by "Date", and only when the clicked column uses the
                 ' dd/MM/yyyy format.
@@ -386,7 +397,7 @@ Public Class MyPnlDGrdLst
             Try
                 FormExists = Me.Parent
             Catch
-                FormExists = Me.Parent.Parent
+                FormExists = TryCast(Me.Parent.Parent, Form)
             End Try
             If Not IsNothing(FormExists) Then
                 PrintColSet.EnblFrm = FormExists
