@@ -216,6 +216,12 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
+        Public ReadOnly Property IsClosed As Boolean
+            Get
+                Return Inner.IsClosed
+            End Get
+        End Property
+
         Public ReadOnly Property FieldCount As Integer
             Get
                 Return Inner.FieldCount

@@ -78,11 +78,12 @@ Public Class MyPnlEntry
                                 ' the one copied from; later grids are ignored.
                                 If .DbSourcePath.ToString.Trim <> "" And .DbTableName.ToString.Trim <> "" Then
                                     WorkOnMe = True
-                                    ' Field names go first and the table name goes last. Both
-                                    ' setters rebuild, so the final rebuild runs with every copied
-                                    ' setting in place. DbSourcePath is written to the field
-                                    ' directly and triggers no rebuild of its own.
-                                    Me.DbFieldNames = .DbFieldNames
+                                    ' Field names go first and the table name goes last. The field
+                                    ' list is written to the field directly, so only the table name
+                                    ' setter rebuilds, with every copied setting in place.
+                                    ' DbSourcePath is written to the field directly and triggers
+                                    ' no rebuild of its own.
+                                    Me.DbFieldLst = .DbFieldNames
                                     Me.DbSourceType = .DbSourceType
                                     Me.DbSourcePath = .DbSourcePath
                                     Me.DbTableName = .DbTableName
@@ -104,18 +105,24 @@ Public Class MyPnlEntry
         ' Rebuilding happens only in the designer and only while DesignChngOn is set. The flag is
         ' cleared at the end, so every rebuild needs it set again.
         If Me.DesignMode = True And DesignChngOn Then
+            Dim OldCntls(Me.Controls.Count - 1) As Control
+            Me.Controls.CopyTo(OldCntls, 0)
             Me.Controls.Clear()
             Try
-                If Not IsNothing(Me.Container) Then Me.Container.Dispose()
+                If Not IsNothing(Me.Container) Then
+                    For Each OldCntl As Control In OldCntls
+                        Me.Container.Remove(OldCntl)
+                    Next
+                End If
             Catch : End Try
             ' When the file is missing, the panel stays cleared and the flag is still reset.
             If My.Computer.FileSystem.FileExists(DbSourcePath) = True Then
                 Try
                     ' The Jet 4.0 provider is available only to 32-bit processes.
-                    Dim cnnList As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DbSourcePath & ";Jet OLEDB:Database Password=" & MstrPswd & ";")
+                    Using cnnList As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DbSourcePath & ";Jet OLEDB:Database Password=" & MstrPswd & ";")
                     cnnList.Open()
                     Dim cmdList As New OleDbCommand
-                    Dim dtaList As OleDbDataReader
+                    Dim dtaList As OleDbDataReader = Nothing
                     Dim DbCcCols As String = ""
                     If Not IsNothing(DbFieldLst) Then
                         Try
@@ -139,7 +146,10 @@ Public Class MyPnlEntry
                             If flg = False Then
                                 MsgBox("Check Column Name in list !", vbCritical, "VALRILIO")
                             End If
-                        Catch Exp As Exception : End Try
+                        Catch Exp As Exception
+                            If Not IsNothing(dtaList) AndAlso Not dtaList.IsClosed Then dtaList.Close()
+                            MsgBox(Exp.Message, vbCritical, "VALRILIO")
+                        End Try
                     Else
                         DbCcCols = "*"
                     End If
@@ -188,18 +198,15 @@ Public Class MyPnlEntry
                                 AddLbl.Parent = Me
                                 Me.Container.Add(AddLbl, AddLbl.Name)
                                 AddCntl.Location = txtLct
-                                ' Once a label would pass the bottom edge, a new column starts
-                                ' right of the current box.
-                                If lblLct.Y > Me.Height - AddLbl.Height Then
+                                ' Once the next box would pass the bottom edge, a new column
+                                ' starts right of the current box.
+                                If lblLct.Y + (AddLbl.Height + 8) - 4 > Me.Height - AddCntl.Height Then
                                     lblLct = New Point(AddCntl.Right + 4, 14)
+                                    txtLct = New Point(lblLct.X + 60, 10)
                                 Else
                                     ' With a 13 px label, labels fall at y 14, 35, 56 and boxes at
                                     ' 31, 52.
                                     lblLct.Y = lblLct.Y + (AddLbl.Height + 8)
-                                End If
-                                If txtLct.Y > (Me.Height - AddCntl.Height) Then
-                                    txtLct = New Point(AddCntl.Right + AddCntl.Width + 4, 10)
-                                Else
                                     txtLct.Y = lblLct.Y - 4
                                 End If
                                 AddCntl.Parent = Me
@@ -211,8 +218,11 @@ Public Class MyPnlEntry
                             End Try
                         Next
                     Catch Ex As Exception
+                        MsgBox(Ex.Message, vbCritical, "VALRILIO")
                     End Try
+                    End Using
                 Catch Exce As Exception
+                    MsgBox(Exce.Message, vbCritical, "VALRILIO")
                 End Try
             End If
             DesignChngOn = False
