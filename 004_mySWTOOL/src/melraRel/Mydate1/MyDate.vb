@@ -251,7 +251,7 @@ Namespace melraRel.Mydate1
         Public Property ActiveBackColor() As System.Drawing.Color
             Set(ByVal value As System.Drawing.Color)
                 pABackcolorval = value
-                Me.ForeColor = pABackcolorval
+                Me.BackColor = pABackcolorval
             End Set
             Get
                 Return (pABackcolorval)
@@ -261,7 +261,7 @@ Namespace melraRel.Mydate1
         Public Property InActiveBackColor() As System.Drawing.Color
             Set(ByVal value As System.Drawing.Color)
                 pIABackcolorval = value
-                Me.ForeColor = pIABackcolorval
+                Me.BackColor = pIABackcolorval
             End Set
             Get
                 Return (pIABackcolorval)
@@ -656,8 +656,8 @@ Namespace melraRel.Mydate1
             End If
 
             ' Right-aligns the pop-up with the box when it would run past the parent's right edge.
-            If frm.Right > Me.Parent.Right Then
-                frm.Left = Me.Right - frm.Width
+            If frm.Right > tmpleft + Me.Parent.ClientSize.Width Then
+                frm.Left = tmpleft + Me.Right - frm.Width
             End If
 
             frm.ShowInTaskbar = False
@@ -797,7 +797,7 @@ Namespace melraRel.Mydate1
                 End If
             End If
 
-            If (IsNothing(ConvDate) = False) Then
+            If (ConvDate <> Nothing) Then
                 ' DayOfWeek.ToString gives the English enum name, e.g. "Friday", whatever the
                 ' culture.
                 ConvDTVal = ConvDate.DayOfWeek.ToString
@@ -1018,9 +1018,9 @@ Namespace melraRel.Mydate1
             Else
                 Dim tmpDt As String = ""
                 Dim LastDayVal As Integer = GetLastDayOfMon(ConvDTVal)
-                ' A start on the last day of its month is clamped to the target month's last day,
+                ' A day past the target month's last day is clamped to that last day,
                 ' e.g. "31/03/2024" plus one month gives "30/04/2024".
-                If GetDay(ConvDTVal) = LastDayVal And (LastDayVal > GetLastDayOfMon(MonVal, YearVal)) Then
+                If (GetDay(ConvDTVal) = LastDayVal And (LastDayVal > GetLastDayOfMon(MonVal, YearVal))) Or DayVal > GetLastDayOfMon(MonVal, YearVal) Then
                     tmpDt = GetLastDayOfMon(MonVal, YearVal)
                 Else
                     tmpDt = DayVal
