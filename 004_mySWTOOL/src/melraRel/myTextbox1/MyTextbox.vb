@@ -13,6 +13,7 @@ Public Class MyTextbox
 #Region "Declarations"
     Public TextBox1 As New TextBox
     Dim StrErrMsg As String = "Value is out of range !"
+    Private LostFocusTip As New ToolTip
 
     Enum myFlag1
         [Default] = 1
@@ -549,7 +550,7 @@ Public Class MyTextbox
         Set(ByVal value As Boolean)
             HelpButtonenable = value
             If value Then
-                btnHelp.Enabled = False
+                btnHelp.Enabled = True
             End If
         End Set
     End Property
@@ -848,7 +849,7 @@ Public Class MyTextbox
             If DecimalsPlaces > 0 Then
                 Text = "0.00"
             Else
-                If PinCode = False Or myFlag = myFlag1.Numbers Or myPhone = myPhone1.None Then
+                If PinCode = False And myFlag = myFlag1.Numbers And myPhone = myPhone1.None Then
                     Text = "0"
                 Else
                     Text = ""
@@ -1087,6 +1088,7 @@ Public Class MyTextbox
             con.Dispose()
 
         Catch
+            myHelpID = "0"
         End Try
     End Sub
 
@@ -1176,7 +1178,7 @@ Public Class MyTextbox
             con.Close()
             con.Dispose()
         End If
-        Dim tp As New ToolTip
+        Dim tp As ToolTip = LostFocusTip
         If PinCode = True Then
             ' An empty pin code is accepted. With 1 to 5 digits, focus stays here with a
             ' one-second tooltip, the caret goes to the end, and the active colours remain.
@@ -1201,7 +1203,7 @@ Public Class MyTextbox
         Try
             ' A lone minus sign left over from typing becomes zero.
             If Me.Text = "-" Then
-                Me.Text = "0.00"
+                Me.Text = If(DecimalsPlaces > 0, "0.00", "0")
             End If
 
             ' Empty phone numbers skip the decimal formatting and address checks.
@@ -1279,8 +1281,8 @@ Public Class MyTextbox
     ''' </summary>
     Public Function MidStr(ByVal StartInd As Integer, Optional ByVal StrLen As Integer = 0)
 
-        If (StrLen = 0) Or (StrLen > Text.Length) Then
-            StrLen = Text.Length
+        If (StrLen = 0) Or (StrLen > Text.Length - StartInd + 1) Then
+            StrLen = Text.Length - StartInd + 1
         End If
         Text = Text.Substring(StartInd - 1, StrLen)
 
@@ -1435,7 +1437,7 @@ Public Class MyTextbox
 
             ElseIf pval = myFlag1.AlphaNumerics Then
                 If Asc(e.KeyChar) = 32 And pAllowSpaces = True Then
-                ElseIf Not ((e.KeyChar >= "0" And e.KeyChar <= "9") Or (e.KeyChar >= "A" And e.KeyChar <= "Z") Or (e.KeyChar >= "a" And e.KeyChar <= "z") Or Asc(e.KeyChar) = "8") Or Asc(e.KeyChar) = "13" Or AllowsSpaces = False Then
+                ElseIf Not ((e.KeyChar >= "0" And e.KeyChar <= "9") Or (e.KeyChar >= "A" And e.KeyChar <= "Z") Or (e.KeyChar >= "a" And e.KeyChar <= "z") Or Asc(e.KeyChar) = "8" Or Asc(e.KeyChar) = "13") Or (Asc(e.KeyChar) = 32 And AllowsSpaces = False) Then
                     e.KeyChar = Chr(0)
                 End If
             End If
