@@ -115,11 +115,12 @@ Public Module DateTool
                 RetDateVal = CDate(Mid(TxtDate, 4, 2) & Tool.DateSepChar & Mid(TxtDate, 1, 2) & Tool.DateSepChar & Mid(TxtDate, 7, 4))
             Else
                 ' A first field above 12 can only be a day, so the text is parsed as entered;
-                ' otherwise it is reordered, e.g. "05/03/2024" becomes "03/05/2024" before CDate.
+                ' otherwise the fields are rejoined in day/month order with the culture separator,
+                ' e.g. "05/03/2024" stays day 5, month 3 before CDate.
                 If Val(Mid(TxtDate, 1, 2)) > 12 Then
                     RetDateVal = CDate(TxtDate)
                 Else
-                    RetDateVal = CDate(Mid(TxtDate, 4, 2) & Tool.DateSepChar & Mid(TxtDate, 1, 2) & Tool.DateSepChar & Mid(TxtDate, 7, 4))
+                    RetDateVal = CDate(Mid(TxtDate, 1, 2) & Tool.DateSepChar & Mid(TxtDate, 4, 2) & Tool.DateSepChar & Mid(TxtDate, 7, 4))
                 End If
             End If
         Catch ex As Exception
@@ -133,7 +134,7 @@ Public Module DateTool
                         ' year "2024" (last four characters), rebuilt as "03/15/2024".
                         Dim MonthInt = GetMonFromName(TxtDate.Substring(4, 3)), DayInt As Integer = Val(TxtDate.Substring(8, 2)), YearInt As Integer = TxtDate.Substring(TxtDate.Length - 4, 4)
                         TxtDate = Tool.padleft(MonthInt, 2, "0"c) & "/" & Tool.padleft(DayInt, 2, "0"c) & "/" & Tool.padleft(YearInt, 4, "0"c)
-                        RetDateVal = CDate(TxtDate)
+                        RetDateVal = New Date(YearInt, MonthInt, DayInt)
                     Else
                         ' Errors are shown only when MsgFlag is True; otherwise the failure is
                         ' silent.
