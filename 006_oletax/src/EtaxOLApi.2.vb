@@ -79,8 +79,8 @@ SkipOpenMaster:
                         End Try
                     Next
                     Try
-                        ' Index 0 is not used as a field. Index 10 is read without a guard, so a
-                        ' record needs at least 11 lines to reach CallAssDataCollection. Shorter
+                        ' Index 0 is not used as a field. Index 10 is optional, so a record
+                        ' needs at least 10 lines to reach CallAssDataCollection. Shorter
                         ' records, including the empty last piece, are skipped without a message.
                         If tmpArr.Length > 9 Then
                             AssUserId = tmpArr(1)
@@ -98,7 +98,11 @@ SkipOpenMaster:
                             AssDOB = tmpArr(7)
                             OptionType = tmpArr(8)
                             xMultiOption = tmpArr(9)
-                            xDelOldRecordFlag = tmpArr(10)
+                            Try
+                                xDelOldRecordFlag = tmpArr(10)
+                            Catch ex As Exception
+
+                            End Try
                             If OptionType = "UPLOAD3CD" Then
                                 Try
                                     xTargetFile = tmpArr(11)
@@ -196,7 +200,7 @@ SkipOpenMaster:
                             CallAssDataCollection()
                         End If
                     Catch ex As Exception
-
+                        MsgBox("ERR-003 : " & Err.Description, MsgBoxStyle.Exclamation, "ONLINE EASYOFFICE TOOL")
                     End Try
 
                 Catch ex As Exception
