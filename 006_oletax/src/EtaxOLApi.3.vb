@@ -25,8 +25,8 @@ Partial Public Class EtaxOLApi
         pgbar1.Value = 0
         pgbar1.Update()
 
-        ' Any error in the delete, import or atax setup is swallowed. The totals below still run
-        ' over whatever tdsdet rows exist at that point.
+        ' Any error in the delete, import or atax setup is reported, and the totals below are
+        ' then not computed or saved.
         Try
             'Delete existing data
             If AssYear >= 2023 Then
@@ -91,6 +91,8 @@ Partial Public Class EtaxOLApi
             End If
 
         Catch
+            MsgBox("Error to Collect TDS/TCS/Advance Tax Data !", MsgBoxStyle.Critical)
+            Return
         End Try
 
         If isAccountFlag Then
@@ -154,8 +156,8 @@ Partial Public Class EtaxOLApi
                 u1503 = Val(GetValue(Con_, "SELECT SUM(a1) FROM TDSDET WHERE type=" & 4 & " and DTPAY BETWEEN #" & GetDateStrInSysFormat("16/12/" & CurrYear, True) & "# AND " & "#" & GetDateStrInSysFormat("15/03/" & CurrYear + 1, True) & "# ", True, False))
                 u3103 = Val(GetValue(Con_, "SELECT SUM(a1) FROM TDSDET WHERE type=" & 4 & " and DTPAY BETWEEN #" & GetDateStrInSysFormat("16/03/" & CurrYear + 1, True) & "# AND " & "#" & GetDateStrInSysFormat("31/03/" & CurrYear + 1, True) & "#", True, False))
 
-                ' uTotAtx is taken before the DTPAY1 requery below. It therefore stays the
-                ' DTPAY-based total even when NDateFormatFlag replaces the instalment values.
+                ' uTotAtx is taken before the DTPAY1 requery below. It is summed again when
+                ' NDateFormatFlag replaces the instalment values.
                 Dim uTotAtx As Double = u1506 + u1509 + u1512 + u1503 + u3103
 
                 ' When NDateFormatFlag is set, the five instalment values are re-read from the
@@ -166,6 +168,7 @@ Partial Public Class EtaxOLApi
                     u1512 = Val(GetValue(Con_, "SELECT SUM(a1) FROM TDSDET WHERE type=" & 4 & " and DTPAY1 BETWEEN " & "'" & SetDateInSaveFormat("16/09/" & CurrYear, False) & "' AND '" & SetDateInSaveFormat("15/12/" & CurrYear, False) & "'", True, False))
                     u1503 = Val(GetValue(Con_, "SELECT SUM(a1) FROM TDSDET WHERE type=" & 4 & " and DTPAY1 BETWEEN " & "'" & SetDateInSaveFormat("16/12/" & CurrYear, False) & "' AND '" & SetDateInSaveFormat("15/03/" & CurrYear + 1, False) & "' ", True, False))
                     u3103 = Val(GetValue(Con_, "SELECT SUM(a1) FROM TDSDET WHERE type=" & 4 & " and DTPAY1 BETWEEN " & "'" & SetDateInSaveFormat("16/03/" & CurrYear + 1, False) & "' AND '" & SetDateInSaveFormat("31/03/" & CurrYear + 1, False) & "'", True, False))
+                    uTotAtx = u1506 + u1509 + u1512 + u1503 + u3103
                 End If
 
                 DBQuery(Con_, "UPDATE atax SET tds16=" & curTds16Val & ",tds16a=" & curTds16AVal & ",tcs27d=" & curTcs27DVal & ",tottds=" & totTDS & ",u1506=" & u1506 & ",u1509=" & u1509 & ",u1512=" & u1512 & ",u1503=" & u1503 & ",u3103=" & u3103 & ",uTotAtx=" & uTotAtx & " WHERE tabid=1", True)
