@@ -157,6 +157,14 @@ Partial Public Class EtaxOLApi
                         End Try
                     Next
 
+                    If (ImpFlg <> 4 And ImpFlg <> 18 And ImpFlg <> 19) And arr.Count > 0 Then
+                        If Not IsNothing(DtAry(1)) AndAlso Not DArr.Contains(DtAry) Then
+                            If DtAry(1).count > 0 Then
+                                DArr.Add(DtAry)
+                            End If
+                        End If
+                    End If
+
                     Type = ImpFlg
                     Dim Name As String = ""
                     Dim Add1 As String = ""
@@ -301,7 +309,7 @@ Partial Public Class EtaxOLApi
                                         Catch
                                         End Try
 
-                                        Call DBQuery(Accon, "UPDATE tdsdet SET type=" & Type & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(3)) & "'," & "ct='" & SqlText(tcn_check) & "'," & "tcn='',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(arr(i)(5)) & "," & "a2=" & Per_Check & ",a3=" & Per_Check & ",a4=0,a5=0" & " WHERE Tabid = " & TempId, True)
+                                        Call DBQuery(Accon, "UPDATE tdsdet SET type=" & Type & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(3)) & "'," & "ct='" & SqlText(tcn_check) & "'," & "tcn='',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(arr(i)(5)) & "," & "a2=" & Per_Check.ToString(CultureInfo.InvariantCulture) & ",a3=" & Per_Check.ToString(CultureInfo.InvariantCulture) & ",a4=0,a5=0" & " WHERE Tabid = " & TempId, True)
                                         Try
                                             Call DBQuery(Accon, "UPDATE tdsdet SET dtpay1='" & SetDateInSaveFormat(DtStr, False) & "',AdvChqDt1 = '' WHERE Tabid = " & TempId, False)
                                         Catch
@@ -344,7 +352,7 @@ Partial Public Class EtaxOLApi
                                     If Type = 1 Then
                                         ' IntOth is 1 only when SrchStr equals one of these exact
                                         ' strings.
-                                        Call DBQuery(Accon, "UPDATE tdsdet SET type=" & Type & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(2)) & "'," & "tcn='',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(DArr(i)(1)(j)(7)) & ",a2=" & 0 & "," & "a3=" & SqlNum(DArr(i)(1)(j)(8)) & ",a4=" & SqlNum(DArr(i)(1)(j)(9)) & "," & "a5=0,ct = '" & SqlText(DArr(i)(1)(j)(2)) & "',IntOth = " & IIf(SrchStr = "PART A1" Or SrchStr = "^PART-II", 1, 0) & " WHERE tabid=" & TempId, True)
+                                        Call DBQuery(Accon, "UPDATE tdsdet SET type=" & Type & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(2)) & "'," & "tcn='',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(DArr(i)(1)(j)(7)) & ",a2=" & 0 & "," & "a3=" & SqlNum(DArr(i)(1)(j)(8)) & ",a4=" & SqlNum(DArr(i)(1)(j)(9)) & "," & "a5=0,ct = '" & SqlText(DArr(i)(1)(j)(2)) & "',IntOth = " & IIf(SrchStr = "^PART A1" Or SrchStr = "^PART-II", 1, 0) & " WHERE tabid=" & TempId, True)
 
                                         Try
                                             Call DBQuery(Accon, "UPDATE tdsdet SET dtpay1='" & SetDateInSaveFormat(DtStr, False) & "',AdvChqDt1 = '' WHERE Tabid = " & TempId, False)
@@ -358,13 +366,13 @@ Partial Public Class EtaxOLApi
                                             ' become type 16. Their amounts are read from fields 6
                                             ' to 8, one column earlier than other rows.
                                             If (SrchStr = "^PART A1" Or SrchStr = "^PART-II") And AssYear >= 2018 And DArr(i)(1)(j).Length = 9 Then
-                                                Call DBQuery(Accon, "UPDATE tdsdet SET type=" & 16 & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(2)) & "'," & "tcn='" & SqlText(arr(i)(2)) & "',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(DArr(i)(1)(j)(6)) & ",a2=" & SqlNum(DArr(i)(1)(j)(7)) & "," & "a3=" & SqlNum(DArr(i)(1)(j)(8)) & ",a4=" & 0 & "," & "a5=0,ct = '" & SqlText(DArr(i)(1)(j)(2)) & "',IntOth = " & IIf(SrchStr = "PART A1" Or SrchStr = "^PART-II", 1, 0) & " WHERE tabid=" & TempId, True)
+                                                Call DBQuery(Accon, "UPDATE tdsdet SET type=" & 16 & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(2)) & "'," & "tcn='" & SqlText(arr(i)(2)) & "',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(DArr(i)(1)(j)(6)) & ",a2=" & SqlNum(DArr(i)(1)(j)(7)) & "," & "a3=" & SqlNum(DArr(i)(1)(j)(8)) & ",a4=" & 0 & "," & "a5=0,ct = '" & SqlText(DArr(i)(1)(j)(2)) & "',IntOth = " & IIf(SrchStr = "^PART A1" Or SrchStr = "^PART-II", 1, 0) & " WHERE tabid=" & TempId, True)
                                                 Try
                                                     Call DBQuery(Accon, "UPDATE tdsdet SET dtpay1='" & SetDateInSaveFormat(DtStr, False) & "',AdvChqDt1 = '' WHERE Tabid = " & TempId, False)
                                                 Catch
                                                 End Try
                                             Else
-                                                Call DBQuery(Accon, "UPDATE tdsdet SET type=" & Type & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(2)) & "'," & "tcn='" & SqlText(arr(i)(2)) & "',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(DArr(i)(1)(j)(7)) & ",a2=" & SqlNum(DArr(i)(1)(j)(8)) & "," & "a3=" & SqlNum(DArr(i)(1)(j)(9)) & ",a4=" & 0 & "," & "a5=0,ct = '" & SqlText(DArr(i)(1)(j)(2)) & "',IntOth = " & IIf(SrchStr = "PART A1" Or SrchStr = "^PART-II", 1, 0) & " WHERE tabid=" & TempId, False)
+                                                Call DBQuery(Accon, "UPDATE tdsdet SET type=" & Type & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(2)) & "'," & "tcn='" & SqlText(arr(i)(2)) & "',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(DArr(i)(1)(j)(7)) & ",a2=" & SqlNum(DArr(i)(1)(j)(8)) & "," & "a3=" & SqlNum(DArr(i)(1)(j)(9)) & ",a4=" & 0 & "," & "a5=0,ct = '" & SqlText(DArr(i)(1)(j)(2)) & "',IntOth = " & IIf(SrchStr = "^PART A1" Or SrchStr = "^PART-II", 1, 0) & " WHERE tabid=" & TempId, False)
                                                 Try
                                                     Call DBQuery(Accon, "UPDATE tdsdet SET dtpay1='" & SetDateInSaveFormat(DtStr, False) & "',AdvChqDt1 = '' WHERE Tabid = " & TempId, False)
                                                 Catch
@@ -374,7 +382,7 @@ Partial Public Class EtaxOLApi
                                         Else
                                             ' Before 2018, a4 repeats field 9, the same value
                                             ' written to a3.
-                                            Call DBQuery(Accon, "UPDATE tdsdet SET type=" & Type & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(2)) & "'," & "tcn='" & SqlText(arr(i)(2)) & "',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(DArr(i)(1)(j)(7)) & ",a2=" & SqlNum(DArr(i)(1)(j)(8)) & "," & "a3=" & SqlNum(DArr(i)(1)(j)(9)) & ",a4=" & SqlNum(DArr(i)(1)(j)(9)) & "," & "a5=0,ct = '" & SqlText(DArr(i)(1)(j)(2)) & "',IntOth = " & IIf(SrchStr = "PART A1" Or SrchStr = "^PART-II", 1, 0) & " WHERE tabid=" & TempId, True)
+                                            Call DBQuery(Accon, "UPDATE tdsdet SET type=" & Type & ",eid=" & EmpId & ",tan='" & SqlText(arr(i)(2)) & "'," & "tcn='" & SqlText(arr(i)(2)) & "',dtpay=#" & GetDateStrInSysFormat(DtStr, True) & "#," & "a1=" & SqlNum(DArr(i)(1)(j)(7)) & ",a2=" & SqlNum(DArr(i)(1)(j)(8)) & "," & "a3=" & SqlNum(DArr(i)(1)(j)(9)) & ",a4=" & SqlNum(DArr(i)(1)(j)(9)) & "," & "a5=0,ct = '" & SqlText(DArr(i)(1)(j)(2)) & "',IntOth = " & IIf(SrchStr = "^PART A1" Or SrchStr = "^PART-II", 1, 0) & " WHERE tabid=" & TempId, True)
                                             Try
                                                 Call DBQuery(Accon, "UPDATE tdsdet SET dtpay1='" & SetDateInSaveFormat(DtStr, False) & "',AdvChqDt1 = '' WHERE Tabid = " & TempId, False)
                                             Catch
