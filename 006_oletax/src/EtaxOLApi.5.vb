@@ -71,6 +71,7 @@ Partial Public Class EtaxOLApi
             Dim xDR1 As OleDb.OleDbDataReader
             xDR1 = xCmd1.ExecuteReader
             Dim funObj As Boolean = False
+            Try
             While xDR1.Read()
                 ' A positive row of type 1 matches regardless of ct. Every other type must match
                 ' ct as well.
@@ -85,8 +86,10 @@ Partial Public Class EtaxOLApi
                     Exit While
                 End If
             End While
+            Finally
             xCmd1.Dispose()
             xDR1.Close()
+            End Try
         End If
     End Function
     ''' <summary>
@@ -136,7 +139,9 @@ Partial Public Class EtaxOLApi
                     EmpArr(1) = padright(EmpArr(1), 40, " "c).Replace("'", "''").Trim()
                     DBQuery(StructA.Con, "UPDATE emast SET Type='" & Replace(SecCode, "'", "''") & "',name='" & padright(EmpArr(1), 40, " "c).Trim() & "',addr='',ct='',state='',pcode='',pan='',tan='" & Replace(EmpArr(2), "'", "''") & "',tcn='' WHERE tabid=" & GetEmpId, True)
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox("ERROR : " & ex.Message, MsgBoxStyle.Critical, "ONLINE EASYOFFICE TOOL")
+                GetEmpId = 0
             End Try
         Else
             GetEmpId = Val(GetValue(StructA.Con, "SELECT TABID FROM EMAST WHERE PAN = '" & Replace(EmpArr(2), "'", "''") & "' AND Type='" & Replace(SecCode, "'", "''") & "'", True, False))
@@ -147,7 +152,9 @@ Partial Public Class EtaxOLApi
                     EmpArr(1) = padright(EmpArr(1), 40, " "c).Replace("'", "''").Trim()
                     DBQuery(StructA.Con, "UPDATE emast SET Type='" & Replace(SecCode, "'", "''") & "',name='" & padright(EmpArr(1), 40, " "c).Trim() & "',addr='',ct='',state='',pcode='',tan='',pan='" & Replace(EmpArr(2), "'", "''") & "',tcn='' WHERE tabid=" & GetEmpId, True)
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox("ERROR : " & ex.Message, MsgBoxStyle.Critical, "ONLINE EASYOFFICE TOOL")
+                GetEmpId = 0
             End Try
         End If
     End Function
