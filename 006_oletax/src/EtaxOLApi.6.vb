@@ -377,6 +377,7 @@ Partial Public Class EtaxOLApi
                 Catch
                     MsgBox(Err.Description, , sections(j)("sectionKey").ToString)
                 End Try
+                pgbar1.PerformStep()
             Next
             ' The success message is shown only for a full import, not when only payment rows are
             ' added.
