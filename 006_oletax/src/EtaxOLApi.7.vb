@@ -35,7 +35,7 @@ Partial Public Class EtaxOLApi
             ' Single quotes are doubled so that text containing apostrophes stays inside the SQL
             ' string literal.
             strSQL += "InfCateCd='" & Replace(xInfCateCd, "'", "''") & "',InfSrc='" & Replace(xInfSrc, "'", "''") & "',InfDesc='" & Replace(xInfDesc, "'", "''") & "',ICount=" & xICount & ","
-            strSQL += "ProcVal=" & xProcVal & ",DeriVal=" & xDeriVal & ",N1=" & xN1 & ",N2=" & xN2 & ",N3=" & xN3 & ","
+            strSQL += "ProcVal=" & xProcVal.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",DeriVal=" & xDeriVal.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",N1=" & xN1.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",N2=" & xN2.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",N3=" & xN3.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
             strSQL += "N4=" & xN4 & ",N5=" & xN5 & ",T1='" & Replace(xT1, "'", "''") & "',T2='" & Replace(xT2, "'", "''") & "',T3='" & Replace(xT3, "'", "''") & "',T4='" & Replace(xT4, "'", "''") & "',"
             strSQL += "T5='" & Replace(xT5, "'", "''") & "' WHERE Tabid=" & vTabid
             DBQuery(g_DBCon, strSQL, False)
@@ -76,10 +76,10 @@ Partial Public Class EtaxOLApi
             ' MTabid links the detail to the master record whose id SaveMainRecord returned.
             DBQuery(g_DBCon, "INSERT INTO TISAISDet(Tabid,MTabid,TAFlag,OptFlag)VALUES(" & vTabid & "," & xMTabid & "," & TAFlag & "," & xOptFlag & ")", False)
             Dim strSQL As String = "UPDATE TISAISDet SET PartNM='" & Replace(xPartNM, "'", "''") & "',InfDesc='" & Replace(xInfDesc, "'", "''") & "',"
-            strSQL += "InfSrc='" & Replace(xInfSrc, "'", "''") & "',AmtDesc='" & Replace(xAmtDesc, "'", "''") & "',RepVal=" & xRepVal & ",ProcVal=" & xProcVal & ","
-            strSQL += "DeriVal=" & xDeriVal & ",N1=" & xN1 & ",N2=" & xN2 & ",N3=" & xN3 & ",N4=" & xN4 & ",N5=" & xN5 & ","
+            strSQL += "InfSrc='" & Replace(xInfSrc, "'", "''") & "',AmtDesc='" & Replace(xAmtDesc, "'", "''") & "',RepVal=" & Str(xRepVal) & ",ProcVal=" & Str(xProcVal) & ","
+            strSQL += "DeriVal=" & Str(xDeriVal) & ",N1=" & Str(xN1) & ",N2=" & Str(xN2) & ",N3=" & Str(xN3) & ",N4=" & Str(xN4) & ",N5=" & Str(xN5) & ","
             strSQL += "T1='" & Replace(xT1, "'", "''") & "',T2='" & Replace(xT2, "'", "''") & "',T3='" & Replace(xT3, "'", "''") & "',T4='" & Replace(xT4, "'", "''") & "',T5='" & Replace(xT5, "'", "''") & "',"
-            strSQL += "N6=" & xN6 & ",N7=" & xN7 & ",N8=" & xN8 & ",N9=" & xN9 & ",N10=" & xN10 & ","
+            strSQL += "N6=" & Str(xN6) & ",N7=" & Str(xN7) & ",N8=" & Str(xN8) & ",N9=" & Str(xN9) & ",N10=" & Str(xN10) & ","
             strSQL += "T6='" & Replace(xT6, "'", "''") & "',T7='" & Replace(xT7, "'", "''") & "',T8='" & Replace(xT8, "'", "''") & "',T9='" & Replace(xT9, "'", "''") & "',T10='" & Replace(xT10, "'", "''") & "'"
             strSQL += " WHERE Tabid=" & vTabid
             DBQuery(g_DBCon, strSQL, False)
@@ -111,7 +111,7 @@ Partial Public Class EtaxOLApi
                         ' The result is True once the data node exists, even if partB or sections
                         ' are missing or no rows are saved.
                         SaveTISDirJson = True
-                        If Not IsNothing(jsonObj1) Then
+                        If Not IsNothing(jsonOL) Then
                             Try
                                 Dim partB As JToken = jsonOL("partB")
                                 If Not (IsNothing(partB)) Then
