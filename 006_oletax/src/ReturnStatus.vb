@@ -291,7 +291,11 @@ Module ReturnStatus
                                 xCdPos += "clearanceDt:".Length
                                 xRefDt = Mid(xReturnTxt, xCdPos + 1, xReturnTxt.IndexOf("?", xCdPos) - xCdPos)
                             Catch ex12 As Exception
+                                Try
+                                    xRefDt = Mid(xReturnTxt, xCdPos + 1, xReturnTxt.IndexOf(",", xCdPos) - xCdPos)
+                                Catch ex13 As Exception
 
+                                End Try
                             End Try
 
                         Else
@@ -595,6 +599,7 @@ Module ReturnStatus
         Dim xRetDetArr(3)
         Dim xActivityStr As String = ""
         Dim xReturnExists As Integer = 0
+        Dim xReturnYear As String = ""
         xRetDetArr(1) = ""
         xRetDetArr(2) = ""
         xRetDetArr(3) = New ArrayList
@@ -638,6 +643,7 @@ Module ReturnStatus
                                 Dim xAckIRStr(3) As String
                                 Tool.afill(xAckIRStr, "", 0)
                                 Dim xCanAdd As Boolean = True
+                                Dim xReplaced As Boolean = False
 
                                 For j As Integer = 0 To xRetDetArr(3).Count - 1
                                     If xRetObj.Item("assmentYear") = xRetDetArr(3)(j)(0).ToString Then
@@ -649,6 +655,7 @@ Module ReturnStatus
                                                 ' instead.
                                                 If Val(xRetObj.Item("ackDt").ToString) > Val(xRetDetArr(3)(j)(3).ToString) Then
                                                     xRetDetArr(3)(j)(2) = xRetObj.Item("ackNum")
+                                                    xRetDetArr(3)(j)(3) = xRetObj.Item("ackDt")
                                                 End If
                                             Catch ex As Exception
                                                 If Val(xRetObj.Item("ackNum").ToString) > Val(xRetDetArr(3)(j)(2).ToString) Then
@@ -662,15 +669,16 @@ Module ReturnStatus
                                         Try
                                             ' Replacement happens only while the flag is 1, that
                                             ' is, after a newly added year's return had status
-                                            ' "57". A return with any other status for an already
-                                            ' collected year then takes over that entry's filing
+                                            ' "57". A return with any other status for that same
+                                            ' year then takes over that entry's filing
                                             ' type, ack number and ack date. It also moves the
                                             ' flag to 2, so no further replacement occurs.
-                                            If xRetObj.Item("efileStatus").ToString.Trim <> "57" And xReturnExists = 1 Then
+                                            If xRetObj.Item("efileStatus").ToString.Trim <> "57" And xReturnExists = 1 And xRetObj.Item("assmentYear").ToString = xReturnYear Then
                                                 xRetDetArr(3)(j)(1) = xRetObj.Item("filingTypeCd")
                                                 xRetDetArr(3)(j)(2) = xRetObj.Item("ackNum")
                                                 xRetDetArr(3)(j)(3) = xRetObj.Item("ackDt")
                                                 xReturnExists = 2
+                                                xReplaced = True
                                             End If
                                         Catch ex As Exception
 
@@ -678,7 +686,7 @@ Module ReturnStatus
 
                                         ' The year is already collected, so no new entry is made.
                                         ' Its activity file is appended to rather than recreated,
-                                        ' unless the flag is 2.
+                                        ' unless this return replaced the entry.
                                         xCanAdd = False
                                     End If
                                 Next
@@ -692,6 +700,7 @@ Module ReturnStatus
 
                                         If xRetObj.Item("efileStatus").ToString.Trim = "57" Then
                                             xReturnExists = 1
+                                            xReturnYear = xRetObj.Item("assmentYear").ToString
                                         End If
                                     Catch ex As Exception
 
@@ -715,11 +724,10 @@ Module ReturnStatus
 
                                     End If
 
-                                    ' xReturnExists is one flag for the whole list, not one per
-                                    ' year. Once it reaches 2 it stays 2, so every following
-                                    ' return object truncates its year's activity file and refills
-                                    ' it with only its own activities.
-                                    If xReturnExists = 2 Then
+                                    ' Only the return that moved the flag to 2 truncates its
+                                    ' year's activity file and refills it with only its own
+                                    ' activities.
+                                    If xReplaced Then
                                         Try
                                             If My.Computer.FileSystem.FileExists(xRSFPath) Then
                                                 My.Computer.FileSystem.DeleteFile(xRSFPath)
@@ -739,7 +747,7 @@ Module ReturnStatus
 
                                     End Try
 
-                                    If xCanAdd Or xReturnExists = 2 Then
+                                    If xCanAdd Or xReplaced Then
                                         My.Computer.FileSystem.WriteAllText(xRSFPath, "Date, Activity / Status, Download / Status Description" + vbCrLf, False)
                                     End If
 
