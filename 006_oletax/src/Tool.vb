@@ -955,7 +955,7 @@ xerr:
             Dim xCommonLogFile As String = ASSITRPATH & "\itLog_" & xDateStr & ".csv"
 
 
-            My.Computer.FileSystem.WriteAllText(xCommonLogFile, "ID,STATUS,RS,RH,ITRV,FORM,XML,RCPT,ASSDATA,26ASPDF,26ASTEXT,RSPATH,RHPATH,ITRVPATH,FORMPATH,XMLPATH,RCPTPATH,ASSDATAPATH,26ASPDFPATH,26ASTEXTPATH,AISPDF,AISDATA,AISPDFPATH,AISDATAPATH,NAME,TISPDF,TISPDFPATH,TISDATAPATH,ORDPDF" & vbCrLf, False)
+            My.Computer.FileSystem.WriteAllText(xCommonLogFile, "ID,STATUS,RS,RH,ITRV,FORM,XML,RCPT,ASSDATA,26ASPDF,26ASTEXT,RSPATH,RHPATH,ITRVPATH,FORMPATH,XMLPATH,RCPTPATH,ASSDATAPATH,26ASPDFPATH,26ASTEXTPATH,AISPDF,AISDATA,AISPDFPATH,AISDATAPATH,NAME,TISPDF,TISPDFPATH,TISDATA,TISDATAPATH,ORDPDF,ORDPDFPATH" & vbCrLf, False)
             Dim xStr As String = ""
             Try
                 Dim i As Integer
@@ -1190,7 +1190,7 @@ xerr:
                     Catch
                         MsgBox("ERR 301ALOG. Update Error !", MsgBoxStyle.Exclamation, "ONLINE EASYOFFICE TOOL")
                     End Try
-                Else
+                ElseIf xData(iLOG) = "Y" Then
                     MsgBox("ERR 302ALOG. Year Connection not open !", MsgBoxStyle.Exclamation, "ONLINE EASYOFFICE TOOL")
 
                 End If
@@ -1658,9 +1658,9 @@ xerr:
         If My.Computer.FileSystem.FileExists(xFileName) Then
             CheckPDFAcroPath()
             If My.Computer.FileSystem.FileExists(Acrobat) Then
-                ' With xWait True, Shell blocks until Acrobat exits or 100000 ms (100 s) pass, so
-                ' the password is sent only after that.
-                Shell(Acrobat & " """ & xFileName & """", AppWinStyle.MaximizedFocus, xWait, 100000)
+                ' With xWait True and no password, Shell blocks until Acrobat exits or 100000 ms
+                ' (100 s) pass. With a password it returns at once so the password can be sent.
+                Shell(Acrobat & " """ & xFileName & """", AppWinStyle.MaximizedFocus, xWait And xPass = "", 100000)
                 If xPass <> "" Then
                     SendPDFPassword(xPass, LowrFlag)
                 Else

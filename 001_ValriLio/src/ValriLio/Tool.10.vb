@@ -182,9 +182,9 @@ Partial Module Tool
         If My.Computer.FileSystem.FileExists(xPdfFlie) Then
             CheckPDFAcroPath()
             If My.Computer.FileSystem.FileExists(PDFPath) Then
-                ' When xWait is True, Shell blocks until the viewer exits or 100000 ms pass, so
-                ' the password is typed only after that.
-                Shell("""" & PDFPath & """ """ & xPdfFlie & """", AppWinStyle.MaximizedFocus, xWait, 100000)
+                ' With xWait True and no password, Shell blocks until the viewer exits or 100000 ms
+                ' pass. With a password it returns at once so the password can be sent.
+                Shell("""" & PDFPath & """ """ & xPdfFlie & """", AppWinStyle.MaximizedFocus, xWait And xPass = "", 100000)
                 If xPass <> "" Then
                     SendPDFPassword(xPass, LowrFlag)
                 Else
