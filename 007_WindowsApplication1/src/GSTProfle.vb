@@ -21,6 +21,7 @@ Module GSTProfle
             End If
         Catch
         End Try
+        If IsNothing(jObject) Then Exit Function
         Dim ckey As Integer = 0
         Dim ContactArr As New ArrayList
         Dim stsArr As ArrayList = GetStatusArr(jObject("ctb"))
