@@ -96,7 +96,7 @@ Partial Module GSTR1Imp
                                 Case "comp_details".ToUpper
                                     rStr = "Supplies made to Composition Taxable Persons"
                                 Case "uin_details".ToUpper
-                                    rStr = "Supplies made to Composition Taxable Persons"
+                                    rStr = "Supplies made to UIN holders"
                             End Select
                             strQry = "UPDATE GSTRSUMM SET "
                             ' rStr is written without quote doubling, which holds only because it
