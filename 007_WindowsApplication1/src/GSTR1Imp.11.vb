@@ -65,11 +65,13 @@ Partial Module GSTR1Imp
                         MDBTool.DBQuery(StructM.Con, "UPDATE GRETURN SET GRETSTATUS1='Pending',ARN1='' WHERE TABID=" & mTabId1, False)
                     End If
                 Catch
+                    Throw
                 End Try
             Catch
+                Throw
             End Try
-            ' The Try absorbs the null reference when no label is passed. The label is set even if
-            ' the status step failed.
+            ' The Try absorbs the null reference when no label is passed. The label is set only when
+            ' the status step succeeded.
             Try
                 xPrgLbl.Text = "GSTR-1 : " & GetMonthName(CurMonth, "", False, 0) & " : Status Updated successfully ..."
                 xPrgLbl.Update()
