@@ -229,19 +229,19 @@ Partial Module GSTR1Imp
                                             Case 7
                                                 FinYr = "31/07/" & CurrYear
                                             Case 8
-                                                FinYr = "30/08/" & CurrYear
+                                                FinYr = "31/08/" & CurrYear
                                             Case 9
-                                                FinYr = "31/09/" & CurrYear
+                                                FinYr = "30/09/" & CurrYear
                                             Case 10
-                                                FinYr = "30/10/" & CurrYear
+                                                FinYr = "31/10/" & CurrYear
                                             Case 11
-                                                FinYr = "31/11/" & CurrYear
+                                                FinYr = "30/11/" & CurrYear
                                             Case 12
-                                                FinYr = "30/12/" & CurrYear
+                                                FinYr = "31/12/" & CurrYear
                                             Case 1
                                                 FinYr = "31/01/" & CurrYear + 1
                                             Case 2
-                                                FinYr = "28/02/" & CurrYear + 1
+                                                FinYr = Date.DaysInMonth(CurrYear + 1, 2) & "/02/" & CurrYear + 1
                                             Case 3
                                                 FinYr = "31/03/" & CurrYear + 1
                                         End Select

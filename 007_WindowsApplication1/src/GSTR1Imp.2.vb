@@ -210,7 +210,7 @@ Partial Module GSTR1Imp
 
                                 ' The financial year runs April to March. Months 4 to 12 are dated
                                 ' in CurrYear and months 1 to 3 in CurrYear + 1, so CMonth 2 gives
-                                ' "28/02/" followed by CurrYear + 1.
+                                ' the last day of February of CurrYear + 1 ("29/02/" in a leap year).
                                 Select Case CMonth
                                     Case 4
                                         InvDt1 = "30/04/" & CurrYear
@@ -221,19 +221,19 @@ Partial Module GSTR1Imp
                                     Case 7
                                         InvDt1 = "31/07/" & CurrYear
                                     Case 8
-                                        InvDt1 = "30/08/" & CurrYear
+                                        InvDt1 = "31/08/" & CurrYear
                                     Case 9
-                                        InvDt1 = "31/09/" & CurrYear
+                                        InvDt1 = "30/09/" & CurrYear
                                     Case 10
-                                        InvDt1 = "30/10/" & CurrYear
+                                        InvDt1 = "31/10/" & CurrYear
                                     Case 11
-                                        InvDt1 = "31/11/" & CurrYear
+                                        InvDt1 = "30/11/" & CurrYear
                                     Case 12
-                                        InvDt1 = "30/12/" & CurrYear
+                                        InvDt1 = "31/12/" & CurrYear
                                     Case 1
                                         InvDt1 = "31/01/" & CurrYear + 1
                                     Case 2
-                                        InvDt1 = "28/02/" & CurrYear + 1
+                                        InvDt1 = Date.DaysInMonth(CurrYear + 1, 2) & "/02/" & CurrYear + 1
                                     Case 3
                                         InvDt1 = "31/03/" & CurrYear + 1
                                 End Select
@@ -242,6 +242,7 @@ Partial Module GSTR1Imp
                                 sql = sql & "INVDATE=" & DateTool.SetDateInSaveFormat(InvDt1) & ","
                                 sql = sql & "INVDATESTR = '" & InvDt1 & "'"
                                 sql = sql & " WHERE Tabid=" & InvTabId
+                                MDBTool.DBQuery(StructM.Con, sql, True)
 
                                 MDBTool.DBQuery(StructM.Con, "UPDATE " & InvMastTbl & " SET INVNO='" & InvNo & "' WHERE Tabid=" & InvTabId, False)
                             Catch ex As Exception
@@ -484,7 +485,10 @@ Partial Module GSTR1Imp
                                             If GSTRate > 0 Then
                                                 If InvType.ToUpper = "I" Then
                                                     IGSTRate = GSTRate
+                                                    CGSTRate = 0
+                                                    SGSTRate = 0
                                                 Else
+                                                    IGSTRate = 0
                                                     ' An intra-state rate is split equally between
                                                     ' central and state tax. For example, rt 18 gives
                                                     ' CGST 9 and SGST 9.
@@ -493,6 +497,7 @@ Partial Module GSTR1Imp
                                                 End If
                                             End If
 
+                                            CessRate = 0
                                             If (csamt > 0 And itxval > 0) Then
                                                 ' The cess rate is derived back from the amounts and
                                                 ' only when both are positive, which avoids dividing
@@ -546,7 +551,10 @@ Partial Module GSTR1Imp
                                         GSTRate = Val(RecepientDet("rt"))
                                         If InvType.ToUpper = "I" Then
                                             IGSTRate = GSTRate
+                                            CGSTRate = 0
+                                            SGSTRate = 0
                                         Else
+                                            IGSTRate = 0
                                             CGSTRate = GSTRate / 2
                                             SGSTRate = GSTRate / 2
                                         End If
@@ -603,7 +611,7 @@ Partial Module GSTR1Imp
 
                             ' For a single-line invoice GSTTotalAmount equals TotInv, so Est and
                             ' the TADDVAL written below come out as 0.
-                            GSTTotalAmount = invtxval
+                            GSTTotalAmount = TotInv
                             Est = GSTTotalAmount - TotInv
 
                             Try
