@@ -62,25 +62,33 @@ Partial Module GSTR1Imp
             Try
                 ajson = CType(GSTOLModule.MyJson.parseValue(aJsonStr, 0), Hashtable)
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
+                Return 0
             End Try
 
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
 
-        xPrgBar.Value = 0
-        xPrgBar.Step = 1
-        xPrgBar.Visible = True
-        xLblCnt.Visible = True
+        Try
+            xPrgBar.Value = 0
+            xPrgBar.Step = 1
+            xPrgBar.Visible = True
+            xLblCnt.Visible = True
+        Catch ex As Exception
+        End Try
 
         Try
             invs = ajson.Item("data")(IIf(IsAmend, "cdnra", "cdnr"))
 
             If Not IsNothing(invs) Then
 
-                xPrgBar.Maximum = invs.Count
-                xPrgBar.Visible = True
-                xPrgLbl.Visible = True
+                Try
+                    xPrgBar.Maximum = invs.Count
+                    xPrgBar.Visible = True
+                    xPrgLbl.Visible = True
+                Catch ex As Exception
+                End Try
 
                 If xDelFlag = True Then
                     Call GSTR2BImp.DeleteSalePur4Month(CMonth, "DBCRNOTE", "DBCRDATA", "NOTEID", "ASSFLAG<>1 AND OUTTYPE='O' AND INVTYPE NOT IN ('B2CS','B2CL','EXPORT','EXPWP','EXPWOP') AND ISAMEND=" & IIf(IsAmend, 1, 0), False, False)
@@ -99,7 +107,7 @@ Partial Module GSTR1Imp
                     Catch ex As Exception
                     End Try
                     Try
-                        xPrgLbl.Text = "GSTR-1 : DATA SAVING : " & GetMonthName(CMonth, "", False, 0) & " : CDNR : " & jObj.Item("ctin").ToString
+                        xPrgLbl.Text = "GSTR-1 : DATA SAVING : " & GetMonthName(CMonth, "", False, 0) & " : CDNR : " & CType(invs(i), Hashtable).Item("ctin").ToString
                         xPrgLbl.Update()
                     Catch ex As Exception
                     End Try
@@ -201,7 +209,7 @@ Partial Module GSTR1Imp
                                         SaveReason = ajson_cdnr.Item("rsn")
                                     End If
                                     If SaveReason.IndexOf("-") >= 0 Then
-                                        SaveReason = Mid(SaveReason.IndexOf("-"), SaveReason.Length - 1)
+                                        SaveReason = Mid(SaveReason, SaveReason.IndexOf("-") + 2)
                                     End If
                                 Catch ex As Exception
                                 End Try
@@ -454,6 +462,9 @@ Partial Module GSTR1Imp
 
                                             Try
                                                 gstrat = Val(itm_det.Item("rt"))
+                                                IgstRate = 0
+                                                CgstRate = 0
+                                                SgstRate = 0
                                                 If State.ToUpper = AssState.ToUpper Then
                                                     CgstRate = gstrat / 2
                                                     SgstRate = gstrat / 2
@@ -463,7 +474,7 @@ Partial Module GSTR1Imp
                                                     Stype = "I"
                                                 End If
                                                 CessAdVal = ToolModule.GetRoundedVal(ToolModule.GetRoundedVal(itm_det.Item("csamt"), 2, ToolModule.RoundType.Normal) * 100 / ToolModule.GetRoundedVal(itm_det.Item("txval"), 2, ToolModule.RoundType.Normal), 2, ToolModule.RoundType.Normal)
-                                                tItemVal = Val(ajson_cdnr.Item("val")) + Val(ajson_cdnr.Item("iamt")) + Val(ajson_cdnr.Item("camt")) + Val(ajson_cdnr.Item("samt")) + Val(ajson_cdnr.Item("csamt"))
+                                                tItemVal = Val(itm_det.Item("txval")) + Val(itm_det.Item("iamt")) + Val(itm_det.Item("camt")) + Val(itm_det.Item("samt")) + Val(itm_det.Item("csamt"))
 
                                             Catch ex As Exception
                                             End Try
