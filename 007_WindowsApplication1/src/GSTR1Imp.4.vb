@@ -169,9 +169,9 @@ Partial Module GSTR1Imp
                             End Try
                             Try
                                 StrSql = "UPDATE DBCRNOTE SET "
-                                StrSql += "PARTYID = " & Arr(0) & ",PGSTIN = '" & Arr(1) & "',"
+                                StrSql += "PARTYID = " & Arr(0) & ",PGSTIN = '" & Replace(Arr(1), "'", "''") & "',"
                                 StrSql += "PSTATE = '',PSTATECODE = 0,"
-                                StrSql += "PNAME = '" & Arr(2) & "'"
+                                StrSql += "PNAME = '" & Replace(Arr(2), "'", "''") & "'"
                                 StrSql += " WHERE Tabid = " & cnt
                                 MDBTool.DBQuery(StructM.Con, StrSql, True)
                             Catch ex As Exception
@@ -202,7 +202,7 @@ Partial Module GSTR1Imp
                             End Try
                             Try
                                 StrSql = "UPDATE DBCRNOTE SET "
-                                If Not IsNothing(LogFile("cfs")) Then
+                                If Not IsNothing(LogFile) AndAlso Not IsNothing(LogFile("cfs")) Then
                                     StrSql += "CFS= '" & LogFile("cfs").ToString().Trim().Replace("'", "''") & "'"
                                 Else
                                     If Not IsNothing(DetHash3("chksum")) Then
@@ -298,20 +298,23 @@ Partial Module GSTR1Imp
                                         If Cust_State.ToUpper = AssState.ToUpper Then
                                             sumcessp = sumrate / 2
                                             sumsrate = sumrate / 2
+                                            sumcess = 0
                                             jtype = "S"
                                         Else
                                             sumcess = sumrate
+                                            sumcessp = 0
+                                            sumsrate = 0
                                             jtype = "I"
                                         End If
                                         ' The cess rate is worked out from the amounts: csamt
                                         ' 12.50 on txval 1000.00 gives 12.50 × 100 / 1000 = 1.25.
                                         dcamt = ToolModule.GetRoundedVal((ToolModule.GetRoundedVal(itmDetHash("csamt"), 2, ToolModule.RoundType.Normal) * 100) / ToolModule.GetRoundedVal(itmDetHash("txval"), 2, ToolModule.RoundType.Normal), 2, ToolModule.RoundType.Normal)
 
-                                        ' This is the note value plus the line's four tax amounts.
-                                        ' For example, val 1180 with iamt 180 and no other tax
-                                        ' gives 1360. It is stored as TDCVAL and summed into
+                                        ' This is the line's taxable value plus its four tax amounts.
+                                        ' For example, txval 1000 with iamt 180 and no other tax
+                                        ' gives 1180. It is stored as TDCVAL and summed into
                                         ' jtaxsum.
-                                        taxamt = Val(DetHash3("val")) + Val(itmDetHash("iamt")) + Val(itmDetHash("camt")) + Val(itmDetHash("samt")) + Val(itmDetHash("csamt"))
+                                        taxamt = Val(itmDetHash("txval")) + Val(itmDetHash("iamt")) + Val(itmDetHash("camt")) + Val(itmDetHash("samt")) + Val(itmDetHash("csamt"))
                                     Catch ex As Exception
                                     End Try
                                     ' Each kept line gets its own row, linked to the note through
