@@ -57,11 +57,12 @@ Partial Module GSTR1Imp
 
             Dim RptData As String = My.Computer.FileSystem.ReadAllText(RptLogFile)
             Try
-                ' A parse failure is swallowed and leaves jMain Nothing. The lookup of "data"
-                ' below then fails into the outer handler, and the function returns 0.
+                ' A parse failure shows its own message, and the function returns 0 before any
+                ' control is touched.
                 jMain = MyJson.parseValue(RptData, 0)
-            Catch
-
+            Catch parseEx As Exception
+                MsgBox(parseEx.Message, vbInformation)
+                Return 0
             End Try
         Catch ex As Exception
             MsgBox(Err.Description, vbInformation)
@@ -142,6 +143,7 @@ Partial Module GSTR1Imp
                                     If Not IsNothing(jInvoiceData.Item("idt")) Then
                                         invDate = jInvoiceData.Item("idt").ToString.Replace("-", "/")
                                     End If
+                                    [cDate] = ""
                                     If Not IsNothing(jInvoiceData.Item("sbdt")) Then
                                         [cDate] = jInvoiceData.Item("sbdt").ToString.Replace("-", "/")
                                     End If
@@ -256,6 +258,7 @@ Partial Module GSTR1Imp
                                     ' Only amendments carry the original invoice number and date,
                                     ' and OMONTH is taken from that original date.
                                     If IsAmend Then
+                                        OIdtStr = ""
                                         If Not IsNothing(jInvoiceData.Item("oidt")) Then
                                             OIdtStr = jInvoiceData.Item("oidt").ToString.Replace("-", "/")
                                         End If
