@@ -32,15 +32,18 @@ Partial Module GSTR1Imp
             Try
                 Dic2 = MyJson.parseValue(JsonString, 0)
             Catch ex As Exception
-
+                MsgBox(Err.Description, MsgBoxStyle.Information)
+                Return 0
             End Try
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
 
-        xPrgBar.Value = 0
-        xPrgBar.Step = 1
-        xPrgBar.Visible = True
+        If xPrgBar IsNot Nothing Then
+            xPrgBar.Value = 0
+            xPrgBar.Step = 1
+            xPrgBar.Visible = True
+        End If
         Try
 
             VARS = Dic2.Item("data")("processedInvoice")
@@ -48,9 +51,11 @@ Partial Module GSTR1Imp
             If Not IsNothing(VARS) Then
                 ' Maximum equals the entry count, so one step per entry fills the bar exactly
                 ' once.
-                xPrgBar.Maximum = VARS.Count
-                xPrgBar.Visible = True
-                xPrgLbl.Visible = True
+                If xPrgBar IsNot Nothing Then
+                    xPrgBar.Maximum = VARS.Count
+                    xPrgBar.Visible = True
+                End If
+                If xPrgLbl IsNot Nothing Then xPrgLbl.Visible = True
 
 
                 ' The delete runs only when processedInvoice is present, so a file without it
@@ -78,7 +83,7 @@ Partial Module GSTR1Imp
                             ' same NewId.
                             NewId = MDBTool.GetNextId(StructM.Con, TBL, "TabId")
                             SQLstr = "Insert Into " & TBL & " (TabId,CMonth,MF,SF) VALUES(" & NewId & "," & CMonth & "," & 1 & ",1)"
-                            MDBTool.DBQuery(StructM.Con, SQLstr, True)
+                            If MDBTool.DBQuery(StructM.Con, SQLstr, True) = False Then Continue For
                         Catch ex As Exception
                         End Try
 
@@ -177,9 +182,11 @@ Partial Module GSTR1Imp
             MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
 
-        xPrgBar.Value = 0
-        xPrgBar.Step = 1
-        xPrgBar.Visible = True
+        If xPrgBar IsNot Nothing Then
+            xPrgBar.Value = 0
+            xPrgBar.Step = 1
+            xPrgBar.Visible = True
+        End If
         Try
             Dic2 = Dic2.Item("data")("nil")
             ' Without a "nil" section the function returns 0 before any delete, so the month's
@@ -191,9 +198,11 @@ Partial Module GSTR1Imp
                 MDBTool.DBQuery(StructM.Con, "DELETE FROM COMMONSUMMARY WHERE MF=2 AND CMONTH=" & CMonth, False)
             End If
 
-            xPrgBar.Maximum = VARS.Count
-            xPrgBar.Visible = True
-            xPrgLbl.Visible = True
+            If xPrgBar IsNot Nothing Then
+                xPrgBar.Maximum = VARS.Count
+                xPrgBar.Visible = True
+            End If
+            If xPrgLbl IsNot Nothing Then xPrgLbl.Visible = True
 
             For I = 0 To VARS.Count - 1
                 Try
@@ -226,7 +235,7 @@ Partial Module GSTR1Imp
                         TBL = "COMMONSUMMARY"
                         NewId = MDBTool.GetNextId(StructM.Con, TBL, "TabId")
                         SQLstr = "Insert Into " & TBL & " (TabId,CMonth,MF,SF) VALUES(" & NewId & "," & CMonth & ",2," & SubFunc & ")"
-                        MDBTool.DBQuery(StructM.Con, SQLstr, True)
+                        If MDBTool.DBQuery(StructM.Con, SQLstr, True) = False Then Continue For
                     Catch ex As Exception
                     End Try
                     Try
