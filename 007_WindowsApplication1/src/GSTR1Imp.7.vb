@@ -12,12 +12,14 @@ Partial Module GSTR1Imp
     ''' </summary>
     Public Function SaveGSTR1_Summary(ByVal CMonth As Integer, ByVal JsonPath As String, Optional ByVal xDelflag As Boolean = True, Optional ByRef xPrgBar As ProgressBar = Nothing, Optional ByRef xPrgLbl As Label = Nothing, Optional ByRef xLblCnt As Label = Nothing, Optional ByVal PartyJsonStr As String = "")
         Dim OnlineCnt As Integer = 0, GSTRSumm As ArrayList = Nothing, xFrmFlag As Integer = 0
-        xPrgBar.Value = 0
-        xPrgBar.Step = 1
-        xPrgBar.Visible = True
+        If Not IsNothing(xPrgBar) Then
+            xPrgBar.Value = 0
+            xPrgBar.Step = 1
+            xPrgBar.Visible = True
+        End If
         Try
             If My.Computer.FileSystem.FileExists(JsonPath) Then
-                GSTRSumm = GetSummaryArr(JsonPath, "")
+                GSTRSumm = GetSummaryArr(JsonPath, PartyJsonStr)
                 ' Layout used below: item 1 is the month, item 2 the return type, item 4 the
                 ' sections, and item 5 a flag applied after the sections are saved.
                 If Not IsNothing(GSTRSumm) Then
