@@ -115,27 +115,26 @@ Partial Module GSTR1Imp
                 If Not IsNothing(secObj.Item("tran_desc")) Then plcArr(1) = secObj.Item("tran_desc")
                 If Not IsNothing(secObj.Item("liab_ldg_id")) Then plcArr(5) = secObj.Item("liab_ldg_id")
                 If Not IsNothing(secObj.Item("trans_typ")) Then plcArr(6) = ToolModule.GetRoundedVal(secObj.Item("trans_typ"), 2)
-                ' A missing or non-table igst, cgst, sgst or cess entry makes the next lookup
-                ' throw, and the empty Catch ends the section there. Columns filled before that
-                ' point are kept, and all later ones stay zero. So a missing cgst leaves igst in 7
-                ' to 9 and zeros from 10 onward.
+                ' A missing or non-table igst, cgst, sgst or cess entry is read as an empty table,
+                ' so only its own three columns stay zero and the other heads are still filled.
+                ' So a missing cgst leaves zeros in 10 to 12 while igst, sgst and cess still show.
                 Try
                     Dim tempH As Hashtable = Nothing
-                    tempH = secObj.Item("igst")
+                    tempH = If(TryCast(secObj.Item("igst"), Hashtable), New Hashtable)
                     If Not IsNothing(tempH.Item("tx")) Then plcArr(7) = ToolModule.GetRoundedVal(tempH.Item("tx"), 2)
                     If Not IsNothing(tempH.Item("intr")) Then plcArr(8) = ToolModule.GetRoundedVal(tempH.Item("intr"), 2)
                     If Not IsNothing(tempH.Item("fee")) Then plcArr(9) = ToolModule.GetRoundedVal(tempH.Item("fee"), 2)
                     ' Each tax head takes three adjacent columns in the order tax, interest, fee.
                     ' igst uses 7 to 9, cgst 10 to 12, sgst S_N9 to S_N11 and cess S_N12 to S_N14.
-                    tempH = secObj.Item("cgst")
+                    tempH = If(TryCast(secObj.Item("cgst"), Hashtable), New Hashtable)
                     If Not IsNothing(tempH.Item("tx")) Then plcArr(10) = ToolModule.GetRoundedVal(tempH.Item("tx"), 2)
                     If Not IsNothing(tempH.Item("intr")) Then plcArr(11) = ToolModule.GetRoundedVal(tempH.Item("intr"), 2)
                     If Not IsNothing(tempH.Item("fee")) Then plcArr(12) = ToolModule.GetRoundedVal(tempH.Item("fee"), 2)
-                    tempH = secObj.Item("sgst")
+                    tempH = If(TryCast(secObj.Item("sgst"), Hashtable), New Hashtable)
                     If Not IsNothing(tempH.Item("tx")) Then plcArr(S_N9) = ToolModule.GetRoundedVal(tempH.Item("tx"), 2)
                     If Not IsNothing(tempH.Item("intr")) Then plcArr(S_N10) = ToolModule.GetRoundedVal(tempH.Item("intr"), 2)
                     If Not IsNothing(tempH.Item("fee")) Then plcArr(S_N11) = ToolModule.GetRoundedVal(tempH.Item("fee"), 2)
-                    tempH = secObj.Item("cess")
+                    tempH = If(TryCast(secObj.Item("cess"), Hashtable), New Hashtable)
                     If Not IsNothing(tempH.Item("tx")) Then plcArr(S_N12) = ToolModule.GetRoundedVal(tempH.Item("tx"), 2)
                     If Not IsNothing(tempH.Item("intr")) Then plcArr(S_N13) = ToolModule.GetRoundedVal(tempH.Item("intr"), 2)
                     If Not IsNothing(tempH.Item("fee")) Then plcArr(S_N14) = ToolModule.GetRoundedVal(tempH.Item("fee"), 2)
