@@ -107,7 +107,7 @@ Partial Module GSTR1Imp
             If IsNothing(a_records) = False Then
                 xPrgBar.Maximum = a_records.Count
                 xPrgBar.Visible = True
-                xPrgLbl.Visible = True
+                If IsNothing(xPrgLbl) = False Then xPrgLbl.Visible = True
 
                 ' This clears earlier imported rows for the month before saving. Only rows with
                 ' ASSFLAG<>1, B2B, INVTYPE '1' and the same ISAMEND value are removed. Every
@@ -148,7 +148,7 @@ Partial Module GSTR1Imp
 
                         '////////////////////////////
                         Dim dState As String = GetStateName(Mid(invHash("ctin").ToString, 1, 2))
-                        Dim PartyDetStr As String()
+                        Dim PartyDetStr As String() = Nothing
 
                         Dim xPartyName As String = ""
                         ' If the party lookup throws, PartyDetStr stays Nothing. The party update
@@ -558,8 +558,11 @@ Partial Module GSTR1Imp
                                                 ' written to CRATE and ceRate to SRATE.
                                                 srate = trate / 2
                                                 ceRate = trate / 2
+                                                irate = 0
                                             Else
                                                 irate = trate
+                                                srate = 0
+                                                ceRate = 0
                                             End If
 
                                             ' The cess rate is derived as cess amount over taxable
