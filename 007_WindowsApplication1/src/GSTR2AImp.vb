@@ -84,6 +84,8 @@ Module GSTR2AImp
                     Exit Function
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                Exit Function
             End Try
 
             ' Old rows are deleted only after the file has been read and checked. A missing file
@@ -407,8 +409,11 @@ Module GSTR2AImp
                                             If POSCODE.ToUpper = AssStateCode.ToUpper Then
                                                 CGSTRATE = GSTRATE / 2
                                                 SGSTRATE = GSTRATE / 2
+                                                IGSTRATE = 0
                                             Else
                                                 IGSTRATE = GSTRATE
+                                                CGSTRATE = 0
+                                                SGSTRATE = 0
                                             End If
                                             ' The cess rate is derived from amounts, with both
                                             ' inputs and the result rounded to 2 places. Example:
@@ -581,7 +586,8 @@ Module GSTR2AImp
 
                 End If
             Catch ex As Exception
-
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                Exit Function
             End Try
 
             ' The filter matches what this import writes (OUTTYPE='I', INVTYPE='B2B' and the
@@ -825,15 +831,19 @@ Module GSTR2AImp
                                             If Not IsNothing(INV("iamt")) Then
                                                 If Val(ITM_DET("iamt")) <> 0 Or IsNothing(INV("camt")) Then
                                                     IGSTRATE = GSTRATE
+                                                    CGSTRATE = 0
+                                                    SGSTRATE = 0
                                                     INOUTTYPE = "I"
                                                 Else
                                                     CGSTRATE = GSTRATE / 2
                                                     SGSTRATE = GSTRATE / 2
+                                                    IGSTRATE = 0
                                                     INOUTTYPE = "S"
                                                 End If
                                             Else
                                                 CGSTRATE = GSTRATE / 2
                                                 SGSTRATE = GSTRATE / 2
+                                                IGSTRATE = 0
                                                 INOUTTYPE = "S"
                                             End If
                                             GSTRATE_CE = GetRoundedVal(GetRoundedVal(ITM_DET("csamt"), 2, RoundType.Normal) * 100 / GetRoundedVal(ITM_DET("txval"), 2, RoundType.Normal), 2, RoundType.Normal)
@@ -1006,6 +1016,8 @@ Module GSTR2AImp
                     Return 0
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                Return 0
             End Try
 
             ' Only rows with this title, the same amend flag and GSTFLAG = 1 are removed. The
@@ -1056,6 +1068,8 @@ Module GSTR2AImp
                         xTDNAME = I : I += 1
                     Else
                         ITEM = RESPONSE("impgsez")
+                        xSGSTIN = I : I += 1
+                        xTDNAME = I : I += 1
                     End If
 
                     xCHKSUM = I : I += 1
