@@ -134,7 +134,7 @@ Partial Module GSTR2BImp
                                     tSqlStr += "TOTALVAL = " & ToolModule.GetRoundedVal(xTotVal, 2) & ",NETVAL = " & ToolModule.GetRoundedVal(Val(itc.Item("txval"))) & ","
                                     tSqlStr += "TOTALIGST = " & ToolModule.GetRoundedVal(Val(itc.Item("igst"))) & ",TOTALCGST = " & ToolModule.GetRoundedVal(Val(itc.Item("cgst"))) & ","
                                     tSqlStr += "TOTALSGST = " & ToolModule.GetRoundedVal(Val(itc.Item("sgst"))) & ",TOTALCESS = " & ToolModule.GetRoundedVal(Val(itc.Item("cess"))) & ","
-                                    tSqlStr += "REASON = '" & inv.Item("rsn").ToString.Trim.Replace("'", "''") & "',DIFFRATE=" & Val(inv.Item("diffprcnt")) & ",REFBILLID=" & xPurcId & ","
+                                    tSqlStr += "REASON = '" & Convert.ToString(inv.Item("rsn")).Trim.Replace("'", "''") & "',DIFFRATE=" & Val(inv.Item("diffprcnt")) & ",REFBILLID=" & xPurcId & ","
                                     tSqlStr += "FILERETURNDT=" & DateTool.SetDateInSaveFormat(b2b.Item("supfildt").ToString) & ",FILERETURNDTSTR = '" & b2b.Item("supfildt").ToString.Replace("'", "''") & "',"
                                     tSqlStr += "FILERETURNPERIOD = '" & b2b.Item("supprd").ToString.Replace("'", "''") & "',"
                                     ' Only when itcavl is exactly "Y" are this line's taxes copied
@@ -245,7 +245,6 @@ Partial Module GSTR2BImp
                 Case "IMPGSEZ"
                     xPrgBar.Maximum = GSTR2BArr.Count - 1 : xPrgBar.Visible = True : xPrgLbl.Visible = True
                     For vp As Integer = 0 To GSTR2BArr.Count - 1
-                        vi += 1
                         ' SEZ bills of entry are grouped under the supplier GSTIN, with the bills
                         ' in the "boe" list.
                         items = GSTR2BArr.Item(vp).Item("boe")
@@ -256,6 +255,7 @@ Partial Module GSTR2BImp
                         xPOSStateCode = Mid(GSTR2BArr.Item(vp).Item("ctin").ToString(), 1, 2)
                         xPOSStateName = xPStateName
                         For ggg As Integer = 0 To items.Count - 1
+                            vi += 1
                             b2b = items(ggg)
                             Try
                                 xPrgLbl.Text = xTITLE & " TOTAL PARTY (" & vp & "/" & GSTR2BArr.Count - 1 & ")"
