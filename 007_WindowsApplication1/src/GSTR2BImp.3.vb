@@ -75,10 +75,10 @@ Partial Module GSTR2BImp
                         Else
                             QStr = "SELECT * FROM " & MainTabStr & " WHERE CMONTH=" & CMonth & IIf(retQuery.Trim = "", "", " AND " & retQuery)
                         End If
-                        QStr = QStr & StrV1Flag
                         ' Single-month fallback for the non-quarter-end months 1, 2, 4, 5, 7, 8,
                         ' 10 and 11.
                         If QStr = "" And (CMonth = 1 Or CMonth = 2 Or (CMonth = 4 Or CMonth = 5) Or (CMonth = 7 Or CMonth = 8) Or (CMonth = 10 Or CMonth = 11)) Then QStr = "SELECT * FROM " & MainTabStr & " WHERE CMONTH=" & CMonth & IIf(retQuery.Trim = "", "", " AND " & retQuery)
+                        QStr = QStr & StrV1Flag
                     End If
 
 
@@ -88,22 +88,25 @@ Partial Module GSTR2BImp
             ' Detail rows are deleted before their parents, because the parents' TABID values are
             ' the only link to them. A blank linkField skips this step.
             If linkField <> "" Then
-                Dim cmd As OleDb.OleDbCommand
-                Dim reader As OleDb.OleDbDataReader
-                cmd = New OleDb.OleDbCommand(QStr, StructM.Con)
-                reader = cmd.ExecuteReader
-                Do While reader.Read
-                    Try
-                        ' TABID is concatenated without quotes, so linkField must be a numeric
-                        ' column. A failed delete is ignored and the loop goes on to the next
-                        ' parent.
-                        myGTOOL.MDBTool.DBQuery(StructM.Con, "DELETE FROM " & SubTabStr & " WHERE " & linkField & "=" & reader.Item("TABID"), True)
-                    Catch
-                    End Try
+                Dim cmd As OleDb.OleDbCommand = Nothing
+                Dim reader As OleDb.OleDbDataReader = Nothing
+                Try
+                    cmd = New OleDb.OleDbCommand(QStr, StructM.Con)
+                    reader = cmd.ExecuteReader
+                    Do While reader.Read
+                        Try
+                            ' TABID is concatenated without quotes, so linkField must be a numeric
+                            ' column. A failed delete is ignored and the loop goes on to the next
+                            ' parent.
+                            myGTOOL.MDBTool.DBQuery(StructM.Con, "DELETE FROM " & SubTabStr & " WHERE " & linkField & "=" & reader.Item("TABID"), True)
+                        Catch
+                        End Try
 
-                Loop
-                If Not IsNothing(cmd) Then cmd.Dispose()
-                If Not IsNothing(reader) Then reader.Dispose()
+                    Loop
+                Finally
+                    If Not IsNothing(cmd) Then cmd.Dispose()
+                    If Not IsNothing(reader) Then reader.Dispose()
+                End Try
             End If
 
             ' This repeats the same period rules as the SELECT above. Keep both in step, or detail
@@ -157,12 +160,12 @@ Partial Module GSTR2BImp
                                 Case 5
                                 Case 8
                             End Select
-                            QStr = QStr & StrV1Flag
                             If QStr = "" And (CMonth = 1 Or CMonth = 2 Or (CMonth = 4 Or CMonth = 5) Or (CMonth = 7 Or CMonth = 8) Or (CMonth = 10 Or CMonth = 11)) Then QStr = "DELETE FROM " & MainTabStr & " WHERE CMONTH=" & CMonth & IIf(retQuery.Trim = "", "", " AND " & retQuery)
+                            QStr = QStr & StrV1Flag
                             myGTOOL.MDBTool.DBQuery(StructM.Con, QStr, True)
                         Else
                             ' Monthly filing always uses exactly the CMONTH passed in.
-                            myGTOOL.MDBTool.DBQuery(StructM.Con, "DELETE FROM " & MainTabStr & " WHERE CMONTH=" & CMonth & IIf(retQuery.Trim = "", "", " AND " & retQuery & StrV1Flag), True)
+                            myGTOOL.MDBTool.DBQuery(StructM.Con, "DELETE FROM " & MainTabStr & " WHERE CMONTH=" & CMonth & IIf(retQuery.Trim = "", "", " AND " & retQuery) & StrV1Flag, True)
                         End If
                     End If
                     ' Rows with CMONTH=0 are purged on every call outside types 3 and 9, whatever
