@@ -54,6 +54,8 @@ Partial Module GSTR2BImp
 
                             DBQuery(StructM.Con, sSql, True)
                         Catch
+                            DBQuery(StructM.Con, "DELETE FROM IM2BMAST WHERE Tabid = " & INVId, False)
+                            Continue Do
                         End Try
 
                         Dim sISCESS As Integer = 1
@@ -150,10 +152,11 @@ Partial Module GSTR2BImp
             DisposeCmd(Cmd, Dr, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            DisposeCmd(Cmd, Dr, Nothing)
         End Try
 
-        UpdtDBNullField(StructM.Con, "IM2BMAST", "CMONTH = " & xCmonth)
-        UpdtDBNullField(StructM.Con, "IM2BDATA", "CMONTH = " & xCmonth)
+        UpdtDBNullField(StructM.Con, "IM2BMAST", IIf(xCmonth > 0, "CMONTH = " & xCmonth, xCmonthStr))
+        UpdtDBNullField(StructM.Con, "IM2BDATA", IIf(xCmonth > 0, "CMONTH = " & xCmonth, xCmonthStr))
     End Sub
 
     Private Function SqlTextLiteral(ByVal value As String) As String
