@@ -47,6 +47,8 @@ xyz:
                             sSql += " WHERE Tabid = " & nTabId
                             DBQuery(StructM.Con, sSql, True)
                         Catch
+                            DBQuery(StructM.Con, "DELETE FROM IM2BNOTEMAST WHERE Tabid = " & nTabId, False)
+                            Continue While
                         End Try
                         Dim xITC As Integer = 1, xClaimMonth As Integer = Val(Dr!CMONTH.ToString)
                         Try
@@ -125,12 +127,14 @@ xyz:
                 End While
                 MDBTool.DisposeCmd(Cmd, Dr, Nothing)
             Catch
+                MDBTool.DisposeCmd(Cmd, Dr, Nothing)
             End Try
         Catch EX As Exception
+            MDBTool.DisposeCmd(Cmd, Dr, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
-        UpdtDBNullField(StructM.Con, "IM2BNOTEMAST", "CMONTH = " & xCmonth)
-        UpdtDBNullField(StructM.Con, "IM2BNOTEDATA", "CMONTH = " & xCmonth)
+        UpdtDBNullField(StructM.Con, "IM2BNOTEMAST", IIf(xCmonth > 0, "CMONTH = " & xCmonth, xCmonthStr))
+        UpdtDBNullField(StructM.Con, "IM2BNOTEDATA", IIf(xCmonth > 0, "CMONTH = " & xCmonth, xCmonthStr))
     End Sub
 
     Private Function NoteSqlText(ByVal v As Object) As String
