@@ -45,6 +45,7 @@ Partial Module GSTR2BImp
         ' The global period is set to "M" only for this import and put back from RetTitle before
         ' returning.
         AssRetPeriod = "M"
+        Try
         JsonStr = My.Computer.FileSystem.ReadAllText(GSTR2Bpath)
         JsonHash = MyJson.parseValue(JsonStr, 0)
         JsonHash = JsonHash("data")
@@ -225,7 +226,9 @@ Partial Module GSTR2BImp
         CopyWebInvoiceToNew(CMonth, "")
         CopyWebNoteToNew(CMonth, "")
 
-        AssRetPeriod = RetTitle
+        Finally
+            AssRetPeriod = RetTitle
+        End Try
         Return RetArr
     End Function
     ''' <summary>
