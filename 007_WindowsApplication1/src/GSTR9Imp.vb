@@ -58,6 +58,8 @@ Module GSTR9Imp
             Try
                 HshTable = MyJson.parseValue(FileData)
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Information)
+                Return False
             End Try
             Try
                 ' A summary that reports an error ends the function with False before the reset,
@@ -76,8 +78,8 @@ Module GSTR9Imp
         ' This reset runs before any table is read. A table whose file is missing, reports an
         ' error or lacks its key therefore keeps zero amounts instead of the values from an
         ' earlier import. Rows with GST9TYPE 9, which GetAssTypeFlag names Composition, are left
-        ' as they are. The reset also runs when the summary file cannot be parsed, because that
-        ' failure is swallowed above.
+        ' as they are. The reset also runs when the summary file cannot be read, because the outer
+        ' Catch only shows a message.
         Query = "UPDATE GSTR9 SET A1=0,A2=0,A3=0,A4=0,A5=0,A6=0,A7=0,A8=0,A9=0,A10=0 WHERE GST9TYPE<>" & 9 & " AND CONID IN(" & xWebAc1 & "," & xWebAc2 & ")"
         MDBTool.DBQuery(StructM.Con, Query)
         ' Tables 11 to 13 have no file of their own. Their rows come from the table 10 loop, which
@@ -96,6 +98,8 @@ Module GSTR9Imp
                     Dim FileData1 = My.Computer.FileSystem.ReadAllText(Query2)
                     HshTable = MyJson.parseValue(FileData1)
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Information)
+                    GoTo NxtStp
                 End Try
                 Try
                     ' A table file without an "error" object throws on this lookup, and the empty
@@ -395,9 +399,9 @@ Module GSTR9Imp
 
                                         Arr = th_hshtable(GetJsonName)
 
-                                        ' Without an "other" list the loop ends here. Subrows 9
-                                        ' and 10 are then not written and keep the reset zeros.
-                                        If IsNothing(Arr) Then Exit For
+                                        ' Without an "other" list subrow 8 is saved with zero
+                                        ' totals and the loop goes on to subrows 9 and 10.
+                                        If IsNothing(Arr) Then Arr = New ArrayList
                                         Dim Tot_IGST As Double = 0
                                         Dim Tot_CGST As Double = 0
                                         Dim Tot_SGST As Double = 0
@@ -774,9 +778,8 @@ Module GSTR9Imp
 
 
                                     ' The row is inserted with its keys only and filled by a
-                                    ' separate UPDATE. If building that UPDATE throws (for
-                                    ' example, a missing "rt" makes ToString fail), the bare row
-                                    ' stays in COMMONSUMMARY.
+                                    ' separate UPDATE. If building that UPDATE throws, the bare
+                                    ' row stays in COMMONSUMMARY.
                                     NextId = MDBTool.GetNextId(StructM.Con, "COMMONSUMMARY", "TabId")
                                     Query = "Insert Into COMMONSUMMARY (TabId,CMonth,MF,SF) VALUES(" & NextId & "," & GANNUAL & ",1,1)"
                                     MDBTool.DBQuery(StructM.Con, Query)
@@ -816,8 +819,8 @@ Module GSTR9Imp
                                         Query = Query & "A5=" & ToolModule.GetRoundedVal(HshTable1("samt")) & ",A6=" & ToolModule.GetRoundedVal(HshTable1("csamt")) & ","
                                         ' A7 is 0 only for exactly "N" or a missing flag; "Y", "n"
                                         ' or any other text gives 1. The rate is read with Val, so
-                                        ' "18" stores 18.
-                                        Query = Query & "A7=" & IIf(ItcEligible = "N", 0, 1) & ",A8=" & Val(HshTable1("rt").ToString) & ""
+                                        ' "18" stores 18 and a missing rate stores 0.
+                                        Query = Query & "A7=" & IIf(ItcEligible = "N", 0, 1) & ",A8=" & Val(HshTable1("rt") & "") & ""
                                         Query = Query & " WHERE TABID=" & NextId
                                         MDBTool.DBQuery(StructM.Con, Query, True)
                                     Catch
@@ -889,7 +892,7 @@ Module GSTR9Imp
                                         Query = Query & "C3='" & Qty & "',A2=" & ToolModule.GetRoundedVal(HshTable1("txval")) & ","
                                         Query = Query & "A3=" & ToolModule.GetRoundedVal(HshTable1("iamt")) & ",A4=" & ToolModule.GetRoundedVal(HshTable1("camt")) & ","
                                         Query = Query & "A5=" & ToolModule.GetRoundedVal(HshTable1("samt")) & ",A6=" & ToolModule.GetRoundedVal(HshTable1("csamt")) & ","
-                                        Query = Query & "A7=" & IIf(ItcEligible = "N", 0, 1) & ",A8=" & Val(HshTable1("rt").ToString) & ""
+                                        Query = Query & "A7=" & IIf(ItcEligible = "N", 0, 1) & ",A8=" & Val(HshTable1("rt") & "") & ""
                                         Query = Query & " WHERE TABID=" & NextId
                                         MDBTool.DBQuery(StructM.Con, Query, True)
                                     Catch
