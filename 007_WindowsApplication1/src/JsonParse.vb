@@ -59,7 +59,7 @@ Public Class JsonParse
         End If
 
         If txt.Substring(index, 1) <> "{" Then
-            Throw New ApplicationException("Invalid Object at position " & index.ToString & ": " & txt.Substring(index, 20) & "...")
+            Throw New ApplicationException("Invalid Object at position " & index.ToString & ": " & txt.Substring(index, Math.Min(20, txt.Length - index)) & "...")
         End If
         index += 1
 
@@ -112,7 +112,7 @@ Public Class JsonParse
         End If
 
         If txt.Substring(index, 1) <> "[" Then
-            Throw New ApplicationException("Invalid Array at position " & index.ToString & ": " & txt.Substring(index, 20) & "...")
+            Throw New ApplicationException("Invalid Array at position " & index.ToString & ": " & txt.Substring(index, Math.Min(20, txt.Length - index)) & "...")
         End If
         index += 1
         While True
@@ -342,7 +342,7 @@ Public Class JsonParse
                 Exit While
             End If
         End While
-        Return obj
+        Return Decimal.Parse(obj, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture)
     End Function
 
     Private Function parseBoolean() As Boolean
@@ -357,7 +357,7 @@ Public Class JsonParse
             index += 5
             Return False
         Else
-            Throw New ApplicationException("Invalid Boolean at position " & index.ToString & ": " & txt.Substring(index, 20) & "...")
+            Throw New ApplicationException("Invalid Boolean at position " & index.ToString & ": " & txt.Substring(index, Math.Min(20, txt.Length - index)) & "...")
         End If
     End Function
 
@@ -367,7 +367,7 @@ Public Class JsonParse
         If txt.Substring(index, 4) = "null" Then
             index += 4
         Else
-            Throw New ApplicationException("Invalid null value at position " & index.ToString & ": " & txt.Substring(index, 20) & "...")
+            Throw New ApplicationException("Invalid null value at position " & index.ToString & ": " & txt.Substring(index, Math.Min(20, txt.Length - index)) & "...")
         End If
     End Sub
 
@@ -466,6 +466,9 @@ Public Class JsonParse
 
         While (True)
             skipChar()
+            If index >= txt.Length Then
+                Exit While
+            End If
             If txt.Substring(index, 1) = "{" Or txt.Substring(index, 1) = "[" Or txt.Substring(index, 1) = "," Then
                 index += 1
                 k = parseKey()
@@ -558,6 +561,7 @@ Public Class JsonParse
         Dim xArr As ArrayList
 
         xArr = xobj("required")
+        If IsNothing(xArr) Then Return outPut
         Try
             'First Layer Key Check
             Dim cx As Integer
@@ -642,8 +646,8 @@ Public Class JsonParse
                         Else
                             outPut = False
                         End If
-                    Else
-                        ' Fallback for text that failed the pattern above. It passes when the
+                    ElseIf String.IsNullOrEmpty(CStr(tmpObj("pattern"))) Then
+                        ' Fallback for text that failed the default pattern above. It passes when the
                         ' first character is in [a-zA-z] and 1 to 254 more characters follow,
                         ' so total lengths run from 2 to 255.
                         pattern = "^[a-zA-z](?=.{1,254}$)"
@@ -653,6 +657,8 @@ Public Class JsonParse
                         Else
                             outPut = False
                         End If
+                    Else
+                        outPut = False
                     End If
                 Case "NUMBER"
                     ' Index = 0 requires the number to start the text. The pattern has no end
@@ -664,11 +670,7 @@ Public Class JsonParse
                         outPut = False
                     End If
                 Case "BOOLEAN"
-                    If strval.StartsWith("true", StringComparison.OrdinalIgnoreCase) OrElse strval.StartsWith("null", StringComparison.OrdinalIgnoreCase) Then
-                        outPut = strval.Substring(4)
-                    ElseIf strval.StartsWith("false", StringComparison.OrdinalIgnoreCase) Then
-                        outPut = strval.Substring(5)
-                    End If
+                    outPut = TypeOf strval Is Boolean
                 Case Else
             End Select
 
@@ -700,9 +702,9 @@ Public Class JsonParse
         Try
 
             'Loop through schema
-            For j = 0 To xProper.Count - 1
+            For Each ObjKey In xProper.Keys
                 'lookup the corresponding data from the json
-                ObjKey = yobj.Keys(j)
+                If Not yobj.ContainsKey(ObjKey) Then Continue For
                 If ObjKey.ToUpper = "version".ToUpper Or ObjKey.ToUpper = "hash".ToUpper Then Continue For
                 ObjProper = xProper.Item(ObjKey)
                 Try
@@ -727,9 +729,10 @@ Public Class JsonParse
 
                     Dim RefArr As Hashtable = ObjProper("items")
 
-                    ' Each element is checked against the "items" schema for type, required
-                    ' fields and nested properties. The first failing element jumps to
-                    ' ClearOut, which skips the remaining elements and all later properties.
+                    ' Each element is checked against the "items" schema for type, and an
+                    ' object element also for required fields and nested properties. The
+                    ' first failing element jumps to ClearOut, which skips the remaining
+                    ' elements and all later properties.
                     For i = 0 To yobj.Item(ObjKey).Count - 1
 
                         If Not Me.JsonTypeValidate(RefArr, yobj.Item(ObjKey)(i)) Then
@@ -737,12 +740,12 @@ Public Class JsonParse
                             GoTo ClearOut
                         End If
                         'Check Required Field
-                        If Not Me.JsonRequiredValidate(RefArr, yobj.Item(ObjKey)(i)) Then
+                        If TypeOf yobj.Item(ObjKey)(i) Is Hashtable AndAlso Not Me.JsonRequiredValidate(RefArr, yobj.Item(ObjKey)(i)) Then
                             outPut = False
                             GoTo ClearOut
                         End If
                         'Check nested
-                        If Not Me.JsonProprtieValidate(RefArr, yobj.Item(ObjKey)(i)) Then
+                        If TypeOf yobj.Item(ObjKey)(i) Is Hashtable AndAlso Not Me.JsonProprtieValidate(RefArr, yobj.Item(ObjKey)(i)) Then
                             outPut = False
                             GoTo ClearOut
                         End If
@@ -779,7 +782,7 @@ Public Class JsonParse
         End Try
 ClearOut:
         If Not outPut Then
-            ErrArr.Add("Mismatch Value:" & ObjKey & ", Type is:" & ObjProper("type").ToString)
+            ErrArr.Add("Mismatch Value:" & ObjKey & ", Type is:" & If(ObjProper Is Nothing, "", Convert.ToString(ObjProper("type"))))
             MsgBox("Object Proprites Mismatch :" & ObjKey, vbCritical)
 
         End If
@@ -880,11 +883,7 @@ ClearOut:
                         outPut = False
                     End If
                 Case "BOOLEAN"
-                    If refObj.StartsWith("true", StringComparison.OrdinalIgnoreCase) OrElse refObj.StartsWith("null", StringComparison.OrdinalIgnoreCase) Then
-                        outPut = refObj.Substring(4)
-                    ElseIf refObj.StartsWith("false", StringComparison.OrdinalIgnoreCase) Then
-                        outPut = refObj.Substring(5)
-                    End If
+                    outPut = TypeOf refObj Is Boolean
                 Case Else
             End Select
 
@@ -918,13 +917,13 @@ ErrPointer:
             outPut = True
         End If
         'Check Required Field
-        If Not JsonRequiredValidate(xobj, yobj) Then
+        If Not JsonRequiredValidate(xobj, yobj) OrElse Not outPut Then
             outPut = False
         Else
             outPut = True
         End If
         'Check Properties
-        If Not JsonProprtieValidate(xobj, yobj) Then
+        If Not JsonProprtieValidate(xobj, yobj) OrElse Not outPut Then
             outPut = False
         Else
             outPut = True
