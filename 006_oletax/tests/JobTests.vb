@@ -32,6 +32,16 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Form26ASEndingAtLastRowKeepsLastDeductorAndDayUpTo12()
+        ' The statement ends with the bank's last row, and its first row is dated 5 September.
+        Dim xFile As String = T.Root & "\26AS.txt"
+        File.WriteAllLines(xFile, File.ReadAllLines(Data & "\26AS.txt").Take(14).Select(Function(l) l.Replace("30-Sep-2023", "05-Sep-2023")))
+        T.Run("FORM26AS", xFile)
+        Assert.Equal("2|2000", T.Value("SELECT COUNT(*) & '|' & SUM(a3) FROM TDSDET WHERE type=2 AND tan='WXYZ54321K'"))
+        Assert.Equal(New Date(2023, 9, 5), CDate(T.Value("SELECT dtpay FROM TDSDET WHERE type=2 AND a1=12000")))
+    End Sub
+
+    <Fact>
     Public Sub EncryptedAISJsonFillsTisAisMastAndDet()
         Dim xFile As String = T.Root & "\AIS.json"
         File.WriteAllText(xFile, TestRun.Encrypt(File.ReadAllText(Data & "\AIS.json"), TestRun.PAN.ToLower & "01021980"))
