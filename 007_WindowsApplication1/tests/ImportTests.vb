@@ -235,4 +235,25 @@ Public Class ImportTests
         Assert.True(File.Exists(Path.Combine(WorkDir, "GSTR2B_042021_7.json")))
         Assert.Equal("S-7", Value("SELECT BILLNO FROM GSTR2BMAST WHERE LBLTITLE='B2B'"))
     End Sub
+
+    ' B2CS summaries of a month are dated at its last day: September gives 30/09.
+    <Fact>
+    Public Sub Gstr1B2csSummaryIsDatedAtTheMonthEnd()
+        Dim B2CS As String = JsonFile("GSTR1_B2CS.json", "{'data':{'processedInvoice':[{'pos':'29','sply_ty':'INTER','typ':'OE','rt':12,'invtxval':500,'inviamt':60,'invcamt':0,'invsamt':0,'invcsamt':0}]}}")
+        Assert.Equal(1, GSTR1Imp.SaveGSTR1_B2CS(B2CS, 9, True, False, Bar, Lbl, LblCnt))
+        Assert.Equal("20210930", Value("SELECT INVDATE FROM SAINVMAST WHERE LBLTITLE='B2CS'"))
+    End Sub
+
+    ' A credit note of two items: each line holds its own value with tax, and the note's
+    ' additional value is what the lines leave of the note value.
+    <Fact>
+    Public Sub Gstr1CdnrLinesCarryTheirOwnValue()
+        For Each Tb As String In {"DBCRNOTE", "DBCRDATA"}
+            Assert.True(MDBTool.DBQuery(StructM.Con, "CREATE TABLE " & Tb & " (" & COLUMNS & ")", False))
+        Next
+        Dim Cdnr As String = JsonFile("GSTR1_CDNR.json", "{'data':{'cdnr':[{'ctin':'29AABCB1234B1Z2','cfs':'Y','nt':[{'ntty':'C','nt_num':'CN-1','nt_dt':'20-04-2021','inum':'INV-1','idt':'15-04-2021','val':2360,'rsn':'01-Sales Return','itms':[{'num':1,'itm_det':{'txval':1000,'rt':18,'iamt':180,'camt':0,'samt':0,'csamt':0}},{'num':2,'itm_det':{'txval':1000,'rt':18,'iamt':180,'camt':0,'samt':0,'csamt':0}}]}]}]}}")
+        Assert.Equal(1, GSTR1Imp.SaveGSTR1_CDNR(Cdnr, 4, True, False, Bar, Lbl, LblCnt, "", Bar1))
+        Assert.Equal("2360", Value("SELECT SUM(TDCVAL) FROM DBCRDATA"))
+        Assert.Equal("0", Value("SELECT TADDVAL FROM DBCRNOTE"))
+    End Sub
 End Class
