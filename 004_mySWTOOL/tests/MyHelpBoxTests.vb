@@ -109,6 +109,23 @@ Public Class MyHelpBoxTests
     End Sub
 
     <Fact>
+    Public Sub TickList_SelectAllTicksTheListedRowsOnly()
+        Dim Hb As HelpBox = TickBox()
+        Hb.DbCondition = "CODE <> 'B1'"
+        Hb.Press(Keys.F1)
+        Hb.ChkAll.Checked = True
+        ' SURAT and AHMEDABAD are ticked in the table; BARODA, left out of the list, is not.
+        Using Con As New Global.Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(Hb.DbSourcePath, "MASTERS.MDB")), Cmd As New Global.Mono.Data.Sqlite.SqliteCommand("SELECT NAME FROM HELPLIST WHERE MARK ORDER BY NAME", Con)
+            Con.Open()
+            Dim Ticked As New List(Of String)
+            Using Rd = Cmd.ExecuteReader()
+                While Rd.Read() : Ticked.Add(Rd.GetString(0)) : End While
+            End Using
+            Assert.Equal(New String() {"AHMEDABAD", "SURAT"}, Ticked.ToArray)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TickList_NarrowerThanItsColumns_OpensWithItsTickBoxesShown()
         Dim Hb As HelpBox = TickBox()
         Hb.DbHelpSize = New Drawing.Size(200, 0)      ' the names column cut at the right
