@@ -256,4 +256,37 @@ Public Class ImportTests
         Assert.Equal("2360", Value("SELECT SUM(TDCVAL) FROM DBCRDATA"))
         Assert.Equal("0", Value("SELECT TADDVAL FROM DBCRNOTE"))
     End Sub
+
+    ' GSTR-2B leaves "rsn" out of an invoice whose credit is available; the invoice is saved all the same.
+    <Fact>
+    Public Sub Gstr2BInvoiceWithoutReasonIsSaved()
+        Dim G2B As String = JsonFile("GSTR2B.json", "{'data':{'gstin':'27AAAPA1234A1Z5','rtnprd':'042021','docdata':{'b2b':[{'ctin':'29AABCB1234B1Z2','trdnm':'SUPPLIER ONE','supfildt':'11-05-2021','supprd':'042021','inv':[{'inum':'S-9','typ':'R','dt':'10-04-2021','val':1120,'pos':'27','rev':'N','itcavl':'Y','diffprcnt':1,'srctyp':'','irn':'','irngendate':'','items':[{'num':1,'rt':12,'txval':1000,'igst':120,'cgst':0,'sgst':0,'cess':0}]}]}]}}}")
+        GSTR2BImp.GSTR2BJSonImport(G2B, 4, True, Bar, Lbl, False)
+        Assert.Equal("S-9", Value("SELECT BILLNO FROM GSTR2BMAST WHERE LBLTITLE='B2B'"))
+        Assert.Equal("120", Value("SELECT TOTALIGST FROM GSTR2BMAST WHERE LBLTITLE='B2B'"))
+    End Sub
+
+    ' GSTR-2A B2B of an other-state supplier, then of one in the business's state: the second
+    ' invoice's item has CGST and SGST rates and no IGST rate.
+    <Fact>
+    Public Sub Gstr2AItemsTakeOnlyTheirOwnRates()
+        AssStateCode = "27"
+        Dim G2A As String = JsonFile("GSTR2A_B2B.json", "<CTINLIST>" & vbCrLf & "{'cpty':[{'stin':'29AABCB1234B1Z2','cname':'SUP ONE','rc':1},{'stin':'27AABCC1234C1Z3','cname':'SUP TWO','rc':1}]}" & vbCrLf & "</CTINLIST>" & vbCrLf &
+            "<29AABCB1234B1Z2>" & vbCrLf & "{'b2b':[{'ctin':'29AABCB1234B1Z2','cfs':'Y','inv':[{'inum':'P-1','idt':'05-04-2021','val':1180,'pos':'27','rchrg':'N','inv_typ':'R','itms':[{'num':1,'itm_det':{'txval':1000,'rt':18,'iamt':180,'camt':0,'samt':0,'csamt':0}}]}]}]}" & vbCrLf & "</29AABCB1234B1Z2>" & vbCrLf &
+            "<27AABCC1234C1Z3>" & vbCrLf & "{'b2b':[{'ctin':'27AABCC1234C1Z3','cfs':'Y','inv':[{'inum':'P-2','idt':'06-04-2021','val':1180,'pos':'27','rchrg':'N','inv_typ':'R','itms':[{'num':1,'itm_det':{'txval':1000,'rt':18,'iamt':0,'camt':90,'samt':90,'csamt':0}}]}]}]}" & vbCrLf & "</27AABCC1234C1Z3>")
+        GSTR2AImp.SaveGSTR2A_B2B(G2A, 4, True, False, Bar, Lbl, LblCnt)
+        Assert.Equal("18", Value("SELECT IRATE FROM IMPUINVDATA WHERE INVOICEID=(SELECT TABID FROM IMPUINVMAST WHERE INVNO='P-1')"))
+        Assert.Equal("9", Value("SELECT CRATE FROM IMPUINVDATA WHERE INVOICEID=(SELECT TABID FROM IMPUINVMAST WHERE INVNO='P-2')"))
+        Assert.Equal("0", Value("SELECT IRATE FROM IMPUINVDATA WHERE INVOICEID=(SELECT TABID FROM IMPUINVMAST WHERE INVNO='P-2')"))
+    End Sub
+
+    ' GSTR-9 table 17 of a year whose HSN items carry no rate: each item is saved with its HSN and amounts.
+    <Fact>
+    Public Sub Gstr9HsnItemWithoutRateIsSaved()
+        Dim Sum As String = JsonFile("GSTR9_SUM_032019_7.json", "{'data':{}}")
+        JsonFile("GSTR9_TABLE17_032019_7.json", "{'data':{'procRecord17':{'items':[{'hsn_sc':'1001','uqc':'KGS','qty':10,'txval':1000,'iamt':0,'camt':25,'samt':25,'csamt':0}]}}}")
+        GSTR9Imp.SaveGSTR9(Sum, True)
+        Assert.Equal("1001", Value("SELECT C1 FROM COMMONSUMMARY WHERE MF=1"))
+        Assert.Equal("1000", Value("SELECT A2 FROM COMMONSUMMARY WHERE MF=1"))
+    End Sub
 End Class
