@@ -45,6 +45,8 @@ Partial Public Class EntryForm2
                 Slot7Id = 0
             End If
         Catch
+            MsgBox(Err.Description, vbCritical)
+            Exit Sub
         End Try
 
         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LazyString2206() & Slot1Id _
@@ -162,13 +164,13 @@ Partial Public Class EntryForm2
             End If
         End If
         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CalcSqlPart01() & DatePicker.SetDateInSaveFormat _
-            & StringTable.CalcSqlPart02() & numerw _
+            & StringTable.CalcSqlPart02() & SqlText(numerw) _
             & StringTable.GetString1087() & CurrentId _
             & StringTable.CalcSqlPart03() & nid _
-            & StringTable.CalcSqlPart04() & skd _
+            & StringTable.CalcSqlPart04() & SqlText(skd) _
             & StringTable.CalcSqlPart05() & DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.ItemLookupSql() & nid, True) _
             & StringTable.GetString1094() & StringTable.CalcSqlPart06() _
-            & StringTable.CalcSqlPart07() & GetDocumentTextbox.Text _
+            & StringTable.CalcSqlPart07() & SqlText(GetDocumentTextbox.Text) _
             & StringTable.CalcSqlPart08() & ilosc _
             & StringTable.CalcSqlPart09() & ilosc_racz _
             & StringTable.CalcSqlPart10() & netAmount _
@@ -185,7 +187,7 @@ Partial Public Class EntryForm2
             & StringTable.CalcSqlPart24() & netAmount _
             & StringTable.CalcSqlPart25() & (netAmount + taxAmount) _
             & StringTable.EmptyString() & StringTable.GetString1100() & nwy, True, True, StringTable.EmptyString())
-        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CalcUpdateSql1() & magny & StringTable.CachedText1460() & nwy, False, True, StringTable.EmptyString())
+        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CalcUpdateSql1() & SqlText(magny) & StringTable.CachedText1460() & nwy, False, True, StringTable.EmptyString())
         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CalcUpdateSql2() & nwy, False, True, StringTable.EmptyString())
         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CalcUpdateSql3() & nwy, False, True, StringTable.EmptyString())
         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CalcUpdateSql4() & upust & StringTable.GetString1100() & nwy, True, True, StringTable.EmptyString())
@@ -211,6 +213,7 @@ Partial Public Class EntryForm2
 
     Private Sub ApplyFirstRateOption(ByVal sender As Object, ByVal e As EventArgs)
         Dim wsspt As Double = 0
+        _memoText = StringTable.EmptyString()
         If GetCheckBox10.Checked Then
             Dim Odp As MsgBoxResult = MsgBox(StringTable.FirstRatePrompt(), MsgBoxStyle.YesNoCancel)
             If Odp = MsgBoxResult.Yes Then
@@ -231,6 +234,7 @@ Partial Public Class EntryForm2
 
     Private Sub ApplySecondRateOption(ByVal sender As Object, ByVal e As EventArgs)
         Dim wsspt As Double = 0
+        _memoText = StringTable.EmptyString()
         If GetCheckBox8.Checked Then
             Dim Odp As MsgBoxResult = MsgBox(StringTable.SecondRatePrompt(), MsgBoxStyle.YesNoCancel)
             If Odp = MsgBoxResult.Yes Then
@@ -311,24 +315,28 @@ Partial Public Class EntryForm2
     End Sub
 
     Private Sub CommitAndClose(ByVal sender As Object, ByVal e As EventArgs)
-        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.RecordUpdateSql01() & GetFourthTextBox.Text _
-            & StringTable.RecordUpdateSql02() & GetSecondComboBox.Text.Trim _
-            & StringTable.RecordUpdateSql03() & GetFifthTextBox.Text.Trim _
-            & StringTable.RecordUpdateSql04() & GetThirdComboBox.Text.Trim _
-            & StringTable.RecordUpdateSql05() & GetFourthComboBox.Text.Trim _
-            & StringTable.RecordUpdateSql06() & GetThirdTextBox.Text.Trim _
-            & StringTable.RecordUpdateSql07() & GetSixthTextBox.Text _
-            & StringTable.RecordUpdateSql08() & GetSeventhTextBox.Text.Trim _
-            & StringTable.RecordUpdateSql09() & GetEighthTextBox.Text.Trim _
-            & StringTable.RecordUpdateSql10() & GetNinthTextBox.Text.Trim _
+        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.RecordUpdateSql01() & SqlText(GetFourthTextBox.Text) _
+            & StringTable.RecordUpdateSql02() & SqlText(GetSecondComboBox.Text.Trim) _
+            & StringTable.RecordUpdateSql03() & SqlText(GetFifthTextBox.Text.Trim) _
+            & StringTable.RecordUpdateSql04() & SqlText(GetThirdComboBox.Text.Trim) _
+            & StringTable.RecordUpdateSql05() & SqlText(GetFourthComboBox.Text.Trim) _
+            & StringTable.RecordUpdateSql06() & SqlText(GetThirdTextBox.Text.Trim) _
+            & StringTable.RecordUpdateSql07() & SqlText(GetSixthTextBox.Text) _
+            & StringTable.RecordUpdateSql08() & SqlText(GetSeventhTextBox.Text.Trim) _
+            & StringTable.RecordUpdateSql09() & SqlText(GetEighthTextBox.Text.Trim) _
+            & StringTable.RecordUpdateSql10() & SqlText(GetNinthTextBox.Text.Trim) _
             & StringTable.GetString1135() & CurrentId, True, True, StringTable.EmptyString())
-        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.RecordUpdateSql11() & GetFifthComboBox.Text _
+        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.RecordUpdateSql11() & SqlText(GetFifthComboBox.Text) _
             & StringTable.GetString1135() & CurrentId, False, True, StringTable.EmptyString())
-        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.RecordUpdateSql12() & GetTenthTextBox.Text _
-            & StringTable.RecordUpdateSql13() & GetEleventhTextBox.Text _
+        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.RecordUpdateSql12() & SqlText(GetTenthTextBox.Text) _
+            & StringTable.RecordUpdateSql13() & SqlText(GetEleventhTextBox.Text) _
             & StringTable.CachedText1460() & CurrentId, True, True, StringTable.EmptyString())
         MsgBox(StringTable.RecordSavedText1() & GetDocumentTextbox.Text & StringTable.RecordSavedText2(), vbInformation)
         CloseSidePanel(sender, e)
     End Sub
+
+    Private Function SqlText(ByVal s As String) As String
+        Return If(s Is Nothing, s, s.Replace("'", "''"))
+    End Function
 End Class
 End Namespace

@@ -47,7 +47,8 @@ Partial Public Class BBook
                 GoodsID7 = 0
             End If
         Catch ex As Exception
-
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
         Tool.DBQuery(Tool.structY.Con,

@@ -5,8 +5,8 @@ Partial Public Class CBook
     Inherits Form
 
     Private Sub btnSaveInvData_Click(sender As Object, e As EventArgs) Handles btnSaveInvData.Click
-        ' If a HelpValues lookup throws, the GoodsID fields not yet reached keep their previous
-        ' values, and the updates below still run.
+        ' If a HelpValues lookup throws (a line with an amount but no goods chosen), the error is
+        ' shown and nothing is saved, so no GoodsID of an earlier invoice is written.
         Try
             ' A goods id is stored only for lines with a positive amount. Other lines save 0.
             ' HelpValues item 6 holds the selected goods id.
@@ -46,6 +46,8 @@ Partial Public Class CBook
                 GoodsID7 = 0
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
         DBQuery(structY.Con, "UPDATE CBook SET [GOODSID1] = " & GoodsID1 & ",[GOODSID2] = " & GoodsID2 & ",[GOODSID3] = " & GoodsID3 & ",[GOODSID4] = " & GoodsID4 & ",[GOODSID5] = " & GoodsID5 & ",[GOODSID6] = " & GoodsID6 & ",[GCAT1] = " & txtGCat1.Value() & ",[GCAT2] = " & txtGCat2.Value() & ",[GCAT3] = " & txtGCat3.Value() & ",[GCAT4] = " & txtGCat4.Value() & ",[GCAT5] = " & txtGCat5.Value() & ",[GCAT6] = " & txtGCat6.Value() & ",[GAMT1] = " & txtAmt1.Value() & ",[GAMT2] = " & txtAmt2.Value() & ",[GAMT3] = " & txtAmt3.Value() & ",[GAMT4] = " & txtAmt4.Value() & ",[GAMT5] = " & txtAmt5.Value() & ",[GAMT6] = " & txtAmt6.Value() & ",[GTAXAMT1] = " & txtTaxAmt1.Value() & ",[GTAXAMT2] = " & txtTaxAmt2.Value() & ",[GTAXAMT3] = " & txtTaxAmt3.Value() & ",[GTAXAMT4] = " & txtTaxAmt4.Value() & ",[GTAXAMT5] = " & txtTaxAmt5.Value() & ",[GTAXAMT6] = " & txtTaxAmt6.Value() & ",[GTOTAMT1] = " & txtTotAmt1.Value() & ",[GTOTAMT2] = " & txtTotAmt2.Value() & ",[GTOTAMT3] = " & txtTotAmt3.Value() & ",[GTOTAMT4] = " & txtTotAmt4.Value() & ",[GTOTAMT5] = " & txtTotAmt5.Value() & ",[GTOTAMT6] = " & txtTotAmt6.Value() & ",[GGROSS] = " & txtGross.Value() & ",[GDISC] = " & txtDiscount.Value() & ",[GLESS] = " & txtGLess.Value() & ",[GADD] = " & txtGAdd.Value() & ",[GRNDOFF] = " & txtRndOff.Value() & ",[GNETAMT] = " & txtNet.Value() & ",[ADISC] = " & txtAfterDisc.Value() & ",[TOTTAX] = " & txtTotTax.Value() & ",[STAX] = " & txtStax.Value() & ",[SECESS] = " & txtSCess.Value() & ",[SSHE] = " & txtSShe.Value() & ",[VAT] = " & txtVat.Value() & ",[AVAT] = " & txtAVat.Value() & ",[ISBILLGEN] = " & IIf(chkInvPrepare.Checked, 1, 0) & " WHERE [SRNO] = " & CBookID, True, True, "")
@@ -160,7 +162,8 @@ Partial Public Class CBook
     End Sub
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim TotAmt As Double = 0
-        ' When unchecked, the amount is 0 and xCatStr keeps its previous value.
+        ' When unchecked, the amount is 0 and the category is blank.
+        xCatStr = ""
         If iChkEROC.Checked Then
             ' Cancel is not an abort here; it picks the Popular package.
             Dim xY = MsgBox("EASYGST INSTALLATION" & vbCrLf & vbCrLf &
@@ -184,8 +187,9 @@ Partial Public Class CBook
     End Sub
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Dim TotAmt As Double = 0
+        xCatStr = ""
         If ichkeXbrl.Checked Then
-            ' Only Yes and No set a price. Cancel leaves the amount at 0 and xCatStr unchanged.
+            ' Only Yes and No set a price. Cancel leaves the amount at 0 and the category blank.
             Dim xY = MsgBox("VALRILIO INSTALLATION" & vbCrLf & vbCrLf &
                             "Press 'Y' for Multi-user" & vbCrLf &
                             "Press 'N' for Single User", MsgBoxStyle.YesNoCancel)
