@@ -67,13 +67,13 @@ Namespace App
                                                         ExecuteNonQuery(_secondaryData.connectionString, StringTable.LazyString2222() & ReceiptID & StringTable.CachedString194(), True, True, StringTable.GetString1077() & ReceiptID)
                                                     End If
                                                     ExecuteNonQuery(_primaryData.connectionString, StringTable.LazyString2223() & ReceiptID & StringTable.GetString1160() &
-                                                        DataConnection.Reader(StringTable.CachedString200()) & StringTable.GetString1094() &
-                                                        DataConnection.Reader(StringTable.CachedString83()) & StringTable.GetString1160() &
-                                                        DataConnection.Reader(StringTable.LazyString2224()) & StringTable.GetString1094() & StringTable.CachedString0() &
-                                                        DataConnection.Reader(StringTable.LazyString2225()) & StringTable.GetString1076() &
-                                                        DataConnection.Reader(StringTable.LazyString2226()) & StringTable.GetString1160() &
-                                                        DataConnection.Reader(StringTable.LazyString2227()) & StringTable.LazyString2228() &
-                                                        DataConnection.Reader(StringTable.LazyString2229()) & StringTable.GetString1129(), True, True, StringTable.GetString1077() & ReceiptID)
+                                                        SqlText(DataConnection.Reader(StringTable.CachedString200())) & StringTable.GetString1094() &
+                                                        SqlText(DataConnection.Reader(StringTable.CachedString83())) & StringTable.GetString1160() &
+                                                        SqlText(DataConnection.Reader(StringTable.LazyString2224())) & StringTable.GetString1094() & StringTable.CachedString0() &
+                                                        SqlText(DataConnection.Reader(StringTable.LazyString2225())) & StringTable.GetString1076() &
+                                                        SqlText(DataConnection.Reader(StringTable.LazyString2226())) & StringTable.GetString1160() &
+                                                        SqlText(DataConnection.Reader(StringTable.LazyString2227())) & StringTable.LazyString2228() &
+                                                        SqlText(DataConnection.Reader(StringTable.LazyString2229())) & StringTable.GetString1129(), True, True, StringTable.GetString1077() & ReceiptID)
                                                     Sql = StringTable.LazyString2230() & DataConnection.Reader(StringTable.LazyString2231()) & StringTable.LazyString2232() &
                                                         DataConnection.Reader(StringTable.CachedString200()) & StringTable.LazyString2233() &
                                                         DataConnection.Reader(StringTable.CachedString83()) & StringTable.LazyString2234() &
@@ -135,17 +135,17 @@ Namespace App
                                                     End Try
                                                     ReceiptNo += 1
                                                 End If
-                                                ExecuteNonQuery(_primaryData.Command, _primaryData.Reader, Nothing)
+                                                ExecuteNonQuery(DataConnection.Command, DataConnection.Reader, Nothing)
                                             End If
                                             VoucherID = ExecuteNonQuery(_secondaryData.connectionString, StringTable.GetString1138(), -1)
                                             ExecuteNonQuery(_secondaryData.connectionString, StringTable.GetString1139() & VoucherID & StringTable.GetString1076() & Current_Receipt & StringTable.GetString1076() & ViewMode & StringTable.CachedString194(), True, True, StringTable.GetString1077() & VoucherID)
-                                            ExecuteNonQuery(_secondaryData.connectionString, StringTable.GetString1140() & Db.Reader(StringTable.CachedString723()) & StringTable.GetString1094() & StringTable.CachedText1915() &
-                                                Db.Reader(StringTable.CachedString725()) & StringTable.GetString1094() & StringTable.LazyString2304() & Current_Receipt &
-                                                StringTable.CachedText1680() & ReceiptID & StringTable.GetString1088() & Db.Reader(StringTable.CachedString83()) &
-                                                StringTable.CachedText1916() & StringTable.CachedText1735() & Db.Reader(StringTable.CachedString79()) & StringTable.GetString1090() &
-                                                Db.Reader(StringTable.CachedString80()) & StringTable.GetString1094() & StringTable.GetString1142() &
-                                                Db.Reader(StringTable.CachedString730()) & StringTable.GetStringSlot2305() & Db.Reader(StringTable.CachedString732()) &
-                                                StringTable.GetString1076() & StringTable.GetString1097() & Db.Reader(StringTable.CachedString767()) &
+                                            ExecuteNonQuery(_secondaryData.connectionString, StringTable.GetString1140() & SqlText(Db.Reader(StringTable.CachedString723())) & StringTable.GetString1094() & StringTable.CachedText1915() &
+                                                SqlText(Db.Reader(StringTable.CachedString725())) & StringTable.GetString1094() & StringTable.LazyString2304() & Current_Receipt &
+                                                StringTable.CachedText1680() & ReceiptID & StringTable.GetString1088() & SqlText(Db.Reader(StringTable.CachedString83())) &
+                                                StringTable.CachedText1916() & StringTable.CachedText1735() & SqlText(Db.Reader(StringTable.CachedString79())) & StringTable.GetString1090() &
+                                                SqlText(Db.Reader(StringTable.CachedString80())) & StringTable.GetString1094() & StringTable.GetString1142() &
+                                                SqlText(Db.Reader(StringTable.CachedString730())) & StringTable.GetStringSlot2305() & SqlText(Db.Reader(StringTable.CachedString732())) &
+                                                StringTable.GetString1076() & StringTable.GetString1097() & SqlText(Db.Reader(StringTable.CachedString767())) &
                                                 StringTable.GetString1059() & StringTable.GetString1100() & VoucherID, True, True, StringTable.CachedString0())
                                             ExecuteNonQuery(_secondaryData.connectionString, StringTable.LazyString2139() & Db.Reader(StringTable.LazyString2074()) & StringTable.GetStringSlot2306() &
                                                 Db.Reader(StringTable.CachedString758()) & StringTable.GetStringSlot2307() & Db.Reader(StringTable.CachedText1319()) &
@@ -230,6 +230,8 @@ Namespace App
                                             End If
                                         End If
                                     Catch ex As Exception
+                                        EntryGrid.Rows(i).Cells(GetSelectColumn.Name).Value = False
+                                        Continue Do
                                     End Try
                                     If ExecuteNonQuery(_secondaryData.connectionString, StringTable.GetStringSlot2314() & VoucherID & StringTable.GetStringSlot2315() &
                                                        Db.Reader(StringTable.CachedString79()) & StringTable.GetStringSlot2316() &
@@ -261,5 +263,9 @@ Namespace App
                 End If
             End If
         End Sub
+
+        Private Function SqlText(value As Object) As String
+            Return CStr(Operators.ConcatenateObject(String.Empty, value)).Replace("'", "''")
+        End Function
     End Class
 End Namespace

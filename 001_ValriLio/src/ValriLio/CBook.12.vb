@@ -138,7 +138,7 @@ Namespace ValriLio
                                             ' separately from the moved entries.
                                             Cnt += 1
                                         End If
-                                        DisposeCmd(StructCopyC.Cmd, StructCopyC.Dr, Nothing)
+                                        DisposeCmd(structC.Cmd, structC.Dr, Nothing)
                                     End If
                                     ' The moved entry gets a fresh SRNO in the copy. Its FLG comes
                                     ' from OptionFlag, not from the source row's FLG.
@@ -229,9 +229,12 @@ Namespace ValriLio
                                     End If
                                 End If
                             Catch
+                                ' A step that failed leaves the record only partly moved, so its
+                                ' tick is cleared and the deletion loop below keeps the original.
+                                DGrdLst.Rows(I).Cells(DgRCFLAG.Name).Value = False
+                                Continue While
                             End Try
-                            ' This check, not the outcome of the steps above, decides success. A
-                            ' record counts as moved only if the copy holds row MovedSrno with the
+                            ' A record counts as moved only if the copy holds row MovedSrno with the
                             ' same party name, date and PAMOUNT. Otherwise its tick is cleared so
                             ' the deletion loop below leaves the original alone.
                             If GetValue(StructCopyY.Con, "SELECT COUNT(*) FROM CBOOK WHERE SRNO = " & MovedSrno & " AND PARTYNM = '" & SqlTextOf(structY.Dr("PARTYNM")) & "' AND DATE = '" & structY.Dr("DATE") & "' AND PAMOUNT = " & structY.Dr("PAMOUNT"), True) > 0 Then
