@@ -83,8 +83,12 @@ Partial Public Class EntryForm2
     Private Sub RecalculateTotals(ByVal sender As Object, ByVal e As EventArgs)
         NameTextBox2.Text = Textbox2.Value()
         ' For example, 500 and 4 give 125, and the product on the next line gives 500 again. A
-        ' zero in Textbox2 means a division by zero here.
-        CodeTextBox2.Text = (NoteTextBox.Value()) / (Textbox2.Value())
+        ' zero in Textbox2 gives a code of 0.
+        If Textbox2.Value() <> 0 Then
+            CodeTextBox2.Text = (NoteTextBox.Value()) / (Textbox2.Value())
+        Else
+            CodeTextBox2.Text = 0
+        End If
         AddressTextBox.Text = ((NameTextBox2.Value()) * (CodeTextBox2.Value()))
     End Sub
 
@@ -135,6 +139,7 @@ Partial Public Class EntryForm2
                 End If
             End If
         Catch
+            DataHelpers.CloseResources(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
         End Try
     End Sub
 

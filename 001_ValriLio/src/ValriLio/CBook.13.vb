@@ -67,8 +67,12 @@ Partial Public Class CBook
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         txtQty7.Text = txtDSCQty.Value()
         ' The rate is the amount per unit, for example 500 / 4 = 125, so the amount recomputes to
-        ' 4 * 125 = 500.
-        txtRate7.Text = TxtAMOUNT.Value() / txtDSCQty.Value()
+        ' 4 * 125 = 500. A quantity of 0 gives a rate of 0.
+        If txtDSCQty.Value() <> 0 Then
+            txtRate7.Text = TxtAMOUNT.Value() / txtDSCQty.Value()
+        Else
+            txtRate7.Text = 0
+        End If
         txtAmt7.Text = txtQty7.Value() * txtRate7.Value()
     End Sub
 
@@ -111,6 +115,7 @@ Partial Public Class CBook
                 End If
             End If
         Catch
+            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
         End Try
     End Sub
 
