@@ -7,14 +7,16 @@ Partial Public Class EntryForm2
     Inherits Form
 
     Public Sub LoadComboBoxes()
+        Dim accessor As New DataHelpers.DataAccessor()
         Try
-            Dim accessor As New DataHelpers.DataAccessor()
             accessor.connectionString = New OleDbConnection(StringTable.GetString1037() & DataHelpers.DataFolder & StringTable.DataSourceText() & StatusFiles.TitleText & StringTable.ConnectionOptionsText())
             accessor.connectionString.Open()
             DataHelpers.FillComboBox(accessor.connectionString, StringTable.PartyQueryText(), PartyComboBox, False)
             DataHelpers.FillComboBox(accessor.connectionString, StringTable.TypeQueryText(), TypeComboBox, False)
             accessor.CloseConnection(accessor)
         Catch
+        Finally
+            If Not IsNothing(accessor.connectionString) Then accessor.connectionString.Close()
         End Try
     End Sub
 
@@ -54,6 +56,7 @@ Partial Public Class EntryForm2
                 Me.SecondButton.Enabled = False
             End If
         Catch
+            Me.SecondButton.Enabled = False
         End Try
 
         If DataHelpers.IsAdminMode Or DataHelpers.IsSupervisorMode Then
@@ -271,6 +274,8 @@ Partial Public Class EntryForm2
                     DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
                     EntryGrid.Rows(index).Visible = matched
                 Catch
+                    If Not IsNothing(DataHelpers.Db.Reader) AndAlso Not DataHelpers.Db.Reader.IsClosed Then DataHelpers.Db.Reader.Close()
+                    If Not IsNothing(DataHelpers.Db.Command) Then DataHelpers.Db.Command.Dispose()
                 End Try
             Next index
         End If

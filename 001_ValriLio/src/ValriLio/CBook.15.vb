@@ -87,15 +87,17 @@ Partial Public Class CBook
     ''' fills CboSSect.
     ''' </summary>
     Sub FillNPay()
+        Dim mDta1 As MyDatabase
+        mDta1 = New MyDatabase
         Try
-            Dim mDta1 As MyDatabase
-            mDta1 = New MyDatabase
             mDta1.Con = New Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & eSUPPORTPATH & "\TSECTION.mdb;Jet OLEDB:Database Password=" & MstrPswd & ";")
             mDta1.Con.Open()
             FillList(mDta1.Con, "SELECT DISTINCT SECNAME FROM NPAY WHERE TTYPE=0 ORDER BY SECNAME", Me.CboSect, False)
             FillList(mDta1.Con, "SELECT DISTINCT SECNAME FROM NPAY WHERE TTYPE=1 ORDER BY SECNAME", Me.CboSSect, False)
             mDta1.DisposeConnection(mDta1)
         Catch
+        Finally
+            If Not IsNothing(mDta1.Con) Then mDta1.Con.Close()
         End Try
     End Sub
     Private Sub chkIsTDS_CheckedChanged(sender As Object, e As EventArgs) Handles chkIsTDS.CheckedChanged
@@ -124,6 +126,7 @@ Partial Public Class CBook
                 BtnMod.Enabled = False
             End If
         Catch
+            BtnMod.Enabled = False
         End Try
         If IsGARROLINFlag = True Or IsVelvetiaCall = True Then
             lblUpdateGrid.Text = getUpdtStatus()
@@ -297,7 +300,9 @@ Partial Public Class CBook
                     ' Vouchers that pass are hidden, and so are vouchers whose CBOOK row is
                     ' missing. A row that throws keeps its visibility.
                     DGrdLst.Rows(ctr).Visible = x
-                Catch : End Try
+                Catch
+                    DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                End Try
             Next
         End If
     End Sub
