@@ -17,6 +17,8 @@ Partial Public Class EntryForm2
                 Dim firstPart, secondPart As String
                 Try
                     If ViewMode = BalanceTools.Choice01 Then
+                        _codeValue = StringTable.DefaultText
+                        _displayName = StringTable.DefaultText
                         Try
                             _codeValue = DataHelpers.ReadScalar(DataHelpers.DataConnection.connectionString, StringTable.CachedText1412 & CurrentId, False).ToString.Trim
                             _displayName = DataHelpers.ReadScalar(DataHelpers.DataConnection.connectionString, StringTable.CachedText1413 & CurrentId, False).ToString.Trim
@@ -53,9 +55,10 @@ Partial Public Class EntryForm2
                     End If
                 Catch
                 End Try
-                DataHelpers.CloseResources(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
             End If
         Catch
+        Finally
+            DataHelpers.CloseResources(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         End Try
     End Function
 
@@ -78,14 +81,17 @@ Partial Public Class EntryForm2
 
             wmsql = New OleDbCommand(wmsql2 & IIf(MyDateOne.IsBlankDate(StringTable.DefaultText, False), StringTable.DefaultText, StringTable.GetStringSlot2340 & MyDateOne.SetDateInSaveFormat & StringTable.GetString1059) & StringTable.GetStringSlot2341, DataHelpers.Db.connectionString)
             wmdr = wmsql.ExecuteReader
+            Try
             While wmdr.Read
                 wmCidTemp = (MyTextboxFive.Text.Trim & wmcno & MyTextboxFour.Text.Trim).Replace("'", "''")
                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetStringSlot2342 & wmCidTemp & StringTable.GetString1135 & wmdr(StringTable.GetStringSlot2343), True, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetStringSlot2344 & wmCidTemp & StringTable.GetStringSlot2345 & BalanceTools.Choice61 & StringTable.GetStringSlot2337 & wmdr(StringTable.GetStringSlot2343), True, True, StringTable.DefaultText)
                 wmcno = wmcno + 1
             End While
+            Finally
             wmdr.Close()
             wmsql.Dispose()
+            End Try
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try

@@ -97,9 +97,10 @@ Partial Public Class CBook
                     End If
                 Catch
                 End Try
-                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             End If
         Catch
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         Return retString
     End Function
@@ -129,17 +130,20 @@ Partial Public Class CBook
             Dim SqlStr As String = cmdstr & " WHERE Flg = " & OptionFlag
             Cmd = New OleDbCommand(SqlStr & IIf(DtAutoDate.IsBlankDate("", False), "", " AND DATE >= '" & DtAutoDate.SetDateInSaveFormat & "'") & " ORDER BY DATE", structY.Con)
             Dr = Cmd.ExecuteReader()
-            While Dr.Read
-                Num = txtPrefix.Text.Trim & StartNo & txtPostFix.Text.Trim
-                DBQuery(structY.Con, "UPDATE CBOOK SET CHQNO='" & Num.Replace("'", "''") & "' WHERE SRNO=" & Dr("srno"), True, True, "")
+            Try
+                While Dr.Read
+                    Num = txtPrefix.Text.Trim & StartNo & txtPostFix.Text.Trim
+                    DBQuery(structY.Con, "UPDATE CBOOK SET CHQNO='" & Num.Replace("'", "''") & "' WHERE SRNO=" & Dr("srno"), True, True, "")
 
-                ' Gives the linked cash ledger lines the same number as CHQNO. Without this the
-                ' ledger would keep showing the old reference numbers.
-                DBQuery(structY.Con, "UPDATE LEDGER SET Refno='" & Num.Replace("'", "''") & "' WHERE EntType=" & L_CASH & " AND Link=" & Dr("srno"), True, True, "")
-                StartNo += 1
-            End While
-            Dr.Close()
-            Cmd.Dispose()
+                    ' Gives the linked cash ledger lines the same number as CHQNO. Without this the
+                    ' ledger would keep showing the old reference numbers.
+                    DBQuery(structY.Con, "UPDATE LEDGER SET Refno='" & Num.Replace("'", "''") & "' WHERE EntType=" & L_CASH & " AND Link=" & Dr("srno"), True, True, "")
+                    StartNo += 1
+                End While
+            Finally
+                Dr.Close()
+                Cmd.Dispose()
+            End Try
         Catch
             ' This method opens no transaction, so entries renumbered before the error keep their
             ' new numbers.
