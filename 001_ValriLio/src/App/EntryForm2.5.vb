@@ -55,7 +55,7 @@ Partial Public Class EntryForm2
                 If EntryGrid.Rows.Count > 0 And SecondButton.Enabled Then
                     EditRecordClick(sender, e) : End If
             End If
-        ElseIf e.KeyCode = Keys.F4 And ThirdButton.Visible Then
+        ElseIf Not e.Alt And e.KeyCode = Keys.F4 And ThirdButton.Visible Then
             ' Delete also needs at least one grid row.
             If EntryGrid.Rows.Count > 0 And ThirdButton.Enabled Then
                 DeleteSelectedRow(sender, e) : End If
