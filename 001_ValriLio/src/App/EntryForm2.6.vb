@@ -281,7 +281,7 @@ Partial Public Class EntryForm2
                         rowIndex = targetRow
                     Else
                         ' Edit mode with no targetRow requires a current cell. Without one the
-                        ' exception is swallowed and no row is filled.
+                        ' exception is reported and no row is filled.
                         rowIndex = EntryGrid.CurrentCell.RowIndex
                     End If
                 End If
@@ -343,7 +343,8 @@ Partial Public Class EntryForm2
                     ColorRows(rowIndex)
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, ex.Source)
         End Try
         ' Sorting, the DataHelpers.A call and the button refresh run only when this method created
         ' the command. A caller that passes its own reader keeps ownership of it and must sort and

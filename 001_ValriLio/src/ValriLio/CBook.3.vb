@@ -347,7 +347,7 @@ Partial Public Class CBook
                     End Try
 
                     ' A missing field from here on jumps to the outer Catch. The remaining cells
-                    ' and SetGridColor are then skipped without notice.
+                    ' and SetGridColor are then skipped and the error is shown.
                     DGrdLst.Rows(i).Cells(colPAYRemark.Name).Value = pDr("PAYREMARK").ToString
                     DGrdLst.Rows(i).Cells(DgNeedtoCheck.Name).Value = pDr("NEEDTOCHECK").ToString
                     DGrdLst.Rows(i).Cells(DgNotUpdt.Name).Value = pDr("NOTUPDATE").ToString
@@ -359,7 +359,8 @@ Partial Public Class CBook
             End If
 
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, ex.Source)
         End Try
 		' Sorting, disposing and DisableCtrl happen only when this method opened its own reader.
 		' The sort by date moves rows, so row index i is no longer valid afterwards.
