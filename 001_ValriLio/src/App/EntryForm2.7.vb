@@ -186,7 +186,7 @@ Partial Public Class EntryForm2
             If ViewMode = BalanceTools.Choice02 Then
                 If AmountTextBox.Text.Trim <> StringTable.EmptyText Then
                     Dim UsedCount As Integer = CInt(DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString,
-                    StringTable.LazyString2132 & ViewMode & StringTable.GetString1049 & TargetId & StringTable.GetString1058 & UCase(AmountTextBox.Text.Trim) & StringTable.GetString1059 &
+                    StringTable.LazyString2132 & ViewMode & StringTable.GetString1049 & TargetId & StringTable.GetString1058 & UCase(AmountTextBox.Text.Trim).Replace("'", "''") & StringTable.GetString1059 &
                      IIf(IsEditMode, StringTable.LazyString2133 & BatchNumber, StringTable.EmptyText), True))
                     If UsedCount > 0 Then
                         If MsgBox(StringTable.LazyString2134 & AmountTextBox.Text & StringTable.LazyString2135, vbYesNo) = vbNo Then
@@ -223,12 +223,12 @@ Partial Public Class EntryForm2
                 Call SaveRecords()
             End If
             ValidateAndSave = True
-            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1140 & DatePicker.SetDateInSaveFormat & StringTable.GetString1086 & AmountTextBox.Text.Trim & StringTable.LazyString2138 &
+            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1140 & DatePicker.SetDateInSaveFormat & StringTable.GetString1086 & AmountTextBox.Text.Trim.Replace("'", "''") & StringTable.LazyString2138 &
                 TargetId & StringTable.GetString1680 &
                 CurrentId & StringTable.GetString1088 &
-                CurrentCount & StringTable.GetString1089 & GetValueTextbox.Text & StringTable.GetString1090 & Remark & StringTable.GetString1091 & NoteTextBox.Value &
+                CurrentCount & StringTable.GetString1089 & GetValueTextbox.Text.Replace("'", "''") & StringTable.GetString1090 & Remark & StringTable.GetString1091 & NoteTextBox.Value &
                 StringTable.GetString1092 &
-                IIf(ViewMode = BalanceTools.Choice02, -1, 1) * NoteTextBox.Value & StringTable.GetString1076 & StringTable.GetString1097 & ReferenceTextBox.Text.Trim() &
+                IIf(ViewMode = BalanceTools.Choice02, -1, 1) * NoteTextBox.Value & StringTable.GetString1076 & StringTable.GetString1097 & ReferenceTextBox.Text.Trim().Replace("'", "''") &
                 StringTable.GetString1059 &
                 StringTable.GetString1100 & BatchNumber, True, True, StringTable.EmptyText)
 
@@ -279,9 +279,9 @@ Partial Public Class EntryForm2
                 False, True, StringTable.EmptyText)
 
             If DataHelpers.ModeTwo Or DataHelpers.ModeOne Or DataHelpers.ModeThree Then
-                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString2150 & GetFifthComboBox.Text & StringTable.GetString1107 & BatchNumber,
+                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString2150 & GetFifthComboBox.Text.Replace("'", "''") & StringTable.GetString1107 & BatchNumber,
                         False, True, StringTable.EmptyText)
-                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString2151 & GetTwelfthTextBox.Text.Trim & StringTable.GetString1107 & BatchNumber,
+                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString2151 & GetTwelfthTextBox.Text.Trim.Replace("'", "''") & StringTable.GetString1107 & BatchNumber,
                     False, True, StringTable.EmptyText)
                 WriteReport(BatchNumber, 2014)
             End If
@@ -316,7 +316,7 @@ Partial Public Class EntryForm2
                         Dim tCmIDOld As String = DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.GetString1144 & CurrentId, True)
                         Dim tCmnTypeOld As String = DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.GetString1145 & CurrentId, True)
                         DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString2152 & CurrentId & _
-                            StringTable.GetString1152 & GetValueTextbox.Text & _
+                            StringTable.GetString1152 & GetValueTextbox.Text.Replace("'", "''") & _
                              StringTable.GetString1153 & tCmIDOld & _
                              StringTable.GetString1154 & tCmnTypeOld & StringTable.GetString1107 & PreviousCount, True, True, StringTable.EmptyText)
                     End If
@@ -326,6 +326,7 @@ Partial Public Class EntryForm2
             SaveEntries()
 
         Catch Ex As System.Exception
+            ValidateAndSave = False
             MsgBox(Err.Description, vbInformation, StringTable.GetString1156)
         End Try
     End Function

@@ -151,7 +151,7 @@ Partial Public Class BBook
 
     ''' <summary>
     ''' Returns the amount to add to ActVal. Type 1 goes to the nearest rupee: 10.6 gives +0.4, 10.3
-    ''' gives -0.3. Type 2 always goes up: 10.3 gives +0.7, and a whole number gives +1. Type 3 goes
+    ''' gives -0.3. Type 2 always goes up: 10.3 gives +0.7, and a whole number stays. Type 3 goes
     ''' down: 10.3 gives -0.3. Type 4 gives 0. Type 0 and any unlisted type return the fraction
     ''' itself.
     ''' </summary>
@@ -169,7 +169,7 @@ Partial Public Class BBook
                     RoundVal = 0 - ActValFrac
                 End If
             Case 2
-                RoundVal = 1 - ActValFrac
+                If ActValFrac > 0 Then RoundVal = 1 - ActValFrac
             Case 3
                 RoundVal = 0 - ActValFrac
             Case 4

@@ -82,8 +82,8 @@ Partial Public Class CBook
                 ' IntertFlag stays True after the first insert.
                 CBookReverseEff()
             End If
-            ' From here on the result is True. An exception in a later step shows its message, but
-            ' the function still returns True.
+            ' From here on the result is True. An exception in a later step shows its message and
+            ' the function returns False, so the entry stays open for another save.
             xResult = True
             DBQuery(structY.Con, "UPDATE CBook SET [DATE] = '" & DtDate.SetDateInSaveFormat() & "',[CHQNO] = '" & Replace(TxtCHQNO.Text.Trim, "'", "''") & "',[BANK] = " & CashID & ",[PARTY] = " & PartyID & ",[TYPE] = " & PType & " ,[PARTYNM] = '" & Replace(TxtParty.Text, "'", "''") & "',[PARTYPTY] = '" & Replace(PTypeStr, "'", "''") & "',[PAMOUNT] = " & TxtAMOUNT.Value & ",[AMOUNT] = " & IIf(OptionFlag = BCHEQUE_CPAID, -1, 1) * TxtAMOUNT.Value & "," & "[REMARK] = '" & Replace(TxtREMARK.Text.Trim, "'", "''") & "'" & " WHERE [SRNO] = " & CBookID, True, True, "")
 
@@ -171,6 +171,7 @@ Partial Public Class CBook
             UpdtTDSDetail()
 
         Catch ex As Exception
+            xResult = False
             MsgBox(Err.Description, MsgBoxStyle.Information, "Error")
         End Try
         Return xResult
