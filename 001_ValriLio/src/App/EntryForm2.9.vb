@@ -94,7 +94,7 @@ Namespace App
 
                 GetFourthRadioButton.Checked = True
 
-                ' Any failure while resetting defaults skips the rest of this block without a
+                ' Any failure while resetting defaults skips the rest of this block and shows a
                 ' message. The panel still opens, and HasInserted and focus are still set.
                 Try
                     GetMemoHelpBox.Text = StringTable.EmptyText()
@@ -187,7 +187,8 @@ Namespace App
                         End If
                     End If
 
-                Catch
+                Catch ex As Exception
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
                 End Try
 
 
@@ -208,6 +209,10 @@ Namespace App
                 Exit Sub
             End If
 
+            If EntryGrid.CurrentRow Is Nothing Then
+                EntryGrid.Focus()
+                Exit Sub
+            End If
             ' The lock check runs only when the month parsed from the barcode cell is 1 to 12. Any
             ' other value lets the edit go on.
             Dim monthIndex As Integer = DateHelper.ParseMonth(EntryGrid.CurrentRow.Cells(GetBarcodeColumn.Name).Value)
@@ -299,7 +304,7 @@ Namespace App
                     End If
 
                     BalanceTools.WriteStatus(BalanceTools.Choice61, BatchNumber)
-                    ' An error in the linked step is swallowed. The batch reversal and its status
+                    ' An error in the linked step is reported. The batch reversal and its status
                     ' written above stay in place.
                     Try
                         If ViewMode = BalanceTools.Choice02 Then
@@ -355,6 +360,7 @@ Namespace App
                         End If
 
                     Catch
+                        Throw
                     End Try
                 End If
             Catch ex As Exception
