@@ -33,6 +33,8 @@ Partial Public Class ExportForm
                     myAppExcel.Workbooks.Open(DataHelpers.TemplateFolder & StringTable.GetString13982())
                 Catch
                     MsgBox(StringTable.GetString13843() & Err.Description, MsgBoxStyle.Information)
+                    myAppExcel.Quit()
+                    Exit Sub
                 End Try
                 '
                 myBook_EXCEL = myAppExcel.Workbooks.Item(1)
@@ -114,6 +116,7 @@ Partial Public Class ExportForm
                 End Try
                 '
             Catch
+                Forms2.MainForm.ProgressForm.Close()
                 MsgBox(Err.Description)
             End Try
         End If
@@ -165,6 +168,8 @@ Partial Public Class ExportForm
                 If VAR_COGNOME.Trim = StringTable.BlankText() Then
                     VAR_COGNOME = Mid(DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString4654()).ToString, 16, 5)
                 End If
+                VAR_NOME = VAR_NOME.Replace("'", "''")
+                VAR_COGNOME = VAR_COGNOME.Replace("'", "''")
                 '
                 ' verifica riga di MASTER/TRASFERTA....
                 '
@@ -196,6 +201,9 @@ Partial Public Class ExportForm
             End If
             '
         Catch
+            MsgBox(Err.Description)
+            Call DataHelpers.CloseReader(DataHelpers.ConnectionHolder3.Command, DataHelpers.ConnectionHolder3.Reader, Nothing)
+            Return False
         End Try
         BuildReport = True
     End Function
