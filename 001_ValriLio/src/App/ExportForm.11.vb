@@ -107,8 +107,10 @@ Partial Public Class ExportForm
 
                 Call OnRefreshClicked2(sender, e)
 
-            Catch
-
+            Catch ex As Exception
+                get_AssYearCombo.Enabled = True
+                get_ProceedButton.Visible = True
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
 
 
