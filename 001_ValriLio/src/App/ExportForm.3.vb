@@ -31,7 +31,7 @@ Partial Public Class ExportForm
                 ' halves to the even neighbour, so 2.5 gives 2 and 3.5 gives 4.
                 _currentIndex = CInt(MainGrid.CurrentRow.Cells(StringTable.GetString13583()).Value)
             Catch ex As Exception
-
+                _currentIndex = 0
             End Try
 
             ' Only a positive key loads anything. For zero or a negative key no query runs, and
@@ -526,6 +526,7 @@ Partial Public Class ExportForm
 
 
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
 
