@@ -129,6 +129,10 @@ Partial Public Class ExportForm
         Return number
     End Function
 
+    Private Function EscapeSql(value As String) As String
+        Return If(value, "").Replace("'", "''")
+    End Function
+
 
     Private Function InsertRecord(rowNumber As Integer, code As String, itemName As String, field3 As String, field4 As String, value1 As Double, value2 As Double, field5 As String,
                         value3 As Double, Optional extra1 As String = "", Optional extra2 As String = "", Optional extra3 As String = "",
@@ -145,15 +149,15 @@ Partial Public Class ExportForm
 
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder3.Connection, StringTable.GetString13719() & DataHelpers.CurrentYearId & StringTable.GetString13720() & BatchNumber & StringTable.GetText3782() & newId, True, True, StringTable.EmptyText())
 
-            Dim sql As String = StringTable.GetString13721() & itemName & StringTable.GetString13722() & code & StringTable.GetString1094()
+            Dim sql As String = StringTable.GetString13721() & EscapeSql(itemName) & StringTable.GetString13722() & EscapeSql(code) & StringTable.GetString1094()
 
-            sql &= StringTable.GetString13723() & field5 & StringTable.GetString13724() & field4 & StringTable.GetString13725() & field3 & StringTable.GetString13726() & value1 & StringTable.GetString1076()
+            sql &= StringTable.GetString13723() & EscapeSql(field5) & StringTable.GetString13724() & EscapeSql(field4) & StringTable.GetString13725() & EscapeSql(field3) & StringTable.GetString13726() & value1 & StringTable.GetString1076()
 
             sql &= StringTable.GetString13727() & value2 & StringTable.GetString13728() & value3 & StringTable.GetString13729() & amount1 & StringTable.GetString13730() & amount2 & StringTable.GetString13731() & amount3 & StringTable.GetString1076()
 
-            sql &= StringTable.GetString13732() & amount4 & StringTable.GetString13733() & amount5 & StringTable.GetString13734() & extra1 & StringTable.GetString13735() & extra2 & StringTable.GetString13736() & extra3 & StringTable.GetString13737() & extra4 & StringTable.GetString1094()
+            sql &= StringTable.GetString13732() & amount4 & StringTable.GetString13733() & amount5 & StringTable.GetString13734() & EscapeSql(extra1) & StringTable.GetString13735() & EscapeSql(extra2) & StringTable.GetString13736() & EscapeSql(extra3) & StringTable.GetString13737() & EscapeSql(extra4) & StringTable.GetString1094()
 
-            sql &= StringTable.GetString13738() & extra5 & StringTable.GetString3791() & newId
+            sql &= StringTable.GetString13738() & EscapeSql(extra5) & StringTable.GetString3791() & newId
 
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder3.Connection, sql, True, True, StringTable.EmptyText())
 
@@ -161,6 +165,7 @@ Partial Public Class ExportForm
 
         Catch
             MsgBox(Err.Description, , StringTable.GetString13739() & rowNumber & StringTable.CachedText1480() & code)
+            newId = 0
         End Try
 
         Return newId
@@ -177,17 +182,17 @@ Partial Public Class ExportForm
 
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder3.Connection, StringTable.GetString13742() & DataHelpers.CurrentYearId & StringTable.GetString13720() & BatchNumber & StringTable.GetText3782() & newId, True, True, StringTable.EmptyText())
 
-            Dim sql As String = StringTable.GetString13743() & code & StringTable.GetString13725() & itemName & StringTable.GetString1094()
+            Dim sql As String = StringTable.GetString13743() & EscapeSql(code) & StringTable.GetString13725() & EscapeSql(itemName) & StringTable.GetString1094()
 
-            sql &= StringTable.GetString13744() & field3 & StringTable.GetString13745() & field4 & StringTable.GetString13746() & value1 & StringTable.GetString13747() & value2 & StringTable.GetString1076()
+            sql &= StringTable.GetString13744() & EscapeSql(field3) & StringTable.GetString13745() & EscapeSql(field4) & StringTable.GetString13746() & value1 & StringTable.GetString13747() & value2 & StringTable.GetString1076()
 
             sql &= StringTable.GetString13748() & value3 & StringTable.GetString13729() & amount1 & StringTable.GetString13730() & amount2 & StringTable.GetString13731() & amount3 & StringTable.GetString13749() & amount4 & StringTable.GetString13733() & amount5 & StringTable.GetString1076()
 
-            sql &= StringTable.GetString13750() & extra1 & StringTable.GetString13735() & extra2 & StringTable.GetString13736() & extra3 & StringTable.GetString13737() & extra4 & StringTable.GetString13751() & extra5 & StringTable.GetString1094()
+            sql &= StringTable.GetString13750() & EscapeSql(extra1) & StringTable.GetString13735() & EscapeSql(extra2) & StringTable.GetString13736() & EscapeSql(extra3) & StringTable.GetString13737() & EscapeSql(extra4) & StringTable.GetString13751() & EscapeSql(extra5) & StringTable.GetString1094()
 
             sql &= StringTable.GetString13752() & amount6 & StringTable.GetString13753() & amount7 & StringTable.GetString13754() & amount8 & StringTable.GetString13755() & amount9 & StringTable.GetString13756() & amount10 & StringTable.GetString1076()
 
-            sql &= StringTable.GetString13757() & extra6 & StringTable.GetString13758() & extra7 & StringTable.GetString13759() & extra8 & StringTable.GetString13760() & extra9 & StringTable.GetString13761() & extra10 & StringTable.GetString1059()
+            sql &= StringTable.GetString13757() & EscapeSql(extra6) & StringTable.GetString13758() & EscapeSql(extra7) & StringTable.GetString13759() & EscapeSql(extra8) & StringTable.GetString13760() & EscapeSql(extra9) & StringTable.GetString13761() & EscapeSql(extra10) & StringTable.GetString1059()
 
             sql &= StringTable.GetText3753() & newId
 
@@ -196,6 +201,7 @@ Partial Public Class ExportForm
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder3.Connection, StringTable.GetString13742() & DataHelpers.CurrentYearId & StringTable.GetString13720() & BatchNumber & StringTable.GetText3782() & newId, True, True, StringTable.EmptyText())
         Catch
             MsgBox(Err.Description, , StringTable.StringAt6590() & rowNumber & StringTable.CachedText1480() & code)
+            Return False
         End Try
         Return True
     End Function

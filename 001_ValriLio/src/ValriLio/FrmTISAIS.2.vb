@@ -129,8 +129,7 @@ Partial Public Class FrmTISAIS
                                               ByVal xProcVal As Double, ByVal xInfCateCd As String, ByVal xDeriVal As Double, Optional ByVal xT1 As String = "", Optional ByVal xT2 As String = "", _
                                               Optional ByVal xT3 As String = "", Optional ByVal xT4 As String = "", Optional ByVal xT5 As String = "", _
                                               Optional ByVal xN1 As Double = 0, Optional ByVal xN2 As Double = 0, Optional ByVal xN3 As Double = 0, Optional ByVal xN4 As Double = 0, Optional ByVal xN5 As Double = 0) As Integer
-        ' This stays 0 if GetNextId throws. Once an id is taken it is returned even when a later
-        ' update fails.
+        ' This is 0 when any step fails, so the caller can tell a record that was not saved.
         Dim tabid1 As Integer = 0
         Try
             tabid1 = GetNextId(structCQ.Con, "TISAISMast", -1)
@@ -152,6 +151,7 @@ Partial Public Class FrmTISAIS
             ' The caption carries the option flag and category, so the user can tell which summary
             ' entry failed.
             MsgBox(Err.Description, , "Main" & xOptFlag & "-" & xInfCate)
+            tabid1 = 0
         End Try
         Return tabid1
     End Function
@@ -178,8 +178,9 @@ Partial Public Class FrmTISAIS
             DBQuery(structCQ.Con, eSQL, True, True, "")
             DBQuery(structCQ.Con, "UPDATE TISAISDet SET CYEAR=" & AssYear & ",AssId=" & AssId & " WHERE TABID=" & tabid1, True, True, "")
         Catch ex As Exception
-            ' A failure shows only this message; the function still returns True below.
+            ' A failure shows this message and returns False.
             MsgBox(Err.Description, , "Detail" & xOptFlag & "-" & xPartNM)
+            Return False
         End Try
         Return True
     End Function
