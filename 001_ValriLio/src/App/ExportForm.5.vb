@@ -37,6 +37,7 @@ Namespace App
                 SeventhButton.BackColor = Color.White
                 TenthButton.BackColor = Color.White
                 SixthButton.BackColor = Color.White
+                EighteenthButton.BackColor = Color.White
                 ' The mode keys are Object, so each Case is a late-bound comparison. The first
                 ' matching Case wins, so if two keys hold the same value, only the earlier branch
                 ' runs.
@@ -183,8 +184,9 @@ Namespace App
         End Sub
 
         Public Sub OnAddClicked(ByVal sender As Object, ByVal e As EventArgs)
+            InfoCodeCombo.SelectedIndex = -1
             ApplyMode(DetailModeValue, StringTable.GetString13801())
-            ' ApplyMode has already loaded the rows using the combo selection left from before.
+            ' The selection is cleared first, so ApplyMode loads the rows unfiltered.
             ' The list is rebuilt only afterwards, for the next load.
             DataHelpers.FillComboBox(DataHelpers.ConnectionHolder3.Connection, StringTable.GetString13802() & DataHelpers.CurrentCompanyId & StringTable.GetString9280() & BatchNumber & StringTable.GetString13763() & ChosenIndex & StringTable.GetString13764() & DetailModeValue, InfoCodeCombo, False)
             ' The "all" entry at index 0 is why ApplyMode filters only when SelectedIndex > 0.
@@ -192,6 +194,7 @@ Namespace App
         End Sub
 
         Public Sub OnEditClicked(ByVal sender As Object, ByVal e As EventArgs)
+            InfoCodeCombo.SelectedIndex = -1
             ApplyMode(ModeEdit, StringTable.GetString13803())
             DataHelpers.FillComboBox(DataHelpers.ConnectionHolder3.Connection, StringTable.GetString13802() & DataHelpers.CurrentCompanyId & StringTable.GetString9280() & BatchNumber & StringTable.GetString13763() & ChosenIndex & StringTable.GetString13764() & ModeEdit, InfoCodeCombo, False)
             InfoCodeCombo.Items.Insert(0, StringTable.GetAllText()) : InfoCodeCombo.SelectedIndex = 0
@@ -212,6 +215,7 @@ Namespace App
         End Sub
 
         Private Sub OnRefreshClicked(ByVal sender As Object, ByVal e As EventArgs)
+            InfoCodeCombo.SelectedIndex = -1
             ApplyMode(ModeRefresh, StringTable.GetString13807())
             DataHelpers.FillComboBox(DataHelpers.ConnectionHolder3.Connection, StringTable.GetString13802() & DataHelpers.CurrentCompanyId & StringTable.GetString9280() & BatchNumber & StringTable.GetString13763() & ChosenIndex & StringTable.GetString13764() & ModeRefresh, InfoCodeCombo, False)
             InfoCodeCombo.Items.Insert(0, StringTable.GetAllText()) : InfoCodeCombo.SelectedIndex = 0

@@ -11,7 +11,11 @@ Partial Public Class FrmTISAIS
     ''' imports them: every row under AISDATA, the section in OPTFLAG.
     ''' </summary>
     Private Sub CallAIS(ByVal xOptFlag As Integer, ByVal xTitle As String)
+        ' A category chosen in another section does not filter this one. Clearing it raises
+        ' SelectedIndexChanged, which loads this section once more.
+        Dim NewSection As Boolean = xOptFlag <> OptFlag
         OptFlag = xOptFlag
+        If NewSection Then CboInfoCd.SelectedIndex = -1
         If xTitle <> "" Then lblTitle.Text = xTitle
         Dim CondStr As String = " WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND TAFLAG=" & AISDATA & " AND OPTFLAG=" & OptFlag
         If CboInfoCd.SelectedIndex > 0 Then CondStr &= " AND INFCATE='" & CboInfoCd.Text.Replace("'", "''") & "'"
