@@ -49,6 +49,8 @@ Namespace App
                     ' Err.Description here carries that exception's message. The same holds for
                     ' every MsgBox below that reads Err.Description.
                     MsgBox(StringTable.GetString13843() & Err.Description, MsgBoxStyle.Information)
+                    excelApp.Quit()
+                    Exit Sub
                 End Try
                 workbook = excelApp.Workbooks(1)
                 ' Turns off Excel's compatibility check for this workbook, so a save into a format
@@ -881,6 +883,11 @@ Namespace App
                     ' A failure in SaveAs, Close or Quit skips every line after it in this block,
                     ' RunProgram included.
                     MsgBox(Err.Description, MsgBoxStyle.OkOnly)
+                    Try
+                        workbook.Close(False)
+                    Catch
+                    End Try
+                    excelApp.Quit()
                 End Try
             Catch ex As Exception
                 MsgBox(Err.Description, MsgBoxStyle.OkOnly)

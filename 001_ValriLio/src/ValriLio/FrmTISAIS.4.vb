@@ -42,12 +42,14 @@ Partial Public Class FrmTISAIS
             Dim SFlName As String = REPORTPATH & "\AIS_" & CmpPAN & ".XLS"
 
 
-            ' If the template fails to open, only a message is shown. Workbooks(1) on the next
-            ' step then has nothing to return and the outer handler takes over.
+            ' If the template fails to open, a message is shown, Excel is quit and the report
+            ' stops.
             Try
                 WB.Workbooks.Open(BLANKXLSPATH & "\REPORT.xls")
             Catch
                 MsgBox("XLS File Open Error !" & Err.Description, MsgBoxStyle.Information)
+                WB.Quit()
+                Exit Sub
             End Try
 
             ' WB is a new Excel instance, so the template is the only open workbook and index 1
@@ -906,6 +908,11 @@ Partial Public Class FrmTISAIS
                 ViewExcelFile(SFlName)
             Catch
                 MsgBox(Err.Description)
+                Try
+                    WBN.Close(False)
+                Catch
+                End Try
+                WB.Quit()
             End Try
         Catch
             MsgBox(Err.Description)
