@@ -32,7 +32,7 @@ Partial Public Class ExportForm
                 Next
                 line &= StringTable.CachedText1528()
                 My.Computer.FileSystem.WriteAllText(filePath, line, True)
-                If headerRow < headerGrid.RowCount Then
+                If headerRow >= 0 AndAlso headerRow < headerGrid.RowCount Then
                     line = StringTable.GetInitialText()
                     For valueCol = 0 To headerGrid.ColumnCount - 1
                         ' Delimiter text inside a value is replaced so it cannot split the value
@@ -63,7 +63,7 @@ Partial Public Class ExportForm
             For rowIndex = 0 To grid.RowCount - 1
                 line = StringTable.GetInitialText()
                 For colIndex = 0 To grid.ColumnCount - 1
-                    If grid.Columns(colIndex).Visible And excludedColumns.IndexOf(grid.Columns(colIndex).Name) = -1 Then
+                    If grid.Columns(colIndex).Visible And excludedColumns.ToUpper().IndexOf(grid.Columns(colIndex).Name.ToUpper()) = -1 Then
                         line &= Replace(CStr(grid(colIndex, rowIndex).Value), StringTable.GetString1076(), StringTable.GetString1155()) & StringTable.GetString1076()
                     End If
                 Next
@@ -139,7 +139,7 @@ Partial Public Class ExportForm
                 ' + 1) starts right after it. For "ab[x]cd" with "[" and "]", startIndex is 2 and
                 ' endIndex is 5, so slot 2 is "ab" and slot 3 is "cd".
                 Dim endIndex As Integer = text.IndexOf(endMarker) + endMarker.Length()
-                parts(1) = Mid(text, startIndex + startMarker.Length + 1, endIndex - (startIndex + startMarker.Length + 1) - startMarker.Length)
+                parts(1) = Mid(text, startIndex + startMarker.Length + 1, endIndex - (startIndex + startMarker.Length) - endMarker.Length)
                 parts(2) = Mid(text, 1, startIndex)
                 parts(3) = Mid(text, endIndex + 1)
 

@@ -66,9 +66,8 @@ Partial Public Class FrmTISAIS
             For i1 = 0 To dg.RowCount - 1
                 aa = ""
                 For i2 = 0 To dg.ColumnCount - 1
-                    ' The row test compares names with case, so header and row cells line up only
-                    ' when the exclusion names match column names in case.
-                    If dg.Columns.Item(i2).Visible And ExclColNmStr.IndexOf(dg.Columns.Item(i2).Name) = -1 Then aa = aa & Replace(dg.Item(i2, i1).Value, ",", " ") & ","
+                    ' The row test ignores case too, so every value stays under its header.
+                    If dg.Columns.Item(i2).Visible And ExclColNmStr.ToUpper.IndexOf(dg.Columns.Item(i2).Name.ToUpper) = -1 Then aa = aa & Replace(dg.Item(i2, i1).Value, ",", " ") & ","
                 Next
                 aa = aa & vbCrLf
                 My.Computer.FileSystem.WriteAllText(xFile, aa, True)
@@ -145,7 +144,7 @@ Partial Public Class FrmTISAIS
                 Dim endPos As Integer = xTOutText.IndexOf(trEndTag) + trEndTag.Length
                 ' Mid is 1-based, hence the +1. Example: "ab<tr>xy</tr>cd" gives startPos 2 and
                 ' endPos 13, so Mid(text, 7, 2) = "xy", slot 2 = "ab" and slot 3 = "cd".
-                result(1) = Mid(xTOutText, startPos + trStartTag.Length + 1, endPos - (startPos + trStartTag.Length + 1) - trStartTag.Length)
+                result(1) = Mid(xTOutText, startPos + trStartTag.Length + 1, endPos - (startPos + trStartTag.Length) - trEndTag.Length)
                 result(2) = Mid(xTOutText, 1, startPos)
                 result(3) = Mid(xTOutText, endPos + 1)
             End If
