@@ -14,9 +14,10 @@ Partial Public Class ExportForm
     ''' </summary>
     Private Sub ExportToExcelClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If MsgBox(StringTable.GetString13955(), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            Dim excelApp As Microsoft.Office.Interop.Excel.Application = Nothing
+            Dim workbook As Microsoft.Office.Interop.Excel.Workbook = Nothing
             Try
-                Dim excelApp As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.ApplicationClass
-                Dim workbook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+                excelApp = New Microsoft.Office.Interop.Excel.ApplicationClass
                 Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
 
                 ' Data rows start at row 6 on both sheets, and rows above that are never written,
@@ -28,8 +29,7 @@ Partial Public Class ExportForm
                 Dim outputPath As String = DataHelpers.ExportRoot & StringTable.GetString13956() & DataHelpers.ExportSubfolder & StringTable.CachedText1435() & DataHelpers.CurrentUnitId & StringTable.GetString13841()
                 Try
                     ' Missing.Value fills each optional argument of Workbooks.Open. If opening
-                    ' fails, only a message is shown and the code carries on, so the next steps
-                    ' depend on a workbook being present in this Excel instance.
+                    ' fails, a message is shown, Excel is shut down and the export stops.
                     excelApp.Workbooks.Open(DataHelpers.TemplateRoot & StringTable.GetString13957(), _
                                        Missing.Value, _
                                        Missing.Value, _
@@ -47,6 +47,8 @@ Partial Public Class ExportForm
                                        Missing.Value)
                 Catch ex As Exception
                     MsgBox(StringTable.GetString13843() & Err.Description, MsgBoxStyle.Information)
+                    QuitExcel(excelApp, Nothing)
+                    Exit Sub
                 End Try
                 ' The template is the only workbook opened in this new Excel instance, so it is
                 ' item 1 (the collection is 1-based).
@@ -265,13 +267,38 @@ Partial Public Class ExportForm
                     End If
                 Catch ex As Exception
                     MsgBox(Err.Description)
+                    QuitExcel(excelApp, workbook)
                 End Try
             Catch ex As Exception
                 ' This also catches failures in creating the Excel instance and in the queries. A
-                ' failure here skips the save and Quit calls above.
+                ' failure here skips the save above; Excel is shut down here instead.
                 MsgBox(Err.Description)
+                Try
+                    If DataHelpers.ConnectionHolder3.Reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder3.Reader.IsClosed Then
+                        DataHelpers.CloseReader(DataHelpers.ConnectionHolder3.Command, DataHelpers.ConnectionHolder3.Reader, Nothing)
+                    End If
+                Catch
+                End Try
+                Try
+                    MainForm.GetProgressForm().Close()
+                Catch
+                End Try
+                QuitExcel(excelApp, workbook)
             End Try
         End If
+    End Sub
+
+    Private Sub QuitExcel(ByVal excelApp As Microsoft.Office.Interop.Excel.Application, ByVal workbook As Microsoft.Office.Interop.Excel.Workbook)
+        If excelApp Is Nothing Then Return
+        Try
+            excelApp.DisplayAlerts = False
+            If workbook IsNot Nothing Then workbook.Close(False)
+        Catch
+        End Try
+        Try
+            excelApp.Quit()
+        Catch
+        End Try
     End Sub
 End Class
 End Namespace
