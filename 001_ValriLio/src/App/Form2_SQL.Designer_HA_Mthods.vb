@@ -79,6 +79,8 @@ Partial Public Class DataEntryForm
                 ResetEditState(sender, e)
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.LocalizedText7687)
+            ResetEditState(sender, e)
         End Try
     End Sub
 
@@ -192,7 +194,8 @@ Partial Public Class DataEntryForm
                     End If
                 Catch
                 End Try
-                Dim cmd As OleDbCommand = Nothing, reader As OleDbDataReader, row As Integer = 0 : DetailColumn.Visible = ShowDetailCheckBox.Checked
+                Dim cmd As OleDbCommand = Nothing, reader As OleDbDataReader = Nothing, row As Integer = 0 : DetailColumn.Visible = ShowDetailCheckBox.Checked
+                Try
                 ExtraColumn1.Visible = ShowExtraCheckBox.Checked : ExtraColumn2.Visible = ShowExtraCheckBox.Checked : ExtraColumn3.Visible = ShowExtraCheckBox.Checked : ExtraColumn4.Visible = ShowExtraCheckBox.Checked : ExtraColumn5.Visible = ShowExtraCheckBox.Checked
                 ExtraColumn6.Visible = ShowExtraCheckBox.Checked : ExtraColumn7.Visible = ShowExtraCheckBox.Checked : ExtraColumn8.Visible = ShowExtraCheckBox.Checked : ExtraColumn9.Visible = ShowExtraCheckBox.Checked : ExtraColumn10.Visible = ShowExtraCheckBox.Checked
                 ExtraColumn11.Visible = ShowExtraCheckBox.Checked : ExtraColumn12.Visible = ShowExtraCheckBox.Checked
@@ -240,12 +243,15 @@ Partial Public Class DataEntryForm
                         End While : reader.Close() : cmd.Dispose() : LedgerGrid.Focus()
                     End If
                 End If
-                If opened Then
-                    Try
-                        conn.Close()
-                    Catch
-                    End Try
-                End If
+                Finally
+                    If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+                    If opened Then
+                        Try
+                            conn.Close()
+                        Catch
+                        End Try
+                    End If
+                End Try
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.LocalizedText7687)

@@ -67,6 +67,8 @@ Partial Public Class GPurcSale
     ''' is cleared first.
     ''' </summary>
     Private Sub FillOldGoodsGrid()
+        Dim Tmpconn As OleDbConnection = structY.Con, para As Boolean = False
+        Dim Rdr As OleDbDataReader = Nothing
         Try
             If RdExpenditure.Checked Then
                 ' Setting Checked raises RdInvc.CheckedChanged, which is handled by
@@ -90,7 +92,6 @@ Partial Public Class GPurcSale
                     TxtInvHelp.Focus()
                     Exit Sub
                 End If
-                Dim Tmpconn As OleDbConnection = structY.Con, para As Boolean = False
                 Try
                     If Val(CboFYr.Text) <> CurrYear And Val(CboFYr.Text) > 0 Then
                         ' Any positive year other than CurrYear opens that year's ACCYEAR.MDB
@@ -106,7 +107,6 @@ Partial Public Class GPurcSale
 
                 Dim Cmd As OleDbCommand = Nothing
                 Dim i As Integer = 0
-                Dim Rdr As OleDbDataReader
                 ' Due date appears only for whole invoices. Goods, unit, rate and tax-rate columns
                 ' appear only for goods lines.
                 DgODue.Visible = RdInvc.Checked
@@ -234,7 +234,10 @@ Partial Public Class GPurcSale
             End If
         Catch
             ' Any failure in the listing is reported under ERR#GOODS, and the rows added so far
-            ' stay in the grid.
+            ' stay in the grid. A reader and a past-year connection left open by the failure
+            ' are closed first.
+            If Rdr IsNot Nothing AndAlso Not Rdr.IsClosed Then Rdr.Close()
+            If para Then Tmpconn.Close()
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GOODS")
         End Try
     End Sub
