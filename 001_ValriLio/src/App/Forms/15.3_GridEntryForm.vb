@@ -76,6 +76,7 @@ Partial Public Class GridEntryForm
     Private Sub UpdateButtonStates()
         'Selecting the start cell
         If Grid.Rows.Count = 0 Then
+            ViewButton.Enabled = False
             EditButton.Enabled = False
             DeleteButton.Enabled = False
         Else
@@ -88,10 +89,14 @@ Partial Public Class GridEntryForm
         End If
     End Sub
 
+    Private Shared Function EscapeSqlText(ByVal value As String) As String
+        Return value.Replace("'", "''")
+    End Function
+
     Public Function ValidateInput() As Boolean
         Dim isValid As Boolean = False
         If CodeTextBox.Text.Trim <> StringTable.Empty Then
-            Dim existingId As Integer = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.StringAt27888 + UCase(CodeTextBox.Text.Trim) + StringTable.GetString1059, True)
+            Dim existingId As Integer = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.StringAt27888 + EscapeSqlText(UCase(CodeTextBox.Text.Trim)) + StringTable.GetString1059, True)
             If existingId = 0 Or _isEditing = True And _currentId = existingId Then
                 isValid = True
             Else
@@ -110,11 +115,11 @@ Partial Public Class GridEntryForm
                     _currentId = DataHelpers.GetNextId(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2440, -1)
 
                     DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.CachedString14904 & _currentId & StringTable.ValuesEnd, True, True, StringTable.Empty)
-                    DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27891 & _currentId & StringTable.GetString1160 & CodeTextBox.Text.Trim & StringTable.LazyString2228 & NameTextBox.Text.Trim & StringTable.GetString1129, True, True, StringTable.Empty)
+                    DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27891 & _currentId & StringTable.GetString1160 & EscapeSqlText(CodeTextBox.Text.Trim) & StringTable.LazyString2228 & EscapeSqlText(NameTextBox.Text.Trim) & StringTable.GetString1129, True, True, StringTable.Empty)
 
                 Else
                     If DataHelpers.ExecuteScalar(DataHelpers.Db.connectionString, StringTable.LookupString15367 & _currentId, True) = 0 Then
-                        DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27891 & _currentId & StringTable.GetString1160 & CodeTextBox.Text.Trim & StringTable.LazyString2228 & NameTextBox.Text.Trim & StringTable.GetString1129, True, True, StringTable.Empty)
+                        DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27891 & _currentId & StringTable.GetString1160 & EscapeSqlText(CodeTextBox.Text.Trim) & StringTable.LazyString2228 & EscapeSqlText(NameTextBox.Text.Trim) & StringTable.GetString1129, True, True, StringTable.Empty)
 
                     End If
                 End If
@@ -123,7 +128,7 @@ Partial Public Class GridEntryForm
                 Dim query As String = StringTable.Empty
 
                 Dim typeText As String = IIf(TypeOption1.Checked, TypeOption1.Text, IIf(TypeOption2.Checked, TypeOption2.Text, IIf(TypeOption4.Checked, TypeOption4.Text, TypeOption3.Text)))
-                query = StringTable.CachedString14905 + CodeTextBox.Text + StringTable.CachedString14906 + AliasTextBox.Text + StringTable.AliasPart + NoteTextBox.Text + StringTable.NotePart + NameTextBox.Text.Trim + StringTable.GetString1059
+                query = StringTable.CachedString14905 + EscapeSqlText(CodeTextBox.Text) + StringTable.CachedString14906 + EscapeSqlText(AliasTextBox.Text) + StringTable.AliasPart + EscapeSqlText(NoteTextBox.Text) + StringTable.NotePart + EscapeSqlText(NameTextBox.Text.Trim) + StringTable.GetString1059
 
                 query += StringTable.GetString1088 & IIf(TypeOption1.Checked, 1, IIf(TypeOption2.Checked, 2, IIf(TypeOption4.Checked, 4, 3))) & StringTable.CachedString14907 & IIf(CategoryOption1.Checked, 1, IIf(CategoryOption3.Checked, 3, IIf(CategoryOption4.Checked, 4, 2))) & StringTable.CachedString14908 & NumberTextBox.Value
                 query += StringTable.CachedString14910 + typeText + StringTable.GetString1059
@@ -131,15 +136,15 @@ Partial Public Class GridEntryForm
                 query += StringTable.GetString1121 & _currentId
 
                 DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, query, True, True, StringTable.Empty)
-                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27892 & CodeTextBox.Text.Trim & StringTable.LogNamePart & NameTextBox.Text.Trim & StringTable.LogTypePart & typeText & StringTable.GetString9022 & NoteTextBox.Text.Trim & StringTable.CachedText1460 & _currentId, True, True, StringTable.Empty)
-                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27893 & CodeTextBox.Text.Trim & StringTable.StringEntry10972 & NameTextBox.Text.Trim & StringTable.StringAt27894 & _currentId, True, True, StringTable.Empty)
-                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27895 & CodeTextBox.Text.Trim & StringTable.StringEntry10972 & NameTextBox.Text.Trim & StringTable.StringAt27896 & typeText & StringTable.StringAt27894 & _currentId, True, True, StringTable.Empty)
+                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27892 & EscapeSqlText(CodeTextBox.Text.Trim) & StringTable.LogNamePart & EscapeSqlText(NameTextBox.Text.Trim) & StringTable.LogTypePart & typeText & StringTable.GetString9022 & EscapeSqlText(NoteTextBox.Text.Trim) & StringTable.CachedText1460 & _currentId, True, True, StringTable.Empty)
+                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27893 & EscapeSqlText(CodeTextBox.Text.Trim) & StringTable.StringEntry10972 & EscapeSqlText(NameTextBox.Text.Trim) & StringTable.StringAt27894 & _currentId, True, True, StringTable.Empty)
+                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt27895 & EscapeSqlText(CodeTextBox.Text.Trim) & StringTable.StringEntry10972 & EscapeSqlText(NameTextBox.Text.Trim) & StringTable.StringAt27896 & typeText & StringTable.StringAt27894 & _currentId, True, True, StringTable.Empty)
 
                 '*********************Lembaran kerja
                 DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.CachedString14912 & WorksheetTypeComboBox.SelectedIndex + 1 & StringTable.LocalizedText7720 & WorksheetModeComboBox.SelectedIndex + 1 & StringTable.GetString1046 & _currentId, True, True, StringTable.Empty)
 
                 DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.StringAt27897 & IIf(CustomOption.Checked, 1, 0) & StringTable.StringAt27898 & GetTextBox4.Value & StringTable.StringAt27899 & GetTextBox3.Value & StringTable.StringAt27900 & ExtraTextBox.Value & StringTable.StringAt27901 & IIf(GetCheckBox1.Checked, StringTable.GetString1018, StringTable.GetString1102) & StringTable.GetString1135 & _currentId, True, True, StringTable.Empty)
-                DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.StringAt27902 & GetTextBox5.Text.Trim & StringTable.GetString1135 & _currentId, True, True, StringTable.Empty)
+                DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.StringAt27902 & EscapeSqlText(GetTextBox5.Text.Trim) & StringTable.GetString1135 & _currentId, True, True, StringTable.Empty)
                 DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.StringAt27903 & GetTextBox8.Value & StringTable.StringAt27904 & GetTextBox9.Value & StringTable.StringAt27905 & GetTextBox6.Value & StringTable.StringAt27906 & GetTextBox7.Value & StringTable.GetString1121 & _currentId, False, True, StringTable.Empty)
                 If CustomOption.Checked Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.StringAt27907 & _currentId, True, True, StringTable.Empty)
@@ -237,7 +242,7 @@ Partial Public Class GridEntryForm
                 End If
             End If
         Catch
-
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
 
         Grid.Focus()
@@ -312,6 +317,9 @@ Partial Public Class GridEntryForm
             DataHelpers.DataConnection.reader.Close()
 
         Catch
+            If Not IsNothing(DataHelpers.DataConnection.reader) AndAlso Not DataHelpers.DataConnection.reader.IsClosed Then
+                DataHelpers.DataConnection.reader.Close()
+            End If
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
