@@ -118,7 +118,7 @@ Partial Class AccountMergeForm
         Me.FromAccountBox.DbCondition = ""
         Me.FromAccountBox.DbFieldNames = New String() {"Code", "Grp_Code", "AC_OpenDT", "SlsMan", "SBT", "PriceList", "City", "GRel_Flag", "Rel_Flag"}
         Me.FromAccountBox.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
-        Me.FromAccountBox.DbGridHeadText = New String() {"Account Code", "Group Code", "O/P Bal Dt", "Salsman", "Price List", "City", "O/P Bal Dt", "cGr", "Mark"}
+        Me.FromAccountBox.DbGridHeadText = New String() {"Account Code", "Group Code", "O/P Bal Dt", "Salsman", "SBT", "Price List", "City", "cGr", "Mark"}
         Me.FromAccountBox.DbHelpSize = New System.Drawing.Size(0, 0)
         Me.FromAccountBox.DbSourceFile = "A3cdata.mdf"
         Me.FromAccountBox.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
@@ -169,7 +169,7 @@ Partial Class AccountMergeForm
         Me.ToAccountBox.DbCondition = ""
         Me.ToAccountBox.DbFieldNames = New String() {"Code", "Grp_Code", "AC_OpenDT", "SlsMan", "SBT", "PriceList", "City", "GRel_Flag", "Rel_Flag"}
         Me.ToAccountBox.DbFieldWidth = New Integer() {200, 70, 100, 60, 60, 100, 1, 1, 1}
-        Me.ToAccountBox.DbGridHeadText = New String() {"Account Code", "Group Code", "O/P Bal Dt", "Salsman", "Price List", "City", "O/P Bal Dt", "cGr", "Mark"}
+        Me.ToAccountBox.DbGridHeadText = New String() {"Account Code", "Group Code", "O/P Bal Dt", "Salsman", "SBT", "Price List", "City", "cGr", "Mark"}
         Me.ToAccountBox.DbHelpSize = New System.Drawing.Size(0, 0)
         Me.ToAccountBox.DbSourceFile = "A3cdata.mdf"
         Me.ToAccountBox.DbSourceType = mySWTOOL.melraRel.DbSrcTy.Access
