@@ -62,12 +62,10 @@ Public Class AccountMergeForm
         Else
             ' Reads the target account, whose Code and Grp_Code are written into the moved rows
             ' below, so the reader stays open until every update has run.
-            Cm = New OleDb.OleDbCommand("Select [Code],[Grp_Code] from [Ac_Mast] where id=" & PrevId, DataHelpers.ConnectionHolder.connectionString)
+            Cm = New OleDb.OleDbCommand("Select [Code],[Grp_Code],[AC_OpenDT],[SBT] from [Ac_Mast] where id=" & PrevId, DataHelpers.ConnectionHolder.connectionString)
             Rs = Cm.ExecuteReader
+            Try
             Rs.Read()
-            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, "update [trn_main] set [Party]='" & SqlText(Rs("Code").ToString.Trim) & "'," & "AmtId=" & PrevId & " where AmtId=" & NewId, True, True, "")
-            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, "update [trn_main] set [Party]='" & SqlText(Rs("Code").ToString.Trim) & "'," & "Addl_Amt2='" & SqlText(Rs("Grp_Code").ToString.Trim) & "'" & "," & "AmtId=" & PrevId & " where AmtId=" & NewId, True, True, "")
-            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, "update [trn_main] set [Party]='" & SqlText(Rs("Code").ToString.Trim) & "'," & "Addl_Amt2='" & SqlText(Rs("Grp_Code").ToString.Trim) & "'" & "," & "AmtId=" & PrevId & " where AmtId=" & NewId, True, True, "")
 
             Sq = "update trn_main set [Party]='" & SqlText(Rs("Code").ToString.Trim) & "'," & _
                                       "Bank='" & SqlText(Rs("Grp_Code").ToString.Trim) & "'," & _
@@ -78,12 +76,18 @@ Public Class AccountMergeForm
 
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, Sq, True, True, "")
 
+            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, "update [trn_main] set [Party]='" & SqlText(Rs("Code").ToString.Trim) & "'," & "Addl_Amt2='" & SqlText(Rs("Grp_Code").ToString.Trim) & "'" & "," & "AmtId=" & PrevId & " where AmtId=" & NewId, True, True, "")
+            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, "update [trn_main] set [Party]='" & SqlText(Rs("Code").ToString.Trim) & "'," & "AmtId=" & PrevId & " where AmtId=" & NewId, True, True, "")
+            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, "update [trn_main] set [Party]='" & SqlText(Rs("Code").ToString.Trim) & "'," & "Addl_Amt2='" & SqlText(Rs("Grp_Code").ToString.Trim) & "'" & "," & "AmtId=" & PrevId & " where AmtId=" & NewId, True, True, "")
+
             '********************* STK JV ***********************
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, "update STK_JV set [Customer]='" & SqlText(Rs("Code").ToString.Trim) & "'," & "Currency1='" & SqlText(Rs("Grp_Code").ToString.Trim) & "'," & "AmtId=" & PrevId & " where AmtId=" & NewId, True, True, "")
 
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, "update Gl_Trnmain set [Party]='" & SqlText(Rs("Code").ToString.Trim) & "'," & "AmtId=" & PrevId & " where AmtId=" & NewId, True, True, "")
 
+            Finally
             Call DataHelpers.CloseDbObjects(Cm, Rs, DbCon)
+            End Try
             Global.App.Forms2.MainForm.ComingForm.RefreshRow()
         End If
         ' Reached both after a merge and after the same-account message.
