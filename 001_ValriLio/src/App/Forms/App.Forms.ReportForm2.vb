@@ -217,8 +217,8 @@ Partial Public Class ReportForm2
                                 docInfo += ReportHelpers.FormatNumberValue(subjName(j)(7), StringTable.bbk)
                                 docInfo += Space(1)
                                 docInfo += ReportHelpers.FormatNumberValue((subjName(j)(6) * subjName(j)(7)), StringTable.CachedText1523)
-                                If (Len(subjName) > 2) Then
-                                    If j <> (Len(subjName) - 1) Then
+                                If (CallByName(subjName, StringTable.aot, CallType.Get) > 2) Then
+                                    If j <> (CallByName(subjName, StringTable.aot, CallType.Get) - 1) Then
                                         ReportHelpers.AppendToBuffer(outLines, docInfo)
                                         ReportHelpers.LineCount += 1
 
