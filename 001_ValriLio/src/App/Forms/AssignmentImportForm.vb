@@ -50,7 +50,7 @@ Public Class AssignmentImportForm
     End Sub
     Private Sub BtnBrw_Click(sender As Object, e As EventArgs) Handles BtnBrw.Click
         Try
-            Dim yer As Integer = 2016
+            Dim yer As Integer = CInt(DataHelpers.RunCounter)
             Dim fl As New System.Windows.Forms.FolderBrowserDialog()
             If fl.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 TxtPath.Text = fl.SelectedPath
@@ -60,6 +60,7 @@ Public Class AssignmentImportForm
                     MsgBox(DbFile & StringTable.StringAt33105, MsgBoxStyle.Information)
                     BtnBrw.Focus()
                 Else
+                    If OcON IsNot Nothing Then OcON.Close()
                     OcON = New OleDb.OleDbConnection(StringTable.ResourceString14083 & DbFile)
                     OcON.Open()
                     Try
@@ -81,6 +82,7 @@ Public Class AssignmentImportForm
                         DataHelpers.EndSetCmdORordeR(ocmd, order)
 
                     Catch ex As Exception
+                        MsgBox(Err.Description, MsgBoxStyle.Critical)
 
                     End Try
                 End If
@@ -125,18 +127,18 @@ Public Class AssignmentImportForm
                         ocmd = New OleDb.OleDbCommand(StringTable.StringAt33109 & dgAss.Item(DgId.Index, asse_row).Value & StringTable.GetString1059, OcON)
                         order = ocmd.ExecuteReader()
                         order.Read()
-                        Dim Trndt As String = (order(StringTable.StringAt33090).ToString).Trim
-                        Dim DueDt As String = (order(StringTable.StringAt33091).ToString).Trim
                         If order.HasRows Then
+                            Dim Trndt As String = (order(StringTable.StringAt33090).ToString).Trim
+                            Dim DueDt As String = (order(StringTable.StringAt33091).ToString).Trim
                             If DataHelpers.GetScalar(DataHelpers.DataConnection.connectionString, StringTable.StringAt33110 & dgAss.Item(DgId.Index, asse_row).Value & StringTable.GetString1059, True) = 0 Then
                                 AssShotCode = DataHelpers.GetNextNumber(DataHelpers.DataConnection.connectionString, StringTable.CachedString784, 1001)
                                 DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.ResourceString14093 & AssShotCode & StringTable.GetString1160 & order(StringTable.StringAt33107).ToString.Replace(StringTable.GetString1059, StringTable.EmptyText) & StringTable.GetString1129, True, True, StringTable.EmptyText)
                                 clm = StringTable.ResourceString14098 & BalanceTools.Choice29 & StringTable.EmptyText
                                 clm += StringTable.LazyString2237 & dbCode & StringTable.StringAt33072 & dbName & StringTable.GetString1059
                                 clm += StringTable.LazyString2238 & crCode & StringTable.StringAt33073 & crName & StringTable.GetString1059
-                                clm += StringTable.LazyString2240 & order(StringTable.StringAt12279).ToString & StringTable.SqlText1 & order(StringTable.StringAt12277).ToString & StringTable.GetString1059
-                                clm += StringTable.LazyString2246 & order(StringTable.GetString5774).ToString & StringTable.SqlText2 & order(StringTable.StringAt33111).ToString & StringTable.GetString1059
-                                clm += StringTable.LazyString2247 & order(StringTable.StringAt33112).ToString & StringTable.GetString1059
+                                clm += StringTable.LazyString2240 & EscSql(order(StringTable.StringAt12279).ToString) & StringTable.SqlText1 & EscSql(order(StringTable.StringAt12277).ToString) & StringTable.GetString1059
+                                clm += StringTable.LazyString2246 & EscSql(order(StringTable.GetString5774).ToString) & StringTable.SqlText2 & EscSql(order(StringTable.StringAt33111).ToString) & StringTable.GetString1059
+                                clm += StringTable.LazyString2247 & EscSql(order(StringTable.StringAt33112).ToString) & StringTable.GetString1059
                                 If Trndt <> StringTable.EmptyText And Trndt <> StringTable.StringAt33113 And Trndt.Length >= 10 Then
                                     clm += StringTable.LazyString2251 & SetDateInSaveFormat(Trndt) & StringTable.GetString1059
                                 Else
@@ -147,25 +149,27 @@ Public Class AssignmentImportForm
                                 Else
                                     clm += StringTable.StringAt33115
                                 End If
-                                clm += StringTable.ResourceString14111 & order(StringTable.StringAt33116).ToString & StringTable.LazyString2257 & order(StringTable.StringAt33096).ToString & StringTable.GetString1059
+                                clm += StringTable.ResourceString14111 & EscSql(order(StringTable.StringAt33116).ToString) & StringTable.LazyString2257 & EscSql(order(StringTable.StringAt33096).ToString) & StringTable.GetString1059
                                 clm += StringTable.ResourceString14099
                                 clm += StringTable.GetString1121 & AssShotCode
                                 DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, clm, False, True, StringTable.EmptyText)
                                 Try
                                     If My.Computer.FileSystem.FileExists(TxtPath.Text & StringTable.StringAt33103 & DataHelpers.RunCounter & StringTable.GetString1043 & order(StringTable.GetCachedString2968) & StringTable.StringAt33117) Then
-                                        Dim ocon2 As New OleDb.OleDbConnection(StringTable.ResourceString14083 & TxtPath.Text & StringTable.StringAt33103 & DataHelpers.RunCounter & StringTable.GetString1043 & order(StringTable.GetCachedString2968) & StringTable.StringAt33117)
+                                        Using ocon2 As New OleDb.OleDbConnection(StringTable.ResourceString14083 & TxtPath.Text & StringTable.StringAt33103 & DataHelpers.RunCounter & StringTable.GetString1043 & order(StringTable.GetCachedString2968) & StringTable.StringAt33117)
                                         ocon2.Open()
                                         Dim cmd As New OleDb.OleDbCommand(StringTable.StringAt33118, ocon2)
                                         Dim odr As OleDb.OleDbDataReader
                                         odr = cmd.ExecuteReader()
                                         odr.Read()
                                         If odr.HasRows Then
-                                            DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.StringAt33119 & odr(StringTable.StringAt33120).ToString.Trim & StringTable.SqlText3 & odr(StringTable.StringAt33121).ToString.Trim & StringTable.StringAt33122 & odr(StringTable.StringAt33123).ToString.Trim & StringTable.StringAt33124 & odr(StringTable.StringAt33125).ToString.Trim & StringTable.GetString1135 & AssShotCode, False, True, StringTable.EmptyText)
+                                            DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.StringAt33119 & EscSql(odr(StringTable.StringAt33120).ToString.Trim) & StringTable.SqlText3 & EscSql(odr(StringTable.StringAt33121).ToString.Trim) & StringTable.StringAt33122 & EscSql(odr(StringTable.StringAt33123).ToString.Trim) & StringTable.StringAt33124 & EscSql(odr(StringTable.StringAt33125).ToString.Trim) & StringTable.GetString1135 & AssShotCode, False, True, StringTable.EmptyText)
                                         End If
                                         DataHelpers.EndSetCmdORordeR(cmd, odr)
                                         ocon2.Close()
+                                        End Using
                                     End If
                                 Catch
+                                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                                 End Try
                                 DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.GetString23843 & dgAss.Item(DgId.Index, asse_row).Value & StringTable.GetString1135 & AssShotCode, False, True, StringTable.EmptyText)
                                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14094 & AssShotCode & StringTable.SqlClosingText, True, True, StringTable.EmptyText)
@@ -198,5 +202,9 @@ Public Class AssignmentImportForm
             dgAss.Item(DgSel.Name, Clnt_Rw).Value = ChkAll.Checked
         Next
     End Sub
+
+    Private Function EscSql(v As String) As String
+        Return v.Replace("'", "''")
+    End Function
 End Class
 End Namespace
