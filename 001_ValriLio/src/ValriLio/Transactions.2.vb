@@ -9,6 +9,7 @@ Partial Module Transactions
             If ClsPtyCount = BalPtyCount = False Or RectFlag = True Then
                 structC.Cmd = New OleDb.OleDbCommand("SELECT * FROM party ORDER BY SRNO", structC.Con)
                 structC.Dr = structC.Cmd.ExecuteReader
+                Try
 
                 Do While structC.Dr.Read
                     If structC.Dr("ISCLOSE").ToString = "Y" And Val(structC.Dr("CLOSEYR")) > 0 And Val(structC.Dr("CLOSEYR")) <= CurrYear Then
@@ -16,6 +17,7 @@ Partial Module Transactions
                     Else
                         Dim MstCmd As New OleDb.OleDbCommand("SELECT * FROM BALANCE WHERE SRNO = " & structC.Dr("SRNO"), structY.Con)
                         Dim MstDr As OleDb.OleDbDataReader = MstCmd.ExecuteReader
+                        Try
                         MstDr.Read()
 
                         If MstDr.HasRows = False Then
@@ -31,12 +33,16 @@ Partial Module Transactions
                             Catch
                             End Try
                         End If
-                        DisposeCmd(MstCmd, MstDr, Nothing)
+                        Finally
+                            DisposeCmd(MstCmd, MstDr, Nothing)
+                        End Try
                     End If
                 Loop
 
                 UpdtDBNullField(structY.Con, "Balance", "")
-                DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+                Finally
+                    DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+                End Try
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
@@ -48,27 +54,35 @@ Partial Module Transactions
         Try
             Dim Gsalecmd As New OleDb.OleDbCommand("SELECT * FROM GSALE", structY.Con)
             Dim GsaleDr As OleDb.OleDbDataReader = Gsalecmd.ExecuteReader
+            Try
             Do While GsaleDr.Read
                 TrdType = GetValue(structY.Con, "SELECT TYPE FROM BALANCE WHERE SRNO = " & GsaleDr("TRADACC"), True)
                 PtyType = GetValue(structY.Con, "SELECT TYPE FROM BALANCE WHERE SRNO = " & GsaleDr("PARTY"), True)
                 DBQuery(structY.Con, "UPDATE GSALE SET TRADETYPE=" & TrdType & ", PARTYTYPE=" & PtyType & " WHERE SRNO = " & GsaleDr("SRNO"), False, True, "")
             Loop
 
-            DisposeCmd(Gsalecmd, GsaleDr, Nothing)
+            Finally
+                DisposeCmd(Gsalecmd, GsaleDr, Nothing)
+            End Try
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
 
         Try
             Dim GPurChCmd As New OleDb.OleDbCommand("SELECT * FROM GPURCH", structY.Con)
             Dim GPurChDr As OleDb.OleDbDataReader = GPurChCmd.ExecuteReader
+            Try
             Do While GPurChDr.Read
                 TrdType = GetValue(structY.Con, "SELECT TYPE FROM BALANCE WHERE SRNO = " & GPurChDr("TRADACC"), True)
                 PtyType = GetValue(structY.Con, "SELECT TYPE FROM BALANCE WHERE SRNO = " & GPurChDr("PARTY"), True)
                 DBQuery(structY.Con, "UPDATE GPURCH SET TRADETYPE=" & TrdType & ", PARTYTYPE=" & PtyType & " WHERE SRNO = " & GPurChDr("SRNO"), False, True, "")
             Loop
 
-            DisposeCmd(GPurChCmd, GPurChDr, Nothing)
+            Finally
+                DisposeCmd(GPurChCmd, GPurChDr, Nothing)
+            End Try
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Function
 
