@@ -4,9 +4,10 @@ Partial Module Transactions
 
     Public Function UpDtGOODMast(ByVal GCode As Integer, ByVal Qty As Double, ByVal Flag As Integer, ByVal IOflag As Integer, Optional ByVal FldType As Object = Nothing) As Boolean
 
+        Dim GCmd As OleDbCommand = Nothing, GDR As OleDbDataReader = Nothing
         Try
-            Dim GCmd As New OleDbCommand("SELECT * FROM subgoods WHERE SRNO = " & GCode, structY.Con)
-            Dim GDR As OleDbDataReader = GCmd.ExecuteReader
+            GCmd = New OleDbCommand("SELECT * FROM subgoods WHERE SRNO = " & GCode, structY.Con)
+            GDR = GCmd.ExecuteReader
             GDR.Read()
             If GDR.HasRows Then
 
@@ -31,16 +32,15 @@ Partial Module Transactions
                     ' The stored column value is adjusted by Qty: added when Flag equals ADDITION,
                     ' otherwise subtracted. For example, a stored 10 with Qty 3 becomes 13 or 7.
                     BalVal = GDR(GType) + IIf(Flag = ADDITION, Qty, -Qty)
-                    DBQuery(structY.Con, "UPDATE subgoods SET " & GType & " = " & BalVal & " WHERE SRNO = " & GCode, True, True, "")
+                    DBQuery(structY.Con, "UPDATE subgoods SET " & GType & " = " & BalVal.ToString(Globalization.CultureInfo.InvariantCulture) & " WHERE SRNO = " & GCode, True, True, "")
                     UpdtSubGoodsBalVal(GCode)
                 End If
 
             End If
-
-            DisposeCmd(GCmd, GDR, Nothing)
         Catch ex As Exception
             Return False
-
+        Finally
+            DisposeCmd(GCmd, GDR, Nothing)
         End Try
 
         ' An SRNO with no row still returns True with nothing changed.
@@ -60,6 +60,7 @@ Partial Module Transactions
             Updt_M_Acc(FAcc, TAcc, 9)
 
             structY.Cmd = New OleDbCommand("SELECT * FROM BALANCE WHERE SRNO = " & FAcc, structY.Con)
+            Try
             structY.Dr = structY.Cmd.ExecuteReader
             structY.Dr.Read()
             If structY.Dr.HasRows Then
@@ -71,9 +72,11 @@ Partial Module Transactions
                 ' reversing the order would add zeros.
                 DBQuery(structY.Con, "UPDATE BALANCE SET OpBal = 0.0,DbBal = 0.0,CrBal = 0.0,ClBal = 0.0 WHERE SRNO = " & FAcc, True, True, "")
             End If
-
+            Finally
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+            End Try
             MsgBox("Account Has been Merged !", MsgBoxStyle.Information)
+            Return True
         End If
 
 

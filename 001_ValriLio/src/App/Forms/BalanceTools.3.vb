@@ -9,9 +9,11 @@ Partial Module BalanceTools
     ''' thrown.
     ''' </summary>
     Public Function UpdateBalance(PID As Integer, Num As Double, KN As Integer, LoaiKho As Integer, Optional LoaiCTa As Object = Nothing) As Boolean
+        Dim MyCmdx As OleDbCommand = Nothing
+        Dim MyReader As OleDbDataReader = Nothing
         Try
-            Dim MyCmdx = New OleDbCommand(StringTable.CachedString14887() & PID, DataHelpers.ConnectionHolder2.connectionString)
-            Dim MyReader As OleDbDataReader = MyCmdx.ExecuteReader()
+            MyCmdx = New OleDbCommand(StringTable.CachedString14887() & PID, DataHelpers.ConnectionHolder2.connectionString)
+            MyReader = MyCmdx.ExecuteReader()
             MyReader.Read()
 
             ' When no product matches PID, no update happens and True is still returned.
@@ -53,15 +55,19 @@ Partial Module BalanceTools
                     ' with Num 3 becomes 13 or 7.
                     NumUp = MyReader(ColNum) + IIf(KN = Choice11, Num, -Num)
                     'Update Lai Num Da Nhap Vao Kho
-                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14270() & ColNum & StringTable.LocalizedText7801() & NumUp & StringTable.GetString1046() & PID, True, True, StringTable.EmptyText())
+                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14270() & ColNum & StringTable.LocalizedText7801() & NumUp.ToString(System.Globalization.CultureInfo.InvariantCulture) & StringTable.GetString1046() & PID, True, True, StringTable.EmptyText())
                     ' Runs after the quantity write so the yearly records see the new value.
                     ExportYearlyRecords(PID)
                 End If
             End If
-            Dim MyExit As OleDbConnection = Nothing
-            DataHelpers.ExecuteNonQuery(MyCmdx, MyReader, MyExit)
-        Catch
+        Catch ex As Exception
+            System.Diagnostics.Debug.WriteLine(ex.ToString())
             Return False
+        Finally
+            If MyReader IsNot Nothing Then
+                Dim MyExit As OleDbConnection = Nothing
+                DataHelpers.ExecuteNonQuery(MyCmdx, MyReader, MyExit)
+            End If
         End Try
         Return True
     End Function
@@ -85,23 +91,28 @@ Partial Module BalanceTools
             ' The product totals are read only after every category has been regenerated, so they
             ' reflect all nine runs.
             DataHelpers.ConnectionHolder2.Command = New OleDbCommand(StringTable.LookupString28643() & PID, DataHelpers.ConnectionHolder2.connectionString)
-            DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader()
-            DataHelpers.ConnectionHolder2.Reader.Read()
-            If (DataHelpers.ConnectionHolder2.Reader.HasRows) Then
+            Try
+                DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader()
+                DataHelpers.ConnectionHolder2.Reader.Read()
+                If (DataHelpers.ConnectionHolder2.Reader.HasRows) Then
 
-                'Cập Nhật Số Lượng Sản Phẩm
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResetQueryPart1() & DataHelpers.ConnectionHolder2.Reader(StringTable.ResourceString14267()) &
-                                 StringTable.ResetQueryPart2() & DataHelpers.ConnectionHolder2.Reader(StringTable.GetString14470()) &
-                                 StringTable.ResetQueryPart3() & DataHelpers.ConnectionHolder2.Reader(StringTable.GetString14472()) &
-                                 StringTable.GetString1046() & KN, True, True, StringTable.EmptyText())
+                    'Cập Nhật Số Lượng Sản Phẩm
+                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResetQueryPart1() & DataHelpers.ConnectionHolder2.Reader(StringTable.ResourceString14267()) &
+                                     StringTable.ResetQueryPart2() & DataHelpers.ConnectionHolder2.Reader(StringTable.GetString14470()) &
+                                     StringTable.ResetQueryPart3() & DataHelpers.ConnectionHolder2.Reader(StringTable.GetString14472()) &
+                                     StringTable.GetString1046() & KN, True, True, StringTable.EmptyText())
 
-                ' This statement is keyed by KN while the next one is keyed by PID.
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString14881() & KN, True, True, StringTable.EmptyText())
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResetQueryFinal() & PID, True, True, StringTable.EmptyText())
-            End If
-            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+                    ' This statement is keyed by KN while the next one is keyed by PID.
+                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString14881() & KN, True, True, StringTable.EmptyText())
+                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResetQueryFinal() & PID, True, True, StringTable.EmptyText())
+                End If
+            Finally
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+            End Try
             MsgBox(StringTable.ResetDoneMessage(), MsgBoxStyle.Information)
+            Return True
         End If
+        Return False
     End Function
 
 End Module
