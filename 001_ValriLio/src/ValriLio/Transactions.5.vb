@@ -54,14 +54,13 @@ Partial Module Transactions
                     "PRESS 'YES' for (A) Only Closing Balances " & vbCrLf & _
                     "PRESS 'NO' for (B) With Goods Details ", MsgBoxStyle.YesNo)
 
-            If IsGDTNeed = vbYes Then '' GOODS WITHOUT DETAILS
-                ' GoodPrice receives the MsgBoxResult code of the answer, not an amount.
-                GoodPrice = MsgBox("Openning price for goods" & vbCrLf & vbCrLf & _
+            If IsGDTNeed = vbNo Then '' GOODS WITH DETAIL
+                ' GoodPrice stays 1 for the bill price; 2 takes the actual purchase price.
+                If MsgBox("Openning price for goods" & vbCrLf & vbCrLf & _
                        "PRESS 'YES' for - Bill price " & vbCrLf & _
-                        "PRESS 'NO' for - Your actual purchase price ", MsgBoxStyle.YesNo)
-            Else '' GOODS WITH DETAIL
-                IsGrTran = True
+                        "PRESS 'NO' for - Your actual purchase price ", MsgBoxStyle.YesNo) = MsgBoxResult.No Then GoodPrice = 2
             End If
+            IsGrTran = True
             '' MAKING BALANCE QTY ONLY
             CrSGoodBalPost()
 

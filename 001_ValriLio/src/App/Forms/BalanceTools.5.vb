@@ -55,11 +55,10 @@ Namespace App.Forms
 
             If MsgBox(StringTable.RebuildPrompt, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 tablerow = MsgBox(StringTable.RebuildModePrompt, MsgBoxStyle.YesNo)
-                If tablerow = vbYes Then
-                    dialogresult = MsgBox(StringTable.DetailPrompt, MsgBoxStyle.YesNo)
-                Else
-                    bln = True
+                If tablerow = vbNo Then
+                    If MsgBox(StringTable.DetailPrompt, MsgBoxStyle.YesNo) = vbNo Then dialogresult = 2
                 End If
+                bln = True
 
                 ProcessPendingRecords()
 
