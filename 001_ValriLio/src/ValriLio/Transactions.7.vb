@@ -83,6 +83,7 @@ Partial Module Transactions
             If PVal = 1 Then If MQty > 0 Then Amt = MAmt / MQty
             PrcRate = Amt
         Catch
+            If structY.Dr IsNot Nothing AndAlso Not structY.Dr.IsClosed Then structY.Dr.Close()
             ' On error PrcRate is left unchanged and the return value is whatever Amt had reached.
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try

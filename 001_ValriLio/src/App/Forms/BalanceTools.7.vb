@@ -86,6 +86,7 @@ Partial Friend Module BalanceTools
 
             result = value
         Catch
+            If DataHelpers.ConnectionHolder2.Reader IsNot Nothing Then DataHelpers.ConnectionHolder2.Reader.Close()
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         Return value
@@ -136,6 +137,7 @@ Partial Friend Module BalanceTools
                             yearConnection = DataHelpers.ConnectionHolder2.connectionString
                         Else
                             If Forms2.FileHelper.FileSystem.FileExists(yearPath & StringTable.GetCachedText12601()) Then
+                                If yearConnection IsNot Nothing Then yearConnection.Close()
                                 yearConnection = New OleDbConnection(StringTable.GetString1037() & yearPath & StringTable.GetString1044() & StatusFiles.TitleText)
                                 yearConnection.Open()
                             Else
@@ -151,6 +153,7 @@ Partial Friend Module BalanceTools
                             Exit For
                         End If
 
+                        Dim reader As OleDbDataReader = Nothing
                         Try
                             If result Then
                                 If DataHelpers.SettingsStore(DataHelpers.SettingKey) = 2 Then
@@ -160,13 +163,14 @@ Partial Friend Module BalanceTools
 
                                     Dim command As New OleDbCommand(StringTable.LoadString31251() & DataHelpers.SettingsStore(DataHelpers.SettingKey) & StringTable.LoadString31252() & DataHelpers.SettingsStore(DataHelpers.SettingFilterKey), DataHelpers.DbSession.connectionString)
 
-                                    Dim reader As OleDbDataReader = command.ExecuteReader
+                                    reader = command.ExecuteReader
                                     Do While reader.Read
                                         yearPath = DataHelpers.BasePath & StringTable.GetString1043() & reader(StringTable.KeyFieldText()) & StringTable.GetString1043() & year
 
                                         If Forms2.FileHelper.FileSystem.DirectoryExists(yearPath) Then
                                             If year <> DataHelpers.RunCounter Then
                                                 If Forms2.FileHelper.FileSystem.FileExists(yearPath & StringTable.GetCachedText12601()) Then
+                                                    If yearConnection IsNot Nothing Then yearConnection.Close()
                                                     yearConnection = New OleDbConnection(StringTable.GetString1037() & yearPath & StringTable.GetString1044() & StatusFiles.TitleText)
                                                     yearConnection.Open()
                                                 Else
@@ -188,6 +192,9 @@ Partial Friend Module BalanceTools
                                 End If
                             End If
                         Catch
+                            If reader IsNot Nothing Then reader.Close()
+                            result = False
+                            MsgBox(Err.Description, MsgBoxStyle.Critical)
                         End Try
 
                         If Not result Then
@@ -196,6 +203,10 @@ Partial Friend Module BalanceTools
                     End If
 
                 Catch
+                    If year <> DataHelpers.RunCounter AndAlso yearConnection IsNot Nothing Then yearConnection.Close()
+                    result = False
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    Exit For
                 End Try
 
             Next
