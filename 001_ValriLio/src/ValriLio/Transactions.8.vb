@@ -93,11 +93,11 @@ Partial Module Transactions
                 Catch
                 End Try
                 Try
-                    DBQuery(structM.Con, "UPDATE Company SET STATE='" & SqlText(xdr!STATE) & "' WHERE SRNO = " & xNewId, False, True, "")
+                    DBQuery(xDestCon, "UPDATE Company SET STATE='" & SqlText(xdr!STATE) & "' WHERE SRNO = " & xNewId, False, True, "")
                 Catch
                 End Try
                 Try
-                    DBQuery(structM.Con, "UPDATE Company SET GTYPE = '" & SqlText(xdr!GTYPE) & "',CSTATUS=" & SqlNum(xdr!CSTATUS) & ",CSTATUSSTR='" & SqlText(xdr!CSTATUSSTR) & "' WHERE SRNO = " & xNewId, False, True, "")
+                    DBQuery(xDestCon, "UPDATE Company SET GTYPE = '" & SqlText(xdr!GTYPE) & "',CSTATUS=" & SqlNum(xdr!CSTATUS) & ",CSTATUSSTR='" & SqlText(xdr!CSTATUSSTR) & "' WHERE SRNO = " & xNewId, False, True, "")
                 Catch
                 End Try
                 Try

@@ -6,9 +6,9 @@ Partial Module BalanceTools
 
     Public Function ImportRecord(ByRef sourceConn As OleDbConnection, ByRef targetConn As OleDbConnection, Optional importAll As Boolean = False) As Integer
         Dim newId As Integer = 0
+        Dim cmd As OleDbCommand = Nothing
+        Dim reader As OleDbDataReader = Nothing
         Try
-            Dim cmd As OleDbCommand = Nothing
-            Dim reader As OleDbDataReader = Nothing
             Dim writeHeader As Boolean = True
 
             Dim sql As String = ""
@@ -94,12 +94,12 @@ Partial Module BalanceTools
                 End Try
 
                 Try
-                    DataHelpers.RunCommand(DataHelpers.DbSession.MainConnection, StringAt24231() & reader(ColumnText10()) & CachedText1460() & newId, False, True, CommonText())
+                    DataHelpers.RunCommand(targetConn, StringAt24231() & reader(ColumnText10()) & CachedText1460() & newId, False, True, CommonText())
                 Catch
                 End Try
 
                 Try
-                    DataHelpers.RunCommand(DataHelpers.DbSession.MainConnection, StringAt24235() & reader(GetString9046()) & StringAt24236() & reader(CachedText24316()) & StringAt24237() & reader(ColumnText11()) & CachedText1460() & newId, False, True, CommonText())
+                    DataHelpers.RunCommand(targetConn, StringAt24235() & reader(GetString9046()) & StringAt24236() & reader(CachedText24316()) & StringAt24237() & reader(ColumnText11()) & CachedText1460() & newId, False, True, CommonText())
                 Catch
                 End Try
 
@@ -118,6 +118,10 @@ Partial Module BalanceTools
             DataHelpers.CloseReader(cmd, reader)
 
         Catch
+            newId = 0
+        Finally
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
         Return newId
     End Function
