@@ -173,6 +173,7 @@ Partial Module Transactions
                 DisposeCmd(structM.Cmd, structM.Dr, Nothing)
             End If
         Catch ex As Exception
+            If structM.Dr IsNot Nothing AndAlso Not structM.Dr.IsClosed Then structM.Dr.Close()
             ' Any failure in the first group ends the seeding after the key row may already exist.
             ' Because the table is then no longer empty, a later call skips seeding.
             MsgBox(Err.Description, MsgBoxStyle.Critical)

@@ -18,7 +18,9 @@ Partial Module Transactions
             bal(1) = drBal
             bal(2) = crBal
             bal(3) = clBal
-        Catch : End Try
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
 
         Return bal
     End Function

@@ -48,6 +48,9 @@ Partial Module BalanceTools
                 DataHelpers.CloseReader(DataHelpers.DbSession.Command, DataHelpers.DbSession.Reader, Nothing)
             End If
         Catch ex As Exception
+            If DataHelpers.DbSession.Reader IsNot Nothing AndAlso Not DataHelpers.DbSession.Reader.IsClosed Then
+                DataHelpers.DbSession.Reader.Close()
+            End If
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
@@ -64,8 +67,8 @@ Partial Module BalanceTools
             dous(1) = [long]
             dous(2) = lat
             dous(3) = angle
-        Catch
-
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         Return dous
     End Function
