@@ -121,6 +121,7 @@ Partial Module BalanceTools
     Public Function SyncRecords(ByRef sourceConn As OleDbConnection, ByRef targetConn As OleDbConnection, Optional filterId As Integer = 0) As Boolean
         Dim result As Boolean
         Try
+            result = True
             Dim sourceCount As Integer = CInt(Val(DataHelpers.FetchValue(sourceConn, StringTable.SyncSourceCountQuery & CStr(filterId), True)))
             Dim targetCount As Integer = CInt(Val(DataHelpers.FetchValue(targetConn, StringTable.SyncTargetCountQuery, True)))
             If targetCount = 0 Then
@@ -132,7 +133,7 @@ Partial Module BalanceTools
                         DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader()
                         DataHelpers.Db.Reader.Read()
                         If Not DataHelpers.Db.Reader.HasRows Then
-                            DataHelpers.RunSql(targetConn, StringTable.LookupString28516 & DataHelpers.DataConnection.Reader(StringTable.KeyFieldName) & StringTable.GetString1160 & DataHelpers.DataConnection.Reader(StringTable.FieldName1) & StringTable.LazyString2228 & DataHelpers.DataConnection.Reader(StringTable.FieldName2) & StringTable.GetString1094 & DataHelpers.DataConnection.Reader(StringTable.GetTableString27016) & StringTable.GetString1160 & DataHelpers.DataConnection.Reader(StringTable.GetTableString27018) & StringTable.GetString1129, True, True, StringTable.DefaultText)
+                            DataHelpers.RunSql(targetConn, StringTable.LookupString28516 & SqlText(DataHelpers.DataConnection.Reader(StringTable.KeyFieldName)) & StringTable.GetString1160 & SqlText(DataHelpers.DataConnection.Reader(StringTable.FieldName1)) & StringTable.LazyString2228 & SqlText(DataHelpers.DataConnection.Reader(StringTable.FieldName2)) & StringTable.GetString1094 & SqlText(DataHelpers.DataConnection.Reader(StringTable.GetTableString27016)) & StringTable.GetString1160 & SqlText(DataHelpers.DataConnection.Reader(StringTable.GetTableString27018)) & StringTable.GetString1129, True, True, StringTable.DefaultText)
                             DataHelpers.RunSql(targetConn, StringTable.LookupString28517 & DataHelpers.DataConnection.Reader(StringTable.StringAt27877) & StringTable.LookupString28518 & DataHelpers.FetchValue(sourceConn, StringTable.ResourceString14174 & DataHelpers.DataConnection.Reader(StringTable.StringAt27877), True) & StringTable.GetString1059 & StringTable.SyncInsertJoinText & DataHelpers.DataConnection.Reader(StringTable.FieldName3) & StringTable.LookupString28520 & DataHelpers.DataConnection.Reader(StringTable.StringAt27881) & StringTable.CachedText1460 & DataHelpers.DataConnection.Reader(StringTable.KeyFieldName), True, True, StringTable.DefaultText)
                             Try
                                 DataHelpers.RunSql(targetConn, StringTable.LookupString28521 & DataHelpers.DataConnection.Reader(StringTable.GetString4947) & StringTable.GetString1046 & DataHelpers.DataConnection.Reader(StringTable.KeyFieldName), False, True, StringTable.DefaultText)
@@ -141,11 +142,13 @@ Partial Module BalanceTools
                         End If
                         DataHelpers.CloseObjects(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
                     Catch ex As Exception
+                        result = False
                     End Try
                 End While
                 DataHelpers.CloseObjects(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
             End If
         Catch ex As Exception
+            result = False
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         Return result
@@ -154,6 +157,7 @@ Partial Module BalanceTools
     Public Function SyncRecordsDetailed(ByRef sourceConn As OleDbConnection, ByRef targetConn As OleDbConnection, Optional filterId As Integer = 0) As Boolean
         Dim result As Boolean
         Try
+            result = True
             Dim sourceCount As Integer = CInt(Val(DataHelpers.FetchValue(sourceConn, StringTable.GetTableString27062 & CStr(filterId), True)))
             Dim targetCount As Integer = CInt(Val(DataHelpers.FetchValue(targetConn, StringTable.DetailTargetCountQuery, True)))
             If targetCount = 0 Then
@@ -178,7 +182,7 @@ Partial Module BalanceTools
                                 Dim firstValue As String = StringTable.DefaultText
                                 Dim secondValue As String = StringTable.DefaultText
                                 firstValue = Trim(CStr(DataHelpers.FetchValue(targetConn, StringTable.ResourceString14174 & DataHelpers.DataConnection.Reader(StringTable.LazyString2225), False))).ToLower()
-                                If firstValue <> StringTable.DefaultText And firstValue <> DataHelpers.DataConnection.Reader(StringTable.LazyString2227).ToString().Trim().ToLower() Then DataHelpers.RunSql(targetConn, StringTable.ResourceString14181 & firstValue & StringTable.CachedText1460 & DataHelpers.DataConnection.Reader(StringTable.KeyFieldName), False, True, StringTable.DefaultText)
+                                If firstValue <> StringTable.DefaultText And firstValue <> DataHelpers.DataConnection.Reader(StringTable.LazyString2227).ToString().Trim().ToLower() Then DataHelpers.RunSql(targetConn, StringTable.ResourceString14181 & SqlText(firstValue) & StringTable.CachedText1460 & DataHelpers.DataConnection.Reader(StringTable.KeyFieldName), False, True, StringTable.DefaultText)
                                 secondValue = Trim(CStr(DataHelpers.FetchValue(targetConn, StringTable.ResourceString14174 & DataHelpers.DataConnection.Reader(StringTable.LazyString2226), False))).ToLower()
                                 If secondValue <> StringTable.DefaultText And secondValue <> DataHelpers.DataConnection.Reader(StringTable.LazyString2229).ToString().Trim().ToLower() Then DataHelpers.RunSql(targetConn, StringTable.ResourceString14185 & secondValue & StringTable.CachedText1460 & DataHelpers.DataConnection.Reader(StringTable.KeyFieldName), False, True, StringTable.DefaultText)
                             Catch ex As Exception
@@ -186,14 +190,21 @@ Partial Module BalanceTools
                         End If
                         DataHelpers.CloseObjects(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
                     Catch ex As Exception
+                        result = False
                     End Try
                 End While
                 DataHelpers.CloseObjects(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
             End If
         Catch ex As Exception
+            result = False
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         Return result
+    End Function
+
+    Private Function SqlText(value As Object) As String
+        Dim text As String = "" & value
+        Return text.Replace("'", "''")
     End Function
 End Module
 End Namespace
