@@ -3,9 +3,9 @@ Imports Localization
 
 Namespace App.Forms
 Public Class BankSelectForm
-    Public _selectedMode As Integer = CInt(_modeOne)
     Public ReadOnly _modeOne As Object = 1
     Public ReadOnly _modeTwo As Object = 2
+    Public _selectedMode As Integer = CInt(_modeOne)
     Private Bnk15 As OleDbCommand
     Private Bnk15_RS As OleDbDataReader
 
@@ -28,7 +28,7 @@ Public Class BankSelectForm
             ' The last two columns get width 1, so they stay in the grid but show almost nothing.
             BankTextBox.DbFieldWidth = New Integer() {CInt(400 * DataHelpers.Magnify), CInt(100 * DataHelpers.Magnify), CInt(100 * DataHelpers.Magnify), 1, _
                                                        1}
-            BankTextBox.DbGridHeadText = New String() {StringTable.CachedString527(), StringTable.CachedString528(), "EMBANKS", StringTable.GetString1035(), "EMP_NAME"}
+            BankTextBox.DbGridHeadText = New String() {CStr(IIf(_selectedMode = _modeTwo, "CASH/BANK A/C", StringTable.CachedString527())), StringTable.CachedString528(), "EMBANKS", StringTable.GetString1035(), "EMP_NAME"}
             ' The stored index for the current mode preselects the account.
             BankTextBox.SetHelpValue(CInt(DataHelpers.TargetObject(IIf(_selectedMode = _modeTwo, DataHelpers.SecondaryIndex, DataHelpers.PrimaryIndex))))
             My.Forms.MainForm.StatusLabel.Text = TitleLabel.Text
@@ -91,8 +91,8 @@ Public Class BankSelectForm
             Dim LS_ExtIdxNo As Integer = 0
             Dim LS_StockTr As String = ""
             Dim RS_Title As String = ""
-            Dim LS_1stCNo As Integer = 0
-            Dim LS_TotColAmt As Integer = 0
+            Dim LS_1stCNo As Double = 0
+            Dim LS_TotColAmt As Double = 0
             Dim LS_HTVL As New ArrayList
             Dim LS_ARRAMT As New ArrayList
             Dim Lyn9(3) As Object
@@ -134,6 +134,7 @@ Public Class BankSelectForm
                 Bnk15 = New OleDbCommand(StringTable.LazyStringAt32193() & IIf(LS_ExtIdxNo > 0, StringTable.LazyStringAt32192() & CStr(LS_ExtIdxNo), ""), DataHelpers.ConnectionHolder2.connectionString)
             End If
             Bnk15_RS = Bnk15.ExecuteReader()
+            Try
             Do While Bnk15_RS.Read()
                 ' The checkbox chooses which date column the month is taken from.
                 If ReportCheckBox.Checked = True Then LS_Mnth = DateHelper.ParseMonth(CStr(Bnk15_RS(StringTable.CachedString737()))) Else LS_Mnth = DateHelper.ParseMonth(CStr(Bnk15_RS(StringTable.CachedString723())))
@@ -152,7 +153,9 @@ Public Class BankSelectForm
                     End If
                 End If
             Loop
-            DataHelpers.CloseReader(Bnk15, Bnk15_RS, Nothing)
+            Finally
+                DataHelpers.CloseReader(Bnk15, Bnk15_RS, Nothing)
+            End Try
             ' The opening row is written only when the opening amount is nonzero, but the running
             ' balance always starts from it.
             If LS_1stCNo <> 0 Then
