@@ -97,7 +97,7 @@ Partial Public Class MDISAcc
         tStripFYear.Text = "FY " & Val(CurrYear) & "-" & Val(CurrYear) + 1
         ' DayOfWeek counts Sunday as 0, while WeekdayName takes 1 to 7. The tooltip follows
         ' DateToday, while the text above shows the clock date.
-        tstripDTtime.ToolTipText = WeekdayName(DateToday.DayOfWeek + 1)
+        tstripDTtime.ToolTipText = WeekdayName(DateToday.DayOfWeek + 1, False, FirstDayOfWeek.Sunday)
 
         lblDedrNm.Text = CmpName
         ' An empty or Nothing value leaves the label blank rather than showing the prefix alone.

@@ -9,9 +9,9 @@ Public Class DailyBookForm
     ''' SelectedMode is compared with DailyMode and JournalMode in Load, KeyDown and FormClosing.
     ''' Values 1 and 2 choose the panel, title and menu item.
     ''' </summary>
-    Public SelectedMode As Integer = DailyMode
     Public ReadOnly DailyMode As Object = 1
     Public ReadOnly JournalMode As Object = 2
+    Public SelectedMode As Integer = DailyMode
 
     ''' <summary>
     ''' Closing brings back the main menu and reselects the menu item that matches the mode the form
@@ -113,11 +113,12 @@ Public Class DailyBookForm
                 bkCash = bkCash & DataHelpers.PadLeft(DataHelpers.DataConnection.Reader(StringTable.IdColumn()).ToString, 10, " "c)
                 CashComboBox.Items.Add(bkCash)
             End While
-            ' The reader is closed only when the loop completes; the Catch path only shows the
+            ' The reader is closed when the loop completes, and also on the Catch path before the
             ' message.
             DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
 
         Catch
+            DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
 
@@ -157,6 +158,7 @@ Public Class DailyBookForm
             ReportHelpers.WriteNestedItems(HeaderLines, ReportHelpers.LineCount)
             ' Dates go into the query as numbers through Val, so a blank date field becomes 0.
             DataHelpers.Db.Command = New OleDbCommand(StringTable.StringAt32572() & CStr(Val(FromDate.SetDateInSaveFormat())) & StringTable.CachedStringAt18900() & CStr(Val(ToDate.SetDateInSaveFormat())) & StringTable.ResourceString14242(), DataHelpers.Db.connectionString)
+            Try
             DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader
             Dim NarrLines, NarrIdx, HdrIdx As Integer
             While DataHelpers.Db.Reader.Read
@@ -187,7 +189,7 @@ Public Class DailyBookForm
                 If ShowRemarks Then
                     ' CInt rounds to the nearest integer rather than down. A 70-character
                     ' narration gives 3 slices, an 18-character one gives 2, and an empty one
-                    ' gives 1. Slices start at 1, 35, 70 and so on, 35 characters each.
+                    ' gives 1. Starts 1, 35, 70 ... read from 1, 36, 71 (SafeSubstring skips one past 1).
                     NarrLines = CInt(DataHelpers.Db.Reader(StringTable.NarrationColumn()).ToString().Length / 35 + 1)
                     For NarrIdx = 1 To NarrLines
                         NarrText = DataHelpers.TrimText(ReportHelpers.SafeSubstring(CStr(DataHelpers.Db.Reader(StringTable.NarrationColumn())), CInt(IIf(NarrIdx = 1, 1, (NarrIdx - 1) * 35)), 35))
@@ -218,7 +220,9 @@ Public Class DailyBookForm
                     Next
                 End If
             End While
-            DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+            Finally
+                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+            End Try
             ' The padding mirrors the fields of the entry lines so the two totals fall under the
             ' amount column.
             VchCrDr = Space(5)
@@ -292,7 +296,7 @@ Public Class DailyBookForm
                                 If ShowRemarks And DataHelpers.Db.Reader(StringTable.NarrationColumn()).ToString().Trim() <> StringTable.EmptyText() Then RowData(2) = RowData(2) & StringTable.CachedStringAt18880() & (DataHelpers.Db.Reader(StringTable.NarrationColumn()).ToString().Replace(StringTable.CachedText1528(), StringTable.LineBreakTag()).Trim() & StringTable.StringAt32579())
                                 RowData(4) = ReportHelpers.FormatNumberValue(DataHelpers.Db.Reader(StringTable.AmountColumn()), StringTable.CachedText1523())
                                 RowData(5) = StringTable.EmptyText()
-                                RestText = CStr(RowData(3))
+                                RestText = CStr(RowData(2))
                                 While RestText.ToLower().IndexOf(StringTable.LineBreakTag()) > -1
                                     RestText = Mid(RestText, RestText.ToLower().IndexOf(StringTable.LineBreakTag()) + 5)
                                     RowData(4) += StringTable.ItemSeparator()
@@ -409,14 +413,15 @@ Public Class DailyBookForm
                 ' The loop ends by comparing save-format dates as numbers with Val. This only
                 ' works while that format sorts in date order when read as a number.
                 If Val(tmpTran(2)) >= Val(tmpDt) Then
-                    tmpCash = My.Forms.DayBookDataForm.LoadDayEntries(CStr(tmpDt), MemoInterval, dbCrAmt, crDrAmt, AutoCrDr, ClubAcc)
+                    tmpCash = My.Forms.DayBookDataForm.LoadDayEntries(CStr(tmpDt), MemoInterval, dbCrAmt, crDrAmt, True, AutoCrDr)
+                    If ClubAcc Then tmpCash = My.Forms.DayBookDataForm.MergeClubAccounts(tmpCash)
                 Else
                     Exit Do
                 End If
             Loop
 
-            ' A failure while building the balance section is swallowed. Whatever part of the
-            ' section was built before the failure is still appended below.
+            ' A failure while building the balance section is reported, and no part of the
+            ' section is appended below.
             If MsgBox(StringTable.StringAt32585(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Dim JvCrDrOpe As String = StringTable.EmptyText()
                 Try
@@ -434,6 +439,9 @@ Public Class DailyBookForm
                     DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
                     JvCrDrOpe &= StringTable.StringAt32589()
                 Catch
+                    DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    JvCrDrOpe = StringTable.EmptyText()
                 End Try
 
                 LineNext &= JvCrDrOpe
@@ -774,7 +782,7 @@ Public Class DailyBookForm
 
         Dim TrnDate As Date = CDate(DateHelper.ParseToDateString(JournalFromDate.SetDateInShowFormat(CStr(tmpTran1), True)))
         ' DayOfWeek runs 0–6 and WeekdayName takes 1–7, hence the +1.
-        VchCrDr = WeekdayName(TrnDate.DayOfWeek + 1)
+        VchCrDr = WeekdayName(TrnDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday)
         VchCrDr = VchCrDr & StringTable.GetString1155() & ReportHelpers.FormatNumberValue(DateHelper.ParseDay(CStr(tmpTran1)), StringTable.GetStringSlot2489())
         VchCrDr = VchCrDr & StringTable.GetString5772() & MonthName(DateHelper.ParseMonth(CStr(tmpTran1)))
         VchCrDr = VchCrDr & StringTable.GetString1155() & ReportHelpers.FormatNumberValue(DateHelper.ParseYear(CStr(tmpTran1)), StringTable.GetString9040())
@@ -878,7 +886,7 @@ Public Class DailyBookForm
             ' The day-number placeholder in the page template is replaced through a method named
             ' in StringTable.
             tmpTran2 = CallByName(tmpTran2, StringTable.ReplaceMethodName(), CallType.Method, StringTable.StringAt32601(), GetDayCount(CStr(tmpTran1)))
-            VchDet.Add(StringTable.GetCachedString7952() & UCase(WeekdayName(tmpDate.DayOfWeek + 1) & StringTable.GetString1155() & ReportHelpers.FormatNumberValue(DateHelper.ParseDay(CStr(tmpTran1)), StringTable.GetStringSlot2489()) & StringTable.GetString5772() & MonthName(DateHelper.ParseMonth(CStr(tmpTran1)))) & StringTable.GetString1155() & ReportHelpers.FormatNumberValue(DateHelper.ParseYear(CStr(tmpTran1)), StringTable.GetString9040()) & ReportHelpers.Indent(5) & DataHelpers.ShowDate(tmpDate, True) & StringTable.GetCachedString7953())
+            VchDet.Add(StringTable.GetCachedString7952() & UCase(WeekdayName(tmpDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday) & StringTable.GetString1155() & ReportHelpers.FormatNumberValue(DateHelper.ParseDay(CStr(tmpTran1)), StringTable.GetStringSlot2489()) & StringTable.GetString5772() & MonthName(DateHelper.ParseMonth(CStr(tmpTran1)))) & StringTable.GetString1155() & ReportHelpers.FormatNumberValue(DateHelper.ParseYear(CStr(tmpTran1)), StringTable.GetString9040()) & ReportHelpers.Indent(5) & DataHelpers.ShowDate(tmpDate, True) & StringTable.GetCachedString7953())
             HeadData(0) = VchDet
 
             ' HeadData is cloned before it is added. The clone is shallow, so the VchDet list
