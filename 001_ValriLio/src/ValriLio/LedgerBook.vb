@@ -97,6 +97,7 @@ Partial Public Class LedgerBook
 
         CmdLedg = New OleDb.OleDbCommand("SELECT * FROM LEDGER WHERE Amount <> 0 AND DBACC = " & SelAcId & " ORDER BY DATE", xYrCon)
         DrLedg = CmdLedg.ExecuteReader
+        Try
         While DrLedg.Read
             If DrLedg("Amount") > 0 Then xAcCol = DEBIT Else xAcCol = CREDIT
             RkArr(xAcCol).Add(xRkArr.Clone)
@@ -118,7 +119,9 @@ Partial Public Class LedgerBook
             End Try
             RkArr(IIf(xAcCol = DEBIT, 3, 4)) += Math.Abs(DrLedg("Amount"))
         End While
+        Finally
         Tool.DisposeCmd(CmdLedg, DrLedg)
+        End Try
         Return True
     End Function
 
@@ -131,6 +134,7 @@ Partial Public Class LedgerBook
         CmdLedg = New OleDb.OleDbCommand("SELECT * FROM LEDGER WHERE EntType <> " & L_JOUR & " and DATE = ? ORDER BY DBACC", structY.Con)
         CmdLedg.Parameters.AddWithValue("@Dt", If(Dt, ""))
         DrLedg = CmdLedg.ExecuteReader
+        Try
         While DrLedg.Read
             ' Cash entries are kept only when they touch the selected account. Other non-journal
             ' entries are always kept.
@@ -156,7 +160,9 @@ Partial Public Class LedgerBook
             End Try
             RkArr(IIf(xAcCol = DEBIT, 3, 4)) += Math.Abs(DrLedg("Amount"))
         End While
+        Finally
         Tool.DisposeCmd(CmdLedg, DrLedg)
+        End Try
         Return True
     End Function
 

@@ -16,6 +16,7 @@ Partial Public Class DataEntryForm
         Call InitializeTable(Gb)
         COM = New System.Data.OleDb.OleDbCommand(StringTable.LookupString28627 & Id & StringTable.GetStringSlot2341, _connection)
         _reader = COM.ExecuteReader
+        Try
         While (_reader.Read)
             If _reader.Item(StringTable.AmountField) > 0 Then
                 r_nam = BalanceTools.Choice13
@@ -40,7 +41,9 @@ Partial Public Class DataEntryForm
             End Try
             Gb(IIf(r_nam = BalanceTools.Choice13, 3, 4)) += NewLateBinding.LateGet(Nothing, GetType(Math), StringTable.CachedText1280, New Object() {_reader.Item(StringTable.AmountField)}, Nothing, Nothing, Nothing)
         End While
+        Finally
         DataHelpers.CloseReader(COM, _reader, Nothing)
+        End Try
         Return True
     End Function
     Public Function ExportFiltered(G1 As String, Qz As Integer) As Boolean
@@ -50,6 +53,7 @@ Partial Public Class DataEntryForm
         Call InitializeTable(Gb)
         COM = New System.Data.OleDb.OleDbCommand(StringTable.LookupString28629 & BalanceTools.Choice62 & StringTable.LookupString28630 & G1 & StringTable.LookupString28631, DataHelpers.ConnectionHolder2.connectionString)
         _reader = COM.ExecuteReader
+        Try
         While (_reader.Read())
             If _reader.Item(StringTable.GetCachedString26770) = BalanceTools.Choice61 And (Not (_reader.Item(StringTable.LookupString28632) = Qz Or _reader.Item(StringTable.ResourceString14245) = Qz)) Then Continue While
             If _reader.Item(StringTable.AmountField) > 0 Then
@@ -74,7 +78,9 @@ Partial Public Class DataEntryForm
             End Try
             Gb(IIf(r_nam = BalanceTools.Choice13, 3, 4)) += NewLateBinding.LateGet(Nothing, GetType(Math), StringTable.CachedText1280, New Object() {_reader.Item(StringTable.AmountField)}, Nothing, Nothing, Nothing)
         End While
+        Finally
         DataHelpers.CloseReader(COM, _reader, Nothing)
+        End Try
         Return True
     End Function
 End Class
