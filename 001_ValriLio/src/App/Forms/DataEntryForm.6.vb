@@ -27,9 +27,8 @@ Partial Public Class DataEntryForm
                 ElseIf _reader.Item(StringTable.ResourceString14267()) < 0 Then
                     grand_totals(2) += Math.Abs(_reader.Item(StringTable.ResourceString14267()))
                 End If
-                ' Index 3 is overwritten with the signed value, not added to, so it holds only the
-                ' latest year's figure.
-                grand_totals(3) = _reader.Item(StringTable.ResourceString14267())
+                ' Index 3 accumulates the signed value, so it holds the running net across years.
+                grand_totals(3) += _reader.Item(StringTable.ResourceString14267())
             End If
             ' The reader is closed before the next command runs on the same connection.
             DataHelpers.selDatareaderClose(selCommand, _reader, Nothing)
