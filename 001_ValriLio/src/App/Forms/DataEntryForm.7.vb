@@ -113,8 +113,8 @@ Partial Public Class DataEntryForm
 
                         periodDb.Close(periodDb)
                     End If
-                    mainDb.Close(mainDb)
                 End If
+                mainDb.Close(mainDb)
 
 
             End If
