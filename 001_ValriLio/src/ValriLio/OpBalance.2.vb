@@ -73,7 +73,7 @@ Partial Public Class OpBalance
         ' row the user pressed Enter on.
         If DGrdLst.Rows.Count > 0 Then
             If e.KeyCode = Keys.Enter Then
-                If BtnMod.Enabled Then
+                If BtnMod.Enabled And Not ClFlag Then
                     e.Handled = True : btnMod_Click(sender, e)
                 End If
             End If

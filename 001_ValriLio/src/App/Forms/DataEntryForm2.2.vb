@@ -26,14 +26,14 @@ Partial Public Class DataEntryForm2
 
     Public myCLM_FromAnothCP As String
 
-    Private myG1ST As String
+    Private myG1ST As String = StringTable.DefaultString()
     ''' <summary>
     ''' Restores the main toolbar. It returns to a menu only when no condition text was set and
     ''' SkipMenuReturn is off; myCLM_FromAnothRCP picks which menu.
     ''' </summary>
     Private Sub ShowSelectorOnClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
         App2.Forms2.MainForm.Instance.ToolbarPanel.Visible = True
-        ' myG1ST is assigned in LoadForm, so this relies on the form having loaded.
+        ' myG1ST starts as the default string and LoadForm may change it.
         If myG1ST.Trim = StringTable.DefaultString() Then
             If DataHelpers.SkipMenuReturn = False Then
                 If myCLM_FromAnothRCP = False Then
@@ -67,10 +67,10 @@ Partial Public Class DataEntryForm2
                 End Try
             End If
 
-        ElseIf e.KeyCode = Keys.F2 And Me.AddButton.Enabled = True Then
+        ElseIf e.KeyCode = Keys.F2 And Me.AddButton.Enabled = True And myCLM_FromAnothRCP = False Then
             ConfirmAndOpenEditor(sender, e)
         ElseIf e.KeyCode = Keys.F3 Then
-            If RecordGrid.Rows.Count > 0 And EditButton.Enabled = True Then
+            If RecordGrid.Rows.Count > 0 And EditButton.Enabled = True And myCLM_FromAnothRCP = False Then
                 OpenEditPanel(sender, e)
             End If
         ElseIf e.Alt = False And e.KeyCode = Keys.F4 Then
@@ -397,7 +397,7 @@ Partial Public Class DataEntryForm2
 
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbInformation, ex.Source)
         End Try
         ' Only a command created here is released. A reader passed in by the caller is left open
         ' for the caller to advance and close.

@@ -73,7 +73,7 @@ Partial Public Class DataEntryForm2
     Private Sub OnGridEnterKey(sender As Object, e As KeyEventArgs)
         If RecordGrid.Rows.Count > 0 Then
             If e.KeyCode = Keys.Enter Then
-                If EditButton.Enabled Then
+                If EditButton.Enabled And myCLM_FromAnothRCP = False Then
                     e.Handled = True
                     OpenEditPanel(sender, e)
                 End If
