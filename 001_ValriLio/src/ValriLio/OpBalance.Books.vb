@@ -38,6 +38,7 @@ Partial Public Class OpBalance
             Dim xSql As String = IIf(RetQueryStr <> "", RetQueryStr, cmdstr & IIf(Condstr = "", "", " WHERE " & Condstr) & " ORDER BY PARTYNM")
             Dim xCmd As New OleDbCommand(xSql, structY.Con)
             Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+            Try
             DGrdLst.Rows.Clear()
             While xDr.Read
                 Dim i As Integer = DGrdLst.Rows.Add()
@@ -52,7 +53,9 @@ Partial Public Class OpBalance
                 Next
                 SetDbCrCells(i)
             End While
+            Finally
             DisposeCmd(xCmd, xDr, Nothing)
+            End Try
             lblCnt.Text = DGrdLst.RowCount
             BtnMod.Enabled = DGrdLst.RowCount > 0 : BtnPrnt.Enabled = DGrdLst.RowCount > 0
             UpdtDGTotRow()

@@ -253,9 +253,11 @@ Partial Public Class DataEntryForm2
                     newEDiaryGridRow.Cells(TempCreditBalanceColumn.Index).Value += RecordGrid.Rows(idx).Cells(TempCreditBalanceColumn.Name).Value
                     idx += 1
                 Loop
+            Catch
+                MsgBox(Err.Description)
+            Finally
                 CCSRdr.Close()
                 CCSCom.Dispose()
-            Catch
             End Try
             Try 'OK to use try-catch because these code is display data only
                 If IsNothing(newEDiaryGridRow) Then 'no credit record and thus no total to display
@@ -282,6 +284,7 @@ Partial Public Class DataEntryForm2
             RecordGrid.Sort(GridTextColumn01, System.ComponentModel.ListSortDirection.Ascending)
             SelectCurrentRow()
         Catch
+            MsgBox(Err.Description)
         End Try
         Dim strInWhereClause As String = mySWTOOL.melraRel.ToolModule.SetQryFld4Grid(RecordGrid)
         DescriptionLabel.Text = RecordGrid.RowCount
