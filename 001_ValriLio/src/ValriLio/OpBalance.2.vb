@@ -122,6 +122,11 @@ Partial Public Class OpBalance
                 DgTotRow.Cells(DgTMPDBBAL.Index).Value += DGrdLst.Rows(RwId).Cells(DgTMPDBBAL.Name).Value
                 DgTotRow.Cells(DgTMPCRBAL.Index).Value += DGrdLst.Rows(RwId).Cells(DgTMPCRBAL.Name).Value
             Next
+            If IsNothing(DgTotRow) Then
+                LblTotOpDBBal.Text = "0" : LblTotOpCRBal.Text = "0" : LblTotClDBBal.Text = "0" : LblTotClCRBal.Text = "0"
+                LblTotOpBal.Text = "0" : LblTotClBal.Text = "0" : LblTotDBBal.Text = "0" : LblTotCrBal.Text = "0"
+                Exit Sub
+            End If
             ' Rounding to two places applies only to the labels. DgTotRow keeps the full sums.
             LblTotOpDBBal.Text = Math.Round(DgTotRow.Cells(DgOpDb.Index).Value, 2)
             LblTotOpCRBal.Text = Math.Round(DgTotRow.Cells(DgOpCr.Index).Value, 2)
@@ -227,6 +232,7 @@ Partial Public Class OpBalance
                     End If
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
         End If
     End Sub
@@ -284,9 +290,10 @@ Partial Public Class OpBalance
                 Catch
                 End Try
             End While
-            structC.Cmd.Dispose()
-            structC.Dr.Close()
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
         End Try
         ProgressBar1.SendToBack()
         ProgressBar1.Visible = False

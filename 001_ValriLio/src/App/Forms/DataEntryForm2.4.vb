@@ -119,6 +119,18 @@ Partial Public Class DataEntryForm2
                 total_row_In_ADGrid.Cells(TempCreditBalanceColumn.Index).Value += RecordGrid.Rows(row_Index).Cells(TempCreditBalanceColumn.Name).Value
             Next
 
+            If IsNothing(total_row_In_ADGrid) Then
+                StartLabel.Text = "0"
+                ReferenceLabel.Text = "0"
+                DurationLabel.Text = "0"
+                EndLabel.Text = "0"
+                OwnerLabel.Text = "0"
+                CodeLabel.Text = "0"
+                NoteLabel.Text = "0"
+                RemarkLabel.Text = "0"
+                Exit Sub
+            End If
+
             StartLabel.Text = Math.Round(total_row_In_ADGrid.Cells(GetGridTextColumn26.Index).Value, 2)
             ReferenceLabel.Text = Math.Round(total_row_In_ADGrid.Cells(GetGridTextColumn27.Index).Value, 2)
             DurationLabel.Text = Math.Round(total_row_In_ADGrid.Cells(GetGridTextColumn24.Index).Value, 2)
@@ -225,7 +237,8 @@ Partial Public Class DataEntryForm2
                         MsgBox(StringTable.ResolveString28775(), MsgBoxStyle.Information)
                     End If
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
         End If
     End Sub
@@ -277,7 +290,11 @@ Partial Public Class DataEntryForm2
             End While
             DataHelpers.ConnectionHolder.command.Dispose()
             DataHelpers.ConnectionHolder.reader.Close()
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            If Not IsNothing(DataHelpers.ConnectionHolder.reader) Then DataHelpers.ConnectionHolder.reader.Close()
+            If Not IsNothing(DataHelpers.ConnectionHolder.command) Then DataHelpers.ConnectionHolder.command.Dispose()
         End Try
         GetProgressBar.SendToBack()
         GetProgressBar.Visible = False
