@@ -90,10 +90,11 @@ Partial Public Class OpBalance
         fPath = REPORTPATH & "_" & CompanyID & "_" & CurrYear & Mid(CurrYear.ToString(), 3, 2)
         ProgressBar1.Visible = True
         ProgressBar1.BringToFront()
-        ' Export errors are swallowed, so the progress bar is always hidden afterwards.
+        ' An export error is shown, and the progress bar is always hidden afterwards.
         Try
             GenGridCSV(fPath, DGrdLst, ProgressBar1)
         Catch
+            MsgBox(Err.Description)
         End Try
         ProgressBar1.SendToBack()
         ProgressBar1.Visible = False
@@ -175,10 +176,10 @@ Partial Public Class OpBalance
 
     ''' <summary>
     ''' Resets the download flag in xUpdtFldNm, then sets it to 'Y' for every row whose xFLDNAME
-    ''' matches a file name in xDIRECTORYNAME. Returns True in every case; an outer failure shows
-    ''' only a message box.
+    ''' matches a file name in xDIRECTORYNAME. A failure is shown and makes the result False.
     ''' </summary>
     Public Function SetDownloadFlag(ByVal xCONN As OleDbConnection, ByVal xTABNAME As String, ByVal xFLDNAME As String, ByVal xUpdtFldNm As String, Optional ByVal xDIRECTORYNAME As String = "") As Boolean
+        Dim xOk As Boolean = True
         Try
             ' A '0' key counts as no key, so it is blanked before the next two steps test for a
             ' blank key.
@@ -192,7 +193,7 @@ Partial Public Class OpBalance
                 Dim FNAME As String = ""
                 For Each foundFile As String In My.Computer.FileSystem.GetFiles(xDIRECTORYNAME)
                     ' Each file has its own Try, so one failing name or update skips only that
-                    ' file.
+                    ' file, with a message.
                     Try
                         FNAME = My.Computer.FileSystem.GetFileInfo(foundFile).Name
                         ' ".TXT" is removed wherever it appears in the upper-cased name, not only
@@ -208,13 +209,16 @@ Partial Public Class OpBalance
                         ' Quotes are doubled because the file name goes into the SQL literal.
                         DBQuery(xCONN, "UPDATE " & xTABNAME & " SET " & xUpdtFldNm & "='Y' WHERE " & xFLDNAME & "='" & Replace(FNAME, "'", "''") & "'", False, True, "")
                     Catch
+                        MsgBox(Err.Description)
+                        xOk = False
                     End Try
                 Next
             End If
         Catch
             MsgBox(Err.Description)
+            Return False
         End Try
-        Return True
+        Return xOk
     End Function
 
 End Class

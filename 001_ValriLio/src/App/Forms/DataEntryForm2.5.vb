@@ -36,6 +36,7 @@ Partial Public Class DataEntryForm2
         Try
             DataHelpers.ExecuteNonQuery(myPt, Me.RecordGrid, ProgressBar)
         Catch
+            MsgBox(Err.Description)
         End Try
         ProgressBar.SendToBack()
         ProgressBar.Visible = False
@@ -110,6 +111,7 @@ Partial Public Class DataEntryForm2
         Me.FillRow(True)
     End Sub
     Public Function ImportFiles(cn As OleDbConnection, 主檔名 As String, 廠商編號 As String, 批次編號 As String, Optional 目錄 As String = "") As Boolean
+        Dim importOk As Boolean = True
         Try
 
             DataHelpers.ExecuteNonQuery(cn, StringTable.CachedText1268 & 主檔名 & StringTable.GetText3713 & 廠商編號 & StringTable.ResolveString28817 & 廠商編號 & StringTable.ResolveString28818, False, True, StringTable.A)
@@ -126,8 +128,10 @@ Partial Public Class DataEntryForm2
                             tstr = tstr.ToUpper.Replace(StringTable.ResolveString28820, StringTable.A)
                             tstr = IIf(Val(tstr) < 7000, StringTable.aw & tstr, tstr)
                         End If
-                        DataHelpers.ExecuteNonQuery(cn, StringTable.CachedText1268 & 主檔名 & StringTable.GetText3713 & 批次編號 & StringTable.ResolveString28821 & 廠商編號 & StringTable.CachedString9693 & tstr & StringTable.GetString1059, False, True, StringTable.A)
+                        DataHelpers.ExecuteNonQuery(cn, StringTable.CachedText1268 & 主檔名 & StringTable.GetText3713 & 批次編號 & StringTable.ResolveString28821 & 廠商編號 & StringTable.CachedString9693 & tstr.Replace("'", "''") & StringTable.GetString1059, False, True, StringTable.A)
                     Catch
+                        MsgBox(Err.Description)
+                        importOk = False
                     End Try
                 Next
 
@@ -135,8 +139,9 @@ Partial Public Class DataEntryForm2
 
         Catch
             MsgBox(Err.Description)
+            Return False
         End Try
-        Return True
+        Return importOk
 
     End Function
 End Class
