@@ -108,7 +108,7 @@ Partial Public Class SoftSetup
             xSet.Add("INVIMG = ?") : xValues.Add(Math.Max(0, CboInvImg.SelectedIndex))
             xSet.Add("DTPSLIP = ?") : xValues.Add(DtdefPSlip.SetDateInSaveFormat)
             xSet.Add("DEFUFORM = ?") : xValues.Add(IIf(RdBPrntU.Checked, Val(Mid(cboUFormat.Text, 103)), 0))
-            DBQueryP(structY.Con, "UPDATE PARA SET " & String.Join(", ", xSet), xValues.ToArray)
+            If Not DBQueryP(structY.Con, "UPDATE PARA SET " & String.Join(", ", xSet), xValues.ToArray) Then Exit Sub
             SetParaSetup()
             If sender Is BtnSaveInvc Then BtnBackInvc_Click(sender, e) Else Me.Close()
         Catch
@@ -252,11 +252,14 @@ Partial Public Class SoftSetup
             Dim xCmd As New OleDbCommand("SELECT * FROM JOUR WHERE SRNO = ?", structY.Con)
             xCmd.Parameters.AddWithValue("?", xId)
             Dim xDr As OleDbDataReader = xCmd.ExecuteReader
-            If xDr.Read Then
-                PostEntToBal(xDr("ACC"), DEBIT, SUBTRACT, Math.Abs(Val(xDr("AMOUNT").ToString)))
-                PostEntToBal(xDr("CRACC"), CREDIT, SUBTRACT, Math.Abs(Val(xDr("AMOUNT").ToString)))
-            End If
-            DisposeCmd(xCmd, xDr, Nothing)
+            Try
+                If xDr.Read Then
+                    PostEntToBal(xDr("ACC"), DEBIT, SUBTRACT, Math.Abs(Val(xDr("AMOUNT").ToString)))
+                    PostEntToBal(xDr("CRACC"), CREDIT, SUBTRACT, Math.Abs(Val(xDr("AMOUNT").ToString)))
+                End If
+            Finally
+                DisposeCmd(xCmd, xDr, Nothing)
+            End Try
             LedgBackEff(L_JOUR, xId)
             DBQueryP(structY.Con, "DELETE FROM JOUR WHERE SRNO = ?", xId)
         Next

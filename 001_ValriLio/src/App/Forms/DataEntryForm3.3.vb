@@ -28,7 +28,10 @@ Partial Public Class DataEntryForm3
                         End While
                         DataHelpers.ReleaseCommand(ConnectionHolder.Command, ConnectionHolder.Reader, Nothing)
                         DataHelpers.ExecuteNonQuery(ConnectionHolder.Connection, StringTable.LookupString23444 & BalanceTools.Choice51, False, True, StringTable.DefaultText)
-                    Catch
+                    Catch ex As Exception
+                        DataHelpers.ReleaseCommand(ConnectionHolder.Command, ConnectionHolder.Reader, Nothing)
+                        MsgBox(Err.Description, vbCritical)
+                        Return False
                     End Try
                 End If
                 If Not ManualCheck.Checked Then
@@ -45,7 +48,7 @@ Partial Public Class DataEntryForm3
 
             DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText14 & IIf(Me.RadioButton01.Checked = True, 1, 2) & StringTable.SaveText15 & Me.TextBox05.Value & StringTable.SaveText16 & Me.TextBox04.Value & StringTable.SaveText17 & Me.TextBox03.Value, True, True, StringTable.DefaultText)
 
-            DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText18 & Me.TextBox06.Text.Trim & StringTable.SaveText19 & Me.TextBox07.Text.Trim & StringTable.SaveText20 & Me.TextBox09.Text.Trim & StringTable.SaveText21 & Me.TextBox08.Text.Trim & StringTable.SaveText22 & Me.AssetTextBox.Text.Trim & StringTable.SaveText23 & Me.TextBox10.Text.Trim & StringTable.GetString1059, True, True, StringTable.DefaultText)
+            DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText18 & Me.TextBox06.Text.Trim.Replace("'", "''") & StringTable.SaveText19 & Me.TextBox07.Text.Trim.Replace("'", "''") & StringTable.SaveText20 & Me.TextBox09.Text.Trim.Replace("'", "''") & StringTable.SaveText21 & Me.TextBox08.Text.Trim.Replace("'", "''") & StringTable.SaveText22 & Me.AssetTextBox.Text.Trim.Replace("'", "''") & StringTable.SaveText23 & Me.TextBox10.Text.Trim.Replace("'", "''") & StringTable.GetString1059, True, True, StringTable.DefaultText)
 
             DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText24 & Me.TotalTextBox.Text.Trim & StringTable.SaveText25 & Me.PriceTextBox.Text.Trim & StringTable.SaveText26 & Me.BalanceTextBox.Text.Trim & StringTable.GetString1059, True, True, StringTable.DefaultText)
 
@@ -87,7 +90,7 @@ Partial Public Class DataEntryForm3
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText78 & Me.SecondaryComboBox.Tag, True, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText79 & Me.DateValue.SetDateInSaveFormat & StringTable.GetString1059, False, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText80 & Val(ReportHelpers.SafeSubstring(Me.QuaternaryComboBox.Text, 80, 0).Trim), False, True, StringTable.DefaultText)
-                DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText81 & IIf(Me.NoteTextBox1.Text.Trim = StringTable.DefaultText, StringTable.GetString5840, Me.NoteTextBox1.Text) & StringTable.SaveText82 & IIf(Me.NoteTextBox2.Text.Trim = StringTable.DefaultText, StringTable.SaveText83, Me.NoteTextBox2.Text) & StringTable.GetString1059, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText81 & IIf(Me.NoteTextBox1.Text.Trim = StringTable.DefaultText, StringTable.GetString5840, Me.NoteTextBox1.Text.Replace("'", "''")) & StringTable.SaveText82 & IIf(Me.NoteTextBox2.Text.Trim = StringTable.DefaultText, StringTable.SaveText83, Me.NoteTextBox2.Text.Replace("'", "''")) & StringTable.GetString1059, False, True, StringTable.DefaultText)
                 Me.StatusCombo1.Tag = Val(ReportHelpers.SafeSubstring(Me.StatusCombo1.Text, 80, 0).Trim)
                 Me.StatusCombo2.Tag = Val(ReportHelpers.SafeSubstring(Me.StatusCombo2.Text, 80, 0).Trim)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText84 & Me.StatusCombo1.Tag & StringTable.SaveText85 & Me.StatusCombo2.Tag, False, True, StringTable.DefaultText)
@@ -95,11 +98,11 @@ Partial Public Class DataEntryForm3
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText87 & Val(ReportHelpers.SafeSubstring(Me.CodeCombo1.Text, 80, 0).Trim) & StringTable.SaveText88 & Val(ReportHelpers.SafeSubstring(Me.CodeCombo2.Text, 80, 0).Trim) & StringTable.SaveText89 & Val(ReportHelpers.SafeSubstring(Me.CodeCombo3.Text, 80, 0).Trim), False, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText90 & IIf(Me.ConditionCheck.Checked = True, StringTable.GetString1018, StringTable.GetString1102) & StringTable.GetString1059, False, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText91 & Me.MaterialCombo.SelectedIndex & StringTable.SaveText92 & Me.MaterialTextBox.Text.Trim & StringTable.GetString1059, False, True, StringTable.DefaultText)
-                DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText93 & Me.TextBox02.Text & StringTable.SaveText94 & Me.TransmissionTextBox.Text & StringTable.GetString1059, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText93 & Me.TextBox02.Text.Replace("'", "''") & StringTable.SaveText94 & Me.TransmissionTextBox.Text.Replace("'", "''") & StringTable.GetString1059, False, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText95 & IIf(Me.CheckBox01.Checked, 1, 0), True, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText96 & Val(ReportHelpers.SafeSubstring(Me.ImportAccountCombo.Text, 80, 0).Trim) & StringTable.SaveText97 & IIf(Me.ClubInvoiceCheck.Checked = True, 1, 0), False, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText98 & IIf(Me.NotDeclaredCheck.Checked = True, 1, 0), False, True, StringTable.DefaultText)
-                DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText99 & Me.BillPrefixTextBox.Text & StringTable.SaveText100 & Me.BillPostfixTextBox.Text & StringTable.GetString1059, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText99 & Me.BillPrefixTextBox.Text.Replace("'", "''") & StringTable.SaveText100 & Me.BillPostfixTextBox.Text.Replace("'", "''") & StringTable.GetString1059, False, True, StringTable.DefaultText)
                 DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.SaveText101 & IIf(Me.CustomerBillCheck.Checked = True, 1, 0), False, True, StringTable.DefaultText)
 
             Catch ex As Exception
@@ -114,9 +117,10 @@ Partial Public Class DataEntryForm3
 
     Private Sub OnSaveClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            Me.TrySave()
-            DataHelpers.LoadRow()
-            Me.HandleCloseClick(sender, e)
+            If Me.TrySave() Then
+                DataHelpers.LoadRow()
+                Me.HandleCloseClick(sender, e)
+            End If
         Catch
             MsgBox(Err.Description, vbInformation, StringTable.GetString1156)
         End Try
