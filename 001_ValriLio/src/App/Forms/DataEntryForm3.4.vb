@@ -10,8 +10,8 @@ Partial Public Class DataEntryForm3
         ' Cleared first so ComboBox05 stays unselected in closing mode. It also stays unselected
         ' when the general branch fails before ComboBox05 is set from its stored value.
         ComboBox05.SelectedIndex = -1
-        ' Each group below has its own Try with an empty Catch. A failure skips the rest of its
-        ' group without any message, and the later groups still run.
+        ' Each group below has its own Try. A failure skips the rest of its group, and the later
+        ' groups still run.
         If ClosePending Then
             Try
                 RadioButton01.Checked = DataHelpers.TargetObject(DataHelpers.RadioButton01Key)
@@ -27,6 +27,7 @@ Partial Public Class DataEntryForm3
                 With ComboBox03 : .SelectedIndex = DataHelpers.FindItemIndex(ComboBox03, DataHelpers.TargetObject(DataHelpers.ComboBox03Key), 80, -1) : End With
                 With ComboBox02 : .SelectedIndex = DataHelpers.FindItemIndex(ComboBox02, DataHelpers.TargetObject(DataHelpers.ComboBox02Key), 80, -1) : End With
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
             Try
                 TextBox06.Text = DataHelpers.TargetObject(DataHelpers.TextBox06Key)
@@ -61,7 +62,7 @@ Partial Public Class DataEntryForm3
                 ClosingBalanceTextBox.Text = DataHelpers.TargetObject(DataHelpers.ClosingBalanceKey)
 
             Catch
-
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
         Else
             ' One Try covers the whole branch. The first failing field ends loading, and every
