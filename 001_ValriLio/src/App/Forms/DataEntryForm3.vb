@@ -79,7 +79,7 @@ Partial Public Class DataEntryForm3
                 Me.PrimaryPanelF2Action(sender, e)
             ElseIf e.KeyCode = Keys.F3 Then
                 Me.PrimaryPanelF3Action(sender, e)
-            ElseIf e.KeyCode = Keys.F4 Then
+            ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
                 Me.PrimaryPanelF4Action(sender, e)
             ElseIf e.KeyCode = Keys.F5 Then
                 Me.PrimaryPanelF5Action(sender, e)
