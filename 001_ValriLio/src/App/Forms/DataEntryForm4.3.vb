@@ -45,9 +45,9 @@ Partial Public Class DataEntryForm4
     End Sub
 
     Private Sub HandleF10Press(sender As Object, e As EventArgs)
-        SaveRecord()
+        If Not SaveRecord() Then Exit Sub
         ' Statistics are reloaded before Close, so they are current when the closing handler
-        ' refreshes the main window. This runs whether SaveRecord returned True or False.
+        ' refreshes the main window. This runs only when SaveRecord returned True.
         Call DataHelpers.LoadStatistics() : HandleClose(sender, e)
     End Sub
 #Region "Functio"
@@ -107,7 +107,8 @@ Partial Public Class DataEntryForm4
             ' The last value is followed by GetString194 instead of the separator, which closes
             ' the statement.
             upSql = upSql & SqlText(txtExtra7.Value) & StringTable.GetString1076() & SqlText(txtExtra8.Value) & StringTable.GetString194()
-            DataHelpers.ExecuteNonQuery(DataHelpers.DbSession.ConnectionToDB, upSql, True, True, StringTable.GetString0())
+            ' A failed update is reported by ExecuteNonQuery itself and returns False, so the form stays open.
+            If Not DataHelpers.ExecuteNonQuery(DataHelpers.DbSession.ConnectionToDB, upSql, True, True, StringTable.GetString0()) Then Return False
             Return True
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
