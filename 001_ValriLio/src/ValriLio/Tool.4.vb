@@ -88,6 +88,7 @@ Namespace ValriLio
                         Exit Sub
                     End Try
 
+                    Try
                     CopyMastData("LOGIN", eSuppStruct.Con)
                     CopyMastData("HELPLIST", eSuppStruct.Con)
                     CopyMastData("ACCFORMAT", eSuppStruct.Con, "SRNO")
@@ -95,7 +96,9 @@ Namespace ValriLio
                     CopyMastData("ACCOUNT", eSuppStruct.Con, "SRNO")
                     CopyMastData("PARTY", eSuppStruct.Con, "SRNO")
 
-                    DisposeCmd(eSuppStruct.Cmd, eSuppStruct.Dr, eSuppStruct.Con)
+                    Finally
+                        DisposeCmd(eSuppStruct.Cmd, eSuppStruct.Dr, eSuppStruct.Con)
+                    End Try
                 End If
             Catch ex As Exception
                 MsgBox(Err.Description, MsgBoxStyle.Critical)

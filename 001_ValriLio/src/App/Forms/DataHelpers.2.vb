@@ -87,6 +87,7 @@ Partial Module DataHelpers
                     Exit Sub
                 End Try
 
+                Try
                 ExportTableRows(StringTable.ResourceString14299, dbData.Connection, StringTable.GetString3946)
 
                 ExportTableRows(StringTable.ResourceString14297, dbData.Connection, StringTable.GetString3946)
@@ -96,7 +97,9 @@ Partial Module DataHelpers
                 ExportTableRows(StringTable.GetString4895, dbData.Connection, StringTable.IdColumnName)
                 ExportTableRows(StringTable.CachedString784, dbData.Connection, StringTable.IdColumnName)
 
-                ReleaseObjects(dbData.Command, dbData.Reader, dbData.Connection)
+                Finally
+                    ReleaseObjects(dbData.Command, dbData.Reader, dbData.Connection)
+                End Try
             End If
 
         Catch ex As Exception
@@ -110,6 +113,7 @@ Partial Module DataHelpers
 
             dbData.Command = New OleDbCommand(StringTable.GetCachedString2947 & ca, cb)
             dbData.Reader = dbData.Command.ExecuteReader
+            Try
             Do While dbData.Reader.Read
                 Dim cd As Integer = dbData.Reader.Item(cc)
                 RunCommand(Accessor.Connection, StringTable.GetString22482 & ca & StringTable.KeyFilterText & cc & StringTable.GetString22483 & cd & StringTable.ClosingText, True, True, StringTable.DefaultText)
@@ -128,7 +132,9 @@ Partial Module DataHelpers
                     End If
                 Next
             Loop
-            dbData.Release(dbData)
+            Finally
+                dbData.Release(dbData)
+            End Try
         End If
     End Sub
 
@@ -151,6 +157,7 @@ Partial Module DataHelpers
             dbData.Command = New OleDbCommand(StringTable.LoadString30939, cb)
         End If
         dbData.Reader = dbData.Command.ExecuteReader
+        Try
         dbData.Reader.Read()
 
         If dbData.Reader.HasRows Then
@@ -278,8 +285,10 @@ Partial Module DataHelpers
         Else
             ReportHelpers.FillArrayRange(SettingsValues, 0, 0)
         End If
-        Dim ak As OleDbConnection = Nothing
-        ReleaseObjects(dbData.Command, dbData.Reader, ak)
+        Finally
+            Dim ak As OleDbConnection = Nothing
+            ReleaseObjects(dbData.Command, dbData.Reader, ak)
+        End Try
 
         Return True
     End Function
