@@ -76,7 +76,7 @@ Partial Module Tool
                         Try
                             ' Each listed item is used verbatim as a reader column name. An alias,
                             ' expression or padded name that cannot be read gives "" in that slot.
-                            GetMultValue.SetValue(rdr(xfildval(iv)), iv)
+                            GetMultValue.SetValue(rdr(xfildval(iv).Trim), iv)
                         Catch
                             GetMultValue.SetValue("", iv)
                         End Try
@@ -256,7 +256,7 @@ Partial Module Tool
         Catch
             Try
                 My.Computer.Clipboard.Clear()
-                My.Computer.Clipboard.SetText(xPass.ToLower, TextDataFormat.Text)
+                My.Computer.Clipboard.SetText(If(LowrFlag, xPass.ToLower, xPass.ToUpper), TextDataFormat.Text)
             Catch
             End Try
         End Try

@@ -298,7 +298,7 @@ Partial Module Tool
     Public Const RND_DOWN As Integer = 2
     Public Const RND_NO As Integer = 3
 
-    Private Declare Sub keybd_event Lib "user32" (ByVal key As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Private Declare Sub keybd_event Lib "user32" (ByVal key As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
 
     ''' <summary>
     ''' The trailing space separates the program name from a file path appended after it.

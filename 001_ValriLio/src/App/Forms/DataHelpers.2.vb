@@ -8,7 +8,7 @@ Partial Module DataHelpers
     <System.Runtime.InteropServices.DllImport("user32", EntryPoint:="keybd_event", _
       CharSet:=System.Runtime.InteropServices.CharSet.Ansi, ExactSpelling:=True, _
       SetLastError:=True)> _
-    Private Sub KeybdEvent(ByVal p0 As Byte, ByVal p1 As Byte, ByVal p2 As Long, ByVal p3 As Long)
+    Private Sub KeybdEvent(ByVal p0 As Byte, ByVal p1 As Byte, ByVal p2 As Integer, ByVal p3 As Integer)
     End Sub
 
     Private Sub WriteLogEntry(ca As String)

@@ -5,7 +5,7 @@ Namespace App.Forms
 Partial Module DataHelpers
 
     Public Db As DataAccessor
-    Private Declare Ansi Sub KeybdEvent Lib "user32" Alias "keybd_event" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Private Declare Ansi Sub KeybdEvent Lib "user32" Alias "keybd_event" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
     Public isReadOnly As Boolean
     Public SecondFlag As Boolean
     Public ConverterPath As String

@@ -390,7 +390,7 @@ Partial Module DataHelpers
 #Region " 系统操作 "
 
     Private Declare Sub KeybdEvent Lib "user32" Alias "keybd_event" (ByVal bVk As Byte, ByVal bScan As Byte, _
-                                                                    ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+                                                                    ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
 
 #End Region
 

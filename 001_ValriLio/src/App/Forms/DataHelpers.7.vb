@@ -11,7 +11,7 @@ Partial Module DataHelpers
     ''' Keyboard
     ''' </summary>
     <DllImport("user32", EntryPoint:="keybd_event", CharSet:=CharSet.Ansi, ExactSpelling:=True, SetLastError:=True)>
-    Private Sub KeybdEvent(ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Private Sub KeybdEvent(ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
 
     End Sub
 
@@ -97,7 +97,7 @@ Partial Module DataHelpers
                             ' Values are read by column name, so each name in the select list must
                             ' match a reader column exactly. A name that is not found stores
                             ' StringTable.A for that slot and does not stop the remaining columns.
-                            values(i) = reader(columns(i))
+                            values(i) = reader(columns(i).Trim)
                         Catch
                             values(i) = StringTable.A
                         End Try
@@ -308,7 +308,7 @@ Partial Module DataHelpers
         Catch
             Try
                 My.Computer.Clipboard.Clear()
-                My.Computer.Clipboard.SetText(text.ToLower, TextDataFormat.Text)
+                My.Computer.Clipboard.SetText(If(lowerCase, text.ToLower, text.ToUpper), TextDataFormat.Text)
             Catch
             End Try
         End Try

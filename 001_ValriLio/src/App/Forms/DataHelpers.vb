@@ -8,7 +8,7 @@ Partial Module DataHelpers
 
     Public Accessor As DataAccessor
 
-    Private Declare Ansi Sub KeybdEvent Lib "user32" Alias "keybd_event" (ByVal p0 As Byte, ByVal p1 As Byte, ByVal p2 As Long, ByVal p3 As Long)
+    Private Declare Ansi Sub KeybdEvent Lib "user32" Alias "keybd_event" (ByVal p0 As Byte, ByVal p1 As Byte, ByVal p2 As Integer, ByVal p3 As Integer)
 
     Public ReadOnly SyncRoot As Object
     Public ReadOnly LockObject As Object
