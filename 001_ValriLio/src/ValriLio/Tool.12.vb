@@ -40,7 +40,7 @@ Partial Module Tool
          ' Only group type 2 is synchronised; for any other type nothing is done and True is still
          ' returned.
          If CompArr(CNGRPTYPE) = 2 Then
-            PrgBar.ProgressBar1.Maximum = CurrYear - 2017
+            PrgBar.ProgressBar1.Maximum = Math.Max(CurrYear, Now.Year) - 2017
             PrgBar.ProgressBar1.Value = 0
             PrgBar.ProgressBar1.Step = 1
             PrgBar.ShowPrgsForm("")
@@ -49,9 +49,9 @@ Partial Module Tool
             Dim xYCmd As OleDbCommand
             Dim xYReader As OleDbDataReader
             Dim xYCon As OleDbConnection = Nothing
-            ' Year folders are scanned from 2022 down to 2017, and the group's companies are
-            ' queried again for each year.
-            For I As Integer = 2022 To 2017 Step -1
+            ' Year folders are scanned from this year (or CurrYear if later) down to 2017, and the
+            ' group's companies are queried again for each year.
+            For I As Integer = Math.Max(CurrYear, Now.Year) To 2017 Step -1
                Try
                   ' The progress bar advances once per year, not once per company.
                   PrgBar.ShowProgress()
@@ -75,13 +75,13 @@ Partial Module Tool
                            End If
                         End If
 
+                        Dim xGCmd As OleDbCommand = Nothing, xGReader As OleDbDataReader = Nothing
                         Try
                            If xGoodsID > 0 Then
                               ' The source record is read from the master connection again for
                               ' every year and company, so each yearly file gets the values as
                               ' they are at that moment.
-                              Dim xGCmd As New OleDbCommand("Select * FROM GGOODS WHERE SRNO = " & xGoodsID, structC.Con)
-                              Dim xGReader As OleDbDataReader
+                              xGCmd = New OleDbCommand("Select * FROM GGOODS WHERE SRNO = " & xGoodsID, structC.Con)
 
                               xGReader = xGCmd.ExecuteReader
                               ' If the goods row is missing, HasRows is False and this company and
@@ -109,11 +109,12 @@ Partial Module Tool
                            ' A goods failure is reported here, and the party update below still
                            ' runs for the same file.
                            MsgBox("ERR_GRP_PARTY_001 : " & vbCrLf & xCmpFile & vbCrLf & Err.Description)
+                           DisposeCmd(xGCmd, xGReader, Nothing)
                         End Try
+                        Dim xPCmd As OleDbCommand = Nothing, xPReader As OleDbDataReader = Nothing
                         Try
                            If xPartyID > 0 Then
-                              Dim xPCmd As New OleDbCommand("SELECT * FROM PARTY WHERE SRNO = " & xPartyID, structC.Con)
-                              Dim xPReader As OleDbDataReader
+                              xPCmd = New OleDbCommand("SELECT * FROM PARTY WHERE SRNO = " & xPartyID, structC.Con)
 
                               xPReader = xPCmd.ExecuteReader()
                               xPReader.Read()
@@ -187,6 +188,7 @@ Partial Module Tool
                            End If
                         Catch ex As Exception
                            MsgBox("ERR_GRP_PARTY_002 : " & vbCrLf & xCmpFile & vbCrLf & Err.Description)
+                           DisposeCmd(xPCmd, xPReader, Nothing)
                         End Try
                         ' Only connections opened in this loop are closed; structY.Con belongs to
                         ' the running session and must stay open.
@@ -201,6 +203,8 @@ NextCmpName:
                   ' An error in one year is reported, then the loop continues with the next older
                   ' year.
                   MsgBox("ERR_GRP_PARTY_003 : " & vbCrLf & xCmpFile & vbCrLf & Err.Description)
+                  DisposeCmd(xYCmd, xYReader, Nothing)
+                  If xYCon IsNot Nothing AndAlso xYCon IsNot structY.Con Then xYCon.Close()
                End Try
             Next
             PrgBar.Close()

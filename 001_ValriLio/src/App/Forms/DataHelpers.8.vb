@@ -9,7 +9,7 @@ Partial Module DataHelpers
     Public Function ExportRecords(ByVal firstId As Integer, ByVal secondId As Integer) As Boolean
         Try
             If SettingsStore(SettingKey) = 2 Then
-                ProgressForm.StatusProgressBar.Maximum = RunCounter - 2017
+                ProgressForm.StatusProgressBar.Maximum = Math.Max(RunCounter, Now.Year) - 2017
                 ProgressForm.StatusProgressBar.Value = 0
                 ProgressForm.StatusProgressBar.Step = 1
 
@@ -18,15 +18,17 @@ Partial Module DataHelpers
                 Dim folderPath As String = StringTable.Text0
                 Dim targetConnection As OleDbConnection = Nothing
 
-                Dim periodYear As Integer = 2022
+                Dim periodYear As Integer = Math.Max(RunCounter, Now.Year)
                 Do
+                    Dim listCommand As OleDbCommand = Nothing
+                    Dim listReader As OleDbDataReader = Nothing
                     Try
                         ProgressForm.StepProgress()
 
-                        Dim listCommand As New System.Data.OleDb.OleDbCommand(StringTable.LoadString31251 & SettingsStore(SettingKey) & StringTable.LoadString31252 & SettingsStore(SettingKey2), DbSession.connectionString)
-                        Dim listReader As OleDbDataReader = listCommand.ExecuteReader()
-                        Dim itemCommand As OleDbCommand
-                        Dim itemReader As OleDbDataReader
+                        listCommand = New System.Data.OleDb.OleDbCommand(StringTable.LoadString31251 & SettingsStore(SettingKey) & StringTable.LoadString31252 & SettingsStore(SettingKey2), DbSession.connectionString)
+                        listReader = listCommand.ExecuteReader()
+                        Dim itemCommand As OleDbCommand = Nothing
+                        Dim itemReader As OleDbDataReader = Nothing
                         Dim noConnection As OleDbConnection
                         While listReader.Read
                             folderPath = BasePath & StringTable.GetString1043 & listReader(StringTable.Text84) & StringTable.GetString1043 & periodYear
@@ -65,12 +67,16 @@ Partial Module DataHelpers
                                     End If
                                 Catch
                                     MsgBox(StringTable.LoadString31256 & folderPath & StringTable.CachedText1528 & Err.Description)
+                                    If itemReader IsNot Nothing AndAlso Not itemReader.IsClosed Then itemReader.Close()
+                                    If itemCommand IsNot Nothing Then itemCommand.Dispose()
                                 End Try
 
+                                Dim groupCommand As OleDbCommand = Nothing
+                                Dim groupReader As OleDbDataReader = Nothing
                                 Try
                                     If secondId > 0 Then
-                                        Dim groupCommand As New System.Data.OleDb.OleDbCommand(StringTable.Text1570 & CStr(secondId), ConnectionHolder.connectionString)
-                                        Dim groupReader As OleDbDataReader = groupCommand.ExecuteReader
+                                        groupCommand = New System.Data.OleDb.OleDbCommand(StringTable.Text1570 & CStr(secondId), ConnectionHolder.connectionString)
+                                        groupReader = groupCommand.ExecuteReader
                                         groupReader.Read()
                                         If groupReader.HasRows Then
                                             If QueryScalar(targetConnection, StringTable.LazyString2221 & secondId, True) = 0 Then ExecuteNonQuery(targetConnection, StringTable.LazyString2222 & secondId & StringTable.Text194, True, True, StringTable.GetString1077 & CStr(secondId))
@@ -126,6 +132,8 @@ Partial Module DataHelpers
                                     End If
                                 Catch
                                     MsgBox(StringTable.Text31263 & folderPath & StringTable.CachedText1528 & Err.Description)
+                                    If groupReader IsNot Nothing AndAlso Not groupReader.IsClosed Then groupReader.Close()
+                                    If groupCommand IsNot Nothing Then groupCommand.Dispose()
                                 End Try
                                 If Not (periodYear = RunCounter And listReader(StringTable.Text84) = CurrentDataKey) Then targetConnection.Close()
                             End If
@@ -134,6 +142,9 @@ Partial Module DataHelpers
                         CloseResources(listCommand, listReader, noConnection)
                     Catch
                         MsgBox(StringTable.Text31264 & folderPath & StringTable.CachedText1528 & Err.Description)
+                        If listReader IsNot Nothing AndAlso Not listReader.IsClosed Then listReader.Close()
+                        If listCommand IsNot Nothing Then listCommand.Dispose()
+                        If targetConnection IsNot Nothing AndAlso targetConnection IsNot ConnectionHolder2.connectionString Then targetConnection.Close()
                     End Try
                     periodYear = periodYear - 1
                 Loop While periodYear >= 2017
