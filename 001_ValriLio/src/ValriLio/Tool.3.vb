@@ -109,7 +109,7 @@ Partial Module Tool
 
                     dgview.ClearSelection()
                     'showing matched rows in datagridview start
-                    StrGrd = dgview.Rows(i).Cells(SrchColId).Value
+                    StrGrd = IIf(IsDBNull(dgview.Rows(i).Cells(SrchColId).Value), "", dgview.Rows(i).Cells(SrchColId).Value)
                     If TxtBx = StrGrd Then
                         Try
                             If Not dgview.Rows(i).Visible Then
@@ -140,8 +140,7 @@ Partial Module Tool
             Dim Cmd As OleDbCommand = Nothing
             Cmd = New OleDbCommand(CmdStr, Con)
             Dim ReadDr As OleDbDataReader = Cmd.ExecuteReader
-            ReadDr.Read()
-            If Val(ReadDr(0)) >= 1 Then dup = True
+            If ReadDr.Read() AndAlso Val(ReadDr(0)) >= 1 Then dup = True
             DisposeCmd(Cmd, ReadDr, Nothing)
         Catch
             MsgBox("ERR/TOOL/016" & vbCrLf & Err.Description, MsgBoxStyle.Critical, Err.Source)
@@ -266,7 +265,7 @@ Partial Module Tool
                         Try
                             If Not IsNothing(ReadDr.Item(i)) Then
                                 Dim Fld As String = ReadDr.GetName(i)
-                                str += IIf(i > 0, " | ", "") & Padr(ReadDr(Fld), PadArr(i), " ")
+                                str += IIf(i > 0, " | ", "") & Padr(IIf(IsDBNull(ReadDr(Fld)), "", ReadDr(Fld)), PadArr(i), " ")
                             End If
                         Catch
                             Dim DisplayErr As Integer = 0
@@ -348,11 +347,13 @@ Partial Module Tool
                 Else
                     CmbSearchStr = ""
                     CmbTooltip.Hide(xCbo)
+                    CmbTooltip.Dispose()
                     CmbTooltip = Nothing
                 End If
             Else
                 CmbSearchStr = ""
                 CmbTooltip.Hide(xCbo)
+                CmbTooltip.Dispose()
                 CmbTooltip = Nothing
             End If
         Catch

@@ -178,7 +178,7 @@ Partial Module DataHelpers
 
                     ' cc is the column compared and cb is the column whose cell gets selected. The
                     ' comparison is exact and case-sensitive.
-                    cf = ca.Rows(ce).Cells(cc).Value
+                    cf = IIf(IsDBNull(ca.Rows(ce).Cells(cc).Value), StringTable.A, ca.Rows(ce).Cells(cc).Value)
                     If cd = cf Then
                         Try
                             ' A hidden matching row is shown again. A failure here does not stop
@@ -212,11 +212,10 @@ Partial Module DataHelpers
             Dim ce As OleDbDataReader = Nothing
             cd = New OleDbCommand(cb, ca)
             ce = cd.ExecuteReader
-            ce.Read()
             ' cb must return a count in the first field of the first row. For example, "3" gives
-            ' True and 0 gives False. An empty result or a failed query returns False after the
-            ' message.
-            If Val(ce(0)) >= 1 Then
+            ' True and 0 gives False. An empty result returns False, and a failed query returns
+            ' False after the message.
+            If ce.Read() AndAlso Val(ce(0)) >= 1 Then
                 cc = True
             End If
             A(cd, ce, Nothing)
@@ -403,7 +402,7 @@ Partial Module DataHelpers
                                 ' cd needs a number for every column the query returns. A field
                                 ' without one, or a field that fails to convert, is silently left
                                 ' out of the row.
-                                cm += IIf(cf > 0, StringTable.CachedString29246, StringTable.A) & A(CStr(ch.Item(cn)), CInt(cd(cf)), " "c)
+                                cm += IIf(cf > 0, StringTable.CachedString29246, StringTable.A) & A(CStr(IIf(IsDBNull(ch.Item(cn)), StringTable.A, ch.Item(cn))), CInt(cd(cf)), " "c)
                             End If
                         Catch
                         End Try
@@ -496,12 +495,14 @@ Partial Module DataHelpers
                     ' Hide throws.
                     SearchText = StringTable.A
                     ToolTipHost.Hide(ca)
+                    ToolTipHost.Dispose()
                     ToolTipHost = Nothing
                 End If
             Else
                 ' Passing cb as True, or no key arguments, ends the search the same way as Escape.
                 SearchText = StringTable.A
                 ToolTipHost.Hide(ca)
+                ToolTipHost.Dispose()
                 ToolTipHost = Nothing
             End If
 
