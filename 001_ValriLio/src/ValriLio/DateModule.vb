@@ -189,7 +189,7 @@ Module DateModule
                     End If
 
                     If YY1 = YY2 Then
-                        If MM1 >= 2 Or MM2 >= 2 Then
+                        If (MM1 <= 2 And (MM2 > 2 Or (MM2 = 2 And DD2 >= 29))) Or (MM2 <= 2 And (MM1 > 2 Or (MM1 = 2 And DD1 >= 29))) Then
                             If YY1 Mod 4 = 0 Then TotLeapYr += 1
                         End If
                         ' The same-year case is counted once above. Lowering YY2 makes the loop

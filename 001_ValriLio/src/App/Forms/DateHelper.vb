@@ -13,7 +13,7 @@ Namespace App.Forms
 
         Public Function ClassifyByTenure(startDate As String) As Integer
             Dim level As Integer = 0
-            If startDate <> StringTable.GetDefaultText() Or Not IsBlankDateValue(startDate) Then
+            If startDate <> StringTable.GetDefaultText() And Not IsBlankDateValue(startDate) Then
                 ' Years is a Double, so 59.9 years stays below the 60 threshold. The bands and
                 ' cut-offs change once RunCounter reaches 2011.
                 Dim years As Double = CountMonthsBetween(StringTable.GetString1071() & CStr(DataHelpers.RunCounter + 1), startDate) / 12
@@ -164,7 +164,7 @@ Namespace App.Forms
                             endMonth = CStr(swapValue)
                         End If
                         If startYear = endYear Then
-                            If CDbl(startMonth) >= 2 Or CDbl(endMonth) >= 2 Then
+                            If (CDbl(startMonth) <= 2 And (CDbl(endMonth) > 2 Or (CDbl(endMonth) = 2 And CDbl(endDay) >= 29))) Or (CDbl(endMonth) <= 2 And (CDbl(startMonth) > 2 Or (CDbl(startMonth) = 2 And CDbl(startDay) >= 29))) Then
                                 If CDbl(startYear) Mod 4 = 0 Then leapDays = leapDays + 1
                             End If
                             ' Within one year, the count is made here. Lowering the end year makes
@@ -223,13 +223,13 @@ Namespace App.Forms
                     result = value
                     If applyFormat Then
                         If Not IsAlternateOrder Then
-                            ' Without the alternate order, days 1 to 11 are written day first, and
-                            ' day 12 or later is written month first. For example, 5 March 2020
-                            ' gives "05?03?2020" and 20 March 2020 gives "03?20?2020".
+                            ' Without the alternate order, the date is written day first. For
+                            ' example, 5 March 2020 gives "05?03?2020" and 20 March 2020 gives
+                            ' "20?03?2020".
                             If value.Day < 12 Then
                                 result = DataHelpers.PadStart(CStr(value.Day), 2, "0"c) & StringTable.GetString1125() & DataHelpers.PadStart(CStr(value.Month), 2, "0"c) & StringTable.GetString1125() & DataHelpers.PadStart(CStr(value.Year), 4, "0"c)
                             Else
-                                result = DataHelpers.PadStart(CStr(value.Month), 2, "0"c) & StringTable.GetString1125() & DataHelpers.PadStart(CStr(value.Day), 2, "0"c) & StringTable.GetString1125() & DataHelpers.PadStart(CStr(value.Year), 4, "0"c)
+                                result = DataHelpers.PadStart(CStr(value.Day), 2, "0"c) & StringTable.GetString1125() & DataHelpers.PadStart(CStr(value.Month), 2, "0"c) & StringTable.GetString1125() & DataHelpers.PadStart(CStr(value.Year), 4, "0"c)
                             End If
                         Else
                             result = Format(result, StringTable.CachedString721())
@@ -261,11 +261,11 @@ Namespace App.Forms
                     parsed = CDate(Mid(value, 4, 2) & CStr(DateSeparator) & Mid(value, 1, 2) & CStr(DateSeparator) & Mid(value, 7, 4))
                 Else
                     ' A leading field above 12 cannot be a month, so the text is parsed as it
-                    ' stands. Otherwise the first two fields are swapped as in the branch above.
+                    ' stands. Otherwise it is also parsed as it stands, since it is already day-first.
                     If Val(Mid(value, 1, 2)) > 12 Then
                         parsed = CDate(value)
                     Else
-                        parsed = CDate(Mid(value, 4, 2) & CStr(DateSeparator) & Mid(value, 1, 2) & CStr(DateSeparator) & Mid(value, 7, 4))
+                        parsed = CDate(value)
                     End If
                 End If
             Catch ex As Exception
