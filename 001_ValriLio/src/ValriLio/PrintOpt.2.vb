@@ -24,9 +24,6 @@ Partial Public Class PrintOpt
         ' Refresh paints the wait label now, because the report work below runs on the UI thread
         ' and nothing repaints until this handler returns.
         LblWait.Refresh()
-        ' The entered length is in effect only while SetDefPrintOption runs; from here on
-        ' plbs.PageLength is 75 for every report.
-        plbs.PageLength = 75
         If RdDos.Checked Then
             DosFlg = True
         ElseIf RdWin.Checked Then

@@ -22,7 +22,7 @@ Namespace App.Forms
             GetModeLabel.BringToFront()
             GetModeLabel.Visible = True
             GetModeLabel.Refresh()
-            ReportHelpers.MaxLinesPerPage = 75
+            ReportHelpers.MaxLinesPerPage = LinesPerPageBox.Value
             ' If neither radio is checked, IsEnabled keeps the value it had from the previous run.
             If PreviewModeRadio.Checked Then
                 IsEnabled = True
