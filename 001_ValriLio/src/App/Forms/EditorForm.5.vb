@@ -243,12 +243,6 @@ Partial Public Class EditorForm
         If ReportHelpers.TagMarker8.Trim <> StringTable.GetDefaultString() Then
             text = text.Replace(ReportHelpers.TagMarker8, Space(0))
         End If
-        If ReportHelpers.FieldStartMarker.Trim <> StringTable.GetDefaultString() Then
-            text = text.Replace(ReportHelpers.FieldStartMarker, Space(0))
-        End If
-        If ReportHelpers.FieldEndMarker.Trim <> StringTable.GetDefaultString() Then
-            text = text.Replace(ReportHelpers.FieldEndMarker, Space(0))
-        End If
         If ReportHelpers.TagMarker9.Trim <> StringTable.GetDefaultString() Then
             text = text.Replace(ReportHelpers.TagMarker9, Space(0))
         End If
@@ -286,6 +280,12 @@ Partial Public Class EditorForm
             text = text.Replace(ReportHelpers.FieldEndMarker, Space(0))
 
         End Try
+        If ReportHelpers.FieldStartMarker.Trim <> StringTable.GetDefaultString() Then
+            text = text.Replace(ReportHelpers.FieldStartMarker, Space(0))
+        End If
+        If ReportHelpers.FieldEndMarker.Trim <> StringTable.GetDefaultString() Then
+            text = text.Replace(ReportHelpers.FieldEndMarker, Space(0))
+        End If
 
         Return text
     End Function
@@ -444,14 +444,14 @@ Partial Public Class EditorForm
 
                 ' For a file target the output must end with a page break, so a closing line is
                 ' appended when the last line has no form feed.
-                If selected(selected.Length - 1).IndexOf(Chr(12)) = -1 Then
+                If selected.Length = 0 OrElse selected(selected.Length - 1).IndexOf(Chr(12)) = -1 Then
                     ReDim Preserve selected(selected.Length)
                     selected(selected.Length - 1) = StringTable.LazyStringAt32049()
                 End If
             Else
                 ' For a printer, a last line holding a form feed is replaced as a whole, text and
                 ' all.
-                If selected(selected.Length - 1).IndexOf(Chr(12)) >= 0 Then
+                If selected.Length > 0 AndAlso selected(selected.Length - 1).IndexOf(Chr(12)) >= 0 Then
                     selected(selected.Length - 1) = StringTable.GetString1155()
                 End If
             End If
@@ -465,7 +465,7 @@ Partial Public Class EditorForm
         ' For a printer, every copy gets a new PrintDocument and ReportPrinter.
         For copyIndex = 1 To copies
             If IsEnabled = True Then
-                System.IO.File.Copy(ReportHelpers.PrefixText, _printTarget)
+                System.IO.File.Copy(ReportHelpers.PrefixText, _printTarget, True)
             Else
                 _printer.Document = New Printing.PrintDocument
                 GetPreviewDialog.Document = New Printing.PrintDocument
