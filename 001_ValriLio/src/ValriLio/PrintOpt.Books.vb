@@ -447,7 +447,7 @@ Partial Public Class PrintOpt
 
     Private Sub FindNext()
         If SearchStr = "" Then Exit Sub
-        SearchInd = RtbDosView.Find(SearchStr, SearchInd + 1, RichTextBoxFinds.None)
+        SearchInd = If(SearchInd + 1 > RtbDosView.TextLength, -1, RtbDosView.Find(SearchStr, SearchInd + 1, RichTextBoxFinds.None))
         If SearchInd = -1 Then MsgBox(SearchStr & " not found !", MsgBoxStyle.Information)
     End Sub
 

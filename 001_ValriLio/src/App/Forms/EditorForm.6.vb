@@ -41,18 +41,17 @@ Partial Public Class EditorForm
 
         ElseIf e.KeyCode = Keys.F3 Then
             searchKeyPress = True
-            ' Advances past the current match so F3 finds the next one. After a miss on a new
-            ' Ctrl+F search the position stays -1. With a 3-character search text the next F3 then
-            ' starts at 2.
+            ' Advances past the current match so F3 finds the next one. After a miss the position
+            ' is reset to 0. With a 3-character search text the next F3 then starts at 3.
             _findPosition = _findPosition + _findText.Length
-            ' RichTextBox.Find throws when the start lies beyond the text length. The empty Catch
-            ' then keeps the advanced position and skips the not-found message.
+            ' RichTextBox.Find throws when the start lies beyond the text length. The Catch then
+            ' treats it as not found.
             Try
                 If _findPosition > -1 Then
                     _findPosition = Me.searchSourceTextBox.Find(_findText, _findPosition, RichTextBoxFinds.None)
                 End If
             Catch ex As Exception
-
+                _findPosition = -1
             End Try
         ElseIf e.Alt And e.KeyCode = Keys.L Then
             If _currentPage = 0 Then
@@ -67,9 +66,9 @@ Partial Public Class EditorForm
             Dim aCountLength As Integer = 0
 
 
-            ' Line numbers are 1-based. Input outside 1 to Lines.Length - 1, including 0 from Val
+            ' Line numbers are 1-based. Input outside 1 to Lines.Length, including 0 from Val
             ' on non-numeric text, leaves the caret at offset 0.
-            If _currentPage > 0 And _currentPage <= Me.searchSourceTextBox.Lines.Length - 1 Then
+            If _currentPage > 0 And _currentPage <= Me.searchSourceTextBox.Lines.Length Then
                 Do Until iGo = _currentPage - 1
                     aCountLength = aCountLength + Me.searchSourceTextBox.Lines(iGo).Length + 1
                     iGo = iGo + 1
@@ -79,10 +78,9 @@ Partial Public Class EditorForm
         End If
 
         If searchKeyPress = True Then
-            ' Only a failed F3 shows the message and moves the caret to the start with nothing
-            ' selected. A failed Ctrl+F instead selects from offset 0 for the length of the search
-            ' text.
-            If _findPosition <= -1 And changeKeyNewText = False Then
+            ' A failed F3 or Ctrl+F shows the message and moves the caret to the start with
+            ' nothing selected.
+            If _findPosition <= -1 Then
                 _findPosition = 0
                 MsgBox(StringTable.LazyStringAt32064())
                 Me.searchSourceTextBox.Select(_findPosition, 0)
