@@ -52,10 +52,7 @@ Partial Public Class PrintOpt
 
             If My.Computer.FileSystem.FileExists(WordFile) Then
                 If MsgBox(WordFile & vbCrLf & "File already exist !" & vbCrLf & "Do you wish to Overwrite it ?", vbYesNo + vbCritical) = vbYes Then
-                    ' On overwrite, the file gets the browser's current document text through the
-                    ' clipboard rather than str. The user's clipboard content is replaced.
-                    My.Computer.Clipboard.SetText(WebBrowser1.DocumentText)
-                    My.Computer.FileSystem.WriteAllText(WordFile, My.Computer.Clipboard.GetText, False)
+                    My.Computer.FileSystem.WriteAllText(WordFile, str, False)
                 Else
                     Exit Sub
                 End If
@@ -109,11 +106,12 @@ Partial Public Class PrintOpt
     Private Sub BtnEPad_MouseHover(sender As Object, e As EventArgs) Handles OptView.MouseHover, OptPrint.MouseHover, OptEmail.MouseHover, OptCopy.MouseHover, OptExport.MouseHover, WordView.MouseHover, OptBack.MouseHover
         MyPrnShowToolTip(sender)
     End Sub
+    Private PrnToolTip As ToolTip
     Sub MyPrnShowToolTip(ByRef pCntrl As Object)
-        Dim toolTip1 As New ToolTip()
+        If IsNothing(PrnToolTip) Then PrnToolTip = New ToolTip
+        Dim toolTip1 As ToolTip = PrnToolTip
         Dim tooltxt As String = ""
-        ' Clears text left from an earlier hover. A new ToolTip is created on each hover and shown
-        ' for 1000 ms.
+        ' Clears text left from an earlier hover. The form's one ToolTip shows it for 1000 ms.
         toolTip1.SetToolTip(pCntrl, "")
         Select Case UCase(pCntrl.Name)
             Case "OPTVIEW"

@@ -28,7 +28,6 @@ Partial Public Class EditorForm
         ' Each settings line holds a key padded to 25 characters and then the value, so the value
         ' starts at column 25. This must stay in step with the PadRight(25) used in SaveSettings.
         _rightMargin = CInt(File(i).Substring(25, File(i).Length - 25))
-        _rightMargin = 100
 
         i += 1
         _bottomMargin2 = CInt(File(i).Substring(25, File(i).Length - 25))
@@ -52,7 +51,11 @@ Partial Public Class EditorForm
         i += 1
         _copyCount = CInt(File(i).Substring(25, File(i).Length - 25))
         i += 1
-        ThirdModeRadio.Checked = True
+        Select Case CInt(File(i).Substring(25, File(i).Length - 25))
+            Case 0 : FirstModeRadio.Checked = True
+            Case 1 : SecondModeRadio.Checked = True
+            Case Else : ThirdModeRadio.Checked = True
+        End Select
         Try
             i += 2
             Summary = File(i).Substring(25, File(i).Length - 25)
@@ -119,11 +122,8 @@ Partial Public Class EditorForm
             targetFile = DataHelpers.CurrentPath & StringTable.LazyStringAt32073() & fileName & StringTable.LookupString16620()
             If My.Computer.FileSystem.FileExists(targetFile) Then
                 If MsgBox(targetFile & StringTable.LazyStringAt32074(), MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
-                    ' On overwrite, the preview's DocumentText is written via the clipboard rather
-                    ' than the prepared content. The user's clipboard is replaced as a side
-                    ' effect.
-                    My.Computer.Clipboard.SetText(PreviewBrowser.DocumentText)
-                    My.Computer.FileSystem.WriteAllText(targetFile, My.Computer.Clipboard.GetText(), False)
+                    ' On overwrite, the prepared content is written.
+                    My.Computer.FileSystem.WriteAllText(targetFile, content, False)
                 Else
                     Exit Sub
                 End If
@@ -174,8 +174,11 @@ Partial Public Class EditorForm
         ShowTooltip(sender)
     End Sub
 
+    Private _clickTip As ToolTip
+
     Public Sub ShowTooltip(ByRef target As Object)
-        Dim tip As New ToolTip
+        If _clickTip Is Nothing Then _clickTip = New ToolTip
+        Dim tip As ToolTip = _clickTip
         Dim text As String = StringTable.EmptyText()
         tip.SetToolTip(target, StringTable.EmptyText())
         Dim nameValue As Object = CallByName(target, StringTable.ControlNameProperty(), CallType.Get)
