@@ -46,7 +46,7 @@ Partial Class EditorForm
         Me.MouseClickRadio = New System.Windows.Forms.RadioButton()
         Me.ClickRadio = New System.Windows.Forms.RadioButton()
         Me.SetOptionEight(New System.Windows.Forms.RadioButton())
-        Me.HoverRadio(New System.Windows.Forms.RadioButton())
+        Me.SetOptionNine(New System.Windows.Forms.RadioButton())
         Me.SetOptionFour(New System.Windows.Forms.RadioButton())
         Me.SetOptionFive(New System.Windows.Forms.RadioButton())
         Me.SetOptionSix(New System.Windows.Forms.RadioButton())
