@@ -26,12 +26,14 @@ Partial Public Class JVBook
                         structY.Cmd = New OleDbCommand("SELECT * FROM JOUR WHERE SRNO = ?", structY.Con)
                         structY.Cmd.Parameters.AddWithValue("@SRNO", DGrdLst.CurrentRow.Cells(DgSRNO.Name).Value)
                         structY.Dr = structY.Cmd.ExecuteReader
+                        Try
                         structY.Dr.Read()
 
                         If structY.Dr.HasRows Then
                             Dim dbconn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" & GCOMPPATH & "\" & CurrYear + 1 & "\" & "ACCYEAR.MDB;Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
 
                             dbconn.Open()
+                            Try
                             ' VB applies + before &, so this is CurrYear + 2 followed by "0331":
                             ' the year end of the next year's books in yyyyMMdd form. The folder
                             ' test above likewise adds 1 to the year before joining the path.
@@ -96,6 +98,7 @@ Partial Public Class JVBook
                                 Dim jvcmd As OleDb.OleDbCommand = New OleDb.OleDbCommand("SELECT * FROM JOURM WHERE [JLINK] = ? ORDER BY SRNO", structY.Con)
                                 jvcmd.Parameters.AddWithValue("@JLINK", structY.Dr("SRNO"))
                                 Dim jvdr As OleDb.OleDbDataReader = jvcmd.ExecuteReader
+                                Try
 
                                 While jvdr.Read()
 
@@ -168,7 +171,9 @@ Partial Public Class JVBook
 
                                 End While
 
+                                Finally
                                 Call DisposeCmd(jvcmd, jvdr, Nothing)
+                                End Try
 
                             Else
                                 ' With no detail lines, the header amount is posted once to each
@@ -190,9 +195,13 @@ Partial Public Class JVBook
 
                             End If
 
+                            Finally
                             dbconn.Close()
+                            End Try
                         End If
+                        Finally
                         Call DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                        End Try
 
                         MsgBox("JV Record is inserted successfully ...", vbInformation)
                     End If

@@ -17,10 +17,12 @@ Partial Public Class EntryForm
                         rowValues = Nothing
                         DataHelpers.Db.command = New OleDb.OleDbCommand(StringTable.CachedText1240 & EntryGrid.CurrentRow.Cells(TextColumn12.Name).Value, DataHelpers.Db.connectionString)
                         DataHelpers.Db.reader = DataHelpers.Db.command.ExecuteReader
+                        Try
                         DataHelpers.Db.reader.Read()
                         If DataHelpers.Db.reader.HasRows Then
                             nextYearConnection = New OleDb.OleDbConnection(StringTable.LazyString1955 & DataHelpers.PreviousBasePath & StringTable.GetString1043 & DataHelpers.currentPeriod + 1 & StringTable.LazyString1956 & StatusFiles.TitleText & StringTable.ConnectionSuffix)
                             nextYearConnection.Open()
+                            Try
                             newPeriodText = DataHelpers.currentPeriod + 2 & StringTable.ResourceString14359
                             nextNumber = Val(DataHelpers.GetScalar(nextYearConnection, StringTable.NumberQuery, True)) + 1
                             accountId = Me.CopyRecord(DataHelpers.Db.reader(StringTable.CachedString648), nextYearConnection)
@@ -35,7 +37,7 @@ Partial Public Class EntryForm
                             CurrentRecordId = DataHelpers.GetNextId(nextYearConnection, StringTable.RecordIdQuery, -1)
                             DataHelpers.ExecuteNonQuery(nextYearConnection, StringTable.InsertRecordText & CurrentRecordId & StringTable.CloseText, True, True, StringTable.EmptyText)
                             DataHelpers.ExecuteNonQuery(nextYearConnection, StringTable.UpdateRecordText & CurrentRecordId & StringTable.SqlPart1 & CurrentRecordId & StringTable.SqlPart2 & newPeriodText & StringTable.SqlPart3 & nextNumber & StringTable.SqlPart4 & accountId & StringTable.SqlPart5 & counterAccountId & StringTable.SqlPart6 & typeValue & StringTable.SqlPart7 & kindValue & StringTable.GetString1092 &
-                              Math.Round(DataHelpers.Db.reader(StringTable.CachedString732)) & StringTable.GetString1076 & StringTable.ResourceString14331 & thirdText & StringTable.SqlPart8 & fourthText & StringTable.GetString1094 & StringTable.ResourceString14332 & firstText & StringTable.SqlPart9 & secondText & StringTable.GetString1094 & StringTable.GetString1097 & DataHelpers.Db.reader(StringTable.CachedString767).ToString & StringTable.GetString1059 & StringTable.GetString1100 & CurrentRecordId, True, True, StringTable.EmptyText)
+                              Math.Round(DataHelpers.Db.reader(StringTable.CachedString732)) & StringTable.GetString1076 & StringTable.ResourceString14331 & thirdText.Replace("'", "''") & StringTable.SqlPart8 & fourthText.Replace("'", "''") & StringTable.GetString1094 & StringTable.ResourceString14332 & firstText.Replace("'", "''") & StringTable.SqlPart9 & secondText.Replace("'", "''") & StringTable.GetString1094 & StringTable.GetString1097 & DataHelpers.Db.reader(StringTable.CachedString767).ToString & StringTable.GetString1059 & StringTable.GetString1100 & CurrentRecordId, True, True, StringTable.EmptyText)
                             DataHelpers.ExecuteNonQuery(nextYearConnection, StringTable.CachedString14996 & Val(DataHelpers.Db.reader(StringTable.ResourceString14240).ToString) & StringTable.CachedString14997 & direction & StringTable.GetString1100 & CurrentRecordId, True, True, StringTable.EmptyText)
                             If DataHelpers.Db.reader(StringTable.ResourceString14240).ToString = 1 Then
                                 Dim rowCounterAccount As Integer, rowType As Integer, rowThirdText As String, rowFourthText As String, rowAccount As Integer, rowKind As Integer
@@ -50,6 +52,7 @@ Partial Public Class EntryForm
                                 rowSecondText = StringTable.EmptyText
                                 detailCommand = New System.Data.OleDb.OleDbCommand(StringTable.ResourceString14241 & DataHelpers.Db.reader(StringTable.KeyField) & StringTable.CachedText1495, DataHelpers.Db.connectionString)
                                 detailReader = detailCommand.ExecuteReader()
+                                Try
                                 Do While (detailReader.Read())
                                     detailId = DataHelpers.GetNextId(nextYearConnection, StringTable.LookupString23433, -1)
                                     DataHelpers.ExecuteNonQuery(nextYearConnection, StringTable.InsertDetailText & detailId & StringTable.GetString1076 & CurrentRecordId & StringTable.CloseText, True, True, StringTable.EmptyText)
@@ -73,7 +76,7 @@ Partial Public Class EntryForm
                                         rowAccount = accountId
                                     End If
                                     DataHelpers.ExecuteNonQuery(nextYearConnection, StringTable.LookupString23435 & detailId & StringTable.SqlPart1 & detailId & StringTable.SqlPart2 & newPeriodText & StringTable.SqlPart3 & nextNumber & StringTable.SqlPart4 & rowAccount & StringTable.SqlPart5 & rowCounterAccount & StringTable.SqlPart6 & rowType & StringTable.SqlPart7 & rowKind & StringTable.GetString1092 &
-                                       detailReader(StringTable.CachedString732) & StringTable.GetString1076 & StringTable.ResourceString14331 & rowThirdText & StringTable.SqlPart8 & rowFourthText & StringTable.GetString1094 & StringTable.ResourceString14332 & rowFirstText & StringTable.SqlPart9 & rowSecondText & StringTable.GetString1094 & StringTable.GetString1097 & detailReader(StringTable.CachedString767).ToString & StringTable.GetString1059 & StringTable.GetString1100 & detailId, True, True, StringTable.EmptyText)
+                                       detailReader(StringTable.CachedString732) & StringTable.GetString1076 & StringTable.ResourceString14331 & rowThirdText.Replace("'", "''") & StringTable.SqlPart8 & rowFourthText.Replace("'", "''") & StringTable.GetString1094 & StringTable.ResourceString14332 & rowFirstText.Replace("'", "''") & StringTable.SqlPart9 & rowSecondText.Replace("'", "''") & StringTable.GetString1094 & StringTable.GetString1097 & detailReader(StringTable.CachedString767).ToString & StringTable.GetString1059 & StringTable.GetString1100 & detailId, True, True, StringTable.EmptyText)
 
                                     rowValues = New Object(9) {}
                                     rowValues(BalanceTools.AccountColumn) = newPeriodText
@@ -88,8 +91,10 @@ Partial Public Class EntryForm
                                     Me.InsertAmountRecord(rowCounterAccount, BalanceTools.Choice13, BalanceTools.Choice11, detailReader(StringTable.AmountField), nextYearConnection)
                                     Me.InsertAmountRecord(rowAccount, BalanceTools.BackupPrefix, BalanceTools.Choice11, detailReader(StringTable.AmountField), nextYearConnection)
                                 Loop
+                                Finally
                                 noConnection = Nothing
                                 DataHelpers.CloseAll(detailCommand, detailReader, noConnection)
+                                End Try
                             Else
                                 Me.InsertAmountRecord(counterAccountId, BalanceTools.Choice13, BalanceTools.Choice11, DataHelpers.Db.reader(StringTable.CachedString732), nextYearConnection)
                                 Me.InsertAmountRecord(accountId, BalanceTools.BackupPrefix, BalanceTools.Choice11, DataHelpers.Db.reader(StringTable.CachedString732), nextYearConnection)
@@ -106,10 +111,14 @@ Partial Public Class EntryForm
                                 Me.SaveRecordRow(rowValues, False, BalanceTools.Choice62, nextYearConnection)
                             End If
 
+                            Finally
                             nextYearConnection.Close()
+                            End Try
                         End If
+                        Finally
                         noConnection = Nothing
                         DataHelpers.CloseAll(DataHelpers.Db.command, DataHelpers.Db.reader, noConnection)
+                        End Try
                         MsgBox(StringTable.CachedString28051, MsgBoxStyle.Information)
                     End If
                 End If
