@@ -88,6 +88,7 @@ Partial Public Class JVBook
                 DGrdLst.Rows(i).Cells(DgM_D_C.Name).Value = Val(pDr("JOPT2").ToString)
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information, Err.Source)
         End Try
         If Not IsNothing(xCmd) Then
             DisposeCmd(xCmd, pDr, Nothing)

@@ -292,7 +292,8 @@ Partial Public Class EntryForm
                 Catch
                 End Try
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, ex.Source)
         End Try
         ' Only a command opened here is closed, so a reader passed in by the caller stays open.
         ' UpdateControlStates runs only in the self-query mode.
