@@ -38,9 +38,10 @@ Partial Public Class JVBook
     End Sub
 
     Private Sub FillGrid()
+        Dim xCmd As OleDbCommand = Nothing, xDr As OleDbDataReader = Nothing
         Try
-            Dim xCmd As New OleDbCommand(cmdstr, structY.Con)
-            Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+            xCmd = New OleDbCommand(cmdstr, structY.Con)
+            xDr = xCmd.ExecuteReader
             DGrdLst.Rows.Clear()
             While xDr.Read
                 DGrdLst.Rows.Add(1)
@@ -49,6 +50,7 @@ Partial Public Class JVBook
             DisposeCmd(xCmd, xDr, Nothing)
             DisableCtrl()
         Catch
+            DisposeCmd(xCmd, xDr, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub

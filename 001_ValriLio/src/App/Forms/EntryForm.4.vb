@@ -10,12 +10,12 @@ Partial Public Class EntryForm
     Public SecondaryCode As Integer
 
     Public Sub LoadGridRows()
+        Dim oleCmd As OleDb.OleDbCommand = Nothing
+        Dim z As OleDb.OleDbDataReader = Nothing
         Try
             Dim bySearch As Boolean = True
             Dim intMons As Integer = 0
-            Dim oleCmd As OleDb.OleDbCommand = Nothing
             Dim M As New BindingSource
-            Dim z As OleDb.OleDbDataReader
             Dim intCounter As Integer = 0
 
             If DataHelpers.baseCommandText = StringTable.EmptyText() Then
@@ -55,7 +55,7 @@ Partial Public Class EntryForm
                     bySearch = True
                 End If
 
-                If FirstCombo.SelectedIndex > 0 Then
+                If bySearch And FirstCombo.SelectedIndex > 0 Then
                     intMons = GetMon(z.Item(StringTable.CachedString723()).ToString, True)
 
                     If FirstCombo.SelectedIndex = 13 Then   '全第一業務
@@ -113,6 +113,8 @@ Partial Public Class EntryForm
 
             GetEntryGrid().Sort(GetTextColumn1(), System.ComponentModel.ListSortDirection.Ascending)
         Catch ex As Exception
+            If z IsNot Nothing AndAlso Not z.IsClosed Then z.Close()
+            If oleCmd IsNot Nothing Then oleCmd.Dispose()
             MsgBox(Err.Description, vbCritical, Err.Source)
         End Try
     End Sub
