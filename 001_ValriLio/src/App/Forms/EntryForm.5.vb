@@ -15,6 +15,11 @@ Partial Public Class EntryForm
     Public PricingMethod As String 'phuong phap tinh gia
     Dim HasPendingRows As Boolean
 
+    Private Function SqlText(ByVal value As String) As String
+        If value Is Nothing Then Return value
+        Return value.Replace("'", "''")
+    End Function
+
     Private Function ValidateAndSave() As Boolean
         Dim detailId As Integer
         Dim saved As Boolean = False
@@ -53,7 +58,7 @@ Partial Public Class EntryForm
                             GoTo ExitSave
                         End If
                     ElseIf SecondaryCode = DetailGrid.Item(PriceColumn.Index, rowIndex).Value Then
-                        If MsgBox(StringTable.GetString1059() & InputBox.Text & StringTable.CachedString28020() & DetailGrid.Item(QuantityColumn.Index, rowIndex).Value & StringTable.ConfirmSeparator() & StringTable.CachedText1528() & StringTable.CachedText1528() & StringTable.CachedString28021(), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                        If MsgBox(StringTable.GetString1059() & FilterBox.Text & StringTable.CachedString28020() & DetailGrid.Item(QuantityColumn.Index, rowIndex).Value & StringTable.ConfirmSeparator() & StringTable.CachedText1528() & StringTable.CachedText1528() & StringTable.CachedString28021(), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                             FilterBox.Focus()
                             GoTo ExitSave
                         End If
@@ -71,7 +76,7 @@ Partial Public Class EntryForm
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1244() & CurrentRecordId, True, True, StringTable.EmptyText())
             End If
             '*************************DANG HAM CHINH********************************
-            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ReceiptValuesStart() & CurrentRecordId & StringTable.IdSeparator() & CurrentRecordId & StringTable.DateSeparator() & StartDate.SetDateInSaveFormat() & StringTable.NameSeparator() & NameBox.Text.Trim & StringTable.CreditSeparator() & SecondaryCode & StringTable.DebitSeparator() & ReceivingCardCode & StringTable.RangeSeparator() & PrimaryRangeEnd & StringTable.GroupSeparator() & GroupCode & StringTable.GetString1092() & NoteBox.Value() & StringTable.InputSeparator() & InputBox.Text & StringTable.NoteSeparator() & NoteText & StringTable.FilterSeparator() & FilterBox.Text & StringTable.PricingSeparator() & PricingMethod & StringTable.RemarkSeparator() & TotalBox.Text.Trim & StringTable.GetString1107() & CurrentRecordId, True, True, StringTable.EmptyText())
+            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ReceiptValuesStart() & CurrentRecordId & StringTable.IdSeparator() & CurrentRecordId & StringTable.DateSeparator() & StartDate.SetDateInSaveFormat() & StringTable.NameSeparator() & SqlText(NameBox.Text.Trim) & StringTable.CreditSeparator() & SecondaryCode & StringTable.DebitSeparator() & ReceivingCardCode & StringTable.RangeSeparator() & PrimaryRangeEnd & StringTable.GroupSeparator() & GroupCode & StringTable.GetString1092() & NoteBox.Value() & StringTable.InputSeparator() & SqlText(InputBox.Text) & StringTable.NoteSeparator() & NoteText & StringTable.FilterSeparator() & SqlText(FilterBox.Text) & StringTable.PricingSeparator() & PricingMethod & StringTable.RemarkSeparator() & SqlText(TotalBox.Text.Trim) & StringTable.GetString1107() & CurrentRecordId, True, True, StringTable.EmptyText())
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString14996() & IIf(OptionOne.Checked, 0, 1) & StringTable.CachedString14997() & IIf(OptionFour.Checked, 0, 1) & StringTable.GetString1100() & CurrentRecordId, True, True, StringTable.EmptyText())
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString28022() & FxDedComboBox.SelectedIndex & StringTable.GetString1121() & CurrentRecordId, False, True, StringTable.EmptyText())
             'ket thuc luu thong tin phieu
@@ -99,7 +104,7 @@ Partial Public Class EntryForm
                     detailId = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23433(), -1)
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.DetailInsertStart() & detailId & StringTable.GetString1076() & CurrentRecordId & StringTable.QueryEnd(), True, True, StringTable.EmptyText())
                     If OptionFour.Checked Then
-                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23435() & detailId & StringTable.IdSeparator() & detailId & StringTable.DateSeparator() & StartDate.SetDateInSaveFormat() & StringTable.NameSeparator() & ((NameBox.Text.Trim) & StringTable.CreditSeparator() & SecondaryCode & StringTable.DebitSeparator() & cardCode & StringTable.RangeSeparator() & rangeCode & StringTable.GroupSeparator() & GroupCode & StringTable.GetString1092() & dobg & StringTable.InputSeparator() & itemName & StringTable.NoteSeparator() & itemNote & StringTable.FilterSeparator() & FilterBox.Text & StringTable.PricingSeparator() & PricingMethod & StringTable.RemarkSeparator() & matp & StringTable.GetString1107() & detailId), True, True, StringTable.EmptyText())
+                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23435() & detailId & StringTable.IdSeparator() & detailId & StringTable.DateSeparator() & StartDate.SetDateInSaveFormat() & StringTable.NameSeparator() & (SqlText(NameBox.Text.Trim) & StringTable.CreditSeparator() & SecondaryCode & StringTable.DebitSeparator() & cardCode & StringTable.RangeSeparator() & rangeCode & StringTable.GroupSeparator() & GroupCode & StringTable.GetString1092() & dobg & StringTable.InputSeparator() & SqlText(itemName) & StringTable.NoteSeparator() & SqlText(itemNote) & StringTable.FilterSeparator() & SqlText(FilterBox.Text) & StringTable.PricingSeparator() & PricingMethod & StringTable.RemarkSeparator() & SqlText(matp) & StringTable.GetString1107() & detailId), True, True, StringTable.EmptyText())
                         BalanceTools.WriteAmountLine(cardCode, BalanceTools.Choice13, BalanceTools.Choice11, dobg)
                         BalanceTools.WriteAmountLine(SecondaryCode, BalanceTools.BackupPrefix, BalanceTools.Choice11, dobg)
                         Call WriteAuditLog()
@@ -116,7 +121,7 @@ Partial Public Class EntryForm
 
                         BalanceTools.WriteRecord(a, IIf(RowsWritten, False, True), BalanceTools.Choice62)
                     Else
-                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23435() & detailId & StringTable.IdSeparator() & detailId & StringTable.DateSeparator() & StartDate.SetDateInSaveFormat() & StringTable.NameSeparator() & (NameBox.Text.Trim & StringTable.CreditSeparator() & cardCode & StringTable.DebitSeparator() & ReceivingCardCode & StringTable.RangeSeparator() & PrimaryRangeEnd & StringTable.GroupSeparator() & rangeCode & StringTable.GetString1092() & dobg & StringTable.InputSeparator() & InputBox.Text & StringTable.NoteSeparator() & NoteText & StringTable.FilterSeparator() & itemName & StringTable.PricingSeparator() & itemNote & StringTable.RemarkSeparator() & matp & StringTable.GetString1107() & detailId), True, True, StringTable.EmptyText())
+                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23435() & detailId & StringTable.IdSeparator() & detailId & StringTable.DateSeparator() & StartDate.SetDateInSaveFormat() & StringTable.NameSeparator() & (SqlText(NameBox.Text.Trim) & StringTable.CreditSeparator() & cardCode & StringTable.DebitSeparator() & ReceivingCardCode & StringTable.RangeSeparator() & PrimaryRangeEnd & StringTable.GroupSeparator() & rangeCode & StringTable.GetString1092() & dobg & StringTable.InputSeparator() & SqlText(InputBox.Text) & StringTable.NoteSeparator() & NoteText & StringTable.FilterSeparator() & SqlText(itemName) & StringTable.PricingSeparator() & SqlText(itemNote) & StringTable.RemarkSeparator() & SqlText(matp) & StringTable.GetString1107() & detailId), True, True, StringTable.EmptyText())
                         BalanceTools.WriteAmountLine(cardCode, BalanceTools.BackupPrefix, BalanceTools.Choice11, dobg)
                         BalanceTools.WriteAmountLine(ReceivingCardCode, BalanceTools.Choice13, BalanceTools.Choice11, dobg)
                         Call WriteAuditLog()
@@ -244,6 +249,7 @@ ExitSave:
             GoTo 1
         End If
 
+        If EntryGrid.CurrentRow Is Nothing Then GoTo 1
         Dim month As Integer = DateHelper.ParseMonth(EntryGrid.CurrentRow.Cells(TextColumn1.Name).Value)
         If month >= 1 And month <= 12 Then
             If DataHelpers.ScoreGrid(month, 5) = 1 Then MsgBox(StringTable.CachedText1230(), MsgBoxStyle.Information) : Exit Sub
