@@ -73,6 +73,7 @@ Partial Public Class EntryForm
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ReceiptInsertStart() & CurrentRecordId & StringTable.QueryEnd(), True, True, StringTable.EmptyText())
             Else
                 Call ApplyStockChanges()
+                If _stockChangesFailed Then GoTo ExitSave
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1244() & CurrentRecordId, True, True, StringTable.EmptyText())
             End If
             '*************************DANG HAM CHINH********************************

@@ -6,6 +6,7 @@ Partial Public Class EntryForm
 
     Public SecondaryRangeEnd As Integer
     Public SecondaryNoteText As String
+    Private _stockChangesFailed As Boolean
 
     Private Function WriteAuditLog() As Object
         Dim trnsrefno As Integer = 0
@@ -34,6 +35,7 @@ Partial Public Class EntryForm
     End Function
 
     Private Sub ApplyStockChanges()
+        _stockChangesFailed = False
         Try
 
             If CurrentRecordId > 0 Then
@@ -75,6 +77,8 @@ Partial Public Class EntryForm
                             End If
 
                         Catch
+                            drPostMatchedItemRecord.Close()
+                            Throw
                         End Try
                     End While
                     drPostMatchedItemRecord.Close()
@@ -100,6 +104,7 @@ Partial Public Class EntryForm
 
             End If
         Catch ex As Exception
+            _stockChangesFailed = True
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.CachedString28030())
         End Try
 
@@ -128,6 +133,7 @@ Partial Public Class EntryForm
 
                         CurrentRecordId = EntryGrid.CurrentRow.Cells(TextColumn12.Name).Value
                         ApplyStockChanges()
+                        If _stockChangesFailed Then Exit Sub
                         DataHelpers.SaveSetupData(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1245() & CurrentRecordId, True, True, StringTable.DefaultText())
                         DataHelpers.SaveSetupData(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1244() & CurrentRecordId, True, True, StringTable.DefaultText())
 
@@ -137,16 +143,20 @@ Partial Public Class EntryForm
                         EntryGrid.Rows.RemoveAt(_selectedRowIndex)
                         UpdateControlStates()
 
-                        If EntryGrid.CurrentRow.Cells(StringTable.CachedString27978()).Value > 0 Then
-                            RefreshButton.Enabled = False : ExportButton.Enabled = False
-                        Else
-                            RefreshButton.Enabled = True : ExportButton.Enabled = True
+                        If Not IsNothing(EntryGrid.CurrentRow) Then
+                            If EntryGrid.CurrentRow.Cells(StringTable.CachedString27978()).Value > 0 Then
+                                RefreshButton.Enabled = False : ExportButton.Enabled = False
+                            Else
+                                RefreshButton.Enabled = True : ExportButton.Enabled = True
+                            End If
                         End If
 
                     End If
                 End If
 
-            Catch : End Try
+            Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            End Try
             EntryGrid.Focus()
         End If
     End Sub
