@@ -74,6 +74,7 @@ Partial Public Class EntryForm
                                 _itemId = GetDetailGrid.Item(PriceColumn.Index, icount).Value Then
                             If MsgBox(StringTable.CachedString28038() & GetDetailGrid.Item(ValueColumn.Index, icount).Value & StringTable.CachedString28039() & GetDetailGrid.Item(QuantityColumn.Index, icount).Value & StringTable.GetString8860() & StringTable.CachedText1528() & StringTable.CachedText1528() & StringTable.LocalizedText7672(), MsgBoxStyle.YesNo) = vbNo Then
                                 GetTextbox1.Focus()
+                                _loaded = False
                                 Exit Sub
                             End If
                         End If
