@@ -55,7 +55,8 @@ Partial Public Class EntryForm
             ElseIf (bc.KeyCode = Keys.Escape) Then
                 RestoreFocus(bb, bc)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -131,6 +132,7 @@ Partial Public Class EntryForm
     End Sub
 
     Private Sub OnCellClick(ByVal bb As Object, ByVal bc As DataGridViewCellEventArgs)
+        If (IsNothing(RecordsGrid.CurrentRow)) Then Return
 
         If (_currentMode = StringTable.CachedString700()) Then
             SecondaryCode = RecordsGrid.CurrentRow.Cells(TextColumn30.Name).Value
@@ -215,7 +217,8 @@ Partial Public Class EntryForm
                 Global.App.Forms2.MainForm.DefaultInstance().Show()
                 Global.App.Forms2.MainForm.DefaultInstance().BeginEdit(bb, bc)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
