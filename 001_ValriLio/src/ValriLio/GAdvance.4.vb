@@ -137,9 +137,9 @@ Partial Public Class GAdvance
             End Try
         Next
         ' With no marked rows, the user may print the current row instead; answering No clears the
-        ' template and returns False.
+        ' template and returns False, as does an empty list.
         If MarkFound = 0 Then
-            If MsgBox("You have not selected any advance receipt !" & vbCrLf & "Do you wish to generate selected advance receipt for print ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("You have not selected any advance receipt !" & vbCrLf & "Do you wish to generate selected advance receipt for print ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso DGrdLst.CurrentRow IsNot Nothing Then
                 StrPrint &= PrintReceiptNEW(DGrdLst.CurrentRow.Index)
             Else
                 plbs.filestr = ""

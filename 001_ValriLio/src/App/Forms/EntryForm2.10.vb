@@ -132,8 +132,10 @@ Partial Public Class EntryForm2
         If result = 0 Then
             Select Case MsgBox(Localization.StringTable.CachedString29165(), MsgBoxStyle.YesNo)
                 Case MsgBoxResult.Yes
-                    s = s & BuildReport(bSQl, RecordsGrid.CurrentRow.Index)
-                    result = 1
+                    If RecordsGrid.CurrentRow IsNot Nothing Then
+                        s = s & BuildReport(bSQl, RecordsGrid.CurrentRow.Index)
+                        result = 1
+                    End If
             End Select
         End If
 
