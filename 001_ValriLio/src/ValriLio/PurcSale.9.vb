@@ -252,8 +252,8 @@ Partial Public Class PurcSale
                     Dim cmd As New OleDb.OleDbCommand("SELECT * FROM GOODDET WHERE Flag = " & Brkpt & " And  SLink = " & PrnSrno & " ORDER BY SRNO", structY.Con)
                     Dim Dr As OleDb.OleDbDataReader = cmd.ExecuteReader()
                     While Dr.Read
-                        ' An exception ends the item where it stands. Cells already appended stay,
-                        ' and Tqty, grndtot and Invcnt are not advanced for it.
+                        ' An exception closes the item reader and goes on to the outer Catch,
+                        ' which reports it.
                         Try
                             gname = GetValue(structC.Con, "SELECT Detail FROM GOODS WHERE SRNO = " & Dr.Item("Goods"), True)
                             gdetail = GetValue(structC.Con, "SELECT REMARK FROM GOODS WHERE SRNO = " & Dr.Item("Goods"), True)
@@ -343,6 +343,8 @@ Partial Public Class PurcSale
                             grndtot += Dr.Item("Count")
                             Invcnt += 1
                         Catch
+                            DisposeCmd(cmd, Dr, Nothing)
+                            Throw
                         End Try
                     End While
                     DisposeCmd(cmd, Dr, Nothing)
@@ -663,6 +665,8 @@ Partial Public Class PurcSale
                                 Ctr += 1
                             End If
                         Catch
+                            DisposeCmd(cmd, Dr, Nothing)
+                            Throw
                         End Try
                     End While
                     DisposeCmd(cmd, Dr, Nothing)
@@ -918,6 +922,7 @@ Partial Public Class PurcSale
                     LoopStr &= Space(1)
                     LoopStr &= Transform(structY.Dr("RndOff"), PrnRate)
                     rndoff = LoopStr
+                    LineCtr += 1
                     isDisc = True
                 End If
                 ' Example: 3 sub-lines and 4 footer blocks pad 16 blank lines, until Ctr reaches
@@ -1027,6 +1032,8 @@ Partial Public Class PurcSale
             ' The title carries the grid row index, not the SRNO. LoopStr is still returned after
             ' the message.
             MsgBox(Err.Description, MsgBoxStyle.Critical, "B#" & BillId)
+            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         Return LoopStr
     End Function

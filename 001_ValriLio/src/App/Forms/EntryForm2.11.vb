@@ -142,10 +142,11 @@ Namespace App.Forms
                     Dim dateText As String = StringTable.EmptyText
                     If DataHelpers.TargetObject(DataHelpers.UseTemplateKey) Then
                         ' Val drops a leading zero, so characters 7-8 of "05" become "5" before
-                        ' the suffix is added. The suffix depends only on the last digit: 1, 2 and
-                        ' 3 each have their own, and every other digit takes GetCachedString8079.
+                        ' the suffix is added. The suffix depends on the last digit: 1, 2 and
+                        ' 3 each have their own, and every other digit, or a day from 11 to 13,
+                        ' takes GetCachedString8079.
                         ' For example, day 23 ends in 3.
-                        Dim dayText As String = Val(Mid(CStr(DataHelpers.Db.Reader(StringTable.DateColumn)), 7, 2)), lastDigit As String = Mid(dayText, dayText.ToString.Length)
+                        Dim dayText As String = Val(Mid(CStr(DataHelpers.Db.Reader(StringTable.DateColumn)), 7, 2)), lastDigit As String = IIf(Val(dayText) >= 11 And Val(dayText) <= 13, "0", Mid(dayText, dayText.ToString.Length))
                         Select Case lastDigit
                             Case 1
                                 dayText += StringTable.GetCachedString8076
@@ -239,9 +240,8 @@ Namespace App.Forms
                         Dim itemDesc As String = StringTable.EmptyText, itemNote As String = StringTable.EmptyText, descText As String = StringTable.EmptyText
                         Dim itemCmd As OleDbCommand = New OleDbCommand(StringTable.CachedString14901 & periodId & StringTable.ItemQueryJoin & voucherId & StringTable.CachedText1495, DataHelpers.Db.Connection), itemReader As OleDbDataReader = itemCmd.ExecuteReader
                         Do While itemReader.Read
-                            ' A failure anywhere in one item is swallowed and the loop moves on to
-                            ' the next row. Cells appended before the failure stay in the columns.
-                            ' The totals, lineCount and serial are not advanced for that item.
+                            ' A failure anywhere in one item closes the item reader and passes
+                            ' the error on to the outer Catch, which reports it.
                             Try
                                 itemDesc = CStr(DataHelpers.GetScalar(DataHelpers.DataConnection.Connection, StringTable.CachedString29204 & itemReader(StringTable.GetStringSlot2440), True))
                                 itemNote = CStr(DataHelpers.GetScalar(DataHelpers.DataConnection.Connection, StringTable.CachedString29205 & itemReader(StringTable.GetStringSlot2440), True))
@@ -289,19 +289,19 @@ Namespace App.Forms
                                 ' A read failure here skips only the rate sums, because the item
                                 ' cells above are already written.
                                 Try
-                                    ' Rates are added across items, not averaged: two items at 9
-                                    ' each show 18 in the rate labels at 244-272. The five tax
-                                    ' rates add up when CachedText1315 is 5, 6 or 7. The duty rate
-                                    ' adds up when it is 2, 3, 6 or 7.
+                                    ' Each rate keeps the highest item rate: two items at 9
+                                    ' each show 9 in the rate labels at 244-272. The five tax
+                                    ' rates are taken when CachedText1315 is 5, 6 or 7. The duty
+                                    ' rate is taken when it is 2, 3, 6 or 7.
                                     If itemReader(StringTable.CachedText1315) = 5 Or itemReader(StringTable.CachedText1315) = 6 Or itemReader(StringTable.CachedText1315) = 7 Then
-                                        taxRate1 += itemReader(StringTable.CachedText1395)
-                                        taxRate2 += itemReader(StringTable.CachedString14957)
-                                        taxRate3 += itemReader(StringTable.CachedString14959)
-                                        taxRate4 += itemReader(StringTable.CachedString14961)
-                                        taxRate5 += itemReader(StringTable.CachedString29208)
+                                        taxRate1 = Math.Max(taxRate1, CDbl(itemReader(StringTable.CachedText1395)))
+                                        taxRate2 = Math.Max(taxRate2, CDbl(itemReader(StringTable.CachedString14957)))
+                                        taxRate3 = Math.Max(taxRate3, CDbl(itemReader(StringTable.CachedString14959)))
+                                        taxRate4 = Math.Max(taxRate4, CDbl(itemReader(StringTable.CachedString14961)))
+                                        taxRate5 = Math.Max(taxRate5, CDbl(itemReader(StringTable.CachedString29208)))
                                     End If
                                     If itemReader(StringTable.CachedText1315) = 2 Or itemReader(StringTable.CachedText1315) = 3 Or itemReader(StringTable.CachedText1315) = 6 Or itemReader(StringTable.CachedText1315) = 7 Then
-                                        dutyRate1 += itemReader(StringTable.CachedText1398)
+                                        dutyRate1 = Math.Max(dutyRate1, CDbl(itemReader(StringTable.CachedText1398)))
                                     End If
                                 Catch
                                 End Try
@@ -334,6 +334,8 @@ Namespace App.Forms
                                 totalPacks += itemReader(StringTable.GetString823)
                                 serial += 1
                             Catch
+                                DataHelpers.CloseReader(itemCmd, itemReader, Nothing)
+                                Throw
                             End Try
                         Loop
                         DataHelpers.CloseReader(itemCmd, itemReader, Nothing)
@@ -649,6 +651,8 @@ Namespace App.Forms
                                     lineCount += 1
                                 End If
                             Catch
+                                DataHelpers.CloseReader(lineCmd, lineReader, Nothing)
+                                Throw
                             End Try
                         Loop
                         DataHelpers.CloseReader(lineCmd, lineReader, Nothing)
@@ -909,12 +913,13 @@ Namespace App.Forms
                         result = Space(54)
                         result += StringTable.CachedString29272
                         result += Space(1)
-                        result += ReportHelpers.FormatNumberValue(DataHelpers.Db.Reader(StringTable.StringAt6411), amountFormat)
+                        result += ReportHelpers.FormatNumberValue(DataHelpers.Db.Reader(StringTable.GetStringSlot2512), amountFormat)
                         netLine = result
+                        extraLines += 1
                         hasExtras = True
                     End If
                     ' This pads the text page with 78-space lines until lineCount reaches 23 minus
-                    ' extraLines. extraLines counts the adjustment, tax, charge and discount
+                    ' extraLines. extraLines counts the adjustment, tax, charge, discount and net
                     ' lines. For example, lineCount 5 with extraLines 3 adds 15 blank lines.
                     ' Nothing is added when lineCount is already at or over that figure.
                     While lineCount < 23 - extraLines
@@ -1027,6 +1032,8 @@ Namespace App.Forms
                 ' The error shows with rowIndex in the caption, and result is still returned with
                 ' whatever it held when the error occurred.
                 MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.GetCachedString7870 & rowIndex)
+                If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
+                If DataHelpers.Db.Reader IsNot Nothing AndAlso Not DataHelpers.Db.Reader.IsClosed Then DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
             End Try
             Return result
         End Function
