@@ -75,9 +75,10 @@ Partial Public Class PurcSale
                 ' exception stops the loop, and rows already updated keep their new values.
                 DBQuery(structY.Con, "UPDATE " & PSTbName & " SET " & "ESRNO" & " = " & Val(structC.Dr.Item("D1").ToString) & ", " & "VSRNO" & "  = " & Val(structC.Dr.Item("D2").ToString) & ", " & "PARTYAREA" & " = '" & structC.Dr.Item("AREA").ToString.Replace("'", "''") & "' " & "WHERE " & "PARTY" & " = " & structC.Dr.Item("SRNO"), True, True, "")
             End While
-            structC.Cmd.Dispose()
-            structC.Dr.Close()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
         End Try
     End Sub
 
@@ -88,7 +89,7 @@ Partial Public Class PurcSale
                 Exit Sub
             End If
             Dim mm As Integer
-            mm = Month(DGrdLst.CurrentRow.Cells.Item(DDgDATE.Name).Value)
+            mm = If(IsNothing(DGrdLst.CurrentRow), 0, Month(DGrdLst.CurrentRow.Cells.Item(DDgDATE.Name).Value))
             ' A date whose month is outside 1-12 skips the lock check. Only sales are checked
             ' against the month lock.
             If 1 <= mm And 12 >= mm Then
@@ -116,6 +117,7 @@ Partial Public Class PurcSale
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub ChkBillType_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkBillType.CheckedChanged

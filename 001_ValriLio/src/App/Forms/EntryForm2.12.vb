@@ -64,7 +64,10 @@ Partial Public Class EntryForm2
             DataHelpers.DataConnection.Command.Dispose()
             DataHelpers.DataConnection.Reader.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then DataHelpers.DataConnection.Reader.Close()
+            If DataHelpers.DataConnection.Command IsNot Nothing Then DataHelpers.DataConnection.Command.Dispose()
         End Try
     End Sub
 
@@ -73,7 +76,7 @@ Partial Public Class EntryForm2
             If Not DataHelpers.ReportsEnabled Then
                 MsgBox(StringTable.CachedString29285(), MsgBoxStyle.Information, StringTable.CachedText1229())
             Else
-                Dim month As Integer = DateHelper.ParseMonth(CStr(RecordsGrid.CurrentRow.Cells(MonthColumn.Name).Value))
+                Dim month As Integer = If(IsNothing(RecordsGrid.CurrentRow), 0, DateHelper.ParseMonth(CStr(RecordsGrid.CurrentRow.Cells(MonthColumn.Name).Value)))
                 If month >= 1 And month <= 12 Then
                     If DocumentType = BalanceTools.Choice35 Then
                         If DataHelpers.ScoreGrid(month, 7) = 1 Then
@@ -93,7 +96,7 @@ Partial Public Class EntryForm2
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
