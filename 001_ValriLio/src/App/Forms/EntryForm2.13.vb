@@ -9,6 +9,7 @@ Partial Public Class EntryForm2
     Inherits Form
 
     Private Sub HandleRowSelected(sender As Object, e As EventArgs)
+        If IsNothing(RecordsGrid.CurrentRow) Then Exit Sub
         Dim ec As Integer = DateHelper.ParseMonth(RecordsGrid.CurrentRow.Cells(DG.Name).Value)
         If ec >= 1 And ec <= 12 Then
             If _entryMode = BalanceTools.Choice33 Then
@@ -101,6 +102,9 @@ Partial Public Class EntryForm2
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information)
+            If DataHelpers.Db.reader IsNot Nothing AndAlso Not DataHelpers.Db.reader.IsClosed Then
+                DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+            End If
         End Try
     End Sub
 End Class
