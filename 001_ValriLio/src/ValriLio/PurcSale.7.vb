@@ -241,6 +241,7 @@ Partial Public Class PurcSale
         If Not LPrintInv Then
             MsgBox("You can not print Invoice !", MsgBoxStyle.Information, "PERMISSION NOT GIVEN") : Exit Sub
         End If
+        If IsNothing(DGrdLst.CurrentRow) Then Exit Sub
         Dim TMP As Integer = DateModule.Month(CStr(Me.DGrdLst.CurrentRow.Cells(DDgDATE.Name).Value))
         ' The month lock applies only to sales. A month outside 1–12 skips the check, and
         ' purchases always print.

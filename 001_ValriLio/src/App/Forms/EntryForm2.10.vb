@@ -85,6 +85,7 @@ Partial Public Class EntryForm2
             MsgBox(Localization.StringTable.CachedString29162(), MsgBoxStyle.Information, Localization.StringTable.CachedText1229())
             Exit Sub
         End If
+        If RecordsGrid.CurrentRow Is Nothing Then Exit Sub
 
         Dim i As Integer = DateHelper.ParseMonth(RecordsGrid.CurrentRow.Cells(MonthColumn.Name).Value)
         If i >= 1 And i <= 12 Then

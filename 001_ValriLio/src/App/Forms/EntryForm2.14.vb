@@ -9,7 +9,7 @@ Partial Public Class EntryForm2
 
     '設計權限
     Private Sub OnPrintClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Any failure here ends the click with no message.
+        ' Any failure here ends the click with an error message.
         Try
             If DataHelpers.HasDesignRight = False Then '無設計權限者
                 MsgBox(StringTable.CachedString29285(), MsgBoxStyle.Information, StringTable.DialogTitle)
@@ -44,6 +44,7 @@ Partial Public Class EntryForm2
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, StringTable.DialogTitle)
         End Try
     End Sub
 
@@ -53,6 +54,7 @@ Partial Public Class EntryForm2
             MsgBox(StringTable.CachedString29315(), MsgBoxStyle.Information, StringTable.DialogTitle)
             Exit Sub
         End If
+        If RecordsGrid.CurrentRow Is Nothing Then Exit Sub
 
         Dim intAccWidth As Integer = DateHelper.ParseMonth(CStr(RecordsGrid.CurrentRow.Cells(AccountLevelColumn.Name).Value)) '帳戶寬度
 
@@ -101,7 +103,7 @@ Partial Public Class EntryForm2
         Next
         ' If no row is checked, the current row is used only after the user confirms.
         If df = 0 Then  '全部都沒打勾
-            If MsgBox(StringTable.StringAt20501(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox(StringTable.StringAt20501(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso RecordsGrid.CurrentRow IsNot Nothing Then
                 strRptDW += BuildRowText(bRptDoc, RecordsGrid.CurrentRow.Index)     '現行列
             End If
         End If
@@ -111,8 +113,8 @@ Partial Public Class EntryForm2
         ' was built, so the marker lookup never runs on the empty buffer set above.
         If My.Forms.ReportOptionsForm.IncludeMessageCheck.Checked = True And strRptDW.Trim <> StringTable.EmptyText Then  '含訊息行
             strRptDW = strRptDW & StringTable.CachedText1528 & ReportHelpers.OutputBuffer.Substring(ReportHelpers.OutputBuffer.IndexOf(StringTable.GetCachedString7872))
-            ReportHelpers.OutputBuffer = strRptDW
         End If
+        ReportHelpers.OutputBuffer = strRptDW
 
         Return True
     End Function
@@ -191,6 +193,7 @@ Partial Public Class EntryForm2
                     dblSum += SqlOneMaxID(StringTable.GetStringSlot2452)
                     i += 1
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, StringTable.GetCachedString7870 & i)
                 End Try
             Loop
             DataHelpers.CloseResources(k2, SqlOneMaxID, Nothing)
@@ -202,9 +205,11 @@ Partial Public Class EntryForm2
             strRptDW = strRptDW.Replace(StringTable.GetString5834, ReportHelpers.FormatNumberValue(dblSum, StringTable.CachedStringAt18892))
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, StringTable.GetCachedString7870 & iRow)
+            Return StringTable.EmptyText
         End Try
 
-        ' This still runs after a failure above, with whatever aryData collected up to that point.
+        ' This runs only when the steps above have succeeded.
         strRptDW = ReportHelpers.RenderTableList(aryData, strRptDW)  '進行資料來源置換
 
         Return strRptDW
