@@ -74,7 +74,7 @@ Partial Public Class EntryForm2
             ElseIf GetOptionsPanel.Enabled = True Then
                 If GetResultsGrid.Rows.Count > 0 And GetBackButton.Enabled = True Then BeginEdit2(sender, e)
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And e.Alt = False Then
             If RecordsPanel.Enabled = True Then
                 If RecordsGrid.Rows.Count > 0 And RefreshButton.Enabled = True Then
                     DeleteRecord2(sender, e)
