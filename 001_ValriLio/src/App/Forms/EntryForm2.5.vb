@@ -39,19 +39,19 @@ Partial Public Class EntryForm2
                     _firstFlag = True
                 End If
 
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.StringAt7343() & EntryDate.SetDateInSaveFormat() & StringTable.UpdatePart1() & NameTextBox.Text.Trim() & StringTable.UpdatePart2() & CStr(_helpValueA) & StringTable.UpdatePart3() & CStr(_batchNumber) & StringTable.StringAt7344() & CStr(_groupNumber) & StringTable.StringAt7345() & DescriptionTextBox.Text & StringTable.UpdatePart4() & DetailTextBox.Text & StringTable.StringAt7347() & ReceiptTextBox.Text & StringTable.StringAt7348() &
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.StringAt7343() & EntryDate.SetDateInSaveFormat() & StringTable.UpdatePart1() & SqlText(NameTextBox.Text.Trim()) & StringTable.UpdatePart2() & CStr(_helpValueA) & StringTable.UpdatePart3() & CStr(_batchNumber) & StringTable.StringAt7344() & CStr(_groupNumber) & StringTable.StringAt7345() & SqlText(DescriptionTextBox.Text) & StringTable.UpdatePart4() & SqlText(DetailTextBox.Text) & StringTable.StringAt7347() & SqlText(ReceiptTextBox.Text) & StringTable.StringAt7348() &
                     DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString1144() & CStr(_batchNumber), True) & StringTable.GetString1094() &
                     StringTable.UpdatePart5() & DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString1145() & CStr(_batchNumber), True) & StringTable.GetString1094() &
-                    StringTable.CachedString14787() & SerialTextBox.Text.Trim() & StringTable.CachedString14789() & (TypeCombo.SelectedIndex + 1) & StringTable.GetString1076() &
-                    StringTable.UpdatePart6() & (UnitCombo.SelectedIndex + 1) & StringTable.UpdatePart7() & UnitCombo.Text & StringTable.GetString1094() &
-                    StringTable.CachedString14791() & (SourceCombo.SelectedIndex + 1) & StringTable.GetString8589() & SourceCombo.Text & StringTable.GetString1094() &
-                    StringTable.CachedString14792() & Val(ReportHelpers.SafeSubstring(LongTextBox.Text, 80, 0).Trim()) & StringTable.CachedString14794() & ReportHelpers.SafeSubstring(LongTextBox.Text, 1, 80).Trim() & StringTable.GetString1094() &
-                    StringTable.GetString1097() & PhoneTextBox.Text.Trim() & StringTable.GetString14540() & EmailTextBox.Text.Trim() & StringTable.GetString1094() &
-                    StringTable.CachedString14796() & QuantityTextBox.Text.Trim() & StringTable.StringAt7357() & GetEndDate().SetDateInSaveFormat() & StringTable.GetString1094() &
-                    StringTable.UpdatePart8() & InvoiceTextBox.Text.Trim() & StringTable.UpdatePart9() & GetStartDate().SetDateInSaveFormat() & StringTable.GetString1094() &
-                    StringTable.CachedString14797() & CodeTextBox.Text.Trim() & StringTable.CachedString14799() & AmountTextBox.Text.Trim() & StringTable.GetString1094() &
+                    StringTable.CachedString14787() & SqlText(SerialTextBox.Text.Trim()) & StringTable.CachedString14789() & (TypeCombo.SelectedIndex + 1) & StringTable.GetString1076() &
+                    StringTable.UpdatePart6() & (UnitCombo.SelectedIndex + 1) & StringTable.UpdatePart7() & SqlText(UnitCombo.Text) & StringTable.GetString1094() &
+                    StringTable.CachedString14791() & (SourceCombo.SelectedIndex + 1) & StringTable.GetString8589() & SqlText(SourceCombo.Text) & StringTable.GetString1094() &
+                    StringTable.CachedString14792() & Val(ReportHelpers.SafeSubstring(LongTextBox.Text, 80, 0).Trim()) & StringTable.CachedString14794() & SqlText(ReportHelpers.SafeSubstring(LongTextBox.Text, 1, 80).Trim()) & StringTable.GetString1094() &
+                    StringTable.GetString1097() & SqlText(PhoneTextBox.Text.Trim()) & StringTable.GetString14540() & SqlText(EmailTextBox.Text.Trim()) & StringTable.GetString1094() &
+                    StringTable.CachedString14796() & SqlText(QuantityTextBox.Text.Trim()) & StringTable.StringAt7357() & GetEndDate().SetDateInSaveFormat() & StringTable.GetString1094() &
+                    StringTable.UpdatePart8() & SqlText(InvoiceTextBox.Text.Trim()) & StringTable.UpdatePart9() & GetStartDate().SetDateInSaveFormat() & StringTable.GetString1094() &
+                    StringTable.CachedString14797() & SqlText(CodeTextBox.Text.Trim()) & StringTable.CachedString14799() & SqlText(AmountTextBox.Text.Trim()) & StringTable.GetString1094() &
                     StringTable.UpdatePart10() & IssueDate.SetDateInSaveFormat() & StringTable.GetString1094() &
-                    StringTable.CachedString14801() & BankTextBox.Text.Trim() & StringTable.CachedString14803() & AccountTextBox.Text.Trim() & StringTable.GetString1094() &
+                    StringTable.CachedString14801() & SqlText(BankTextBox.Text.Trim()) & StringTable.CachedString14803() & SqlText(AccountTextBox.Text.Trim()) & StringTable.GetString1094() &
                     StringTable.CachedString14805() & GetDueDate().SetDateInSaveFormat() & StringTable.CachedString14807() & (GetCategoryCombo().SelectedIndex + 1) & StringTable.GetString1076() &
                     StringTable.CachedString14809() & ValueBox01.Value() & StringTable.CachedString14811() & ValueBox02.Value() & StringTable.GetString1076() &
                     StringTable.CachedString14813() & ValueBox03.Value() & StringTable.CachedString14815() & ValueBox04.Value() & StringTable.GetString1076() &
@@ -65,13 +65,13 @@ Partial Public Class EntryForm2
                     StringTable.CachedString14838() & ValueBox11.Value() & StringTable.CachedString14840() & ValueBox12.Value() & StringTable.GetString5772() &
                     StringTable.UpdatePart11() & ValueBox13.Value() & StringTable.GetString1092() & AddressTextBox.Value() & StringTable.CommonText() &
                     StringTable.GetString1100() & _currentId, True, True, StringTable.CommonText())
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.CachedString29118() & CStr(GradeCombo.SelectedIndex + 1) & StringTable.StringAt7353() & GradeCombo.Text & StringTable.StringAt7354() & CertificateTextBox.Text & StringTable.CachedString14843() & CStr(ValueBox14.Value()) & StringTable.CachedString14844() & CStr(ValueBox15.Value()) & StringTable.GetString1100() & CStr(_currentId), True, True, StringTable.CommonText())
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.CachedString29118() & CStr(GradeCombo.SelectedIndex + 1) & StringTable.StringAt7353() & SqlText(GradeCombo.Text) & StringTable.StringAt7354() & SqlText(CertificateTextBox.Text) & StringTable.CachedString14843() & CStr(ValueBox14.Value()) & StringTable.CachedString14844() & CStr(ValueBox15.Value()) & StringTable.GetString1100() & CStr(_currentId), True, True, StringTable.CommonText())
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.CachedString29119() & CStr(ValueBox16.Value()) & StringTable.CachedString14847() & CStr(ValueBox17.Value()) & StringTable.CachedString14849() & CStr(ValueBox18.Value()) & StringTable.CachedString14851() & CStr(ValueBox19.Value()) & StringTable.GetString1100() & CStr(_currentId), True, True, StringTable.CommonText())
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.CachedString29120() & CStr(EntryBox34.Value()) & StringTable.CachedString14855() & CStr(EntryBox33.Value()) & StringTable.GetString1100() & CStr(_currentId), True, True, StringTable.CommonText())
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.StringAt7435() & CStr(LevelCombo.SelectedIndex) & StringTable.GetString1100() & CStr(_currentId), True, True, StringTable.CommonText())
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.CachedString29121() & CStr(EntryBox41.Value()) & StringTable.CachedString14861() & CStr(EntryBox40.Value()) & StringTable.GetString1100() & CStr(_currentId), True, True, StringTable.CommonText())
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString29122() & CStr(_currentId), False, True, StringTable.CommonText())
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString29123() & GetPrefixTextBox().Text & StringTable.SyncPart1() & GetPostfixTextBox().Text & StringTable.CachedString29124() & GetPrefixTextBox().Text.Trim() & NameTextBox.Text & GetPostfixTextBox().Text.Trim() & StringTable.GetString1107() & CStr(_currentId), False, True, StringTable.CommonText())
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString29123() & SqlText(GetPrefixTextBox().Text) & StringTable.SyncPart1() & SqlText(GetPostfixTextBox().Text) & StringTable.CachedString29124() & SqlText(GetPrefixTextBox().Text.Trim() & NameTextBox.Text & GetPostfixTextBox().Text.Trim()) & StringTable.GetString1107() & CStr(_currentId), False, True, StringTable.CommonText())
 
                 If EntryMode = BalanceTools.Choice35 Then
                     If Val(DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString14870() & CStr(_currentId), True)) = 1 Then DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString14871() & CStr(_currentId), False, True, StringTable.CommonText())
@@ -105,6 +105,11 @@ Partial Public Class EntryForm2
             MsgBox(Err.Description, MsgBoxStyle.Information, StringTable.GetString1156())
         End Try
         Return False
+    End Function
+
+    Private Shared Function SqlText(value As String) As String
+        If value Is Nothing Then Return String.Empty
+        Return value.Replace("'", "''")
     End Function
 #End Region
 
