@@ -177,7 +177,7 @@ Partial Public Class EntryForm2
                         LoadDetail(-1)
                         ' The three deletes run as separate calls in this order. If any one
                         ' throws, the later ones and the grid row removal are skipped, and the
-                        ' empty Catch shows no message.
+                        ' Catch shows the error message.
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3687() & _recordKey & StringTable.GetString1046() & _currentId, True, True, StringTable.BlankText())
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString15176() & PeriodId & StringTable.StringAt7263() & _currentId, True, True, StringTable.BlankText())
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7588() & _columnWidthC & StringTable.StringAt7263() & _currentId, True, True, StringTable.BlankText())
@@ -191,7 +191,7 @@ Partial Public Class EntryForm2
                 End If
 
             Catch ex As Exception
-
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
 
             RecordsGrid.Focus()
