@@ -140,8 +140,10 @@ Partial Public Class PurcSale
 
                 ' The included tax is split between LST and excise in proportion to their rates,
                 ' e.g. 12% and 6% of 18% split 180 into 120 and 60.
-                LSTAmt = ((AmtWthNoTax * TxtLSTP.Value) / LSTExcise)
-                ExciseAmt = ((AmtWthNoTax * TxtEXCISEP.Value) / LSTExcise)
+                If LSTExcise <> 0 Then
+                    LSTAmt = ((AmtWthNoTax * TxtLSTP.Value) / LSTExcise)
+                    ExciseAmt = ((AmtWthNoTax * TxtEXCISEP.Value) / LSTExcise)
+                End If
                 ' Service tax applies only from bill type index 3 for purchase, and index 4 for
                 ' sales, where the list has one more entry before it.
                 If CboBTYPE.SelectedIndex >= 3 + IIf(OptionFlag.Equals(T_SALES), 1, 0) Then
@@ -160,6 +162,8 @@ Partial Public Class PurcSale
                     SEAmt = ((AmtWthNoTax * (txtSTP.Value() * TxtSHEP.Value() / 100)) / LSTExcise)
                     SBCAmt = ((AmtWthNoTax * TxtSBCRt.Value()) / LSTExcise)
                     KCAmt = ((AmtWthNoTax * txtKCRt.Value) / LSTExcise)
+                Else
+                    AmtWthNoTax = 0
                 End If
                 TxtLSTA.Text = ConvTextToDecimal(LSTAmt, TxtLSTA.DecimalsPlaces, False, False)
                 TxtEXCISEA.Text = ConvTextToDecimal(ExciseAmt, TxtEXCISEA.DecimalsPlaces, False, False)
@@ -184,7 +188,7 @@ Partial Public Class PurcSale
                     End If
                     If Not txtSEP.Value() = 0 Then
                         txtSEA.Text = ConvTextToDecimal((txtSTA.Value * txtSEP.Value()) / 100,
-                                            TxtSHEA.DecimalsPlaces, False, False)
+                                            txtSEA.DecimalsPlaces, False, False)
                     End If
                     If Not TxtSHEP.Value() = 0 Then
                         TxtSHEA.Text = ConvTextToDecimal((txtSTA.Value * TxtSHEP.Value()) / 100,
@@ -265,7 +269,7 @@ Partial Public Class PurcSale
                     RndOff = -RndOff
                 End If
             Case 1 '' To Advance
-                RndOff = 1 - RndOff
+                If RndOff > 0 Then RndOff = 1 - RndOff
             Case 2 '' To Lower
                 RndOff = -RndOff
             Case Else

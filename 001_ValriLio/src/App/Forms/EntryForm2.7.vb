@@ -91,8 +91,10 @@ Partial Public Class EntryForm2
                 ef = em - ((em * 100) / (en + 100))
                 ' The extracted tax is shared between the two taxes in proportion to their rates,
                 ' so eg + eh equals ef.
-                eg = (ef * TaxRateBox.Value) / en
-                eh = (ef * Tax2RateBox.Value) / en
+                If en <> 0 Then
+                    eg = (ef * TaxRateBox.Value) / en
+                    eh = (ef * Tax2RateBox.Value) / en
+                End If
                 ' Sale types at this index or above carry service charges. The threshold is 3, or
                 ' 4 when DocumentType equals BalanceTools.Choice35.
                 If SaleTypeCombo.SelectedIndex >= 3 + IIf(DocumentType = BalanceTools.Choice35, 1, 0) Then
@@ -117,6 +119,8 @@ Partial Public Class EntryForm2
                     ek = (ef * (ServiceRateBox.Value * ServiceFeeRateBox.Value) / 100) / en
                     el = (ef * EntryBox34.Value) / en
                     ed = (ef * EntryBox41.Value) / en
+                Else
+                    ef = 0
                 End If
                 TaxAmountBox.Text = ConvTextToDecimal(eg, TaxAmountBox.DecimalsPlaces)
                 Tax2AmountBox.Text = ConvTextToDecimal(eh, Tax2AmountBox.DecimalsPlaces)
@@ -136,7 +140,7 @@ Partial Public Class EntryForm2
                     If ServiceRateBox.Value <> 0 Then ServiceAmountBox.Text = ConvTextToDecimal((ea * ServiceRateBox.Value / 100), ServiceAmountBox.DecimalsPlaces)
                     ' Service tax and fee are worked out on ServiceAmountBox, so they must come
                     ' after the service amount is set on the line above.
-                    If ServiceTaxRateBox.Value <> 0 Then ServiceTaxAmountBox.Text = ConvTextToDecimal((ServiceAmountBox.Value * ServiceTaxRateBox.Value / 100), ServiceFeeAmountBox.DecimalsPlaces)
+                    If ServiceTaxRateBox.Value <> 0 Then ServiceTaxAmountBox.Text = ConvTextToDecimal((ServiceAmountBox.Value * ServiceTaxRateBox.Value / 100), ServiceTaxAmountBox.DecimalsPlaces)
                     If ServiceFeeRateBox.Value <> 0 Then ServiceFeeAmountBox.Text = ConvTextToDecimal((ServiceAmountBox.Value * ServiceFeeRateBox.Value / 100), ServiceFeeAmountBox.DecimalsPlaces)
                     ' These two charges are worked out on the amount before any service charge is
                     ' added, because the additions to ea start only below.
@@ -204,7 +208,7 @@ Partial Public Class EntryForm2
                 End If
             Case 1
                 'ปัดขึ้น
-                ec = 1 - ec
+                If ec > 0 Then ec = 1 - ec
             Case 2
                 ec = -ec
             Case Else
@@ -382,9 +386,9 @@ Partial Public Class EntryForm2
         ' Read errors are swallowed, so the boxes below still receive whatever partial sums were
         ' gathered.
         If SavedTotalsCheck.Checked Then
+            Dim en As System.Data.OleDb.OleDbCommand = Nothing
+            Dim eo As System.Data.OleDb.OleDbDataReader = Nothing
             Try
-                Dim en As System.Data.OleDb.OleDbCommand = Nothing
-                Dim eo As System.Data.OleDb.OleDbDataReader = Nothing
                 en = New System.Data.OleDb.OleDbCommand(_baseQuery & StringTable.StringAt7263 & _currentId, DataHelpers.Db.connectionString) 'ใช้ในการเรียกข้อมูลที่ถูกกรอกค้างในระบบ
                 eo = en.ExecuteReader()
                 Do While eo.Read
@@ -402,6 +406,8 @@ Partial Public Class EntryForm2
                 en.Dispose()
                 eo.Close()
             Catch
+                If eo IsNot Nothing Then eo.Close()
+                If en IsNot Nothing Then en.Dispose()
             End Try
             SubtotalBox.Text = el
 
