@@ -5,6 +5,8 @@ Partial Public Class PurcSale
     Inherits System.Windows.Forms.Form
 
     Private Sub ShowGoodRecord()
+        Dim cmd As OleDbCommand = Nothing
+        Dim da As OleDbDataReader = Nothing
         Try
             GDetTabID = DgGoodsDet.CurrentRow.Cells(DgGSRNO.Name).Value
             GoodsID = DgGoodsDet.CurrentRow.Cells(DgGGOODS.Name).Value
@@ -22,8 +24,6 @@ Partial Public Class PurcSale
             TxtGDISC.Text = DgGoodsDet.CurrentRow.Cells(DgGDISC.Name).Value
             TxtGRemark.Text = DgGoodsDet.CurrentRow.Cells(DgGREMARK.Name).Value
             TxtCATEGORY.Text = DgGoodsDet.CurrentRow.Cells(DgCATEGORY.Name).Value
-            Dim cmd As OleDbCommand = Nothing
-            Dim da As OleDbDataReader = Nothing
             ' Gcmdstr must already end in a WHERE condition, because this only appends an AND on
             ' the line's SRNO.
             cmd = New OleDbCommand(Gcmdstr & " AND SRNO = " & GDetTabID, structY.Con)
@@ -63,6 +63,7 @@ Partial Public Class PurcSale
             da.Close()
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            DisposeCmd(cmd, da, Nothing)
         End Try
     End Sub
 

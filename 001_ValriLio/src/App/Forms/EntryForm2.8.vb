@@ -215,6 +215,8 @@ Partial Public Class EntryForm2
 
         Catch ex As Exception
 
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+
         End Try
 
         Me.ItemsGrid.Focus()
@@ -256,6 +258,8 @@ Partial Public Class EntryForm2
             Dim reader As OleDb.OleDbDataReader = Nothing
 
             command = New OleDb.OleDbCommand(_baseQuery & Localization.StringTable.GetString1079 & _currentRecordId, DataHelpers.Db.connectionString)
+
+            Try
 
             reader = command.ExecuteReader()
 
@@ -301,9 +305,13 @@ Partial Public Class EntryForm2
 
             RecalculateTotals2()
 
+            Finally
+
+            If reader IsNot Nothing Then reader.Close()
+
             command.Dispose()
 
-            reader.Close()
+            End Try
 
         Catch ex As Exception
 
