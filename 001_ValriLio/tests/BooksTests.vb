@@ -143,6 +143,24 @@ Public Class BooksTests
         Frm.Hide()
     End Sub
 
+    ''' <summary>A package chosen and then unticked leaves its invoice line with no amount and no category.</summary>
+    <Fact>
+    Public Sub CBook_UntickedPackageLeavesNoCategory()
+        Dim Frm As New CBook With {.OptionFlag = Transactions.BPAYSLIP_CRECEIVED}
+        Frm.Show()
+        Dim Package = GetType(CBook).GetMethod("Button5_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dialogs.Yes.Add("VALRILIO INSTALLATION")
+        Frm.ichkeXbrl.Checked = True
+        Package.Invoke(Frm, {Frm.Button5, EventArgs.Empty})
+        Dialogs.Yes.Remove("VALRILIO INSTALLATION")
+        Assert.Equal("MULTI-USER", Frm.txtGCat4.Text)
+        Frm.ichkeXbrl.Checked = False
+        Package.Invoke(Frm, {Frm.Button5, EventArgs.Empty})
+        Assert.Equal(0.0, Frm.txtAmt4.Value())
+        Assert.Equal("", Frm.txtGCat4.Text)
+        Frm.Hide()
+    End Sub
+
     <Fact>
     Public Sub JVBook_VoucherDebitsAndCreditsBalance()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
