@@ -84,6 +84,32 @@ Public Class ImportViewsTests
     End Sub
 
     <Fact>
+    Public Sub AisSection_NotFilteredByTheCategoryChosenInAnother()
+        Tool.structCQ.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\GSMASTERS.mdb")
+        Try
+            ' One TDS row and two other-information rows of the year, as oletax.exe saves them.
+            For Each Row As String In {"1,1,'TDS-194A'", "2,6,'RENT'", "3,6,'INTEREST'"}
+                Tool.DBQuery(Tool.structCQ.Con, "INSERT INTO TISAISMast (TABID,OPTFLAG,INFCATE,CYEAR,ASSID,TAFLAG,PROCVAL) VALUES (" & Row & ",2024,1," & FrmTISAIS.AISDATA & ",100)", False)
+            Next
+            Main.ANNUALINCOMESTATEMENTAISTISToolStripMenuItem.PerformClick()
+            Dim Frm As FrmTISAIS = Global.My.MyProject.Forms.FrmTISAIS
+            Frm.cboAssYear.Text = "2024-25"
+            Frm.btnProceedAY.PerformClick()
+            Frm.BtnAISotherInfo.PerformClick()
+            Frm.CboInfoCd.SelectedIndex = Frm.CboInfoCd.Items.IndexOf("RENT")
+            Dim Other As Integer = Frm.dgMain.RowCount
+            Frm.btnclose.PerformClick()
+            Frm.BtnAISTDSTCS.PerformClick()
+            Dim Tds As Integer = Frm.dgMain.RowCount
+            Frm.Close()
+            Assert.Equal(1, Other)
+            Assert.Equal(1, Tds)
+        Finally
+            Tool.structCQ.Con.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Gstr1CsvSheet_HsnAndDocumentsHoldTheSale()
         Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1,GCODE) VALUES (1,'STEEL ROD',18,0,'G','7214')", False)
         Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSUBGOODS (SRNO,GNAME) VALUES (1,'STEEL ROD')", True, True, " SRNO=1")
