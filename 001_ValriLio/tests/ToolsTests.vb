@@ -245,6 +245,22 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub PrevData_OnlyClosingGoodsBalancesBecomeThisYearsOpeningStock()
+        ' 2023: 10 in hand, 5 bought and 8 sold leave 7 of the goods at the year's end.
+        Tool.CurrYear = 2023 : OpenYear(2023)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO subgoods (SRNO,GNAME,OPBAL,PURCHASE,PRODUCE,SRET,OTHPURCH,SALE,CONSUME,OTHSALE,PRET,PURRATE,CURSALE) VALUES (1,'STEEL ROD',10,5,0,0,0,8,0,0,0,12,0)", False)
+        Tool.CurrYear = 2024 : OpenYear(2024)
+        Dim Frm As New PrevData
+        Frm.Show()
+        ' The goods are carried, answering (A): only closing balances.
+        Dialogs.Yes.AddRange({"previous year balances", "closing goods"})
+        Frm.BtnProceed.PerformClick()
+        ' BalCrForward gives the Tools menu back open at its item, as after a menu choice; closed here.
+        Main.toolstripTools.HideDropDown()
+        Assert.Equal("7", Tool.GetValue(Tool.structY.Con, "SELECT OPBAL FROM subgoods WHERE SRNO = 1") & "")
+    End Sub
+
+    <Fact>
     Public Sub PrevData_WithoutAPreviousYearNothingIsCarried()
         Tool.DBQuery(Tool.structC.Con, "DELETE FROM [YEAR]", False)
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
