@@ -401,6 +401,20 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub OpBalance_FilterMatchingNoAccountShowsZeroTotals()
+        Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Frm As New OpBalance
+        Frm.Show()
+        Dim Before As Integer = Dialogs.Shown.Count
+        ' No account has a debit opening balance, so the list is empty.
+        Frm.RdOpDB.Checked = True
+        Assert.Equal(0, Frm.DGrdLst.RowCount)
+        Assert.Equal(Before, Dialogs.Shown.Count)
+        Assert.Equal("0", Frm.LblTotOpDBBal.Text)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub RBAL_BalanceListShowsOpeningDebitCreditAndClosing()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
