@@ -186,6 +186,37 @@ Public Class PrintOptTests
     End Sub
 
     <Fact>
+    Public Sub SalesRegister_TextReportBreaksPagesAtTheEnteredPageLength()
+        Tool.SetParaSetup()
+        Dim Bills As New PurcSale With {.OptionFlag = Transactions.T_SALES}
+        Bills.Show()
+        For I As Integer = 1 To 8
+            Bills.BtnNew.PerformClick()
+            Bills.DtDATE.Text = "20/06/2024" : Bills.TxtBILL.Text = CStr(I)
+            Bills.TxtTradAcNm.SetHelpValue(Sales) : Bills.TxtPartyNm.SetHelpValue(Account("RAM TRADERS", Transactions.T_CUSTOMER))
+            Bills.CboBTYPE.SelectedIndex = 0
+            Bills.TxtDISCV.Text = "100" : Bills.CalcTotBillAmt()
+            Bills.Btnsave.PerformClick()
+        Next
+        Bills.Hide()
+        Dim Report As String = ""
+        Dim Frm As RPSREG = Global.My.MyProject.Forms.RPSREG
+        Frm.Flag = Transactions.T_SALES
+        Frm.Show()
+        Frm.RdSummary.Checked = True
+        OnPrintOpt(Sub(Opt)
+                       Opt.RdDos.Checked = True
+                       Opt.TxtPgLen.Text = "14"
+                       Opt.BtnGnrt.PerformClick()
+                       Report = File.ReadAllText(Opt.LblFlName.Text)
+                   End Sub)
+        Frm.BtnProceed.PerformClick()
+        Frm.Close()
+        Assert.Null(If(Failure, Unexpected))
+        Assert.Contains("Page : 2", Report)
+    End Sub
+
+    <Fact>
     Public Sub TrialBalance_CopyExportAndPdfWriteTheReport()
         Dim Copy As String = Path.Combine(Root, "trial-copy")
         Dim Exported As String = ""
