@@ -296,6 +296,20 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub PurcSale_RoundUpLeavesAWholeTotalAsItIs()
+        Tool.SetParaSetup()
+        Dim Frm As New PurcSale With {.OptionFlag = Transactions.T_SALES}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.CboBTYPE.SelectedIndex = 0
+        Frm.cboRndType.SelectedIndex = 1
+        Frm.TxtDISCV.Text = "1000" : Frm.CalcTotBillAmt()
+        Assert.Equal(0.0, Frm.TxtRNDOFF.Value)
+        Assert.Equal(1000.0, Frm.TxtAMOUNT.Value)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub FrmAutoEnt_MonthlyCashPaymentsArePostedForThePeriod()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
