@@ -143,6 +143,24 @@ Public Class BooksTests
         Frm.Hide()
     End Sub
 
+    ''' <summary>A package chosen and then unticked leaves its invoice line with no amount and no category.</summary>
+    <Fact>
+    Public Sub CBook_UntickedPackageLeavesNoCategory()
+        Dim Frm As New CBook With {.OptionFlag = Transactions.BPAYSLIP_CRECEIVED}
+        Frm.Show()
+        Dim Package = GetType(CBook).GetMethod("Button5_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dialogs.Yes.Add("VALRILIO INSTALLATION")
+        Frm.ichkeXbrl.Checked = True
+        Package.Invoke(Frm, {Frm.Button5, EventArgs.Empty})
+        Dialogs.Yes.Remove("VALRILIO INSTALLATION")
+        Assert.Equal("MULTI-USER", Frm.txtGCat4.Text)
+        Frm.ichkeXbrl.Checked = False
+        Package.Invoke(Frm, {Frm.Button5, EventArgs.Empty})
+        Assert.Equal(0.0, Frm.txtAmt4.Value())
+        Assert.Equal("", Frm.txtGCat4.Text)
+        Frm.Hide()
+    End Sub
+
     <Fact>
     Public Sub JVBook_VoucherDebitsAndCreditsBalance()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
@@ -278,6 +296,20 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub PurcSale_RoundUpLeavesAWholeTotalAsItIs()
+        Tool.SetParaSetup()
+        Dim Frm As New PurcSale With {.OptionFlag = Transactions.T_SALES}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.CboBTYPE.SelectedIndex = 0
+        Frm.cboRndType.SelectedIndex = 1
+        Frm.TxtDISCV.Text = "1000" : Frm.CalcTotBillAmt()
+        Assert.Equal(0.0, Frm.TxtRNDOFF.Value)
+        Assert.Equal(1000.0, Frm.TxtAMOUNT.Value)
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub FrmAutoEnt_MonthlyCashPaymentsArePostedForThePeriod()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
@@ -379,6 +411,20 @@ Public Class BooksTests
         Assert.Equal("/1000.00", Rows("CAPITAL"))
         Assert.Equal("/300.00", Rows("SALES"))
         Assert.Equal("1300.00/1300.00", Rows("TOTAL"))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub OpBalance_FilterMatchingNoAccountShowsZeroTotals()
+        Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Frm As New OpBalance
+        Frm.Show()
+        Dim Before As Integer = Dialogs.Shown.Count
+        ' No account has a debit opening balance, so the list is empty.
+        Frm.RdOpDB.Checked = True
+        Assert.Equal(0, Frm.DGrdLst.RowCount)
+        Assert.Equal(Before, Dialogs.Shown.Count)
+        Assert.Equal("0", Frm.LblTotOpDBBal.Text)
         Frm.Hide()
     End Sub
 

@@ -93,11 +93,11 @@ Partial Module Transactions
                 Catch
                 End Try
                 Try
-                    DBQuery(structM.Con, "UPDATE Company SET STATE='" & SqlText(xdr!STATE) & "' WHERE SRNO = " & xNewId, False, True, "")
+                    DBQuery(xDestCon, "UPDATE Company SET STATE='" & SqlText(xdr!STATE) & "' WHERE SRNO = " & xNewId, False, True, "")
                 Catch
                 End Try
                 Try
-                    DBQuery(structM.Con, "UPDATE Company SET GTYPE = '" & SqlText(xdr!GTYPE) & "',CSTATUS=" & SqlNum(xdr!CSTATUS) & ",CSTATUSSTR='" & SqlText(xdr!CSTATUSSTR) & "' WHERE SRNO = " & xNewId, False, True, "")
+                    DBQuery(xDestCon, "UPDATE Company SET GTYPE = '" & SqlText(xdr!GTYPE) & "',CSTATUS=" & SqlNum(xdr!CSTATUS) & ",CSTATUSSTR='" & SqlText(xdr!CSTATUSSTR) & "' WHERE SRNO = " & xNewId, False, True, "")
                 Catch
                 End Try
                 Try
@@ -173,6 +173,7 @@ Partial Module Transactions
                 DisposeCmd(structM.Cmd, structM.Dr, Nothing)
             End If
         Catch ex As Exception
+            If structM.Dr IsNot Nothing AndAlso Not structM.Dr.IsClosed Then structM.Dr.Close()
             ' Any failure in the first group ends the seeding after the key row may already exist.
             ' Because the table is then no longer empty, a later call skips seeding.
             MsgBox(Err.Description, MsgBoxStyle.Critical)

@@ -85,6 +85,7 @@ Partial Public Class EntryForm2
             MsgBox(Localization.StringTable.CachedString29162(), MsgBoxStyle.Information, Localization.StringTable.CachedText1229())
             Exit Sub
         End If
+        If RecordsGrid.CurrentRow Is Nothing Then Exit Sub
 
         Dim i As Integer = DateHelper.ParseMonth(RecordsGrid.CurrentRow.Cells(MonthColumn.Name).Value)
         If i >= 1 And i <= 12 Then
@@ -132,8 +133,10 @@ Partial Public Class EntryForm2
         If result = 0 Then
             Select Case MsgBox(Localization.StringTable.CachedString29165(), MsgBoxStyle.YesNo)
                 Case MsgBoxResult.Yes
-                    s = s & BuildReport(bSQl, RecordsGrid.CurrentRow.Index)
-                    result = 1
+                    If RecordsGrid.CurrentRow IsNot Nothing Then
+                        s = s & BuildReport(bSQl, RecordsGrid.CurrentRow.Index)
+                        result = 1
+                    End If
             End Select
         End If
 
