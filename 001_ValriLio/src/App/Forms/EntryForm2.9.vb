@@ -115,7 +115,7 @@ Partial Public Class EntryForm2
             ' times size plus loose, e.g. 3 x 12 + 5 = 41.
             QuantityTextBox.Enabled = PackCountTextBox.Value = 0 And PackSizeTextBox.Value = 0 And LooseQtyTextBox.Value = 0
             RateTextBox.Enabled = ListPriceTextBox.Value = 0
-            If PackCountTextBox.Value > 0 Then QuantityTextBox.Text = (PackCountTextBox.Value * PackSizeTextBox.Value) + LooseQtyTextBox.Value
+            If Not QuantityTextBox.Enabled Then QuantityTextBox.Text = (PackCountTextBox.Value * PackSizeTextBox.Value) + LooseQtyTextBox.Value
             ' Discount is rounded before it is subtracted, e.g. list 250 at 10% gives rate 225.
             If ListPriceTextBox.Value > 0 Then RateTextBox.Text = ListPriceTextBox.Value - Math.Round(ListPriceTextBox.Value * DiscountTextBox.Value / 100, 2)
             ea = RateTextBox.Value * QuantityTextBox.Value
@@ -176,11 +176,13 @@ Partial Public Class EntryForm2
                 ' removed, so this must follow the first-level split.
                 eo = eo - (ej + ek)
                 eh = eo - (eo * 100) / (ep + 100)
-                el = (eh * EntryBox20.Value) / ep
-                em = (eh * ((EntryBox20.Value * EntryBox26.Value) / 100)) / ep
-                en = (eh * ((EntryBox20.Value * EntryBox30.Value) / 100)) / ep
-                eq = (eh * EntryBox25.Value()) / ep
-                er = (eh * EntryBox45.Value()) / ep
+                If ep > 0 Then
+                    el = (eh * EntryBox20.Value) / ep
+                    em = (eh * ((EntryBox20.Value * EntryBox26.Value) / 100)) / ep
+                    en = (eh * ((EntryBox20.Value * EntryBox30.Value) / 100)) / ep
+                    eq = (eh * EntryBox25.Value()) / ep
+                    er = (eh * EntryBox45.Value()) / ep
+                End If
 
                 Dim ev As Double = mySWTOOL.melraRel.ToolModule.ConvTextToDecimal(eo * 100 / (ep + 100), 2, True, False)
                 _amounts(1) = ev
@@ -216,7 +218,7 @@ Partial Public Class EntryForm2
                     EntryBox18.Text = mySWTOOL.melraRel.ToolModule.ConvTextToDecimal(ec * EntryBox20.Value / 100, EntryBox18.DecimalsPlaces, False, False)
                 End If
                 If EntryBox26.Value <> 0 Then
-                    EntryBox24.Text = mySWTOOL.melraRel.ToolModule.ConvTextToDecimal(EntryBox18.Value * EntryBox26.Value / 100, EntryBox29.DecimalsPlaces, False, False)
+                    EntryBox24.Text = mySWTOOL.melraRel.ToolModule.ConvTextToDecimal(EntryBox18.Value * EntryBox26.Value / 100, EntryBox24.DecimalsPlaces, False, False)
                 End If
                 If EntryBox30.Value <> 0 Then
                     EntryBox29.Text = mySWTOOL.melraRel.ToolModule.ConvTextToDecimal(EntryBox18.Value * EntryBox30.Value / 100, EntryBox29.DecimalsPlaces, False, False)
