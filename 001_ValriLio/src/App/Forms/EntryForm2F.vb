@@ -74,9 +74,12 @@ Partial Public Class EntryForm2
                     RecordsGrid.Rows(they_select).Cells(coStuTExtra.Name).Value = sqlCom.Item(StringTable.StringAt6510())  '额外收费
                     ' Outstanding amount is the amount due minus paid, first instalment and extra
                     ' charges. For example, 10000 - (3000 + 2000 + 500) = 4500. A null in any of
-                    ' these fields makes the arithmetic throw. The empty Catch then leaves every
-                    ' later cell in this block unset.
-                    RecordsGrid.Rows(they_select).Cells(coStuOwe.Name).Value = sqlCom.Item(StringTable.CachedString732()) - (sqlCom.Item(StringTable.DecodedText3409()) + sqlCom.Item(StringTable.StringAt6503()) + sqlCom.Item(StringTable.StringAt6510()))  '欠费金额
+                    ' these fields makes the arithmetic throw. The inner empty Catch then leaves
+                    ' only this cell unset.
+                    Try
+                        RecordsGrid.Rows(they_select).Cells(coStuOwe.Name).Value = sqlCom.Item(StringTable.CachedString732()) - (sqlCom.Item(StringTable.DecodedText3409()) + sqlCom.Item(StringTable.StringAt6503()) + sqlCom.Item(StringTable.StringAt6510()))  '欠费金额
+                    Catch ex As Exception
+                    End Try
 
                     RecordsGrid.Rows(they_select).Cells(GetColumn51.Name).Value = sqlCom.Item(StringTable.ResolveString29052())  '编班考试分数
 
@@ -191,9 +194,11 @@ Partial Public Class EntryForm2
                     End Try
                     '判断如果是未解决就给地址颜色设置不同，显示亮色
                     If Val(RecordsGrid.Rows(they_select).Cells(GetBillVerifyColumn.Name).Value) = 1 Then
-                        ' Only a verify value of exactly 1 colours the cell. No other branch here
+                        ' Only a verify value of exactly 1 colours the cell. Any other value
                         ' resets the back colour.
                         RecordsGrid.Rows(they_select).Cells(coStuColor.Name).Style.BackColor = Color.Coral
+                    Else
+                        RecordsGrid.Rows(they_select).Cells(coStuColor.Name).Style.BackColor = Color.Empty
                     End If
                     Try
                         RecordsGrid.Rows(they_select).Cells(GetESrNoColumn.Name).Value = sqlCom.Item(StringTable.CachedText1351())
@@ -367,14 +372,17 @@ Partial Public Class EntryForm2
                     ' filters by cht alone. IIf builds both strings either way.
                     DataHelpers.Db.command = New OleDb.OleDbCommand(StringTable.CachedString15137() & IIf(cht = -1, StringTable.StringAt7279() & CStr(PeriodId) & StringTable.StringAt7263() & CStr(_currentId), StringTable.StringAt7280() & CStr(cht)), DataHelpers.Db.connectionString)
                     DataHelpers.Db.reader = DataHelpers.Db.command.ExecuteReader()
+                    Try
                     Do While DataHelpers.Db.reader.Read
                         ' One balance update per returned row. A null in any of the three fields
                         ' throws and stops the loop at that row.
                         BalanceTools.UpdateBalance(CInt(DataHelpers.Db.reader.Item(StringTable.GetStringSlot2440())), CDbl(DataHelpers.Db.reader.Item(StringTable.GetStringSlot2452())), CInt(BalanceTools.Choice12), CInt(DataHelpers.Db.reader.Item(StringTable.RoomFieldName())), Nothing)
                     Loop
+                    Finally
                     ' The shared command and reader fields are replaced on each call, so they are
                     ' closed here before the next use.
                     DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                    End Try
                 End If
             End If
         Catch ex As Exception
