@@ -200,7 +200,7 @@ Public Class EntryMasterForm
                     If sm = True Then If R.Item(Localization.StringTable.CodeColumn).ToString.Length > 1 Then DM = Localization.StringTable.GetTableString27005 & Len(R.Item(Localization.StringTable.CodeColumn)) & Localization.StringTable.GetTableString27006 & Mid(R.Item(Localization.StringTable.CodeColumn).ToString, 1, R.Item(Localization.StringTable.CodeColumn).ToString.Length - 1) & Localization.StringTable.GetString3820 : If DataHelpers.GetScalarValue(DataHelpers.DbSession.Connection, Localization.StringTable.GetTableString27007 & mn & DM, True) = 0 Then Call SplitPay(mn, Localization.StringTable.GetString14524 & R.Item(Localization.StringTable.GetString4947) & DM)
                     ' An existing row with the same code in format mn is reused. Repeated calls
                     ' therefore never create a second row for the same code.
-                    fno = DataHelpers.GetScalarValue(DataHelpers.DbSession.Connection, Localization.StringTable.GetTableString27008 & mn & Localization.StringTable.GetTableString27009 & R.Item(Localization.StringTable.CodeColumn).ToString & Localization.StringTable.GetString1059, True)
+                    fno = DataHelpers.GetScalarValue(DataHelpers.DbSession.Connection, Localization.StringTable.GetTableString27008 & mn & Localization.StringTable.GetTableString27009 & R.Item(Localization.StringTable.CodeColumn).ToString.Replace("'", "''") & Localization.StringTable.GetString1059, True)
                     If fno = 0 Then
                         ' mln is the number of the row in format mn whose code is this code
                         ' without its last character. The link update below stores it on the new
@@ -209,7 +209,7 @@ Public Class EntryMasterForm
                         ' The new row is inserted with just its number and format. The next two
                         ' statements fill in the copied fields and the link.
                         fno = DataHelpers.GetNextNumber(DataHelpers.DbSession.Connection, Localization.StringTable.GetString4895, -1) : DataHelpers.RunCommand(DataHelpers.DbSession.Connection, Localization.StringTable.GetTableString27012 & fno & Localization.StringTable.GetString1076 & mn & Localization.StringTable.ClosingText, True, True, Localization.StringTable.BlankText)
-                        DataHelpers.RunCommand(DataHelpers.DbSession.Connection, Localization.StringTable.GetTableString27013 & R.Item(Localization.StringTable.CodeColumn).ToString & Localization.StringTable.GetTableString27014 & R.Item(Localization.StringTable.HeadNameColumn).ToString & Localization.StringTable.GetTableString27015 & R.Item(Localization.StringTable.GetTableString27016) & Localization.StringTable.GetTableString27017 & R.Item(Localization.StringTable.GetTableString27018).ToString & Localization.StringTable.GetTableString27019 & R.Item(Localization.StringTable.ResourceString14070).ToString & Localization.StringTable.GetString1135 & fno, True, True, Localization.StringTable.BlankText)
+                        DataHelpers.RunCommand(DataHelpers.DbSession.Connection, Localization.StringTable.GetTableString27013 & R.Item(Localization.StringTable.CodeColumn).ToString.Replace("'", "''") & Localization.StringTable.GetTableString27014 & R.Item(Localization.StringTable.HeadNameColumn).ToString.Replace("'", "''") & Localization.StringTable.GetTableString27015 & R.Item(Localization.StringTable.GetTableString27016) & Localization.StringTable.GetTableString27017 & R.Item(Localization.StringTable.GetTableString27018).ToString & Localization.StringTable.GetTableString27019 & R.Item(Localization.StringTable.ResourceString14070).ToString & Localization.StringTable.GetString1135 & fno, True, True, Localization.StringTable.BlankText)
                         DataHelpers.RunCommand(DataHelpers.DbSession.Connection, Localization.StringTable.GetTableString27020 & mln & Localization.StringTable.GetString1121 & fno, True, True, Localization.StringTable.BlankText)
 
                         ' These 36 setdfstup calls use the same 36 names that setdefault copies.
@@ -261,7 +261,7 @@ Public Class EntryMasterForm
                         ' creates its row in the new format if needed and returns the new number
                         ' and name used in the update.
                         STR = SplitPay(fno, Localization.StringTable.GetString1046 & RR10.Item(Localization.StringTable.LazyString2225), RR10.Item(Localization.StringTable.LazyString2225)) : STR1 = SplitPay(fno, Localization.StringTable.GetString1046 & RR10.Item(Localization.StringTable.LazyString2226), RR10.Item(Localization.StringTable.LazyString2226))
-                        mdata = Localization.StringTable.LazyString2230 & RR10.Item(Localization.StringTable.LazyString2231) & Localization.StringTable.LazyString2232 & RR10.Item(Localization.StringTable.HeadNameColumn) & Localization.StringTable.LazyString2233 & RR10.Item(Localization.StringTable.CopyField1) & Localization.StringTable.LazyString2234 & RR10.Item(Localization.StringTable.CachedText1306) & Localization.StringTable.BlankText
+                        mdata = Localization.StringTable.LazyString2230 & RR10.Item(Localization.StringTable.LazyString2231) & Localization.StringTable.LazyString2232 & RR10.Item(Localization.StringTable.HeadNameColumn).ToString.Replace("'", "''") & Localization.StringTable.LazyString2233 & RR10.Item(Localization.StringTable.CopyField1) & Localization.StringTable.LazyString2234 & RR10.Item(Localization.StringTable.CachedText1306) & Localization.StringTable.BlankText
                         mdata += Localization.StringTable.LazyString2235 & RR10.Item(Localization.StringTable.LazyString2236) & Localization.StringTable.CopyClause1 & RR10.Item(Localization.StringTable.CopyField2) & Localization.StringTable.CopyClause2 & RR10.Item(Localization.StringTable.CopyField3) & Localization.StringTable.GetString1059
                         mdata += Localization.StringTable.LazyString2237 + STR(0) + Localization.StringTable.LazyString2238 + STR1(0)
                         mdata += Localization.StringTable.LazyString2239 & RR10.Item(Localization.StringTable.CopyField4) & Localization.StringTable.GetString1059
@@ -283,7 +283,7 @@ Public Class EntryMasterForm
                         mdata += Localization.StringTable.GetString1121 & xc
                         DataHelpers.RunCommand(DataHelpers.DbSession.Connection, mdata, True, True, Localization.StringTable.BlankText)
                         DataHelpers.RunCommand(DataHelpers.DbSession.Connection, Localization.StringTable.CachedString14967 & RR10.Item(Localization.StringTable.CopyField11) & Localization.StringTable.CachedString14968 & RR10.Item(Localization.StringTable.CachedString14969) & Localization.StringTable.CachedString14970 & RR10.Item(Localization.StringTable.CachedText1303) & Localization.StringTable.GetTableString27065 & RR10.Item(Localization.StringTable.CachedString14972) & Localization.StringTable.GetTableString27066 & RR10.Item(Localization.StringTable.CopyField12) & Localization.StringTable.CachedString14974 & RR10.Item(Localization.StringTable.CachedText1284) & Localization.StringTable.CachedString14975 & RR10.Item(Localization.StringTable.CachedText1299) & Localization.StringTable.GetString1121 & xc, False, True, Localization.StringTable.BlankText)
-                    Catch : End Try
+                    Catch : MsgBox(Err.Description) : End Try
                     Global.App.Forms2.MainForm.ProgressForm().Advance()
                 End While
                 ' This last SplitPay runs after the reader is closed. It passes sm True over the
@@ -304,6 +304,7 @@ Public Class EntryMasterForm
         ' The format is saved before the schedule screen opens. mode is then set to True, so a
         ' later save updates this row instead of inserting it again and failing the duplicate
         ' check.
+        If Me.TxtFormNm.Text.Trim = Localization.StringTable.BlankText Then MsgBox(Localization.StringTable.GetString23671) : Me.TxtFormNm.Focus() : Exit Sub
         If hdsave() = True Then
             mode = True
             Me.Hide()
@@ -314,6 +315,7 @@ Public Class EntryMasterForm
     End Sub
     Private Sub BtnLedger_Click(sender As Object, e As EventArgs) Handles BtnLedger.Click
         ' The same save-first rule applies before the ledger screen opens.
+        If Me.TxtFormNm.Text.Trim = Localization.StringTable.BlankText Then MsgBox(Localization.StringTable.GetString23671) : Me.TxtFormNm.Focus() : Exit Sub
         If hdsave() = True Then
             mode = True
             Me.Hide()
