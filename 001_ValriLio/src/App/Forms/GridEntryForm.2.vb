@@ -35,7 +35,7 @@ Namespace App.Forms
                 Dim qryFields As String = SetQryFld4Grid(My.Forms.EditorForm.DataGrid)
                 My.Forms.EditorForm.Enabled = True
             ElseIf My.Forms.ListForm.Visible Then
-                My.Forms.EditorForm.Enabled = False
+                My.Forms.ListForm.Enabled = True
             Else
                 ' In a single-line If, every statement after Then belongs to it, so mnuMain is
                 ' selected only when the menu drop-down is also opened.
@@ -53,7 +53,7 @@ Namespace App.Forms
                 If dgvList.Rows.Count > 0 And btnEdit.Enabled Then
                     OnEditClick(sender, e)
                 End If
-            ElseIf e.KeyCode = Keys.F4 Then
+            ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
                 If dgvList.Rows.Count > 0 And btnDelete.Enabled Then
                     OnDeleteClick(sender, e)
                 End If
