@@ -1238,7 +1238,7 @@ Partial Class GridEntryForm
         '
         'PnlDGrdLst1
         '
-        Me.PnlDGrdLst1.BtnPrnt = Me.BtnClear
+        Me.PnlDGrdLst1.BtnPrnt = Me.BtnPrnt
         Me.PnlDGrdLst1.BtnQry = Me.BtnSearch
         Me.PnlDGrdLst1.Controls.Add(Me.TxtSearch)
         Me.PnlDGrdLst1.Controls.Add(Me.GrdLst)
