@@ -72,6 +72,7 @@ Public Class ImportForm
                 BtnBrw.Focus()
                 Exit Sub
             End If
+            If cnnak IsNot Nothing Then cnnak.Close()
             cnnak = New OleDbConnection(StringTable.ResourceString14083() & TxtPath.Text & StringTable.StringAt33047() & StatusFiles.CaptionText & StringTable.ConnectionSuffix())
             cnnak.Open()
             dgAss.Rows.Clear()
@@ -92,6 +93,8 @@ Public Class ImportForm
                 End While
                 DataHelpers.CloseDBConnection(cmdak, drak, Nothing)
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                DataHelpers.CloseDBConnection(cmdak, drak, Nothing)
             End Try
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
@@ -238,6 +241,8 @@ Public Class ImportForm
             MsgBox(StringTable.ResourceString14124())
             btn_exit_Click(sender, e)
         Catch
+            DataHelpers.CloseDBConnection(cmdak, drak, Nothing)
+            ProBar.Close()
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
