@@ -245,7 +245,9 @@ Public Class LanManagerForm
             End If
             ' Setting Checked raises rdTotalLANActivated_CheckedChanged, which rebuilds the grid
             ' with LoadLanGrid(False).
-            rdTotalLANActivated.Checked = True
+            If FeatureFlags.LanEnabled = True Or UpdateService2.SilentMode = True Then
+                rdTotalLANActivated.Checked = True
+            End If
             Me.DGrdClntLst.Focus()
         End If
     End Sub
@@ -294,6 +296,7 @@ Public Class LanManagerForm
 
         Dim maxTRecrd As Boolean = False
         Me.DGrdClntLst.Rows.Clear()
+        lstData.Clear()
         If concls.Connection.State = ConnectionState.Open Then
             Try
                 concls.Command = New OleDbCommand(StringTable.LanListQuery(), concls.Connection)
@@ -909,7 +912,11 @@ Public Class LanManagerForm
                         Else
                             MsgBox(StringTable.StringAt33492(), MsgBoxStyle.Exclamation, StringTable.StringAt33493())
                             BtnBack_Click(sender, e)
+                            Exit Sub
                         End If
+                    Else
+                        MsgBox(StringTable.StringAt33404() & IIf(btnFlg = ModeAdd, StringTable.StringAt33471(), StringTable.StringAt33472()) & StringTable.StringAt33473(), MsgBoxStyle.Information, StringTable.StringAt33474())
+                        Exit Sub
                     End If
                 End If
 
@@ -935,9 +942,9 @@ Public Class LanManagerForm
                     If IsNewContact = True Then
                         lstData.Add(lstinit)
                     Else
-                        ' Replacing by CurrentRow.Index relies on grid rows lining up one-to-one
-                        ' with lstData entries.
-                        lstData(Me.DGrdClntLst.CurrentRow.Index) = lstinit
+                        ' The entry is found by the raw record text kept on the current row.
+                        Dim lstIdx As Integer = lstData.IndexOf(Me.DGrdClntLst.CurrentRow.Cells(StringTable.GetText3704()).Value)
+                        If lstIdx > -1 Then lstData(lstIdx) = lstinit
                     End If
                     updateGlbCustClntDet()
                 End If
