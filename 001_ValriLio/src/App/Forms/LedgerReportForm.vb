@@ -89,7 +89,9 @@ Public Class LedgerReportForm
         sTDT(CInt(iCntTrfn)) = 0.0
 
         If FrmInvdtSort = 1 Then
-            UsedFunct = CStr(UsedFunct + (StringTable.CachedText1235() & TktTotls(1)))
+            If Me.TxtParty.Text.Trim <> StringTable.DefaultString() Then
+                UsedFunct = CStr(UsedFunct + (StringTable.CachedText1235() & TktTotls(1)))
+            End If
 
             Select Case FrmInvdFort
                 Case 1
@@ -149,10 +151,13 @@ Public Class LedgerReportForm
             DataHelpers.ConnectionHolder2.Command = New OleDbCommand(CStr(UsedFunct & IIf(Me.RdSortParty.Checked, StringTable.LazyStringAt32354(), StringTable.LazyStringAt32355())), DataHelpers.ConnectionHolder2.connectionString)
             DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader()
             ' In date order there are no party subtotals, so AppendRow adds straight into TotCkhd.
-            While DataHelpers.ConnectionHolder2.Reader.Read()
-                AppendRow(DataHelpers.ConnectionHolder2.Reader, ReportHelpers.LineCount, tDT, FrmInvdFort, FrmInvdtSort, TotFstTkt, ReportHelpers.PageNumber, FrmAsOnDt, TotCkhd)
-            End While
-            DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+            Try
+                While DataHelpers.ConnectionHolder2.Reader.Read()
+                    AppendRow(DataHelpers.ConnectionHolder2.Reader, ReportHelpers.LineCount, tDT, FrmInvdFort, FrmInvdtSort, TotFstTkt, ReportHelpers.PageNumber, FrmAsOnDt, TotCkhd)
+                End While
+            Finally
+                DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+            End Try
 
             If FrmInvdFort = 1 Then
                 ' This line uses Space(58) where party subtotals use Space(21). The extra 37
