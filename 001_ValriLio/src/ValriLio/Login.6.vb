@@ -60,16 +60,17 @@ Partial Public Class Login
             My.Computer.FileSystem.WriteAllText(UPDTPATH & "\UpdtN12.txt", "", False)
         End If
         ' Seeding runs only while GGROUP is empty, so it never runs on top of groups that already
-        ' exist. The flag is written even when the Try block fails part way. Any companies linked
-        ' before the failure stay linked, and the step is not retried.
+        ' exist. The flag is written only when the step ends without an error; an error is shown
+        ' and the step runs again at the next login.
         If My.Computer.FileSystem.FileExists(UPDTPATH & "\UpdtN13.txt") = False Then
+            Dim ValriLioCmd As OleDbCommand = Nothing
+            Dim ValriLioRd As OleDbDataReader = Nothing
             Try
                 Dim i As Integer
                 If GetValue(structM.Con, "SELECT COUNT(*) FROM GGROUP") = 0 Then
                     ' One group is made for each company row with a non-empty PANO and Ggroup = 0.
                     ' That company is then pointed at its new group.
-                    Dim ValriLioCmd As New OleDbCommand("SELECT * FROM COMPANY WHERE PANO <> '' AND Ggroup=0", structM.Con)
-                    Dim ValriLioRd As OleDbDataReader
+                    ValriLioCmd = New OleDbCommand("SELECT * FROM COMPANY WHERE PANO <> '' AND Ggroup=0", structM.Con)
                     ValriLioRd = ValriLioCmd.ExecuteReader()
                     Do While ValriLioRd.Read
                         i = GetNextId(structM.Con, "GGROUP", -1)
@@ -84,9 +85,11 @@ Partial Public Class Login
                     ValriLioCmd.Dispose()
                     ValriLioRd.Close()
                 End If
-            Catch
+                My.Computer.FileSystem.WriteAllText(UPDTPATH & "\UpdtN13.txt", "", False)
+            Catch ex As Exception
+                DisposeCmd(ValriLioCmd, ValriLioRd)
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
-            My.Computer.FileSystem.WriteAllText(UPDTPATH & "\UpdtN13.txt", "", False)
         End If
         If My.Computer.FileSystem.FileExists(UPDTPATH & "\UpdtN14.txt") = False Then
             DBQuery(structM.Con, "CREATE TABLE GNOTEDET(SRNO NUMBER,ASSID NUMBER,FYEAR NUMBER,NDATE TEXT(10),NDATET TEXT(10),NPNAME TEXT,NDESC TEXT,NATTACH TEXT,NSTATUS TEXT)", , True)

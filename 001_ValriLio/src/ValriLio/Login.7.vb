@@ -11,7 +11,7 @@ Partial Public Class Login
     Friend WithEvents lblMySrNo As System.Windows.Forms.Label
 
     Private Function GetUserPolicy() As Boolean
-        On Error Resume Next
+        On Error GoTo LoginFailed
         Dim UPStatus As Boolean = False
         Dim cmd As New OleDbCommand("select * from login WHERE USRNAME = ?", structM.Con)  'CODE MODIFIED 16AUG'20
         cmd.Parameters.AddWithValue("USRNAME", cboUsrNm.Text)
@@ -99,10 +99,16 @@ Partial Public Class Login
         End If
         DisposeCmd(cmd, dr)
         GetUserPolicy = UPStatus
+        Exit Function
+LoginFailed:
+        GetUserPolicy = False
+        DisposeCmd(cmd, dr)
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Function
 
     Private Sub BtnBrw_Click(sender As System.Object, e As System.EventArgs) Handles BtnBrw.Click
         Dim MyCurrDtPath As String = "" : MyCurrDtPath = DATAPATH
+        Dim MyCurrUpPath As String = UPDTPATH, MyCurrEnvPath As String = UsrEnvPath
         Try
             Dim FBD As New FolderBrowserDialog
             If FBD.ShowDialog = DialogResult.OK Then
@@ -132,6 +138,7 @@ Partial Public Class Login
                 Else
                     MsgBox("DATA MASTER FILE NOT FOUND ! PLEASE TRY WITH ANOTHER PATH !", MsgBoxStyle.Information)
                     DATAPATH = MyCurrDtPath
+                    structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & MstrPswd)
                     Exit Sub
                 End If
 
@@ -144,7 +151,11 @@ Partial Public Class Login
                 GetLoginValue()
                 txtFPath.Text = FBD.SelectedPath
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            DATAPATH = MyCurrDtPath : UPDTPATH = MyCurrUpPath : UsrEnvPath = MyCurrEnvPath
+            If structM.Con.State = ConnectionState.Open Then structM.Con.Close()
+            structM.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\MASTERS.mdb;Jet OLEDB:Database Password=" & MstrPswd)
         End Try
 SkipBrw:
     End Sub

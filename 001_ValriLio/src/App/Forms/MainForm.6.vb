@@ -53,8 +53,8 @@ Namespace App.Forms
             If Not My.Computer.FileSystem.FileExists(DataHelpers.MarkerFolder & StringTable.GetString27593) Then
                 Try
                     If DataHelpers.ExecuteScalar(DataHelpers.Accessor.Connection, StringTable.GetString27594, True) = 0 Then
-                        Dim command As New OleDbCommand(StringTable.GetString27595, DataHelpers.Accessor.Connection)
-                        Dim dr1 As OleDbDataReader = command.ExecuteReader
+                        Using command As New OleDbCommand(StringTable.GetString27595, DataHelpers.Accessor.Connection)
+                        Using dr1 As OleDbDataReader = command.ExecuteReader
                         Dim i As Integer
                         While dr1.Read
                             i = DataHelpers.GetNextNumber(DataHelpers.Accessor.Connection, StringTable.CachedText6226, -1)
@@ -64,10 +64,13 @@ Namespace App.Forms
                         End While
                         command.Dispose()
                         dr1.Close()
+                        End Using
+                        End Using
                     End If
-                Catch
+                    My.Computer.FileSystem.WriteAllText(DataHelpers.MarkerFolder & StringTable.GetString27593, StringTable.EmptyText, False)
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
                 End Try
-                My.Computer.FileSystem.WriteAllText(DataHelpers.MarkerFolder & StringTable.GetString27593, StringTable.EmptyText, False)
             End If
 
             If Not My.Computer.FileSystem.FileExists(DataHelpers.MarkerFolder & StringTable.GetString27598) Then
@@ -216,7 +219,7 @@ Namespace App.Forms
         End Sub
 
         Private Function ValidateCredentials() As Boolean
-            On Error Resume Next
+            On Error GoTo LoginFailed
             ValidateCredentials = False
             Dim lgnr As New OleDbCommand(StringTable.StringAt27654 & Me.UserNameComboBox.Text.Replace("'", "''") & StringTable.GetString1059, DataHelpers.Accessor.Connection)
             Dim reader As OleDbDataReader = lgnr.ExecuteReader
@@ -289,12 +292,19 @@ Namespace App.Forms
             End If
             Dim conn As OleDbConnection = Nothing
             DataHelpers.CloseReader(lgnr, reader, conn)
+            Exit Function
+LoginFailed:
+            ValidateCredentials = False
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Function
 #End Region
 #Region "Event"
         Private Sub ChooseInstallFolder(ByVal sender As Object, ByVal e As EventArgs)
             Dim dirmain As String = StringTable.EmptyText
             dirmain = DataHelpers.ArchiveRoot
+            Dim markermain As String = DataHelpers.MarkerFolder
+            Dim workmain As String = DataHelpers.WorkFolder
 
             Try
                 Dim folderDialog As New FolderBrowserDialog
@@ -321,6 +331,7 @@ Namespace App.Forms
                         Else
                             MsgBox(StringTable.StringAt27661, MsgBoxStyle.Information)
                             DataHelpers.ArchiveRoot = dirmain
+                            DataHelpers.Accessor.Open(StringTable.GetString1037() & dirmain & StringTable.GetCachedText12787 & StatusFiles.TitleText)
                             Exit Sub
                         End If
                         DataHelpers.ExportDatabase(2)
@@ -334,7 +345,13 @@ Namespace App.Forms
 
 
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                DataHelpers.ArchiveRoot = dirmain
+                DataHelpers.MarkerFolder = markermain
+                DataHelpers.WorkFolder = workmain
+                If DataHelpers.Accessor.Connection.State = ConnectionState.Open Then DataHelpers.Accessor.Connection.Close()
+                DataHelpers.Accessor.Open(StringTable.GetString1037() & dirmain & StringTable.GetCachedText12787 & StatusFiles.TitleText)
             End Try
         End Sub
 
