@@ -348,9 +348,11 @@ SkipBrw:
                     If My.Computer.FileSystem.DirectoryExists(MDataStr) Then
                         Try
                             Shell(LanFilePath & "\7za.exe A " & BackupDir & " " & MDataStr, vbNormalFocus, True, -1)
-                            If My.Computer.FileSystem.FileExists(BackupDir) Then MsgBox("Backup of ValriLio data taken successfully at '" & BackupDir & "'", MsgBoxStyle.Information)
-                            My.Computer.FileSystem.WriteAllText(EXEPATH & "\LBACKUP.txt", GetDateInEntryFormat(Now.Date, True), False)
-                            BackupSuccess = True
+                            If My.Computer.FileSystem.FileExists(BackupDir) Then
+                                MsgBox("Backup of ValriLio data taken successfully at '" & BackupDir & "'", MsgBoxStyle.Information)
+                                My.Computer.FileSystem.WriteAllText(EXEPATH & "\LBACKUP.txt", GetDateInEntryFormat(Now.Date, True), False)
+                                BackupSuccess = True
+                            End If
                         Catch
                             MsgBox(Err.Description)
                         End Try

@@ -225,10 +225,10 @@ Partial Public Class MainForm
                             Shell(DataHelpers.ToolsFolder & StringTable.GetString27379 & slctdPth & StringTable.GetString1155 & przPth, AppWinStyle.NormalFocus, True)
                             If My.Computer.FileSystem.FileExists(slctdPth) Then
                                 MsgBox(StringTable.StringAt27693 & slctdPth & StringTable.GetString1059, MsgBoxStyle.Information)
-                            End If
 
-                            My.Computer.FileSystem.WriteAllText(DataHelpers.SettingsFolder & StringTable.GetString27373, CStr(DateHelper.FormatDate(Now.Date, True)), False)
-                            bCanContinue = True
+                                My.Computer.FileSystem.WriteAllText(DataHelpers.SettingsFolder & StringTable.GetString27373, CStr(DateHelper.FormatDate(Now.Date, True)), False)
+                                bCanContinue = True
+                            End If
                         Catch
                             MsgBox(Err.Description)
                         End Try
