@@ -38,6 +38,7 @@ Partial Public Class Party
                                     CrSide = InsertSchedule(StructCopyP.Con, structc.Con, " WHERE SRNO=" & StructCopyP.Dr("CRSIDE"))
                                 End If
                             Catch
+                                Throw
                             End Try
                             If OptionFlag <> COMMONMASTER Then
                                 If GetValue(structY.Con, "SELECT SRNO FROM Balance WHERE SRNO = " & PartyID, True) = 0 Then
@@ -125,6 +126,7 @@ Partial Public Class Party
                 End If
             Catch ex As Exception
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                DisposeCmd(StructCopyP.Cmd, StructCopyP.Dr, Nothing)
             End Try
             PrgBar.ShowProgress()
         Next

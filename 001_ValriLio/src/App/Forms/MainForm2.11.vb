@@ -44,6 +44,7 @@ Partial Public Class MainForm2
                                 If intWarehouseCode = 0 Then intWarehouseCode = ReadRecords(SourceDb.connectionString, DataHelpers.DataConnection.connectionString, StringTable.GetString1121() & SourceDb.Reader.Item(StringTable.LazyString2225()))
                                 If intWarehouseTo = 0 Then intWarehouseTo = ReadRecords(SourceDb.connectionString, DataHelpers.DataConnection.connectionString, StringTable.GetString1121() & SourceDb.Reader.Item(StringTable.LazyString2226()))
                             Catch
+                                Throw
                             End Try
                             If OwnerKey <> DefaultOwnerKey Then
                                 If DataHelpers.GetScalar(DataHelpers.Db.connectionString, StringTable.LazyString2221() & RecordId, True) = 0 Then DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString2222() & RecordId & StringTable.InsertValuesTail(), True, False, StringTable.GetString1077() & RecordId)
@@ -117,6 +118,7 @@ Partial Public Class MainForm2
                 End If
             Catch ex As Exception
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                If SourceDb.Reader IsNot Nothing AndAlso Not SourceDb.Reader.IsClosed Then Call DataHelpers.CloseReader(SourceDb.Command, SourceDb.Reader, Nothing)
             End Try
             Global.App.Forms2.MainForm.GetProgressForm().StepProgress()
         Next
