@@ -173,6 +173,7 @@ Partial Public Class MainForm2
             End If
         Catch
             MsgBox(Err.Description)
+            DataHelpers.CloseReader(primaryDb.Command, primaryDb.Reader, Nothing)
         End Try
 
     End Sub
@@ -281,6 +282,9 @@ Partial Public Class MainForm2
 
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Information)
+                Me.GetSendingLabel.SendToBack()
+                Me.GetSendingLabel.Visible = False
+                Exit Sub
             End Try
 
             Dim o = ActivityLog.SendReport(DataHelpers.ReportAccount, DataHelpers.ReportToken, ActivityLog.PendingItems, Me.GetSendingLabel, Nothing, 1, True, True, True)
@@ -372,12 +376,12 @@ Partial Public Class MainForm2
             For i As Integer = 0 To Me.GetMainGrid.RowCount - 1
                 If CBool(Me.GetMainGrid(Me.GetSelectColumn.Name, i).Value) Then
                     If Me.GetStaffIdHelpBox.Text.Trim <> StringTable.EmptyText() Then
-                        DataHelpers.ExecuteQuery(primaryDb.Connection, StringTable.LookupString28497() & Me.GetStaffIdHelpBox.Text & StringTable.ResourceString14182() & Me.GetStaffIdHelpBox.HelpValues(2) & StringTable.GetString1121() & Me.GetMainGrid(Me.GetReportColumn18.Name, i).Value, True, True, StringTable.EmptyText())
-                        DataHelpers.ExecuteQuery(DataHelpers.Db.Connection, StringTable.ResourceString14097() & Me.GetStaffIdHelpBox.Text & StringTable.StringEntry10761() & Me.GetStaffIdHelpBox.HelpValues(2) & StringTable.GetString1046() & Me.GetMainGrid(Me.GetReportColumn18.Name, i).Value, True, True, StringTable.EmptyText())
+                        DataHelpers.ExecuteQuery(primaryDb.Connection, StringTable.LookupString28497() & Me.GetStaffIdHelpBox.Text.Replace("'", "''") & StringTable.ResourceString14182() & Me.GetStaffIdHelpBox.HelpValues(2).Replace("'", "''") & StringTable.GetString1121() & Me.GetMainGrid(Me.GetReportColumn18.Name, i).Value, True, True, StringTable.EmptyText())
+                        DataHelpers.ExecuteQuery(DataHelpers.Db.Connection, StringTable.ResourceString14097() & Me.GetStaffIdHelpBox.Text.Replace("'", "''") & StringTable.StringEntry10761() & Me.GetStaffIdHelpBox.HelpValues(2).Replace("'", "''") & StringTable.GetString1046() & Me.GetMainGrid(Me.GetReportColumn18.Name, i).Value, True, True, StringTable.EmptyText())
                     End If
                     If Me.GetStaffNameHelpBox.Text.Trim <> StringTable.EmptyText() Then
-                        DataHelpers.ExecuteQuery(primaryDb.Connection, StringTable.LookupString28498() & Me.GetStaffNameHelpBox.Text & StringTable.ResourceString14184() & Me.GetStaffNameHelpBox.HelpValues(2) & StringTable.GetString1121() & Me.GetMainGrid(Me.GetReportColumn18.Name, i).Value, True, True, StringTable.EmptyText())
-                        DataHelpers.ExecuteQuery(DataHelpers.Db.Connection, StringTable.ResourceString14179() & Me.GetStaffNameHelpBox.Text & StringTable.LookupString28499() & Me.GetStaffNameHelpBox.HelpValues(2) & StringTable.GetString1046() & Me.GetMainGrid(Me.GetReportColumn18.Name, i).Value, True, True, StringTable.EmptyText())
+                        DataHelpers.ExecuteQuery(primaryDb.Connection, StringTable.LookupString28498() & Me.GetStaffNameHelpBox.Text.Replace("'", "''") & StringTable.ResourceString14184() & Me.GetStaffNameHelpBox.HelpValues(2).Replace("'", "''") & StringTable.GetString1121() & Me.GetMainGrid(Me.GetReportColumn18.Name, i).Value, True, True, StringTable.EmptyText())
+                        DataHelpers.ExecuteQuery(DataHelpers.Db.Connection, StringTable.ResourceString14179() & Me.GetStaffNameHelpBox.Text.Replace("'", "''") & StringTable.LookupString28499() & Me.GetStaffNameHelpBox.HelpValues(2).Replace("'", "''") & StringTable.GetString1046() & Me.GetMainGrid(Me.GetReportColumn18.Name, i).Value, True, True, StringTable.EmptyText())
                     End If
 
                     co = co + 1
