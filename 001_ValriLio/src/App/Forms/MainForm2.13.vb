@@ -117,7 +117,7 @@ Partial Public Class MainForm2
             If cbbNguoiThucHien.Text.Trim = StringTable.GetString0() Then
                 GetCategoryComboBox.SelectedIndex = 0
             Else
-                If cbbNguoiThucHien.Items.IndexOf(cbbNguoiThucHien.Text.Trim) > -1 Then GetCategoryComboBox.SelectedIndex = cbbNguoiThucHien.SelectedIndex
+                If cbbNguoiThucHien.Items.IndexOf(cbbNguoiThucHien.Text.Trim) > -1 Then GetCategoryComboBox.SelectedIndex = cbbNguoiThucHien.Items.IndexOf(cbbNguoiThucHien.Text.Trim)
             End If
         Catch
         End Try
@@ -151,6 +151,7 @@ Partial Public Class MainForm2
             While dtrd.Read()
                 Try
 
+                    exitPoint = 0
                     pdfName = dtrd(StringTable.GetString206()).ToString.Trim
                     Do While pdfName.Length > 1 And exitPoint = 0
                         pdfName = Mid(pdfName, 1, pdfName.Length - 1)
@@ -169,13 +170,16 @@ Partial Public Class MainForm2
 
                         cmdLookupFile = New OleDb.OleDbCommand(StringTable.LookupString28514() + pdfName + StringTable.LookupString28515(), cnnU)
                         Dim dtrdL As OleDb.OleDbDataReader = cmdLookupFile.ExecuteReader
-                        dtrdL.Read()
-                        If dtrdL.HasRows Then
-                            Dim lastStr As String
-                            lastStr = Mid(dtrdL(StringTable.GetString206()).ToString.Trim(), dtrdL(StringTable.GetString206()).ToString.Length, 1)
-                            pdfName += Chr(Asc(lastStr) + 1)
-                        End If
-                        DataHelpers.CloseObjects(cmdLookupFile, dtrdL, Nothing)
+                        Try
+                            dtrdL.Read()
+                            If dtrdL.HasRows Then
+                                Dim lastStr As String
+                                lastStr = Mid(dtrdL(StringTable.GetString206()).ToString.Trim(), dtrdL(StringTable.GetString206()).ToString.Trim().Length, 1)
+                                pdfName += Chr(Asc(lastStr) + 1)
+                            End If
+                        Finally
+                            DataHelpers.CloseObjects(cmdLookupFile, dtrdL, Nothing)
+                        End Try
 
                         exitPoint = DataHelpers.GetIntValue(cnnU, StringTable.GetString4895(), -1)
                         DataHelpers.ExecuteNonQuery(cnnU, StringTable.LookupString28516() & exitPoint & StringTable.GetString1160() & pdfName & StringTable.LazyString2228() & dtrd(StringTable.GetString200()) & StringTable.GetString1094() & dtrd(StringTable.GetTableString27016()) & StringTable.GetString1160() & dtrd(StringTable.GetTableString27018()) & StringTable.GetString1129(), True, True, StringTable.GetString0())
@@ -185,6 +189,7 @@ Partial Public Class MainForm2
                         Catch : End Try
                     End If
                 Catch
+                    MsgBox(Err.Description, vbCritical)
                 End Try
             End While
             DataHelpers.CloseObjects(cmdRead, dtrd, Nothing)
@@ -296,6 +301,7 @@ Partial Public Class MainForm2
                 End If
             End If
         Catch
+            MsgBox(Err.Description)
         End Try
 
     End Sub
