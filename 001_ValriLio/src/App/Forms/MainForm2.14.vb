@@ -339,7 +339,7 @@ Partial Public Class MainForm2
             For i = 0 To ReportGrid.RowCount - 1
                 ' A row is shaded when this cell has any non-empty value. An exception stops the
                 ' loop silently, leaving later rows with their old colour.
-                If ReportGrid(StringTable.CachedString28206(), i).Value <> StringTable.EmptyText() Then
+                If Convert.ToString(ReportGrid(StringTable.CachedString28206(), i).Value) <> StringTable.EmptyText() Then
                     ReportGrid.Rows(i).DefaultCellStyle.BackColor = Color.WhiteSmoke
                 Else
                     ReportGrid.Rows(i).DefaultCellStyle.BackColor = Color.White
