@@ -57,6 +57,7 @@ Partial Public Class MainForm2
                 Next I
             End If
         Catch ex As Exception
+            If DataHelpers.DataConnection.dtr IsNot Nothing AndAlso Not DataHelpers.DataConnection.dtr.IsClosed Then DataHelpers.DataConnection.dtr.Close()
             MsgBox(Err.Description) : Return False
         End Try
 
