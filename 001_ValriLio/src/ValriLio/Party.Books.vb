@@ -432,7 +432,7 @@ Partial Public Class Party
             BTNNEW_Click(sender, e)
         ElseIf e.KeyCode = Keys.F3 And Pnlgrid.Visible And BtnMod.Enabled Then
             btnMod_Click(sender, e)
-        ElseIf e.KeyCode = Keys.F4 And Pnlgrid.Visible And BtnRem.Enabled Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt And Pnlgrid.Visible And BtnRem.Enabled Then
             btnRem_Click(sender, e)
         ElseIf e.KeyCode = Keys.F10 And pnlEntry.Visible Then
             BTNSAVE_Click(sender, e)

@@ -145,7 +145,7 @@ Namespace App.Forms
                 ElseIf CloseButton.Enabled And CloseButton.Visible Then
                     LoadSelectedRow(sender, e)
                 End If
-            ElseIf e.KeyCode = Keys.F4 Then
+            ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
                 ' Delete needs at least one row. Otherwise F4 falls back to DeleteCurrentRow,
                 ' gated on HelpButton.
                 If MainGrid.Rows.Count > 0 And DeleteButton.Enabled And DeleteButton.Visible Then
