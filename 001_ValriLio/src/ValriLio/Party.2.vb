@@ -165,6 +165,7 @@ Partial Public Class Party
                                 Case T_TRANSPORTER : Label4.Text = "TRANSPORTER"
                                 Case T_PARTNER : Label4.Text = "PARTNER MASTER"
                             End Select
+                            MDISAcc.tStripNeMo.Text = Label4.Text
                             CboPType.Enabled = False
                             If PartyTypeID = T_BANK Then
                                 DgBranch.Visible = True : DgAcno.Visible = True : DgIFSC.Visible = True
@@ -265,7 +266,7 @@ Partial Public Class Party
             DgLedger.Columns(DgESrNo.Name).Visible = (IsGARROLINFlag Or IsGARROLINAccountant Or IsVelvetiaCall) : DgLedger.Columns(DgVSrNo.Name).Visible = (IsGARROLINFlag Or IsGARROLINAccountant Or IsVelvetiaCall)
             DgLedger.Columns(DgASrNo.Name).Visible = (IsGARROLINFlag Or IsGARROLINAccountant Or IsVelvetiaCall) : DgLedger.Columns(DgGSrNo.Name).Visible = (IsGARROLINFlag Or IsGARROLINAccountant Or IsVelvetiaCall)
 
-            BtnPrnt.Visible = (Not IsGARROLINAccountant) : BtnLabel.Visible = (Not IsGARROLINAccountant)
+            BtnPrnt.Visible = (Not IsGARROLINAccountant) And AllowFlag : BtnLabel.Visible = (Not IsGARROLINAccountant) And AllowFlag
             txtASrno.Visible = (IsGARROLINFlag Or IsGARROLINAccountant) : txtGSrno.Visible = (IsGARROLINFlag Or IsGARROLINAccountant)
             lblASrNo.Visible = (IsGARROLINFlag Or IsGARROLINAccountant) : lblGSrNo.Visible = (IsGARROLINFlag Or IsGARROLINAccountant)
             btnCollectParty.Visible = (IsGARROLINFlag Or IsVelvetiaCall)

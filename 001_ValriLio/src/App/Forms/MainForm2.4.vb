@@ -196,6 +196,7 @@ Partial Public Class MainForm2
                                 Case BalanceTools.Choice51
                                     TitleBox.Text = StringTable.CachedString28280()
                             End Select
+                            App.Forms2.MainForm.Instance.StatusBox.Text = TitleBox.Text
                             ' With a fixed category, the kind cannot be changed here.
                             KindComboBox.Enabled = False
                             If CategoryId = BalanceTools.Choice27 Then
@@ -327,8 +328,8 @@ Partial Public Class MainForm2
             Button10.Visible = DataHelpers.IsTaskMode Or DataHelpers.IsOnlineMode
             PrintButton.Visible = DataHelpers.IsTaskMode Or DataHelpers.IsOnlineMode
             ExportButton.Visible = DataHelpers.IsTaskMode Or DataHelpers.IsOnlineMode
-            Button1.Visible = Not DataHelpers.IsSimpleMode
-            ExtraButton1.Visible = Not DataHelpers.IsSimpleMode
+            Button1.Visible = Not DataHelpers.IsSimpleMode AndAlso DataHelpers.IsAdvancedMode
+            ExtraButton1.Visible = Not DataHelpers.IsSimpleMode AndAlso DataHelpers.IsAdvancedMode
             PreviousButton.Visible = DataHelpers.IsTaskMode
             NextButton.Visible = DataHelpers.IsTaskMode
             ResetButton.Visible = DataHelpers.IsTaskMode
