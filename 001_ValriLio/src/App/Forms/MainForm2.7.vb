@@ -154,7 +154,7 @@ Partial Public Class MainForm2
                 If MsgBox(StringTable.CachedString18362, vbYesNo + vbCritical + vbDefaultButton2, StringTable.CachedText1255) = vbYes Then
                     If MsgBox(StringTable.CachedText1256, vbYesNo + vbCritical + vbDefaultButton2, StringTable.CachedText1255) = vbYes Then
                         ' The id comes from the current row. With no current row this throws, and
-                        ' the exception is discarded below.
+                        ' the error is shown below.
                         MaSP = dgDATA.CurrentRow.Cells(ReportColumn18.Name).Value
                         ' Ids at or below MinDeletableId are refused, with a message.
                         If Not MaSP > DataHelpers.MinDeletableId Then
@@ -187,9 +187,10 @@ Partial Public Class MainForm2
                     End If
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description, vbCritical, Err.Source)
         End Try
-        ' Focus returns to the grid on every path, including after a discarded exception.
+        ' Focus returns to the grid on every path, including after an error is shown.
         dgDATA.Focus()
     End Sub
 
