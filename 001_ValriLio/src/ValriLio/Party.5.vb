@@ -10,9 +10,9 @@ Partial Public Class Party
     ''' must still be above zero.
     ''' </summary>
     Private Sub ShowRecord(Optional ByRef OthCon As OleDbConnection = Nothing)
+        Dim Cmd As OleDbCommand = Nothing
+        Dim DR As OleDbDataReader = Nothing
         Try
-            Dim Cmd As OleDbCommand = Nothing
-            Dim DR As OleDbDataReader = Nothing
 
             ' When InvFlag is set, PartyID is left as it was and the grid selection is ignored.
             If InvFlag = False Then _
@@ -67,16 +67,15 @@ Partial Public Class Party
                     TxtCSTNO.Text = DR("CSTNO").ToString
                     TxtACTKEY.Text = DR("ACTKEY").ToString
                     TxtREMARK.Text = DR("REMARK").ToString
-                    ' A null or missing column stops this block at that field, and the controls
-                    ' after it keep the previous record's text, since these lines do not use
-                    ' ToString.
+                    ' These are read as text, so a null gives an empty value instead of leaving
+                    ' the previous record's text.
                     Try
-                        TxtLength.Text = DR("CHQPAD")
-                        DtExcise.SetDateInShowFormat(DR("EXCISEDT"))
-                        TxtExciseNo.Text = DR("EXCISENO")
-                        DtServTax.SetDateInShowFormat(DR("SERVTAXDT"))
-                        TxtServTaxNo.Text = DR("SERVTAXNO")
-                        TxtBranch.Text = DR("BRANCH")
+                        TxtLength.Text = DR("CHQPAD").ToString
+                        DtExcise.SetDateInShowFormat(DR("EXCISEDT").ToString)
+                        TxtExciseNo.Text = DR("EXCISENO").ToString
+                        DtServTax.SetDateInShowFormat(DR("SERVTAXDT").ToString)
+                        TxtServTaxNo.Text = DR("SERVTAXNO").ToString
+                        TxtBranch.Text = DR("BRANCH").ToString
                     Catch
                     End Try
                     Try
@@ -365,6 +364,7 @@ Partial Public Class Party
         Catch
             ' Every error ends here as a message box and is not rethrown.
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Tool.DisposeCmd(Cmd, DR)
         End Try
     End Sub
 

@@ -20,9 +20,9 @@ Partial Public Class MainForm2
 #End Region
 
     Private Sub LoadRecord(Optional ByRef da As OleDbConnection = Nothing)
+        Dim cmd As OleDbCommand = Nothing
+        Dim dr As OleDbDataReader = Nothing
         Try
-            Dim cmd As OleDbCommand = Nothing
-            Dim dr As OleDbDataReader = Nothing
 
 
             If Not pgrowmode Then pcurid = DG1.CurrentRow.Cells(ReportColumn18.Name).Value ' Ид текущий
@@ -93,16 +93,15 @@ Partial Public Class MainForm2
                     SecondaryTextBox.Text = dr(StringTable.LazyString2266).ToString
                     PoblistPrilog.Text = dr(StringTable.CachedString767).ToString
 
-                    ' Values assigned here without ToString throw on a database null. The first
-                    ' failure skips the rest of this block, and those controls keep their earlier
-                    ' text.
+                    ' Values here are read as text, so a database null gives an empty value
+                    ' instead of leaving the earlier text.
                     Try
-                        TextBox1.Text = dr(StringTable.LazyString2268)
-                        OdatePobListDop.SetDateInShowFormat(dr(StringTable.LazyString2270), False)
-                        PredmetDivaJion.Text = dr(StringTable.LazyString2272)
-                        JDiaDateb.SetDateInShowFormat(dr(StringTable.LazyString2276), False)
-                        KoliJionDiag.Text = dr(StringTable.LazyString2278)
-                        TextBox3.Text = dr(StringTable.LazyString2274)
+                        TextBox1.Text = dr(StringTable.LazyString2268).ToString
+                        OdatePobListDop.SetDateInShowFormat(dr(StringTable.LazyString2270).ToString, False)
+                        PredmetDivaJion.Text = dr(StringTable.LazyString2272).ToString
+                        JDiaDateb.SetDateInShowFormat(dr(StringTable.LazyString2276).ToString, False)
+                        KoliJionDiag.Text = dr(StringTable.LazyString2278).ToString
+                        TextBox3.Text = dr(StringTable.LazyString2274).ToString
 
                     Catch
                     End Try
@@ -392,6 +391,8 @@ Partial Public Class MainForm2
             ' Any error not caught by an inner Try ends the load, and the fields after the failing
             ' line are left unfilled.
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If dr IsNot Nothing Then dr.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
 
     End Sub
