@@ -23,7 +23,7 @@ Partial Public Class MainForm2
         Dim cmd As OleDb.OleDbCommand = Nothing
         Dim partNo = WebPartNo
 
-        ' The outer Catch ignores any failure, including the query itself. The cleanup below still
+        ' The outer Catch reports any failure, including the query itself. The cleanup below still
         ' runs whenever cmd was created.
         Try
 
@@ -95,6 +95,7 @@ Partial Public Class MainForm2
                 Catch : End Try
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
 
         ' Only a reader opened here leaves cmd set. A reader passed in by the caller is therefore
@@ -213,9 +214,9 @@ Partial Public Class MainForm2
             Dim nextnumber As Integer = 100
             Dim loop_column As Integer = Val(InputBox(StringTable.LookupString28451, StringTable.LookupString28452, StringTable.DefaultColumnCount))
             Dim pagerows As Integer = 8 '指定每頁筆數
-            ' Val returns 0 for an empty, cancelled or non-numeric answer, and that falls back to
-            ' 2 columns.
-            loop_column = IIf(loop_column = 0, 2, loop_column)
+            ' Val returns 0 for an empty, cancelled or non-numeric answer, and that or a negative
+            ' count falls back to 2 columns.
+            loop_column = IIf(loop_column <= 0, 2, loop_column)
             ' 100 divided by the column count, stored as an Integer: 2 gives 50, 3 gives 33, 6
             ' gives 17.
             nextnumber = 100 / loop_column          '行高
@@ -243,13 +244,17 @@ Partial Public Class MainForm2
                             IIf(Len(DataGridView1.Item(ReportColumn10.Name, autoChangeRow).Value) > 0, StringTable.LookupString28459 & DataGridView1.Item(ReportColumn10.Name, autoChangeRow).Value & StringTable.GetString1155, StringTable.EmptyText) &
                             IIf(Len(DataGridView1.Item(ReportColumn16.Name, autoChangeRow).Value) > 0, StringTable.LookupString28460 & DataGridView1.Item(ReportColumn16.Name, autoChangeRow).Value, StringTable.EmptyText) & ReportHelpers.BuildRowEnd(True, True, False, False, False)
 
-                        ' Each cell moves on to the next grid row, so one line holds up to
-                        ' loop_column consecutive rows.
+                        ' Each cell moves on to the next checked grid row, so one line holds up to
+                        ' loop_column checked rows.
                         autoChangeRow += 1
+                        Do While autoChangeRow <= DataGridView1.Rows.Count - 1 AndAlso Not CBool(DataGridView1.Rows(autoChangeRow).Cells(SelectColumn.Name).Value)
+                            autoChangeRow += 1
+                        Loop
 
                         ' When the rows run out partway through a line, the remaining columns are
                         ' padded with empty cells so every line keeps loop_column cells. The row
-                        ' and the page are closed here because Exit Do skips the close below.
+                        ' is closed here because Exit Do skips the close below; the page is
+                        ' closed after the loop.
                         If autoChangeRow > DataGridView1.Rows.Count - 1 Then
                             While repeatc < loop_column
                                 result += ReportHelpers.BuildFormattedElement(nextnumber, loop_column, 0, StringTable.ElementTag, 1, style, StringTable.EmptyText, False, False, False, 0, 0) &
@@ -257,7 +262,6 @@ Partial Public Class MainForm2
                                 repeatc += 1
                             End While
                             result += StringTable.GetString5844
-                            result += StringTable.GetString5846
                             Exit Do
                         End If
                     Next
