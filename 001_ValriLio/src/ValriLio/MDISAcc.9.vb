@@ -413,6 +413,7 @@ Namespace ValriLio
         Catch
             ' On an error the message is shown and execution continues. Rows already added stay in
             ' the grid, and the partial totals are still returned.
+            DisposeCmd(Cmd2, Reader2)
             MsgBox(Err.Description)
         End Try
         If DgBCDet.RowCount > 0 Then

@@ -427,7 +427,7 @@ Partial Public Class MainForm3
         If Me.DetailsGrid.Tag = Localization.StringTable.FirstModeTag() Or Me.DetailsGrid.Tag = Localization.StringTable.AllModesTag() Then
             Try
 
-                Dim totals As Double() = Me.LoadGridAndTotals(Localization.StringTable.StringAt12311 & BalanceTools.Choice27 & Localization.StringTable.Text30537(), Me.DetailsGrid.Tag, Localization.StringTable.NoModeTag())
+                Dim totals As Double() = Me.LoadGridAndTotals(Localization.StringTable.StringAt12311 & BalanceTools.Choice27 & Localization.StringTable.Text30537(), False, Localization.StringTable.NoModeTag())
                 Me.GetTwelfthLabel.Text = totals(0)
                 Me.GetTenthLabel.Text = totals(1)
                 Me.GetEighthLabel.Text = totals(2)
@@ -443,7 +443,7 @@ Partial Public Class MainForm3
         If Me.DetailsGrid.Tag = Localization.StringTable.CachedString700() Or Me.DetailsGrid.Tag = Localization.StringTable.AllModesTag() Then
             Try
 
-                Dim totals As Double() = Me.LoadGridAndTotals(Localization.StringTable.StringAt12311 & BalanceTools.Choice28 & Localization.StringTable.Text30537(), Me.DetailsGrid.Tag, Localization.StringTable.NoModeTag())
+                Dim totals As Double() = Me.LoadGridAndTotals(Localization.StringTable.StringAt12311 & BalanceTools.Choice28 & Localization.StringTable.Text30537(), False, Localization.StringTable.NoModeTag())
                 Me.GetFourthLabel.Text = totals(0)
                 Me.GetThirdLabel.Text = totals(1)
                 Me.GetSecondLabel.Text = totals(2)
@@ -493,6 +493,8 @@ Partial Public Class MainForm3
         ' Four slots, one per amount column. They stay at zero when the query returns no rows or
         ' fails before the first row.
         Dim totals As Double() = New Double(3) {}
+        Dim command As OleDb.OleDbCommand = Nothing
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
 
 
@@ -501,8 +503,8 @@ Partial Public Class MainForm3
             Me.DetailsGrid.Rows.Clear()
 
 
-            Dim command As New OleDb.OleDbCommand(Localization.StringTable.Text30538 & query, DataHelpers.Db.connectionString)
-            Dim reader As OleDb.OleDbDataReader = command.ExecuteReader()
+            command = New OleDb.OleDbCommand(Localization.StringTable.Text30538 & query, DataHelpers.Db.connectionString)
+            reader = command.ExecuteReader()
             While reader.Read()
                 Me.DetailsGrid.Rows.Add(1)
 
@@ -527,6 +529,8 @@ Partial Public Class MainForm3
             DataHelpers.CloseQuery(command, reader, Nothing)
 
         Catch
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If command IsNot Nothing Then command.Dispose()
             MsgBox(Err.Description)
         End Try
 
