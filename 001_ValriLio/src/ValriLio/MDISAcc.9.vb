@@ -153,13 +153,13 @@ Namespace ValriLio
 
 
         Private Sub FillGSTDet(xInOutFlag As String, Optional xVisFlag As Boolean = False, Optional xPartywiseFlag As Boolean = False)
+            Dim GstTot() As Double, iCMD As OleDbCommand, iReader As OleDbDataReader, J As Integer
             Try
 
                 ' The title reads INWARD only for "I". The table chosen below is GSALE only for
                 ' "O".
                 LblGSTitle.Text = IIf(xInOutFlag = "I", "INWARD", "OUTWARD") & " - GST SUMMARY DETAIL"
                 Dim Where As String = ""
-                Dim GstTot() As Double, iCMD As OleDbCommand, iReader As OleDbDataReader, J As Integer
 
                 If RdAnnaul.Checked = False Then
                     If DtFrom.IsBlankDate("", False) = False Then Where &= " AND VAL(DATE)>=" & DtFrom.SetDateInSaveFormat
@@ -274,6 +274,7 @@ Namespace ValriLio
                 End If
 
             Catch
+                DisposeCmd(iCMD, iReader, Nothing)
                 MsgBox(Err.Description)
             End Try
 

@@ -139,6 +139,7 @@ Partial Public Class MainForm3
                 cmdItem = New OleDb.OleDbCommand(StringTable.GetCachedString2947 & IIf(SearchKey = StringTable.LazyString2147, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.Text30543 & FilterStr & StringTable.LazyString1934, DataHelpers.Db.connectionString)
                 dr = cmdItem.ExecuteReader()
 
+                Try
                 Do While dr.Read
                     If LastItem <> dr(StringTable.CodeField).ToString.Trim Then
                         ' Flushes the finished item only when a code was seen and its second total
@@ -182,8 +183,9 @@ Partial Public Class MainForm3
                     ' or negative values leave it unchanged.
                     If dr(StringTable.CachedString784) > 0 Then TmpArray(6) = dr(StringTable.CachedString784)
                 Loop
-
-                DataHelpers.CloseReader(cmdItem, dr, Nothing)
+                Finally
+                    DataHelpers.CloseReader(cmdItem, dr, Nothing)
+                End Try
 
                 ' The loop writes an item only when the next code differs, so the final item is
                 ' written here under the same rule.
@@ -217,14 +219,16 @@ Partial Public Class MainForm3
                     cmdItem = New OleDb.OleDbCommand(StringTable.GetCachedString2947 & IIf(SearchKey = StringTable.LazyString2147, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.Text30565 & typ & StringTable.GetString1059 & FilterStr, DataHelpers.Db.connectionString)
                     dr = cmdItem.ExecuteReader()
 
+                    Try
                     Do While dr.Read
                         TmpArray(0) += dr(StringTable.StringAt7415) : TmpArray(1) += dr(StringTable.GetStringSlot2501)
                         TmpArray(2) += dr(StringTable.Text30562) : TmpArray(3) += dr(StringTable.Text30563)
 
                         TmpArray(4) += dr(StringTable.Text30564) : TmpArray(5) += dr(StringTable.GetString13924)
                     Loop
-
-                    DataHelpers.CloseReader(cmdItem, dr, Nothing)
+                    Finally
+                        DataHelpers.CloseReader(cmdItem, dr, Nothing)
+                    End Try
 
                     ' A type appears only when its second total is above zero.
                     If TmpArray(1) > 0 Then
