@@ -127,8 +127,8 @@ Partial Public Class MDISAcc
         End If
     End Sub
     Private Sub TxtGSSearch_TextChanged(sender As System.Object, e As System.EventArgs) Handles TxtGSSearch.TextChanged
-        ' With an empty grid there is no current cell to take a column index from.
-        If DgGSDet.Rows.Count < 1 Then Exit Sub
+        ' With an empty grid, or no current cell, there is no column index to take.
+        If DgGSDet.Rows.Count < 1 OrElse DgGSDet.CurrentCell Is Nothing Then Exit Sub
         Call Check4Search(DgGSDet, DgGSDet.CurrentCell.ColumnIndex, TxtGSSearch)
     End Sub
 

@@ -51,7 +51,7 @@ Partial Public Class MainForm3
 
     Private Sub OnGridSelectionChanged(sender As Object, e As EventArgs)
         ' An empty grid skips the search, since there is no cell to take a column index from.
-        If GetMainGrid.Rows.Count >= 1 Then
+        If GetMainGrid.Rows.Count >= 1 AndAlso GetMainGrid.CurrentCell IsNot Nothing Then
             DataHelpers.SearchByColumn(GetMainGrid, GetMainGrid.CurrentCell.ColumnIndex, GetSearchBox)
         End If
     End Sub
