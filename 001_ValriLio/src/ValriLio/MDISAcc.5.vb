@@ -428,6 +428,7 @@ Partial Public Class MDISAcc
         If IsNothing(xYrcon) Then xYrcon = Structy.Con
         Structy.Cmd = New OleDbCommand(xCmdStr, xYrcon)
         Structy.Dr = Structy.Cmd.ExecuteReader
+        Try
         While Structy.Dr.Read
             ' Balance left on one entry, e.g. TAMTTDS 1000 - CLRAMT 300 - DISCOUNT 50 - ODISCAMT 0
             ' = 650.
@@ -443,10 +444,9 @@ Partial Public Class MDISAcc
             ' A row with a blank Due date counts toward the outstanding total but never toward the
             ' overdue total.
             If Not Structy.Dr("Due").ToString.Trim = "" Then
+                DayDiff = 0
                 Try
-                    ' DayDiff is declared outside the loop and changes only when this call
-                    ' succeeds. If the call fails, the value from the previous row is used in the
-                    ' test below.
+                    ' If the call fails, the row is not counted as overdue.
                     DayDiff = MyGetDayDiff(Structy.Dr("Due"), DateTodayStr, True)
                 Catch
 
@@ -457,7 +457,9 @@ Partial Public Class MDISAcc
             End If
 
         End While
+        Finally
         DisposeCmd(Structy.Cmd, Structy.Dr)
+        End Try
         ' Index 0 is the outstanding total and index 1 is the overdue part. ViewDetail reads them
         ' by these positions.
         Return {AmtOut, OverdueAmt}

@@ -151,6 +151,7 @@ Partial Public Class MainForm3
         ' before returning.
         DataHelpers.Db.Command = New OleDb.OleDbCommand(pQuery, pConnection)
         DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader
+        Try
         While DataHelpers.Db.Reader.Read
             ' Remaining is the first column minus the next two columns.
             vRemaining = DataHelpers.Db.Reader(StringTable.StringAt7415) - DataHelpers.Db.Reader(StringTable.StringAt6503) - DataHelpers.Db.Reader(StringTable.DecodedText3409)
@@ -167,6 +168,7 @@ Partial Public Class MainForm3
                 ' A row counts as overdue only if it has a non-blank date and CountDaysBetween
                 ' from that date to ReferenceDate is positive.
                 If DataHelpers.Db.Reader(StringTable.StringAt7231).ToString.Trim <> StringTable.EmptyText Then
+                    vDays = 0
                     Try
                         vDays = DataEntry.ImportModule.CountDaysBetween(DataHelpers.Db.Reader(StringTable.StringAt7231), DataHelpers.ReferenceDate, True)
                     Catch
@@ -177,7 +179,9 @@ Partial Public Class MainForm3
                 End If
             End If
         End While
+        Finally
         DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader)
+        End Try
         Return {vTotal, vOverdue}
 
     End Function
