@@ -211,7 +211,7 @@ Partial Public Class MDISAcc
                 While Not started
                     Try
                         If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DownloadFile.exe") Then
-                            Process.Start(Application.StartupPath & "\DownloadFile.exe", """https://www.mellavel.example/download/" & fileName & """ """ & Tool.EXEPATH & "\" & fileName & """")
+                            Process.Start(Application.StartupPath & "\DownloadFile.exe", """https://www.mellavel.example/download/" & fileName & """ """ & Tool.EXEPATH & "\" & fileName & """").WaitForExit()
                         Else
                             My.Computer.Network.DownloadFile("https://www.mellavel.example/download/" & fileName, Tool.EXEPATH & "\" & fileName, "", "", True, 1000000, True)
                         End If

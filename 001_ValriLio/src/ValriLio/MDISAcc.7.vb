@@ -378,8 +378,8 @@ Partial Public Class MDISAcc
             ' zero.
             For CurYr As Integer = 2017 To Tool.CurrYear
                 Dim TranCon As OleDbConnection = Nothing
-                ' Any error while reading a year is swallowed and the loop moves on to the next
-                ' year. Amounts already added for that year stay in the totals.
+                ' Any error while reading a year is shown and the loop moves on to the next year.
+                ' Amounts already added for that year stay in the totals.
                 Try
                     ' Each year lives in its own database; for example, year 2019 reads
                     ' Tool.GCOMPPATH\2019\ACCYEAR.MDB. A year with no such file adds nothing.
@@ -418,7 +418,10 @@ Partial Public Class MDISAcc
                         Catch
                         End Try
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox(CurYr & ": " & ex.Message)
+                Finally
+                    If CurYr <> Tool.CurrYear AndAlso TranCon IsNot Nothing Then TranCon.Close()
                 End Try
             Next
             ' All four labels use the same picture string passed to plbs.Transform.

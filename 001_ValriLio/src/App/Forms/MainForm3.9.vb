@@ -24,7 +24,8 @@ Partial Public Class MainForm3
                 While Not launched
                     Try
                         If My.Computer.FileSystem.FileExists(Application.StartupPath & Localization.StringTable.ResourceString14053()) Then
-                            Process.Start(Application.StartupPath & Localization.StringTable.ResourceString14053(), Localization.StringTable.StringAt27718() & FileName & Localization.StringTable.LazyString1979() & DataHelpers.agjv & Localization.StringTable.GetString1043() & FileName & Localization.StringTable.LazyString1976())
+                            Dim downloader As Process = Process.Start(Application.StartupPath & Localization.StringTable.ResourceString14053(), Localization.StringTable.StringAt27718() & FileName & Localization.StringTable.LazyString1979() & DataHelpers.agjv & Localization.StringTable.GetString1043() & FileName & Localization.StringTable.LazyString1976())
+                            If downloader IsNot Nothing Then downloader.WaitForExit()
                         Else
                             My.Computer.Network.DownloadFile(Localization.StringTable.Text30535() & FileName, DataHelpers.agjv & Localization.StringTable.GetString1043() & FileName, Localization.StringTable.A(), Localization.StringTable.A(), True, 1000000, True)
                         End If
@@ -586,7 +587,11 @@ Partial Public Class MainForm3
                             End If
                         Catch ex As Exception : End Try
                     End If
-                Catch ex As Exception : End Try
+                Catch ex As Exception
+                    MsgBox(year & ": " & ex.Message)
+                Finally
+                    If year <> DataHelpers.RunCounter AndAlso connLams IsNot Nothing Then connLams.Close()
+                End Try
             Next
             MenuItem03.Text = ReportHelpers.FormatNumberValue(firstTotal0, Localization.StringTable.CachedString18257())
             MenuItem01.Text = ReportHelpers.FormatNumberValue(firstTotal1, Localization.StringTable.CachedString18257())
