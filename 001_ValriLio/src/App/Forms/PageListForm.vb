@@ -158,6 +158,7 @@ Public Class PageListForm
             FreeObject(DbSession.gOlEdbCmd, DbSession.gOlEdbRd, Nothing)
             ResetScreen()
         Catch myEx As Exception
+            If Not IsNothing(DbSession.gOlEdbRd) AndAlso Not DbSession.gOlEdbRd.IsClosed Then DbSession.gOlEdbRd.Close()
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
@@ -341,6 +342,7 @@ Public Class PageListForm
             Dim i As Integer
             For i = 0 To DGrdLst.RowCount - 1
                 ReportHelpers.AppendToBuffer(Me.Handle, CStr(DGrdLst.Item("HlpTxt", i).Value))
+                ReportHelpers.LineCount = ReportHelpers.LineCount + 1
                 If ReportHelpers.LineCount > 58 Then
                     ReportHelpers.AppendToBuffer(Me.Handle, DataHelpers.PrintLine(StringTable.CachedText1435(), pmPgNo))
                     ReportHelpers.AppendToBuffer(Me.Handle, StringTable.GetString1155())
