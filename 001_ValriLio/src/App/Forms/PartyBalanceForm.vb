@@ -23,11 +23,14 @@ Public Class PartyBalanceForm
         ElseIf e.KeyCode = Keys.Enter Then
             If Me.PnlSelAcc.Visible = True Then
                 e.Handled = True
-                ' Because KeyPreview is on, this handler runs before DgParty_KeyDown. Enter here
-                ' takes the highlighted DgParty row as the chosen party, as DgParty_KeyDown does.
-                mnSelLedgId = CInt(DgParty.CurrentRow.Cells(Me.DgPSrNo.Name).Value)
-                Me.CboBank.Text = CStr(DgParty.CurrentRow.Cells(Me.DgPName.Name).Value)
-                Call BtnPartyBack_Click(sender, e)
+                ' Because KeyPreview is on, this handler runs before DgParty_KeyDown. While the
+                ' party list is open, Enter here takes the highlighted DgParty row as the chosen
+                ' party, as DgParty_KeyDown does.
+                If Me.PnlParty.Visible = True AndAlso Not IsNothing(DgParty.CurrentRow) Then
+                    mnSelLedgId = CInt(DgParty.CurrentRow.Cells(Me.DgPSrNo.Name).Value)
+                    Me.CboBank.Text = CStr(DgParty.CurrentRow.Cells(Me.DgPName.Name).Value)
+                    Call BtnPartyBack_Click(sender, e)
+                End If
             Else
                 e.Handled = True
                 Call BtnLedger_Click(sender, e)
@@ -98,6 +101,9 @@ Public Class PartyBalanceForm
             End While
             Call DataHelpers.CloseDrRd(DataHelpers.Db.Com, DataHelpers.Db.Rd, Nothing)
         Catch ex As Exception
+            If Not IsNothing(DataHelpers.Db.Rd) AndAlso Not DataHelpers.Db.Rd.IsClosed Then
+                Call DataHelpers.CloseDrRd(DataHelpers.Db.Com, DataHelpers.Db.Rd, Nothing)
+            End If
             MsgBox(Err.Description)
         End Try
         ' With no mismatched party, export and ledger stay disabled, so both act only on listed
