@@ -133,7 +133,12 @@ Public Class PdfSignForm
         Dim outputfile As String = outputBox.Text
         If SignMode = 1 Then
             If PfxFileRadio.Checked = True Then
-                certo = New X509Certificate2(certTextBox.Text, passwordBox.Text)
+                Try
+                    certo = New X509Certificate2(certTextBox.Text, passwordBox.Text)
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                    Return
+                End Try
                 ' Today's date at midnight is compared with NotAfter, so a certificate that
                 ' expires later today still passes.
                 If DateTime.Now().Date > certo.NotAfter Then
@@ -153,6 +158,10 @@ Public Class PdfSignForm
             Else
                 ' Grid row indexes match indexes in certificates, because Certificate_Detil fills
                 ' both together. If the grid has no rows, CurrentRow is Nothing.
+                If CertificateGrid.CurrentRow Is Nothing Then
+                    MsgBox(StringTable.CertificateInvalidMessage(), MsgBoxStyle.Exclamation)
+                    Return
+                End If
                 certo = certificates(CertificateGrid.CurrentRow.Index)
                 cert_details = StringTable.StoreAlgorithm()
             End If
@@ -165,12 +174,16 @@ Public Class PdfSignForm
             ' the input path, and the second pass signs that file into the output. res keeps only
             ' the second call's result.
             Dim x As String = inputfile.ToUpper.Replace(StringTable.PdfExtension(), StringTable.IntermediateFileSuffix())
-            ' Each signer's saved position index is used, but the offsets and custom X and Y come
-            ' from whatever the boxes hold now, not from pdfPoX1 or pdfPoX2. cert1 and cert2 must
+            ' Each signer's saved position index, offsets and custom X and Y are used, taken from
+            ' pdfPoX1 or pdfPoX2. cert1 and cert2 must
             ' already be set through btnBack.
-            res = ApplySignature(inputfile, x, StringTable.FirstSignatureField(), cert1, visible1, pagesize1, HorizontalOffsetBox.Value, VerticalOffsetBox.Value, CustomXBox.Value, CustomYBox.Value)
+            If cert1 Is Nothing OrElse cert2 Is Nothing Then
+                MsgBox(StringTable.CertificateInvalidMessage(), MsgBoxStyle.Exclamation)
+                Return
+            End If
+            res = ApplySignature(inputfile, x, StringTable.FirstSignatureField(), cert1, visible1, pagesize1, pdfPoX1(1), pdfPoX1(2), pdfPoX1(3), pdfPoX1(4))
             fr1 = cert1.GetNameInfo(X509NameType.SimpleName, False)
-            res = ApplySignature(x, outputfile, StringTable.SecondSignatureField(), cert2, visible2, pagesize2, HorizontalOffsetBox.Value, VerticalOffsetBox.Value, CustomXBox.Value, CustomYBox.Value)
+            res = ApplySignature(x, outputfile, StringTable.SecondSignatureField(), cert2, visible2, pagesize2, pdfPoX2(1), pdfPoX2(2), pdfPoX2(3), pdfPoX2(4))
             fr2 = cert2.GetNameInfo(X509NameType.SimpleName, False)
             frr = fr1 + StringTable.SignerSeparator() + fr2
             Try
@@ -195,13 +208,15 @@ Public Class PdfSignForm
                     ByVal hashAlgorithm As String, ByVal sign_position As Integer, ByVal sign_x As Double, ByVal sign_y As Double,
                     Optional ByVal cust_x As Double = 0.0, Optional ByVal cust_y As Double = 0.0) As Boolean
 
+        Dim reader As PdfReader = Nothing
+        Dim fs As FileStream = Nothing
         Try
             Dim bcCert As New Org.BouncyCastle.X509.X509CertificateParser()
             ' The chain holds only the signer certificate. No issuer certificates are embedded.
             Dim chain() As Org.BouncyCastle.X509.X509Certificate = {bcCert.ReadCertificate(cert.RawData)}
             Dim pks As IExternalSignature = New X509Certificate2Signature(cert, hashAlgorithm)
-            Dim reader As New PdfReader(src)
-            Dim fs As FileStream = New FileStream(dest, FileMode.Create)
+            reader = New PdfReader(src)
+            fs = New FileStream(dest, FileMode.Create)
             Dim stmp As PdfSignatureAppearance
             Dim stmp1 As PdfStamper
             Dim signatureRectangle As iTextSharp.text.Rectangle
@@ -315,6 +330,8 @@ Public Class PdfSignForm
             Return True
         Catch ex As Exception
             MsgBox(StringTable.SigningFailedMessage() & Err.Description, MsgBoxStyle.Exclamation)
+            If fs IsNot Nothing Then fs.Close()
+            If reader IsNot Nothing Then reader.Close()
             Return False
         End Try
 
@@ -332,15 +349,20 @@ Public Class PdfSignForm
         Dim mstring As String
         Dim cstring As String
         Dim a2 As Integer
+        Dim a4 As Integer
         For i = 0 To store.Certificates.Count - 1
             a1 = store.Certificates(i)
             ' The checks use > 0, so a keyword found at the very start of Subject does not count
             ' as a match.
             If a1.Subject.IndexOf(StringTable.SubjectKeyword1()) > 0 Or a1.Subject.ToUpper.IndexOf(StringTable.SubjectKeyword2()) > 0 Or a1.Subject.ToUpper.IndexOf(StringTable.SubjectKeyword3()) > 0 Then
                 a2 = a1.Subject.IndexOf(StringTable.CommonNameKey()) + 4
-                mstring = Mid(a1.Subject, a2, a1.Subject.IndexOf(StringTable.GetString1076(), a2) - a2 + 1)
+                a4 = a1.Subject.IndexOf(StringTable.GetString1076(), a2)
+                If a4 < 0 Then a4 = a1.Subject.Length
+                mstring = Mid(a1.Subject, a2, a4 - a2 + 1)
                 a2 = a1.Issuer.IndexOf(StringTable.CommonNameKey()) + 4
-                cstring = Mid(a1.Issuer, a2, a1.Issuer.IndexOf(StringTable.GetString1076(), a2) - a2 + 1)
+                a4 = a1.Issuer.IndexOf(StringTable.GetString1076(), a2)
+                If a4 < 0 Then a4 = a1.Issuer.Length
+                cstring = Mid(a1.Issuer, a2, a4 - a2 + 1)
                 certificates(a3) = a1
                 CertificateGrid.Rows.Add(1)
                 ' a3 is reset from the row count after each add, which keeps certificates(a3)
@@ -353,6 +375,7 @@ Public Class PdfSignForm
                 a3 += 1
             End If
         Next
+        store.Close()
         CertificateGrid.Refresh()
     End Sub
     Private Sub PfxFileRadio_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PfxFileRadio.CheckedChanged
@@ -447,12 +470,21 @@ Public Class PdfSignForm
         ' This saves the choices for the signer being edited. pagesize1 and pagesize2 hold the
         ' position index, which is later passed as sign_position. pdfPoX1 and pdfPoX2 use slots 1
         ' to 4, and slot 0 is never read.
+        If PfxFileRadio.Checked = False AndAlso CertificateGrid.CurrentRow Is Nothing Then
+            MsgBox(StringTable.CertificateInvalidMessage(), MsgBoxStyle.Exclamation)
+            Return
+        End If
         If currentSigner = 1 Then
 
             If PfxFileRadio.Checked = True Then
                 Sign1TypeLabel.Text = StringTable.PfxSignType()
                 chkskaeSign1 = True
-                cert1 = New X509Certificate2(certTextBox.Text, passwordBox.Text)
+                Try
+                    cert1 = New X509Certificate2(certTextBox.Text, passwordBox.Text)
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                    Return
+                End Try
 
 
                 If DateTime.Now().Date > cert1.NotAfter Then
@@ -491,7 +523,12 @@ Public Class PdfSignForm
                 chkskaeSign2 = True
                 Sign2TypeLabel.Text = StringTable.PfxSignType()
 
-                cert2 = New X509Certificate2(certTextBox.Text, passwordBox.Text)
+                Try
+                    cert2 = New X509Certificate2(certTextBox.Text, passwordBox.Text)
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                    Return
+                End Try
                 If DateTime.Now().Date > cert2.NotAfter Then
                     MsgBox(StringTable.CertificateExpiredMessage() & cert2.NotAfter.Day & StringTable.GetString1125() & cert2.NotAfter.Month & StringTable.GetString1125() & cert2.NotAfter.Year & StringTable.GetString1155() & cert2.NotAfter.Hour & StringTable.GetString4732() & cert2.NotAfter.Minute & StringTable.GetString1155() & cert2.NotAfter.Second, MsgBoxStyle.Exclamation)
                     Return
