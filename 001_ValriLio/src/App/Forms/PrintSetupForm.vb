@@ -71,7 +71,7 @@ Public Class PrintSetupForm
             End If
             ' Example: with no row-number row and FirstRow 0, source column i gets index i + 1.
             ' With a row-number row, that row takes 1 and column i gets i + 2.
-            ColumnGrid.Item("ColPrnInd", RowIndex).Value = IIf((FirstRow = 1), IIf(i = 0, RowIndex + i, i), IIf(i = 0, RowIndex + i + 1, RowIndex + 1))
+            ColumnGrid.Item("ColPrnInd", RowIndex).Value = IIf((FirstRow = 1), IIf(i = 0, RowIndex + i, RowIndex), IIf(i = 0, RowIndex + i + 1, RowIndex + 1))
             ColumnGrid.Item("ColHead", RowIndex).Value = ColumnGrid.Item("ColNm", RowIndex).Value
             If SourceGrid.Columns(i).Visible = False Then
                 ColumnGrid.Rows(RowIndex).Visible = False
@@ -84,7 +84,13 @@ Public Class PrintSetupForm
         FillCombo()
         If SourceGrid.Columns.Count > 0 Then
             If UCase(SourceGrid.Columns(0).GetType.Name) = "DATAGRIDVIEWLINKCOLUMN" And _useCheckColumn = True Then
-                ' Index 0 keeps this row out of the print order.
+                ' Index 0 keeps this row out of the print order. The row-number row is placed
+                ' after it, at FirstRow, where the other loops expect it.
+                If RecNo = True Then
+                    Dim LinkRow As DataGridViewRow = ColumnGrid.Rows(1)
+                    ColumnGrid.Rows.RemoveAt(1)
+                    ColumnGrid.Rows.Insert(0, LinkRow)
+                End If
                 ColumnGrid.Rows(0).Visible = False
                 ColumnGrid.Rows(0).Cells("ColPrnInd").Value = 0
             End If
@@ -146,7 +152,7 @@ Public Class PrintSetupForm
             IfCaptionVisible = True
             Try
                 Dim i As Integer
-                Dim RowsCount As Integer = fstr.Length - 4
+                Dim RowsCount As Integer = fstr.Length - 5
                 ' A file written for this exact grid has RowCount + 4 lines, so the last row line
                 ' is at Length - 5. Example: 10 rows give 14 lines, rows 0 to 9. For other lengths
                 ' the bound check below stops reads past the grid.
@@ -278,7 +284,7 @@ Public Class PrintSetupForm
     End Sub
 
     Private Sub ColumnGrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ColumnGrid.KeyDown
-        If ColumnGrid.Columns("ColPrnInd").Index <> ColumnGrid.CurrentCell.ColumnIndex Or ColumnGrid.Columns("ColWdth").Index <> ColumnGrid.CurrentCell.ColumnIndex Then
+        If ColumnGrid.Columns("ColPrnInd").Index <> ColumnGrid.CurrentCell.ColumnIndex And ColumnGrid.Columns("ColWdth").Index <> ColumnGrid.CurrentCell.ColumnIndex Then
             If e.KeyCode = Keys.Space Then
                 If ColumnGrid.Item(0, ColumnGrid.CurrentRow.Index).Value = True Then
                     ColumnGrid.Item(0, ColumnGrid.CurrentRow.Index).Value = False
@@ -406,11 +412,12 @@ Public Class PrintSetupForm
     Private Sub ExportToExcel(ByVal dgv As System.Windows.Forms.DataGridView, Optional ByVal RecToCritaria As Object = Nothing, Optional ByVal Head As String = "", Optional ByVal Head2 As String = "", Optional ByVal Head3 As String = "", Optional ByVal IfImg As Boolean = True, Optional ByVal IfRecNo As Boolean = False)
         Dim incpoy As String, FormPath As String
         Dim cc As Integer, mrc As Integer = 0, Colno As Integer = 0
+        Dim excel As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
             incpoy = DataHelpers.ExportFolder & StringTable.ExportFileName()
             FormPath = DataHelpers.TemplateFolder & StringTable.ExportFileName()
             Dim lmv As Boolean
-            Dim excel As New Microsoft.Office.Interop.Excel.Application()
+            excel = New Microsoft.Office.Interop.Excel.Application()
             Dim excelWorkbook As Microsoft.Office.Interop.Excel.Workbook
             Dim excelWorksheet As Microsoft.Office.Interop.Excel.Worksheet
             Dim Rowcount As Integer = 1, ii As Integer = 0
@@ -436,7 +443,8 @@ Public Class PrintSetupForm
                 If RecToCritaria(cc)(1) = True Then
                     mrc = mrc + 1
                     If IfRecNo = True And cc = 0 Then
-                        cc = cc + 1
+                        excelWorksheet.Cells(Rowcount, mrc).Value = RecToCritaria(cc)(2)
+                        Continue For
                     End If
                     RecToPrnInd = RecToCritaria(cc)(0)
                     If dgv.Columns(RecToPrnInd).Visible = True Then
@@ -463,7 +471,7 @@ Public Class PrintSetupForm
                         If RecToCritaria(cc)(1) = True Then
                             If IfRecNo = True And cc = 0 Then
                                 excelWorksheet.Cells(Rowcount, cc + 1).Value = dgv.Rows(ii).HeaderCell.Value
-                                cc = cc + 1
+                                Continue For
                             End If
                             Dim ColName As String = RecToCritaria(cc)(0)
                             If dgv.Columns(ColName).Visible = True Then
@@ -481,6 +489,7 @@ Public Class PrintSetupForm
             excelWorksheet.SaveAs(incpoy)
             excelWorkbook.Close()
             excel.Quit()
+            excel = Nothing
             ' If no path is available even after this, the workbook is saved but not opened.
             If DataHelpers.AltToolPath.Trim = String.Empty Then
                 DataHelpers.EnsureDocumentPath()
@@ -490,6 +499,10 @@ Public Class PrintSetupForm
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If excel IsNot Nothing Then
+                excel.DisplayAlerts = False
+                excel.Quit()
+            End If
         End Try
     End Sub
 End Class
