@@ -54,7 +54,7 @@ Partial Public Class RegistrationForm
         ElseIf txtMainDiagnosis.Text.Trim.Length <> 10 Then
             MsgBox(StringTable.GetCachedText12726(), MsgBoxStyle.Information)
             txtMainDiagnosis.Focus()
-        ElseIf cboQcCode.Text.Trim = StringTable.CommonText() Or cboQcCode.Text.Trim = StringTable.CompareText() And cboPreName.Enabled = True Then
+        ElseIf (cboQcCode.Text.Trim = StringTable.CommonText() Or cboQcCode.Text.Trim = StringTable.CompareText()) And cboPreName.Enabled = True Then
             MsgBox(StringTable.GetCachedString26851(), MsgBoxStyle.Information)
             cboQcCode.Focus()
         ElseIf DateHelper.IsBlankDateValue(MsgAppointments.Text) = True Then
@@ -77,11 +77,13 @@ Partial Public Class RegistrationForm
             If DataSyncModule.IsOnline Then
                 Dim m_rpParameterValue As String = StringTable.CommonText()
                 Dim m_rs_appodate_wait As String = MsgAppointments.Text
-                ' Builds a second date from fixed positions: characters 1-2, then characters 4-5
-                ' plus one padded to two digits, then characters 7-10. For example, "07" in
-                ' positions 4-5 becomes "08" and "12" becomes "13". Val gives 0 for non-digits,
-                ' which yields "01".
-                Dim m_rs_appodate_wait_sub As String = Mid(m_rs_appodate_wait, 1, 2) + StringTable.GetString1125() + TextFormatter.PadText((Val(Mid(m_rs_appodate_wait, 4, 2)) + 1).ToString(), 2, "0"c) + StringTable.GetString1125() + Mid(m_rs_appodate_wait, 7, 4)
+                ' Builds a second date one month later from fixed positions: day in characters 1-2,
+                ' month in characters 4-5, year in characters 7-10. Month 12 rolls into month 01
+                ' of the next year, and a day past the end of that month becomes its last day.
+                ' Val gives 0 for non-digits, which yields month "01".
+                Dim m_wait_next As Date = DateSerial(CInt(Val(Mid(m_rs_appodate_wait, 7, 4))), CInt(Val(Mid(m_rs_appodate_wait, 4, 2))) + 1, 1)
+                Dim m_wait_day As Integer = Math.Min(CInt(Val(Mid(m_rs_appodate_wait, 1, 2))), Date.DaysInMonth(m_wait_next.Year, m_wait_next.Month))
+                Dim m_rs_appodate_wait_sub As String = TextFormatter.PadText(m_wait_day.ToString(), 2, "0"c) + StringTable.GetString1125() + TextFormatter.PadText(m_wait_next.Month.ToString(), 2, "0"c) + StringTable.GetString1125() + m_wait_next.Year.ToString()
                 Dim m_RE_INVESTIGATION As String = StringTable.FixedText()
                 Dim m_RE_INVESTIGATION_01 As String = (txtReInvestigation.Text.Trim).Replace(StringTable.GetString5740(), StringTable.GetString1155())
                 Dim m_AssistantHAT As String = StringTable.CommonText()
@@ -220,7 +222,7 @@ Partial Public Class RegistrationForm
 
                     If DateHelper.IsBlankDateValue(txtAppodate_wait.Text) = True Then
                         MsgBox(StringTable.DateMessageText(), MsgBoxStyle.Information)
-                        MsgAppointments.Focus()
+                        txtAppodate_wait.Focus()
                         form_status = False
                     End If
 
@@ -248,6 +250,7 @@ Partial Public Class RegistrationForm
 
 
                 If form_status = False Then
+                    e_showbox.Visible = False
                     Exit Sub
                 End If
 
@@ -436,7 +439,7 @@ Partial Public Class RegistrationForm
 
     End Sub
 
-    Private Sub OnFieldKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.Load
+    Private Sub OnFieldKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Call DataHelpers.MoveNextOnEnter(sender, e.KeyCode)
 
