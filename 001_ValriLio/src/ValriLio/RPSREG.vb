@@ -333,7 +333,7 @@ Partial Public Class RPSREG
                             End If
                             If DueDays > 0 Then
                                 PassIntAmt += structY.Dr("ClrAmt") * DueDays * IRate / (IDays * 100)
-                                TotInt += PassIntAmt
+                                TotInt += structY.Dr("ClrAmt") * DueDays * IRate / (IDays * 100)
                             End If
                             ' The interest shown is the accrued interest less the interest already
                             ' paid, never below 0. With IRate 0 it stays 0.

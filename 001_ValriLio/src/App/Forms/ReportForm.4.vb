@@ -71,7 +71,7 @@ Namespace App.Forms
                     Next
                     sql += StringTable.CachedString194()
                 End If
-                sql += StringTable.GetString1052()
+                If hasWhere Then sql += StringTable.GetString1052() Else sql += StringTable.GetString1053() : hasWhere = True
                 ' Val turns non-numeric range text into 0, so the range bounds compare as numbers.
                 sql += StringTable.StringAt32614() & Val(rangeStart) & StringTable.CachedString18231() & Val(rangeEnd)
                 Dim detailMode As Integer = 1, detailRows As ArrayList = Nothing, detailColumns() As Object = Nothing
@@ -280,7 +280,7 @@ Namespace App.Forms
                             ' date to the date field. Otherwise days is counted up to the work
                             ' date, but only if the work date is later.
                             If DataHelpers.Db.Reader(StringTable.LookupString18597()) = DataHelpers.Db.Reader(StringTable.CachedString174()) Then
-                                If DataHelpers.Db.Reader(StringTable.LookupString18598()) <> StringTable.StringAt0() Then days = DataHelpers.Db.Reader(StringTable.LookupString18598()) - DataHelpers.Db.Reader(StringTable.StringAt7231())
+                                If DataHelpers.Db.Reader(StringTable.LookupString18598()) <> StringTable.StringAt0() Then days = imsTools.ToolModule.GetDateDifference(DataHelpers.Db.Reader(StringTable.StringAt7231()), DataHelpers.Db.Reader(StringTable.LookupString18598()), True)
                             Else
                                 If Val(DataHelpers.WorkDate) > Val(DataHelpers.Db.Reader(StringTable.StringAt7231())) Then days = ReportHelpers.FormatNumberValue(imsTools.ToolModule.GetDateDifference(DataHelpers.Db.Reader(StringTable.StringAt7231()), DataHelpers.WorkDate, True), StringTable.GetString9040())
                             End If
@@ -308,15 +308,16 @@ Namespace App.Forms
                                 ' two date fields of the invoice. A blank date gives 0 and skips
                                 ' the extra interest.
                                 If DataHelpers.Db.Reader(StringTable.LookupString18598()) <> StringTable.StringAt0() Then
-                                    dayCount = DataHelpers.Db.Reader(StringTable.LookupString18598()) - DataHelpers.Db.Reader(StringTable.StringAt7231())
+                                    dayCount = imsTools.ToolModule.GetDateDifference(DataHelpers.Db.Reader(StringTable.StringAt7231()), DataHelpers.Db.Reader(StringTable.LookupString18598()), True)
                                 Else
                                     dayCount = 0
                                 End If
                                 If dayCount > 0 Then '一併橋期間計息
                                     ' This term is not rounded to 2 places, unlike the other
                                     ' interest figures.
-                                    interest += DataHelpers.Db.Reader(StringTable.LookupString18597()) * dayCount * interestRate / (dayBase * 100)
-                                    interestTotal += interest
+                                    Dim bridgeInterest As Double = DataHelpers.Db.Reader(StringTable.LookupString18597()) * dayCount * interestRate / (dayBase * 100)
+                                    interest += bridgeInterest
+                                    interestTotal += bridgeInterest
                                 End If
 
                                 ' Refunds are offset against interest, and the result is floored
@@ -335,7 +336,7 @@ Namespace App.Forms
                                 rowData(5) = ReportHelpers.FormatNumberValue(DataHelpers.Db.Reader(StringTable.GetString802()), StringTable.CachedText1523())
                                 rowData(6) = GetFromDatePicker().SetDateInShowFormat(DataHelpers.Db.Reader(StringTable.LookupString18598()), True) : rowData(7) = ReportHelpers.FormatNumberValue(DataHelpers.Db.Reader(StringTable.LookupString18597()), StringTable.CachedText1523()) : rowData(8) = ReportHelpers.FormatNumberValue(DataHelpers.Db.Reader(StringTable.StringAt6511()), StringTable.CachedText1523()) : rowData(9) = ReportHelpers.FormatNumberValue(DataHelpers.Db.Reader(StringTable.LookupString18597()) + DataHelpers.Db.Reader(StringTable.StringAt6511()), StringTable.CachedText1523())
                                 rowData(10) = GetFromDatePicker().SetDateInShowFormat(DataHelpers.Db.Reader(StringTable.StringAt7231()), True) : rowData(11) = ReportHelpers.FormatNumberValue(days, StringTable.GetString9040()) : rowData(12) = ReportHelpers.FormatNumberValue(outstanding, StringTable.CachedText1523()) : rowData(13) = ReportHelpers.FormatNumberValue(interestDue, StringTable.CachedText1523()) : rowData(14) = ReportHelpers.FormatNumberValue(outstanding + interestDue, StringTable.CachedText1523())
-                                totals(0) += DataHelpers.Db.Reader(StringTable.CachedString174()) : totals(1) += DataHelpers.Db.Reader(StringTable.GetString802()) : totals(2) += DataHelpers.Db.Reader(StringTable.LookupString18597()) : totals(3) += DataHelpers.Db.Reader(StringTable.StringAt6511()) : totals(4) += totals(2) + totals(3) : totals(5) += outstanding : totals(6) += interestDue : totals(7) += outstanding + interestDue
+                                totals(0) += DataHelpers.Db.Reader(StringTable.CachedString174()) : totals(1) += DataHelpers.Db.Reader(StringTable.GetString802()) : totals(2) += DataHelpers.Db.Reader(StringTable.LookupString18597()) : totals(3) += DataHelpers.Db.Reader(StringTable.StringAt6511()) : totals(4) += DataHelpers.Db.Reader(StringTable.LookupString18597()) + DataHelpers.Db.Reader(StringTable.StringAt6511()) : totals(5) += outstanding : totals(6) += interestDue : totals(7) += outstanding + interestDue
                             Else
                                 rowData(5) = GetFromDatePicker().SetDateInShowFormat(DataHelpers.Db.Reader(StringTable.StringAt7231()), True) : rowData(6) = ReportHelpers.FormatNumberValue(days, StringTable.GetString9040()) : rowData(7) = ReportHelpers.FormatNumberValue(outstanding, StringTable.CachedText1523()) : rowData(8) = ReportHelpers.FormatNumberValue(interestDue, StringTable.CachedText1523()) : rowData(9) = ReportHelpers.FormatNumberValue(outstanding + interestDue, StringTable.CachedText1523())
                                 totals(0) += DataHelpers.Db.Reader(StringTable.CachedString174()) : totals(1) += outstanding : totals(2) += interestDue : totals(3) += outstanding + interestDue
