@@ -151,7 +151,7 @@ Partial Public Class ReportForm
             ' only if that date is later.
             If CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18597()) = CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.AmountField()) Then
                 If CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18598()) <> StringTable.EmptyString() Then
-                    days = CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18598()) - CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.StringAt7231())
+                    days = ToolModule.GetDateDifference(CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.StringAt7231()), CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18598()), True)
                 Else
                     days = 0
                 End If
@@ -202,7 +202,7 @@ Partial Public Class ReportForm
                 ' Days is recomputed here for interest only. The overdue-days column was already
                 ' written above with the earlier value.
                 If CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18598()) <> StringTable.EmptyString() Then
-                    days = CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18598()) - CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.StringAt7231())
+                    days = ToolModule.GetDateDifference(CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.StringAt7231()), CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18598()), True)
                 Else
                     days = 0
                 End If
@@ -212,7 +212,7 @@ Partial Public Class ReportForm
                     ' StringAt7231 and LookupString18598 dates, on top of any interest on the
                     ' remainder computed above.
                     interestAmount += CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18597()) * days * rate / (yearDays * 100)
-                    interestTotal += interestAmount
+                    interestTotal += CallByName(row, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString18597()) * days * rate / (yearDays * 100)
                 End If
 
                 docln += Space(2)
