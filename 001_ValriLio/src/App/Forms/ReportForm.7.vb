@@ -19,7 +19,7 @@ Partial Public Class ReportForm
     Public Function PrintReport(reportMode As Object, ByRef headerPrinted As Object, record As Object, headerLines As Object, ByRef serialNo As Object, ByRef lineCount As Object, ByRef grandTotals As Object, ByRef pageTotals As Object, ByRef pageNo As Object, filterValue As Object, lineWidth As Object) As Object
         Dim lineText, indentWidth, detailTotal, rowIndex, index As Object
 
-        Dim percentTotal As Integer = 0
+        Dim percentTotal As Double = 0
 
         Dim recordCount As Integer = 0
         Dim details As New ArrayList
