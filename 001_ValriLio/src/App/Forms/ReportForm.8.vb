@@ -75,6 +75,7 @@ Partial Public Class ReportForm
                 _dbCommand = New OleDb.OleDbCommand(StringTable.CachedString14901() & tablePart & StringTable.QueryJoinText() & code,
                                                     CType(CallByName(source, StringTable.LookupString17095(), CallType.Get), OleDb.OleDbConnection))
                 _dataReader = _dbCommand.ExecuteReader
+                Try
 
                 Do While _dataReader.Read
                     If kind = BalanceTools.Choice35 Then
@@ -85,7 +86,9 @@ Partial Public Class ReportForm
                         CollectRows(rows, total, quantity, code, BalanceTools.Choice33, StringTable.GetString1102())
                     End If
                 Loop
+                Finally
                 DataHelpers.CloseCommand(_dbCommand, _dataReader, CType(Nothing, OleDb.OleDbConnection))
+                End Try
             End If
         ElseIf CallByName(source, StringTable.StringAt32653(), CallType.Get, StringTable.LookupString15170()) = 3 Then
             CollectRows(rows, total, quantity, code, BalanceTools.Choice35, StringTable.GetString1102())
