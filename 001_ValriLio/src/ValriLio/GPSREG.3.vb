@@ -263,6 +263,7 @@ Partial Public Class GPSREG
             filestr = PrintReportArr(al, j)
 
         Catch
+            DisposeCmd(Cmd, Dr)
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         Return True

@@ -259,6 +259,7 @@ Partial Public Class RPSREG
             End If
 
         Catch m As Exception
+            DisposeCmd(Cmd, Dr, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         Mnth_P_SRep = True

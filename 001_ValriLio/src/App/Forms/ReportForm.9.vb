@@ -410,6 +410,7 @@ Namespace App.Forms
 
                 ' Any failure in either query, the template read or output building lands here.
                 ' The user gets a message, and output already written to the buffer stays.
+                Call DataHelpers.CloseCommandReader(_dbCommand, _dataReader, Nothing)
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
 
             End Try
