@@ -1046,7 +1046,7 @@ Partial Public Class GSTKREG
                     Try
                         structY.Dr = structY.Cmd.ExecuteReader
                     Catch ex As Exception
-
+                        Throw
                     End Try
 
                     Do While structY.Dr.Read
@@ -1188,7 +1188,8 @@ Partial Public Class GSTKREG
                     End If
 
                 Catch ex As Exception
-
+                    DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
 
                 ' In grouped mode, the last group is still pending after the loop and is flushed

@@ -174,6 +174,7 @@ Partial Public Class RSTKREG
                         Try
                             Tool.structY.Dr = Tool.structY.Cmd.ExecuteReader
                         Catch ex As Exception
+                            Throw
                         End Try
                         While Tool.structY.Dr.Read
                             Try
@@ -235,6 +236,8 @@ Partial Public Class RSTKREG
                         cols0.SetValue(PSREC, 0)
                         HDRROW.Add(New Object() {"PSREC1", cols0.Clone}) : PSREC = New ArrayList
                     Catch
+                        Tool.DisposeCmd(Tool.structY.Cmd, Tool.structY.Dr, Nothing)
+                        MsgBox(Err.Description, MsgBoxStyle.Critical)
                     End Try
                     filestr = PrintReportArr(HDRROW, filestr)
                 Case Else

@@ -220,7 +220,7 @@ Partial Public Class ReportForm2
                         Try
                             DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader
                         Catch ex As Exception
-
+                            Throw
                         End Try
 
                         While DataHelpers.Db.Reader.Read = True
@@ -293,6 +293,8 @@ Partial Public Class ReportForm2
                         bt.Add(New Object() {StringTable.LookupString17190, bt_gap.Clone})
                         bt_hz = New ArrayList
                     Catch ex As Exception
+                        DataHelpers.CloseCommand(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+                        MsgBox(Err.Description, MsgBoxStyle.Critical)
                     End Try
 
                     ReportHelpers.OutputBuffer = ReportHelpers.RenderTableList(bt, ReportHelpers.OutputBuffer)
