@@ -69,6 +69,9 @@ Namespace App.Forms
                     AppendTotals(buffer, pageTotals)
                     ' Grand totals are printed only if at least one page break has happened.
                     If ReportHelpers.PageNumber > 1 Then
+                        For index As Integer = LBound(pageTotals) To UBound(pageTotals)
+                            grandTotals(index) += pageTotals(index)
+                        Next
                         ReportHelpers.AppendToBuffer(buffer, DataHelpers.FillToWidth(StringTable.StringAt32510(), lineWidth))
                         AppendTotals(buffer, grandTotals)
                     End If
