@@ -47,7 +47,7 @@ Partial Public Class ReportForm2
         Return True
     End Function
 
-    Public Function WriteDetailRow(ByVal lp As Object, ByVal x As Object, ByVal iPage As Object, ByRef StartLine As Object, ByRef tMoney As Object, ByVal CLines As Object) _
+    Public Function WriteDetailRow(ByVal lp As Object, ByVal x As Object, ByRef iPage As Object, ByRef StartLine As Object, ByRef tMoney As Object, ByVal CLines As Object) _
     As Object
         Dim Z As String = StringTable.EmptyText()
         Dim xQ As Double = 0
