@@ -81,7 +81,7 @@ Namespace App.Forms
                     DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
                 Loop
                 DataHelpers.CloseReader(_command, _reader, Nothing)
-                If tableRows.Count = 0 Then
+                If rowNo Is Nothing Then
                     ReDim headerRow(1)
                     headerRow(0) = StringTable.BaseText() : headerRow(1) = StringTable.BaseText() : headerRows.Add(headerRow)
                     headerColumns(0) = headerRows : reportRows.Add(New Object() {StringTable.LookupString17190(), headerColumns.Clone})
@@ -152,8 +152,8 @@ Namespace App.Forms
                                         End If
                                     Next
                                     If CallByName(subRows, StringTable.SizeMemberText(), CallType.Get) = 1 Then
-                                        ReDim row(0 To row.Length - 1)
-                                        For col = 0 To 16
+                                        ReDim Preserve row(0 To row.Length - 1)
+                                        For col = 9 To 16
                                             row(col) = StringTable.BaseText()
                                         Next
                                     End If
