@@ -48,6 +48,7 @@ Partial Public Class ReportForm2
                 End If
             End If
         Catch
+            isValid = False
         End Try
 
         Return isValid
