@@ -134,7 +134,7 @@ Partial Public Class RTRPLBS
     Private Sub DgDet_KeyDown(sender As Object, e As KeyEventArgs) Handles DgDet.KeyDown
         If e.KeyCode = Keys.Enter Then
             Try
-                If Not IsNothing(DgDet.CurrentRow) Then
+                If Not IsNothing(DgDet.CurrentRow) AndAlso Not IsNothing(DgDet.CurrentRow.Cells("DGDArrId").Value) Then
                     Dim Arr As ArrayList
                     Dim I As Integer = 0
                     Dim J As Integer = 0

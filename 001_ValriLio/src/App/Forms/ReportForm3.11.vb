@@ -171,7 +171,7 @@ Partial Public Class ReportForm3
     Private Sub HandleKeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             Try
-                If Not IsNothing(GetDgDetail().CurrentRow) Then
+                If Not IsNothing(GetDgDetail().CurrentRow) AndAlso Not IsNothing(GetDgDetail().CurrentRow.Cells(StringTable.StringAt32883()).Value) Then
                     Dim childItems As ArrayList
                     Dim itemIndex As Integer = 0
                     Dim parentIndex As Integer = 0
