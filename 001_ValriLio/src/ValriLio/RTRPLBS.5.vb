@@ -115,7 +115,7 @@ Partial Public Class RTRPLBS
                                             ' still emitted.
                                             If tmpArr(6) <> 2 Then
                                                 If Len(tmpArr(0)) = 0 And Len(tmpArr(2)) > 0 Then
-                                                    For j1 = 0 To HTMLSubArr.Count - 1
+                                                    For j1 = 0 To 2
                                                         HTMLSubArr.Item(j1)(1) = "<p style='font-size=10pt'><B>" & HTMLSubArr.Item(j1)(1) & "</B></p>"
                                                     Next
                                                     StDet = HtmTabAC(1).ToString().Replace("<tr>", "<tr bgcolor=#C0C0C0>")

@@ -104,7 +104,7 @@ Namespace App.Forms
                                             Try
                                                 If row(6) <> 2 Then
                                                     If Len(row(0)) = 0 And Len(row(2)) > 0 Then
-                                                        For k As Integer = 0 To rowValues.Count - 1
+                                                        For k As Integer = 0 To 2
                                                             rowValues(k)(1) = Localization.StringTable.StringAt32976() & rowValues(k)(1) & Localization.StringTable.StringAt32977()
                                                         Next
                                                         rowTemplate = section(1).ToString.Replace(Localization.StringTable.GetString5837(), Localization.StringTable.Text30763())
@@ -156,7 +156,7 @@ Namespace App.Forms
                             template = CallByName(template, Localization.StringTable.GetMemberName(), CallType.Method, fields(i)(0), fields(i)(1))
                         End If
                     Catch
-
+                        MsgBox(Err.Description)
                     End Try
                 Next
             Catch ex As Exception
