@@ -47,9 +47,10 @@ Partial Public Class ReportForm3
                         ' 120.
                         closingBalance = openingBalance + debitTotal - creditTotal
                         DataHelpers.RunQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt32866() & debitTotal & StringTable.StringAt32867() & creditTotal & StringTable.StringAt32982() & closingBalance & StringTable.GetString1046() & accountId, False, True, StringTable.LevelTableName())
+                    End If
 
                         ' The current row starts the new account's totals by assignment rather
-                        ' than addition, because the previous totals were just written.
+                        ' than addition, because the previous totals were just written or were zero.
                         If Val(DataHelpers.ConnectionHolder2.reader.Item(StringTable.LevelFieldName())) <= maxLevel Then
                             If DataHelpers.ConnectionHolder2.reader.Item(StringTable.AmountFieldName()) > 0 Then
                                 debitTotal = DataHelpers.ConnectionHolder2.reader.Item(StringTable.AmountFieldName())
@@ -60,7 +61,6 @@ Partial Public Class ReportForm3
                             End If
                             accountId = DataHelpers.ConnectionHolder2.reader.Item(StringTable.LookupString28632())
                         End If
-                    End If
                 End If
             Loop
             DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
@@ -72,6 +72,7 @@ Partial Public Class ReportForm3
                 DataHelpers.RunQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt32866() & debitTotal & StringTable.StringAt32867() & creditTotal & StringTable.StringAt32982() & closingBalance & StringTable.GetString1046() & accountId, False, True, StringTable.LevelTableName())
             End If
         Catch ex As Exception
+            If DataHelpers.ConnectionHolder2.reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder2.reader.IsClosed Then DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
             MsgBox(Err.Description)
         End Try
         Return True
