@@ -204,23 +204,27 @@ Partial Public Class RTRPLBS
 
             Case TRADING
 
-                ' Errors from each view are discarded here, so BtnProceed_Click shows no message
-                ' for them.
                 Try
                     TradView(DispA, False)
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    Return False
                 End Try
 
             Case PROLOSS
                 Try
                     P_lView(DispA, False)
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    Return False
                 End Try
 
             Case BLSHEET
                 Try
                     B_lView(DispA)
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    Return False
                 End Try
 
         End Select

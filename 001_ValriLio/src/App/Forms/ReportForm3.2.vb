@@ -143,16 +143,22 @@ Partial Public Class ReportForm3
                 Try
                     ComputeSettlementAmount(SumId, False)
                 Catch
+                    MsgBox(Err.Description, vbCritical)
+                    Return False
                 End Try
             Case BL
                 Try
                     ComputeBalance(SumId, False)
                 Catch
+                    MsgBox(Err.Description, vbCritical)
+                    Return False
                 End Try
             Case TRL
                 Try
                     BuildReport(SumId)
                 Catch
+                    MsgBox(Err.Description, vbCritical)
+                    Return False
                 End Try
         End Select
         Return True
