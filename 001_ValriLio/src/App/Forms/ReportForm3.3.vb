@@ -63,7 +63,7 @@ Namespace App.Forms
                         rightRows(newRow)(ColumnGroup) = BalanceTools.BackupPrefix
                         rightRows(newRow)(ColumnOpening) = 0.0
                         rightRows(newRow)(ColumnDebit) = 0.0
-                        rightRows(newRow)(ColumnCredit) = -DataHelpers.TargetObject(DataHelpers.NetResultKey)
+                        rightRows(newRow)(ColumnCredit) = DataHelpers.TargetObject(DataHelpers.NetResultKey)
                         rightRows(newRow)(ColumnBalance) = -DataHelpers.TargetObject(DataHelpers.NetResultKey)
                         rightRows(newRow)(ColumnRemark) = StringTable.DefaultText()
                         rightRows(newRow)(ColumnReference) = StringTable.DefaultText()
@@ -224,9 +224,10 @@ Namespace App.Forms
                                     ' In combined mode the first-item row is dropped instead of
                                     ' being moved to the top.
                                     leftRows.RemoveAt(i)
+                                    i -= 1
                                 End If
                             ElseIf leftRows(i)(ColumnDescription) = DataHelpers.TargetObject(DataHelpers.HiddenItemKey) Then
-                                If MainForm.CurrentSettings.IsCombined Then leftRows.RemoveAt(i)
+                                If MainForm.CurrentSettings.IsCombined Then leftRows.RemoveAt(i) : i -= 1
                             ElseIf leftRows(i)(ColumnDescription) = DataHelpers.TargetObject(DataHelpers.LastItemKey) Then
                                 targetIndex = leftRows.Count
                                 If Not targetIndex = i + 1 Then
@@ -255,11 +256,12 @@ Namespace App.Forms
                                     End If
                                 Else
                                     rightRows.RemoveAt(i)
+                                    i -= 1
                                 End If
                             ElseIf rightRows(i)(ColumnDescription) = DataHelpers.TargetObject(DataHelpers.HiddenItemKey) Then
-                                If MainForm.CurrentSettings.IsCombined Then rightRows.RemoveAt(i)
+                                If MainForm.CurrentSettings.IsCombined Then rightRows.RemoveAt(i) : i -= 1
                             ElseIf rightRows(i)(ColumnDescription) = DataHelpers.TargetObject(DataHelpers.LastItemKey) Then
-                                targetIndex = rightRows.Count - 1
+                                targetIndex = rightRows.Count
                                 If Not targetIndex = i + 1 Then
                                     rightRows.Insert(targetIndex, CallByName(rightRows(i), StringTable.StringAt32905(), CallType.Get))
                                     rightRows.RemoveAt(i)
