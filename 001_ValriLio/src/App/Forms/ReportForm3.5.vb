@@ -53,6 +53,7 @@ Partial Public Class ReportForm3
                 ' anything to report.
                 DataHelpers.ConnectionHolder2.reader.Read()
                 If DataHelpers.ConnectionHolder2.reader.HasRows Then
+                    Dim countBefore As Integer = rows.Count
                     Try
                         ' Choice13 takes only accounts whose closing balance is above zero, and
                         ' BackupPrefix only those below zero. An account with a zero closing
@@ -117,6 +118,7 @@ Partial Public Class ReportForm3
                         End If
                     Catch
 
+                        If rows.Count > countBefore Then rows.RemoveAt(countBefore)
                     End Try
                 End If
                 ' Closes the command and reader held in ConnectionHolder2 once this account's row
@@ -131,6 +133,7 @@ Partial Public Class ReportForm3
                 DataHelpers.ConnectionHolder2.reader = DataHelpers.ConnectionHolder2.command.ExecuteReader
                 DataHelpers.ConnectionHolder2.reader.Read()
                 If DataHelpers.ConnectionHolder2.reader.HasRows Then
+                    Dim countBefore As Integer = rows.Count
                     Try
                         ' The sign rule here is the same as in the date-limited branch, applied to
                         ' the overall closing column.
@@ -179,6 +182,7 @@ Partial Public Class ReportForm3
                         End If
                     Catch
 
+                        If rows.Count > countBefore Then rows.RemoveAt(countBefore)
                     End Try
                 End If
                 DataHelpers.CloseCommand(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
