@@ -79,7 +79,7 @@ Partial Public Class ReportForm3
                             ' one side. For example, opening 100 with debit 40 gives a debit cell
                             ' of 140 and leaves the credit cell at the credit column value.
                             rows(rowIndex)(ColumnDebit) = DataHelpers.ConnectionHolder2.reader.Item(debitColumn) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) > 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
-                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(creditColumn) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
+                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(creditColumn) - IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
                             rows(rowIndex)(ColumnClosing) = DataHelpers.ConnectionHolder2.reader.Item(closingColumn)
 
                             ' Totals are summed from the row cells, not the reader, so they
@@ -106,7 +106,7 @@ Partial Public Class ReportForm3
                             rows(rowIndex)(ColumnExtra2) = StringTable.BlankText()
                             rows(rowIndex)(ColumnOpening) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267())
                             rows(rowIndex)(ColumnDebit) = DataHelpers.ConnectionHolder2.reader.Item(debitColumn) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) > 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
-                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(creditColumn) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
+                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(creditColumn) - IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
                             rows(rowIndex)(ColumnClosing) = DataHelpers.ConnectionHolder2.reader.Item(closingColumn)
 
                             totals(1) = totals(1) + rows(rowIndex)(ColumnOpening)
@@ -149,7 +149,7 @@ Partial Public Class ReportForm3
                             rows(rowIndex)(ColumnExtra2) = StringTable.BlankText()
                             rows(rowIndex)(ColumnOpening) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267())
                             rows(rowIndex)(ColumnDebit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14470()) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) > 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
-                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14472()) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
+                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14472()) - IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
                             rows(rowIndex)(ColumnClosing) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14474())
 
                             totals(1) = totals(1) + rows(rowIndex)(ColumnOpening)
@@ -170,7 +170,7 @@ Partial Public Class ReportForm3
                             rows(rowIndex)(ColumnExtra2) = StringTable.BlankText()
                             rows(rowIndex)(ColumnOpening) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267())
                             rows(rowIndex)(ColumnDebit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14470()) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) > 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
-                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14472()) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
+                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14472()) - IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
                             rows(rowIndex)(ColumnClosing) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14474())
 
                             totals(1) = totals(1) + rows(rowIndex)(ColumnOpening)

@@ -41,9 +41,9 @@ Partial Public Class ReportForm3
                     ' A positive opening amount is added to the debit. For example, opening 100
                     ' with debit 50 stores 150.
                     row(ColumnDebit) = DataHelpers.Db.Reader(StringTable.StringAt32929) + IIf(DataHelpers.Db.Reader(StringTable.ResourceString14267) > 0.0, DataHelpers.Db.Reader(StringTable.ResourceString14267), 0.0)
-                    ' A negative opening amount is added, with its sign, to the credit. Positive
+                    ' The size of a negative opening amount is added to the credit. Positive
                     ' openings leave the credit unchanged.
-                    row(ColumnCredit) = DataHelpers.Db.Reader(StringTable.StringAt32930) + IIf(DataHelpers.Db.Reader(StringTable.ResourceString14267) < 0.0, DataHelpers.Db.Reader(StringTable.ResourceString14267), 0.0)
+                    row(ColumnCredit) = DataHelpers.Db.Reader(StringTable.StringAt32930) - IIf(DataHelpers.Db.Reader(StringTable.ResourceString14267) < 0.0, DataHelpers.Db.Reader(StringTable.ResourceString14267), 0.0)
                     row(ColumnBalance) = DataHelpers.Db.Reader(StringTable.StringAt32931)
                     rows.Add(row)
                 Loop
@@ -68,6 +68,7 @@ Partial Public Class ReportForm3
                 End If
             End If
         Catch ex As Exception
+            If DataHelpers.Db.Reader IsNot Nothing AndAlso Not DataHelpers.Db.Reader.IsClosed Then DataHelpers.Db.Reader.Close()
             MsgBox(Err.Description, MsgBoxStyle.Information, StringTable.StringAt32934)
         End Try
         ' Returns Nothing when the checkbox is unchecked. After a caught error it returns whatever
@@ -222,8 +223,11 @@ Partial Public Class ReportForm3
             Loop
             DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         Catch ex As Exception
+            If DataHelpers.Db.Reader IsNot Nothing AndAlso Not DataHelpers.Db.Reader.IsClosed Then DataHelpers.Db.Reader.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Information, StringTable.StringAt32934)
+            Return False
         End Try
-        ' Always returns True, even when the query failed.
+        ' Returns True once the balances have loaded.
         LoadAccountBalances = True
     End Function
 End Class
