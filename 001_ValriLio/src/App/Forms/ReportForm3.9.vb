@@ -5,6 +5,17 @@ Namespace App.Forms
 Partial Public Class ReportForm3
     Inherits Form
 
+    Private mBoldRowFont As Font
+
+    Private Function GetBoldRowFont() As Font
+        If mBoldRowFont Is Nothing Then mBoldRowFont = New Font(DgMain.RowsDefaultCellStyle.Font, FontStyle.Bold)
+        Return mBoldRowFont
+    End Function
+
+    Private Sub ReleaseBoldRowFont(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
+        If mBoldRowFont IsNot Nothing Then mBoldRowFont.Dispose() : mBoldRowFont = Nothing
+    End Sub
+
     ''' <summary>
     ''' Writes one ledger line into DgMain at the row cursor aAI. aAI is ByRef, and on return it
     ''' points at the row the next call should fill.
@@ -71,9 +82,9 @@ Partial Public Class ReportForm3
                             CallByName(CallByName(lCell, StringTable.StringAt32953(), CallType.Get), StringTable.StringAt32954(), CallType.Let, Color.DarkCyan)
                         End If
                         lCell = CallByName(.DgMain, StringTable.GetStringSlot2363(), CallType.Get, IIf(aName = StringTable.LazyString2010(), StringTable.StringAt32817(), StringTable.StringAt32819()), lAI)
-                        CallByName(CallByName(lCell, StringTable.StringAt32953(), CallType.Get), StringTable.StringAt32955(), CallType.Let, New Font(.DgMain.RowsDefaultCellStyle.Font, FontStyle.Bold))
+                        CallByName(CallByName(lCell, StringTable.StringAt32953(), CallType.Get), StringTable.StringAt32955(), CallType.Let, GetBoldRowFont())
                         lCell = CallByName(.DgMain, StringTable.GetStringSlot2363(), CallType.Get, IIf(aName = StringTable.LazyString2010(), StringTable.StringAt32818(), StringTable.StringAt32820()) & IIf(aDtl, StringTable.DefaultText(), StringTable.SuffixText()), lAI)
-                        CallByName(CallByName(lCell, StringTable.StringAt32953(), CallType.Get), StringTable.StringAt32955(), CallType.Let, New Font(.DgMain.RowsDefaultCellStyle.Font, FontStyle.Bold))
+                        CallByName(CallByName(lCell, StringTable.StringAt32953(), CallType.Get), StringTable.StringAt32955(), CallType.Let, GetBoldRowFont())
                     Case 2
                         lCell = CallByName(.DgMain, StringTable.GetStringSlot2363(), CallType.Get, IIf(aName = StringTable.LazyString2010(), StringTable.StringAt32817(), StringTable.StringAt32819()), lAI)
                         CallByName(lCell, StringTable.GetString5886(), CallType.Let, CallByName(lCell, StringTable.GetString5886(), CallType.Get) + DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.MainConnection, CType(StringTable.QueryPrefix() & aarr(KeyIndex), String), True))
