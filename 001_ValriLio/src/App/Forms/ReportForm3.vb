@@ -39,8 +39,6 @@ Partial Public Class ReportForm3
 
 #Region " Public Attributes Declaration "
 
-    Public CurrentMode As Integer = Varified
-    Private _initialMode As Integer = Varified
     ''' <summary>
     ''' The mode values are 1, 2 and 3. They are declared As Object, so storing one in an Integer
     ''' field depends on late-bound conversion.
@@ -48,6 +46,8 @@ Partial Public Class ReportForm3
     Public ReadOnly Varified As Object = 1
     Public ReadOnly PartiallyVarified As Object = 2
     Public ReadOnly Unvarified As Object = 3
+    Public CurrentMode As Integer = Varified
+    Private _initialMode As Integer = Varified
     Private flag As Boolean = True
     ''' <summary>
     ''' These two lists stay Nothing until assigned, while History starts empty, so only History can
