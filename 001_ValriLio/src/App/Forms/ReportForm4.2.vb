@@ -64,6 +64,7 @@ Partial Public Class ReportForm4
             ' width 1.
             GloldvCtrl.DbFieldWidth = New Integer() {400 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 100 * DataHelpers.ScaleFactor, 1, 1}
             GloldvCtrl.DbGridHeadText = New String() {StringTable.CachedString527(), StringTable.CachedString528(), StringTable.HeadTextAlt(), StringTable.GetString1035(), StringTable.FieldNameText5()}
+            If CurrentMode = AllModeValue Then GloldvCtrl.DbGridHeadText(0) = StringTable.LazyString2100()
             GloldvCtrl.SetHelpValue(DataHelpers.TargetObject(IIf(CurrentMode = AllModeValue, DataHelpers.HelpIndexAll, DataHelpers.HelpIndexDefault)))
             Show()
             DateP1.Text = DateHelper.FormatDate(DataHelpers.PeriodStart, True)
@@ -158,9 +159,9 @@ Partial Public Class ReportForm4
                             Else
                                 mWhere = CallByName(mWhere, StringTable.MethodNameText(), CallType.Method, dinRes(A)(1)(1), dinRes(A)(1)(0)(i))
                             End If
+                            rWhere = rWhere & mWhere
                         Catch
                         End Try
-                        rWhere = rWhere & mWhere
                     Next
                     Select Case dinRes(A)(0)
                         ' The dinDate2 closing clause is skipped for report types Slot6 and
