@@ -161,7 +161,7 @@ Partial Public Class RBANKCASH
                                     Result1(2) = "<B>" & Result1(2) & "(debit)" & "</B>"
                                     Result1(3) = "-"
                                     Result1(4) = Transform(Math.Abs(OkToPrint(BALTOT)), "99999999.99")
-                                    OkToPrint(CRDTOT) += OkToPrint(BALTOT)
+                                    OkToPrint(CRDTOT) += Math.Abs(OkToPrint(BALTOT))
                                 Else
                                     Result1(2) = "<B>" & Result1(2) & "(credit)" & "</B>"
                                     Result1(3) = Transform(Math.Abs(OkToPrint(BALTOT)), "99999999.99")
@@ -396,7 +396,7 @@ Partial Public Class RBANKCASH
                                         Result1(2) = WeekdayName(SDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday)
                                         Result1(3) = Transform(OkToPrint(DATEDB), "999999999.99")
                                         Result1(4) = Transform(OkToPrint(DATECR), "999999999.99")
-                                        Result1(5) = Transform(OkToPrint(BALTOT), "999999999.99") + IIf(OkToPrint(BALTOT) > 0, " Db", " Cr")
+                                        Result1(5) = Transform(Math.Abs(OkToPrint(BALTOT)), "999999999.99") + IIf(OkToPrint(BALTOT) > 0, " Db", " Cr")
                                         TempArrList1.Add(Result1)
                                     End If
                                 End If
@@ -465,7 +465,7 @@ Partial Public Class RBANKCASH
                             Case 1, 2, 5, 6
                                 If Flag = RBANK Then
                                     Result1(3) = IIf(structY.Dr("Flg") = BPAYSLIP_CRECEIVED Or structY.Dr("Flg") = _
-                                                               JVH_CRECEIVED, Transform(structY.Dr("Amount"), "99999999.99"), "-")
+                                                               JVH_BPAYSLIP, Transform(structY.Dr("Amount"), "99999999.99"), "-")
                                     Result1(4) = IIf(structY.Dr("Flg") = BCHEQUE_CPAID Or _
                                                                 structY.Dr("Flg") = JVH_BCHEQUE, _
                                                                 Transform(Math.Abs(structY.Dr("Amount")), "99999999.99"), "-")
@@ -512,7 +512,7 @@ Partial Public Class RBANKCASH
                                                                 structY.Dr("Flg") = JVH_BCHEQUE, _
                                                                 Transform(Math.Abs(structY.Dr("Amount")), "99999999.99"), "-")
                                     Result1(4) = IIf(structY.Dr("Flg") = BPAYSLIP_CRECEIVED Or structY.Dr("Flg") = _
-                                                              JVH_CRECEIVED, Transform(structY.Dr("Amount"), "99999999.99"), "-")
+                                                              JVH_BPAYSLIP, Transform(structY.Dr("Amount"), "99999999.99"), "-")
                                     If structY.Dr("Flg") = BCHEQUE_CPAID Or structY.Dr("Flg") = JVH_BCHEQUE Then
                                         OkToPrint(DEBTOT) += Math.Abs(structY.Dr("Amount"))
                                         OkToPrint(DATEDB) += Math.Abs(structY.Dr("Amount"))
@@ -643,7 +643,7 @@ Partial Public Class RBANKCASH
                     Result1(2) = WeekdayName(SDate.DayOfWeek + 1, False, FirstDayOfWeek.Sunday)
                     Result1(3) = Transform(OkToPrint(DATEDB), "999999999.99")
                     Result1(4) = Transform(OkToPrint(DATECR), "999999999.99")
-                    Result1(5) = Transform(OkToPrint(BALTOT), "999999999.99") + IIf(OkToPrint(BALTOT) > 0, " Db", " Cr")
+                    Result1(5) = Transform(Math.Abs(OkToPrint(BALTOT)), "999999999.99") + IIf(OkToPrint(BALTOT) > 0, " Db", " Cr")
                     TempArrList1.Add(Result1)
                 End If
                 Select Case RScope

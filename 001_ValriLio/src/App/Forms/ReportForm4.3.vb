@@ -121,7 +121,7 @@ Partial Public Class ReportForm4
                                 row(0) = StringTable.EmptyText() : row(1) = StringTable.EmptyText()
                                 row(2) = StringTable.LazyStringAt32283()
                                 If totals(OptionSeven) <= 0 Then
-                                    row(2) = StringTable.HighlightPrefix() & row(2) & StringTable.LazyStringAt32276() & StringTable.GetCachedString8031() : row(3) = StringTable.CachedText1480() : row(4) = ReportHelpers.FormatNumberValue(Math.Abs(totals(OptionSeven)), StringTable.AmountFormat()) : totals(OptionSix) += totals(OptionSeven)
+                                    row(2) = StringTable.HighlightPrefix() & row(2) & StringTable.LazyStringAt32276() & StringTable.GetCachedString8031() : row(3) = StringTable.CachedText1480() : row(4) = ReportHelpers.FormatNumberValue(Math.Abs(totals(OptionSeven)), StringTable.AmountFormat()) : totals(OptionSix) += Math.Abs(totals(OptionSeven))
                                 Else
                                     row(2) = StringTable.HighlightPrefix() & row(2) & StringTable.LazyStringAt32277() & StringTable.GetCachedString8031() : row(3) = ReportHelpers.FormatNumberValue(Math.Abs(totals(OptionSeven)), StringTable.AmountFormat()) : row(4) = StringTable.CachedText1480() : totals(OptionFive) += Math.Abs(totals(OptionSeven))
                                 End If
@@ -326,7 +326,7 @@ Partial Public Class ReportForm4
                                         row(2) = WeekdayName(weekDate.DayOfWeek + 1)
                                         row(3) = ReportHelpers.FormatNumberValue(totals(OptionNine), StringTable.CachedText1486())
                                         row(4) = ReportHelpers.FormatNumberValue(totals(OptionTen), StringTable.CachedText1486())
-                                        row(5) = ReportHelpers.FormatNumberValue(totals(OptionSeven), StringTable.CachedText1486()) + IIf(totals(OptionSeven) > 0, StringTable.LookupString28621(), StringTable.LookupString28622())
+                                        row(5) = ReportHelpers.FormatNumberValue(Math.Abs(totals(OptionSeven)), StringTable.CachedText1486()) + IIf(totals(OptionSeven) > 0, StringTable.LookupString28621(), StringTable.LookupString28622())
                                         details.Add(row)
                                     End If
                                 End If
@@ -381,7 +381,7 @@ Partial Public Class ReportForm4
                         Select Case reportKind
                             Case 1, 2, 5, 6
                                 If mode = ModeOne Then
-                                    row(3) = IIf(DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice01 Or DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice07, ReportHelpers.FormatNumberValue(DataHelpers.Db.reader(StringTable.AmountColumn()), StringTable.AmountFormat()), StringTable.CachedText1480())
+                                    row(3) = IIf(DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice01 Or DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice05, ReportHelpers.FormatNumberValue(DataHelpers.Db.reader(StringTable.AmountColumn()), StringTable.AmountFormat()), StringTable.CachedText1480())
                                     row(4) = IIf(DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice02 Or DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice06, ReportHelpers.FormatNumberValue(Math.Abs(DataHelpers.Db.reader(StringTable.AmountColumn())), StringTable.AmountFormat()), StringTable.CachedText1480())
                                     If DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice01 Or DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice05 Then
                                         totals(OptionFive) += DataHelpers.Db.reader(StringTable.AmountColumn())
@@ -411,7 +411,7 @@ Partial Public Class ReportForm4
                                 hasRows = True
                                 If mode = ModeOne Then
                                     row(3) = IIf(DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice02 Or DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice06, ReportHelpers.FormatNumberValue(Math.Abs(DataHelpers.Db.reader(StringTable.AmountColumn())), StringTable.AmountFormat()), StringTable.CachedText1480())
-                                    row(4) = IIf(DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice01 Or DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice07, ReportHelpers.FormatNumberValue(DataHelpers.Db.reader(StringTable.AmountColumn()), StringTable.AmountFormat()), StringTable.CachedText1480())
+                                    row(4) = IIf(DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice01 Or DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice05, ReportHelpers.FormatNumberValue(DataHelpers.Db.reader(StringTable.AmountColumn()), StringTable.AmountFormat()), StringTable.CachedText1480())
                                     If DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice02 Or DataHelpers.Db.reader(StringTable.LazyString1962()) = BalanceTools.Choice06 Then
                                         totals(OptionFive) += Math.Abs(DataHelpers.Db.reader(StringTable.AmountColumn()))
                                         totals(OptionNine) += Math.Abs(DataHelpers.Db.reader(StringTable.AmountColumn()))
@@ -531,7 +531,7 @@ Partial Public Class ReportForm4
                     row(2) = WeekdayName(closingDate.DayOfWeek + 1)
                     row(3) = ReportHelpers.FormatNumberValue(totals(OptionNine), StringTable.CachedText1486())
                     row(4) = ReportHelpers.FormatNumberValue(totals(OptionTen), StringTable.CachedText1486())
-                    row(5) = ReportHelpers.FormatNumberValue(totals(OptionSeven), StringTable.CachedText1486()) + IIf(totals(OptionSeven) > 0, StringTable.LookupString28621(), StringTable.LookupString28622())
+                    row(5) = ReportHelpers.FormatNumberValue(Math.Abs(totals(OptionSeven)), StringTable.CachedText1486()) + IIf(totals(OptionSeven) > 0, StringTable.LookupString28621(), StringTable.LookupString28622())
                     details.Add(row)
                 End If
                 Select Case reportKind
