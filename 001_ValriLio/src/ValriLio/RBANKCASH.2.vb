@@ -313,7 +313,7 @@ Namespace ValriLio
                 String1 = String1 + " | "
                 String1 = String1 + Transform(Form8s(DATECR), "999999999.99")
                 String1 = String1 + " | "
-                String1 = String1 + (Transform(Form8s(BALTOT), "999999999.99")) + If(Form8s(BALTOT) > 0, " Db", " Cr")
+                String1 = String1 + (Transform(Math.Abs(Form8s(BALTOT)), "999999999.99")) + If(Form8s(BALTOT) > 0, " Db", " Cr")
                 String1 = String1 + " |"
 
                 PrintLine(Form8s(FHANDLE), String1)

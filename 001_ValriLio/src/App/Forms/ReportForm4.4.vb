@@ -259,7 +259,7 @@ Partial Public Class ReportForm4
             lineText = lineText + StringTable.CachedString29246()
             lineText = lineText + ReportHelpers.FormatNumberValue(reportState(OptionTen), StringTable.CachedText1486())
             lineText = lineText + StringTable.CachedString29246()
-            lineText = lineText + (ReportHelpers.FormatNumberValue(reportState(OptionSeven), StringTable.CachedText1486()) + IIf(reportState(OptionSeven) > 0, StringTable.LookupString28621(), StringTable.LookupString28622()))
+            lineText = lineText + (ReportHelpers.FormatNumberValue(Math.Abs(reportState(OptionSeven)), StringTable.CachedText1486()) + IIf(reportState(OptionSeven) > 0, StringTable.LookupString28621(), StringTable.LookupString28622()))
             lineText = lineText + StringTable.LazyStringAt32329()
             ReportHelpers.AppendToBuffer(reportState(OptionTwo), lineText)
             ReportHelpers.LineCount += 1
