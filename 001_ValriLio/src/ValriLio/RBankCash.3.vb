@@ -75,6 +75,8 @@ ByVal HLn As Object, ByRef Page As Object, ByVal Flag As Object, ByRef Dflag As 
                         BPrnLine = BPrnLine + " |              |  o/p Balance | "
                         BPrnLine = BPrnLine + plbs.Transform(Math.Abs(SVar(BALTOT)), "999999999.99") + IIf(SVar(BALTOT) > 0, " Db", " Cr") ' Show Balance
                         BPrnLine = BPrnLine + " |"
+                        plbs.PrintLine(SVar(FHANDLE), BPrnLine)
+                        Crow += 1
                         PrnOpFlg = False
                     End If
                 ElseIf RScope = 1 Then
@@ -151,7 +153,7 @@ ByVal HLn As Object, ByRef Page As Object, ByVal Flag As Object, ByRef Dflag As 
                         BPrnLine = BPrnLine + " | "
                         BPrnLine = BPrnLine + plbs.Transform(SVar(DATECR), "999999999.99")
                         BPrnLine = BPrnLine + " | "
-                        BPrnLine = BPrnLine + plbs.Transform(SVar(BALTOT), "999999999.99") + IIf(SVar(BALTOT) > 0, " Db", " Cr") ' Show Balance
+                        BPrnLine = BPrnLine + plbs.Transform(Math.Abs(SVar(BALTOT)), "999999999.99") + IIf(SVar(BALTOT) > 0, " Db", " Cr") ' Show Balance
                         BPrnLine = BPrnLine + " |"
                         plbs.PrintLine(SVar(FHANDLE), BPrnLine)
                         Crow += 1
@@ -216,7 +218,7 @@ ByVal HLn As Object, ByRef Page As Object, ByVal Flag As Object, ByRef Dflag As 
 
                 If Flag = RBANK Then
                     BPrnLine = BPrnLine + IIf((structY.Dr("Flg") = Transactions.BPAYSLIP_CRECEIVED) Or _
-                        (structY.Dr("Flg") = Transactions.JVH_CRECEIVED), plbs.Transform(structY.Dr("Amount"), "99999999.99"), _
+                        (structY.Dr("Flg") = Transactions.JVH_BPAYSLIP), plbs.Transform(structY.Dr("Amount"), "99999999.99"), _
                     Space(10) + "-")
 
                     BPrnLine = BPrnLine + IIf((structY.Dr("Flg") = Transactions.BCHEQUE_CPAID) Or (structY.Dr("Flg") = Transactions.JVH_BCHEQUE), plbs.Transform(Math.Abs(structY.Dr("Amount")), "99999999.99"), Space(10) + "-")

@@ -79,6 +79,9 @@ Partial Public Class ReportForm4
                         line += StringTable.LazyStringAt32328
                         line += ReportHelpers.FormatNumberValue(Math.Abs(state(OptionSeven)), StringTable.CachedText1486) + IIf(state(OptionSeven) > 0, StringTable.LookupString28621, StringTable.LookupString28622)
                         line += StringTable.LazyStringAt32329
+                        ReportHelpers.AppendToBuffer(state(OptionTwo), line)
+                        lineCount += 1
+
                         _isInitialized = False
                     End If
                 ElseIf reportType = 1 Then
@@ -163,7 +166,7 @@ Partial Public Class ReportForm4
                         line += StringTable.CachedString29246
                         line += ReportHelpers.FormatNumberValue(state(OptionTen), StringTable.CachedText1486)
                         line += StringTable.CachedString29246
-                        line += ReportHelpers.FormatNumberValue(state(OptionSeven), StringTable.CachedText1486) + IIf(state(OptionSeven) > 0, StringTable.LookupString28621, StringTable.LookupString28622)
+                        line += ReportHelpers.FormatNumberValue(Math.Abs(state(OptionSeven)), StringTable.CachedText1486) + IIf(state(OptionSeven) > 0, StringTable.LookupString28621, StringTable.LookupString28622)
                         line += StringTable.LazyStringAt32329
 
                         ReportHelpers.AppendToBuffer(state(OptionTwo), line)
@@ -234,7 +237,7 @@ Partial Public Class ReportForm4
         Select Case reportType
             Case 1, 2, 5, 6
                 If mode = ModeOne Then
-                    line += IIf(DataHelpers.Db.Record(StringTable.LazyString1962) = BalanceTools.Choice01 Or DataHelpers.Db.Record(StringTable.LazyString1962) = BalanceTools.Choice07, ReportHelpers.FormatNumberValue(DataHelpers.Db.Record(StringTable.AmountColumn), StringTable.AmountFormat), Space(10) + StringTable.CachedText1480)
+                    line += IIf(DataHelpers.Db.Record(StringTable.LazyString1962) = BalanceTools.Choice01 Or DataHelpers.Db.Record(StringTable.LazyString1962) = BalanceTools.Choice05, ReportHelpers.FormatNumberValue(DataHelpers.Db.Record(StringTable.AmountColumn), StringTable.AmountFormat), Space(10) + StringTable.CachedText1480)
                     line += IIf(DataHelpers.Db.Record(StringTable.LazyString1962) = BalanceTools.Choice02 Or DataHelpers.Db.Record(StringTable.LazyString1962) = BalanceTools.Choice06, ReportHelpers.FormatNumberValue(Math.Abs(DataHelpers.Db.Record(StringTable.AmountColumn)), StringTable.AmountFormat), Space(10) + StringTable.CachedText1480)
 
                     If DataHelpers.Db.Record(StringTable.LazyString1962) = BalanceTools.Choice01 Or DataHelpers.Db.Record(StringTable.LazyString1962) = BalanceTools.Choice05 Then
@@ -339,7 +342,7 @@ Partial Public Class ReportForm4
             ' centred heading with the weekday and date of OptionEight, followed by a spacer line.
             If reportType = 1 And Not dayHeaderWritten Then
                 Dim headingDate As Date = DateHelper.ParseToDateString(Me.DateTool.SetDateInShowFormat(state(OptionEight), True))
-                heading = ReportHelpers.HeadingOpen + ReportHelpers.HeadingStyleOpen + DataHelpers.CenterText(WeekdayName(headingDate.DayOfWeek + 1) & StringTable.GetString1155 & DataHelpers.PadLeftText(DateHelper.ParseDay(state(OptionEight)), 2, "0"c) & StringTable.GetString5772 & MonthName(DateHelper.ParseMonth(state(OptionEight)) - 1), Len(headers(9))) + ReportHelpers.HeadingStyleClose + ReportHelpers.HeadingClose
+                heading = ReportHelpers.HeadingOpen + ReportHelpers.HeadingStyleOpen + DataHelpers.CenterText(WeekdayName(headingDate.DayOfWeek + 1) & StringTable.GetString1155 & DataHelpers.PadLeftText(DateHelper.ParseDay(state(OptionEight)), 2, "0"c) & StringTable.GetString5772 & MonthName(DateHelper.ParseMonth(state(OptionEight))), Len(headers(9))) + ReportHelpers.HeadingStyleClose + ReportHelpers.HeadingClose
                 ReportHelpers.AppendToBuffer(state(OptionTwo), heading)
                 lineCount += 1
 
