@@ -88,8 +88,8 @@ Partial Public Class ReportForm4
             End If
 
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
 
     End Sub
@@ -319,8 +319,8 @@ Partial Public Class ReportForm4
             End If
 
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
 
