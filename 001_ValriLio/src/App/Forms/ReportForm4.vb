@@ -71,8 +71,8 @@ Partial Public Class ReportForm4
     Friend WithEvents AllButton As mySWTOOL.melraRel.MyButton.StylishButton
     Friend WithEvents btnFilter As mySWTOOL.melraRel.MyButton.StylishButton
 
-    Public CurrentMode As Integer = CInt(ModeOne)
     Public ReadOnly ModeOne As Object = 1
+    Public CurrentMode As Integer = CInt(ModeOne)
     Public ReadOnly AllModeValue As Object = 2
     ''' <summary>
     ''' The heading is read from the localization table once, when the form instance is constructed.
