@@ -73,9 +73,9 @@ Partial Public Class RGLEDGER
                         ' The party record is read only when a party detail is asked for; a read
                         ' failure leaves the details built so far.
                         If ChkPrintPAddr.Checked = True Or ChkPPan.Checked = True Or ChkPGSTN.Checked = True Then
+                            Dim Cmd1 As OleDb.OleDbCommand = Nothing
+                            Dim DR1 As OleDb.OleDbDataReader = Nothing
                             Try
-                                Dim Cmd1 As OleDb.OleDbCommand = Nothing
-                                Dim DR1 As OleDb.OleDbDataReader = Nothing
                                 Cmd1 = New OleDb.OleDbCommand("SELECT * FROM PARTY WHERE SRNO = " & AccId, structC.Con)
                                 DR1 = Cmd1.ExecuteReader
                                 DR1.Read()
@@ -100,9 +100,9 @@ Partial Public Class RGLEDGER
                                     End If
 
                                 End If
-                                Cmd1.Dispose()
-                                DR1.Close()
                             Catch
+                            Finally
+                                DisposeCmd(Cmd1, DR1)
                             End Try
                         Else
                         End If
@@ -123,7 +123,7 @@ Partial Public Class RGLEDGER
                             row = LedgerBook.GetOpClBalDt(Str(1), AccId)
                             OPBalDate = DtFrom.SetDateInShowFormat(Str(1), True)
                         End If
-                        Dim ClubGrpArr As New ArrayList, CoLGRs As String = ""
+                        Dim ClubGrpArr As New ArrayList, ClubAmtArr As New ArrayList, CoLGRs As String = ""
                         If chkClubGroup.Checked = True Then
                             Try
                                 ' Companies count as linked when they share this company's nonzero
@@ -138,6 +138,7 @@ Partial Public Class RGLEDGER
                                                 Dim DB As New MyDatabase
                                                 Dim SchID As Integer = 0
                                                 DB.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & COMPPATH & "\ACCDATA.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
+                                                Try
                                                 SchID = AccId
                                                 If SchID > 0 Then
                                                     If My.Computer.FileSystem.FileExists(CoLGRs & "\" & CurrYear & "\ACCYEAR.mdb") Then
@@ -177,18 +178,15 @@ Partial Public Class RGLEDGER
                                                                     End If
                                                                     If DB2.Dr("Amount") > 0 Then
                                                                         RecArr(3) = plbs.Transform(Math.Abs(DB2.Dr("Amount")), Amtfromat)
-                                                                        RecArr(4) = "-" : Ttotal(DBTOTAL) += Math.Abs(DB2.Dr("Amount"))
+                                                                        RecArr(4) = "-"
                                                                     ElseIf DB2.Dr("Amount") < 0 Then
                                                                         RecArr(3) = "-" : RecArr(4) = plbs.Transform(Math.Abs(DB2.Dr("Amount")), Amtfromat)
-                                                                        Ttotal(CRTOTAL) += Math.Abs(DB2.Dr("Amount"))
                                                                     End If
-                                                                    ' Linked company amounts go into Ttotal before the
-                                                                    ' opening balance and this account's own entries, so
-                                                                    ' totals and closing balance include them; the
-                                                                    ' running balance on these rows counts only linked
-                                                                    ' amounts so far.
-                                                                    RecArr(5) = plbs.Transform(Math.Abs(Ttotal(DBTOTAL) - Ttotal(CRTOTAL)), Amtfromat) & IIf(Ttotal(DBTOTAL) - Ttotal(CRTOTAL) > 0, "db", "cr")
+                                                                    ' Linked company amounts go into Ttotal, and their
+                                                                    ' running balance, when the rows are added after this
+                                                                    ' account's own entries.
                                                                     ClubGrpArr.Add(RecArr)
+                                                                    ClubAmtArr.Add(DB2.Dr("Amount"))
                                                                 End If
                                                             End While
                                                         Catch
@@ -196,7 +194,9 @@ Partial Public Class RGLEDGER
                                                         DB2.DisposeConnection(DB2)
                                                     End If
                                                 End If
+                                                Finally
                                                 DB.DisposeConnection(DB)
+                                                End Try
                                             End If
                                         Catch ex As Exception
                                             MsgBox(Err.Description)
@@ -255,6 +255,8 @@ Partial Public Class RGLEDGER
                         Try
                             For ClubLno As Integer = 0 To ClubGrpArr.Count - 1
                                 ' Linked company rows come after this account's own entries.
+                                If ClubAmtArr(ClubLno) > 0 Then Ttotal(DBTOTAL) += Math.Abs(ClubAmtArr(ClubLno)) Else Ttotal(CRTOTAL) += Math.Abs(ClubAmtArr(ClubLno))
+                                ClubGrpArr(ClubLno)(5) = plbs.Transform(Math.Abs(Ttotal(DBTOTAL) - Ttotal(CRTOTAL)), Amtfromat) & IIf(Ttotal(DBTOTAL) - Ttotal(CRTOTAL) > 0, "db", "cr")
                                 VStr.Add(ClubGrpArr(ClubLno).clone)
                             Next
                         Catch

@@ -73,13 +73,15 @@ Partial Public Class ReportForm5
 				courseReader = courseCommand.ExecuteReader
 				While courseReader.Read
 					Try
+						sectionItems = New System.Collections.ArrayList
+						rowItems = New System.Collections.ArrayList
 						courseId = courseReader(StringTable.CourseIdField)
 						statusValue = courseReader(StringTable.StatusField)
 						Dim detailText As String = StringTable.DefaultText
 						If (chkShowDetails.Checked Or chkShowSeries.Checked Or chkShowHours.Checked) Then
+							Dim detailCommand As OleDbCommand = Nothing
+							Dim detailReader As OleDbDataReader = Nothing
 							Try
-								Dim detailCommand As OleDbCommand = Nothing
-								Dim detailReader As OleDbDataReader = Nothing
 								detailCommand = New System.Data.OleDb.OleDbCommand(StringTable.DetailQuery & courseId, DataHelpers.DataConnection.connectionString)
 								detailReader = detailCommand.ExecuteReader
 								' The result of Read is not checked. If there is no detail row,
@@ -103,9 +105,10 @@ Partial Public Class ReportForm5
 										detailText += IIf(detailText <> StringTable.DefaultText And detailReader(StringTable.GetString972).ToString.Trim <> StringTable.DefaultText, StringTable.Separator, StringTable.DefaultText) & IIf(detailReader(StringTable.GetString972).ToString.Trim = StringTable.DefaultText, StringTable.DefaultText, StringTable.LabelPrefix & detailReader(StringTable.GetString972).ToString)
 									End If
 								End If
-								detailCommand.Dispose()
-								detailReader.Close()
 							Catch
+							Finally
+								If detailReader IsNot Nothing Then detailReader.Close()
+								If detailCommand IsNot Nothing Then detailCommand.Dispose()
 							End Try
 						Else
 						End If
@@ -128,6 +131,7 @@ Partial Public Class ReportForm5
 						End If
 						Dim importedRows As System.Collections.ArrayList
 						importedRows = New System.Collections.ArrayList
+						Dim importedAmounts As New System.Collections.ArrayList
 						Dim importFolder As String = StringTable.DefaultText
 						If chkIncludeImported.Checked = True Then
 							Try
@@ -143,6 +147,7 @@ Partial Public Class ReportForm5
 												Dim localAccessor As New DataHelpers.DataAccessor
 												Dim importedCourseId As Integer = 0
 												localAccessor.Open(StringTable.GetString1037 & DataHelpers.BasePath & StringTable.GetStringSlot2320 & StatusFiles.TitleText)
+												Try
 												' The course id is converted to Integer. Ids of zero
 												' or below skip the imported lookup entirely.
 												importedCourseId = courseId
@@ -190,11 +195,9 @@ Partial Public Class ReportForm5
 																	If remoteAccessor.Reader(StringTable.AmountField) > 0 Then
 																		detailRow(3) = ReportHelpers.FormatNumberValue(Math.Abs(remoteAccessor.Reader(StringTable.AmountField)), numberFormat)
 																		detailRow(4) = StringTable.CachedText1480
-																		totals(_optionKeyOne) += Math.Abs(remoteAccessor.Reader(StringTable.AmountField))
 																	ElseIf remoteAccessor.Reader(StringTable.AmountField) < 0 Then
 																		detailRow(3) = StringTable.CachedText1480
 																		detailRow(4) = ReportHelpers.FormatNumberValue(Math.Abs(remoteAccessor.Reader(StringTable.AmountField)), numberFormat)
-																		totals(_optionKeyTwo) += Math.Abs(remoteAccessor.Reader(StringTable.AmountField))
 																	End If
 																	' The running balance is debits minus credits, shown
 																	' as an absolute value plus a direction suffix. For
@@ -202,14 +205,17 @@ Partial Public Class ReportForm5
 																	' suffix. A zero balance takes the second suffix.
 																	detailRow(5) = ReportHelpers.FormatNumberValue(Math.Abs(totals(_optionKeyOne) - totals(_optionKeyTwo)), numberFormat) & IIf(totals(_optionKeyOne) - totals(_optionKeyTwo) > 0, StringTable.LookupString28639, StringTable.LookupString28640)
 																	importedRows.Add(detailRow)
+																	importedAmounts.Add(remoteAccessor.Reader(StringTable.AmountField))
 																End If
 															End While
 														Catch
 														End Try
 														remoteAccessor.Close(remoteAccessor)
 													End If
-													localAccessor.Close(localAccessor)
 												End If
+												Finally
+													localAccessor.Close(localAccessor)
+												End Try
 											End If
 										Catch
 											' A failing import source is reported and skipped, and
@@ -276,11 +282,17 @@ Partial Public Class ReportForm5
 						DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
 
 						Try
-							' Imported rows are appended after the local rows, but their running
-							' balances were computed first on the shared totals. The loop is in
-							' one Try, so the first failure silently drops the remaining imported
-							' rows.
+							' Imported rows are appended after the local rows, and their amounts
+							' are added to the shared totals here to give their running
+							' balances. The loop is in one Try, so the first failure silently
+							' drops the remaining imported rows.
 							For rowIndex As Integer = 0 To importedRows.Count - 1
+								If importedAmounts(rowIndex) > 0 Then
+									totals(_optionKeyOne) += Math.Abs(importedAmounts(rowIndex))
+								ElseIf importedAmounts(rowIndex) < 0 Then
+									totals(_optionKeyTwo) += Math.Abs(importedAmounts(rowIndex))
+								End If
+								importedRows(rowIndex)(5) = ReportHelpers.FormatNumberValue(Math.Abs(totals(_optionKeyOne) - totals(_optionKeyTwo)), numberFormat) & IIf(totals(_optionKeyOne) - totals(_optionKeyTwo) > 0, StringTable.LookupString28639, StringTable.LookupString28640)
 								rowItems.Add(CallByName(importedRows(rowIndex), StringTable.StringAt32437, CallType.Get))
 							Next
 						Catch
@@ -339,10 +351,13 @@ Partial Public Class ReportForm5
 							lineCount = 0
 							ReportHelpers.PageCounter += 1
 						End If
-						' Staff rows added without page numbering carry -99 at 102. Only the
-						' newest entry gets the current page here; earlier placeholders are left
-						' as they are.
-						If staffList(CallByName(staffList, StringTable.GetText3515, CallType.Get) - 1)(3) = -99 Then staffList(CallByName(staffList, StringTable.GetText3515, CallType.Get) - 1)(3) = ReportHelpers.PageCounter 'This means that it is not split page, need to apend page no
+						' Staff rows added without page numbering carry -99 at 102. Every
+						' trailing placeholder from this entry gets the current page here.
+						Dim staffIndex As Integer = CallByName(staffList, StringTable.GetText3515, CallType.Get) - 1
+						While staffIndex >= 0 AndAlso staffList(staffIndex)(3) = -99
+							staffList(staffIndex)(3) = ReportHelpers.PageCounter 'This means that it is not split page, need to apend page no
+							staffIndex -= 1
+						End While
 					End If
 				End If
 			Next
