@@ -92,7 +92,7 @@ Partial Public Class RGLEDGER
 						plbs.Crow = plbs.Crow + 1
 						If CArr(2) Then
 							For I As Integer = 1 To structY.Dr("Remark").ToString.Length / 35 + 1
-								RMK = AllTrim(plbs.SubStr(structY.Dr("Remark"), IIf(I = 1, 1, (I - 1) * 35), 35))
+								RMK = AllTrim(plbs.SubStr(structY.Dr("Remark"), IIf(I = 1, 1, (I - 1) * 35 + 1), 35))
 								If RMK <> "" Then
 									St = Space(20) & "("
 									St = St & RMK
@@ -130,7 +130,7 @@ Partial Public Class RGLEDGER
 						plbs.Crow = plbs.Crow + 1
 						If CArr(2) Then
 							For I As Integer = 1 To structY.Dr("Remark").ToString.Length / 35 + 1
-								RMK = AllTrim(plbs.SubStr(structY.Dr("Remark"), IIf(I = 1, 1, (I - 1) * 35), 35))
+								RMK = AllTrim(plbs.SubStr(structY.Dr("Remark"), IIf(I = 1, 1, (I - 1) * 35 + 1), 35))
 								If RMK <> "" Then
 									St = Space(20) & "("
 									St = St & RMK
@@ -161,6 +161,7 @@ Partial Public Class RGLEDGER
 					plbs.Crow = 7
 				End If
 			End While
+			DisposeCmd(structY.Cmd, structY.Dr, Nothing)
 			If TMnt(DBTOTAL) > 0 Or TMnt(CRTOTAL) > 0 Then
 				St = Space(6)
 				St = St & Space(PWidth(2)) & Space(1)

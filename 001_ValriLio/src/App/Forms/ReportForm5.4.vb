@@ -26,7 +26,15 @@ Partial Public Class ReportForm5
         Dim itemCommand As New OleDbCommand(StringTable.StringAt32429 & filterClause & orderClause, DataHelpers.ConnectionHolder2.connectionString)
         Dim itemReader As OleDbDataReader = itemCommand.ExecuteReader
         Dim startDate, endDate As mySWTOOL.melraRel.Mydate1.MyDate
+        Dim periodStart = period(1), periodEnd = period(2)
+        Try
         While itemReader.Read
+            period(1) = periodStart
+            period(2) = periodEnd
+            totals(_optionKeyOne) = 0.0
+            totals(_optionKeyTwo) = 0.0
+            totals(_optionKeyThree) = 0.0
+            totals(_optionKeyFour) = 0.0
             itemId = itemReader(StringTable.ItemIdField)
             itemName = itemReader(StringTable.ItemNameField)
             pageInfo(2) = DataHelpers.NormalizeText(DataHelpers.PadText(DataHelpers.LookupScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.ItemLookupQuery & itemId, True), 35, " "c))
@@ -182,6 +190,7 @@ Partial Public Class ReportForm5
                     ReportHelpers.LineCount = 7
                 End If
             End While
+            DataHelpers.ConnectionHolder2.dataReader.Close()
             If totals(_optionKeyOne) > 0 Or totals(_optionKeyTwo) > 0 Then
                 line = Space(6)
                 line = line + Space(columnWidths(2)) + Space(1)
@@ -228,7 +237,9 @@ Partial Public Class ReportForm5
                 pageInfo(1) = savedHeader
             End If
         End While
+        Finally
         DataHelpers.CloseResources(itemCommand, itemReader, Nothing)
+        End Try
         Return True
     End Function
 End Class
