@@ -100,6 +100,7 @@ Namespace App.Forms
                 DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
             Catch ex As Exception
                 ' A failure leaves any lines added so far in DetailListBox.
+                If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then DataHelpers.DataConnection.Reader.Close()
                 MsgBox(Err.Description, vbCritical)
             End Try
         End Sub
@@ -291,7 +292,7 @@ Namespace App.Forms
                     Next
                 End If
             Catch ex As Exception
-
+                MsgBox(Err.Description, vbCritical)
             End Try
         End Sub
     End Class
