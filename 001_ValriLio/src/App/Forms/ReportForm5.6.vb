@@ -121,9 +121,9 @@ Partial Public Class ReportForm5
                             If chkExpandFiller.Checked Then
                                 Dim tmpStrFiller As String = StringTable.DefaultText()
 
+                                Dim tmp_Rd As OleDbCommand = Nothing
+                                Dim tmpRdStr As OleDbDataReader = Nothing
                                 Try
-                                    Dim tmp_Rd As OleDbCommand = Nothing
-                                    Dim tmpRdStr As OleDbDataReader = Nothing
 
                                     tmp_Rd = New OleDbCommand(StringTable.FillerQueryText() & rowKeyID, DataHelpers.DataConnection.connectionString)
                                     tmpRdStr = tmp_Rd.ExecuteReader
@@ -154,9 +154,10 @@ Partial Public Class ReportForm5
                                     If chkFillerOption2.Checked Then tmpStrFiller += IIf(tmpStrFiller <> StringTable.DefaultText() And tmpRdStr(StringTable.GetString972()).ToString.Trim() <> StringTable.DefaultText(), StringTable.GetString1076(), StringTable.DefaultText()) &
                                                                                    IIf(tmpRdStr(StringTable.GetString972()).ToString.Trim() = StringTable.DefaultText(), StringTable.DefaultText(), StringTable.StringAt32456() & tmpRdStr(StringTable.GetString972()).ToString())
 
-                                    tmp_Rd.Dispose()
-                                    tmpRdStr.Close()
                                 Catch
+                                Finally
+                                    If tmpRdStr IsNot Nothing Then tmpRdStr.Close()
+                                    If tmp_Rd IsNot Nothing Then tmp_Rd.Dispose()
                                 End Try
 
                                 aryData.Add(New Object() {StringTable.StringAt32430(), rdQ_Order(StringTable.JobFieldName()) & IIf(tmpStrFiller.Trim() <> StringTable.DefaultText(), StringTable.SeparatorText() & tmpStrFiller, StringTable.DefaultText())})
@@ -269,6 +270,9 @@ Partial Public Class ReportForm5
                                                    arySection(2) & strTmpTemplateDoc & arySection(3)
 
                         Catch ex As Exception
+                            If DataHelpers.Db.reader IsNot Nothing AndAlso Not DataHelpers.Db.reader.IsClosed Then
+                                DataHelpers.CloseCommand(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                            End If
                             MsgBox(Err.Description)
                         End Try
                     End While
