@@ -56,21 +56,21 @@ Partial Public Class RINTCAL
                     If chkCumm.Checked = True Then
                         ' A party whose Coutstg has one element or none adds nothing to the totals
                         ' here.
+                        Dim PartyArr As New ArrayList
                         If Coutstg.Length > 1 Then
                             For I As Integer = 0 To Coutstg.Length - 1
                                 ' Only the last element of Coutstg gets Tarr(2) = True, which
                                 ' marks the final pass of a cumulative run for IntrstCal.
                                 Tarr(2) = IIf(I = Coutstg.Length - 1, True, False)
-                                Days = IntrstCal(Handle, MArr(SNo), D_PARTY, Coutstg(I), False, , RScope, RepArr1, Uarr, Tarr)
+                                Days = IntrstCal(Handle, MArr(SNo), D_PARTY, Coutstg(I), False, , RScope, PartyArr, Uarr, Tarr)
                                 TotDay += Days
                                 CumIntRec += Uarr(1)
                                 CumIntPay += Uarr(2)
                             Next
                         End If
-                        ' A fresh list per party means rows IntrstCal added for this party are not
-                        ' carried into the table; only the totals row added after the loop reaches
-                        ' INTREC1.
-                        RepArr1 = New ArrayList
+                        ' Each party starts an empty list, as IntrstCal carries a balance in only
+                        ' when the list already holds rows; its rows then join the table's list.
+                        RepArr1.AddRange(PartyArr)
                     Else
                         If Coutstg.Length > 1 Then   'to get details of pending int of party
                             Days = IntrstCal(Handle, MArr(SNo), D_PARTY, Coutstg, False, , RScope, RepArr1, Uarr)
@@ -208,10 +208,9 @@ Partial Public Class RINTCAL
                     Coutstg = GenCombInt(MArr(SNo), D_PARTY, RType)
 
                     If chkCumm.Checked = True Then
-                        ' TotDay is reset for every party in this mode, so after the loop it holds
-                        ' only the last party's amount. That value is what the closing line and
-                        ' the form labels show.
-                        TotDay = 0
+                        ' PDays is this party's own amount; TotDay keeps the grand total for the
+                        ' closing line and the form labels.
+                        Dim PDays As Double = 0
                         CAmt = New ArrayList
                         ReDim IntArr(2)
                         ' Unlike the other paths, this loop runs even when Coutstg has a single
@@ -219,10 +218,9 @@ Partial Public Class RINTCAL
                         For I As Integer = 0 To Coutstg.Length - 1
                             Tarr(2) = IIf(I = Coutstg.Length - 1, True, False)
                             Days = IntrstCal(Handle, MArr(SNo), D_PARTY, Coutstg(I), PrnFlag, , RScope, CAmt, IntArr, Tarr)
-                            TotDay += Days
-                            CumIntRec += IntArr(1)
-                            CumIntPay += IntArr(2)
+                            PDays += Days
                         Next
+                        TotDay += PDays
                         CAmt = New ArrayList
 
                         ' The name is padded to 35 characters and followed by 2 spaces, so the
@@ -232,9 +230,9 @@ Partial Public Class RINTCAL
 
                         PrnStr = PrnStr + Space(2)
 
-                        If TotDay > 0 Then
-                            PrnStr = PrnStr + Transform(Math.Abs(TotDay), "9999999999.99")
-                            CumIntRec = CumIntRec + Math.Abs(TotDay)
+                        If PDays > 0 Then
+                            PrnStr = PrnStr + Transform(Math.Abs(PDays), "9999999999.99")
+                            CumIntRec = CumIntRec + Math.Abs(PDays)
                         Else
 
                             ' Zero or negative amounts go to the payment column. Twelve spaces,
@@ -243,8 +241,8 @@ Partial Public Class RINTCAL
                             PrnStr = PrnStr + Space(12)
                             PrnStr = PrnStr + "-"
                             PrnStr = PrnStr + Space(2)
-                            PrnStr = PrnStr + Transform(Math.Abs(TotDay), "9999999999.99")
-                            CumIntPay = CumIntPay + Math.Abs(TotDay)
+                            PrnStr = PrnStr + Transform(Math.Abs(PDays), "9999999999.99")
+                            CumIntPay = CumIntPay + Math.Abs(PDays)
                         End If
 
                         PrintLine(Handle, PrnStr)

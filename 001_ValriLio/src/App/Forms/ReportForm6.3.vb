@@ -39,21 +39,22 @@ Partial Public Class ReportForm6
                     rows = BuildScheduleRows(accountCodes(accountIdx), BalanceTools.Choice15, filter)
                     If Me.GetCumulativeCheck.Checked = True Then
                         ' Accounts with one row or none add nothing to the totals or the table.
+                        Dim accountItems = New ArrayList
                         If rows.Length > 1 Then
                             For i As Integer = 0 To rows.Length - 1
                                 ' Only the account's last row gets True in flags(2). The slot is
                                 ' rewritten on every pass, so no value carries over from the
                                 ' previous account.
                                 flags(2) = IIf(i = rows.Length - 1, True, False)
-                                amount = (BuildReport(output, accountCodes(accountIdx), BalanceTools.Choice15, rows(i), False, , mode, items, sums, flags))
+                                amount = (BuildReport(output, accountCodes(accountIdx), BalanceTools.Choice15, rows(i), False, , mode, accountItems, sums, flags))
                                 total = total + amount
                                 debitTotal = debitTotal + sums(1)
                                 creditTotal = creditTotal + sums(2)
                             Next
                         End If
-                        ' The item list is replaced after each account, so in cumulative mode the
-                        ' table built after the loop receives only what is added after the loop.
-                        items = New ArrayList
+                        ' Each account starts an empty list, as BuildReport carries a balance in only
+                        ' when the list already holds rows; its rows then join the table's list.
+                        items.AddRange(accountItems)
                     Else
                         If rows.Length > 1 Then
                             amount = (BuildReport(output, accountCodes(accountIdx), BalanceTools.Choice15, rows, False, , mode, items, sums))
@@ -156,7 +157,7 @@ Partial Public Class ReportForm6
                     rows = BuildScheduleRows(accountCodes(accountIdx), BalanceTools.Choice15, filter)
                     If Me.GetCumulativeCheck.Checked = True Then
                         ' Reset per account so the line below shows this account's own balance.
-                        total = 0
+                        Dim balance As Double = 0
                         Dim entries = New ArrayList
                         Dim sumsRow(2) As Double
                         ' There is no rows.Length > 1 check here, so an account with a single row
@@ -164,25 +165,24 @@ Partial Public Class ReportForm6
                         For i As Integer = 0 To rows.Length - 1
                             flags(2) = IIf(i = rows.Length - 1, True, False)
                             amount = (BuildReport(output, accountCodes(accountIdx), BalanceTools.Choice15, rows(i), printOption, , mode, entries, sumsRow, flags))
-                            total = total + amount
-                            debitTotal = debitTotal + sumsRow(1)
-                            creditTotal = creditTotal + sumsRow(2)
+                            balance = balance + amount
                         Next
+                        total = total + balance
                         entries = New ArrayList
                         ' Line layout: the name padded to 35 characters, two spaces, then the
                         ' amount. Credit amounts are pushed right by 12 spaces, the marker text
                         ' and 2 more spaces.
                         printLine = DataHelpers.PadText(DataHelpers.GetScalarText(DataHelpers.ConnectionHolder.connectionString, Localization.StringTable.NameLookupSql() & accountCodes(accountIdx), True), 35, " "c)
                         printLine += Space(2)
-                        If total > 0 Then
-                            printLine += (ReportHelpers.FormatNumberValue(System.Math.Abs(total), Localization.StringTable.CachedText1523()))
-                            debitTotal += System.Math.Abs(total)
+                        If balance > 0 Then
+                            printLine += (ReportHelpers.FormatNumberValue(System.Math.Abs(balance), Localization.StringTable.CachedText1523()))
+                            debitTotal += System.Math.Abs(balance)
                         Else
                             printLine += Space(12)
                             printLine += Localization.StringTable.CachedText1480()
                             printLine += Space(2)
-                            printLine += (ReportHelpers.FormatNumberValue(System.Math.Abs(total), Localization.StringTable.CachedText1523()))
-                            creditTotal += System.Math.Abs(total)
+                            printLine += (ReportHelpers.FormatNumberValue(System.Math.Abs(balance), Localization.StringTable.CachedText1523()))
+                            creditTotal += System.Math.Abs(balance)
                         End If
                         ReportHelpers.AppendToBuffer(output, printLine)
                         ReportHelpers.LineCount = ReportHelpers.LineCount + 1
