@@ -78,6 +78,7 @@ Partial Public Class RINTCAL
             End If
             Dim FtrEffect As Boolean = True
             ' structY.Dr must already be open; it is read through and disposed at the end.
+            Try
             Do While structY.Dr.Read
                 FtrEffect = True
                 If structY.Dr("ENTTYPE") = Transactions.L_JOUR Then
@@ -132,7 +133,9 @@ Partial Public Class RINTCAL
                     End If
                 End If
             Loop
+            Finally
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+            End Try
         End If
         ' If sorting throws, the entries keep the order they were added in.
         Try

@@ -81,6 +81,7 @@ Partial Public Class ReportForm6
 
             ' This reads the shared reader, which the caller must already have filled. It is
             ' closed after the loop.
+            Try
             While DataHelpers.Db.reader.Read
                 keepRow = True
                 ' Rows of this kind are dropped when the lookup for their id returns a value above
@@ -143,7 +144,9 @@ Partial Public Class ReportForm6
                 End If
 
             End While
+            Finally
             DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+            End Try
 
         End If
         ' If allocation throws, the error is swallowed and the unallocated rows are returned.
