@@ -167,24 +167,24 @@ Partial Public Class RINTCAL
         Dim TmpArr(0), i, j
         Try
             If ArrType = 1 Then                                                     'IF NORMAL ARRAY (1 DIMENSIONAL)
-                ValArr(1) = TmpArr.Clone
+                ReDim Preserve TmpArr(1) : TmpArr(1) = ValArr(1)
                 For i = 2 To ValArr.Length - 1
-                    ValArr(i) = TmpArr.Clone
+                    ReDim Preserve TmpArr(i) : TmpArr(i) = ValArr(i)
                     For j = 1 To TmpArr.Length - 1
                         If ValArr(i) < TmpArr(j) Then
-                            ReDim TmpArr(j)
+                            Array.Copy(TmpArr, j, TmpArr, j + 1, i - j)
                             TmpArr(j) = ValArr(i)
                             Exit For
                         End If
                     Next
                 Next
             Else                                                                    'IF SPL ARRAY (2 DIMENSIONAL)
-                ValArr(1) = TmpArr.Clone
+                ReDim Preserve TmpArr(1) : TmpArr(1) = ValArr(1)
                 For i = 2 To ValArr.Length - 1
-                    ValArr(i) = TmpArr.Clone
+                    ReDim Preserve TmpArr(i) : TmpArr(i) = ValArr(i)
                     For j = 1 To TmpArr.Length - 1
                         If ValArr(i)(FldNo) < TmpArr(j)(FldNo) Then
-                            ReDim TmpArr(j)
+                            Array.Copy(TmpArr, j, TmpArr, j + 1, i - j)
                             TmpArr(j) = ValArr(i)
                             Exit For
                         End If
@@ -202,9 +202,11 @@ Partial Public Class RINTCAL
         If Not IsBlankDate(DtFrom.Text) Then
             ' The end date is the day before From, with the year after position 7 raised by one. A
             ' From date on the 1st of a month gives the last day of the previous month a year
-            ' later. This assumes a six-character day and month prefix.
+            ' later. This assumes a six-character day and month prefix. The day is capped at the
+            ' length of that month in the new year.
             Dim d As String = DtFrom.AddDaysInDate(-1, Dtfrom.Text)
-            DtTo.Text = Mid(d, 1, 6) & Val(Mid(d, 7)) + 1
+            Dim nYear As Integer = CInt(Val(Mid(d, 7))) + 1
+            DtTo.Text = Format(Math.Min(CInt(Val(Mid(d, 1, 2))), Date.DaysInMonth(nYear, CInt(Val(Mid(d, 4, 2))))), "00") & Mid(d, 3, 4) & nYear
         Else
             DtTo.Text = GetDateInEntryFormat(NdDate, True)
         End If

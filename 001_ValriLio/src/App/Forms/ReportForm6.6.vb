@@ -218,24 +218,28 @@ Namespace App.Forms
                 ' When mQueries is 1, items are compared as whole values. Otherwise they are
                 ' compared by the element at CodeIndex.
                 If mQueries = 1 Then
-                    LICHHEN(1) = vQueries.Clone
+                    ReDim Preserve vQueries(1)
+                    vQueries(1) = LICHHEN(1)
                     For i = 2 To CallByName(LICHHEN, StringTable.CountMemberName(), CallType.Get) - 1
-                        LICHHEN(i) = vQueries.Clone
+                        ReDim Preserve vQueries(i)
+                        vQueries(i) = LICHHEN(i)
                         For j = 1 To vQueries.Length - 1
                             If LICHHEN(i) < vQueries(j) Then
-                                ReDim vQueries(j)
+                                Array.Copy(vQueries, j, vQueries, j + 1, i - j)
                                 vQueries(j) = LICHHEN(i)
                                 Exit For
                             End If
                         Next j
                     Next i
                 Else
-                    LICHHEN(1) = vQueries.Clone
+                    ReDim Preserve vQueries(1)
+                    vQueries(1) = LICHHEN(1)
                     For i = 2 To CallByName(LICHHEN, StringTable.CountMemberName(), CallType.Get) - 1
-                        LICHHEN(i) = vQueries.Clone
+                        ReDim Preserve vQueries(i)
+                        vQueries(i) = LICHHEN(i)
                         For j = 1 To vQueries.Length - 1
                             If LICHHEN(i)(CodeIndex) < vQueries(j)(CodeIndex) Then
-                                ReDim vQueries(j)
+                                Array.Copy(vQueries, j, vQueries, j + 1, i - j)
                                 vQueries(j) = LICHHEN(i)
                                 Exit For
                             End If
@@ -256,8 +260,10 @@ Namespace App.Forms
                 Dim sDateTo As String = EndDatePicker.AddDaysInDate(-1, EndDatePicker.Text)
                 ' The date one day before EndDatePicker is split after character 6, and 1 is added
                 ' to the numeric tail. For a dd/MM/yyyy value such as 15/03/2024, this gives
-                ' 14/03/2025: one day earlier and one year later.
-                StartDatePicker.Text = Mid(sDateTo, 1, 6) & Val(Mid(sDateTo, 7)) + 1
+                ' 14/03/2025: one day earlier and one year later. The day is capped at the
+                ' length of that month in the new year.
+                Dim nYear As Integer = CInt(Val(Mid(sDateTo, 7))) + 1
+                StartDatePicker.Text = Format(Math.Min(CInt(Val(Mid(sDateTo, 1, 2))), Date.DaysInMonth(nYear, CInt(Val(Mid(sDateTo, 4, 2))))), "00") & Mid(sDateTo, 3, 4) & nYear
             Else
                 StartDatePicker.Text = DateHelper.FormatDate(DataHelpers.PeriodEnd, True)
             End If
