@@ -154,17 +154,18 @@ Partial Public Class RINTCAL
     ''' remain. Returns 0 once the voucher is deleted, otherwise the given id.
     ''' </summary>
     Private Function AutoJVReverse(ByVal xJVId As Integer, Optional ByVal xType As Int32 = -1) As Int32
+        Dim db, db1 As OleDbCommand, dr, dr1 As OleDbDataReader
         Try
             Dim xDel As Boolean = True
-            Dim db As New OleDbCommand("SELECT * FROM JOUR WHERE SRNO = " & xJVId, structY.Con)
-            Dim dr As OleDbDataReader = db.ExecuteReader
+            db = New OleDbCommand("SELECT * FROM JOUR WHERE SRNO = " & xJVId, structY.Con)
+            dr = db.ExecuteReader
             If dr.Read Then
                 If dr.Item("JOPT1") = 1 Then
                     Dim xAmt As Double = dr.Item("Amount")
                     ' JOPT2 decides whether the type filter applies to the credit or the debit
                     ' account type.
-                    Dim db1 As New OleDbCommand("SELECT * FROM JOURM WHERE [JLINK] = " & dr.Item("SRNO") & IIf(xType > -1, " AND " & IIf(dr.Item("JOPT2") = 1, "CRACCTYPE=", "ACCTYPE=") & xType, "") & " ORDER BY SRNO", structY.Con)
-                    Dim dr1 As OleDbDataReader = db1.ExecuteReader
+                    db1 = New OleDbCommand("SELECT * FROM JOURM WHERE [JLINK] = " & dr.Item("SRNO") & IIf(xType > -1, " AND " & IIf(dr.Item("JOPT2") = 1, "CRACCTYPE=", "ACCTYPE=") & xType, "") & " ORDER BY SRNO", structY.Con)
+                    dr1 = db1.ExecuteReader
                     While dr1.Read
                         If xType > -1 Then
                             PostEntToBal(dr1.Item("Acc"), DEBIT, SUBTRACT, Math.Abs(dr1.Item("Amount")))
@@ -203,6 +204,8 @@ Partial Public Class RINTCAL
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Information)
+        Finally
+            DisposeCmd(db1, dr1, Nothing) : DisposeCmd(db, dr, Nothing)
         End Try
         Return xJVId
     End Function

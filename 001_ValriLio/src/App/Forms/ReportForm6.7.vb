@@ -149,21 +149,25 @@ Partial Public Class ReportForm6
     End Sub
 
     Private Function RecalculateBalance(ByVal CheckNo As Integer, Optional ByVal nBankObject As Integer = -1) As Integer
+        Dim cmdCheckNo As OleDb.OleDbCommand = Nothing
+        Dim drCheckNo As OleDb.OleDbDataReader = Nothing
+        Dim cmdObject As OleDb.OleDbCommand = Nothing
+        Dim drObject As OleDb.OleDbDataReader = Nothing
         Try
             Dim bValid As Boolean = True
-            Dim cmdCheckNo As New OleDb.OleDbCommand(StringTable.CachedText1240() & CheckNo, ConnectionHolder2.connectionString)
-            Dim drCheckNo As OleDb.OleDbDataReader = cmdCheckNo.ExecuteReader
+            cmdCheckNo = New OleDb.OleDbCommand(StringTable.CachedText1240() & CheckNo, ConnectionHolder2.connectionString)
+            drCheckNo = cmdCheckNo.ExecuteReader
 
             If drCheckNo.Read Then
                 If drCheckNo(StringTable.ResourceString14240()) = 1 Then
                     Dim dDeposAmount As Double = drCheckNo(StringTable.AmountKey())
                     ' IIf evaluates every argument, so the inner lookup of this column runs even
                     ' when nBankObject is -1. The record must always carry that column.
-                    Dim cmdObject As New OleDb.OleDbCommand(StringTable.ResourceString14241() &
+                    cmdObject = New OleDb.OleDbCommand(StringTable.ResourceString14241() &
                                                             drCheckNo(StringTable.ReferenceKey()) &
                                                             IIf(nBankObject > -1, StringTable.GetString1052() & IIf(drCheckNo(StringTable.CachedString14998()) = 1, StringTable.StringAt32537(), StringTable.StringAt32538()) & nBankObject, StringTable.DefaultText()) &
                                                             StringTable.CachedText1495(), ConnectionHolder2.connectionString)
-                    Dim drObject As OleDb.OleDbDataReader = cmdObject.ExecuteReader
+                    drObject = cmdObject.ExecuteReader
 
                     Do While drObject.Read
                         If nBankObject > -1 Then
@@ -227,6 +231,11 @@ Partial Public Class ReportForm6
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Information)
+        Finally
+            If drObject IsNot Nothing AndAlso Not drObject.IsClosed Then drObject.Close()
+            If cmdObject IsNot Nothing Then cmdObject.Dispose()
+            If drCheckNo IsNot Nothing AndAlso Not drCheckNo.IsClosed Then drCheckNo.Close()
+            If cmdCheckNo IsNot Nothing Then cmdCheckNo.Dispose()
         End Try
         Return CheckNo
     End Function
