@@ -49,8 +49,8 @@ Partial Public Class RINTCAL
                     ' With an existing id, only its amount grows by this total, rounded to 2
                     ' places. Header accounts and flags stay as first written.
                     FF = False
-                    JVAmt = Math.Round(Math.Abs(JVAmt) + GetValue(structY.Con, "SELECT SUM(AMOUNT) FROM Jour WHERE [SRNO] = " & xJVid, False), 2, MidpointRounding.AwayFromZero)
-                    DBQuery(structY.Con, "UPDATE Jour SET [AMOUNT] = " & JVAmt & " WHERE [SRNO] = " & xJVid, True, True, "")
+                    Dim TotAmt As Double = Math.Round(Math.Abs(JVAmt) + GetValue(structY.Con, "SELECT SUM(AMOUNT) FROM Jour WHERE [SRNO] = " & xJVid, False), 2, MidpointRounding.AwayFromZero)
+                    DBQuery(structY.Con, "UPDATE Jour SET [AMOUNT] = " & TotAmt & " WHERE [SRNO] = " & xJVid, True, True, "")
                 End If
                 ' Each party gets its own balance postings, plus a Jourm line and a ledger entry,
                 ' both linked to the header id.
@@ -93,7 +93,8 @@ Partial Public Class RINTCAL
                 ' interest account, so the next run or Clear can find and reverse it.
                 DBQuery(structC.Con, "UPDATE PARTY SET DEPRAC = " & xJVid & " WHERE SRNO = " & IIf(AcId1 = SetupArr(IRCVDAC) Or AcId1 = SetupArr(IPAIDAC), AcId1, AcId2), False, True, "")
             Catch ex As Exception
-                MsgBox(Err.Description, MsgBoxStyle.Information)
+                ' The caller shows the error and stops; statements that already ran stay written.
+                Throw
             End Try
         End If
         Return xJVid
@@ -150,6 +151,7 @@ Partial Public Class RINTCAL
             DBQuery(structY.Con, "UPDATE PARA SET IRCVDAC= " & SetupArr(IRCVDAC) & ",IPAIDAC= " & SetupArr(IPAIDAC), False, True, "")
             PrgBar.Close() : MsgBox("Auto JV Record Saved successfully ...", MsgBoxStyle.Information)
         Catch ex As Exception
+            PrgBar.Close() : MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Sub
 

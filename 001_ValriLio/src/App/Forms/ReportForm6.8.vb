@@ -59,8 +59,8 @@ Partial Public Class ReportForm6
                     isNew = False
                     ' An existing header accumulates: the stored amount plus this amount, rounded
                     ' away from zero. For example, 40.125 stored plus 10 gives 50.13.
-                    amount = Math.Round(Math.Abs(amount) + DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt32545() & entryId, False), 2, MidpointRounding.AwayFromZero)
-                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt32543() & amount & StringTable.GetString1100() & entryId, True, True, StringTable.EmptyText())
+                    Dim storedTotal As Double = Math.Round(Math.Abs(amount) + DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt32545() & entryId, False), 2, MidpointRounding.AwayFromZero)
+                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt32543() & storedTotal & StringTable.GetString1100() & entryId, True, True, StringTable.EmptyText())
                 End If
                 If rows.Count > 1 Then
                     Dim detailId As Integer = 0
@@ -117,9 +117,9 @@ Partial Public Class ReportForm6
                 ' slot. IIf evaluates both branches before choosing.
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.LookupString23438() & entryId & StringTable.GetString1046() & IIf(firstAccount = DataHelpers.TargetObject(DataHelpers.IrAccountSlot) Or firstAccount = DataHelpers.TargetObject(DataHelpers.IpAccountSlot), firstAccount, secondAccount), False, True, StringTable.EmptyText())
             Catch
-                ' On any failure the message is shown and the entry id is still returned.
+                ' On any failure the error is passed on to the caller, which shows it.
                 ' Statements that already ran stay written.
-                MsgBox(Err.Description, MsgBoxStyle.Information)
+                Throw
             End Try
         End If
         Return entryId
@@ -186,6 +186,8 @@ Partial Public Class ReportForm6
                 MsgBox(StringTable.LookupString23442(), MsgBoxStyle.Information)
             End If
         Catch
+            MainForm.ProgressWindow().Close()
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Sub
 
