@@ -168,8 +168,8 @@ Namespace App.Forms
                             q = ReportGrid.Columns(StringTable.StringAt32819())
                             q.Width = q.Width - CreditAmountColumn.Width
                         End If
-                        ' nr is fixed before any zero entries are removed. Each removal therefore
-                        ' leaves one grid row at the end with nothing written into it.
+                        ' nr is fixed before any zero entries are removed, so the loop drops its
+                        ' last added row and stops once both lists have run out.
                         Dim nr As Integer = Math.Max(P_Debit.Count, P_Credit.Count)
                         iLoop = 0
                         If nr > 0 Then
@@ -269,6 +269,10 @@ Namespace App.Forms
                                             End If
                                         Loop
                                     End If
+                                End If
+                                If P_Debit.Count - 1 < iLoop And P_Credit.Count - 1 < iLoop Then
+                                    ReportGrid.Rows.RemoveAt(j)
+                                    Exit For
                                 End If
                                 If P_Credit.Count - 1 >= iLoop Then
                                     If GroupCheckBox.Checked Then
@@ -488,6 +492,7 @@ Namespace App.Forms
                 ' Any error ends the build with a message box, so the grid can be left partly
                 ' filled.
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                If Db.Reader IsNot Nothing AndAlso Not Db.Reader.IsClosed Then CloseData(Db.Command, Db.Reader, Nothing)
             End Try
         End Sub
     End Class
