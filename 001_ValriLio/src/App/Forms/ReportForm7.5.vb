@@ -39,7 +39,7 @@ Namespace App.Forms
                 My.Forms.ReportHeaderForm.AddHeaderRows(tables, StringTable.GetText29983(), False, StringTable.EmptyText(), False, False)
                 ' The count is taken before any zero rows are removed, so the loop runs over the
                 ' longer original list. Once rows are removed, the higher indexes find nothing and
-                ' leave their cells blank.
+                ' no row is added for them.
                 count = Math.Max(debits.Count, credits.Count)
                 If count > 0 Then
                     For index = 0 To count - 1
@@ -100,11 +100,12 @@ Namespace App.Forms
                                     If IsNumeric(debits(index)(3)) And debits(index)(2).ToString <> StringTable.EmptyText() Then row(1) = StringTable.GetCachedString7952() & ReportHelpers.FormatNumberValue(debits(index)(3), StringTable.CachedText1523()) & StringTable.GetCachedString7953()
                                 End If
                             Else
-                                ' Without grouping, debits show only when the amount is above
-                                ' zero. Credits at the same position are shown without this check.
-                                If debits(index)(3) > 0 Then
+                                ' Without grouping, debit amounts show only when above zero. In
+                                ' balance mode the account name is always shown beside its balance.
+                                ' Credits at the same position are shown without this check.
+                                If debits(index)(3) > 0 Or IncludeBalance Then
                                     row(0) = DataHelpers.FitText(DataHelpers.GetScalarValue(DataHelpers.DataConnection.Connection, StringTable.LookupText() & debits(index)(1), True), 35, " "c)
-                                    row(1) = ReportHelpers.FormatNumberValue(debits(index)(3), StringTable.CachedText1523())
+                                    If debits(index)(3) > 0 Then row(1) = ReportHelpers.FormatNumberValue(debits(index)(3), StringTable.CachedText1523())
                                 End If
                             End If
                             If IncludeBalance Then
@@ -163,7 +164,7 @@ Namespace App.Forms
                                 End If
                             End If
                         End If
-                        rows.Add(row)
+                        If debits.Count - 1 >= index Or credits.Count - 1 >= index Then rows.Add(row)
                     Next
                     ' Closes the shared command and reader once all account-name lookups are done.
                     DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
