@@ -116,14 +116,16 @@ Partial Public Class ReportForm7
 
             DataHelpers.Db.reader = DataHelpers.Db.command.ExecuteReader
 
+            Try
             Do While DataHelpers.Db.reader.Read
 
                 ' If this group block throws, only the group header or subtotal is lost. The
                 ' account row below is still built and added.
                 Try
                     If GroupCheckBox.Checked Then
-                        ' A new group starts when the current row matches IdDok in neither column.
-                        If IdDok <> DataHelpers.Db.reader(StringTable.ResourceString14175()) And IdDok <> DataHelpers.Db.reader(StringTable.ResourceString14176()) Then
+                        ' A new group starts when the current row differs from IdDok in the first
+                        ' column or from NrRoz in the second.
+                        If IdDok <> DataHelpers.Db.reader(StringTable.ResourceString14175()) Or NrRoz <> DataHelpers.Db.reader(StringTable.ResourceString14176()) Then
 
                             ' A subtotal closes the previous group, so none is written before the
                             ' first header.
@@ -182,6 +184,7 @@ Partial Public Class ReportForm7
                             If IdDok <> DataHelpers.Db.reader(StringTable.ResourceString14175()) Then
                                 record(0) = StringTable.GetCachedString7952() & DataHelpers.Db.reader(StringTable.ResourceString14177()).ToString.Trim & StringTable.GetCachedString7953()
                                 IdDok = DataHelpers.Db.reader(StringTable.ResourceString14175())
+                                NrRoz = DataHelpers.Db.reader(StringTable.ResourceString14176())
                             Else
                                 record(0) = StringTable.GetCachedString7952() & DataHelpers.Db.reader(StringTable.ResourceString14178()).ToString.Trim & StringTable.GetCachedString7953()
                                 NrRoz = DataHelpers.Db.reader(StringTable.ResourceString14176())
@@ -312,12 +315,16 @@ Partial Public Class ReportForm7
                         DataHelpers.CloseReader(DataHelpers.Archiver.command, DataHelpers.Archiver.reader, Nothing)
                     End If
                 Catch ex As Exception
+                    If CompareWithArchive AndAlso DataHelpers.Archiver.reader IsNot Nothing AndAlso Not DataHelpers.Archiver.reader.IsClosed Then
+                        DataHelpers.CloseReader(DataHelpers.Archiver.command, DataHelpers.Archiver.reader, Nothing)
+                    End If
                 End Try
 
                 MC_List.Add(record)
             Loop
-
+            Finally
             DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+            End Try
 
             ' The last group has no following header to trigger its subtotal, so it is closed here
             ' under the same more-than-one-row rule.
