@@ -110,6 +110,7 @@ Partial Public Class ReportForm7
                 ' totals from the current row. A group whose totals are both zero is not stored.
                 If debitTotal > 0 Or creditTotal > 0 Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, Localization.StringTable.StringAt32866 & debitTotal & Localization.StringTable.StringAt32867 & creditTotal & Localization.StringTable.GetString1046 & lastId, True, True, Localization.StringTable.DefaultText)
+                End If
                     If Val(DataHelpers.Db.Reader(Localization.StringTable.DateField)) <= uptoValue Then
                         If DataHelpers.Db.Reader(Localization.StringTable.AmountField) > 0 Then
                             debitTotal = DataHelpers.Db.Reader(Localization.StringTable.AmountField)
@@ -121,7 +122,6 @@ Partial Public Class ReportForm7
 
                         lastId = DataHelpers.Db.Reader(Localization.StringTable.LookupString28632)
                     End If
-                End If
             End If
         End While
 
@@ -148,8 +148,8 @@ Partial Public Class ReportForm7
     End Sub
 
     Private Sub ExportToExcel(sender As Object, e As EventArgs)
+        Dim excelApp As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
-            Dim excelApp As Microsoft.Office.Interop.Excel.Application
             excelApp = New Microsoft.Office.Interop.Excel.Application
             Dim sheet As Microsoft.Office.Interop.Excel.Worksheet
             Dim workbook As Microsoft.Office.Interop.Excel.Workbook
@@ -242,6 +242,7 @@ Partial Public Class ReportForm7
             ' The workbook is closed and Excel is quit before the external tool opens the output.
             workbook.Close()
             excelApp.Quit()
+            excelApp = Nothing
 
 
             If DataHelpers.AltToolPath.Trim = Localization.StringTable.DefaultText Then
@@ -256,6 +257,10 @@ Partial Public Class ReportForm7
 
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If excelApp IsNot Nothing Then
+                excelApp.DisplayAlerts = False
+                excelApp.Quit()
+            End If
         End Try
     End Sub
     Private Sub HandleEnterKey(sender As Object, e As KeyEventArgs)
