@@ -619,7 +619,7 @@ Module ReportHelpers
         Dim result As String = text
         Try
             If length = 0 Then
-                length = text.Length - start
+                length = text.Length - CInt(IIf(start > 1, start, 0))
             End If
             If text.Length >= start Then
                 If length >= text.Length Then
@@ -824,7 +824,7 @@ Module ReportHelpers
                         For rowIndex As Integer = 0 To rows.Item(i)(1)(0).length() - 1
                             fieldList = New ArrayList
                             wrap = False
-                            For colIndex As Integer = 1 To rows.Item(i)(1).getLength() - 1
+                            For colIndex As Integer = 1 To rows.Item(i)(1).Length() - 1
                                 cell = rows.Item(i)(1)(0)(rowIndex)(colIndex - 1)
 
                                 Try
@@ -953,10 +953,10 @@ Module ReportHelpers
     ''' </summary>
     Public Function BuildDatabaseRow(ByVal source As Object) As String
         Dim result As String = StringTable.Blank()
+        Dim command As System.Data.OleDb.OleDbCommand = Nothing
+        Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
         ' Any error ends composition, and the text built so far, possibly empty, is returned.
         Try
-            Dim command As System.Data.OleDb.OleDbCommand = Nothing
-            Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
 
             If IsNumeric(source) Then
                 command = New System.Data.OleDb.OleDbCommand(StringTable.SelectRecordSql() & source, DataHelpers.DataConnection.Connection)
@@ -968,7 +968,7 @@ Module ReportHelpers
 
             result = reader(StringTable.Address1Column()).ToString.Trim & IIf(reader(StringTable.Address1Column()).ToString.Trim <> StringTable.Blank(), StringTable.GetString5772(), StringTable.Blank()) & reader(StringTable.GetStringSlot2418()).ToString.Trim
             result += IIf(result <> StringTable.Blank() And (reader(StringTable.GetStringSlot2419()).ToString.Trim <> StringTable.Blank() Or reader(StringTable.Address4Column()).ToString.Trim <> StringTable.Blank()), StringTable.SeparatorText(), StringTable.Blank()) & reader(StringTable.GetStringSlot2419()) & IIf(reader(StringTable.GetStringSlot2419()).ToString.Trim <> StringTable.Blank(), StringTable.GetString5772(), StringTable.Blank()) & reader(StringTable.Address4Column()).ToString.Trim
-            result += IIf(result <> StringTable.Blank(), StringTable.SeparatorText(), StringTable.Blank()) & reader(StringTable.CityColumn()) & IIf(reader(StringTable.PinColumn()) <> StringTable.Blank(), StringTable.GetCachedString7956(), StringTable.Blank()) & reader(StringTable.PinColumn())
+            result += IIf(result <> StringTable.Blank(), StringTable.SeparatorText(), StringTable.Blank()) & reader(StringTable.CityColumn()) & IIf(reader(StringTable.PinColumn()).ToString <> StringTable.Blank(), StringTable.GetCachedString7956(), StringTable.Blank()) & reader(StringTable.PinColumn())
             result += IIf(result <> StringTable.Blank(), StringTable.SeparatorText(), StringTable.Blank()) & reader(StringTable.StateColumn()).ToString() & IIf(reader(StringTable.StateColumn()).ToString.Trim = StringTable.Blank(), StringTable.Blank(), StringTable.OpenBracketText() & DataHelpers.LookupValue(reader(StringTable.StateColumn())) & StringTable.ClosingText())
 
             If IsNothing(command) = False Then
@@ -977,6 +977,10 @@ Module ReportHelpers
                 reader.Close()
             End If
         Catch ex As Exception
+            If IsNothing(command) = False Then
+                command.Dispose()
+                If IsNothing(reader) = False Then reader.Close()
+            End If
         End Try
 
         Return result
