@@ -44,7 +44,10 @@ Namespace App.Forms
                     printFont = New Font(StringTable.e(), 10) 'must use a mono spaced font as the amount of characters that can fit on a line
                     'will be used in the part that splits up the string
 
+                    RemoveHandler Document.PrintPage, AddressOf Me.PrintPage
                     AddHandler Document.PrintPage, AddressOf Me.PrintPage 'the pageprinting event, where all the printing logic will occur
+                    RemoveHandler Document.BeginPrint, AddressOf Me.RewindReader
+                    AddHandler Document.BeginPrint, AddressOf Me.RewindReader
 
                     ' A value of 1 shows the preview form. Any other value prints directly.
                     If My.Forms.Bq.ahex = 1 Then
@@ -57,7 +60,12 @@ Namespace App.Forms
                             ' Any failure while forcing A4 is ignored, so the preview still opens
                             ' with the driver's paper size.
                             If Document.PrinterSettings.PaperSizes.Count > 0 Then
-                                Document.PrinterSettings.PaperSizes(0).RawKind = PaperKind.A4
+                                For Each paper As PaperSize In Document.PrinterSettings.PaperSizes
+                                    If paper.Kind = PaperKind.A4 Then
+                                        Document.DefaultPageSettings.PaperSize = paper
+                                        Exit For
+                                    End If
+                                Next
                             End If
                         Catch ex As Exception
                         End Try
@@ -94,6 +102,11 @@ Namespace App.Forms
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
+        End Sub
+
+        Private Sub RewindReader(ByVal sender As Object, ByVal e As PrintEventArgs)
+            reader.BaseStream.Seek(0, SeekOrigin.Begin)
+            reader.DiscardBufferedData()
         End Sub
 
 
@@ -134,11 +147,11 @@ Namespace App.Forms
             Dim Underline As Boolean = False
             Dim Divider As Boolean = False
             Dim wideMode As Integer = 0
-            ' The page loop runs while the next baseline is below MarginBounds.Height plus
-            ' MarginBounds.Bottom plus the top offset. For example, 100 margins on a 1100-high
-            ' page give 900 + 1000 = 1900.
+            ' The page loop runs while the next baseline is above MarginBounds.Height plus
+            ' MarginBounds.Top, which is MarginBounds.Bottom. For example, 100 margins on a
+            ' 1100-high page give 900 + 100 = 1000.
             allowornot = e.MarginBounds.Height
-            allowornot = allowornot + e.MarginBounds.Bottom
+            allowornot = allowornot + e.MarginBounds.Top
 
             ' 15.73 is the same line pitch used for lineQ, so the top offset is a whole number of
             ' lines. For example, a value of 3 gives 47.19. The left offset moves in steps of 11.
@@ -157,7 +170,7 @@ Namespace App.Forms
             Dim pd As Single
             Dim pu As Single
 
-            Do While lineF < allowornot + topMargin
+            Do While lineF < allowornot
 
                 line = reader.ReadLine
 
@@ -214,9 +227,13 @@ Namespace App.Forms
 
 
                     ' A form feed stops the scan of this line and, through textmode, ends the page
-                    ' after this line. spacer moves past the form feed, so the text between the
-                    ' previous marker and the form feed is not drawn.
+                    ' after this line. The text between the previous marker and the form feed is
+                    ' drawn first, then spacer moves past the form feed.
                     If Mid(line, pos, 1) = ReportHelpers.FormFeedChar Then
+                        If pos > spacer Then
+                            segment = Mid(line, spacer, pos - spacer)
+                            e.Graphics.DrawString(segment, printFont, Brushes.Black, x, lineF, New StringFormat())
+                        End If
                         pos += 1
                         spacer = pos
                         textmode = True
@@ -224,17 +241,32 @@ Namespace App.Forms
                     End If
 
 
-                    ' These three markers are only skipped. Any pending text is left for the next
-                    ' marker or the end of the line.
+                    ' These three markers are only skipped. Any pending text before them is drawn
+                    ' first.
                     If Mid(line, pos, 3) = StringTable.Text30630() Then
+                        If pos > spacer Then
+                            segment = Mid(line, spacer, pos - spacer)
+                            e.Graphics.DrawString(segment, printFont, Brushes.Black, x, lineF, New StringFormat())
+                            x = x + (segment.Length + segment.Length * 0.093) * (printFont.GetHeight(e.Graphics) / 2)
+                        End If
                         pos += 3
                         spacer = pos
                     End If
                     If Mid(line, pos, 3) = StringTable.Text30631() Then
+                        If pos > spacer Then
+                            segment = Mid(line, spacer, pos - spacer)
+                            e.Graphics.DrawString(segment, printFont, Brushes.Black, x, lineF, New StringFormat())
+                            x = x + (segment.Length + segment.Length * 0.093) * (printFont.GetHeight(e.Graphics) / 2)
+                        End If
                         pos += 3
                         spacer = pos
                     End If
                     If Mid(line, pos, 2) = StringTable.Text30632() Then
+                        If pos > spacer Then
+                            segment = Mid(line, spacer, pos - spacer)
+                            e.Graphics.DrawString(segment, printFont, Brushes.Black, x, lineF, New StringFormat())
+                            x = x + (segment.Length + segment.Length * 0.093) * (printFont.GetHeight(e.Graphics) / 2)
+                        End If
                         pos += 2
                         spacer = pos
                     End If
@@ -504,7 +536,7 @@ Namespace App.Forms
                         End If
 
                         Underline = False
-                        If Mid(line, pos - 1, 1) = StringTable.GetString1155() Then
+                        If pos > 1 AndAlso Mid(line, pos - 1, 1) = StringTable.GetString1155() Then
                             Mid(line, pos - 1, 1) = StringTable.CachedText1435()
                         End If
                         printFont = New Font(StringTable.e(), fontSize, style)
