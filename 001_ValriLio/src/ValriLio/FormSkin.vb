@@ -74,7 +74,7 @@ Module FormSkin
             cntrl.Height *= HeightRatio
             cntrl.Left *= WidthRatio
             cntrl.Top *= HeightRatio
-            cntrl.Margin = New Padding(cntrl.Padding.Left * HeightRatio, cntrl.Padding.Top * HeightRatio, cntrl.Padding.Right * HeightRatio, cntrl.Padding.Bottom * HeightRatio)
+            cntrl.Margin = New Padding(cntrl.Margin.Left * WidthRatio, cntrl.Margin.Top * HeightRatio, cntrl.Margin.Right * WidthRatio, cntrl.Margin.Bottom * HeightRatio)
             cntrl.Padding = New Padding(cntrl.Padding.Left * WidthRatio, cntrl.Padding.Top * HeightRatio, cntrl.Padding.Right * WidthRatio, cntrl.Padding.Bottom * HeightRatio)
             ' The unclamped ratios are kept here before clamping. DGridSkin reads DGCELLWIDTHRATIO
             ' as its default column factor.
@@ -116,7 +116,7 @@ Module FormSkin
                     End If
 
                     mytext.Items(allbutn).Padding = New Padding(mytext.Items(allbutn).Padding.Left * HeightRatio, mytext.Items(allbutn).Padding.Top * HeightRatio, mytext.Items(allbutn).Padding.Right * HeightRatio, mytext.Items(allbutn).Padding.Bottom * HeightRatio)
-                    mytext.Items(allbutn).Margin = New Padding(mytext.Items(allbutn).Padding.Left * HeightRatio, mytext.Items(allbutn).Padding.Top * HeightRatio, mytext.Items(allbutn).Padding.Right * HeightRatio, mytext.Items(allbutn).Padding.Bottom * HeightRatio)
+                    mytext.Items(allbutn).Margin = New Padding(mytext.Items(allbutn).Margin.Left * HeightRatio, mytext.Items(allbutn).Margin.Top * HeightRatio, mytext.Items(allbutn).Margin.Right * HeightRatio, mytext.Items(allbutn).Margin.Bottom * HeightRatio)
                     mytext.Items(allbutn).Font = New System.Drawing.Font(mytext.Items(allbutn).Font.FontFamily, mytext.Items(allbutn).Font.Size * WidthRatio, mytext.Items(allbutn).Font.Style, System.Drawing.GraphicsUnit.Point)
                 Next
                 cntrl = mytext

@@ -80,9 +80,8 @@ Module ScreenScaler
             ctrl.Height = ctrl.Height * heightRatio
             ctrl.Left = ctrl.Left * widthRatio ' 重設視窗離左邊的距離
             ctrl.Top = ctrl.Top * heightRatio ' 重設視窗離頂端的距離
-            ' Margin is derived from the Padding values as they were before Padding is rescaled
-            ' next.
-            ctrl.Margin = New Padding(ctrl.Padding.Left * heightRatio, ctrl.Padding.Top * heightRatio, ctrl.Padding.Right * heightRatio, ctrl.Padding.Bottom * heightRatio) ' 重設字到邊緣的距離
+            ' Margin is scaled from its own values, per axis.
+            ctrl.Margin = New Padding(ctrl.Margin.Left * widthRatio, ctrl.Margin.Top * heightRatio, ctrl.Margin.Right * widthRatio, ctrl.Margin.Bottom * heightRatio) ' 重設字到邊緣的距離
             ctrl.Padding = New Padding(ctrl.Padding.Left * widthRatio, ctrl.Padding.Top * heightRatio, ctrl.Padding.Right * widthRatio, ctrl.Padding.Bottom * heightRatio) ' 重設字到邊緣的距離
             ' The per-axis ratios are kept here before being collapsed. ScaleGridColumns uses the
             ' horizontal one as its default.
@@ -121,9 +120,8 @@ Module ScreenScaler
                     End If
 
                     toolBar.Items(j).Padding = New System.Windows.Forms.Padding(toolBar.Items(j).Padding.Left * heightRatio, toolBar.Items(j).Padding.Top * heightRatio, toolBar.Items(j).Padding.Right * heightRatio, toolBar.Items(j).Padding.Bottom * heightRatio) ' 重設字到邊緣的距離
-                    ' Margin is built from the Padding just scaled, so it is scaled twice. For
-                    ' example, a padding of 2 becomes 3, and the margin becomes 5.
-                    toolBar.Items(j).Margin = New System.Windows.Forms.Padding(toolBar.Items(j).Padding.Left * heightRatio, toolBar.Items(j).Padding.Top * heightRatio, toolBar.Items(j).Padding.Right * heightRatio, toolBar.Items(j).Padding.Bottom * heightRatio) ' 重設字到邊緣的距離
+                    ' Margin is scaled from its own values by the same ratio.
+                    toolBar.Items(j).Margin = New System.Windows.Forms.Padding(toolBar.Items(j).Margin.Left * heightRatio, toolBar.Items(j).Margin.Top * heightRatio, toolBar.Items(j).Margin.Right * heightRatio, toolBar.Items(j).Margin.Bottom * heightRatio) ' 重設字到邊緣的距離
                     toolBar.Items.Item(j).Font = New Font(toolBar.Items.Item(j).Font.FontFamily, CSng(toolBar.Items.Item(j).Font.Size * widthRatio), toolBar.Items.Item(j).Font.Style, GraphicsUnit.Point)
                 Next j
                 ctrl = toolBar
