@@ -356,10 +356,10 @@ Partial Public Class MainForm
             GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2671).Value = FourthEntryTextbox.Text
             DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString,
                     StringTable.CachedText1268 & IIf(_activeOperationCount = _modeThree, StringTable.CachedText1270, StringTable.CachedText1269) & StringTable.GetCachedString2849 & GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2635).Value & StringTable.GetCachedString2850 _
-                      & GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2648).Value & StringTable.GetCachedString2851 _
-                      & GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2651).Value & StringTable.GetCachedString2852 _
-                      & GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2654).Value & StringTable.GetCachedString2853 _
-                      & GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2671).Value & StringTable.GetString1135 _
+                      & SqlText(GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2648).Value) & StringTable.GetCachedString2851 _
+                      & SqlText(GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2651).Value) & StringTable.GetCachedString2852 _
+                      & SqlText(GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2654).Value) & StringTable.GetCachedString2853 _
+                      & SqlText(GetItemsGrid.CurrentRow.Cells(StringTable.GetStringSlot2671).Value) & StringTable.GetString1135 _
                       & GetItemsGrid.CurrentRow.Cells(StringTable.CachedString773).Value, False, True, StringTable.GetDefaultText)
             ColorRow(GetItemsGrid.CurrentRow.Index)
             CancelRowEdit(sender, e)
