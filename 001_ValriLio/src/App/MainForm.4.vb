@@ -100,19 +100,26 @@ Partial Public Class MainForm
     End Sub
     Private Function ExportFirstSheetToFile(ByVal ba As String) As String
         Dim bb As String = StringTable.GetBaseString()
+        Dim bc As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim bd As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim be As Microsoft.Office.Interop.Excel.Worksheet = Nothing
         Try
-            Dim bc As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
-            Dim bd As Microsoft.Office.Interop.Excel.Workbook = Nothing
-            Dim be As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+            bc = New Microsoft.Office.Interop.Excel.Application
             bc.Workbooks.Open((Me.FirstEntryTextbox.Text))
             bd = bc.Workbooks.Item(1)
             be = bd.Worksheets.Item(1)
             bb = Mid(ba, 1, ba.LastIndexOf(StringTable.GetString1043())) & StringTable.GetString1043() & be.Name & StringTable.GetCachedString2867()
             If Forms2.FileHelper.FileSystem.FileExists(bb) Then Forms2.FileHelper.FileSystem.DeleteFile(bb)
             be.SaveAs(bb, Microsoft.Office.Interop.Excel.XlFileFormat.xlCSV)
-            bd.Close(False)
-            bc.Quit()
         Catch
+            bb = StringTable.GetBaseString()
+        Finally
+            Try
+                If be IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(be)
+                If bd IsNot Nothing Then bd.Close(False) : System.Runtime.InteropServices.Marshal.ReleaseComObject(bd)
+                If bc IsNot Nothing Then bc.Quit() : System.Runtime.InteropServices.Marshal.ReleaseComObject(bc)
+            Catch
+            End Try
         End Try
         Return bb
     End Function

@@ -10,7 +10,7 @@ Partial Public Class eInvoice
     ''' <summary>
     ''' This writes the first worksheet as CSV beside the workbook, named after the sheet. For
     ''' example, C:\data\inv.xlsx with sheet Sheet1 gives C:\data\Sheet1.csv. Errors are swallowed,
-    ''' and the result is "" when the path was never built.
+    ''' and the result is "" when the export fails.
     ''' </summary>
     Private Function GetCSVFile(ByVal xXlPath As String) As String
         Dim CSVF As String = ""
@@ -29,6 +29,7 @@ Partial Public Class eInvoice
             End If
             xWs.SaveAs(CSVF, Microsoft.Office.Interop.Excel.XlFileFormat.xlCSV)
         Catch ex As Exception
+            CSVF = ""
         Finally
             Try
                 If xWb IsNot Nothing Then xWb.Close(False)
