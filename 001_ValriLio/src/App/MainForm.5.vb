@@ -109,7 +109,8 @@ Namespace App
                                 End If
                             End If
                         End If
-                    Catch
+                    Catch ex As Exception
+                        MsgBox(xmlPhath & vbCrLf & ex.Message)
                     End Try
                     Me.GetLoadProgress.Value += 1
                 Next
@@ -152,6 +153,10 @@ Namespace App
                 Me.GetLoadProgress.Maximum = xmLines.Length
                 For index As Integer = 1 To xmLines.Length - 1
                     Dim tmpData() As String = Split(xmLines(index), StringTable.GetString1076())
+                    If tmpData.Length <= Math.Max(Math.Max(Remark, TotalAmount), Math.Max(CreatedBy, 5)) Then
+                        Me.GetLoadProgress.Value += 1
+                        Continue For
+                    End If
                     InvoiceSum = DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetCachedString2889() & IIf(tmpData(Booking_Source).ToUpper = StringTable.GetCachedString2732(), StringTable.CachedText1270(), StringTable.CachedText1269()) & StringTable.GetCachedString2847() & IIf(tmpData(Booking_Source) = StringTable.GetCachedString2707(), StringTable.InvoiceTypeElectronic(), StringTable.InvoiceTypeOther()) & StringTable.GetCachedString2890() & SqlText(tmpData(BookingNo)) & StringTable.GetCachedString2891() & SqlText(IIf(ImportModule.RecordValues(CInt(ImportModule.CurrentIndex)) > 0, DataHelpers.PadCode(tmpData(BookingNo), CInt(ImportModule.RecordValues(CInt(ImportModule.CurrentIndex))), "0"c), tmpData(BookingNo))) & StringTable.GetCachedString2892() & SqlText(mySWTOOL.melraRel.ToolModule.SetDateInSaveFormat(tmpData(serviceType))) & StringTable.GetCachedString2895() & SqlText(tmpData(BillingAmount)) & StringTable.GetString1059(), False)
 
                     'update dvu cua hoa don
@@ -231,7 +236,7 @@ Namespace App
         End Sub
 
         Private Sub BrowseAndAttach(ByVal sender As Object, ByVal e As EventArgs)
-            Dim openfile As OpenFileDialog
+            Dim openfile As OpenFileDialog = Nothing
             Try
                 openfile = New OpenFileDialog
                 openfile.Filter = StringTable.GetCachedString2905()
@@ -265,6 +270,8 @@ Namespace App
                 End If
             Catch
                 MsgBox(Err.Description)
+            Finally
+                If openfile IsNot Nothing Then openfile.Dispose()
             End Try
         End Sub
 

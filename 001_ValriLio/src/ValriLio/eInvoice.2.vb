@@ -273,6 +273,8 @@ Partial Public Class eInvoice
         ' it.
         For Cntr As Integer = 1 To CntrLines.Length - 1
             Dim ItmElm() As String = SplitCsvLine(CntrLines(Cntr))
+            ' A blank or short line, e.g. a blank last line, is skipped.
+            If ItmElm.Length <= XEFREFNo Then ProgressBar1.Value = ProgressBar1.Value + 1 : Continue For
             ' Any-case "CREDIT NOTE" goes to purchases. ENTFLAG is 1 only for exactly "Tax
             ' Invoice". The buyer GSTIN must also match PGSTNo.
             xSrno = GetValue(structY.Con, "SELECT SRNO FROM " & IIf(ItmElm(XDocType).ToUpper = "CREDIT NOTE", "GPURCH", "GSALE") & " WHERE ENTFLAG=" & IIf(ItmElm(XDocType) = "Tax Invoice", "1", "2") & " AND (BILL='" & SqlStr(ItmElm(XDocInfo)) & "' OR BILL='" &
