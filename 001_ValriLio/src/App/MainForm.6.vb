@@ -77,7 +77,7 @@ Namespace App
         End Sub
 
         Public Sub LoadGridData()
-            ' Any error leaves the grid partly set up and skips the focus call, with no message.
+            ' Any error leaves the grid partly set up and skips the focus call, and its text is shown.
             Try
                 Dim connection As System.Data.OleDb.OleDbConnection = Forms.DataHelpers.ConnectionHolder2.connectionString
 
@@ -106,6 +106,7 @@ Namespace App
                 End If
                 ResultGrid.Focus()
             Catch
+                MsgBox(Err.Description)
             End Try
         End Sub
 #Region "Tìm kiếm dữ liệu trên datagirdview"
@@ -230,7 +231,9 @@ Namespace App
                 Catch
 
                 End Try
+                Dim oldImage As Image = GetPictureBox1().Image
                 GetPictureBox1().Image = previewImage
+                If oldImage IsNot Nothing AndAlso oldImage IsNot previewImage Then oldImage.Dispose()
                 CType(GetButton3(), Control).Focus()
             End If
 
@@ -241,6 +244,7 @@ Namespace App
 
         End Sub
         Private Sub ShowAltPreview(ByVal sender As Object, ByVal e As System.EventArgs)
+            If IsNothing(GetItemsGrid().CurrentRow) Then Return
             GetPanel1().Visible = True
             GetLabel3().Text = StringTable.GetCachedString2921()
             GetPictureBox1().Visible = False
@@ -267,7 +271,9 @@ Namespace App
             Catch
 
             End Try
+            Dim oldImage As Image = GetPictureBox2().Image
             GetPictureBox2().Image = previewImage
+            If oldImage IsNot Nothing AndAlso oldImage IsNot previewImage Then oldImage.Dispose()
             CType(GetButton3(), Control).Focus()
         End Sub
         Private Sub OnGridKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)

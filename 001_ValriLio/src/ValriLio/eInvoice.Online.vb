@@ -331,8 +331,8 @@ Partial Public Class eInvoice
         If xQR = "" And xIRN = "" Then
             MsgBox("IRN is not generated for this invoice !", MsgBoxStyle.Information) : Exit Sub
         End If
-        If xQR <> "" Then PictureBox1.Image = GetQRCode(xQR)
-        If xIRN <> "" Then PictureBox2.Image = GetBARCode(xIRN)
+        If xQR <> "" Then PictureBox1.Image?.Dispose() : PictureBox1.Image = GetQRCode(xQR)
+        If xIRN <> "" Then PictureBox2.Image?.Dispose() : PictureBox2.Image = GetBARCode(xIRN)
         Pnlgrid.Enabled = False
         pnlQRCode.Visible = True : pnlQRCode.BringToFront()
     End Sub
