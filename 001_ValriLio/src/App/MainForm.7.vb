@@ -56,7 +56,8 @@ Partial Public Class MainForm
                 GetItemsGrid().Rows(rowIndex).Cells(StringTable.GetStringSlot2668()).Value = ds(StringTable.GetStringSlot2666())
             End If
             ds.Close()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
