@@ -123,7 +123,7 @@ Partial Public Class MainForm3
 
     ''' <summary>
     ''' Writes the visible columns of a grid as a delimited file, then opens it with the external
-    ''' tool. Any failure ends the export without a message.
+    ''' tool. Any failure ends the export with a message.
     ''' </summary>
     Public Sub ExportToFile(ByVal strFileName As String, ByVal opGrid As DataGridView, ByVal StrJudul As String)
         Try
@@ -168,7 +168,10 @@ Partial Public Class MainForm3
 
             My.Forms.ProgressForm.Close()
             Shell(DataHelpers.AltToolPath & StringTable.GetString1155() & strFileName, AppWinStyle.NormalFocus)
-        Catch : End Try
+        Catch ex As Exception
+            If My.Forms.ProgressForm IsNot Nothing Then My.Forms.ProgressForm.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub OnExportClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
