@@ -204,6 +204,7 @@ Partial Public Class MainForm3
             e.Handled = True
 
             Me.OnBackClicked(sender, e)
+            Exit Sub
         End If
 
         ' Only the first visible panel in this order receives the keys, so mainPanel takes
