@@ -305,6 +305,11 @@ Partial Public Class MainForm3
 
         Catch
             MsgBox(StringTable.GetString13003 & Err.Description, MsgBoxStyle.Critical, Err.Source)
+            Try
+                If DataHelpers.ConnectionHolder3.Reader IsNot Nothing Then DataHelpers.ConnectionHolder3.Reader.Close()
+                If DataHelpers.ConnectionHolder3.Command IsNot Nothing Then DataHelpers.ConnectionHolder3.Command.Dispose()
+            Catch
+            End Try
         End Try
         ' This runs after the catch as well, so focus returns to the grid even when loading
         ' failed.
