@@ -19,15 +19,15 @@ Partial Public Class MainForm3
                 ' the second. Inside a group, a failing field stops the remaining fields of that
                 ' group.
                 Try
-                    EmailTextBox.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13050())
-                    AddressTextBox.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13051())
-                    PhoneTextBox.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13052())
-                    NoteLabel.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13053())
-                    PriceLabel.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13054())
+                    EmailTextBox.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13050()).ToString
+                    AddressTextBox.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13051()).ToString
+                    PhoneTextBox.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13052()).ToString
+                    NoteLabel.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13053()).ToString
+                    PriceLabel.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13054()).ToString
                     ' DepartmentLabel starts as a copy of the loaded price, as it does after
                     ' LoadSubtotals.
                     DepartmentLabel.Text = PriceLabel.Text
-                    NameTextBox.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13055())
+                    NameTextBox.Text = DataHelpers.ConnectionHolder3.Reader.Item(StringTable.GetString13055()).ToString
 
                 Catch
                 End Try
@@ -88,7 +88,7 @@ Partial Public Class MainForm3
             FilterTextBox.Text = StringTable.DefaultText()
         Else
             If Not IsNothing(ItemsGrid.CurrentCell) Then
-                If e.KeyCode = System.Windows.Forms.Keys.Space And ItemsGrid.CurrentCell.ColumnIndex = 0 And ItemsGrid.CurrentRow.Index = 0 Then
+                If e.KeyCode = System.Windows.Forms.Keys.Space And ItemsGrid.CurrentCell.ColumnIndex = 0 Then
                     If ItemsGrid.Rows(ItemsGrid.CurrentRow.Index).Cells(StringTable.CheckColumnName()).Value = False Then
                         ItemsGrid.Rows(ItemsGrid.CurrentRow.Index).Cells(StringTable.CheckColumnName()).Value = True
                     Else
@@ -107,10 +107,9 @@ Partial Public Class MainForm3
 
     Private Sub DeleteSelectedRow(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim Baris As Integer = ItemsGrid.CurrentRow.Index ' menunjukkan nomor baris yang di select sekarang
-
         Try
             If ItemsGrid.RowCount >= 1 Then
+                Dim Baris As Integer = ItemsGrid.CurrentRow.Index ' menunjukkan nomor baris yang di select sekarang
                 ' DefaultButton2 makes No the default for the first prompt, so pressing Enter does
                 ' not delete.
                 If MsgBox(StringTable.CachedString5436(), MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton2, StringTable.GetText3671()) = MsgBoxResult.Yes Then
