@@ -211,6 +211,8 @@ Partial Public Class MainForm3
             DataHelpers.ConnectionHolder3.Reader.Close()
         Catch ex As Exception
             MsgBox(StringTable.GetString13003 + Err.Description, MsgBoxStyle.Critical)
+            If DataHelpers.ConnectionHolder3.Reader IsNot Nothing Then DataHelpers.ConnectionHolder3.Reader.Close()
+            If DataHelpers.ConnectionHolder3.Command IsNot Nothing Then DataHelpers.ConnectionHolder3.Command.Dispose()
         End Try
         GetResultsGrid.Focus()
     End Sub
@@ -286,6 +288,7 @@ Partial Public Class MainForm3
             ImportStatusLabel.Refresh()
             '****Update record 
             DataHelpers.ConnectionHolder3.Command = New OleDbCommand(StringTable.GetString13089 + CStr(DataHelpers.CurrentYear) + StringTable.GetString9280 + CStr(DataHelpers.CurrentCompany) + StringTable.GetString12998 + CStr(Mode) + StringTable.QuerySuffix, DataHelpers.ConnectionHolder3.Connection)
+            Try
             DataHelpers.ConnectionHolder3.Reader = DataHelpers.ConnectionHolder3.Command.ExecuteReader
             Do While DataHelpers.ConnectionHolder3.Reader.Read
                 Dim amount As Double
@@ -310,6 +313,11 @@ Partial Public Class MainForm3
             DataHelpers.ConnectionHolder3.Command.Dispose()
             DataHelpers.ConnectionHolder3.Reader.Close()
             LoadRows()
+            Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+                If DataHelpers.ConnectionHolder3.Reader IsNot Nothing Then DataHelpers.ConnectionHolder3.Reader.Close()
+                If DataHelpers.ConnectionHolder3.Command IsNot Nothing Then DataHelpers.ConnectionHolder3.Command.Dispose()
+            End Try
         End If
         ' Runs whether or not the user confirmed, so the label ends hidden in both cases.
         ImportStatusLabel.Text = StringTable.GetString4535
