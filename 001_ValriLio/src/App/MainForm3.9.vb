@@ -222,10 +222,11 @@ Partial Public Class MainForm3
                 _rowIndex += 1
             End While
             GetDescriptionLabel().Text = total
-            DataHelpers.ConnectionHolder3.Command.Dispose()
-            DataHelpers.ConnectionHolder3.Reader.Close()
         Catch
             MsgBox(StringTable.GetString13003() & Err.Description, MsgBoxStyle.Critical)
+        Finally
+            If Not IsNothing(DataHelpers.ConnectionHolder3.Command) Then DataHelpers.ConnectionHolder3.Command.Dispose()
+            If Not IsNothing(DataHelpers.ConnectionHolder3.Reader) Then DataHelpers.ConnectionHolder3.Reader.Close()
         End Try
         GetDetailGrid().Focus()
     End Sub
