@@ -1343,9 +1343,9 @@ Inherits System.Windows.Forms.Form
         Me.dgvList.Name = Localization.StringTable.GetString13261()
         ' ReadOnly stops the user from editing cells. Values set from code still change.
         Me.dgvList.ReadOnly = True
-        ' Only a vertical scroll bar is allowed. Columns whose combined AllCells widths pass the
-        ' 774 px grid width have no horizontal bar to reach them.
-        Me.dgvList.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        ' Both scroll bars are allowed. Columns whose combined AllCells widths pass the 774 px
+        ' grid width are reached with the horizontal bar.
+        Me.dgvList.ScrollBars = System.Windows.Forms.ScrollBars.Both
         Me.dgvList.Size = New System.Drawing.Size(774, 380)
         Me.dgvList.TabIndex = 0
         '
