@@ -30,6 +30,7 @@ Partial Public Class MainForm4
         GetButtonField28.Visible = False
         GetButtonField42.Visible = False
         GetButtonField48.Visible = False
+        GetButtonField43.Visible = False
         GetButtonField37.Visible = False
         GetLabelField30.Visible = False
         DetailsInfoLabel.Visible = False
@@ -218,6 +219,7 @@ Partial Public Class MainForm4
             ' first column.
             Dim colIndex(6) As Integer
             Dim bestRow As Integer = -1
+            Dim shownRow As Integer = -1
             ' Lines are split on carriage return only; the Trim calls remove a line feed left at
             ' the start of a field.
             Dim lines() As String = fileText.Split(vbCr)
@@ -327,11 +329,13 @@ Partial Public Class MainForm4
                                 RecordNoteLabel.Text = grid(colIndex(5), bestRow).Value
 
                             End Try
+                            If shownRow >= 0 Then grid.Rows(shownRow).DefaultCellStyle.ForeColor = Color.Black
                             grid.Rows(bestRow).DefaultCellStyle.ForeColor = Color.Blue
+                            shownRow = bestRow
                             ' Reset so the labels and highlight are only rewritten when a later
                             ' row takes over; bestValue and bestDate carry across rows.
                             bestRow = -1
-                        Else
+                        ElseIf shownRow < 0 Then
                             Me.RecordTitleLabel.Text = StringTable.DefaultText
                             GetLabel2.Text = StringTable.DefaultText
                             GetLabel4.Text = StringTable.DefaultText
