@@ -102,7 +102,7 @@ Namespace App
                         Me.GetDataGridViewField12.Rows(rowIndex).Cells(StringTable.GetString5815).Value = Me.ExtractField(line, StringTable.GetString13479, StringTable.GetKeySeparator, StringTable.CachedText1528)
                         Me.GetDataGridViewField12.Rows(rowIndex).Cells(StringTable.GetString13480).Value = Me.ExtractField(line, StringTable.GetString13481, StringTable.GetKeySeparator, StringTable.CachedText1528)
                         Me.GetDataGridViewField12.Rows(rowIndex).Cells(StringTable.GetString13482).Value = Me.ExtractField(line, StringTable.GetString13483, StringTable.GetKeySeparator, StringTable.CachedText1528)
-                        Me.GetDataGridViewField12.Rows(rowIndex).Cells(StringTable.GetString13484).Value = IIf(CDbl(Me.ExtractField(line, StringTable.GetString13485, StringTable.GetKeySeparator, StringTable.CachedText1528)) = 1, StringTable.GetString13486, StringTable.GetString13487)
+                        Me.GetDataGridViewField12.Rows(rowIndex).Cells(StringTable.GetString13484).Value = IIf(Val(Me.ExtractField(line, StringTable.GetString13485, StringTable.GetKeySeparator, StringTable.CachedText1528)) = 1, StringTable.GetString13486, StringTable.GetString13487)
                         Me.GetDataGridViewField12.Rows(rowIndex).Cells(StringTable.GetString13488).Value = Me.ExtractField(line, StringTable.GetString13489, StringTable.GetKeySeparator, StringTable.CachedText1528)
                         rowIndex += 1
                     End If
@@ -126,6 +126,7 @@ Namespace App
                 If Not start = -1 Then
                     start = start + key.Length + separator.Length
                     finish = source.IndexOf(terminator, start)
+                    If finish = -1 Then finish = source.Length
                     result = Mid(source, start + 1, finish - start)
                 End If
             Catch
@@ -201,7 +202,8 @@ Namespace App
                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder3.Connection, StringTable.GetString13497 & DateHelper.ParseToDateString(Me.GetLabel4.Text.Trim()) & StringTable.GetString13498 & Me.GetLabel2.Text.Trim.Replace("'", "''") & StringTable.GetString13499 & IIf(Not Me.GetLabel2.Text.Trim = StringTable.GetDefaultText, 3, 4) & StringTable.GetString13494 & kind & StringTable.GetString13500 & Me.NotesBox.Text.Trim().ToUpper().Replace(StringTable.CachedText1480, StringTable.GetString1155).Trim().Replace("'", "''") & StringTable.GetCachedString9511 & DataHelpers.CurrentPeriod & StringTable.GetString13496 & Capacity, False, True, StringTable.GetDefaultText)
                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder3.Connection, StringTable.GetString13416 & Me.RecordIdBox.Text.Replace("'", "''") & StringTable.GetCachedString9511 & DataHelpers.CurrentPeriod & StringTable.GetString13496 & Capacity, False, True, StringTable.GetDefaultText)
                             MsgBox(StringTable.GetString13501, MsgBoxStyle.Information)
-                        Catch
+                        Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Critical)
                         End Try
                     End If
                 Catch
