@@ -62,9 +62,8 @@ Public Class QuarterlyReturnForm
                     Dim arr = Me.mfrPeriods(fi)
                     Select Case arr(0)
                         Case StringTable.GetCachedString9498()
-                            ' The stored choice for the quarter is overwritten with the portal
-                            ' period from slot 1, not with the radio button state.
-                            PeriodHelpers.InitialTitle = arr(1)
+                            ' The stored choice for the quarter is kept, and fckey reduces it to
+                            ' one of the two codes.
                             fckey = If(PeriodHelpers.InitialTitle = StringTable.GetText3650(), StringTable.GetText3650(), StringTable.GetText3649())
                             frLqGrid = My.Forms.MainForm.lblReturnTypeQ1
                             frQTyGrid = My.Forms.MainForm.mdQ1r1m1
@@ -74,7 +73,7 @@ Public Class QuarterlyReturnForm
                             frTVGrid = My.Forms.MainForm.mdQ1r3bm2
                             frTvatGrid = My.Forms.MainForm.mdQ1r3bm3
                         Case StringTable.GetCachedString9499()
-                            PeriodHelpers.EmptyText = arr(1)
+
                             fckey = If(PeriodHelpers.EmptyText = StringTable.GetText3650(), StringTable.GetText3650(), StringTable.GetText3649())
                             frLqGrid = My.Forms.MainForm.lblReturnTypeQ2
                             frQTyGrid = My.Forms.MainForm.mdQ2r1m1
@@ -84,7 +83,7 @@ Public Class QuarterlyReturnForm
                             frTVGrid = My.Forms.MainForm.mdQ2r3bm2
                             frTvatGrid = My.Forms.MainForm.mdQ2r3bm3
                         Case StringTable.GetCachedString9500()
-                            PeriodHelpers.BlankValue = arr(1)
+
                             fckey = If(PeriodHelpers.BlankValue = StringTable.GetText3650(), StringTable.GetText3650(), StringTable.GetText3649())
                             frLqGrid = My.Forms.MainForm.lblReturnTypeQ3
                             frQTyGrid = My.Forms.MainForm.mdQ3r1m1
@@ -94,7 +93,7 @@ Public Class QuarterlyReturnForm
                             frTVGrid = My.Forms.MainForm.mdQ3r3bm2
                             frTvatGrid = My.Forms.MainForm.mdQ3r3bm3
                         Case StringTable.GetCachedString9501()
-                            PeriodHelpers.SeparatorText = arr(1)
+
                             fckey = If(PeriodHelpers.SeparatorText = StringTable.GetText3650(), StringTable.GetText3650(), StringTable.GetText3649())
                             frLqGrid = My.Forms.MainForm.lblReturnTypeQ4
                             frQTyGrid = My.Forms.MainForm.mdQ4r1m1
@@ -105,9 +104,8 @@ Public Class QuarterlyReturnForm
                             frTvatGrid = My.Forms.MainForm.mdQ4r3bm3
                     End Select
 
-                    ' This is the same rule as in LoadReturnData, but fckey here is derived from
-                    ' slot 1 itself. Only a slot 1 that is neither code, such as a blank row,
-                    ' takes the slots 10 to 15 branch.
+                    ' This is the same rule as in LoadReturnData: the choice is compared with the
+                    ' portal period in slot 1.
                     If fckey <> arr(1) Then
                         frQTyGrid.Text = arr(10)
                         frTQtyGrid.Text = arr(11)
@@ -159,7 +157,7 @@ Public Class QuarterlyReturnForm
         Me.CenterToScreen()
         Me.LblRetType.Text = IIf(DataHelpers.ReturnTypeCode = StringTable.GetText3649(), StringTable.GetCachedString9503(), StringTable.GetCachedString9504())
         ' Setting these radios raises the rdQuarterly CheckedChanged handlers before
-        ' LoadReturnData has filled mfrPeriods. Those handlers then index an empty list, and their
+        ' LoadReturnData has filled mfrPeriods. Those handlers then find no row, and their
         ' empty Catch absorbs the error, so the amounts appear only after the load below.
         Me.rdMonthlyQ1.Checked = If(PeriodHelpers.InitialTitle = StringTable.GetText3650(), True, False)
         Me.rdQuarterlyQ1.Checked = If(PeriodHelpers.InitialTitle <> StringTable.GetText3650(), True, False)
@@ -195,8 +193,8 @@ Public Class QuarterlyReturnForm
         ElseIf PeriodHelpers.InitialTitle = StringTable.GetText3650() And PeriodHelpers.EmptyText = StringTable.GetText3650() And PeriodHelpers.BlankValue = StringTable.GetText3650() And PeriodHelpers.SeparatorText = StringTable.GetText3650() Then
             DataHelpers.RunSql(DataHelpers.ConnectionHolder3.Connection, StringTable.GetCachedString9513() & Me.YearCode & StringTable.GetString9280() & Me.PeriodCode, False, True, StringTable.BlankString())
         End If
-        ' Close raises FormClosing, which asks again. Answering Yes there replaces the four
-        ' PeriodHelpers choices just saved with the portal values from slot 1 of each row.
+        ' Close raises FormClosing, which asks again. Answering Yes there copies the rows to the
+        ' main screen using the four PeriodHelpers choices just saved.
         Me.Close()
     End Sub
     Public Sub LoadReturnData(ByVal frvbs As String, Optional frshow As Boolean = False)
@@ -213,8 +211,8 @@ Public Class QuarterlyReturnForm
             Dim fohb As Collections.Hashtable = Nothing
 
             Try
-                ' With a missing file, four blank rows are still added, so the positional handlers
-                ' find rows 0 to 3. Keys are GetText3649 followed by 1 to 4; the first row gets
+                ' With a missing file, four blank rows are still added, so the list still holds
+                ' four rows. Keys are GetText3649 followed by 1 to 4; the first row gets
                 ' the suffix 1.
                 If Not My.Computer.FileSystem.FileExists(frvbs) Then
                     ' The notice is shown only when frshow is True. Load passes the default False,
@@ -406,10 +404,14 @@ Public Class QuarterlyReturnForm
         End Try
 
         ' These are reset on every call, so a reload that no longer meets the lock condition hides
-        ' the message and checkbox again.
+        ' the message and checkbox again and enables the quarterly buttons.
         Me.lblMsg.Visible = False
         Me.chkEditPeriod.Visible = False
         btnLoginQRMP.Visible = False
+        Me.rdQuarterlyQ1.Enabled = True
+        Me.rdQuarterlyQ2.Enabled = True
+        Me.rdQuarterlyQ3.Enabled = True
+        Me.rdQuarterlyQ4.Enabled = True
         ' Only the quarterly buttons are disabled; the monthly ones stay selectable.
         If Me.mfrQM1Rm1Populated Then
             Me.rdQuarterlyQ1.Enabled = False
@@ -503,10 +505,8 @@ Public Class QuarterlyReturnForm
     ''' </summary>
     Private Sub rdQuarterlyQ1_CheckedChanged(sender As Object, e As EventArgs) Handles rdQuarterlyQ1.CheckedChanged
         Try
-            ' The row is taken by position, so this relies on mfrPeriods holding Q1 to Q4 in that
-            ' order. LoadReturnData places labels by the key in slot 0 instead, so a dropped or
-            ' reordered row makes the two disagree.
-            Dim fonl As Object = Me.mfrPeriods(0)
+            ' The row is found by the key in slot 0, as LoadReturnData does when placing labels.
+            Dim fonl As Object = FindPeriodRow(StringTable.GetCachedString9498())
             If IIf(Me.rdMonthlyQ1.Checked, StringTable.GetText3650(), StringTable.GetText3649()) <> fonl(1) Then
                 LblQ1r1m1.Text = fonl(10)
                 LblQ1r1m2.Text = fonl(11)
@@ -528,7 +528,7 @@ Public Class QuarterlyReturnForm
     End Sub
     Private Sub rdQuarterlyQ2_CheckedChanged(sender As Object, e As EventArgs) Handles rdQuarterlyQ2.CheckedChanged
         Try
-            Dim fonl As Object = Me.mfrPeriods(1)
+            Dim fonl As Object = FindPeriodRow(StringTable.GetCachedString9499())
             If IIf(Me.rdMonthlyQ2.Checked, StringTable.GetText3650(), StringTable.GetText3649()) <> fonl(1) Then
                 LblQ2r1m1.Text = fonl(10)
                 LblQ2r1m2.Text = fonl(11)
@@ -550,7 +550,7 @@ Public Class QuarterlyReturnForm
     End Sub
     Private Sub rdQuarterlyQ3_CheckedChanged(sender As Object, e As EventArgs) Handles rdQuarterlyQ3.CheckedChanged
         Try
-            Dim fonl As Object = Me.mfrPeriods(2)
+            Dim fonl As Object = FindPeriodRow(StringTable.GetCachedString9500())
             If IIf(Me.rdMonthlyQ3.Checked, StringTable.GetText3650(), StringTable.GetText3649()) <> fonl(1) Then
                 LblQ3r1m1.Text = fonl(10)
                 LblQ3r1m2.Text = fonl(11)
@@ -572,7 +572,7 @@ Public Class QuarterlyReturnForm
     End Sub
     Private Sub rdQuarterlyQ4_CheckedChanged(sender As Object, e As EventArgs) Handles rdQuarterlyQ4.CheckedChanged
         Try
-            Dim fonl As Object = Me.mfrPeriods(3)
+            Dim fonl As Object = FindPeriodRow(StringTable.GetCachedString9501())
             If IIf(Me.rdMonthlyQ4.Checked, StringTable.GetText3650(), StringTable.GetText3649()) <> fonl(1) Then
                 LblQ4r1m1.Text = fonl(10)
                 LblQ4r1m2.Text = fonl(11)
@@ -592,6 +592,12 @@ Public Class QuarterlyReturnForm
         End Try
 
     End Sub
+    Private Function FindPeriodRow(ByVal fkey As Object) As Object
+        For Each frow As Object In Me.mfrPeriods
+            If frow(0) = fkey Then Return frow
+        Next
+        Return Nothing
+    End Function
     Private Sub btnCollectWebData_Click(sender As Object, e As EventArgs) Handles btnCollectWebData.Click
         If ReportExporter.ExportRecord(StringTable.GetCachedString9548(), StringTable.BlankString(), StringTable.BlankString(), StringTable.BlankString(), True, Nothing, 1000, StringTable.BlankString(), StringTable.BlankString(), StringTable.BlankString(), StringTable.BlankString(), StringTable.BlankString(), StringTable.BlankString(), StringTable.CollectOptionText(), StringTable.BlankString(), StringTable.BlankString(), False) Then MsgBox(StringTable.GetCachedString9549(), MsgBoxStyle.Information)
         ' The existence check is made here, so when no file is written, the earlier rows and
