@@ -155,7 +155,7 @@ Partial Public Class RecordEntryForm
             Dim customerClause As String = StringTable.EmptyText()
             Dim itemClause As String = StringTable.EmptyText()
             If Not _cachedPartyId = StringTable.EmptyText() Then
-                If ItemFilterComboBox.ToString.ToUpper.IndexOf(StringTable.WhereKeyword()) > 0 Then hasWhere = True
+                If _cachedPartyId.ToString.ToUpper.IndexOf(StringTable.WhereKeyword()) > 0 Then hasWhere = True
             End If
             If Not _cachedInvNo = StringTable.EmptyText() Then
                 If Not hasWhere Then
@@ -189,7 +189,8 @@ Partial Public Class RecordEntryForm
                 End If
                 RowCountLabel.Text = ResultsGrid.RowCount
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description)
         End Try
     End Sub
 
@@ -398,7 +399,8 @@ Partial Public Class RecordEntryForm
                 sql = StringTable.CachedText1268() & CustomerName & StringTable.UpdateModeClause() & percentText & StringTable.UpdateTaxTypeClause() & tableName & StringTable.UpdateAmountClause() & CStr(_subtotalAmount) & StringTable.GetString3980() & CStr(_subtotalDiscount) & StringTable.GetString3987() & CStr(_subtotalTax) & StringTable.SecondTaxClause() & CStr(_subtotalFreight) & StringTable.GetString3984() & CStr(_subtotalAdjust) & StringTable.GetText3735() & CStr(_grandTotal) & StringTable.GetText3677() & grid.Rows(rowIndex).Cells(StringTable.GetString3938()).Value
                 MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description)
         End Try
     End Sub
 
