@@ -189,6 +189,8 @@ Partial Public Class RecordEntryForm
                             ' In detail mode, lines with an empty category value go to row 4.
                             Case StringTable.EmptyText()
                                 groupIndex = 4
+                            Case Else
+                                Continue While
                         End Select
 
                         ' Slot 13 counts category runs within a record, and slot 1 counts lines.
@@ -226,6 +228,8 @@ Partial Public Class RecordEntryForm
                                 groupIndex = 9
                             Case StringTable.CategoryLabel10()
                                 groupIndex = 10
+                            Case Else
+                                Continue While
                         End Select
 
                         rows(groupIndex)(1) += 1
@@ -328,7 +332,10 @@ Partial Public Class RecordEntryForm
             End While
             DataHelpers.CloseCommand(masterCommand, masterReader, Nothing)
         Catch
-
+            If detailReader IsNot Nothing AndAlso Not detailReader.IsClosed Then detailReader.Close()
+            If masterReader IsNot Nothing AndAlso Not masterReader.IsClosed Then masterReader.Close()
+            If detailCommand IsNot Nothing Then detailCommand.Dispose()
+            If masterCommand IsNot Nothing Then masterCommand.Dispose()
         End Try
         ' Runs after success or failure, so the control is hidden and back at zero either way.
         Cb().Value = 0
