@@ -180,6 +180,7 @@ Partial Public Class RecordEntryForm
                 columnTotal6 = columnTotal6 + NumTool.GetRoundedVal(Records(recordIndex)(7), 2, NumTool.RoundType.RoundUp)
             Catch ex As Exception
                 MsgBox(Err.Description)
+                ReportGrid.Rows.RemoveAt(rowIndex)
             End Try
         Next
 
