@@ -80,7 +80,7 @@ Partial Public Class RecordEntryForm
         ' first record's entries. Item 8 of that record holds the entries.
         Dim subList As Object = Records(zl)(8)
         For k = 0 To subList.Count - 1
-            DetailGrid().Rows.Add()
+            rowIndex = DetailGrid().Rows.Add()
             ' A failing entry shows the error and the loop goes on. Its grid row has already been
             ' added.
             Try
@@ -138,10 +138,9 @@ Partial Public Class RecordEntryForm
             Try
                 ' The ten values follow the column order: blanks for the index, code, name and
                 ' amount columns, then the six sums.
-                DetailGrid().Rows.Add(StringTable.EmptyText(), StringTable.EmptyText(), StringTable.EmptyText(), StringTable.EmptyText(), red, yel, blu, pRed, pYel, pBlu)
+                rowIndex = DetailGrid().Rows.Add(StringTable.EmptyText(), StringTable.EmptyText(), StringTable.EmptyText(), StringTable.EmptyText(), red, yel, blu, pRed, pYel, pBlu)
 
-                ' rowIndex counts the entries filled in, so it points at the appended total row
-                ' when every entry was filled without error.
+                ' rowIndex holds the index returned for the appended total row.
                 DetailGrid().Rows(rowIndex).DefaultCellStyle.BackColor = Color.LightGray
                 DetailGrid().Rows(rowIndex).DefaultCellStyle.ForeColor = Color.Black
                 DetailGrid().Rows(rowIndex).DefaultCellStyle.Font = New Drawing.Font(StringTable.ReportFontName(), 11, (FontStyle.Bold))
