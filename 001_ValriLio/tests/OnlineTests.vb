@@ -310,6 +310,22 @@ Public Class OnlineTests
         Frm.Close()
     End Sub
 
+    <Fact>
+    Public Sub EInvoiceCsv_BlankLastLineIsSkipped()
+        ImportSalesSheet(Root)
+        Dim Csv As String = Path.Combine(Root, "einvoices.csv")
+        File.WriteAllLines(Csv, {"Sl,IRN,Ack No,Ack Date,Doc No,Doc Type,Doc Date,Value,Buyer GSTIN,Buyer Name,Signed QR Code,E-Ref No",
+                                 "1,a1b2c3,112410000012345,2024-05-15 10:30:00,S-1,Tax Invoice,15/05/2024,1180,27EEEEE4444E1Z5,EPSILON TRADERS,eyJhbGciOiJSUzI1NiJ9.e30.c2ln,", ""})
+        Main.EINVOICEToolStripMenuItem.PerformClick()
+        Dim Frm As eInvoice = Global.My.MyProject.Forms.eInvoice
+        Frm.BtnImport.PerformClick()
+        Frm.TxtImpPath.Text = Csv
+        Frm.BtnImportM.PerformClick()
+        Assert.Equal("a1b2c3", Tool.GetValue(Tool.structY.Con, "SELECT IRN FROM GSALE WHERE BILL='S-1'", True))
+        Assert.Contains(Dialogs.Shown, Function(M) M.Contains("'1' invoice records are updated"))
+        Frm.Close()
+    End Sub
+
     ''' <summary>A GSTR-2B B2B line of May 2024 as olgst.exe's import writes it into GSTR2BMAST.</summary>
     Private Shared Sub Gstr2bLine(ByVal Id As Integer, ByVal BillNo As String, ByVal Gstin As String)
         Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSTR2BMAST (TABID,ASSID,CMONTH,LBLTITLE,BILLNO,BILLDATE,BILLDATESTR,PGSTIN,PNAME,TOTALVAL,GSTR2BMATCHFLAG,ISAMEND,FINYEAR) VALUES (" &
