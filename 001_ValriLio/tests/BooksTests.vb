@@ -212,6 +212,36 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub RTRPLBS_EnterOnTheDetailTotalRowOpensNothing()
+        Schedules("Current assets") = 7
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO ACCOUNT (SRNO,NAME,HEAD) VALUES (7,'Current assets'," & Schedules("Asset") & ")", False)
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Current assets", "Liabilities")
+        Dim Bank As Integer = Account("BANK", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")
+        Dim Jv As New JVBook
+        Jv.Show()
+        PostJV(Jv, Cash, Capital, 1000)
+        PostJV(Jv, Bank, Capital, 500)
+        Jv.Hide()
+        Dim Bs As New RTRPLBS
+        Bs.Flag = Bs.BLSHEET
+        Bs.Show()
+        Bs.RdDblSumm.Checked = True
+        Bs.BtnProceed.PerformClick()
+        Dim Row = Bs.Dg.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DgCredDes").Value & "" = "Current assets")
+        Bs.Dg.CurrentCell = Row.Cells("DgCredDes")
+        Dim Keys As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        GetType(RTRPLBS).GetMethod("Dg_KeyDown", Keys).Invoke(Bs, {Bs.Dg, New KeyEventArgs(Windows.Forms.Keys.Enter)})
+        Assert.Equal(3, Bs.DgDet.RowCount)
+        ' Enter on the total row below the two accounts opens no ledger.
+        Bs.DgDet.CurrentCell = Bs.DgDet.Item("DgDDesc", 2)
+        GetType(RTRPLBS).GetMethod("DgDet_KeyDown", Keys).Invoke(Bs, {Bs.DgDet, New KeyEventArgs(Windows.Forms.Keys.Enter)})
+        Assert.True(Bs.Enabled)
+        Assert.Equal(3, Bs.DgDet.RowCount)
+        Bs.Hide()
+    End Sub
+
+    <Fact>
     Public Sub RBANKCASH_DailyCashBookListsThePostedPayment()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
