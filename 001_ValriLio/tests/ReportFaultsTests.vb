@@ -170,6 +170,26 @@ Public Class ReportFaultsTests
     End Sub
 
     <Fact>
+    Public Sub RINTCAL_CumulativeInterestChartListsEveryParty()
+        Journal(Local, SalesAc, 10000)
+        Journal(PurcAc, Supplier, 6000)
+        ' Balances brought from the year before give each party two years to carry interest over.
+        Tool.DBQuery(Tool.structY.Con, "UPDATE BALANCE SET OPBAL = 5000, OPDATE = '20230501' WHERE SRNO = " & Local, False)
+        Tool.DBQuery(Tool.structY.Con, "UPDATE BALANCE SET OPBAL = -3000, OPDATE = '20230501' WHERE SRNO = " & Supplier, False)
+        Global.My.MyProject.Forms.PrintOpt.RdSpec.Checked = True
+        Dim Frm As New RINTCAL
+        Frm.Show()
+        Frm.chkCumm.Checked = True
+        Frm.TxtParty.HelpIDArr = {0, Local, Supplier}
+        plbs.filestr = ""
+        Frm.R_Intrest()
+        Frm.Close()
+        Assert.Matches("<td>LOCAL BUYER\s*</td><td>\s*[1-9][0-9.]*</td><td></td>", plbs.filestr)
+        ' The supplier's first year starts from its own brought-forward balance: 3000 over 336 days.
+        Assert.Matches("<td>RAM SUPPLIERS\s*</td><td>-</td><td>\s*504\.00</td>", plbs.filestr)
+    End Sub
+
+    <Fact>
     Public Sub RGLEDGER_LedgerOfAllAccountsAndOfOneListsTheEntries()
         Journal(Local, SalesAc, 2500)
         Dim Frm As New RGLEDGER
