@@ -299,6 +299,33 @@ Public Class RegisterReportsTests
     End Sub
 
     <Fact>
+    Public Sub RPSREG_DueChartCountsTheOutstandingInterestOnce()
+        ' A pre-GST sale of 1000 due 01/07/2024, 400 of it cleared on 31/07/2024.
+        Dim Bill As PurcSale = Global.My.MyProject.Forms.PurcSale
+        Bill.OptionFlag = Transactions.T_SALES
+        Bill.Show()
+        Bill.BtnNew.PerformClick()
+        Bill.DtDATE.Text = "20/06/2024" : Bill.TxtBILL.Text = "15"
+        Bill.TxtTradAcNm.SetHelpValue(SalesAc) : Bill.TxtPartyNm.SetHelpValue(Buyer)
+        Bill.CboBTYPE.SelectedIndex = 0
+        Bill.TxtDISCV.Text = "1000" : Bill.CalcTotBillAmt()
+        Bill.Btnsave.PerformClick()
+        Bill.Close()
+        Tool.DBQuery(Tool.structY.Con, "UPDATE SALE SET ClrAmt = 400, Discount = 0, Due = '20240701', DelDate = '20240731' WHERE Bill = '15'", False)
+        Tool.DateToday = #8/30/2024# : Tool.DateTodayStr = "20240830"
+        Dim Frm As RPSREG = Global.My.MyProject.Forms.RPSREG
+        Frm.Flag = Transactions.T_SALES
+        Frm.Show()
+        Frm.RdInvDue.Checked = True
+        Frm.TxtIntrRate.Text = "12" : Frm.TxtIntDay.Text = "365"
+        plbs.filestr = ""
+        Frm.R_PurSal()
+        Frm.Close()
+        ' 600 outstanding for 60 days at 12% (11.84) and 400 cleared 30 days late (3.95).
+        Assert.Matches("<td>\s*600\.00</td><td>\s*15\.79</td><td>\s*615\.79</td>", plbs.filestr)
+    End Sub
+
+    <Fact>
     Public Sub RINTCAL_SupplierChartInWindowFormat()
         Journal(PurcAc, Supplier, 6000)
         Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
