@@ -293,6 +293,28 @@ Public Class BankCashTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>
+    ''' The day summary of a bank that a cheque overdraws shows the day's credit balance without a
+    ''' minus sign before "Cr", in DOS and window format.
+    ''' </summary>
+    <Fact>
+    Public Sub RBANKCASH_DaySummaryOfAnOverdrawnBankShowsItsCreditBalance()
+        Dim Frm As Company = Opened("OVERDRAWN LTD")
+        Dim Bank As Integer = Account("CITY BANK", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Buyer As Integer = Account("NASIK BUYER", Transactions.T_CUSTOMER, "Sundry debtors - customer", "Liabilities")
+        Dim Book As BBook = BankBook(Main.CHEQUEENTRYToolStripMenuItem, Bank)
+        Entry(Book, Buyer, 600)
+        Book.Close()
+        Menu(Main.BANKBOOKToolStripMenuItem)
+        Dim R As RBANKCASH = Global.My.MyProject.Forms.RBANKCASH
+        R.txtBank.SetHelpValue(Bank)
+        R.RdDaySum.Checked = True
+        Assert.Matches("\|\s+600\.00 Cr", Generate(R.BtnProceed, "DOS"))
+        Assert.Matches(">\s*600\.00 Cr", Generate(R.BtnProceed, "WINDOW"))
+        R.Close()
+        Finish(Frm)
+    End Sub
+
     ''' <summary>A cash payment of 250 to the party saved through CASH PAID (CBook); returns the open window.</summary>
     Private Shared Function PayCash(ByVal Cash As Integer, ByVal PartyId As Integer, ByVal Dt As String) As CBook
         Menu(Main.CASHPAIDToolStripMenuItem)
