@@ -242,6 +242,19 @@ Public Class MastersTests
         S.Close() : P.Hide()
     End Sub
 
+    ''' <summary>Alt+F4 on the account list closes the window's way; it does not ask to remove the account (F4 does).</summary>
+    <Fact>
+    Public Sub Party_AltF4DoesNotAskToRemoveTheAccount()
+        Dim P As New Party
+        P.OptionFlag = P.TRANSACTION
+        P.Show()
+        P.DgLedger.CurrentCell = P.DgLedger.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(P.DgSRNO.Name).Value = Local).Cells(P.DgNAME.Name)
+        Run(P, "OnKeyDown", New KeyEventArgs(Keys.Alt Or Keys.F4))
+        Application.DoEvents()
+        Assert.DoesNotContain("Do you Really Wish to Remove this Account ?", Dialogs.Shown)
+        P.Close()
+    End Sub
+
     ''' <summary>
     ''' The common master schedules (Company's Schedules button) are those of the chosen account
     ''' format in MASTERS.MDB: only its rows are listed, and a new one is made in that format there.
