@@ -10,7 +10,7 @@ Partial Public Class eInvoice
     ''' <summary>
     ''' This writes the first worksheet as CSV beside the workbook, named after the sheet. For
     ''' example, C:\data\inv.xlsx with sheet Sheet1 gives C:\data\Sheet1.csv. Errors are swallowed,
-    ''' and the result is "" when the path was never built.
+    ''' and the result is "" when the export fails.
     ''' </summary>
     Private Function GetCSVFile(ByVal xXlPath As String) As String
         Dim CSVF As String = ""
@@ -29,6 +29,7 @@ Partial Public Class eInvoice
             End If
             xWs.SaveAs(CSVF, Microsoft.Office.Interop.Excel.XlFileFormat.xlCSV)
         Catch ex As Exception
+            CSVF = ""
         Finally
             Try
                 If xWb IsNot Nothing Then xWb.Close(False)
@@ -272,6 +273,8 @@ Partial Public Class eInvoice
         ' it.
         For Cntr As Integer = 1 To CntrLines.Length - 1
             Dim ItmElm() As String = SplitCsvLine(CntrLines(Cntr))
+            ' A blank or short line, e.g. a blank last line, is skipped.
+            If ItmElm.Length <= XEFREFNo Then ProgressBar1.Value = ProgressBar1.Value + 1 : Continue For
             ' Any-case "CREDIT NOTE" goes to purchases. ENTFLAG is 1 only for exactly "Tax
             ' Invoice". The buyer GSTIN must also match PGSTNo.
             xSrno = GetValue(structY.Con, "SELECT SRNO FROM " & IIf(ItmElm(XDocType).ToUpper = "CREDIT NOTE", "GPURCH", "GSALE") & " WHERE ENTFLAG=" & IIf(ItmElm(XDocType) = "Tax Invoice", "1", "2") & " AND (BILL='" & SqlStr(ItmElm(XDocInfo)) & "' OR BILL='" &

@@ -53,6 +53,7 @@ Partial Public Class ReportForm3
                 ' anything to report.
                 DataHelpers.ConnectionHolder2.reader.Read()
                 If DataHelpers.ConnectionHolder2.reader.HasRows Then
+                    Dim countBefore As Integer = rows.Count
                     Try
                         ' Choice13 takes only accounts whose closing balance is above zero, and
                         ' BackupPrefix only those below zero. An account with a zero closing
@@ -78,7 +79,7 @@ Partial Public Class ReportForm3
                             ' one side. For example, opening 100 with debit 40 gives a debit cell
                             ' of 140 and leaves the credit cell at the credit column value.
                             rows(rowIndex)(ColumnDebit) = DataHelpers.ConnectionHolder2.reader.Item(debitColumn) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) > 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
-                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(creditColumn) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
+                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(creditColumn) - IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
                             rows(rowIndex)(ColumnClosing) = DataHelpers.ConnectionHolder2.reader.Item(closingColumn)
 
                             ' Totals are summed from the row cells, not the reader, so they
@@ -105,7 +106,7 @@ Partial Public Class ReportForm3
                             rows(rowIndex)(ColumnExtra2) = StringTable.BlankText()
                             rows(rowIndex)(ColumnOpening) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267())
                             rows(rowIndex)(ColumnDebit) = DataHelpers.ConnectionHolder2.reader.Item(debitColumn) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) > 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
-                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(creditColumn) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
+                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(creditColumn) - IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
                             rows(rowIndex)(ColumnClosing) = DataHelpers.ConnectionHolder2.reader.Item(closingColumn)
 
                             totals(1) = totals(1) + rows(rowIndex)(ColumnOpening)
@@ -117,6 +118,7 @@ Partial Public Class ReportForm3
                         End If
                     Catch
 
+                        If rows.Count > countBefore Then rows.RemoveAt(countBefore)
                     End Try
                 End If
                 ' Closes the command and reader held in ConnectionHolder2 once this account's row
@@ -131,6 +133,7 @@ Partial Public Class ReportForm3
                 DataHelpers.ConnectionHolder2.reader = DataHelpers.ConnectionHolder2.command.ExecuteReader
                 DataHelpers.ConnectionHolder2.reader.Read()
                 If DataHelpers.ConnectionHolder2.reader.HasRows Then
+                    Dim countBefore As Integer = rows.Count
                     Try
                         ' The sign rule here is the same as in the date-limited branch, applied to
                         ' the overall closing column.
@@ -146,7 +149,7 @@ Partial Public Class ReportForm3
                             rows(rowIndex)(ColumnExtra2) = StringTable.BlankText()
                             rows(rowIndex)(ColumnOpening) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267())
                             rows(rowIndex)(ColumnDebit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14470()) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) > 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
-                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14472()) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
+                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14472()) - IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
                             rows(rowIndex)(ColumnClosing) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14474())
 
                             totals(1) = totals(1) + rows(rowIndex)(ColumnOpening)
@@ -167,7 +170,7 @@ Partial Public Class ReportForm3
                             rows(rowIndex)(ColumnExtra2) = StringTable.BlankText()
                             rows(rowIndex)(ColumnOpening) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267())
                             rows(rowIndex)(ColumnDebit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14470()) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) > 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
-                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14472()) + IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
+                            rows(rowIndex)(ColumnCredit) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14472()) - IIf(DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()) < 0.0, DataHelpers.ConnectionHolder2.reader.Item(StringTable.ResourceString14267()), 0.0)
                             rows(rowIndex)(ColumnClosing) = DataHelpers.ConnectionHolder2.reader.Item(StringTable.GetString14474())
 
                             totals(1) = totals(1) + rows(rowIndex)(ColumnOpening)
@@ -179,6 +182,7 @@ Partial Public Class ReportForm3
                         End If
                     Catch
 
+                        If rows.Count > countBefore Then rows.RemoveAt(countBefore)
                     End Try
                 End If
                 DataHelpers.CloseCommand(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
