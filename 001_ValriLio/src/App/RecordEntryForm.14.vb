@@ -73,8 +73,8 @@ Namespace App
                 rowCount = 0
                 Do While _oleDbReader.Read
                     If Not IsNothing(progress) Then
-                        ReportProgressBar.PerformStep()
-                        ReportProgressBar.Update()
+                        progress.PerformStep()
+                        progress.Update()
                     End If
 
                     value1 = Val(NumTool.GetRoundedVal(_oleDbReader(amountColumn1).ToString, 2, NumTool.RoundType.Normal))
@@ -91,7 +91,7 @@ Namespace App
 
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ConfirmedRowDeleteQuery & recordId & StringTable.QueryEnd, True, True, StringTable.EmptyString)
                         sql = StringTable.ReportUpdateText
-                        sql &= StringTable.NameFieldText & nameValue & StringTable.DateFieldText & dateValue & StringTable.SerialFieldText & rowCount & StringTable.GetString1076
+                        sql &= StringTable.NameFieldText & nameValue.Replace("'", "''") & StringTable.DateFieldText & dateValue & StringTable.SerialFieldText & rowCount & StringTable.GetString1076
                         sql &= StringTable.Amount1FieldText & value1 & StringTable.Amount2FieldText & value2 & StringTable.GetString1076
                         sql &= StringTable.Amount3FieldText & value3 & StringTable.Amount4FieldText & value4 & StringTable.Amount5FieldText & value5 & StringTable.Amount6FieldText & value6
                         sql &= StringTable.GetText3782 & recordId
@@ -182,7 +182,7 @@ Namespace App
 
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.RowDeleteQuery & recordId & StringTable.QueryEnd, True, True, StringTable.EmptyString)
                         sql = StringTable.ReportUpdateText
-                        sql &= StringTable.NameFieldText & nameValue & StringTable.DateFieldText & dateValue & StringTable.SerialFieldText & rowCount & StringTable.GetString1076
+                        sql &= StringTable.NameFieldText & nameValue.Replace("'", "''") & StringTable.DateFieldText & dateValue & StringTable.SerialFieldText & rowCount & StringTable.GetString1076
                         sql &= StringTable.Amount1FieldText & value1 & StringTable.Amount2FieldText & value2 & StringTable.GetString1076
                         sql &= StringTable.Amount3FieldText & value3 & StringTable.Amount4FieldText & value4 & StringTable.Amount5FieldText & value5 & StringTable.Amount6FieldText & value6
                         sql &= StringTable.GetText3782 & recordId
@@ -361,7 +361,7 @@ Namespace App
             Try
                 If LookupKey.Trim = StringTable.EmptyString Then Return
                 If BatchComboBox.SelectedIndex > 0 Then
-                    ExportFile = StringTable.BatchFilterText & BatchComboBox.SelectedIndex - 1 & StringTable.GetString1059
+                    BatchNo = StringTable.BatchFilterText & BatchComboBox.SelectedIndex - 1 & StringTable.GetString1059
                 Else
                     BatchNo = StringTable.EmptyString
                 End If
