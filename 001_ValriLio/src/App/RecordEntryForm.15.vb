@@ -48,6 +48,7 @@ Partial Public Class RecordEntryForm
             WKB = WKBOOKS.Open(DataHelpers.TemplateFolder & StringTable.GetString1043() & V_filename)
         Catch ex As Exception
             MsgBox(Err.Description, vbInformation)
+            If APP IsNot Nothing Then APP.Quit()
             ' Exit Function here returns Nothing to the caller.
             Exit Function
         End Try
@@ -56,10 +57,10 @@ Partial Public Class RecordEntryForm
         Dim vHo As Boolean = True
 
         Try
+            WKS = WKB.Worksheets(StringTable.MainSheetName())
             ' Hides the HiddenSheetName sheet through late binding. If that sheet is absent, the
             ' failure is swallowed and the rest of this block is skipped.
             CallByName(WKB.Worksheets(StringTable.HiddenSheetName()), StringTable.VisiblePropertyName(), CallType.Let, False)
-            WKS = WKB.Worksheets(StringTable.MainSheetName())
             WKB.CheckCompatibility = False
 
         Catch ex As Exception
@@ -316,6 +317,9 @@ Partial Public Class RecordEntryForm
 
                     Catch ex As Exception
 
+                    Finally
+                        If _oleDbReader IsNot Nothing Then _oleDbReader.Close()
+                        If _command IsNot Nothing Then _command.Dispose()
                     End Try
                 Catch ex As Exception
 
@@ -412,15 +416,15 @@ Partial Public Class RecordEntryForm
                 ' columns.
                 If DataHelpers.currentPeriod >= 2021 And pZero Then
 
-                    WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.GetText3650() & vRowNum).Font.Color = Color.DarkBlue
-                    WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.GetText3650() & vRowNum).Interior.Color = Color.LightBlue
+                    WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.GetText3650() & vRowNum).Font.Color = System.Drawing.ColorTranslator.ToOle(Color.DarkBlue)
+                    WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.GetText3650() & vRowNum).Interior.Color = System.Drawing.ColorTranslator.ToOle(Color.LightBlue)
                     WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.GetText3650() & vRowNum).Font.Size = StringTable.TotalFontSize()
                     WKS.Range(StringTable.LazyString2010() & vRowNum, StringTable.CachedText1434() & vRowNum).Merge()
                     WKS.Range(StringTable.LazyString2010() & vRowNum, StringTable.CachedText1434() & vRowNum).Value(Reflection.Missing.Value) = StringTable.GrandTotalText()
                     WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.GetText3650() & vRowNum).RowHeight = StringTable.ItemRowHeight()
                 Else
-                    WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.ColumnName10() & vRowNum).Font.Color = Color.DarkBlue
-                    WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.ColumnName10() & vRowNum).Interior.Color = Color.LightBlue
+                    WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.ColumnName10() & vRowNum).Font.Color = System.Drawing.ColorTranslator.ToOle(Color.DarkBlue)
+                    WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.ColumnName10() & vRowNum).Interior.Color = System.Drawing.ColorTranslator.ToOle(Color.LightBlue)
                     WKS.Range(StringTable.CachedText1436() & vRowNum, StringTable.ColumnName10() & vRowNum).Font.Size = StringTable.TotalFontSize()
                     WKS.Range(StringTable.LazyString2010() & vRowNum, StringTable.CachedText1434() & vRowNum).Merge()
                     WKS.Range(StringTable.LazyString2010() & vRowNum, StringTable.LazyString2010() & vRowNum).Value(Reflection.Missing.Value) = StringTable.GrandTotalText()
