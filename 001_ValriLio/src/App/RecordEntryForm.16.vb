@@ -21,8 +21,8 @@ Partial Public Class RecordEntryForm
 
         Dim UnitList As New ArrayList '单位数目
 
-        Dim oleb_oDR As System.Data.OleDb.OleDbDataReader
-        Dim oleb_oCmd As OleDb.OleDbCommand
+        Dim oleb_oDR As System.Data.OleDb.OleDbDataReader = Nothing
+        Dim oleb_oCmd As OleDb.OleDbCommand = Nothing
 
         Dim CologList As New ArrayList
 
@@ -161,7 +161,7 @@ Partial Public Class RecordEntryForm
                 ''''''''数量
                 CologList(jndex)(1) += Val(oleb_oDR(StringTable.GetString3840).ToString)
 
-                CologList(jndex)(12) = oleb_oDR(StringTable.GetString3848).ToString
+                If jndex <> 16 Then CologList(jndex)(12) = oleb_oDR(StringTable.GetString3848).ToString
 
                 CologList(jndex)(2) += Val(GetRoundedVal(oleb_oDR(StringTable.GetString3839), 2, RoundType.LL))
                 CologList(jndex)(3) += Val(GetRoundedVal(oleb_oDR(StringTable.GetString3835), 2, RoundType.LL))
@@ -170,9 +170,10 @@ Partial Public Class RecordEntryForm
                 CologList(jndex)(6) += Val(GetRoundedVal(oleb_oDR(StringTable.CachedText1283), 2, RoundType.LL))
                 CologList(jndex)(7) += Val(GetRoundedVal(oleb_oDR(StringTable.GetString3838), 2, RoundType.LL))
             End While
-            DataHelpers.ExecuteNonQuery(oleb_oCmd, oleb_oDR)
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If oleb_oDR IsNot Nothing Then DataHelpers.ExecuteNonQuery(oleb_oCmd, oleb_oDR)
         End Try
 
         GetProgressBar().Value = 0
