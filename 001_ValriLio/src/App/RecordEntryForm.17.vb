@@ -12,6 +12,7 @@ Partial Public Class RecordEntryForm
 
         Dim selectedCount As Integer = 0
         Dim itemId As Integer = 0
+        Dim lastError As String = Nothing
 
         Try
             For rowIndex As Integer = 0 To MainGrid.RowCount - 1
@@ -102,10 +103,12 @@ Partial Public Class RecordEntryForm
 
                                                                 End If
                                                                 DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
-                                                            Catch
+                                                            Catch ex As Exception
+                                                                lastError = ex.Message
                                                             End Try
                                                         End If
-                                                    Catch
+                                                    Catch ex As Exception
+                                                        lastError = ex.Message
                                                     End Try
                                                 Loop
                                                 If readCount > 0 Then
@@ -118,15 +121,18 @@ Partial Public Class RecordEntryForm
                                                         sql += StringTable.GetText3775 & value1 & StringTable.GetText3776 & value2 & StringTable.ThirdValueSql & value3 & StringTable.GetText3778 & value4
                                                         sql += StringTable.GetText3677 & itemId
                                                         DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
-                                                    Catch
+                                                    Catch ex As Exception
+                                                        lastError = ex.Message
                                                     End Try
                                                     selectedCount += 1
                                                 End If
                                                 DataHelpers.ExecuteNonQuery(command, reader, Nothing)
-                                            Catch
+                                            Catch ex As Exception
+                                                lastError = ex.Message
                                             End Try
                                         End If
-                                    Catch
+                                    Catch ex As Exception
+                                        lastError = ex.Message
                                     End Try
                                 End If
 
@@ -135,8 +141,9 @@ Partial Public Class RecordEntryForm
                         Next
                         If selectedCount > 0 Then
                             RefreshGridData()
-                            MsgBox(StringTable.BatchUpdateDone, MsgBoxStyle.Information)
+                            If lastError Is Nothing Then MsgBox(StringTable.BatchUpdateDone, MsgBoxStyle.Information)
                         End If
+                        If lastError IsNot Nothing Then MsgBox(lastError, MsgBoxStyle.Critical)
                     End If
                 End If
             End If
@@ -268,6 +275,10 @@ Partial Public Class RecordEntryForm
             Dim hasSelection As Boolean = False
             For rowIndex As Integer = 0 To MainGrid.Rows.Count - 1
                 If MainGrid.Item(StringTable.GetText3662, rowIndex).Value = True Then
+                    If Not AllowDelete AndAlso Val(Convert.ToString(MainGrid.Item(StringTable.GetText3663, rowIndex).Value)) <> 0 Then
+                        MsgBox(StringTable.EditLockedMessage(), MsgBoxStyle.Information)
+                        Exit Sub
+                    End If
                     Try
                         selectedRows.Add(New Object(2) {MainGrid.Item(StringTable.GetText3667, rowIndex).Value, rowIndex, Nothing})
                         hasSelection = True
@@ -295,10 +306,12 @@ Partial Public Class RecordEntryForm
                             sql += StringTable.GetString3789 & IIf(Val(DateMaskedTextBox.Text) = 0, StringTable.DefaultText, DateMaskedTextBox.Text) & StringTable.GetString1059
 
                             sql += StringTable.GetText3753 & _recordId
-                            DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
+                            If Not DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True) Then Exit Sub
                             dateValue = DateHelper.ToCompactDate(DateMaskedTextBox.Text)
                             dateText = DateMaskedTextBox.Text
-                        Catch
+                        Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Critical)
+                            Exit Sub
                         End Try
                     Else
                         Try
@@ -306,8 +319,10 @@ Partial Public Class RecordEntryForm
                             sql += StringTable.SetStatusSql & statusText & StringTable.ClearDateSql
 
                             sql += StringTable.GetText3753 & _recordId
-                            DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
-                        Catch
+                            If Not DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True) Then Exit Sub
+                        Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Critical)
+                            Exit Sub
                         End Try
                     End If
                 Else
@@ -316,8 +331,10 @@ Partial Public Class RecordEntryForm
                         sql += StringTable.SetStatusSql & statusText & StringTable.ClearDateSql
 
                         sql += StringTable.GetText3753 & _recordId
-                        DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
-                    Catch
+                        If Not DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True) Then Exit Sub
+                    Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
+                        Exit Sub
                     End Try
                 End If
 
@@ -343,7 +360,7 @@ Partial Public Class RecordEntryForm
                                     sql += StringTable.GetString3789 & IIf(Val(DateMaskedTextBox.Text) = 0, StringTable.DefaultText, DateMaskedTextBox.Text) & StringTable.GetString1059
 
                                     sql += StringTable.GetText3753 & _recordId
-                                    DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
+                                    If Not DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True) Then Continue For
                                     dateValue = DateHelper.ToCompactDate(DateMaskedTextBox.Text)
                                     dateText = DateMaskedTextBox.Text
                                 Catch
@@ -354,7 +371,7 @@ Partial Public Class RecordEntryForm
                                     sql += StringTable.SetStatusSql & statusText & StringTable.ClearDateSql
 
                                     sql += StringTable.GetText3753 & _recordId
-                                    DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
+                                    If Not DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True) Then Continue For
                                 Catch
                                 End Try
                             End If
@@ -364,7 +381,7 @@ Partial Public Class RecordEntryForm
                                 sql += StringTable.SetStatusSql & statusText & StringTable.ClearDateSql
 
                                 sql += StringTable.GetText3753 & _recordId
-                                DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True)
+                                If Not DBQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True) Then Continue For
                             Catch
                             End Try
                         End If
