@@ -282,7 +282,7 @@ Partial Public Class RecordEntryForm
     '進行儲存詳細資料
     Private Sub OnSaveEditClick(ByVal sender As Object, ByVal e As EventArgs)
 
-        MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, CStr(StringTable.CachedText1268() & CustomerName & StringTable.GetString3797() & DetailNoteTextBox.Text & StringTable.GetString3798() & DateHelper.ToCompactDate(DetailDateBox.Text) & StringTable.GetString3799() & IIf(DetailDateBox.IsBlankDate(StringTable.BlankText(), False), StringTable.BlankText(), DetailDateBox.Text) & StringTable.GetString3800() & DetailRemarkTextBox.Text & StringTable.GetText3757() & _recordId), False)
+        MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, CStr(StringTable.CachedText1268() & CustomerName & StringTable.GetString3797() & Replace(DetailNoteTextBox.Text, "'", "''") & StringTable.GetString3798() & DateHelper.ToCompactDate(DetailDateBox.Text) & StringTable.GetString3799() & IIf(DetailDateBox.IsBlankDate(StringTable.BlankText(), False), StringTable.BlankText(), DetailDateBox.Text) & StringTable.GetString3800() & Replace(DetailRemarkTextBox.Text, "'", "''") & StringTable.GetText3757() & _recordId), False)
 
         RecordsGrid.CurrentRow.Cells(StringTable.GetString3861()).Value = DetailNoteTextBox.Text
         RecordsGrid.CurrentRow.Cells(StringTable.GetString3862()).Value = CStr(IIf(DetailDateBox.IsBlankDate(StringTable.BlankText(), False), StringTable.BlankText(), DetailDateBox.Text))
@@ -341,7 +341,8 @@ Partial Public Class RecordEntryForm
             '開啟所在檔案
             DataHelpers.RunProgram(csvFilePath)
         Catch ex As Exception
-
+            My.Forms.ProgressForm.Close()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
