@@ -43,15 +43,15 @@ Partial Public Class RecordEntryForm
                 If Not ManualCodeCheckBox.Checked Then CodeTextBox.Text = Row(0)
                 xxSQL = StringTable.DefaultText
                 xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3713
-                xxSQL += (StringTable.GetText3714 & CodeTextBox.Text.Trim & StringTable.GetText3715 & IIf(Val(StartDateMaskedTextBox.Text) = 0, 0, DateHelper.ToCompactDate(StartDateMaskedTextBox.Text)) & StringTable.GetString1076)
+                xxSQL += (StringTable.GetText3714 & CodeTextBox.Text.Trim.Replace("'", "''") & StringTable.GetText3715 & IIf(Val(StartDateMaskedTextBox.Text) = 0, 0, DateHelper.ToCompactDate(StartDateMaskedTextBox.Text)) & StringTable.GetString1076)
                 xxSQL += (StringTable.GetText3716 & IIf(Val(StartDateMaskedTextBox.Text) = 0, 0, StartDateMaskedTextBox.Text) & StringTable.GetString1094)
-                xxSQL += (StringTable.GetText3717 + NameTextBox.Text + StringTable.GetText3718 & IIf(Val(DateMaskedTextBox.Text) = 0, 0, DateHelper.ToCompactDate(DateMaskedTextBox.Text)) & StringTable.GetString1076)
+                xxSQL += (StringTable.GetText3717 + NameTextBox.Text.Replace("'", "''") + StringTable.GetText3718 & IIf(Val(DateMaskedTextBox.Text) = 0, 0, DateHelper.ToCompactDate(DateMaskedTextBox.Text)) & StringTable.GetString1076)
                 xxSQL += (StringTable.GetText3719 & Val(QuantityTextBox.Text) & StringTable.GetText3720 & IIf(AllowDelete, 1, 0) & StringTable.GetText3721 & Val(PriceTextBox.Text) & StringTable.GetString1076)
-                xxSQL += (StringTable.GetText3722 & IIf(PeriodType = 0, StringTable.LazyString2010, StringTable.CachedString700) & StringTable.GetText3723 & RemarkTextBox.Text & StringTable.GetString1094)
+                xxSQL += (StringTable.GetText3722 & IIf(PeriodType = 0, StringTable.LazyString2010, StringTable.CachedString700) & StringTable.GetText3723 & RemarkTextBox.Text.Replace("'", "''") & StringTable.GetString1094)
                 xxSQL += StringTable.GetText3724 & ResolveTableName(TableComboBox.Text, False) + StringTable.GetText3725 & CategoryComboBox.Text + StringTable.GetString1094
-                xxSQL += StringTable.GetText3726 & AddressTextBox.Text + StringTable.GetText3727 & PhoneTextBox.Text + StringTable.GetText3728 & Val(AmountTextBox.Text) & StringTable.GetString1076
+                xxSQL += StringTable.GetText3726 & AddressTextBox.Text.Replace("'", "''") + StringTable.GetText3727 & PhoneTextBox.Text.Replace("'", "''") + StringTable.GetText3728 & Val(AmountTextBox.Text) & StringTable.GetString1076
                 xxSQL += StringTable.GetText3729 & Val(RateTextBox.Text) & StringTable.GetText3730 & Val(TaxTextBox.Text) & StringTable.GetString1076
-                xxSQL += StringTable.GetText3731 & NoteTextBox.Text + StringTable.GetText3732 & StatusComboBox.Text + StringTable.GetString1094
+                xxSQL += StringTable.GetText3731 & NoteTextBox.Text.Replace("'", "''") + StringTable.GetText3732 & StatusComboBox.Text + StringTable.GetString1094
                 xxSQL += (StringTable.GetText3733 & Mid(TypeComboBox.Text, 1, 1) & StringTable.GetText3734 & IIf(ActiveCheckBox.Checked, 1, 0) & StringTable.GetText3735 & Val(DiscountTextBox.Text) & StringTable.GetString1076)
                 xxSQL += StringTable.GetText3736 & Val(FeeTextBox.Text) & StringTable.GetText3737 & Val(DepositTextBox.Text) & StringTable.GetString1076
                 xxSQL += StringTable.GetText3738 & Val(Extra1TextBox.Text) & StringTable.GetString1076
@@ -76,7 +76,7 @@ Partial Public Class RecordEntryForm
                 If AllowDelete Or AdjustmentPanel.Visible Then
                     xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3713
                     xxSQL += (StringTable.GetText3750 & IIf(Val(AdjustDateMaskedTextBox.Text) = 0, 0, AdjustDateMaskedTextBox.Text) & StringTable.GetString1094)
-                    xxSQL += (StringTable.GetText3751 & AdjustNoteTextBox.Text & StringTable.GetText3752 & IIf(Val(AdjustDateMaskedTextBox.Text) = 0, 0, DateHelper.ToCompactDate(AdjustDateMaskedTextBox.Text)) & StringTable.DefaultText)
+                    xxSQL += (StringTable.GetText3751 & AdjustNoteTextBox.Text.Replace("'", "''") & StringTable.GetText3752 & IIf(Val(AdjustDateMaskedTextBox.Text) = 0, 0, DateHelper.ToCompactDate(AdjustDateMaskedTextBox.Text)) & StringTable.DefaultText)
                     xxSQL += StringTable.GetText3753 & _recordId
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, xxSQL, True, True, StringTable.DefaultText)
                     xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3713
@@ -90,15 +90,15 @@ Partial Public Class RecordEntryForm
                     xxSQL += StringTable.GetText3753 & _recordId
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, xxSQL, True, True, StringTable.DefaultText)
                 End If
-                xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3756 & ReferenceTextBox.Text.Trim & StringTable.GetText3757 & _recordId
+                xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3756 & ReferenceTextBox.Text.Trim.Replace("'", "''") & StringTable.GetText3757 & _recordId
                 MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, xxSQL, True)
                 xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3758 & IIf(ReferenceCheckBox.Checked, 1, 0) & StringTable.GetText3757 & _recordId
                 MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, xxSQL, True)
                 Try
                     If _accessLevel = 1 And TypeComboBox.SelectedIndex = 2 Then
                         xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3713
-                        xxSQL += StringTable.GetText3759 & ModeComboBox.SelectedIndex & StringTable.GetText3760 & ModeValueTextBox.Text & StringTable.GetString1094
-                        xxSQL += (StringTable.GetText3761 & DataHelpers.MapColumnIndex(ModeFieldComboBox.SelectedIndex, StringTable.DefaultText) & StringTable.GetText3762 & ModeNoteTextBox.Text.Trim & StringTable.GetString1059)
+                        xxSQL += StringTable.GetText3759 & ModeComboBox.SelectedIndex & StringTable.GetText3760 & ModeValueTextBox.Text.Replace("'", "''") & StringTable.GetString1094
+                        xxSQL += (StringTable.GetText3761 & DataHelpers.MapColumnIndex(ModeFieldComboBox.SelectedIndex, StringTable.DefaultText) & StringTable.GetText3762 & ModeNoteTextBox.Text.Trim.Replace("'", "''") & StringTable.GetString1059)
                         xxSQL += StringTable.GetText3710 & _recordId
                         MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, xxSQL, True)
                     Else
@@ -110,8 +110,8 @@ Partial Public Class RecordEntryForm
                     End If
                 Catch
                 End Try
-                Dim xxCode$ = MDBTool.GetValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3765 & ProductName & StringTable.GetText3766 & Row(0) & StringTable.GetString1059, True)
-                xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3767 & xxCode + StringTable.GetText3768 & IIf(ReferenceCheckBox.Checked, 1, 0) & StringTable.GetText3769 & ReferenceTextBox.Text.Trim & StringTable.GetText3757 & _recordId
+                Dim xxCode$ = MDBTool.GetValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3765 & ProductName & StringTable.GetText3766 & Row(0).Replace("'", "''") & StringTable.GetString1059, True)
+                xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetText3767 & xxCode + StringTable.GetText3768 & IIf(ReferenceCheckBox.Checked, 1, 0) & StringTable.GetText3769 & ReferenceTextBox.Text.Trim.Replace("'", "''") & StringTable.GetText3757 & _recordId
                 MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, xxSQL, True)
                 MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3770 & CustomerName & StringTable.GetText3771 & IIf(ManualCodeCheckBox.Checked, 1, 0) & StringTable.GetText3710 & _recordId, False)
                 Try
@@ -147,7 +147,7 @@ Partial Public Class RecordEntryForm
                 End Try
                 Try
                     If _accessLevel = 9 And TypeComboBox.SelectedIndex = 2 Then
-                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & CustomerName & StringTable.GetString3786 & ExtraCodeTextBox.Text.Trim & StringTable.GetText3757 & _recordId, False, True, StringTable.DefaultText)
+                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & CustomerName & StringTable.GetString3786 & ExtraCodeTextBox.Text.Trim.Replace("'", "''") & StringTable.GetText3757 & _recordId, False, True, StringTable.DefaultText)
                     Else
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & CustomerName & StringTable.GetString3787 & _recordId, False, True, StringTable.DefaultText)
                     End If
@@ -165,7 +165,7 @@ Partial Public Class RecordEntryForm
                 End Try
                 Try
                     If (_accessLevel = 1) And (StatusComboBox.Text = StringTable.StatusText) Then
-                        xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetString3790 & ApprovalTextBox.Text.ToString & StringTable.GetString3791 & _recordId
+                        xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetString3790 & ApprovalTextBox.Text.ToString.Replace("'", "''") & StringTable.GetString3791 & _recordId
                         MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, xxSQL, True)
                     Else
                         xxSQL = StringTable.CachedText1268 & CustomerName & StringTable.GetString3792 & _recordId
@@ -177,16 +177,18 @@ Partial Public Class RecordEntryForm
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & CustomerName & StringTable.GetString3795 & IIf((_accessLevel = 1) And (TypeComboBox.SelectedIndex = 1) And CanEdit, StringTable.GetString1018, StringTable.GetString1102) & StringTable.GetString3796 & _recordId, False, True, StringTable.DefaultText)
                 If DataHelpers.RunCounter >= 2021 Then
                     Try
-                        MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & CustomerName & StringTable.GetString3797 & DocumentNoTextBox.Text & StringTable.GetString3798 & DateHelper.ToCompactDate(DocumentDatePicker.Text) & StringTable.GetString3799 + IIf(DocumentDatePicker.IsBlankDate(StringTable.DefaultText, False), StringTable.DefaultText, DocumentDatePicker.Text) & StringTable.GetString3800 & DocumentNoteTextBox.Text & StringTable.GetText3757 & _recordId, False)
+                        MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & CustomerName & StringTable.GetString3797 & DocumentNoTextBox.Text.Replace("'", "''") & StringTable.GetString3798 & DateHelper.ToCompactDate(DocumentDatePicker.Text) & StringTable.GetString3799 + IIf(DocumentDatePicker.IsBlankDate(StringTable.DefaultText, False), StringTable.DefaultText, DocumentDatePicker.Text) & StringTable.GetString3800 & DocumentNoteTextBox.Text.Replace("'", "''") & StringTable.GetText3757 & _recordId, False)
                     Catch ex As Exception
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & CustomerName & StringTable.GetString3801 & _recordId, False, True, StringTable.DefaultText())
                     End Try
                 End If
             Catch
                 MsgBox(Err.Description, vbCritical, Err.Source)
+                Return False
             End Try
         Catch
             MsgBox(Err.Description, vbCritical, Err.Source)
+            Return False
         End Try
         Return True
     End Function
