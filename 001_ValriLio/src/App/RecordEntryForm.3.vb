@@ -33,22 +33,27 @@ Partial Public Class RecordEntryForm
                 yConn.Open()
                 AddPath = True
               Else
-                Exit Sub
+                yConn = Nothing
               End If
             Else
               yConn = DataHelpers.Db.connectionString
             End If
 
 
-            MDBTool.DBQuery(yConn, StringTable.CachedText1268() & CustomerName & StringTable.GetText3689() & BIG_FUD_ID, True)
-            MDBTool.DBQuery(yConn, StringTable.CachedText1268() & CustomerName & StringTable.GetText3690() & BIG_FUD_ID, False)
-            Try
-              If AddPath Then
-                yConn.Close()
-                yConn.Dispose()
-              End If
-            Catch
-            End Try
+            If yConn IsNot Nothing Then
+              Try
+                MDBTool.DBQuery(yConn, StringTable.CachedText1268() & CustomerName & StringTable.GetText3689() & BIG_FUD_ID, True)
+                MDBTool.DBQuery(yConn, StringTable.CachedText1268() & CustomerName & StringTable.GetText3690() & BIG_FUD_ID, False)
+              Finally
+                Try
+                  If AddPath Then
+                    yConn.Close()
+                    yConn.Dispose()
+                  End If
+                Catch
+                End Try
+              End Try
+            End If
           End If
 
           MDBTool.DBQuery(DataHelpers.Db.connectionString, StringTable.GetText3687() & BatchCode & StringTable.GetText3688() & _recordId, True)
