@@ -177,7 +177,7 @@ Partial Public Class RecordEntryForm
             txtSit2.Text = StringTable.BlankText()
             txtwSch2.Text = StringTable.BlankText()
             txtwSCode1.Text = StringTable.BlankText()
-            txtwSch2.Text = StringTable.BlankText()
+            txtSSit1.Text = StringTable.BlankText()
         Catch
         End Try
 
@@ -278,12 +278,14 @@ Partial Public Class RecordEntryForm
                     End If
 
                     If Not chkType1.Checked Then
-                        If _accessLevel = 1 And cmbNextTrain.SelectedIndex = 2 Then
-                            Dim schoolKey As String = MDBTool.GetValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3765() + ProductName + StringTable.GetString3944() + parts(0).Replace("'", "''") + StringTable.GetString1059(), True)
-                            MDBTool.FillMultiList(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString3823() + ReasonText + StringTable.GetString3824() + schoolKey, cmbSchool, StringTable.GetString868(), Nothing)
-                        Else
-                            Dim schoolKey As String = MDBTool.GetValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3765() + ProductName + StringTable.GetString3944() + parts(0).Replace("'", "''") + StringTable.GetString1059(), True)
-                            MDBTool.FillMultiList(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString3825() + ReasonText + StringTable.GetString3824() + schoolKey, cmbSchool, StringTable.GetString868(), Nothing)
+                        If Not IsNothing(parts) Then
+                            If _accessLevel = 1 And cmbNextTrain.SelectedIndex = 2 Then
+                                Dim schoolKey As String = MDBTool.GetValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3765() + ProductName + StringTable.GetString3944() + parts(0).Replace("'", "''") + StringTable.GetString1059(), True)
+                                MDBTool.FillMultiList(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString3823() + ReasonText + StringTable.GetString3824() + schoolKey, cmbSchool, StringTable.GetString868(), Nothing)
+                            Else
+                                Dim schoolKey As String = MDBTool.GetValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3765() + ProductName + StringTable.GetString3944() + parts(0).Replace("'", "''") + StringTable.GetString1059(), True)
+                                MDBTool.FillMultiList(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString3825() + ReasonText + StringTable.GetString3824() + schoolKey, cmbSchool, StringTable.GetString868(), Nothing)
+                            End If
                         End If
                         If _oleDbReader(StringTable.GetString3929()).ToString <> StringTable.BlankText() Then
                             cmbSchool.SelectedIndex = cmbSchool.FindString(_oleDbReader(StringTable.GetString3929()).ToString)
