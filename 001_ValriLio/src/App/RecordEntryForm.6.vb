@@ -25,7 +25,7 @@ Partial Public Class RecordEntryForm
                 End If
                 sql = StringTable.CachedText1268() & BatchCode & StringTable.GetText3713()
                 sql = sql & StringTable.GetString3972() & txtTenHoatChat.Text.Replace("'", "''") & StringTable.GetString1094()
-                sql = sql & StringTable.GetString3973() & CStr(Val(txtDonGiaNhanhDK.Text)) & StringTable.GetString1076()
+                sql = sql & StringTable.GetString3973() & Val(txtDonGiaNhanhDK.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & StringTable.GetString1076()
                 sql = sql & StringTable.GetString3974() & CStr(Val(txtSoluongDK.Text)) & StringTable.GetString3975() & CStr(Val(txtChietkhau.Text)) & StringTable.GetString1076()
                 sql = sql & StringTable.GetString3976() & CStr(Val(txtThuevat.Text)) & StringTable.GetString1076()
                 sql = sql & StringTable.GetString3977() & CStr(Val(txtThanhtien.Text)) & StringTable.GetString3978() & CStr(Val(txtLNThuan.Text)) & StringTable.GetString1076()
@@ -105,6 +105,7 @@ Partial Public Class RecordEntryForm
                             MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3687() & BatchCode & StringTable.GetText3677() & CStr(_filterIndex), True)
                             dgCart.Rows.Remove(dgCart.CurrentRow)
                         Catch
+                            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
                         End Try
                         RefreshDisplayFields()
                     End If
