@@ -153,7 +153,6 @@ Partial Public Class RecordEntryForm
             EntryPanel.Enabled = False
             ListPanel.Visible = True
             ListPanel.BringToFront()
-            SearchTextBox.Text = StringTable.EmptyText
             RecordGrid.Focus()
         End If
     End Sub
