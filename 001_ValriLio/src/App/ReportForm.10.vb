@@ -9,6 +9,8 @@ Partial Public Class ReportForm
 
     ''---------------------------------LUU: 14/01/2020
     Private Sub OnExportClick(sender As Object, e As EventArgs)
+        Dim l_oBook As Excel.Application = Nothing
+        Dim l_oExBooks As Excel.Workbook = Nothing
         Try
             Dim l_cFilePath As String = DataHelpers.ExportFolder & StringTable.GetString4968() & DataHelpers.SessionNumber & StringTable.GetFileExtension()
             Dim l_cTemplateName As String = StringTable.GetString4969()
@@ -24,8 +26,8 @@ Partial Public Class ReportForm
             ' Every run starts from a fresh copy of the template, so the counters begin from the
             ' template's own values.
             Forms2.FileHelper.FileSystem.CopyFile(DataHelpers.TemplateFolder & StringTable.GetString1043() & l_cTemplateName, l_cFilePath, True)
-            Dim l_oBook As Excel.Application = New Excel.Application
-            Dim l_oExBooks As Excel.Workbook = l_oBook.Workbooks.Open(l_cFilePath)
+            l_oBook = New Excel.Application
+            l_oExBooks = l_oBook.Workbooks.Open(l_cFilePath)
             Dim l_oExSheet As Excel.Worksheet = l_oExBooks.Worksheets(1)
             ' This array runs in parallel with the table list below: entry i is the heading for
             ' table i. Both lists must keep the same length and order.
@@ -174,6 +176,14 @@ Partial Public Class ReportForm
             DataHelpers.RunProgram(l_cFilePath)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try
+                If Not IsNothing(l_oExBooks) Then l_oExBooks.Close(False)
+            Catch
+            End Try
+            Try
+                If Not IsNothing(l_oBook) Then l_oBook.Quit()
+            Catch
+            End Try
         End Try
     End Sub
     ''--------------------------------LUU: 14/01/2020
