@@ -87,11 +87,12 @@ Partial Public Class ReportForm
             cboSoQuyetDinh.SelectedIndex = 0
 
             ' Index 1 requires at least two items. An exception anywhere in this block is
-            ' swallowed and skips the remaining selections, but the form is still shown and
+            ' reported and skips the remaining selections, but the form is still shown and
             ' refreshed.
             cboThongTinSoThuongXem3PhamVi.SelectedIndex = 1
 
         Catch
+            MsgBox(Err.Description)
         End Try
         ' IsCancelled stays False while the lists are filled, so any RefreshResults call during
         ' setup returns without work. It is set True only here, right before the one explicit
