@@ -320,11 +320,11 @@ Partial Public Class ReportForm
 
                 For iX As Integer = 0 To Me.ReportGrid.RowCount - 1
                     Try
-                        totals(0) += Me.ReportGrid.Item(StringTable.GetString4680(), iX).Value
-                        totals(1) += Me.ReportGrid.Item(StringTable.GetString3836(), iX).Value
-                        totals(2) += Me.ReportGrid.Item(StringTable.GetString3837(), iX).Value
-                        totals(3) += Me.ReportGrid.Item(StringTable.CachedText1283(), iX).Value
-                        totals(4) += Me.ReportGrid.Item(StringTable.GetString4681(), iX).Value
+                        totals(0) += CellAmount(Me.ReportGrid.Item(StringTable.GetString4680(), iX).Value)
+                        totals(1) += CellAmount(Me.ReportGrid.Item(StringTable.GetString3836(), iX).Value)
+                        totals(2) += CellAmount(Me.ReportGrid.Item(StringTable.GetString3837(), iX).Value)
+                        totals(3) += CellAmount(Me.ReportGrid.Item(StringTable.CachedText1283(), iX).Value)
+                        totals(4) += CellAmount(Me.ReportGrid.Item(StringTable.GetString4681(), iX).Value)
 
                         Try
                             If Len(Me.ReportGrid.Item(StringTable.GetString4684(), iX).Value) > 0 And Me.ReportGrid.Item(StringTable.GetString4684(), iX).Value <> StringTable.GetString1102() Then
@@ -389,6 +389,11 @@ Partial Public Class ReportForm
             End Try
         End If
     End Sub
+
+    Private Shared Function CellAmount(ByVal value As Object) As Double
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CDbl(value)
+    End Function
 
 End Class
 End Namespace

@@ -127,11 +127,11 @@ Partial Public Class ReportForm
                 Try
                     Table.Rows(index).Visible = IIf(Table.Rows(index).Cells(Table.CurrentCell.ColumnIndex).Value.ToString.ToUpper.IndexOf(CType(SearchInput, TextBox).Text.ToUpper) > -1, True, False)
                     If Table.Rows(index).Visible = True Then
-                        num(0) += Table(StringTable.GetString4680(), index).Value
-                        num(1) += Table(StringTable.GetString3836(), index).Value
-                        num(2) += Table(StringTable.GetString3837(), index).Value
-                        num(3) += Table(StringTable.CachedText1283(), index).Value
-                        num(4) += Table(StringTable.GetString4681(), index).Value
+                        num(0) += CellAmount(Table(StringTable.GetString4680(), index).Value)
+                        num(1) += CellAmount(Table(StringTable.GetString3836(), index).Value)
+                        num(2) += CellAmount(Table(StringTable.GetString3837(), index).Value)
+                        num(3) += CellAmount(Table(StringTable.CachedText1283(), index).Value)
+                        num(4) += CellAmount(Table(StringTable.GetString4681(), index).Value)
                         If Len(Table(StringTable.GetString4684(), index).Value) > 0 And Table(StringTable.GetString4684(), index).Value <> StringTable.GetString1102() Then num(5) += 1
                         If Len(Table(StringTable.GetString4688(), index).Value) > 0 And Table(StringTable.GetString4688(), index).Value <> StringTable.GetString1102() Then num(6) += 1
                         If Len(Table(StringTable.GetString4690(), index).Value) > 0 And Table(StringTable.GetString4690(), index).Value <> StringTable.GetString1102() Then num(7) += 1
