@@ -71,7 +71,7 @@ Partial Public Class ReportForm
         MsgBox(StringTable.GetString4717(), MsgBoxStyle.Information)
         CmbZoom.SelectedIndex = 2
         ' IsCancelled stays False while the combos are filled and reset. It is set True afterward
-        ' even if any step fails, because both catches are empty.
+        ' even if any step fails.
         IsCancelled = False
         Try
             DataHelpers.FillComboBox(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4614(), CmbL3, False)
@@ -99,7 +99,10 @@ Partial Public Class ReportForm
             Catch
             End Try
             CmbL4.SelectedIndex = 1
-        Catch
+        Catch ex As Exception
+            IsCancelled = True
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
         IsCancelled = True
         Call OnRefreshClick(sk, ew)
@@ -155,17 +158,18 @@ Partial Public Class ReportForm
                 For i As Integer = 0 To dg.ColumnCount - 1
                     ' Separators inside a cell value are replaced so the value cannot split into
                     ' extra fields.
-                    If dg.Columns(i).Visible = True Then ts1 = ts1 & Replace(CStr(dg(i, j).Value), StringTable.GetString1076(), StringTable.GetString1155()) & StringTable.GetString1076()
+                    If dg.Columns(i).Visible = True Then ts1 = ts1 & Replace(Convert.ToString(dg(i, j).Value), StringTable.GetString1076(), StringTable.GetString1155()) & StringTable.GetString1076()
                 Next
                 ts1 = ts1 & StringTable.CachedText1528()
                 Forms2.FileHelper.FileSystem.WriteAllText(path, ts1, True)
                 Forms2.MainForm.ProgressDialog.StepProgress()
             Next
             Forms2.MainForm.ProgressDialog.Close()
-            ' Any failure ends silently, without opening the file.
+            ' Any failure ends without opening the file.
             DataHelpers.RunProgram(path)
-        Catch
-
+        Catch ex As Exception
+            Forms2.MainForm.ProgressDialog.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub OnExportGridClick(ByVal sk As Object, ByVal ew As EventArgs)
@@ -188,8 +192,9 @@ Partial Public Class ReportForm
     ''' </summary>
     Private Function ListWorkbookSheetFiles(ByVal path As String) As ArrayList
         Dim gx As New ArrayList
+        Dim excelobj As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
-            Dim excelobj As New Microsoft.Office.Interop.Excel.Application
+            excelobj = New Microsoft.Office.Interop.Excel.Application
             excelobj.Workbooks.Open(path)
             With excelobj
                 Dim Wbs As Microsoft.Office.Interop.Excel.Workbook = excelobj.Workbooks(1)
@@ -208,6 +213,10 @@ Partial Public Class ReportForm
                 excelobj.Quit()
             End With
         Catch
+            If excelobj IsNot Nothing Then
+                excelobj.DisplayAlerts = False
+                excelobj.Quit()
+            End If
         End Try
         Return gx
     End Function
@@ -257,7 +266,7 @@ Partial Public Class ReportForm
                         ImportFile(Pat)
                     Else
                         ' A workbook is split into sheet files, and only the first sheet is
-                        ' imported. An empty list throws here and is swallowed by the outer catch.
+                        ' imported. An empty list throws here and is reported by the outer catch.
                         Dim Arr As ArrayList = ListWorkbookSheetFiles(Pat)
                         ImportFile(CStr(Arr(0)))
                     End If
@@ -276,8 +285,8 @@ Partial Public Class ReportForm
                 MsgBox(StringTable.GetString4724(), MsgBoxStyle.Information, Nothing)
                 Exit Sub
             End If
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
