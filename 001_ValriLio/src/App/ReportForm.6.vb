@@ -90,13 +90,13 @@ Partial Public Class ReportForm
                                 If Len(TOTAL_COLUMNS(3)) > 1 Then
                                     Dim accionLog = StringTable.CachedText1438
                                     Select Case LCase(TOTAL_COLUMNS(3))
-                                        Case StringTable.DecodedText3239().ToUpper.Trim, StringTable.CachedText1438
+                                        Case StringTable.DecodedText3239().ToLower.Trim, StringTable.CachedText1438
                                             accionLog = StringTable.CachedText1438
-                                        Case StringTable.DecodedText3240().ToUpper.Trim, StringTable.GetString4764
+                                        Case StringTable.DecodedText3240().ToLower.Trim, StringTable.GetString4764
                                             accionLog = StringTable.GetString4764
-                                        Case StringTable.DecodedText3241().ToUpper.Trim, StringTable.GetString4765
+                                        Case StringTable.DecodedText3241().ToLower.Trim, StringTable.GetString4765
                                             accionLog = StringTable.GetString4765
-                                        Case StringTable.GetCachedString2710().ToUpper.Trim, StringTable.GetString4766
+                                        Case StringTable.GetCachedString2710().ToLower.Trim, StringTable.GetString4766
                                             accionLog = StringTable.GetString4766
                                         Case Else
                                             accionLog = StringTable.GetString4767
