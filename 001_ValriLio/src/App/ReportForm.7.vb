@@ -110,12 +110,16 @@ Partial Public Class ReportForm
                             End Try
                         Loop
                     Catch
-
+                        Call DataHelpers.CloseReader(compareCommand, compareReader, Nothing)
+                        Throw
                     End Try
                     Call DataHelpers.CloseReader(compareCommand, compareReader, Nothing)
                 Loop
             Catch
-
+                MsgBox(Err.Description)
+                Call DataHelpers.CloseReader(DbCommand, DbReader, Nothing)
+                ExportProgressBar.Visible = False
+                Exit Sub
             End Try
             Call DataHelpers.CloseReader(DbCommand, DbReader, Nothing)
             pass += 1
@@ -205,7 +209,10 @@ Partial Public Class ReportForm
                         Call DataHelpers.CloseReader(compareCommand, compareReader, Nothing)
                     Loop
                 Catch
-
+                    MsgBox(Err.Description)
+                    Call DataHelpers.CloseReader(DbCommand, DbReader, Nothing)
+                    ExportProgressBar.Visible = False
+                    Exit Sub
                 End Try
                 Call DataHelpers.CloseReader(DbCommand, DbReader, Nothing)
 
