@@ -9,10 +9,10 @@ Partial Public Class ReportForm
 
     Private Sub LoadRecord(ByVal str2 As String)
         Dim ar(10) As String
+        Dim command As OleDbCommand = Nothing
+        Dim dataReader As OleDbDataReader = Nothing
         Try
             If str2.Trim <> StringTable.GetEmptyText() Then
-                Dim command As OleDbCommand
-                Dim dataReader As OleDbDataReader
                 command = New OleDbCommand(str2, DataHelpers.ConnectionHolder2.connectionString)
                 dataReader = command.ExecuteReader()
                 dataReader.Read()
@@ -29,9 +29,12 @@ Partial Public Class ReportForm
                     ar(9) = dataReader(9).ToString
                     ar(10) = dataReader(10).ToString
                 End If
-                DataHelpers.CloseResources(command, dataReader, Nothing)
             End If
         Catch
+            MsgBox(Err.Description)
+            Exit Sub
+        Finally
+            If command IsNot Nothing Then DataHelpers.CloseResources(command, dataReader, Nothing)
         End Try
         RecordField0.Text = ar(0)
         RecordField1.Text = ar(1)
@@ -66,10 +69,10 @@ Partial Public Class ReportForm
         SetLabel12.Text = DataHelpers.GetScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4909() & str_where, False)
     End Sub
     Private Sub SaveRowsToLog(ByVal sqlStr As String, ByVal ReadKind As Integer, ByRef rs_book As OleDbDataReader, Optional ByVal mycusName As String = "")
-        Dim cmd1 As OleDbCommand
-        Dim dr1 As OleDbDataReader
+        Dim cmd1 As OleDbCommand = Nothing
+        Dim dr1 As OleDbDataReader = Nothing
         Try
-            cmd1 = New OleDbCommand(StringTable.GetString4910() & ReadKind & StringTable.GetString4911() & sqlStr & StringTable.GetString4818() & rs_book(StringTable.GetStringSlot2616()) & StringTable.GetString4912() & rs_book(StringTable.GetString4666()) & StringTable.GetString4913() & Replace(rs_book(StringTable.GetString4673()), StringTable.CachedText1480(), StringTable.GetString1125()) & StringTable.GetString1059() & IIf(mycusName.Trim <> StringTable.GetEmptyText(), StringTable.GetString4914() & mycusName & StringTable.GetString1059(), StringTable.GetEmptyText()), DataHelpers.ConnectionHolder2.connectionString)
+            cmd1 = New OleDbCommand(StringTable.GetString4910() & ReadKind & StringTable.GetString4911() & sqlStr & StringTable.GetString4818() & rs_book(StringTable.GetStringSlot2616()) & StringTable.GetString4912() & rs_book(StringTable.GetString4666()) & StringTable.GetString4913() & Replace(rs_book(StringTable.GetString4673()), StringTable.CachedText1480(), StringTable.GetString1125()) & StringTable.GetString1059() & IIf(mycusName.Trim <> StringTable.GetEmptyText(), StringTable.GetString4914() & Replace(mycusName, StringTable.CachedText1480(), StringTable.GetString1125()) & StringTable.GetString1059(), StringTable.GetEmptyText()), DataHelpers.ConnectionHolder2.connectionString)
             dr1 = cmd1.ExecuteReader()
             While dr1.Read
                 Dim state As String = StringTable.GetString1018()
@@ -105,9 +108,10 @@ Partial Public Class ReportForm
                 End Try
                 DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4923() & IIf(ReadKind = 1, StringTable.GetModeOneText(), StringTable.GetModeTwoText()) & StringTable.GetString4924() & PeriodHelpers.FormatPeriod(kssl, dr1(StringTable.GetString4831())) & StringTable.GetText3712() & rs_book(StringTable.GetText3667()), False, True, StringTable.GetEmptyText())
             End While
-            DataHelpers.CloseResources(cmd1, dr1, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If cmd1 IsNot Nothing Then DataHelpers.CloseResources(cmd1, dr1, Nothing)
         End Try
     End Sub
     Private Sub OnRowSelected(ByVal sender As Object, ByVal e As EventArgs)
@@ -150,7 +154,7 @@ Partial Public Class ReportForm
             GetLabel04.Text = num(5)
             GetLabel03.Text = num(6)
             GetLabel02.Text = num(7)
-            RowCountLabel.Text = Table.RowCount
+            RowCountLabel.Text = Table.Rows.GetRowCount(DataGridViewElementStates.Visible)
             AmountLabel1.Text = NumTool.GetRoundedVal(num(0), 2, CType(1, NumTool.RoundType))
             AmountLabel2.Text = NumTool.GetRoundedVal(num(1), 2, CType(1, NumTool.RoundType))
             AmountLabel3.Text = NumTool.GetRoundedVal(num(2), 2, CType(1, NumTool.RoundType))
