@@ -24,7 +24,7 @@ Partial Public Class ReportForm
                 Next
             End If
         Catch
-
+            MsgBox(Err.Description)
         End Try
         ResultsGrid.Focus()
     End Sub
@@ -37,6 +37,7 @@ Partial Public Class ReportForm
                 Dim counts(4) As Integer
                 Dim command As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.GetString4938 & ExportLock & StringTable.GetString4619, DataHelpers.ConnectionHolder2.connectionString)
                 Dim reader As OleDb.OleDbDataReader = command.ExecuteReader
+                Try
                 While reader.Read
                     counts(1) = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4939 & IIf(surveyNumber = ProgressLock, StringTable.GetEmptyText, StringTable.GetString4940) & StringTable.GetString4941 & reader(StringTable.GetString4942).ToString & StringTable.GetString1059, True)
                     counts(2) = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4939 & IIf(surveyNumber = ProgressLock, StringTable.GetEmptyText, StringTable.GetString4940) & StringTable.GetString4943 & reader(StringTable.GetString4942).ToString & StringTable.GetString1059, True)
@@ -47,8 +48,10 @@ Partial Public Class ReportForm
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4798 & counts(1) & StringTable.GetString4799 & counts(2) & StringTable.GetString4800 & counts(3) & StringTable.GetString4948 & counts(4) & StringTable.GetText3782 & recordId, False, True, StringTable.GetEmptyText)
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4802 & (counts(1) + counts(2) + counts(3) + counts(4)) & StringTable.GetText3782 & recordId, False, True, StringTable.GetEmptyText)
                 End While
+                Finally
                 Dim connection As OleDb.OleDbConnection = Nothing
                 DataHelpers.CloseReader(command, reader, connection)
+                End Try
             End If
         Catch ex As Exception
             MsgBox(Err.Description)
@@ -171,7 +174,7 @@ Partial Public Class ReportForm
                     If fields.Count >= 19 Then
                         ProgressBar1.Value += 1
                         If fields(1) <> StringTable.GetEmptyText And fields(6) <> StringTable.GetEmptyText And fields(7) <> StringTable.GetEmptyText Then '모바일번호 , 생년월일 ,이름 있을
-                            If fields(20) = ExportLock Then
+                            If fields.Count > 20 AndAlso fields(20) = ExportLock Then
                                 Dim queryPrefix As String = StringTable.GetString4956
                                 Dim callArgs As Object() = {fields(1)}
                                 Dim copyBack As Boolean() = {True}
@@ -240,18 +243,23 @@ Partial Public Class ReportForm
                     For rowIndex = 0 To ResultsGrid.Rows.Count - 1
                         Try
                             If ResultsGrid.Item(StringTable.GetString4705, rowIndex).Value Then
+                                MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4762 & ResultsGrid.Item(StringTable.GetString4655, rowIndex).Value & StringTable.GetText3712 & ResultsGrid.Item(StringTable.GetText3667, rowIndex).Value, False)
                                 ResultsGrid.Item(StringTable.GetString4654, rowIndex).Value = ResultsGrid.Item(StringTable.GetString4655, rowIndex).Value
-                                MDBTool.DBQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4762 & ResultsGrid.Item(StringTable.GetString4654, rowIndex).Value & StringTable.GetText3712 & ResultsGrid.Item(StringTable.GetText3667, rowIndex).Value, False)
                                 appliedCount += 1
                             End If
                         Catch
+                            MsgBox(Err.Description)
                         End Try
                     Next
                 Catch
 
                 End Try
                 UpdateSummary(sender, e)
+            Else
+                Exit Sub
             End If
+        Else
+            Exit Sub
         End If
 
         If appliedCount > 0 Then
