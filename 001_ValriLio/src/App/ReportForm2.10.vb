@@ -355,7 +355,7 @@ Namespace App
             End If
 
             EighteenthLabel.Visible = True
-            EighteenthLabel.Text = LookupCodeText(TypeComboBox.SelectedIndex.ToString, CStr(IIf(FirstComboBox.SelectedIndex = 1, StringTable.GetString3807, StringTable.CachedText1437)))
+            EighteenthLabel.Text = LookupCodeText(TypeComboBox.Text)
             TaxLabel.Text = StringTable.DecodedText3331
             NoteLabel.Text = StringTable.DecodedText3333
 
@@ -595,7 +595,7 @@ Namespace App
                 DiscountRateTextBox.Enabled = True
             End If
 
-            EighteenthLabel.Text = LookupCodeText(TypeComboBox.SelectedIndex.ToString, CStr(IIf(FirstComboBox.SelectedIndex = 1, StringTable.GetString3807, StringTable.CachedText1437)))
+            EighteenthLabel.Text = LookupCodeText(TypeComboBox.Text)
         End Sub
 
 #End Region
