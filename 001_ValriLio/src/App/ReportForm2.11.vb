@@ -173,6 +173,8 @@ Partial Public Class ReportForm2
                                 currentGroup = 3
                             Case Localization.StringTable.EmptyText
                                 currentGroup = 4
+                            Case Else
+                                currentGroup = 4
                         End Select
 
                         If recordMarker = Localization.StringTable.EmptyText Or (recordMarker <> Localization.StringTable.EmptyText And lastGroupValue <> detailReader.Item(Localization.StringTable.GetString3847).ToString) Then
@@ -322,6 +324,8 @@ Partial Public Class ReportForm2
 
 
         Catch
+            If detailReader IsNot Nothing AndAlso Not detailReader.IsClosed Then DataHelpers.ExecuteNonQuery(detailCommand, detailReader, Nothing)
+            If mainReader IsNot Nothing AndAlso Not mainReader.IsClosed Then DataHelpers.ExecuteNonQuery(mainCommand, mainReader, Nothing)
 
 
         End Try
