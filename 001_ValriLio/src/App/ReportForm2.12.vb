@@ -110,7 +110,6 @@ Partial Public Class ReportForm2
                 dg.Rows(rowIndex).Cells(StringTable.GetText3573).Value = myGTOOL.NumTool.GetRoundedVal(_loadedRecords(recordIndex)(5))
                 dg.Rows(rowIndex).Cells(StringTable.GetText3574).Value = myGTOOL.NumTool.GetRoundedVal(_loadedRecords(recordIndex)(6))
                 dg.Rows(rowIndex).Cells(StringTable.GetText3575).Value = myGTOOL.NumTool.GetRoundedVal(_loadedRecords(recordIndex)(7))
-                rowIndex += 1
                 ' Totals include every record, even rows hidden below because their managed and
                 ' working figures are both zero.
                 managedTotal += myGTOOL.NumTool.GetRoundedVal(_loadedRecords(recordIndex)(2))
@@ -122,6 +121,7 @@ Partial Public Class ReportForm2
             Catch ex As Exception
                 MsgBox(Err.Description)
             End Try
+            rowIndex += 1
         Next
 
         Dim counterxx As Integer = 0
@@ -283,6 +283,9 @@ Partial Public Class ReportForm2
         If IsDetailMode = True Then
             LoadReport()
         Else
+            If sendThis = StringTable.BlankText Then
+                Exit Sub
+            End If
             If UseUnitFilter = True Then
                 ' Unit or Quantity is stored before the grid is built. The title is set only after
                 ' it is filled.
