@@ -38,6 +38,7 @@ Partial Public Class ReportForm2
         End Try
 
         Try
+        Try
             ExcelApp = New Excel.Application()
             ExcelBooks = ExcelApp.Workbooks
             ExcelBook = ExcelBooks.Open(DataHelpers.TemplateFolder & StringTable.GetString1043() & TempName)
@@ -230,7 +231,7 @@ Partial Public Class ReportForm2
                         Try
                             TempLetterCount = CStr(AppUtils.GetColumnLetter(ColorColumn))
                             Dim FontColor As Color = Color.Blue
-                            ExcelSheet.Range(TempLetterCount & CStr(ColorRow), TempLetterCount & CStr(ColorRow)).Font.Color = FontColor
+                            ExcelSheet.Range(TempLetterCount & CStr(ColorRow), TempLetterCount & CStr(ColorRow)).Font.Color = ColorTranslator.ToOle(FontColor)
                         Catch
                         End Try
                     Next
@@ -298,7 +299,7 @@ skip22:
 
                     Try
                         ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.ReportColumn11() & CStr(RowCount)).Interior.Color = RGB(232, 254, 251)
-                        ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.ReportColumn11() & CStr(RowCount)).Font.Color = Color.Black
+                        ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.ReportColumn11() & CStr(RowCount)).Font.Color = ColorTranslator.ToOle(Color.Black)
                     Catch
                     End Try
 
@@ -510,8 +511,8 @@ skip:
 
                 ' The total row styling uses the same width rule as the group headings.
                 If DataHelpers.RunCounter >= 2021 And ChiTietTungNg Then
-                    ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.GetText3650() & CStr(RowCount)).Font.Color = Color.DarkBlue
-                    ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.GetText3650() & CStr(RowCount)).Interior.Color = Color.LightBlue
+                    ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.GetText3650() & CStr(RowCount)).Font.Color = ColorTranslator.ToOle(Color.DarkBlue)
+                    ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.GetText3650() & CStr(RowCount)).Interior.Color = ColorTranslator.ToOle(Color.LightBlue)
                     ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.GetText3650() & CStr(RowCount)).Font.Size = StringTable.TotalFontSize()
 
                     ' The total caption goes in the merged cell spanning the two columns that item
@@ -520,8 +521,8 @@ skip:
                     ExcelSheet.Range(StringTable.LazyString2010() & CStr(RowCount), StringTable.CachedText1434() & CStr(RowCount)).Value = StringTable.TotalCaption()
                     ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.GetText3650() & CStr(RowCount)).RowHeight = StringTable.HeaderRowHeight()
                 Else
-                    ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.ReportColumn11() & CStr(RowCount)).Font.Color = Color.DarkBlue
-                    ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.ReportColumn11() & CStr(RowCount)).Interior.Color = Color.LightBlue
+                    ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.ReportColumn11() & CStr(RowCount)).Font.Color = ColorTranslator.ToOle(Color.DarkBlue)
+                    ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.ReportColumn11() & CStr(RowCount)).Interior.Color = ColorTranslator.ToOle(Color.LightBlue)
                     ExcelSheet.Range(StringTable.CachedText1436() & CStr(RowCount), StringTable.ReportColumn11() & CStr(RowCount)).Font.Size = StringTable.TotalFontSize()
 
                     ExcelSheet.Range(StringTable.LazyString2010() & CStr(RowCount), StringTable.CachedText1434() & CStr(RowCount)).Merge()
@@ -562,9 +563,14 @@ skip:
         ExcelBook.Close(False)
         ExcelBooks.Close()
 
-        ExcelApp.Quit()
         ' Returns the workbook copy's path, not the PDF's.
         Return Temp
+        Finally
+            If ExcelApp IsNot Nothing Then
+                ExcelApp.DisplayAlerts = False
+                ExcelApp.Quit()
+            End If
+        End Try
 
     End Function
 
