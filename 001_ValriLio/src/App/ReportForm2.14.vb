@@ -70,8 +70,8 @@ Partial Public Class ReportForm2
     Private Sub GridCellClickRefresh(fa As Object, fb As DataGridViewCellEventArgs)
         If SummaryGrid.Visible = False Then Return
         ' The last grid row is excluded, so clicking it never builds a report. Row -1 (the header)
-        ' still passes this test.
-        If fb.RowIndex < SummaryGrid.RowCount - 1 Then
+        ' is skipped too.
+        If fb.RowIndex >= 0 AndAlso fb.RowIndex < SummaryGrid.RowCount - 1 Then
             ' Only a click in the link column opens a report. Other cells in the same row do
             ' nothing here.
             If fb.ColumnIndex = SummaryLinkColumn.Index Then
@@ -82,9 +82,10 @@ Partial Public Class ReportForm2
     End Sub
 
     Private Sub GridCellMouseRefresh(fa As Object, fb As DataGridViewCellMouseEventArgs)
-        ' This has the same last-row rule as the click handler, but there is no visibility check
-        ' and no column check, so a mouse click on any eligible cell loads the report.
-        If fb.RowIndex < SummaryGrid.RowCount - 1 Then
+        ' This has the same last-row rule as the click handler and skips the header row, but there
+        ' is no visibility check and no column check, so a mouse click on any eligible cell loads
+        ' the report.
+        If fb.RowIndex >= 0 AndAlso fb.RowIndex < SummaryGrid.RowCount - 1 Then
 
             LoadReport()
         End If
