@@ -97,7 +97,7 @@ Partial Public Class ReportForm2
                     DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, sc, True, True, StringTable.DefaultText())
                     Try
                         sc = StringTable.SqlText07()
-                        sc = sc & StringTable.SqlText17() & _dbReader(StringTable.GetString3815()).ToString & StringTable.SqlText18() & _dbReader(StringTable.GetStringSlot2616()).ToString & StringTable.SqlText19() & _dbReader(StringTable.GetStringSlot2644()).ToString & StringTable.GetString1059()
+                        sc = sc & StringTable.SqlText17() & _dbReader(StringTable.GetString3815()).ToString.Replace(StringTable.GetString1059(), StringTable.CachedString5502()) & StringTable.SqlText18() & _dbReader(StringTable.GetStringSlot2616()).ToString & StringTable.SqlText19() & _dbReader(StringTable.GetStringSlot2644()).ToString & StringTable.GetString1059()
                         sc = sc & StringTable.GetText3782() & tmpNextSno
                         DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, sc, True, True, StringTable.DefaultText())
                     Catch
