@@ -36,6 +36,7 @@ Partial Public Class ReportForm2
         End Try
 
         Try
+        Try
             ' Each call starts its own Excel instance. Quit at the end closes that instance.
             excelApp = New Microsoft.Office.Interop.Excel.ApplicationClass
             excelWorkbooks = excelApp.Workbooks
@@ -471,9 +472,14 @@ Partial Public Class ReportForm2
         reportWorkbook.Close(False)
 
         excelWorkbooks.Close()
-        excelApp.Quit()
 
         Return outputPath
+        Finally
+            If excelApp IsNot Nothing Then
+                excelApp.DisplayAlerts = False
+                excelApp.Quit()
+            End If
+        End Try
     End Function
 End Class
 End Namespace
