@@ -13,11 +13,11 @@ Partial Public Class ReportForm2
         Dim secondCounter As Integer = 0
         Dim separatorText As String = StringTable.GetString1155()
         Dim spareList As New ArrayList
-        Dim command As OleDbCommand
-        Dim reader As OleDbDataReader
+        Dim command As OleDbCommand = Nothing
+        Dim reader As OleDbDataReader = Nothing
         Dim groups As New ArrayList
         Dim rowCounter As Integer
-        For groupIndex As Integer = 0 To 17
+        For groupIndex As Integer = 0 To 16
             Dim row(_currentStep) As Object
             Select Case groupIndex
                 Case 0
@@ -142,8 +142,10 @@ Partial Public Class ReportForm2
                 groups(index)(6) += Val(NumTool.GetRoundedVal(reader(StringTable.GetString4824()), 2, NumTool.RoundType.Normal))
                 groups(index)(7) += Val(NumTool.GetRoundedVal(reader(StringTable.GetString4825()), 2, NumTool.RoundType.Normal))
             End While
-            DataHelpers.CloseObjects(command, reader, Nothing)
         Catch
+            MsgBox(Err.Description)
+        Finally
+            DataHelpers.CloseObjects(command, reader, Nothing)
         End Try
         Me.ProgressBar1.Value = 0
         Me.ProgressBar1.Visible = False
