@@ -11,6 +11,7 @@ Namespace App
             Dim checkedCount, rowIndex As Integer
             Dim mappedIndex As Integer
             Dim rowId As Integer = 0
+            Dim rowFailed As Boolean = False
             checkedCount = 0
             Try
 
@@ -65,14 +66,14 @@ Namespace App
                                         rowId = DataGridView1.Item(StringTable.GetText3667(), checkedRow).Value
                                         Try
                                             If CB1.Checked Then
-                                                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _filterText & StringTable.FirstFieldAssignment() & TextBox7.Text.Trim & StringTable.GetText3757() & rowId, True, True, StringTable.DefaultText())
+                                                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _filterText & StringTable.FirstFieldAssignment() & TextBox7.Text.Trim.Replace("'", "''") & StringTable.GetText3757() & rowId, True, True, StringTable.DefaultText())
 
                                                 checkedCount = checkedCount + 1
                                             End If
 
                                             If CB2.Checked Then
                                                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _filterText & StringTable.GetString5730() & cbname.SelectedIndex & StringTable.GetText3710() & rowId, True, True, StringTable.DefaultText())
-                                                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _filterText & StringTable.SecondFieldAssignment() & cbyb.Text.Trim & StringTable.GetText3757() & rowId, True, True, StringTable.DefaultText())
+                                                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268() & _filterText & StringTable.SecondFieldAssignment() & cbyb.Text.Trim.Replace("'", "''") & StringTable.GetText3757() & rowId, True, True, StringTable.DefaultText())
 
                                                 mappedIndex = 0
                                                 If cbname.SelectedIndex = 1 Then
@@ -90,7 +91,7 @@ Namespace App
 
                                                 If _filterText = StringTable.GetString4898() Then
 
-                                                    Dim existingId As Integer = MDBTool.GetValue(DataHelpers.DbSession.connectionString, StringTable.GetString5731() & DataGridView1.Item(StringTable.GetString3875(), checkedRow).Value & StringTable.GetString4818() & DataGridView1.Item(StringTable.GetStringSlot2616(), checkedRow).Value & StringTable.GetString4912() & DataGridView1.Item(StringTable.GetText3673(), checkedRow).Value & StringTable.GetString1059(), False)
+                                                    Dim existingId As Integer = MDBTool.GetValue(DataHelpers.DbSession.connectionString, StringTable.GetString5731() & Convert.ToString(DataGridView1.Item(StringTable.GetString3875(), checkedRow).Value).Replace("'", "''") & StringTable.GetString4818() & Convert.ToString(DataGridView1.Item(StringTable.GetStringSlot2616(), checkedRow).Value).Replace("'", "''") & StringTable.GetString4912() & Convert.ToString(DataGridView1.Item(StringTable.GetText3673(), checkedRow).Value).Replace("'", "''") & StringTable.GetString1059(), False)
 
                                                     If existingId > 0 Then
                                                         MDBTool.DBQuery(DataHelpers.DbSession.connectionString, StringTable.GetString5732() & cbname.Text & StringTable.GetText3757() & existingId, True)
@@ -104,6 +105,7 @@ Namespace App
                                                     Dim readCount As Integer = 0
                                                     Dim cmd As New OleDbCommand(StringTable.GetCachedString2947() & FilterText & StringTable.GetString5704() & rowId, DataHelpers.ConnectionHolder2.connectionString)
                                                     Dim reader As OleDbDataReader = cmd.ExecuteReader
+                                                    Try
                                                     Do While reader.Read
 
                                                         readCount = readCount + 1
@@ -121,7 +123,7 @@ Namespace App
                                                                     ElseIf cbname.SelectedIndex = 2 Then
                                                                         sql = sql & StringTable.ResetFieldsFragment()
 
-                                                                        sql = sql & StringTable.TextFieldFragment() & cbyb.Text.Trim & StringTable.GetText3712() & reader.Item(StringTable.GetText3667()) & StringTable.GetString5733() & rowId
+                                                                        sql = sql & StringTable.TextFieldFragment() & cbyb.Text.Trim.Replace("'", "''") & StringTable.GetText3712() & reader.Item(StringTable.GetText3667()) & StringTable.GetString5733() & rowId
 
                                                                     ElseIf cbname.SelectedIndex = 1 Then
                                                                         If cbyb.SelectedIndex = 0 Then
@@ -130,11 +132,11 @@ Namespace App
                                                                         ElseIf cbyb.SelectedIndex = 4 Then
                                                                             sql = sql & StringTable.ResetFieldsFragment()
 
-                                                                            sql = sql & StringTable.TextFieldFragment() & cbyb.Text.Trim & StringTable.GetText3712() & reader.Item(StringTable.GetText3667()) & StringTable.GetString5733() & rowId
+                                                                            sql = sql & StringTable.TextFieldFragment() & cbyb.Text.Trim.Replace("'", "''") & StringTable.GetText3712() & reader.Item(StringTable.GetText3667()) & StringTable.GetString5733() & rowId
                                                                         Else
                                                                             sql = sql & StringTable.GetText3775() & reader.Item(StringTable.GetString3836()).ToString & StringTable.GetText3776() & reader.Item(StringTable.GetString3837()).ToString & StringTable.ThirdValueFragment() & reader.Item(StringTable.CachedText1283()).ToString & StringTable.GetText3778() & reader.Item(StringTable.GetString3838()).ToString & StringTable.GetString1076()
 
-                                                                            sql = sql & StringTable.TextFieldFragment() & cbyb.Text.Trim & StringTable.GetText3712() & reader.Item(StringTable.GetText3667()) & StringTable.GetString5733() & rowId
+                                                                            sql = sql & StringTable.TextFieldFragment() & cbyb.Text.Trim.Replace("'", "''") & StringTable.GetText3712() & reader.Item(StringTable.GetText3667()) & StringTable.GetString5733() & rowId
 
                                                                         End If
                                                                     End If
@@ -168,7 +170,9 @@ Namespace App
                                                         checkedCount = checkedCount + 1
                                                     End If
 
-                                                    DataHelpers.CloseResources(cmd, reader, Nothing)
+                                                    Finally
+                                                        DataHelpers.CloseResources(cmd, reader, Nothing)
+                                                    End Try
 
                                                 Catch
 
@@ -176,8 +180,9 @@ Namespace App
 
                                             End If
 
-                                        Catch
-
+                                        Catch ex As Exception
+                                            rowFailed = True
+                                            MsgBox(ex.Message, 16)
                                         End Try
 
                                     End If
@@ -190,7 +195,7 @@ Namespace App
 
                             If checkedCount > 0 Then
                                 RefreshData()
-                                MsgBox(StringTable.GetString5735(), 64)
+                                If Not rowFailed Then MsgBox(StringTable.GetString5735(), 64)
                             End If
 
                         End If
@@ -198,8 +203,8 @@ Namespace App
                     End If
 
                 End If
-            Catch
-
+            Catch ex As Exception
+                MsgBox(ex.Message, 16)
             End Try
             Try
                 ProgressBar1.SendToBack()
