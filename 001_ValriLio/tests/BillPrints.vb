@@ -240,6 +240,25 @@ Public Class BillPrintsTests
     End Sub
 
     ''' <summary>
+    ''' The same report agent wise with page breaks: the heading section over the list is dropped
+    ''' whole, and nothing of it is left behind the report title.
+    ''' </summary>
+    <Fact>
+    Public Sub GAGCOMM_PageBreaksDropTheHeadingSectionWhole()
+        Dim Agent As Integer = Account("RAVI AGENT", Transactions.T_OTHER, "MAHARASHTRA")
+        SaleBill("105", Agent, 2)
+        Dim Frm As GAGCOMM = Global.My.MyProject.Forms.GAGCOMM
+        Frm.Flag = Transactions.T_SALES
+        Frm.Show()
+        Frm.OptAgent.Checked = True
+        Frm.ChkPagebreak.Checked = True
+        Dim Printed() As String = Generate(Frm.BtnProceed)
+        Assert.Contains("RAVI AGENT", Printed(1))
+        Assert.DoesNotContain("Bills with agent commission", Printed(1))
+        Assert.DoesNotMatch("</h4>\s*>", Printed(1))
+    End Sub
+
+    ''' <summary>
     ''' With DOS saved as the default format and the options of a report with a text form left open
     ''' in DOS mode, a GST bill (which has no text form) is not offered in DOS mode: PrintOpt starts
     ''' afresh in the HTML form, and Generate writes the bill's figures in it.

@@ -112,13 +112,14 @@ Partial Public Class ReportForm2
 
             Do While reader.Read()
                 If Not reader.Item(columnName).ToString.Trim = GetDefaultText() Then
-                    DataEntry.ActivityLog.Append(reader.Item(columnName).ToString.ToUpper.Trim)
+                    results.Add(reader.Item(columnName).ToString.ToUpper.Trim)
                 End If
             Loop
-            CloseQuery(command, reader, Nothing)
 
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information)
+        Finally
+            CloseQuery(command, reader, Nothing)
         End Try
         Return results
     End Function
@@ -193,7 +194,7 @@ Partial Public Class ReportForm2
 
             parts(1) = Mid(text, startIndex + 1, endIndex - startIndex)
             parts(2) = Mid(text, 1, startIndex)
-            parts(3) = Mid(text, endIndex)
+            parts(3) = Mid(text, endIndex + 1)
 
 
         Catch

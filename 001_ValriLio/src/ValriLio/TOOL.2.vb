@@ -47,7 +47,7 @@ Partial Module Tool
             ' "<tr>" and "</tr>", item 1 is "<tr>x" and item 2 is "ab". Item 0 is never set.
             xHtmInfo(1) = Mid(xTOutText, xTBgn + 1, xTEnd - xTBgn)
             xHtmInfo(2) = Mid(xTOutText, 1, xTBgn)
-            xHtmInfo(3) = Mid(xTOutText, xTEnd)
+            xHtmInfo(3) = Mid(xTOutText, xTEnd + 1)
 
         Catch
         End Try
