@@ -210,7 +210,7 @@ Partial Public Class ReportForm2
                         strSpecialDeclaration = strSpecialDeclaration.Replace(StringTable.GetString5831(), ReportHelpers.FormatNumberValue(dr2(StringTable.GetStringSlot2502()), StringTable.GetString5832()).Trim())
                         strSpecialDeclaration = strSpecialDeclaration.Replace(StringTable.GetString5833(), ReportHelpers.FormatNumberValue(dr2(StringTable.GetString3835()), StringTable.CachedText1523()).Trim())
                         i = i + 1
-                        iCount = iCount + dr2(StringTable.GetString3955())
+                        iCount = iCount + ZeroIfNull(dr2(StringTable.GetString3955()))
 
                         Try
                             Dim bUpdateRecord As Boolean = False
@@ -243,14 +243,14 @@ Partial Public Class ReportForm2
                             End If
 
                             If DataHelpers.ConnectionHolder2.Reader(StringTable.CachedString5445()) = StringTable.CachedText1437() Then
-                                _lstMiscHour.Item(iRecord)(4) += dr2(StringTable.GetString3837())
-                                _lstMiscHour.Item(iRecord)(6) += dr2(StringTable.CachedText1283())
+                                _lstMiscHour.Item(iRecord)(4) += ZeroIfNull(dr2(StringTable.GetString3837()))
+                                _lstMiscHour.Item(iRecord)(6) += ZeroIfNull(dr2(StringTable.CachedText1283()))
                             Else
-                                _lstMiscHour.Item(iRecord)(4) += dr2(StringTable.GetString3836())
+                                _lstMiscHour.Item(iRecord)(4) += ZeroIfNull(dr2(StringTable.GetString3836()))
                             End If
-                            _lstMiscHour.Item(iRecord)(8) += dr2(StringTable.GetString3838())
-                            _lstMiscHour.Item(iRecord)(9) += dr2(StringTable.GetString3835())
-                            _lstMiscHour.Item(iRecord)(10) += dr2(StringTable.GetString3955())
+                            _lstMiscHour.Item(iRecord)(8) += ZeroIfNull(dr2(StringTable.GetString3838()))
+                            _lstMiscHour.Item(iRecord)(9) += ZeroIfNull(dr2(StringTable.GetString3835()))
+                            _lstMiscHour.Item(iRecord)(10) += ZeroIfNull(dr2(StringTable.GetString3955()))
                         Catch
                         End Try
                     End While
@@ -367,7 +367,7 @@ Partial Public Class ReportForm2
                 Catch
                 End Try
 
-                OutputPathTextbox.Text = DataHelpers.OutputFolder + StringTable.GetString5848() + sDocumentNo + StringTable.CachedText1435() + DataHelpers.ConnectionHolder2.Reader(StringTable.GetStringSlot2616()).ToString.Trim + StringTable.GetString5849()
+                OutputPathTextbox.Text = DataHelpers.OutputFolder + StringTable.GetString5848() + SafeFileNamePart(sDocumentNo) + StringTable.CachedText1435() + SafeFileNamePart(DataHelpers.ConnectionHolder2.Reader(StringTable.GetStringSlot2616()).ToString.Trim) + StringTable.GetString5849()
 
                 My.Computer.FileSystem.WriteAllText(OutputPathTextbox.Text, ReportHelpers.OutputBuffer, False)
 
@@ -377,12 +377,25 @@ Partial Public Class ReportForm2
                 PreviewBrowser.Navigate(OutputPathTextbox.Text)
                 PreviewBrowser.Focus()
             End If
-            Dim rs1 As OleDbConnection = Nothing
-            DataHelpers.ReleaseComObject(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, rs1)
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            Dim rs1 As OleDbConnection = Nothing
+            DataHelpers.ReleaseComObject(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, rs1)
         End Try
     End Sub
+
+    Private Shared Function ZeroIfNull(ByVal value As Object) As Object
+        If IsDBNull(value) Then Return 0
+        Return value
+    End Function
+
+    Private Shared Function SafeFileNamePart(ByVal value As String) As String
+        For Each c As Char In System.IO.Path.GetInvalidFileNameChars()
+            value = value.Replace(c, "_"c)
+        Next
+        Return value
+    End Function
 
 End Class
 End Namespace
