@@ -81,7 +81,9 @@ Partial Public Class ReportForm2
             Next
             My.Forms.ProgressForm.Close()
             DataHelpers.RunProgram(fileName)
-        Catch
+        Catch ex As Exception
+            My.Forms.ProgressForm.Close()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
