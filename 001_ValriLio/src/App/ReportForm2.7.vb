@@ -111,7 +111,7 @@ Partial Public Class ReportForm2
                     Me.DatePicker.Text = DateTool.SetDateInShowFormat(_dbReader(StringTable.GetString3827()).ToString)
                     Me.SecondNoteTextbox.Text = _dbReader(StringTable.CachedString5485()).ToString
                     Me.SecondNoteDate.Text = DateTool.SetDateInShowFormat(_dbReader(StringTable.CachedString5486()).ToString)
-                    Me.ThirdNoteTextbox.Text = CStr(_dbReader(StringTable.CachedString717()))
+                    Me.ThirdNoteTextbox.Text = _dbReader(StringTable.CachedString717()).ToString
                     Me.ThirdNoteDate.Text = DateTool.SetDateInShowFormat(_dbReader(StringTable.CachedText1407()).ToString)
                     Me.FlagRadio.Checked = False
                     If _dbReader(StringTable.GetString3831()).ToString = StringTable.CheckedFlagText() Then Me.FlagRadio.Checked = True
@@ -138,8 +138,8 @@ Partial Public Class ReportForm2
                 End Try
 
                 Try
-                    Me.PriceTextbox.Text = CStr(_dbReader(StringTable.GetString3828()))
-                    Me.DiscountTextbox.Text = CStr(_dbReader(StringTable.CachedString5450()))
+                    Me.PriceTextbox.Text = _dbReader(StringTable.GetString3828()).ToString
+                    Me.DiscountTextbox.Text = _dbReader(StringTable.CachedString5450()).ToString
                     Me.SupplierCodeTextbox.Text = _dbReader(StringTable.GetString3835()).ToString
                     Me.FirstValueTextbox.Text = _dbReader(StringTable.GetString3853()).ToString
                     Me.SecondValueTextbox.Text = _dbReader(StringTable.GetString3854()).ToString
@@ -261,6 +261,7 @@ Partial Public Class ReportForm2
             Call DataHelpers.ExecuteNonQuery(_command, _dbReader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            If _dbReader IsNot Nothing AndAlso Not _dbReader.IsClosed Then Call DataHelpers.ExecuteNonQuery(_command, _dbReader, Nothing)
         End Try
     End Sub
     Private Sub HandleFormLoad(ByVal sender As Object, ByVal e As EventArgs)
