@@ -134,6 +134,7 @@ Partial Public Class ReportForm2
                 YH_GSMC.Focus()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
