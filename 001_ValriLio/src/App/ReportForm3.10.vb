@@ -71,10 +71,13 @@ Partial Public Class ReportForm3
                     myBooks = objWorkBooks.Open(str_filename)
                 Catch
                     MsgBox(Err.Description, MsgBoxStyle.Information)
+                    If Not IsNothing(objExcel) Then objExcel.Quit()
                     Return StringTable.BlankText()
                 End Try
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
+            Return StringTable.BlankText()
         End Try
         Try
             If exceltemplet = StringTable.DetailModeText() Or exceltemplet = StringTable.GetStringSlot2561() Or exceltemplet = StringTable.BlankText() Then
@@ -261,8 +264,10 @@ Partial Public Class ReportForm3
                                         Next
                                     Else
                                         Try
-                                            progresbar.Value = 0
-                                            progresbar.Maximum = CallByName(ht_goods(j), StringTable.GetString823(), CallType.Get) - 1
+                                            If j = 0 Then
+                                                progresbar.Value = 0
+                                                progresbar.Maximum = ht_goods.Count
+                                            End If
                                             progresbar.Visible = True
                                         Catch
                                         End Try
