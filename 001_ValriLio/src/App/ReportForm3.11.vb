@@ -141,12 +141,13 @@ Partial Public Class ReportForm3
                             DataHelpers.closeReader(rtcAcc_Command, rtcAcc_Reader, Nothing)
                         End If
                     Catch ex As Exception
-
+                        outVal.RemoveAt(cell)
                     End Try
                 End While
 
             Catch ex As Exception
-
+                DataHelpers.closeReader(talAcc_Command, talAcc_Reader, Nothing)
+                Throw
             End Try
         Else
             Try
@@ -195,11 +196,12 @@ Partial Public Class ReportForm3
                         outVal(cell)(14) = CDbl(GetRoundedVal(talAcc_Reader(StringTable.GetString4824()).ToString, 2, RoundType.toRound))
                         outVal(cell)(15) = CDbl(GetRoundedVal(talAcc_Reader(StringTable.GetString4825()).ToString, 2, RoundType.toRound))
                     Catch ex As Exception
-
+                        outVal.RemoveAt(cell)
                     End Try
                 End While
             Catch ex As Exception
-
+                DataHelpers.closeReader(talAcc_Command, talAcc_Reader, Nothing)
+                Throw
             End Try
         End If
 
