@@ -134,8 +134,10 @@ Namespace App
                         DataHelpers.ReleaseResources(DSP, myrd1, Nothing)
 
                     Loop
-                Catch
-
+                Catch ex As Exception
+                    DataHelpers.ReleaseResources(Rkl, Rd1, Nothing)
+                    MsgBox(ex.Message, vbCritical)
+                    Exit Sub
                 End Try
 
                 DataHelpers.ReleaseResources(Rkl, Rd1, Nothing)
@@ -222,8 +224,10 @@ Namespace App
                         DataHelpers.ReleaseResources(DSA, myrd1, Nothing)
 
                     Loop
-                Catch
-
+                Catch ex As Exception
+                    DataHelpers.ReleaseResources(_command, _reader, Nothing)
+                    MsgBox(ex.Message, vbCritical)
+                    Exit Sub
                 End Try
 
                 DataHelpers.ReleaseResources(_command, _reader, Nothing)
