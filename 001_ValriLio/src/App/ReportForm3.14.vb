@@ -69,11 +69,10 @@ Partial Public Class ReportForm3
                     ccNamaFile = My.Computer.FileSystem.GetFileInfo(ffl).Name
                     If ccNamaFile.IndexOf(StringTable.GetSkipMarker()) = -1 Then
                         If _categoryTexts(ckk) = StringTable.GetDefaultText() Then _categoryTexts(ckk) = ccNamaFile Else _categoryTexts(ckk) &= StringTable.CachedText1528() & ccNamaFile
+                        ' Months 1 to 3 stop after the first file without the skip marker, so
+                        ' such a month never shows more than one name.
+                        Exit For
                     End If
-                    ' Months 1 to 3 stop after the first file returned, even when that file
-                    ' carries the skip marker, so such a month stays empty and never shows more
-                    ' than one name.
-                    Exit For
                 Next
             Catch
             End Try
@@ -116,11 +115,11 @@ Partial Public Class ReportForm3
             If ChkAllMnth.Checked = True Then
                 fXyyzdd = StringTable.CachedString9711()
             Else
-                ' Months 4 to 6 are counted only after 2020, which matches their disabled
-                ' checkboxes in that year.
-                If ChkMnth4.Checked = True And DataHelpers.RunCounter > 2020 Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.GetString5641()
-                If ChkMnth5.Checked = True And DataHelpers.RunCounter > 2020 Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.GetString4044()
-                If ChkMnth6.Checked = True And DataHelpers.RunCounter > 2020 Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.GetString5642()
+                ' Months 4 to 6 are counted in every year except 2020, which matches their
+                ' disabled checkboxes in that year.
+                If ChkMnth4.Checked = True And DataHelpers.RunCounter <> 2020 Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.GetString5641()
+                If ChkMnth5.Checked = True And DataHelpers.RunCounter <> 2020 Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.GetString4044()
+                If ChkMnth6.Checked = True And DataHelpers.RunCounter <> 2020 Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.GetString5642()
                 If ChkMnth7.Checked = True Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.GetMonth7Text()
                 If ChkMnth8.Checked = True Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.GetMonth8Text()
                 If ChkMnth9.Checked = True Then fXyyzdd += IIf(fXyyzdd = StringTable.GetDefaultText(), StringTable.GetDefaultText(), StringTable.GetString1076()) & StringTable.CachedText1466()
