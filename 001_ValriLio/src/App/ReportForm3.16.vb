@@ -45,6 +45,7 @@ Namespace App
                             vsSQL &= StringTable.GetText3710() & ikey
                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, vsSQL, True, True, StringTable.GetString0())
                         Catch ex As Exception
+                            Throw
                         End Try
                     Else
                         Try
@@ -56,6 +57,7 @@ Namespace App
                             vsSQL &= StringTable.GetText3710() & ikey
                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, vsSQL, True, True, StringTable.GetString0())
                         Catch ex As Exception
+                            Throw
                         End Try
 
                     End If
@@ -89,12 +91,13 @@ Namespace App
                     Dim aGroup As Double = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, CStr(StringTable.GetString10449() & _reader(StringTable.GetText3667())), False)
                     If _reader(StringTable.GetString10450()) <> aGroup Then
                         Dim psChenhLech As Double = Math.Round(_reader(StringTable.GetString10450()) - aGroup, 2)
-                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString10451() & IIf(psChenhLech > 0, StringTable.GetString10452() & psChenhLech & StringTable.GetString10453() & psChenhLech, StringTable.GetString10454() & Math.Abs(psChenhLech) & StringTable.GetString10455() & Math.Abs(psChenhLech)) & StringTable.GetText3710() & ikey, False, True, StringTable.GetString0())
+                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString10451() & IIf(psChenhLech > 0, StringTable.GetString10452() & psChenhLech & StringTable.GetString10453() & psChenhLech, StringTable.GetString10454() & Math.Abs(psChenhLech) & StringTable.GetString10455() & Math.Abs(psChenhLech)) & StringTable.GetText3710() & _reader(StringTable.GetText3667()), False, True, StringTable.GetString0())
 
                     End If
                 End While
                 DataHelpers.ExecuteNonQuery(_command, _reader, Nothing)
             Catch ex As Exception
+                If _reader IsNot Nothing AndAlso Not _reader.IsClosed Then DataHelpers.ExecuteNonQuery(_command, _reader, Nothing)
                 MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString4898(), StringTable.GetString0())
