@@ -49,7 +49,7 @@ Partial Public Class ReportForm3
                         sql &= StringTable.GetText3710 & masterId
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True, True, StringTable.A)
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 Else
                     Try
@@ -62,7 +62,7 @@ Partial Public Class ReportForm3
                         sql &= StringTable.GetText3710 & masterId
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True, True, StringTable.A)
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
 
@@ -93,15 +93,16 @@ Partial Public Class ReportForm3
                     Dim expected As Double = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.bww & _reader(StringTable.GetText3667), True)
                     If _reader(StringTable.GetString3839) <> expected Then
                         Dim difference As Double = NewLateBinding.LateGet(Nothing, GetType(Math), StringTable.StringAt7285, New Object() {_reader(StringTable.GetString3839) - expected, 2}, Nothing, Nothing, Nothing)
-                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.bwX & difference & StringTable.GetText3710 & masterId, False, True, StringTable.A)
+                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.bwX & difference & StringTable.GetText3710 & _reader(StringTable.GetText3667), False, True, StringTable.A)
                     End If
                 End While
                 DataHelpers.ExecuteNonQuery(_command, _reader, Nothing)
             Catch ex As Exception
-
+                Throw
             End Try
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical, Err.Source)
+            If _reader IsNot Nothing AndAlso Not _reader.IsClosed Then _reader.Close()
         End Try
         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3625, StringTable.A)
         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3626, StringTable.A)
