@@ -459,6 +459,25 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub OpBalance_CsvExportThatCannotWriteItsFileSaysSo()
+        Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Frm As New OpBalance
+        Frm.Show()
+        Dim Kept As String = Tool.REPORTPATH
+        ' The report folder is not there, so the CSV file cannot be written.
+        Tool.REPORTPATH = Path.Combine(Path.GetTempPath(), "ValriLioNoFolder" & Guid.NewGuid.ToString("N"), "OPBAL")
+        Try
+            Dim Before As Integer = Dialogs.Shown.Count
+            Frm.btnCSV.PerformClick()
+            Assert.True(Dialogs.Shown.Count > Before)
+            Assert.False(Frm.ProgressBar1.Visible)
+        Finally
+            Tool.REPORTPATH = Kept
+        End Try
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub RBAL_BalanceListShowsOpeningDebitCreditAndClosing()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Capital As Integer = Account("CAPITAL", Transactions.T_CAPITALACC, "Asset", "Liabilities")

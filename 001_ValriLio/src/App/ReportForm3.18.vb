@@ -113,7 +113,8 @@ Partial Public Class ReportForm3
             ' it.
             Shell(DataHelpers.AltToolPath & StringTable.GetString1155 & filePath, AppWinStyle.NormalFocus, False, -1)
         Catch ex As Exception
-
+            My.Forms.ProgressForm.Close()
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub OnExportGridClick(sender As Object, e As EventArgs)

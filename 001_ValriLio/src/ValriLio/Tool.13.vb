@@ -8,7 +8,7 @@ Partial Module Tool
     ''' <summary>
     ''' Writes visible columns only, header row first, then one line per grid row, each appended to
     ''' the file. Commas inside cells become spaces so they cannot split a field. Every line ends
-    ''' with a trailing comma. Any failure ends the export with no message.
+    ''' with a trailing comma. Any failure ends the export and is passed on to the caller.
     ''' </summary>
     Public Sub GenGridCSV(ByVal xFile As String, ByVal dg As DataGridView, ByRef PrgBar As ProgressBar)
         PrgBar.Value = 0
@@ -48,7 +48,7 @@ Partial Module Tool
             PrgBar.Visible = False
             ShowXlsFile(xFile)
         Catch
-
+            Throw
         End Try
     End Sub
 
