@@ -263,9 +263,9 @@ Partial Public Class ReportForm3
             If DataHelpers.RunCounter >= 2024 Then
                 If _periodText <> StringTable.DefaultText() Then
                     If hasWhere = True Then
-                        term8Clause = StringTable.GetString1052() & _periodText
+                        term8Clause &= StringTable.GetString1052() & _periodText
                     Else
-                        term8Clause = StringTable.GetString1053() & _periodText
+                        term8Clause &= StringTable.GetString1053() & _periodText
                         hasWhere = True
                     End If
                 End If
