@@ -30,13 +30,16 @@ Partial Public Class ReportForm3
                     Case Else
                         _selectedCode = CInt(DataHelpers.MapColumnIndex(CB1.SelectedIndex, StringTable.EmptyText))
                 End Select
-                ' Any failure here is swallowed and loading goes on. The second statement runs
+                ' Any failure here is reported and loading stops. The second statement runs
                 ' only when the first call returns True.
                 Try
                     If DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetCachedString2947 & _fileSuffix, False, True, StringTable.EmptyText) Then
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & _fileSuffix & StringTable.CachedString10020, True, True, StringTable.EmptyText)
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    CB1.Focus()
+                    Exit Sub
                 End Try
                 If EditMode = 1 Then
                     ' Selecting the button before ShowButtonView means the join clause, filter
@@ -82,7 +85,10 @@ Partial Public Class ReportForm3
                         HeaderLabel4.Text = CStr(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString10024 & sectionKey, True))
                         HeaderLabel5.Text = CStr(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString10025 & sectionKey, True))
                         HeaderLabel6.Text = CStr(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString10026 & sectionKey, True))
-                    Catch
+                    Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
+                        CB1.Focus()
+                        Exit Sub
                     End Try
                     Try
                         Try
@@ -109,7 +115,10 @@ Partial Public Class ReportForm3
                             FilterCombo1.Items.Insert(1, StringTable.CachedString9755)
                             FilterCombo1.Items.Insert(2, StringTable.GetString10031)
                         End If
-                    Catch
+                    Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
+                        CB1.Focus()
+                        Exit Sub
                     End Try
                     ' Runs after the filter lists are filled and before ShowDetailView, so the
                     ' detail view starts on SectionButton1 with its query text set.
