@@ -477,7 +477,9 @@ Partial Public Class ReportForm3
                 ReportExporter.SetColumnTooltip(DgvReport, StringTable.GetString10107(), True, StringTable.GetTooltipText())
                 ReportExporter.SetColumnTooltip(DgvReport, StringTable.GetString10108(), False, StringTable.GetTooltipText())
                 ReportExporter.SetColumnTooltip(DgvReport, StringTable.CachedString717(), True, StringTable.GetTooltipText())
-                ReportExporter.SetColumnTooltip(DgvReport, StringTable.GetString10073(), True, StringTable.GetTooltipText())
+                If DgvReport.Columns.Contains(StringTable.GetString10073()) Then
+                    ReportExporter.SetColumnTooltip(DgvReport, StringTable.GetString10073(), True, StringTable.GetTooltipText())
+                End If
                 ReportExporter.SetColumnTooltip(DgvReport, StringTable.CachedText1407(), False, StringTable.GetTooltipText())
                 ReportExporter.SetColumnTooltip(DgvReport, StringTable.GetString4922(), True, StringTable.GetTooltipText())
                 ReportExporter.SetColumnTooltip(DgvReport, StringTable.GetString3835(), False, StringTable.GetTooltipText())
