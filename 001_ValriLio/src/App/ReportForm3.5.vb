@@ -235,7 +235,7 @@ Partial Public Class ReportForm3
                 ReportExporter.SetColumnTooltip(dgvkh, StringTable.GetString3846(), True, StringTable.ColumnToolTipText())
                 Me.SetGridView(dgvkh)          '--------------------------------------------------------------------
 
-                If controlName = Me.GetChkMnth9().Name Then
+                If controlName = Me.GetButton9().Name Then
                     dgvkh = Me.GetGridView()
                     ReportExporter.SetColumnTooltip(dgvkh, StringTable.GetString10093(), True, StringTable.ColumnToolTipText())
                     Me.SetGridView(dgvkh)          '--------------------------------------------------------------------
