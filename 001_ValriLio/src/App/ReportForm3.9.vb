@@ -325,7 +325,7 @@ Partial Public Class ReportForm3
         If PnlLookup.Visible Then
             PnlLookup.Visible = False
             Select Case FormMode
-                Case 1
+                Case 1, 2
                     If EditMode = 1 Then
                         Panel2.Enabled = True
                         Panel2.BringToFront()
@@ -543,22 +543,25 @@ Partial Public Class ReportForm3
             For month As Integer = startMonth To endMonth
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString10267 & month, True, True, StringTable.EmptyValue)
 
-                SaveMonthRecords(month)
+                If Not CBool(SaveMonthRecords(month)) Then
+                    Exit Sub
+                End If
             Next
 
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
-        ' This runs after the Try, so the report is saved and the completion message shows even
-        ' when a step above failed.
+        ' This runs after the Try and is reached only when every step above succeeded.
         SaveReport()
         MsgBox(StringTable.GetString4849, MsgBoxStyle.Information)
     End Sub
 
 
     ''' <summary>
-    ''' This is declared without a type, so it returns Object. It always returns True, whatever
-    ''' happened inside.
+    ''' This is declared without a type, so it returns Object. It returns True, or False when a
+    ''' step inside failed.
     ''' </summary>
     Private Function SaveMonthRecords(ByVal month As Integer)
         Try
@@ -603,7 +606,9 @@ Partial Public Class ReportForm3
             End If
 
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Return False
         End Try
         Return True
 

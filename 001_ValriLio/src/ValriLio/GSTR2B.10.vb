@@ -128,8 +128,7 @@ Partial Public Class GSTR2B
                     Me.CmbHState.Items.Insert(43, " YDS - YARDS")
                     Me.CmbHState.Items.Insert(44, " OTH - OTHERS")
             End Select
-            ' The grid behind the lookup is disabled. BtnHclose_Click enables it again only when
-            ' HelpSourceFlag is 1.
+            ' The grid behind the lookup is disabled. BtnHclose_Click enables it again.
             If FormFlag2A2B = 1 Then
                 Me.PnlGrid2A.Enabled = False
             Else
@@ -209,7 +208,7 @@ Partial Public Class GSTR2B
         If pnlHelp.Visible = True Then
             pnlHelp.Visible = False
             Select Case HelpSourceFlag
-                Case 1
+                Case 1, 2
                     If FormFlag2A2B = 1 Then
                         Me.PnlGrid2A.Enabled = True
                         PnlGrid2A.BringToFront()
@@ -368,9 +367,11 @@ Partial Public Class GSTR2B
                 ' Each month's GSTR2BMAST flags are cleared before that month is matched, so the
                 ' reset must stay ahead of MatchDataWith2A.
                 DBQuery(structY.Con, "UPDATE GSTR2BMAST SET GSTR2BMATCHFLAG='N',GSTR2APERIOD='' WHERE CMONTH=" & Li, True, True, "")
-                MatchDataWith2A(Li)
+                If Not CBool(MatchDataWith2A(Li)) Then Exit Sub
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
         FillGridDetails()
         MsgBox("Data matching process completed successfully ...", MsgBoxStyle.Information)
@@ -407,8 +408,10 @@ Partial Public Class GSTR2B
                 UpdtGSTR2BPeriod("SELECT a.CMONTH,a.FINYEAR,b.tabid FROM IMDBCRNOTE a,GSTR2BMAST b WHERE " & GSTR2Bmonth & " AND a.OCDDATE=b.BILLDATE AND a.INVTYPE='B2B' AND b.LBLTITLE='CDNRA' AND a.ISAMEND=1 AND a.OCDNO=b.BILLNO AND a.OCDDATESTR=b.BILLDATESTR AND a.PGSTIN=b.PGSTIN AND a.PNAME=b.PNAME AND a.ASSFLAG<>1 AND a.OUTTYPE='I'")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Return False
         End Try
-        ' Returns True even when a step threw, so callers cannot detect a failed match.
+        ' Returns False when a step threw, so the caller stops before the completion message.
         Return True
     End Function
 
