@@ -73,7 +73,7 @@ Partial Public Class ReportForm4
                     If record(ColumnKeyR) <> 0 Then
                         Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.StringEntry10953 & Forms.DataHelpers.RunCounter & Localization.StringTable.StringEntry10954 & record(ColumnKeyR) & Localization.StringTable.GetString1121 & newId, False, True, Localization.StringTable.EmptyText)
                     End If
-                Catch
+                Catch castEx As InvalidCastException
                 End Try
 
             End If
