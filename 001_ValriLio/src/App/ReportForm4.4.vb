@@ -74,7 +74,7 @@ Partial Public Class ReportForm4
             End If
             Try
                 If record(ColumnSlot34) <> StringTable.EmptyText() Then
-                    reportId = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.StringEntry10982() & IIf(record(ColumnSlot35) <> StringTable.EmptyText(), StringTable.StringEntry10983() & record(ColumnSlot35) & StringTable.GetString1059(), StringTable.StringEntry10984() & record(ColumnSlot34) & StringTable.GetString1059()) & StringTable.GetStringSlot2435() & IIf(CurrentMode = StringTable.StringEntry10868(), BalanceTools.Choice29, BalanceTools.Choice38), True)
+                    reportId = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.StringEntry10982() & IIf(record(ColumnSlot35) <> StringTable.EmptyText(), StringTable.StringEntry10983() & SqlLiteralText(record(ColumnSlot35)) & StringTable.GetString1059(), StringTable.StringEntry10984() & SqlLiteralText(record(ColumnSlot34)) & StringTable.GetString1059()) & StringTable.GetStringSlot2435() & IIf(CurrentMode = StringTable.StringEntry10868(), BalanceTools.Choice29, BalanceTools.Choice38), True)
                     If reportId = 0 Then
                         Dim values(17) As Object
                         ReportHelpers.FillArrayRange(values, StringTable.EmptyText(), 0)
@@ -90,20 +90,20 @@ Partial Public Class ReportForm4
             Catch
             End Try
 
-            entryId = DataHelpers.ExecuteScalar(DataHelpers.Db.connectionString, StringTable.GetCachedString2889() & tableName & StringTable.StringEntry10985() & record(ColumnSlot01) & StringTable.GetString1059(), False)
+            entryId = DataHelpers.ExecuteScalar(DataHelpers.Db.connectionString, StringTable.GetCachedString2889() & tableName & StringTable.StringEntry10985() & SqlLiteralText(record(ColumnSlot01)) & StringTable.GetString1059(), False)
             Dim sql As String
             If entryId = 0 Then
                 entryId = DataHelpers.GetNextId(DataHelpers.Db.connectionString, tableName, -1)
-                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetText3705() & tableName & StringTable.StringEntry10986() & entryId & StringTable.StringEntry10987() & record(ColumnSlot01) & StringTable.GetString1129(), False, True, StringTable.GetString1077() & entryId)
+                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetText3705() & tableName & StringTable.StringEntry10986() & entryId & StringTable.StringEntry10987() & SqlLiteralText(record(ColumnSlot01)) & StringTable.GetString1129(), False, True, StringTable.GetString1077() & entryId)
                 sql = StringTable.CachedText1268() & tableName & StringTable.GetText3713()
-                sql += StringTable.GetString8770() & ToolModule.SetDateInSaveFormat(record(ColumnSlot32)) & StringTable.QueryText01() & record(ColumnSlot01) & StringTable.GetString1094()
+                sql += StringTable.GetString8770() & ToolModule.SetDateInSaveFormat(record(ColumnSlot32)) & StringTable.QueryText01() & SqlLiteralText(record(ColumnSlot01)) & StringTable.GetString1094()
                 sql += StringTable.QueryText02() & typeIndex & StringTable.QueryText03() & reportId & StringTable.StringEntry10988() & secondaryStatus & StringTable.StringAt7344() & targetId & StringTable.StringEntry10989() & targetName & StringTable.GetString1094()
-                sql += StringTable.QueryText04() & typeName & StringTable.QueryText05() & record(ColumnSlot34) & StringTable.StringAt7346() & record(ColumnSlot35) & StringTable.StringEntry10990() & record(ColumnSlot53) & StringTable.GetString1094()
-                sql += StringTable.QueryText06() & sourceCode & StringTable.StringEntry10839() & sourceKind & StringTable.QueryText07() & sourceLabel & StringTable.GetString1094()
+                sql += StringTable.QueryText04() & typeName & StringTable.QueryText05() & SqlLiteralText(record(ColumnSlot34)) & StringTable.StringAt7346() & SqlLiteralText(record(ColumnSlot35)) & StringTable.StringEntry10990() & SqlLiteralText(record(ColumnSlot53)) & StringTable.GetString1094()
+                sql += StringTable.QueryText06() & SqlLiteralText(sourceCode) & StringTable.StringEntry10839() & sourceKind & StringTable.QueryText07() & sourceLabel & StringTable.GetString1094()
                 sql += StringTable.StringAt7352() & primaryStatus & StringTable.StringAt7353() & primaryText & StringTable.LocalizedText7719() & record(ColumnSlot46) & StringTable.GetString1076()
 
-                sql += StringTable.StringEntry10991() & IIf(record(ColumnSlot35) <> StringTable.EmptyText(), StringTable.QueryText08(), IIf(CurrentMode = StringTable.CachedText6210(), StringTable.DecodedText3103(), StringTable.QueryText09())) & StringTable.QueryText10() & record(ColumnSlot40) & StringTable.GetString1094()
-                sql += StringTable.StringEntry10992() & record(ColumnSlot39) & StringTable.StringEntry10993() & record(ColumnSlot39) & StringTable.StringEntry10994() & record(ColumnSlot39) & StringTable.StringEntry10995() & record(ColumnSlot52)
+                sql += StringTable.StringEntry10991() & IIf(record(ColumnSlot35) <> StringTable.EmptyText(), StringTable.QueryText08(), IIf(CurrentMode = StringTable.CachedText6210(), StringTable.DecodedText3103(), StringTable.QueryText09())) & StringTable.QueryText10() & SqlLiteralText(record(ColumnSlot40)) & StringTable.GetString1094()
+                sql += StringTable.StringEntry10992() & SqlLiteralText(record(ColumnSlot39)) & StringTable.StringEntry10993() & SqlLiteralText(record(ColumnSlot39)) & StringTable.StringEntry10994() & SqlLiteralText(record(ColumnSlot39)) & StringTable.StringEntry10995() & record(ColumnSlot52)
                 sql += StringTable.GetString1121() & entryId
 
                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, sql, True, True, StringTable.EmptyText())
@@ -144,7 +144,7 @@ Partial Public Class ReportForm4
                 Dim grossAmount, discount, netAmount, taxRate As Double
                 Dim bookingSql As String
                 Try
-                    bookingKey = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.StringEntry10768() & record(ColumnSlot41) & StringTable.GetString1059(), True)
+                    bookingKey = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.StringEntry10768() & SqlLiteralText(record(ColumnSlot41)) & StringTable.GetString1059(), True)
                     If bookingKey = 0 Then
                         Dim bookingValues(12) As Object
                         ReportHelpers.FillArrayRange(bookingValues, StringTable.EmptyText(), 0)
@@ -161,6 +161,7 @@ Partial Public Class ReportForm4
                         bookingKey = ImportRow(bookingValues)
                     End If
                 Catch
+                    Throw
                 End Try
                 bookingId = DataHelpers.GetNextId(DataHelpers.Db.connectionString, StringTable.QueryText11(), -1)
                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.QueryText12() & bookingId & StringTable.GetString1076() & categoryId & StringTable.GetString1076() & accountId & StringTable.GetString1076() & entryId & StringTable.QueryText13(), False, True, StringTable.GetString1077() & bookingId)
@@ -199,10 +200,10 @@ Partial Public Class ReportForm4
                 End If
                 amounts(0) = Math.Round(amounts(2) + amounts(4) + amounts(6) + amounts(8), 2)
                 bookingSql = StringTable.StringEntry10996()
-                bookingSql += StringTable.GetString8770() & ToolModule.SetDateInSaveFormat(record(ColumnSlot32)) & StringTable.QueryText14() & record(ColumnSlot01) & StringTable.GetString1094()
+                bookingSql += StringTable.GetString8770() & ToolModule.SetDateInSaveFormat(record(ColumnSlot32)) & StringTable.QueryText14() & SqlLiteralText(record(ColumnSlot01)) & StringTable.GetString1094()
 
-                bookingSql += StringTable.GetString8581() & bookingKey & StringTable.QueryText15() & record(ColumnSlot41) & StringTable.QueryText16() & record(ColumnSlot51) & StringTable.GetString1087() & reportId & StringTable.LocalizedText7715() & targetId & StringTable.GetString1076()
-                bookingSql += StringTable.LocalizedText7717() & record(ColumnSlot43) & StringTable.QueryText05() & record(ColumnSlot34) & StringTable.QueryText17() & record(ColumnSlot44) & StringTable.GetString1076()
+                bookingSql += StringTable.GetString8581() & bookingKey & StringTable.QueryText15() & SqlLiteralText(record(ColumnSlot41)) & StringTable.QueryText16() & SqlLiteralText(record(ColumnSlot51)) & StringTable.GetString1087() & reportId & StringTable.LocalizedText7715() & targetId & StringTable.GetString1076()
+                bookingSql += StringTable.LocalizedText7717() & SqlLiteralText(record(ColumnSlot43)) & StringTable.QueryText05() & SqlLiteralText(record(ColumnSlot34)) & StringTable.QueryText17() & record(ColumnSlot44) & StringTable.GetString1076()
 
                 bookingSql += StringTable.StringEntry10997() & record(ColumnSlot45) & StringTable.GetString8586() & grossAmount & StringTable.QueryText18() & record(_syncRoot) & StringTable.StringEntry10820()
                 bookingSql += StringTable.StringEntry10998() & record(ColumnSlot47) & StringTable.StringEntry10999() & netAmount & StringTable.StringEntry11000() & record(ColumnSlot46) & StringTable.GetString1076()
@@ -214,8 +215,14 @@ Partial Public Class ReportForm4
             End If
         Catch e As Exception
             MsgBox(Err.Description)
+            Return False
         End Try
         Return True
+    End Function
+
+    Private Function SqlLiteralText(value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return String.Empty
+        Return CStr(value).Replace("'", "''")
     End Function
 End Class
 End Namespace
