@@ -9,13 +9,14 @@ Partial Public Class ReportForm4
     ''' <summary>
     ''' Imports the grid rows according to CurrentMode. One branch handles
     ''' CachedText1437/CachedString700, one handles AltModeText, and one handles
-    ''' StringEntry10868/CachedText6210. Each row runs in its own Try with an empty Catch, so a row
-    ''' that throws is skipped without notice. Only errors outside those blocks reach the outer
-    ''' Catch.
+    ''' StringEntry10868/CachedText6210. Each row runs in its own Try, so a row that throws is
+    ''' skipped and left out of the final count. Only
+    ''' errors outside those blocks reach the outer Catch.
     ''' </summary>
     Private Sub ExportReport(sender As Object, e As EventArgs)
         Try
             Dim CoDoneNot As Integer = 0
+            Dim CoFailed As Integer = 0
             ' ValPa_Ar has ColumnCount + 1 slots, because a VB array bound is the upper index. The
             ' same array serves every row. Each branch fills only its own slots, so a slot a
             ' branch does not assign keeps whatever an earlier assignment left there.
@@ -73,6 +74,7 @@ Partial Public Class ReportForm4
                         ValPa_Ar(ColumnKeyR) = Me.DgvList.Item(StringTable.StringEntry11033, CoDoneNot).Value
                         Call Me.GenerateReport(ValPa_Ar, AnewFind)
                     Catch ex As Exception
+                        CoFailed += 1
                     End Try
                     ' The step sits outside the row Try, so skipped rows still advance the bar.
                     Forms2.MainForm.ProgressDialog.StepProgress()
@@ -109,6 +111,7 @@ Partial Public Class ReportForm4
                         ValPa_Ar(ColumnSlot31) = Me.DgvList.Item(StringTable.StringEntry11076, CoDoneNot).Value
                         Call Me.ImportRow(ValPa_Ar)
                     Catch ex As Exception
+                        CoFailed += 1
                     End Try
                     Forms2.MainForm.ProgressDialog.StepProgress()
                 Next CoDoneNot
@@ -154,6 +157,7 @@ Partial Public Class ReportForm4
                                 ' the same pairing for each mode.
                                 DataHelpers.ConnectionHolder2.Command = New OleDb.OleDbCommand(StringTable.StringEntry11096, DataHelpers.ConnectionHolder2.connectionString)
                                 DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader
+                                Try
                                 Do While DataHelpers.ConnectionHolder2.Reader.Read
                                     ' When RecordValues(ModeIndex) equals GetString1018, only two
                                     ' lines are written, both for CachedString732. Otherwise
@@ -181,12 +185,17 @@ Partial Public Class ReportForm4
                                     ' detail reader is closed before the next header row is read.
                                     Dim B_ob As New OleDb.OleDbCommand(StringTable.DetailQueryPrefix & BalanceTools.Choice81 & StringTable.StringAt7263 & DataHelpers.ConnectionHolder2.Reader(StringTable.IdField), DataHelpers.ConnectionHolder2.connectionString)
                                     Dim B_obS As OleDb.OleDbDataReader = B_ob.ExecuteReader
+                                    Try
                                     Do While B_obS.Read
                                         ImportModule.ApplyAdjustment(B_obS(StringTable.GetStringSlot2440), B_obS(StringTable.GetStringSlot2452), BalanceTools.Choice12, B_obS(StringTable.AdjustTypeField), Nothing)
                                     Loop
+                                    Finally
                                     DataHelpers.CloseReader(B_ob, B_obS, Nothing)
+                                    End Try
                                 Loop
+                                Finally
                                 DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+                                End Try
                             Else
                                 DataHelpers.ConnectionHolder2.Command = New OleDb.OleDbCommand(StringTable.StringEntry11097, DataHelpers.ConnectionHolder2.connectionString)
                                 DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader
@@ -267,6 +276,7 @@ Partial Public Class ReportForm4
                                     If STn > 0 Then
                                         DataHelpers.ConnectionHolder2.Command = New OleDb.OleDbCommand(StringTable.GetStringSlot2353 & STn, DataHelpers.ConnectionHolder2.connectionString)
                                         DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader
+                                        Try
                                         ' The result of Read is not checked; HasRows decides
                                         ' instead. When HasRows is True, this single Read has
                                         ' placed the reader on the first row.
@@ -292,14 +302,19 @@ Partial Public Class ReportForm4
                                             BalanceTools.WriteStatus(BalanceTools.Choice75, DataHelpers.ConnectionHolder2.Reader(StringTable.IdField))
                                             Dim B_ob As New OleDb.OleDbCommand(StringTable.DetailQueryPrefix & BalanceTools.Choice81 & StringTable.StringAt7263 & DataHelpers.ConnectionHolder2.Reader(StringTable.IdField), DataHelpers.ConnectionHolder2.connectionString)
                                             Dim B_obS As OleDb.OleDbDataReader = B_ob.ExecuteReader
+                                            Try
                                             Do While B_obS.Read
                                                 ImportModule.ApplyAdjustment(B_obS(StringTable.GetStringSlot2440), B_obS(StringTable.GetStringSlot2452), BalanceTools.Choice12, B_obS(StringTable.AdjustTypeField), Nothing)
                                             Loop
+                                            Finally
                                             DataHelpers.CloseReader(B_ob, B_obS, Nothing)
+                                            End Try
                                         End If
+                                        Finally
                                         ' Closes the header command whether or not a row came
                                         ' back, since STn > 0 has already opened it.
                                         DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+                                        End Try
                                     End If
                                 Else
                                     STn = DataHelpers.ReadScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringEntry11101 & Convert.ToString(Me.DgvList.Item(StringTable.GetText3673, CoDoneNot).Value).Replace("'", "''") & StringTable.GetString1059, False)
@@ -400,6 +415,7 @@ Partial Public Class ReportForm4
                             Text_T += IIf(Text_T.Trim = StringTable.DefaultText, StringTable.DefaultText, StringTable.GetString1076) & STn
                         End If
                     Catch ex As Exception
+                        CoFailed += 1
 
                     End Try
                     Forms2.MainForm.ProgressDialog.StepProgress()
@@ -412,32 +428,36 @@ Partial Public Class ReportForm4
                     DataHelpers.ConnectionHolder2.Command = New OleDb.OleDbCommand(StringTable.GetCachedString2947 & IIf(Me.CurrentMode = StringTable.StringEntry10868, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.StringEntry11098 & Text_T, DataHelpers.ConnectionHolder2.connectionString)
                     DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader
                     Do While DataHelpers.ConnectionHolder2.Reader.Read
+                    Try
                         Dim pJ_Y As Double = 0, pJ_Y999 As Double = 0, pJ_Y991 As Double = 0, pJ_Y811 As Double = 0, pJ_Y995 As Double = 0
                         Dim pJ_Y711 As Double = 0, pJ_Y996 As Double = 0, pJ_Y_Xj As Double = 0, pJ_Y712 As Double = 0
                         Dim pJ_YL As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.StringAt7187 & IIf(Me.CurrentMode = StringTable.StringEntry10868, BalanceTools.Choice81, BalanceTools.Choice80) & StringTable.StringAt7263 & DataHelpers.ConnectionHolder2.Reader(StringTable.IdField), DataHelpers.ConnectionHolder2.connectionString)
                         Dim pJ_YLS As OleDb.OleDbDataReader = pJ_YL.ExecuteReader
+                        Try
                         Do While pJ_YLS.Read
                             Try
                                 ' pJ_Y is GetStringSlot2460 + 2464 + 2465, and pJ_Y999 is only the
                                 ' last two. All these additions share one Try: if one of them
                                 ' throws, the sums before it in that row stay counted and the rest
                                 ' of that row is dropped.
-                                pJ_Y += pJ_YLS(StringTable.GetStringSlot2460) + pJ_YLS(StringTable.GetStringSlot2464) + pJ_YLS(StringTable.GetStringSlot2465)
-                                pJ_Y999 += pJ_YLS(StringTable.GetStringSlot2464) + pJ_YLS(StringTable.GetStringSlot2465)
-                                pJ_Y991 += pJ_YLS(StringTable.GetStringSlot2460)
-                                pJ_Y811 += pJ_YLS(StringTable.AmountField3)
-                                pJ_Y995 += pJ_YLS(StringTable.AmountField2)
-                                pJ_Y711 += pJ_YLS(StringTable.AmountField1)
-                                pJ_Y712 += pJ_YLS(StringTable.GetStringSlot2476)
+                                pJ_Y += AmountOrZero(pJ_YLS(StringTable.GetStringSlot2460)) + AmountOrZero(pJ_YLS(StringTable.GetStringSlot2464)) + AmountOrZero(pJ_YLS(StringTable.GetStringSlot2465))
+                                pJ_Y999 += AmountOrZero(pJ_YLS(StringTable.GetStringSlot2464)) + AmountOrZero(pJ_YLS(StringTable.GetStringSlot2465))
+                                pJ_Y991 += AmountOrZero(pJ_YLS(StringTable.GetStringSlot2460))
+                                pJ_Y811 += AmountOrZero(pJ_YLS(StringTable.AmountField3))
+                                pJ_Y995 += AmountOrZero(pJ_YLS(StringTable.AmountField2))
+                                pJ_Y711 += AmountOrZero(pJ_YLS(StringTable.AmountField1))
+                                pJ_Y712 += AmountOrZero(pJ_YLS(StringTable.GetStringSlot2476))
                             Catch ex As Exception
 
                             End Try
-                            ' ApplyAdjustment is outside the Try. An exception from it leaves the
-                            ' header loop and skips the remaining headers. It uses Choice11 where
+                            ' ApplyAdjustment is outside the Try. An exception from it ends this
+                            ' header and moves on to the next one. It uses Choice11 where
                             ' the replacement passes use Choice12.
                             Call ImportModule.ApplyAdjustment(pJ_YLS(StringTable.ItemIdField), pJ_YLS(StringTable.GetString3955), BalanceTools.Choice11, pJ_YLS(StringTable.AdjustTypeField), Nothing)
                         Loop
+                        Finally
                         DataHelpers.CloseReader(pJ_YL, pJ_YLS, Nothing)
+                        End Try
 
                         ' Each part is rounded to two places before the parts are summed, so the
                         ' total equals the sum of the rounded parts. Math.Round rounds a midpoint
@@ -639,6 +659,8 @@ Partial Public Class ReportForm4
 
                             End If
                         End If
+                    Catch ex As Exception
+                    End Try
                     Loop
                     DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
                 Catch ex As Exception
@@ -647,13 +669,19 @@ Partial Public Class ReportForm4
 
             End If
             Forms2.MainForm.ProgressDialog.Close()
-            ' The count shown is RowCount, which includes rows skipped after an exception.
-            MsgBox(StringTable.GetString1059 & Me.DgvList.RowCount & StringTable.StringEntry11110, vbInformation)
+            ' The count shown is RowCount less the rows counted in CoFailed.
+            MsgBox(StringTable.GetString1059 & (Me.DgvList.RowCount - CoFailed) & StringTable.StringEntry11110, vbInformation)
             Call ReturnToParent(sender, e)
         Catch ex As Exception
+            Forms2.MainForm.ProgressDialog.Close()
             MsgBox(Err.Description)
         End Try
     End Sub
+
+    Private Shared Function AmountOrZero(ByVal value As Object) As Double
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CDbl(value)
+    End Function
 
 End Class
 End Namespace

@@ -16,6 +16,7 @@ Partial Public Class GImport
             ' index constant written below must fit within that size, or the row fails and is
             ' skipped.
             Dim iRecCnt As Integer, itmp(DGrdLst.ColumnCount) As Object
+            Dim iFailCnt As Integer = 0
             ' One progress step is taken per grid row, including rows whose import fails, so the
             ' bar always reaches RowCount.
             PrgBar.ProgressBar1.Maximum = DGrdLst.RowCount : PrgBar.ProgressBar1.Value = 0 : PrgBar.ProgressBar1.Step = 1 : PrgBar.ShowPrgsForm("")
@@ -45,7 +46,7 @@ Partial Public Class GImport
                         itmp(IVENDORID) = DGrdLst.Item("PVID", iRecCnt).Value : itmp(IEMAILID) = DGrdLst.Item("PEMAIL", iRecCnt).Value
                         itmp(IGSTRETTYPE) = DGrdLst.Item("PGSTRTYPE", iRecCnt).Value : itmp(IPOPBALANCE) = Val(DGrdLst.Item("POPBALANCE", iRecCnt).Value)
                         Call ImportPartyMaster(itmp, iFldArr)
-                    Catch : End Try
+                    Catch : iFailCnt += 1 : End Try
                     PrgBar.ShowProgress()
                 Next
             ElseIf iOptFlag = "G" Then
@@ -70,7 +71,7 @@ Partial Public Class GImport
                         itmp(IGGOODSDET) = DGrdLst.Item("GGOODSDET", iRecCnt).Value : itmp(IGGOODSREM) = DGrdLst.Item("GGOODSREM", iRecCnt).Value
                         itmp(IGGDGROUPNM) = DGrdLst.Item("GGDGROUPNM", iRecCnt).Value : itmp(IGGDOPSTOCK) = Val(DGrdLst.Item("GGDOPSTOCK", iRecCnt).Value)
                         Call ImportGoodsMaster(itmp)
-                    Catch : End Try
+                    Catch : iFailCnt += 1 : End Try
                     PrgBar.ShowProgress()
                 Next
             ElseIf iOptFlag = "SI" Or iOptFlag = "PI" Then
@@ -190,7 +191,7 @@ Partial Public Class GImport
                         itmp(IIGCESSRATE) = Val(DGrdLst.Item("GCESSRT", iRecCnt).Value) : itmp(IIGSGSTRATE) = Val(DGrdLst.Item("GSGSTRATE", iRecCnt).Value)
                         itmp(IIGCGSTRATE) = Val(DGrdLst.Item("GCGSTRATE", iRecCnt).Value) : itmp(IIGIGSTRATE) = Val(DGrdLst.Item("GIGSTRATE", iRecCnt).Value)
                         Call ImportInvoice(itmp, iFldArr, iFldArr1, iFldArr2)
-                    Catch : End Try
+                    Catch : iFailCnt += 1 : End Try
                     PrgBar.ShowProgress()
                 Next
 
@@ -203,6 +204,7 @@ Partial Public Class GImport
                     Dim iIGSTAMT As Double, iCESSAMT As Double, iTNET As Double
                     structY.Cmd = New OleDbCommand("SELECT * FROM " & IIf(iOptFlag = "SI", "GSALE", "GPURCH") & " WHERE ENTFLAG = 1", structY.Con) : structY.Dr = structY.Cmd.ExecuteReader
                     Do While structY.Dr.Read
+                    Try
                         ' Totals are reset per header, because the inner reader sums only lines
                         ' whose SLINK matches this SRNO.
                         iB4DISC = 0 : iTDISC = 0 : iTAMT = 0 : iCGSTAMT = 0 : iSGSTAMT = 0
@@ -314,13 +316,15 @@ Partial Public Class GImport
                                 End If
                             End If
                         End If
+                    Catch : Call DisposeCmd(iCommand, iRst) : End Try
                     Loop : Call DisposeCmd(structY.Cmd, structY.Dr)
                 Catch : End Try
             End If
             PrgBar.Close()
-            MsgBox("'" & DGrdLst.RowCount & "' records are imported successfully ...", MsgBoxStyle.Information)
+            MsgBox("'" & DGrdLst.RowCount - iFailCnt & "' records are imported successfully ...", MsgBoxStyle.Information)
             Call BtnImpBack_Click(sender, e)
         Catch
+            PrgBar.Close()
             MsgBox(Err.Description)
         End Try
     End Sub
