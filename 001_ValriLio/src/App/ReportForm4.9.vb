@@ -170,7 +170,7 @@ Partial Public Class ReportForm4
     ''' While the grid view is showing, a close request returns to the input panel. The form closes
     ''' only from the input view.
     ''' </summary>
-    Private Sub HandleCloseRequest(sender As Object, e As EventArgs)
+    Private Sub HandleCloseRequest(sender As Object, e As EventArgs) Handles ExitButton.Click
         If Me.DataG.Visible Then
             ReturnToParent(sender, e)
         Else
@@ -178,7 +178,7 @@ Partial Public Class ReportForm4
         End If
     End Sub
 
-    Private Sub HandleKeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub HandleKeyDown(sender As Object, e As KeyEventArgs) Handles FormatComboBox.KeyDown
         DataHelpers.ExecuteNonQuery(sender, e.KeyCode)
     End Sub
 
@@ -186,7 +186,7 @@ Partial Public Class ReportForm4
     ''' For entries longer than 200 characters, characters 203–207 (trimmed) become the code. A 201-
     ''' or 202-character entry makes Mid return an empty string, which clears the target box.
     ''' </summary>
-    Private Sub TruncateInputText(sender As Object, e As EventArgs)
+    Private Sub TruncateInputText(sender As Object, e As EventArgs) Handles FormatComboBox.SelectedIndexChanged
         If Me.KhoaTTHDExcell.Text.Length > 200 Then
             Dim tmp As String = Mid(Me.KhoaTTHDExcell.Text, 203, 5).Trim
             ' DirectCast throws InvalidCastException if the control is not a TextBox.
@@ -200,7 +200,7 @@ Partial Public Class ReportForm4
     ''' GetString1018, and arr(1) is a 1-based column number; tmp is indexed from 0, hence the -1.
     ''' When arr(1) is 0 or less, or the flag differs, BlankText is returned.
     ''' </summary>
-    Private Function FormatCellText(ByVal tmp As Object, ByVal arr As Object) As String Handles Me.FormClosing, Me.KeyDown, MyBase.Load
+    Private Function FormatCellText(ByVal tmp As Object, ByVal arr As Object) As String
         Dim str As String = StringTable.BlankText
 
         Try
