@@ -83,6 +83,7 @@ Partial Public Class ReportForm
             SaveVisibleRows()
             ReportWriter.AlternateLabels = False
             Dim reportPath = ReportWriter.WriteReport
+            If reportPath Is Nothing Then Exit Sub
             Shell(StringTable.GetString4949 & reportPath, AppWinStyle.NormalFocus)
             DataHelpers.WaitTime = 1000
             Forms2.MainForm.PreviewForm.ItemCode = 301
@@ -207,6 +208,7 @@ Partial Public Class ReportForm
             SaveVisibleRows()
             ReportWriter.AlternateLabels = True
             Dim reportPath = ReportWriter.WriteReport
+            If reportPath Is Nothing Then Exit Sub
             Shell(StringTable.GetString4949 & reportPath, AppWinStyle.NormalFocus)
         Catch
         End Try

@@ -115,9 +115,9 @@ Module ReportWriter
             writer.Close()
 
         Catch ex As Exception
-            ' On failure the message is shown and the path is still returned, so the return value
-            ' does not tell whether the file was fully written.
+            ' On failure the message is shown and Nothing is returned instead of the path.
             MsgBox(Err.Description)
+            Return Nothing
         End Try
         Return fileName
     End Function
@@ -139,6 +139,7 @@ Module ReportWriter
             condition = StringTable.GetString4999() & tableName & StringTable.GetString1059() & IIf(AlternateLabels, StringTable.EmptyText(), StringTable.GetString5000())
             Dim command As New OleDbCommand(StringTable.GetString5001() & condition & StringTable.GetString5002(), DataHelpers.Db.connectionString)
             Dim reader As OleDbDataReader = command.ExecuteReader()
+            Try
             While reader.Read()
                 indent = Space(level * 2)
                 indent = IIf(PrettyPrint, indent, indent.Trim())
@@ -230,8 +231,10 @@ Module ReportWriter
 
                 rowCount += 1
             End While
+            Finally
             Dim connection As OleDbConnection = Nothing
             MDBTool.DisposeCmd(command, reader, connection)
+            End Try
 
             ' The closing text and the level decrement happen only when the first row opened the
             ' section. This pairs with the single increment made on that row and keeps level
@@ -247,9 +250,9 @@ Module ReportWriter
             End If
 
         Catch ex As Exception
-            ' The error is shown and swallowed, so WriteReport moves on to the next section with
-            ' whatever level and started held at that point.
-            MsgBox(Err.Description)
+            ' The error is passed on, so WriteReport shows it once, stops and does not write the
+            ' remaining sections.
+            Throw
         End Try
     End Function
 

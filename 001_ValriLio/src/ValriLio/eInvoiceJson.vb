@@ -111,6 +111,7 @@ GetJsonExit:
             sw.Close()
         Catch ex As Exception
             MsgBox(Err.Description)
+            xFileName = ""
         End Try
         Return xFileName
 
