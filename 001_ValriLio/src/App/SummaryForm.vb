@@ -103,22 +103,27 @@ Public Class SummaryForm
     End Sub
     Private Sub btnGSTR3BmI_Click(sender As Object, e As EventArgs) Handles BtnGSTR3BmI.Click
         ' A new ToolTip on each click replaces the field; the hint shows for 5000 ms.
+        tst.Dispose()
         tst = New ToolTip()
         tst.Show(StringTable.GetCachedString11432(), LblGSTR3BmP, 5000)
     End Sub
     Private Sub btnGSTR3BqI_Click(sender As Object, e As EventArgs) Handles BtnGSTR3BqI.Click
+        tst.Dispose()
         tst = New ToolTip()
         tst.Show(StringTable.GetCachedString11433(), LblGSTR3BqP, 5000)
     End Sub
     Private Sub btnGSTR1qI_Click(sender As Object, e As EventArgs) Handles BtnGSTR1qI.Click
+        tst.Dispose()
         tst = New ToolTip()
         tst.Show(StringTable.GetCachedString11433(), LblGSTR1qP, 5000)
     End Sub
     Private Sub btnGSTR1mI_Click(sender As Object, e As EventArgs) Handles BtnGSTR1mI.Click
+        tst.Dispose()
         tst = New ToolTip()
         tst.Show(StringTable.GetCachedString11432(), LblGSTR1mP, 5000)
     End Sub
     Private Sub btnIFFmI_Click(sender As Object, e As EventArgs) Handles BtnIFFmI.Click
+        tst.Dispose()
         tst = New ToolTip()
         tst.Show(StringTable.GetCachedString11433(), LblIFFmP, 5000)
     End Sub
