@@ -472,6 +472,7 @@ Module UpdateService2
                         System.Diagnostics.Process.Start(updaterPath, StringTable.LazyString1976() & mode & StringTable.LazyString1979() & target & StringTable.LazyString1979() & FeatureFlags.AppDataPath & StringTable.LazyString1979() & key.Trim & StringTable.LazyString1979() & index.ToString & StringTable.LazyString1979() & version & StringTable.LazyString1979() & action & StringTable.LazyString1979() & arguments & StringTable.LazyString1979() & detail & StringTable.LazyString1979() & source & StringTable.LazyString1979() & destination & StringTable.LazyString1976())
                     End If
                 Catch
+                    waitForExit = False
                 End Try
                 ' Waiting blocks the UI thread. With 1000 ms polls the default 10000 counts allow
                 ' about 2.8 hours, and the 2000 passed by RunUpdate allows about 33 minutes. The
@@ -486,8 +487,7 @@ Module UpdateService2
                         End If
 
                         ' The result only means no process with this name was seen. A start that
-                        ' failed in the Try above also ends here on the first poll with finished
-                        ' True.
+                        ' failed in the Try above skips this wait, so finished stays False.
                         If Process.GetProcessesByName(StringTable.GetCachedString11340()).Length = 0 Then
                             finished = True
                             Exit Do
