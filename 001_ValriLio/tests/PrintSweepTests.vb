@@ -174,6 +174,21 @@ Public Class PrintSweepTests
     End Sub
 
     <Fact>
+    Public Sub FrmHavala_DepreciationStatementOfAnAssetHeldFromTheOpening()
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO PARA (DEPRAC) VALUES (0)", False)
+        Tool.SetParaSetup()
+        ' A safe of 5000 brought forward, with no entry this year.
+        Dim Safe As Integer = Account("SAFE", Transactions.T_OTHER, "Asset", "Liabilities")
+        Tool.DBQuery(Tool.structC.Con, "UPDATE PARTY SET PTYPE = 'Fixed Asset', DEPRATE = 10, BLOASST = 1 WHERE SRNO = " & Safe, False)
+        Tool.DBQuery(Tool.structY.Con, "UPDATE BALANCE SET OPBAL = 5000 WHERE SRNO = " & Safe, False)
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.DEPRECAITIONTOOLToolStripMenuItem.PerformClick()
+        Dim Statement As String = Generate(Global.My.MyProject.Forms.FrmHavala.BtnProceed)
+        ' The opening 5000 is the total: a full year at 10%, 500, leaving 4500.
+        Assert.Matches("<td>SAFE</td><td>10 %</td><td>5000</td><td>0</td><td>0</td><td>0</td><td>5000</td><td>500</td><td>0</td><td>500</td><td>4500</td>", Statement)
+    End Sub
+
+    <Fact>
     Public Sub GAdvance_AdvanceReceiptPrintedFromItsTemplate()
         GstTool.SetGSetup()
         Dim Buyer As Integer = Account("LOCAL BUYER", Transactions.T_CUSTOMER, "Asset", "Liabilities")

@@ -81,6 +81,8 @@ Module AgingReport
         Dim total As Double = 0
         Dim groupIndex As Integer = 0
         Dim itemIndex As Integer = 0
+        Dim command As System.Data.OleDb.OleDbCommand = Nothing
+        Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
         Try
             groups(0) = New System.Collections.ArrayList
             groups(1) = New System.Collections.ArrayList
@@ -98,7 +100,6 @@ Module AgingReport
             Dim detail(14) As String
             Dim include As Boolean = True
             Dim currentId As Integer = App.Forms.DataHelpers.QueryValue(App.Forms.DataHelpers.DataConnection.connectionString, Localization.StringTable.LookupString23426() & App.Forms.DataHelpers.TargetObject(App.Forms.DataHelpers.CurrentIndex), True)
-            Dim command As System.Data.OleDb.OleDbCommand
             ' A positive filterId limits the read to one record. Zero or the default of -1 reads
             ' all records.
             If filterId > 0 Then
@@ -106,7 +107,7 @@ Module AgingReport
             Else
                 command = New System.Data.OleDb.OleDbCommand(Localization.StringTable.GetCachedString26765(), App.Forms.DataHelpers.DataConnection.connectionString)
             End If
-            Dim reader As System.Data.OleDb.OleDbDataReader = command.ExecuteReader()
+            reader = command.ExecuteReader()
             Do While reader.Read()
                 rate = reader(Localization.StringTable.LazyString2297())
                 ' The group index comes from the database and must be 0 to 4. Any other value
@@ -266,8 +267,7 @@ Module AgingReport
                                     groups(groupIndex).Add(newItem)
                                 Else
                                     ' For a group that already has older debits, this sets slot 7
-                                    ' from the opening balance alone. The final pass overwrites it
-                                    ' only when the remaining older balance is positive.
+                                    ' from the opening balance alone. The final pass overwrites it.
                                     If groups(groupIndex)(itemIndex)(3) > 0 Then groups(groupIndex)(itemIndex)(7) = Math.Round(openingBalance * groups(groupIndex)(itemIndex)(1) / 100, 2, MidpointRounding.AwayFromZero)
                                 End If
                             End If
@@ -290,6 +290,7 @@ Module AgingReport
                             newItem(0) = key
                             newItem(1) = rate
                             newItem(2) = openingBalance
+                            newItem(6) = openingBalance
                             newItem(14) = New System.Collections.ArrayList
                             If newItem(2) > 0 Then newItem(7) = Math.Round(newItem(2) * newItem(1) / 100, 2, MidpointRounding.AwayFromZero)
                             newItem(9) = newItem(7) + newItem(8)
@@ -305,6 +306,10 @@ Module AgingReport
             Loop
             App.Forms.DataHelpers.CloseAll(command, reader, Nothing)
         Catch ex As Exception
+            If reader IsNot Nothing Then
+                App.Forms.DataHelpers.CloseAll(App.Forms.DataHelpers.Db.Command, App.Forms.DataHelpers.Db.Reader, Nothing)
+                App.Forms.DataHelpers.CloseAll(command, reader, Nothing)
+            End If
             MsgBox(Localization.StringTable.GetCachedString26774() & Err.Description)
         End Try
 
@@ -318,9 +323,9 @@ Module AgingReport
                     ' Full rate applies to the opening balance plus older debits, less payments
                     ' set against them. For example, 1000 + 500 - 0 at rate 3 gives 45.00.
                     remaining = groups(groupIndex)(itemIndex)(2) + groups(groupIndex)(itemIndex)(3) - groups(groupIndex)(itemIndex)(11) - groups(groupIndex)(itemIndex)(12)
-                    If remaining > 0 Then groups(groupIndex)(itemIndex)(7) = Math.Round(remaining * groups(groupIndex)(itemIndex)(1) / 100, 2, MidpointRounding.AwayFromZero)
-                    ' When the remaining base is not positive, slot 7 keeps any earlier value. It
-                    ' is then floored at zero.
+                    If remaining > 0 Then groups(groupIndex)(itemIndex)(7) = Math.Round(remaining * groups(groupIndex)(itemIndex)(1) / 100, 2, MidpointRounding.AwayFromZero) Else groups(groupIndex)(itemIndex)(7) = 0
+                    ' When the remaining base is not positive, slot 7 is set to zero. It is then
+                    ' floored at zero.
                     If groups(groupIndex)(itemIndex)(7) < 0 Then groups(groupIndex)(itemIndex)(7) = 0
                     remaining = groups(groupIndex)(itemIndex)(4) - groups(groupIndex)(itemIndex)(13)
                     ' Half rate applies to newer debits less their payments. For example, 800 at

@@ -70,6 +70,7 @@ Module DeprITax
         ' depreciation, 10 net balance, 11-13 deductions set against columns 2, 3 and 4, and 14
         ' the detail rows.
         Dim tarr(4) As ArrayList, totdepr As Double = 0, bsar As Integer = 0, j As Integer = 0
+        Dim cmd As OleDb.OleDbCommand = Nothing, dr As OleDb.OleDbDataReader = Nothing
         Try
             tarr(0) = New ArrayList
             tarr(1) = New ArrayList
@@ -80,13 +81,12 @@ Module DeprITax
             Dim deprate As Double = 0, partyno As Integer = 0, Amount As Double = 0, dt As String = "", ppartynm As String = "", rowtype As String = ""
             Dim recarr(14) As String, newr As Boolean = True
             Dim opnamt As Integer = GetValue(structC.Con, "SELECT DEPRAC FROM PARTY WHERE SRNO=" & SetupArr(DEPRAC), True)
-            Dim cmd As OleDb.OleDbCommand
             If xFxAcc > 0 Then
                 cmd = New OleDb.OleDbCommand("SELECT * FROM PARTY WHERE SRNO = " & xFxAcc & " ORDER BY NAME", structC.Con)
             Else
                 cmd = New OleDb.OleDbCommand("SELECT * FROM PARTY WHERE PTYPE = 'Fixed Asset' ORDER BY NAME", structC.Con)
             End If
-            Dim dr As OleDb.OleDbDataReader = cmd.ExecuteReader
+            dr = cmd.ExecuteReader
             While dr.Read
                 deprate = dr.Item("DEPRATE") : bsar = dr.Item("BLOASST")
                 structY.Cmd = New OleDb.OleDbCommand("SELECT * FROM LEDGER WHERE DBACC = " & dr.Item("SRNO") & " ORDER BY DATE", structY.Con)
@@ -203,8 +203,7 @@ Module DeprITax
                                     asstrec(9) = asstrec(7) + asstrec(8)
                                     tarr(bsar).Add(asstrec)
                                 Else
-                                    ' This value is replaced in the final pass whenever columns
-                                    ' 2+3-11-12 come to more than 0.
+                                    ' This value is replaced in the final pass.
                                     If tarr(bsar)(j)(3) > 0 Then
                                         tarr(bsar)(j)(7) = Math.Round(opnbal * tarr(bsar)(j)(1) / 100, 2, MidpointRounding.AwayFromZero)
                                     End If
@@ -223,7 +222,7 @@ Module DeprITax
                         If reco = False Then
                             Dim asstrec(14) As Object
                             afill(asstrec, 0, 0)
-                            asstrec(0) = partynm : asstrec(1) = deprate : asstrec(2) = opnbal
+                            asstrec(0) = partynm : asstrec(1) = deprate : asstrec(2) = opnbal : asstrec(6) = opnbal
                             asstrec(14) = New ArrayList()
                             If asstrec(2) > 0 Then
                                 asstrec(7) = Math.Round(asstrec(2) * asstrec(1) / 100, 2, MidpointRounding.AwayFromZero)
@@ -241,6 +240,7 @@ Module DeprITax
             End While
             DisposeCmd(cmd, dr, Nothing)
         Catch
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing) : DisposeCmd(cmd, dr, Nothing)
             MsgBox("ERR1/" & Err.Description)
         End Try
         Try
@@ -252,7 +252,7 @@ Module DeprITax
                     ' Full-rate base is opening plus early additions less deductions set against
                     ' them. For example, 100000 + 50000 - 20000 = 130000 at 15% gives 19500.
                     Varns = tarr(bsar)(j)(2) + tarr(bsar)(j)(3) - tarr(bsar)(j)(11) - tarr(bsar)(j)(12)
-                    If Varns > 0 Then tarr(bsar)(j)(7) = Math.Round(Varns * tarr(bsar)(j)(1) / 100, 2, MidpointRounding.AwayFromZero)
+                    If Varns > 0 Then tarr(bsar)(j)(7) = Math.Round(Varns * tarr(bsar)(j)(1) / 100, 2, MidpointRounding.AwayFromZero) Else tarr(bsar)(j)(7) = 0
                     If tarr(bsar)(j)(7) < 0 Then tarr(bsar)(j)(7) = 0
                     Varns = tarr(bsar)(j)(4) - tarr(bsar)(j)(13)
                     ' Dividing by 200 gives half the rate. For example, 10000 at 15% gives 750.
