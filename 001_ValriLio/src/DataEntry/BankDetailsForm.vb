@@ -238,8 +238,8 @@ Public Class BankDetailsForm
 
             If NowSavingVariable() Then
             End If
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -355,13 +355,14 @@ Public Class BankDetailsForm
         RecordWriter.CommandName = StringTable.CachedString26137()
         Try
             RecordWriter.Execute(RecordWriter.CommandName)
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            BVS = False
         End Try
         WaitLabel.SendToBack()
         WaitLabel.Visible = False
-        ' This always returns True, so the caller cannot tell whether the submit succeeded.
-        Return True
+        ' This returns False when the submit command fails.
+        Return BVS
     End Function
     Public Function BuildReportText() As String
         If My.Computer.FileSystem.FileExists(DataHelpers.TemplateFolder + StringTable.CachedString26138()) = True Then
