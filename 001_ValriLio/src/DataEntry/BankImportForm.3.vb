@@ -16,7 +16,9 @@ Partial Public Class BankImportForm
             If My.Computer.FileSystem.FileExists(CStr(fileName)) Then
                 Dim lines() As String = Nothing
                 lines = System.IO.File.ReadAllLines(CStr(fileName))
-                Dim startLine As Integer = CInt(InputBox(StringTable.LookupString23525(), CStr(StringTable.LookupString23526() & IIf(IsDirty, StringTable.GetString11689(), StringTable.LookupString23527())), StringTable.BlankText(), -1, -1))
+                Dim startInput As String = InputBox(StringTable.LookupString23525(), CStr(StringTable.LookupString23526() & IIf(IsDirty, StringTable.GetString11689(), StringTable.LookupString23527())), StringTable.BlankText(), -1, -1)
+                If Not IsNumeric(startInput) Then Return result
+                Dim startLine As Integer = CInt(startInput)
                 startLine -= 1
                 If MsgBox(StringTable.LookupString23528() & CStr(startLine + 1) & StringTable.StringEntry11083(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     For index = startLine To lines.Length - 1
@@ -70,6 +72,7 @@ Partial Public Class BankImportForm
                                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23530() & index + 1 & StringTable.LookupString23531() & dateText & StringTable.GetString1094() & StringTable.ExtraText() & fields(5) & StringTable.LookupString23532() & fields(4).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText()) & StringTable.GetString1155() & fields(7) & StringTable.LookupString23533() & fields(6) & StringTable.GetString1094() & StringTable.LookupString23534() & fields(1) & StringTable.GetStringSlot2305() & fields(8) & StringTable.LookupString23535() & fields(9) & StringTable.GetString1100() & lastId, True, True, StringTable.BlankText())
                                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23536() & fields(10).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText()) & StringTable.GetString1155() & fields(7) & StringTable.GetString1107() & lastId, True, True, StringTable.BlankText())
                                     Catch ex As Exception
+                                        MsgBox(CStr(index + 1) & ": " & ex.Message, MsgBoxStyle.Exclamation)
                                     End Try
                                 Else
                                     fields(1) = parts(0).ToString
@@ -97,7 +100,7 @@ Partial Public Class BankImportForm
                         Catch ex As Exception
                         End Try
                     Next
-                    MsgBox(StringTable.LookupString23537() & index - startLine - 1, MsgBoxStyle.OkOnly)
+                    MsgBox(StringTable.LookupString23537() & index - startLine, MsgBoxStyle.OkOnly)
                     result = True
                 End If
             Else

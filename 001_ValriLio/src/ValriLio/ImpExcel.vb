@@ -41,7 +41,9 @@ Partial Public Class ImpExcel
             ar = Nothing
             ar = System.IO.File.ReadAllLines(ff)
 
-            i = CInt(InputBox("IMPORT START WITH ROW NUMBER : ", "XLS IMPORT - " & IIf(IsIDBIFlag, "IDBI BANK", "ICICI BANK"), ""))
+            Dim xStart As String = InputBox("IMPORT START WITH ROW NUMBER : ", "XLS IMPORT - " & IIf(IsIDBIFlag, "IDBI BANK", "ICICI BANK"), "")
+            If Not IsNumeric(xStart) Then Exit Function
+            i = CInt(xStart)
 
             ' The user enters a 1-based row number and i becomes the 0-based line index, so
             ' entering 2 skips one header line.
@@ -159,9 +161,9 @@ Partial Public Class ImpExcel
                 Catch ex As Exception
                 End Try
             Next
-            ' d ends at ar.Length, so this counts lines scanned from the start row minus one, not
-            ' rows inserted. For example, 10 lines starting at row 1 shows 9.
-            MsgBox("Total Record : " & (d - i) - 1)
+            ' d ends at ar.Length, so this counts lines scanned from the start row, not rows
+            ' inserted. For example, 10 lines starting at row 1 shows 10.
+            MsgBox("Total Record : " & (d - i))
             result = True
         Else
             MsgBox("File is Missing !" + ff)
