@@ -7,10 +7,10 @@ Partial Public Class BankImportForm
     Inherits System.Windows.Forms.Form
 
     Public Sub LoadRecords(Optional unmatchedOnly As Boolean = False)
+        Dim command As OleDbCommand = Nothing
+        Dim reader As OleDbDataReader = Nothing
         Try
-            Dim command As OleDbCommand = Nothing
             Dim bindingSource As New BindingSource
-            Dim reader As OleDbDataReader
             Dim rowIndex As Integer = 0
             Dim total As Integer = 0
             _queryText = _queryText.Replace(StringTable.LookupString23541(), StringTable.LookupString23453())
@@ -39,7 +39,7 @@ Partial Public Class BankImportForm
 
             Do While reader.Read
                 If unmatchedOnly = True Then
-                    If Val(DataHelpers.QueryScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23539() & reader(StringTable.Text19419()).ToString & StringTable.LookupString23540() & reader(StringTable.LookupString23449()) & StringTable.LookupString23544() & reader(StringTable.GetString14763()), True)) = 0.0 Then
+                    If Val(DataHelpers.QueryScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23539() & reader(StringTable.Text19419()).ToString.Replace("'", "''") & StringTable.LookupString23540() & reader(StringTable.LookupString23449()).ToString.Replace("'", "''") & StringTable.LookupString23544() & reader(StringTable.GetString14763()).ToString.Replace("'", "''"), True)) = 0.0 Then
                         include = True
                     Else
                         include = False
@@ -73,7 +73,7 @@ Partial Public Class BankImportForm
                         End Try
                         If DataHelpers.IsRestricted = False Then
                             Try
-                                If Val(DataHelpers.QueryScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23539() & reader(StringTable.Text19419()).ToString & StringTable.LookupString23540() & reader(StringTable.LookupString23449()) & StringTable.LookupString23544() & reader(StringTable.GetString14763()), True)) > 0.0 Then
+                                If Val(DataHelpers.QueryScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23539() & reader(StringTable.Text19419()).ToString.Replace("'", "''") & StringTable.LookupString23540() & reader(StringTable.LookupString23449()).ToString.Replace("'", "''") & StringTable.LookupString23544() & reader(StringTable.GetString14763()).ToString.Replace("'", "''"), True)) > 0.0 Then
                                     ItemsGrid.Rows(rowIndex).DefaultCellStyle.BackColor = Color.Azure
                                 End If
 
@@ -107,6 +107,9 @@ Partial Public Class BankImportForm
             UpdateButtons()
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            If command IsNot Nothing Then command.Dispose()
         End Try
     End Sub
 End Class

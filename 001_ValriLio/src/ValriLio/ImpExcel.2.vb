@@ -5,10 +5,10 @@ Partial Public Class ImpExcel
     Inherits Form
 
     Public Sub FillGrid(Optional PendFlag As Boolean = False)
+        Dim CmdTemp As OleDbCommand = Nothing
+        Dim CmdReader As OleDbDataReader = Nothing
         Try
-            Dim CmdTemp As OleDbCommand = Nothing
             Dim bs As New BindingSource
-            Dim CmdReader As OleDbDataReader
             Dim xRowNo, xTotCNT As Integer
             Dim xPending As Boolean
             xTotCNT = 0
@@ -136,6 +136,7 @@ Partial Public Class ImpExcel
             ProgressBar1.Visible = False
             DisableCtrl()
         Catch ex As Exception
+            DisposeCmd(CmdTemp, CmdReader, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
