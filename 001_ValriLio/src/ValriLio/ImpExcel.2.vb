@@ -151,7 +151,7 @@ Partial Public Class ImpExcel
         Dim xTrnsType As Integer
         Dim xFields(15) As Object
         Dim xTRecCNT As Integer = 0
-        DgXlsBank.Rows(0).Cells(DgNAME.Name).Selected = True
+        If DgXlsBank.RowCount > 0 Then DgXlsBank.Rows(0).Cells(DgNAME.Name).Selected = True
         For xRowNo = 0 To DgXlsBank.RowCount - 1
             If DgXlsBank.Rows(xRowNo).Cells(DgMARK.Name).Value Then
                 ' Only marked rows that have both a party name and a transaction id are posted.
