@@ -92,7 +92,7 @@ Partial Public Class BankImportForm
             SidePanel.Visible = False
             SidePanel.SendToBack()
             MainPanel.Visible = True
-            SidePanel.BringToFront()
+            MainPanel.BringToFront()
             If RecordImporter.ImportFile(SearchBox.Text, records, CInt(NameBox.Value), SelectedId) Then
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14285(), StringTable.EmptyText())
                 LoadRecords(False)
@@ -165,8 +165,8 @@ Partial Public Class BankImportForm
                 MsgBox(StringTable.GetString23566(), MsgBoxStyle.Information)
                 HelpBox.Focus()
             End If
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub ReportCheckedRows(sender As Object, e As EventArgs)
