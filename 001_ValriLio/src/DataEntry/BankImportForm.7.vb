@@ -54,23 +54,23 @@ Namespace DataEntry
                             values(10) = 0
                             values(11) = Trim(items(index)(StringTable.GetString23580()).ToString + StringTable.GetString1155() + items(index)(StringTable.GetString23581()).ToString)
                             values(13) = values(9)
-                            itemId = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString23582() & IIf(values(2) = StringTable.BlankString(), values(1), values(2)) & StringTable.GetString1059(), True)
+                            itemId = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString23582() & SqlText(IIf(values(2) = StringTable.BlankString(), values(1), values(2))) & StringTable.GetString1059(), True)
                             If itemId = 0 And OverwriteCheck.Checked Then
-                                itemId = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString23583() & values(5) & StringTable.GetString1059(), True)
+                                itemId = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString23583() & SqlText(values(5)) & StringTable.GetString1059(), True)
                             End If
                             If itemId = 0 Then
                                 itemId = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14285(), -1)
-                                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23529() & itemId & StringTable.GetString1160() & IIf(values(2) = StringTable.BlankString(), values(1), values(2)) & StringTable.GetString1129(), True, True, StringTable.BlankString())
+                                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23529() & itemId & StringTable.GetString1160() & SqlText(IIf(values(2) = StringTable.BlankString(), values(1), values(2))) & StringTable.GetString1129(), True, True, StringTable.BlankString())
                                 sql = StringTable.GetString23584()
                                 sql += StringTable.GetString23585() + (nextCode + 1).ToString
-                                sql += StringTable.LookupString23531() & values(3) & StringTable.GetString1059()
-                                sql += StringTable.GetString23586() & values(5) & StringTable.GetString1059()
-                                sql += StringTable.GetString23587() & values(6) & StringTable.GetString1155() & values(8) & StringTable.GetString1059()
+                                sql += StringTable.LookupString23531() & SqlText(values(3)) & StringTable.GetString1059()
+                                sql += StringTable.GetString23586() & SqlText(values(5)) & StringTable.GetString1059()
+                                sql += StringTable.GetString23587() & SqlText(values(6)) & StringTable.GetString1155() & SqlText(values(8)) & StringTable.GetString1059()
                                 sql += StringTable.GetString23588()
                                 sql += StringTable.GetString23589() & values(1)
                                 sql += StringTable.GetString1092() & IIf(Val(values(13)) > 0, Val(values(13)), Val(values(9)))
                                 sql += StringTable.LookupString23535() & Val(values(9))
-                                sql += StringTable.NoteText() & values(11) & StringTable.GetString1059()
+                                sql += StringTable.NoteText() & SqlText(values(11)) & StringTable.GetString1059()
                                 sql += StringTable.GetString23590() & targetAccountId
                                 sql += StringTable.GetString1100() & itemId
 
@@ -109,6 +109,10 @@ Namespace DataEntry
                 MsgBox(StringTable.StringAt12514() + filePath)
             End If
             Return result
+        End Function
+
+        Private Shared Function SqlText(ByVal value As Object) As String
+            Return Convert.ToString(value).Replace("'", "''")
         End Function
 
         Private Sub OnSaveClick(sender As Object, e As EventArgs)
