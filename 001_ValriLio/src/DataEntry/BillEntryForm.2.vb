@@ -18,8 +18,8 @@ Partial Public Class BillEntryForm
     Public PageSize As Integer = 0
     Public GroupId As Integer = 0
     Dim _lastHelpValue As Integer = 0
-    Public Level As Integer = CInt(EmptyValue)
     Public ReadOnly EmptyValue As Object = 1
+    Public Level As Integer = CInt(EmptyValue)
 
     Public ReadOnly LockValue As Object = 2
     Public ReadOnly CancelValue As Object = 3
