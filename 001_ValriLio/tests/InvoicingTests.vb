@@ -416,6 +416,35 @@ Public Class InvoicingTests
     End Sub
 
     <Fact>
+    Public Sub AdvanceReceived_PriceWithTaxKeepsTheTotalAtTheAmount()
+        Dim AdvAc As Integer = Account("ADVANCE FROM CUSTOMERS", Transactions.T_OTHER, "")
+        Dim Frm As New GAdvance
+        Frm.EntFlag = Frm.ENTADVANCE_RECEIVED
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "05/07/2024"
+        Frm.TxtDocNo.Text = "A-2"
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Frm.TxtAdvanceAc.SetHelpValue(AdvAc)
+        Frm.RdUnknown.Checked = True
+        Frm.TxtDescr.Text = "ADVANCE FOR STEEL"
+        Frm.CboBTYPE.SelectedIndex = 0
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1180"
+        Run(Frm, "CalTotAdvance")
+        ' The amount already holds the tax once the price is taken as with tax.
+        Frm.CboTAXES1.SelectedIndex = 0
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GADVANCE WHERE DOCNO = 'A-2'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(90.0, Field("GADVANCE", "CAMT", Id))
+        Assert.Equal(90.0, Field("GADVANCE", "SAMT", Id))
+        Assert.Equal(0.0, Field("GADVANCE", "CSAMT", Id))
+        Assert.Equal(1180.0, Field("GADVANCE", "TOTAL", Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub GoodsOut_TakesTheQuantityOutOfStock()
         Dim Frm As New GOther
         Frm.Show()

@@ -67,6 +67,7 @@ Partial Public Class BillEntryForm
                     Dim detailReader As OleDbDataReader
                     detailCommand = New OleDbCommand(StringTable.TextEntry17439 & _currentId, DataHelpers.ConnectionHolder2.connectionString)
                     detailReader = detailCommand.ExecuteReader
+                    Try
                     detailReader.Read()
                     If detailReader.HasRows Then
                         AccountHelpBox.SetHelpValue(CInt(detailReader(StringTable.HelpFieldName)))
@@ -76,7 +77,9 @@ Partial Public Class BillEntryForm
                         NetExtraAmountTextBox.Text = CStr(detailReader(StringTable.GetStringSlot2458))
                         GrossAmountTextBox.Text = CStr(detailReader(StringTable.GetStringSlot2478))
                     End If
+                    Finally
                     DataHelpers.ExecuteNonQuery(detailCommand, detailReader, Nothing)
+                    End Try
                 End If
                 TermsComboBox.SelectedIndex = DataHelpers.ConnectionHolder2.reader(StringTable.GetStringSlot2388) - 1
                 Try
@@ -89,6 +92,7 @@ Partial Public Class BillEntryForm
             End If
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
         Catch ex As Exception
+            If DataHelpers.ConnectionHolder2.reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder2.reader.IsClosed Then DataHelpers.ConnectionHolder2.reader.Close()
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
@@ -178,6 +182,7 @@ Partial Public Class BillEntryForm
 
             reader = command.ExecuteReader
 
+            Try
             Dim rowIndex As Integer = 0
             BillsGrid.Rows.Clear()
             While reader.Read
@@ -195,8 +200,10 @@ Partial Public Class BillEntryForm
                 grandTotal += reader(StringTable.GetString8640)
                 rowIndex += 1
             End While
+            Finally
             reader.Close()
             command.Dispose()
+            End Try
             TaxableTotalLabel.Text = taxableTotal
             StateTaxTotalLabel.Text = stateTaxTotal
             CentralTaxTotalLabel.Text = centralTaxTotal
@@ -343,6 +350,8 @@ Partial Public Class BillEntryForm
             CentralTaxTextBox.Text = centralTax
             StateTaxTextBox.Text = stateTax
             IntegratedTaxTextBox.Text = integratedTax
+            CessAmountTextBox.Text = cessTax
+            TotalAmountTextBox.Text = TaxableAmountTextBox.Value
             NetAmountTextBox.Text = (TaxableAmountTextBox.Value - taxAmount).ConvTextToDecimal(NetAmountTextBox.DecimalsPlaces, False, False)
             NetExtraAmountTextBox.Text = (netExtra).ConvTextToDecimal(NetExtraAmountTextBox.DecimalsPlaces, False, False)
             GrossAmountTextBox.Text = TaxableAmountTextBox.Value

@@ -56,6 +56,7 @@ Partial Public Class GAdvance
                 If structY.Dr("GOODSYN") <> 3 Then
                     Dim qryStr As New OleDbCommand("SELECT * FROM GADVNDET WHERE SLINK = " & TabId, structY.Con)
                     Dim QryDr As OleDbDataReader = qryStr.ExecuteReader
+                    Try
                     QryDr.Read()
                     If QryDr.HasRows() Then
                         TxtGoodsNm.SetHelpValue(QryDr("GOODS"))
@@ -65,7 +66,9 @@ Partial Public Class GAdvance
                         TxtIntrTaxRt1.Text = QryDr("RATEWOTAX")
                         TxtAmtTax1.Text = QryDr("AMTWITHTAX")
                     End If
+                    Finally
                     DisposeCmd(qryStr, QryDr, Nothing)
+                    End Try
                 End If
                 CboCategory.SelectedIndex = structY.Dr("CATEGORY") - 1
                 ' IIf evaluates both arms. A null APRATE throws and is swallowed, so the combo
@@ -78,6 +81,7 @@ Partial Public Class GAdvance
             End If
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
+            If Not IsNothing(structY.Dr) AndAlso Not structY.Dr.IsClosed Then structY.Dr.Close()
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
@@ -153,6 +157,7 @@ Partial Public Class GAdvance
             End If
             Dim RowDr As OleDbDataReader
             RowDr = Cmd.ExecuteReader
+            Try
             DGrdLst.Rows.Clear()
             While RowDr.Read
                 ' The grid was cleared, so SRNo always equals the index of the row just added.
@@ -166,8 +171,10 @@ Partial Public Class GAdvance
                 Total += RowDr("TOTAL")
                 SRNo += 1
             End While
+            Finally
             RowDr.Close()
             Cmd.Dispose()
+            End Try
             LblTaxable.Text = Amount
             LblTSGST.Text = SAmt
             LblTCGST.Text = CAmt
@@ -293,6 +300,8 @@ Partial Public Class GAdvance
             TxtCGST.Text = CGSTAmt
             TxtSGST.Text = SGSTAmt
             TxtIGST.Text = Ctaxableamt
+            TxtRCESS.Text = CessAmt
+            TxtTOTAL.Text = TxtAMOUNT.Value
             ' Net value is the amount minus the extracted tax. The amount with tax stays the
             ' gross.
             TxtIntrTaxAmt1.Text = ConvTextToDecimal(TxtAMOUNT.Value - ItaxableAmt, TxtIntrTaxAmt1.DecimalsPlaces, False, False)
