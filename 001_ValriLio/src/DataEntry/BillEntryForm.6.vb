@@ -79,7 +79,7 @@ Partial Public Class BillEntryForm
 
                     ' The query ends with the last HelpValues entry.
                     Dim Cmd As New OleDbCommand(StringTable.GetString8842() & CodeBox.HelpValues(CodeBox.HelpValues.Length - 1), DataHelpers.ConnectionHolder.Connection)
-                    Dim Findrec As OleDbDataReader = Cmd.ExecuteReader
+                    Using Findrec As OleDbDataReader = Cmd.ExecuteReader
                     Findrec.Read()
 
 
@@ -97,7 +97,7 @@ Partial Public Class BillEntryForm
                             UnitPriceBox.Visible = False
                         Else
                             UnitLabel.Visible = True
-                            UnitLabel.Visible = True
+                            UnitQuantityBox.Visible = True
                             UnitPriceLabel.Visible = True
                             UnitPriceBox.Visible = True
                         End If
@@ -112,6 +112,7 @@ Partial Public Class BillEntryForm
                         If Not _isBrowseMode Then NumberBox.Text = DataHelpers.LookupValue(CInt(Findrec(StringTable.GetSequenceKey())), DateField.SetDateInSaveFormat())
                         RecalculateAmounts()
                     End If
+                    End Using
                 End If
             Catch
             End Try

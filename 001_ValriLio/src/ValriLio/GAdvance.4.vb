@@ -86,7 +86,7 @@ Partial Public Class GAdvance
                 ' The last entry of HelpValues is taken as the goods SRNO, the key looked up in
                 ' GGOODS.
                 Cmd.Parameters.AddWithValue("@SRNO", CInt(TxtGoodsNm.HelpValues(TxtGoodsNm.HelpValues.Length - 1)))
-                Dim RdLoc As OleDb.OleDbDataReader = Cmd.ExecuteReader
+                Using RdLoc As OleDb.OleDbDataReader = Cmd.ExecuteReader
                 RdLoc.Read()
                 If RdLoc.HasRows Then
                     TxtQTY.DecimalsPlaces = RdLoc!QTYDEC
@@ -113,6 +113,7 @@ Partial Public Class GAdvance
                     End If
                     CalTotAdvance()
                 End If
+                End Using
             Catch
             End Try
         End If
