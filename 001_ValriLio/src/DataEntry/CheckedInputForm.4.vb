@@ -22,8 +22,8 @@ Partial Public Class CheckedInputForm
             ' that case every field keeps the values of the record shown before.
             sqlreader.Read()
             If sqlreader.HasRows Then
-                ' Any error while reading a column or setting a control lands in the empty Catch
-                ' below. Fields set before the failing column show the new record, later ones
+                ' Any error while reading a column or setting a control lands in the Catch below,
+                ' which reports it. Fields set before the failing column show the new record, later ones
                 ' still show the previous record, and the close call after End If still runs.
                 Try
                     NameTextbox.Text = sqlreader(StringTable.StringEntry10880()).ToString.Trim()
@@ -264,14 +264,16 @@ Partial Public Class CheckedInputForm
 
                     End If
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             End If
             ' This line is reached only if ExecuteReader and the filling block finish without an
-            ' uncaught error. An error thrown by the command itself goes to the outer empty Catch
-            ' and skips this close call.
+            ' uncaught error. An error thrown by the command itself goes to the outer Catch, which
+            ' reports it, and skips this close call.
             Dim sqlconn As OleDbConnection = Nothing
             DataHelpers.CloseReader(sqlcomm, sqlreader, sqlconn)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

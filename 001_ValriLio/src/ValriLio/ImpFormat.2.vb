@@ -243,10 +243,13 @@ Partial Public Class ImpFormat
                         txtCredit.Text = Rs("NCHK5").ToString
                     End If
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
                 End Try
             End If
             Tool.DisposeCmd(CmBal, Rs, Nothing)
-        Catch : End Try
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        End Try
     End Sub
 End Class
 End Namespace
