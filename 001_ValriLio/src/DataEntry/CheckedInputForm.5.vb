@@ -33,10 +33,11 @@ Partial Public Class CheckedInputForm
 
                 i += 1
             End While
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
             DataHelpers.CloseDataObjects(DataHelpers.DbSession.Command, DataHelpers.DbSession.Reader, Nothing)
             UpdateButtonStates()
-        Catch
-
         End Try
 
         If ItemsGrid.RowCount > 0 Then ItemsGrid.Refresh()

@@ -20,10 +20,11 @@ Partial Public Class ImpFormat
                 DgForm.Item(DgSrno.Name, iRowCnt).Value = structM.Dr("SRNO")
                 iRowCnt += 1
             Loop
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
             DisposeCmd(structM.Cmd, structM.Dr, Nothing)
             Call DisableControl()
-        Catch ex As Exception
-
         End Try
         If DgForm.RowCount > 0 Then
             DgForm.Refresh()
