@@ -12,7 +12,7 @@ Namespace DataEntry
             Else
                 Dim recordId As Integer = 0
                 If _isBusy = False Then
-                    If DataHelpers.ExecuteScalar(DataHelpers.DbSession.Connection, StringTable.GetString23672() & FilterText & StringTable.GetString23673() & DirectCast(NameTextbox, TextBox).Text.Trim() & StringTable.GetString1059(), True) > 0 Then
+                    If DataHelpers.ExecuteScalar(DataHelpers.DbSession.Connection, StringTable.GetString23672() & FilterText & StringTable.GetString23673() & DirectCast(NameTextbox, TextBox).Text.Trim().Replace("'", "''") & StringTable.GetString1059(), True) > 0 Then
                         MsgBox(StringTable.GetString23674())
                         DirectCast(NameTextbox, Control).Focus()
                         Exit Sub
@@ -25,7 +25,7 @@ Namespace DataEntry
                 DataHelpers.ExecuteNonQuery(DataHelpers.DbSession.Connection, StringTable.GetString23676() & FilterText & StringTable.CachedText1460() & recordId, True, True, StringTable.BlankText())
                 If FilterText = StringTable.CategoryText() Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.DbSession.Connection,
-                        StringTable.GetString23677() & DirectCast(NameTextbox, TextBox).Text.Trim() & StringTable.GetString23678() &
+                        StringTable.GetString23677() & DirectCast(NameTextbox, TextBox).Text.Trim().Replace("'", "''") & StringTable.GetString23678() &
                         IIf(GetCheckBox19.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23679() &
                         IIf(GetCheckBox18.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23680() &
                         IIf(GetCheckBox17.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23681() &
@@ -60,7 +60,7 @@ Namespace DataEntry
                         GetOpStockTextBox.Value & StringTable.GetString1046() & recordId, False, True, StringTable.BlankText())
                 ElseIf FilterText = StringTable.CachedString700() Or FilterText = StringTable.CachedText1437() Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.DbSession.Connection,
-                        StringTable.GetString23677() & DirectCast(NameTextbox, TextBox).Text.Trim() & StringTable.GetString23678() &
+                        StringTable.GetString23677() & DirectCast(NameTextbox, TextBox).Text.Trim().Replace("'", "''") & StringTable.GetString23678() &
                         IIf(GetItemCheckBox2.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23679() &
                         IIf(GetItemCheckBox1.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23680() &
                         IIf(GetTrailingCheckBox.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23681() &
@@ -105,7 +105,7 @@ Namespace DataEntry
                         GetOpenBalTextBox.Value & StringTable.GetString1046() & recordId, False, True, StringTable.BlankText())
                 ElseIf FilterText = StringTable.CachedText6210() Or FilterText = StringTable.StringEntry10868() Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.DbSession.Connection,
-                        StringTable.GetString23677() & DirectCast(NameTextbox, TextBox).Text.Trim() & StringTable.GetString23678() &
+                        StringTable.GetString23677() & DirectCast(NameTextbox, TextBox).Text.Trim().Replace("'", "''") & StringTable.GetString23678() &
                         IIf(GetCheckBox06.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23679() &
                         IIf(GetCheckBox07.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23680() &
                         IIf(GetCheckBox05.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23681() &
@@ -173,7 +173,7 @@ Namespace DataEntry
                         StringTable.GetString1046() & recordId, False, True, StringTable.BlankText())
                 Else
                     DataHelpers.ExecuteNonQuery(DataHelpers.DbSession.Connection,
-                        StringTable.GetString23677() & DirectCast(NameTextbox, TextBox).Text.Trim() & StringTable.GetString23678() &
+                        StringTable.GetString23677() & DirectCast(NameTextbox, TextBox).Text.Trim().Replace("'", "''") & StringTable.GetString23678() &
                         IIf(EnableCheckBox.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23679() &
                         IIf(ShowCheckBox.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23680() &
                         IIf(SecureCheckBox.Checked = True, StringTable.GetString1018(), StringTable.GetString1102()) & StringTable.GetString23681() &
