@@ -101,7 +101,7 @@ Partial Public Class ClearingEntryForm
                 End If
             End If
 
-        ElseIf e.KeyCode = System.Windows.Forms.Keys.F4 Then
+        ElseIf e.KeyCode = System.Windows.Forms.Keys.F4 And Not e.Alt Then
 
             If Me.GetContentPanel.Visible And Me.GetContentPanel.Enabled Then
 
@@ -482,13 +482,15 @@ Partial Public Class ClearingEntryForm
 
                     Dim command As OleDb.OleDbCommand
 
-                    Dim reader As OleDb.OleDbDataReader
+                    Dim reader As OleDb.OleDbDataReader = Nothing
 
                     Dim rowIndex As Integer = 0
 
                     count = 0
 
                     command = New OleDb.OleDbCommand(StringTable.GetString19826() & Me._ledgerId & StringTable.GetString19827() & Me._pageIndex & StringTable.GetString19828(), DataHelpers.ConnectionHolder2.connectionString)
+
+                    Try
 
                     reader = command.ExecuteReader
 
@@ -544,10 +546,14 @@ Partial Public Class ClearingEntryForm
 
                     End While
 
+                    Finally
+
                     '關閉Reader
-                    reader.Close()
+                    If reader IsNot Nothing Then reader.Close()
 
                     command.Dispose()
+
+                    End Try
 
                 End If
 
@@ -574,11 +580,13 @@ Partial Public Class ClearingEntryForm
 
             Dim command As OleDb.OleDbCommand
 
-            Dim reader As OleDb.OleDbDataReader
+            Dim reader As OleDb.OleDbDataReader = Nothing
 
             Dim rowIndex As Integer = 0
 
             command = New OleDb.OleDbCommand(StringTable.GetString19614() & Me._currentInvoiceId & StringTable.GetString14458(), DataHelpers.ConnectionHolder2.connectionString)
+
+            Try
 
             reader = command.ExecuteReader
 
@@ -628,12 +636,16 @@ Partial Public Class ClearingEntryForm
 
             End While
 
+            Finally
+
             Me.DetailGrid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
 
             '關閉Reader
-            reader.Close()
+            If reader IsNot Nothing Then reader.Close()
 
             command.Dispose()
+
+            End Try
 
 
         Catch

@@ -269,6 +269,7 @@ Partial Public Class GPAYCLR
         Try
             Dim Cmd As New OleDbCommand("SELECT * FROM GINVPAIDDET WHERE IPSRNO = " & IPAIDTabID & " ORDER BY SRNO", structY.Con)
             Dim Dr As OleDbDataReader = Cmd.ExecuteReader
+            Try
             While Dr.Read
                 Dim i As Integer = DgGoodsDet.Rows.Add(1)
                 Dim InvId As Integer = Val(Dr("INVSRNO") & "")
@@ -291,7 +292,9 @@ Partial Public Class GPAYCLR
                 DgGoodsDet(DgGFullyClr.Name, i).Value = Val(Dr("PENDAMT") & "") <= 0
                 DgGoodsDet(DgRGLRDATE.Name, i).Value = ""
             End While
+            Finally
             DisposeCmd(Cmd, Dr, Nothing)
+            End Try
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GINVPAIDDET")
         End Try
@@ -316,6 +319,7 @@ Partial Public Class GPAYCLR
         Try
             Dim Cmd As New OleDbCommand("SELECT * FROM GNINVOICE WHERE SUPID = " & SupId & " AND CUSTID = " & CustID & " ORDER BY INVDATE,INVNO", structY.Con)
             Dim Dr As OleDbDataReader = Cmd.ExecuteReader
+            Try
             While Dr.Read
                 Dim InvId As Integer = Val(Dr("SRNO") & "")
                 Dim Oth As Double() = ClearedOn(InvId, IPAIDTabID)
@@ -339,7 +343,9 @@ Partial Public Class GPAYCLR
                 DgInv(DgHCustId.Name, i).Value = CustID
                 DgInv(DgHSupId.Name, i).Value = SupId
             End While
+            Finally
             DisposeCmd(Cmd, Dr, Nothing)
+            End Try
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GNINVOICE")
         End Try
