@@ -69,6 +69,7 @@ Partial Public Class ClearingEntryForm
             ReleaseResources(ConnectionHolder2.Command, ConnectionHolder2.Reader, Nothing)
 
         Catch ex As Exception
+            ReleaseResources(ConnectionHolder2.Command, ConnectionHolder2.Reader, Nothing)
             MsgBox(Err.Description)
         End Try
     End Sub
@@ -200,12 +201,14 @@ Partial Public Class ClearingEntryForm
             End Select
 
             ' Totals are computed before a rejected value is reported. They use the Val of the bad
-            ' text, and the cell is blanked afterwards without another recalculation.
+            ' text, and are computed again once the cell is blanked.
             RecalculateRowTotals()
             RecalculateTotals()
             If Not _InvalidData.Trim = EmptyText() Then
                 MsgBox(_InvalidData, MsgBoxStyle.Critical)
                 DetailGrid.CurrentCell.Value = EmptyText()
+                RecalculateRowTotals()
+                RecalculateTotals()
                 Keyboard.SendKeys(KeysAfterError())
                 Exit Sub
             End If
@@ -237,6 +240,7 @@ Partial Public Class ClearingEntryForm
                 e.Handled = True
                 Dim cmdgetproduct As New OleDbCommand(Text19400() & SearchGrid.CurrentRow.Cells(GetInvoiceIdColumn.Name).Value, ConnectionHolder2.connectionString)
                 Dim readergetproduct As OleDbDataReader = cmdgetproduct.ExecuteReader
+                Try
                 readergetproduct.Read()
                 If readergetproduct.HasRows Then
                     DetailGrid.CurrentRow.Cells(GetGridColumn34.Name).Value = readergetproduct(GetText3673()).ToString.Trim
@@ -248,7 +252,9 @@ Partial Public Class ClearingEntryForm
                     ' pending row.
                     DetailGrid.CurrentRow.Cells(GetGridColumn48.Name).Value = readergetproduct(InvoiceIdField())
                 End If
-                ReleaseResources(cmdgetproduct, readergetproduct, Nothing)
+                Finally
+                    ReleaseResources(cmdgetproduct, readergetproduct, Nothing)
+                End Try
                 ' Column 49 is given empty text instead of Nothing.
                 If IsNothing(DetailGrid.CurrentRow.Cells(GetGridColumn49.Name).Value) Then
                     DetailGrid.CurrentRow.Cells(GetGridColumn49.Name).Value = EmptyText()
@@ -393,7 +399,7 @@ Partial Public Class ClearingEntryForm
                 Else
                     DetailGrid.Focus()
                     If DetailGrid.CurrentCell.ColumnIndex = GetGridColumn45.Index Then
-                        If DetailGrid.CurrentCell.RowIndex < DetailGrid.RowCount Then
+                        If DetailGrid.CurrentCell.RowIndex < DetailGrid.RowCount - 1 Then
                             DetailGrid(GetGridColumn33.Name, DetailGrid.CurrentCell.RowIndex + 1).Selected = True
                         End If
                     Else

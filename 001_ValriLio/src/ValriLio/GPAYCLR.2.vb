@@ -147,6 +147,7 @@ Private Sub ShowIPaidRecord()
         End If
         DisposeCmd(structY.Cmd, structY.Dr, Nothing)
     Catch Ex As Exception
+        DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         MsgBox(Err.Description)
     End Try
 End Sub
@@ -244,6 +245,7 @@ Private Sub DgGoodsDet_CellEndEdit(ByVal sender As System.Object, ByVal e As Sys
                 ' An invalid entry is blanked, and UP moves back to the edited row after the grid
                 ' has advanced.
                 DgGoodsDet.CurrentCell.Value = ""
+                CalGridInv() : CalInvTotal()
                 My.Computer.Keyboard.SendKeys("{UP}")
             Else
                 If e.ColumnIndex = DgGPendAmt.Index Then
@@ -276,6 +278,7 @@ Private Sub DgInv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Form
             Dim Cmd As New OleDbCommand("SELECT * FROM GNINVOICE WHERE SRNO = ?", structY.Con)
             Cmd.Parameters.AddWithValue("@SRNO", DgInv.CurrentRow.Cells(DgHInvID.Name).Value)
             Dim Dr As OleDbDataReader = Cmd.ExecuteReader
+            Try
             Dr.Read()
             If Dr.HasRows Then
                 DgGoodsDet.CurrentRow.Cells(DgInvNo.Name).Value = Dr.Item("INVNO").ToString.Trim
@@ -283,7 +286,10 @@ Private Sub DgInv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Form
                 DgGoodsDet.CurrentRow.Cells(DgGoodsAmt.Name).Value = Dr.Item("AMTAFTINVDISC")
                 DgGoodsDet.CurrentRow.Cells(DgINVAMT.Name).Value = Dr.Item("AMOUNT")
                 DgGoodsDet.CurrentRow.Cells(DgINVID.Name).Value = Dr.Item("SrNo")
-            End If : DisposeCmd(Cmd, Dr, Nothing)
+            End If
+            Finally
+            DisposeCmd(Cmd, Dr, Nothing)
+            End Try
 
             If IsNothing(DgGoodsDet.CurrentRow.Cells(DgRGLRDATE.Name).Value) Then DgGoodsDet.CurrentRow.Cells(DgRGLRDATE.Name).Value = ""
             ' The clear amount starts at 0 for a newly picked invoice.

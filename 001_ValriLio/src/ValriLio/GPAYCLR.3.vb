@@ -77,7 +77,7 @@ Partial Public Class GPAYCLR
                     ' On the pending column, focus moves to the next line's date cell. Otherwise
                     ' Tab moves to the next cell.
                     If DgGoodsDet.CurrentCell.ColumnIndex = DgGPendAmt.Index Then
-                        If DgGoodsDet.CurrentCell.RowIndex < DgGoodsDet.RowCount Then
+                        If DgGoodsDet.CurrentCell.RowIndex < DgGoodsDet.RowCount - 1 Then
                             DgGoodsDet.Item(DgINVDATE.Name, DgGoodsDet.CurrentCell.RowIndex + 1).Selected = True
                         End If
                     Else
