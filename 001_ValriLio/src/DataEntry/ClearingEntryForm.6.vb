@@ -162,7 +162,7 @@ Partial Public Class ClearingEntryForm
         ' With no ticked rows, the user can fall back to the current row. Declining clears the
         ' output buffer and returns False.
         If daw = 0 Then
-            If MsgBox(Localization.StringTable.GetString19895(), vbYesNo) = vbYes Then
+            If MsgBox(Localization.StringTable.GetString19895(), vbYesNo) = vbYes AndAlso ItemsGrid.CurrentRow IsNot Nothing Then
                 kq &= BuildReportText(ItemsGrid.CurrentRow.Index)
             Else
                 kq = Localization.StringTable.GetDefaultString()
