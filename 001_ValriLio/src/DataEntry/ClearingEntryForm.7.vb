@@ -148,6 +148,8 @@ Partial Public Class ClearingEntryForm
                     secondColumnTotal += reader(StringTable.GetString19616)
                     rowNumber += 1
                 Catch
+                    DataHelpers.CloseReader(command, reader, Nothing)
+                    Throw
                 End Try
             End While
             DataHelpers.CloseReader(command, reader, Nothing)
@@ -166,7 +168,7 @@ Partial Public Class ClearingEntryForm
                 addressText = addressText.Substring(addressText.IndexOf(StringTable.LineBreakText) + 4)
             End While
 
-            For rowSlot As Integer = detailRows.Count To remainingRows
+            For rowSlot As Integer = 1 To remainingRows
                 Dim blankRow(13) As Object
                 ReportHelpers.FillArrayRange(blankRow, ReportHelpers.Indent(0), 0)
                 detailRows.Add(blankRow)
@@ -249,6 +251,7 @@ Partial Public Class ClearingEntryForm
                 End If
             End If
         Catch
+            Throw
         End Try
 
         result = ReportHelpers.RenderTableList(fields, result)
