@@ -84,6 +84,7 @@ Partial Public Class ClearingEntryForm
             End If
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
 
         GetItemsGrid.Focus()
@@ -125,6 +126,7 @@ Partial Public Class ClearingEntryForm
             End If
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
 
         If Not (IsNothing(command)) Then
@@ -161,11 +163,11 @@ Partial Public Class ClearingEntryForm
     End Sub
 
     Public Sub ReloadGrid()
+        Dim command As OleDb.OleDbCommand = Nothing
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
 
-            Dim command As OleDb.OleDbCommand = Nothing
             Dim source As New BindingSource
-            Dim reader As OleDb.OleDbDataReader
             Dim rowIndex As Integer
 
             rowIndex = 0
@@ -186,6 +188,8 @@ Partial Public Class ClearingEntryForm
 
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.StringAt19930())
+            If Not (IsNothing(reader)) Then reader.Close()
+            If Not (IsNothing(command)) Then command.Dispose()
         End Try
         GetItemsGrid.Focus()
     End Sub
@@ -305,6 +309,7 @@ Partial Public Class ClearingEntryForm
             ResetEditState(sender, e)
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -344,9 +349,10 @@ Partial Public Class ClearingEntryForm
         CType(GetSearchTextBox, TextBox).Text = GetItemsGrid.CurrentRow.Cells(GetItemCodeColumn.Name).Value
         CType(DescriptionTextBox, TextBox).Text = GetItemsGrid.CurrentRow.Cells(GetQuantityColumn.Name).Value
 
+        Dim command As OleDb.OleDbCommand = Nothing
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
-            Dim command As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.StringAt19940() & _offsetX, DataHelpers.ConnectionHolder2.connectionString)
-            Dim reader As OleDb.OleDbDataReader
+            command = New OleDb.OleDbCommand(StringTable.StringAt19940() & _offsetX, DataHelpers.ConnectionHolder2.connectionString)
 
             reader = command.ExecuteReader
             reader.Read()
@@ -377,6 +383,13 @@ Partial Public Class ClearingEntryForm
             DataHelpers.CloseObjects(command, reader, Nothing)
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If Not (IsNothing(reader)) Then reader.Close()
+            If Not (IsNothing(command)) Then command.Dispose()
+            ' empty
+            CType(AccountHelpBox, TextBox).Text = StringTable.EmptyText()
+            JournalRadioButton.Checked = True
+            AccountComboBox.SelectedIndex = -1
         End Try
     End Sub
 

@@ -90,6 +90,7 @@ Partial Public Class GPAYCLR
                 End If
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         DgIPaid.Focus()
     End Sub
@@ -124,6 +125,7 @@ Partial Public Class GPAYCLR
                 DgIPaid.Rows(i).Cells(DgIREMARK.Name).Value = pDr.Item("Remark")
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         ' pCmd is set only when this method ran its own query. A reader passed in by FillVPaidGrid
         ' is left open so its loop can go on.
@@ -158,10 +160,10 @@ Partial Public Class GPAYCLR
         End If
     End Sub
     Sub FillVPaidGrid()
+        Dim pCmd As OleDbCommand = Nothing
+        Dim pDr As OleDbDataReader = Nothing
         Try
-            Dim pCmd As OleDbCommand = Nothing
             Dim pBS As New BindingSource
-            Dim pDr As OleDbDataReader
             Dim i As Integer = 0
 
             ' Entries are listed newest first.
@@ -180,6 +182,8 @@ Partial Public Class GPAYCLR
             DisableCtrlVPaid()
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GVPAID")
+            If Not IsNothing(pDr) Then pDr.Close()
+            If Not IsNothing(pCmd) Then pCmd.Dispose()
         End Try
         DgIPaid.Focus()
     End Sub
@@ -270,6 +274,7 @@ Partial Public Class GPAYCLR
             CalVPaidTotal()
             BtnBackpClrDetEnt_Click(sender, e)
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -303,9 +308,11 @@ Partial Public Class GPAYCLR
         TxtIAMOUNT.Text = DgIPaid.CurrentRow.Cells(DgIAmount.Name).Value
         TxtIRemark.Text = DgIPaid.CurrentRow.Cells(DgIREMARK.Name).Value
 
+        Dim pCmd As OleDbCommand = Nothing
+        Dim pDr As OleDbDataReader = Nothing
         Try
-            Dim pCmd As New OleDbCommand("SELECT BOPT,BOPTID,BLINK FROM GVPAID WHERE SRNO = " & VPaidTabID, structY.Con)
-            Dim pDr As OleDbDataReader = pCmd.ExecuteReader
+            pCmd = New OleDbCommand("SELECT BOPT,BOPTID,BLINK FROM GVPAID WHERE SRNO = " & VPaidTabID, structY.Con)
+            pDr = pCmd.ExecuteReader
             Dim i As Integer
 
             pDr.Read()
@@ -330,6 +337,12 @@ Partial Public Class GPAYCLR
             Dim pCon As OleDbConnection = Nothing
             DisposeCmd(pCmd, pDr, pCon)
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If Not IsNothing(pDr) Then pDr.Close()
+            If Not IsNothing(pCmd) Then pCmd.Dispose()
+            TxtClrBank.Text = ""
+            RdBank.Checked = True
+            CboBank.SelectedIndex = -1
         End Try
     End Sub
 
