@@ -39,10 +39,12 @@ Partial Public Class ConfigurationForm
     Private Sub OnCellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
         Try
             If e.ColumnIndex = MarkColumn.Index Then
-                ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value = Not ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt23153() & ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value & StringTable.GetString1046() & ResultsGrid.CurrentRow.Cells(GetColumn7.Name).Value, True, True, StringTable.DefaultText())
+                If DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt23153() & (Not ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value) & StringTable.GetString1046() & ResultsGrid.CurrentRow.Cells(GetColumn7.Name).Value, True, True, StringTable.DefaultText()) Then
+                    ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value = Not ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value
+                End If
             End If
         Catch ex As Exception
+            MsgBox(Err.Description)
         End Try
     End Sub
 
@@ -54,8 +56,9 @@ Partial Public Class ConfigurationForm
                     HandleEditRecord(sender, e)
                 End If
             ElseIf e.KeyCode = Keys.Space And MarkColumn.Visible = True Then
-                ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value = Not ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt23153() & ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value & StringTable.GetString1046() & ResultsGrid.CurrentRow.Cells(GetColumn7.Name).Value, True, True, StringTable.DefaultText())
+                If DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt23153() & (Not ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value) & StringTable.GetString1046() & ResultsGrid.CurrentRow.Cells(GetColumn7.Name).Value, True, True, StringTable.DefaultText()) Then
+                    ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value = Not ResultsGrid.CurrentRow.Cells(MarkColumn.Name).Value
+                End If
             End If
         End If
     End Sub
@@ -84,7 +87,9 @@ Partial Public Class ConfigurationForm
             App.Forms2.MainForm.Current().ReloadGrid()
             RefreshTotals()
         Catch ex As Exception
+            If DataHelpers.ConnectionHolder.Reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder.Reader.IsClosed Then DataHelpers.CloseReader(DataHelpers.ConnectionHolder.Command, DataHelpers.ConnectionHolder.Reader, Nothing)
             MsgBox(Err.Description)
+            Exit Sub
         End Try
         MsgBox(StringTable.LookupString15369(), MsgBoxStyle.Information)
     End Sub 'cập nhật số lượng kiểm hóa
@@ -124,10 +129,12 @@ Partial Public Class ConfigurationForm
         DataHelpers.ProcessKey(sender, e.KeyCode)
     End Sub
     Private Sub LoadRecordByCode(ByVal code As String)
+        Dim command As OleDb.OleDbCommand = Nothing
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
             GetCaption20.Text = IIf(code = StringTable.ResourceString14382(), StringTable.FirstCaption(), IIf(code = StringTable.GetString8865(), StringTable.StringAt23158(), IIf(code = StringTable.CachedText1437(), StringTable.CachedString18223(), IIf(code = StringTable.CachedText1210(), StringTable.GetString14551(), IIf(code = StringTable.ResourceString14384(), StringTable.StringAt23159(), IIf(code = StringTable.ResourceString14386(), StringTable.StringAt23160(), IIf(code = StringTable.ResourceString14385(), StringTable.StringAt23161(), IIf(code = StringTable.StringAt7301(), StringTable.StringAt23162(), IIf(code = StringTable.StringAt7302(), StringTable.StringAt23163(), StringTable.StringAt23164())))))))))
-            Dim command As New OleDb.OleDbCommand(StringTable.GetString8864() & _currentRecordId, DataHelpers.ConnectionHolder2.connectionString)
-            Dim reader As OleDb.OleDbDataReader = command.ExecuteReader()
+            command = New OleDb.OleDbCommand(StringTable.GetString8864() & _currentRecordId, DataHelpers.ConnectionHolder2.connectionString)
+            reader = command.ExecuteReader()
             reader.Read()
             If reader.HasRows Then
                 GetInput18.Text = (reader(StringTable.StringAt7291() & code).ToString.Trim)
@@ -147,6 +154,7 @@ Partial Public Class ConfigurationForm
             GetPanelSection1.BringToFront()
 
         Catch ex As Exception
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then DataHelpers.CloseReader(command, reader, Nothing)
             MsgBox(Err.Description)
         End Try
     End Sub

@@ -10,12 +10,13 @@ Partial Public Class GSubGoods
     ''' panel to the front.
     ''' </summary>
     Private Sub ViewStockDetail(ByVal xSType As String)
+        Dim cmd As OleDbCommand = Nothing
+        Dim dr As OleDbDataReader = Nothing
         Try
             ' The code is appended to the column names, so "CL" reads GQ1CL to GQ10CL. Any code
             ' not listed above, such as "PD", is titled PRODUCTION.
             LblSTitle.Text = IIf(xSType = "OP", "OPENING STOCK", IIf(xSType = "CL", "CLOSING STOCK", IIf(xSType = "S", "SALES", IIf(xSType = "P", "PURCHASE", IIf(xSType = "CN", "CONSUMPTION", IIf(xSType = "OI", "OTHER IN", IIf(xSType = "OO", "OTHER OUT", IIf(xSType = "SR", "SALES RETURN", IIf(xSType = "PR", "PURCHASE RETURN", "PRODUCTION")))))))))
-            Dim cmd As OleDbCommand = New OleDbCommand("SELECT * FROM GSUBGOODS WHERE SRNO = " & GoodsId, structY.Con)
-            Dim dr As OleDbDataReader
+            cmd = New OleDbCommand("SELECT * FROM GSUBGOODS WHERE SRNO = " & GoodsId, structY.Con)
             dr = cmd.ExecuteReader
             dr.Read()
             ' Without a row the text boxes keep the values they already had. On an error the panel
@@ -40,6 +41,7 @@ Partial Public Class GSubGoods
 
             Exit Sub
         Catch
+            DisposeCmd(cmd, dr)
             MsgBox(Err.Description)
         End Try
     End Sub
