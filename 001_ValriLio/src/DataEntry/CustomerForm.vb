@@ -217,6 +217,11 @@ Public Partial Class CustomerForm
                         DataHelpers.ExecuteNonQuery(DataHelpers.DbSession.connectionString, StringTable.DeleteCustomerQuery() & CustomerGrid2.CurrentRow.Cells(SerialColumn2.Name).Value, True, True, "")
                         ' The row is removed from the grid directly instead of reloading the grid.
                         CustomerGrid2.Rows.RemoveAt(Me.CustomerGrid2.CurrentRow.Index)
+                        If CustomerGrid2.RowCount = 0 Then
+                            Me.ModifyButton2.Enabled = False
+                            Me.RemoveButton.Enabled = False
+                            Me.SelectButton.Enabled = False
+                        End If
                     Else
                         MsgBox(StringTable.StringAt19981(), MsgBoxStyle.Information)
                     End If
@@ -274,17 +279,17 @@ Public Partial Class CustomerForm
                 Try
                     ' The name field is filled from the CPERSON column, and PinTextBox is filled
                     ' from CEMAIL, the same columns the grid shows.
-                    GroupNameTextBox2.Text = dr(NameColumn2.DataPropertyName)
-                    PersonTextBox.Text = dr(StringTable.GetString23908())
-                    MobileTextBox.Text = dr(MobileColumn2.DataPropertyName)
-                    Address1TextBox.Text = dr(StringTable.GetString23909())
-                    Address2TextBox.Text = dr(StringTable.GetString23910())
-                    AreaComboBox.Text = dr(StringTable.StringAt20478())
-                    TxtPin.Text = dr(StringTable.Text15933())
-                    PinTextBox.Text = dr(EmailColumn.DataPropertyName)
-                    CityComboBox.Text = dr(StringTable.Text15946())
-                    StateComboBox.Text = dr(StringTable.CachedString5494())
-                    TxtPin.Text = dr(StringTable.Text15933())
+                    GroupNameTextBox2.Text = dr(NameColumn2.DataPropertyName).ToString
+                    PersonTextBox.Text = dr(StringTable.GetString23908()).ToString
+                    MobileTextBox.Text = dr(MobileColumn2.DataPropertyName).ToString
+                    Address1TextBox.Text = dr(StringTable.GetString23909()).ToString
+                    Address2TextBox.Text = dr(StringTable.GetString23910()).ToString
+                    AreaComboBox.Text = dr(StringTable.StringAt20478()).ToString
+                    TxtPin.Text = dr(StringTable.Text15933()).ToString
+                    PinTextBox.Text = dr(EmailColumn.DataPropertyName).ToString
+                    CityComboBox.Text = dr(StringTable.Text15946()).ToString
+                    StateComboBox.Text = dr(StringTable.CachedString5494()).ToString
+                    TxtPin.Text = dr(StringTable.Text15933()).ToString
                     PartyCheckBox2.Checked = IIf(dr(StringTable.GetString23911()).ToString = StringTable.GetString1018(), True, False)
 
                     GoodsCheckBox.Checked = IIf(dr(StringTable.GetString23912()).ToString = StringTable.GetString1018(), True, False)
