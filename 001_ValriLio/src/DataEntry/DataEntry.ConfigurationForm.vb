@@ -45,7 +45,7 @@ Namespace DataEntry
                 If e.KeyCode = Keys.F3 Then
                     If Me.ResultsGrid.Rows.Count > 0 And Me.ResetButton.Enabled Then HandleEditRecord(sender, e)
                 Else
-                    If e.KeyCode = Keys.F4 Then
+                    If e.KeyCode = Keys.F4 And Not e.Alt Then
                         If Me.ResultsGrid.Rows.Count > 0 And Me.ApplyButton.Enabled Then Me.HandleDeleteRecord(sender, e)
                     Else
                         If e.KeyCode = Keys.F6 And Me.RefreshButton.Visible Then
@@ -370,6 +370,7 @@ Namespace DataEntry
                 End If
 
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
             Me.ResultsGrid.Focus()
         End Sub
