@@ -350,7 +350,7 @@ Partial Public Class DataEntryForm
             Sl = -Sl
         End If
 
-        DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8960 & CStr(Sl) & StringTable.GetString8961 & CStr(Sl) & StringTable.GetString1121 & CStr(index), False, True, StringTable.EmptyText)
+        DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString8960 & Sl.ToString(System.Globalization.CultureInfo.InvariantCulture) & StringTable.GetString8961 & Sl.ToString(System.Globalization.CultureInfo.InvariantCulture) & StringTable.GetString1121 & CStr(index), False, True, StringTable.EmptyText)
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Partial Public Class GCPDet
     Private Sub UpdtPurchaseLotBalance(ByVal xFlag As Integer, ByVal xQty As Double, ByVal xSrno As Integer)
         If xFlag = SUBTRACT Then xQty = -xQty
 
-        DBQuery(structY.Con, "UPDATE GQTYDET SET QCLR = QCLR + " & xQty & ",QBAL = QBAL - " & xQty & " WHERE SRNO=" & xSrno, False, True, "")
+        DBQuery(structY.Con, "UPDATE GQTYDET SET QCLR = QCLR + " & xQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",QBAL = QBAL - " & xQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE SRNO=" & xSrno, False, True, "")
     End Sub
     Private Sub BtnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExcel.Click
         Try
