@@ -575,6 +575,32 @@ Public Class InvoicingTests
     End Sub
 
     ''' <summary>
+    ''' Lots of a production line (GCPDet's lot detail): two lots of 1.5 total 3, and stepping back
+    ''' from the lot detail gives the line that quantity.
+    ''' </summary>
+    <Fact>
+    Public Sub Production_LotsWithDecimals_TotalTheLineQuantity()
+        Dim Frm As New GCPDet With {.NewEntFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtNDoc.Text = "25/06/2024"
+        Frm.BtnNNew.PerformClick()
+        Frm.RdProd.Checked = True
+        Run(Frm, "BtnLotDet_Click", Frm.BtnLotDet, EventArgs.Empty)
+        For Each Q As String In {"1.5", "1.5"}
+            Frm.TxtLDesc.Text = "LOT"
+            Frm.TxtLQty.Text = Q
+            Run(Frm, "BtnLSave_Click", Frm.BtnLSave, EventArgs.Empty)
+        Next
+        Assert.Equal(2, Frm.DgLotDet.RowCount)
+        Assert.Equal(3.0, Frm.TxtTotLQty.Value)
+        Run(Frm, "LotEntryBack")
+        Run(Frm, "BtnQdetBack_Click", Frm.BtnQdetBack, EventArgs.Empty)
+        Assert.Equal(3.0, Frm.TxtNQty.Value)
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
     ''' Goods sent out for job work (GJobwork, outward): 4 of the goods at 25 to the local party
     ''' are saved with the party and the total, listed, and counted out of stock as job work out.
     ''' </summary>

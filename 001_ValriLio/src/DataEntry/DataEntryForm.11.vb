@@ -8,9 +8,10 @@ Namespace DataEntry
         Inherits Form
 
         Private Sub ExportToExcel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+            Dim excelApp As Excel.Application = Nothing
+            Dim workbook As Excel.Workbook = Nothing
             Try
-                Dim excelApp As Excel.Application = New Excel.ApplicationClass()
-                Dim workbook As Excel.Workbook
+                excelApp = New Excel.ApplicationClass()
                 Dim sheet As Excel.Worksheet
                 Dim rowIndex, i As Integer
                 Dim invoiceTotal, paidTotal As Double
@@ -79,12 +80,17 @@ Namespace DataEntry
                     My.Computer.FileSystem.DeleteFile(DataHelpers.ExportFolder & StringTable.StringAt20374()) ' Eğer diosya Var ise Sil
                 sheet.SaveAs(DataHelpers.ExportFolder & StringTable.StringAt20374())
                 workbook.Close()
+                workbook = Nothing
                 excelApp.Quit()
+                excelApp = Nothing
                 If DataHelpers.AltToolPath.Trim = StringTable.GetString0() Then DataHelpers.EnsureDocumentPath()
                 If DataHelpers.AltToolPath.Trim <> StringTable.GetString0() Then _
                     Shell(DataHelpers.AltToolPath & StringTable.GetArgumentString() & DataHelpers.ExportFolder & StringTable.StringAt20377(), AppWinStyle.NormalFocus)
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Finally
+                If workbook IsNot Nothing Then workbook.Close(False)
+                If excelApp IsNot Nothing Then excelApp.Quit()
             End Try
         End Sub
 
@@ -155,7 +161,7 @@ Namespace DataEntry
 
         Private Sub SumAmountTotal()
             Try
-                Dim i, total As Integer
+                Dim i As Integer, total As Double
                 For i = 0 To GetMainGrid().RowCount - 1
                     total += Val(GetMainGrid()(GetNameColumn().Name, i).Value)
                 Next

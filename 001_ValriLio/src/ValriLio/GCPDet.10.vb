@@ -14,9 +14,10 @@ Partial Public Class GCPDet
         DBQuery(structY.Con, "UPDATE GQTYDET SET QCLR = QCLR + " & xQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",QBAL = QBAL - " & xQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE SRNO=" & xSrno, False, True, "")
     End Sub
     Private Sub BtnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExcel.Click
+        Dim myx As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim myb As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Try
-            Dim myx As New Microsoft.Office.Interop.Excel.Application
-            Dim myb As Microsoft.Office.Interop.Excel.Workbook
+            myx = New Microsoft.Office.Interop.Excel.Application
             Dim mys As Microsoft.Office.Interop.Excel.Worksheet
             Dim I As Integer = 5, J As Integer = 0, mVATPER As Double = 0, mVATAMT As Double = 0, xItemNo As Integer = 1
 
@@ -73,12 +74,17 @@ Partial Public Class GCPDet
             If My.Computer.FileSystem.FileExists(REPORTPATH & "\PRODCONS.XLS") Then My.Computer.FileSystem.DeleteFile(REPORTPATH & "\PRODCONS.XLS")
             mys.SaveAs(REPORTPATH & "\PRODCONS.XLS")
             myb.Close()
+            myb = Nothing
             myx.Quit()
+            myx = Nothing
 
             If ExcelPath.Trim = "" Then SetExcelPath()
             If ExcelPath.Trim <> "" Then Shell(ExcelPath & " """ & REPORTPATH & "\PRODCONS.XLS""", AppWinStyle.NormalFocus)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Finally
+            If myb IsNot Nothing Then myb.Close(False)
+            If myx IsNot Nothing Then myx.Quit()
         End Try
     End Sub
     Private Function SaveLotDetail() As Boolean
@@ -118,7 +124,7 @@ Partial Public Class GCPDet
     End Function
     Private Sub CalTotalLotQty()
         Try
-            Dim J As Integer = 0, THours As Integer = 0
+            Dim J As Integer = 0, THours As Double = 0
             For J = 0 To DgLotDet.RowCount - 1
                 THours += Val(DgLotDet(DgLQty.Name, J).Value)
             Next

@@ -9,7 +9,7 @@ Partial Public Class GPurcSale
 
     Private Sub CalTotalLotQty()
         Try
-            Dim I, Qty As Integer
+            Dim I As Integer, Qty As Double
             Qty = 0
             For I = 0 To DgLotDet.RowCount - 1
                 Qty += Val(DgLotDet.Item(DgLQty.Name, I).Value)
