@@ -83,7 +83,7 @@ Partial Public Class DataEntryForm
                     OnEditRow(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If ItemsGridPanel.Visible = True Then
                 If ItemsGrid.Rows.Count > 0 And AddButton.Enabled = True Then
                     ConfirmDeleteRecord(sender, e)
