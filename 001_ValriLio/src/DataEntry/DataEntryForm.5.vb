@@ -11,9 +11,9 @@ Partial Public Class DataEntryForm
         ' quantity cells would fill with those values.
         Dim divisor As Double = CDbl(DataHelpers.GetScalarValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt7289() & _categoryId, True))
         If divisor = 0 Then divisor = 1
+        Dim command As System.Data.OleDb.OleDbCommand = Nothing
+        Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
         Try
-            Dim command As System.Data.OleDb.OleDbCommand = Nothing
-            Dim reader As System.Data.OleDb.OleDbDataReader
             Dim rowIndex As Integer = 0
             command = New System.Data.OleDb.OleDbCommand(StringTable.StringAt7290() & _categoryId, DataHelpers.ConnectionHolder2.connectionString)
             reader = command.ExecuteReader
@@ -38,6 +38,8 @@ Partial Public Class DataEntryForm
             RecalculateTotals2()
         Catch
             ' Rows added before the failure stay in the grid.
+            If Not IsNothing(reader) Then reader.Close()
+            If Not IsNothing(command) Then command.Dispose()
             MsgBox(Err.Description)
         End Try
     End Sub
@@ -175,6 +177,7 @@ Partial Public Class DataEntryForm
         End Try
     End Sub
     Private Sub RefreshEntryState()
+        GetSecondaryGrid.ClearSelection()
         If GetSecondaryGrid.Rows.Count <= 0 Then
             GetExportButton2.Enabled = False
             GetPreviewButton.Enabled = False
@@ -183,7 +186,6 @@ Partial Public Class DataEntryForm
             GetPreviewButton.Enabled = True
             If _frameCount < GetSecondaryGrid.RowCount And GetSecondaryGrid.Columns(_columnIndex).Visible Then GetSecondaryGrid(_columnIndex, _frameCount).Selected = True
         End If
-        GetSecondaryGrid.ClearSelection()
         UpdateTotals()
     End Sub
     Private Sub LoadSelectedEntry()
@@ -275,7 +277,7 @@ Partial Public Class DataEntryForm
                 GetMainGrid2.Rows(rowIndex).Cells(StringTable.StringAt20197()).Value = reader(StringTable.GetStringSlot2463())
             End If
         Catch
-
+            MsgBox(Err.Description)
         End Try
         If Not IsNothing(command) Then
             DataHelpers.CloseCommand(command, reader, Nothing)

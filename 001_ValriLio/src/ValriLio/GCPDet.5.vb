@@ -87,9 +87,9 @@ Partial Public Class GCPDet
         ' A formula with no base quantity is treated as making 1 unit, which avoids dividing by
         ' zero below.
         If LFmQty = 0 Then LFmQty = 1
+        Dim LCMD As OleDbCommand = Nothing
+        Dim LDR As OleDbDataReader = Nothing
         Try
-            Dim LCMD As OleDbCommand = Nothing
-            Dim LDR As OleDbDataReader
             LCMD = New OleDbCommand("SELECT * FROM GFMDET WHERE FMLINK = " & FMTabid, structY.Con)
             LDR = LCMD.ExecuteReader
             While LDR.Read
@@ -110,6 +110,7 @@ Partial Public Class GCPDet
             LCMD.Dispose()
             CalcTotalC()
         Catch ex As Exception
+            DisposeCmd(LCMD, LDR, Nothing)
             MsgBox(Err.Description)
         End Try
     End Sub
@@ -258,6 +259,7 @@ Partial Public Class GCPDet
     End Sub
 
     Private Sub DisableCtrlP()
+        DgProdGrid.ClearSelection()
         If DgProdGrid.Rows.Count <= 0 Then
             BtnPMod.Enabled = False
             BtnPRem.Enabled = False
@@ -268,7 +270,6 @@ Partial Public Class GCPDet
                 DgProdGrid.Item(Pcolid, Prowid).Selected = True
             End If
         End If
-        DgProdGrid.ClearSelection()
         CalcTotalP()
     End Sub
 
@@ -359,6 +360,7 @@ Partial Public Class GCPDet
                 DgConsDet.Rows(i).Cells("DgTOTAMT").Value = pDr.Item("GTOT1")
             End If
         Catch
+            MsgBox(Err.Description)
         End Try
         ' Only a command opened here is disposed. A reader passed in by the caller stays open for
         ' the caller's loop.
