@@ -15,6 +15,7 @@ Namespace DataEntry
                 cm = New OleDbCommand(StringTable.TextEntry17422() & BalanceTools.Choice82 & StringTable.SelectQueryPart1() &
                                       BalanceTools.Choice83 & StringTable.TextEntry17423() & _classId & StringTable.SelectQueryPart2(), DataHelpers.ConnectionHolder2.connectionString)
                 rd = cm.ExecuteReader
+                Try
                 GetHistoryGrid().Rows.Clear()
                 Do While rd.Read
                     GetHistoryGrid().Rows.Add(1)
@@ -57,8 +58,10 @@ Namespace DataEntry
                     Catch : End Try
                     i += 1
                 Loop
+                Finally
                 rd.Close()
                 cm.Dispose()
+                End Try
                 get_RefreshButton().Visible = IIf(dem_khang1dv = 1 And ImportModule.RecordValues(CInt(ImportModule.SingleEntryOption)) = StringTable.GetString1018(), True, False)
                 get_ExcelButton().Visible = IIf(dem_khang1dv = 1 And ImportModule.RecordValues(CInt(ImportModule.SingleEntryOption)) = StringTable.GetString1018(), True, False)
                 RefreshGridTotals()
@@ -130,7 +133,7 @@ Namespace DataEntry
                     End If
 
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.UpdateQueryStart() & GetDatePicker1().SetDateInSaveFormat() & StringTable.UpdateQueryPart2() &
-                            GetTextBox2().Text.Trim() & StringTable.StringAt20337() & RowSequence & StringTable.UpdateQueryPart3() & tthc & StringTable.UpdateQueryPart4() &
+                            GetTextBox2().Text.Trim().Replace("'", "''") & StringTable.StringAt20337() & RowSequence & StringTable.UpdateQueryPart3() & tthc.Replace("'", "''") & StringTable.UpdateQueryPart4() &
                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.LookupQueryPrefix() & RowSequence, True) &
                             StringTable.GetString1094() & StringTable.LocalizedText7717() &
                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.LocalizedText7718() & RowSequence, True) &
@@ -143,8 +146,8 @@ Namespace DataEntry
                             GetFilterTextBox().Value() & StringTable.UpdateQueryPart7() & GetFilterTextBox().Value() & StringTable.GetString1100() & RecordId, False, True, StringTable.BlankText())
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt20353() & get_NQtyProdTextBox().Value() & StringTable.StringAt20354() & _primaryRate &
                             StringTable.StringAt20355() & Ratio & StringTable.GetString1100() & RecordId, True, True, StringTable.BlankText())
-                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7736() & RemarkTextBox().Text.Trim() & StringTable.LocalizedText7737() &
-                            IIf(ImportModule.RecordValues(CInt(ImportModule.MaskedDateOption)) = StringTable.GetString1018(), StartDatePicker().Text, EndTextBox().Text) &
+                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7736() & RemarkTextBox().Text.Trim().Replace("'", "''") & StringTable.LocalizedText7737() &
+                            CStr(IIf(ImportModule.RecordValues(CInt(ImportModule.MaskedDateOption)) = StringTable.GetString1018(), StartDatePicker().Text, EndTextBox().Text)).Replace("'", "''") &
                             StringTable.GetString1107() & RecordId, False, True, StringTable.BlankText())
                     sl_Ly = 0
                     If NoteHelpBox().Text.Trim <> StringTable.BlankText() Then sl_Ly = NoteHelpBox().HelpValues(NoteHelpBox().HelpValues.Length - 1)

@@ -96,6 +96,7 @@ Partial Public Class GCPDet
             ' loaded, ordered by goods name and then SRNO.
             Cmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE (FLAG = " & PROD_IN & " OR FLAG = " & PROD_OUT & ") AND SLINK = " & Tabid & " ORDER BY GNAME,SRNO", structY.Con)
             DR = Cmd.ExecuteReader()
+            Try
             DgNGrid.Rows.Clear()
             Do While DR.Read
                 ' The grid was cleared above, so UPd is always the index of the row just added.
@@ -156,8 +157,10 @@ Partial Public Class GCPDet
                 End Try
                 UPd += 1
             Loop
+            Finally
             DR.Close()
             Cmd.Dispose()
+            End Try
             ' Refresh and Excel are shown only when there is exactly one produced line and
             ' GPRODMARGIN is "Y".
             btnRefresh.Visible = IIf(ACnt = 1 And GSetupArr(GPRODMARGIN) = "Y", True, False)
