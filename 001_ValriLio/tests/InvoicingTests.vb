@@ -416,6 +416,35 @@ Public Class InvoicingTests
     End Sub
 
     <Fact>
+    Public Sub AdvanceReceived_PriceWithTaxKeepsTheTotalAtTheAmount()
+        Dim AdvAc As Integer = Account("ADVANCE FROM CUSTOMERS", Transactions.T_OTHER, "")
+        Dim Frm As New GAdvance
+        Frm.EntFlag = Frm.ENTADVANCE_RECEIVED
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "05/07/2024"
+        Frm.TxtDocNo.Text = "A-2"
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Frm.TxtAdvanceAc.SetHelpValue(AdvAc)
+        Frm.RdUnknown.Checked = True
+        Frm.TxtDescr.Text = "ADVANCE FOR STEEL"
+        Frm.CboBTYPE.SelectedIndex = 0
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1180"
+        Run(Frm, "CalTotAdvance")
+        ' The amount already holds the tax once the price is taken as with tax.
+        Frm.CboTAXES1.SelectedIndex = 0
+        Frm.Btnsave.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM GADVANCE WHERE DOCNO = 'A-2'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(90.0, Field("GADVANCE", "CAMT", Id))
+        Assert.Equal(90.0, Field("GADVANCE", "SAMT", Id))
+        Assert.Equal(0.0, Field("GADVANCE", "CSAMT", Id))
+        Assert.Equal(1180.0, Field("GADVANCE", "TOTAL", Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub GoodsOut_TakesTheQuantityOutOfStock()
         Dim Frm As New GOther
         Frm.Show()
@@ -542,6 +571,32 @@ Public Class InvoicingTests
         Frm.BtnNAdd.PerformClick()
         Assert.Equal(5.0, Field("GSUBGOODS", "PROD", 2))
         Assert.Equal(10.0, Field("GSUBGOODS", "CONS", Goods))
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Lots of a production line (GCPDet's lot detail): two lots of 1.5 total 3, and stepping back
+    ''' from the lot detail gives the line that quantity.
+    ''' </summary>
+    <Fact>
+    Public Sub Production_LotsWithDecimals_TotalTheLineQuantity()
+        Dim Frm As New GCPDet With {.NewEntFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtNDoc.Text = "25/06/2024"
+        Frm.BtnNNew.PerformClick()
+        Frm.RdProd.Checked = True
+        Run(Frm, "BtnLotDet_Click", Frm.BtnLotDet, EventArgs.Empty)
+        For Each Q As String In {"1.5", "1.5"}
+            Frm.TxtLDesc.Text = "LOT"
+            Frm.TxtLQty.Text = Q
+            Run(Frm, "BtnLSave_Click", Frm.BtnLSave, EventArgs.Empty)
+        Next
+        Assert.Equal(2, Frm.DgLotDet.RowCount)
+        Assert.Equal(3.0, Frm.TxtTotLQty.Value)
+        Run(Frm, "LotEntryBack")
+        Run(Frm, "BtnQdetBack_Click", Frm.BtnQdetBack, EventArgs.Empty)
+        Assert.Equal(3.0, Frm.TxtNQty.Value)
         Frm.Hide()
     End Sub
 

@@ -5,10 +5,10 @@ Partial Public Class ImpExcel
     Inherits Form
 
     Public Sub FillGrid(Optional PendFlag As Boolean = False)
+        Dim CmdTemp As OleDbCommand = Nothing
+        Dim CmdReader As OleDbDataReader = Nothing
         Try
-            Dim CmdTemp As OleDbCommand = Nothing
             Dim bs As New BindingSource
-            Dim CmdReader As OleDbDataReader
             Dim xRowNo, xTotCNT As Integer
             Dim xPending As Boolean
             xTotCNT = 0
@@ -136,6 +136,7 @@ Partial Public Class ImpExcel
             ProgressBar1.Visible = False
             DisableCtrl()
         Catch ex As Exception
+            DisposeCmd(CmdTemp, CmdReader, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
@@ -150,7 +151,7 @@ Partial Public Class ImpExcel
         Dim xTrnsType As Integer
         Dim xFields(15) As Object
         Dim xTRecCNT As Integer = 0
-        DgXlsBank.Rows(0).Cells(DgNAME.Name).Selected = True
+        If DgXlsBank.RowCount > 0 Then DgXlsBank.Rows(0).Cells(DgNAME.Name).Selected = True
         For xRowNo = 0 To DgXlsBank.RowCount - 1
             If DgXlsBank.Rows(xRowNo).Cells(DgMARK.Name).Value Then
                 ' Only marked rows that have both a party name and a transaction id are posted.
