@@ -16,6 +16,7 @@ Partial Public Class DataEntryForm
         ' of GetHelpBox1.
         Dim cmd As OleDbCommand = New OleDbCommand(StringTable.GetString8842() & GetHelpBox2.HelpValues(GetHelpBox2.HelpValues.Length - 1), DataHelpers.ConnectionHolder.connectionString)
         Dim reader As OleDbDataReader = cmd.ExecuteReader()
+        Try
         reader.Read()
         If reader.HasRows Then
             GetNotesTextBox.DecimalsPlaces = reader.Item(StringTable.GetString8843()) 'Anzahl NachKom Stellen
@@ -37,7 +38,9 @@ Partial Public Class DataEntryForm
             ' derived amounts use the new precision.
             RecalculateAmounts2()
         End If
+        Finally
         DataHelpers.CloseCommand(cmd, reader, Nothing)
+        End Try
     End Sub
 
 
@@ -52,6 +55,7 @@ Partial Public Class DataEntryForm
 
         Dim cmd As OleDbCommand = New OleDbCommand(StringTable.GetString8842() & GetHelpBox1.HelpValues(GetHelpBox1.HelpValues.Length - 2), DataHelpers.ConnectionHolder.connectionString)
         Dim reader As OleDbDataReader = cmd.ExecuteReader()
+        Try
         reader.Read()
         If reader.HasRows Then
             GetNotesTextBox.DecimalsPlaces = reader.Item(StringTable.GetString8843()) 'Anzahl NachKom Stellen
@@ -59,7 +63,9 @@ Partial Public Class DataEntryForm
             GetTaxLabel.Text = reader.Item(StringTable.StringAt7211()).ToString
 
         End If
+        Finally
         DataHelpers.CloseCommand(cmd, reader, Nothing)
+        End Try
     End Sub
     Public Sub RecalculateAmounts2()
 

@@ -405,6 +405,7 @@ Partial Public Class GCPDet
             End If
             Dim LCmd As New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & TxtPFMGoodsNm.HelpValues(TxtPFMGoodsNm.HelpValues.Length - 1), structC.Con)
             Dim LRsRead As OleDbDataReader = LCmd.ExecuteReader()
+            Try
             LRsRead.Read()
             If LRsRead.HasRows = True Then
                 ' Decimal places and unit come from the goods master before the total is
@@ -414,8 +415,10 @@ Partial Public Class GCPDet
                 TxtPFMRate.DecimalsPlaces = LRsRead.Item("RATEDEC")
                 CalcTotProdGoodsAmt()
             End If
+            Finally
             Dim LCon As OleDbConnection = Nothing
             DisposeCmd(LCmd, LRsRead, LCon)
+            End Try
 
         End If
     End Sub
@@ -423,6 +426,7 @@ Partial Public Class GCPDet
         If TxtPGoodsNm.Text.Trim <> "" Then
             Dim LCmd As New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & TxtPGoodsNm.HelpValues(TxtPGoodsNm.HelpValues.Length - 1), structC.Con)
             Dim LRsRead As OleDbDataReader = LCmd.ExecuteReader()
+            Try
             LRsRead.Read()
             If LRsRead.HasRows = True Then
                 TxtPQTY.DecimalsPlaces = LRsRead.Item("QTYDEC")
@@ -430,8 +434,10 @@ Partial Public Class GCPDet
                 TxtPRate.DecimalsPlaces = LRsRead.Item("RATEDEC")
                 CalcTotProdGoodsAmt()
             End If
+            Finally
             Dim LCon As OleDbConnection = Nothing
             DisposeCmd(LCmd, LRsRead, LCon)
+            End Try
 
         End If
     End Sub
@@ -439,6 +445,7 @@ Partial Public Class GCPDet
         If TxtGoodsNm.Text.Trim <> "" Then
             Dim LCmd As New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & TxtGoodsNm.HelpValues(TxtGoodsNm.HelpValues.Length - 1), structC.Con)
             Dim LRsRead As OleDbDataReader = LCmd.ExecuteReader()
+            Try
             LRsRead.Read()
             If LRsRead.HasRows = True Then
                 TxtQTY.DecimalsPlaces = LRsRead.Item("QTYDEC")
@@ -446,8 +453,10 @@ Partial Public Class GCPDet
                 LblUnit.Text = LRsRead.Item("UTYPESTR").ToString
                 CalcTotGoodsAmt()
             End If
+            Finally
             Dim LCon As OleDbConnection = Nothing
             DisposeCmd(LCmd, LRsRead, LCon)
+            End Try
         End If
     End Sub
 End Class
