@@ -179,6 +179,7 @@ Partial Public Class DataEntryForm
 
                 command = New OleDb.OleDbCommand(StringTable.StringAt7290 & sourceId, DataHelpers.ConnectionHolder2.connectionString)
                 reader = command.ExecuteReader
+                Try
                 While reader.Read()
                     ' Quantity and total are each scaled and rounded to 2 decimals independently.
                     ' The total is not recomputed from the rounded quantity unless a rate applies
@@ -217,9 +218,10 @@ Partial Public Class DataEntryForm
                     ' the statement text.
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, (StringTable.SqlText2 & GetDatePicker1.SetDateInSaveFormat & StringTable.SqlText3 & GetTextBox2.Text.Trim.Replace("'", "''") & StringTable.StringAt20337 & reader(StringTable.ItemKeyField) & StringTable.SqlText4 & reader(StringTable.CachedText6064).ToString.Replace("'", "''") & StringTable.GetString1094 & StringTable.GetString8582 & DataHelpers.LookupScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.SqlText5 & reader(StringTable.ItemKeyField), True) & StringTable.GetString1094 & StringTable.LocalizedText7717 & DataHelpers.LookupScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.LocalizedText7718 & reader(StringTable.ItemKeyField), True) & StringTable.StringAt20369 & StringTable.StringAt20338 & quantity & StringTable.SqlText6 & price & StringTable.SqlText7 & total & StringTable.GetString1076 & StringTable.GetString8817 & total & StringTable.GetString8818 & StringTable.StringAt20340 & DataHelpers.LookupScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.StringAt20341 & reader(StringTable.ItemKeyField), True) & StringTable.StringAt20347 & price & StringTable.GetString1076 & StringTable.StringAt20348 & total & StringTable.SqlText8 & total & StringTable.GetString1100 & newId), False, True, StringTable.GetString0)
                 End While
-
-                reader.Close()
-                command.Dispose()
+                Finally
+                    reader.Close()
+                    command.Dispose()
+                End Try
 
                 ' Grid totals are refreshed once, after every copied line has been written.
                 RefreshGridTotals()

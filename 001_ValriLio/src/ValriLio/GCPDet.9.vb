@@ -28,7 +28,7 @@ Partial Public Class GCPDet
 
                 xCmd = New OleDbCommand("SELECT * FROM GFMDET WHERE FMLINK = " & xFmTabId, Tool.structY.Con)
                 xRd = xCmd.ExecuteReader
-
+                Try
                 While xRd.Read
                     ' Each ingredient is scaled to the produced quantity and rounded to 2
                     ' decimals. For example, with a recipe output of 100, an ingredient of 40 and
@@ -98,8 +98,10 @@ Partial Public Class GCPDet
                     ' Consumed out of stock, as ReverseConsumption takes it back.
                     UpDtGGOODMast(xRd("GOODS"), xQty, ADDITION, G_OUT, 11)
                 End While
-                xRd.Close()
-                xCmd.Dispose()
+                Finally
+                    xRd.Close()
+                    xCmd.Dispose()
+                End Try
                 DisableCtrlN()
             End If
         Catch ex As Exception
