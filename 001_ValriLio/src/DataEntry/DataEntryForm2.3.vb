@@ -30,7 +30,7 @@ Partial Public Class DataEntryForm2
         ElseIf e.KeyCode = Keys.F3 Then
             ' F3, F4 and F8 also need at least one grid row, so they never act on an empty grid.
             If EntryGrid.Rows.Count > 0 And EditButton.Enabled = True Then ShowEditPanel(sender, e)
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If EntryGrid.Rows.Count > 0 And DeleteButton.Enabled = True Then DeleteRecord(sender, e)
         ElseIf e.KeyCode = Keys.F7 Then
             ' F7 adds only while the entry panel is open and the footer is hidden.
@@ -222,6 +222,8 @@ Partial Public Class DataEntryForm2
         Dim cmd As OleDb.OleDbCommand = Nothing
         ' The id is read before any grid change, since a new row is tagged with it.
         Dim CrRecNo As Integer = _currentRecordId
+        Dim singleLoad As Boolean = IsNothing(drd)
+        Dim added As Boolean = False
         Try
             ' Without a reader, one row is loaded here: appended when not dirty, otherwise the
             ' current row is refreshed in place.
@@ -229,6 +231,7 @@ Partial Public Class DataEntryForm2
                 If Not _isDirty Then
                     EntryGrid.Rows.Add(1)
                     rwIdx = EntryGrid.RowCount - 1
+                    added = True
                     ' The id goes into the new row first because the query below reads it back
                     ' from that cell.
                     EntryGrid.Item(ColumnStatus.Name, rwIdx).Value = CrRecNo
@@ -251,7 +254,12 @@ Partial Public Class DataEntryForm2
                     .Rows(rwIdx).Cells(ColumnDate.Name).Value = drd(StringTable.GetDateFieldName)
                 End With
             End If
-        Catch : End Try
+        Catch
+            If singleLoad Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.LocalizedText7687)
+                If added Then EntryGrid.Rows.RemoveAt(rwIdx)
+            End If
+        End Try
         ' Only a command opened here is closed here; when LoadRows passes its reader, LoadRows
         ' closes it.
         If Not IsNothing(cmd) Then DataHelpers.cn_close(cmd, drd, Nothing) : RefreshButtonStates()
