@@ -8,12 +8,18 @@ Partial Public Class DataEntryForm2
     Inherits System.Windows.Forms.Form
 
     Public Sub LoadRecords(Optional ByVal Id1 As Integer = -1, Optional ByVal Id2 As Integer = -1)
+        Dim Cmd1 As OleDbCommand = Nothing
+        Dim rs1 As OleDbDataReader = Nothing
         Try
             If Id2 = -1 Then Id2 = _editingRowIndex
             DataHelpers.ConnectionHolder2.Cmd = New OleDbCommand(StringTable.StringAt7278() & IIf(Id1 = -1, StringTable.StringAt7279() & CStr(_editingRowIndex), StringTable.StringAt7280() & CStr(Id1)), DataHelpers.ConnectionHolder2.connectionString)
             DataHelpers.ConnectionHolder2.rsItem = DataHelpers.ConnectionHolder2.Cmd.ExecuteReader
+            Cmd1 = DataHelpers.ConnectionHolder2.Cmd
+            rs1 = DataHelpers.ConnectionHolder2.rsItem
             Dim BandColor() As Double
-            While DataHelpers.ConnectionHolder2.rsItem.Read
+            While rs1.Read
+                DataHelpers.ConnectionHolder2.Cmd = Cmd1
+                DataHelpers.ConnectionHolder2.rsItem = rs1
                 ImportModule.ApplyAdjustment(CInt(DataHelpers.ConnectionHolder2.rsItem(StringTable.GetStringSlot2440())), CDbl(DataHelpers.ConnectionHolder2.rsItem(StringTable.GetStringSlot2452())), CInt(BalanceTools.Choice12), CInt(DataHelpers.ConnectionHolder2.rsItem(StringTable.GoodsCountColumn())), 3)
                 Try
                     If HelpLookupActive Then
@@ -24,9 +30,10 @@ Partial Public Class DataEntryForm2
                 Catch
                 End Try
             End While
-            DataHelpers.CloseConnect(DataHelpers.ConnectionHolder2.Cmd, DataHelpers.ConnectionHolder2.rsItem, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.StringAt7305())
+        Finally
+            If rs1 IsNot Nothing Then DataHelpers.CloseConnect(Cmd1, rs1, Nothing)
         End Try
     End Sub
 
@@ -161,10 +168,14 @@ Partial Public Class DataEntryForm2
 
 	End Sub
 	Private Sub LoadCurrentRecord()
+		Dim Cmd1 As OleDbCommand = Nothing
+		Dim rs1 As OleDbDataReader = Nothing
 		Try
 			_currentRecordId = CInt(EntryGrid.CurrentRow.Cells(StringTable.CachedText6110()).Value)
 			DataHelpers.ConnectionHolder2.Cmd = New OleDbCommand(StringTable.StringAt20333() & CStr(_currentRecordId), DataHelpers.ConnectionHolder2.connectionString)
 			DataHelpers.ConnectionHolder2.rsItem = DataHelpers.ConnectionHolder2.Cmd.ExecuteReader
+			Cmd1 = DataHelpers.ConnectionHolder2.Cmd
+			rs1 = DataHelpers.ConnectionHolder2.rsItem
 			DataHelpers.ConnectionHolder2.rsItem.Read()
 			If DataHelpers.ConnectionHolder2.rsItem.HasRows Then
 				_currentIndex = CType(DataHelpers.ConnectionHolder2.rsItem(StringTable.ItemIdColumn()), Integer)
@@ -209,9 +220,10 @@ Partial Public Class DataEntryForm2
 				Catch
 				End Try
 			End If
-			DataHelpers.CloseConnect(DataHelpers.ConnectionHolder2.Cmd, DataHelpers.ConnectionHolder2.rsItem, Nothing)
 		Catch ex As Exception
 			MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+		Finally
+			If rs1 IsNot Nothing Then DataHelpers.CloseConnect(Cmd1, rs1, Nothing)
 		End Try
 	End Sub
 	Private Sub OnGridEnterKey(ByVal sender As Object, ByVal e As KeyEventArgs)

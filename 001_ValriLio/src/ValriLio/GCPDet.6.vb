@@ -121,9 +121,11 @@ Partial Public Class GCPDet
                     End If
                 Catch
                 End Try
-            End While : DisposeCmd(structY.Cmd, structY.Dr)
+            End While
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, "GoodsReverseEff")
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr)
         End Try
     End Sub
     Private Sub SaveConsumption()
