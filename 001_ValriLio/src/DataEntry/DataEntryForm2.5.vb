@@ -89,7 +89,7 @@ Partial Public Class DataEntryForm2
                     End If
                 End If
             Catch ex As Exception
-
+                MsgBox(Err.Description)
             End Try
             PhoneLabel.Visible = IIf(PhoneLabel.Text <> StringTable.DefaultText(), True, False)
             AddressLabel.Visible = IIf(AddressLabel.Text <> StringTable.DefaultText(), True, False)
@@ -204,7 +204,7 @@ Partial Public Class DataEntryForm2
 
             End If
         Catch ex As Exception
-
+            MsgBox(Err.Description)
         End Try
     End Sub
 #End Region
@@ -286,6 +286,7 @@ Partial Public Class DataEntryForm2
 
                 Dim cmd As OleDbCommand = New OleDbCommand(StringTable.GetString8954() & _currentRecordId & StringTable.GetString8955(), DataHelpers.ConnectionHolder2.connectionString)
                 Dim dr As OleDbDataReader = cmd.ExecuteReader()
+                Try
                 While dr.Read()
 
                     '將資料輸入dg1
@@ -303,8 +304,10 @@ Partial Public Class DataEntryForm2
                     ItemsGrid(BatchColumn.Name, ItemsGrid.RowCount - 1).Value = ToolModule.SetDateInShowFormat(dr(StringTable.StringAt7186()).ToString)
                     ItemsGrid.Rows.Add(1)
                 End While
+                Finally
                 Dim cn As OleDbConnection = Nothing
                 DataHelpers.DisposeCommand(cmd, dr, cn)
+                End Try
             End If
 
         Catch ex As Exception
@@ -351,6 +354,7 @@ Partial Public Class DataEntryForm2
                 DataHelpers.DisposeCommand(cmd, dr, cn)
 
             Catch ex As Exception
+                MsgBox(Err.Description)
             End Try
         Catch ex As Exception
         End Try
@@ -389,7 +393,7 @@ Partial Public Class DataEntryForm2
     Private Sub RecalculateTotal()
         Try
             Dim rowIndex As Integer = 0
-            Dim intAmount As Integer = 0
+            Dim intAmount As Double = 0
             Dim intMaxIndex As Integer = ItemsGrid.RowCount - 1
             For rowIndex = 0 To intMaxIndex
                 intAmount += Val(ItemsGrid(PriceColumn.Name, rowIndex).Value)

@@ -180,6 +180,7 @@ Partial Public Class GCPDet
                 End If
             End If
         Catch ex As Exception
+            MsgBox(Err.Description)
         End Try
     End Sub
 
@@ -296,6 +297,7 @@ Partial Public Class GCPDet
                     xCmd = New OleDbCommand("SELECT * FROM GQTYDET WHERE  GSRNO=" & GDetTabID & " AND SGSRNO=0 ORDER BY QDESC", Tool.structY.Con)
                 End If
                 Dim xRd As OleDbDataReader = xCmd.ExecuteReader
+                Try
                 While xRd.Read
                     DgLotDet.Rows.Add(1)
 
@@ -312,7 +314,9 @@ Partial Public Class GCPDet
                     DgLotDet.Item(DgLText3.Name, DgLotDet.RowCount - 1).Value = xRd("T3").ToString.Trim
                     DgLotDet.Item(DgLDate.Name, DgLotDet.RowCount - 1).Value = ToolModule.SetDateInShowFormat(xRd("LDATE").ToString)
                 End While
-                Tool.DisposeCmd(xCmd, xRd, Nothing)
+                Finally
+                    Tool.DisposeCmd(xCmd, xRd, Nothing)
+                End Try
             End If
         Catch
         End Try
@@ -379,6 +383,7 @@ Partial Public Class GCPDet
                     End While
                     Tool.DisposeCmd(xCmd2, xRd2, Nothing)
                 Catch
+                    MsgBox(Err.Description)
                 End Try
             Else
                 Try
@@ -391,6 +396,7 @@ Partial Public Class GCPDet
                     End While
                     Tool.DisposeCmd(xCmd2, xRd2, Nothing)
                 Catch
+                    MsgBox(Err.Description)
                 End Try
             End If
         Catch
