@@ -90,8 +90,9 @@ Namespace DataEntry
 
                 End If
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.LocalizedText7687)
             End Try
-            ' The outer Catch swallows all errors, so this cleanup also runs after a failed or
+            ' The outer Catch reports and absorbs all errors, so this cleanup also runs after a failed or
             ' partial load.
             If Not IsNothing(command) Then
                 DataHelpers.ExecuteNonQuery(command, reader, Nothing)
@@ -240,7 +241,7 @@ Namespace DataEntry
             If found = 0 Then
                 ' When no row is ticked, the user can take the current row instead. Answering No
                 ' returns False.
-                If MsgBox(StringTable.LazyString21520, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                If MsgBox(StringTable.LazyString21520, MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso KeyboardGrid.CurrentRow IsNot Nothing Then
                     selection += BuildReportText(KeyboardGrid.CurrentRow.Index)
                 Else
                     selection = StringTable.EmptyString
