@@ -575,12 +575,12 @@ Namespace DataEntry
                     End Try
                 End If
                 If formatIndex <> 2 And formatIndex <> 1 Then
-                    ' The item table is padded toward a fixed height of 20 rows, less item,
-                    ' summary and extra lines. The loop bound is read once, from itemRows.Count
-                    ' before any blank row is added. Example: 5 item rows, 3 summary rows and 2
-                    ' extra lines give lastRow 10. The loop runs 5 to 10 and adds 6 blank rows.
+                    ' The item table is padded toward a fixed height of 20 rows, less summary
+                    ' and extra lines. The loop bound is read once, from itemRows.Count before
+                    ' any blank row is added. Example: 5 item rows, 3 summary rows and 2 extra
+                    ' lines give lastRow 15. The loop runs 5 to 15 and adds 11 blank rows.
                     ' When lastRow is below the row count, nothing is added.
-                    Dim lastRow As Integer = 20 - itemRows.Count - summaryRows.Count - extraLines
+                    Dim lastRow As Integer = 20 - summaryRows.Count - extraLines
                     For rowCounter = itemRows.Count To lastRow
                         ' Blank rows have 9 slots, matching the 9 values of an item row and the 9
                         ' column names at 478.
