@@ -72,6 +72,7 @@ Partial Public Class DataEntryForm3
         If LineTextbox.Text.Trim <> StringTable.EmptyText Then
             Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.GetString8842 & _currentLineId, DataHelpers.ConnectionHolder.Connection)
             Dim dr As OleDb.OleDbDataReader = cmd.ExecuteReader
+            Try
             ' Read is called once, so only the first returned row is used. The fields are read
             ' only when the query returned rows.
             dr.Read()
@@ -83,7 +84,7 @@ Partial Public Class DataEntryForm3
                 ' Add mode reads stock at EntryDate; other modes read it at DocumentDate. The
                 ' price is taken from the reader only when HasParent is False. It comes from the
                 ' GetString9056 column in add or edit mode and from GetString9062 otherwise. Any
-                ' error in this block is ignored, so RecalculateAmounts still runs.
+                ' error in this block is reported and RecalculateAmounts is skipped.
                 Try
                     If CurrentMode = AddModeValue Then
                         StockLabel.Text = DataHelpers.LookupValue(dr(StringTable.ItemIdColumn), EntryDate.SetDateInSaveFormat)
@@ -96,12 +97,16 @@ Partial Public Class DataEntryForm3
                     End If
 
                 Catch ex As Exception
+                    MsgBox(Err.Description)
+                    Return
                 End Try
 
                 RecalculateAmounts()
             End If
 
-            DataHelpers.CloseReader(cmd, dr, Nothing)
+            Finally
+                DataHelpers.CloseReader(cmd, dr, Nothing)
+            End Try
 
         End If
 
