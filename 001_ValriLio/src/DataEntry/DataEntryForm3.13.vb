@@ -87,7 +87,7 @@ Partial Public Class DataEntryForm3
             If e.KeyCode = Keys.[Return] Then
                 e.Handled = True
                 If PanelFour.Visible = True Then
-                    ' A failed database load is swallowed here, so CloseEditPanel still runs; a
+                    ' A failed database load is reported here, and CloseEditPanel still runs; a
                     ' failure in the other branches skips it through the outer handler.
                     Try
                         TextboxEight.Text = ItemGrid.CurrentRow.Cells(ItemNameColumn.Name).Value
@@ -119,7 +119,8 @@ Partial Public Class DataEntryForm3
                         ' Reached whether or not a row came back, but not after an exception
                         ' above.
                         DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
-                    Catch
+                    Catch ex As Exception
+                        MsgBox(Err.Description)
                     End Try
                 ElseIf EntryPanel.Visible = True Then
                     _selectedId = ItemGrid.CurrentRow.Cells(ItemIdColumn.Name).Value
@@ -135,7 +136,7 @@ Partial Public Class DataEntryForm3
 
             End If
         Catch ex As Exception
-
+            MsgBox(Err.Description)
         End Try
     End Sub
     Private Sub CloseEditPanel(sender As Object, e As EventArgs)

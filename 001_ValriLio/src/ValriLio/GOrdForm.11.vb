@@ -137,7 +137,7 @@ Partial Public Class GOrdForm
                 e.Handled = True
                 If PnlConDet.Visible = True Then
                     Try
-                        ' Errors while copying contact details are swallowed, and the lookup still
+                        ' Errors while copying contact details are shown, and the lookup still
                         ' closes below.
                         TxtConNm.Text = DgPartyH.CurrentRow.Cells(DgPName.Name).Value
 
@@ -163,6 +163,7 @@ Partial Public Class GOrdForm
 
                         Tool.DisposeCmd(Tool.structC.Cmd, Tool.structC.Dr, Nothing)
                     Catch
+                        MsgBox(Err.Description)
                     End Try
                 ElseIf PnlEntry.Visible = True Then
                     PartyID = DgPartyH.CurrentRow.Cells(DgPSrNo.Name).Value
@@ -176,6 +177,7 @@ Partial Public Class GOrdForm
                 BtnPartyBack_Click(sender, e)
             End If
         Catch
+            MsgBox(Err.Description)
         End Try
 
     End Sub
