@@ -169,4 +169,26 @@ Public Class EntryFaultsTests
         CloseMain()
         Frm.Close()
     End Sub
+
+    ''' <summary>
+    ''' Format-5 chosen in GST setup for orders and quotations: a quotation lists Format-1 to 4 only,
+    ''' yet the quotation form opens, keeps a format, and gets its charge lookups.
+    ''' </summary>
+    <Fact>
+    Public Sub GOrdForm_QuotationOpensWithOrderFormatFive()
+        Dim Frm As Company = Opened("QUOTE WORKS")
+        GstTool.GSetupArr(GstTool.GOQFORMAT) = 4
+        Try
+            Dialogs.Shown.Clear()
+            Menu(Main.QUATATIONToolStripMenuItem)
+            Dim Quote As GOrdForm = Global.My.MyProject.Forms.GOrdForm
+            Assert.True(Quote.cmbPrintFormat.SelectedIndex >= 0, String.Join(" | ", Dialogs.Shown))
+            Assert.Equal(Tool.COMPPATH, Quote.TxtAL1.DbSourcePath)
+            Assert.Empty(Dialogs.Shown)
+        Finally
+            GstTool.GSetupArr(GstTool.GOQFORMAT) = 0
+            CloseMain()
+            Frm.Close()
+        End Try
+    End Sub
 End Class

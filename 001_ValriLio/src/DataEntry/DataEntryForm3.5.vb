@@ -56,7 +56,7 @@ Partial Public Class DataEntryForm3
                 End If
             End If
 
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If MainPanelGrid.Enabled Then
                 If RecordGrid.Rows.Count > 0 And DeleteButton.Enabled Then
                     DeleteRecord(sender, e)
@@ -227,8 +227,11 @@ Partial Public Class DataEntryForm3
             ' Index 0 means no month filter in LoadRecords.
             MonthCombo.SelectedIndex = 0
             ' In add mode ComboOne holds a single item, so only a stored index of 0 is in range.
-            ' Anything else throws and is reported by the handler below.
-            ComboOne.SelectedIndex = CInt(ImportModule.RecordValues(CInt(ImportModule.DefaultSelectionIndex)))
+            ' An index outside the list keeps the selection made above.
+            Dim defaultIndex As Integer = CInt(ImportModule.RecordValues(CInt(ImportModule.DefaultSelectionIndex)))
+            If defaultIndex >= -1 And defaultIndex < ComboOne.Items.Count Then
+                ComboOne.SelectedIndex = defaultIndex
+            End If
             MyBase.Show()
 
             ' All five lookup boxes get identical fields, widths and headers, so a change to one
@@ -364,6 +367,7 @@ Partial Public Class DataEntryForm3
                 cmd = New OleDbCommand(DataHelpers.baseCommandText, DataHelpers.ConnectionHolder2.connectionString)
             End If
             reader = cmd.ExecuteReader()
+            Try
             ' The grid is cleared only after ExecuteReader succeeds, so a failing query leaves the
             ' previous rows on screen.
             RecordGrid.Rows.Clear()
@@ -391,8 +395,10 @@ Partial Public Class DataEntryForm3
                     rowIndex = rowIndex + 1
                 End If
             End While
-            reader.Close()
-            cmd.Dispose()
+            Finally
+                reader.Close()
+                cmd.Dispose()
+            End Try
             UpdateButtonStates2()
             ' Sorting by the raw column orders rows by the stored value rather than the formatted
             ' display text.

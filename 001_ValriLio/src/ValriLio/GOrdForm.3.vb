@@ -95,9 +95,9 @@ Partial Public Class GOrdForm
             FillGrid()
             Dim SelQStr As String = SetQryFld4Grid(DGrdLst)
             Me.CboMonth.SelectedIndex = 0
-            ' The saved format must be a valid index into the items added above. Otherwise the
-            ' catch skips the rest of the setup, including Show.
-            cmbPrintFormat.SelectedIndex = GSetupArr(GOQFORMAT)
+            ' A saved format beyond the items added above (Format-5 on a quotation) keeps the
+            ' first format, so the rest of the setup, including Show, still runs.
+            If GSetupArr(GOQFORMAT) < cmbPrintFormat.Items.Count Then cmbPrintFormat.SelectedIndex = GSetupArr(GOQFORMAT)
             Me.Show()
             TxtAL1.DbSourcePath = COMPPATH : TxtAL2.DbSourcePath = COMPPATH : TxtAL3.DbSourcePath = COMPPATH : TxtAL4.DbSourcePath = COMPPATH : TxtAL5.DbSourcePath = COMPPATH
             TxtAL1.DbFieldNames = New String() {"PARTICULAR", "GAPLI", "PARTYNM", "PARTYTY", "PARTY", "SRNO"} : TxtAL2.DbFieldNames = New String() {"PARTICULAR", "GAPLI", "PARTYNM", "PARTYTY", "PARTY", "SRNO"} : TxtAL3.DbFieldNames = New String() {"PARTICULAR", "GAPLI", "PARTYNM", "PARTYTY", "PARTY", "SRNO"} : TxtAL4.DbFieldNames = New String() {"PARTICULAR", "GAPLI", "PARTYNM", "PARTYTY", "PARTY", "SRNO"} : TxtAL5.DbFieldNames = New String() {"PARTICULAR", "GAPLI", "PARTYNM", "PARTYTY", "PARTY", "SRNO"}
@@ -197,6 +197,7 @@ Partial Public Class GOrdForm
                 OleDbcmd = New OleDbCommand(RetQueryStr, structY.Con)
             End If
             OleDbReader = OleDbcmd.ExecuteReader()
+            Try
             DGrdLst.Rows.Clear()
             While OleDbReader.Read
                 FilFlag = True
@@ -220,7 +221,9 @@ Partial Public Class GOrdForm
                     i += 1
                 End If
             End While
-            OleDbReader.Close() : OleDbcmd.Dispose()
+            Finally
+                OleDbReader.Close() : OleDbcmd.Dispose()
+            End Try
 
             DisableCtrl()
             ' The sort uses the raw date column, because sorting the display text would not give
