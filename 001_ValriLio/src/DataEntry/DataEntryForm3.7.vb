@@ -23,8 +23,9 @@ Partial Public Class DataEntryForm3
                 ' HasParent is False for a new record, as set by PrepareNewRecord. A new id is
                 ' fetched and a row inserted first, so every later statement in this method has a
                 ' RecordId to target. BeginEdit2 sets HasParent to True, so editing writes to the
-                ' RecordId already in place.
-                If HasParent = False Then
+                ' RecordId already in place. A retry after a failed save keeps the RecordId already
+                ' inserted, and HasParent stays False so AddRecordRow still appends its row.
+                If HasParent = False And RecordId = 0 Then
                     RecordId = DataHelpers.GetNextId(DataHelpers.Db.connectionString, StringTable.CachedText6155(), -1)
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString21480() & CStr(RecordId) & StringTable.GetString1076() & CStr(CurrentMode) & StringTable.QueryText01(), True, True, StringTable.GetString1077() & CStr(RecordId))
                 End If
@@ -107,7 +108,7 @@ Partial Public Class DataEntryForm3
 
                     Dim TotalA As Double = 0
                     TotalA += OpQW1 : TotalA += OpQW2 : TotalA += OpQW3 : TotalA += OpQW4 : TotalA += OpQW5
-                    DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString21489() & CStr(TotalD) & StringTable.LocalizedText7508() & CStr(TotalA) & StringTable.GetString1046() & CStr(RecordId), False, True, StringTable.EmptyText())
+                    DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString21489() & TotalD.ToString(System.Globalization.CultureInfo.InvariantCulture) & StringTable.LocalizedText7508() & TotalA.ToString(System.Globalization.CultureInfo.InvariantCulture) & StringTable.GetString1046() & CStr(RecordId), False, True, StringTable.EmptyText())
                 Catch : End Try
 
                 DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString21490() & SqlLiteral(TextboxThree.Text.Trim) & StringTable.LazyString21491() & SqlLiteral(TextboxTwo.Text.Trim) & StringTable.LazyString21492() & SqlLiteral(TextboxOne.Text.Trim) & StringTable.GetString1107() & CStr(RecordId), False, True, StringTable.EmptyText())
@@ -199,8 +200,8 @@ Partial Public Class DataEntryForm3
             ' delete.
             If MsgBox(StringTable.LocalizedText7586(), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, StringTable.CachedText1255()) = MsgBoxResult.Yes Then
                 If MsgBox(StringTable.CachedText1256(), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, StringTable.CachedText1255()) = MsgBoxResult.Yes Then
-                    ' If there is no current row, this throws. The empty Catch then skips the
-                    ' delete and only refocuses the grid.
+                    ' If there is no current row, this throws. The Catch then skips the
+                    ' delete, shows no message, and only refocuses the grid.
                     RecordId = RecordsGrid.CurrentRow.Cells(GridColumnTen.Name).Value
                     ' This extra delete statement runs only while CancelButton is visible.
                     If CancelButton.Visible = True Then : DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LazyString21466() & CStr(RecordId), False, True, StringTable.EmptyText()) : End If
@@ -211,8 +212,10 @@ Partial Public Class DataEntryForm3
                     GridRowIndex = RecordsGrid.CurrentRow.Index : RecordsGrid.Rows.RemoveAt(GridRowIndex) : UpdateButtonStates2()
                 End If
             End If
-        Catch : End Try
-        ' Runs on every path, including a No answer or a swallowed error.
+        Catch
+            If Not IsNothing(RecordsGrid.CurrentRow) Then MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        End Try
+        ' Runs on every path, including a No answer or an error.
         RecordsGrid.Focus()
     End Sub
 
