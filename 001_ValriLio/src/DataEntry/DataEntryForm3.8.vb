@@ -25,23 +25,23 @@ Partial Public Class DataEntryForm3
                 ' This line, and every line outside the inner Try blocks, reports failures through
                 ' the outer handler, which skips all remaining fields but still runs LoadRows.
                 TypeCombo.SelectedIndex = DataHelpers.Db.Reader(StringTable.CachedText1315)
-                DetailBox01.Text = DataHelpers.Db.Reader(StringTable.StringAt6474)
+                DetailBox01.Text = DataHelpers.Db.Reader(StringTable.StringAt6474).ToString
                 DateBox2.Text = SetDateInShowFormat(DataHelpers.Db.Reader(StringTable.StringAt7220))
-                DetailBox02.Text = DataHelpers.Db.Reader(StringTable.StringAt7221)
+                DetailBox02.Text = DataHelpers.Db.Reader(StringTable.StringAt7221).ToString
                 DateBox3.Text = SetDateInShowFormat(DataHelpers.Db.Reader(StringTable.StringAt6539))
                 DateBox4.Text = SetDateInShowFormat(DataHelpers.Db.Reader(StringTable.LazyString21464))
                 DetailBox03.Text = DataHelpers.Db.Reader(StringTable.CodeColumnName).ToString.Trim
                 NoteText = DataHelpers.Db.Reader(StringTable.GetStringSlot2642).ToString.Trim
                 NoteLabel.Text = NoteText
-                DetailBox04.Text = DataHelpers.Db.Reader(StringTable.CachedString767)
-                DetailBox05.Text = DataHelpers.Db.Reader(StringTable.Text6791)
-                DetailBox06.Text = DataHelpers.Db.Reader(StringTable.CachedString732)
-                DetailBox07.Text = DataHelpers.Db.Reader(StringTable.LazyString21507)
-                DetailBox08.Text = DataHelpers.Db.Reader(StringTable.ExtraColumn1)
-                DetailBox09.Text = DataHelpers.Db.Reader(StringTable.ExtraColumn2)
-                DetailBox10.Text = DataHelpers.Db.Reader(StringTable.ExtraColumn3)
-                DetailBox11.Text = DataHelpers.Db.Reader(StringTable.GetStringSlot2476)
-                DetailBox12.Text = DataHelpers.Db.Reader(StringTable.GetString8640)
+                DetailBox04.Text = DataHelpers.Db.Reader(StringTable.CachedString767).ToString
+                DetailBox05.Text = DataHelpers.Db.Reader(StringTable.Text6791).ToString
+                DetailBox06.Text = DataHelpers.Db.Reader(StringTable.CachedString732).ToString
+                DetailBox07.Text = DataHelpers.Db.Reader(StringTable.LazyString21507).ToString
+                DetailBox08.Text = DataHelpers.Db.Reader(StringTable.ExtraColumn1).ToString
+                DetailBox09.Text = DataHelpers.Db.Reader(StringTable.ExtraColumn2).ToString
+                DetailBox10.Text = DataHelpers.Db.Reader(StringTable.ExtraColumn3).ToString
+                DetailBox11.Text = DataHelpers.Db.Reader(StringTable.GetStringSlot2476).ToString
+                DetailBox12.Text = DataHelpers.Db.Reader(StringTable.GetString8640).ToString
 
                 ' Each of these Try blocks stops at the first assignment that throws and ignores
                 ' the error, so fields before it show the new record and fields after it keep
@@ -129,10 +129,11 @@ Partial Public Class DataEntryForm3
                 End If
 
             End If
-            DataHelpers.CloseDbObjects(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical,
                   Err.Source)
+        Finally
+            DataHelpers.CloseDbObjects(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         End Try
         ' Runs whether or not the record loaded, so the grid and details refresh even after an
         ' error.

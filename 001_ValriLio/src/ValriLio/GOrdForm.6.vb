@@ -28,11 +28,11 @@ Partial Public Class GOrdForm
                 ' The stored BTYPE is a position in the combo list, not its text.
                 CboBTYPE.SelectedIndex = structY.DR("BTYPE")
 
-                TxtOrdNo.Text = structY.DR("ORDNO")
+                TxtOrdNo.Text = structY.DR("ORDNO").ToString
 
                 DtQDATE.Text = SetDateInShowFormat(structY.DR("QDATE"))
 
-                TxtQno.Text = structY.DR("QNO")
+                TxtQno.Text = structY.DR("QNO").ToString
 
                 DtDeldate.Text = SetDateInShowFormat(structY.DR("DELDATE"))
 
@@ -47,13 +47,13 @@ Partial Public Class GOrdForm
 
                 LblPGstNo.Text = PGSTNo
 
-                TxtREMARK1.Text = structY.DR("REMARK")
+                TxtREMARK1.Text = structY.DR("REMARK").ToString
 
                 TxtTotQty.Text = structY.DR("TQTY")
 
                 TxtTOTGVAL.Text = structY.DR("AMOUNT")
 
-                TxtTC.Text = structY.DR("TCTEXT")
+                TxtTC.Text = structY.DR("TCTEXT").ToString
 
                 TxtTIGST.Text = structY.DR("IGST")
 
@@ -158,10 +158,10 @@ Partial Public Class GOrdForm
 
             End If
 
-            DisposeCmd(structY.Cmd, structY.DR, Nothing)
-
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            DisposeCmd(structY.Cmd, structY.DR, Nothing)
         End Try
 
         ' The goods grid and detail are refreshed even when loading the header failed.
