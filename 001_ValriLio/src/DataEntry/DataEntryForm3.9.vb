@@ -7,7 +7,7 @@ Partial Public Class DataEntryForm3
     Inherits Form
 
     Private Sub RecalculateTotals()
-        ' Any exception is discarded, so boxes written before the failure keep their new values.
+        ' Any exception is shown in a message box; boxes written before the failure keep their new values.
         Try
             Dim Nb, TotNb, MTVA19, MTVA07, MTPrix As Double
             Dim MTHT19, MTHT07 As Double
@@ -234,7 +234,7 @@ Partial Public Class DataEntryForm3
             ' line overwrites that box. EditBox24 must already hold the base sum.
             GrandTotalBox.Text = MTPrix + EditBox24.Value() + CumTVA19DG1 + CumTVA07DG2 + CumTVASDev
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>

@@ -9,8 +9,8 @@ Partial Public Class GOrdForm
 
     Private Sub CalcTotal()
         Try
-            ' An empty grid leaves every total at zero. The empty Catch means a failure anywhere
-            ' stops the method and leaves the later boxes as they were.
+            ' An empty grid leaves every total at zero. A failure anywhere is shown, stops the
+            ' method and leaves the later boxes as they were.
             Dim TotGVAL As Double = 0, TotQty As Double = 0, TotIGST As Double = 0, TotSGAT As Double = 0, TotCGST As Double = 0, TotCESS As Double = 0, TotTOT As Double = 0
             For RolID = 0 To DgGoodsDet.RowCount - 1
                 TotQty += DgGoodsDet.Item(DgQTY.Name, RolID).Value
@@ -153,6 +153,7 @@ Partial Public Class GOrdForm
             ' each call.
             TxtTTotal.Text = TotTOT + txtAddLess.Value + TAdd + TLess + PTAX
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
 
