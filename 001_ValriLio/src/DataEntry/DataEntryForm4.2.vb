@@ -35,7 +35,7 @@ Namespace DataEntry
                 If ItemsPanel.Visible = True Then
                     If ItemsGrid.Rows.Count > 0 And ClearButton.Enabled = True Then Call BeginEdit(sender, e)
                 End If
-            ElseIf e.KeyCode = Keys.F4 Then
+            ElseIf e.KeyCode = Keys.F4 And e.Alt = False Then
                 If ItemsPanel.Visible = True Then
                     If ItemsGrid.Rows.Count > 0 And PrintButton.Enabled = True Then Call DeleteSelected(sender, e)
                 End If
@@ -124,11 +124,13 @@ Namespace DataEntry
         End Sub
 
         Private Sub LoadRecord()
+            Dim readerOpened As Boolean = False
             Try
                 ' The batch value of the selected row decides which record is queried.
                 _entryMode = ItemsGrid.CurrentRow.Cells(BatchColumn.Name).Value
                 DataHelpers.Db.Command = New OleDbCommand(_baseQuery & StringTable.GetString1046() & _entryMode, DataHelpers.Db.connectionString)
                 DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader()
+                readerOpened = True
                 DataHelpers.Db.Reader.Read()
                 ' HasRows is read after the single Read, so only the first matching row is used,
                 ' and with no match every field keeps its previous value.
@@ -201,10 +203,13 @@ Namespace DataEntry
                 End If
                 ' The command and reader are released even when no row matched.
                 Call DataHelpers.OleDbDisposeByParam(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+                readerOpened = False
                 Call UpdateButtonStates()
 
             Catch
-
+                MsgBox(Err.Description, MsgBoxStyle.Information)
+            Finally
+                If readerOpened Then Call DataHelpers.OleDbDisposeByParam(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
             End Try
         End Sub
     End Class

@@ -192,7 +192,8 @@ Partial Public Class GOther
             DisposeCmd(Structy.Cmd, Structy.Dr, Nothing)
             DisableCtrlG()
         Catch ex As Exception
-
+            MsgBox(Err.Description, MsgBoxStyle.Information)
+            DisposeCmd(Structy.Cmd, Structy.Dr, Nothing)
         End Try
 
     End Sub
