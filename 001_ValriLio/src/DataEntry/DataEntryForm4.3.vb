@@ -33,7 +33,7 @@ Optional tblDataRead As OleDbDataReader = Nothing)
                 Comm = New OleDbCommand(_baseQuery & StringTable.GetString1046() & "?", ConnectionHolder2.connectionString)
                 Comm.Parameters.AddWithValue("?", ItemsGrid(StringTable.CachedText6110(), Row).Value)
                 tblDataRead = Comm.ExecuteReader()
-                ' Any failure is swallowed by the empty Catch, so an appended row can be left
+                ' Any failure is reported by the Catch below, though an appended row can be left
                 ' holding only its ID.
                 tblDataRead.Read()
             End If
@@ -53,6 +53,7 @@ Optional tblDataRead As OleDbDataReader = Nothing)
                 ItemsGrid.Rows(Row).Cells(StringTable.BalancePrice()).Value = tblDataRead(StringTable.CachedString767())
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.LocalizedText7687())
         End Try
 
         ' Cleanup runs only when this method opened the command, so a reader owned by LoadGrid
@@ -131,10 +132,10 @@ Optional tblDataRead As OleDbDataReader = Nothing)
                 Catch
                 End Try
             Loop
-
-            CloseRecordset(ConnectionHolder2.Command, ConnectionHolder2.Reader, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.StringAt7305())
+        Finally
+            CloseRecordset(ConnectionHolder2.Command, ConnectionHolder2.Reader, Nothing)
         End Try
     End Sub
 
@@ -154,6 +155,7 @@ Optional tblDataRead As OleDbDataReader = Nothing)
             ' The last HelpValues entry is the lookup key.
             Comm.Parameters.AddWithValue("?", ExampleHelpBox.HelpValues(ExampleHelpBox.HelpValues.Length - 1))
             Dim tblDataRead As OleDbDataReader = Comm.ExecuteReader()
+            Try
             tblDataRead.Read()
 
             If tblDataRead.HasRows Then
@@ -164,7 +166,9 @@ Optional tblDataRead As OleDbDataReader = Nothing)
                 ' This recalculates the derived field using the decimal places just loaded.
                 ToggleCalculationMode()
             End If
-            CloseRecordset(Comm, tblDataRead, Nothing)
+            Finally
+                CloseRecordset(Comm, tblDataRead, Nothing)
+            End Try
         End If
         ' This runs whether or not a help value was chosen.
         LoadDetailValues()
@@ -216,8 +220,10 @@ Optional tblDataRead As OleDbDataReader = Nothing)
         ItemsPanel.Visible = False
         MainPanel.Visible = True
         MainPanel.BringToFront()
-        ' This replaces the edited row's index with the row count before the user saves.
-        _selectedRowIndex = ItemsGrid.RowCount
+        ' With no current cell, the row count is used so no row is reselected after saving.
+        If IsNothing(ItemsGrid.CurrentCell) Then
+            _selectedRowIndex = ItemsGrid.RowCount
+        End If
         _isAdding = True
         CategoryComboBox.Focus()
     End Sub

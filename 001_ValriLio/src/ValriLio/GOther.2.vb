@@ -38,9 +38,10 @@ Partial Public Class GOther
                     'nothing
                 End Try
             End While
-            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, "GoodsReverseEff")
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
     End Sub
 
@@ -60,6 +61,7 @@ Partial Public Class GOther
             xCmd = New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & TxtGoodsNm.HelpValues(TxtGoodsNm.HelpValues.Length - 1), structC.Con)
             Dim xDR As OleDbDataReader
             xDR = xCmd.ExecuteReader
+            Try
             xDR.Read()
             If xDR.HasRows Then
                 ' Decimal places for quantity and rate follow the chosen goods, and the total is
@@ -69,7 +71,9 @@ Partial Public Class GOther
                 LblUnit.Text = xDR("UTYPESTR").ToString
                 CalcTotGoodsAmt()
             End If
-            DisposeCmd(xCmd, xDR, Nothing)
+            Finally
+                DisposeCmd(xCmd, xDR, Nothing)
+            End Try
         End If
         ' Runs even when the goods name is blank.
         GGroupEntry()
@@ -119,12 +123,12 @@ Partial Public Class GOther
             Growid = DgGoodsDet.CurrentCell.RowIndex
             Gcolid = DgGoodsDet.CurrentCell.ColumnIndex
         End If
-        ' ShowGoodsDetail runs while Growid still holds the selected row; it is reset afterwards.
+        ' Growid keeps the selected row, so DisableCtrlG selects it again after the save.
         ShowGoodsDetail()
         PnlGoodGrid.Visible = False
         PnlGoodsEnt.Visible = True
         PnlGoodsEnt.BringToFront()
-        Growid = DgGoodsDet.RowCount
+        If IsNothing(DgGoodsDet.CurrentCell) Then Growid = DgGoodsDet.RowCount
         GModifyFlag = True
         cboType.Focus()
     End Sub

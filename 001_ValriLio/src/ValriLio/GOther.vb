@@ -241,7 +241,7 @@ Partial Public Class GOther
                 DgGoodsDet.Rows(i).Cells("DgRemarks").Value = pDr("REMARK")
             End If
         Catch
-
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GOODS")
         End Try
         ' Only a query opened here is disposed. During a full fill DisableCtrlG runs once, after
         ' the loop, not once per row.
