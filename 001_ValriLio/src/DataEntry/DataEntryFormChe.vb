@@ -126,6 +126,7 @@ Namespace DataEntry
                     End If
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
             GetItemsGrid().Focus()
         End Sub
@@ -200,6 +201,7 @@ Namespace DataEntry
                     GetItemsGrid().Rows(rowIndex).Cells(GetNetColumn().Name).Value = reader(StringTable.StringAt20331())
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Nothing)
             End Try
             If Not IsNothing(command) Then
                 Dim connection As OleDbConnection = Nothing
@@ -279,6 +281,7 @@ Namespace DataEntry
                     GetSecondaryGrid().Rows(rowIndex).Cells(StringTable.StringAt20335()).Value = reader(StringTable.GetStringSlot2463())
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Nothing)
             End Try
             If Not IsNothing(command) Then
                 Dim connection As OleDbConnection = Nothing
@@ -361,6 +364,7 @@ Namespace DataEntry
                     End If
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
         End Sub
 

@@ -161,7 +161,9 @@ Partial Public Class GCPDet
                     rowid = DGrdLst.CurrentRow.Index : DGrdLst.Rows.RemoveAt(rowid) : DisableCtrl()
                 End If
             End If
-        Catch : End Try
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
         DGrdLst.Focus()
     End Sub
     Private Sub ShowMainRecord()
@@ -229,7 +231,9 @@ Partial Public Class GCPDet
                 DGrdLst.Rows(i).Cells(DgTCValue.Name).Value = pDr.Item("TCVALUE")
                 DGrdLst.Rows(i).Cells(DgTValue.Name).Value = pDr.Item("TVALUE")
             End If
-        Catch : End Try
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
         ' Cleanup runs only when this method opened its own command; a reader passed in by
         ' FillGrid is still being read by the caller and must stay open.
         If Not IsNothing(cmd) Then DisposeCmd(cmd, pDr, Nothing) : DisableCtrl()
@@ -302,7 +306,9 @@ Partial Public Class GCPDet
                 DgProdGrid.Rows(i).Cells("DgPRATE").Value = pDr.Item("RATE")
                 DgProdGrid.Rows(i).Cells("DgPTOT").Value = pDr.Item("GTOT1")
             End If
-        Catch : End Try
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
         If Not IsNothing(cmd) Then DisposeCmd(cmd, pDr, Nothing) : DisableCtrlP()
     End Sub
     Public Sub FillProdGrid()
@@ -357,7 +363,9 @@ Partial Public Class GCPDet
                     ReverseProduction() : DgProdGrid.Rows.RemoveAt(Prowid) : DgConsDet.Rows.Clear() : DisableCtrlP()
                 End If
             End If
-        Catch : End Try
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
 End Class
