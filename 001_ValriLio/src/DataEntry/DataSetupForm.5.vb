@@ -213,7 +213,7 @@ Partial Public Class DataSetupForm
             Else
                 ConfirmDelete(co, cp)
             End If
-        Catch : End Try
+        Catch : MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source) : End Try
 
         ItemsView.Focus()
 
@@ -259,11 +259,12 @@ Partial Public Class DataSetupForm
                         ' entry; an exception in any step skips the remaining steps of this
                         ' branch.
                         Try
-                            Dim CBL As New OleDbConnection(StringTable.GetString1037() & DataHelpers.ArchiveRoot & StringTable.PathText() _
+                            Using CBL As New OleDbConnection(StringTable.GetString1037() & DataHelpers.ArchiveRoot & StringTable.PathText() _
                                                        & ItemsView.CurrentRow.Cells(FolderColumn.Name).Value & StringTable.StringAt24287() & StatusFiles.TitleText)
-                            CBL.Open()
-                            DataHelpers.RunCommand(CBL, StringTable.StringAt24290() & DataHelpers.SelectedId, False, True, StringTable.EmptyText())
-                            CBL.Close()
+                                CBL.Open()
+                                DataHelpers.RunCommand(CBL, StringTable.StringAt24290() & DataHelpers.SelectedId, False, True, StringTable.EmptyText())
+                                CBL.Close()
+                            End Using
 
                             DataHelpers.RunCommand(DataHelpers.DbSession.Connection, StringTable.CachedText24304() & DataHelpers.SelectedId, True, True, StringTable.EmptyText())
                             Try
@@ -283,6 +284,7 @@ Partial Public Class DataSetupForm
                             End Try
 
                         Catch
+                            Throw
                         End Try
 
                     Else
@@ -302,10 +304,10 @@ Partial Public Class DataSetupForm
                         End Try
                     End If
 
-                Catch : End Try
+                Catch : MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source) : Exit Sub : End Try
 
                 ' The row is removed whenever both prompts were confirmed and the count check did
-                ' not exit, even if a delete step above failed.
+                ' not exit, and no delete step above failed.
                 _currentRowIndex = ItemsView.CurrentRow.Index
                 ItemsView.Rows.RemoveAt(_currentRowIndex)
 
