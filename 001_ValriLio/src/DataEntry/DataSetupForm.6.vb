@@ -10,9 +10,9 @@ Partial Public Class DataSetupForm
     Dim _editExisting As Boolean
 
     Private Sub LoadRecordDetails()
+        Dim db As OleDbCommand = Nothing
+        Dim md As OleDbDataReader = Nothing
         Try
-            Dim db As OleDbCommand = Nothing
-            Dim md As OleDbDataReader = Nothing
             Dim msSQL As String = StringTable.BlankText()
 
             ' Throws if the grid has no current row; the outer Catch reports it. An id of 0 or
@@ -261,6 +261,7 @@ Partial Public Class DataSetupForm
             CancelButton.Visible = False
             PrintButton.Visible = False
         Catch ex As Exception
+            If IsNothing(db) = False Then DataHelpers.CloseDbObjects(db, md, Nothing)
             MsgBox(Err.Description, vbCritical, Err.Source)
         End Try
     End Sub
@@ -403,9 +404,11 @@ Partial Public Class DataSetupForm
                     ' The header is reset to the id on every pass before the range check, so a row
                     ' marked out of range earlier loses the mark once its range holds again.
                     ItemsView.Rows(i).HeaderCell.Value = ItemsView.Rows(i).Cells(IdColumn.Name).Value
+                    ItemsView(CodeColumn.Name, i).Style.ForeColor = Color.Empty
+                    ItemsView(CodeColumn.Name, i).Style.BackColor = Color.Empty
 
 
-                    ' Type 1 and type 2 get distinct back colours; other types keep theirs. An
+                    ' Type 1 and type 2 get distinct back colours; other types keep the default. An
                     ' out-of-range row then overrides the colour below.
                     If ItemsView(StringTable.StringAt24117(), i).Value = 1 Then
                         ItemsView(CodeColumn.Name, i).Style.BackColor = Color.LightYellow

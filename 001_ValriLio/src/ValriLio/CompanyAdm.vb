@@ -12,9 +12,9 @@ Partial Public Class Company
     ''' when the ID is 0 or less, but Back and Save are hidden either way.
     ''' </summary>
     Private Sub ShowRecord()
+        Dim Dcmd As OleDbCommand = Nothing
+        Dim Dr As OleDbDataReader = Nothing
         Try
-            Dim Dcmd As OleDbCommand = Nothing
-            Dim Dr As OleDbDataReader = Nothing
             Dim strSQL As String = ""
             CompanyID = DgCmpList.CurrentRow.Cells(DgSRNO.Name).Value
             If CompanyID > 0 Then
@@ -231,6 +231,7 @@ Partial Public Class Company
             BtnBack.Visible = False
             Btnsave.Visible = False
         Catch
+            DisposeCmd(Dcmd, Dr)
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
