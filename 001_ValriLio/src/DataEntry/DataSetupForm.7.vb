@@ -45,6 +45,7 @@ Partial Public Class DataSetupForm
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         ' This call sits outside the Try, so errors from SaveRecord are not caught by this
         ' handler. If any lookup above throws, startSave stays False and nothing is opened.
@@ -86,6 +87,8 @@ Partial Public Class DataSetupForm
             If Not My.Computer.FileSystem.DirectoryExists(DataHelpers.WorkFolder) Then My.Computer.FileSystem.CreateDirectory(DataHelpers.WorkFolder)
         Catch ex As Exception
             DataHelpers.WorkFolder = DataHelpers.DataRoot & StringTable.CachedText24369()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Return
         End Try
         Dim folderName As String = StringTable.DefaultText()
         Try
@@ -124,8 +127,8 @@ Partial Public Class DataSetupForm
         DataHelpers.ResetState()
         Try
             ' Kind 1 uses the record id as the page and runs its own full sequence, then returns
-            ' before the generic path. If any step here throws, control falls through to the
-            ' generic path below, which handles the row like any kind other than 2.
+            ' before the generic path. If any step here throws, the error is shown and setup
+            ' stops without running the generic path below.
             If ItemsView.CurrentRow.Cells(KindColumn.Name).Value = 1 Then
                 PageNumber = DataHelpers.CurrentRecordId
                 DataHelpers.CurrentPage = PageNumber
@@ -135,14 +138,17 @@ Partial Public Class DataSetupForm
                 DataSyncModule.CreateExportFile(3)
                 DataHelpers.LoadRecord(PageNumber)
                 DataHelpers.DataConnection.Open(StringTable.GetString1037() & DataHelpers.BasePath & StringTable.GetStringSlot2320() & StatusFiles.TitleText)
-                CreateDataFiles()
-                BalanceTools.ExportRecords()
-                TransferValues(False)
-                DataHelpers.ReadSettingsRow(CInt(DataHelpers.SettingsIndex), DataHelpers.DataConnection.connectionString, 0)
-                BalanceTools.ImportRecord(DataHelpers.Accessor.connectionString, DataHelpers.DataConnection.connectionString, False)
-                BalanceTools.SyncRecordsDetailed(DataHelpers.Accessor.connectionString, DataHelpers.DataConnection.connectionString, DataHelpers.SettingsStore(DataHelpers.SyncKey))
-                BalanceTools.SyncRecords(DataHelpers.Accessor.connectionString, DataHelpers.DataConnection.connectionString, DataHelpers.SettingsStore(DataHelpers.SyncKey))
-                DataHelpers.DataConnection.Close(DataHelpers.DataConnection)
+                Try
+                    CreateDataFiles()
+                    BalanceTools.ExportRecords()
+                    TransferValues(False)
+                    DataHelpers.ReadSettingsRow(CInt(DataHelpers.SettingsIndex), DataHelpers.DataConnection.connectionString, 0)
+                    BalanceTools.ImportRecord(DataHelpers.Accessor.connectionString, DataHelpers.DataConnection.connectionString, False)
+                    BalanceTools.SyncRecordsDetailed(DataHelpers.Accessor.connectionString, DataHelpers.DataConnection.connectionString, DataHelpers.SettingsStore(DataHelpers.SyncKey))
+                    BalanceTools.SyncRecords(DataHelpers.Accessor.connectionString, DataHelpers.DataConnection.connectionString, DataHelpers.SettingsStore(DataHelpers.SyncKey))
+                Finally
+                    DataHelpers.DataConnection.Close(DataHelpers.DataConnection)
+                End Try
                 EditorPanel.Visible = True
                 GridPanel.Visible = False
 
@@ -154,6 +160,8 @@ Partial Public Class DataSetupForm
                 RecordCodeLabel.Text = StringTable.StringAt24067()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Return
         End Try
 
         ' For kind 2, paths nest under the page folder, as BasePath\id\RunCounter, and the
@@ -211,21 +219,28 @@ Partial Public Class DataSetupForm
                     If My.Computer.FileSystem.DirectoryExists(DataHelpers.PreviousBasePath & StringTable.GetString1043() & (DataHelpers.RunCounter - 1)) Then
                         If My.Computer.FileSystem.FileExists(DataHelpers.PreviousBasePath & StringTable.GetString1043() & (DataHelpers.RunCounter - 1) & StringTable.GetCachedText12601()) Then
                             DataHelpers.Archiver.Open(StringTable.LazyString1955() & DataHelpers.PreviousBasePath & StringTable.GetString1043() & (DataHelpers.RunCounter - 1) & StringTable.GetString1044() & StatusFiles.TitleText & StringTable.GetSuffixText())
-                            BalanceTools.ExportRecords(False)
-                            DataHelpers.Archiver.Close(DataHelpers.Archiver)
+                            Try
+                                BalanceTools.ExportRecords(False)
+                            Finally
+                                DataHelpers.Archiver.Close(DataHelpers.Archiver)
+                            End Try
                         End If
                     End If
                 Else
                     If My.Computer.FileSystem.DirectoryExists(DataHelpers.ArchiveRoot & StringTable.GetString1043() & DataHelpers.CurrentRecordId & StringTable.GetString1043() & (DataHelpers.RunCounter - 1)) Then
                         If My.Computer.FileSystem.FileExists(DataHelpers.ArchiveRoot & StringTable.GetString1043() & DataHelpers.CurrentRecordId & StringTable.GetString1043() & (DataHelpers.RunCounter - 1) & StringTable.GetCachedText12601()) Then
                             DataHelpers.Archiver.Open(StringTable.LazyString1955() & DataHelpers.BasePath & StringTable.GetString1043() & (DataHelpers.RunCounter - 1) & StringTable.GetString1044() & StatusFiles.TitleText & StringTable.GetSuffixText())
-                            BalanceTools.ExportRecords(False)
-                            DataHelpers.Archiver.Close(DataHelpers.Archiver)
+                            Try
+                                BalanceTools.ExportRecords(False)
+                            Finally
+                                DataHelpers.Archiver.Close(DataHelpers.Archiver)
+                            End Try
                         End If
                     End If
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Try
             ' Defaults are applied only when this query returns 0.
@@ -266,7 +281,7 @@ Partial Public Class DataSetupForm
         Catch ex As Exception
         End Try
 
-        ' Reached on every path except the kind 1 return and an exception from the steps above
+        ' Reached on every path except the early returns and an exception from the steps above
         ' that sit outside a Try.
         Close()
 

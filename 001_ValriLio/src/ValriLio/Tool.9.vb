@@ -90,8 +90,11 @@ Partial Module Tool
                         If My.Computer.FileSystem.FileExists(GCOMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.mdb") Then
                             StructPrev.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GCOMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.mdb;" & _
                                        "Jet OLEDB:Database Password=" & MstrPswd & ";")
-                            TrnfEnvSetPara(True)
-                            StructPrev.DisposeConnection(StructPrev)
+                            Try
+                                TrnfEnvSetPara(True)
+                            Finally
+                                StructPrev.DisposeConnection(StructPrev)
+                            End Try
                         End If
                     End If
                 Else
@@ -99,8 +102,11 @@ Partial Module Tool
                         If My.Computer.FileSystem.FileExists(DATAPATH & "\" & CompanyID & "\" & CurrYear - 1 & "\ACCYEAR.mdb") Then
                             StructPrev.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & COMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.mdb;" & _
                                        "Jet OLEDB:Database Password=" & MstrPswd & ";")
-                            TrnfEnvSetPara(True)
-                            StructPrev.DisposeConnection(StructPrev)
+                            Try
+                                TrnfEnvSetPara(True)
+                            Finally
+                                StructPrev.DisposeConnection(StructPrev)
+                            End Try
                         End If
                     End If
                 End If
