@@ -1327,19 +1327,23 @@ Namespace DataEntry
                                 Conn2.Open()
                             End If
 
-                            Dim cmd31 As OleDbCommand
-                            Dim thisreader31 As OleDbDataReader
-                            cmd31 = New OleDbCommand(StringTable.GetString14414 & IIf(thisreader3(StringTable.GetStringSlot2370) = StringTable.CachedText1437, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.GetString1121 & thisreader3(StringTable.GetStringSlot2366), Conn2)
-                            thisreader31 = cmd31.ExecuteReader()
-                            ' Only the first row the query returns is used. HasRows decides
-                            ' whether anything is written.
-                            thisreader31.Read()
-                            If thisreader31.HasRows Then DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14409 & thisreader31(StringTable.GetStringSlot2395).ToString & StringTable.StringAt7423 & thisreader31(StringTable.CachedString723).ToString & StringTable.StringAt7429 & thisreader31(StringTable.GetStringSlot2366) & StringTable.StringAt7430 & thisreader31(StringTable.GetStringSlot2368).ToString & StringTable.GetString14410 & thisreader31(StringTable.GetStringSlot2388) & StringTable.GetString14411 & thisreader31(StringTable.CachedString732) & StringTable.StringAt25202 & DataHelpers.RunCounter & StringTable.StringAt25203 & thisreader3(StringTable.aQ), , True, StringTable.A)
-                            cmd31.Dispose() : thisreader31.Close()
-                            ' Only connections opened for this row are closed. When the id is 0,
-                            ' Conn2 is the shared DataHelpers.Db.connectionString, and closing it
-                            ' would break every later statement in this method.
-                            If thisreader3(StringTable.LocalizedText7592) > 0 Then Conn2.Close()
+                            Dim cmd31 As OleDbCommand = Nothing
+                            Dim thisreader31 As OleDbDataReader = Nothing
+                            Try
+                                cmd31 = New OleDbCommand(StringTable.GetString14414 & IIf(thisreader3(StringTable.GetStringSlot2370) = StringTable.CachedText1437, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.GetString1121 & thisreader3(StringTable.GetStringSlot2366), Conn2)
+                                thisreader31 = cmd31.ExecuteReader()
+                                ' Only the first row the query returns is used. HasRows decides
+                                ' whether anything is written.
+                                thisreader31.Read()
+                                If thisreader31.HasRows Then DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14409 & thisreader31(StringTable.GetStringSlot2395).ToString & StringTable.StringAt7423 & thisreader31(StringTable.CachedString723).ToString & StringTable.StringAt7429 & thisreader31(StringTable.GetStringSlot2366) & StringTable.StringAt7430 & thisreader31(StringTable.GetStringSlot2368).ToString & StringTable.GetString14410 & thisreader31(StringTable.GetStringSlot2388) & StringTable.GetString14411 & thisreader31(StringTable.CachedString732) & StringTable.StringAt25202 & DataHelpers.RunCounter & StringTable.StringAt25203 & thisreader3(StringTable.aQ), , True, StringTable.A)
+                            Finally
+                                If thisreader31 IsNot Nothing Then thisreader31.Close()
+                                If cmd31 IsNot Nothing Then cmd31.Dispose()
+                                ' Only connections opened for this row are closed. When the id is 0,
+                                ' Conn2 is the shared DataHelpers.Db.connectionString, and closing it
+                                ' would break every later statement in this method.
+                                If thisreader3(StringTable.LocalizedText7592) > 0 Then Conn2.Close()
+                            End Try
                         Loop
 
                         cmd3.Dispose() : thisreader3.Close()
@@ -1366,24 +1370,28 @@ Namespace DataEntry
                                 Conn2.Open()
                             End If
 
-                            Dim cmd31 As OleDbCommand
-                            Dim thisreader31 As OleDbDataReader
-                            cmd31 = New OleDbCommand(StringTable.StringAt25206 & IIf(thisreader3(StringTable.GetStringSlot2370) = StringTable.CachedText1437, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.GetString1121 & thisreader3(StringTable.GetStringSlot2366), DataHelpers.Db.connectionString)
-                            thisreader31 = cmd31.ExecuteReader()
-                            thisreader31.Read()
-                            If thisreader31.HasRows Then
-                                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt25207 & thisreader31(StringTable.GetStringSlot2395).ToString & StringTable.StringAt7423 & thisreader31(StringTable.CachedString723).ToString & StringTable.StringAt7429 & thisreader31(StringTable.GetStringSlot2366) & StringTable.StringAt7430 & thisreader31(StringTable.GetStringSlot2368).ToString & StringTable.StringAt7425 & thisreader31(StringTable.CachedString732) & StringTable.StringAt25202 & DataHelpers.RunCounter & StringTable.StringAt25203 & thisreader3(StringTable.aQ), , True, StringTable.A)
-                                Try
-                                    ' The extra update has its own Try, so a failure here does not
-                                    ' skip closing the reader or moving to the next row.
-                                    DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt25208 & thisreader31(StringTable.GetStringSlot2388) & StringTable.GetString1100 & thisreader3(StringTable.aQ), , True, StringTable.A)
-                                Catch
-                                End Try
-                            End If
-                            cmd31.Dispose() : thisreader31.Close()
-                            ' This closes the connection opened for a non-zero id, and only that
-                            ' one, so the shared connection stays open for the rest of startup.
-                            If thisreader3(StringTable.LocalizedText7592) > 0 Then Conn2.Close()
+                            Dim cmd31 As OleDbCommand = Nothing
+                            Dim thisreader31 As OleDbDataReader = Nothing
+                            Try
+                                cmd31 = New OleDbCommand(StringTable.StringAt25206 & IIf(thisreader3(StringTable.GetStringSlot2370) = StringTable.CachedText1437, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.GetString1121 & thisreader3(StringTable.GetStringSlot2366), Conn2)
+                                thisreader31 = cmd31.ExecuteReader()
+                                thisreader31.Read()
+                                If thisreader31.HasRows Then
+                                    DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt25207 & thisreader31(StringTable.GetStringSlot2395).ToString & StringTable.StringAt7423 & thisreader31(StringTable.CachedString723).ToString & StringTable.StringAt7429 & thisreader31(StringTable.GetStringSlot2366) & StringTable.StringAt7430 & thisreader31(StringTable.GetStringSlot2368).ToString & StringTable.StringAt7425 & thisreader31(StringTable.CachedString732) & StringTable.StringAt25202 & DataHelpers.RunCounter & StringTable.StringAt25203 & thisreader3(StringTable.aQ), , True, StringTable.A)
+                                    Try
+                                        ' The extra update has its own Try, so a failure here does not
+                                        ' skip closing the reader or moving to the next row.
+                                        DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt25208 & thisreader31(StringTable.GetStringSlot2388) & StringTable.GetString1100 & thisreader3(StringTable.aQ), , True, StringTable.A)
+                                    Catch
+                                    End Try
+                                End If
+                            Finally
+                                If thisreader31 IsNot Nothing Then thisreader31.Close()
+                                If cmd31 IsNot Nothing Then cmd31.Dispose()
+                                ' This closes the connection opened for a non-zero id, and only that
+                                ' one, so the shared connection stays open for the rest of startup.
+                                If thisreader3(StringTable.LocalizedText7592) > 0 Then Conn2.Close()
+                            End Try
                         Loop
 
                         cmd3.Dispose() : thisreader3.Close()
