@@ -34,7 +34,7 @@ Partial Public Class EntryForm
             ElseIf EditPanel.Visible Then
                 If ResultGrid.Rows.Count > 0 And EditDetailButton.Enabled Then BeginEditRecord(sender, e)
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If DgvPara.Enabled Then
                 If DGV1.Rows.Count > 0 And DeleteButton.Enabled Then DeleteRecordClick(sender, e)
             ElseIf EditPanel.Visible Then
