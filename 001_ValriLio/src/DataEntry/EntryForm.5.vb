@@ -23,6 +23,7 @@ Partial Public Class EntryForm
             End If
 
             aage = aagc.ExecuteReader
+            Try
 
             dtgrid.Rows.Clear()
 
@@ -56,8 +57,10 @@ Partial Public Class EntryForm
                 End If
 
             Loop
+            Finally
             aage.Close()
             aagc.Dispose()
+            End Try
             UpdateButtonStates2()
 
             dtgrid.Sort(GetCodeColumn, System.ComponentModel.ListSortDirection.Ascending)
@@ -257,8 +260,8 @@ Partial Public Class EntryForm
 
             Next
 
-        Catch
-
+        Catch ex As Exception
+            Throw
         End Try
 
     End Sub

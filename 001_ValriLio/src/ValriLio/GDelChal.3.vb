@@ -22,6 +22,7 @@ Partial Public Class GDelChal
                 cmd1 = New OleDbCommand(RetQueryStr, structY.Con)
             End If
             ds1 = cmd1.ExecuteReader()
+            Try
             DGrdLst.Rows.Clear()
             Do While ds1.Read
                 Bool = True
@@ -53,8 +54,10 @@ Partial Public Class GDelChal
                     Delrow += 1
                 End If
             Loop
+            Finally
             ds1.Close()
             cmd1.Dispose()
+            End Try
             DisableCtrl()
             ' Rows are added in reader order, so the list is sorted by date only after loading.
             DGrdLst.Sort(DgDATE, System.ComponentModel.ListSortDirection.Ascending)
@@ -268,6 +271,7 @@ Partial Public Class GDelChal
 
             Next
         Catch
+            Throw
         End Try
     End Sub
 
