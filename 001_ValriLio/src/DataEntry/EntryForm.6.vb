@@ -151,15 +151,15 @@ Partial Public Class EntryForm
 
                 Dim c1 As String
                 c1 = StringTable.StringAt20454
-                c1 &= StringTable.GetString8770 & GetStartDate.SetDateInSaveFormat & StringTable.StringAt20455 & CType(GetRemarksBox, TextBox).Text.Trim & StringTable.StringAt20456 & GetEndDate.SetDateInSaveFormat _
-                        & StringTable.QuerySegmentA & CType(GetQuantityBox, TextBox).Text.Trim & StringTable.GetString1087 & FirstHelpValue & StringTable.GetString1076
-                c1 &= StringTable.QuerySegmentB & CType(GetHelpBox, TextBox).Text & StringTable.StringAt7346 & GetHelpBox.HelpValues(2) & StringTable.StringAt7347 & CType(GetNotesHelpBox, TextBox).Text _
+                c1 &= StringTable.GetString8770 & GetStartDate.SetDateInSaveFormat & StringTable.StringAt20455 & EscapeSqlText(CType(GetRemarksBox, TextBox).Text.Trim) & StringTable.StringAt20456 & GetEndDate.SetDateInSaveFormat _
+                        & StringTable.QuerySegmentA & EscapeSqlText(CType(GetQuantityBox, TextBox).Text.Trim) & StringTable.GetString1087 & FirstHelpValue & StringTable.GetString1076
+                c1 &= StringTable.QuerySegmentB & EscapeSqlText(CType(GetHelpBox, TextBox).Text) & StringTable.StringAt7346 & GetHelpBox.HelpValues(2) & StringTable.StringAt7347 & EscapeSqlText(CType(GetNotesHelpBox, TextBox).Text) _
                         & StringTable.StringAt20457 & ReferenceNumber & StringTable.GetString1076
                 c1 += StringTable.QuerySegmentC & DataHelpers.GetScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString1144 & FirstHelpValue, True) & StringTable.GetString1094
                 c1 += StringTable.QuerySegmentD & DataHelpers.GetScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString1145 & FirstHelpValue, True) & StringTable.GetString1094
-                c1 &= StringTable.QuerySegmentE & Me.GetTypeCombo.Text & StringTable.StringAt20458 & CType(GetReferenceBox, TextBox).Text.Trim _
-                        & StringTable.StringAt7362 & CType(GetAmountBox, TextBox).Text & StringTable.QuerySegmentF & Me.GetNameBox.Value & StringTable.GetString1076
-                c1 &= StringTable.GetString1097 & CType(Me.MemoBox, TextBox).Text.Trim & StringTable.StringAt20459 & Me.TotalQuantityBox.Value _
+                c1 &= StringTable.QuerySegmentE & EscapeSqlText(Me.GetTypeCombo.Text) & StringTable.StringAt20458 & EscapeSqlText(CType(GetReferenceBox, TextBox).Text.Trim) _
+                        & StringTable.StringAt7362 & EscapeSqlText(CType(GetAmountBox, TextBox).Text) & StringTable.QuerySegmentF & Me.GetNameBox.Value & StringTable.GetString1076
+                c1 &= StringTable.GetString1097 & EscapeSqlText(CType(Me.MemoBox, TextBox).Text.Trim) & StringTable.StringAt20459 & Me.TotalQuantityBox.Value _
                                     & StringTable.GetString1092 & Me.GetCodeBox.Value
                 c1 &= StringTable.GetString1100 & CurrentParentId
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, c1, True, True, StringTable.EmptyText)
@@ -169,16 +169,16 @@ Partial Public Class EntryForm
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt20460 & DocumentNumber _
                                       & StringTable.StringAt7345 & CType(FirstHelpBox, TextBox).Text & StringTable.GetString1107 & CurrentParentId, False, True, StringTable.EmptyText)
 
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt20461 & CType(FourthTextBox, TextBox).Text.Trim _
-                               & StringTable.StringAt20462 & CType(ThirdTextBox, TextBox).Text.Trim _
-                               & StringTable.StringAt20463 & CType(SixthTextBox, TextBox).Text.Trim _
-                               & StringTable.StringAt20464 & SecondComboBox.Text.Trim _
-                               & StringTable.StringAt20465 & CType(SeventhTextBox, TextBox).Text.Trim _
-                               & StringTable.StringAt20466 & ThirdComboBox.Text.Trim _
-                               & StringTable.StringAt20467 & FourthComboBox.Text.Trim _
-                               & StringTable.StringAt20468 & CType(FifthTextBox, TextBox).Text.Trim _
-                               & StringTable.StringAt20469 & FirstComboBox.Text.Trim _
-                               & StringTable.StringAt20470 & CType(SecondTextBox, TextBox).Text.Trim _
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt20461 & EscapeSqlText(CType(FourthTextBox, TextBox).Text.Trim) _
+                               & StringTable.StringAt20462 & EscapeSqlText(CType(ThirdTextBox, TextBox).Text.Trim) _
+                               & StringTable.StringAt20463 & EscapeSqlText(CType(SixthTextBox, TextBox).Text.Trim) _
+                               & StringTable.StringAt20464 & EscapeSqlText(SecondComboBox.Text.Trim) _
+                               & StringTable.StringAt20465 & EscapeSqlText(CType(SeventhTextBox, TextBox).Text.Trim) _
+                               & StringTable.StringAt20466 & EscapeSqlText(ThirdComboBox.Text.Trim) _
+                               & StringTable.StringAt20467 & EscapeSqlText(FourthComboBox.Text.Trim) _
+                               & StringTable.StringAt20468 & EscapeSqlText(CType(FifthTextBox, TextBox).Text.Trim) _
+                               & StringTable.StringAt20469 & EscapeSqlText(FirstComboBox.Text.Trim) _
+                               & StringTable.StringAt20470 & EscapeSqlText(CType(SecondTextBox, TextBox).Text.Trim) _
                                & StringTable.GetString1135 & CurrentParentId, False, True, StringTable.EmptyText)
 
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt20471 & IIf(ThirdCheckBox.Checked, StringTable.GetString1018, StringTable.GetString1102) _
@@ -349,9 +349,10 @@ Partial Public Class EntryForm
 
                 End Try
             End If
-            Call DataHelpers.ReleaseResources(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            Call DataHelpers.ReleaseResources(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
         End Try
         Call LoadRows()
         Call LoadCurrentRowIntoFields()
@@ -450,5 +451,10 @@ Partial Public Class EntryForm
         End If
 
     End Sub
+
+    Private Function EscapeSqlText(ByVal value As String) As String
+        If value Is Nothing Then Return value
+        Return value.Replace("'", "''")
+    End Function
 End Class
 End Namespace

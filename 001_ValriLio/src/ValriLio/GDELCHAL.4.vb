@@ -355,9 +355,10 @@ Partial Public Class GDelChal
                 Catch
                 End Try
             End If
-            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch ex As System.Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         ' The goods grid is loaded after the reader is disposed, and it runs even if reading the
         ' header failed.
