@@ -277,7 +277,7 @@ Partial Public Class EntryForm
         ' With nothing checked, the current row is offered instead. Declining clears the output
         ' and returns False.
         If hasSelection = 0 Then
-            If MsgBox(StringTable.StringAt20501(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox(StringTable.StringAt20501(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso dgvPrintList.CurrentRow IsNot Nothing Then
                 output &= BuildDocument(dgvPrintList.CurrentRow.Index)
             Else
                 output = StringTable.EmptyText()
