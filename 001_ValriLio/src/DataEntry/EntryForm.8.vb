@@ -100,7 +100,7 @@ Namespace DataEntry
                     personText = DataHelpers.DataConnection.Reader(StringTable.ContactColumn1).ToString.Trim & IIf(DataHelpers.DataConnection.Reader(StringTable.ContactColumn1).ToString.Trim <> StringTable.EmptyText, StringTable.GetString5772, StringTable.EmptyText) & DataHelpers.DataConnection.Reader(StringTable.GetStringSlot2418).ToString.Trim
                 End Try
                 personText += IIf(personText <> StringTable.EmptyText, StringTable.JoinText, StringTable.EmptyText) & DataHelpers.DataConnection.Reader(StringTable.GetStringSlot2419) & IIf(DataHelpers.DataConnection.Reader(StringTable.GetStringSlot2419).ToString.Trim <> StringTable.EmptyText, StringTable.GetString5772, StringTable.EmptyText) & DataHelpers.DataConnection.Reader(StringTable.ContactColumn2).ToString.Trim
-                personText += IIf(personText <> StringTable.EmptyText, StringTable.JoinText, StringTable.EmptyText) & DataHelpers.DataConnection.Reader(StringTable.ContactColumn3) & IIf(DataHelpers.DataConnection.Reader(StringTable.ContactColumn4) <> StringTable.EmptyText, StringTable.GetCachedString7956, StringTable.EmptyText) & DataHelpers.DataConnection.Reader(StringTable.ContactColumn4)
+                personText += IIf(personText <> StringTable.EmptyText, StringTable.JoinText, StringTable.EmptyText) & DataHelpers.DataConnection.Reader(StringTable.ContactColumn3) & IIf(DataHelpers.DataConnection.Reader(StringTable.ContactColumn4).ToString <> StringTable.EmptyText, StringTable.GetCachedString7956, StringTable.EmptyText) & DataHelpers.DataConnection.Reader(StringTable.ContactColumn4)
                 If My.Forms.MainForm.DocumentTypeCombo.SelectedIndex = 10 Or My.Forms.MainForm.DocumentTypeCombo.SelectedIndex = 11 Then
                     personText += ReportHelpers.Indent(3) & DataHelpers.DataConnection.Reader(StringTable.ContactColumn5).ToString & IIf(DataHelpers.DataConnection.Reader(StringTable.ContactColumn5).ToString.Trim = StringTable.EmptyText, StringTable.EmptyText, StringTable.ContactPrefix & DataHelpers.LookupValue(DataHelpers.DataConnection.Reader(StringTable.ContactColumn5)) & StringTable.CloseText)
                 Else
@@ -151,7 +151,7 @@ Namespace DataEntry
                         result = parts(2) & parts(3)
                     End If
                 Else
-                    noteText = DataHelpers.Db.Reader(StringTable.StringAt6469)
+                    noteText = DataHelpers.Db.Reader(StringTable.StringAt6469).ToString
                     If noteText.Trim <> StringTable.EmptyText Then
                         noteName = DataHelpers.QueryScalar(DataHelpers.DataConnection.connectionString, StringTable.CachedText1527 & DataHelpers.Db.Reader(StringTable.StringAt6494), True)
                         If noteName <> StringTable.EmptyText Then
@@ -611,7 +611,9 @@ Namespace DataEntry
                     fields.Add(New Object() {StringTable.StringAt20506, addressText})
                     fields.Add(New Object() {StringTable.StringAt20507, DataHelpers.Db.Reader(StringTable.LocalizedText7613).ToString.Trim})
                 Catch : End Try
-            Catch : End Try
+            Catch
+                Throw
+            End Try
             result = ReportHelpers.RenderTableList(fields, result)
             Return result
         End Function

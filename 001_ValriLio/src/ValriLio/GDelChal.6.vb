@@ -6,8 +6,7 @@ Partial Public Class GDelChal
     ''' <summary>
     ''' Builds the HTML for the challan in grid row BillId and returns it with every placeholder
     ''' filled. The text ends before "&lt;/body&gt;", so the caller closes the page. structY.Con and
-    ''' structC.Con must already be open. Any error stops the build, and whatever text was built by
-    ''' then is still filled and returned.
+    ''' structC.Con must already be open. Any error stops the build and goes to the caller.
     ''' </summary>
     Private Function PrintChallan(ByVal BillId As Integer) As String
 
@@ -109,7 +108,7 @@ Partial Public Class GDelChal
                 Conadd = structC.Dr("BUILDNO").ToString.Trim & IIf(structC.Dr("BUILDNO").ToString.Trim <> "", ", ", "") & structC.Dr("add1").ToString.Trim
             End Try
             Conadd += IIf(Conadd <> "", "<BR>", "") & structC.Dr("add2") & IIf(structC.Dr("add2").ToString.Trim <> "", ", ", "") & structC.Dr("AREA").ToString.Trim
-            Conadd += IIf(Conadd <> "", "<BR>", "") & structC.Dr("CITY") & IIf(structC.Dr("PIN") <> "", " - ", "") & structC.Dr("PIN")
+            Conadd += IIf(Conadd <> "", "<BR>", "") & structC.Dr("CITY") & IIf(structC.Dr("PIN").ToString <> "", " - ", "") & structC.Dr("PIN")
             ' Invoice types at index 10 and 11 keep the state on the same line after HtmlSpace(3).
             ' All others put it on a new line. Either way, a non-blank state is followed by its
             ' GetStateCode value in parentheses.
@@ -191,7 +190,7 @@ Partial Public Class GDelChal
                     rest = HtmTable(2) & HtmTable(3)
                 End If
             Else
-                Dim agent As String = structY.Dr("AGENTNM")
+                Dim agent As String = structY.Dr("AGENTNM").ToString
                 If agent.Trim <> "" Then
                     ' The agent's GSTIN is looked up by the AGENT column only when an agent name
                     ' is present.
@@ -755,11 +754,11 @@ Partial Public Class GDelChal
             End Try
 
         Catch ex As Exception
+            Throw
         End Try
 
 
-        ' Every placeholder and item table collected in Gst is applied to rest here, even after an
-        ' error.
+        ' Every placeholder and item table collected in Gst is applied to rest here.
         rest = PrintReportArr(Gst, rest)
 
 
