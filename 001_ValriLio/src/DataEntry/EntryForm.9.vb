@@ -100,6 +100,7 @@ Partial Public Class EntryForm
             Dim kbh As New OleDb.OleDbCommand(StringTable.GetString8842 + ItemHelpBox.HelpValues(ItemHelpBox.HelpValues.Length - 1), DataHelpers.ConnectionHolder.connectionString)
 
             Dim kbj As OleDbDataReader = kbh.ExecuteReader
+            Try
             ' Read is called before HasRows is checked. Only the first row is used.
             kbj.Read()
             If kbj.HasRows Then
@@ -122,8 +123,10 @@ Partial Public Class EntryForm
                 End Try
 
             End If
+            Finally
             ' The reader and command are closed whether or not a row was found.
             DataHelpers.CloseReader(kbh, kbj, Nothing)
+            End Try
         End If
     End Sub
 

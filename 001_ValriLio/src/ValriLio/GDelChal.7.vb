@@ -88,6 +88,7 @@ Partial Public Class GDelChal
         If TxtGoodsNm.Text.Trim <> "" Then
             Dim MyCmd As New OleDb.OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & TxtGoodsNm.HelpValues(TxtGoodsNm.HelpValues.Length - 1), structC.Con)
             Dim MyDr As OleDb.OleDbDataReader = MyCmd.ExecuteReader
+            Try
             MyDr.Read()
             If MyDr.HasRows = True Then
                 ' Stock is read from GSUBGOODS on the structY connection, while the goods master
@@ -113,9 +114,11 @@ Partial Public Class GDelChal
                 Catch
                 End Try
             End If
+            Finally
             ' Releases the command and reader whenever goods text was given, whether or not a row
             ' was found.
             DisposeCmd(MyCmd, MyDr, Nothing)
+            End Try
         End If
     End Sub
 
