@@ -20,7 +20,6 @@ Partial Public Class EntryForm2
             ElseIf MainForm.PrimaryListForm.Visible Then
                 MainForm.PrimaryListForm.Show()
             ElseIf MainForm.QuotationForm.Visible Then
-            ElseIf MainForm.QuotationForm.Visible Then
                 MainForm.QuotationForm.RefreshQuotations()
             ElseIf MainForm.PendingListForm.Visible Then
                 MainForm.PendingListForm.ReloadList()
@@ -74,7 +73,7 @@ Partial Public Class EntryForm2
             OnAddClick(sender, e)
         ElseIf e.KeyCode = Keys.F3 Then
             If EntryGrid.Rows.Count > 0 And EditButton.Enabled Then OnEditClick(sender, e)
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If EntryGrid.Rows.Count > 0 And DeleteButton.Enabled Then OnDeleteClick(sender, e)
         ElseIf e.KeyCode = Keys.F8 Then
             If LookupPanel.Enabled Then OpenListButton.PerformClick()
@@ -252,7 +251,7 @@ Partial Public Class EntryForm2
                 Case 11
                     SqlOLString = StringTable.CheckedRateField11
                 Case 12
-                    SqlOLString = StringTable.CheckedRateField6
+                    SqlOLString = StringTable.CheckedRateField12
                 Case 13
                     SqlOLString = StringTable.CheckedRateField13
                 Case 14
