@@ -86,8 +86,8 @@ Partial Public Class EntryForm2
             ' makes No the default, so a stray Enter cancels.
             If MsgBox(StringTable.DeleteConfirmMessage(), vbYesNo + vbCritical + vbDefaultButton2, StringTable.CachedText1255()) = vbYes Then
                 If MsgBox(StringTable.CachedText1256(), vbYesNo + vbCritical + vbDefaultButton2, StringTable.CachedText1255()) = vbYes Then
-                    ' A missing current row throws here. The empty Catch ends the delete silently,
-                    ' and focus still returns to the grid below.
+                    ' A missing current row throws here. The Catch reports the error, and focus
+                    ' still returns to the grid below.
                     CurrentId = RecordsGrid.CurrentRow.Cells(SerialNoColumn.Name).Value
                     ' The grid row is removed only when this returns True. Otherwise the record is
                     ' still in use, stays in the list, and the user is shown why.
@@ -101,7 +101,8 @@ Partial Public Class EntryForm2
                     End If
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description, vbCritical, Err.Source)
         End Try
         RecordsGrid.Focus()
     End Sub
@@ -218,7 +219,8 @@ Partial Public Class EntryForm2
                     ' below and is closed at the end.
                     DataHelpers.CloseAll(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
                 Catch
-
+                    If DataHelpers.Db.Reader IsNot Nothing AndAlso Not DataHelpers.Db.Reader.IsClosed Then DataHelpers.Db.Reader.Close()
+                    If DataHelpers.Db.Command IsNot Nothing Then DataHelpers.Db.Command.Dispose()
                 End Try
                 ' Cleared first, and only a positive stored value is passed on, so zero or a
                 ' negative value leaves the box empty.
@@ -322,11 +324,13 @@ Partial Public Class EntryForm2
                 End Try
 
 
+                Dim SQ As OleDb.OleDbCommand = Nothing
+                Dim dR As OleDb.OleDbDataReader = Nothing
                 Try
                     ItemsGrid.Rows.Clear()
                     ' This runs on the primary connection while the primary reader is still open.
-                    Dim SQ As New OleDb.OleDbCommand(StringTable.ItemsQueryPrefix() & CurrentId & StringTable.ItemsQuerySuffix(), DataHelpers.DataConnection.Connection)
-                    Dim dR As OleDb.OleDbDataReader = SQ.ExecuteReader
+                    SQ = New OleDb.OleDbCommand(StringTable.ItemsQueryPrefix() & CurrentId & StringTable.ItemsQuerySuffix(), DataHelpers.DataConnection.Connection)
+                    dR = SQ.ExecuteReader
                     While dR.Read
                         ' A date that fails to convert leaves its row in the grid with blank
                         ' cells.
@@ -343,7 +347,8 @@ Partial Public Class EntryForm2
                     End While
                     DataHelpers.CloseAll(SQ, dR, Nothing)
                 Catch
-
+                    If dR IsNot Nothing AndAlso Not dR.IsClosed Then dR.Close()
+                    If SQ IsNot Nothing Then SQ.Dispose()
                 End Try
 
             End If
@@ -353,6 +358,8 @@ Partial Public Class EntryForm2
             DataHelpers.DataConnection.Reader.Close()
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical, Err.Source)
+            If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then DataHelpers.DataConnection.Reader.Close()
+            If DataHelpers.DataConnection.Command IsNot Nothing Then DataHelpers.DataConnection.Command.Dispose()
         End Try
     End Sub
 
