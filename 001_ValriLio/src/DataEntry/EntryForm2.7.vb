@@ -46,13 +46,14 @@ Partial Public Class EntryForm2
                                 DataHelpers.RunCommand(DataHelpers.DataConnection.Connection, StringTable.SqlFragment25() & _cursor.Reader(StringTable.GetString8848()) & StringTable.GetString1121() & CurrentId, False, True, StringTable.DefaultText())
                                 DataHelpers.RunCommand(DataHelpers.DataConnection.Connection, StringTable.SqlFragment26() & _cursor.Reader(StringTable.GetString8843()) & StringTable.GetString1121() & CurrentId, False, True, StringTable.DefaultText())
                             Catch
-
+                                Throw
                             End Try
                             Try
                                 DataHelpers.RunCommand(DataHelpers.DataConnection.Connection, StringTable.SqlFragment27() & _cursor.Reader(StringTable.ColumnKey10()) & StringTable.GetString1121() & CurrentId, False, True, StringTable.DefaultText())
                             Catch
                             End Try
                             DataHelpers.RunCommand(DataHelpers.Db.connectionString, StringTable.SqlFragment28() & _cursor.Reader(StringTable.ColumnKey5()) & StringTable.GetString8584() & _cursor.Reader(StringTable.GetString4094()) & StringTable.GetString1046() & CurrentId, False, True, StringTable.DefaultText())
+                            Dim linkId As Object = _cursor.Reader(StringTable.CachedText6226())
                             DataHelpers.CloseReader(_cursor.Command, _cursor.Reader, Nothing)
                             Try
                                 Dim cmd As OleDbCommand = New OleDbCommand(StringTable.SqlFragment29() & ResultsGrid.Item(ResultsGrid.ColumnCount - 1, i1).Value, _cursor.Connection)
@@ -60,16 +61,16 @@ Partial Public Class EntryForm2
                                 While reader.Read()
                                     DataHelpers.RunCommand(DataHelpers.DataConnection.Connection, StringTable.StringEntry10776() & CurrentId & StringTable.GetString1160() & reader(StringTable.ColumnKey11()) & StringTable.GetString1094() & reader(StringTable.StringEntry11052()) & StringTable.StringEntry10778(), True, True, StringTable.DefaultText())
                                 End While
-                                DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
+                                DataHelpers.CloseReader(cmd, reader, Nothing)
                             Catch
                             End Try
                             Try
                                 Dim i As Integer = 0
-                                If _cursor.Reader(StringTable.CachedText6226()) > 0 Then
-                                    mnth = DataHelpers.GetScalar(_cursor.Connection, StringTable.CachedStringAt18839() & _cursor.Reader(StringTable.CachedText6226()), True)
+                                If linkId > 0 Then
+                                    mnth = DataHelpers.GetScalar(_cursor.Connection, StringTable.CachedStringAt18839() & linkId, True)
                                     i = DataHelpers.GetScalar(DataHelpers.DataConnection.Connection, StringTable.StringEntry10969() & mnth & StringTable.GetString1059(), True)
                                     If i = 0 Then
-                                        Dim cmi As OleDbCommand = New OleDbCommand(StringTable.SqlFragment30() & _cursor.Reader(StringTable.CachedText6226()), _cursor.Connection)
+                                        Dim cmi As OleDbCommand = New OleDbCommand(StringTable.SqlFragment30() & linkId, _cursor.Connection)
                                         Dim celld As OleDbDataReader = cmi.ExecuteReader
                                         celld.Read()
                                         If celld.HasRows Then
@@ -95,11 +96,17 @@ Partial Public Class EntryForm2
                             End Try
 
                             i2 = i2 + 1
+                        Else
+                            DataHelpers.CloseReader(_cursor.Command, _cursor.Reader, Nothing)
                         End If
                     End If
                     i1 = i1 + 1
                 Loop
-            Catch
+            Catch ex As Exception
+                If _cursor.Reader IsNot Nothing AndAlso Not _cursor.Reader.IsClosed Then DataHelpers.CloseReader(_cursor.Command, _cursor.Reader, Nothing)
+                If i2 > 0 Then ApplyGridLayout()
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
         Else
             Try
@@ -130,7 +137,11 @@ Partial Public Class EntryForm2
                     End If
                     i1 = i1 + 1
                 Loop
-            Catch
+            Catch ex As Exception
+                If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
+                If i2 > 0 Then ApplyGridLayout()
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
         End If
 
