@@ -126,11 +126,12 @@ Partial Public Class EntryForm2
                     End Try
 
                 Catch ex As Exception
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
 
             End If
-            DataHelpers.CloseReader(DataHelpers.Db.Command,
-            DataHelpers.Db.Reader, Nothing)
+            DataHelpers.CloseReader(command,
+            reader, Nothing)
         End If
     End Sub
 
@@ -288,7 +289,10 @@ Partial Public Class EntryForm2
                 End If
             End If
         Catch ex As Exception
-
+            If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then
+                DataHelpers.DataConnection.Reader.Close()
+            End If
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub SyncTextOnCheck(sender As Object, e As EventArgs)
