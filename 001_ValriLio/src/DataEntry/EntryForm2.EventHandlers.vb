@@ -53,6 +53,7 @@ Partial Public Class EntryForm2
             Try
 
                 Dim i As Integer = 0
+                Dim failedRows As String = String.Empty
                 For R As Integer = 0 To ItemsGrid.RowCount - 1
                     Try
 
@@ -138,10 +139,16 @@ Partial Public Class EntryForm2
                         ' stop short of its maximum.
                         LoadProgressBar.Value += 1
 
-                    Catch
+                    Catch ex As Exception
+
+                        failedRows &= CStr(R + 1) & ": " & ex.Message & vbCrLf
 
                     End Try
                 Next
+
+                If failedRows <> String.Empty Then
+                    MsgBox(failedRows, MsgBoxStyle.Exclamation, StringTable.SavedTitle())
+                End If
 
                 MsgBox(StringTable.SavedCountPrefix() & i & StringTable.SavedCountSuffix(), MsgBoxStyle.Information, StringTable.SavedTitle())
 
@@ -152,7 +159,9 @@ Partial Public Class EntryForm2
 
                 End If
 
-            Catch
+            Catch ex As Exception
+
+                MsgBox(ex.Message, MsgBoxStyle.Critical, StringTable.SavedTitle())
 
             End Try
 
