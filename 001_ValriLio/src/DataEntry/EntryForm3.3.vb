@@ -56,10 +56,10 @@ Partial Public Class EntryForm3
 
             For row As Integer = 0 To EntriesGrid.RowCount - 1
                 If CBool(EntriesGrid(SelectGridColumn.Name, row).Value) = True Then
-                    bookedCount += 1
                     amount = Val(EntriesGrid(AmountGridColumn.Name, row).Value)
                     entryDate = mySWTOOL.melraRel.ToolModule.SetDateInSaveFormat(EntriesGrid(DateGridColumn.Name, row).Value)
                     If amount > 0 And entryDate <> StringTable.EmptyText Then
+                        bookedCount += 1
                         If ImportModule.RecordValues(ImportModule.NumberWidthIndex) > 0 Then
                             documentNumber = DataHelpers.PadNumber(CStr(startNumber + row), CInt(ImportModule.RecordValues(ImportModule.NumberWidthIndex)), "0"c)
                         Else
@@ -116,12 +116,12 @@ Partial Public Class EntryForm3
                         DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23367 & _pageIndex & StringTable.StringEntry10803, False, True, StringTable.GetString1077 & _pageIndex)
                         DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23368 & documentNumber & StringTable.SqlFragment01 & entryDate & StringTable.LookupString23369 & entryDate & StringTable.SqlFragment02 & _currentHelpValue &
                             StringTable.LookupString23370 & CategoryBox.HelpValues(CategoryBox.HelpValues.Length - 2) & StringTable.SqlFragment03 & _currentItemId & StringTable.StringAt7344 & costCenterId &
-                            StringTable.StringAt7345 & CategoryBox.Text & StringTable.SqlFragment04 & ContactBox.Text & StringTable.StringAt7346 & ReferenceNumberBox.Text.Trim & StringTable.StringAt7348 & contactField5 &
-                            StringTable.StringEntry10990 & contactField4 & StringTable.StringAt7347 & CostCenterBox.Text & StringTable.SqlFragment05 & TermsBox.Text & StringTable.StringEntry10839 & TaxModeCombo.SelectedIndex &
+                            StringTable.StringAt7345 & EscapeSqlText(CategoryBox.Text) & StringTable.SqlFragment04 & EscapeSqlText(ContactBox.Text) & StringTable.StringAt7346 & EscapeSqlText(ReferenceNumberBox.Text.Trim) & StringTable.StringAt7348 & contactField5 &
+                            StringTable.StringEntry10990 & contactField4 & StringTable.StringAt7347 & CostCenterBox.Text & StringTable.SqlFragment05 & EscapeSqlText(TermsBox.Text) & StringTable.StringEntry10839 & TaxModeCombo.SelectedIndex &
                             StringTable.SqlFragment06 & TaxModeCombo.Text & StringTable.LookupString23371 & PaymentCombo.SelectedIndex + 1 & StringTable.StringAt7353 & PaymentCombo.Text & StringTable.LookupString23372 & netAmount &
                             StringTable.LookupString23373 & netAmount & StringTable.SqlFragment07 & taxAmount2 & StringTable.SqlFragment08 & taxAmount1 & StringTable.SqlFragment09 & singleTax & StringTable.SqlFragment10 & roundingDiff &
-                            StringTable.GetString1092 & grossAmount & StringTable.GetString14438 & grossAmount & StringTable.StringEntry10993 & grossAmount & StringTable.LookupString23374 & RemarkBox.Text &
-                            StringTable.SqlFragment11 & NoteBox.Text.Trim & StringTable.GetString1107 & _pageIndex, False, True, StringTable.EmptyText)
+                            StringTable.GetString1092 & grossAmount & StringTable.GetString14438 & grossAmount & StringTable.StringEntry10993 & grossAmount & StringTable.LookupString23374 & EscapeSqlText(RemarkBox.Text) &
+                            StringTable.SqlFragment11 & EscapeSqlText(NoteBox.Text.Trim) & StringTable.GetString1107 & _pageIndex, False, True, StringTable.EmptyText)
 
                         If PostPaymentCheck.Checked And ImportModule.RecordValues(ImportModule.PaymentAccountIndex) > 0 Then
                             Dim paymentId As Integer = CInt(DataHelpers.GetValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt7270 & _pageIndex, True))
@@ -130,8 +130,8 @@ Partial Public Class EntryForm3
                                 DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString1139 & paymentId & StringTable.GetString1076 & ImportModule.RecordValues(ImportModule.PaymentAccountIndex) & StringTable.GetString1076 & BalanceTools.Choice01 & StringTable.SqlFragment40, False, True, StringTable.GetString1077 & paymentId)
                             End If
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString1140 & entryDate & StringTable.GetString1085 & entryDate & StringTable.GetString1086 & documentNumber & StringTable.GetString1087 & _currentItemId &
-                                StringTable.GetString1088 & _parentItemId & StringTable.GetString1089 & ContactBox.Text & StringTable.LocalizedText7538 & grossAmount & StringTable.GetString1092 & grossAmount &
-                                StringTable.LocalizedText7539 & NoteBox.Text.Trim & StringTable.GetString1107 & paymentId, False, True, StringTable.EmptyText)
+                                StringTable.GetString1088 & _parentItemId & StringTable.GetString1089 & EscapeSqlText(ContactBox.Text) & StringTable.LocalizedText7538 & grossAmount & StringTable.GetString1092 & grossAmount &
+                                StringTable.LocalizedText7539 & EscapeSqlText(NoteBox.Text.Trim) & StringTable.GetString1107 & paymentId, False, True, StringTable.EmptyText)
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString1143 & mySWTOOL.melraRel.ToolModule.GetMon(entryDate, True) & StringTable.GetString1100 & paymentId, False, True, StringTable.EmptyText)
 
                             BalanceTools.WriteAmountLine(_currentItemId, CInt(BalanceTools.BackupPrefix), CInt(BalanceTools.Choice11), grossAmount)
@@ -148,14 +148,14 @@ Partial Public Class EntryForm3
                             record(BalanceTools.Choice59) = paymentId
                             BalanceTools.WriteRecord(record, False, CInt(BalanceTools.Choice61))
 
-                            DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23375 & grossAmount & StringTable.StringAt20575 & ReferenceBox.Text.Trim & StringTable.StringAt7404 & CommentBox.Text & StringTable.LookupString23376 & paymentId & StringTable.GetString1046 & _pageIndex, False, True, StringTable.EmptyText)
+                            DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23375 & grossAmount & StringTable.StringAt20575 & EscapeSqlText(ReferenceBox.Text.Trim) & StringTable.StringAt7404 & EscapeSqlText(CommentBox.Text) & StringTable.LookupString23376 & paymentId & StringTable.GetString1046 & _pageIndex, False, True, StringTable.EmptyText)
                         End If
 
                         Dim taxEntryId As Integer = DataHelpers.GetNextId(DataHelpers.ConnectionHolder2.connectionString, StringTable.SqlFragment12, -1)
                         DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.SqlFragment13 & taxEntryId & StringTable.GetString1076 & BalanceTools.Choice81 & StringTable.GetString1076 & BalanceTools.Choice10 & StringTable.GetString1076 & _pageIndex & StringTable.SqlFragment40, False, True, StringTable.GetString1077 & taxEntryId)
                         DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.SqlFragment14 & entryDate & StringTable.SqlFragment15 & documentNumber & StringTable.GetString1087 & _currentItemId & StringTable.StringAt7344 & costCenterId &
-                            StringTable.LocalizedText7716 & accountId & StringTable.SqlFragment16 & AccountBox.Text.Trim & StringTable.LookupString23377 & accountRef & StringTable.LookupString23378 & accountName &
-                            StringTable.GetString8583 & TaxCodeBox.Text & StringTable.LocalizedText7719 & Val(TaxRateBox.Text) & StringTable.LazyString2284 & ContactBox.Text & StringTable.SqlFragment17 & quantity &
+                            StringTable.LocalizedText7716 & accountId & StringTable.SqlFragment16 & EscapeSqlText(AccountBox.Text.Trim) & StringTable.LookupString23377 & accountRef & StringTable.LookupString23378 & accountName &
+                            StringTable.GetString8583 & EscapeSqlText(TaxCodeBox.Text) & StringTable.LocalizedText7719 & Val(TaxRateBox.Text) & StringTable.LazyString2284 & EscapeSqlText(ContactBox.Text) & StringTable.SqlFragment17 & quantity &
                             StringTable.SqlFragment18 & grossInput & StringTable.SqlFragment19 & originalGross & StringTable.LookupString23379 & originalGross & StringTable.LocalizedText7720 & GrossNetCombo.SelectedIndex + 1 &
                             StringTable.LocalizedText7721 & GrossNetCombo.Text & StringTable.LookupString23380 & taxRate2 & StringTable.SqlFragment20 & taxRate1 & StringTable.SqlFragment21 & singleRate &
                             StringTable.GetString9025 & taxAmount2 & StringTable.SqlFragment22 & taxAmount1 & StringTable.SqlFragment23 & singleTax & StringTable.LookupString23381 & netFromGross &
@@ -241,8 +241,8 @@ Partial Public Class EntryForm3
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.SqlFragment28 & _pageIndex & StringTable.SqlFragment40, False, True, StringTable.GetString1077 & _pageIndex)
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.SqlFragment29 & _pageIndex & StringTable.SqlFragment30 & _pageIndex & StringTable.SqlFragment01 & entryDate & StringTable.SqlFragment31 & startNumber + row &
                                 StringTable.SqlFragment32 & _currentItemId & StringTable.SqlFragment33 & _currentHelpValue & StringTable.SqlFragment34 & CategoryBox.HelpValues(CategoryBox.HelpValues.Length - 2) &
-                                StringTable.SqlFragment35 & _parentItemId & StringTable.GetString1092 & amount & StringTable.SqlFragment36 & CategoryBox.Text & StringTable.SqlFragment37 & CategoryBox.HelpValues(1) &
-                                StringTable.SqlFragment38 & ContactBox.Text & StringTable.SqlFragment39 & ContactBox.HelpValues(1) & StringTable.SqlFragment11 & NoteBox.Text.Trim & StringTable.GetString1107 & _pageIndex, False, True, StringTable.EmptyText)
+                                StringTable.SqlFragment35 & _parentItemId & StringTable.GetString1092 & amount & StringTable.SqlFragment36 & EscapeSqlText(CategoryBox.Text) & StringTable.SqlFragment37 & CategoryBox.HelpValues(1) &
+                                StringTable.SqlFragment38 & EscapeSqlText(ContactBox.Text) & StringTable.SqlFragment39 & ContactBox.HelpValues(1) & StringTable.SqlFragment11 & EscapeSqlText(NoteBox.Text.Trim) & StringTable.GetString1107 & _pageIndex, False, True, StringTable.EmptyText)
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringAt20028 & _pageIndex, False, True, StringTable.EmptyText)
 
                             BalanceTools.WriteAmountLine(_currentHelpValue, CInt(BalanceTools.Choice13), CInt(BalanceTools.Choice11), amount)
@@ -287,9 +287,9 @@ Partial Public Class EntryForm3
                             _pageIndex = DataHelpers.GetNextId(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString1138, -1)
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString1139 & _pageIndex & StringTable.GetString1076 & _currentHelpValue & StringTable.GetString1076 & _recordTotal & StringTable.SqlFragment40, False, True, StringTable.GetString1077 & _pageIndex)
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString1140 & entryDate & StringTable.GetString1086 & startNumber + row & StringTable.LazyString2138 & _currentHelpValue &
-                                StringTable.SqlFragment03 & _currentItemId & StringTable.GetString1088 & _parentItemId & StringTable.GetString1089 & ContactBox.Text & StringTable.GetString1090 & ContactBox.HelpValues(1) &
+                                StringTable.SqlFragment03 & _currentItemId & StringTable.GetString1088 & _parentItemId & StringTable.GetString1089 & EscapeSqlText(ContactBox.Text) & StringTable.GetString1090 & ContactBox.HelpValues(1) &
                                 StringTable.GetString1091 & amount & StringTable.GetString1092 & IIf(_recordTotal = BalanceTools.Choice02, -1, 1) * amount & StringTable.GetString1076 & StringTable.GetString1097 &
-                                NoteBox.Text.Trim & StringTable.GetString1059 & StringTable.GetString1100 & _pageIndex, False, True, StringTable.EmptyText)
+                                EscapeSqlText(NoteBox.Text.Trim) & StringTable.GetString1059 & StringTable.GetString1100 & _pageIndex, False, True, StringTable.EmptyText)
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23385 & _pageIndex, False, True, StringTable.EmptyText)
                             DataHelpers.ExecuteSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString1143 & mySWTOOL.melraRel.ToolModule.GetMon(entryDate, True) & StringTable.GetString1100 & _pageIndex, False, True, StringTable.EmptyText)
                             Dim record As Object
@@ -335,5 +335,10 @@ Partial Public Class EntryForm3
         MsgBox(StringTable.StringAt12511 & bookedCount & StringTable.LookupString23386, MsgBoxStyle.Information)
         OnBackClick(sender, e)
     End Sub
+
+    Private Shared Function EscapeSqlText(value As String) As String
+        If value Is Nothing Then Return value
+        Return value.Replace("'", "''")
+    End Function
 End Class
 End Namespace
