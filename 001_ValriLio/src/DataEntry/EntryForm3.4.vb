@@ -105,14 +105,17 @@ Partial Public Class EntryForm3
             Dim TempID As Integer = ctSDHID.HelpValues(ctSDHID.HelpValues.Length - 1)
             Dim cmdCust As New OleDbCommand(StringTable.GetString8842() & TempID, DataHelpers.DataConnection.Connection)
             Dim drCust As OleDbDataReader = cmdCust.ExecuteReader
-            drCust.Read()
-            ' If the query returns no row, the fields keep their previous values.
-            If drCust.HasRows Then
-                DirectCast(ctSDHID, TextBox).Text = drCust(StringTable.NameColumn()).ToString
-                txtGrpByCtrlStocksValue.Text = drCust(StringTable.GetString4094())
-                txtGrpBchCtrEStocksName.Text = drCust(StringTable.StringAt7211())
-            End If
-            Call DataHelpers.CloseReader(cmdCust, drCust, Nothing)
+            Try
+                drCust.Read()
+                ' If the query returns no row, the fields keep their previous values.
+                If drCust.HasRows Then
+                    DirectCast(ctSDHID, TextBox).Text = drCust(StringTable.NameColumn()).ToString
+                    txtGrpByCtrlStocksValue.Text = drCust(StringTable.GetString4094())
+                    txtGrpBchCtrEStocksName.Text = drCust(StringTable.StringAt7211())
+                End If
+            Finally
+                Call DataHelpers.CloseReader(cmdCust, drCust, Nothing)
+            End Try
         End If
     End Sub
     '------------------------------------- DAY CTRL ----------------------------------------------------

@@ -85,14 +85,17 @@ Partial Public Class FrmAutoEnt
             Dim VGoodsID As Integer = TxtGoodsNm.HelpValues(TxtGoodsNm.HelpValues.Length - 1)
             Dim cmd As OleDbCommand = New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & VGoodsID, structC.Con)
             Dim RD As OleDbDataReader = cmd.ExecuteReader()
-            RD.Read()
-            ' With no matching row, the rate and unit labels keep their previous values.
-            If RD.HasRows = True Then
-                TxtGoodsNm.Text = RD.Item("NAME").ToString
-                LblGSTRate.Text = RD.Item("GSTRT")
-                LblUnit.Text = RD.Item("UTYPESTR")
-            End If
-            DisposeCmd(cmd, RD, Nothing)
+            Try
+                RD.Read()
+                ' With no matching row, the rate and unit labels keep their previous values.
+                If RD.HasRows = True Then
+                    TxtGoodsNm.Text = RD.Item("NAME").ToString
+                    LblGSTRate.Text = RD.Item("GSTRT")
+                    LblUnit.Text = RD.Item("UTYPESTR")
+                End If
+            Finally
+                DisposeCmd(cmd, RD, Nothing)
+            End Try
         End If
     End Sub
 
