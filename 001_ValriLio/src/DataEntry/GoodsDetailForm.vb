@@ -45,9 +45,9 @@ Public Class GoodsDetailForm
 	End Sub
 
 	Public Sub LoadInvoiceRows()
+		Dim cmd As OleDb.OleDbCommand = Nothing
+		Dim DRdr As OleDb.OleDbDataReader = Nothing
 		Try
-			Dim cmd As OleDb.OleDbCommand = Nothing
-            Dim DRdr As OleDb.OleDbDataReader
             Dim smItmSlNo As Integer = 0
 			Dim rowi As Integer = 0
             DgGoodsDet.Rows.Clear()
@@ -84,6 +84,7 @@ Public Class GoodsDetailForm
                                 rowi += 1
                             End If
                         Catch
+                            If rowi < DgGoodsDet.Rows.Count AndAlso Not DgGoodsDet.Rows(rowi).IsNewRow Then DgGoodsDet.Rows.RemoveAt(rowi)
                         End Try
 					Loop
 					DRdr.Close()
@@ -93,6 +94,10 @@ Public Class GoodsDetailForm
 				.Command.Dispose()
 			End With
 		Catch
+			If DRdr IsNot Nothing AndAlso Not DRdr.IsClosed Then DRdr.Close()
+			If cmd IsNot Nothing Then cmd.Dispose()
+			If DataHelpers.Db.Reader IsNot Nothing AndAlso Not DataHelpers.Db.Reader.IsClosed Then DataHelpers.Db.Reader.Close()
+			If DataHelpers.Db.Command IsNot Nothing Then DataHelpers.Db.Command.Dispose()
 			MsgBox(Err.Description, vbCritical)
 		End Try
 		BtnSelect.Enabled = IIf(DgGoodsDet.RowCount > 0, True, False)
@@ -103,16 +108,16 @@ Public Class GoodsDetailForm
 	Private Sub BtnSelect_Click(sender As Object, e As EventArgs) Handles BtnSelect.Click
 		If MsgBox("Are sure to Select: ", vbYesNo + vbDefaultButton2) = vbYes Then
 			If MsgBox("This Will delete the obtained Goods" & vbCrLf & "Are you sure to delete the goods ?", vbYesNo) = vbYes Then
+				Dim cmd As OleDb.OleDbCommand = Nothing
+				Dim DRdr As OleDb.OleDbDataReader = Nothing
 				Try
 					Dim slEditId As Integer = 0
-					Dim cmd As OleDb.OleDbCommand = Nothing
 					With DataHelpers.Db
 					If App.Forms2.MainForm.Instance.EntryCreated = False Then
 						App.Forms2.MainForm.Instance.EntryId = DataHelpers.GetNextId(.connectionString, StringTable.CachedText1269(), -1)
 						DataHelpers.RunCommand(.connectionString, StringTable.LookupString23312() & App.Forms2.MainForm.Instance.EntryId & StringTable.StringEntry10987() & DirectCast(App.Forms2.MainForm.Instance.EntryNameBox, TextBox).Text.Trim.Replace("'", "''") & StringTable.LookupString23313(), True, True, StringTable.DefaultText())
 						App.Forms2.MainForm.Instance.EntryCreated = True
 					End If
-					Dim DRdr As OleDb.OleDbDataReader
 					For i As Integer = 0 To DgGoodsDet.RowCount - 1
 						If DgGoodsDet(DgGSelect.Name, i).Value = True Then
 							cmd = New OleDb.OleDbCommand(StringTable.StringAt20333() & DgGoodsDet(DgGSrNo.Name, i).Value, .connectionString)
@@ -138,6 +143,7 @@ Public Class GoodsDetailForm
 									DataHelpers.RunCommand(.connectionString, StringTable.LocalizedText7779() & EscapeQuotes(DRdr(StringTable.GetCachedString7819()).ToString.Trim) & StringTable.LocalizedText7780() & EscapeQuotes(DRdr(StringTable.GetCachedString7820()).ToString.Trim) & StringTable.LocalizedText7781() & EscapeQuotes(DRdr(StringTable.GetCachedString7843()).ToString.Trim) & StringTable.LocalizedText7782() & EscapeQuotes(DRdr(StringTable.GetCachedString7844()).ToString.Trim) & StringTable.LocalizedText7783() & EscapeQuotes(DRdr(StringTable.GetCachedString7845()).ToString.Trim) & StringTable.LocalizedText7784() & EscapeQuotes(DRdr(StringTable.GetCachedString7846()).ToString.Trim) & StringTable.LocalizedText7785() & EscapeQuotes(DRdr(StringTable.GetCachedString7847()).ToString.Trim) & StringTable.LocalizedText7786() & EscapeQuotes(DRdr(StringTable.GetCachedString7848()).ToString.Trim) & StringTable.LocalizedText7787() & DRdr(StringTable.GetCachedString7849()) & StringTable.LocalizedText7788() & DRdr(StringTable.GetCachedString7850()) & StringTable.LocalizedText7789() & DRdr(StringTable.GetCachedString7851()) & StringTable.LocalizedText7790() & DRdr(StringTable.GetCachedString7852()) & StringTable.LocalizedText7791() & DRdr(StringTable.StringAt7105()) & StringTable.LocalizedText7792() & DRdr(StringTable.StringAt7108()) & StringTable.GetString1107() & slEditId, False, True, StringTable.DefaultText())
 									ApplyAdjustment(DRdr(StringTable.GetStringSlot2440()), DRdr(StringTable.GetString8814()), BalanceTools.Choice11, BalanceTools.Choice81, Nothing)
 								Catch
+									MsgBox(Err.Description, vbCritical)
 								End Try
 							Loop
 							DataHelpers.CloseAll(cmd, DRdr, Nothing)
@@ -145,6 +151,8 @@ Public Class GoodsDetailForm
 					Next
 					End With
 				Catch
+					If DRdr IsNot Nothing AndAlso Not DRdr.IsClosed Then DRdr.Close()
+					If cmd IsNot Nothing Then cmd.Dispose()
 					MsgBox(Err.Description, vbCritical)
 				End Try
 				BtnExit_Click(sender, e)
