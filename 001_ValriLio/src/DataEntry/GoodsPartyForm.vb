@@ -285,8 +285,8 @@ Public Class GoodsPartyForm
                         Do While m2.Read = True
                             row = DataHelpers.ReadInteger(DataHelpers.DataConnection.Connection, StringTable.LazyString21596(), -1)
                             DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, StringTable.LazyString21630() & row & StringTable.GetString1076() & gtpyMstId & StringTable.QueryClose(), False, True, StringTable.EmptyText())
-                            DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, CStr(StringTable.LazyString21631() & m2.Item(StringTable.GetStringSlot2343()) & StringTable.LazyString21632() & m2.Item(StringTable.GoodsNameField()).ToString().Trim() & StringTable.LazyString21633() & m2.Item(StringTable.CodeField()).ToString().Trim() & StringTable.LazyString21634() & IIf(TxtPurcRate.Value() > 0, TxtPurcRate.Value(), m2.Item(StringTable.GetString9062())) & StringTable.LazyString21635() & IIf(TxtSaleRate.Value() > 0, TxtSaleRate.Value(), m2.Item(StringTable.GetString9056())) & StringTable.GetString1046() & row), True, True, StringTable.EmptyText())
-                            DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, StringTable.LazyString21636() & Grpid2 & StringTable.LazyString21637() & TxtGroup.Text.Trim() & StringTable.CachedText1460() & row, False, True, StringTable.EmptyText())
+                            DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, CStr(StringTable.LazyString21631() & m2.Item(StringTable.GetStringSlot2343()) & StringTable.LazyString21632() & m2.Item(StringTable.GoodsNameField()).ToString().Trim().Replace("'", "''") & StringTable.LazyString21633() & m2.Item(StringTable.CodeField()).ToString().Trim() & StringTable.LazyString21634() & IIf(TxtPurcRate.Value() > 0, TxtPurcRate.Value(), m2.Item(StringTable.GetString9062())) & StringTable.LazyString21635() & IIf(TxtSaleRate.Value() > 0, TxtSaleRate.Value(), m2.Item(StringTable.GetString9056())) & StringTable.GetString1046() & row), True, True, StringTable.EmptyText())
+                            DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, StringTable.LazyString21636() & Grpid2 & StringTable.LazyString21637() & TxtGroup.Text.Trim().Replace("'", "''") & StringTable.CachedText1460() & row, False, True, StringTable.EmptyText())
                         Loop
                         cmT1.Dispose()
                         m2.Close()
@@ -300,8 +300,8 @@ Public Class GoodsPartyForm
                             row = CInt(DgGoods.CurrentRow.Cells(DgSrno.Name).Value)
                         End If
 
-                        DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, StringTable.LazyString21631() & TxtGoodsNm.HelpValues(TxtGoodsNm.HelpValues.Length - 1) & StringTable.LazyString21632() & TxtGoodsNm.Text.Trim() & StringTable.LazyString21633() & TxtGoodsNm.HelpValues(1) & StringTable.LazyString21634() & TxtPurcRate.Value() & StringTable.LazyString21635() & TxtSaleRate.Value() & StringTable.GetString1046() & row, False, True, StringTable.EmptyText())
-                        DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, StringTable.LazyString21636() & Grpid2 & StringTable.LazyString21637() & TxtGroup.Text.Trim() & StringTable.CachedText1460() & row, False, True, StringTable.EmptyText())
+                        DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, StringTable.LazyString21631() & TxtGoodsNm.HelpValues(TxtGoodsNm.HelpValues.Length - 1) & StringTable.LazyString21632() & TxtGoodsNm.Text.Trim().Replace("'", "''") & StringTable.LazyString21633() & TxtGoodsNm.HelpValues(1) & StringTable.LazyString21634() & TxtPurcRate.Value() & StringTable.LazyString21635() & TxtSaleRate.Value() & StringTable.GetString1046() & row, False, True, StringTable.EmptyText())
+                        DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.Connection, StringTable.LazyString21636() & Grpid2 & StringTable.LazyString21637() & TxtGroup.Text.Trim().Replace("'", "''") & StringTable.CachedText1460() & row, False, True, StringTable.EmptyText())
 
                     End If
 
@@ -314,7 +314,7 @@ Public Class GoodsPartyForm
                     End If
 
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
                 End Try
 
             Else
