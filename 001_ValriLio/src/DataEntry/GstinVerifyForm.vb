@@ -25,7 +25,7 @@ Public Class GstinVerifyForm
             If Not My.Forms.DashboardForm.ToolsPanel.Enabled Then
                 My.Forms.DashboardForm.ToolsPanel.Enabled = True
             End If
-        ElseIf ViewMode = ModeInvalid Or ModeValid Or ModeCancelled Or ModeAll Then
+        ElseIf ViewMode = ModeInvalid OrElse ViewMode = ModeValid OrElse ViewMode = ModeCancelled OrElse ViewMode = ModeAll Then
             My.Forms.InvoiceBrowseForm.Visible = True
             My.Forms.InvoiceBrowseForm.Enabled = True
             My.Forms.InvoiceBrowseForm.BringToFront()
@@ -279,7 +279,7 @@ Public Class GstinVerifyForm
                 End If
             End If
         Next
-        If anyTicked = False Then
+        If anyTicked = False AndAlso Not IsNothing(GstnGrid.CurrentRow) Then
             If Not IsNothing(GstnGrid.CurrentRow.Cells(StringTable.CachedString26270()).Value) Then
                 If GstnGrid.CurrentRow.Cells(StringTable.CachedString26270()).Value.ToString().Trim <> StringTable.DefaultText() Then
                     Dim currentData(5) As Object
@@ -441,7 +441,7 @@ Public Class GstinVerifyForm
                 If j = 2 Then
                     Continue For
                 End If
-                output += GstnGrid(j, i1).Value.ToString()
+                output += Convert.ToString(GstnGrid(j, i1).Value)
                 output += IIf(j <> GstnGrid.ColumnCount - 1, StringTable.GetString1076(), StringTable.DefaultText())
             Next
             My.Computer.FileSystem.WriteAllText(filePath, output + StringTable.CachedText1528(), True)
