@@ -1212,6 +1212,7 @@ Namespace DataEntry
             Catch ex As Exception
                 ' Errors show a message box and return the result reached so far. rate keeps the
                 ' value the caller passed in.
+                DataHelpers.CloseAll(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
             Return result
@@ -1224,9 +1225,11 @@ Namespace DataEntry
         ''' unmapped columnChoice changes nothing and still returns True.
         ''' </summary>
         Public Function ApplyAdjustment(ByVal recordId As Integer, ByVal amount As Double, ByVal entryType As Integer, ByVal balanceType As Integer, Optional ByVal columnChoice As Object = Nothing) As Boolean
+            Dim cmd As OleDbCommand = Nothing
+            Dim rdr As OleDbDataReader = Nothing
             Try
-                Dim cmd As New OleDbCommand(StringTable.CachedStringAt18889() & recordId, DataHelpers.Db.connectionString)
-                Dim rdr As OleDbDataReader = cmd.ExecuteReader()
+                cmd = New OleDbCommand(StringTable.CachedStringAt18889() & recordId, DataHelpers.Db.connectionString)
+                rdr = cmd.ExecuteReader()
                 rdr.Read()
                 Dim columnName As String
                 Dim newValue As Double
@@ -1279,6 +1282,7 @@ Namespace DataEntry
                 End If
                 DataHelpers.CloseAll(cmd, rdr, Nothing)
             Catch ex As Exception
+                DataHelpers.CloseAll(cmd, rdr, Nothing)
                 Return False
             End Try
             Return True
@@ -1407,9 +1411,9 @@ Namespace DataEntry
                             headers(i - 1) = headers(m)
                             i = i + 1
                         Next
-                        Array.Resize(names, lastIndex)
-                        Array.Resize(widths, lastIndex)
-                        Array.Resize(headers, lastIndex)
+                        Array.Resize(names, names.Length - 1)
+                        Array.Resize(widths, widths.Length - 1)
+                        Array.Resize(headers, headers.Length - 1)
                         i = names.Length
                     End If
                     lastIndex = i
@@ -1590,9 +1594,11 @@ Namespace DataEntry
         ''' possibly partway through the loop.
         ''' </summary>
         Public Function SaveAdjustedValues(ByVal recordId As Integer, ByVal amounts() As Double, ByVal entryType As Integer, ByVal columnSuffix As String) As Boolean
+            Dim cmd As OleDbCommand = Nothing
+            Dim rdr As OleDbDataReader = Nothing
             Try
-                Dim cmd As New OleDbCommand(StringTable.CachedStringAt18889() & recordId, DataHelpers.Db.connectionString)
-                Dim rdr As OleDbDataReader = cmd.ExecuteReader()
+                cmd = New OleDbCommand(StringTable.CachedStringAt18889() & recordId, DataHelpers.Db.connectionString)
+                rdr = cmd.ExecuteReader()
                 rdr.Read()
                 Dim newValue As Double
                 Dim i As Integer
@@ -1612,6 +1618,7 @@ Namespace DataEntry
                 End If
                 DataHelpers.CloseAll(cmd, rdr, Nothing)
             Catch ex As Exception
+                DataHelpers.CloseAll(cmd, rdr, Nothing)
                 Return False
             End Try
             Return True
@@ -1627,7 +1634,7 @@ Namespace DataEntry
             Try
                 If My.Computer.FileSystem.FileExists(DataHelpers.PreviousBasePath & StringTable.GetString1043() & (DataHelpers.RunCounter - 1) & StringTable.GetString1020()) Then
                     Dim recordId As Integer = 0
-                    Dim conn As New OleDbConnection(StringTable.LazyString1955() & DataHelpers.PreviousBasePath & StringTable.GetString1043() & (DataHelpers.RunCounter - 1) & StringTable.LazyString1956() & StatusFiles.TitleText & StringTable.ConnectionSuffix())
+                    Using conn As New OleDbConnection(StringTable.LazyString1955() & DataHelpers.PreviousBasePath & StringTable.GetString1043() & (DataHelpers.RunCounter - 1) & StringTable.LazyString1956() & StatusFiles.TitleText & StringTable.ConnectionSuffix())
                     conn.Open()
                     ' A yearId of 0 falls back to BalanceTools.Choice81, and subId narrows the
                     ' lookup only when it is positive.
@@ -1635,6 +1642,7 @@ Namespace DataEntry
                     ' Val turns an empty or non-numeric result into 0.
                     result = Val(DataHelpers.ReadValue(conn, StringTable.GetString9058() & recordId, False))
                     conn.Close()
+                    End Using
                 End If
             Catch ex As Exception
             End Try

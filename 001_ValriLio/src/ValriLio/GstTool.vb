@@ -1202,6 +1202,7 @@ Module GstTool
             PrcRate = ActRate
 
         Catch
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         Return ActRate
@@ -1216,9 +1217,10 @@ Module GstTool
     ''' exception returns False.
     ''' </summary>
     Function UpDtGGOODMast(ByVal GCode As Integer, ByVal Qty As Double, ByVal Flag As Integer, ByVal IOflag As Integer, Optional ByVal FldType As Object = Nothing) As Boolean
+        Dim tCmd As OleDb.OleDbCommand = Nothing, tDr As OleDb.OleDbDataReader = Nothing
         Try
-            Dim tCmd As New OleDb.OleDbCommand("SELECT * FROM Gsubgoods WHERE SRNO = " & GCode, structY.Con)
-            Dim tDr As OleDb.OleDbDataReader = tCmd.ExecuteReader
+            tCmd = New OleDb.OleDbCommand("SELECT * FROM Gsubgoods WHERE SRNO = " & GCode, structY.Con)
+            tDr = tCmd.ExecuteReader
             tDr.Read()
             If tDr.HasRows Then
                 Dim FldName As String = ""
@@ -1267,6 +1269,7 @@ Module GstTool
             End If
             DisposeCmd(tCmd, tDr, Nothing)
         Catch
+            DisposeCmd(tCmd, tDr, Nothing)
             Return False
         End Try
         Return True
@@ -1551,9 +1554,10 @@ Module GstTool
     ''' written stay changed. A blank UpdtFld or a missing row changes nothing.
     ''' </summary>
     Public Function UpDtGGOODMastGarment(ByVal GCode As Integer, ByVal QArr() As Double, ByVal Flag As Integer, ByVal UpdtFld As String) As Boolean
+        Dim tCmd As OleDb.OleDbCommand = Nothing, tDr As OleDb.OleDbDataReader = Nothing
         Try
-            Dim tCmd As New OleDb.OleDbCommand("SELECT * FROM Gsubgoods WHERE SRNO = " & GCode, structY.Con)
-            Dim tDr As OleDb.OleDbDataReader = tCmd.ExecuteReader
+            tCmd = New OleDb.OleDbCommand("SELECT * FROM Gsubgoods WHERE SRNO = " & GCode, structY.Con)
+            tDr = tCmd.ExecuteReader
             tDr.Read()
             If tDr.HasRows Then
                 Dim RetQty As Double = 0
@@ -1567,6 +1571,7 @@ Module GstTool
             End If
             DisposeCmd(tCmd, tDr, Nothing)
         Catch
+            DisposeCmd(tCmd, tDr, Nothing)
             Return False
         End Try
         Return True
