@@ -271,8 +271,8 @@ Partial Public Class ItemMasterForm
 
             End If
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly)
         End Try
 
         DGrdLst.Focus()
@@ -390,11 +390,12 @@ Partial Public Class ItemMasterForm
                 DataHelpers.CloseDatabase(cmDGets, rdDGets, Nothing)
 
             Catch
-
+                Throw
             End Try
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly)
+            F_Close(Nothing, Nothing)
         End Try
 
     End Sub
