@@ -91,9 +91,9 @@ Partial Public Class ItemSearchForm
         End Try
     End Sub
     Private Sub LoadPermissions()
+        Dim DBCmd As System.Data.OleDb.OleDbCommand = Nothing
+        Dim oRs As System.Data.OleDb.OleDbDataReader = Nothing
         Try
-            Dim DBCmd As System.Data.OleDb.OleDbCommand = Nothing
-            Dim oRs As System.Data.OleDb.OleDbDataReader = Nothing
             dgCOL1.Focus()
             ' With no record id, the fields keep whatever they already hold.
             If _currentId > 0 Then
@@ -172,10 +172,11 @@ Partial Public Class ItemSearchForm
                 End If
             End If
 
-            CloseDBConnection(DBCmd, oRs, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Nothing)
 
+        Finally
+            CloseDBConnection(DBCmd, oRs, Nothing)
         End Try
     End Sub
 
@@ -263,6 +264,7 @@ Partial Public Class ItemSearchForm
             dgCOL1.Focus()
             CloseDBConnection(DbSession.goCmd, DbSession.goRs, Nothing)
         Catch ex As Exception
+            CloseDBConnection(DbSession.goCmd, DbSession.goRs, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical, Nothing)
         End Try
     End Sub
