@@ -54,7 +54,7 @@ Namespace DataEntry
         Private Sub OnGridCellMouseActivate(sender As Object, e As DataGridViewCellMouseEventArgs)
             ' Menu items are disabled during edit mode, so a double click does nothing while the
             ' input panel is open.
-            If (e.RowIndex >= 0) And Me.mnuSua.Enabled Then
+            If (e.RowIndex >= 0) And Me.mnuSua.Enabled And Me.mnuSua.Visible Then
                 Me.OnEditClicked(sender, e)
             End If
         End Sub
@@ -395,7 +395,7 @@ Namespace DataEntry
                     End If
                 End If
             Catch
-
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
         End Sub
 
