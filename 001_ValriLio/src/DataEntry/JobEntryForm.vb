@@ -126,11 +126,15 @@ Public Class JobEntryForm
                 End If
                 Dim xFil As String = StringTable.EmptyText()
                 If Not Me.PhotoPathTextBox.Text.Trim() = StringTable.EmptyText() Then
-                    If FileHelper.FileSystem.FileExists(Me.PhotoPathTextBox.Text) Then
+                    If Not mAddMode AndAlso Not xCod = StringTable.EmptyText() AndAlso Me.PhotoPathTextBox.Text = xPhotoPth & StringTable.GetString1043() & xCod Then
+                        xFil = xCod
+                    ElseIf FileHelper.FileSystem.FileExists(Me.PhotoPathTextBox.Text) Then
                         xFil = StringTable.PhotoFilePrefix() & DataHelpers.PadText(CStr(mRecId), 4, "0"c) & FileHelper.FileSystem.GetFileInfo(Me.PhotoPathTextBox.Text).Name
                         Try
                             FileHelper.FileSystem.CopyFile(Me.PhotoPathTextBox.Text, xPhotoPth & StringTable.GetString1043() & xFil, True)
                         Catch
+                            MsgBox(Err.Description, MsgBoxStyle.Critical, Nothing)
+                            Throw
                         End Try
                     End If
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.UpdatePhotoSql() & SqlText(xFil) & StringTable.GetString1135() & mRecId, False, True, StringTable.EmptyText())
@@ -226,34 +230,40 @@ Public Class JobEntryForm
 
     Private Sub RecordGrid_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles RecordGrid.CellEnter
         xCod = StringTable.EmptyText()
+        Dim cmd As OleDbCommand = Nothing
+        Dim dr As OleDbDataReader = Nothing
         Try
             QueryButton.Enabled = IIf(e.ColumnIndex = RecordGrid.Columns(MarkColumn.Name).Index, False, True)
-            Dim cmd As New OleDbCommand(StringTable.SelectJobSql() & RecordGrid.CurrentRow.Cells(SerialColumn.Name).Value, DataHelpers.ConnectionHolder2.connectionString)
-            Dim dr As OleDbDataReader = cmd.ExecuteReader
+            cmd = New OleDbCommand(StringTable.SelectJobSql() & RecordGrid.CurrentRow.Cells(SerialColumn.Name).Value, DataHelpers.ConnectionHolder2.connectionString)
+            dr = cmd.ExecuteReader
             dr.Read()
             If dr.HasRows Then
                 Me.JobDatePicker.SetDateInShowFormat(dr(StringTable.JobDateField()), False)
-                Me.SenderComboBox.Text = dr(StringTable.SenderNameField())
-                Me.MotorComboBox.Text = dr(StringTable.MotorField())
-                Me.HpTextBox.Text = dr(StringTable.HpField())
-                Me.RpmTextBox.Text = dr(StringTable.RpmField())
-                Me.PitchTextBox.Text = dr(StringTable.PitchField())
-                Me.SlotTextBox.Text = dr(StringTable.SlotField())
-                Me.SwgTextBox.Text = dr(StringTable.SwgField())
-                Me.TonsTextBox.Text = dr(StringTable.TonsField())
-                Me.Conn1TextBox.Text = dr(StringTable.Conn1Field())
-                Me.PhaseTextBox.Text = dr(StringTable.PhaseField())
-                Me.AmpTextBox.Text = dr(StringTable.AmpField())
-                Me.LengthTextBox.Text = dr(StringTable.LengthField())
-                Me.OdTextBox.Text = dr(StringTable.OdField())
-                Me.Conn2TextBox.Text = dr(StringTable.Conn2Field())
-                Me.WeightTextBox.Text = dr(StringTable.Text19403())
-                Me.WindingTextBox.Text = dr(StringTable.WindingField())
-                Me.RemarkTextBox.Text = dr(StringTable.CachedString767())
+                Me.SenderComboBox.Text = dr(StringTable.SenderNameField()).ToString
+                Me.MotorComboBox.Text = dr(StringTable.MotorField()).ToString
+                Me.HpTextBox.Text = dr(StringTable.HpField()).ToString
+                Me.RpmTextBox.Text = dr(StringTable.RpmField()).ToString
+                Me.PitchTextBox.Text = dr(StringTable.PitchField()).ToString
+                Me.SlotTextBox.Text = dr(StringTable.SlotField()).ToString
+                Me.SwgTextBox.Text = dr(StringTable.SwgField()).ToString
+                Me.TonsTextBox.Text = dr(StringTable.TonsField()).ToString
+                Me.Conn1TextBox.Text = dr(StringTable.Conn1Field()).ToString
+                Me.PhaseTextBox.Text = dr(StringTable.PhaseField()).ToString
+                Me.AmpTextBox.Text = dr(StringTable.AmpField()).ToString
+                Me.LengthTextBox.Text = dr(StringTable.LengthField()).ToString
+                Me.OdTextBox.Text = dr(StringTable.OdField()).ToString
+                Me.Conn2TextBox.Text = dr(StringTable.Conn2Field()).ToString
+                Me.WeightTextBox.Text = dr(StringTable.Text19403()).ToString
+                Me.WindingTextBox.Text = dr(StringTable.WindingField()).ToString
+                Me.RemarkTextBox.Text = dr(StringTable.CachedString767()).ToString
                 xCod = dr(StringTable.PhotoField()).ToString.Trim
             End If
-            DataHelpers.CloseReader(cmd, dr, Nothing)
-        Catch : End Try
+        Catch
+        Finally
+            If dr IsNot Nothing Then
+                DataHelpers.CloseReader(cmd, dr, Nothing)
+            End If
+        End Try
     End Sub
 
     Private Sub SelectAllCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllCheckBox.CheckedChanged
@@ -328,6 +338,7 @@ Public Class JobEntryForm
                             End If
                         End If
                     Catch : End Try
+                    DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
                     xWhere = ReportHelpers.RenderTableList(xFN, xWhere)
                     xWhere = xWhere.Replace(StringTable.ImageStartTag(), StringTable.EmptyText())
                     xWhere = xWhere.Replace(StringTable.ImageEndTag(), StringTable.EmptyText())
