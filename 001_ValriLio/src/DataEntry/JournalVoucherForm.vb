@@ -4,9 +4,9 @@ Imports Localization
 
 Namespace DataEntry
 Public Class JournalVoucherForm
-    Public CurrentMode As Integer = FirstMode
     Public ReadOnly FirstMode As Object = 1
     Public ReadOnly SecondMode As Object = 2
+    Public CurrentMode As Integer = FirstMode
     ''' <summary>
     ''' This is the base amount that FirstMode splits by the rates. A value of 0 makes LoadGrid take
     ''' amounts from existing vouchers instead.
@@ -145,6 +145,7 @@ Public Class JournalVoucherForm
             ' The reader is closed before TotalCal, which also decides which buttons are enabled.
             Call CloseDbReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing) : Call TotalCal()
         Catch ex As Exception : MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then Call CloseDbReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
         End Try
     End Sub
     ''' <summary>
@@ -182,13 +183,15 @@ Public Class JournalVoucherForm
     ''' those already run.
     ''' </summary>
     Private Function MakeRevAutoJV(actid As Integer) As Integer
+        Dim AcOfs0 As System.Data.OleDb.OleDbDataReader = Nothing
+        Dim DtlRdr As System.Data.OleDb.OleDbDataReader = Nothing
         Try
             Dim AcCmd As New System.Data.OleDb.OleDbCommand(StringTable.CachedText1240() + CStr(actid), DataHelpers.Db.connectionString)
-            Dim AcOfs0 As System.Data.OleDb.OleDbDataReader = AcCmd.ExecuteReader()
+            AcOfs0 = AcCmd.ExecuteReader()
             If AcOfs0.Read() Then
                 If AcOfs0(StringTable.ResourceString14240()) = 1 Then
                     Dim DtlCmd As New System.Data.OleDb.OleDbCommand(StringTable.ResourceString14241() & AcOfs0(StringTable.IdField()) & StringTable.CachedText1495(), DataHelpers.Db.connectionString)
-                    Dim DtlRdr As System.Data.OleDb.OleDbDataReader = DtlCmd.ExecuteReader()
+                    DtlRdr = DtlCmd.ExecuteReader()
                     While DtlRdr.Read()
                         BalanceTools.WriteAmountLine(DtlRdr(StringTable.ResourceString14243()), BalanceTools.Choice13, BalanceTools.Choice12, Math.Abs(DtlRdr(StringTable.AmountText())))
                         BalanceTools.WriteAmountLine(DtlRdr(StringTable.ResourceString14245()), BalanceTools.BackupPrefix, BalanceTools.Choice12, Math.Abs(DtlRdr(StringTable.AmountText())))
@@ -205,6 +208,8 @@ Public Class JournalVoucherForm
             Call ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt20026() + CStr(actid), True, True, StringTable.EmptyText())
         Catch Ex As Exception
             MsgBox(Err.Description, vbInformation)
+            If DtlRdr IsNot Nothing AndAlso Not DtlRdr.IsClosed Then DtlRdr.Close()
+            If AcOfs0 IsNot Nothing AndAlso Not AcOfs0.IsClosed Then AcOfs0.Close()
         End Try
     End Function
     ''' <summary>
@@ -335,7 +340,7 @@ Public Class JournalVoucherForm
     End Function
     ''' <summary>
     ''' Posts the vouchers for the selected account TmpJv, then closes the form, which runs
-    ''' FormClosing. Any exception ends the run with no message and leaves the progress window open.
+    ''' FormClosing. Any exception ends the run with a message and closes the progress window.
     ''' </summary>
     Private Sub CmdBankPmt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAutoJV.Click
         Try
@@ -407,6 +412,8 @@ Public Class JournalVoucherForm
                 Call FrmPostChargesByItm_closeButton_click(sender, e)
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Information)
+            My.Forms.Showwaitprog.Close()
         End Try
     End Sub
     Private Sub TotalCal()
