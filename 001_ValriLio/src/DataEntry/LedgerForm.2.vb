@@ -51,7 +51,7 @@ Partial Public Class LedgerForm
             If dgvEntries.Rows.Count > 0 And btnEdit.Enabled Then
                 BeginEditRecord(sender, e)
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If dgvEntries.Rows.Count > 0 And btnDelete.Enabled Then
                 DeleteRecord(sender, e)
             End If
