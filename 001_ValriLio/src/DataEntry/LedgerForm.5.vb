@@ -237,32 +237,38 @@ Partial Public Class LedgerForm
                             Me.rdoLinkedKind2.Checked = True
                             Dim vSQLCommand As New OleDbCommand(StringTable.LazyString2191() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedText1317()), DataHelpers.ConnectionHolder2.connectionString)
                             Dim vSQLReader As OleDbDataReader = vSQLCommand.ExecuteReader
-                            vSQLReader.Read()
-                            If vSQLReader.HasRows Then
-                                Me.hlpLinkedEntry.SetHelpValue(vSQLReader(StringTable.CachedString793()))
-                                Me.txtLinkedInfo3.Text = vSQLReader(StringTable.CachedString725())
-                                Me.txtLinkedInfo4.Text = vSQLReader(StringTable.CachedString730())
-                                Me.txtLinkedInfo5.Text = vSQLReader(StringTable.CachedString767()).ToString.Trim
-                            End If
-                            ' The nested reader is closed here so that it is done before the outer
-                            ' reader is closed.
-                            vSQLCommand.Dispose()
-                            vSQLReader.Close()
+                            Try
+                                vSQLReader.Read()
+                                If vSQLReader.HasRows Then
+                                    Me.hlpLinkedEntry.SetHelpValue(vSQLReader(StringTable.CachedString793()))
+                                    Me.txtLinkedInfo3.Text = vSQLReader(StringTable.CachedString725())
+                                    Me.txtLinkedInfo4.Text = vSQLReader(StringTable.CachedString730())
+                                    Me.txtLinkedInfo5.Text = vSQLReader(StringTable.CachedString767()).ToString.Trim
+                                End If
+                            Finally
+                                ' The nested reader is closed here so that it is done before the outer
+                                ' reader is closed.
+                                vSQLCommand.Dispose()
+                                vSQLReader.Close()
+                            End Try
                         Else
                             Me.rdoLinkedKind1.Checked = True
                             Dim vSQLCommand As New OleDbCommand(StringTable.CachedText1248() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedText1317()), DataHelpers.ConnectionHolder2.connectionString)
                             Dim vSQLReader As OleDbDataReader = vSQLCommand.ExecuteReader
-                            vSQLReader.Read()
-                            If vSQLReader.HasRows Then
-                                Me.hlpLinkedEntry.SetHelpValue(vSQLReader(StringTable.CachedString793()))
-                                Me.txtLinkedInfo1.Text = vSQLReader(StringTable.CachedString763())
-                                Me.txtLinkedInfo2.Text = vSQLReader(StringTable.CachedString765())
-                                Me.txtLinkedInfo3.Text = vSQLReader(StringTable.CachedString725())
-                                Me.txtLinkedInfo4.Text = vSQLReader(StringTable.CachedString730())
-                                Me.txtLinkedInfo5.Text = vSQLReader(StringTable.CachedString767()).ToString.Trim
-                            End If
-                            vSQLCommand.Dispose()
-                            vSQLReader.Close()
+                            Try
+                                vSQLReader.Read()
+                                If vSQLReader.HasRows Then
+                                    Me.hlpLinkedEntry.SetHelpValue(vSQLReader(StringTable.CachedString793()))
+                                    Me.txtLinkedInfo1.Text = vSQLReader(StringTable.CachedString763())
+                                    Me.txtLinkedInfo2.Text = vSQLReader(StringTable.CachedString765())
+                                    Me.txtLinkedInfo3.Text = vSQLReader(StringTable.CachedString725())
+                                    Me.txtLinkedInfo4.Text = vSQLReader(StringTable.CachedString730())
+                                    Me.txtLinkedInfo5.Text = vSQLReader(StringTable.CachedString767()).ToString.Trim
+                                End If
+                            Finally
+                                vSQLCommand.Dispose()
+                                vSQLReader.Close()
+                            End Try
                         End If
                     End If
                 Catch
@@ -285,9 +291,10 @@ Partial Public Class LedgerForm
                 ' Linked details load only after every header field has been filled.
                 LoadDetails()
             End If
-            DataHelpers.CloseCommand(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            DataHelpers.CloseCommand(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
         End Try
     End Sub
     Private Sub HandleKeyDown2(sender As Object, e As KeyEventArgs)
@@ -347,7 +354,8 @@ Partial Public Class LedgerForm
                 DGV.Rows(rowIndexRefresh).Cells(ColDetail8.Name).Value = SQLReader(StringTable.CachedString767())
                 DGV.Rows(rowIndexRefresh).Cells(ColDetail9.Name).Value = SQLReader(StringTable.DecodedText3294())
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' Only a command opened here is closed here. A reader passed in stays with the caller, and
         ' button states are refreshed only on this path.

@@ -55,6 +55,7 @@ Partial Public Class GExpenditure
                 Next
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         If Not IsNothing(Cmd) Then
             DisposeCmd(Cmd, pDr, Nothing)
@@ -191,9 +192,10 @@ Partial Public Class GExpenditure
                 End Try
                 LblPGstNo.Text = D("PGSTNO").ToString : lblPplace.Text = D("PSTATE").ToString
             End If
-            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
     End Sub
 
