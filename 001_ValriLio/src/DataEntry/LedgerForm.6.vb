@@ -22,7 +22,7 @@ Partial Public Class LedgerForm
     Public Sub LoadRows()
         Dim cmd As OleDbCommand
         Dim dataSource As BindingSource
-        Dim oleReader As OleDbDataReader
+        Dim oleReader As OleDbDataReader = Nothing
         Dim TotaleDoc, BaseImp, Iva, Costo, TotalIva, TotaleMag As Double
 
         Try
@@ -68,6 +68,8 @@ Partial Public Class LedgerForm
 
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            If oleReader IsNot Nothing Then oleReader.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
 
         ' Set even after a failure, so it always equals the rows actually shown.
@@ -86,6 +88,7 @@ Partial Public Class LedgerForm
                 DG(_currentColumnIndex, _currentRowIndex).Selected = True
             End If
         Else
+            BtnVisualizzaDettaglio.Enabled = False
             BtnModificaDettaglio.Enabled = False
             BtnEliminaDettaglio.Enabled = False
             BtnCreaCorpoDaCodice.Enabled = False
@@ -392,7 +395,7 @@ Partial Public Class LedgerForm
         Next
 
         If error_row = 0 Then
-            If MsgBox(StringTable.StringAt20610(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If DG.CurrentRow IsNot Nothing AndAlso MsgBox(StringTable.StringAt20610(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 aggiungi_dettaglio = aggiungi_dettaglio & BuildReport(DG.CurrentRow.Index)
             Else
                 ReportHelpers.OutputBuffer = StringTable.CommonText()
@@ -402,8 +405,9 @@ Partial Public Class LedgerForm
         End If
 
         If My.Forms.MainForm.AppendReportCheck.Checked And Not aggiungi_dettaglio.Trim = StringTable.CommonText() Then
-            ' The old report is kept from the marker text onward and placed after the new rows.
-            aggiungi_dettaglio = aggiungi_dettaglio & StringTable.CachedText1528() & ReportHelpers.OutputBuffer.Substring(ReportHelpers.OutputBuffer.IndexOf(StringTable.GetCachedString7872()))
+            ' The old report is kept from the marker text onward (whole, if it has no marker) and
+            ' placed after the new rows.
+            aggiungi_dettaglio = aggiungi_dettaglio & StringTable.CachedText1528() & ReportHelpers.OutputBuffer.Substring(Max(0, ReportHelpers.OutputBuffer.IndexOf(StringTable.GetCachedString7872())))
             ReportHelpers.OutputBuffer = aggiungi_dettaglio
         End If
 

@@ -8,9 +8,9 @@ Partial Public Class GExpenditure
     Inherits System.Windows.Forms.Form
 
     Public Sub FillGrid()
+        Dim cmd As OleDbCommand = Nothing
+        Dim DBSR As OleDbDataReader = Nothing
         Try
-            Dim cmd As OleDbCommand = Nothing
-            Dim DBSR As OleDbDataReader
             Dim BSR As New BindingSource
             Dim RecCnt As Int32 = 0
             Dim SumAMOUNT, SumSAMT, SumCAMT, SumIAMT, SumCSAMT, SUMTOTIN As Double
@@ -46,6 +46,7 @@ Partial Public Class GExpenditure
             DGrdLst.Sort(DgDOCDATE, System.ComponentModel.ListSortDirection.Ascending)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            DisposeCmd(cmd, DBSR, Nothing)
         End Try
         ' This runs even when loading fails, so xGridRowCnt reflects whatever rows were added
         ' before the failure.
@@ -330,7 +331,7 @@ Partial Public Class GExpenditure
         ' CHK_To_PRINT stays 0 if nothing is marked. The user can then print the current row
         ' instead, or cancel, which clears the output and returns False.
         If CHK_To_PRINT = 0 Then 'no Bill/Receipt Selected
-            If MsgBox("You have not selected any expenditure detail !" & vbCrLf & "Do you wish to generate selected Expenditure detail for print ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If Not IsNothing(DGrdLst.CurrentRow) AndAlso MsgBox("You have not selected any expenditure detail !" & vbCrLf & "Do you wish to generate selected Expenditure detail for print ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ATOTSALESREC += PrintReceiptNEW(DGrdLst.CurrentRow.Index)
             Else
                 filestr = ""
