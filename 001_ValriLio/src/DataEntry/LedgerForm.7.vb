@@ -309,12 +309,19 @@ Partial Public Class LedgerForm
 
             report = ReportHelpers.RenderTableList(fields, report)
 
-            ' The account reader is closed before the entry reader, the reverse of the order they
-            ' were opened in.
-            DataHelpers.CloseReader(DataHelpers.DataConnection.command, DataHelpers.DataConnection.reader, Nothing)
-            DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
         Catch
             MsgBox(Err.Description)
+        Finally
+            ' The account reader is closed before the entry reader, the reverse of the order they
+            ' were opened in.
+            Try
+                DataHelpers.CloseReader(DataHelpers.DataConnection.command, DataHelpers.DataConnection.reader, Nothing)
+            Catch
+            End Try
+            Try
+                DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+            Catch
+            End Try
         End Try
         Return report
     End Function

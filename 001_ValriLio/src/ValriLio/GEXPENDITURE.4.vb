@@ -202,11 +202,11 @@ Partial Public Class GExpenditure
             retTbl.Add(New Object() {"?rem?", structY.Dr.Item("Remark").ToString().Replace(vbCrLf, "<br>")})
             RetStr = PrintReportArr(retTbl, RetStr)
 
-            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
-            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
-
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         Return RetStr
 
