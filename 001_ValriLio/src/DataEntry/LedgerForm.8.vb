@@ -143,7 +143,9 @@ Partial Public Class LedgerForm
             Else
                 canInsert = True
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
         If CheckBoxCreateEntry.Checked Then

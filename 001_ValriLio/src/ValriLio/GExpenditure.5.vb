@@ -169,6 +169,8 @@ Partial Public Class GExpenditure
                 SaveFlag = True
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            Exit Sub
         End Try
         If CheckBox3.Checked Then
             ' No new payment is posted while removal is ticked, so removing the link never
