@@ -340,6 +340,36 @@ Public Class InvoicingTests
         Frm.Hide()
     End Sub
 
+    ''' <summary>
+    ''' A rent paid in cash whose cash book row is gone afterwards: Verify keeps the entry in the
+    ''' list and marks it misty rose for the lost cash link.
+    ''' </summary>
+    <Fact>
+    Public Sub Expenditure_VerifyShowsAnEntryWhoseCashPaymentIsGone()
+        Dim Rent As Integer = Account("OFFICE RENT", Transactions.T_EXPENSE, "")
+        Dim Frm As New GExpenditure With {.OptFlag = 1}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "20/06/2024"
+        Frm.TxtDocNo.Text = "R-2"
+        Frm.TxtExpendAc.SetHelpValue(Rent)
+        Frm.ChkPCash.Checked = True
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Run(Frm, "ViewPartyDetail")
+        Frm.TxtGSTRate.Text = "18"
+        Frm.TxtAMOUNT.Text = "1000"
+        Run(Frm, "CalTotAdvance")
+        Frm.Btnsave.PerformClick()
+        Dim CLink As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT CLINK FROM GEXPENDITURE WHERE DOCNO = 'R-2'"))
+        Assert.True(CLink > 0, String.Join(" | ", Dialogs.Shown))
+        Tool.DBQuery(Tool.structY.Con, "DELETE FROM CBOOK WHERE SRNO = " & CLink)
+        Frm.btn_exit.PerformClick()
+        Frm.btnVerify.PerformClick()
+        Assert.True(Frm.DGrdLst.Rows(0).Visible)
+        Assert.Equal(System.Drawing.Color.MistyRose, Frm.DGrdLst(Frm.DgDOCNO.Name, 0).Style.BackColor)
+        Frm.Hide()
+    End Sub
+
     <Fact>
     Public Sub OpeningStock_AddsToTheGoodsBalanceAndRemovingTakesItOut()
         Dim Frm As New GOpGoods

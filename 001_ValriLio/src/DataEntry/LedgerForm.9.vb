@@ -22,6 +22,8 @@ Partial Public Class LedgerForm
             For k_Dong1 = 0 To dtg_Customer03.RowCount - 1
                 Try
                     lg = False
+                    Dim keepColor As Boolean = False
+                    Dim firstLg As Boolean = False
                     DataHelpers.Db.agpx = New System.Data.OleDb.OleDbCommand(StringTable.StringAt20629 & dtg_Customer03.Item(col_STCustomerCode03.Name, k_Dong1).Value, DataHelpers.Db.connectionString)
                     DataHelpers.Db.agpz = DataHelpers.Db.agpx.ExecuteReader : DataHelpers.Db.agpz.Read()
                     Dim creditCode As Integer
@@ -30,7 +32,7 @@ Partial Public Class LedgerForm
                         If Not lg Then If DataHelpers.Db.agpz.Item(StringTable.StringAt6533) > 0 Then lg = IIf(Val(DataHelpers.A(DataHelpers.Db.connectionString, StringTable.ResourceString14227 & DataHelpers.Db.agpz.Item(StringTable.StringAt6533), False)) = 0, True, False)
                         If Not lg Then If DataHelpers.A(DataHelpers.Db.connectionString, StringTable.GetStringSlot2336 & BalanceTools.al & StringTable.GetStringSlot2337 & DataHelpers.Db.agpz.Item(StringTable.aQ) & StringTable.GetStringSlot2338 & DataHelpers.Db.agpz.Item(StringTable.CachedString784) & StringTable.GetStringSlot2339 & DataHelpers.Db.agpz.Item(StringTable.GetString8642) & StringTable.bT, True) = 0 Then lg = True
                         If lg Then
-                            dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.MistyRose : lg = False
+                            dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.MistyRose : lg = False : keepColor = True
                         Else
                             dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.White
                         End If
@@ -42,21 +44,24 @@ Partial Public Class LedgerForm
                                 If creditCode = BalanceTools.Choice27 Then lg = True
                             End If
                         End If
-                        If lg Then dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.Red Else dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.White
+                        If lg Then dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.Red Else If Not keepColor Then dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.White
                     End If : DataHelpers.A(DataHelpers.Db.agpx, DataHelpers.Db.agpz, Nothing) : DataHelpers.Db.agpx = New System.Data.OleDb.OleDbCommand(StringTable.StringAt20630 & dtg_Customer03.Item(col_STCustomerCode03.Name, k_Dong1).Value, DataHelpers.Db.connectionString)
-                    DataHelpers.Db.agpz = DataHelpers.Db.agpx.ExecuteReader : DataHelpers.Db.agpz.Read() : lg = False
+                    DataHelpers.Db.agpz = DataHelpers.Db.agpx.ExecuteReader : DataHelpers.Db.agpz.Read() : firstLg = lg Or keepColor : lg = False
                     If DataHelpers.Db.agpz.HasRows Then
                         If DataHelpers.A(DataHelpers.Db.connectionString, StringTable.GetStringSlot2336 & BalanceTools.al & StringTable.GetStringSlot2337 & DataHelpers.Db.agpz.Item(StringTable.aQ) & StringTable.StringAt20631 & DataHelpers.Db.agpz.Item(StringTable.GetString8642), True) = 0 Then lg = True
                         If DataHelpers.A(DataHelpers.Db.connectionString, StringTable.GetStringSlot2336 & BalanceTools.al & StringTable.GetStringSlot2337 & DataHelpers.Db.agpz.Item(StringTable.aQ) & StringTable.StringAt20632 & DataHelpers.Db.agpz.Item(StringTable.CachedString784), True) = 0 Then lg = True
                         If Math.Round(IIf(DataHelpers.Db.agpz.Item(StringTable.GetStringSlot2456) = 1, DataHelpers.Db.agpz.Item(StringTable.GetStringSlot2460), DataHelpers.Db.agpz.Item(StringTable.CachedString732)) + DataHelpers.Db.agpz.Item(StringTable.GetString3836) + DataHelpers.Db.agpz.Item(StringTable.CachedText1283) + DataHelpers.Db.agpz.Item(StringTable.GetString3837) + DataHelpers.Db.agpz.Item(StringTable.GetString4681) + DataHelpers.Db.agpz.Item(StringTable.DecodedText3294), 2) <> DataHelpers.Db.agpz.Item(StringTable.GetString8640) Then lg = True
-                        If lg Then dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.RosyBrown Else dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.White
+                        If lg Then dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.RosyBrown Else If Not firstLg And Not keepColor Then dtg_Customer03.Item(col_Name03.Name, k_Dong1).Style.BackColor = Color.White
                     End If : DataHelpers.A(DataHelpers.Db.agpx, DataHelpers.Db.agpz, Nothing)
+                    lg = lg Or firstLg
                     dtg_Customer03.Rows(k_Dong1).Visible = lg
                     If lg Then
                         nl += 1
                         If nl = 1 Then mu = k_Dong1
                     End If
                 Catch
+                    If DataHelpers.Db.agpz IsNot Nothing AndAlso Not DataHelpers.Db.agpz.IsClosed Then DataHelpers.Db.agpz.Close()
+                    If DataHelpers.Db.agpx IsNot Nothing Then DataHelpers.Db.agpx.Dispose()
 
                 End Try
             Next
@@ -106,7 +111,8 @@ Partial Public Class LedgerForm
                     App.Forms2.MainForm.BF.a().Text = dtg_Customer03.CurrentRow.Cells(col_CustomerCode02.Name).Value.ToString.Trim
                     App.Forms2.MainForm.BF.Show() : App.Forms2.MainForm.BF.B(sender, e)
                 End If
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
 
             End Try
         End If

@@ -32,6 +32,7 @@ Partial Public Class GExpenditure
             For i = 0 To DGrdLst.RowCount - 1
                 Try
                     flg = False
+                    Dim keepColor As Boolean = False, firstFlg As Boolean = False
                     ' First pass looks only at entries linked to a cash or bank posting. Entries
                     ' without such a link return no row and skip straight to the second pass.
                     structY.Cmd = New OleDbCommand("SELECT * FROM [GEXPENDITURE] WHERE (BLINK >0 OR CLINK>0 OR BCLINK>0) AND SRNO = " & DGrdLst(DgSRNO.Name, i).Value, structY.Con)
@@ -49,7 +50,7 @@ Partial Public Class GExpenditure
 
                         ' flg is cleared after colouring so the BCLINK check below starts fresh.
                         ' MistyRose marks a broken cash, bank or ledger link.
-                        If flg = True Then DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.MistyRose : flg = False Else DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.White
+                        If flg = True Then DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.MistyRose : flg = False : keepColor = True Else DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.White
 
                         If flg = False Then
                             ' A BCLINK must still exist in BBOOK. An entry with no BCLINK is
@@ -63,9 +64,10 @@ Partial Public Class GExpenditure
                                 If mPartyType = T_BANK Then flg = True
                             End If
                         End If
-                        If flg = True Then DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.Red Else DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.White
+                        If flg = True Then DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.Red Else If Not keepColor Then DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.White
                     End If
                     DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                    firstFlg = flg Or keepColor
 
                     ' Second pass runs for every row, whether or not it has cash or bank links.
                     structY.Cmd = New OleDbCommand("SELECT * FROM [GEXPENDITURE] WHERE SRNO = " & DGrdLst(DgSRNO.Name, i).Value, structY.Con)
@@ -81,17 +83,18 @@ Partial Public Class GExpenditure
                         ' IAMT 0 + SAMT 90 + CAMT 90 + CSAMT 0 + RNDOFF -0.4 = 1179.6, which must
                         ' equal TOTAL to two decimals.
                         If Round(IIf(structY.Dr("TAXES") = 1, structY.Dr("GROSSWOTAX"), structY.Dr("AMOUNT")) + structY.Dr("IAMT") + structY.Dr("SAMT") + structY.Dr("CAMT") + structY.Dr("CSAMT") + structY.Dr("RNDOFF"), 2) <> structY.Dr("TOTAL") Then flg = True
-                        If flg = True Then DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.RosyBrown Else DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.White
+                        If flg = True Then DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.RosyBrown Else If Not firstFlg Then DGrdLst(DgDOCNO.Name, i).Style.BackColor = Color.White
                     End If
                     DisposeCmd(structY.Cmd, structY.Dr, Nothing)
-                    ' Only rows that fail the second pass stay visible while the list is in verify
-                    ' mode.
+                    flg = flg Or firstFlg
+                    ' Only rows that fail either pass stay visible while the list is in verify mode.
                     DGrdLst.Rows(i).Visible = flg
                     If flg = True Then
                         mRCnt = mRCnt + 1
                         If mMinRow = 0 Then mMinRow = i
                     End If
                 Catch
+                    DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                 End Try
             Next
         End If
@@ -140,6 +143,7 @@ Partial Public Class GExpenditure
                     LedgerBook.BtnProceed_Click(sender, e)
                 End If
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
         End If
     End Sub
