@@ -63,7 +63,7 @@ Partial Public Class MainForm
             ElseIf ReceiptTotal.Visible Then
                 If DgAssetGrid.Rows.Count > 0 And Button2.Enabled Then Call PrepareEditRecord(sender, e)
             End If
-        ElseIf (e.KeyCode = Keys.F4) Then
+        ElseIf (e.KeyCode = Keys.F4) And Not e.Alt Then
             If dbSrchCmbBgstNo.Enabled Then
                 If DataGridView1.Rows.Count > 0 And btnGoodsSave.Enabled Then Call SaveGoods(sender, e)
             ElseIf ResultGrid.Visible Then
@@ -230,6 +230,7 @@ Partial Public Class MainForm
                 If IsEditMode Then If DataHelpers.QueryScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.CheckQueryText() & var_reader(StringTable.IdField()), True) > 0 Then DataGridView1.Rows(Ryn).Cells(TextBoxColumn3.Name).Style.BackColor = Color.Yellow
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Information, Err.Source)
         End Try
         ' Cleanup and button refresh run only when this method created the command. A
         ' caller-supplied reader is left open for the caller to close. Errors while reading are

@@ -59,6 +59,7 @@ Partial Public Class GJobwork
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information, Err.Source)
         End Try
         ' cmdIR is set only when this method ran its own query. A reader passed in by FillGrid is
         ' left open so the caller can keep reading.
