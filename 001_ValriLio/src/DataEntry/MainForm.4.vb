@@ -44,10 +44,10 @@ Partial Public Class MainForm
 
 
     Public Sub LoadRecords()
+        Dim conn As OleDbCommand = Nothing
+        Dim rea As OleDbDataReader = Nothing
         Try
-            Dim conn As OleDbCommand = Nothing
             Dim theSource As New BindingSource
-            Dim rea As OleDbDataReader
             Dim theIndex As Integer = 0
             Dim did_Ok As Boolean = False
             Dim theMon As Integer = 0
@@ -84,6 +84,9 @@ Partial Public Class MainForm
             Me.RecordsGrid.Sort(Me.TextBoxColumn1, System.ComponentModel.ListSortDirection.Ascending)
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical)
+        Finally
+            If rea IsNot Nothing AndAlso Not rea.IsClosed Then rea.Close()
+            If conn IsNot Nothing Then conn.Dispose()
         End Try
     End Sub
 
@@ -130,12 +133,13 @@ Partial Public Class MainForm
         If Not IsNothing(Me.DetailGrid.CurrentCell) Then
             _editRowIndex = Me.DetailGrid.CurrentCell.RowIndex
             _editColumnIndex = Me.DetailGrid.CurrentCell.ColumnIndex
+        Else
+            _editRowIndex = Me.DetailGrid.RowCount
         End If
 
         Me.CommitButton.Text = StringTable.StringAt20450()
         Me.NewButton.Enabled = False
         Me.Panel1.Enabled = True
-        _editRowIndex = Me.DetailGrid.RowCount
         _isEditing = True
         Me.PolicyNoTextBox.Focus()
     End Sub
@@ -158,7 +162,8 @@ Partial Public Class MainForm
                     UpdateDetailState()
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description, vbCritical)
         End Try
     End Sub
 
@@ -250,7 +255,8 @@ Partial Public Class MainForm
                 End If
             Next
 
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description, vbCritical)
         End Try
     End Sub
 

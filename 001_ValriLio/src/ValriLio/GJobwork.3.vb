@@ -75,12 +75,12 @@ Partial Public Class GJobwork
     ''' party are kept.
     ''' </summary>
     Public Sub FillGrid()
+        Dim cmdIR As OleDbCommand = Nothing
+        Dim pDr As OleDbDataReader = Nothing
         Try
             Dim iFlg As Boolean = False
             Dim iMON As Integer = 0
-            Dim cmdIR As OleDbCommand = Nothing
             Dim pBind As New BindingSource
-            Dim pDr As OleDbDataReader
             Dim ret As Integer = 0
 
             If RetQueryStr = "" Then
@@ -120,6 +120,8 @@ Partial Public Class GJobwork
             DGrdLst.Sort(DgDATE, System.ComponentModel.ListSortDirection.Ascending)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Finally
+            DisposeCmd(cmdIR, pDr, Nothing)
         End Try
     End Sub
 
@@ -171,11 +173,12 @@ Partial Public Class GJobwork
         If Not IsNothing(DgGoodsDet.CurrentCell) Then
             Growid = DgGoodsDet.CurrentCell.RowIndex
             Gcolid = DgGoodsDet.CurrentCell.ColumnIndex
+        Else
+            Growid = DgGoodsDet.RowCount
         End If
         BtnGSave.Text = "F5. Save"
         PnlGoodGrid.Enabled = False
         PnlGoodsEnt.Enabled = True
-        Growid = DgGoodsDet.RowCount
         GModifyFlag = True
         TxtGoodsNm.Focus()
     End Sub
@@ -200,6 +203,7 @@ Partial Public Class GJobwork
 
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -317,6 +321,7 @@ Partial Public Class GJobwork
                 End If
             Next
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 
