@@ -313,6 +313,48 @@ Public Class PrintSweepTests
         Assert.Matches("<td colspan=2>Total</td><td>\s*4</td><td></td><td></td><td>\s*100\.00</td>", Challan)
     End Sub
 
+    ''' <summary>
+    ''' The group challan asks which print option to use; with the box cancelled the challan still
+    ''' prints its goods and their total, as the goods-detail option does.
+    ''' </summary>
+    <Fact>
+    Public Sub GJobwork_GroupChallanWithItsOptionCancelledPrintsTheGoods()
+        Dim Buyer As Integer = GoodsAndBuyer()
+        Global.My.MyProject.Forms.MDISAcc.Show()
+        Global.My.MyProject.Forms.MDISAcc.JOBDELIVERYCHALLANToolStripMenuItem.PerformClick()
+        Dim Frm As GJobwork = Global.My.MyProject.Forms.GJobwork
+        ' 4 of the goods at 25 sent out for job work.
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "18/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Buyer)
+        Run(Frm, "TxtPartyNm_Leave", Frm.TxtPartyNm, EventArgs.Empty)
+        Frm.BtnGNew.PerformClick()
+        Run(Frm, "FillGoodsHelp")
+        Frm.DgGoodsH.CurrentCell = Frm.DgGoodsH.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgHGSrNo.Name).Value & "") = 1).Cells(Frm.DgHGName.Name)
+        Run(Frm, "DgGoodsH_KeyDown", Frm.DgGoodsH, New KeyEventArgs(Keys.Enter))
+        Frm.TxtQTY.Text = "4"
+        Frm.TxtRATE.Text = "25"
+        Frm.CalcTotGoodsAmt()
+        Frm.BtnGSave.PerformClick()
+        Frm.Btnsave.PerformClick()
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(0, 0)
+        Dialogs.Yes.Add("Do you wish to generate challan for current record")
+        ' The option box (titled PRINT) is left with Cancel.
+        Dim Asked As Boolean = False
+        Dim Canceller As New Timer With {.Interval = 100}
+        AddHandler Canceller.Tick, Sub()
+                                       Dim Box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Visible AndAlso F.Text = "PRINT" AndAlso F.Controls.OfType(Of Button).Any(Function(B) B.Text = "Cancel"))
+                                       If Box Is Nothing Then Return
+                                       Asked = True
+                                       Box.Controls.OfType(Of Button).First(Function(B) B.Text = "Cancel").PerformClick()
+                                   End Sub
+        Canceller.Start()
+        Dim Challan As String = Generate(Frm.btnGroupChallan)
+        Canceller.Dispose()
+        Assert.True(Asked, String.Join(" | ", Dialogs.Shown))
+        Assert.Matches("<td colspan=2>Total</td><td>\s*4</td><td></td><td></td><td>\s*100\.00</td>", Challan)
+    End Sub
+
     <Fact>
     Public Sub GExpenditure_ExpenditureVoucherPrintedFromItsTemplate()
         Dim Buyer As Integer = GoodsAndBuyer()

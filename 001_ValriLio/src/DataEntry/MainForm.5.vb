@@ -155,7 +155,7 @@ Partial Public Class MainForm
             Dim Maso As Integer = -1
             If _challanNumber = 1 Then
                 Dim ChieuInMatHaGiaThamChieu As Integer = 1
-                ChieuInMatHaGiaThamChieu = CInt(InputBox(StringTable.PromptText(), StringTable.Text16115(), "1"))
+                Integer.TryParse(InputBox(StringTable.PromptText(), StringTable.Text16115(), "1"), ChieuInMatHaGiaThamChieu)
                 Select Case ChieuInMatHaGiaThamChieu
                     Case 1
                         _challanNumber = 3
@@ -165,6 +165,8 @@ Partial Public Class MainForm
                     Case 3
                         DKIn = New OleDbCommand(StringTable.ItemQueryText1() & CStr(FilterValue) & StringTable.ItemQueryText2() & CStr(DocumentId) & StringTable.ItemQueryText3(), DataHelpers.ConnectionHolder2.connectionString)
                         IsInTheoHang = True
+                    Case Else
+                        DKIn = New OleDbCommand(StringTable.ItemQueryText1() & CStr(FilterValue) & StringTable.ItemQueryText2() & CStr(DocumentId) & StringTable.CachedText1495(), DataHelpers.ConnectionHolder2.connectionString)
                 End Select
 
             Else
@@ -411,7 +413,7 @@ Partial Public Class MainForm
                 End If
             End If
         Catch
-
+            Throw
         End Try
         tmpI = ReportHelpers.RenderTableList(aShowList, tmpI)
         Return tmpI

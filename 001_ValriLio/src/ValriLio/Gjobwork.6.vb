@@ -6,7 +6,7 @@ Partial Public Class GJobwork
 
     ''' <summary>
     ''' Builds the filled challan HTML for the grid row BillId. Any error inside the Try stops the
-    ''' filling early. The partly built text still goes through PrintReportArr and is returned.
+    ''' filling and goes to the caller.
     ''' </summary>
     Private Function PrintChallan(ByVal BillId As Integer) As String
         Dim gcal As New ArrayList
@@ -147,7 +147,7 @@ Partial Public Class GJobwork
             Dim GrpVal As Integer = -1
             If (PFormatNo = 1) Then
                 intResponse = 1
-                intResponse = InputBox("JOB CHALLAN PRINT OPTION" & vbNewLine & "1. GROUP NAME ONLY IN CHALLAN" & vbNewLine & "2. GROUP WISE GOODS DETAIL IN CHALLAN" & vbNewLine & "3. GROUP SUMMARY IN CHALLAN" & vbNewLine, "PRINT", 1)
+                Integer.TryParse(InputBox("JOB CHALLAN PRINT OPTION" & vbNewLine & "1. GROUP NAME ONLY IN CHALLAN" & vbNewLine & "2. GROUP WISE GOODS DETAIL IN CHALLAN" & vbNewLine & "3. GROUP SUMMARY IN CHALLAN" & vbNewLine, "PRINT", 1), intResponse)
                 Select Case intResponse
                     Case 1
                         ' PFormatNo is not local, so this change to 3 stays in effect after this
@@ -159,6 +159,8 @@ Partial Public Class GJobwork
                     Case 3
                         cmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE Flag = " & I & " And  SLink = " & tbsrno & " ORDER BY GGROUP,SRNO", structY.Con)
                         blnChkOption = True
+                    Case Else
+                        cmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE Flag = " & I & " And  SLink = " & tbsrno & " ORDER BY SRNO", structY.Con)
                 End Select
             Else
                 cmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE Flag = " & I & " And  SLink = " & tbsrno & " ORDER BY SRNO", structY.Con)
@@ -375,9 +377,9 @@ Partial Public Class GJobwork
                 End If
             End If
         Catch
+            Throw
         End Try
 
-        ' This runs outside the Try, so placeholders are filled even after an earlier failure.
         ReportStr = PrintReportArr(gcal, ReportStr)
 
         Return ReportStr
