@@ -48,6 +48,7 @@ Partial Public Class MainForm
             Dim cmd As New System.Data.OleDb.OleDbCommand(StringTable.GetString8842 & _editedGoodsIndex, DataHelpers.DataConnection.connectionString)
             Dim reader As System.Data.OleDb.OleDbDataReader
             reader = cmd.ExecuteReader
+            Try
             reader.Read()
             If reader.HasRows Then
                 Me.QuantityInput.DecimalsPlaces = reader(StringTable.GetString8843)
@@ -68,7 +69,9 @@ Partial Public Class MainForm
 
                 End Try
             End If
-            DataHelpers.CloseReader(cmd, reader, Nothing)
+            Finally
+                DataHelpers.CloseReader(cmd, reader, Nothing)
+            End Try
         End If
     End Sub
     Private Sub ToggleEnabledState(sender As Object, e As EventArgs)
@@ -96,19 +99,23 @@ Partial Public Class MainForm
                         End If
 
                     Catch
-
+                        Throw
                     End Try
 
-                    Me.TransferRecord(StringTable.StringAt7187 & BalanceTools.Choice91 & StringTable.StringAt7263 & Me.HelpTextBox1.HelpValues(Me.HelpTextBox1.HelpValues.Length - 1), True, conn)
-                    If Val(Me.SecondaryComboBox.Text) <> DataHelpers.RunCounter And Val(Me.SecondaryComboBox.Text) > 0 Then
-                        conn.Close()
-                    End If
+                    Try
+                        Me.TransferRecord(StringTable.StringAt7187 & BalanceTools.Choice91 & StringTable.StringAt7263 & Me.HelpTextBox1.HelpValues(Me.HelpTextBox1.HelpValues.Length - 1), True, conn)
+                    Finally
+                        If Val(Me.SecondaryComboBox.Text) <> DataHelpers.RunCounter And Val(Me.SecondaryComboBox.Text) > 0 Then
+                            conn.Close()
+                        End If
+                    End Try
                 Else
                     SaveEntry()
                 End If
             End If
         Catch
-
+            MsgBox(Err.Description)
+            Me.Panel3.Enabled = True
         End Try
     End Sub
 
@@ -268,15 +275,18 @@ Partial Public Class MainForm
             Dim reader As System.Data.OleDb.OleDbDataReader
             Dim itemId As Integer
             reader = cmd.ExecuteReader
+            Try
             While reader.Read
                 itemId = DataHelpers.ExecuteScalar(DataHelpers.DataConnection.connectionString, StringTable.LookupItemSql & reader(StringTable.LookupString17323), True)
                 If itemId > 0 Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.StringAt20356 & itemId & StringTable.GetString1046 & reader(StringTable.IdColumnName), True, True, StringTable.EmptyText)
                 End If
             End While
-            DataHelpers.CloseReader(cmd, reader, Nothing)
+            Finally
+                DataHelpers.CloseReader(cmd, reader, Nothing)
+            End Try
         Catch
-
+            MsgBox(Err.Description)
         End Try
         ReportHelpers.ShowReportForm(ReportHelpers.Slot38, Me, False, False, False)
     End Sub

@@ -59,6 +59,7 @@ Partial Public Class GJobwork
             Dim cmd As New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & GoodsID, structC.Con)
             Dim RDr As OleDbDataReader
             RDr = cmd.ExecuteReader
+            Try
             ' Read is called before HasRows. When no goods row matches, none of the fields below
             ' change.
             RDr.Read()
@@ -85,7 +86,9 @@ Partial Public Class GJobwork
 
                 End Try
             End If
-            DisposeCmd(cmd, RDr, Nothing)
+            Finally
+                DisposeCmd(cmd, RDr, Nothing)
+            End Try
         End If
     End Sub
 
@@ -117,17 +120,22 @@ Partial Public Class GJobwork
                             StrCon.Open()
                         End If
                     Catch
+                        Throw
                     End Try
-                    FillGoodsGrid("SELECT * FROM GGOODDET WHERE FLAG = " & JOB_OUT & " AND SLINK = " & TxtOWDetail.HelpValues(TxtOWDetail.HelpValues.Length - 1), True, StrCon)
-                    ' The close uses the same condition as the open, so the current-year
-                    ' connection is never closed here.
-                    If Val(CboFYr.Text) <> CurrYear And Val(CboFYr.Text) > 0 Then StrCon.Close()
+                    Try
+                        FillGoodsGrid("SELECT * FROM GGOODDET WHERE FLAG = " & JOB_OUT & " AND SLINK = " & TxtOWDetail.HelpValues(TxtOWDetail.HelpValues.Length - 1), True, StrCon)
+                    Finally
+                        ' The close uses the same condition as the open, so the current-year
+                        ' connection is never closed here.
+                        If Val(CboFYr.Text) <> CurrYear And Val(CboFYr.Text) > 0 Then StrCon.Close()
+                    End Try
                 Else
                     DisableCtrlG()
                 End If
             End If
         Catch
-
+            MsgBox(Err.Description)
+            PnlIWDet.Enabled = True
         End Try
     End Sub
 
@@ -320,6 +328,7 @@ Partial Public Class GJobwork
             Dim Cmd As New OleDbCommand("SELECT * FROM GGOODDET WHERE SLINK=" & DGrdLst.CurrentRow.Cells("DgSRNO").Value & " AND (ISNULL(GGROUP) OR GGROUP=0)", structY.Con)
             Dim myReader As OleDbDataReader = Cmd.ExecuteReader
             Dim GGR As Integer
+            Try
             Do While (myReader.Read() = True)
 
                 GGR = GetValue(structC.Con, "select GGROUP FROM GGOODS WHERE srno=" & myReader.Item("goods"), True)
@@ -328,12 +337,14 @@ Partial Public Class GJobwork
                 End If
 
             Loop
-            DisposeCmd(Cmd, myReader, Nothing)
+            Finally
+                DisposeCmd(Cmd, myReader, Nothing)
+            End Try
         Catch
-
+            MsgBox(Err.Description)
         End Try
 
-        ' The report runs even if the grouping pass failed, because its errors are swallowed.
+        ' The report runs even if the grouping pass failed; its error is shown first.
         plbs.ViewReport(PRN_JOBCHALLAN, Me, False, False, False)
 
     End Sub
