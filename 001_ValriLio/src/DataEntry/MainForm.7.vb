@@ -4,8 +4,8 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
     Private Sub LoadGrid()
-        ' Any failure while filling or laying out the grid is swallowed, so the grid may be left
-        ' partly filled.
+        ' Any failure while filling or laying out the grid is reported to the user, though the grid
+        ' may be left partly filled.
         Try
             Dim constord As OleDbConnection = App.Forms.DataHelpers.ConnectionHolder.Connection
             Dim strsqlord As String
@@ -36,6 +36,7 @@ Partial Public Class MainForm
                 Next
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -80,7 +80,9 @@ Partial Public Class GJobwork
                     End If
                 Next
             End If
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
     Private Sub BtnGfilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGfilter.Click
         If IsNothing(DgGoodsH.CurrentCell) = False Then
