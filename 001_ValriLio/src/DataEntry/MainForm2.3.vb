@@ -57,6 +57,7 @@ Partial Public Class MainForm2
                 App.Forms2.MainForm.LoginForm.Close()
                 App.Forms2.MainForm.LoginForm.ShowDialog()
                 Me.Close()
+                Exit Sub
             End If
             ' ErrorCount selects the mode: 1, 2 to 7, or any other value. Each mode reads its own
             ' columns from the current row and uses its own start address.
@@ -173,7 +174,8 @@ Partial Public Class MainForm2
             CType(BrowserSession.Driver, RemoteWebDriver).Navigate().GoToUrl(StartUrl)
             GetPollTimer().Start()
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -183,7 +185,7 @@ Partial Public Class MainForm2
 
     Private Sub HandleNextClick(sender As Object, e As EventArgs)
 
-        If CurrentIndex <= BusinessList.Count Then
+        If CurrentIndex < BusinessList.Count Then
 
             ' The title text and database write are each wrapped so that a failure in either never
             ' stops the move to the next row.
@@ -247,7 +249,7 @@ Partial Public Class MainForm2
             If CallByName(sender, StringTable.SenderPropertyName(), CallType.Get) = StringTable.CachedString26327() Then
                 CurrentIndex += 1
                 GetProgressBar().Value += 1
-            ElseIf CallByName(sender, StringTable.SenderPropertyName(), CallType.Get) = StringTable.BlankText() Then
+            ElseIf CallByName(sender, StringTable.SenderPropertyName(), CallType.Get) = StringTable.BlankText() AndAlso CurrentIndex > 0 Then
                 CurrentIndex -= 1
                 GetProgressBar().Value -= 1
             End If
@@ -281,7 +283,9 @@ Partial Public Class MainForm2
         End If
         Me.GetInputBox().Text = StringTable.BlankText()
 
-        GetTitleLabel().Text = StringTable.GetString4613()
+        If GetTitleLabel().Text = StringTable.BlankText() Then
+            GetTitleLabel().Text = StringTable.GetString4613()
+        End If
         GetCountLabel().Text = CurrentIndex & StringTable.GetString1125() & BusinessList.Count
 
         If ErrorCount = 1 Then

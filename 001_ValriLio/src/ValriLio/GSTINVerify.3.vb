@@ -12,6 +12,7 @@ Partial Public Class GSTINVerify
                 WebSetup.Close()
                 WebSetup.ShowDialog()
                 Me.Close()
+                Exit Sub
             End If
             If OptionFlag = 1 Then
                 txtUsername.Text = UserArr(cArrIndex)(3)
@@ -106,7 +107,7 @@ Partial Public Class GSTINVerify
             ch.Navigate.GoToUrl(BaseUrl)
             WebUrlTimer.Start()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -118,7 +119,7 @@ Partial Public Class GSTINVerify
     ''' One handler serves both buttons. The direction is taken from sender.Name.
     ''' </summary>
     Private Sub btnNext_Click(sender As Object, e As EventArgs) Handles btnNext.Click, btnPrev.Click
-        If cArrIndex > UserArr.Count Then
+        If cArrIndex >= UserArr.Count Then
             btnNext.Visible = False
         Else
 
@@ -128,7 +129,7 @@ Partial Public Class GSTINVerify
                 ElseIf UserArr(cArrIndex)(1).ToString.Trim.Length <> 15 Then
                     ErrMsg = "Please enter a valid 15 character GSTIN/UIN."
                 Else
-
+                    ErrMsg = ""
                 End If
                 lblProgress.Text = ErrMsg
 
@@ -205,8 +206,8 @@ Partial Public Class GSTINVerify
             pnlCapcha.BringToFront()
         End If
         txt_code.Text = ""
-        ' This replaces any GSTIN validation message written to lblProgress above.
-        lblProgress.Text = "Please Wait"
+        ' A GSTIN validation message written to lblProgress above is kept.
+        If lblProgress.Text = "" Then lblProgress.Text = "Please Wait"
         lblCount.Text = cArrIndex & "/" & UserArr.Count
         If OptionFlag = 1 Then
             pnlProfileDet.Visible = False
