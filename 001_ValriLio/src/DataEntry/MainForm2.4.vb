@@ -540,6 +540,7 @@ giarm5:
 
                                 _pendingItems = Driver.FindElements(By.ClassName(StringTable.GetString11540))
                                 If _pendingItems.Count > 0 Then
+                                    _captchaText = StringTable.EmptyText
                                     For Each el As IWebElement In _pendingItems
                                         If el.Text <> StringTable.EmptyText Then
                                             _captchaText = el.Text & StringTable.CachedText1528
@@ -572,29 +573,36 @@ giarm5:
                             End Try
 
 
-                            ' Each download is requested again until the request succeeds, then
-                            ' the code waits for the file to appear.
+                            ' Each download is requested again, a limited number of times, until the
+                            ' request succeeds, then the code waits a limited time for the file to
+                            ' appear.
                             If nilai = 2 Or nilai = 0 Then
+                                Dim tunggu As Integer = 0
 giar5:
                                 If ActivityLog.Perform(StringTable.GetCachedString2989, StringTable.GetCachedString2968, StringTable.GetCachedString26507, StringTable.EmptyText, False, False) = True Then
 
 giar5a:
                                     Driver.Manage.Timeouts.ImplicitlyWait(TimeSpan.FromMilliseconds(1000))
-                                    ' Control leaves this wait only once the file exists; a
-                                    ' message then reports the full file name.
+                                    ' Control leaves this wait once the file exists or the wait
+                                    ' runs out; a message reports the full file name if it exists.
                                     If FileHelper.FileSystem.FileExists(Gstin & StringTable.GetCachedString26505) Then
                                         MsgBox(StringTable.GetCachedString26508 & Gstin & StringTable.GetCachedString26505, MsgBoxStyle.Information)
 
                                     Else
-                                        GoTo giar5a
+                                        Thread.Sleep(1000)
+                                        tunggu += 1
+                                        If tunggu < 60 Then GoTo giar5a
                                     End If
                                 Else
-                                    GoTo giar5
+                                    Thread.Sleep(1000)
+                                    tunggu += 1
+                                    If tunggu < 60 Then GoTo giar5
                                 End If
                             End If
                             ' The second file is handled the same way as the first, after the
                             ' first has finished.
                             If nilai = 3 Or nilai = 0 Then
+                                Dim tunggu As Integer = 0
 giar5b:
                                 If ActivityLog.Perform(StringTable.GetCachedString2989, StringTable.GetCachedString2968, StringTable.GetCachedString26509, StringTable.EmptyText, False, False) = True Then
 
@@ -604,10 +612,14 @@ giar5c:
                                         MsgBox(StringTable.GetCachedString26510 & Gstin & StringTable.GetCachedString26506, MsgBoxStyle.Information)
 
                                     Else
-                                        GoTo giar5c
+                                        Thread.Sleep(1000)
+                                        tunggu += 1
+                                        If tunggu < 60 Then GoTo giar5c
                                     End If
                                 Else
-                                    GoTo giar5b
+                                    Thread.Sleep(1000)
+                                    tunggu += 1
+                                    If tunggu < 60 Then GoTo giar5b
                                 End If
                             End If
 
@@ -734,6 +746,7 @@ giarm6:
 
                                 _pendingItems = Driver.FindElements(By.ClassName(StringTable.GetString11540))
                                 If _pendingItems.Count > 0 Then
+                                    _captchaText = StringTable.EmptyText
                                     For Each el As IWebElement In _pendingItems
                                         If el.Text <> StringTable.EmptyText Then
                                             _captchaText = el.Text & StringTable.CachedText1528
@@ -765,6 +778,7 @@ giarm6:
 
 
                             If nilai = 2 Or nilai = 0 Then
+                                Dim tunggu As Integer = 0
 giar6:
                                 If ActivityLog.Perform(StringTable.GetCachedString2989, StringTable.GetCachedString2968, StringTable.GetCachedString26519, StringTable.EmptyText, False, False) = True Then
 
@@ -774,13 +788,18 @@ giar6a:
                                         MsgBox(StringTable.GetCachedString26520 & Gstin & StringTable.GetCachedString26517, MsgBoxStyle.Information)
 
                                     Else
-                                        GoTo giar6a
+                                        Thread.Sleep(1000)
+                                        tunggu += 1
+                                        If tunggu < 60 Then GoTo giar6a
                                     End If
                                 Else
-                                    GoTo giar6
+                                    Thread.Sleep(1000)
+                                    tunggu += 1
+                                    If tunggu < 60 Then GoTo giar6
                                 End If
                             End If
                             If nilai = 3 Or nilai = 0 Then
+                                Dim tunggu As Integer = 0
 giar6b:
                                 ' This request uses a different second argument from the first
                                 ' download request, so the two calls are not interchangeable.
@@ -792,10 +811,14 @@ giar6c:
                                         MsgBox(StringTable.GetCachedString26522 & Gstin & StringTable.GetCachedString26518, MsgBoxStyle.Information)
 
                                     Else
-                                        GoTo giar6c
+                                        Thread.Sleep(1000)
+                                        tunggu += 1
+                                        If tunggu < 60 Then GoTo giar6c
                                     End If
                                 Else
-                                    GoTo giar6b
+                                    Thread.Sleep(1000)
+                                    tunggu += 1
+                                    If tunggu < 60 Then GoTo giar6b
                                 End If
                             End If
 
@@ -856,6 +879,7 @@ giarm7:
 
                                 _pendingItems = Driver.FindElements(By.ClassName(StringTable.GetString11540))
                                 If _pendingItems.Count > 0 Then
+                                    _captchaText = StringTable.EmptyText
                                     For Each el As IWebElement In _pendingItems
                                         ' Texts that contain this value after upper-casing are
                                         ' skipped and never count as an error.
@@ -891,6 +915,7 @@ giarm7:
 
 
                             If nilai = 2 Or nilai = 0 Then
+                                Dim tunggu As Integer = 0
 giar7:
                                 If ActivityLog.Perform(StringTable.GetCachedString2989, StringTable.GetString11670, StringTable.GetCachedString26534, StringTable.EmptyText, False, False) = True Then
 
@@ -900,13 +925,18 @@ giar7a:
                                         MsgBox(StringTable.GetCachedString26535 & Gstin & StringTable.GetCachedString26532, MsgBoxStyle.Information)
 
                                     Else
-                                        GoTo giar7a
+                                        Thread.Sleep(1000)
+                                        tunggu += 1
+                                        If tunggu < 60 Then GoTo giar7a
                                     End If
                                 Else
-                                    GoTo giar7
+                                    Thread.Sleep(1000)
+                                    tunggu += 1
+                                    If tunggu < 60 Then GoTo giar7
                                 End If
                             End If
                             If nilai = 3 Or nilai = 0 Then
+                                Dim tunggu As Integer = 0
 giar7b:
                                 ' This call uses the same element argument as the second download
                                 ' in mode 6.
@@ -918,10 +948,14 @@ giar7c:
                                         MsgBox(StringTable.GetCachedString26536 & Gstin & StringTable.GetCachedString26533, MsgBoxStyle.Information)
 
                                     Else
-                                        GoTo giar7c
+                                        Thread.Sleep(1000)
+                                        tunggu += 1
+                                        If tunggu < 60 Then GoTo giar7c
                                     End If
                                 Else
-                                    GoTo giar7b
+                                    Thread.Sleep(1000)
+                                    tunggu += 1
+                                    If tunggu < 60 Then GoTo giar7b
                                 End If
                             End If
 

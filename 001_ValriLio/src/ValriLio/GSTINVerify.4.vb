@@ -416,6 +416,7 @@ PeriodFill:
                         Try
                             ErrList = ch.FindElements(By.ClassName("err"))
                             If ErrList.Count > 0 Then
+                                ErrMsg = ""
                                 For Each ele As OpenQA.Selenium.IWebElement In ErrList
                                     If ele.Text <> "" Then ErrMsg = ele.Text & vbCrLf
                                 Next
@@ -446,9 +447,10 @@ PeriodFill:
                         End Try
                         If xR = 2 Or xR = 0 Then
                             ' The outer loop retries the click until the button is found. The
-                            ' inner loop exits only once the file exists. ImplicitlyWait only sets
-                            ' the element lookup timeout and does not pause, so the check repeats
-                            ' without delay.
+                            ' inner loop exits once the file exists. ImplicitlyWait only sets the
+                            ' element lookup timeout and does not pause, so each pass sleeps a
+                            ' second and both loops together give up after 60 passes.
+                            Dim xWait As Integer = 0
                             Do
                                 If ElementClick("button", "id", "pdf", "", False, False) Then
                                     Do
@@ -457,14 +459,19 @@ PeriodFill:
                                             MsgBox(" Electronic Cash Ledger Details PDF file downloaded !" & vbCrLf & "Filepath:" & DOWNLOADPATH & "\ElectronicCashLedger.pdf", MsgBoxStyle.Information)
                                             Exit Do
                                         End If
-                                    Loop
+                                        System.Threading.Thread.Sleep(1000)
+                                        xWait += 1
+                                    Loop While xWait < 60
                                     Exit Do
                                 End If
-                            Loop
+                                System.Threading.Thread.Sleep(1000)
+                                xWait += 1
+                            Loop While xWait < 60
                         End If
                         If xR = 3 Or xR = 0 Then
                             ' The CSV download follows the same pattern: retry the click, then
                             ' poll until the file named here exists.
+                            Dim xWait As Integer = 0
                             Do
                                 If ElementClick("button", "id", "excel", "", False, False) Then
                                     Do
@@ -473,10 +480,14 @@ PeriodFill:
                                             MsgBox(" Electronic Cash Ledger Details CSV file downloaded !" & vbCrLf & "Filepath:" & DOWNLOADPATH & "\Electronic_Cash_Ledger.csv", MsgBoxStyle.Information)
                                             Exit Do
                                         End If
-                                    Loop
+                                        System.Threading.Thread.Sleep(1000)
+                                        xWait += 1
+                                    Loop While xWait < 60
                                     Exit Do
                                 End If
-                            Loop
+                                System.Threading.Thread.Sleep(1000)
+                                xWait += 1
+                            Loop While xWait < 60
                         End If
                         ch.Navigate.GoToUrl("https://services.gst.gov.in/services/logout")
                         ch.Manage().Timeouts().ImplicitlyWait(TimeSpan.FromSeconds(5))
@@ -578,6 +589,7 @@ PeriodFill1:
                         Try
                             ErrList = ch.FindElements(By.ClassName("err"))
                             If ErrList.Count > 0 Then
+                                ErrMsg = ""
                                 For Each ele As OpenQA.Selenium.IWebElement In ErrList
                                     If ele.Text <> "" Then ErrMsg = ele.Text & vbCrLf
                                 Next
@@ -608,6 +620,7 @@ PeriodFill1:
                         ' The button with id "expandall" is the one clicked to produce the
                         ' credit-ledger PDF. Its download is polled under this exact file name.
                         If xR = 2 Or xR = 0 Then
+                            Dim xWait As Integer = 0
                             Do
                                 If ElementClick("button", "id", "expandall", "", False, False) Then
                                     Do
@@ -616,12 +629,17 @@ PeriodFill1:
                                             MsgBox(" Electronic Credit Ledger Details PDF file downloaded !" & vbCrLf & "Filepath:" & DOWNLOADPATH & "\ElectronicCreditLedger.pdf", MsgBoxStyle.Information)
                                             Exit Do
                                         End If
-                                    Loop
+                                        System.Threading.Thread.Sleep(1000)
+                                        xWait += 1
+                                    Loop While xWait < 60
                                     Exit Do
                                 End If
-                            Loop
+                                System.Threading.Thread.Sleep(1000)
+                                xWait += 1
+                            Loop While xWait < 60
                         End If
                         If xR = 3 Or xR = 0 Then
+                            Dim xWait As Integer = 0
                             Do
                                 If ElementClick("button", "data-ng-click", "downloadExcel()", "", False, False) Then
                                     Do
@@ -630,10 +648,14 @@ PeriodFill1:
                                             MsgBox(" Electronic Credit Ledger Details CSV file downloaded !" & vbCrLf & "Filepath:" & DOWNLOADPATH & "\ElectronicCreditLedger.csv", MsgBoxStyle.Information)
                                             Exit Do
                                         End If
-                                    Loop
+                                        System.Threading.Thread.Sleep(1000)
+                                        xWait += 1
+                                    Loop While xWait < 60
                                     Exit Do
                                 End If
-                            Loop
+                                System.Threading.Thread.Sleep(1000)
+                                xWait += 1
+                            Loop While xWait < 60
                         End If
                         WebUrlTimer.Enabled = False
                         ch.Navigate.GoToUrl("https://services.gst.gov.in/services/logout")
@@ -678,6 +700,7 @@ Label:
                         Try
                             ErrList = ch.FindElements(By.ClassName("err"))
                             If ErrList.Count > 0 Then
+                                ErrMsg = ""
                                 For Each ele As OpenQA.Selenium.IWebElement In ErrList
                                     ' Error-styled texts containing "NOTE" are skipped, so
                                     ' informational notes do not trigger a retry.
@@ -710,6 +733,7 @@ Label:
                         Catch
                         End Try
                         If xR = 2 Or xR = 0 Then
+                            Dim xWait As Integer = 0
                             Do
                                 If ElementClick("button", "data-ng-click", "rtdtlpdf()", "", False, False) Then
                                     Do
@@ -718,12 +742,17 @@ Label:
                                             MsgBox(" Electronic Libility Ledger Details PDF file downloaded !" & vbCrLf & "Filepath:" & DOWNLOADPATH & "\ElectronicLiabilityRegister.pdf", MsgBoxStyle.Information)
                                             Exit Do
                                         End If
-                                    Loop
+                                        System.Threading.Thread.Sleep(1000)
+                                        xWait += 1
+                                    Loop While xWait < 60
                                     Exit Do
                                 End If
-                            Loop
+                                System.Threading.Thread.Sleep(1000)
+                                xWait += 1
+                            Loop While xWait < 60
                         End If
                         If xR = 3 Or xR = 0 Then
+                            Dim xWait As Integer = 0
                             Do
                                 If ElementClick("button", "data-ng-click", "downloadExcel()", "", False, False) Then
                                     Do
@@ -732,10 +761,14 @@ Label:
                                             MsgBox(" Electronic Libility Ledger Details CSV file downloaded !" & vbCrLf & "Filepath:" & DOWNLOADPATH & "\Electronic Liability Register Electronic_Liability_Register.csv", MsgBoxStyle.Information)
                                             Exit Do
                                         End If
-                                    Loop
+                                        System.Threading.Thread.Sleep(1000)
+                                        xWait += 1
+                                    Loop While xWait < 60
                                     Exit Do
                                 End If
-                            Loop
+                                System.Threading.Thread.Sleep(1000)
+                                xWait += 1
+                            Loop While xWait < 60
                         End If
                         WebUrlTimer.Enabled = False
                         ch.Navigate.GoToUrl("https://services.gst.gov.in/services/logout")
