@@ -201,11 +201,12 @@ Partial Public Class MainForm2
                         Catch ex As Exception
                         End Try
                         ' An empty read is retried until three attempts have been made. A false
-                        ' log check repeats the loop without counting an attempt.
+                        ' log check also counts as an attempt.
                         attempts += 1
                         If result.Count = 0 And attempts < 3 Then Continue Do
                     Else
-                        Continue Do
+                        attempts += 1
+                        If attempts < 3 Then Continue Do
                     End If
                     Exit Do
                 Else
@@ -227,18 +228,18 @@ Partial Public Class MainForm2
             GetTrackStatusGrid().Rows.Clear()
             For i As Integer = 0 To rows.Count - 1 Step 7
                 Try
-                    If _cachedKey <> StringTable.DefaultText() And Not _cachedKey.ToUpper = rows.Item(i + 1).ToString.ToUpper.Trim Then
+                    If _cachedKey <> StringTable.DefaultText() AndAlso Not _cachedKey.ToUpper = rows.Item(i + 1).ToString.ToUpper.Trim Then
                         Continue For
                     End If
-                    If _secondFilter <> StringTable.DefaultText() And Not _secondFilter.ToUpper = rows.Item(i + 2).ToString.ToUpper.Trim Then
+                    If _secondFilter <> StringTable.DefaultText() AndAlso Not _secondFilter.ToUpper = rows.Item(i + 2).ToString.ToUpper.Trim Then
                         Continue For
                     End If
-                    If _profileJson <> StringTable.DefaultText() And Not _profileJson.ToUpper = rows.Item(i + 3).ToString.ToUpper.Trim Then
+                    If _profileJson <> StringTable.DefaultText() AndAlso Not _profileJson.ToUpper = rows.Item(i + 3).ToString.ToUpper.Trim Then
                         Continue For
                     End If
 
                 Catch ex As Exception
-
+                    Continue For
                 End Try
                 ' rowIndex counts only the rows added. Skipped records leave gaps in i, so i / 7
                 ' would not give the grid row.

@@ -138,8 +138,7 @@ Partial Public Class GSTINVerify
                     StopSt = (xpageAct.Text = PageNo)
                 End If
                 If StopSt = True Or PageNo = "" Then
-                    ' A missing table sends the loop round again without counting an attempt, so
-                    ' only reads that find the table use up retries.
+                    ' A missing table counts as an attempt too, like a read that finds nothing.
                     If ElementCheck("table", "data-ng-table", "NAME", "", "", False) Then
                         Dim xTab As IWebElement = ch.FindElementByXPath("//table[@data-ng-table='NAME']")
                         Try
@@ -155,8 +154,6 @@ Partial Public Class GSTINVerify
 
                         End Try
 
-                    Else
-                        Continue While
                     End If
                 Else
                     GoTo NextPage
@@ -185,12 +182,12 @@ NextPage:
                 Try
                     ' An empty filter matches everything. Otherwise the match is exact after trim
                     ' and ignores case.
-                    If RetTypeStr <> "" And RetTypeStr.ToUpper <> xRetVal(i + 1).ToString.ToUpper.Trim Then Continue For
-                    If FinYearStr <> "" And FinYearStr.ToUpper <> xRetVal(i + 2).ToString.ToUpper.Trim Then Continue For
-                    If TaxPeriodStr <> "" And TaxPeriodStr.ToUpper <> xRetVal(i + 3).ToString.ToUpper.Trim Then Continue For
+                    If RetTypeStr <> "" AndAlso RetTypeStr.ToUpper <> xRetVal(i + 1).ToString.ToUpper.Trim Then Continue For
+                    If FinYearStr <> "" AndAlso FinYearStr.ToUpper <> xRetVal(i + 2).ToString.ToUpper.Trim Then Continue For
+                    If TaxPeriodStr <> "" AndAlso TaxPeriodStr.ToUpper <> xRetVal(i + 3).ToString.ToUpper.Trim Then Continue For
 
                 Catch ex As Exception
-
+                    Continue For
                 End Try
                 ' xRow counts only the rows kept, because skipped records leave no grid row, so it
                 ' differs from i / 7.
