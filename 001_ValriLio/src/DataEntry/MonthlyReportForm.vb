@@ -591,6 +591,8 @@ Namespace DataEntry
 
                     ' The second group takes the figures from source positions 21 to 39, skipping
                     ' every fifth position as the first group does.
+                    Arr_Col2 = New Object(Arr_Col2.Length - 1) {}
+
                     Arr_Col2(0) = Math.Round(ReportBuilder.Parameters(j)(21), 0)
 
                     Arr_Col2(1) = Math.Round(ReportBuilder.Parameters(j)(22), 0)
@@ -691,7 +693,7 @@ Namespace DataEntry
 
                 ALt.Add(New Object() {StringTable.LookupString23208(), TArr.Clone()})
 
-                TArr2(0) = ALt2
+                TArr2(0) = ALt3
 
                 ALt.Add(New Object() {StringTable.LookupString23209(), TArr2.Clone()})
 
