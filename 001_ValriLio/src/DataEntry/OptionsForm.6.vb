@@ -72,8 +72,12 @@ Partial Public Class OptionsForm
                 ' Load from receiving a path that is not there.
                 If GetFilePathTextbox().Text.Trim <> StringTable.DefaultText() Then
                     If My.Computer.FileSystem.FileExists(Me.GetFilePathTextbox().Text.Trim()) Then
-                        GetPreviewPicture().Load(GetFilePathTextbox().Text.Trim())
-                        GetPreviewPicture().Visible = True
+                        Try
+                            GetPreviewPicture().Load(GetFilePathTextbox().Text.Trim())
+                            GetPreviewPicture().Visible = True
+                        Catch ex As Exception
+                            MsgBox(Err.Description, MsgBoxStyle.Critical)
+                        End Try
                     End If
                 End If
         End Select

@@ -227,7 +227,11 @@ Partial Public Class GSTSetup
 
     Private Sub BtnIBrw1_Click(sender As Object, e As EventArgs) Handles BtnIBrw1.Click
         Browse(TxtIPath1)
-        If My.Computer.FileSystem.FileExists(TxtIPath1.Text.Trim) Then PictureBox2.Load(TxtIPath1.Text.Trim) : PictureBox2.Visible = True
+        Try
+            If My.Computer.FileSystem.FileExists(TxtIPath1.Text.Trim) Then PictureBox2.Load(TxtIPath1.Text.Trim) : PictureBox2.Visible = True
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     ''' <summary>The company's font for the invoice heading, shown in lblCompFont until saved.</summary>
