@@ -26,9 +26,9 @@ Public Class PartyEntryForm
         ElseIf GridPanel.Enabled Then
             If e.KeyCode = Keys.F2 Then
                 Btnnew_Click(sender, e)
-            ElseIf e.KeyCode = Keys.F3 Then
+            ElseIf e.KeyCode = Keys.F3 AndAlso ModifyButton.Enabled Then
                 Btnmod_Click(sender, e)
-            ElseIf e.KeyCode = Keys.F4 Then
+            ElseIf e.KeyCode = Keys.F4 AndAlso RemoveButton.Enabled Then
                 Btnrem_Click(sender, e)
             End If
         ElseIf EntryPanel.Enabled Then
@@ -94,7 +94,7 @@ Public Class PartyEntryForm
             ' The group code is written even while its box is hidden.
             DataHelpers.sv(DataHelpers.ConnectionHolder.connectionString, StringTable.StringAt19970() & GroupCodeBox.Text.Trim.Replace("'", "''") & StringTable.GetString1135() & tBILLNO, False, True, StringTable.BlankText())
             DataHelpers.sv(DataHelpers.ConnectionHolder.connectionString, StringTable.StringAt19971() & IIf(GoodsRadio.Checked, StringTable.GoodsTypeCode(), StringTable.CachedText1437()) & StringTable.GetString1135() & tBILLNO, False, True, StringTable.BlankText())
-            DataHelpers.sv(DataHelpers.ConnectionHolder.connectionString, StringTable.StringAt19972() & UnitCombo.Text.Trim & StringTable.GetString1135() & tBILLNO, False, True, StringTable.BlankText())
+            DataHelpers.sv(DataHelpers.ConnectionHolder.connectionString, StringTable.StringAt19972() & UnitCombo.Text.Trim.Replace("'", "''") & StringTable.GetString1135() & tBILLNO, False, True, StringTable.BlankText())
             FillGrid()
 
             ' After a modify the form returns to the grid. After an add it clears itself for
@@ -114,6 +114,8 @@ Public Class PartyEntryForm
 
         ParticularTextBox.Text = StringTable.BlankText()
         PartyNameBox.Text = StringTable.BlankText()
+        GroupCodeBox.Text = StringTable.BlankText()
+        GstApplicableCheck.Checked = False
 
         ' Service is the default type, matching the designer.
         Me.ServiceRadio.Checked = True
@@ -143,12 +145,17 @@ Public Class PartyEntryForm
                         DataHelpers.sv(DataHelpers.ConnectionHolder.connectionString, StringTable.StringAt19980() & EntryGrid.CurrentRow.Cells(SerialNoColumn.Name).Value, True, True, StringTable.BlankText())
                         ' The row is dropped from the grid directly, without reloading it.
                         EntryGrid.Rows.RemoveAt(EntryGrid.CurrentRow.Index)
+                        If EntryGrid.RowCount = 0 Then
+                            ModifyButton.Enabled = False
+                            RemoveButton.Enabled = False
+                        End If
                     Else
                         MsgBox(StringTable.StringAt19981(), MsgBoxStyle.Information)
                     End If
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         EntryGrid.Focus()
     End Sub
