@@ -17,7 +17,7 @@ Public Class PartyLedgerForm
     Private Sub my_Key_Down_Event(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F11 And Pnlgrid.Visible Then
             ChkAll.Checked = Not ChkAll.Checked
-        ElseIf e.KeyCode = Keys.F5 Then
+        ElseIf e.KeyCode = Keys.F5 AndAlso BtnImp.Enabled Then
             ImpParties(sender, e)
         ElseIf e.KeyCode = Keys.Escape Then
             BtnExit_Click(sender, e)
@@ -80,7 +80,7 @@ Public Class PartyLedgerForm
                             ErrDetails = False
                         End If
                         If ErrDetails Then
-                            RetVal = DataHelpers.GetValueFromDBToStr(DataHelpers.DataConnection.myORCLDB, StringTable.LazyString2215() & dgDSC.Rows(S1).Cells(dgxCANAME.Name).Value.ToString.Trim() & StringTable.GetString1059(), True)
+                            RetVal = DataHelpers.GetValueFromDBToStr(DataHelpers.DataConnection.myORCLDB, StringTable.LazyString2215() & QuoteText(dgDSC.Rows(S1).Cells(dgxCANAME.Name).Value.ToString.Trim()) & StringTable.GetString1059(), True)
                             If RetVal > 0 Then
                                 MsgText = StringTable.GetString23818() & dgDSC.Rows(S1).Cells(dgxCANAME.Name).Value.ToString.Trim() & StringTable.LookupString23549()
                                 My.Computer.FileSystem.WriteAllText(Application.StartupPath & StringTable.GetString23817(), MsgText, True)
@@ -91,13 +91,13 @@ Public Class PartyLedgerForm
                             'If New Party Then Procedure for the same
                             If RetVal <= 0 Then
                                 RetVal = DataHelpers.GetNewSerial(DataHelpers.DataConnection.myORCLDB, StringTable.LazyString2009(), -1)
-                                DataHelpers.ExeCuteSQLQuery(DataHelpers.DataConnection.myORCLDB, StringTable.StringEntry10941() & RetVal & StringTable.GetString1160() & dgDSC.Rows(S1).Cells(dgxCANAME.Name).Value & StringTable.GetString1129(), True, False, StringTable.EmptyText())
+                                DataHelpers.ExeCuteSQLQuery(DataHelpers.DataConnection.myORCLDB, StringTable.StringEntry10941() & RetVal & StringTable.GetString1160() & QuoteText(dgDSC.Rows(S1).Cells(dgxCANAME.Name).Value) & StringTable.GetString1129(), True, False, StringTable.EmptyText())
 
-                                MsgCaption = StringTable.GetString23821() & dgDSC.Rows(S1).Cells(dgxCANAME.Name).Value & StringTable.LazyString2233() & BalanceTools.Choice29 & StringTable.GetString23822()
-                                MsgCaption = MsgCaption + StringTable.LazyString2235() & dgDSC.Rows(S1).Cells(dgxREFBY.Name).Value & StringTable.GetString23823()
+                                MsgCaption = StringTable.GetString23821() & QuoteText(dgDSC.Rows(S1).Cells(dgxCANAME.Name).Value) & StringTable.LazyString2233() & BalanceTools.Choice29 & StringTable.GetString23822()
+                                MsgCaption = MsgCaption + StringTable.LazyString2235() & QuoteText(dgDSC.Rows(S1).Cells(dgxREFBY.Name).Value) & StringTable.GetString23823()
                                 MsgCaption = MsgCaption + StringTable.GetString23824()
                                 MsgCaption = MsgCaption + StringTable.GetString23825()
-                                MsgCaption = MsgCaption + StringTable.LazyString2240() & dgDSC.Rows(S1).Cells(dgxAREA.Name).Value & StringTable.SqlJoin1() & dgDSC.Rows(S1).Cells(dgxCITY.Name).Value & StringTable.GetString23826()
+                                MsgCaption = MsgCaption + StringTable.LazyString2240() & QuoteText(dgDSC.Rows(S1).Cells(dgxAREA.Name).Value) & StringTable.SqlJoin1() & QuoteText(dgDSC.Rows(S1).Cells(dgxCITY.Name).Value) & StringTable.GetString23826()
                                 MsgCaption = MsgCaption + StringTable.GetString23827()
 
                                 MsgCaption = MsgCaption + StringTable.LazyString2246() & dgDSC.Rows(S1).Cells(dgxmobile.Name).Value & StringTable.SqlJoin2() & dgDSC.Rows(S1).Cells(dgxemail.Name).Value & StringTable.GetString1059()
@@ -121,7 +121,6 @@ Public Class PartyLedgerForm
                                 DataHelpers.ExeCuteSQLQuery(DataHelpers.DataConnection.myORCLDB, MsgCaption, True, False, StringTable.EmptyText())
 
                             End If
-                            DataHelpers.ExeCuteSQLQuery(DataHelpers.DataConnection.myORCLDB, MsgCaption, True, False, StringTable.EmptyText())
                         End If
                     End If
                 End If
@@ -162,12 +161,12 @@ Public Class PartyLedgerForm
                             'If New Party Then Procedure for the same
                             If RetVal <= 0 Then
                                 RetVal = DataHelpers.GetNewSerial(DataHelpers.DataConnection.myORCLDB, StringTable.LazyString2009(), -1)
-                                DataHelpers.ExeCuteSQLQuery(DataHelpers.DataConnection.myORCLDB, StringTable.StringEntry10941() & RetVal & StringTable.GetString1160() & DgLedger.Rows(S1).Cells(DgNAME.Name).Value & StringTable.GetString1129(), True, False, StringTable.EmptyText())
-                                MsgCaption = StringTable.GetString23821() & DgLedger.Rows(S1).Cells(DgNAME.Name).Value & StringTable.LazyString2233() & BalanceTools.Choice29 & StringTable.GetString23822()
-                                MsgCaption = MsgCaption + StringTable.LazyString2235() & DgLedger.Rows(S1).Cells(DgContactPerson.Name).Value & StringTable.SqlJoin3() & DgLedger.Rows(S1).Cells(DgAddress1.Name).Value & StringTable.SqlJoin4() & DgLedger.Rows(S1).Cells(Dgaddress2.Name).Value & StringTable.GetString1059()
+                                DataHelpers.ExeCuteSQLQuery(DataHelpers.DataConnection.myORCLDB, StringTable.StringEntry10941() & RetVal & StringTable.GetString1160() & QuoteText(DgLedger.Rows(S1).Cells(DgNAME.Name).Value) & StringTable.GetString1129(), True, False, StringTable.EmptyText())
+                                MsgCaption = StringTable.GetString23821() & QuoteText(DgLedger.Rows(S1).Cells(DgNAME.Name).Value) & StringTable.LazyString2233() & BalanceTools.Choice29 & StringTable.GetString23822()
+                                MsgCaption = MsgCaption + StringTable.LazyString2235() & QuoteText(DgLedger.Rows(S1).Cells(DgContactPerson.Name).Value) & StringTable.SqlJoin3() & QuoteText(DgLedger.Rows(S1).Cells(DgAddress1.Name).Value) & StringTable.SqlJoin4() & QuoteText(DgLedger.Rows(S1).Cells(Dgaddress2.Name).Value) & StringTable.GetString1059()
                                 MsgCaption = MsgCaption + StringTable.GetString23824()
                                 MsgCaption = MsgCaption + StringTable.GetString23825()
-                                MsgCaption = MsgCaption + StringTable.LazyString2240() & DgLedger.Rows(S1).Cells(DgAREA.Name).Value & StringTable.SqlJoin1() & DgLedger.Rows(S1).Cells(DgCITY.Name).Value & StringTable.SqlJoin5() & DgLedger.Rows(S1).Cells(DgPincode.Name).Value & StringTable.GetString1059()
+                                MsgCaption = MsgCaption + StringTable.LazyString2240() & QuoteText(DgLedger.Rows(S1).Cells(DgAREA.Name).Value) & StringTable.SqlJoin1() & QuoteText(DgLedger.Rows(S1).Cells(DgCITY.Name).Value) & StringTable.SqlJoin5() & DgLedger.Rows(S1).Cells(DgPincode.Name).Value & StringTable.GetString1059()
                                 MsgCaption = MsgCaption + StringTable.LazyString2241() & DgLedger.Rows(S1).Cells(DgStd.Name).Value & StringTable.LazyString2243() & DgLedger.Rows(S1).Cells(DgPhone1.Name).Value & StringTable.GetString1059()
                                 MsgCaption = MsgCaption + StringTable.LazyString2246() & DgLedger.Rows(S1).Cells(Dgmobile.Name).Value & StringTable.SqlJoin2() & DgLedger.Rows(S1).Cells(DgEMAIL.Name).Value & StringTable.GetString1059()
                                 MsgCaption = MsgCaption + StringTable.GetString23828()
@@ -176,7 +175,7 @@ Public Class PartyLedgerForm
                                 MsgCaption = MsgCaption + StringTable.GetString23830()
                                 MsgCaption = MsgCaption + StringTable.GetString23831()
 
-                                MsgCaption = MsgCaption + StringTable.LazyString2259() & DgLedger.Rows(S1).Cells(Dgremarks.Name).Value & StringTable.GetString23842()
+                                MsgCaption = MsgCaption + StringTable.LazyString2259() & QuoteText(DgLedger.Rows(S1).Cells(Dgremarks.Name).Value) & StringTable.GetString23842()
                                 MsgCaption = MsgCaption + StringTable.GetString23833()
                                 MsgCaption = MsgCaption + StringTable.GetString23834()
                                 MsgCaption = MsgCaption + StringTable.GetString23835()
@@ -221,6 +220,11 @@ Public Class PartyLedgerForm
         For S1 As Int32 = 0 To DgLedger.RowCount - 1
             DgLedger.Item(StringTable.LookupString23538(), S1).Value = ChkAll.Checked
         Next
+        If _isSummaryMode Then
+            For S1 As Int32 = 0 To dgDSC.RowCount - 1
+                dgDSC.Item(DgXMark.Name, S1).Value = ChkAll.Checked
+            Next
+        End If
     End Sub
 
     Private Sub GridRefresh()
@@ -240,11 +244,15 @@ Public Class PartyLedgerForm
         End If
     End Sub
 
+    Private Shared Function QuoteText(v As Object) As String
+        Return Convert.ToString(v).Replace("'", "''")
+    End Function
+
     Public Sub LoadData()
+        Dim oCmd As OleDbCommand = Nothing
+        Dim oReader As OleDbDataReader = Nothing
         Try
-            Dim oCmd As OleDbCommand = Nothing
             Dim oBS As New BindingSource
-            Dim oReader As OleDbDataReader
             Dim rowIndex As Integer = 0
             Dim TotalRows As Integer = 0
             If mySQLState.IndexOf(StringTable.GetStringSlot2361()) > 0 Then
@@ -332,6 +340,8 @@ Public Class PartyLedgerForm
             GridRefresh()
         Catch
             MsgBox(Err.Description, vbCritical, Err.Source)
+            If oReader IsNot Nothing Then oReader.Close()
+            If oCmd IsNot Nothing Then oCmd.Dispose()
         End Try
     End Sub
 End Class
