@@ -19,9 +19,9 @@ Public Class PartyMasterForm
             Dim DbAcId As Integer
             Dim CrAcId As Integer
             For imgCntr = 0 To DGrdLst.RowCount - 1
-                DbAcId = CInt(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.LazyString26016() & DGrdLst.Item(DgDbNm.Name, imgCntr).Value & StringTable.GetString1059(), True))
-                CrAcId = CInt(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.LazyString26016() & DGrdLst.Item(DgCrNm.Name, imgCntr).Value & StringTable.GetString1059(), True))
-                Call DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedString15103() & CStr(DbAcId) & StringTable.LazyString2238() & CStr(CrAcId) & StringTable.LazyString2261() & DGrdLst.Item(DgDbNm.Name, imgCntr).Value & StringTable.LazyString2262() & DGrdLst.Item(DgCrNm.Name, imgCntr).Value & StringTable.GetString1135() & DGrdLst.Item(DgSRNO.Name, imgCntr).Value, True, True, StringTable.DefaultText())
+                DbAcId = CInt(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.LazyString26016() & Replace(CStr(DGrdLst.Item(DgDbNm.Name, imgCntr).Value), "'", "''") & StringTable.GetString1059(), True))
+                CrAcId = CInt(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.LazyString26016() & Replace(CStr(DGrdLst.Item(DgCrNm.Name, imgCntr).Value), "'", "''") & StringTable.GetString1059(), True))
+                Call DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.CachedString15103() & CStr(DbAcId) & StringTable.LazyString2238() & CStr(CrAcId) & StringTable.LazyString2261() & Replace(CStr(DGrdLst.Item(DgDbNm.Name, imgCntr).Value), "'", "''") & StringTable.LazyString2262() & Replace(CStr(DGrdLst.Item(DgCrNm.Name, imgCntr).Value), "'", "''") & StringTable.GetString1135() & DGrdLst.Item(DgSRNO.Name, imgCntr).Value, True, True, StringTable.DefaultText())
                 If DGrdLst.Rows(imgCntr).DefaultCellStyle.BackColor = Color.MistyRose Then
                     Call DataHelpers.ExportRecords(0, CInt(DGrdLst.Item(DgSRNO.Name, imgCntr).Value))
                 End If
@@ -29,12 +29,12 @@ Public Class PartyMasterForm
             Next
         Else
             For imgCntr = 0 To DGrdLst.RowCount - 1
-                Call DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.LazyString26017() & Mid(CStr(DGrdLst.Item(DgGSTNO.Name, imgCntr).Value), 1, 15) & StringTable.StringEntry10764() & DGrdLst.Item(DgGREGTYPE.Name, imgCntr).Value & StringTable.GetString13125() & DGrdLst.Item(DgState.Name, imgCntr).Value & StringTable.LazyString26018() & GetInt(CStr(DGrdLst.Item(DgGREGTYPE.Name, imgCntr).Value)) & StringTable.GetString1121() & DGrdLst.Item(DgSRNO.Name, imgCntr).Value, True, True, StringTable.DefaultText())
+                Call DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.Connection, StringTable.LazyString26017() & Replace(Mid(CStr(DGrdLst.Item(DgGSTNO.Name, imgCntr).Value), 1, 15), "'", "''") & StringTable.StringEntry10764() & Replace(CStr(DGrdLst.Item(DgGREGTYPE.Name, imgCntr).Value), "'", "''") & StringTable.GetString13125() & Replace(CStr(DGrdLst.Item(DgState.Name, imgCntr).Value), "'", "''") & StringTable.LazyString26018() & GetInt(CStr(DGrdLst.Item(DgGREGTYPE.Name, imgCntr).Value)) & StringTable.GetString1121() & DGrdLst.Item(DgSRNO.Name, imgCntr).Value, True, True, StringTable.DefaultText())
                 If DGrdLst.Rows(imgCntr).DefaultCellStyle.BackColor = Color.MistyRose Then
                     Call DataHelpers.ExportRecords(0, CInt(DGrdLst.Item(DgSRNO.Name, imgCntr).Value))
                 End If
                 Global.App.Forms2.MainForm.ProgressForm.StepProgress()
-                Call DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LazyString26019() & Mid(CStr(DGrdLst.Item(DgGSTNO.Name, imgCntr).Value), 1, 15) & StringTable.GetString1135() & DGrdLst.Item(DgSRNO.Name, imgCntr).Value, True, True, StringTable.DefaultText())
+                Call DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LazyString26019() & Replace(Mid(CStr(DGrdLst.Item(DgGSTNO.Name, imgCntr).Value), 1, 15), "'", "''") & StringTable.GetString1135() & DGrdLst.Item(DgSRNO.Name, imgCntr).Value, True, True, StringTable.DefaultText())
             Next
         End If
 
