@@ -52,14 +52,14 @@ Public Class RateGridForm
                 ' last ends: dates at 1 and 12 (10 chars), amounts at 23, 32, 41, 50 and 59 (8
                 ' chars).
                 If strdisplay(i).Length > 60 Then
-                    RateGrid.Rows.Add(1)
-                    RateGrid.Item(FromDateColumn.Index, i).Value = Mid(strdisplay(i), 1, 10).Trim
-                    RateGrid.Item(ToDateColumn.Index, i).Value = Mid(strdisplay(i), 12, 10).Trim
-                    RateGrid.Item(RtValueColumn.Index, i).Value = Mid(strdisplay(i), 23, 8).Trim
-                    RateGrid.Item(EcColumn.Index, i).Value = Mid(strdisplay(i), 32, 8).Trim
-                    RateGrid.Item(SheColumn.Index, i).Value = Mid(strdisplay(i), 41, 8).Trim
-                    RateGrid.Item(SbcColumn.Index, i).Value = Mid(strdisplay(i), 50, 8).Trim
-                    RateGrid.Item(KkcColumn.Index, i).Value = Mid(strdisplay(i), 59, 8).Trim
+                    Dim r As Integer = RateGrid.Rows.Add(1)
+                    RateGrid.Item(FromDateColumn.Index, r).Value = Mid(strdisplay(i), 1, 10).Trim
+                    RateGrid.Item(ToDateColumn.Index, r).Value = Mid(strdisplay(i), 12, 10).Trim
+                    RateGrid.Item(RtValueColumn.Index, r).Value = Mid(strdisplay(i), 23, 8).Trim
+                    RateGrid.Item(EcColumn.Index, r).Value = Mid(strdisplay(i), 32, 8).Trim
+                    RateGrid.Item(SheColumn.Index, r).Value = Mid(strdisplay(i), 41, 8).Trim
+                    RateGrid.Item(SbcColumn.Index, r).Value = Mid(strdisplay(i), 50, 8).Trim
+                    RateGrid.Item(KkcColumn.Index, r).Value = Mid(strdisplay(i), 59, 8).Trim
                 End If
             Next
 
