@@ -312,19 +312,19 @@ Module RecordImporter
     End Function
     Function ReplaceAliases(ByVal m As String) As String
         Dim re As String = m
-        If m.IndexOf(StringTable.GetString23762) > 0 Then re = m.Replace(StringTable.GetString23762, StringTable.GetString4785)
-        If m.IndexOf(StringTable.GetString23763) > 0 Then re = m.Replace(StringTable.GetString23763, StringTable.GetString4786)
-        If m.IndexOf(StringTable.GetString23764) > 0 Then re = m.Replace(StringTable.GetString23764, StringTable.GetString4787)
-        If m.IndexOf(StringTable.GetString23765) > 0 Then re = m.Replace(StringTable.GetString23765, StringTable.GetString4788)
+        If re.IndexOf(StringTable.GetString23762) >= 0 Then re = re.Replace(StringTable.GetString23762, StringTable.GetString4785)
+        If re.IndexOf(StringTable.GetString23763) >= 0 Then re = re.Replace(StringTable.GetString23763, StringTable.GetString4786)
+        If re.IndexOf(StringTable.GetString23764) >= 0 Then re = re.Replace(StringTable.GetString23764, StringTable.GetString4787)
+        If re.IndexOf(StringTable.GetString23765) >= 0 Then re = re.Replace(StringTable.GetString23765, StringTable.GetString4788)
 
-        If m.IndexOf(StringTable.DecodedText3118) > 0 Then re = m.Replace(StringTable.DecodedText3118, StringTable.GetString4789)
-        If m.IndexOf(StringTable.GetString23766) > 0 Then re = m.Replace(StringTable.GetString23766, StringTable.GetString4790)
-        If m.IndexOf(StringTable.GetString23767) > 0 Then re = m.Replace(StringTable.GetString23767, StringTable.GetString4791)
-        If m.IndexOf(StringTable.GetString23768) > 0 Then re = m.Replace(StringTable.GetString23768, StringTable.GetString4792)
-        If m.IndexOf(StringTable.GetString23769) > 0 Then re = m.Replace(StringTable.GetString23769, StringTable.GetString4793)
-        If m.IndexOf(StringTable.GetString23770) > 0 Then re = m.Replace(StringTable.GetString23770, StringTable.aPd)
-        If m.IndexOf(StringTable.GetString23771) > 0 Then re = m.Replace(StringTable.GetString23771, StringTable.GetString4794)
-        If m.IndexOf(StringTable.GetString23772) > 0 Then re = m.Replace(StringTable.GetString23772, StringTable.GetString4045)
+        If re.IndexOf(StringTable.DecodedText3118) >= 0 Then re = re.Replace(StringTable.DecodedText3118, StringTable.GetString4789)
+        If re.IndexOf(StringTable.GetString23766) >= 0 Then re = re.Replace(StringTable.GetString23766, StringTable.GetString4790)
+        If re.IndexOf(StringTable.GetString23767) >= 0 Then re = re.Replace(StringTable.GetString23767, StringTable.GetString4791)
+        If re.IndexOf(StringTable.GetString23768) >= 0 Then re = re.Replace(StringTable.GetString23768, StringTable.GetString4792)
+        If re.IndexOf(StringTable.GetString23769) >= 0 Then re = re.Replace(StringTable.GetString23769, StringTable.GetString4793)
+        If re.IndexOf(StringTable.GetString23770) >= 0 Then re = re.Replace(StringTable.GetString23770, StringTable.aPd)
+        If re.IndexOf(StringTable.GetString23771) >= 0 Then re = re.Replace(StringTable.GetString23771, StringTable.GetString4794)
+        If re.IndexOf(StringTable.GetString23772) >= 0 Then re = re.Replace(StringTable.GetString23772, StringTable.GetString4045)
 
 
         Return re

@@ -313,46 +313,45 @@ Module ImpModule
     End Function
 
     ''' <summary>
-    ''' Every test reads the original xDate and res is reassigned each time, so only the last
-    ''' matching month survives. A name at index 0 is not replaced.
+    ''' Each test reads res, so every month name in the text is replaced, including one at index 0.
     ''' </summary>
     Function ReplMonth(ByVal xDate As String) As String
         Dim res As String = xDate
-        If xDate.IndexOf("JAN") > 0 Then
-            res = xDate.Replace("JAN", "01")
+        If res.IndexOf("JAN") >= 0 Then
+            res = res.Replace("JAN", "01")
         End If
-        If xDate.IndexOf("FEB") > 0 Then
-            res = xDate.Replace("FEB", "02")
+        If res.IndexOf("FEB") >= 0 Then
+            res = res.Replace("FEB", "02")
         End If
-        If xDate.IndexOf("MAR") > 0 Then
-            res = xDate.Replace("MAR", "03")
+        If res.IndexOf("MAR") >= 0 Then
+            res = res.Replace("MAR", "03")
         End If
-        If xDate.IndexOf("APR") > 0 Then
-            res = xDate.Replace("APR", "04")
+        If res.IndexOf("APR") >= 0 Then
+            res = res.Replace("APR", "04")
         End If
-        If xDate.IndexOf("MAY") > 0 Then
-            res = xDate.Replace("MAY", "05")
+        If res.IndexOf("MAY") >= 0 Then
+            res = res.Replace("MAY", "05")
         End If
-        If xDate.IndexOf("JUN") > 0 Then
-            res = xDate.Replace("JUN", "06")
+        If res.IndexOf("JUN") >= 0 Then
+            res = res.Replace("JUN", "06")
         End If
-        If xDate.IndexOf("JUL") > 0 Then
-            res = xDate.Replace("JUL", "07")
+        If res.IndexOf("JUL") >= 0 Then
+            res = res.Replace("JUL", "07")
         End If
-        If xDate.IndexOf("AUG") > 0 Then
-            res = xDate.Replace("AUG", "08")
+        If res.IndexOf("AUG") >= 0 Then
+            res = res.Replace("AUG", "08")
         End If
-        If xDate.IndexOf("SEP") > 0 Then
-            res = xDate.Replace("SEP", "09")
+        If res.IndexOf("SEP") >= 0 Then
+            res = res.Replace("SEP", "09")
         End If
-        If xDate.IndexOf("OCT") > 0 Then
-            res = xDate.Replace("OCT", "10")
+        If res.IndexOf("OCT") >= 0 Then
+            res = res.Replace("OCT", "10")
         End If
-        If xDate.IndexOf("NOV") > 0 Then
-            res = xDate.Replace("NOV", "11")
+        If res.IndexOf("NOV") >= 0 Then
+            res = res.Replace("NOV", "11")
         End If
-        If xDate.IndexOf("DEC") > 0 Then
-            res = xDate.Replace("DEC", "12")
+        If res.IndexOf("DEC") >= 0 Then
+            res = res.Replace("DEC", "12")
         End If
         Return res
     End Function
