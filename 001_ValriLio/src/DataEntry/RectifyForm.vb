@@ -68,6 +68,9 @@ Public Class RectifyForm
                     End While
                     Dim LRPTCon_TR As OleDb.OleDbConnection = Nothing : DataHelpers.CloseReader(LRPTCmd_TR, LRPTDr_TR, LRPTCon_TR)
                 Catch ex As Exception
+                    If LRPTDr_TR IsNot Nothing Then LRPTDr_TR.Close()
+                    If LRPTCmd_TR IsNot Nothing Then LRPTCmd_TR.Dispose()
+                    Throw
                 End Try
                 DataHelpers.ExecuteCommand(DataHelpers.Db.connectionString, StringTable.LookupString23228() & BalanceTools.Choice87, False, True, StringTable.EmptyText())
                 Try
@@ -126,6 +129,7 @@ Public Class RectifyForm
                                                 DataHelpers.ExecuteCommand(DataHelpers.Db.connectionString, StringTable.GetString8964() & LRPTDr_CO(StringTable.GetText3673()).ToString.Trim & StringTable.GetString8965() & LsTransDt & StringTable.GetString8966() & LRPTDr_CO(StringTable.CachedString784()) & StringTable.GetString8967() & LRPTDr_CO(StringTable.LotCodeField()).ToString.Trim & StringTable.GetString8968() & LRPTDr_CO(StringTable.LotRateField()) & StringTable.GetString8969() & LRPTDr_CO(StringTable.LookupString17274()).ToString.Trim & StringTable.GetString8970() & LRPTDr_CO(StringTable.Text6942()).ToString.Trim & StringTable.GetString8971() & Lsqty & StringTable.LookupString23235() & Lsqty & StringTable.GetString8974() & LRPTDr_CO(StringTable.Text6958()) & StringTable.GetString8975() & LRPTDr_CO(StringTable.GetString4654()) & StringTable.GetString8976() & LRPTDr_CO(StringTable.Text6952()) & StringTable.GetString8977() & LRPTDr_CO(StringTable.Text6955()) & StringTable.CachedText1460() & LsJvId, False, True, StringTable.EmptyText())
                                                 DataHelpers.ExecuteCommand(DataHelpers.Db.connectionString, StringTable.GetString8978() & LsTransDt & StringTable.CachedText1460() & LsJvId, False, True, StringTable.EmptyText())
                                             Catch ex As Exception
+                                                MsgBox(Err.Description)
                                             End Try
                                         End If
                                     Else
@@ -156,12 +160,14 @@ Public Class RectifyForm
                         Dim LRPTCon_RD As OleDb.OleDbConnection = Nothing : DataHelpers.CloseReader(DataHelpers.Archiver.Command, DataHelpers.Archiver.Reader, LRPTCon_RD)
                     End If
                 Catch ex As Exception
+                    Throw
                 End Try
             End If
-            DataHelpers.Archiver.Release(DataHelpers.Archiver)
             btn_exit_Click(sender, e)
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            DataHelpers.Archiver.Release(DataHelpers.Archiver)
         End Try
     End Sub
 
