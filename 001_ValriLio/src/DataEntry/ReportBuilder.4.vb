@@ -28,6 +28,7 @@ Partial Module ReportBuilder
             Dim cmd As OleDbCommand = New OleDbCommand(StringTable.StringAt7187() & reportType & IIf(filterId > 0, StringTable.StringAt7263() & filterId, StringTable.Blank()) & StringTable.GetString22657(), DataHelpers.ConnectionHolder2.connectionString)
             Dim reader As OleDbDataReader = cmd.ExecuteReader()
 
+            Try
             Do While reader.Read()
                 If groupRows Then
                     Dim found As Boolean = False
@@ -121,9 +122,10 @@ Partial Module ReportBuilder
                     End If
                 End If
             Loop
-
+            Finally
             Dim connection As OleDbConnection = Nothing
             DataHelpers.CloseResources(cmd, reader, connection)
+            End Try
 
             ' Errors while merging header amounts are swallowed, so the rows already loaded are
             ' still returned.

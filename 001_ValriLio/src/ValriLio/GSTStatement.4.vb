@@ -17,6 +17,7 @@ Partial Module GSTStatement
                                                 IIf(xSrno > 0, " AND SLINK = " & xSrno, "") & _
                                                 " ORDER BY GOODS,GNAME", structY.Con)
             Dim xDr As OleDb.OleDbDataReader = xCmd.ExecuteReader
+            Try
             Do While xDr.Read
                 If RateFlag Then
                     Dim xFound As Boolean = False
@@ -92,7 +93,9 @@ Partial Module GSTStatement
                     End If
                 End If
             Loop
+            Finally
             DisposeCmd(xCmd, xDr)
+            End Try
             ' Any failure while adding extra charges, such as a missing xPSDr, is dropped silently
             ' and leaves the goods totals as they are.
             Try
