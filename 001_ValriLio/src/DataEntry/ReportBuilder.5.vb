@@ -30,8 +30,7 @@ Namespace DataEntry
                     Parameters(slot) = New Object(210) {}
                     ReportHelpers.FillArrayRange(Parameters(slot), 0.0, 0)
                 Next
-                ' slot starts as month so it has a value even when every query comes back empty,
-                ' because the derived totals at the end index Parameters with it.
+                ' slot starts as month so it has a value even when every query comes back empty.
                 slot = month
                 ' With month = 0, include stays True for every row. Only the month > 0 branch in
                 ' each loop changes it, and the value left by the first query also decides the
@@ -516,9 +515,10 @@ Namespace DataEntry
                                     _rowsB.Add(detailRow)
                                 End If
                             End If
-                            ' Every table row also adds its four values to 182 to 185 when the
+                            ' Every included table row also adds its four values to 182 to 185 when the
                             ' GetCachedString7823 column is 4, and to 187 to 190 otherwise. These
                             ' feed 196 to 200 and 31 to 35 at the end.
+                            If include = True Then
                             If _activeReader(StringTable.GetCachedString7823()) = 4 Then
                                 Parameters(slot)(181) += 0
                                 Parameters(slot)(182) += _activeReader(StringTable.CachedText1283())
@@ -531,6 +531,7 @@ Namespace DataEntry
                                 Parameters(slot)(188) += _activeReader(StringTable.GetString3837())
                                 Parameters(slot)(189) += _activeReader(StringTable.GetString3836())
                                 Parameters(slot)(190) += _activeReader(StringTable.GetString4681())
+                            End If
                             End If
                         Catch ex As Exception
                             MsgBox(Err.Description)
@@ -717,6 +718,7 @@ Namespace DataEntry
                 Catch ex As Exception
                     MsgBox(StringTable.GetString22668() & Err.Description)
                 End Try
+                For slot = 1 To Parameters.Length - 1
                 Parameters(slot)(51) = Parameters(slot)(6) + Parameters(slot)(26) + Parameters(slot)(171) + Parameters(slot)(161)
                 Parameters(slot)(52) = Parameters(slot)(7) + Parameters(slot)(27) + Parameters(slot)(172) + Parameters(slot)(162)
                 Parameters(slot)(53) = Parameters(slot)(8) + Parameters(slot)(28) + Parameters(slot)(173) + Parameters(slot)(163)
@@ -753,6 +755,7 @@ Namespace DataEntry
                 Parameters(slot)(33) = Parameters(slot)(53) + Parameters(slot)(193) - Parameters(slot)(188)
                 Parameters(slot)(34) = Parameters(slot)(54) + Parameters(slot)(194) - Parameters(slot)(189)
                 Parameters(slot)(35) = Parameters(slot)(55) + Parameters(slot)(195) - Parameters(slot)(190)
+                Next
             Catch ex As Exception
                 ' Errors outside the per-query Trys, such as a Parameters(slot) that was never set
                 ' up, land here and skip every derived line after the failing one.
