@@ -14,8 +14,8 @@ Partial Module ReportBuilder
                 End If
             Next
         Catch
-            ' After an error, the sum gathered so far is returned.
-            MsgBox(Err.Description)
+            ' After an error, the error is passed on to the caller, whose row Catch shows it.
+            Throw
         End Try
     End Function
 
