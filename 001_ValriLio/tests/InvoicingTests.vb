@@ -713,6 +713,50 @@ Public Class InvoicingTests
     End Sub
 
     ''' <summary>
+    ''' Three agency invoices sent by one transporter, one under LR 11 and two under LR 12, 1.5 bales
+    ''' each: the LR register summary lists LR 12 once with 3 bales and totals the transporter's as 4.5.
+    ''' </summary>
+    <Fact>
+    Public Sub AgencyLRRegister_TotalsFractionalBalesExactly()
+        Dim Frm As New GNewInvoice
+        Frm.Show()
+        Dim No As Integer = 0
+        For Each Lr As String In {"11", "12", "12"}
+            No += 1
+            Frm.BtnNew.PerformClick()
+            Frm.DtDATE.Text = "10/07/2024"
+            Frm.TxtBILL.Text = "L" & No
+            Frm.SetParty(False, Outside)
+            Frm.SetParty(True, Local)
+            Frm.CboGoodsYN.SelectedIndex = 1
+            Frm.TxtDISCV.Text = "1000"
+            Frm.TxtGSTRate1.Text = "5"
+            Frm.CalcInvoice()
+            Frm.TxtTransNm.Text = "ROAD CARRIERS"
+            Frm.TxtLRNo.Text = Lr
+            Frm.DtSupply.Text = "10/07/2024"
+            Frm.TxtNBales.Text = "1.5"
+            Frm.Btnsave.PerformClick()
+        Next
+        Assert.Equal("3", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GNINVOICE WHERE NBALES = 1.5"))
+        Dim Rep As New GNINVREP
+        Rep.RepFlag = Rep.LRREGISTER
+        Rep.Show()
+        Rep.RdAnnaul.Checked = True
+        Rep.RdSummary.Checked = True
+        Rep.PrintAgencyReport()
+        Dim Page As String = plbs.filestr
+        Assert.True(Page.Contains(">11<") And Page.Contains(">12<") And Page.Contains("Transport Totals"), Page & String.Join(" | ", Dialogs.Shown))
+        Dim Totals As String = Page.Substring(Page.IndexOf("Transport Totals"))
+        Totals = Totals.Substring(0, Totals.IndexOf("</tr>"))
+        Assert.True(Totals.Contains(">4.5<"), Totals)
+        Dim Lr12 As String = Page.Substring(Page.IndexOf(">12<"))
+        Assert.True(Lr12.Substring(0, Lr12.IndexOf("</tr>")).Contains(">3<"), Lr12)
+        Rep.Close()
+        Frm.Close()
+    End Sub
+
+    ''' <summary>
     ''' Goods lines on an agency invoice: 10 of the 18% goods at 100 to the Gujarat party as
     ''' customer is inter-state, IGST 180, total 1180, and the line is saved with its invoice.
     ''' </summary>

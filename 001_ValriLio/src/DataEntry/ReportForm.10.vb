@@ -14,7 +14,7 @@ Partial Public Class ReportForm
     Private Function BuildReport(ByRef records As System.Collections.ArrayList, ByRef extraRecords As System.Collections.ArrayList, ByVal owner As Object, ByRef title As String, ByVal mode As Integer, Optional ByRef totals As Double() = Nothing) As String
         Dim index As Integer
         Dim weight As Integer
-        Dim total As Integer
+        Dim total As Decimal
         index = 0
         ' Every cell in both modes receives this same value of 1.
         weight = 1
@@ -29,14 +29,14 @@ Partial Public Class ReportForm
                 For index = 0 To records.Count - 1
                     ' Records share a group when fields 17 and 18, joined as text, are equal. keys
                     ' and groups are filled together, so one position indexes both lists.
-                    position = keys.IndexOf(records(index)(17) & records(index)(18))
+                    position = keys.IndexOf(records(index)(17) & vbNullChar & records(index)(18))
                     If position = -1 Then
                         ' The group keeps fields 4 and 7 from the first record with this key.
                         ' Later records add only their field 27 quantity into slot 2. Groups stay
                         ' in the order their keys first appear.
                         groups.Add(New Object() {records(index)(17), records(index)(18), records(index)(27), records(index)(4), records(index)(7)})
                         position = groups.Count - 1
-                        keys.Add(records(index)(17) & records(index)(18))
+                        keys.Add(records(index)(17) & vbNullChar & records(index)(18))
                     Else
                         ' This is a late-bound addition on Object values, so the type of the sum
                         ' follows whatever field 27 holds.
@@ -68,9 +68,9 @@ Partial Public Class ReportForm
                         result += Global.App.Forms.ReportHelpers.BuildFormattedElement(30, 0, 0, Localization.StringTable.GetString19567(), weight, Localization.StringTable.GetCellStyle(), Localization.StringTable.GetBlank(), False, False, False, 0, 0) + groups(index)(3).ToString + Global.App.Forms.ReportHelpers.BuildRowEnd(True, True, False, False, True)
                         result += Global.App.Forms.ReportHelpers.BuildFormattedElement(30, 0, 0, Localization.StringTable.GetString19567(), weight, Localization.StringTable.GetCellStyle(), Localization.StringTable.GetBlank(), False, False, False, 0, 0) + groups(index)(4).ToString + Global.App.Forms.ReportHelpers.BuildRowEnd(True, True, False, False, True)
                         result += Localization.StringTable.GetString5844()
-                        ' total is an Integer, so each group quantity is converted to Integer as
-                        ' it is added. A fractional quantity is rounded, and a total beyond the
-                        ' Integer range throws and goes to the Catch.
+                        ' total is a Decimal, so each group quantity is converted to Decimal as
+                        ' it is added and its fractional part is kept. A total beyond the
+                        ' Decimal range throws and goes to the Catch.
                         total += groups(index)(2)
                     Next
                     ' A totals row is added only when there are at least two groups, because with

@@ -18,7 +18,7 @@ Partial Public Class GNINVREP
         Dim n As Integer = 0
         Dim w_char As Integer = 1
         Try
-            Dim TDOccTotalBale As Integer = 0
+            Dim TDOccTotalBale As Decimal = 0
             '1- For TransporterWise,2- w/o Transporter means only LRWise SuppWise,3- Supp wise Only(No Trans)"
             If RScope = 1 Then
 
@@ -40,7 +40,7 @@ Partial Public Class GNINVREP
                     Else
                         ' This adds into the stored array in place. Rows with bales 3 and 4 under
                         ' one LR show as a single line of 7.
-                        ResultArr(L1)(2) += TransArr(n)(27)
+                        ResultArr(L1)(2) = Val(ResultArr(L1)(2)) + Val(TransArr(n)(27))
                     End If
                 Next n
                 '25,27
