@@ -126,8 +126,8 @@ Partial Public Class ReportForm
                     ' The entry count is read by late binding through the property named by
                     ' StringTable.GetString823(), so field 20 can be any object that exposes it.
                     ' With exactly one entry, its four cells finish the record's own row. With
-                    ' more, each entry gets a row of its own. When the count is 0 neither branch
-                    ' runs, so the record's row gets no entry cells and no closing text.
+                    ' more, each entry gets a row of its own. When the count is 0 the four entry
+                    ' cells are written blank and the record's row is closed.
                     If CallByName(items(rowIndex)(20), StringTable.GetString823(), CallType.Get) = 1 Then
                         ' This is the same highlight rule as in the multi-entry loop; the two
                         ' branches must be kept identical.
@@ -186,6 +186,12 @@ Partial Public Class ReportForm
                             End If
                             html = html & StringTable.GetString5844()
                         Next
+                    Else
+                        html += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.GetString19567(), cellBorder, StringTable.GetBorderText(), StringTable.GetEmptyText(), False, False, False, 0, 0) + StringTable.GetEmptyText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+                        html += ReportHelpers.BuildFormattedElement(8, 0, 0, StringTable.GetString19569(), cellBorder, StringTable.GetBorderText(), StringTable.GetEmptyText(), False, False, False, 0, 0) + StringTable.GetEmptyText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+                        html += ReportHelpers.BuildFormattedElement(8, 0, 0, StringTable.GetString19569(), cellBorder, StringTable.GetBorderText(), StringTable.GetEmptyText(), False, False, False, 0, 0) + StringTable.GetEmptyText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+                        html += ReportHelpers.BuildFormattedElement(8, 0, 0, StringTable.GetString19569(), cellBorder, StringTable.GetBorderText(), StringTable.GetEmptyText(), False, False, False, 0, 0) + StringTable.GetEmptyText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+                        html = html & StringTable.GetString5844()
                     End If
 
                 Next
