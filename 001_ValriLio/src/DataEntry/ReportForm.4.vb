@@ -191,8 +191,8 @@ Partial Public Class ReportForm
                             pHTML &= StringTable.GetString5837()
                             If GetNoteCheckBox.Checked = True Then pHTML += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.CachedText1209(), m_Tnbr, StringTable.StyleText(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.DefaultText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                             pHTML += ReportHelpers.BuildFormattedElement(3, 0, 0, StringTable.CachedText1209(), m_Tnbr, StringTable.StyleText(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.DefaultText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
-                            If c1.Checked = True Then pHTML += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.CachedText1209(), m_Tnbr, StringTable.StyleText(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.DefaultText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
-                            If c2.Checked = True Then pHTML += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.CachedText1209(), m_Tnbr, StringTable.StyleText(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.DefaultText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+                            pHTML += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.CachedText1209(), m_Tnbr, StringTable.StyleText(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.DefaultText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+                            pHTML += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.CachedText1209(), m_Tnbr, StringTable.StyleText(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.DefaultText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                             If OpR1.Checked Or OpR2.Checked = True Then
                                 pHTML += ReportHelpers.BuildFormattedElement(20, 0, 0, StringTable.CachedText1209(), m_Tnbr, StringTable.StyleText(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.GetString19573() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                             Else
@@ -465,10 +465,9 @@ Partial Public Class ReportForm
                 ReportHelpers.FillArrayRange(pGrpT, 0, 0)
             End If
 
-        Catch ex As Exception : MsgBox(Err.Description) : End Try
+        Catch ex As Exception : MsgBox(Err.Description) : pHTML = StringTable.DefaultText() : End Try
         ' Any exception shows Err.Description in a message box and is then swallowed. The caller
-        ' gets whatever markup was built up to that point and cannot tell it apart from a complete
-        ' report. That markup may end with a row or the table still open. When pColA is empty, the
+        ' then gets the DefaultText value, and no partly built markup. When pColA is empty, the
         ' initial DefaultText value comes back unchanged and nothing is cleared.
         Return pHTML
     End Function

@@ -171,8 +171,8 @@ Partial Public Class GNINVREP
                             OutStr &= "<tr>"
                             If ChkSDate.Checked Then OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
                             OutStr += TdStart(03, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
-                            If ChkInvNo.Checked Then OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
-                            If ChkInvDate.Checked Then OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
+                            OutStr += TdStart(05, 0, 0, "L", i, "Arial", "E6E6E6") + "" + TdEnd()
                             If OptSupp.Checked Or OptCustNm.Checked Then
                                 OutStr += TdStart(20, 0, 0, "L", i, "Arial", "E6E6E6") + "Group's Total" + TdEnd()
                             Else
