@@ -269,7 +269,7 @@ Partial Public Class ReportForm
                 ' this line is skipped and totals keeps the values it came in with.
                 ReportHelpers.FillArrayRange(totals, 0, 0)
             End If
-        Catch : MsgBox(Err.Description) : End Try
+        Catch : MsgBox(Err.Description) : result = StringTable.tmpPrint() : End Try
         Return result
     End Function
 End Class
