@@ -330,17 +330,17 @@ Namespace DataEntry
 
                                     StrTemplate += ReportHelpers.BuildFormattedElement(20, 0, 0, StringTable.GetString19567(), D20, StringTable.CellClass(), StringTable.Blank(), False, False, False, 0, 0) + strDatA + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                                 Else
-                                    ' In this layout fields 7 to 9 fill the first of the two
-                                    ' serial cells and fields 4 to 6 fill the second.
-                                    strDatA = Detail(LoopDT)(7)
-                                    strDatA += IIf(chkvsplit.Checked, IIf(Trim(Detail(LoopDT)(8)) <> StringTable.Blank(), StringTable.Separator(), StringTable.Blank()) & Detail(LoopDT)(8), StringTable.Blank())
-                                    strDatA += IIf(chkSplit.Checked, IIf(Trim(Detail(LoopDT)(9)) <> StringTable.Blank(), StringTable.Separator(), StringTable.Blank()) & Detail(LoopDT)(9), StringTable.Blank())
-
-                                    StrTemplate += ReportHelpers.BuildFormattedElement(15, 0, 0, StringTable.GetString19567(), D20, StringTable.CellClass(), StringTable.Blank(), False, False, False, 0, 0) + strDatA + ReportHelpers.BuildRowEnd(True, True, False, False, True)
-
+                                    ' In this layout fields 4 to 6 fill the first of the two
+                                    ' serial cells and fields 7 to 9 fill the second.
                                     strDatA = Detail(LoopDT)(4)
                                     strDatA += IIf(chkvsplit.Checked, IIf(Trim(Detail(LoopDT)(5)) <> StringTable.Blank(), StringTable.Separator(), StringTable.Blank()) & Detail(LoopDT)(5), StringTable.Blank())
                                     strDatA += IIf(chkSplit.Checked, IIf(Trim(Detail(LoopDT)(6)) <> StringTable.Blank(), StringTable.Separator(), StringTable.Blank()) & Detail(LoopDT)(6), StringTable.Blank())
+
+                                    StrTemplate += ReportHelpers.BuildFormattedElement(15, 0, 0, StringTable.GetString19567(), D20, StringTable.CellClass(), StringTable.Blank(), False, False, False, 0, 0) + strDatA + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+
+                                    strDatA = Detail(LoopDT)(7)
+                                    strDatA += IIf(chkvsplit.Checked, IIf(Trim(Detail(LoopDT)(8)) <> StringTable.Blank(), StringTable.Separator(), StringTable.Blank()) & Detail(LoopDT)(8), StringTable.Blank())
+                                    strDatA += IIf(chkSplit.Checked, IIf(Trim(Detail(LoopDT)(9)) <> StringTable.Blank(), StringTable.Separator(), StringTable.Blank()) & Detail(LoopDT)(9), StringTable.Blank())
                                     StrTemplate += ReportHelpers.BuildFormattedElement(15, 0, 0, StringTable.GetString19567(), D20, StringTable.CellClass(), StringTable.Blank(), False, False, False, 0, 0) + strDatA + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                                 End If
 
@@ -402,6 +402,7 @@ Namespace DataEntry
                                 StrTemplate += ReportHelpers.BuildFormattedElement(8, 0, 0, StringTable.GetString19569(), D20, StringTable.CellClass(), StringTable.GetString5838(), False, False, False, 0, 0) + ReportHelpers.FormatNumberValue(ConsTT(5), StringTable.CachedString18214()).Trim + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                                 StrTemplate += ReportHelpers.BuildFormattedElement(8, 0, 0, StringTable.GetString19569(), D20, StringTable.CellClass(), StringTable.GetString5838(), False, False, False, 0, 0) + ReportHelpers.FormatNumberValue(ConsTT(6), StringTable.CachedString18214()).Trim + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                                 StrTemplate += ReportHelpers.BuildFormattedElement(8, 0, 0, StringTable.GetString19569(), D20, StringTable.CellClass(), StringTable.GetString5838(), False, False, False, 0, 0) + ReportHelpers.FormatNumberValue(ConsTT(7), StringTable.CachedString18214()).Trim + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+                                StrTemplate += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.GetString19567(), D20, StringTable.CellClass(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.Blank() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                                 StrTemplate += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.GetString19567(), D20, StringTable.CellClass(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.Blank() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                                 StrTemplate += ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.GetString19567(), D20, StringTable.CellClass(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.Blank() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                                 StrTemplate += ReportHelpers.BuildFormattedElement(3, 0, 0, StringTable.GetString19567(), D20, StringTable.CellClass(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.Blank() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
