@@ -214,6 +214,7 @@ Partial Public Class ReportForm
                 DataHelpers.ConnectionHolder2.Command = New OleDb.OleDbCommand(selectClause + whereClause + orderClause, DataHelpers.ConnectionHolder2.connectionString)
                 DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader
 
+                Try
                 While DataHelpers.ConnectionHolder2.Reader.Read
                     ReDim row(row.Length - 1)
                     Dim accountName As String = DataHelpers.FitText(CStr(DataHelpers.LookupScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.NameQueryText() & DataHelpers.ConnectionHolder2.Reader(StringTable.GetString14478()), True)), 35, " "c).Trim
@@ -291,16 +292,20 @@ Partial Public Class ReportForm
                                 details(detailIndex)(7) = _dbReader(StringTable.CachedString732())
                             End If
                             details(detailIndex)(8) = _dbReader(StringTable.StringAt6508())
+                            Dim paymentCommand As OleDb.OleDbCommand = Nothing
+                            Dim paymentReader As OleDb.OleDbDataReader = Nothing
                             Try
-                                Dim paymentCommand As New OleDb.OleDbCommand(StringTable.Text19400() & _dbReader(StringTable.GetString19618()), DataHelpers.ConnectionHolder2.connectionString)
-                                Dim paymentReader = paymentCommand.ExecuteReader : paymentReader.Read()
+                                paymentCommand = New OleDb.OleDbCommand(StringTable.Text19400() & _dbReader(StringTable.GetString19618()), DataHelpers.ConnectionHolder2.connectionString)
+                                paymentReader = paymentCommand.ExecuteReader : paymentReader.Read()
                                 If paymentReader.HasRows Then
                                     details(detailIndex)(11) = paymentReader(StringTable.StringAt6459())
                                     details(detailIndex)(12) = FormatDateText(CStr(paymentReader(StringTable.StringAt6464())))
                                     details(detailIndex)(13) = mySWTOOL.melraRel.ToolModule.GetDateDifference(CStr(paymentReader(StringTable.GetString3827())), CStr(paymentReader(StringTable.StringAt6464())), True)
                                 End If
-                                paymentCommand.Dispose() : paymentReader.Close()
                             Catch ex As Exception
+                            Finally
+                                If paymentReader IsNot Nothing Then paymentReader.Close()
+                                If paymentCommand IsNot Nothing Then paymentCommand.Dispose()
                             End Try
                         Catch ex As Exception
                         End Try
@@ -355,7 +360,9 @@ Partial Public Class ReportForm
                     totals(0) += Val(row(10)) : totals(1) += Val(row(11)) : totals(2) += Val(row(12)) : totals(3) += Val(row(13)) : totals(4) += Val(row(14)) : totals(5) += Val(row(18)) : totals(6) += Val(row(20))
                     rowNumber += 1
                 End While
+                Finally
                 DataHelpers.CloseDbObjects(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+                End Try
                 body += IIf(body.Trim = StringTable.EmptyText(), StringTable.EmptyText(), IIf(PageBreakCheck.Checked And (Not SubtotalCheck.Checked Or SubtotalCheck.Checked And groupChanged), ReportHelpers.DefaultSlot, StringTable.LineText()))
                 Try
                     If SubtotalCheck.Checked Then
@@ -442,6 +449,7 @@ Partial Public Class ReportForm
                 Dim currentGroup As String = StringTable.EmptyText()
                 DataHelpers.ConnectionHolder2.Command = New OleDb.OleDbCommand(selectClause + whereClause + orderClause, DataHelpers.ConnectionHolder2.connectionString)
                 DataHelpers.ConnectionHolder2.Reader = DataHelpers.ConnectionHolder2.Command.ExecuteReader
+                Try
                 While DataHelpers.ConnectionHolder2.Reader.Read
                     ReDim row(row.Length - 1)
                     Dim accountName As String = DataHelpers.FitText(CStr(DataHelpers.LookupScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.NameQueryText() & DataHelpers.ConnectionHolder2.Reader(StringTable.GetString14478()), True)), 35, " "c).Trim
@@ -541,6 +549,7 @@ Partial Public Class ReportForm
                                 installments(itemIndex)(10) = _dbReader(StringTable.GetStringSlot2478())
                                 installments(itemIndex)(11) = _dbReader(StringTable.CachedString767())
                             Catch ex As Exception
+                                installments.RemoveAt(itemIndex)
                             End Try
                         End While
                         _dbReader.Close() : _dbCommand.Dispose()
@@ -664,7 +673,9 @@ Partial Public Class ReportForm
                         rowNumber += 1
                     End If
                 End While
+                Finally
                 DataHelpers.CloseDbObjects(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+                End Try
                 body += IIf(body.Trim = StringTable.EmptyText(), StringTable.EmptyText(), IIf(PageBreakCheck.Checked And (Not SubtotalCheck.Checked Or SubtotalCheck.Checked And groupChanged), ReportHelpers.DefaultSlot, StringTable.LineText()))
                 Try
                     If SubtotalCheck.Checked Then

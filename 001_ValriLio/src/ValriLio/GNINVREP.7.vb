@@ -282,6 +282,7 @@ Partial Public Class GNINVREP
                 Dim Datstr4 As String = ""
                 StructY.Cmd = New OleDb.OleDbCommand(QStr & strTF & strFTF, StructY.Con)
                 StructY.Dr = StructY.Cmd.ExecuteReader
+                Try
                 Do While StructY.Dr.Read()
 
                     ' ReDim without Preserve gives each row a new, empty 36-slot array. AryList1
@@ -423,9 +424,10 @@ Partial Public Class GNINVREP
                                     AryList2(Counter2)(12) = GetRepDate(Dr1.Item("DUE"))
                                     AryList2(Counter2)(13) = GetDateDifference(Dr1.Item("INVDATE"), Dr1.Item("DUE"), True)
                                 End If
-                                cmd1.Dispose()
-                                Dr1.Close()
                             Catch
+                            Finally
+                                If Dr1 IsNot Nothing Then Dr1.Close()
+                                If cmd1 IsNot Nothing Then cmd1.Dispose()
                             End Try
 
                         Catch
@@ -512,10 +514,12 @@ Partial Public Class GNINVREP
                     Counter = Counter + 1
 
                 Loop
+                Finally
+                DisposeCmd(StructY.Cmd, StructY.Dr, Nothing)
+                End Try
                 ' After the loop, the rows still held for the last party are rendered. Group
                 ' totals are passed only when grouping is on; otherwise SupTotArr is set to
                 ' Nothing, so no group totals row is passed for the last block.
-                DisposeCmd(StructY.Cmd, StructY.Dr, Nothing)
                 dispagestr = dispagestr + IIf(dispagestr.Trim = "", "", IIf(ChkPagebreak.Checked = True And (ChkGroupWise.Checked = False Or (ChkGroupWise.Checked = True And PBflg = True)), PAGEBREAK, "<br>"))
 
                 Try
@@ -643,6 +647,7 @@ Partial Public Class GNINVREP
 
                 StructY.Cmd = New OleDb.OleDbCommand(QStr & strTF & strFTF, StructY.Con)
                 StructY.Dr = StructY.Cmd.ExecuteReader
+                Try
                 Do While StructY.Dr.Read()
 
                     ' ReDim without Preserve gives each invoice row a new, empty 36-slot array.
@@ -1004,7 +1009,9 @@ Partial Public Class GNINVREP
                         Counter = Counter + 1
                     End If
                 Loop
+                Finally
                 DisposeCmd(StructY.Cmd, StructY.Dr, Nothing)
+                End Try
                 ' After the loop, the rows still held for the last party are rendered. Group
                 ' totals are passed only when grouping is on; otherwise SupTotArr is set to
                 ' Nothing, so no group totals row is passed for the last block.
