@@ -114,13 +114,13 @@ Partial Class ReportForm
     Friend WithEvents RdOutStanding As System.Windows.Forms.RadioButton
 
     Public _isLoaded As Boolean = False
-    Public Mode As Integer = CInt(CodeOne)
     Public IsCompact As Boolean = False
     ''' <summary>
     ''' These codes are boxed as Object and can only be set here or in a constructor. Comparing them
     ''' with integers needs a conversion such as CInt.
     ''' </summary>
     Public ReadOnly CodeOne As Object = 1
+    Public Mode As Integer = CInt(CodeOne)
     Public ReadOnly CodeTwo As Object = 2
     Public ReadOnly CodeThree As Object = 3
     Public ReadOnly CodeFour As Object = 4
