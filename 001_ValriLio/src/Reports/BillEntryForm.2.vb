@@ -95,7 +95,7 @@ Partial Public Class BillEntryForm
                     Call OnEditClick2(sender, e)
                 End If
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If MainPanel.Enabled Then
                 If MainGrid.Rows.Count > 0 And DeleteButton.Enabled Then
                     Call OnDeleteClick(sender, e)
