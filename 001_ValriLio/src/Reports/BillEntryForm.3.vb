@@ -146,6 +146,7 @@ Partial Public Class BillEntryForm
 
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' Only a command created here is closed here. When ReloadGridData passes its reader, that
         ' loop closes it and updates the buttons once at the end.
@@ -247,11 +248,14 @@ Partial Public Class BillEntryForm
                 ' _currentRow. Otherwise they are selected by recordId alone.
                 DataHelpers.Db.Command = New OleDb.OleDbCommand(StringTable.CachedString15137 & IIf(recordId = -1, StringTable.StringAt7279 & _goodsIndex & StringTable.StringAt7263 & _currentRow, StringTable.StringAt7280 & recordId), DataHelpers.Db.connectionString)
                 DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader
-                Do While DataHelpers.Db.Reader.Read
-                    ' The last argument is 4 in Choice36 mode and 5 in every other mode.
-                    Call BalanceTools.UpdateBalance(DataHelpers.Db.Reader(StringTable.GetStringSlot2440), DataHelpers.Db.Reader(StringTable.GetStringSlot2452), BalanceTools.Choice12, DataHelpers.Db.Reader(StringTable.FieldText16), IIf(Mode = BalanceTools.Choice36, 4, 5))
-                Loop
-                Call DataHelpers.ExecuteNonQuery(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+                Try
+                    Do While DataHelpers.Db.Reader.Read
+                        ' The last argument is 4 in Choice36 mode and 5 in every other mode.
+                        Call BalanceTools.UpdateBalance(DataHelpers.Db.Reader(StringTable.GetStringSlot2440), DataHelpers.Db.Reader(StringTable.GetStringSlot2452), BalanceTools.Choice12, DataHelpers.Db.Reader(StringTable.FieldText16), IIf(Mode = BalanceTools.Choice36, 4, 5))
+                    Loop
+                Finally
+                    Call DataHelpers.ExecuteNonQuery(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+                End Try
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.StringAt7305)

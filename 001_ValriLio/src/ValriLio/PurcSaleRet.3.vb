@@ -54,6 +54,7 @@ Partial Public Class PurcSaleRet
                 DGrdLst.Rows(i).Cells(DgREMARK1.Name).Value = pDr("REMARK1")
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         If Not IsNothing(Cmd) Then DisposeCmd(Cmd, pDr, Nothing) : DisableCtrl()
     End Sub
@@ -127,10 +128,13 @@ Partial Public Class PurcSaleRet
                 structY.Cmd = New OleDbCommand("SELECT * FROM GOODDET WHERE " & IIf(xGDetTabid = -1, " Flag = " & GFlag & " AND SLINK = " & PSTabID, " SRNO = " & xGDetTabid), _
                                                structY.Con)
                 structY.Dr = structY.Cmd.ExecuteReader
-                Do Until structY.Dr.Read <> True
-                    UpDtGOODMast(structY.Dr("Goods"), structY.Dr("Qty"), SUBTRACT, structY.Dr("Type"), IIf(OptionFlag = T_SALESRETURN, 4, 5))
-                Loop
-                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                Try
+                    Do Until structY.Dr.Read <> True
+                        UpDtGOODMast(structY.Dr("Goods"), structY.Dr("Qty"), SUBTRACT, structY.Dr("Type"), IIf(OptionFlag = T_SALESRETURN, 4, 5))
+                    Loop
+                Finally
+                    DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                End Try
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, "GoodsReverseEff")
