@@ -130,7 +130,8 @@ Partial Public Class BillEntryForm
                     UpdateButtonStates()
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         MainGrid.Focus()
     End Sub
@@ -220,7 +221,7 @@ Partial Public Class BillEntryForm
             End If
 
         Catch ex As Exception
-
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         If IsNothing(command) = False Then
             DataHelpers.CloseReader(command, reader, Nothing)
@@ -228,10 +229,10 @@ Partial Public Class BillEntryForm
         End If
     End Sub
     Public Sub LoadGridFromDatabase()
+        Dim command As OleDb.OleDbCommand = Nothing
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
-            Dim command As OleDb.OleDbCommand = Nothing
             Dim source As New BindingSource
-            Dim reader As OleDb.OleDbDataReader
             Dim rowIndex As Integer = 0
             command = New OleDb.OleDbCommand(_baseQuery2 & StringTable.StringAt7263 & _currentRow, DataHelpers.ConnectionHolder2.connectionString)
             reader = command.ExecuteReader
@@ -246,6 +247,8 @@ Partial Public Class BillEntryForm
             command.Dispose()                                       'Dispose command
             UpdateButtonStates2()
         Catch ex As Exception
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If command IsNot Nothing Then command.Dispose()
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.LocalizedText7687)
         End Try
     End Sub

@@ -31,6 +31,7 @@ Partial Public Class PurcSaleRet
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         DGrdLst.Focus()
     End Sub
@@ -129,6 +130,7 @@ Partial Public Class PurcSaleRet
                 DgGoodsDet.Rows.Item(i).Cells(DgGPREFNO.Name).Value = pDr.Item("GPREFNO")
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' Cmd is set only when this method ran its own query, so a reader passed in by
         ' FillGoodsGrid is never disposed here and the caller's While loop can keep reading from
@@ -140,9 +142,9 @@ Partial Public Class PurcSaleRet
     End Sub
 
     Public Sub FillGoodsGrid()
+        Dim cmd As OleDbCommand = Nothing, dr As OleDbDataReader = Nothing
         Try
-            Dim cmd As OleDbCommand = Nothing, bsource As New BindingSource, i As Integer = 0
-            Dim dr As OleDbDataReader
+            Dim bsource As New BindingSource, i As Integer = 0
 
             cmd = New OleDbCommand(Gcmdstr & " AND SLINK = " & PSTabID, structY.Con)
             dr = cmd.ExecuteReader
@@ -159,6 +161,7 @@ Partial Public Class PurcSaleRet
             DisableCtrlG()
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GOODS")
+            DisposeCmd(cmd, dr, Nothing)
         End Try
     End Sub
 
