@@ -221,10 +221,10 @@ Partial Public Class DataEntryForm
 
 
             Catch ex As Exception
-
+                Throw
             End Try
 
-            ' The grid reloads even when the inner UPDATEs failed, because their errors are
+            ' The grid reloads even when the mode UPDATE failed, because its error is
             ' swallowed.
             ReloadGrid(sender, e)
 
