@@ -28,7 +28,7 @@ Partial Public Class GCPDet
 
                 xCmd = New OleDbCommand("SELECT * FROM GFMDET WHERE FMLINK = " & xFmTabId, Tool.structY.Con)
                 xRd = xCmd.ExecuteReader
-
+                Try
                 While xRd.Read
                     ' Each ingredient is scaled to the produced quantity and rounded to 2
                     ' decimals. For example, with a recipe output of 100, an ingredient of 40 and
@@ -98,8 +98,10 @@ Partial Public Class GCPDet
                     ' Consumed out of stock, as ReverseConsumption takes it back.
                     UpDtGGOODMast(xRd("GOODS"), xQty, ADDITION, G_OUT, 11)
                 End While
-                xRd.Close()
-                xCmd.Dispose()
+                Finally
+                    xRd.Close()
+                    xCmd.Dispose()
+                End Try
                 DisableCtrlN()
             End If
         Catch ex As Exception
@@ -178,6 +180,7 @@ Partial Public Class GCPDet
                 End If
             End If
         Catch ex As Exception
+            MsgBox(Err.Description)
         End Try
     End Sub
 
@@ -294,6 +297,7 @@ Partial Public Class GCPDet
                     xCmd = New OleDbCommand("SELECT * FROM GQTYDET WHERE  GSRNO=" & GDetTabID & " AND SGSRNO=0 ORDER BY QDESC", Tool.structY.Con)
                 End If
                 Dim xRd As OleDbDataReader = xCmd.ExecuteReader
+                Try
                 While xRd.Read
                     DgLotDet.Rows.Add(1)
 
@@ -310,7 +314,9 @@ Partial Public Class GCPDet
                     DgLotDet.Item(DgLText3.Name, DgLotDet.RowCount - 1).Value = xRd("T3").ToString.Trim
                     DgLotDet.Item(DgLDate.Name, DgLotDet.RowCount - 1).Value = ToolModule.SetDateInShowFormat(xRd("LDATE").ToString)
                 End While
-                Tool.DisposeCmd(xCmd, xRd, Nothing)
+                Finally
+                    Tool.DisposeCmd(xCmd, xRd, Nothing)
+                End Try
             End If
         Catch
         End Try
@@ -377,6 +383,7 @@ Partial Public Class GCPDet
                     End While
                     Tool.DisposeCmd(xCmd2, xRd2, Nothing)
                 Catch
+                    MsgBox(Err.Description)
                 End Try
             Else
                 Try
@@ -389,6 +396,7 @@ Partial Public Class GCPDet
                     End While
                     Tool.DisposeCmd(xCmd2, xRd2, Nothing)
                 Catch
+                    MsgBox(Err.Description)
                 End Try
             End If
         Catch

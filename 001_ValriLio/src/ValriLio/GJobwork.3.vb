@@ -59,6 +59,7 @@ Partial Public Class GJobwork
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information, Err.Source)
         End Try
         ' cmdIR is set only when this method ran its own query. A reader passed in by FillGrid is
         ' left open so the caller can keep reading.
@@ -74,12 +75,12 @@ Partial Public Class GJobwork
     ''' party are kept.
     ''' </summary>
     Public Sub FillGrid()
+        Dim cmdIR As OleDbCommand = Nothing
+        Dim pDr As OleDbDataReader = Nothing
         Try
             Dim iFlg As Boolean = False
             Dim iMON As Integer = 0
-            Dim cmdIR As OleDbCommand = Nothing
             Dim pBind As New BindingSource
-            Dim pDr As OleDbDataReader
             Dim ret As Integer = 0
 
             If RetQueryStr = "" Then
@@ -119,6 +120,8 @@ Partial Public Class GJobwork
             DGrdLst.Sort(DgDATE, System.ComponentModel.ListSortDirection.Ascending)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Finally
+            DisposeCmd(cmdIR, pDr, Nothing)
         End Try
     End Sub
 
@@ -170,11 +173,12 @@ Partial Public Class GJobwork
         If Not IsNothing(DgGoodsDet.CurrentCell) Then
             Growid = DgGoodsDet.CurrentCell.RowIndex
             Gcolid = DgGoodsDet.CurrentCell.ColumnIndex
+        Else
+            Growid = DgGoodsDet.RowCount
         End If
         BtnGSave.Text = "F5. Save"
         PnlGoodGrid.Enabled = False
         PnlGoodsEnt.Enabled = True
-        Growid = DgGoodsDet.RowCount
         GModifyFlag = True
         TxtGoodsNm.Focus()
     End Sub
@@ -199,6 +203,7 @@ Partial Public Class GJobwork
 
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -316,6 +321,7 @@ Partial Public Class GJobwork
                 End If
             Next
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 

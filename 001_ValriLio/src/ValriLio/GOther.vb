@@ -192,7 +192,8 @@ Partial Public Class GOther
             DisposeCmd(Structy.Cmd, Structy.Dr, Nothing)
             DisableCtrlG()
         Catch ex As Exception
-
+            MsgBox(Err.Description, MsgBoxStyle.Information)
+            DisposeCmd(Structy.Cmd, Structy.Dr, Nothing)
         End Try
 
     End Sub
@@ -240,7 +241,7 @@ Partial Public Class GOther
                 DgGoodsDet.Rows(i).Cells("DgRemarks").Value = pDr("REMARK")
             End If
         Catch
-
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GOODS")
         End Try
         ' Only a query opened here is disposed. During a full fill DisableCtrlG runs once, after
         ' the loop, not once per row.
