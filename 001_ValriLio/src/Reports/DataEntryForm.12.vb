@@ -203,6 +203,8 @@ Partial Public Class DataEntryForm
                 End If
             End If
         Catch ex As Exception
+            DataHelpers.CloseConnectionTo_(Cmd, Reader, Nothing)
+            Throw
         End Try
         DataHelpers.CloseConnectionTo_(Cmd, Reader, Nothing)
         If SLBG > 1 Then
