@@ -126,7 +126,7 @@ Partial Public Class DataEntryForm
     Public Sub LoadRecord(ByVal recordId As Integer)
         Dim sqlPrefix As String = StringTable.EmptyText()
         Dim lxmd As OleDb.OleDbCommand
-        Dim lxreader As OleDb.OleDbDataReader
+        Dim lxreader As OleDb.OleDbDataReader = Nothing
         Dim lxcmd As OleDb.OleDbCommand
         Dim lxreader01 As OleDb.OleDbDataReader
         Dim tableName As String = StringTable.CachedText1269()
@@ -323,6 +323,9 @@ Partial Public Class DataEntryForm
             DataHelpers.CloseCommand(lxmd, lxreader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            If lxreader IsNot Nothing AndAlso Not lxreader.IsClosed Then
+                DataHelpers.CloseCommand(lxmd, lxreader, Nothing)
+            End If
         End Try
     End Sub
     Private Sub OpenSelectedFile(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -351,6 +354,8 @@ Partial Public Class DataEntryForm
                         MsgBox(StringTable.GetCachedString2823(), MsgBoxStyle.Information)
                     End If
                 Catch
+                    Enabled = True
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
                 End Try
             End If
         End If

@@ -43,8 +43,10 @@ Partial Public Class EBILLEntry
                         Exit Sub
                     End If
                 Catch ex As Exception
-                    ' A failure while building the array or the file ends the handler without a
-                    ' message.
+                    ' A failure while building the array or the file, or while opening JSONCreate,
+                    ' enables the form again and shows the error.
+                    Me.Enabled = True
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
                     Exit Sub
                 End Try
             End If

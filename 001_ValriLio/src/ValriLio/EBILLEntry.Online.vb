@@ -72,9 +72,10 @@ Partial Public Class EBILLEntry
         Dim xTable As String = IIf(IsSale, "GSALE", "GPURCH")
         ClearText(Me, pnlMEntry)
         TabId = 0
+        Dim Cmd As OleDbCommand = Nothing, Rd As OleDbDataReader = Nothing
         Try
-            Dim Cmd As New OleDbCommand("SELECT * FROM " & xTable & " WHERE SRNO=" & xInvId, structY.Con)
-            Dim Rd As OleDbDataReader = Cmd.ExecuteReader
+            Cmd = New OleDbCommand("SELECT * FROM " & xTable & " WHERE SRNO=" & xInvId, structY.Con)
+            Rd = Cmd.ExecuteReader
             If Rd.Read Then
                 cmbSupplyType.SelectedIndex = IIf(EWBSUPPLYFLAG = EwayBillSupplyFlag.Oneway Or EWBSUPPLYFLAG = EwayBillSupplyFlag.OnewayCrNote, 1, 2)
                 cmbDocType.Text = IIf(EWBSUPPLYFLAG >= EwayBillSupplyFlag.OnewayCrNote, "Credit Note", "Tax Invoice")
@@ -103,6 +104,7 @@ Partial Public Class EBILLEntry
             End If
             DisposeCmd(Cmd, Rd)
         Catch
+            DisposeCmd(Cmd, Rd)
         End Try
         ' The goods of the invoice, one row each, as EBILLDATA keeps them.
         Dim xItems As New DataTable
