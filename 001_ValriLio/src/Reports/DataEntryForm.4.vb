@@ -71,7 +71,8 @@ Partial Public Class DataEntryForm
                 DataHelpers.FillCombo(BStateComboBox)
                 BStateComboBox.Items.Insert(0, StringTable.CachedString539())
 
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, ex.Source)
             End Try
 
             TransactionNameBox.DbSourcePath = DataHelpers.CurrentPath
@@ -325,7 +326,8 @@ Partial Public Class DataEntryForm
             DataHelpers.FillGrid(DataHelpers.ConnectionHolder2.connectionString, PrimaryText & SecondaryText & g1 & g2 & g3 & g4 & g5 & StringTable.Text15927(), dgvGbs)
             FillTextBoxes(SecondaryText & g1 & g2 & g3 & g4 & g5)
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ex.Source)
         End Try
         lblRcntCount.Text = dgvGbs.RowCount
         ColorRows()

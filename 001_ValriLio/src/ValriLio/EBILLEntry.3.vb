@@ -170,6 +170,7 @@ Partial Public Class EBILLEntry
                 Call FillStateList(cmbBState)
                 cmbBState.Items.Insert(0, "select")
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
             txtTransName.DbSourcePath = YEARPATH
             ' Limits the lookup to transporter accounts.
@@ -368,6 +369,7 @@ Partial Public Class EBILLEntry
             ' The summary uses the same filter, so its totals match the rows in the grid.
             Call MasterSummary(RetMQuery & PrdStr & SupplyStr & DocStr & StateStr & EBillStr)
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' This runs even if loading failed, and then shows whatever rows the grid still holds.
         lblInvCount.Text = dgMGrid.RowCount
