@@ -12,9 +12,11 @@ Partial Public Class DataEntryForm
     Public CategoryFilter As String
 
     Private Sub LoadRecord()
+        Dim command As System.Data.OleDb.OleDbCommand = Nothing
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
-            Dim command As New System.Data.OleDb.OleDbCommand(StringTable.Text15941 & StepSize, DataHelpers.ConnectionHolder2.connectionString)
-            Dim reader As OleDb.OleDbDataReader = command.ExecuteReader
+            command = New System.Data.OleDb.OleDbCommand(StringTable.Text15941 & StepSize, DataHelpers.ConnectionHolder2.connectionString)
+            reader = command.ExecuteReader
             reader.Read()
             Dim helpValue As Integer
             ' The result of Read is not checked. With no row, the form fields keep their old
@@ -216,6 +218,7 @@ Partial Public Class DataEntryForm
 
         Catch ex As Exception
             ' Any unhandled error aborts the rest of the load and shows the error text.
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then DataHelpers.CloseCommand(command, reader, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
 
@@ -306,6 +309,7 @@ Partial Public Class DataEntryForm
 
                         Try
                             Dim linkedEntry As Object = ReadQueryResult(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text15957 & PathText & StringTable.GetText3782 & recordId)
+                            reversalSql = StringTable.Blank
                             If linkedEntry(0).ToString.Trim <> StringTable.Blank And Val(linkedEntry(1)) <> 0 Then
                                 Select Case linkedEntry(0)
                                     Case StringTable.CachedText1210
@@ -322,6 +326,7 @@ Partial Public Class DataEntryForm
                                 DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, reversalSql, True, True, StringTable.Blank)
                             End If
                         Catch
+                            Throw
                         End Try
 
                         DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3687 & NoteText & StringTable.CachedString5415 & recordId, True, True, StringTable.Blank)

@@ -31,9 +31,10 @@ Partial Public Class EBILLEntry
 
     ''' <summary>Shows the bill TabId in the entry panel, its goods in the item grid.</summary>
     Private Sub MASTERSHOWRECORD()
+        Dim Cmd As OleDbCommand = Nothing, Rd As OleDbDataReader = Nothing
         Try
-            Dim Cmd As New OleDbCommand("SELECT * FROM " & MasterTable & " WHERE TABID=" & TabId, structY.Con)
-            Dim Rd As OleDbDataReader = Cmd.ExecuteReader
+            Cmd = New OleDbCommand("SELECT * FROM " & MasterTable & " WHERE TABID=" & TabId, structY.Con)
+            Rd = Cmd.ExecuteReader
             If Rd.Read Then
                 cmbSupplyType.SelectedIndex = IIf(Rd("SUPTYPE").ToString = "I", 2, 1)
                 cmbDocType.Text = Rd("DOCTYPE").ToString
@@ -57,6 +58,7 @@ Partial Public Class EBILLEntry
             End If
             DisposeCmd(Cmd, Rd)
         Catch
+            DisposeCmd(Cmd, Rd)
         End Try
         ' The goods with their quantity, HSN and unit, which the save writes back.
         Dim DCmd As New OleDbCommand("SELECT PRODNAME,NETVAL,GSTRATE,IRATE,IAMT,CRATE,CAMT,SRATE,SAMT,CERATE,CEAMT,TGSVAL,TABID,INVOICEID,PRODCODE,PRODUNIT,PRODQTY FROM " & DataTable & " WHERE INVOICEID = ? ORDER BY TABID", structY.Con)
