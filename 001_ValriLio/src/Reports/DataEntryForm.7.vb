@@ -10,7 +10,7 @@ Partial Public Class DataEntryForm
     ''' </summary>
     Public Sub FillTextBoxes(ByVal cc As String)
         Try
-            ' If any query throws, the Catch swallows it. Boxes filled before the failure keep
+            ' If any query throws, the Catch reports it. Boxes filled before the failure keep
             ' their new text, the rest keep their old text, and TargetTextBox is not copied.
             ValueTextBox1.Text = DataHelpers.GetStr_excel(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString5611() & PathText & cc, True)
             ValueTextBox2.Text = DataHelpers.GetStr_excel(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString5612() & PathText & cc, True)
@@ -22,6 +22,7 @@ Partial Public Class DataEntryForm
             ValueTextBox8.Text = DataHelpers.GetStr_excel(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString5618() & PathText & cc, True)
             TargetTextBox.Text = SourceTextBox.Text
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -39,6 +40,7 @@ Partial Public Class DataEntryForm
             End If
             RefreshGrid()
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -58,6 +60,7 @@ Partial Public Class DataEntryForm
             End If
             RefreshGrid()
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -305,6 +308,7 @@ Partial Public Class DataEntryForm
                 End Try
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -318,7 +322,7 @@ Partial Public Class DataEntryForm
                 End If
             End If
         Catch
-            ' Unlike the other handlers, failures here are shown to the user instead of being
+            ' Failures here are shown to the user instead of being
             ' swallowed.
             MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try

@@ -256,6 +256,7 @@ Partial Public Class EBILLEntry
             End If
             DisposeCmd(Cmd, Rd)
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Sub
 
