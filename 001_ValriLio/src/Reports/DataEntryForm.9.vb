@@ -57,7 +57,7 @@ Partial Public Class DataEntryForm
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, sql, False, True, StringTable.DefaultText())
 
             Catch ex As Exception
-
+                Throw
             End Try
             Try
                 sql = StringTable.CachedText1268() & PathText & StringTable.GetText3713()
@@ -87,7 +87,7 @@ Partial Public Class DataEntryForm
                 sql += StringTable.GetText3710() & StepSize
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, sql, False, True, StringTable.DefaultText())
             Catch ex As Exception
-
+                Throw
             End Try
 
             Try
@@ -198,11 +198,12 @@ Partial Public Class DataEntryForm
 
                 End If
             Catch ex As Exception
-
+                Throw
             End Try
 
         Catch ex As Exception
             MsgBox(Err.Description, 0 + 16, Err.Source)
+            Return 1
         End Try
         Return 0
     End Function
