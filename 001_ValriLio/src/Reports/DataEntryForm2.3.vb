@@ -110,6 +110,7 @@ Partial Public Class DataEntryForm2
             DataHelpers.CloseReader(ConnectionHolder2.Command, ConnectionHolder2.Reader, Nothing)
         Catch
             MsgBox(Err.Description)
+            DataHelpers.CloseReader(ConnectionHolder2.Command, ConnectionHolder2.Reader, Nothing)
         End Try
 
     End Sub

@@ -86,6 +86,7 @@ Partial Public Class GLOTREP
 
         Catch ex As Exception
             MsgBox(Err.Description)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
     End Sub
 
