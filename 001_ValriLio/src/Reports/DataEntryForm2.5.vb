@@ -210,7 +210,7 @@ Partial Public Class DataEntryForm2
             ScreenScaler.ScaleGridColumns(DataGridView1, -1)
             ' When this setting matches, every visible column except index 0 is hidden. A column
             ' comes back only if SecondaryRows lists its upper-cased DataPropertyName with flag
-            ' (2) True, and it takes display index (1). The empty Catch can leave the columns half
+            ' (2) True, and it takes display index (1). The Catch can leave the columns half
             ' configured.
             If ImportModule.RecordValues(ImportModule.CurrentKey) = StringTable.GetString1018 Then
                 Dim iKols As Integer
@@ -230,7 +230,8 @@ Partial Public Class DataEntryForm2
                     End If
                 Next
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -348,7 +349,8 @@ Partial Public Class DataEntryForm2
                 DataGridView2)
 
             If DataGridView2.RowCount > 0 Then DataGridView2(DataGridView2Column33.Name, 0).Selected = True
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

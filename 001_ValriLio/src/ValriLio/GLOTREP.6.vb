@@ -170,7 +170,7 @@ Partial Public Class GLOTREP
                     End If
                 Next
             End If
-        Catch : End Try
+        Catch : MsgBox(Err.Description) : End Try
     End Sub
     Private Sub btnfilter_Click(sender As Object, e As EventArgs) Handles btnfilter.Click
         ' Nothing is filtered while the grid has no current cell.
@@ -259,7 +259,7 @@ Partial Public Class GLOTREP
             STR &= IIf(STR.Trim = "", " WHERE ", " AND ") & "SGSRNO=0 AND PLINK=0 AND QDESC<>''"
             FillGridData(structY.Con, "SELECT QDESC,QVAL,QCLR,QBAL,T1,T2,T3,N1,SGSRNO,GSRNO,SRNO FROM GQTYDET" & STR & " ORDER BY QDESC,QBAL", DgLot)
             If DgLot.RowCount > 0 Then DgLot(DgHLQDESC.Name, 0).Selected = True
-        Catch : End Try
+        Catch : MsgBox(Err.Description) : End Try
     End Sub
     Private Sub TxtHLotDesc_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtHLotDesc.KeyDown
         If e.KeyCode = Keys.Space Then
