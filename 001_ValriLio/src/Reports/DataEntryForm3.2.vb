@@ -257,7 +257,7 @@ Partial Public Class DataEntryForm3
             drSeek.Close()
             cmd.Dispose()
         Catch ex As Exception
-
+            MsgBox(Err.Description)
         End Try
     End Sub
 

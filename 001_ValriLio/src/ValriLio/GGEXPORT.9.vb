@@ -113,6 +113,7 @@ Partial Public Class GGEXPORT
             Dr1.Close()
             Cmd.Dispose()
         Catch
+            MsgBox(Err.Description)
         End Try
         'now fill freight
         Try
