@@ -80,6 +80,7 @@ Partial Public Class DataEntryForm3
             Dim Command As New OleDbCommand(StringTable.GetCachedString2947() & IIf(NinthChoice.Checked, StringTable.CachedText1269(), StringTable.CachedText1270()) & SQL & StringTable.QueryEndText(), DataHelpers.ConnectionHolder2.connectionString)
             Dim Reader1 As OleDbDataReader = Command.ExecuteReader
             '====================
+            Try
             While Reader1.Read
                 ' part1 holds the goods filters and is joined to this row's field value, so every
                 ' reader row gets its own detail query with the same filters.
@@ -87,7 +88,9 @@ Partial Public Class DataEntryForm3
                 App.Forms2.MainForm.ProgressForm.StepForward()
             End While
             '===============
+            Finally
             DataHelpers.ExecuteNonQuery(Command, Reader1)
+            End Try
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
@@ -220,6 +223,7 @@ Partial Public Class DataEntryForm3
     End Sub
     Private Sub OnSelectionKeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Space Then
+            If GetEntryTextBox.Text.Trim = StringTable.DefaultText() Then _isFilterApplied = True
             ShowSelectionPanel(sender, e)
         End If
     End Sub
