@@ -248,7 +248,7 @@ Namespace Reports
                     End If
                 End If
             Catch
-
+                If DataHelpers.DataConnection.reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.reader.IsClosed Then DataHelpers.CloseReader(DataHelpers.DataConnection.command, DataHelpers.DataConnection.reader, Nothing)
             End Try
 
             ' This line runs even when the Try block failed part way. The fields collected up to

@@ -172,7 +172,7 @@ Partial Public Class GNewInvoice
                 End If
             End If
         Catch
-
+            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
         End Try
         ' Placeholders are replaced last, so every section removal above works on the raw template
         ' tags.
