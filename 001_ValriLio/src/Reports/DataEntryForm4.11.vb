@@ -135,7 +135,9 @@ Partial Public Class DataEntryForm4
                     _isEditing = False
                 End If
 
-            Catch
+            Catch ex As Exception
+                _isEditing = False
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
@@ -149,7 +151,9 @@ Partial Public Class DataEntryForm4
                     _isEditing = False
                 End If
 
-            Catch
+            Catch ex As Exception
+                _isEditing = False
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
