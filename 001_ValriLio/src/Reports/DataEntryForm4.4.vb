@@ -40,7 +40,7 @@ Partial Public Class DataEntryForm4
             ElseIf RecordNavigator.Enabled Then
                 If MainGrid.Rows.Count > 0 And GetButton2.Enabled Then EditRecord(sender, e)
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If RecordNavigator.Enabled Then
                 If MainGrid.Rows.Count > 0 And GetButton3.Enabled Then DeleteRecord(sender, e)
             ElseIf EntryPanel.Visible Then
