@@ -150,13 +150,14 @@ Partial Public Class DataEntryForm4
 
                         CurrentRowIndex = dtgMain.CurrentRow.Index
                         ' The grid row is removed only after both delete queries have run; if
-                        ' either throws, the row stays and the error is swallowed.
+                        ' either throws, the row stays and the error is shown.
                         dtgMain.Rows.RemoveAt(CurrentRowIndex)
                         RefreshButtonStates()
                     End If
                 End If
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' Focus returns to the grid on every path, including a cancelled or failed delete.
         dtgMain.Focus()
@@ -269,7 +270,14 @@ Partial Public Class DataEntryForm4
                     If DataHelpers.Db.reader.Item(StringTable.Text19418()) > 0 Then
                         NotesHelpBox.SetHelpValue(DataHelpers.Db.reader.Item(StringTable.Text19418()))
                     End If
+                Catch ex As Exception
+                End Try
+                Try
+                    SortOrder = 0
                     SortOrder = DataHelpers.Db.reader.Item(StringTable.Text19419())
+                Catch ex As Exception
+                End Try
+                Try
                     CodeTextBox2.Text = DataHelpers.Db.reader.Item(StringTable.Text19420())
                     AmountTextBox.Text = DataHelpers.Db.reader.Item(StringTable.Text19421())
                     QuantityTextBox2.Text = DataHelpers.Db.reader.Item(StringTable.Text19422())
@@ -287,9 +295,10 @@ Partial Public Class DataEntryForm4
                 End Try
 
             End If
-            Call DataHelpers.CloseCommand(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Nothing)
+        Finally
+            Call DataHelpers.CloseCommand(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
         End Try
         ' The grid reloads even when reading the record failed, because this runs outside the Try.
         Call ReloadGrid()
@@ -323,6 +332,7 @@ Partial Public Class DataEntryForm4
                 Capacity = 0
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
 #End Region
