@@ -37,7 +37,8 @@ Partial Public Class DataEntryForm4
                 DirectCast(GetCustGroupTextBox(), TextBox).Text = StringTable.EmptyValue()
                 ItemCount = 0
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, StringTable.LocalizedText7687())
         End Try
 
     End Sub
@@ -97,7 +98,8 @@ Partial Public Class DataEntryForm4
                 Catch
                 End Try
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, StringTable.LocalizedText7687())
         End Try
 
         If Not IsNothing(cmd) Then
@@ -165,7 +167,7 @@ Partial Public Class DataEntryForm4
                     ColumnCount = DataHelpers.GetNextId(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19434(), -1)
                     DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19435() & ColumnCount & StringTable.GetString1076() & RowCount & StringTable.SqlPart17(), True, True, StringTable.EmptyValue())
                     DataHelpers.RunSql(DataHelpers.ConnectionHolder2.connectionString,
-                        StringTable.Text19436() & GetPeriodBox().SetDateInSaveFormat() & StringTable.Text19349() & DirectCast(GetSupplierTextBox(), TextBox).Text.Trim() &
+                        StringTable.Text19436() & GetPeriodBox().SetDateInSaveFormat() & StringTable.Text19349() & DirectCast(GetSupplierTextBox(), TextBox).Text.Trim().Replace("'", "''") &
                         StringTable.Text19437() & OwnerId & StringTable.Text19438() & LinkedRecordId & StringTable.LocalizedText7716() & ItemId & StringTable.SqlPart1() &
                         GetGrid2()(GetCodeColumn().Name, i).Value & StringTable.GetString1094() &
                         StringTable.GetString8582() & DataHelpers.GetFieldValue(DataHelpers.ConnectionHolder.Connection, StringTable.SqlPart2() & ItemId, True) & StringTable.GetString1094() &
@@ -268,7 +270,8 @@ Partial Public Class DataEntryForm4
                 Catch
                 End Try
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, StringTable.LocalizedText7687())
         End Try
 
         If Not IsNothing(cmd) Then
