@@ -9,8 +9,9 @@ Partial Public Class DataEntryForm4
     Inherits Form
 
     Public Sub RunSearch()
+        Dim myCbrCmd0 As OleDbCommand = Nothing
+        Dim myCbrRead0 As OleDbDataReader = Nothing
         Try
-            Dim myCbrCmd0 As OleDbCommand = Nothing
             ' A blank baseCommandText falls back to the form's own _baseQuery.
             If DataHelpers.baseCommandText = StringTable.BlankText() Then
                 myCbrCmd0 = New OleDbCommand(_baseQuery, DataHelpers.ConnectionHolder2.connectionString)
@@ -18,7 +19,6 @@ Partial Public Class DataEntryForm4
                 myCbrCmd0 = New OleDbCommand(DataHelpers.baseCommandText, DataHelpers.ConnectionHolder2.connectionString)
             End If
 
-            Dim myCbrRead0 As OleDbDataReader
             myCbrRead0 = myCbrCmd0.ExecuteReader
 
             Dim i As Integer = 0
@@ -81,6 +81,9 @@ Partial Public Class DataEntryForm4
             dgvData.Sort(GetColumn33, System.ComponentModel.ListSortDirection.Ascending)
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical)
+        Finally
+            If myCbrRead0 IsNot Nothing AndAlso Not myCbrRead0.IsClosed Then myCbrRead0.Close()
+            If myCbrCmd0 IsNot Nothing Then myCbrCmd0.Dispose()
         End Try
     End Sub
 

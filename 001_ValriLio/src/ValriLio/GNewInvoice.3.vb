@@ -161,9 +161,9 @@ Partial Public Class GNewInvoice
     End Sub
 
     Public Sub FillGrid()
+        Dim cmd As OleDbCommand = Nothing
+        Dim dr As OleDbDataReader = Nothing
         Try
-            Dim cmd As OleDbCommand = Nothing
-            Dim dr As OleDbDataReader
             Dim rowid As Integer = 0
             Dim YesRow As Boolean = False
             Dim mm As Integer = 0
@@ -207,6 +207,8 @@ Partial Public Class GNewInvoice
             DGrdLst.Sort(DgDATE, System.ComponentModel.ListSortDirection.Ascending)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Finally
+            DisposeCmd(cmd, dr, Nothing)
         End Try
     End Sub
 
