@@ -16,6 +16,7 @@ Partial Public Class DataEntryForm4
                 Dim Cmd As New OleDbCommand(StringTable.GetString8842() & GetGrid1().CurrentRow.Cells(GetColumn6().Name).Value, DataHelpers.ConnectionHolder.Connection)
 
                 Dim myReader As OleDbDataReader = Cmd.ExecuteReader()
+                Try
                 myReader.Read()
                 If myReader.HasRows Then
                     GetGrid2().CurrentRow.Cells(GetCodeColumn().Name).Value = myReader(StringTable.CodeFieldName()).ToString.Trim
@@ -57,7 +58,8 @@ Partial Public Class DataEntryForm4
                         End If
                         GetGrid2().CurrentRow.Cells(GetColumn02().Name).Value = Math.Round(Totalbrosub, myReader(StringTable.GetString8848()))
 
-                    Catch
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
                     End Try
 
                     Try
@@ -71,8 +73,9 @@ Partial Public Class DataEntryForm4
                     '----------------------------
                     RecalculateRow()
                 End If
-
+                Finally
                 DataHelpers.CloseResources(Cmd, myReader, Nothing)
+                End Try
 
                 GetGrid2().CurrentRow.Cells(GetTypeColumn().Name).Selected = True
                 My.Computer.Keyboard.SendKeys(StringTable.NavigationKeys())
@@ -95,7 +98,9 @@ Partial Public Class DataEntryForm4
                     Value_ = -Value_
                 End If
             Case 1 'ceiling
-                Value_ = 1 - Value_
+                If Value_ > 0 Then
+                    Value_ = 1 - Value_
+                End If
             Case 2 'floor
                 Value_ = -Value_
             Case Else
@@ -160,6 +165,7 @@ Partial Public Class DataEntryForm4
                                     sumdisc += disc
                                     If sumdisc > GetCodeTextBox().Value() Then
                                         disc = Math.Round(disc - (sumdisc - GetCodeTextBox().Value()), 2)
+                                        sumdisc = GetCodeTextBox().Value()
                                     End If
                                 End If
                                 nscvt = Math.Round(GetGrid2().Item(StringTable.CachedText6103(), i).Value - disc, 2)
