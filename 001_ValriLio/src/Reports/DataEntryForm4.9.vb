@@ -302,7 +302,7 @@ Partial Public Class DataEntryForm4
         ' The count stays zero only when no row's check value read as true.
         If selectedCount = 0 Then
             If MsgBox(StringTable.Text19458(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                selectionText &= Me.BuildDocument(Me.GetListGrid().CurrentRow.Index)
+                If Me.GetListGrid().CurrentRow IsNot Nothing Then selectionText &= Me.BuildDocument(Me.GetListGrid().CurrentRow.Index)
             Else
                 selectionText = StringTable.DefaultText()
                 ReportHelpers.OutputBuffer = StringTable.DefaultText()
