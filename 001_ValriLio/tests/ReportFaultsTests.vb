@@ -129,6 +129,20 @@ Public Class ReportFaultsTests
         Assert.DoesNotContain("?dt?", plbs.filestr)
     End Sub
 
+    ''' <summary>A party typed under Selected and then All chosen again: the register lists every party.</summary>
+    <Fact>
+    Public Sub GSTKREG_StockRegisterWithAllPartiesAfterAPartyWasTyped()
+        Invoice(False, "P-9", "10/05/2024", Supplier, 12, 50)
+        Dim Frm As New GSTKREG
+        Frm.Show()
+        Frm.RdGIOReg.Checked = True
+        Frm.RdPSSel.Checked = True : Frm.TxtPartyNm.Text = "LOCAL BUYER" : Frm.RdPSAll.Checked = True
+        plbs.filestr = ""
+        Frm.R_StkReg()
+        Frm.Close()
+        Assert.Contains("<td>P-9</td>", plbs.filestr)
+    End Sub
+
     <Fact>
     Public Sub GBATCHREP_BatchRegisterListsThePurchaseAndSale()
         Invoice(False, "P-8", "10/05/2024", Supplier, 12, 50)

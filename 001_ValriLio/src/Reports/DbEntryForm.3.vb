@@ -359,6 +359,7 @@ Namespace Reports
                         If Not IsNothing(splitTemplate(2)) Then ReportHelpers.OutputBuffer = splitTemplate(2) & splitTemplate(3)
                     End If
                     Dim detailRows As New ArrayList
+                    Dim detailMap As New Hashtable
                     DataHelpers.RunSql(DataHelpers.Db.connectionString, StringTable.CachedStringAt18858, False, True, StringTable.EmptyText)
                     ' Kind8 uses the receivable filter and the others the payable filter. Here the
                     ' filter comes from LedgerOptions, while the later balance lookups use
@@ -493,14 +494,15 @@ Namespace Reports
                         balance = DataHelpers.QueryScalar(DataHelpers.Db.connectionString, StringTable.CachedStringAt18867 & docFilter & StringTable.CachedStringAt18868 & _auxiliaryReader(StringTable.CachedText1273), True)
                         If balance > 0 Then
                             If Kind7Radio.Checked Then
-                                ' Nothing is passed for the detail list, so this pass computes
-                                ' amounts without collecting detail rows.
-                                amounts = QueryAllocationsDetailed(_auxiliaryReader(StringTable.ItemIdColumn), dateRange, _auxiliaryReader(StringTable.GetString3955), StringTable.GetString8608 & _auxiliaryReader(StringTable.CachedString784) & StringTable.CachedStringAt18860 & BalanceTools.Choice87 & StringTable.ResourceString14352 & BalanceTools.Choice80 & StringTable.ResourceString14352 & BalanceTools.Choice88 & StringTable.CachedStringAt18861 & IIf(Kind7Radio.Checked, BalanceTools.Choice09, BalanceTools.Choice10) & StringTable.DateFilterText & _auxiliaryReader(dateColumn) & StringTable.EmptyText, Nothing)
+                                ' The detail rows of each record are kept by its key for the
+                                ' final pass below.
+                                amounts = QueryAllocationsDetailed(_auxiliaryReader(StringTable.ItemIdColumn), dateRange, _auxiliaryReader(StringTable.GetString3955), StringTable.GetString8608 & _auxiliaryReader(StringTable.CachedString784) & StringTable.CachedStringAt18860 & BalanceTools.Choice87 & StringTable.ResourceString14352 & BalanceTools.Choice80 & StringTable.ResourceString14352 & BalanceTools.Choice88 & StringTable.CachedStringAt18861 & IIf(Kind7Radio.Checked, BalanceTools.Choice09, BalanceTools.Choice10) & StringTable.DateFilterText & _auxiliaryReader(dateColumn) & StringTable.EmptyText, detailRows)
                             Else
-                                ' Nothing is passed for the detail list, so this pass computes
-                                ' amounts without collecting detail rows.
-                                amounts = QueryAllocationsDetailed(_auxiliaryReader(StringTable.ItemIdColumn), dateRange, _auxiliaryReader(StringTable.GetString3955), StringTable.GetString8608 & _auxiliaryReader(StringTable.CachedString784) & StringTable.CachedStringAt18860 & BalanceTools.Choice81 & StringTable.ResourceString14352 & BalanceTools.Choice89 & StringTable.CachedStringAt18861 & IIf(Kind7Radio.Checked, BalanceTools.Choice09, BalanceTools.Choice10) & StringTable.DateFilterText & _auxiliaryReader(dateColumn) & StringTable.EmptyText, Nothing)
+                                ' The detail rows of each record are kept by its key for the
+                                ' final pass below.
+                                amounts = QueryAllocationsDetailed(_auxiliaryReader(StringTable.ItemIdColumn), dateRange, _auxiliaryReader(StringTable.GetString3955), StringTable.GetString8608 & _auxiliaryReader(StringTable.CachedString784) & StringTable.CachedStringAt18860 & BalanceTools.Choice81 & StringTable.ResourceString14352 & BalanceTools.Choice89 & StringTable.CachedStringAt18861 & IIf(Kind7Radio.Checked, BalanceTools.Choice09, BalanceTools.Choice10) & StringTable.DateFilterText & _auxiliaryReader(dateColumn) & StringTable.EmptyText, detailRows)
                             End If
+                            If GroupDetailCheck.Checked And Not OrderDetailCheck.Checked Then detailMap(CStr(_auxiliaryReader(StringTable.RecordKeyColumn))) = detailRows
                             Dim inRange As Boolean = _auxiliaryReader(dateColumn) >= FromDateBox.SetDateInSaveFormat And _auxiliaryReader(dateColumn) <= ToDateBox.SetDateInSaveFormat
                             If inRange Then
                                 ' A failure on one record shows its message and the loop moves on
@@ -541,6 +543,7 @@ Namespace Reports
                             DataHelpers.CloseReader(_dbCommand, _auxiliaryReader, Nothing)
                         End If
                     Catch
+                        DataHelpers.CloseReader(_dbCommand, _auxiliaryReader, Nothing)
                         MsgBox(Err.Description)
                     End Try
                     ' This final pass reads the table again after the balance pass and the
@@ -630,10 +633,10 @@ Namespace Reports
                                             rows(rows.Count - 1)(i) = StringTable.EmptyText
                                         End If
                                     Next
-                                    ' The balance pass calls QueryAllocationsDetailed with
-                                    ' Nothing, so detailRows is not passed in again in this pass.
-                                    ' The list added here is the one from the first pass.
-                                    rows.AddRange(detailRows)
+                                    ' The detail rows kept by the balance pass for this record.
+                                    ' Order-detail mode keeps none, as its pass reads other rows.
+                                    detailRows = detailMap(CStr(_auxiliaryReader(StringTable.RecordKeyColumn)))
+                                    If detailRows IsNot Nothing Then rows.AddRange(detailRows)
                                 End If
 
                                 Try
@@ -642,21 +645,23 @@ Namespace Reports
                                         ' outer reader is still open.
                                         Dim detailCommand As New OleDbCommand(StringTable.CachedStringAt18875 & balance & StringTable.CachedStringAt18876 & _auxiliaryReader(StringTable.RecordKeyColumn) & StringTable.CachedStringAt18877, DataHelpers.Db.connectionString)
                                         Dim detailReader As OleDbDataReader = detailCommand.ExecuteReader
-                                        While detailReader.Read
-                                            ' When group detail rows were appended just above, the
-                                            ' last entry in rows is the final detail row rather
-                                            ' than the document row. The order lines are then
-                                            ' appended to that entry. An indent is added only when
-                                            ' the name cell is empty, which happens on repeated
-                                            ' lines in the name-grouped layout.
-                                            rows(rows.Count - 1)(3) = rows(rows.Count - 1)(3) & IIf(rows(rows.Count - 1)(3) = StringTable.EmptyText, StringTable.IndentText, StringTable.EmptyText) & StringTable.CachedStringAt18878 & ToolModule.SetDateInShowFormat(detailReader(StringTable.StringAt7220).ToString) & StringTable.CachedStringAt18879
-                                            rows(rows.Count - 1)(4) = rows(rows.Count - 1)(4) & StringTable.CachedStringAt18880 & detailReader(StringTable.GetString3955).ToString & StringTable.CachedStringAt18879
-                                            rows(rows.Count - 1)(5) = rows(rows.Count - 1)(5) & StringTable.CachedStringAt18880 & detailReader(StringTable.PaidColumn) & StringTable.CachedStringAt18879
-                                            rows(rows.Count - 1)(6) = rows(rows.Count - 1)(6) & StringTable.CachedStringAt18880 & detailReader(StringTable.BalanceColumn) & StringTable.CachedStringAt18879
-                                        End While
-                                        ' Errors while reading order lines show a message and
-                                        ' leave the row with the lines read so far.
-                                        DataHelpers.CloseReader(detailCommand, detailReader, Nothing)
+                                        Try
+                                            While detailReader.Read
+                                                ' The order lines are appended to the document row
+                                                ' itself, even when group detail rows follow it. An
+                                                ' indent is added only when the name cell is empty,
+                                                ' which happens on repeated lines in the
+                                                ' name-grouped layout.
+                                                rowCells(3) = rowCells(3) & IIf(rowCells(3) = StringTable.EmptyText, StringTable.IndentText, StringTable.EmptyText) & StringTable.CachedStringAt18878 & ToolModule.SetDateInShowFormat(detailReader(StringTable.StringAt7220).ToString) & StringTable.CachedStringAt18879
+                                                rowCells(4) = rowCells(4) & StringTable.CachedStringAt18880 & detailReader(StringTable.GetString3955).ToString & StringTable.CachedStringAt18879
+                                                rowCells(5) = rowCells(5) & StringTable.CachedStringAt18880 & detailReader(StringTable.PaidColumn) & StringTable.CachedStringAt18879
+                                                rowCells(6) = rowCells(6) & StringTable.CachedStringAt18880 & detailReader(StringTable.BalanceColumn) & StringTable.CachedStringAt18879
+                                            End While
+                                        Finally
+                                            ' Errors while reading order lines show a message and
+                                            ' leave the row with the lines read so far.
+                                            DataHelpers.CloseReader(detailCommand, detailReader, Nothing)
+                                        End Try
                                     End If
                                 Catch
                                     MsgBox(Err.Description)
@@ -911,7 +916,7 @@ Namespace Reports
                             End If
                         End If
 
-                        If FilterTextBox.Text.Trim <> StringTable.EmptyText Then
+                        If FilterTextBox.Text.Trim <> StringTable.EmptyText And FilterSelectedCheck.Checked Then
                             If filterClause <> StringTable.EmptyText Then
                                 filterClause = filterClause & StringTable.GetString1052
                             Else
@@ -1016,12 +1021,14 @@ Namespace Reports
                             End If
                         End If
                         DataHelpers.Db.Command = New OleDbCommand(StringTable.CachedStringAt18905 & filterClause & StringTable.CachedStringAt18906, DataHelpers.Db.connectionString)
-                        ' A failure to open the reader is ignored here. A later failure inside the
-                        ' loop setup lands in the outer empty Catch, and the already-built part of
-                        ' the report is still rendered below.
+                        ' A failure to open the reader is shown and ends the query here. A later
+                        ' failure inside the loop setup lands in the outer empty Catch, and the
+                        ' already-built part of the report is still rendered below.
                         Try
                             DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader
                         Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Critical)
+                            Throw
                         End Try
                         While DataHelpers.Db.Reader.Read
                             Try
@@ -1210,7 +1217,7 @@ Namespace Reports
                     If detailMode Then
                         combinedOutput = StringTable.EmptyText
                         Dim currentGroup As Integer = -1
-                        Dim groupCommand As New OleDbCommand(StringTable.CachedStringAt18886 & IIf(GoodsNameBox.Text.Trim <> StringTable.EmptyText, StringTable.GetString1046 & goodsIds(1), StringTable.EmptyText) & StringTable.CachedStringAt18887, DataHelpers.DataConnection.connectionString)
+                        Dim groupCommand As New OleDbCommand(StringTable.CachedStringAt18886 & whereClause & StringTable.CachedStringAt18887, DataHelpers.DataConnection.connectionString)
                         Dim groupReader As OleDbDataReader
                         ' With an account entered, the group query is limited to the last
                         ' HelpValues entry.

@@ -70,7 +70,7 @@ Partial Public Class DbEntryForm
 
                         ' The group test runs only when the search box holds text, so an empty
                         ' search box accepts every group.
-                        If (GetSearchBox().Text.Trim <> StringTable.EmptyText()) Then
+                        If (GetSearchBox().Text.Trim <> StringTable.EmptyText()) And GetSearchCheck().Checked Then
                             Try
                                 If tableName = StringTable.ResourceString14289() Then
                                     matches = True

@@ -387,6 +387,7 @@ Partial Public Class GSTKREG
                 mGroupNm = ""
 
                 Dim OrdArr As New ArrayList
+                Dim OrdMap As New Hashtable
 
                 ' PSORDFLAG is set back to QTY on every GGOODDET row, not only the filtered goods,
                 ' before any order is matched against receipts or issues. The matching conditions
@@ -528,10 +529,12 @@ Partial Public Class GSTKREG
                     If pAmtTot > 0 Then
 
                         If RdPurcOrderReg.Checked = True Then
-                            pStkQty = GetUptoStockOrder(Dr("GOODS"), pDateArr, Dr("QTY"), "PARTY=" & Dr("PARTY") & " AND PSORDFLAG<>0 AND (FLAG=" & OPEN_IN & " OR FLAG=" & BILL_IN & " OR FLAG=" & RET_SALE & ") AND Type=" & IIf(RdPurcOrderReg.Checked = True, Transactions.G_IN, Transactions.G_OUT) & " AND VAL(DATE)>=" & Dr(mFldName) & "", Nothing)
+                            pStkQty = GetUptoStockOrder(Dr("GOODS"), pDateArr, Dr("QTY"), "PARTY=" & Dr("PARTY") & " AND PSORDFLAG<>0 AND (FLAG=" & OPEN_IN & " OR FLAG=" & BILL_IN & " OR FLAG=" & RET_SALE & ") AND Type=" & IIf(RdPurcOrderReg.Checked = True, Transactions.G_IN, Transactions.G_OUT) & " AND VAL(DATE)>=" & Dr(mFldName) & "", OrdArr)
                         Else
-                            pStkQty = GetUptoStockOrder(Dr("GOODS"), pDateArr, Dr("QTY"), "PARTY=" & Dr("PARTY") & " AND PSORDFLAG<>0 AND (FLAG=" & BILL_OUT & " OR FLAG=" & RET_PURC & ") AND Type=" & IIf(RdPurcOrderReg.Checked = True, Transactions.G_IN, Transactions.G_OUT) & " AND VAL(DATE)>=" & Dr(mFldName) & "", Nothing)
+                            pStkQty = GetUptoStockOrder(Dr("GOODS"), pDateArr, Dr("QTY"), "PARTY=" & Dr("PARTY") & " AND PSORDFLAG<>0 AND (FLAG=" & BILL_OUT & " OR FLAG=" & RET_PURC & ") AND Type=" & IIf(RdPurcOrderReg.Checked = True, Transactions.G_IN, Transactions.G_OUT) & " AND VAL(DATE)>=" & Dr(mFldName) & "", OrdArr)
                         End If
+                        ' Each goods line keeps its own detail rows for the third pass.
+                        If ChkGroup.Checked And Not ChkOrdQtyDet.Checked Then OrdMap(CStr(Dr("SRNO"))) = OrdArr
 
                         If Dr(mFldName) >= DtFrom.SetDateInSaveFormat And Dr(mFldName) <= DtTo.SetDateInSaveFormat Then
                             Try
@@ -572,6 +575,7 @@ Partial Public Class GSTKREG
                         DisposeCmd(Cmd, Dr, Nothing)
                     End If
                 Catch ex As Exception
+                    DisposeCmd(Cmd, Dr, Nothing)
                     MsgBox(Err.Description)
                 End Try
 
@@ -662,9 +666,8 @@ Partial Public Class GSTKREG
                                         MainArr(MainArr.Count - 1)(ii) = ""
                                     End If
                                 Next
-                                ' OrdArr is not refilled in this loop, because GetUptoStockOrder
-                                ' is called here with Nothing.
-                                MainArr.AddRange(OrdArr)
+                                ' The detail rows the first pass kept for this goods line.
+                                If OrdMap.ContainsKey(CStr(Dr("SRNO"))) Then MainArr.AddRange(OrdMap(CStr(Dr("SRNO"))))
                             End If
 
                             Try
@@ -673,16 +676,19 @@ Partial Public Class GSTKREG
                                     Dim drsubr As OleDbDataReader
                                     drsub = New OleDbCommand("SELECT QDATE,QTY,QDATESTR,CLRQTY,PSORDFLAG FROM GORDQTYDET WHERE SLINK=" & pAmtTot & " AND GSRNO=" & Dr("SRNO") & " ORDER BY QDATE,QTY", structY.Con)
                                     drsubr = drsub.ExecuteReader
+                                    Try
                                     Do While drsubr.Read
-                                        ' Each delivery schedule is appended into the last row's
+                                        ' Each delivery schedule is appended into the goods row's
                                         ' cells 3 to 6, separated by <BR>. A leading break is
                                         ' added only when the goods cell is blank.
-                                        MainArr(MainArr.Count - 1)(3) &= IIf(MainArr(MainArr.Count - 1)(3) = "", "<BR>", "") & "<p style=""margin-top: 0; margin-bottom: 0"" align=""right""><I>" & SetDateInShowFormat(drsubr("QDATE").ToString) & "</I>"
-                                        MainArr(MainArr.Count - 1)(4) &= "<BR><I>" & drsubr("QTY").ToString & "</I>"
-                                        MainArr(MainArr.Count - 1)(5) &= "<BR><I>" & drsubr("CLRQTY") & "</I>"
-                                        MainArr(MainArr.Count - 1)(6) &= "<BR><I>" & drsubr("PSORDFLAG") & "</I>"
+                                        RstArr(3) &= IIf(RstArr(3) = "", "<BR>", "") & "<p style=""margin-top: 0; margin-bottom: 0"" align=""right""><I>" & SetDateInShowFormat(drsubr("QDATE").ToString) & "</I>"
+                                        RstArr(4) &= "<BR><I>" & drsubr("QTY").ToString & "</I>"
+                                        RstArr(5) &= "<BR><I>" & drsubr("CLRQTY") & "</I>"
+                                        RstArr(6) &= "<BR><I>" & drsubr("PSORDFLAG") & "</I>"
                                     Loop
+                                    Finally
                                     DisposeCmd(drsub, drsubr, Nothing)
+                                    End Try
                                 End If
                             Catch ex As Exception
                                 MsgBox(Err.Description)
@@ -941,7 +947,7 @@ Partial Public Class GSTKREG
                             TotStr += ")"
                         End If
                     End If
-                    If TxtPartyNm.Text.Trim <> "" Then
+                    If TxtPartyNm.Text.Trim <> "" And RdPSSel.Checked = True Then
                         If TrnsStr <> "" Then
                             TrnsStr += " AND "
                         Else
@@ -1247,7 +1253,7 @@ Partial Public Class GSTKREG
 
                     mTotStr = ""
                     pGroupId = -1
-                    Dim gCmd As New OleDb.OleDbCommand("SELECT * FROM Ggoods " & IIf(TxtGoodsNm.Text.Trim <> "", " WHERE SRNO = " & pGDtl(1), "") & " ORDER BY GGROUP", structC.Con)
+                    Dim gCmd As New OleDb.OleDbCommand("SELECT * FROM Ggoods " & TotStr & " ORDER BY GGROUP", structC.Con)
                     Dim gDr As OleDb.OleDbDataReader
                     If TxtGroup.Text.Trim <> "" Then
                         ' With a group chosen, the goods list is limited to the last value in

@@ -56,7 +56,7 @@ Partial Public Class GSTKREG
                     End If
                     ' The party filter applies only when a party text is shown. An empty list from
                     ' the party panel leaves the text empty and lets every party through.
-                    If TxtPartyNm.Text.Trim <> "" Then
+                    If TxtPartyNm.Text.Trim <> "" And RdPSSel.Checked Then
                         Try
                             If FTbl = "GCPDET" Then
                                 GetPrintFlag = True
