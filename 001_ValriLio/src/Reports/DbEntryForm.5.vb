@@ -117,6 +117,7 @@ Namespace Reports
 
             Me._dbCommand = New OleDbCommand(StringTable.CachedStringAt18886 & bx & StringTable.LazyString2124, DataHelpers.DataConnection.agpu)
             Me._auxiliaryReader = _dbCommand.ExecuteReader
+            Try
             While _auxiliaryReader.Read = True ' 读取查询出的所有记录数据
                 bi = False
                 ReportHelpers.FillArrayRange(bh, 0, 0)
@@ -170,7 +171,7 @@ Namespace Reports
                                     bl(4) = StringTable.A
                                     bl(5) = ReportHelpers.FormatNumberValue(cx(1), StringTable.bbi & DataHelpers.a(StringTable.CachedText1466, cv))
                                     bl(6) = ReportHelpers.FormatNumberValue(cx(3), StringTable.bbi & DataHelpers.a(StringTable.CachedText1466, cv))
-                                    bl(7) = ReportHelpers.FormatNumberValue((cx(2) - cx(4)) / (cx(1) - cx(3)), StringTable.CachedStringAt18937).Trim
+                                    bl(7) = If(cx(1) - cx(3) <> 0, ReportHelpers.FormatNumberValue((cx(2) - cx(4)) / (cx(1) - cx(3)), StringTable.CachedStringAt18937).Trim, StringTable.A)
                                     bl(8) = ReportHelpers.FormatNumberValue(cx(2), StringTable.CachedText1523)
                                     bl(9) = ReportHelpers.FormatNumberValue(cx(4), StringTable.CachedText1523)
                                     bk.Add(bl)
@@ -245,7 +246,7 @@ Namespace Reports
                             bl(4) = StringTable.A
                             bl(5) = ReportHelpers.FormatNumberValue(cx(1), StringTable.bbi & DataHelpers.a(StringTable.CachedText1466, cv))
                             bl(6) = ReportHelpers.FormatNumberValue(cx(3), StringTable.bbi & DataHelpers.a(StringTable.CachedText1466, cv))
-                            bl(7) = ReportHelpers.FormatNumberValue((cx(2) - cx(4)) / (cx(1) - cx(3)), StringTable.CachedStringAt18937).Trim
+                            bl(7) = If(cx(1) - cx(3) <> 0, ReportHelpers.FormatNumberValue((cx(2) - cx(4)) / (cx(1) - cx(3)), StringTable.CachedStringAt18937).Trim, StringTable.A)
                             bl(8) = ReportHelpers.FormatNumberValue(cx(2), StringTable.CachedText1523)
                             bl(9) = ReportHelpers.FormatNumberValue(cx(4), StringTable.CachedText1523)
                             bk.Add(bl)
@@ -278,7 +279,10 @@ Namespace Reports
                 End If
                 DataHelpers.A(DataHelpers.Db.agpx, DataHelpers.Db.agpz, Nothing)
             End While
-            DataHelpers.A(_dbCommand, _auxiliaryReader, Nothing)
+            Finally
+                If DataHelpers.Db.agpz IsNot Nothing AndAlso Not DataHelpers.Db.agpz.IsClosed Then DataHelpers.Db.agpz.Close()
+                DataHelpers.A(_dbCommand, _auxiliaryReader, Nothing)
+            End Try
 
             ReportHelpers.OutputBuffer = bt(2) & bu & bt(3)
             Return bg

@@ -85,6 +85,7 @@ Partial Public Class GSTKREG
         Cmd = New OleDb.OleDbCommand("SELECT * FROM Ggoods " & SqlQuery & " ORDER BY NAME", structC.Con)
         Dr = Cmd.ExecuteReader
         Dim GQtyD As Integer, GRateD As Integer
+        Try
         While Dr.Read
             Dim bal() As Double
             Dim PRate As Double
@@ -151,7 +152,7 @@ Partial Public Class GSTKREG
                                 Arr(6) = Transform(bal(3), "999999." & Replicate("9", GQtyD))
                                 ' Opening rate = net value / net quantity. For example, 10 in
                                 ' worth 1000 and 4 out worth 400 gives 600 / 6 = 100.
-                                Arr(7) = Transform((bal(2) - bal(4)) / (bal(1) - bal(3)), "99999999.9999").Trim
+                                Arr(7) = If(bal(1) - bal(3) <> 0, Transform((bal(2) - bal(4)) / (bal(1) - bal(3)), "99999999.9999").Trim, "")
                                 Arr(8) = Transform(bal(2), "9999999999.99")
                                 Arr(9) = Transform(bal(4), "9999999999.99")
                                 rows.Add(Arr)
@@ -223,7 +224,7 @@ Partial Public Class GSTKREG
                         Arr(4) = ""
                         Arr(5) = Transform(bal(1), "999999." & Replicate("9", GQtyD))
                         Arr(6) = Transform(bal(3), "999999." & Replicate("9", GQtyD))
-                        Arr(7) = Transform((bal(2) - bal(4)) / (bal(1) - bal(3)), "99999999.9999").Trim
+                        Arr(7) = If(bal(1) - bal(3) <> 0, Transform((bal(2) - bal(4)) / (bal(1) - bal(3)), "99999999.9999").Trim, "")
                         Arr(8) = Transform(bal(2), "9999999999.99")
                         Arr(9) = Transform(bal(4), "9999999999.99")
                         rows.Add(Arr)
@@ -244,7 +245,10 @@ Partial Public Class GSTKREG
             End If
             Call DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End While
+        Finally
+        Call DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Call DisposeCmd(Cmd, Dr, Nothing)
+        End Try
         ' The joined item sections are placed between SDarr(2) and SDarr(3) to rebuild the page.
         filestr = SDarr(2) & LastRec & SDarr(3)
         Return RetVal
