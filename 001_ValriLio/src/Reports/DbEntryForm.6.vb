@@ -11,9 +11,9 @@ Partial Public Class DbEntryForm
                        ByVal groupIds As Object,
                        ByRef detailText As String,
                        ByRef extraText As String) As Boolean
-        ' The result starts True and each Catch keeps whatever value it last held. So an exception
-        ' in any lookup, such as a CInt on an empty scalar, returns the record as matching rather
-        ' than rejecting it.
+        ' The result starts True and each Catch sets it to False. So an exception in any lookup,
+        ' such as a CInt on an empty scalar, rejects the record rather than returning it as
+        ' matching.
         Dim matches As Boolean = True
         Try
             ' For types Choice80 and Choice81, the record is rejected up front when this scalar
@@ -91,6 +91,7 @@ Partial Public Class DbEntryForm
                                 End If
 
                             Catch
+                                matches = False
                             End Try
                         End If
                     End If
@@ -108,6 +109,7 @@ Partial Public Class DbEntryForm
                 End If
             End If
         Catch
+            matches = False
         End Try
 
         Return matches
@@ -402,7 +404,8 @@ Partial Public Class DbEntryForm
                     End If
                 Next
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

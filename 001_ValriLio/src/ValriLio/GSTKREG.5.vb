@@ -4,9 +4,7 @@ Partial Public Class GSTKREG
 
     ''' <summary>
     ''' Decides whether the current row of structY.Dr goes into the register and fills its date,
-    ''' party name and GST number through the ByRef arguments. Any exception is swallowed, so the
-    ''' result keeps whatever value it had when the throw happened and the outputs may be only
-    ''' partly filled.
+    ''' party name and GST number through the ByRef arguments. Any exception leaves the row out.
     ''' </summary>
     Private Function GetPrintFlag(ByRef GDate As String, ByVal Dt() As Object, ByVal PartyID As Object, ByRef GPartyNm As String, ByRef GPartyGSTNo As String) As Boolean
         GetPrintFlag = True
@@ -74,6 +72,7 @@ Partial Public Class GSTKREG
                                 Next
                             End If
                         Catch
+                            GetPrintFlag = False
                         End Try
                     End If
                 End If
@@ -87,6 +86,7 @@ Partial Public Class GSTKREG
                 End If
             End If
         Catch
+            GetPrintFlag = False
         End Try
     End Function
 
@@ -265,6 +265,7 @@ Partial Public Class GSTKREG
                 Next
             End If
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
 
