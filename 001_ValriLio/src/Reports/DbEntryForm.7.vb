@@ -21,6 +21,7 @@ Partial Public Class DbEntryForm
                 Dim dateValue As String = StringTable.EmptyText()
                 DataHelpers.Db.command = New OleDb.OleDbCommand(StringTable.QueryHeadText() & reader(StringTable.IdColumnKey()) & StringTable.CachedStringAt18951(), DataHelpers.Db.connectionString)
                 DataHelpers.Db.reader = DataHelpers.Db.command.ExecuteReader
+                Try
                 While DataHelpers.Db.reader.Read
                     dateValue = Val(DataHelpers.Db.reader(StringTable.CachedString723()).ToString)
                     If (Val(criteria(1)) = 0 And DataHelpers.Db.reader(StringTable.GetString4947()) = BalanceTools.Choice87 Or (Val(criteria(1)) > 0 And dateValue < Val(criteria(1)))) Then
@@ -35,7 +36,9 @@ Partial Public Class DbEntryForm
                         Exit While
                     End If
                 End While
-                DataHelpers.ReleaseResources(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                Finally
+                    DataHelpers.ReleaseResources(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                End Try
             End If
         Catch ex As Exception
             MsgBox(Err.Description)
@@ -83,6 +86,7 @@ Partial Public Class DbEntryForm
             Dim taken As Double = 0
             Dim batchCommand As New OleDb.OleDbCommand(StringTable.QueryHeadText() & itemId & IIf(filter.Trim <> StringTable.EmptyText(), StringTable.GetString1052() & filter, StringTable.EmptyText()) & StringTable.QueryTailText(), DataHelpers.Db.connectionString)
             Dim batchReader As OleDb.OleDbDataReader = batchCommand.ExecuteReader
+            Try
             While batchReader.Read
                 If quantity < 0 Then Exit While
                 dateValue = Val(batchReader(StringTable.CachedString723()).ToString)
@@ -110,7 +114,9 @@ Partial Public Class DbEntryForm
                     Exit While
                 End If
             End While
-            DataHelpers.ReleaseResources(batchCommand, batchReader, Nothing)
+            Finally
+                DataHelpers.ReleaseResources(batchCommand, batchReader, Nothing)
+            End Try
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
@@ -223,7 +229,7 @@ Partial Public Class DbEntryForm
                 Next
             End If
         Catch
-
+            MsgBox(Err.Description)
         End Try
     End Sub
 

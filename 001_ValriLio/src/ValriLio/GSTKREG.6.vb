@@ -42,6 +42,7 @@ Partial Public Class GSTKREG
                 ' The early exit in the loop below depends on this query being ordered by DATE.
                 Dim xToDt As String = "" : structY.Cmd = New OleDbCommand("SELECT * FROM GGOODDET WHERE GOODS = " & xGdr("SRNO") & " ORDER BY DATE,FLAG", structY.Con)
                 structY.Dr = structY.Cmd.ExecuteReader
+                Try
                 While structY.Dr.Read
                     xToDt = Val(structY.Dr("DATE").ToString)
                     ' Rows dated before the from date go into opening as a net figure. With no
@@ -54,7 +55,8 @@ Partial Public Class GSTKREG
                         RSArr(IIf(structY.Dr("FLAG") = OPEN_IN, 1, IIf(structY.Dr("Type") = G_IN, 2, 3))) += structY.Dr("QTY")
                     Else : Exit While
                     End If
-                End While : DisposeCmd(structY.Cmd, structY.Dr)
+                End While
+                Finally : DisposeCmd(structY.Cmd, structY.Dr) : End Try
             End If
         Catch : MsgBox(Err.Description) : End Try
         ' Closing is opening plus inward minus outward, for example 10 + 5 - 3 = 12.
@@ -98,6 +100,7 @@ Partial Public Class GSTKREG
             Dim xPOQty As Double = 0
             Dim OCmd As New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE GOODS = " & xGoodsId & IIf(xCondstr.Trim <> "", " AND " & xCondstr, "") & " ORDER BY DATE,PARTYNM,GNAME", structY.Con)
             Dim ODR As OleDb.OleDbDataReader = OCmd.ExecuteReader, ArrRw() As Object
+            Try
             While ODR.Read
                 If PendOrdQty < 0 Then Exit While
                 xToDt = Val(ODR("DATE").ToString)
@@ -119,7 +122,8 @@ Partial Public Class GSTKREG
                     End If
                 Else : Exit While
                 End If
-            End While : DisposeCmd(OCmd, ODR)
+            End While
+            Finally : DisposeCmd(OCmd, ODR) : End Try
         Catch : MsgBox(Err.Description) : End Try
         RSArr(4) = RSArr(1) + RSArr(2) - RSArr(3) : Return RSArr
     End Function
@@ -134,6 +138,7 @@ Partial Public Class GSTKREG
             Dim xPOQty As Double = 0
             Dim OCmd As New OleDb.OleDbCommand("SELECT * FROM GOPORDER WHERE GOODS = " & xGoodsId & IIf(xCondstr.Trim <> "", " AND " & xCondstr, "") & " ORDER BY ORDDATE,PARTYNM,GNAME", structY.Con)
             Dim ODR As OleDb.OleDbDataReader = OCmd.ExecuteReader, ArrRw() As Object
+            Try
             While ODR.Read
                 If PendOrdQty < 0 Then Exit While
                 xToDt = Val(ODR("DATE").ToString)
@@ -149,7 +154,8 @@ Partial Public Class GSTKREG
                     End If
                 Else : Exit While
                 End If
-            End While : DisposeCmd(OCmd, ODR)
+            End While
+            Finally : DisposeCmd(OCmd, ODR) : End Try
         Catch : MsgBox(Err.Description) : End Try
         RSArr(4) = RSArr(1) + RSArr(2) - RSArr(3) : Return RSArr
     End Function
@@ -213,7 +219,7 @@ Partial Public Class GSTKREG
                     End If
                 Next
             End If
-        Catch : End Try
+        Catch : MsgBox(Err.Description) : End Try
     End Sub
     Private Sub BtnGfilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGfilter.Click
         If Not IsNothing(DgGoodsH.CurrentCell) Then
