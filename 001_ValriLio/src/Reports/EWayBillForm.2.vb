@@ -155,9 +155,9 @@ Partial Public Class EWayBillForm
                         tempK = CInt(DGVTBM(StringTable.GetText3667(), i).Value)
                         Try
                             ' The record's line rows are read and deleted before the record
-                            ' itself. If this read fails, Return leaves the whole method.
-                            ' Remaining rows are skipped, and there is no reload or count message,
-                            ' even for records already deleted.
+                            ' itself. If this read fails, the error is shown and the loop stops.
+                            ' Remaining rows are skipped, and records already deleted are
+                            ' reloaded and counted.
                             Dim cmd As New OleDbCommand(StringTable.CachedString5420() & _archiveFolder & StringTable.GetText15703() & CStr(tempK), DataHelpers.ConnectionHolder2.connectionString)
                             Dim cmdead As OleDbDataReader = cmd.ExecuteReader()
                             While cmdead.Read
@@ -168,7 +168,7 @@ Partial Public Class EWayBillForm
                                 Catch : End Try
                             End While
                             DataHelpers.IsClosedData(cmd, cmdead, Nothing)
-                        Catch : Return : End Try
+                        Catch : MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Err.Source) : Exit For : End Try
                         DataHelpers.IsSave_SQL(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3687() & _dataFolder & StringTable.GetText3677() & CStr(tempK), True, True, StringTable.GetDefaultText())
                         ' This counts records whose delete call returned without throwing.
                         tempT = tempT + 1
@@ -206,7 +206,7 @@ Partial Public Class EWayBillForm
                                 Catch : End Try
                             End While
                             DataHelpers.IsClosedData(cmd, cmdead, Nothing)
-                        Catch : Return : End Try
+                        Catch : MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Err.Source) : Return : End Try
                         DataHelpers.IsSave_SQL(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3687() & _dataFolder & StringTable.GetText3677() & CStr(_currentRecordId), True, True, StringTable.GetDefaultText())
                         ' The grid row is removed in place instead of reloading the data.
                         DGVTBM.Rows.Remove(DGVTBM.CurrentRow)
@@ -220,6 +220,7 @@ Partial Public Class EWayBillForm
         Try
             Dim Cmd As New OleDbCommand(StringTable.CachedString5420() & _dataFolder & StringTable.GetString3948() & CStr(_currentRecordId), DataHelpers.ConnectionHolder2.connectionString)
             Dim _Reader As OleDbDataReader = Cmd.ExecuteReader()
+            Try
             ' HasRows is checked after Read. When no record matches the id, the input fields keep
             ' their previous values.
             _Reader.Read()
@@ -239,7 +240,9 @@ Partial Public Class EWayBillForm
                 DataHelpers.FillGrid(DataHelpers.ConnectionHolder2.connectionString, _baseTable & StringTable.GetText15703() & CStr(_currentRecordId), DGVTBD)
                 InitializeGrid()
             End If
+            Finally
             DataHelpers.IsClosedData(Cmd, _Reader, Nothing)
+            End Try
         Catch : MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Err.Source) : End Try
     End Sub
     ' #(OK)# EH BOX FILTER

@@ -66,10 +66,11 @@ Partial Public Class CEWBILLEntry
                             End While
                             DisposeCmd(cmd, rd)
                         Catch
-                            ' A failure reading the linked shipments leaves the whole routine
-                            ' here, so later rows are not touched and neither the refresh nor the
-                            ' count message runs.
-                            Exit Sub
+                            ' A failure reading the linked shipments is shown and ends the loop, so
+                            ' later rows are not touched; the bills already removed are refreshed
+                            ' and counted.
+                            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+                            Exit For
                         End Try
                         DBQuery(structY.Con, "DELETE FROM " & MasterTable & " WHERE TABID = " & TId, True)
                         ' k counts only bills whose delete call returned without an exception. Any
@@ -108,6 +109,7 @@ Partial Public Class CEWBILLEntry
                         End While
                         DisposeCmd(cmd, rd)
                     Catch
+                        MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
                         Exit Sub
                     End Try
                     DBQuery(structY.Con, "DELETE FROM " & MasterTable & " WHERE TABID = " & TabId, True)
@@ -145,6 +147,7 @@ Partial Public Class CEWBILLEntry
             End If
             DisposeCmd(cmd, rd)
         Catch
+            DisposeCmd(cmd, rd)
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
