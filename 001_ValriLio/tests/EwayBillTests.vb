@@ -156,6 +156,21 @@ Public Class EwayBillTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>A consolidated e-way bill by road asks for its vehicle, not for a transport document date.</summary>
+    <Fact>
+    Public Sub ConsolidatedEwayBillByRoadNeedsNoTransportDocumentDate()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY ROAD", SalesAc)
+        Dim Cewb As New CEWBILLEntry
+        Cewb.Show()
+        Cewb.cmbTransType.SelectedIndex = 1
+        Cewb.txtVehicleNo.Text = "KA01AB1234" : Cewb.txtPPlace.Text = "PUNE"
+        Dim Said As Integer = Dialogs.Shown.Count
+        Assert.False(CBool(Cewb.PreValidateField()), String.Join(" | ", Dialogs.Shown.Skip(Said)))
+        Cewb.Close()
+        Finish(Frm)
+    End Sub
+
     ''' <summary>
     ''' Issue 45 items 2 and 3: the e-way bill of bill 106 (4 KGS of goods of HSN 7214 at 100 and 12%,
     ''' FREIGHT 100 at 18%), saved and then reopened and saved again, keeps its goods' quantity, HSN

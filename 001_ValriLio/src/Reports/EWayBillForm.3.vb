@@ -127,7 +127,7 @@ Partial Public Class EWayBillForm
             End Select
             MsgBox(message, MsgBoxStyle.Information)
             Me.ReferenceTextBox.Focus()
-        ElseIf DateHelper.YyyyMmDdToDisplay(Me.DocDateTextBox.Text.Trim) = StringTable.EmptyText And (TypeComboBox.SelectedIndex <> 1 Or TypeComboBox.SelectedIndex <> 0) Then
+        ElseIf DateHelper.YyyyMmDdToDisplay(Me.DocDateTextBox.Text.Trim) = StringTable.EmptyText And (TypeComboBox.SelectedIndex <> 1 And TypeComboBox.SelectedIndex <> 0) Then
             ValidateInputs = True
             MsgBox(StringTable.GetText15731, MsgBoxStyle.Information)
             Me.DocDateTextBox.Focus()
@@ -148,24 +148,25 @@ Partial Public Class EWayBillForm
             End If
             Try
                 sql = StringTable.CachedText1268 & _dataFolder & StringTable.GetText3713
-                sql += StringTable.GetText15733 & Me.NumberTextBox.Text.Trim & StringTable.GetString1094
-                sql += StringTable.GetText15734 & Me.DescriptionTextBox.Text.Trim & StringTable.GetString1059
+                sql += StringTable.GetText15733 & Me.NumberTextBox.Text.Trim.Replace("'", "''") & StringTable.GetString1094
+                sql += StringTable.GetText15734 & Me.DescriptionTextBox.Text.Trim.Replace("'", "''") & StringTable.GetString1059
                 sql += StringTable.GetText3753 & CStr(_currentRecordId)
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True, True, StringTable.EmptyText)
                 sql = StringTable.CachedText1268 & _dataFolder & StringTable.GetText3713
-                sql += StringTable.GetText15735 & Me.ReferenceTextBox.Text & StringTable.GetText15736 & IIf(Val(Me.DocDateTextBox.Text) = 0, 0, DateHelper.ToCompactDate(Me.DocDateTextBox.Text)) & StringTable.GetString1076
-                sql += StringTable.GetText15737 & IIf(Val(Me.DocDateTextBox.Text) = 0, StringTable.EmptyText, Me.DocDateTextBox.Text) & StringTable.GetString1094
+                sql += StringTable.GetText15735 & Me.ReferenceTextBox.Text.Replace("'", "''") & StringTable.GetText15736 & IIf(Val(Me.DocDateTextBox.Text) = 0, 0, DateHelper.ToCompactDate(Me.DocDateTextBox.Text)) & StringTable.GetString1076
+                sql += StringTable.GetText15737 & IIf(Val(Me.DocDateTextBox.Text) = 0, StringTable.EmptyText, Me.DocDateTextBox.Text.Replace("'", "''")) & StringTable.GetString1094
                 sql += StringTable.GetText15738 & CStr(TypeComboBox.SelectedIndex) & StringTable.GetString1076
-                sql += StringTable.GetText15739 & Me.OtherTypeTextBox.Text & StringTable.GetString1059
+                sql += StringTable.GetText15739 & Me.OtherTypeTextBox.Text.Replace("'", "''") & StringTable.GetString1059
                 sql += StringTable.GetText3753 & CStr(_currentRecordId)
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True, True, StringTable.EmptyText)
                 sql = StringTable.CachedText1268 & _dataFolder & StringTable.GetText3713
                 sql += StringTable.GetText15740 & IIf(Val(Me.ValidUntilTextBox.Text) = 0, 0, DateHelper.ToCompactDate(Me.ValidUntilTextBox.Text)) & StringTable.GetString1076
-                sql += StringTable.GetText15741 & IIf(Val(Me.ValidUntilTextBox.Text) = 0, StringTable.EmptyText, Me.ValidUntilTextBox.Text) & StringTable.GetString1094
-                sql += StringTable.GetText15742 & Me.RemarksTextBox.Text.Trim & StringTable.GetText15743 & Date.Now.Month
+                sql += StringTable.GetText15741 & IIf(Val(Me.ValidUntilTextBox.Text) = 0, StringTable.EmptyText, Me.ValidUntilTextBox.Text.Replace("'", "''")) & StringTable.GetString1094
+                sql += StringTable.GetText15742 & Me.RemarksTextBox.Text.Trim.Replace("'", "''") & StringTable.GetText15743 & Date.Now.Month
                 sql += StringTable.GetText3753 & CStr(_currentRecordId)
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True, True, StringTable.EmptyText)
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
             Try
                 Dim codes, ids, code As String, recordId As Integer
@@ -194,6 +195,7 @@ Partial Public Class EWayBillForm
                 sql += StringTable.GetText3753 & CStr(_currentRecordId)
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, sql, True, True, StringTable.EmptyText)
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
@@ -230,7 +232,7 @@ Partial Public Class EWayBillForm
     Private Sub AddNewRecord(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim sql As String = StringTable.EmptyText
         Try
-            _currentId = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3765 & _archiveFolder & StringTable.GetText15748 & Me.NewEntryTextBox.Text & StringTable.GetString1059, True)
+            _currentId = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetText3765 & _archiveFolder & StringTable.GetText15748 & Me.NewEntryTextBox.Text.Replace("'", "''") & StringTable.GetString1059, True)
             _previousRowCount = Me.DetailGrid.RowCount
             Try
                 If _currentId > 0 Then DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1268 & _archiveFolder & StringTable.GetText15749 & CStr(_currentRecordId) & StringTable.GetText3710 & CStr(_currentId), True, True, StringTable.EmptyText)

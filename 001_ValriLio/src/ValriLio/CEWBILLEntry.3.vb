@@ -417,7 +417,7 @@ Partial Public Class CEWBILLEntry
             End Select
             MsgBox(msgStr, MsgBoxStyle.Information)
             txtTransDocNo.Focus()
-        ElseIf SetDateInShowFormat(dtTransDocDate.Text.Trim) = "" And (cmbTransType.SelectedIndex <> 1 Or cmbTransType.SelectedIndex <> 0) Then
+        ElseIf SetDateInShowFormat(dtTransDocDate.Text.Trim) = "" And (cmbTransType.SelectedIndex <> 1 And cmbTransType.SelectedIndex <> 0) Then
             ValidFlag = True
             MsgBox("Please Enter Transport Document Date. !", MsgBoxStyle.Information)
             dtTransDocDate.Focus()

@@ -23,7 +23,7 @@ Partial Public Class CEWBILLEntry
 
     ''' <summary>
     ''' On a first save this inserts the master row, then fills it with separate UPDATEs. Errors
-    ''' inside each inner block are swallowed, so a failed column group does not stop the bill list
+    ''' inside each inner block are shown, and a failed column group does not stop the bill list
     ''' from being saved.
     ''' </summary>
     Public Function SaveRecord() As Integer
@@ -61,6 +61,7 @@ Partial Public Class CEWBILLEntry
                 strQ += " WHERE Tabid=" + CStr(TabId)
                 DBQuery(structY.Con, strQ, True, True, "")
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
 
             Try
@@ -95,6 +96,7 @@ Partial Public Class CEWBILLEntry
                 strQ += " WHERE Tabid=" + CStr(TabId)
                 DBQuery(structY.Con, strQ, True, True, "")
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
             End Try
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Err.Source)
