@@ -49,7 +49,8 @@ Partial Public Class EWayBillForm
                     End If
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
