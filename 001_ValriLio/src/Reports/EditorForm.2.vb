@@ -7,8 +7,8 @@ Partial Public Class EditorForm
     Private _errorCount As Integer = 0
     Private _isAddMode As Boolean = False
 
-    Public Direction As Integer = CInt(StartState)
     Public ReadOnly StartState As Object = 1
+    Public Direction As Integer = CInt(StartState)
     Public ReadOnly DefaultValue As Object = 2
 
     Public Sub New()
