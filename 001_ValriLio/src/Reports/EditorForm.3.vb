@@ -80,7 +80,7 @@ Partial Public Class EditorForm
         ElseIf e.KeyCode = Keys.F3 Then
             ' Edit and delete need at least one grid row as well as the enabled button.
             If GetDataGrid.Rows.Count > 0 And GetButton04.Enabled Then OnEditClicked(sender, e)
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If GetDataGrid.Rows.Count > 0 And GetButton05.Enabled Then OnDeleteClicked(sender, e)
         ElseIf e.KeyCode = Keys.F5 And printPriceButton.Visible Then
             CheckQuantity(sender, e)

@@ -112,7 +112,7 @@ Partial Public Class SubGoods
             Case Keys.Enter : e.Handled = True : If BtnMod.Visible Then BtnMod_Click(sender, e)
             Case Keys.F2 : If BtnNew.Visible Then BtnNew_Click(sender, e)
             Case Keys.F3 : If BtnMod.Visible Then BtnMod_Click(sender, e)
-            Case Keys.F4 : If BtnRem.Visible Then BtnRem_Click(sender, e)
+            Case Keys.F4 : If BtnRem.Visible And Not e.Alt Then BtnRem_Click(sender, e)
             Case Keys.F5 : If BtnPrnPrice.Visible Then BtnPrnPrice_Click(sender, e)
             Case Keys.F6 : If BtnMUpdtPrice.Visible Then BtnMUpdtPrice_Click(sender, e)
             Case Keys.Escape, Keys.F10 : BtnExit_Click(sender, e)
