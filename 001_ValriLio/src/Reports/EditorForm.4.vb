@@ -110,10 +110,9 @@ Partial Public Class EditorForm
                 GetDataGrid().Rows(row).Cells(GetTaxColumn().Name).Value = reader(StringTable.CachedString14893())
                 GetDataGrid().Rows(row).Cells(GetBatchColumn().Name).Value = reader(StringTable.ResourceString14251())
                 GetDataGrid().Rows(row).Cells(GetExpiryColumn().Name).Value = reader(StringTable.ResourceString14252())
-                GetDataGrid().Rows(row).Cells(GetSelectColumn().Name).Value = True
             End If
         Catch
-
+            MsgBox(Err.Description, vbCritical, Err.Source)
         End Try
         If Not IsNothing(cmd) Then
             Dim conn As OleDbConnection = Nothing
@@ -229,7 +228,7 @@ Partial Public Class EditorForm
                 End If
             End If
         Catch
-
+            MsgBox(Err.Description, vbCritical, Err.Source)
         End Try
         GetDataGrid().Focus()
     End Sub
