@@ -35,7 +35,9 @@ Partial Public Class EditorForm
             ReportHelpers.AppendToBuffer(Handle, DataHelpers.PadText(format2(loopCount), 80))
         Next
         DataHelpers.Db.Command = New OleDbCommand(StringTable.LookupString15359(), DataHelpers.Db.connectionString)
+        Dim pageStart As Integer = 0
         DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader
+        Try
         While DataHelpers.Db.Reader.Read
             line = ReportHelpers.FormatNumberValue(ReportHelpers.LineCount, StringTable.LookupString15360()) + StringTable.CachedText1457()
             line += Space(3)
@@ -44,11 +46,12 @@ Partial Public Class EditorForm
             line += ReportHelpers.FormatNumberValue(DataHelpers.Db.Reader(StringTable.LookupString15361()), StringTable.CachedText1523())
             ReportHelpers.AppendToBuffer(Handle, DataHelpers.PadText(line, 80))
             ReportHelpers.LineCount += 1
-            If ReportHelpers.LineCount > 55 Then
+            If ReportHelpers.LineCount - pageStart > 55 Then
                 ReportHelpers.AppendToBuffer(Handle, DataHelpers.CenterText(StringTable.CachedText1435(), 80))
                 ReportHelpers.AppendToBuffer(Handle, StringTable.CachedText1465() & ReportHelpers.PageNumber)
                 ReportHelpers.AppendToBuffer(Handle, ReportHelpers.FormFeedChar)
                 ReportHelpers.PageNumber += 1
+                pageStart = ReportHelpers.LineCount
                 If printHeader Then
                     For loopCount = 1 To format1.Length - 1
                         ReportHelpers.AppendToBuffer(Handle, DataHelpers.PadText(format1(loopCount), 80))
@@ -59,7 +62,9 @@ Partial Public Class EditorForm
                 Next
             End If
         End While
+        Finally
         DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
+        End Try
         ReportHelpers.AppendToBuffer(Handle, StringTable.GetString1155())
         ReportHelpers.AppendToBuffer(Handle, StringTable.GetString1155())
         ReportHelpers.AppendToBuffer(Handle, DataHelpers.CenterText(StringTable.LookupString15362() + format1(1), 80, " "c))
@@ -112,22 +117,31 @@ Partial Public Class EditorForm
     End Sub
     Private Sub ExportRecords(sender As Object, e As EventArgs)
         Dim result As Integer = 0
+        Dim errorText As String = Nothing
         Try
             DataHelpers.DataConnection.Command = New OleDbCommand(StringTable.LookupString15366(), DataHelpers.DataConnection.Connection)
             DataHelpers.DataConnection.Reader = DataHelpers.DataConnection.Command.ExecuteReader
+            Try
             While (DataHelpers.DataConnection.Reader.Read)
                 If DataHelpers.GetScalar(DataHelpers.Db.connectionString, StringTable.LookupString15367() & DataHelpers.DataConnection.Reader(StringTable.KeyField()), True) = 0 Then
                     DataHelpers.ExecuteSql(DataHelpers.Db.connectionString, StringTable.LookupString15368() & DataHelpers.DataConnection.Reader(StringTable.KeyField()) & StringTable.GetString1160() & DataHelpers.DataConnection.Reader(StringTable.FieldText1()).ToString & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.FieldText2()).ToString & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.FieldText3()).ToString & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.CachedString767()).ToString & StringTable.GetString1129(), True, True, StringTable.EmptyText())
                 End If
                 result += 1
             End While
+            Finally
             DataHelpers.CloseReader(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
+            End Try
             If result > 0 Then DataHelpers.ExecuteSql(DataHelpers.Db.connectionString, StringTable.LookupString15242(), StringTable.EmptyText())
-        Catch
+        Catch ex As Exception
+            errorText = ex.Message
         End Try
         App.Forms2.MainForm.GetForm().RefreshData()
         If result > 0 Then LoadGrid()
-        MsgBox(StringTable.LookupString15369(), vbInformation)
+        If errorText Is Nothing Then
+            MsgBox(StringTable.LookupString15369(), vbInformation)
+        Else
+            MsgBox(errorText, vbCritical)
+        End If
     End Sub
 
 End Class
