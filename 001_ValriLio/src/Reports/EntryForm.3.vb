@@ -45,7 +45,8 @@ Partial Public Class EntryForm
 
             DataGrid.Columns(StringTable.CachedString18108).DisplayIndex = 1
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
         GetGridColumn09.Visible = AdvancedMode
@@ -101,7 +102,8 @@ Partial Public Class EntryForm
                 UpdateTotals()
 
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         DataGrid.Focus()
     End Sub
@@ -204,7 +206,9 @@ Partial Public Class EntryForm
                         tbtemp = New OleDbConnection(StringTable.GetString1037 + DataHelpers.DataFolder + StringTable.CachedString18173 + fileJet + StringTable.ConnectionSuffix)
                         tbtemp.Open()
                     End If
-                Catch
+                Catch ex As Exception
+                    tbtemp = Nothing
+                    MsgBox(ex.Message)
                 End Try
                 If Not IsNothing(tbtemp) Then
                     Dim count As Integer = 0
@@ -248,7 +252,7 @@ Partial Public Class EntryForm
     End Sub
 
     Private Sub ExportGridToFile(sender As Object, e As EventArgs)
-        DataHelpers.ExportGrid(Application.StartupPath & StringTable.CachedString18179 & Now.Hour & Now.Minute & Now.Second & StringTable.GetCachedString2867, DataGrid, GetProgress)
+        DataHelpers.ExportGrid(Application.StartupPath & StringTable.CachedString18179 & Now.ToString("yyyyMMddHHmmss") & StringTable.GetCachedString2867, DataGrid, GetProgress)
     End Sub
 
 
