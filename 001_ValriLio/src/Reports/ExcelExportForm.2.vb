@@ -121,12 +121,13 @@ Partial Public Class ExcelExportForm
                 End Try
 
             Loop
-            ' Db.Command and Db.Reader are shared by every pass, so each pass closes them before
-            ' the next one reassigns them.
-            DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
 
         Catch ert As Exception
             MsgBox(Err.Description)
+        Finally
+            ' Db.Command and Db.Reader are shared by every pass, so each pass closes them before
+            ' the next one reassigns them.
+            DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         End Try
 
 
@@ -161,9 +162,9 @@ Partial Public Class ExcelExportForm
 
             Loop
 
-            DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
-
         Catch ert As Exception : MsgBox(Err.Description)
+        Finally
+            DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         End Try
 
         ' BAN HANG/ CUNG CAP
@@ -335,10 +336,10 @@ Partial Public Class ExcelExportForm
                     End Try
                 Loop
 
-                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
-
             Catch ert As Exception
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Finally
+                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
             End Try
 
             ' Shared by both payment passes. It is reassigned on every in-period row before use.
@@ -406,9 +407,9 @@ Partial Public Class ExcelExportForm
 
                 Loop
 
-                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
-
             Catch ert As Exception : MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Finally
+                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
             End Try
 
 
@@ -472,9 +473,9 @@ Partial Public Class ExcelExportForm
 
                 Loop
 
-                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
-
             Catch ert As Exception : MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Finally
+                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
             End Try
 
 

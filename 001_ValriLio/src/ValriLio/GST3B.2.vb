@@ -104,9 +104,10 @@ Partial Public Class GST3B
                 Catch
                 End Try
             End While
-            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
             MsgBox(Err.Description)
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
 
         Try
@@ -129,9 +130,10 @@ Partial Public Class GST3B
                 Catch
                 End Try
             End While
-            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
             MsgBox(Err.Description)
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
 
         Try
@@ -269,9 +271,10 @@ Partial Public Class GST3B
                     End Try
 
                 End While
-                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Finally
+                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             End Try
 
             Dim typ As Integer = 0
@@ -316,9 +319,10 @@ Partial Public Class GST3B
                     Catch
                     End Try
                 End While
-                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Finally
+                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             End Try
 
             Try
@@ -353,10 +357,10 @@ Partial Public Class GST3B
                     End Try
 
                 End While
-                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
-
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Finally
+                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             End Try
 
 
