@@ -10,11 +10,12 @@ Partial Class ExcelExportForm
     Private HeaderValuesB() As Double
 
     Public Function ExportToExcel3() As Object
+        Dim excelApp As Excel.Application = Nothing
         Try
             ' The template and the output share one file name but sit in different folders.
             Dim outputPath As String = DataHelpers.OutputFolder & StringTable.LookupString18693()
             Dim templatePath As String = DataHelpers.TemplateFolder & StringTable.LookupString18693()
-            Dim excelApp As Excel.Application = New Excel.ApplicationClass()
+            excelApp = New Excel.ApplicationClass()
             Dim workbook As Excel.Workbook
             Dim sheet As Excel.Worksheet
             Dim row As Integer = 2
@@ -168,6 +169,14 @@ Partial Class ExcelExportForm
             If DataHelpers.AltToolPath.Trim() <> StringTable.GetNoToolText() Then Shell(DataHelpers.AltToolPath & StringTable.GetShellArgumentText() & outputPath & StringTable.LazyString1976(), AppWinStyle.NormalFocus, False, -1)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If excelApp IsNot Nothing Then
+                Try
+                    excelApp.DisplayAlerts = False
+                    excelApp.Quit()
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
+                Catch
+                End Try
+            End If
         End Try
         ' True is returned even when the export fails.
         Return True

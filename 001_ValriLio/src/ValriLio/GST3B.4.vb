@@ -7,10 +7,11 @@ Partial Public Class GST3B
     Friend WithEvents CboMonth As ComboBox
     Dim TotNilGSTArr(), TotNonGSTArr() As Double
     Function GST3B_Return()
+        Dim xlApp As Excel.Application = Nothing
         Try
             Dim ExcelFile = REPORTPATH & "\" & "GSTR3B.XLS"
             Dim BlankFile = BLANKXLSPATH & "\" & "GSTR3B.XLS"
-            Dim xlApp As New Excel.Application
+            xlApp = New Excel.Application
             Dim xlBook As Excel.Workbook
             Dim xlSheet As Excel.Worksheet
             Dim CRow As Integer = 2
@@ -180,6 +181,8 @@ Partial Public Class GST3B
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try : If xlApp IsNot Nothing Then xlApp.Quit()
+            Catch : End Try
         End Try
         ' Returns True even when an error was reported.
         Return True
