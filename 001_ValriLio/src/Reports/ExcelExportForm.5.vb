@@ -70,7 +70,7 @@ Partial Public Class ExcelExportForm
                 MsgBox(Err.Description)
             End Try
             Try
-                ' Detail lines fill rows 67 to 104, and row 104 also holds the running totals.
+                ' Detail lines fill rows 67 to 103, and row 104 holds the running totals.
                 ' DetailRows(0) holds one text per line: the first 50 characters pick the column
                 ' pair, and the text from position 51 is the label written in column 1.
                 xcell = 67
@@ -78,15 +78,17 @@ Partial Public Class ExcelExportForm
                     If xcell > 104 Then Exit For
                     ' From the second line on, the line goes to the row whose column-1 label
                     ' already matches. The search stops at the first empty label cell. If no label
-                    ' matches, xcell keeps the row after the previous write.
+                    ' matches, xcell is the first empty row, or 104 when no row is free.
                     If xrow > 1 Then
-                        For i As Integer = 67 To 104
-                            If Len(oSheet.Cells(i, 1).value) = 0 Then Exit For
+                        xcell = 104
+                        For i As Integer = 67 To 103
+                            If Len(oSheet.Cells(i, 1).value) = 0 Then xcell = i : Exit For
                             If oSheet.Cells(i, 1).value = Mid(DetailRows(0)(xrow), 51).Trim Then
                                 xcell = i : Exit For
                             End If
                         Next
                     End If
+                    If xcell > 103 Then Exit For
                     ' Column pair 2/3 is the default, 4/5 is for LookupString18687 and 6/7 is for
                     ' LookupString18688.
                     Dim za As Integer = 2

@@ -68,15 +68,17 @@ Partial Public Class GST3B
                 For z = 1 To IStateArr.Count - 1
                     If iStrow > 104 Then Exit For
                     If z > 1 Then
-                        ' After the first state, rows 67 to 104 are searched for the same state
+                        ' After the first state, rows 67 to 103 are searched for the same state
                         ' name so its amounts add into the existing row; the search stops at the
-                        ' first blank name cell, and if nothing matches the row after the last one
-                        ' written is used.
-                        For j = 67 To 104
-                            If Len(oSheet.Cells(j, 1).VALUE) = 0 Then Exit For
+                        ' first blank name cell, which is used when nothing matches. Row 104 holds
+                        ' the totals.
+                        iStrow = 104
+                        For j = 67 To 103
+                            If Len(oSheet.Cells(j, 1).VALUE) = 0 Then iStrow = j : Exit For
                             If oSheet.Cells(j, 1).VALUE = Mid(IStateArr(0)(z), 51).Trim Then iStrow = j : Exit For
                         Next
                     End If '------ End of Find row number
+                    If iStrow > 103 Then Exit For
                     Dim col As Integer = 2
                     ' The first 50 characters hold the supply type and the rest hold the state
                     ' name; the default column 2 is used for any other type, and col + 1 always
