@@ -31,7 +31,7 @@ Partial Public Class ExcelExportForm
                 Dim table As Microsoft.Office.Interop.Word.Table = Nothing
                 rowIndex = 5
                 ' If opening fails, document stays Nothing. Every later section then fails in its
-                ' own Catch, and the save and close steps fail without a message.
+                ' own Catch, the save step shows a message, and the close step fails without one.
                 Try : documents = wordApp.Documents : document = documents.OpenNoRepairDialog(templatePath)
                     table = document.Tables(2)
                     ' This uses characters 3 and 4 of RunCounter + 1. If RunCounter is 2023, the
@@ -170,16 +170,20 @@ Partial Public Class ExcelExportForm
                     End If
                 Catch
                 End Try
-                Try : document.SaveAs(outputPath)
-                Catch : End Try
+                Dim saved As Boolean = False
+                Try : document.SaveAs(outputPath) : saved = True
+                Catch : MsgBox(Err.Description)
+                End Try
                 ' The casts to _Document and _Application pick the Close and Quit methods instead
                 ' of the events that share those names.
-                Try : CType(document, Microsoft.Office.Interop.Word._Document).Close() : CType(wordApp, Microsoft.Office.Interop.Word._Application).Quit()
+                Try : CType(document, Microsoft.Office.Interop.Word._Document).Close()
+                Catch : End Try
+                Try : CType(wordApp, Microsoft.Office.Interop.Word._Application).Quit()
                 Catch : End Try
                 If DataHelpers.ConverterPath.Trim = EmptyText() Then : DataHelpers.EnsureExecutablePath()
                 End If
                 ' If the path is still empty after the prompt, the report is saved but not opened.
-                If DataHelpers.ConverterPath.Trim <> EmptyText() Then Shell(DataHelpers.ConverterPath & ArgumentSeparator() & outputPath & LazyString1976(), AppWinStyle.NormalFocus)
+                If saved AndAlso DataHelpers.ConverterPath.Trim <> EmptyText() Then Shell(DataHelpers.ConverterPath & ArgumentSeparator() & outputPath & LazyString1976(), AppWinStyle.NormalFocus)
             End If
         Catch : MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try

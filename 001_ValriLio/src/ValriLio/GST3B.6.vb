@@ -220,22 +220,28 @@ Partial Public Class GST3B
                 End If
             Catch
             End Try
+            Dim Saved As Boolean = False
             Try
                 ' Saving under the report name leaves the blank template unchanged for the next
                 ' run.
                 objDoc.SaveAs(FileNam)
+                Saved = True
             Catch
+                MsgBox(Err.Description)
             End Try
             Try
                 ' The document is closed and this Word instance quit before the file is opened
                 ' again in a separate Word process.
                 objDoc.Close()
+            Catch
+            End Try
+            Try
                 objWord.Quit()
             Catch
             End Try
             If WordPath.Trim = "" Then SetWordPath()
             ' The file name is quoted because the report path may contain spaces.
-            If WordPath.Trim <> "" Then Shell(WordPath & " """ & FileNam & """", AppWinStyle.NormalFocus)
+            If Saved And WordPath.Trim <> "" Then Shell(WordPath & " """ & FileNam & """", AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical)
         End Try
