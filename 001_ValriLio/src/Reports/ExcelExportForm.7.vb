@@ -14,13 +14,15 @@ Partial Public Class ExcelExportForm
     ''' Always returns True, even when the export fails. Failures only show up as message boxes.
     ''' </summary>
     Function ExportToExcel2() As Object
+        Dim XL As Excel.Application = Nothing
         Try
             ' D(1) to D(4) hold the column totals written to row 29. D(0) is never used because
             ' every loop starts at 1.
             Dim F, EX As String, X, Y, Z As Integer, D(4) As Double
             F = OutputFolder & StringTable.LookupString18697() & Me.PeriodComboBox.Text & StringTable.LookupString16623()
             EX = TemplateFolder & StringTable.LookupString18698()
-            Dim XL As New Excel.Application, WB As Excel.Workbook, WS As Excel.Worksheet
+            Dim WB As Excel.Workbook, WS As Excel.Worksheet
+            XL = New Excel.Application
             X = 2 : Y = 1
             LoadReportData()
             XL.Workbooks.Open(EX)
@@ -147,12 +149,17 @@ Partial Public Class ExcelExportForm
                 ' ignored.
                 If FileHelper.FileSystem.FileExists(F) Then FileHelper.FileSystem.DeleteFile(F)
             Catch : End Try
-            WS.SaveAs(F) : WB.Close() : XL.Quit()
+            WS.SaveAs(F) : WB.Close() : XL.Quit() : XL = Nothing
             If AltToolPath.Trim = StringTable.NoToolMarker() Then Call EnsureDocumentPath()
             ' This separate If, rather than an Else, rechecks AltToolPath after EnsureDocumentPath
             ' has run.
             If AltToolPath.Trim <> StringTable.NoToolMarker() Then Shell(AltToolPath & StringTable.GetString1155() & F, AppWinStyle.NormalFocus)
-        Catch : MsgBox(Err.Description, MsgBoxStyle.Critical) : End Try
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If XL IsNot Nothing Then
+                Try : XL.DisplayAlerts = False : XL.Quit() : Catch : End Try
+            End If
+        End Try
         Return True
     End Function
 End Class

@@ -14,13 +14,13 @@ Partial Public Class GST3B
 #End Region
 
     Public Function GST3B_GovtReturn()
+        Dim xlapp As Excel.Application = Nothing
         Try
             Dim stxlfile As String
             Dim stmplfile As String
             stxlfile = REPORTPATH & "\GSTR3BGOV_" & CboMonth.Text & ".XLSM"
             stmplfile = BLANKXLSPATH & "\GSTR3BGOV.XLSM"
 
-            Dim xlapp As Excel.Application
             Dim xlwb As Excel.Workbook
             Dim xlws As Excel.Worksheet
 
@@ -228,6 +228,8 @@ Partial Public Class GST3B
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try : If xlapp IsNot Nothing Then xlapp.Quit()
+            Catch : End Try
         End Try
         ' True is returned even after an error message.
         Return True
