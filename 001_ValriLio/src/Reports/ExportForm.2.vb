@@ -197,16 +197,16 @@ Partial Public Class ExportForm
         Dim tot As Double
         tot = s(StringTable.GetString8814())
         Try
-            If s(StringTable.GetCachedString7825()) > 0 Then
+            If Not IsDBNull(s(StringTable.GetCachedString7825())) AndAlso s(StringTable.GetCachedString7825()) > 0 Then
                 tot *= s(StringTable.GetCachedString7825())
             End If
-            If s(StringTable.GetCachedString7826()) > 0 Then
+            If Not IsDBNull(s(StringTable.GetCachedString7826())) AndAlso s(StringTable.GetCachedString7826()) > 0 Then
                 tot *= s(StringTable.GetCachedString7826())
             End If
-            If s(StringTable.GetCachedString7827()) > 0 Then
+            If Not IsDBNull(s(StringTable.GetCachedString7827())) AndAlso s(StringTable.GetCachedString7827()) > 0 Then
                 tot *= s(StringTable.GetCachedString7827())
             End If
-            If RecordValues(RecordIndex) = StringTable.GetString1018() And s(StringTable.GetCachedString7824()) > 0 Then
+            If RecordValues(RecordIndex) = StringTable.GetString1018() AndAlso Not IsDBNull(s(StringTable.GetCachedString7824())) AndAlso s(StringTable.GetCachedString7824()) > 0 Then
                 tot /= s(StringTable.GetCachedString7824())
             End If
 

@@ -13,11 +13,11 @@ Partial Public Class GEXPORTG4
         ' Any failure in the size or pack steps is swallowed, and TotQty keeps whatever had been
         ' applied up to that point.
         Try
-            If GoodDr!SIZE1 > 0 Then TotQty = TotQty * GoodDr!SIZE1
-            If GoodDr!SIZE2 > 0 Then TotQty = TotQty * GoodDr!SIZE2
-            If GoodDr!SIZE3 > 0 Then TotQty = TotQty * GoodDr!SIZE3
+            If Not IsDBNull(GoodDr!SIZE1) AndAlso GoodDr!SIZE1 > 0 Then TotQty = TotQty * GoodDr!SIZE1
+            If Not IsDBNull(GoodDr!SIZE2) AndAlso GoodDr!SIZE2 > 0 Then TotQty = TotQty * GoodDr!SIZE2
+            If Not IsDBNull(GoodDr!SIZE3) AndAlso GoodDr!SIZE3 > 0 Then TotQty = TotQty * GoodDr!SIZE3
             'IF PACKWISE QTY THEN
-            If GstTool.GSetupArr(GstTool.GPERQ) = "Y" And GoodDr!PERQ > 0 Then TotQty = TotQty / GoodDr!PERQ
+            If GstTool.GSetupArr(GstTool.GPERQ) = "Y" AndAlso Not IsDBNull(GoodDr!PERQ) AndAlso GoodDr!PERQ > 0 Then TotQty = TotQty / GoodDr!PERQ
         Catch
         End Try
         ' Math.Round defaults to rounding half to even, so 0.125 becomes 0.12.

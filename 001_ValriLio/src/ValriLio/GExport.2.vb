@@ -133,11 +133,11 @@ Partial Public Class GExport
         Dim QTY As Double = GoodDr!qty
         ' An error partway through keeps the factors applied so far.
         Try
-            If GoodDr!SIZE1 > 0 Then QTY *= GoodDr!SIZE1
-            If GoodDr!SIZE2 > 0 Then QTY *= GoodDr!SIZE2
-            If GoodDr!SIZE3 > 0 Then QTY *= GoodDr!SIZE3
+            If Not IsDBNull(GoodDr!SIZE1) AndAlso GoodDr!SIZE1 > 0 Then QTY *= GoodDr!SIZE1
+            If Not IsDBNull(GoodDr!SIZE2) AndAlso GoodDr!SIZE2 > 0 Then QTY *= GoodDr!SIZE2
+            If Not IsDBNull(GoodDr!SIZE3) AndAlso GoodDr!SIZE3 > 0 Then QTY *= GoodDr!SIZE3
             ' The PERQ > 0 test keeps a zero pack factor from dividing.
-            If GSetupArr(GPERQ) = "Y" And GoodDr!PERQ > 0 Then QTY /= GoodDr!PERQ
+            If GSetupArr(GPERQ) = "Y" AndAlso Not IsDBNull(GoodDr!PERQ) AndAlso GoodDr!PERQ > 0 Then QTY /= GoodDr!PERQ
         Catch
 
         End Try
