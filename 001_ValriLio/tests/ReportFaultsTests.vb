@@ -255,6 +255,26 @@ Public Class ReportFaultsTests
     End Sub
 
     <Fact>
+    Public Sub GEXPORTG4_CreditNoteAtTwoRatesAddsBothToTheSummaryTaxable()
+        Dim Dt As String = Tool.GetValue(Tool.structY.Con, "SELECT [DATE] FROM GPURCH WHERE SRNO = " & Invoice(False, "P-42", "10/05/2024", Supplier, 1, 100), True).ToString
+        ' A credit note of the supplier with a line of 100 at 5% and one of 200 at 18%.
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GPURCH (SRNO,ENTFLAG,INVCTYPESTR,PARTY,PSTATE,BTYPE,[DATE],BILL,AMOUNT) VALUES (90,2,'E'," & Supplier & ",'MAHARASHTRA',1,'" & Dt & "','CN-1',341)", True, True, " SRNO=90")
+        For Each L In {New Object() {91, 5, 100}, New Object() {92, 18, 200}}
+            Tool.DBQuery(Tool.structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,TYPE,SLINK,[DATE],GSTRATE,GROSSWOTAX) VALUES (" & L(0) & "," & Transactions.RET_PURC & "," & Transactions.G_IN & ",90,'" & Dt & "'," & L(1) & "," & L(2) & ")", True, True, " SRNO=" & L(0))
+        Next
+        Dim Frm As New GEXPORTG4
+        Frm.Show()
+        Frm.RdExcel.Checked = True : Frm.ChkAll2.Checked = True
+        Frm.CboQuarter.SelectedIndex = 0
+        Frm.BtnExport4.PerformClick()
+        Frm.Close()
+        Dim Book As New Microsoft.Office.Interop.Excel.Application
+        Book.Workbooks.Open(Path.Combine(Root, "GSTR4GOV_" & Frm.CboQuarter.Text & ".xls"))
+        ' The summary's row of unregistered credit notes (the supplier has no GREGID): taxable value of both rates.
+        Assert.Equal(300.0, Val(Book.Workbooks.Item(1).Worksheets("summary").Cells(21, 6).Value & ""))
+    End Sub
+
+    <Fact>
     Public Sub ImpExcel_QuotedAmountWithACommaKeepsTheLaterColumns()
         ' The bank layout (ImpFormat): transaction id 1, date 2 (dd-MM-yyyy), description 3, amount 4, CR/DR 5, balance 6.
         Dim Fmt As New ImpFormat

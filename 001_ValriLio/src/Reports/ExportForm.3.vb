@@ -32,16 +32,19 @@ Partial Public Class ExportForm
             _allRows = New Collections.ArrayList
             _selectedRows = New Collections.ArrayList
             Dim command As New OleDbCommand(StringTable.GetCachedString2947 & IIf(mode = StringTable.LazyString2010, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.TextEntry17524, DataHelpers.ConnectionHolder2.connectionString)
-            Dim reader As OleDbDataReader = command.ExecuteReader
+            Dim reader As OleDbDataReader = Nothing
+            Try
+            reader = command.ExecuteReader
             While reader.Read
                 Try
                     ' Any exception for a record lands in the catch of this loop body. That skips
                     ' the rest of the record, including StepProgress, so the bar can stop short of
                     ' its maximum.
                     status = DataHelpers.QueryValue(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString8613 & reader.Item(StringTable.CachedString784), True)
+                    kindCode = 0 : noteText = StringTable.BaseText : amount = 0 : flagCode = 0
                     Try
-                        ' These are declared outside the loop. If one read fails, it and the ones
-                        ' after it keep the previous record's values.
+                        ' These are declared outside the loop and reset for each record. If one
+                        ' read fails, it and the ones after it keep their default values.
                         kindCode = (reader.Item(StringTable.GetStringSlot2365).ToString)
                         noteText = reader.Item(StringTable.GetStringSlot2367).ToString
                         amount = (reader.Item(StringTable.LocalizedText7594).ToString)
@@ -71,15 +74,18 @@ Partial Public Class ExportForm
                                 End If
                             Catch
                             End Try
-                            ' On failure, gradeText and dateText keep the previous record's
-                            ' values.
+                            ' Both are cleared first, so on failure the one that failed and any
+                            ' after it stay empty.
+                            gradeText = StringTable.BaseText : dateText = StringTable.BaseText
                             Try
                                 gradeText = reader.Item(StringTable.StringAt6513).ToString
                                 dateText = FormatDateText(reader.Item(StringTable.GetString4673).ToString)
                             Catch
                             End Try
                             Dim detailCommand As New OleDbCommand(StringTable.StringAt7187 & BalanceTools.Choice89 & StringTable.TextEntry17530 & IIf(mode = StringTable.LazyString2010, BalanceTools.Choice10, BalanceTools.Choice09) & StringTable.StringAt7263 & reader.Item(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.ConnectionHolder2.connectionString)
-                            Dim detailReader As OleDbDataReader = detailCommand.ExecuteReader
+                            Dim detailReader As OleDbDataReader = Nothing
+                            Try
+                            detailReader = detailCommand.ExecuteReader
                             While detailReader.Read
                                 ' entry(0) holds the group key and entries 1 to 5 are running
                                 ' sums. Fresh slots start as Nothing, which late-bound += treats
@@ -105,8 +111,10 @@ Partial Public Class ExportForm
                                 groups.Item(index)(4) += detailReader.Item(StringTable.FieldText3)
                                 groups.Item(index)(5) += detailReader.Item(StringTable.GetStringSlot2476)
                             End While
-                            detailReader.Close()
-                            detailCommand.Dispose()
+                            Finally
+                                If detailReader IsNot Nothing Then detailReader.Close()
+                                detailCommand.Dispose()
+                            End Try
                             Try
                                 Dim extras(4) As Double
                                 AccumulateMonthlyTotals(groups, reader, Nothing)
@@ -137,11 +145,11 @@ Partial Public Class ExportForm
                                     totals(4) += reader.Item(StringTable.GetString8875)   '闪光对焊数量'
                                 Catch
                                 End Try
-                                ' index still points at the group of the last detail row read, so
-                                ' only that group's first sum is added. With no detail rows,
-                                ' groups is empty and this throws. totals 0 to 4 were already
-                                ' added by then, and the remaining additions are skipped.
-                                totals(5) += groups.Item(index)(1)
+                                ' The first sum of every group is added. With no detail rows,
+                                ' nothing is added.
+                                For Each groupEntry As Object() In groups
+                                    totals(5) += groupEntry(1)
+                                Next
                             Catch
                             End Try
 
@@ -199,14 +207,14 @@ Partial Public Class ExportForm
                                     ' sheet.
                                     line = StringTable.GetString1076
                                     If isDetail = True Then
-                                        line = line & ownerName & StringTable.GetString1076
+                                        line = line & CsvField(ownerName) & StringTable.GetString1076
                                     End If
-                                    line += reader.Item(StringTable.GetStringSlot2395) & StringTable.GetString1076
-                                    line = line & FormatDateText(reader.Item(StringTable.CachedString723).ToString) & StringTable.GetString1076
-                                    line = line & gradeText & StringTable.GetString1076
-                                    line = line & dateText & StringTable.GetString1076
+                                    line += CsvField(reader.Item(StringTable.GetStringSlot2395)) & StringTable.GetString1076
+                                    line = line & CsvField(FormatDateText(reader.Item(StringTable.CachedString723).ToString)) & StringTable.GetString1076
+                                    line = line & CsvField(gradeText) & StringTable.GetString1076
+                                    line = line & CsvField(dateText) & StringTable.GetString1076
                                     line += IIf(mode = StringTable.CachedString700, StringTable.TextEntry17531, StringTable.GetCachedString2916) & StringTable.GetString1076
-                                    line = line & typeText & StringTable.GetString1076
+                                    line = line & CsvField(typeText) & StringTable.GetString1076
                                     If isDetail = True Then
                                         line += IIf(flagCode = 2, StringTable.GetString869, StringTable.LabelText) & StringTable.GetString1076
                                     Else
@@ -242,10 +250,12 @@ Partial Public Class ExportForm
                 Catch
                 End Try
             End While
-            reader.Close()
-            command.Dispose()
-            ' The progress window is closed only on normal completion. An exception before this
-            ' point goes to the message box instead.
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                command.Dispose()
+            End Try
+            ' The progress window is closed here on normal completion. An exception before this
+            ' point closes it in the catch below and goes to the message box.
             MainForm.ProgressForm.Close()
             Try
                 ' This removes a CSV with no rows, but only when the caller started at the default
@@ -255,9 +265,18 @@ Partial Public Class ExportForm
             End Try
         Catch
             ' After an error, the function still returns the row reached so far.
+            MainForm.ProgressForm.Close()
             MsgBox(Err.Description)
         End Try
         Return row
+    End Function
+
+    Private Function CsvField(ByVal value As Object) As String
+        Dim text As String = Convert.ToString(value)
+        If text.IndexOf(StringTable.GetString1076) >= 0 OrElse text.IndexOf(""""c) >= 0 OrElse text.IndexOf(ControlChars.Cr) >= 0 OrElse text.IndexOf(ControlChars.Lf) >= 0 Then
+            Return """" & text.Replace("""", """""") & """"
+        End If
+        Return text
     End Function
 End Class
 End Namespace

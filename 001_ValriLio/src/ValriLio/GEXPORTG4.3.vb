@@ -29,11 +29,13 @@ Partial Public Class GEXPORTG4
             InvArr = New ArrayList
             Dim objCmdE As New OleDb.OleDbCommand("SELECT * FROM " & IIf(xCDType = "D", "GSALE", "GPURCH") & " WHERE ENTFLAG = 2 AND (INVCTYPESTR='P' OR INVCTYPESTR='E') ORDER BY DATE,BILL", structY.Con)
             Dim objDRE As OleDb.OleDbDataReader = objCmdE.ExecuteReader
+            Try
             Do While objDRE.Read = True
                 ' A failure inside one note abandons only that note. Any rows already written for
                 ' it stay in place.
                 Try
                     PartyGSTIN = GetValue(structC.Con, "SELECT GREGID FROM PARTY WHERE SRNO = " & objDRE("PARTY"), True)
+                    tTyp = 0 : tStr = "" : tAmount = 0 : iCategory = 0
                     Try
                         tTyp = objDRE("IINVCTYPE").ToString
                         tStr = objDRE("IEXFORMAT").ToString
@@ -68,6 +70,7 @@ Partial Public Class GEXPORTG4
 
                             End Try
 
+                            GrpInvoices = "" : InvDate = ""
                             Try
                                 GrpInvoices = objDRE("IBILL").ToString
                                 InvDate = GetXLDate(objDRE("IDATE").ToString)
@@ -76,6 +79,7 @@ Partial Public Class GEXPORTG4
                             End Try
                             Dim objCmd As New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & RET_PURC & " AND TYPE = " & IIf(xCDType = "D", G_OUT, G_IN) & " AND SLINK = " & objDRE("srno") & " ORDER BY DATE", structY.Con)
                             Dim objDR As OleDbDataReader = objCmd.ExecuteReader
+                            Try
                             Do While objDR.Read = True
                                 ' Rows are grouped by GSTRATE. For example, items at rates 5, 12
                                 ' and 5 give two entries: 5, holding the sums of both 5 items, and
@@ -103,8 +107,10 @@ Partial Public Class GEXPORTG4
                                 ch(tRw)(4) = ch(tRw)(4) + objDR("SGST")
                                 ch(tRw)(5) = ch(tRw)(5) + objDR("CESS")
                             Loop
-                            objDR.Close()
-                            objCmd.Dispose()
+                            Finally
+                                objDR.Close()
+                                objCmd.Dispose()
+                            End Try
                             Try
                                 Dim ChVal(4) As Double
                                 GAddTaxable(ch, objDRE, Nothing)
@@ -138,7 +144,9 @@ Partial Public Class GEXPORTG4
                                 End Try
 
 
-                                SummaryArr(5) += ch(tRw)(1)
+                                For tRw = 0 To ch.Count - 1
+                                    SummaryArr(5) += ch(tRw)(1)
+                                Next
                             Catch
 
                             End Try
@@ -198,9 +206,9 @@ Partial Public Class GEXPORTG4
                                     If RegParty Then
                                         tStr = tStr & tGState & ","
                                     End If
-                                    tStr += objDRE("BILL") & ","
+                                    tStr += objDRE("BILL").ToString.Replace(",", " ") & ","
                                     tStr = tStr + GetXLDate(objDRE("DATE").ToString) & ","
-                                    tStr = tStr + GrpInvoices & ","
+                                    tStr = tStr + GrpInvoices.Replace(",", " ") & ","
                                     tStr = tStr + InvDate & ","
                                     tStr += IIf(xCDType = "C", "CredIt Note", "Debit Note") & ","
                                     tStr = tStr + tBType + ","
@@ -228,8 +236,10 @@ Partial Public Class GEXPORTG4
                 Catch
                 End Try
             Loop
-            objDRE.Close()
-            objCmdE.Dispose()
+            Finally
+                objDRE.Close()
+                objCmdE.Dispose()
+            End Try
             PrgBar.Close()
             Try
                 ' Row 7 is the default start, so an unchanged counter means no CSV row was
@@ -242,6 +252,7 @@ Partial Public Class GEXPORTG4
             End Try
 
         Catch
+            PrgBar.Close()
             MsgBox(Err.Description)
         End Try
         ' Returns the next free row, so the caller can continue writing below this section.
