@@ -14,13 +14,15 @@ Partial Public Class ExportForm
     ''' later sections still run.
     ''' </summary>
     Private Sub ExportReport(sender As Object, e As EventArgs)
+        Dim Xo_libro_comprobante As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim Xo_work_comprobante As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Try
             Dim VP_Ordenp As String = StringTable.GetDefaultText()
             Dim nombre_reporte_comprobante As String = DataHelpers.OutputPath & StringTable.TextEntry17532() & MonthComboBox.Text & StringTable.GetFileSuffix()
             Dim VGITRNomC As String = DataHelpers.TemplatePath & StringTable.TextEntry17533()
             'objetos de Excel 
-            Dim Xo_libro_comprobante As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.ApplicationClass
-            Dim Xo_work_comprobante As Microsoft.Office.Interop.Excel.Workbook = Nothing
+            Xo_libro_comprobante = New Microsoft.Office.Interop.Excel.ApplicationClass
+            Xo_work_comprobante = Nothing
             Dim Xo_hoja As Microsoft.Office.Interop.Excel.Worksheet = Nothing
             ' Data rows start at row 7 in every sheet and file. Each section resets VL_Fila to 7,
             ' and a value still at 7 after a section means it wrote nothing.
@@ -383,11 +385,12 @@ Partial Public Class ExportForm
                         End Try
 
                     End While
-                    DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                    Ract_NIF.Close()
+                    Bus_NIF.Dispose()
 
                     For VL_cont = 0 To array_item.Count - 1
                         Try
-                            If _allRows.IndexOf(VL_serieant) = -1 Then
+                            If _allRows.IndexOf(array_item(VL_cont)(6)) = -1 Then
                                 ' Rows are classified by the label in slot 11. That label equals
                                 ' GetString869 exactly when the type column matched GetTypeCode,
                                 ' so the label text and this comparison must stay in step.
@@ -396,7 +399,7 @@ Partial Public Class ExportForm
                                 Else
                                     FirstRowValues(7) += 1
                                 End If
-                                _allRows.Add(VL_serieant)
+                                _allRows.Add(array_item(VL_cont)(6))
                             End If
                             ' _selectedRows still holds the documents from the grouped pass above,
                             ' so a document counted there is not counted again here.
@@ -646,7 +649,8 @@ Partial Public Class ExportForm
                             Catch
                             End Try
                         End While
-                        DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                        Ract_NIF.Close()
+                        Bus_NIF.Dispose()
                         For VL_cont = 0 To array_item.Count - 1
                             If Me.ExcelRadio.Checked = True Then
                                 'EXCEL
@@ -1111,6 +1115,7 @@ Partial Public Class ExportForm
                     If My.Computer.FileSystem.FileExists(nombre_reporte_comprobante) Then My.Computer.FileSystem.DeleteFile(nombre_reporte_comprobante)
                     Xo_hoja.SaveAs(nombre_reporte_comprobante)
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
                 Try
                     ' Close and Quit are called through _Workbook and _Application because these
@@ -1160,6 +1165,14 @@ Partial Public Class ExportForm
 
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try
+                If Xo_work_comprobante IsNot Nothing Then CType(Xo_work_comprobante, Microsoft.Office.Interop.Excel._Workbook).Close(False)
+            Catch
+            End Try
+            Try
+                If Xo_libro_comprobante IsNot Nothing Then CType(Xo_libro_comprobante, Microsoft.Office.Interop.Excel._Application).Quit()
+            Catch
+            End Try
         End Try
 
     End Sub

@@ -3,9 +3,11 @@ Partial Public Class GEXPORTG4
     Inherits System.Windows.Forms.Form
 
     Private Sub BtnExport4_Click(sender As Object, e As EventArgs) Handles BtnExport4.Click
+        Dim xlapp As Microsoft.Office.Interop.Excel.Application = Nothing, xlbook As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Try
             ' The Excel export is named per quarter and is filled from a blank template copy.
-            Dim mchksql As String = "", fnm As String = REPORTPATH + "\GSTR4GOV_" + CboQuarter.Text + ".xls", FileName As String = BLANKXLSPATH + "\GSTR4GOV.xls", xlapp As New Microsoft.Office.Interop.Excel.Application, xlbook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+            Dim mchksql As String = "", fnm As String = REPORTPATH + "\GSTR4GOV_" + CboQuarter.Text + ".xls", FileName As String = BLANKXLSPATH + "\GSTR4GOV.xls"
+            xlapp = New Microsoft.Office.Interop.Excel.Application
             Dim xlsheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing, rno As Integer = 7, fmonth As String = ""
             Dim sgstIN As String = "", gstate As String = "", mcmd As OleDb.OleDbCommand = Nothing, mdr As OleDb.OleDbDataReader = Nothing
             Dim mICmd As OleDb.OleDbCommand = Nothing, mIDr As OleDb.OleDbDataReader = Nothing
@@ -250,7 +252,7 @@ Partial Public Class GEXPORTG4
                         Catch
                         End Try
                     End While
-                    DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                    mdr.Close() : mcmd.Dispose()
                     ' Rows are collected first and then counted and written in a single pass after
                     ' the reader loop has finished.
                     For i = 0 To mTaxArr.Count - 1
@@ -428,7 +430,7 @@ Partial Public Class GEXPORTG4
                                 End If
                             Catch : End Try
                         End While
-                        DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                        mdr.Close() : mcmd.Dispose()
                         For i = 0 To mTaxArr.Count - 1
                             If RdExcel.Checked = True Then
                                 xlsheet.Cells(rno, 2).VALUE = mTaxArr(i)(6)
@@ -785,6 +787,7 @@ Partial Public Class GEXPORTG4
                     If My.Computer.FileSystem.FileExists(fnm) Then My.Computer.FileSystem.DeleteFile(fnm)
                     xlsheet.SaveAs(fnm)
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
                 Try
                     xlbook.Close() : xlapp.Quit()
@@ -821,6 +824,10 @@ Partial Public Class GEXPORTG4
             If My.Computer.FileSystem.FileExists(errfile) Then Shell("notepad " & errfile, AppWinStyle.NormalFocus)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try : If xlbook IsNot Nothing Then xlbook.Close(False)
+            Catch : End Try
+            Try : If xlapp IsNot Nothing Then xlapp.Quit()
+            Catch : End Try
         End Try
     End Sub
 
