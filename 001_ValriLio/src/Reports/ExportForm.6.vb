@@ -9,13 +9,14 @@ Namespace Reports
         Inherits System.Windows.Forms.Form
 
         Private Sub ExportToExcel(ByVal sender As Object, ByVal e As System.EventArgs)
+            Dim xlApp As Excel.Application = Nothing
             Try
                 Dim isValid As Boolean = True
                 ' The month text is part of the file name, so each month's report goes to its own
                 ' file. An existing file with the same name is deleted before saving.
                 Dim outputPath As String = DataHelpers.ReportsPath & StringTable.TextEntry17577 & MonthComboBox.Text & StringTable.ReportFileExtension
                 Dim templatePath As String = DataHelpers.TemplatesPath & StringTable.TextEntry17578
-                Dim xlApp As Excel.Application = New Excel.ApplicationClass
+                xlApp = New Excel.ApplicationClass
                 Dim xlBook As Excel.Workbook = Nothing
                 Dim xlSheet As Excel.Worksheet = Nothing
                 ' Data rows start at row 7, below the header values written on row 5.
@@ -157,12 +158,19 @@ Namespace Reports
                                 ' the month range. The count query that sets Maximum should
                                 ' therefore count the same records.
                                 My.Forms.ProgressForm.Advance()
-                            Catch : End Try
+                            Catch
+                                If detailReader IsNot Nothing AndAlso Not detailReader.IsClosed Then detailReader.Close()
+                                If detailCmd IsNot Nothing Then detailCmd.Dispose()
+                            End Try
                         End While
                         mainReader.Close()
                         mainCmd.Dispose()
                         My.Forms.ProgressForm.Close()
-                    Catch : End Try
+                    Catch
+                        If mainReader IsNot Nothing AndAlso Not mainReader.IsClosed Then mainReader.Close()
+                        If mainCmd IsNot Nothing Then mainCmd.Dispose()
+                        My.Forms.ProgressForm.Close()
+                    End Try
                 End If
                 If FilterCheck9.Checked = True Or FilterCheck11.Checked = True Then
                     Try
@@ -246,12 +254,19 @@ Namespace Reports
                                     End If
                                 End If
                                 My.Forms.ProgressForm.Advance()
-                            Catch : End Try
+                            Catch
+                                If detailReader IsNot Nothing AndAlso Not detailReader.IsClosed Then detailReader.Close()
+                                If detailCmd IsNot Nothing Then detailCmd.Dispose()
+                            End Try
                         End While
                         mainReader.Close()
                         mainCmd.Dispose()
                         My.Forms.ProgressForm.Close()
-                    Catch : End Try
+                    Catch
+                        If mainReader IsNot Nothing AndAlso Not mainReader.IsClosed Then mainReader.Close()
+                        If mainCmd IsNot Nothing Then mainCmd.Dispose()
+                        My.Forms.ProgressForm.Close()
+                    End Try
                 End If
 
                 Try
@@ -261,7 +276,9 @@ Namespace Reports
                     ' xlSheet is whichever sheet was selected last: the second section's sheet,
                     ' the first section's sheet, or the header sheet when neither section ran.
                     xlSheet.SaveAs(outputPath)
-                Catch : End Try
+                Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                End Try
                 Try
                     ' Closing the workbook and quitting Excel happen after the save, and a failure
                     ' in either one is swallowed.
@@ -280,6 +297,10 @@ Namespace Reports
             Catch ex As Exception
                 ' Only errors not caught by the inner handlers reach this message box.
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                Try
+                    If xlApp IsNot Nothing Then xlApp.Quit()
+                Catch
+                End Try
             End Try
         End Sub
     End Class
