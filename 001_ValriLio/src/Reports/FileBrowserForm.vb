@@ -113,7 +113,7 @@ Public Class FileBrowserForm
                     answer = MsgBox(StringTable.LookupString15223(), MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical + MsgBoxStyle.YesNo)
                     If answer = MsgBoxResult.Yes Then
                         ' currentRow comes from the last CellEnter and is 0 before any cell is
-                        ' entered. Any exception, such as an empty grid, is swallowed without a
+                        ' entered. Any exception, such as an empty grid, is reported in a
                         ' message.
                         If FileHelper.FileSystem.FileExists(CStr(FileGrid.Rows(currentRow).Cells(StringTable.LookupString15220()).Value)) Then
                             FileHelper.FileSystem.DeleteFile(CStr(FileGrid.Rows(currentRow).Cells(StringTable.LookupString15220()).Value))
@@ -125,7 +125,7 @@ Public Class FileBrowserForm
                 End If
             End If
         Catch
-
+            MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Err.Source)
         End Try
 
     End Sub
@@ -140,7 +140,7 @@ Public Class FileBrowserForm
 
     Private Sub ViewButton_Click(sender As Object, e As EventArgs) Handles ViewButton.Click
         Try
-            ' Value.ToString throws on an empty cell. The Catch below then ends the view silently.
+            ' Value.ToString throws on an empty cell. The Catch below then reports the error.
             Dim filePath As String = FileGrid.Rows(currentRow).Cells(StringTable.LookupString15220()).Value.ToString.Trim
             If Not FileHelper.FileSystem.FileExists(filePath) Then Exit Sub
             Dim extension As String = FileHelper.FileSystem.GetFileInfo(filePath).Extension.Trim.ToLower
@@ -157,6 +157,7 @@ Public Class FileBrowserForm
                     Shell(StringTable.LookupString15226() & filePath & StringTable.LazyString1976(), AppWinStyle.NormalFocus)
             End Select
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Err.Source)
         End Try
     End Sub
 
