@@ -34,7 +34,7 @@ Public Class GoodsEntryForm
             If DgGoodsDet.Rows.Count > 0 And BtnGMod.Enabled Then
                 BtnGMod_Click(sender, e)
             End If
-        ElseIf e.KeyCode = Keys.F4 Then
+        ElseIf e.KeyCode = Keys.F4 And Not e.Alt Then
             If DgGoodsDet.Rows.Count > 0 And BtnGRem.Enabled Then
                 BtnGRem_Click(sender, e)
             End If
@@ -196,6 +196,7 @@ Public Class GoodsEntryForm
             End While
             DataHelpers.CloseDbObjects(DataHelpers.ConnectionHolder2.GoodsCommand, DataHelpers.ConnectionHolder2.GoodsReader, Nothing)
         Catch
+            DataHelpers.CloseDbObjects(DataHelpers.ConnectionHolder2.GoodsCommand, DataHelpers.ConnectionHolder2.GoodsReader, Nothing)
             MsgBox(Err.Description, MsgBoxStyle.Critical, StringTable.StringAt7305)
         End Try
     End Sub
