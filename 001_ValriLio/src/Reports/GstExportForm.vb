@@ -123,7 +123,7 @@ Public Class GstExportForm
 
     Private Sub btnXcopy_Click(sender As Object, e As System.EventArgs) Handles btnXcopy.Click
         Try
-            Dim dlgSave As New SaveFileDialog
+            Using dlgSave As New SaveFileDialog
             dlgSave.Title = StringTable.LookupString16624()
             dlgSave.DefaultExt = StringTable.LookupString16625()
             Select Case _fileExtension
@@ -143,15 +143,17 @@ Public Class GstExportForm
             dlgSave.FileName = My.Computer.FileSystem.GetFileInfo(_filePath).Name
             dlgSave.FilterIndex = 1
             If dlgSave.ShowDialog() = DialogResult.OK Then
-                ' An existing file at the target is overwritten. Any failure is swallowed by the
-                ' empty Catch, so no message appears.
+                ' An existing file at the target is overwritten. Any failure is reported by the
+                ' Catch below.
                 My.Computer.FileSystem.CopyFile(_filePath, dlgSave.FileName, True)
                 ' The success message appears only when the target exists after the copy.
                 If My.Computer.FileSystem.FileExists(dlgSave.FileName) Then
                     MsgBox(StringTable.LookupString16631() & dlgSave.FileName, MsgBoxStyle.Information)
                 End If
             End If
-        Catch
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
