@@ -67,6 +67,7 @@ Public Class ImportForm
                     MsgBox(TxtPath.Text & StringTable.ResourceString14082(), MsgBoxStyle.OkOnly)
                     BtnBrowse.Focus()
                 Else
+                    If Cn IsNot Nothing Then Cn.Close()
                     Cn = New OleDbConnection(StringTable.ResourceString14083() & TxtPath.Text & StringTable.ResourceString14084() & StatusFiles.CaptionSuffix & StringTable.ConnectionTail())
                     Cn.Open()
                     DgAssign.Rows.Clear()
@@ -86,7 +87,9 @@ Public Class ImportForm
                             vq += 1
                         End While
                         DataHelpers.ClearMdbDets(Cm, Dr, Nothing)
-                    Catch
+                    Catch ex As Exception
+                        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End Try
                 End If
             End If
@@ -136,7 +139,7 @@ Public Class ImportForm
                                 DataHelpers.RunQuery(DataHelpers.DataConnection.connectionString, StringTable.ResourceString14093() & vn & StringTable.GetString1160() & Dr.Item(StringTable.NameField()).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText()) & StringTable.GetString1129(), True, True, StringTable.BlankText())
                                 DataHelpers.RunQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14094() & vn & StringTable.SqlTail(), True, True, StringTable.BlankText())
                                 DataHelpers.RunQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14095() & BalanceTools.Choice29 & StringTable.LazyString2284() & Dr.Item(StringTable.NameField()).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText()) & StringTable.ResourceString14096() & Dr.Item(StringTable.DetailField1()).ToString & StringTable.GetString1135() & vn, True, True, StringTable.BlankText())
-                                DataHelpers.RunQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14097() & TxtDbSearch.Text & StringTable.StringEntry10760() & TxtCreditSearch.Text & StringTable.StringEntry10761() & dbGroupId & StringTable.StringEntry10762() & crGroupId & StringTable.GetString1046() & vn, True, True, StringTable.BlankText())
+                                DataHelpers.RunQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14097() & TxtDbSearch.Text.Replace("'", "''") & StringTable.StringEntry10760() & TxtCreditSearch.Text.Replace("'", "''") & StringTable.StringEntry10761() & dbGroupId & StringTable.StringEntry10762() & crGroupId & StringTable.GetString1046() & vn, True, True, StringTable.BlankText())
                                 vr = StringTable.ResourceString14098() & BalanceTools.Choice29 & StringTable.ResourceString14099()
                                 vrhd = Dr.Item(StringTable.ResourceString14100()).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText())
                                 Try
@@ -147,13 +150,13 @@ Public Class ImportForm
                                 End Try
                                 vr &= StringTable.LazyString2235() & vrhd & StringTable.GetString1059()
                                 vr &= StringTable.LazyString2237() & dbGroupId & StringTable.LazyString2238() & crGroupId
-                                vr &= StringTable.StringEntry10946() & Dr.Item(StringTable.GetString5766()).ToString.Trim & StringTable.SqlJoin1() & Dr.Item(StringTable.GetString5767()).ToString.Trim & StringTable.GetString1059()
-                                vr &= StringTable.LazyString2239() & Dr.Item(StringTable.GetString5768()).ToString.Trim & StringTable.SqlJoin2() & Dr.Item(StringTable.ResourceString14102()).ToString.Trim & StringTable.GetString1059()
-                                vr &= StringTable.ResourceString14103() & Dr.Item(StringTable.ResourceString14104()).ToString.Trim & StringTable.SqlJoin3() & Dr.Item(StringTable.DetailField2()).ToString.Trim & StringTable.GetCachedString9288() & Dr.Item(StringTable.DetailField3()).ToString.Trim & StringTable.ResourceString14105() & Dr.Item(StringTable.LazyString2293()).ToString.Trim & StringTable.GetString1059()
-                                vr &= StringTable.LazyString2246() & Dr.Item(StringTable.ResourceString14087()).ToString.Trim & StringTable.SqlJoin4() & Dr.Item(StringTable.ResourceString14106()).ToString.Trim & StringTable.StringEntry10945() & Dr.Item(StringTable.GetString5775()).ToString.Trim & StringTable.GetString1059()
-                                vr &= StringTable.StringEntry10763() & Dr.Item(StringTable.DetailField1()).ToString.Trim & StringTable.ResourceString14107() & Dr.Item(StringTable.ResourceString14108()).ToString.Trim & StringTable.ResourceString14109() & Dr.Item(StringTable.ResourceString14110()).ToString.Trim & StringTable.GetString1059()
-                                vr &= StringTable.ResourceString14111() & Dr.Item(StringTable.ResourceString14112()).ToString.Trim & StringTable.LazyString2277() & Dr.Item(StringTable.ResourceString14113()).ToString.Trim & StringTable.LazyString2257() & Dr.Item(StringTable.LazyString2258()).ToString.Trim & StringTable.GetString1059()
-                                vr &= StringTable.ResourceString14114() & TxtDbSearch.Text & StringTable.ResourceString14115() & TxtCreditSearch.Text & StringTable.ResourceString14116() & Dr.Item(StringTable.GetString5815()).ToString & StringTable.GetString1059()
+                                vr &= StringTable.StringEntry10946() & Dr.Item(StringTable.GetString5766()).ToString.Trim.Replace("'", "''") & StringTable.SqlJoin1() & Dr.Item(StringTable.GetString5767()).ToString.Trim.Replace("'", "''") & StringTable.GetString1059()
+                                vr &= StringTable.LazyString2239() & Dr.Item(StringTable.GetString5768()).ToString.Trim.Replace("'", "''") & StringTable.SqlJoin2() & Dr.Item(StringTable.ResourceString14102()).ToString.Trim.Replace("'", "''") & StringTable.GetString1059()
+                                vr &= StringTable.ResourceString14103() & Dr.Item(StringTable.ResourceString14104()).ToString.Trim.Replace("'", "''") & StringTable.SqlJoin3() & Dr.Item(StringTable.DetailField2()).ToString.Trim.Replace("'", "''") & StringTable.GetCachedString9288() & Dr.Item(StringTable.DetailField3()).ToString.Trim.Replace("'", "''") & StringTable.ResourceString14105() & Dr.Item(StringTable.LazyString2293()).ToString.Trim.Replace("'", "''") & StringTable.GetString1059()
+                                vr &= StringTable.LazyString2246() & Dr.Item(StringTable.ResourceString14087()).ToString.Trim.Replace("'", "''") & StringTable.SqlJoin4() & Dr.Item(StringTable.ResourceString14106()).ToString.Trim.Replace("'", "''") & StringTable.StringEntry10945() & Dr.Item(StringTable.GetString5775()).ToString.Trim.Replace("'", "''") & StringTable.GetString1059()
+                                vr &= StringTable.StringEntry10763() & Dr.Item(StringTable.DetailField1()).ToString.Trim.Replace("'", "''") & StringTable.ResourceString14107() & Dr.Item(StringTable.ResourceString14108()).ToString.Trim.Replace("'", "''") & StringTable.ResourceString14109() & Dr.Item(StringTable.ResourceString14110()).ToString.Trim.Replace("'", "''") & StringTable.GetString1059()
+                                vr &= StringTable.ResourceString14111() & Dr.Item(StringTable.ResourceString14112()).ToString.Trim.Replace("'", "''") & StringTable.LazyString2277() & Dr.Item(StringTable.ResourceString14113()).ToString.Trim.Replace("'", "''") & StringTable.LazyString2257() & Dr.Item(StringTable.LazyString2258()).ToString.Trim.Replace("'", "''") & StringTable.GetString1059()
+                                vr &= StringTable.ResourceString14114() & TxtDbSearch.Text.Replace("'", "''") & StringTable.ResourceString14115() & TxtCreditSearch.Text.Replace("'", "''") & StringTable.ResourceString14116() & Dr.Item(StringTable.GetString5815()).ToString.Replace("'", "''") & StringTable.GetString1059()
                                 vr03 = Dr.Item(StringTable.ResourceString14117()).ToString.Trim
                                 vrhd = Dr.Item(StringTable.ResourceString14118()).ToString.Trim
                                 Try
@@ -185,6 +188,7 @@ Public Class ImportForm
                         DataHelpers.ClearMdbDets(Cm, Dr, Nothing)
                     End If
                 Catch
+                    If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
                 End Try
                 My.Forms.ProgressForm.StepProgress()
             Next
