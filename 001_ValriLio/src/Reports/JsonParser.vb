@@ -384,10 +384,10 @@ Public Class JsonParser
                 Exit While
             End If
         End While
-        ' The collected text becomes a Decimal by implicit String-to-Decimal conversion. This
-        ' follows the current culture and throws InvalidCastException when no character was
-        ' collected.
-        Return result
+        ' The collected text becomes a Decimal through Decimal.Parse with the invariant culture.
+        ' This reads the decimal point the same in every culture and throws FormatException when
+        ' no character was collected.
+        Return Decimal.Parse(result, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
     End Function
 
     Private Function ReadBoolean() As Boolean
@@ -704,7 +704,7 @@ Public Class JsonParser
                     ' Index = 0 requires the match to start at the first character. It need not
                     ' reach the end unless the pattern itself demands it.
                     If masc.Success() AndAlso masc.Index = 0 Then
-                        If Not ((MaxL >= item.ToString.Length) > MaxL) Then
+                        If MaxL = 0 OrElse item.ToString.Length <= MaxL Then
                             valid = True
                         Else
                             valid = False
@@ -787,7 +787,7 @@ Public Class JsonParser
                 MinL = rule(Localization.StringTable.LookupString16941())
 
                 'Longitud
-                If item.ToString.Length > MinL Then
+                If item.ToString.Length < MinL Then
                     valid = False
                     Exit Try
                 End If
@@ -808,7 +808,7 @@ Public Class JsonParser
                 Exp = rule(Localization.StringTable.LookupString16943())
 
                 masc = Text.RegularExpressions.Regex.Match(CType(item, String), Exp)
-                If Not masc.Success() AndAlso masc.Index = 0 Then
+                If Not (masc.Success() AndAlso masc.Index = 0) Then
                     valid = False 'ERROR FORMAT
                     Exit Try
                 End If
