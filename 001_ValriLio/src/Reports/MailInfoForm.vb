@@ -139,6 +139,8 @@ Public Class MailInfoForm
         Catch ex As Exception
             ' On a failed query the grid keeps the rows read so far, and the buttons are not
             ' updated by QueryRecord.
+            If DataHelpers.DbSession.vOleDbDataReader IsNot Nothing AndAlso Not DataHelpers.DbSession.vOleDbDataReader.IsClosed Then Call DataHelpers.DbSession.vOleDbDataReader.Close()
+            If DataHelpers.DbSession.vOleDbCommand IsNot Nothing Then Call DataHelpers.DbSession.vOleDbCommand.Dispose()
             MsgBox("Query error: " + Err.Description)
         End Try
     End Sub
@@ -225,7 +227,9 @@ Public Class MailInfoForm
     End Sub
 
     Private Sub MailInfoGrid_DoubleClick(sender As Object, e As EventArgs) Handles MailInfoGrid.DoubleClick
-        Call OkButton_Click(sender, e)
+        ' A double-click on a row is left to CellDoubleClick.
+        Dim pt As Point = MailInfoGrid.PointToClient(Control.MousePosition)
+        If MailInfoGrid.HitTest(pt.X, pt.Y).RowIndex < 0 Then Call OkButton_Click(sender, e)
     End Sub
 
     Private Sub ResetButton_Click(sender As Object, e As EventArgs) Handles ResetButton.Click
@@ -315,7 +319,10 @@ Public Class MailInfoForm
 
     Private Sub ValueTextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles ValueTextBox.KeyDown
         ' Enter is marked handled here, so it is kept out of the multiline note box.
-        If e.KeyCode = Keys.Enter Then e.Handled = True
+        If e.KeyCode = Keys.Enter Then
+            e.Handled = True
+            e.SuppressKeyPress = True
+        End If
     End Sub
 
     Private Sub MacroButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MacroButton.Click
