@@ -357,6 +357,32 @@ Public Class ToolsTests
         Assert.Empty(Directory.GetFiles(Pickup))
     End Sub
 
+    <Fact>
+    Public Sub Email_SentReportCanBeWrittenAgain()
+        Dim Pickup As String = Root & "\PICKUP"
+        Directory.CreateDirectory(Pickup)
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO SOFTSETUP (TABID,EMAILID,SMTPHOST,EDELTYPE,EMAILSPEDIRNM) VALUES (1,'accounts@example.com','localhost',1,'" & Pickup & "')", False)
+        eMailModule.GetEmailSetupValue()
+        Dim Report As String = Path.Combine(Root, "BILL.rep")
+        File.WriteAllText(Report, "BILL 101")
+        Assert.True(eMailModule.SendEmail("buyer@example.com", Report, "Bill", "Dear Sir"))
+        File.WriteAllText(Report, "BILL 102")
+        Assert.Equal("BILL 102", File.ReadAllText(Report))
+    End Sub
+
+    <Fact>
+    Public Sub Email_BillBodyIsReadWithoutEBillTxt()
+        Dim Blank As String = Tool.BLANKREPORTPATH
+        Tool.BLANKREPORTPATH = Root
+        Try
+            File.WriteAllText(Path.Combine(Root, "BillMail.htm"), "<p>From %compname%</p>")
+            eMailModule.GetEmailSetupValue()
+            Assert.Equal("<p>From TOOLS TRADERS</p>", eMailModule.MailBodyofInvoice)
+        Finally
+            Tool.BLANKREPORTPATH = Blank
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The signer's certificate file that stands in for the signing token: an RSA key with its
     ''' self-made certificate valid up to xNotAfter, as PKCS#12 under the password "token".

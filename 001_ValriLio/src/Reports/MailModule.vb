@@ -66,8 +66,9 @@ Module MailModule
         ' The stored integer maps onto SmtpDeliveryMethod: 0 Network, 1 SpecifiedPickupDirectory,
         ' 2 PickupDirectoryFromIis.
         client.DeliveryMethod = DeliveryMethodCode
-        ' For code 2 SSL is forced off; every other code uses the stored EnableSsl.
-        If client.DeliveryMethod = SmtpDeliveryMethod.PickupDirectoryFromIis Then
+        ' For codes 1 and 2 the pickup folder is set and SSL is forced off, as Send refuses SSL
+        ' with a pickup folder; code 0 uses the stored EnableSsl.
+        If client.DeliveryMethod <> SmtpDeliveryMethod.Network Then
             client.PickupDirectoryLocation = PickupDirectory
             client.EnableSsl = False
         Else
@@ -138,6 +139,9 @@ Module MailModule
         Catch ex As Exception
 
         End Try
+        message.Dispose()
+        If Not IsNothing(attachment) Then attachment.Dispose()
+        client.Dispose()
         ' True only when client.Send returned without an exception.
         Return result
     End Function
@@ -196,14 +200,14 @@ Module MailModule
          ) As Object
         Dim text As Object = ""
         Try
-            If target.GetType.ToString.ToLower = "NET.WebControls.DropDownList" Then
+            If target.GetType.ToString.ToLower = "net.webcontrols.dropdownlist" Then
                 text = target.Text
             Else
                 text = target.Value
             End If
             Dim records() As Object = LoadRecords(recordId)
             For index As Integer = 0 To RecordLines.Length - 1
-                text = text.PadLeft(IIf(Mid(RecordLines(index), 1, 100).Trim.Length > 0, Mid(RecordLines(index), 1, 100).Trim, ""), records(index))
+                text = text.Replace(IIf(Mid(RecordLines(index), 1, 100).Trim.Length > 0, Mid(RecordLines(index), 1, 100).Trim, ""), records(index))
             Next
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
@@ -243,8 +247,9 @@ Module MailModule
     Public Sub LoadSettings()
         ' Only a row with both the user and the password non-null counts, and only the first such
         ' row is read.
-        DataHelpers.Accessor.Command = New OleDbCommand("SELECT ALGFCD, ALGMKM FROM A02ALG WHERE NOT ( ALGFCD IS NULL) AND NOT ( ALGMKM IS NULL)", DataHelpers.Accessor.Connection)
+        DataHelpers.Accessor.Command = New OleDbCommand("SELECT ALGFCD, ALGMKM, ALGSJC, ALGDKH, ALGKSL, ALGFSF, ALGSSL, ALGFCM FROM A02ALG WHERE NOT ( ALGFCD IS NULL) AND NOT ( ALGMKM IS NULL)", DataHelpers.Accessor.Connection)
         DataHelpers.Accessor.Reader = DataHelpers.Accessor.Command.ExecuteReader
+        Try
         DataHelpers.Accessor.Reader.Read()
         If DataHelpers.Accessor.Reader.HasRows Then
             SmtpUser = DataHelpers.Accessor.Reader("ALGFCD").ToString
@@ -265,7 +270,9 @@ Module MailModule
             SmtpUser = ""
             SmtpPassword = ""
         End If
+        Finally
         Call DataHelpers.CloseCommand(DataHelpers.Accessor.Command, DataHelpers.Accessor.Reader, Nothing)
+        End Try
         If App.Forms2.FileHelper.FileSystem.FileExists(DataHelpers.SettingsFolder & "Mail_Record.ini") Then
             Try
                 Dim lines() As String = IO.File.ReadAllLines(DataHelpers.SettingsFolder & "Mail_Record.ini")
@@ -285,7 +292,7 @@ Module MailModule
 
             End Try
         End If
-        If App.Forms2.FileHelper.FileSystem.FileExists(DataHelpers.SettingsFolder & "Mail_Record.ini") Then
+        If App.Forms2.FileHelper.FileSystem.FileExists(DataHelpers.SettingsFolder & "Mail_Content.ini") Then
             Try
                 ' Signature and footer come from the block above, so this replacement must run
                 ' after it. Any read error leaves BodyTemplate as it was.

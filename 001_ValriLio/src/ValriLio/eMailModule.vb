@@ -105,6 +105,9 @@ Module eMailModule
             End If
         Catch
         End Try
+        mail.Dispose()
+        If Not IsNothing(attach) Then attach.Dispose()
+        smtp.Dispose()
         Return MailSendStatus
     End Function
     Public Function GetMacroVal(ByVal AssInd As Integer)
@@ -201,6 +204,7 @@ Module eMailModule
     Public Sub GetEmailSetupValue()
         Tool.structM.Cmd = New OleDbCommand("Select * from SoftSetup WHERE TABID = 1", Tool.structM.Con)
         Tool.structM.Dr = Tool.structM.Cmd.ExecuteReader()
+        Try
         Tool.structM.Dr.Read()
         If Tool.structM.Dr.HasRows Then
             OwnerEmail = Tool.structM.Dr("eMailId").ToString
@@ -218,8 +222,10 @@ Module eMailModule
             OwnerEmail = ""
             OwnEmailPasswd = ""
         End If
+        Finally
         ' The shared reader is closed before the template files are read.
         Tool.DisposeCmd(Tool.structM.Cmd, Tool.structM.Dr, Nothing)
+        End Try
         If My.Computer.FileSystem.FileExists(Tool.BLANKREPORTPATH & "\eBill.txt") Then
             Try
                 Dim BillMailInfo() As String = IO.File.ReadAllLines(Tool.BLANKREPORTPATH & "\eBill.txt")
@@ -238,7 +244,7 @@ Module eMailModule
             Catch
             End Try
         End If
-        If My.Computer.FileSystem.FileExists(Tool.BLANKREPORTPATH & "\eBill.txt") Then
+        If My.Computer.FileSystem.FileExists(Tool.BLANKREPORTPATH & "\BillMail.htm") Then
             Try
                 ' If BillMail.htm cannot be read, the exception is swallowed and MailBodyofInvoice
                 ' keeps its previous value.
