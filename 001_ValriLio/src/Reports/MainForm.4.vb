@@ -138,6 +138,7 @@ Namespace Reports
                     FieldValues(8) = Val(DataHelpers.QueryScalar(DataHelpers.Db.connectionString, StringTable.LookupString16841() & IIf(App.ReportWriter.AlternateLabels, StringTable.EmptyText(), StringTable.GetString5000()) & My.Forms.CompanyForm.YearSuffix, True))
 
                 Catch ex As Exception
+                    MsgBox(ex.Message, vbExclamation)
                 End Try
 
 
@@ -322,13 +323,14 @@ Namespace Reports
                     My.Computer.FileSystem.CopyFile(FirstName, filxe, True)
 
                     ' The message shows only if the copy exists afterwards. Any error, including a
-                    ' failed copy, is swallowed without notice.
+                    ' failed copy, is shown in a message.
                     If My.Computer.FileSystem.FileExists(filxe) Then
                         MsgBox(StringTable.LookupString16850() + filxe + StringTable.GetString1059(), vbInformation)
                     End If
                 End If
 
             Catch ex As Exception
+                MsgBox(ex.Message, vbExclamation)
             End Try
 
         End Sub
@@ -658,7 +660,12 @@ Namespace Reports
             End If
 
 
-            ' Parameters is not cleared here, so each call appends to what the form already holds.
+            ' Parameters is cleared first, so each call starts from an empty list.
+            Try
+                My.Forms.BookmarkForm.Parameters.Clear()
+            Catch ex As Exception
+            End Try
+
             My.Forms.BookmarkForm.ReportType = 103
             My.Forms.BookmarkForm.Parameters.Add(DataHelpers.UserName3)
             My.Forms.BookmarkForm.Parameters.Add(DataHelpers.Password3)
