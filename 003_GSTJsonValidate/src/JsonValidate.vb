@@ -214,7 +214,7 @@ Public Class JsonValidate
                 If ValueStr.Trim = "" Then
                     ValueStr = CheckStr
                 Else
-                    If ValueStr.IndexOf(CheckStr) < 0 Then
+                    If ("," & ValueStr & ",").IndexOf("," & CheckStr & ",") < 0 Then
                         ValueStr = ValueStr & "," & CheckStr
                     Else
                         ExitFlag = True

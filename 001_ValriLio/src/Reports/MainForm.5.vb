@@ -11,6 +11,8 @@ Namespace Reports
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
+    Private _errorRowFont As Font
+
     Public Sub AddErrorRow(ByRef rowIndex As Integer, ByRef errorItem As ValidationError)
         Try
             Try
@@ -21,7 +23,8 @@ Partial Public Class MainForm
                     Try
                         ResultsGrid(0, lineNo - 1).Style.BackColor = Color.Red
                         ResultsGrid(0, lineNo - 1).Style.ForeColor = Color.White
-                        ResultsGrid(0, lineNo - 1).Style.Font = New Font(StringTable.LookupString16869(), 12.0F, FontStyle.Bold)
+                        If _errorRowFont Is Nothing Then _errorRowFont = New Font(StringTable.LookupString16869(), 12.0F, FontStyle.Bold)
+                        ResultsGrid(0, lineNo - 1).Style.Font = _errorRowFont
                     Catch ex As Exception
                     End Try
                 End If
@@ -42,7 +45,7 @@ Partial Public Class MainForm
             If token <> StringTable.Blank() Then
                 If tokenList.Trim() = StringTable.Blank() Then
                     tokenList = token
-                ElseIf tokenList.IndexOf(token) < 0 Then
+                ElseIf (StringTable.GetString1076() & tokenList & StringTable.GetString1076()).IndexOf(StringTable.GetString1076() & token & StringTable.GetString1076()) < 0 Then
                     tokenList = tokenList & StringTable.GetString1076() & token
                 Else
                     isDuplicate = True
@@ -91,7 +94,7 @@ Partial Public Class MainForm
                 grid.ClearSelection()
                 Try
                     For i As Integer = 0 To grid.RowCount - 1
-                        If Not grid.Rows(i).Cells(grid.CurrentCell.ColumnIndex).Value.ToString().ToUpper().IndexOf(searchText.ToUpper()) < 0 Then
+                        If Not Convert.ToString(grid.Rows(i).Cells(grid.CurrentCell.ColumnIndex).Value).ToUpper().IndexOf(searchText.ToUpper()) < 0 Then
                             _pageNumber = i
                             grid(0, _pageNumber).Selected = True
                             Exit For
