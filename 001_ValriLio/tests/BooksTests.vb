@@ -567,6 +567,28 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub GEnvelope_EveryPartysEnvelopeKeepsItsLastLine()
+        Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        Account("SHYAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        Dim SavedPaths() As String = {Tool.REPORTPATH, Tool.WordPath}
+        Tool.REPORTPATH = Tool.EXEPATH : Tool.WordPath = "/bin/true"
+        Try
+            Dim Frm As New GEnvelope
+            Frm.Show()
+            Frm.CboFormat.SelectedIndex = 0
+            Frm.OptCust.Checked = True
+            Frm.chkSelectAll.Checked = True
+            Frm.BtnPrint.PerformClick()
+            Frm.Hide()
+            ' The C6 format ends with the phone line; the page break must not take the first one's.
+            Dim Doc As String = File.ReadAllText(Path.Combine(Tool.EXEPATH, "ENVELOPEC6.doc"))
+            Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Doc, "Ph\. :").Count)
+        Finally
+            Tool.REPORTPATH = SavedPaths(0) : Tool.WordPath = SavedPaths(1)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RPSREG_TextSalesRegisterListsTheInvoicesAndTheirTotal()
         Dim Sales As Integer = Account("SALES", Transactions.T_SALES, "Trading-Debit", "Trading-Credit")
         Dim Customer As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")

@@ -13,6 +13,11 @@ Namespace Microsoft.Office.Interop.Word
         wdPageBreak = 7
     End Enum
 
+    Public Enum WdCollapseDirection
+        wdCollapseEnd = 0
+        wdCollapseStart = 1
+    End Enum
+
     <ProgId("Word.Application")>
     Public Class Application
         Public ReadOnly Property Documents As New Documents
@@ -114,7 +119,7 @@ Namespace Microsoft.Office.Interop.Word
         Private Shared _clipboard As String = ""
         Private ReadOnly _doc As Document
         Private ReadOnly _cell As Cell
-        Private ReadOnly _start, _end As Integer
+        Private _start, _end As Integer
 
         Friend Sub New(ByVal doc As Document, ByVal start As Integer, ByVal [end] As Integer)
             _doc = doc
@@ -172,6 +177,11 @@ Namespace Microsoft.Office.Interop.Word
         ''' <summary>The range's text, but for its closing paragraph mark, is replaced by the break.</summary>
         Public Sub InsertBreak(ByVal Type As WdBreakType)
             Text = ChrW(12) & If(Text.EndsWith(vbCr), vbCr, "")
+        End Sub
+
+        ''' <summary>The range shrinks to its start or its end.</summary>
+        Public Sub Collapse(Optional ByVal Direction As WdCollapseDirection = WdCollapseDirection.wdCollapseStart)
+            If Direction = WdCollapseDirection.wdCollapseEnd Then _start = _end Else _end = _start
         End Sub
 
         Public Sub Copy()

@@ -89,6 +89,7 @@ Partial Public Class MainForm2
                             DataHelpers.DataConnection.Command.Dispose()
                             DataHelpers.DataConnection.Reader.Close()
                         Catch
+                            If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then DataHelpers.DataConnection.Reader.Close()
                         End Try
                         Try
                             ' The first record fills the original template text in place instead
@@ -102,7 +103,9 @@ Partial Public Class MainForm2
                                     ' After two empty paragraphs are appended, the page break goes
                                     ' into the paragraph just before them. This ends the previous
                                     ' record's page before the next copy is pasted.
-                                    _wordDocument.Range.Paragraphs(_wordDocument.Range.Paragraphs.Count - 2).Range.InsertBreak(Microsoft.Office.Interop.Word.WdBreakType.wdPageBreak)
+                                    Dim breakRange As Microsoft.Office.Interop.Word.Range = _wordDocument.Range.Paragraphs(_wordDocument.Range.Paragraphs.Count - 2).Range
+                                    breakRange.Collapse(Microsoft.Office.Interop.Word.WdCollapseDirection.wdCollapseEnd)
+                                    breakRange.InsertBreak(Microsoft.Office.Interop.Word.WdBreakType.wdPageBreak)
                                 Catch
                                 End Try
                                 Try
@@ -170,6 +173,8 @@ Partial Public Class MainForm2
             _wordDocument.Close()
             _wordDocument = Nothing
         Catch
+            MsgBox(Err.Description)
+            Return True
         End Try
         Try
             ' If the viewer path is blank, it is resolved once. If it is still blank, the user is

@@ -130,6 +130,7 @@ Partial Public Class GEnvelope
                             structC.Cmd.Dispose()
                             structC.Dr.Close()
                         Catch
+                            DisposeCmd(structC.Cmd, structC.Dr)
                         End Try
 
                         Try
@@ -145,7 +146,9 @@ Partial Public Class GEnvelope
                                     WDOC.Range.InsertParagraphAfter()
                                     ' The break lands before the new copy, so each envelope starts
                                     ' on its own page.
-                                    WDOC.Range.Paragraphs(WDOC.Range.Paragraphs.Count - 2).Range.InsertBreak(Word.WdBreakType.wdPageBreak)
+                                    Dim BrkRange As Word.Range = WDOC.Range.Paragraphs(WDOC.Range.Paragraphs.Count - 2).Range
+                                    BrkRange.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
+                                    BrkRange.InsertBreak(Word.WdBreakType.wdPageBreak)
                                 Catch
                                 End Try
                                 Try
@@ -216,6 +219,8 @@ Partial Public Class GEnvelope
             WDOC.Close()
             WDOC = Nothing
         Catch
+            MsgBox(Err.Description)
+            Return True
         End Try
 
         Try
