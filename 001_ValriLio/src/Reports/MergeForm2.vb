@@ -37,7 +37,7 @@ Public Class MergeForm2
                 ' literal.
                 DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.OraDbCn, "SET SCHEMA " & ToSch & " WHERE UPPER(GBCODE)='" & TxtToSearch.Text.Replace("'", "''") & "' AND SCHM=" & FromSch, True, True, "")
             Else
-                DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.OraDbCn, "SET SCHEMA " & ToSch & " WHERE UPPER(GBCODE)||GBTYPE='" & TxtToSearch.Text.Replace("'", "''") & "||CREDIT' AND SCHM=" & FromSch, True, True, "")
+                DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.OraDbCn, "SET SCHEMA " & ToSch & " WHERE UPPER(GBCODE)||GBTYPE='" & TxtToSearch.Text.Replace("'", "''") & "'||'CREDIT' AND SCHM=" & FromSch, True, True, "")
             End If
             MsgBox("Book Cat Updated from " & TxtFromSearch.Text & " to " & TxtToSearch.Text & StringTable.GetString4934(), MsgBoxStyle.Information)
         End If
