@@ -13,6 +13,7 @@ Namespace Reports
         Public ShowInputPanel As Boolean = False
         Public ShowYesNoButtons As Boolean = False
         Public MessageText As String = StringTable.A()
+        Private answerChosen As Boolean = False
 
         Private Sub PasswordPromptForm_Load(sender As Object, e As EventArgs) Handles Me.Load
             Me.Hide()
@@ -21,8 +22,9 @@ Namespace Reports
             Me.Top = 0
             CenterToScreen()
 
-            ' Reset the shared results first, so a value left by an earlier prompt is not read
-            ' back as this one's.
+            ' Keep the caller's preset default button, then reset the shared results, so a value
+            ' left by an earlier prompt is not read back as this one's.
+            Dim presetNo As Boolean = (DataHelpers.aggu = MsgBoxResult.No)
             DataHelpers.aggt = StringTable.A()
             DataHelpers.aggu = MsgBoxResult.Ok
             MessageLabel.Text = MessageText
@@ -42,7 +44,7 @@ Namespace Reports
                 OkButton.Visible = False
                 YesButton.Visible = True
                 NoButton.Visible = True
-                If DataHelpers.aggu = MsgBoxResult.No Then
+                If presetNo Then
                     NoButton.Focus()
                 Else
                     YesButton.Focus()
@@ -57,23 +59,27 @@ Namespace Reports
         Private Sub ProceedButton_Click(sender As Object, e As EventArgs) Handles ProceedButton.Click
             ' Stored trimmed, so typed leading or trailing spaces are dropped.
             DataHelpers.aggt = InputTextBox.Text.Trim
+            answerChosen = True
             Me.Close()
         End Sub
 
         Private Sub PasswordPromptForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-            DataHelpers.aggu = MsgBoxResult.Cancel
+            If Not answerChosen Then DataHelpers.aggu = MsgBoxResult.Cancel
         End Sub
 
         Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
             DataHelpers.aggu = MsgBoxResult.Ok
+            answerChosen = True
         End Sub
 
         Private Sub NoButton_Click(sender As Object, e As EventArgs) Handles NoButton.Click
             DataHelpers.aggu = MsgBoxResult.No
+            answerChosen = True
         End Sub
 
         Private Sub YesButton_Click(sender As Object, e As EventArgs) Handles YesButton.Click
             DataHelpers.aggu = MsgBoxResult.Yes
+            answerChosen = True
         End Sub
 
 
