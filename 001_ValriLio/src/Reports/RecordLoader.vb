@@ -11,7 +11,7 @@ Module RecordLoader
     Public RowValues(LastColumn) As Object
     ''' <summary>
     ''' Loads the first row of the settings query into RowValues, then fills empty fields with
-    ''' defaults. Any exception ends the load silently.
+    ''' defaults. A failed read is ignored silently and the defaults are still applied.
     ''' </summary>
     Public Sub LoadRecord()
         Try
@@ -50,24 +50,30 @@ Module RecordLoader
             ' The connection is closed before the defaults are applied, because they need no
             ' database access.
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing) 'close db
+        Catch : End Try
+        Try
             ' ColumnFour and ColumnEight get no default here and stay EmptyValue when the record
             ' leaves them empty. ColumnSix reuses ColumnTwo's default and ColumnSeven reuses
             ' ColumnThree's.
-            If RowValues(ColumnOne) = StringTable.EmptyValue Then RowValues(ColumnOne) = StringTable.CachedStringAt19121
-            If RowValues(ColumnTwo) = StringTable.EmptyValue Then RowValues(ColumnTwo) = StringTable.CachedStringAt19122
-            If RowValues(ColumnThree) = StringTable.EmptyValue Then RowValues(ColumnThree) = StringTable.CachedStringAt19123
-            If RowValues(ColumnFive) = StringTable.EmptyValue Then RowValues(ColumnFive) = StringTable.CachedStringAt19124
-            If RowValues(ColumnSix) = StringTable.EmptyValue Then RowValues(ColumnSix) = StringTable.CachedStringAt19122
-            If RowValues(ColumnSeven) = StringTable.EmptyValue Then RowValues(ColumnSeven) = StringTable.CachedStringAt19123
+            If IsEmptyField(RowValues(ColumnOne)) Then RowValues(ColumnOne) = StringTable.CachedStringAt19121
+            If IsEmptyField(RowValues(ColumnTwo)) Then RowValues(ColumnTwo) = StringTable.CachedStringAt19122
+            If IsEmptyField(RowValues(ColumnThree)) Then RowValues(ColumnThree) = StringTable.CachedStringAt19123
+            If IsEmptyField(RowValues(ColumnFive)) Then RowValues(ColumnFive) = StringTable.CachedStringAt19124
+            If IsEmptyField(RowValues(ColumnSix)) Then RowValues(ColumnSix) = StringTable.CachedStringAt19122
+            If IsEmptyField(RowValues(ColumnSeven)) Then RowValues(ColumnSeven) = StringTable.CachedStringAt19123
             ' This default is the number 1, not a string like the others.
-            If RowValues(ColumnNine) = StringTable.EmptyValue Then RowValues(ColumnNine) = 1
-            If RowValues(ColumnTen) = StringTable.EmptyValue Then RowValues(ColumnTen) = StringTable.GetString1018
-            If RowValues(ColumnEleven) = StringTable.EmptyValue Then RowValues(ColumnEleven) = StringTable.CachedStringAt19125
-            If RowValues(ColumnTwelve) = StringTable.EmptyValue Then RowValues(ColumnTwelve) = StringTable.CachedStringAt19126
-            If RowValues(ColumnThirteen) = StringTable.EmptyValue Then RowValues(ColumnThirteen) = StringTable.CachedStringAt19127
-            If RowValues(ColumnFourteen) = StringTable.EmptyValue Then RowValues(ColumnFourteen) = StringTable.CachedStringAt19128
-            If RowValues(ColumnFifteen) = StringTable.EmptyValue Then RowValues(ColumnFifteen) = StringTable.CachedStringAt19129
+            If IsEmptyField(RowValues(ColumnNine)) Then RowValues(ColumnNine) = 1
+            If IsEmptyField(RowValues(ColumnTen)) Then RowValues(ColumnTen) = StringTable.GetString1018
+            If IsEmptyField(RowValues(ColumnEleven)) Then RowValues(ColumnEleven) = StringTable.CachedStringAt19125
+            If IsEmptyField(RowValues(ColumnTwelve)) Then RowValues(ColumnTwelve) = StringTable.CachedStringAt19126
+            If IsEmptyField(RowValues(ColumnThirteen)) Then RowValues(ColumnThirteen) = StringTable.CachedStringAt19127
+            If IsEmptyField(RowValues(ColumnFourteen)) Then RowValues(ColumnFourteen) = StringTable.CachedStringAt19128
+            If IsEmptyField(RowValues(ColumnFifteen)) Then RowValues(ColumnFifteen) = StringTable.CachedStringAt19129
         Catch : End Try
     End Sub
+
+    Private Function IsEmptyField(value As Object) As Boolean
+        Return IsDBNull(value) OrElse value = StringTable.EmptyValue
+    End Function
 End Module
 End Namespace
