@@ -234,6 +234,19 @@ Public Class ReportFaultsTests
     End Sub
 
     <Fact>
+    Public Sub GExport_CsvOfAnAdvanceLeavesAServicesQuantityEmptyLikeTheWorkbook()
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (2,'REPAIR SERVICE',18,1,'S')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GADVANCE (SRNO,ENTFLAG,DOCNO,DOCDATE,PARTY,AMOUNT,GOODSYN) VALUES (1,1,'A-1',20240515," & Local & ",1180,1)", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GADVNDET (SRNO,SLINK,GOODS,QTY,RATE,GROSSWOTAX,GSTRATE,IGST,CGST,SGST,CESS,[DATE]) VALUES (1,1,2,4,250,1000,18,0,90,90,0,20240515)", False)
+        Dim Frm As New GExport
+        Frm.Show()
+        Frm.RdCSV.Checked = True : Frm.RdAnnaul.Checked = True : Frm.ChkPrintServQ.Checked = False
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+        Assert.Contains(",REPAIR SERVICE,,,250,1000,18,", File.ReadAllText(Path.Combine(Root, "ADVREC.CSV")))
+    End Sub
+
+    <Fact>
     Public Sub GEXPORTG4_QuarterPurchasesGoIntoTheGSTR4Workbook()
         Invoice(False, "P-41", "10/05/2024", Supplier, 4, 250)
         ' The registered supplier's invoice is of type B2B (GPurcSale's type list does not offer it yet).

@@ -10,13 +10,14 @@ Partial Public Class ReportExportForm
     Inherits Form
 
     Private Sub RunExport(s As Object, t As EventArgs)
+        Dim excapp As Excel.Application = Nothing
 
         Try
 
             Dim vOutputPath As String = DataHelpers.ExportFolder & StringTable.TextEntry17400
             Dim vTemplatePath As String = DataHelpers.TemplateFolder & StringTable.TextEntry17400
 
-            Dim excapp As Excel.Application = New Excel.ApplicationClass
+            excapp = New Excel.ApplicationClass
             Dim template As Microsoft.Office.Interop.Excel.Workbook = Nothing
             Dim worksheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
             Dim vRow As Integer = 4
@@ -150,8 +151,8 @@ Partial Public Class ReportExportForm
 
                             vAdjustments = New ArrayList
 
-                            Dim vCmd As New OleDb.OleDbCommand(StringTable.StringAt7187 & BalanceTools.Choice81 & StringTable.StringAt7263 & objDR1(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.Db.connectionString)
-                            Dim vR As OleDb.OleDbDataReader = vCmd.ExecuteReader
+                            Using vCmd As New OleDb.OleDbCommand(StringTable.StringAt7187 & BalanceTools.Choice81 & StringTable.StringAt7263 & objDR1(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.Db.connectionString)
+                            Using vR As OleDb.OleDbDataReader = vCmd.ExecuteReader
 
                             While vR.Read
                                 If optExcel.Checked = True Then '각 엑셀파일 포맷에 맞게 파일내용 기록
@@ -170,8 +171,8 @@ Partial Public Class ReportExportForm
                                     CallByName(worksheet.Cells(vRow, 8), StringTable.LazyString2007, CallType.Let, objDR1(StringTable.CachedString732))
                                     CallByName(worksheet.Cells(vRow, 9), StringTable.LazyString2007, CallType.Let, vSeq)
 
-                                    Dim vCmd2 As New OleDb.OleDbCommand(StringTable.GetString8842 & vR(StringTable.LookupString17323), DataHelpers.DataConnection.connectionString)
-                                    Dim vR2 As OleDb.OleDbDataReader = vCmd2.ExecuteReader
+                                    Using vCmd2 As New OleDb.OleDbCommand(StringTable.GetString8842 & vR(StringTable.LookupString17323), DataHelpers.DataConnection.connectionString)
+                                    Using vR2 As OleDb.OleDbDataReader = vCmd2.ExecuteReader
                                     vR2.Read()
                                     If vR2.HasRows = True Then
                                         CallByName(worksheet.Cells(vRow, 10), StringTable.LazyString2007, CallType.Let, IIf(vR2(StringTable.GetString9046).ToString = StringTable.MatchFlag, StringTable.CachedText1437, StringTable.AlternateMark))
@@ -181,6 +182,8 @@ Partial Public Class ReportExportForm
                                     End If
                                     vCmd2.Dispose()
                                     vR2.Close()
+                                    End Using
+                                    End Using
 
                                     CallByName(worksheet.Cells(vRow, 14), StringTable.LazyString2007, CallType.Let, FormatRecordValue(vR))
                                     CallByName(worksheet.Cells(vRow, 15), StringTable.LazyString2007, CallType.Let, NewLateBinding.LateGet(Nothing, GetType(Math), StringTable.StringAt7285, New Object() {vR(StringTable.GetStringSlot2462) - (vR(StringTable.GetStringSlot2462) * vR(StringTable.GetString801)) / 100, 2}, Nothing, Nothing, Nothing))
@@ -287,6 +290,8 @@ Partial Public Class ReportExportForm
 
                             vR.Close()
                             vCmd.Dispose()
+                            End Using
+                            End Using
 
                         End If
 
@@ -1088,6 +1093,7 @@ ReadPoint:
                                     vstrTemp += objDR1(StringTable.CachedString732) & StringTable.GetString1076
                                     vstrTemp += vSeq & StringTable.GetString1076
                                     vOldPRId = StringTable.EmptyText
+                                    vIssueComplete = True
 
                                     If objDR1(StringTable.LocalizedText7601) = 1 Or objDR1(StringTable.LocalizedText7601) = 2 Then
                                         Dim vCmd2 As New OleDb.OleDbCommand(StringTable.GetString8842 & vR(StringTable.LookupString17323), DataHelpers.DataConnection.connectionString)
@@ -1099,6 +1105,7 @@ ReadPoint:
                                             vstrTemp += vR2(StringTable.UserFieldB).ToString & StringTable.GetString1076
                                             vstrTemp += FormatUserCode(vR2(StringTable.StringAt7211).ToString) & StringTable.GetString1076
                                             vOldPRId = vR2(StringTable.GetStringSlot2474)
+                                            If vR2(StringTable.GetString9046).ToString = StringTable.MatchFlag And chkShowUnissued.Checked = False Then vIssueComplete = False
                                         Else
                                             vstrTemp += StringTable.GetString1076
                                             vstrTemp += StringTable.GetString1076
@@ -1110,7 +1117,11 @@ ReadPoint:
                                     Else
                                         vstrTemp += StringTable.TextEntry17440 & objDR1(StringTable.CachedText6064) & StringTable.TextEntry17440
                                     End If
-                                    vstrTemp += vR(StringTable.GetString3955) & StringTable.GetString1076
+                                    If vIssueComplete = True Then
+                                        vstrTemp += vR(StringTable.GetString3955) & StringTable.GetString1076
+                                    Else
+                                        vstrTemp += StringTable.GetString1076
+                                    End If
 
 
                                     vstrTemp += vR(StringTable.GetStringSlot2462) & StringTable.GetString1076
@@ -1153,8 +1164,9 @@ ReadPoint:
                     worksheet.SaveAs(vOutputPath)
                     template.Close()
                     excapp.Quit()
+                    excapp = Nothing
                 Catch ex As Exception
-
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
             Else
                 If chkAllSections.Checked = True Or chkSection1.Checked = True Then
@@ -1180,6 +1192,14 @@ ReadPoint:
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Finally
+            If excapp IsNot Nothing Then
+                Try
+                    excapp.DisplayAlerts = False
+                    excapp.Quit()
+                Catch
+                End Try
+            End If
         End Try
     End Sub
 

@@ -10,11 +10,11 @@ Partial Public Class GExport
     ''' document-level fields repeat on every row.
     ''' </summary>
     Private Sub BtnImport_Click(sender As Object, e As EventArgs) Handles BtnImport.Click
+        Dim MyExcel As Excel.Application = Nothing, MyBook As Excel.Workbook = Nothing
         Try
             Dim XLSFILE As String = REPORTPATH & "\EASYGST_INVOICE.XLS"
             Dim BLANKFILE As String = BLANKXLSPATH & "\EASYGST_INVOICE.XLS"
-            Dim MyExcel As Excel.Application = New Excel.Application
-            Dim MyBook As Excel.Workbook = Nothing
+            MyExcel = New Excel.Application
             Dim MySheet As Excel.Worksheet = Nothing
             Const DATACOLINDEX As Integer = 2
             Dim DocIdx As Integer = 4, SrNo As Integer = 0, EntryType As String = ""
@@ -151,12 +151,10 @@ Partial Public Class GExport
                             ' and is replaced for each new invoice, so nothing it gathers carries
                             ' from one invoice to the next.
                             AddTaxableArr = New ArrayList
-                            Dim RD As OleDb.OleDbCommand
-                            Dim RDS As OleDb.OleDbDataReader
                             ' Item lines link to the bill by SLINK = bill SRNO, with the FLAG
                             ' restricted to BILL_OUT.
-                            RD = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & BILL_OUT & " AND SLINK = " & RS.Item("srno") & " ORDER BY DATE", structY.Con)
-                            RDS = RD.ExecuteReader
+                            Using RD As New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & BILL_OUT & " AND SLINK = " & RS.Item("srno") & " ORDER BY DATE", structY.Con)
+                            Using RDS As OleDb.OleDbDataReader = RD.ExecuteReader
                             Do While RDS.Read = True
                                 If RdExcel.Checked = True Then
                                     MySheet.Cells(DocIdx, 1).VALUE = InvoiceNo
@@ -175,12 +173,10 @@ Partial Public Class GExport
                                     MySheet.Cells(DocIdx, 7).VALUE = DPlace
                                     MySheet.Cells(DocIdx, 8).VALUE = RS.Item("AMOUNT")
                                     MySheet.Cells(DocIdx, 9).VALUE = SrNo
-                                    Dim RD1 As OleDb.OleDbCommand
-                                    Dim RDS1 As OleDb.OleDbDataReader
                                     ' Goods master data is read through structC while bills and
                                     ' items come through structY.
-                                    RD1 = New OleDb.OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & RDS.Item("goods"), structC.Con)
-                                    RDS1 = RD1.ExecuteReader
+                                    Using RD1 As New OleDb.OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & RDS.Item("goods"), structC.Con)
+                                    Using RDS1 As OleDb.OleDbDataReader = RD1.ExecuteReader
                                     RDS1.Read()
                                     If RDS1.HasRows = True Then
                                         ' GTYPE "1" is written as "S". Any other value is written
@@ -191,6 +187,8 @@ Partial Public Class GExport
                                         MySheet.Cells(DocIdx, 13).VALUE = GetGUnit(RDS1.Item("UTYPESTR").ToString)
                                     End If
                                     RD1.Dispose() : RDS1.Close()
+                                    End Using
+                                    End Using
                                     MySheet.Cells(DocIdx, 14).VALUE = GetTotalQty(RDS)
                                     ' This is the rate after the line discount, rounded to 2
                                     ' places. For example, RATE 200 with GDISC 10 gives 200 - 20 =
@@ -293,6 +291,8 @@ Partial Public Class GExport
                                 DocIdx += 1
                             Loop
                             RDS.Close() : RD.Dispose()
+                            End Using
+                            End Using
                         End If
                         ' This sits outside the CheckEntry test so skipped records still advance
                         ' the bar.
@@ -998,6 +998,7 @@ Partial Public Class GExport
                                     ' Cleared for each line so a cess rate from an earlier line is
                                     ' not repeated.
                                     HsnCode = ""
+                                    AdvTaxableFlag = True
                                     If RS.Item("GOODSYN") = 1 Or RS.Item("GOODSYN") = 2 Then
                                         Dim RD1 As OleDb.OleDbCommand
                                         Dim RDS1 As OleDb.OleDbDataReader
@@ -1014,6 +1015,7 @@ Partial Public Class GExport
                                             ' stays empty for free-text lines and when no goods
                                             ' record is found.
                                             HsnCode = RDS1.Item("CESSRT")
+                                            If RDS1.Item("GTYPE").ToString = "1" And ChkPrintServQ.Checked = False Then AdvTaxableFlag = False
                                         Else
                                             txtFile += "," : txtFile += "," : txtFile += "," : txtFile += ","
                                         End If
@@ -1024,7 +1026,7 @@ Partial Public Class GExport
                                         ' empty unit.
                                         txtFile += ",," & RS.Item("GNAME") & ",,"
                                     End If
-                                    txtFile += RDS.Item("QTY") & ","
+                                    txtFile += IIf(AdvTaxableFlag, RDS.Item("QTY"), "") & ","
                                     txtFile += RDS.Item("RATE") & ","
                                     txtFile += RDS.Item("GROSSWOTAX") & ","
                                     txtFile += RDS.Item("GSTRATE") & ","
@@ -1056,7 +1058,9 @@ Partial Public Class GExport
                     MySheet.SaveAs(XLSFILE)
                     MyBook.Close()
                     MyExcel.Quit()
+                    MyExcel = Nothing
                 Catch ex As Exception
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
             Else
                 ' In CSV mode XLSFILE is reused to hold the file shown on the form. When several
@@ -1084,6 +1088,14 @@ Partial Public Class GExport
         Catch ex As Exception
             ' Any failure outside the per-record handlers ends the export and is reported here.
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Finally
+            If MyExcel IsNot Nothing Then
+                Try
+                    If MyBook IsNot Nothing Then MyBook.Close(False)
+                    MyExcel.Quit()
+                Catch
+                End Try
+            End If
         End Try
     End Sub
 End Class
