@@ -87,27 +87,27 @@ Partial Public Class ReportExportForm
         ' being swallowed.
         Dim v As Double = CDbl(s.Item(Localization.StringTable.GetString8814()))
 
-        ' Any failure in these steps keeps v with the factors applied so far. For example, if a
-        ' field comparison throws, the later multipliers and the divisor are skipped.
+        ' An empty (null) field is not a factor and is skipped, so the later factors and the
+        ' divisor still apply.
         Try
             ' Factors are applied only when greater than zero, so zero or negative fields leave v
             ' unchanged. For example, 10 with factors 2 and 3 gives 60, and a divisor of 4 then
             ' gives 15.
-            If s.Item(Localization.StringTable.GetCachedString7825()) > 0 Then
+            If Not IsDBNull(s.Item(Localization.StringTable.GetCachedString7825())) AndAlso s.Item(Localization.StringTable.GetCachedString7825()) > 0 Then
                 v = v * s.Item(Localization.StringTable.GetCachedString7825())
             End If
 
-            If s.Item(Localization.StringTable.GetCachedString7826()) > 0 Then
+            If Not IsDBNull(s.Item(Localization.StringTable.GetCachedString7826())) AndAlso s.Item(Localization.StringTable.GetCachedString7826()) > 0 Then
                 v = v * s.Item(Localization.StringTable.GetCachedString7826())
             End If
 
-            If s.Item(Localization.StringTable.GetCachedString7827()) > 0 Then
+            If Not IsDBNull(s.Item(Localization.StringTable.GetCachedString7827())) AndAlso s.Item(Localization.StringTable.GetCachedString7827()) > 0 Then
                 v = v * s.Item(Localization.StringTable.GetCachedString7827())
             End If
 
             ' The divisor applies only for one unit setting, and only when it is positive, so
             ' there is never a division by zero.
-            If DataEntry.ImportModule.RecordValues(CInt(DataEntry.ImportModule.UnitIndex)) = Localization.StringTable.GetString1018() And s.Item(Localization.StringTable.GetCachedString7824()) > 0 Then
+            If DataEntry.ImportModule.RecordValues(CInt(DataEntry.ImportModule.UnitIndex)) = Localization.StringTable.GetString1018() AndAlso Not IsDBNull(s.Item(Localization.StringTable.GetCachedString7824())) AndAlso s.Item(Localization.StringTable.GetCachedString7824()) > 0 Then
                 v = v / s.Item(Localization.StringTable.GetCachedString7824())
             End If
         Catch ex As Exception
