@@ -242,9 +242,9 @@ Namespace Reports
                     LoadRecords.AddRange(vArray)
                 End While
 
-                DataHelpers.CloseReader(vCmd, vDR, vCon)
-
             Catch
+            Finally
+                If Not IsNothing(vDR) Then DataHelpers.CloseReader(vCmd, vDR, vCon)
             End Try
 
         End Function

@@ -231,11 +231,14 @@ Partial Module EWayModule
             Dim mCmd As New OleDb.OleDbCommand("Select * From " & EWBCRDRTable & " " & xWhere & " ORDER BY PGSTIN,OCDNO", structY.Con)
             Dim mRd As OleDb.OleDbDataReader = mCmd.ExecuteReader
             Dim xEWB2StructArr As ArrayList = Nothing
+            Try
             While mRd.Read
                 xEWB2StructArr = GetEWBillArr(mRd("EWBTABID"), False, False, 0)
                 xList.AddRange(xEWB2StructArr)
             End While
+            Finally
             DisposeCmd(mCmd, mRd)
+            End Try
         Catch : End Try
         Return xList
     End Function
