@@ -43,8 +43,9 @@ Partial Module ReportExporter
         indent = Space(level * 2)
         indent = IIf(_keepWhitespace, indent, indent.Trim)
         Try
-            ' A missing record list or a failure inside any record ends the record output here.
+            ' A missing record list ends the record output here.
             ' The closing text after the Try is still written and the file closed.
+            ' A failure inside any record closes and removes the file and is passed to the caller.
             count = av.Count
             ' The list header and its closing at the bottom appear only when there are records.
             ' They are guarded by the same count.
@@ -117,6 +118,12 @@ Partial Module ReportExporter
             End If
 
         Catch
+            If av IsNot Nothing Then
+                writer.Close()
+                If CacheEnabled Then _keepWhitespace = False
+                App.Forms2.FileHelper.FileSystem.DeleteFile(filePath)
+                Throw
+            End If
         End Try
         level = level - 1
         indent = Space(level * 2)

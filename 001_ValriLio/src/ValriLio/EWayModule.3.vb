@@ -88,7 +88,7 @@ Partial Module EWayModule
                 End If
                 xsw.Write(Cspace & """fromState"":""" & xValueArr.Item(Cnt)(14) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
                 ' The items cell must hold an ArrayList. Any exception in this body jumps to the
-                ' outer Catch, but the final brace is still written and the file closed.
+                ' outer Catch, which closes and removes the file and passes the error on.
                 Dim xItmArr As ArrayList = CType(xValueArr.Item(Cnt)(EWB_ITEMS), ArrayList)
 
                 xsw.Write(Cspace & """tripSheetEwbBills"":[".ToString & IIf(ReadJSonFlag = True, vbCrLf, ""))
@@ -151,7 +151,12 @@ Partial Module EWayModule
             End If
 
         Catch
-
+            If xValueArr IsNot Nothing Then
+                xsw.Close()
+                If ReadEWBJonFlag Then ReadJSonFlag = False
+                My.Computer.FileSystem.DeleteFile(filename)
+                Throw
+            End If
         End Try
         i = i - 1
         Cspace = Space(i * 2)
