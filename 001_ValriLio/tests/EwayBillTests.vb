@@ -229,6 +229,22 @@ Public Class EwayBillTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>A goods line of the bulk e-way bill JSON (2 NOS) names its quantity and its unit once each.</summary>
+    <Fact>
+    Public Sub BulkJsonNamesAGoodsLinesQuantityOnce()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY QTY", SalesAc)
+        Dim Row(EWayModule.EWINDEX) As Object, Item(23) As Object
+        For I As Integer = 0 To Row.Length - 1 : Row(I) = "" : Next
+        For I As Integer = 0 To Item.Length - 1 : Item(I) = 0 : Next
+        Item(4) = "NOS" : Item(5) = 2
+        Row(EWayModule.EWB_ITEMS) = New ArrayList From {Item}
+        Dim Json As String = File.ReadAllText(EWayModule.EWBJSONFile(New ArrayList From {Row}))
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(Json, """quantity"":2,").Count)
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(Json, """qtyUnit"":""NOS"",").Count)
+        Finish(Frm)
+    End Sub
+
     Private Declare Function XOpenDisplay Lib "libX11" (ByVal Name As IntPtr) As IntPtr
     Private Declare Function XCloseDisplay Lib "libX11" (ByVal Display As IntPtr) As Integer
     Private Declare Function XQueryTree Lib "libX11" (ByVal Display As IntPtr, ByVal Window As IntPtr, ByRef Root As IntPtr, ByRef Parent As IntPtr, ByRef Children As IntPtr, ByRef Count As Integer) As Integer

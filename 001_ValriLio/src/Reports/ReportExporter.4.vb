@@ -170,8 +170,6 @@ Partial Module ReportExporter
                     sw.Write(t & StringTable.GetText16350() & aTax(J)(3) & StringTable.GetStringSlot2383() & IIf(_keepWhitespace, StringTable.CachedText1528(), StringTable.DefaultText()))
                     sw.Write(t & StringTable.GetText16351() & aTax(J)(23) & StringTable.GetStringSlot2383() & IIf(_keepWhitespace, StringTable.CachedText1528(), StringTable.DefaultText()))
                     sw.Write(t & StringTable.GetText16352() & aTax(J)(2) & StringTable.GetStringSlot2383() & IIf(_keepWhitespace, StringTable.CachedText1528(), StringTable.DefaultText()))
-                    sw.Write(t & StringTable.GetText16353() & aTax(J)(5) & StringTable.GetString1076() & IIf(_keepWhitespace, StringTable.CachedText1528(), StringTable.DefaultText()))
-                    sw.Write(t & StringTable.GetText16354() & CompCess & StringTable.GetStringSlot2383() & IIf(_keepWhitespace, StringTable.CachedText1528(), StringTable.DefaultText()))
                     If aTax(J)(5).ToString.Trim <> StringTable.DefaultText() Then sw.Write(t & StringTable.GetText16353() & aTax(J)(5) & StringTable.GetString1076() & IIf(_keepWhitespace, StringTable.CachedText1528(), StringTable.DefaultText()))
                     If CompCess <> StringTable.DefaultText() Then sw.Write(t & StringTable.GetText16354() & CompCess & StringTable.GetStringSlot2383() & IIf(_keepWhitespace, StringTable.CachedText1528(), StringTable.DefaultText()))
                     sw.Write(t & StringTable.GetText16355() & aTax(J)(8) & StringTable.GetString1076() & IIf(_keepWhitespace, StringTable.CachedText1528(), StringTable.DefaultText()))

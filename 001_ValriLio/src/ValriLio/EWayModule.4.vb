@@ -141,8 +141,6 @@ Partial Module EWayModule
                     xWriter.Write(xSpace & """productName"":""" & xItemDetsArr(iv)(3) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                     xWriter.Write(xSpace & """productDesc"":""" & xItemDetsArr(iv)(23) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                     xWriter.Write(xSpace & """hsnCode"":""" & xItemDetsArr(iv)(2) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                    xWriter.Write(xSpace & """quantity"":" & xItemDetsArr(iv)(5) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
-                    xWriter.Write(xSpace & """qtyUnit"":""" & xUnit & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                     If xItemDetsArr(iv)(5).ToString.Trim <> "" Then
                         xWriter.Write(xSpace & """quantity"":" & xItemDetsArr(iv)(5) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                     End If
