@@ -153,6 +153,7 @@ Partial Module ReportExporter
             Dim reader As OleDb.OleDbDataReader
 
             reader = cm.ExecuteReader
+            Try
             While reader.Read
                 ' Dim row(n) creates n + 1 slots. The highest index written here is ChildKeyColumn
                 ' (37), so DefaultLimit must be at least 37 or the outer Catch stops the load.
@@ -175,14 +176,17 @@ Partial Module ReportExporter
                     Dim reader1 As OleDb.OleDbDataReader
                     reader1 = cm1.ExecuteReader
                     Dim list1 As New ArrayList
+                    Try
                     While reader1.Read
-                        If Val(reader1(StringTable.GetString3946())) > 0 Then
+                        If Val(reader1(StringTable.GetString3946()).ToString) > 0 Then
                             ' keysOnly = True means each child gets only its key fields. Keys that
                             ' are null, zero or non-numeric give Val <= 0 and are skipped.
                             list1.AddRange(LoadDetailRows(CInt(reader1(StringTable.GetString3946())), False, True, -1))
                         End If
                     End While
+                    Finally
                     DataHelpers.CloseCommand(cm1, reader1, Nothing)
+                    End Try
                     row(ChildrenIndex) = list1
                 Catch ex As Exception
                     ' If the sub-query fails, the row is still added, but ChildrenIndex stays
@@ -191,7 +195,9 @@ Partial Module ReportExporter
                 End Try
                 list.Add(row)
             End While
+            Finally
             DataHelpers.CloseCommand(cm, reader, Nothing)
+            End Try
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
@@ -226,6 +232,7 @@ Partial Module ReportExporter
 
             Dim reader As OleDb.OleDbDataReader
             reader = cm.ExecuteReader
+            Try
             While reader.Read
                 ' Dim row(n) creates n + 1 slots (0..n), so DefaultLimit must be at least 50.
                 ' ColumnWeight (45) is written outside any inner Try, so a limit below 45 ends the
@@ -373,7 +380,9 @@ Partial Module ReportExporter
                 row(18) = CallByName(row(18), StringTable.MethodNameText(), CallType.Method, StringTable.GetString1076(), StringTable.GetString1125())
                 list.Add(row)
             End While
+            Finally
             DataHelpers.CloseCommand(cm, reader, Nothing)
+            End Try
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try

@@ -146,6 +146,7 @@ Partial Module EWayModule
             End Select
             cmd = New OleDb.OleDbCommand("Select * From " & xTable & " " & Xstr & " " & "ORDER BY " & "TABID", structY.Con)
             dr = cmd.ExecuteReader
+            Try
             While dr.Read
                 ' ReDim makes a fresh array for every row, so each row added to the list keeps its
                 ' own values. EWINDEX must be at least 50 (EWB_SUBSUPTYPEOTH) or the writes below
@@ -173,13 +174,16 @@ Partial Module EWayModule
                     cmd = New OleDb.OleDbCommand("Select * FROM " & xPartBTable & " Where CEWBILLID=" & dr("Tabid"), structY.Con)
                     Dim dr1 As OleDb.OleDbDataReader = cmd.ExecuteReader
                     Dim xxValueArr As New ArrayList
+                    Try
                     While dr1.Read
                         ' Rows whose Tabid is zero or empty are skipped.
-                        If Val(dr1("Tabid")) > 0 Then
+                        If Val(dr1("Tabid").ToString) > 0 Then
                             xxValueArr.AddRange(GetEWBillArr(dr1("Tabid"), False, True, -1))
                         End If
                     End While
+                    Finally
                     DisposeCmd(cmd, dr1)
+                    End Try
                     xarr(EWB_ITEMS) = xxValueArr
                 Catch
                     ' The consolidated row is still added, with EWB_ITEMS unset.
@@ -187,7 +191,9 @@ Partial Module EWayModule
                 End Try
                 xValueArr.Add(xarr)
             End While
+            Finally
             DisposeCmd(cmd, dr)
+            End Try
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
@@ -234,6 +240,7 @@ Partial Module EWayModule
             cmd = New OleDb.OleDbCommand("Select * From " & xTable & " " & Xstr & " " & "ORDER BY PGSTIN,DOCNO", structY.Con)
 
             dr = cmd.ExecuteReader
+            Try
             While dr.Read
                 ReDim xarr(EWINDEX)
                 xarr(0) = dr("TABID").ToString.Trim
@@ -381,7 +388,9 @@ Partial Module EWayModule
                 xarr(18) = xarr(18).Replace(",", "/")
                 xValueArr.Add(xarr)
             End While
+            Finally
             DisposeCmd(cmd, dr)
+            End Try
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
