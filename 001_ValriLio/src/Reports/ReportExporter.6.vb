@@ -62,16 +62,6 @@ Partial Module ReportExporter
                         result(lastIndex)(23) = textC
                     End If
                     Try
-                        keyValue = reader(StringTable.GetStringSlot2502)
-                        itemId = reader(StringTable.GetText3667)
-                        textA = reader(StringTable.Text16030).ToString.Trim
-                        textB = reader(StringTable.Text15969).ToString.Trim
-                        textC = reader(StringTable.Text16029).ToString.Trim
-                        textD = reader(StringTable.Text16032).ToString.Trim
-                        field1 = reader(StringTable.GetString3951)
-                        field2 = reader(StringTable.GetString3953)
-                        field3 = reader(StringTable.GetString3954)
-                        field4 = reader(StringTable.GetString3952)
                         sum1 = 0
                         sum2 = 0
                         sum3 = 0
@@ -79,6 +69,21 @@ Partial Module ReportExporter
                         sum5 = 0
                         sumTotal = 0
                         sumOther = 0
+                        itemId = 0
+                        field1 = 0
+                        field2 = 0
+                        field3 = 0
+                        field4 = 0
+                        textA = reader(StringTable.Text16030).ToString.Trim
+                        textB = reader(StringTable.Text15969).ToString.Trim
+                        textC = reader(StringTable.Text16029).ToString.Trim
+                        textD = reader(StringTable.Text16032).ToString.Trim
+                        keyValue = reader(StringTable.GetStringSlot2502)
+                        itemId = reader(StringTable.GetText3667)
+                        field1 = reader(StringTable.GetString3951)
+                        field2 = reader(StringTable.GetString3953)
+                        field3 = reader(StringTable.GetString3954)
+                        field4 = reader(StringTable.GetString3952)
                     Catch
 
                     End Try
@@ -114,6 +119,7 @@ Partial Module ReportExporter
                 result(lastIndex)(23) = textC
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
         Call DataHelpers.CloseReader(cmd, reader, Nothing)
         Return result
@@ -167,6 +173,7 @@ Partial Module ReportExporter
                     Loop
                     Call DataHelpers.CloseReader(oldcm, olddr, Nothing)
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Information)
                 End Try
             Next
         Catch
@@ -200,13 +207,16 @@ Partial Module ReportExporter
             End If
             Dim cm As New OleDbCommand(StringTable.CachedString5420 & tableName & StringTable.GetString1155 & whereClause & StringTable.GetText16381, DataHelpers.ConnectionHolder2.connectionString)
             Dim dr As OleDbDataReader = cm.ExecuteReader
-            Do While dr.Read
-                Dim ar As ArrayList = LoadDetailRows(CInt(dr(StringTable.CachedString5463)), False, False, 0)
-                result.AddRange(ar)
-            Loop
-            Call DataHelpers.CloseReader(cm, dr, Nothing)
+            Try
+                Do While dr.Read
+                    Dim ar As ArrayList = LoadDetailRows(CInt(dr(StringTable.CachedString5463)), False, False, 0)
+                    result.AddRange(ar)
+                Loop
+            Finally
+                Call DataHelpers.CloseReader(cm, dr, Nothing)
+            End Try
         Catch
-
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
         Return result
     End Function

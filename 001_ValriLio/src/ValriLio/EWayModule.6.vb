@@ -76,6 +76,15 @@ Partial Module EWayModule
                     ' Identity and rates come from the first row of each group; later rows only
                     ' add to the totals.
                     Try
+                        Assval = 0
+
+                        IAsaes = 0    ''TAXABLEAMOUNT
+                        CAmt = 0          ''CGST
+                        SAmt = 0          ''SGST 
+                        CeAmt = 0          ''Ugst
+                        TMVAL = 0
+                        QTY = 0
+                        Irate = 0 : Crate = 0 : Srate = 0 : Cerate = 0
                         Rate = Dr("GSTRATE")
                         PartId = Dr("TABID")
                         PartCode = Dr("PRODCODE").ToString.Trim
@@ -89,14 +98,6 @@ Partial Module EWayModule
                         Srate = Dr("SRATE")
                         Cerate = Dr("CERATE")
 
-                        Assval = 0
-
-                        IAsaes = 0    ''TAXABLEAMOUNT
-                        CAmt = 0          ''CGST
-                        SAmt = 0          ''SGST 
-                        CeAmt = 0          ''Ugst
-                        TMVAL = 0
-                        QTY = 0
                     Catch ex As Exception
 
                     End Try
@@ -146,7 +147,7 @@ Partial Module EWayModule
             End If
             '------------------------------------------------------
         Catch
-
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
         ' An error while reading ends the loop, but the groups already added are still returned.
         DisposeCmd(Cmd, Dr)
@@ -226,7 +227,7 @@ Partial Module EWayModule
                     DisposeCmd(cmd1, dr1)
 
                 Catch
-
+                    MsgBox(Err.Description, MsgBoxStyle.Information)
                 End Try
             Next
             ' End of EWay Bill Part B
@@ -271,13 +272,17 @@ Partial Module EWayModule
             Dim Dr1 As OleDb.OleDbDataReader
             Cmd1 = New OleDb.OleDbCommand("Select * From " & MastName & " " & strWh & " ORDER BY PGSTIN,INVNO", structY.Con)
             Dr1 = Cmd1.ExecuteReader
+            Try
             While Dr1.Read
                 ' Each master row adds the bills linked through its EWBTABID.
                 Dim EWINV = GetEWBillArr(Dr1("EWBTABID"), False, False, 0)
                 GetEWB2PSInvoiceArr.AddRange(EWINV)
             End While
+            Finally
             DisposeCmd(Cmd1, Dr1)
+            End Try
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Function
 
