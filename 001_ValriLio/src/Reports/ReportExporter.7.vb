@@ -69,8 +69,9 @@ Partial Friend Module ReportExporter
                         _xlg_sn1(xj)(23) = Descrip
                     End If
                     Try
-                        ' Only the sums restart per group; Sno, r1 to r4 and Descrip are
+                        ' Only the sums and Purch_Up restart per group; Sno, r1 to r4 and Descrip are
                         ' overwritten by each row, so a group keeps its last row's values.
+                        Purch_Up = StringTable.EmptyText()
                         s1 = 0
                         s2 = 0
                         s3 = 0
