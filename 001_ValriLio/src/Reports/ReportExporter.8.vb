@@ -189,8 +189,15 @@ Partial Module ReportExporter
                     Dim de_Ararai As String
 
                     Try
-                        ' These values are kept outside the loop. If this block throws, the row is
-                        ' written with whatever the previous record left in them.
+                        ' These values are kept outside the loop. They are cleared for each record,
+                        ' so a failure below leaves them empty instead of the previous record's values.
+                        Txt_aoj_siNo0 = StringTable.DefaultText()
+                        Txt_aoj_siNo = StringTable.DefaultText()
+                        Txt_aoj_KokNo = StringTable.DefaultText()
+                        Txt_aoj_Uri_Price = StringTable.DefaultText()
+                        Txt_aoj_Juc_cls = StringTable.DefaultText()
+                        Txt_aoj_shr = StringTable.DefaultText()
+                        Txt_aoj_Kokyak2 = StringTable.DefaultText()
                         Txt_aoj_siNo0 = IIf(arry_dat(p_int_i)(4).ToString.ToUpper = StringTable.GetString3807(), StringTable.GetText15787(), StringTable.GetText15786())
                         Txt_aoj_siNo = GetHeaderText(CInt(arry_dat(p_int_i)(5)))
                         Txt_aoj_KokNo = arry_dat(p_int_i)(6)
@@ -395,6 +402,20 @@ Partial Module ReportExporter
                 'アプリケーションを閉じる
                 obj_aoj_Application.Quit()
             End If
+            If IsNothing(obj_aoj_Worksheet) = False Then
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(obj_aoj_Worksheet)
+            End If
+            If IsNothing(obj_aoj_Workbook) = False Then
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(obj_aoj_Workbook)
+            End If
+            If IsNothing(obj_aoj_Workbooks) = False Then
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(obj_aoj_Workbooks)
+            End If
+            If IsNothing(obj_aoj_Application) = False Then
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(obj_aoj_Application)
+            End If
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
         End Try
 
         ' Runs only after the Try block completes. The early return at 103 skips it.

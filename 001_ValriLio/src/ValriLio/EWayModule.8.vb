@@ -154,9 +154,10 @@ Partial Module EWayModule
                 Dim supplyType As String = "", subSupType As String = "", TransType As String = "", docType As String = "", vehicleType As String = ""
                 For K = 0 To arrItmRec.Count - 1
                     PrgBar.ShowProgress()
-                    ' These variables live outside the loop. If anything here throws, the fields
-                    ' not yet set keep the previous invoice's values.
+                    ' These variables live outside the loop. They are cleared for each invoice, so a
+                    ' failure here leaves them empty instead of the previous invoice's values.
                     Try
+                        supplyType = "" : subSupType = "" : docType = "" : TransType = "" : tmpstr1 = "" : tmpstr2 = "" : vehicleType = ""
                         ' Any value other than "I", in any case, is written as Outward.
                         supplyType = IIf(arrItmRec(K)(4).ToString.ToUpper = "I", "Inward", "Outward")
                         subSupType = GetSubSupplyTypeText(arrItmRec(K)(5))
@@ -345,6 +346,7 @@ Partial Module EWayModule
             End If
             ' Quits the Excel instance this method started.
             If Not (IsNothing(objExcel)) Then objExcel.Quit()
+            objSheet = Nothing : objBook = Nothing : objBooks = Nothing : objExcel = Nothing : GC.Collect() : GC.WaitForPendingFinalizers()
         End Try
         ' The progress form is closed after Excel has quit, whether or not the export succeeded.
         PrgBar.Close()
