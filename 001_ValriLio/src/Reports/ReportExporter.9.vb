@@ -38,8 +38,8 @@ Namespace Reports
                     End If
                     KeyWord = StringTable.GetText16408()  '抓取設定檔檔案(對應的連線DB)
                     If Not App.Forms2.FileHelper.FileSystem.FileExists(DataHelpers.SeedDirectory & StringTable.GetString1043() & KeyWord) Then
-                        ' Only informs the user and does not stop. The copy below then fails
-                        ' silently, and the open step reports the error.
+                        ' Only informs the user and does not stop. The copy below then fails,
+                        ' and its error is shown before returning.
                         MsgBox(StringTable.GetMissingFileMessage() & DataHelpers.SeedDirectory & StringTable.GetString1043() & KeyWord, MsgBoxStyle.Information)
                     End If
                     SetupTempletFileName = DataHelpers.CopyDirectory & StringTable.GetString1043() & KeyWord
@@ -49,7 +49,9 @@ Namespace Reports
                     If Not App.Forms2.FileHelper.FileSystem.FileExists(SetupTempletFileName) Then '如果沒有檔案則複製
                         App.Forms2.FileHelper.FileSystem.CopyFile(DataHelpers.SeedDirectory & StringTable.GetString1043() & KeyWord, SetupTempletFileName)
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox(Err.Description, MsgBoxStyle.Information)
+                    Return StringTable.GetDefaultText()
                 End Try
 
                 Try
@@ -144,7 +146,11 @@ Namespace Reports
                 ' Save keeps the filled copy. Closing without saving afterwards avoids a second
                 ' save prompt. This also runs after the early Return when opening fails.
                 If Not IsNothing(wbSetting) Then
-                    wbSetting.Save()
+                    Try
+                        wbSetting.Save()
+                    Catch ex As Exception
+                        MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+                    End Try
                     wbSetting.Close(SaveChanges:=False)
                     allworkbook.Close()
                 End If

@@ -27,7 +27,7 @@ Partial Module EWayModule
                 End If
                 sFilename = "EWBGOV.xlsm"
                 ' A missing template only shows a message. The copy below then throws inside this
-                ' Try, and the Open step reports the error and returns an empty string.
+                ' Try, and its error is shown before an empty string is returned.
                 If Not (My.Computer.FileSystem.FileExists(BLANKXLSPATH & "\" & sFilename)) Then
                     MsgBox("RETURN File Blank Excel Sheet Not Exist ..." & vbCrLf & "Location : " & BLANKXLSPATH & "\" & sFilename, MsgBoxStyle.Information)
                 End If
@@ -39,6 +39,8 @@ Partial Module EWayModule
                     My.Computer.FileSystem.CopyFile(BLANKXLSPATH & "\" & sFilename, FullFilename)
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Information)
+                Return ""
             End Try
 
             Try
@@ -340,7 +342,11 @@ Partial Module EWayModule
             ' The workbook is saved in Finally, so it is kept even after an error while filling
             ' it. Close(False) runs after Save and does not prompt again.
             If Not (IsNothing(objBook)) Then
-                objBook.Save()
+                Try
+                    objBook.Save()
+                Catch ex As Exception
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+                End Try
                 objBook.Close(False)
                 objBooks.Close()
             End If

@@ -53,6 +53,8 @@ Partial Module EWayModule
 					My.Computer.FileSystem.CopyFile(Tool.BLANKXLSPATH & "\" & ReportXlsFile, ReportXlsBlank)
 				End If
 			Catch
+				MsgBox(Err.Description, vbInformation)
+				Return ""
 			End Try
 			Try
 				'Open Excel Sheet
@@ -152,7 +154,11 @@ Partial Module EWayModule
 			' Saves even after a failure, so the report keeps whatever rows were written before
 			' it.
 			If Not IsNothing(ExcelWorkBook) Then
-				ExcelWorkBook.Save()
+				Try
+					ExcelWorkBook.Save()
+				Catch
+					MsgBox(Err.Description, vbCritical, Err.Source)
+				End Try
 				ExcelWorkBook.Close(False)
 				ExcelWorkBooks.Close()
 			End If
