@@ -131,6 +131,8 @@ Namespace Reports
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                If DataHelpers.ConnectionHolder2.reader IsNot Nothing Then DataHelpers.ConnectionHolder2.reader.Close()
+                If DataHelpers.ConnectionHolder2.command IsNot Nothing Then DataHelpers.ConnectionHolder2.command.Dispose()
             End Try
             ' True is returned even after the error message has been shown.
             Return True
@@ -144,13 +146,15 @@ Namespace Reports
                 oa = New OleDbCommand(StringTable.GetString14445(), DataHelpers.ConnectionHolder2.connectionString)
                 Dim rd As OleDbDataReader = oa.ExecuteReader
                 While rd.Read
-                    ' A record that throws, for example on a null id column, is skipped without
-                    ' writing ids. Later records still run.
+                    Dim idsRead As Boolean = False
+                    ' A record that throws, for example on a null id column, is skipped; once its
+                    ' ids were read they are still written back. Later records still run.
                     Try
                         x = rd(StringTable.GetString14446())
                         y = rd(StringTable.GetString14447())
                         z = rd(StringTable.GetString14448())
                         c = rd(StringTable.GetString14449())
+                        idsRead = True
                         ' For the sale type, the fixed accounts are the first argument of AddEntry
                         ' and the record's account the second. The other branch swaps them, so the
                         ' two branches mirror each other.
@@ -205,6 +209,12 @@ Namespace Reports
                         ' or newly created.
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14452() & x & StringTable.GetString14453() & y & StringTable.GetString14454() & z & StringTable.GetString14455() & c & StringTable.GetString1100() & rd(StringTable.IdKey()), True, True, StringTable.DefaultText())
                     Catch
+                        If idsRead Then
+                            Try
+                                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14452() & x & StringTable.GetString14453() & y & StringTable.GetString14454() & z & StringTable.GetString14455() & c & StringTable.GetString1100() & rd(StringTable.IdKey()), True, True, StringTable.DefaultText())
+                            Catch
+                            End Try
+                        End If
                     End Try
                 End While
                 rd.Close()
@@ -232,6 +242,7 @@ Namespace Reports
 
                 oa = New OleDbCommand(StringTable.GetString14457() & w & StringTable.GetString14458(), DataHelpers.ConnectionHolder2.connectionString)
                 rd = oa.ExecuteReader
+                Try
                 While rd.Read
                     ' Five columns count toward Ab2. A null in any of them throws and ends the
                     ' whole summary.
@@ -239,8 +250,10 @@ Namespace Reports
 
                     Ab1 += rd(StringTable.StringAt6503())
                 End While
+                Finally
                 rd.Close()
                 oa.Dispose()
+                End Try
                 ' Here + binds tighter than &, so Ab1 + Ab2 is added as numbers before it is
                 ' joined into the text. With Ab1 100 and Ab2 30 the total written is 130. An empty
                 ' group writes zeros.
