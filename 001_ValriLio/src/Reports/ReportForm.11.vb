@@ -25,12 +25,12 @@ Partial Public Class ReportForm
                     Me.ProgressIndicator.Update()
                     Me.CountLabel.Update()
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
             End While
             DataHelpers.CloseReader(command, reader, Nothing)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Sub ProcessRecords()
@@ -72,7 +72,8 @@ Partial Public Class ReportForm
 
             DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
         Catch ex As Exception
-
+            If DataHelpers.ConnectionHolder2.Reader IsNot Nothing Then DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub OnCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

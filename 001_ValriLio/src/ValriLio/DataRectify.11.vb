@@ -78,8 +78,8 @@ Partial Public Class DataRectify
         Try
             structY.Cmd = New OleDbCommand("SELECT * FROM GINVPAID", structY.Con)
             structY.Dr = structY.Cmd.ExecuteReader
-            ' There is no per-row Try here, so one failing row silently ends the pass for all rows
-            ' after it.
+            ' There is no per-row Try here, so one failing row ends the pass for all rows after
+            ' it.
             While structY.Dr.Read
                 _SGNM = GetValue(structC.Con, "SELECT PGROUP FROM PARTY WHERE SRNO=" & structY.Dr("SUPID"), True)
                 _CGNM = GetValue(structC.Con, "SELECT PGROUP FROM PARTY WHERE SRNO=" & structY.Dr("CUSTID"), True)
@@ -90,6 +90,8 @@ Partial Public Class DataRectify
             End While
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
+            MsgBox(Err.Description)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
     End Sub
 
