@@ -54,6 +54,7 @@ Partial Public Class ReportForm
             Loop
             Call DataHelpers.ExecuteNonQuery(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         Catch
+            If DataHelpers.Db.Reader IsNot Nothing AndAlso Not DataHelpers.Db.Reader.IsClosed Then DataHelpers.Db.Reader.Close()
         End Try
         StatusLabel.Text = StringTable.ResourceString14206
         StatusLabel.Refresh()
@@ -61,6 +62,7 @@ Partial Public Class ReportForm
         ProgressIndicator.Step = 1
         ProgressIndicator.Maximum = Val(DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14207 & BalanceTools.Choice01 & StringTable.ResourceString14208 & BalanceTools.Choice02, False))
 
+        Try
         DataHelpers.Db.Command = New OleDbCommand(StringTable.ResourceString14209 & BalanceTools.Choice01 & StringTable.ResourceString14208 & BalanceTools.Choice02 & StringTable.CachedText1495, DataHelpers.Db.connectionString)
         DataHelpers.Db.Reader = DataHelpers.Db.Command.ExecuteReader
         Do While DataHelpers.Db.Reader.Read
@@ -126,8 +128,8 @@ Partial Public Class ReportForm
             End Try
             Try
                 If DataHelpers.Db.Reader(StringTable.CachedText1282).ToString = StringTable.GetString1018 Then
-                    Dim accountName As String = DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.NameLookupQuery & DataHelpers.Db.Reader(StringTable.CachedString531), True)
-                    Dim partyName As String = DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.GetString1116 & DataHelpers.Db.Reader(StringTable.CachedString531), True)
+                    Dim accountName As String = Replace(DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.NameLookupQuery & DataHelpers.Db.Reader(StringTable.CachedString531), True), "'", "''")
+                    Dim partyName As String = Replace(DataHelpers.ExecuteNonQuery(DataHelpers.DataConnection.connectionString, StringTable.GetString1116 & DataHelpers.Db.Reader(StringTable.CachedString531), True), "'", "''")
 
                     Call DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString1108 & DataHelpers.Db.Reader(StringTable.CachedText1306).ToString & StringTable.GetString1109 & DataHelpers.Db.Reader(StringTable.CachedText1305).ToString & StringTable.GetString1110 & DataHelpers.Db.Reader(StringTable.CachedText1308).ToString & StringTable.GetString1111 & DataHelpers.Db.Reader(StringTable.CachedString725).ToString & StringTable.GetString1112 & DataHelpers.Db.Reader(StringTable.CachedString723).ToString & StringTable.GetString1113 & accountName & StringTable.GetString1114 & DataHelpers.Db.Reader(StringTable.CachedString793).ToString & StringTable.GetString1115 & partyName & StringTable.GetString1117 & DataHelpers.Db.Reader(StringTable.IdField), True, True, StringTable.DefaultText)
                 Else
@@ -208,6 +210,7 @@ Partial Public Class ReportForm
             Call DataHelpers.ExecuteNonQuery(DataHelpers.Db.Command, DataHelpers.Db.Reader, Nothing)
         Catch
         End Try
+        Finally
         For i As Integer = 0 To yearConnections.Count - 1
             Try
                 CallByName(yearConnections(i), StringTable.ReleaseMethodName, CallType.Method)
@@ -215,6 +218,7 @@ Partial Public Class ReportForm
 
             End Try
         Next
+        End Try
         Return True
 
     End Function
