@@ -78,6 +78,7 @@ Partial Public Class ReportForm
         ' matches the rows read.
         Me.ProgressIndicator.Maximum = Val(DataHelpers.SQL(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14234() & BalanceTools.Choice01 & StringTable.ResourceString14220() & BalanceTools.Choice02, False))  '记录总数
         DataHelpers.ConnectionHolder2.oleCMD = New OleDb.OleDbCommand(StringTable.ResourceString14219() & BalanceTools.Choice01 & StringTable.ResourceString14220() & BalanceTools.Choice02 & StringTable.CachedText1495(), DataHelpers.ConnectionHolder2.connectionString)
+        Try
         DataHelpers.ConnectionHolder2.oleREADER = DataHelpers.ConnectionHolder2.oleCMD.ExecuteReader
         While DataHelpers.ConnectionHolder2.oleREADER.Read()
             Try
@@ -148,9 +149,11 @@ Partial Public Class ReportForm
 
         End While
 
+        Finally
         ' Both passes reuse the shared oleCMD and oleREADER fields, so the first reader has to be
         ' disposed here before the second command overwrites them.
         DataHelpers.Disposes(DataHelpers.ConnectionHolder2.oleCMD, DataHelpers.ConnectionHolder2.oleREADER, Nothing)
+        End Try
 
         ' Any failure in this second pass is swallowed, and the method still returns True.
         Try
@@ -191,6 +194,7 @@ Partial Public Class ReportForm
         Me.ProgressIndicator.Step = 1
         Me.ProgressIndicator.Maximum = Val(DataHelpers.SQL(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14238(), False))  '记录总数
         DataHelpers.ConnectionHolder2.oleCMD = New OleDb.OleDbCommand(StringTable.ResourceString14239(), DataHelpers.ConnectionHolder2.connectionString)
+        Try
         DataHelpers.ConnectionHolder2.oleREADER = DataHelpers.ConnectionHolder2.oleCMD.ExecuteReader
 
         While DataHelpers.ConnectionHolder2.oleREADER.Read()
@@ -209,6 +213,7 @@ Partial Public Class ReportForm
                 ' When the flag is 1, the detail rows are posted in place of the header row. Each
                 ' one keeps the header's Id in Choice59.
                 cmds1 = New OleDb.OleDbCommand(StringTable.ResourceString14241() & DataHelpers.ConnectionHolder2.oleREADER(StringTable.IdField()) & StringTable.ResourceString14242(), DataHelpers.ConnectionHolder2.connectionString)
+                Try
                 cmdREADER1 = cmds1.ExecuteReader
                 While cmdREADER1.Read()
                     ts(BalanceTools.AccountColumn) = cmdREADER1(StringTable.CodeField())
@@ -227,7 +232,9 @@ Partial Public Class ReportForm
                 End While
 
 
+                Finally
                 DataHelpers.Disposes(cmds1, cmdREADER1, Nothing)
+                End Try
             Else
                 ts(BalanceTools.AccountColumn) = DataHelpers.ConnectionHolder2.oleREADER(StringTable.CodeField())
                 ts(BalanceTools.CategoryColumn) = DataHelpers.ConnectionHolder2.oleREADER(StringTable.CodeField())
@@ -244,7 +251,9 @@ Partial Public Class ReportForm
             ' w grows once per header row, however many detail rows were posted for it.
             w += 1
         End While
+        Finally
         DataHelpers.Disposes(DataHelpers.ConnectionHolder2.oleCMD, DataHelpers.ConnectionHolder2.oleREADER, Nothing)
+        End Try
         Return True
     End Function
 End Class

@@ -97,6 +97,7 @@ Partial Public Class DataRectify
 
         structY.Cmd = New OleDbCommand("SELECT * FROM CBOOK WHERE Flg = " & BPAYSLIP_CRECEIVED & " OR FLG = " & BCHEQUE_CPAID & " ORDER BY SRNO", structY.Con)
         structY.Dr = structY.Cmd.ExecuteReader
+        Try
 
         While structY.Dr.Read()
 
@@ -163,7 +164,9 @@ Partial Public Class DataRectify
             End Try
 
         End While
+        Finally
         DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+        End Try
 
         ' delete unwanted JV entries
 
@@ -214,6 +217,7 @@ Partial Public Class DataRectify
 
         structY.Cmd = New OleDbCommand("SELECT * FROM Jour ORDER BY SRNO", structY.Con)
         structY.Dr = structY.Cmd.ExecuteReader
+        Try
 
         While structY.Dr.Read()
 
@@ -230,6 +234,7 @@ Partial Public Class DataRectify
             If structY.Dr("JOPT1").ToString = 1 Then 'multi item JV
                 Dim ScdCmd As OleDbCommand = New OleDbCommand("SELECT * FROM JOURM WHERE [JLINK] = " & structY.Dr("SRNO") & " ORDER BY [DATE]", structY.Con)
                 Dim SDr As OleDbDataReader = ScdCmd.ExecuteReader
+                Try
                 While SDr.Read
                     ValArr(LDATE) = SDr("Date")
                     ValArr(LADATE) = SDr("Date")
@@ -250,7 +255,9 @@ Partial Public Class DataRectify
 
 
                 End While
+                Finally
                 DisposeCmd(ScdCmd, SDr, Nothing)
+                End Try
             Else
                 ValArr(LDATE) = structY.Dr("Date")
                 ValArr(LADATE) = structY.Dr("Date")
@@ -271,7 +278,9 @@ Partial Public Class DataRectify
             LVal += 1
 
         End While
+        Finally
         DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+        End Try
 
         Return True
     End Function
