@@ -138,10 +138,10 @@ Namespace Reports
         ''' kind.
         ''' </summary>
         Function ProcessPendingRecords()
+            Dim x As OleDb.OleDbCommand = Nothing
+            Dim v As OleDb.OleDbDataReader = Nothing
             Try
                 Dim e As Double = 0
-                Dim x As OleDb.OleDbCommand
-                Dim v As OleDb.OleDbDataReader
                 Dim d = StringTable.BlankText()
                 ' The inner lookup uses the local x and v instead of ConnectionHolder2, because
                 ' replacing the shared Command and Reader would cut off this outer loop.
@@ -158,7 +158,7 @@ Namespace Reports
                         ' including unexpected ones, falls back to ResourceString14262. Nested IIf
                         ' evaluates every branch.
                         Dim c = IIf(DataHelpers.ConnectionHolder2.Reader(StringTable.TypeKey()) = 1, StringTable.ResourceString14259(), IIf(DataHelpers.ConnectionHolder2.Reader(StringTable.TypeKey()) = 2, StringTable.ResourceString14260(), IIf(DataHelpers.ConnectionHolder2.Reader(StringTable.TypeKey()) = 3, StringTable.ResourceString14261(), StringTable.ResourceString14262())))
-                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14263() & DataHelpers.ConnectionHolder2.Reader(StringTable.RecordKey()) & StringTable.GetString1160() & DataHelpers.ConnectionHolder2.Reader(StringTable.CachedText6064()) & StringTable.LazyString2228() & DataHelpers.ConnectionHolder2.Reader(StringTable.CodeKey()) & StringTable.LazyString2228() & c & StringTable.GetString1129(), True, False, StringTable.StringAt7280() & DataHelpers.ConnectionHolder2.Reader(StringTable.RecordKey()))
+                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14263() & DataHelpers.ConnectionHolder2.Reader(StringTable.RecordKey()) & StringTable.GetString1160() & DataHelpers.ConnectionHolder2.Reader(StringTable.CachedText6064()).ToString().Replace("'", "''") & StringTable.LazyString2228() & DataHelpers.ConnectionHolder2.Reader(StringTable.CodeKey()).ToString().Replace("'", "''") & StringTable.LazyString2228() & c & StringTable.GetString1129(), True, False, StringTable.StringAt7280() & DataHelpers.ConnectionHolder2.Reader(StringTable.RecordKey()))
                     Else
                         ' e and d are reset for each record so that values from the previous
                         ' record cannot be written. A kind that matches no branch leaves d at
@@ -193,7 +193,7 @@ Namespace Reports
                         End If
                         ' Only the column named by d is overwritten, and only on the row whose id
                         ' came from the lookup.
-                        If d.Trim <> StringTable.BlankText() Then DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14270() & d & StringTable.LocalizedText7801() & e & StringTable.GetString1046() & v(StringTable.IdKey()), True, True, StringTable.BlankText())
+                        If d.Trim <> StringTable.BlankText() Then DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14270() & d & StringTable.LocalizedText7801() & e.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & StringTable.GetString1046() & v(StringTable.IdKey()), True, True, StringTable.BlankText())
                     End If
                     ' Closed for every record, whether it matched or not, before the next lookup
                     ' is built.
@@ -202,9 +202,11 @@ Namespace Reports
                 DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
 
             Catch ex As Exception
-                ' A failure is reported only through this message box. Any CloseReader call that
-                ' had not yet run is skipped, and the function still returns True, so
+                ' A failure is reported only through this message box. Readers still open are
+                ' closed here, and the function still returns True, so
                 ' RunAllReports carries on.
+                If v IsNot Nothing AndAlso Not v.IsClosed Then v.Close()
+                If DataHelpers.ConnectionHolder2.Reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder2.Reader.IsClosed Then DataHelpers.ConnectionHolder2.Reader.Close()
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
             Return True

@@ -183,6 +183,7 @@ Partial Public Class DataRectify
             ' Any error ends the pass after showing the message, and the function still returns
             ' True.
             MsgBox(Err.Description, vbCritical)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         Return True
     End Function
