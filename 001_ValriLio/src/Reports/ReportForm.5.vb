@@ -24,6 +24,7 @@ Partial Public Class ReportForm
                 ' open. It must be closed before the next child is read, which is done below.
                 Dim Cmb As New OleDbCommand(StringTable.ResourceString14258 & DataHelpers.Db.reader(StringTable.ParentIdText), DataHelpers.Db.connectionString)
                 Dim Rd As OleDbDataReader = Cmb.ExecuteReader
+                Try
                 Rd.Read()
                 ' HasRows reflects whether the parent query returned anything, whatever Read
                 ' returned. When there is no parent row, the child's own columns are written by
@@ -46,10 +47,10 @@ Partial Public Class ReportForm
                     ' blank, so the update below is skipped for that child.
                     Select Case DataHelpers.Db.reader(StringTable.TypeColumnText)
                         Case 1
-                            tong = Rd(StringTable.ResourceString14272) + DataHelpers.Db.reader(StringTable.GetStringSlot2452)
+                            tong = DataHelpers.Db.reader(StringTable.GetStringSlot2452)
                             ten = StringTable.ResourceString14272
                         Case 2
-                            tong = Rd(StringTable.ResourceString14273) + DataHelpers.Db.reader(StringTable.GetStringSlot2452)
+                            tong = DataHelpers.Db.reader(StringTable.GetStringSlot2452)
                             ten = StringTable.ResourceString14273
                     End Select
 
@@ -64,13 +65,16 @@ Partial Public Class ReportForm
                 End If
                 ' Closes the inner command and reader on every pass, whether or not the parent was
                 ' found.
-                DataHelpers.CloseReader(Cmb, Rd, Nothing)
+                Finally
+                    DataHelpers.CloseReader(Cmb, Rd, Nothing)
+                End Try
             End While
             DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
         Catch ex As Exception
             ' Shows the error and stops processing. Children after the failing one are not rolled
             ' up, but updates already run are kept.
             MsgBox(Err.Description, vbCritical)
+            DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
         End Try
         Return True
     End Function
@@ -85,8 +89,8 @@ Partial Public Class ReportForm
                                               StringTable.ResourceString14290, StringTable.ScriptText34, StringTable.ResourceString14291, StringTable.ResourceString14292, StringTable.GetString8639, StringTable.ResourceString14293, StringTable.CachedText6155,
                                               StringTable.ResourceString14294}
             Dim Len As Integer = Nothing
-            ' If a script throws, the loop ends and this inner Catch discards the error. Later
-            ' scripts are not run, no message is shown, and Close is not reached.
+            ' If a script throws, the loop ends and this inner Catch closes the progress form and
+            ' passes the error on to be shown. Later scripts are not run.
             Try
                 App.Forms2.MainForm.ProgressForm().GetProgressBar().Maximum = F.Length
                 App.Forms2.MainForm.ProgressForm().GetProgressBar().Step = 1
@@ -100,7 +104,8 @@ Partial Public Class ReportForm
                 Next
                 App.Forms2.MainForm.ProgressForm().Close()
             Catch ex As Exception
-
+                App.Forms2.MainForm.ProgressForm().Close()
+                Throw
             End Try
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical)
@@ -126,10 +131,10 @@ Partial Public Class ReportForm
                 Next
                 App.Forms2.MainForm.ProgressForm().Close()
             Catch ex As Exception
-
+                App.Forms2.MainForm.ProgressForm().Close()
+                Throw
             End Try
-            ' Shown even when a script failed, because the inner Catch has already discarded that
-            ' error.
+            ' Shown only when every script ran, because the inner Catch passes any error on.
             MsgBox(StringTable.ResourceString14304, vbInformation)
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical)
@@ -155,7 +160,8 @@ Partial Public Class ReportForm
                 Next
                 App.Forms2.MainForm.ProgressForm().Close()
             Catch ex As Exception
-
+                App.Forms2.MainForm.ProgressForm().Close()
+                Throw
             End Try
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical)
@@ -165,13 +171,15 @@ Partial Public Class ReportForm
 
     ''' <summary>
     ''' Computes a running total D for each row and writes a status mark and a second mark based on
-    ''' it. Every error is discarded silently, and any reader open at that moment is left unclosed.
+    ''' it. Every error is shown to the user, and any reader open at that moment is closed.
     ''' </summary>
     Private Sub CalculateRunningTotals()
+        Dim cmbUpdate As OleDbCommand = Nothing
+        Dim rdUpdate As OleDbDataReader = Nothing
         Try
             Dim A As Double = 0, B As Double = 0, C As Double = 0, D As Double = 0
-            Dim cmbUpdate As New OleDbCommand(StringTable.ResourceString14310, DataHelpers.Db.connectionString)
-            Dim rdUpdate As OleDbDataReader = cmbUpdate.ExecuteReader
+            cmbUpdate = New OleDbCommand(StringTable.ResourceString14310, DataHelpers.Db.connectionString)
+            rdUpdate = cmbUpdate.ExecuteReader
             'SL chấm cho a - c
             While rdUpdate.Read
                 ' The table counted depends on the row's flag: 1 picks one table, any other value
@@ -288,7 +296,8 @@ Partial Public Class ReportForm
             End While
             DataHelpers.CloseReader(cmbUpdate, rdUpdate, Nothing)
         Catch ex As Exception
-
+            MsgBox(Err.Description, vbCritical)
+            If rdUpdate IsNot Nothing Then DataHelpers.CloseReader(cmbUpdate, rdUpdate, Nothing)
         End Try
     End Sub
 End Class

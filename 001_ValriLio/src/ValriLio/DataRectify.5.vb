@@ -52,6 +52,7 @@ Partial Public Class DataRectify
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         ' Returns True even after the catch has run.
         Return True
@@ -142,11 +143,11 @@ Partial Public Class DataRectify
 
 
     Private Sub Rct_Clearance()
-        ' Errors are swallowed without a message, so a failure in one step skips every later step.
+        ' An error is shown and the open reader closed; a failure in one step skips every later step.
+        Dim Cmd As OleDbCommand = Nothing, Dr As OleDbDataReader = Nothing
         Try
             Dim ClrAmt As Double = 0, Interest As Double = 0, DumAmt As Double = 0, IrwAmt As Double = 0
 
-            Dim Cmd As OleDbCommand, Dr As OleDbDataReader
             Dim LastSrno As Integer = -1 'declare & initialize last srno for which sub balance calculated
             '******find all those record in ipaid whoes balink srno does not exists in bbook-cbook
             Cmd = New OleDbCommand("SELECT * FROM IPAID WHERE GFLAG<>'Y' AND [BLINK] > 0 ORDER BY SLINK", structY.Con)
@@ -199,7 +200,8 @@ Partial Public Class DataRectify
             DisposeCmd(Cmd, Dr, Nothing)
             '*****************************************************************************
         Catch ex As Exception
-
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            DisposeCmd(Cmd, Dr, Nothing)
         End Try
     End Sub
 
