@@ -19,16 +19,20 @@ Namespace Reports
                     If DataHelpers.Db.Fields(StringTable.CachedText1281()) = 2 Then
                         command = New OleDb.OleDbCommand(StringTable.CachedText1240() & DataHelpers.Db.Fields(StringTable.ResourceString14326()), DataHelpers.Db.connectionString)
                         dataReader = command.ExecuteReader()
+                        Try
                         dataReader.Read()
                         If dataReader.HasRows Then
                             refNo = Val(dataReader(StringTable.ResourceString14328()))
                             BalanceTools.WriteAmountLine(dataReader(StringTable.CachedString648()), BalanceTools.Choice13, BalanceTools.Choice12, dataReader(StringTable.CachedString732()))
                             BalanceTools.WriteAmountLine(dataReader(StringTable.CachedText1241()), BalanceTools.BackupPrefix, BalanceTools.Choice12, dataReader(StringTable.CachedString732()))
                         End If
+                        Finally
                         DataHelpers.CloseCommand(command, dataReader, Nothing)
+                        End Try
                     ElseIf DataHelpers.Db.Fields(StringTable.CachedText1281()) = 1 Then
                         command = New OleDb.OleDbCommand(StringTable.CachedText1242() & DataHelpers.Db.Fields(StringTable.ResourceString14326()) & IIf(DataHelpers.Db.Fields(StringTable.ResourceString14327()) > 0, StringTable.CachedText1243() & DataHelpers.Db.Fields(StringTable.ResourceString14327()), StringTable.StringAt0()), DataHelpers.Db.connectionString)
                         dataReader = command.ExecuteReader()
+                        Try
                         While dataReader.Read
                             If DataHelpers.Db.Fields(StringTable.ResourceString14326()) = dataReader(StringTable.ResourceString14329()) Then
                                 refNo = Val(dataReader(StringTable.ResourceString14328()))
@@ -36,7 +40,9 @@ Namespace Reports
                             BalanceTools.WriteAmountLine(dataReader(StringTable.CachedString648()), BalanceTools.Choice13, BalanceTools.Choice12, dataReader(StringTable.CachedString732()))
                             BalanceTools.WriteAmountLine(dataReader(StringTable.CachedText1241()), BalanceTools.BackupPrefix, BalanceTools.Choice12, dataReader(StringTable.CachedString732()))
                         End While
+                        Finally
                         DataHelpers.CloseCommand(command, dataReader, Nothing)
+                        End Try
                         DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedText1244() & DataHelpers.Db.Fields(StringTable.ResourceString14326()) & IIf(DataHelpers.Db.Fields(StringTable.ResourceString14327()) > 0, StringTable.CachedText1243() & DataHelpers.Db.Fields(StringTable.ResourceString14327()), StringTable.StringAt0()), True, True, StringTable.StringAt0())
                     End If
 

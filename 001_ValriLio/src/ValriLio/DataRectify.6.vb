@@ -32,6 +32,7 @@ Partial Public Class DataRectify
                 If Tool.structY.Dr("STYPE") = 2 Then
                     dbCmd = New OleDbCommand("SELECT * FROM JOUR WHERE SRNO = " & Tool.structY.Dr("SJVID"), Tool.structY.Con)
                     dbdr = dbCmd.ExecuteReader()
+                    Try
                     ' If SJVID matches no row, no balance is reversed and xDJV stays 0.
                     dbdr.Read()
                     If dbdr.HasRows Then
@@ -40,11 +41,14 @@ Partial Public Class DataRectify
                         PostEntToBal(dbdr("ACC"), DEBIT, SUBTRACT, dbdr("AMOUNT"))
                         PostEntToBal(dbdr("CRACC"), CREDIT, SUBTRACT, dbdr("AMOUNT"))
                     End If
+                    Finally
                     CONN = Nothing
                     DisposeCmd(dbCmd, dbdr, CONN)
+                    End Try
                 ElseIf Tool.structY.Dr("STYPE") = 1 Then
                     dbCmd = New OleDbCommand("SELECT * FROM JOURM WHERE JLINK = " & Tool.structY.Dr("SJVID") & IIf(Tool.structY.Dr("SJVID1") > 0, " OR JLINK = " & Tool.structY.Dr("SJVID1"), ""), Tool.structY.Con)
                     dbdr = dbCmd.ExecuteReader()
+                    Try
                     While dbdr.Read
 
                         ' Rows from both links are reversed, but only the SJVID row supplies the
@@ -54,8 +58,10 @@ Partial Public Class DataRectify
                         PostEntToBal(dbdr("ACC"), DEBIT, SUBTRACT, dbdr("AMOUNT"))
                         PostEntToBal(dbdr("CRACC"), CREDIT, SUBTRACT, dbdr("AMOUNT"))
                     End While
+                    Finally
                     CONN = Nothing
                     DisposeCmd(dbCmd, dbdr, CONN)
+                    End Try
                     ' This runs only after the reader is disposed, because the reversal above
                     ' needs the rows it reads.
                     DBQuery(Tool.structY.Con, "DELETE FROM JourM WHERE JLINK = " & Tool.structY.Dr("SJVID") & IIf(Tool.structY.Dr("SJVID1") > 0, " OR JLINK = " & Tool.structY.Dr("SJVID1"), ""), True, True, "")
