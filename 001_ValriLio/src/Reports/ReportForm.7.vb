@@ -47,10 +47,10 @@ Namespace Reports
                         & StringTable.SourceUnitPart() & sourceUnit _
                         & StringTable.TargetUnitPart() & targetUnit _
                         & StringTable.GetString1092() & amount _
-                        & StringTable.SourceNamePart() & sourceName _
-                        & StringTable.SourceCodePart() & sourceCode _
-                        & StringTable.TargetNamePart() & targetName _
-                        & StringTable.TargetCodePart() & targetCode _
+                        & StringTable.SourceNamePart() & Replace(sourceName, "'", "''") _
+                        & StringTable.SourceCodePart() & Replace(sourceCode, "'", "''") _
+                        & StringTable.TargetNamePart() & Replace(targetName, "'", "''") _
+                        & StringTable.TargetCodePart() & Replace(targetCode, "'", "''") _
                         & StringTable.SecondSessionPart() & DataHelpers.ConnectionHolder2.Settings(StringTable.SecondSessionKey()).ToString() _
                         & StringTable.GetString1107() & headerId, True, True, StringTable.DefaultText())
                     BalanceTools.WriteAmountLine(sourceId, CInt(BalanceTools.Choice13), CInt(BalanceTools.Choice11), amount)
