@@ -39,6 +39,8 @@ Namespace Reports
                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14356() & BalanceTools.Choice80 & StringTable.ResourceString14352() & BalanceTools.Choice87 & StringTable.ResourceString14352() & BalanceTools.Choice78 & StringTable.ResourceString14352() & BalanceTools.Choice82 & StringTable.ResourceString14352() & BalanceTools.Choice84, False, True, StringTable.BlankText())
                     End If
                 Catch
+                    MsgBox(Err.Description)
+                    If DataHelpers.ConnectionHolder2.reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder2.reader.IsClosed Then DataHelpers.ConnectionHolder2.reader.Close()
                 End Try
                 DataHelpers.ConnectionHolder2.command = New OleDbCommand(StringTable.ResourceString14357(), DataHelpers.ConnectionHolder2.connectionString)
                 DataHelpers.ConnectionHolder2.reader = DataHelpers.ConnectionHolder2.command.ExecuteReader
@@ -170,12 +172,15 @@ Namespace Reports
                                                 rscX1 = New OleDbCommand(StringTable.StringAt7290() & 处理标记, DataHelpers.ConnectionHolder2.connectionString)
                                                 Dim RrX1 As OleDbDataReader
                                                 RrX1 = rscX1.ExecuteReader
+                                                Try
                                                 Do While RrX1.Read()
                                                     分摊金额 = Math.Round(RrX1(StringTable.GetString3955()) * DataHelpers.ConnectionHolder2.reader(StringTable.GetString3955()) / bx, 2)
                                                     ImportModule.ApplyAdjustment(RrX1(StringTable.RefField()), 分摊金额, BalanceTools.Choice11, DataHelpers.ConnectionHolder2.reader(StringTable.CodeField()), Nothing)
                                                 Loop
+                                                Finally
                                                 RrX1.Close()
                                                 rscX1.Dispose()
+                                                End Try
                                             End If
                                         End If
                                     End If
@@ -312,7 +317,7 @@ Namespace Reports
                                                     If DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14391() & cz(StringTable.Text6964()), True) = 0 Then
                                                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14392() & cz(StringTable.KeyField()), True, True, StringTable.BlankText())
                                                     Else
-                                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14393() & DataHelpers.ConnectionHolder2.reader(StringTable.StringAt7103()).ToString.Trim & StringTable.CachedString5520() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedString723()).ToString.Trim & StringTable.ResourceString14394() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedString784()) & StringTable.GetString8967() & DataHelpers.ConnectionHolder2.reader(StringTable.NameField()).ToString.Trim & StringTable.GetString8968() & DataHelpers.ConnectionHolder2.reader(StringTable.RefField()) & StringTable.GetString8969() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedText6064()).ToString.Trim & StringTable.CachedText1460() & cz(StringTable.GetStringSlot2343()), False, True, StringTable.BlankText())
+                                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14393() & DataHelpers.ConnectionHolder2.reader(StringTable.StringAt7103()).ToString.Trim.Replace("'", "''") & StringTable.CachedString5520() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedString723()).ToString.Trim.Replace("'", "''") & StringTable.ResourceString14394() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedString784()) & StringTable.GetString8967() & DataHelpers.ConnectionHolder2.reader(StringTable.NameField()).ToString.Trim.Replace("'", "''") & StringTable.GetString8968() & DataHelpers.ConnectionHolder2.reader(StringTable.RefField()) & StringTable.GetString8969() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedText6064()).ToString.Trim.Replace("'", "''") & StringTable.CachedText1460() & cz(StringTable.GetStringSlot2343()), False, True, StringTable.BlankText())
                                                     End If
                                                 Catch
                                                     MsgBox(Err.Description)
@@ -347,6 +352,8 @@ Namespace Reports
 
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                If DataHelpers.ConnectionHolder2.reader IsNot Nothing AndAlso Not DataHelpers.ConnectionHolder2.reader.IsClosed Then DataHelpers.ConnectionHolder2.reader.Close()
+                If DataHelpers.ConnectionHolder2.command IsNot Nothing Then DataHelpers.ConnectionHolder2.command.Dispose()
             End Try
             Return True
         End Function

@@ -41,7 +41,10 @@ Partial Public Class DataRectify
                     ' the main loop, which subtracts outward quantities from BQTY.
                     DBQuery(structY.Con, "UPDATE GGOODDET SET BQTY=QTY WHERE FLAG=" & BILL_IN & " OR FLAG=" & OPEN_IN & " OR FLAG=" & CHALL_IN & " OR FLAG=" & PROD_IN & " OR FLAG=" & OTH_IN)
                 End If
-            Catch : End Try
+            Catch
+                MsgBox(Err.Description)
+                DisposeCmd(structY.Cmd, structY.Dr)
+            End Try
             structY.Cmd = New OleDbCommand("SELECT * FROM Ggooddet ORDER BY SRNO", structY.Con)
             structY.Dr = structY.Cmd.ExecuteReader
             Do While structY.Dr.Read
@@ -363,6 +366,7 @@ Partial Public Class DataRectify
             Loop : DisposeCmd(structY.Cmd, structY.Dr)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            DisposeCmd(structY.Cmd, structY.Dr)
         End Try
         Return True
     End Function
