@@ -220,7 +220,7 @@ Partial Public Class ReportForm
                                         End If
                                         entryId = DataHelpers.ReadInteger(DataHelpers.ConnectionHolder2.connectionString, StringTable.IdQueryText(), -1)
                                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7563() & entryId & StringTable.GetString14430(), True, True, StringTable.GetString1077() & entryId)
-                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.InsertPart1() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey4()).ToString().Trim() & StringTable.InsertPart2() & partyName & StringTable.InsertPart3() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedString784()) & StringTable.InsertPart4() & remark & StringTable.InsertPart5() & DataHelpers.ConnectionHolder2.reader(StringTable.GetString8640()) & StringTable.InsertPart6() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey1()) & StringTable.InsertPart7() & DataHelpers.ConnectionHolder2.reader(StringTable.LocalizedText7603()) & StringTable.GetString1046() & entryId, False, True, StringTable.EmptyText())
+                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.InsertPart1() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey4()).ToString().Trim() & StringTable.InsertPart2() & Replace(partyName, "'", "''") & StringTable.InsertPart3() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedString784()) & StringTable.InsertPart4() & Replace(remark, "'", "''") & StringTable.InsertPart5() & DataHelpers.ConnectionHolder2.reader(StringTable.GetString8640()) & StringTable.InsertPart6() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey1()) & StringTable.InsertPart7() & DataHelpers.ConnectionHolder2.reader(StringTable.LocalizedText7603()) & StringTable.GetString1046() & entryId, False, True, StringTable.EmptyText())
                                         DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14431() & entryId & StringTable.GetString1046() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey3()), False, True, StringTable.EmptyText())
                                     Catch
                                     End Try
@@ -299,7 +299,7 @@ Partial Public Class ReportForm
                                             End If
                                             entryId2 = DataHelpers.ReadInteger(DataHelpers.ConnectionHolder2.connectionString, StringTable.IdQueryText(), -1)
                                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LocalizedText7563() & entryId2 & StringTable.GetString14430(), True, True, StringTable.GetString1077() & entryId2)
-                                            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.InsertPart1() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey4()).ToString().Trim() & StringTable.InsertPart2() & partyName2 & StringTable.InsertPart3() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedString784()) & StringTable.InsertPart4() & remark2 & StringTable.InsertPart5() & DataHelpers.ConnectionHolder2.reader(StringTable.GetString8640()) & StringTable.InsertPart6() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey1()) & StringTable.InsertPart7() & DataHelpers.ConnectionHolder2.reader(StringTable.LocalizedText7603()) & StringTable.GetString1046() & entryId2, False, True, StringTable.EmptyText())
+                                            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.InsertPart1() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey4()).ToString().Trim() & StringTable.InsertPart2() & Replace(partyName2, "'", "''") & StringTable.InsertPart3() & DataHelpers.ConnectionHolder2.reader(StringTable.CachedString784()) & StringTable.InsertPart4() & Replace(remark2, "'", "''") & StringTable.InsertPart5() & DataHelpers.ConnectionHolder2.reader(StringTable.GetString8640()) & StringTable.InsertPart6() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey1()) & StringTable.InsertPart7() & DataHelpers.ConnectionHolder2.reader(StringTable.LocalizedText7603()) & StringTable.GetString1046() & entryId2, False, True, StringTable.EmptyText())
                                             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14431() & entryId2 & StringTable.GetString1046() & DataHelpers.ConnectionHolder2.reader(StringTable.FieldKey3()), False, True, StringTable.EmptyText())
                                         Catch
                                         End Try
@@ -318,9 +318,10 @@ Partial Public Class ReportForm
                 End If
                 recordCount += 1
             Loop
-            DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical)
+        Finally
+            DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
         End Try
         Return True
     End Function

@@ -410,6 +410,7 @@ Partial Public Class DataRectify
             ' An error that reaches here ends the loop. Entries not yet read stay without ledger
             ' rows, because the deletions have already run.
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         ' The caller always gets True; it cannot tell from this value whether the rebuild
         ' finished.
