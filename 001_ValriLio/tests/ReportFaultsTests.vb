@@ -363,6 +363,22 @@ Public Class ReportFaultsTests
     End Sub
 
     <Fact>
+    Public Sub DataRectify_SaleTdsOfAnotherCategoryPostsNoLedgerRow()
+        Dim Tds As Integer = Account("TDS RECEIVABLE", Transactions.T_EXPENSE, "", "")
+        ' Sale 1 of category None, then sale 2 of category Reverse Charge with a TDS figure,
+        ' which GPurcSale posts nowhere (it posts TDS for categories 3 to 5 only).
+        For Each Row In {"1,'S-1'," & Local & ",1,0,0,1000,90,90,1180", "2,'S-2'," & Supplier & ",2,50," & Tds & ",500,45,45,590"}
+            Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSALE (SRNO,BILL,PARTY,CATEGORY,TAMT,TDSAC,AMTAFTDISC,CGST,SGST,AMOUNT,TRADACC,[DATE],ENTFLAG,BTYPE,CNCLFLG) VALUES (" & Row & "," & SalesAc & ",'20240610',1,1,'N')", False)
+        Next
+        Tool.UpdtDBNullField(Tool.structY.Con, "GSALE")
+        Dim Frm As New DataRectify
+        Frm.Show()
+        Run(Frm, "Rct_GPsUpDt", 0, False)
+        Frm.Close()
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM LEDGER WHERE LINK = 2 AND (DBACC = " & Local & " OR CRACC = " & Local & ")", True))
+    End Sub
+
+    <Fact>
     Public Sub FrmTISAIS_ImportPassesTheCompanyAsAssesseeToOletax()
         GSTOLModule.MAINUPDTPATH = Path.Combine(Root, "UPDTFILE") : GSTOLModule.ASSUPDTPATH = ""
         GSTOLModule.AssPAN = "AAAPA1234A" : GSTOLModule.AssITPassword = "itpass"

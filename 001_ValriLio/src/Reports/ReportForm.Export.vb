@@ -25,9 +25,10 @@ Partial Public Class ReportForm
                     ProgressIndicator.Value += 1 : GetCountLabel.Text = ProgressIndicator.Value & StringTable.GetString1125() & ProgressIndicator.Maximum : ProgressIndicator.Update() : GetCountLabel.Update()
                 Catch
                 End Try
+                Dim sourceConnection As OleDb.OleDbConnection = Nothing
+                Dim lookupReader As OleDb.OleDbDataReader = Nothing
                 Try
                     If DataHelpers.Db.reader(StringTable.GetStringSlot2364) = 2 Then
-                        Dim sourceConnection As OleDb.OleDbConnection
                         If DataHelpers.Db.reader(StringTable.LocalizedText7592) = 0 Then
                             sourceConnection = DataHelpers.Db.connectionString
                         Else
@@ -36,7 +37,7 @@ Partial Public Class ReportForm
                         End If
                         If DataHelpers.Db.reader(StringTable.GetStringSlot2370).ToString = StringTable.CachedText1434() Then
                             Dim lookupCommand As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.ResourceString14408 & DataHelpers.Db.reader(StringTable.GetStringSlot2366), sourceConnection)
-                            Dim lookupReader As OleDb.OleDbDataReader = lookupCommand.ExecuteReader
+                            lookupReader = lookupCommand.ExecuteReader
                             lookupReader.Read()
                             If lookupReader.HasRows Then
                                 If primaryMode Then
@@ -65,6 +66,9 @@ Partial Public Class ReportForm
                         End If
                     End If
                 Catch
+                Finally
+                    If lookupReader IsNot Nothing AndAlso Not lookupReader.IsClosed Then lookupReader.Close()
+                    If sourceConnection IsNot Nothing AndAlso sourceConnection IsNot DataHelpers.Db.connectionString Then sourceConnection.Close()
                 End Try
                 Try
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.GetString14415 & DataHelpers.Db.reader(StringTable.CachedString784) & StringTable.GetString8967 & DataHelpers.Db.reader(StringTable.TextColumn).ToString.Trim & StringTable.GetString14416 & DataHelpers.Db.reader(StringTable.StringAt6494) & StringTable.GetString14417 & IIf(primaryMode, BalanceTools.Choice80, BalanceTools.Choice81) & StringTable.KeyFilterText & DataHelpers.Db.reader(StringTable.KeyColumn), False, True, StringTable.EmptyText)
@@ -98,7 +102,7 @@ Partial Public Class ReportForm
                 End Try
                 If Not primaryMode Then
                     Try
-                        If DataHelpers.Db.reader(StringTable.LocalizedText7603) > 0 And DataHelpers.Db.reader(StringTable.LocalizedText7658) > 0 Then
+                        If DataHelpers.Db.reader(StringTable.LocalizedText7603) > 0 And DataHelpers.Db.reader(StringTable.LocalizedText7658) > 0 And (DataHelpers.Db.reader(StringTable.GetStringSlot2388) = 3 Or DataHelpers.Db.reader(StringTable.GetStringSlot2388) = 4 Or DataHelpers.Db.reader(StringTable.GetStringSlot2388) = 5) Then
                             If DataHelpers.Db.reader(StringTable.GetStringSlot2388) = 3 Then
                                 BalanceTools.WriteAmountLine(DataHelpers.Db.reader(StringTable.CachedString784), BalanceTools.Choice13, BalanceTools.Choice11, DataHelpers.Db.reader(StringTable.LocalizedText7603))
                                 BalanceTools.WriteAmountLine(DataHelpers.Db.reader(StringTable.LocalizedText7658), BalanceTools.BackupPrefix, BalanceTools.Choice11, DataHelpers.Db.reader(StringTable.LocalizedText7603))
@@ -395,6 +399,9 @@ Partial Public Class ReportForm
             DataHelpers.ExecuteNonQuery(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If DataHelpers.Db.reader IsNot Nothing AndAlso Not DataHelpers.Db.reader.IsClosed Then DataHelpers.Db.reader.Close()
+            If DataHelpers.Db.command IsNot Nothing Then DataHelpers.Db.command.Dispose()
+            Return False
         End Try
         Return True
     End Function

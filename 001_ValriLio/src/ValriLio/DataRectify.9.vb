@@ -135,10 +135,10 @@ Partial Public Class DataRectify
                 End Try
                 If Flag = False Then
                     Try
-                        ' Sales TDS is posted only when TAMT and TDSAC are both positive. Category
-                        ' 3 debits the party and credits the TDS account; categories 4 and 5
-                        ' reverse this.
-                        If structY.Dr("TAMT") > 0 And structY.Dr("TDSAC") > 0 Then
+                        ' Sales TDS is posted only when TAMT and TDSAC are both positive and the
+                        ' category is 3, 4 or 5, as GPurcSale posts it. Category 3 debits the
+                        ' party and credits the TDS account; categories 4 and 5 reverse this.
+                        If structY.Dr("TAMT") > 0 And structY.Dr("TDSAC") > 0 And (structY.Dr("CATEGORY") = 3 Or structY.Dr("CATEGORY") = 4 Or structY.Dr("CATEGORY") = 5) Then
                             If structY.Dr("CATEGORY") = 3 Then
                                 Call PostEntToBal(structY.Dr("PARTY"), DEBIT, ADDITION, structY.Dr("TAMT"))
                                 Call PostEntToBal(structY.Dr("TDSAC"), CREDIT, ADDITION, structY.Dr("TAMT"))
@@ -299,7 +299,7 @@ Partial Public Class DataRectify
                         ' Purchase TDS: category 3 credits the party and debits the TDS account,
                         ' and categories 4 and 5 reverse this. Categories 4 and 5 also keep a
                         ' TDSDET row in step with the party's AUTOTDSAT setting.
-                        If structY.Dr("TAMT") > 0 And structY.Dr("TDSAC") > 0 Then
+                        If structY.Dr("TAMT") > 0 And structY.Dr("TDSAC") > 0 And (structY.Dr("CATEGORY") = 3 Or structY.Dr("CATEGORY") = 4 Or structY.Dr("CATEGORY") = 5) Then
                             If structY.Dr("CATEGORY") = 3 Then
                                 Call PostEntToBal(structY.Dr("PARTY"), CREDIT, ADDITION, structY.Dr("TAMT"))
                                 Call PostEntToBal(structY.Dr("TDSAC"), DEBIT, ADDITION, structY.Dr("TAMT"))
@@ -557,6 +557,7 @@ Partial Public Class DataRectify
             Call DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         Return True
     End Function
