@@ -40,9 +40,10 @@ Partial Public Class ReportForm2
                             If RememberBox.Checked Then DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedText1260 & rdr(StringTable.RecordIdColumn), True, True, StringTable.EmptyText)
                         End If
                     Catch
+                        MsgBox(StringTable.GetString14773 & Err.Description, MsgBoxStyle.Critical)
                     End Try
                 End While
-                DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                DataHelpers.CloseReader(cmd, rdr, Nothing)
                 ProcessQuery(StringTable.GetString14771 & accountId & StringTable.GetString14772 & accountId)
             Catch
                 MsgBox(StringTable.GetString14773 & Err.Description, MsgBoxStyle.Critical)
@@ -120,6 +121,7 @@ Partial Public Class ReportForm2
                 DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
             Catch
                 MsgBox(StringTable.CachedString14779 & Err.Description, MsgBoxStyle.Critical)
+                If DataHelpers.Db.reader IsNot Nothing AndAlso Not DataHelpers.Db.reader.IsClosed Then DataHelpers.Db.reader.Close()
             End Try
             WriteReport(StringTable.CachedString14780 & accountId & StringTable.CachedString14781 & accountId & StringTable.ClosingText, 0)
 

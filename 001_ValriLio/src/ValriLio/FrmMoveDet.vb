@@ -50,9 +50,10 @@ Partial Public Class FrmMoveDet
                             End If
                         End If
                     Catch
+                        MsgBox("ERR/BBOOK/" & Err.Description, MsgBoxStyle.Critical)
                     End Try
                 Loop
-                DisposeCmd(structY.Cmd, structY.Dr)
+                DisposeCmd(Cmd, Dr)
                 InsertBankRecord(" PARTY = " & CURID & " OR BANK = " & CURID)
             Catch
                 MsgBox("ERR/BBOOK/" & Err.Description, MsgBoxStyle.Critical)
@@ -135,6 +136,7 @@ Partial Public Class FrmMoveDet
                 Loop
                 DisposeCmd(structY.Cmd, structY.Dr)
             Catch
+                DisposeCmd(structY.Cmd, structY.Dr)
                 MsgBox("ERR/CBOOK/" & Err.Description, MsgBoxStyle.Critical)
             End Try
             InsertJVRecord(" WHERE BCSRNO = 0 AND (ACC = " & CURID & " OR CRACC = " & CURID & ")", 0)
