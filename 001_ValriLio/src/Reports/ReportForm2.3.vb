@@ -36,9 +36,11 @@ Partial Public Class ReportForm2
     End Sub
 
     Private Function TryApplyValue(ByVal recordId As Integer, ByVal amount As Double, ByVal side As Integer, ByVal kind As Integer, Optional ByVal choice As Object = Nothing) As Boolean
+        Dim command As OleDbCommand = Nothing
+        Dim reader As OleDbDataReader = Nothing
         Try
-            Dim command As New OleDbCommand(Localization.StringTable.CachedString14887 & recordId, Me._detailTarget.Connection)
-            Dim reader As OleDbDataReader = command.ExecuteReader
+            command = New OleDbCommand(Localization.StringTable.CachedString14887 & recordId, Me._detailTarget.Connection)
+            reader = command.ExecuteReader
             reader.Read()
             If reader.HasRows Then
                 Dim columnName As String = Localization.StringTable.EmptyText
@@ -77,6 +79,8 @@ Partial Public Class ReportForm2
             End If
             App.Forms.DataHelpers.ExecuteNonQuery(command, reader, Nothing)
         Catch
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If command IsNot Nothing Then command.Dispose()
             Return False
         End Try
         Return True
@@ -85,6 +89,7 @@ Partial Public Class ReportForm2
     Private Function RecalculateRows(Optional ByVal recordId As Integer = 0) As Boolean
         Dim command As New OleDbCommand(Localization.StringTable.CachedString14888 & IIf(recordId = 0, Localization.StringTable.EmptyText, Localization.StringTable.GetString1046 & recordId), Me._detailTarget.Connection)
         Dim reader As OleDbDataReader = command.ExecuteReader
+        Dim allRecalculated As Boolean = True
         Do While reader.Read
             Try
                 Dim rateAmount As Double = Math.Round(reader(Localization.StringTable.CachedString14889) * reader(Localization.StringTable.CachedString14890), 2)
@@ -93,9 +98,11 @@ Partial Public Class ReportForm2
                 Dim secondShare As Double = Math.Round(netAmount * reader(Localization.StringTable.CachedString14896), 2)
                 App.Forms.DataHelpers.ExecuteNonQuery(Me._detailTarget.Connection, Localization.StringTable.CachedString14897 & netAmount & Localization.StringTable.CachedString14898 & rateAmount & Localization.StringTable.CachedString14899 & firstShare & Localization.StringTable.CachedString14900 & secondShare & Localization.StringTable.GetString1100 & recordId, True, True, Localization.StringTable.EmptyText)
             Catch
+                allRecalculated = False
             End Try
         Loop
         App.Forms.DataHelpers.ExecuteNonQuery(command, reader, Nothing)
+        Return allRecalculated
     End Function
 
 End Class

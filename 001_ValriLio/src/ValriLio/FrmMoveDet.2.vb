@@ -78,10 +78,11 @@ Partial Public Class FrmMoveDet
     End Sub
 
     Private Function NUpDtGOODMast(ByVal GCode As Integer, ByVal Qty As Double, ByVal Flag As Integer, ByVal IOflag As Integer, Optional ByVal FldType As Object = Nothing) As Boolean
+        Dim TmpCmd As OleDbCommand = Nothing, TmpRdr As OleDbDataReader = Nothing
         Try
             Dim xUpFldnm As String, xNewAmt As Double
-            Dim TmpCmd As New OleDbCommand("SELECT * FROM subgoods WHERE SRNO = " & GCode, StructYD.Con)
-            Dim TmpRdr As OleDbDataReader = TmpCmd.ExecuteReader
+            TmpCmd = New OleDbCommand("SELECT * FROM subgoods WHERE SRNO = " & GCode, StructYD.Con)
+            TmpRdr = TmpCmd.ExecuteReader
             TmpRdr.Read()
             ' An unknown item code updates nothing and still returns True.
             If TmpRdr.HasRows Then
@@ -117,6 +118,7 @@ Partial Public Class FrmMoveDet
             DisposeCmd(TmpCmd, TmpRdr)
         Catch
             ' Any failure while reading or updating returns False.
+            DisposeCmd(TmpCmd, TmpRdr)
             Return False
         End Try
         Return True
