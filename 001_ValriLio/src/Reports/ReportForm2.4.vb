@@ -11,14 +11,17 @@ Namespace Reports
 Partial Public Class ReportForm2
     Inherits Form
     Private Sub ExportRecords(ByVal filterId As Integer, ByVal groupId As Integer, ByVal kind As Integer, ByVal fromValue As Integer, ByVal toValue As Integer)
+        Dim command As OleDb.OleDbCommand = Nothing
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
             Dim detailId As Integer = 0
             Dim recordId As Integer = 0
-            Dim command As New OleDb.OleDbCommand(StringTable.CachedString14901 & groupId & StringTable.StringAt7263 & filterId, DataHelpers.Db.connectionString)
-            Dim reader As OleDb.OleDbDataReader = command.ExecuteReader
+            command = New OleDb.OleDbCommand(StringTable.CachedString14901 & groupId & StringTable.StringAt7263 & filterId, DataHelpers.Db.connectionString)
+            reader = command.ExecuteReader
             Dim connection As OleDb.OleDbConnection
             While reader.Read
                 Try
+                    recordId = 0
                     DataHelpers.DataConnection.Command = New OleDb.OleDbCommand(StringTable.CachedString14902 & reader(StringTable.GetString205), DataHelpers.DataConnection.connectionString)
                     DataHelpers.DataConnection.Reader = DataHelpers.DataConnection.Command.ExecuteReader
                     DataHelpers.DataConnection.Reader.Read()
@@ -46,11 +49,16 @@ Partial Public Class ReportForm2
                         BalanceTools.UpdateBalance(reader(StringTable.GetStringSlot2440), reader(StringTable.GetStringSlot2452), BalanceTools.Choice12, reader(StringTable.GetString89), Nothing)
                         DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedString14965 & reader(StringTable.GetString84), True, True, StringTable.GetString0)
                     End If
-                Catch : End Try
+                Catch
+                    If DataHelpers.DataConnection.Reader IsNot Nothing AndAlso Not DataHelpers.DataConnection.Reader.IsClosed Then DataHelpers.DataConnection.Reader.Close()
+                End Try
             End While
             connection = Nothing
             DataHelpers.ExecuteNonQuery(command, reader, connection)
-        Catch : End Try
+        Catch
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If command IsNot Nothing Then command.Dispose()
+        End Try
     End Sub
 End Class
 End Namespace
