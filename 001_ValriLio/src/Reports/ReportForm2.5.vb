@@ -34,10 +34,13 @@ Partial Public Class ReportForm2
                     Catch
                     End Try
                 Catch
+                    CloseReader(DataConnection.Command, DataConnection.Reader, Nothing)
+                    Throw
                 End Try
             End If
             CloseReader(DataConnection.Command, DataConnection.Reader, Nothing)
         Catch
+            Throw
         End Try
         Return xc
     End Function
