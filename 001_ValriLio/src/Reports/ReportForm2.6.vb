@@ -50,6 +50,8 @@ Partial Public Class ReportForm2
                                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedText1260 & myReader_aaa.Item(StringTable.RecordIdField), True, True, StringTable.DbErrorCaption)
                                 End If
                             Catch ex As Exception
+                                DataHelpers.CloseReader(myCommand_aaa, myReader_aaa, Nothing)
+                                Throw
                             End Try
                         End If
                         DataHelpers.CloseReader(myCommand_aaa, myReader_aaa, Nothing)
@@ -95,6 +97,7 @@ Partial Public Class ReportForm2
                         End If
                         DataHelpers.ExecuteNonQuery(DetailWriter.connectionString, StringTable.CachedString14986 & items_yyyy & StringTable.SqlPart24 & items_zy & StringTable.SqlPart25 & items_yz & StringTable.SqlPart26 & items_by & StringTable.SqlPart27 & items_yb & StringTable.CachedString14987 & items_zb & StringTable.SqlPart28 & items_bz & StringTable.SqlPart29 & items_zz & StringTable.SqlPart30 & items_yy & StringTable.SqlPart31 & myID_aaa & StringTable.GetString1100 & id, False, True, StringTable.DbErrorCaption)
                     Catch ex As Exception
+                        Throw
                     End Try
                     Call WriteAdjustment(p1, BalanceTools.Choice13, BalanceTools.Choice11, DataHelpers.ConnectionHolder2.reader.Item(StringTable.CachedString730))
                     Call WriteAdjustment(p2, BalanceTools.BackupPrefix, BalanceTools.Choice11, DataHelpers.ConnectionHolder2.reader.Item(StringTable.CachedString730))
@@ -125,6 +128,7 @@ Partial Public Class ReportForm2
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.CachedString14988 & DataHelpers.ConnectionHolder2.reader.Item(StringTable.RecordIdField), False, True, StringTable.DbErrorCaption)
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, StringTable.DbErrorCaption)
             End Try
         End While
         DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
