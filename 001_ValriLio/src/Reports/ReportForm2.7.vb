@@ -11,6 +11,7 @@ Partial Public Class ReportForm2
             Dim detailId, firstId, secondId, recordId As Integer
             Dim DBCommando As OleDbCommand = New OleDbCommand(StringTable.CachedString14989 + filter, DataHelpers.Db.connectionString)
             Dim DBReadero As OleDbDataReader = DBCommando.ExecuteReader
+            Try
             While DBReadero.Read = True
                 firstId = LoadRowValue(DBReadero(StringTable.CachedString648))
                 secondId = LoadRowValue(DBReadero(StringTable.CachedText1241))
@@ -23,6 +24,7 @@ Partial Public Class ReportForm2
                 If DBReadero(StringTable.ResourceString14240) = 1 Then
                     Dim DBCommandof = New OleDbCommand(StringTable.CachedText1242 & DBReadero(StringTable.IdColumn), DataHelpers.Db.connectionString)
                     Dim DBReaderof = DBCommandof.ExecuteReader
+                    Try
                     While DBReaderof.Read = True
                         firstId = LoadRowValue(DBReaderof(StringTable.CachedString648))
                         secondId = LoadRowValue(DBReaderof(StringTable.CachedText1241))
@@ -48,7 +50,9 @@ Partial Public Class ReportForm2
                             DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedString15000 & DBReaderof(StringTable.IdColumn), False, True, StringTable.DefaultText)
                         End If
                     End While
+                    Finally
                     DataHelpers.ExecuteNonQuery(DBCommandof, DBReaderof, Nothing)
+                    End Try
                 Else
                     WriteAdjustment(firstId, BalanceTools.Choice13, BalanceTools.Choice11, DBReadero(StringTable.CachedString732))
                     WriteAdjustment(secondId, BalanceTools.BackupPrefix, BalanceTools.Choice11, DBReadero(StringTable.CachedString732))
@@ -70,7 +74,9 @@ Partial Public Class ReportForm2
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedString15001 & DBReadero(StringTable.IdColumn), False, True, StringTable.DefaultText)
                 End If
             End While
+            Finally
             DataHelpers.ExecuteNonQuery(DBCommando, DBReadero, Nothing)
+            End Try
             Return recordId
         Catch
             MsgBox(StringTable.CachedString15002 & Err.Description, MsgBoxStyle.Critical)

@@ -104,6 +104,7 @@ Partial Public Class FrmMoveDet
         Dim xNewId As Integer = 0
         Dim xCmd As New OleDbCommand("SELECT * FROM JOUR" & xCondStr, structY.Con)
         Dim xDr As OleDbDataReader = xCmd.ExecuteReader
+        Try
         While xDr.Read
             Dim xDb As Integer = InsertParty(xDr("ACC")), xCr As Integer = InsertParty(xDr("CRACC")), xAmt As Double = Val(xDr("AMOUNT") & "")
             xNewId = GetNextId(StructYD.Con, "JOUR", -1)
@@ -121,7 +122,9 @@ Partial Public Class FrmMoveDet
                 DBQueryP(structY.Con, "DELETE FROM JOUR WHERE SRNO = ?", xDr("SRNO"))
             End If
         End While
+        Finally
         DisposeCmd(xCmd, xDr, Nothing)
+        End Try
         Return xNewId
     End Function
 
