@@ -230,4 +230,22 @@ Public Class ReturnsTests
         Assert.Contains("<td>101</td>", plbs.filestr)
         Assert.DoesNotContain("<td>103</td>", plbs.filestr)
     End Sub
+
+    <Fact>
+    Public Sub GSTR9Hsn_SameChargeOnTwoBillsIsOneRow()
+        Dim Frt As Integer = Tool.GetNextId(Tool.structC.Con, "GADDLS", -1)
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GADDLS (SRNO,PARTICULAR,ACODE,GAPLI,GSTRT) VALUES (" & Frt & ",'FREIGHT','9965','Y',18)", False)
+        Dim Rows As New ArrayList
+        For Bill As Integer = 1 To 2
+            ' The program's own OleDb stand-in (the test project also sees System.Data's).
+            Dim Cmd As Object = Activator.CreateInstance(Tool.structY.Con.GetType.Assembly.GetType("System.Data.OleDb.OleDbCommand"), "SELECT 0 AS SRNO, 100 AS AlAmt1, 18 AS ALGRT1, " & Frt & " AS Al1, 9 AS AlCGST1, 9 AS AlSGST1, 0 AS AlIGST1", Tool.structY.Con)
+            Dim Dr As Object = Cmd.ExecuteReader
+            Dr.Read()
+            GetType(GGEXPORT).GetMethod("FillHSNArr", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New GGEXPORT, New Object() {Dr, Rows, Transactions.BILL_OUT, -1})
+            Dr.Close()
+        Next
+        ' HSN 9965 at 18% in the fixed unit: one row with both bills' freight.
+        Assert.Equal(1, Rows.Count)
+        Assert.Equal(200.0, CDbl(Rows(0)(4)))
+    End Sub
 End Class

@@ -25,12 +25,12 @@ Partial Public Class ReportForm4
             ' The subtype filter is added only when subTypeId is above -1.
             Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.StringAt7187() & typeId & IIf(subTypeId > -1, StringTable.GetStringSlot2435() & subTypeId, StringTable.DefaultText()) & StringTable.StringAt7263() &
             reader(StringTable.GetStringSlot2343()) & StringTable.GetStringSlot2341(), DataHelpers.ConnectionHolder2.connectionString)
-            Dim dataReader As OleDb.OleDbDataReader = cmd.ExecuteReader
+            Using dataReader As OleDb.OleDbDataReader = cmd.ExecuteReader
             Do While dataReader.Read
                 Try
                     Dim row(9) As Object
-                    Dim lookupCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.GetString8842() & dataReader(StringTable.LookupString17323()), DataHelpers.ConnectionHolder.connectionString)
-                    Dim lookupReader As OleDb.OleDbDataReader = lookupCmd.ExecuteReader
+                    Using lookupCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.GetString8842() & dataReader(StringTable.LookupString17323()), DataHelpers.ConnectionHolder.connectionString)
+                    Using lookupReader As OleDb.OleDbDataReader = lookupCmd.ExecuteReader
                     lookupReader.Read()
                     If lookupReader.HasRows = True Then
                         row(1) = lookupReader(StringTable.NameColumnKey()).ToString.Trim()
@@ -45,8 +45,10 @@ Partial Public Class ReportForm4
                             row(2) = LookupCode(lookupReader(StringTable.StringAt7211()).ToString.Trim())
                         End If
                     End If
-                    lookupCmd.Dispose()
                     lookupReader.Close()
+                    End Using
+                    lookupCmd.Dispose()
+                    End Using
 
                     row(3) = ComputeRowAmount(dataReader)
                     row(4) = dataReader(StringTable.GetStringSlot2460())
@@ -96,9 +98,11 @@ Partial Public Class ReportForm4
                 App.Forms2.MainForm.GetInstance().StepProgress()
             Loop
             dataReader.Close()
+            End Using
             cmd.Dispose()
 
         Catch ex As Exception
+            MsgBox(Err.Description)
 
         End Try
 
@@ -107,15 +111,15 @@ Partial Public Class ReportForm4
             ' Same-price slots 1 to 5 are read only for these two document types.
             If typeId = BalanceTools.Choice81 Or typeId = BalanceTools.Choice80 Then
                 For i As Integer = 1 To 5
+                    Try
                     ' A slot counts only when its quantity is nonzero and its price is above zero.
                     ' AccumulateTotals uses the same test.
                     If reader.Item(StringTable.QuantityColumnPrefix() & i) <> 0 And reader(StringTable.GetStringSlot2491() & i) > 0 Then
                         Dim employeeName As String = DataHelpers.ReadScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetStringSlot2488() & reader(StringTable.StringAt17710() & i), True)
-                        Dim employeeCode As String = DataHelpers.ReadScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.SecondLookupQuery() & reader(StringTable.StringAt17710() & i), True)
                         Dim row(9) As Object
                         'ktra coi nhan vien nay co chua, ko co thi add vao
                         For index = 0 To rows.Count - 1
-                            If employeeName = rows(index)(1) And employeeCode = rows(index)(2) And rows(index)(5) = reader(StringTable.GetStringSlot2491() & i) Then
+                            If employeeName = rows(index)(1) And StringTable.CachedText1201() = rows(index)(2) And rows(index)(5) = reader(StringTable.GetStringSlot2491() & i) Then
                                 Exit For
                             End If
                         Next
@@ -148,6 +152,8 @@ Partial Public Class ReportForm4
                             rows(index)(8) = rows(index)(8) + reader(StringTable.GetStringSlot2495() & i)
                         End If
                     End If
+                    Catch
+                    End Try
                 Next
             End If
         Catch

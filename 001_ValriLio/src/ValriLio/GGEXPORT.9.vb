@@ -32,11 +32,12 @@ Partial Public Class GGEXPORT
             Cmd.Parameters.AddWithValue("@SLINK", Dr("srno"))
             Dim Dr1 As OleDbDataReader = Cmd.ExecuteReader
             While Dr1.Read
+                Dim Dr2 As OleDbDataReader = Nothing
                 Try
                     Dim arrdata(9) As Object
                     Dim Cmd1 As New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = ?", structC.Con)
                     Cmd1.Parameters.AddWithValue("@SRNO", Dr1("goods"))
-                    Dim Dr2 As OleDbDataReader = Cmd1.ExecuteReader
+                    Dr2 = Cmd1.ExecuteReader
                     Dr2.Read()
                     ' If no goods record matches, code and unit stay Nothing but the amounts are
                     ' still merged.
@@ -106,6 +107,7 @@ Partial Public Class GGEXPORT
 
                 Catch ex As Exception
                     ' One bad detail row shows its error and the loop goes on with the next row.
+                    If Dr2 IsNot Nothing AndAlso Not Dr2.IsClosed Then Dr2.Close()
                     MsgBox(Err.Description)
                 End Try
                 PrgBar.ShowProgress()
@@ -121,16 +123,16 @@ Partial Public Class GGEXPORT
             If xFlag = Transactions.BILL_OUT Or xFlag = Transactions.BILL_IN Then
                 Dim CntrJ As Integer
                 For CntrJ = 1 To 5
+                    Try
                     ' Slots 1 to 5 count only when the amount is non-zero and the rate is
                     ' positive.
                     If (Dr("AlAmt" & CntrJ) <> 0 And Dr("ALGRT" & CntrJ) > 0) Then
                         Dim xACode As String = GetValue(structC.Con, "SELECT ACODE FROM GADDLS WHERE SRNO = " & Dr("Al" & CntrJ), True)
-                        Dim xParticular As String = GetValue(structC.Con, "SELECT PARTICULAR FROM GADDLS WHERE SRNO = " & Dr("Al" & CntrJ), True)
 
                         Dim ArrRow1 As Integer = DataArr.Count - 1
                         CntrI = 0
                         For CntrI = 0 To ArrRow1
-                            If xACode = DataArr(CntrI)(1) And xParticular = DataArr(CntrI)(2) And DataArr(CntrI)(5) = Dr("ALGRT" & CntrJ) Then
+                            If xACode = DataArr(CntrI)(1) And "UNT-UNITS" = DataArr(CntrI)(2) And DataArr(CntrI)(5) = Dr("ALGRT" & CntrJ) Then
                                 Exit For
                             End If
                         Next
@@ -166,6 +168,8 @@ Partial Public Class GGEXPORT
                         End If
 
                     End If
+                    Catch
+                    End Try
                 Next CntrJ
 
             End If
