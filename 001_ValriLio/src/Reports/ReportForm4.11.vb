@@ -28,10 +28,16 @@ Partial Public Class ReportForm4
                     End If
                 Next
             Catch
-                ' After an error the loop stops, but the partial extra sums are kept and the
-                ' record is still added to the totals below.
+                ' After an error the loop stops and the record is left out of the totals below.
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
+
+            ' Every amount column is read as a number before any total changes, so a bad value
+            ' stops the record before it is partly applied.
+            For Each amountColumn In {StringTable.GetString8561, StringTable.GetString8562, StringTable.GetString8563, StringTable.GetString8564, StringTable.GetString8566, StringTable.GetString8567, StringTable.GetString8568, StringTable.GetString8569, StringTable.GetString8571, StringTable.GetString8572, StringTable.GetString8573, StringTable.GetString8574}
+                Dim amount As Double = CDbl(reader(amountColumn))
+            Next
 
             If mode = -1 Then
                 ' Defaults to 1 so that a record with no kind value stays out of the kind 2
@@ -195,9 +201,9 @@ Partial Public Class ReportForm4
                 End If
             End If
         Catch
-            ' Any failure here, such as a null value in a column used in the arithmetic, stops the
-            ' record part way through. Totals updated before the failure keep their change, so the
-            ' per-year figures can be partly applied for this record.
+            ' A null or non-numeric amount column stops the record before any total changes. Other
+            ' failures can still stop the record part way through, and totals updated before them
+            ' keep their change.
             MsgBox(Err.Description)
         End Try
     End Sub

@@ -25,10 +25,16 @@ Partial Public Class GGEXPORT
                     End If
                 Next
             Catch ex As Exception
-                ' A missing or null column ends the slot loop here, but the sums gathered so far
-                ' are still applied below.
+                ' A missing or null column ends the slot loop here, and the record is left out of
+                ' the totals.
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
+            ' Every claim column is read as a number before any total changes, so a bad value
+            ' stops the record before it is partly applied.
+            For Each xCol As String In {"IPSCLAIM", "IPCCLAIM", "IPICLAIM", "IPCSCLAIM", "CPSCLAIM", "CPCCLAIM", "CPICLAIM", "CPCSCLAIM", "ICSCLAIM", "ICCCLAIM", "ICICLAIM", "ICCSCLAIM"}
+                Dim xAmt As Double = CDbl(dr(xCol))
+            Next
             If xAdLs = -1 Then
                 AlCat = 1
                 Try
