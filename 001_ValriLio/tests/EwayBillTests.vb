@@ -156,6 +156,21 @@ Public Class EwayBillTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>A consolidated e-way bill by road asks for its vehicle, not for a transport document date.</summary>
+    <Fact>
+    Public Sub ConsolidatedEwayBillByRoadNeedsNoTransportDocumentDate()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY ROAD", SalesAc)
+        Dim Cewb As New CEWBILLEntry
+        Cewb.Show()
+        Cewb.cmbTransType.SelectedIndex = 1
+        Cewb.txtVehicleNo.Text = "KA01AB1234" : Cewb.txtPPlace.Text = "PUNE"
+        Dim Said As Integer = Dialogs.Shown.Count
+        Assert.False(CBool(Cewb.PreValidateField()), String.Join(" | ", Dialogs.Shown.Skip(Said)))
+        Cewb.Close()
+        Finish(Frm)
+    End Sub
+
     ''' <summary>
     ''' Issue 45 items 2 and 3: the e-way bill of bill 106 (4 KGS of goods of HSN 7214 at 100 and 12%,
     ''' FREIGHT 100 at 18%), saved and then reopened and saved again, keeps its goods' quantity, HSN
@@ -211,6 +226,22 @@ Public Class EwayBillTests
         List.Close()
         Dim Json = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(EWayModule.GetAssEWBPath("EWBULK")))
         Assert.Equal("103|104", String.Join("|", Json("billLists").Select(Function(B) B("docNo").ToString)))
+        Finish(Frm)
+    End Sub
+
+    ''' <summary>A goods line of the bulk e-way bill JSON (2 NOS) names its quantity and its unit once each.</summary>
+    <Fact>
+    Public Sub BulkJsonNamesAGoodsLinesQuantityOnce()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY QTY", SalesAc)
+        Dim Row(EWayModule.EWINDEX) As Object, Item(23) As Object
+        For I As Integer = 0 To Row.Length - 1 : Row(I) = "" : Next
+        For I As Integer = 0 To Item.Length - 1 : Item(I) = 0 : Next
+        Item(4) = "NOS" : Item(5) = 2
+        Row(EWayModule.EWB_ITEMS) = New ArrayList From {Item}
+        Dim Json As String = File.ReadAllText(EWayModule.EWBJSONFile(New ArrayList From {Row}))
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(Json, """quantity"":2,").Count)
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(Json, """qtyUnit"":""NOS"",").Count)
         Finish(Frm)
     End Sub
 

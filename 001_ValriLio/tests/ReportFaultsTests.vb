@@ -129,6 +129,20 @@ Public Class ReportFaultsTests
         Assert.DoesNotContain("?dt?", plbs.filestr)
     End Sub
 
+    ''' <summary>A party typed under Selected and then All chosen again: the register lists every party.</summary>
+    <Fact>
+    Public Sub GSTKREG_StockRegisterWithAllPartiesAfterAPartyWasTyped()
+        Invoice(False, "P-9", "10/05/2024", Supplier, 12, 50)
+        Dim Frm As New GSTKREG
+        Frm.Show()
+        Frm.RdGIOReg.Checked = True
+        Frm.RdPSSel.Checked = True : Frm.TxtPartyNm.Text = "LOCAL BUYER" : Frm.RdPSAll.Checked = True
+        plbs.filestr = ""
+        Frm.R_StkReg()
+        Frm.Close()
+        Assert.Contains("<td>P-9</td>", plbs.filestr)
+    End Sub
+
     <Fact>
     Public Sub GBATCHREP_BatchRegisterListsThePurchaseAndSale()
         Invoice(False, "P-8", "10/05/2024", Supplier, 12, 50)
@@ -220,6 +234,19 @@ Public Class ReportFaultsTests
     End Sub
 
     <Fact>
+    Public Sub GExport_CsvOfAnAdvanceLeavesAServicesQuantityEmptyLikeTheWorkbook()
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GGOODS (SRNO,NAME,GSTRT,GTYPE,GTYPESTR1) VALUES (2,'REPAIR SERVICE',18,1,'S')", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GADVANCE (SRNO,ENTFLAG,DOCNO,DOCDATE,PARTY,AMOUNT,GOODSYN) VALUES (1,1,'A-1',20240515," & Local & ",1180,1)", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GADVNDET (SRNO,SLINK,GOODS,QTY,RATE,GROSSWOTAX,GSTRATE,IGST,CGST,SGST,CESS,[DATE]) VALUES (1,1,2,4,250,1000,18,0,90,90,0,20240515)", False)
+        Dim Frm As New GExport
+        Frm.Show()
+        Frm.RdCSV.Checked = True : Frm.RdAnnaul.Checked = True : Frm.ChkPrintServQ.Checked = False
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+        Assert.Contains(",REPAIR SERVICE,,,250,1000,18,", File.ReadAllText(Path.Combine(Root, "ADVREC.CSV")))
+    End Sub
+
+    <Fact>
     Public Sub GEXPORTG4_QuarterPurchasesGoIntoTheGSTR4Workbook()
         Invoice(False, "P-41", "10/05/2024", Supplier, 4, 250)
         ' The registered supplier's invoice is of type B2B (GPurcSale's type list does not offer it yet).
@@ -238,6 +265,26 @@ Public Class ReportFaultsTests
         Assert.Equal("27BBBBB1111B1Z5", CStr(Sheet.Cells(7, 2).Value))
         Assert.Equal("P-41", CStr(Sheet.Cells(7, 3).Value))
         Assert.Equal("1000.00", CStr(Sheet.Cells(7, 10).Value))
+    End Sub
+
+    <Fact>
+    Public Sub GEXPORTG4_CreditNoteAtTwoRatesAddsBothToTheSummaryTaxable()
+        Dim Dt As String = Tool.GetValue(Tool.structY.Con, "SELECT [DATE] FROM GPURCH WHERE SRNO = " & Invoice(False, "P-42", "10/05/2024", Supplier, 1, 100), True).ToString
+        ' A credit note of the supplier with a line of 100 at 5% and one of 200 at 18%.
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GPURCH (SRNO,ENTFLAG,INVCTYPESTR,PARTY,PSTATE,BTYPE,[DATE],BILL,AMOUNT) VALUES (90,2,'E'," & Supplier & ",'MAHARASHTRA',1,'" & Dt & "','CN-1',341)", True, True, " SRNO=90")
+        For Each L In {New Object() {91, 5, 100}, New Object() {92, 18, 200}}
+            Tool.DBQuery(Tool.structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,TYPE,SLINK,[DATE],GSTRATE,GROSSWOTAX) VALUES (" & L(0) & "," & Transactions.RET_PURC & "," & Transactions.G_IN & ",90,'" & Dt & "'," & L(1) & "," & L(2) & ")", True, True, " SRNO=" & L(0))
+        Next
+        Dim Frm As New GEXPORTG4
+        Frm.Show()
+        Frm.RdExcel.Checked = True : Frm.ChkAll2.Checked = True
+        Frm.CboQuarter.SelectedIndex = 0
+        Frm.BtnExport4.PerformClick()
+        Frm.Close()
+        Dim Book As New Microsoft.Office.Interop.Excel.Application
+        Book.Workbooks.Open(Path.Combine(Root, "GSTR4GOV_" & Frm.CboQuarter.Text & ".xls"))
+        ' The summary's row of unregistered credit notes (the supplier has no GREGID): taxable value of both rates.
+        Assert.Equal(300.0, Val(Book.Workbooks.Item(1).Worksheets("summary").Cells(21, 6).Value & ""))
     End Sub
 
     <Fact>
@@ -313,6 +360,22 @@ Public Class ReportFaultsTests
         Frm.Close()
         Assert.Contains(Dialogs.Shown, Function(S) S.Contains("Data Rectification completed"))
         Assert.DoesNotContain(Dialogs.Shown, Function(S) S.Contains("no such table"))
+    End Sub
+
+    <Fact>
+    Public Sub DataRectify_SaleTdsOfAnotherCategoryPostsNoLedgerRow()
+        Dim Tds As Integer = Account("TDS RECEIVABLE", Transactions.T_EXPENSE, "", "")
+        ' Sale 1 of category None, then sale 2 of category Reverse Charge with a TDS figure,
+        ' which GPurcSale posts nowhere (it posts TDS for categories 3 to 5 only).
+        For Each Row In {"1,'S-1'," & Local & ",1,0,0,1000,90,90,1180", "2,'S-2'," & Supplier & ",2,50," & Tds & ",500,45,45,590"}
+            Tool.DBQuery(Tool.structY.Con, "INSERT INTO GSALE (SRNO,BILL,PARTY,CATEGORY,TAMT,TDSAC,AMTAFTDISC,CGST,SGST,AMOUNT,TRADACC,[DATE],ENTFLAG,BTYPE,CNCLFLG) VALUES (" & Row & "," & SalesAc & ",'20240610',1,1,'N')", False)
+        Next
+        Tool.UpdtDBNullField(Tool.structY.Con, "GSALE")
+        Dim Frm As New DataRectify
+        Frm.Show()
+        Run(Frm, "Rct_GPsUpDt", 0, False)
+        Frm.Close()
+        Assert.Equal("0", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM LEDGER WHERE LINK = 2 AND (DBACC = " & Local & " OR CRACC = " & Local & ")", True))
     End Sub
 
     <Fact>

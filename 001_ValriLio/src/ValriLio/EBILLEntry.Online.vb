@@ -31,9 +31,10 @@ Partial Public Class EBILLEntry
 
     ''' <summary>Shows the bill TabId in the entry panel, its goods in the item grid.</summary>
     Private Sub MASTERSHOWRECORD()
+        Dim Cmd As OleDbCommand = Nothing, Rd As OleDbDataReader = Nothing
         Try
-            Dim Cmd As New OleDbCommand("SELECT * FROM " & MasterTable & " WHERE TABID=" & TabId, structY.Con)
-            Dim Rd As OleDbDataReader = Cmd.ExecuteReader
+            Cmd = New OleDbCommand("SELECT * FROM " & MasterTable & " WHERE TABID=" & TabId, structY.Con)
+            Rd = Cmd.ExecuteReader
             If Rd.Read Then
                 cmbSupplyType.SelectedIndex = IIf(Rd("SUPTYPE").ToString = "I", 2, 1)
                 cmbDocType.Text = Rd("DOCTYPE").ToString
@@ -57,6 +58,7 @@ Partial Public Class EBILLEntry
             End If
             DisposeCmd(Cmd, Rd)
         Catch
+            DisposeCmd(Cmd, Rd)
         End Try
         ' The goods with their quantity, HSN and unit, which the save writes back.
         Dim DCmd As New OleDbCommand("SELECT PRODNAME,NETVAL,GSTRATE,IRATE,IAMT,CRATE,CAMT,SRATE,SAMT,CERATE,CEAMT,TGSVAL,TABID,INVOICEID,PRODCODE,PRODUNIT,PRODQTY FROM " & DataTable & " WHERE INVOICEID = ? ORDER BY TABID", structY.Con)
@@ -72,9 +74,10 @@ Partial Public Class EBILLEntry
         Dim xTable As String = IIf(IsSale, "GSALE", "GPURCH")
         ClearText(Me, pnlMEntry)
         TabId = 0
+        Dim Cmd As OleDbCommand = Nothing, Rd As OleDbDataReader = Nothing
         Try
-            Dim Cmd As New OleDbCommand("SELECT * FROM " & xTable & " WHERE SRNO=" & xInvId, structY.Con)
-            Dim Rd As OleDbDataReader = Cmd.ExecuteReader
+            Cmd = New OleDbCommand("SELECT * FROM " & xTable & " WHERE SRNO=" & xInvId, structY.Con)
+            Rd = Cmd.ExecuteReader
             If Rd.Read Then
                 cmbSupplyType.SelectedIndex = IIf(EWBSUPPLYFLAG = EwayBillSupplyFlag.Oneway Or EWBSUPPLYFLAG = EwayBillSupplyFlag.OnewayCrNote, 1, 2)
                 cmbDocType.Text = IIf(EWBSUPPLYFLAG >= EwayBillSupplyFlag.OnewayCrNote, "Credit Note", "Tax Invoice")
@@ -103,6 +106,7 @@ Partial Public Class EBILLEntry
             End If
             DisposeCmd(Cmd, Rd)
         Catch
+            DisposeCmd(Cmd, Rd)
         End Try
         ' The goods of the invoice, one row each, as EBILLDATA keeps them.
         Dim xItems As New DataTable
@@ -252,6 +256,7 @@ Partial Public Class EBILLEntry
             End If
             DisposeCmd(Cmd, Rd)
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
     End Sub
 

@@ -27,7 +27,7 @@ Partial Module EWayModule
                 End If
                 sFilename = "EWBGOV.xlsm"
                 ' A missing template only shows a message. The copy below then throws inside this
-                ' Try, and the Open step reports the error and returns an empty string.
+                ' Try, and its error is shown before an empty string is returned.
                 If Not (My.Computer.FileSystem.FileExists(BLANKXLSPATH & "\" & sFilename)) Then
                     MsgBox("RETURN File Blank Excel Sheet Not Exist ..." & vbCrLf & "Location : " & BLANKXLSPATH & "\" & sFilename, MsgBoxStyle.Information)
                 End If
@@ -39,6 +39,8 @@ Partial Module EWayModule
                     My.Computer.FileSystem.CopyFile(BLANKXLSPATH & "\" & sFilename, FullFilename)
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Information)
+                Return ""
             End Try
 
             Try
@@ -154,9 +156,10 @@ Partial Module EWayModule
                 Dim supplyType As String = "", subSupType As String = "", TransType As String = "", docType As String = "", vehicleType As String = ""
                 For K = 0 To arrItmRec.Count - 1
                     PrgBar.ShowProgress()
-                    ' These variables live outside the loop. If anything here throws, the fields
-                    ' not yet set keep the previous invoice's values.
+                    ' These variables live outside the loop. They are cleared for each invoice, so a
+                    ' failure here leaves them empty instead of the previous invoice's values.
                     Try
+                        supplyType = "" : subSupType = "" : docType = "" : TransType = "" : tmpstr1 = "" : tmpstr2 = "" : vehicleType = ""
                         ' Any value other than "I", in any case, is written as Outward.
                         supplyType = IIf(arrItmRec(K)(4).ToString.ToUpper = "I", "Inward", "Outward")
                         subSupType = GetSubSupplyTypeText(arrItmRec(K)(5))
@@ -339,12 +342,17 @@ Partial Module EWayModule
             ' The workbook is saved in Finally, so it is kept even after an error while filling
             ' it. Close(False) runs after Save and does not prompt again.
             If Not (IsNothing(objBook)) Then
-                objBook.Save()
+                Try
+                    objBook.Save()
+                Catch ex As Exception
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+                End Try
                 objBook.Close(False)
                 objBooks.Close()
             End If
             ' Quits the Excel instance this method started.
             If Not (IsNothing(objExcel)) Then objExcel.Quit()
+            objSheet = Nothing : objBook = Nothing : objBooks = Nothing : objExcel = Nothing : GC.Collect() : GC.WaitForPendingFinalizers()
         End Try
         ' The progress form is closed after Excel has quit, whether or not the export succeeded.
         PrgBar.Close()
