@@ -15,11 +15,11 @@ Partial Public Class ReportForm4
     ''' rows were gathered.
     ''' </summary>
     Private Sub ExportToExcel()
+        Dim xlApp As Excel.Application = Nothing
         Try
             Dim FileName As String = IIf(RadioButtonFilteredFieldAdv.Checked = True, ComboBoxFieldAdv.Text, IIf(RadioButtonAllFiles.Checked = True, cbFileNameAdv.Text, StringTable.GetString4017()))
             Dim FileNameFullPath As String = DataHelpers.ReportFolder & StringTable.StringAt17964() & DataHelpers.SettingsStore(DataHelpers.FirstSettingKey) & StringTable.CachedText1435() & FileName & StringTable.OutputFileSuffix()
             Dim TemplateFileName As String = DataHelpers.TemplateFolder & StringTable.StringAt17965()
-            Dim xlApp As New Excel.Application
             Dim xlWorkBook As Excel.Workbook = Nothing
             Dim xlWorkSheet As Excel.Worksheet = Nothing
             ' Ind is the sheet row: rows 1 and 2 hold the header values, and it is reset to 6
@@ -39,6 +39,7 @@ Partial Public Class ReportForm4
             ' The workbook is opened only in Excel mode; in text mode xlWorkBook and xlWorkSheet
             ' stay Nothing and must not be touched.
             If RadioButtonTwo.Checked = True Then
+                xlApp = New Excel.Application
                 xlApp.Workbooks.Open(TemplateFileName)
                 xlWorkBook = xlApp.Workbooks(1)
             End If
@@ -129,7 +130,7 @@ Partial Public Class ReportForm4
                                 ' amounts whose matching flag column is above 0, e.g. 100 + 20
                                 ' with flag1 = 1, amount1 = 5 and flag2 = 0, amount2 = 7 gives
                                 ' 125. If a read throws partway, Row(7) keeps the partial sum, or
-                                ' Nothing if this first line fails.
+                                ' Nothing if this first line fails, and the record is logged.
                                 Row(7) = DR(StringTable.GetStringSlot2501()) + DR(StringTable.DecodedText3294())
                                 For i = 1 To 5
                                     If DR(StringTable.GetStringSlot2491() & i) > 0 And DR(StringTable.AmountColumnPrefix() & i) <> 0 Then
@@ -137,7 +138,7 @@ Partial Public Class ReportForm4
                                     End If
                                 Next
                             Catch ex As Exception
-
+                                My.Computer.FileSystem.WriteAllText(LogFileName, DR(StringTable.GetStringSlot2395()).ToString & ": " & ex.Message & StringTable.CachedText1528(), True)
                             End Try
                             Row(9) = DR(StringTable.AmountColumn9())
                             Row(10) = DR(StringTable.AmountColumn10())
@@ -192,7 +193,7 @@ Partial Public Class ReportForm4
                                     End If
                                 Next
                             Catch ex As Exception
-
+                                My.Computer.FileSystem.WriteAllText(LogFileName, DR(StringTable.GetStringSlot2395()).ToString & ": " & ex.Message & StringTable.CachedText1528(), True)
                             End Try
                             Row(9) = DR(StringTable.AmountColumn9())
                             Row(10) = DR(StringTable.AmountColumn10())
@@ -274,13 +275,14 @@ Partial Public Class ReportForm4
                     End If
                     xlWorkSheet.SaveAs(FileNameFullPath)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
                 End Try
                 Try
                     ' Closing the workbook and quitting Excel ends the Interop instance started
                     ' above; errors here are ignored.
                     xlWorkBook.Close()
                     xlApp.Quit()
+                    xlApp = Nothing
                 Catch ex As Exception
 
                 End Try
@@ -310,6 +312,15 @@ Partial Public Class ReportForm4
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Finally
+            If xlApp IsNot Nothing Then
+                Try
+                    xlApp.DisplayAlerts = False
+                    xlApp.Quit()
+                Catch ex As Exception
+
+                End Try
+            End If
         End Try
 
     End Sub

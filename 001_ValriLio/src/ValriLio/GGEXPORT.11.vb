@@ -62,13 +62,12 @@ Partial Public Class GGEXPORT
     End Sub
 
     Private Sub ANX2Data()
+        Dim ApplV As Excel.Application = Nothing
         Try
             Dim Periods As String = IIf(RdQtr.Checked = True, CboQrt.Text, IIf(RdMonthly.Checked = True, CboMonth.Text, "Annual"))
             ' The output name carries the company GSTIN and the period text.
             Dim FNM As String = REPORTPATH & "\ANX2_" & CompArr(CGSTNO) & "_" & Periods & ".xls"
             Dim SFNM As String = BLANKXLSPATH & "\ANX2GOV.xls"
-            '-- OPEN EXCEL
-            Dim ApplV As Excel.Application = New Excel.ApplicationClass
             Dim ApplW As Excel.Workbook = Nothing
             Dim AppLS As Excel.Worksheet = Nothing
             Dim I As Integer = 1
@@ -84,6 +83,8 @@ Partial Public Class GGEXPORT
 
             Dim Wh, Wh2 As String : Wh = "" : Wh2 = ""
             If RdExcel.Checked = True Then
+                '-- OPEN EXCEL
+                ApplV = New Excel.ApplicationClass
                 ApplV.Workbooks.Open(SFNM)
                 ApplW = ApplV.Workbooks.Item(1)
             End If
@@ -173,7 +174,8 @@ Partial Public Class GGEXPORT
                                 ' allowance amounts whose rate ALGRT is above zero and whose
                                 ' amount is nonzero. For example, 1000 + 0.40 + an allowance of 50
                                 ' at a positive rate gives 1050.40. If a column read throws,
-                                ' arr2(7) keeps whatever partial sum was reached.
+                                ' arr2(7) keeps whatever partial sum was reached and the document
+                                ' is logged to the error file.
                                 arr2(7) = DR2("AMTAFTDISC") + DR2("RNDOFF")
                                 j = 1
                                 Do
@@ -182,7 +184,8 @@ Partial Public Class GGEXPORT
                                     End If
                                     j += 1
                                 Loop While j <= 5
-                            Catch
+                            Catch ex As Exception
+                                My.Computer.FileSystem.WriteAllText(ErrFileNm, "PURCREG : Taxable value not read in Document No.: '" & DR2("BILL").ToString & "' : " & ex.Message & vbCrLf, True)
                             End Try
                             arr2(9) = DR2("IGST")
                             arr2(10) = DR2("CGST")
@@ -231,7 +234,8 @@ Partial Public Class GGEXPORT
                                     End If
                                     j += 1
                                 Loop While j <= 5
-                            Catch
+                            Catch ex As Exception
+                                My.Computer.FileSystem.WriteAllText(ErrFileNm, "PURCREG : Taxable value not read in Document No.: '" & DR2("BILL").ToString & "' : " & ex.Message & vbCrLf, True)
                             End Try
                             arr2(9) = DR2("IGST")
                             arr2(10) = DR2("CGST")
@@ -298,11 +302,13 @@ Partial Public Class GGEXPORT
                     ' Removes an earlier export for the same GSTIN and period before saving.
                     If My.Computer.FileSystem.FileExists(FNM) = True Then My.Computer.FileSystem.DeleteFile(FNM)
                     AppLS.SaveAs(FNM)
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
                 End Try
                 Try
                     ApplW.Close()
                     ApplV.Quit()
+                    ApplV = Nothing
                 Catch
                 End Try
             Else
@@ -321,6 +327,9 @@ Partial Public Class GGEXPORT
             If My.Computer.FileSystem.FileExists(ErrFileNm) = True Then Shell("notepad """ & ErrFileNm & """", AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If ApplV IsNot Nothing Then
+                Try : ApplV.Quit() : Catch : End Try
+            End If
         End Try
     End Sub
 End Class
