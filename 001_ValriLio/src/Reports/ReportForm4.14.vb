@@ -12,13 +12,14 @@ Partial Public Class ReportForm4
     Inherits System.Windows.Forms.Form
 
     Private Sub ExportToExcel2()
+        Dim MyExcel As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim wb As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim ws As Microsoft.Office.Interop.Excel.Worksheet = Nothing
         Try
             Dim MyPath As String = DataHelpers.ReportPath & StringTable.StringAt18013() & DataHelpers.SettingsStore(DataHelpers.CurrentIndex) & StringTable.CachedText1435() & HeaderTextBox.Text & StringTable.PlaceholderText()
             Dim MyPath_t As String = DataHelpers.TemplatePath & StringTable.StringAt18014()
             ' Excel is started in both modes, so both branches below call Quit.
-            Dim MyExcel As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.ApplicationClass()
-            Dim wb As Microsoft.Office.Interop.Excel.Workbook = Nothing
-            Dim ws As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+            MyExcel = New Microsoft.Office.Interop.Excel.ApplicationClass()
             Dim RowIndex As Integer = 5
             Dim FileReport As String = StringTable.DefaultReportText()
             Dim Pathfile As String = MyPath.Replace(StringTable.PlaceholderText(), StringTable.GetCachedString2867())
@@ -38,14 +39,14 @@ Partial Public Class ReportForm4
                     CallByName(ws.Cells(3, StringTable.CachedText1436()), StringTable.CellPropertyName(), CallType.Let, DataHelpers.HeaderLabel1)
                     CallByName(ws.Cells(3, StringTable.CachedText1434()), StringTable.CellPropertyName(), CallType.Let, DataHelpers.HeaderLabel2)
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
             End If
             'header
             LoadTotals(ReportX, ReportY)
             Try
-                If RadioButtonOne.Checked Then
+                If RadioButtonOne.Checked AndAlso My.Computer.FileSystem.FileExists(Pathfile) Then
                     My.Computer.FileSystem.DeleteFile(Pathfile)
                 End If
                 ' The text file at Pathfile is rewritten in both modes. Any failure in this block
@@ -114,7 +115,7 @@ Partial Public Class ReportForm4
                     End If
                     ws.SaveAs(MyPath)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
                 End Try
                 Try
                     wb.Close()
@@ -147,6 +148,15 @@ Partial Public Class ReportForm4
 
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try
+                If wb IsNot Nothing Then wb.Close(False)
+                If MyExcel IsNot Nothing Then MyExcel.Quit()
+            Catch exClose As Exception
+
+            End Try
+            If ws IsNot Nothing Then ReleaseComObject(ws)
+            If wb IsNot Nothing Then ReleaseComObject(wb)
+            If MyExcel IsNot Nothing Then ReleaseComObject(MyExcel)
         End Try
     End Sub
 

@@ -11,13 +11,13 @@ Partial Public Class GGEXPORT
     ''' </summary>
     Private Sub GSTR4ANNUALData()
         Dim Str As String = ""
+        Dim App As Excel.Application = Nothing
 
         Try
             ' Named after CompArr(CGSTNO), so each company gets its own annual file.
             Dim TargetFile As String = REPORTPATH & "\G4ANNUAL_" & CompArr(CGSTNO) & ".xls"
             Dim BlankFile As String = BLANKXLSPATH & "\G4YearGovxl.xls"
 
-            Dim App As New Excel.Application
             Dim wBk As Excel.Workbook = Nothing
             Dim wSh As Excel.Worksheet = Nothing
             ' Data rows on each section sheet start at row 7, and each section resets this before
@@ -49,6 +49,7 @@ Partial Public Class GGEXPORT
             If RdExcel.Checked = True Then
                 ' The template is opened here and later saved under TargetFile. The template file
                 ' itself is not saved.
+                App = New Excel.Application
                 App.Workbooks.Open(BlankFile)
                 wBk = App.Workbooks(1)
                 ' Errors on the Home sheet are ignored, so the sections below still run.
@@ -692,12 +693,14 @@ Partial Public Class GGEXPORT
                     ' Any earlier file at TargetFile is removed before saving.
                     If My.Computer.FileSystem.FileExists(TargetFile) Then My.Computer.FileSystem.DeleteFile(TargetFile)
                     wSh.SaveAs(TargetFile)
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
                 End Try
                 Try
                     wBk.Close()
                     ' Quitting ends the Excel instance started for this export.
                     App.Quit()
+                    App = Nothing
                 Catch
                 End Try
             Else
@@ -733,6 +736,9 @@ Partial Public Class GGEXPORT
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If App IsNot Nothing Then
+                Try : App.Quit() : Catch : End Try
+            End If
         End Try
     End Sub
 

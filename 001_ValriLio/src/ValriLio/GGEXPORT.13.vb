@@ -255,6 +255,7 @@ Partial Public Class GGEXPORT
     ''' REPORTPATH\CMP08_GSTIN_quarter as a sheet (template CMP08.xls) or a CSV file.
     ''' </summary>
     Private Sub GSTRCMP8Data()
+        Dim App As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
             Dim FNM As String = REPORTPATH & "\CMP08_" & CompArr(CGSTNO) & "_" & CboQrt.Text & IIf(RdExcel.Checked, ".xls", ".csv")
             Dim OutArr(5) As Double, InArr(5) As Double
@@ -269,7 +270,7 @@ Partial Public Class GGEXPORT
             xRows.Add(New Object() {3, "Tax Payable(1 + 2)", TotArr})
             If My.Computer.FileSystem.FileExists(FNM) Then My.Computer.FileSystem.DeleteFile(FNM)
             If RdExcel.Checked Then
-                Dim App As New Microsoft.Office.Interop.Excel.Application
+                App = New Microsoft.Office.Interop.Excel.Application
                 App.Workbooks.Open(BLANKXLSPATH & "\CMP08.xls")
                 Dim wSh As Microsoft.Office.Interop.Excel.Worksheet = App.Workbooks(1).Worksheets(1)
                 wSh.Cells(1, 2).VALUE = CompArr(CGSTNO) : wSh.Cells(1, 4).VALUE = CurrYear & "-" & Mid(CStr(CurrYear + 1), 3, 2) : wSh.Cells(1, 6).VALUE = CboQrt.Text
@@ -280,7 +281,7 @@ Partial Public Class GGEXPORT
                     Next
                 Next
                 App.Workbooks(1).SaveAs(FNM)
-                App.Workbooks(1).Close() : App.Quit()
+                App.Workbooks(1).Close() : App.Quit() : App = Nothing
             Else
                 My.Computer.FileSystem.WriteAllText(FNM, "Sr no.,Description,Value,Integrated tax,Central Tax,State/UT tax,Cess" & vbCrLf, False)
                 For Each xRow As Object In xRows
@@ -301,6 +302,9 @@ Partial Public Class GGEXPORT
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If App IsNot Nothing Then
+                Try : App.Quit() : Catch : End Try
+            End If
         End Try
     End Sub
 
