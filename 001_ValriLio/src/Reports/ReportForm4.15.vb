@@ -103,17 +103,19 @@ Partial Public Class ReportForm4
                                     index = rows.Count - 1
                                 End If
 
-                                ' For this type the stored rate is set to 0, so the tax amounts
-                                ' written for its line items come out as zero.
-                                If typeText = StringTable.DecodedText3241() Then
-                                    rows(index)(0) = 0.0
-                                End If
                                 ' The sum slots start as Nothing. Under late binding, adding a
                                 ' number to Nothing yields the number, so the first row of a group
                                 ' needs no zero set beforehand.
                                 rows(index)(1) += detailReader(StringTable.GetStringSlot2460())
                                 rows(index)(2) += detailReader(StringTable.GetStringSlot2476())
                             Loop
+                            ' For this type the stored rate is set to 0, so the tax amounts
+                            ' written for its line items come out as zero.
+                            If typeText = StringTable.DecodedText3241() Then
+                                For index = 0 To rows.Count - 1
+                                    rows(index)(0) = 0.0
+                                Next
+                            End If
                             detailReader.Close()
                             detailCommand.Dispose()
                         End If
@@ -184,9 +186,9 @@ Partial Public Class ReportForm4
                                 ' Restarting the count at a group boundary lets the first document
                                 ' of each group go out without the leading separator.
                                 itemCount = 0
+                                level += 1
                             End If
 
-                            level += 1
                             indent = Space(level * 2)
                             indent = IIf(indented = True, indent, indent.Trim)
                             ' The separator text goes before every document block except the first
@@ -313,10 +315,10 @@ Partial Public Class ReportForm4
                             If rows.Count > 0 Then
                                 writer.Write(indent & StringTable.GetStringSlot2483() &
                                          IIf(indented = True, StringTable.CachedText1528(), StringTable.EmptyText()))
+                                level -= 1
+                                indent = Space(level * 2)
+                                indent = IIf(indented = True, indent, indent.Trim)
                             End If
-                            level -= 1
-                            indent = Space(level * 2)
-                            indent = IIf(indented = True, indent, indent.Trim)
 
                             writer.Write(indent & StringTable.GetStringSlot2359() &
                                          IIf(indented = True, StringTable.CachedText1528(), StringTable.EmptyText()))
@@ -334,6 +336,8 @@ Partial Public Class ReportForm4
                     ' writing threw, so the steps match the count used for Maximum.
                     App.Forms2.MainForm.ProgressWindow().StepProgress()
                 Catch
+                    If detailReader IsNot Nothing AndAlso Not detailReader.IsClosed Then detailReader.Close()
+                    If detailCommand IsNot Nothing Then detailCommand.Dispose()
                 End Try
             Loop
             mainReader.Close()
