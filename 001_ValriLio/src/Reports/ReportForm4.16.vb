@@ -43,6 +43,7 @@ Partial Public Class ReportForm4
                         If secRead(StringTable.StringAt6520()).ToString <> StringTable.GetString1018() Then
                             secCmd1 = New OleDb.OleDbCommand(StringTable.StringAt7187() & BalanceTools.Choice81 & StringTable.StringAt7263() & secRead(StringTable.GetStringSlot2343()) & StringTable.GetStringSlot2341(), DataHelpers.ConnectionHolder2.connectionString)
                             secRead1 = secCmd1.ExecuteReader()
+                            Try
                             While secRead1.Read()
                                 ' Each entry has three slots: 0 holds the grouping value from
                                 ' GetStringSlot2502, 1 holds summed GetStringSlot2460, and 2 holds
@@ -67,8 +68,10 @@ Partial Public Class ReportForm4
                                 SumOfPeopleList(count1)(1) += secRead1(StringTable.GetStringSlot2460())
                                 SumOfPeopleList(count1)(2) += secRead1(StringTable.GetStringSlot2476())
                             End While
+                            Finally
                             secRead1.Close()
                             secCmd1.Dispose()
+                            End Try
                         End If
                         ' This runs after the per-person totals are gathered and before any output
                         ' for the record.
@@ -209,7 +212,9 @@ Partial Public Class ReportForm4
                     ' the step.
                     App.Forms2.MainForm.ProgressForm().PerformStep()
                 Catch ex As Exception
-
+                    secRead.Close()
+                    secCmd.Dispose()
+                    Throw
                 End Try
             End While
 
@@ -231,8 +236,8 @@ Partial Public Class ReportForm4
             End If
             App.Forms2.MainForm.ProgressForm().Close()
         Catch ex As Exception
-            ' Errors outside the per-row handling end the section with a message, and TABStr is
-            ' returned as received unless it was already changed.
+            ' Errors that reach the per-row handling or occur outside it end the section with a
+            ' message, and TABStr is returned as received unless it was already changed.
             MsgBox(StringTable.StringAt18036() & Err.Description)
         End Try
         Return TABStr
