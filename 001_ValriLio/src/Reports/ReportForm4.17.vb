@@ -112,6 +112,10 @@ Partial Public Class ReportForm4
                     End If
                     App.Forms2.MainForm.BP().b()
                 Catch ex As Exception
+                    If detailReader IsNot Nothing AndAlso Not detailReader.IsClosed Then detailReader.Close()
+                    If detailCommand IsNot Nothing Then detailCommand.Dispose()
+                    Global.App.Forms.DataHelpers.CloseCommand(command, reader, Nothing)
+                    Throw
                 End Try
             End While
             ' The invoice reader is closed before the credit queries reuse command and reader.
@@ -143,6 +147,8 @@ Partial Public Class ReportForm4
 
                     If include Then
                         code = Me.NormalizeCode(reader(StringTable.GetStringSlot2417))
+                        Dim descriptionId As Integer = Global.App.Forms.DataHelpers.QueryScalar(Global.App.Forms.DataHelpers.Db.connectionString, StringTable.StringAt17751 & reader(StringTable.GetStringSlot2366), True)
+                        description = IIf(descriptionId > 0, Global.App.Forms.DataHelpers.QueryScalar(Global.App.Forms.DataHelpers.DataConnection.connectionString, StringTable.CachedText1527 & descriptionId, True), StringTable.EmptyText)
 
                         ' A value of 1 takes the totals from the header row itself. Any other
                         ' value reads them line by line from the detail query.
@@ -187,6 +193,7 @@ Partial Public Class ReportForm4
                         Else
                             Dim lineCommand As OleDbCommand = New OleDbCommand(StringTable.DetailQueryPrefix & Global.App.Forms.BalanceTools.Choice88 & StringTable.StringAt17753 & Global.App.Forms.BalanceTools.Choice10 & StringTable.StringAt7263 & reader(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, Global.App.Forms.DataHelpers.Db.connectionString)
                             Dim lineReader As OleDbDataReader = lineCommand.ExecuteReader
+                            Try
                             While lineReader.Read
                                 index = -1
                                 For i As Integer = 0 To rows.Count - 1
@@ -202,13 +209,18 @@ Partial Public Class ReportForm4
                                     rows(index)(2) += lineReader(StringTable.GetStringSlot2476)
                                 End If
                             End While
+                            Finally
                             Global.App.Forms.DataHelpers.CloseCommand(lineCommand, lineReader, Nothing)
+                            End Try
                         End If
 
                     End If
                 End While
                 Global.App.Forms.DataHelpers.CloseCommand(command, reader, Nothing)
             Catch
+                If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+                If command IsNot Nothing Then command.Dispose()
+                Throw
             End Try
 
             ' Credit notes pass the same filter as invoices but subtract. A group first created
@@ -233,6 +245,8 @@ Partial Public Class ReportForm4
 
                     If include Then
                         code = Me.NormalizeCode(reader(StringTable.GetStringSlot2417))
+                        Dim descriptionId As Integer = Global.App.Forms.DataHelpers.QueryScalar(Global.App.Forms.DataHelpers.Db.connectionString, StringTable.StringAt17751 & reader(StringTable.GetStringSlot2366), True)
+                        description = IIf(descriptionId > 0, Global.App.Forms.DataHelpers.QueryScalar(Global.App.Forms.DataHelpers.DataConnection.connectionString, StringTable.CachedText1527 & descriptionId, True), StringTable.EmptyText)
 
                         If reader(StringTable.LocalizedText7601) = 1 Then
                             index = -1
@@ -251,7 +265,7 @@ Partial Public Class ReportForm4
                                 Dim kind As String = Global.App.Forms.DataHelpers.QueryScalar(Global.App.Forms.DataHelpers.Db.connectionString, StringTable.StringAt18040 & reader(StringTable.GetStringSlot2366), True)
 
                                 If lookupId > 0 Then
-                                    description = Global.App.Forms.DataHelpers.QueryScalar(Global.App.Forms.DataHelpers.DataConnection.connectionString, StringTable.CachedText1527 & reader(StringTable.LocalizedText7595), True)
+                                    description = Global.App.Forms.DataHelpers.QueryScalar(Global.App.Forms.DataHelpers.DataConnection.connectionString, StringTable.CachedText1527 & lookupId, True)
                                 Else
                                     description = StringTable.EmptyText
                                 End If
@@ -274,6 +288,7 @@ Partial Public Class ReportForm4
                         Else
                             Dim lineCommand As OleDbCommand = New OleDbCommand(StringTable.DetailQueryPrefix & Global.App.Forms.BalanceTools.Choice88 & StringTable.StringAt17753 & Global.App.Forms.BalanceTools.Choice09 & StringTable.StringAt7263 & reader(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, Global.App.Forms.DataHelpers.Db.connectionString)
                             Dim lineReader As OleDbDataReader = lineCommand.ExecuteReader
+                            Try
                             While lineReader.Read
                                 index = -1
                                 For i As Integer = 0 To rows.Count - 1
@@ -287,13 +302,18 @@ Partial Public Class ReportForm4
                                     rows(index)(2) -= lineReader(StringTable.GetStringSlot2476)
                                 End If
                             End While
+                            Finally
                             Global.App.Forms.DataHelpers.CloseCommand(lineCommand, lineReader, Nothing)
+                            End Try
                         End If
 
                     End If
                 End While
                 Global.App.Forms.DataHelpers.CloseCommand(command, reader, Nothing)
             Catch
+                If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+                If command IsNot Nothing Then command.Dispose()
+                Throw
             End Try
 
             'Stampo i risultati divisi per codice cliente

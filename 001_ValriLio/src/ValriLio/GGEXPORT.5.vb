@@ -533,6 +533,12 @@ Partial Public Class GGEXPORT
 
                                 If OPTYPE1 = True Then
                                     STATE = GetGState(SREADER!PSTATE)
+                                    Dim OPID As Integer = GetValue(structY.Con, "SELECT OPID FROM GSALE WHERE SRNO = " & SREADER!INVCTYPE, True)
+                                    If OPID > 0 Then
+                                        OPGSTNO = GetValue(structC.Con, "SELECT GSTNO FROM PARTY WHERE SRNO = " & OPID, True)
+                                    Else
+                                        OPGSTNO = ""
+                                    End If
                                     ' When GOODSYN is 1, the note's own rate and amount after
                                     ' discount are used as one line. Otherwise its item lines in
                                     ' GGOODDET are read.
@@ -551,13 +557,7 @@ Partial Public Class GGEXPORT
                                             ' The note's INVCTYPE is used as the SRNO of a GSALE
                                             ' row. That row's OPID and APRATE fill a new bucket's
                                             ' e-commerce GSTIN and applicable % slots.
-                                            Dim OPID As Integer = GetValue(structY.Con, "SELECT OPID FROM GSALE WHERE SRNO = " & SREADER!INVCTYPE, True)
                                             Dim APRate As Double = GetValue(structY.Con, "SELECT APRATE FROM GSALE WHERE SRNO = " & SREADER!INVCTYPE, True)
-                                            If OPID > 0 Then
-                                                OPGSTNO = GetValue(structC.Con, "SELECT GSTNO FROM PARTY WHERE SRNO = " & OPID, True)
-                                            Else
-                                                OPGSTNO = ""
-                                            End If
                                             ARR(0) = SREADER!GSTRATE
                                             ARR(3) = OPGSTNO
                                             ARR(4) = STATE
@@ -645,6 +645,12 @@ Partial Public Class GGEXPORT
 
                                 If OPTYPE1 = True Then
                                     STATE = GetGState(SREADER!PSTATE)
+                                    Dim OPID As Integer = GetValue(structY.Con, "SELECT OPID FROM GSALE WHERE SRNO = " & SREADER!INVCTYPE, True)
+                                    If OPID > 0 Then
+                                        OPGSTNO = GetValue(structC.Con, "SELECT GSTNO FROM PARTY WHERE SRNO = " & OPID, True)
+                                    Else
+                                        OPGSTNO = ""
+                                    End If
                                     If SREADER!GOODSYN = 1 Then
                                         I = -1
                                         For II = 0 To ItemTaxArr.Count - 1
@@ -657,13 +663,7 @@ Partial Public Class GGEXPORT
                                         If I = -1 Then
                                             Dim ARR(5)
                                             STATE = GetGState(SREADER!PSTATE)
-                                            Dim OPID As Integer = GetValue(structY.Con, "SELECT OPID FROM GSALE WHERE SRNO = " & SREADER!INVCTYPE, True)
                                             Dim APRate As Double = GetValue(structY.Con, "SELECT APRATE FROM GSALE WHERE SRNO = " & SREADER!INVCTYPE, True)
-                                            If OPID > 0 Then
-                                                OPGSTNO = GetValue(structC.Con, "SELECT GSTNO FROM PARTY WHERE SRNO = " & SREADER!OPID, True)
-                                            Else
-                                                OPGSTNO = ""
-                                            End If
                                             ARR(0) = SREADER!GSTRATE
                                             ARR(3) = OPGSTNO
                                             ARR(4) = STATE
