@@ -47,6 +47,7 @@ Partial Public Class ReportForm4
                 Dim command As New OleDb.OleDbCommand(StringTable.GetCachedString2947 & IIf(passIndex = 2, StringTable.CachedText1270, StringTable.CachedText1269) & StringTable.StringAt18045, DataHelpers.Db.connectionString)
                 Dim reader As OleDb.OleDbDataReader = command.ExecuteReader
                 Dim prefixValue As String
+                Try
                 While reader.Read
                     ' The prefix is looked up per row on DataConnection, a different connection
                     ' from the one the rows come from.
@@ -55,8 +56,11 @@ Partial Public Class ReportForm4
                     include = IIf(prefixValue = StringTable.GetString4043 = True Or prefixValue = StringTable.AltPrefix = True Or prefixValue = StringTable.ThirdPrefix = True, False, True)
                     items = New ArrayList
                     ' If any of these reads fails, the Catch leaves the failed field and the ones
-                    ' after it holding the previous row's values. On the first row they hold their
-                    ' declared defaults.
+                    ' after it holding the defaults set just below.
+                    invoiceType = 0
+                    typeCode = StringTable.EmptyText
+                    amount = 0
+                    flag = StringTable.GetString1102
                     Try
                         invoiceType = reader(StringTable.GetStringSlot2365).ToString
                         typeCode = reader(StringTable.GetStringSlot2367).ToString
@@ -129,6 +133,7 @@ Partial Public Class ReportForm4
                                 ' Choice09 in pass 2.
                                 Dim detailCommand As OleDb.OleDbCommand = New OleDb.OleDbCommand(StringTable.DetailQueryStart & BalanceTools.Choice88 & StringTable.StringAt18046 & BalanceTools.Choice89 & StringTable.DetailQueryMiddle & IIf(passIndex = 1, BalanceTools.Choice10, BalanceTools.Choice09) & StringTable.StringAt7263 & reader(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.Db.connectionString)
                                 Dim detailReader As OleDb.OleDbDataReader = detailCommand.ExecuteReader
+                                Try
                                 While detailReader.Read
                                     Dim detailEntry(2) As Object
                                     Dim lastIndex As Integer = items.Count - 1
@@ -153,7 +158,9 @@ Partial Public Class ReportForm4
                                     items(itemIndex)(1) += detailReader(StringTable.GetStringSlot2460)
                                     items(itemIndex)(2) += detailReader(StringTable.GetStringSlot2476)
                                 End While
+                                Finally
                                 DataHelpers.ReleaseReader(detailCommand, detailReader, Nothing)
+                                End Try
                             End If
                             Call AccumulateRecords(items, reader, Nothing)
                             ' Indent is two spaces per level, so level 3 gives six spaces. With
@@ -202,7 +209,9 @@ Partial Public Class ReportForm4
                                 itemCount = 0
                             End If
                             '開始寫入欄位資料
-                            level += 1
+                            ' Later records of the same group open at the level the previous record
+                            ' closed at.
+                            If itemCount = 0 Then level += 1
                             indent = Space(level * 2)
                             indent = IIf(pretty = True, indent, indent.Trim()) '縮排
                             writer.Write(indent & IIf(itemCount = 0, StringTable.EmptyText, StringTable.GetString1076) & StringTable.GetStringSlot2379 & IIf(pretty = True, StringTable.CachedText1528, StringTable.EmptyText))
@@ -224,9 +233,10 @@ Partial Public Class ReportForm4
                             End If
                             writer.Write(indent & StringTable.StringAt18027 & IIf(pretty = True, StringTable.CachedText1528, StringTable.EmptyText))
                             For itemIndex = 0 To items.Count - 1
-                                ' An error while writing one item is ignored. Output and level
-                                ' changes made before the failure stay in place, and the loop
-                                ' moves on to the next item.
+                                ' An error while writing one item is ignored. Output made before
+                                ' the failure stays in place, level is set to where the item would
+                                ' have left it, and the loop moves on to the next item.
+                                Dim itemLevel As Integer = level
                                 Try
                                     level += 1
                                     indent = Space(level * 2)
@@ -270,7 +280,9 @@ Partial Public Class ReportForm4
                                     End If
 
                                 Catch
-
+                                    level = IIf(itemIndex < items.Count - 1, itemLevel, itemLevel + 1)
+                                    indent = Space(level * 2)
+                                    indent = IIf(pretty = True, indent, indent.Trim()) '縮排
                                 End Try
                             Next
                             If items.Count > 0 Then
@@ -290,9 +302,11 @@ Partial Public Class ReportForm4
                     End If
                     App.Forms2.MainForm.ProgressForm.StepProgress()
                 End While
+                Finally
                 ' Each pass releases its own command and reader before the next pass opens a new
                 ' one.
                 DataHelpers.ReleaseReader(command, reader, Nothing)
+                End Try
             Next
             ' The final closing tokens are written only if the current group has at least one
             ' record. In that case the returned title becomes GetString1076 instead of the
