@@ -36,6 +36,8 @@ Partial Public Class ReportForm4
             Dim myReader1 As OleDbDataReader = Nothing
             Dim rec2 As OleDbCommand = Nothing
             Dim myReader2 As OleDbDataReader = Nothing
+            Dim MyLoRec As OleDbCommand = Nothing
+            Dim myLoReader As OleDbDataReader = Nothing
             Dim ArrPartInfo As New ArrayList
             Dim ArrInd As Integer = 0
             Dim IsExecute As Boolean = True
@@ -61,14 +63,15 @@ Partial Public Class ReportForm4
                     rec1 = New OleDbCommand(StringTable.GetCachedString2947() & IIf(blQx = 2, StringTable.CachedText1270(), StringTable.CachedText1269()) & StringTable.StringAt18045(), DataHelpers.ConnectionHolder2.connectionString)
                     myReader1 = rec1.ExecuteReader
                     Dim ObjectCode As String
-                    Dim MyLoRec As OleDbCommand
-                    Dim myLoReader As OleDbDataReader
                     Dim Arr_RC As Object()
 
                     While myReader1.Read
                         ObjectCode = DataHelpers.QueryScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString8613() & myReader1(StringTable.CachedString784()), True).ToString.Trim
                         IsExecute = IIf(ObjectCode = StringTable.GetString4043() Or ObjectCode = StringTable.CompareText2() Or ObjectCode = StringTable.CompareText3(), True, False)
 
+                        objDocTRANS = 0
+                        objActionTRANS = StringTable.DefaultText()
+                        dQtyTRANS = 0
                         Try
                             objDocTRANS = myReader1(StringTable.GetStringSlot2365()).ToString
                             objActionTRANS = myReader1(StringTable.GetStringSlot2367()).ToString
@@ -167,9 +170,9 @@ Partial Public Class ReportForm4
                                     lw.Write(mySpace + lv & StringTable.StringAt18051() & IIf(IsPrintToPDF, StringTable.CachedText1528(), StringTable.DefaultText()))
 
                                     NumRec += 1
+                                    IDent += 1
                                 End If
                                 'Part Name
-                                IDent += 1
                                 mySpace = Space(IDent * 2)
                                 mySpace = IIf(IsPrintToPDF, mySpace, mySpace.Trim)
                                 lw.Write(mySpace + DocumentNr_AFTER & StringTable.GetStringSlot2379() & IIf(IsPrintToPDF, StringTable.CachedText1528(), StringTable.DefaultText()))
@@ -247,7 +250,7 @@ Partial Public Class ReportForm4
                                         End If
 
                                     Catch ex As Exception
-
+                                        Throw
                                     End Try
                                 Next
 
@@ -278,11 +281,14 @@ Partial Public Class ReportForm4
                     DataHelpers.CloseReader(rec1, myReader1, Nothing)
                 Next
             Catch ex As Exception
+                If myLoReader IsNot Nothing Then DataHelpers.CloseReader(MyLoRec, myLoReader, Nothing)
+                If myReader1 IsNot Nothing Then DataHelpers.CloseReader(rec1, myReader1, Nothing)
+                Throw
             End Try
 
 
-            ' This runs even when the inner Try swallowed an exception part-way, so the closing
-            ' line and the return value still reflect whatever was written.
+            ' This runs only when every record was read without an exception, so the closing
+            ' line and the return value reflect whatever was written.
             If wgr > 0 Then
                 IDent -= 1
                 mySpace = Space(IDent * 2)
@@ -293,6 +299,7 @@ Partial Public Class ReportForm4
             End If
             MainForm.ProgressForm().Close()
         Catch ex As Exception
+            MainForm.ProgressForm().Close()
             MsgBox(StringTable.StringAt18052() + Err.Description)
         End Try
 
