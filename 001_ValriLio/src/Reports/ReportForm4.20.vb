@@ -121,7 +121,7 @@ Partial Public Class ReportForm4
                                 pad = IIf(indented, pad, pad.Trim)
                                 writer.Write(pad + StringTable.GetStringSlot2379 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyString))
 
-                                Select Case groupTitle
+                                Select Case Val(groupTitle)
                                     Case 8
                                         groupTitle = IIf(currentGroup = StringTable.SpecialGroupKey, StringTable.GetCachedString2705, StringTable.GetStringSlot2373)
                                     Case Else
@@ -209,6 +209,8 @@ Partial Public Class ReportForm4
                     ' it can reach the row count set above.
                     MainForm.ProgressForm.StepProgress()
                 Catch
+                    If detailReader IsNot Nothing AndAlso Not detailReader.IsClosed Then detailReader.Close()
+                    If detailCommand IsNot Nothing Then detailCommand.Dispose()
                 End Try
             End While
             reader.Close()
