@@ -31,8 +31,8 @@ Partial Public Class ReportForm4
             command1 = New OleDb.OleDbCommand(Localization.StringTable.TextEntry17436() & App.Forms2.MainForm.ActiveCompany().YearCode & Localization.StringTable.TextEntry17437(), DataHelpers.ConnectionHolder2.connectionString)
             reader = command1.ExecuteReader
             While reader.Read
-                ' A row that throws is skipped. It adds nothing to the totals and does not step
-                ' the progress bar.
+                ' A row that throws ends the read, and the error is passed on to be shown to
+                ' the user.
                 Try
                     If Me.IsIncluded(reader(Localization.StringTable.ColumnKeyText())) = True Then
                         ' Slots: 0 rate, 1 amount total, 2 second total, 3 code, 4 formatted
@@ -67,6 +67,9 @@ Partial Public Class ReportForm4
                     End If
                     App.Forms2.MainForm.ProgressWindow().StepProgress()
                 Catch
+                    reader.Close()
+                    command1.Dispose()
+                    Throw
                 End Try
             End While
 
@@ -74,6 +77,7 @@ Partial Public Class ReportForm4
             command1.Dispose()
 
             For ii = 0 To arr.Count - 1
+                If ii > 0 Then tabs = tabs - 2
                 ' Each level indents two spaces. Without formatting, Trim empties the indent and
                 ' the suffix is left off.
                 cr = Space(tabs * 2)
