@@ -192,7 +192,7 @@ Partial Public Class ReportForm4
                         headerCount += 1
                     End If
                     ' Groups after the first are prefixed with GetString1076; the first is not.
-                    writer.Write(padding & (IIf(groupIndex = 1, StringTable.EmptyText(), StringTable.GetString1076()) + StringTable.GetStringSlot2379()) & IIf(indent = True, StringTable.CachedText1528(), StringTable.EmptyText()))
+                    writer.Write(padding & (IIf(groupCount = 0, StringTable.EmptyText(), StringTable.GetString1076()) + StringTable.GetStringSlot2379()) & IIf(indent = True, StringTable.CachedText1528(), StringTable.EmptyText()))
 
                     level += 1
                     padding = Space(level * 2)
