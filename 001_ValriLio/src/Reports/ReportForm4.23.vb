@@ -161,7 +161,7 @@ Partial Public Class ReportForm4
                                     ' list the loop does not run and position stays 0, which also
                                     ' equals Count.
                                     For position = 0 To totals.Count - 1
-                                        If itemName = totals(position)(1) And IIf(chb_Carry.Checked, mainReader(StringTable.GetStringSlot2491 & i) = totals(position)(11), specName = totals(position)(2)) Then Exit For
+                                        If itemName = totals(position)(1) And IIf(chb_Carry.Checked, mainReader(StringTable.GetStringSlot2491 & i) = totals(position)(11), specName = totals(position)(2)) And If(splitGroups, totals(position)(12) = IIf(mainReader(StringTable.GetStringSlot2368).ToString.Trim = StringTable.SecondGroupText, StringTable.SecondGroupText, StringTable.FirstGroupText), True) Then Exit For
                                     Next
                                     '20210802-找不到工項標準本
                                     If position = totals.Count Then
@@ -208,16 +208,19 @@ Partial Public Class ReportForm4
 
             ' Additions and deductions each have their own Try that swallows errors. A failure in
             ' one keeps what was summed so far, and the next section still runs.
+            Dim addReader As OleDbDataReader = Nothing
+            Dim addItemReader As OleDbDataReader = Nothing
+            Dim addLookupReader As OleDbDataReader = Nothing
             Try
                 '追加項目
                 Dim addCommand As OleDbCommand = New OleDbCommand(StringTable.StringAt17770, DataHelpers.ConnectionHolder2.connectionString)
-                Dim addReader As OleDbDataReader = addCommand.ExecuteReader
+                addReader = addCommand.ExecuteReader
 
                 While addReader.Read
                     If IsIncludedItem(addReader(StringTable.StringAt7246)) Then
                         '工料
                         Dim addItemCommand As OleDbCommand = New OleDbCommand(StringTable.ItemQueryPrefix & BalanceTools.Choice88 & StringTable.StringAt17753 & BalanceTools.Choice10 & StringTable.StringAt7263 & addReader(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.ConnectionHolder2.connectionString)
-                        Dim addItemReader As OleDbDataReader = addItemCommand.ExecuteReader
+                        addItemReader = addItemCommand.ExecuteReader
                         While addItemReader.Read
                             matchIndex = -1
 
@@ -227,6 +230,7 @@ Partial Public Class ReportForm4
                             If splitGroups Then addRow(12) = IIf(addReader(StringTable.GetStringSlot2367).ToString.Trim = StringTable.SecondGroupText, StringTable.SecondGroupText, StringTable.FirstGroupText)
                             Dim lookupCommand As OleDbCommand = New OleDbCommand(StringTable.GetString8842 & addItemReader(StringTable.LookupString17323), DataHelpers.ConnectionHolder.connectionString)
                             Dim lookupReader As OleDbDataReader = lookupCommand.ExecuteReader
+                            addLookupReader = lookupReader
                             lookupReader.Read()
                             ' Without a lookup row no match is tried. Each such addition becomes
                             ' its own row, holding only the group and the summed values.
@@ -246,7 +250,7 @@ Partial Public Class ReportForm4
                                 Catch
                                 End Try
                                 For i As Integer = 0 To totals.Count - 1
-                                    If totals(i)(1) = lookupReader(StringTable.ItemColumn).ToString And IIf(chb_Carry.Checked, totals(i)(3) = lookupReader(StringTable.GetString4096).ToString And totals(i)(11) = Val(addItemReader(StringTable.GetStringSlot2502).ToString), totals(i)(2) = lookupReader(StringTable.NameColumn).ToString) And IIf(splitGroups, totals(i)(12) = addRow(12), True) Then
+                                    If totals(i)(1) = lookupReader(StringTable.ItemColumn).ToString.Trim And IIf(chb_Carry.Checked, totals(i)(3) = lookupReader(StringTable.GetString4096).ToString.Trim And totals(i)(11) = Val(addItemReader(StringTable.GetStringSlot2502).ToString), totals(i)(2) = lookupReader(StringTable.NameColumn).ToString.Trim) And IIf(splitGroups, totals(i)(12) = addRow(12), True) Then
                                         matchIndex = i
                                         Exit For
                                     End If
@@ -284,6 +288,9 @@ Partial Public Class ReportForm4
                 End While
                 DataHelpers.CloseResources(addCommand, addReader, Nothing)
             Catch
+                If addLookupReader IsNot Nothing Then addLookupReader.Close()
+                If addItemReader IsNot Nothing Then addItemReader.Close()
+                If addReader IsNot Nothing Then addReader.Close()
             End Try
 
             Try
@@ -324,7 +331,7 @@ Partial Public Class ReportForm4
                                 Dim i As Integer
 
                                 For i = 0 To totals.Count - 1
-                                    If totals(i)(1) = lookupReader(StringTable.ItemColumn).ToString And IIf(chb_Carry.Checked, totals(i)(3) = lookupReader(StringTable.GetString4096).ToString And totals(i)(11) = Val(dedItemReader(StringTable.GetStringSlot2502).ToString), totals(i)(2) = lookupReader(StringTable.NameColumn).ToString) And IIf(splitGroups, totals(i)(12) = dedRow(12), True) Then
+                                    If totals(i)(1) = lookupReader(StringTable.ItemColumn).ToString.Trim And IIf(chb_Carry.Checked, totals(i)(3) = lookupReader(StringTable.GetString4096).ToString.Trim And totals(i)(11) = Val(dedItemReader(StringTable.GetStringSlot2502).ToString), totals(i)(2) = lookupReader(StringTable.NameColumn).ToString.Trim) And IIf(splitGroups, totals(i)(12) = dedRow(12), True) Then
                                         matchIndex = i
                                         Exit For
                                     End If
@@ -418,7 +425,7 @@ Partial Public Class ReportForm4
                                 ' The amount always uses two decimals, while the cost columns
                                 ' follow numberFormat.
                                 writer.Write(pad & StringTable.CachedString18077 & ReportHelpers.FormatNumberValue(totals(row)(4), 2).Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
-                                writer.Write(pad & StringTable.StringAt18030 & totals(row)(11).ToString.Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
+                                writer.Write(pad & StringTable.StringAt18030 & Trim(totals(row)(11)) & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
                                 writer.Write(pad & StringTable.GetString5021 & ReportHelpers.FormatNumberValue(totals(row)(6), numberFormat).Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
                                 writer.Write(pad & StringTable.GetString5022 & ReportHelpers.FormatNumberValue(totals(row)(7), numberFormat).Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
                                 writer.Write(pad & StringTable.GetString5024 & ReportHelpers.FormatNumberValue(totals(row)(9), numberFormat).Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
@@ -459,7 +466,7 @@ Partial Public Class ReportForm4
                         writer.Write(pad & StringTable.CachedString18075 & TextFormatter.PadText(totals(row)(2), 30, Chr(32)).Trim & StringTable.GetStringSlot2383 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
                         writer.Write(pad & StringTable.CachedString18076 & TextFormatter.PadText(totals(row)(3), 3, Chr(32)).Trim & StringTable.GetStringSlot2383 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
                         writer.Write(pad & StringTable.CachedString18077 & ReportHelpers.FormatNumberValue(totals(row)(4), 2).Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
-                        writer.Write(pad & StringTable.StringAt18030 & totals(row)(11).ToString.Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
+                        writer.Write(pad & StringTable.StringAt18030 & Trim(totals(row)(11)) & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
                         '新增項目 明細之數量(活用未用到欄位)
                         writer.Write(pad & StringTable.GetString5021 & ReportHelpers.FormatNumberValue(totals(row)(6), numberFormat).Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
                         writer.Write(pad & StringTable.GetString5022 & ReportHelpers.FormatNumberValue(totals(row)(7), numberFormat).Trim & StringTable.GetString1076 & IIf(indented, StringTable.CachedText1528, StringTable.EmptyText))
