@@ -31,6 +31,7 @@ Partial Public Class ReportForm4
                 entry(5) = 1
                 command = New System.Data.OleDb.OleDbCommand(StringTable.StringAt17776, DataHelpers.ConnectionHolder2.connectionString)
                 reader = command.ExecuteReader
+                Try
                 Do While reader.Read
                     ' A row that throws is dropped from the point of failure only. Updates already
                     ' applied to min, max or count for that row stay.
@@ -40,6 +41,7 @@ Partial Public Class ReportForm4
                                 ' Late binding treats an unset slot as zero, so without this seed
                                 ' the minimum would stick at zero for all-positive values.
                                 If IsNothing(entry(1)) Then entry(1) = Val(reader(StringTable.GetStringSlot2395))
+                                If IsNothing(entry(2)) Then entry(2) = Val(reader(StringTable.GetStringSlot2395))
                                 entry(1) = Math.Min(Val(reader(StringTable.GetStringSlot2395)), entry(1))
                                 entry(2) = Math.Max(Val(reader(StringTable.GetStringSlot2395)), entry(2))
                                 entry(3) += 1
@@ -55,8 +57,10 @@ Partial Public Class ReportForm4
                     End Try
 
                 Loop
+                Finally
                 reader.Close()
                 command.Dispose()
+                End Try
                 ' Categories with no in-scope rows get no node.
                 If entry(3) > 0 Then
                     _entries.Add(entry)

@@ -37,10 +37,10 @@ Partial Public Class GGEXPORT
                         ' Rows whose date fails CheckEntry are left out of every count.
                         If CheckEntry(RD.Item("date")) Then
                             Try
-                                ' The first matching row seeds the lowest number, because Math.Min
-                                ' against an empty slot would treat Nothing as 0 and always report
-                                ' 0.
-                                If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("BILL"))
+                                ' The first matching row seeds the lowest and highest numbers,
+                                ' because Math.Min or Math.Max against an empty slot would treat
+                                ' Nothing as 0.
+                                If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("BILL")) : tmparr(2) = tmparr(1)
                                 ' Val reads only the leading digits, so a bill "12/A" counts as 12
                                 ' and one with no leading digits counts as 0.
                                 tmparr(1) = Math.Min(Val(RD.Item("BILL")), tmparr(1))
@@ -68,7 +68,7 @@ Partial Public Class GGEXPORT
                 End If
 
             Catch
-
+                If RD IsNot Nothing AndAlso Not RD.IsClosed Then RD.Close() : CMD.Dispose()
             End Try
             Try
                 ' A fresh array is needed because DocArr holds the reference; refilling the old
@@ -88,7 +88,7 @@ Partial Public Class GGEXPORT
                                 ' Only parties with GREGID 0, 2 or 3 are counted; other purchases
                                 ' are skipped.
                                 If partyTypeID = "3" Or partyTypeID = "2" Or partyTypeID = "0" Then
-                                    If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("BILL"))
+                                    If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("BILL")) : tmparr(2) = tmparr(1)
                                     tmparr(1) = Math.Min(Val(RD.Item("BILL")), tmparr(1))
                                     tmparr(2) = Math.Max(Val(RD.Item("BILL")), tmparr(2))
                                     tmparr(3) += 1
@@ -107,7 +107,7 @@ Partial Public Class GGEXPORT
                     DocArr.Add(tmparr)
                 End If
             Catch
-
+                If RD IsNot Nothing AndAlso Not RD.IsClosed Then RD.Close() : CMD.Dispose()
             End Try
             Try
                 tmparr = New Object(5) {}
@@ -119,7 +119,7 @@ Partial Public Class GGEXPORT
                     Try
                         If CheckEntry(RD.Item("date")) Then
                             Try
-                                If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("BILL"))
+                                If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("BILL")) : tmparr(2) = tmparr(1)
                                 tmparr(1) = Math.Min(Val(RD.Item("BILL")), tmparr(1))
                                 tmparr(2) = Math.Max(Val(RD.Item("BILL")), tmparr(2))
                                 tmparr(3) += 1
@@ -137,7 +137,7 @@ Partial Public Class GGEXPORT
                     DocArr.Add(tmparr)
                 End If
             Catch
-
+                If RD IsNot Nothing AndAlso Not RD.IsClosed Then RD.Close() : CMD.Dispose()
             End Try
             Try
                 tmparr = New Object(5) {}
@@ -149,7 +149,7 @@ Partial Public Class GGEXPORT
                     Try
                         If CheckEntry(RD.Item("date")) Then
                             Try
-                                If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("BILL"))
+                                If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("BILL")) : tmparr(2) = tmparr(1)
                                 tmparr(1) = Math.Min(Val(RD.Item("BILL")), tmparr(1))
                                 tmparr(2) = Math.Max(Val(RD.Item("BILL")), tmparr(2))
                                 tmparr(3) += 1
@@ -167,7 +167,7 @@ Partial Public Class GGEXPORT
                     DocArr.Add(tmparr)
                 End If
             Catch
-
+                If RD IsNot Nothing AndAlso Not RD.IsClosed Then RD.Close() : CMD.Dispose()
             End Try
             '6- Revised Invoice 
             '7- Receipt voucher
@@ -184,7 +184,7 @@ Partial Public Class GGEXPORT
                     Try
                         If CheckEntry(RD.Item("DATE")) Then
                             Try
-                                If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("DOCNO"))
+                                If IsNothing(tmparr(1)) = True Then tmparr(1) = Val(RD.Item("DOCNO")) : tmparr(2) = tmparr(1)
                                 tmparr(1) = Math.Min(Val(RD.Item("DOCNO")), tmparr(1))
                                 tmparr(2) = Math.Max(Val(RD.Item("DOCNO")), tmparr(2))
                                 tmparr(3) += 1
@@ -201,7 +201,7 @@ Partial Public Class GGEXPORT
                     DocArr.Add(tmparr)
                 End If
             Catch
-
+                If RD IsNot Nothing AndAlso Not RD.IsClosed Then RD.Close() : CMD.Dispose()
             End Try
             '10- Delivery Challan for Supply on approval basis
             '11- Delivery Challan in case of Liquid Gas
