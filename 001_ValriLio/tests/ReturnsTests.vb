@@ -248,4 +248,19 @@ Public Class ReturnsTests
         Assert.Equal(1, Rows.Count)
         Assert.Equal(200.0, CDbl(Rows(0)(4)))
     End Sub
+
+    <Fact>
+    Public Sub GSTR1Json_ForAPeriodWithoutFromDateRunsToTheToDate()
+        Dim Frm As GGEXPORT = OpenFromMenu(Of GGEXPORT)(Global.My.MyProject.Forms.MDISAcc.EXPORTGSTR1ToolStripMenuItem)
+        Frm.RdPeriod.Checked = True
+        Frm.DtFrom.Text = ""
+        Frm.DtTo.Text = "31/05/2024"
+        Frm.ChkAll.Checked = False
+        Frm.Chkb2b.Checked = True
+        Frm.btnGENJson.PerformClick()
+        Dim Ret As JObject = JObject.Parse(File.ReadAllText(Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_" & Frm.DtFrom.Text.Replace("/", "") & "_31052024.json")))
+        Global.My.MyProject.Forms.JSONCreate.BtnClose.PerformClick()
+        Frm.Close()
+        Assert.Equal(New String() {"101", "102", "103"}, Ret("b2b")(0)("inv").Select(Function(I) I("inum").ToString).ToArray)
+    End Sub
 End Class

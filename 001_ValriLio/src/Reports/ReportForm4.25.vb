@@ -24,10 +24,10 @@ Namespace Reports
         ''' </summary>
         Private Function WriteReportFile() As String
             Dim filePath As String = StringTable.EmptyString()
+            Dim writer As StreamWriter = Nothing
             Try
                 Dim header As String = StringTable.CachedText1523()
                 Dim monthText As String = StringTable.EmptyString()
-                Dim writer As StreamWriter = Nothing
                 Dim pretty As Boolean = True
                 Dim level As Integer = 1
                 Dim indentText As String = StringTable.EmptyString()
@@ -58,7 +58,7 @@ Namespace Reports
                 writer.Write(indentText & StringTable.CachedString18091() & DataHelpers.CompanyId & StringTable.GetStringSlot2383() & IIf(pretty, StringTable.CachedText1528(), StringTable.EmptyString()))
                 ' The month is padded to two digits, so 2 becomes "02". Months below 4 get
                 ' RunCounter + 1, and the others get RunCounter.
-                writer.Write(indentText & StringTable.CachedString18092() & monthText.PadLeft(2, "0"c) & IIf(monthText < 4, DataHelpers.RunCounter + 1, DataHelpers.RunCounter) & StringTable.GetStringSlot2383() & IIf(pretty, StringTable.CachedText1528(), StringTable.EmptyString()))
+                writer.Write(indentText & StringTable.CachedString18092() & monthText.PadLeft(2, "0"c) & IIf(Val(monthText) < 4, DataHelpers.RunCounter + 1, DataHelpers.RunCounter) & StringTable.GetStringSlot2383() & IIf(pretty, StringTable.CachedText1528(), StringTable.EmptyString()))
                 writer.Write(indentText & StringTable.CachedString18093() & 0 & StringTable.GetString1076() & IIf(pretty, StringTable.CachedText1528(), StringTable.EmptyString()))
                 writer.Write(indentText & StringTable.CachedString18094() & 0 & StringTable.GetString1076() & IIf(pretty, StringTable.CachedText1528(), StringTable.EmptyString()))
                 ' CheckBoxOne includes every section. Sections are always written in this fixed
@@ -100,6 +100,12 @@ Namespace Reports
                 End If
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                If writer IsNot Nothing Then
+                    Try
+                        writer.Close()
+                    Catch
+                    End Try
+                End If
             End Try
             Return filePath
         End Function
