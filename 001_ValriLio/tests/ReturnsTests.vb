@@ -263,4 +263,23 @@ Public Class ReturnsTests
         Frm.Close()
         Assert.Equal(New String() {"101", "102", "103"}, Ret("b2b")(0)("inv").Select(Function(I) I("inum").ToString).ToArray)
     End Sub
+
+    <Fact>
+    Public Sub GSTR1CdnrSummary_TakesTheTaxableOfEveryRateOfANote()
+        ' A debit note of August to the registered customer: 1000 at 18% and 500 at 5%.
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GSALE (SRNO,[DATE],BILL,PARTY,PSTATE,ENTFLAG,INVCTYPESTR,IINVCTYPE,IEXFORMAT,IAMOUNT,BTYPE,CATEGORY,CNCLFLG,GOODSYN,AMTAFTDISC,CGST,SGST,IGST,CESS,AMOUNT) VALUES (8,'20240810',108,1,'MAHARASHTRA',2,'S',1,'B2B',1500,1,1,'N',0,1500,102.5,102.5,0,0,1705)")
+        Tool.UpdtDBNullField(Tool.structY.Con, "GSALE", " SRNO=8")
+        For Each Line As Double() In {New Double() {8, 18, 1000}, New Double() {9, 5, 500}}
+            Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,SLINK,[DATE],QTY,GSTRATE,GROSSWOTAX,CGST,SGST,IGST,CESS) VALUES (?,?,8,'20240810',1,?,?,0,0,0,0)", Line(0), Transactions.RET_SALE, Line(1), Line(2))
+            Tool.UpdtDBNullField(Tool.structY.Con, "GGOODDET", " SRNO=" & Line(0))
+        Next
+        Dim Frm As GGEXPORT = OpenFromMenu(Of GGEXPORT)(Global.My.MyProject.Forms.MDISAcc.EXPORTGSTR1ToolStripMenuItem)
+        Frm.CboMonth.SelectedIndex = 4
+        Frm.RdCSV.Checked = True
+        Dim Summary(6) As Double
+        GetType(GGEXPORT).GetMethod("FillDbCrNote", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, New Object() {Nothing, "D", Path.Combine(Tool.REPORTPATH, "CDNRTEST.CSV"), True, 5, Path.Combine(Tool.REPORTPATH, "CDNRTEST.TXT"), Summary})
+        Frm.Close()
+        ' The summary's taxable value is that of both rate rows written.
+        Assert.Equal(1500.0, Summary(5))
+    End Sub
 End Class

@@ -54,8 +54,11 @@ Partial Public Class ReportForm4
                     Else
                         include = IIf(statusText = StringTable.GetString4043 Or statusText = StringTable.ExcludedStatus2 Or statusText = StringTable.ExcludedStatus3, True, False)
                     End If
-                    ' These variables are declared outside the loop, so a failed read or
-                    ' conversion keeps the previous row's values.
+                    ' These variables are declared outside the loop, so they are reset here and a
+                    ' failed read or conversion leaves the defaults, not the previous row's values.
+                    kind = 0
+                    category = StringTable.EmptyText
+                    amount = 0
                     Try
                         kind = reader.Item(StringTable.GetStringSlot2365).ToString
                         category = reader.Item(StringTable.GetStringSlot2367).ToString
@@ -142,6 +145,7 @@ Partial Public Class ReportForm4
                                 ' same GetStringSlot2370 test used for the description.
                                 Dim detailCommand As New OleDbCommand(StringTable.StringAt7187 & IIf(reader.Item(StringTable.GetStringSlot2370) = StringTable.CachedText1437, BalanceTools.Choice88, BalanceTools.Choice89) & StringTable.StringAt7263 & reader.Item(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.ConnectionHolder2.connectionString)
                                 Dim detailReader As OleDbDataReader = detailCommand.ExecuteReader
+                                Try
                                 Do While detailReader.Read
                                     ' Arrays are references. After a match, entry points at the
                                     ' stored array, so the += on items(itemIndex) below updates
@@ -167,8 +171,10 @@ Partial Public Class ReportForm4
                                     items(itemIndex)(1) += (detailReader.Item(StringTable.GetStringSlot2460))
                                     items(itemIndex)(2) += (detailReader.Item(StringTable.GetStringSlot2476))
                                 Loop
+                                Finally
                                 detailReader.Close()
                                 detailCommand.Dispose()
+                                End Try
                             End If
                             Try
                                 Dim sums(4) As Double
@@ -183,16 +189,15 @@ Partial Public Class ReportForm4
                                     totals(2) -= (reader.Item(StringTable.AmountField2) + sums(2))
                                     totals(3) -= (reader.Item(StringTable.AmountField3) + sums(3))
                                     totals(4) -= (reader.Item(StringTable.GetStringSlot2476) + sums(4))
-                                    ' Column 5 takes only the item at itemIndex, which is the last
-                                    ' one matched or added, not a sum over all items.
-                                    totals(5) -= (items(itemIndex)(1))
+                                    ' Column 5 takes the sum of slot 1 over all items.
+                                    totals(5) -= SumItemAmounts(items)
                                     totals(6) -= reader.Item(StringTable.CachedString732)
                                 Else
                                     totals(1) += (reader.Item(StringTable.AmountField1) + sums(1))
                                     totals(2) += (reader.Item(StringTable.AmountField2) + sums(2))
                                     totals(3) += (reader.Item(StringTable.AmountField3) + sums(3))
                                     totals(4) += (reader.Item(StringTable.GetStringSlot2476) + sums(4))
-                                    totals(5) += (items(itemIndex)(1))
+                                    totals(5) += SumItemAmounts(items)
                                     totals(6) += reader.Item(StringTable.CachedString732)
                                 End If
 
@@ -309,6 +314,14 @@ Partial Public Class ReportForm4
         End Try
         ' After an outer error this is the row reached so far.
         Return rowIndex
+    End Function
+
+    Private Function SumItemAmounts(items As ArrayList) As Double
+        Dim total As Double = 0
+        For Each entry As Object In items
+            total += entry(1)
+        Next
+        Return total
     End Function
 
 #End Region

@@ -46,8 +46,8 @@ Partial Public Class GGEXPORT
                         fAddIt = IIf(xGRegID = "3" Or xGRegID = "2" Or xGRegID = "0", True, False)
                     End If
 
-                    ' If any of these reads fails, the three values keep what the previous row
-                    ' set.
+                    ' If any of these reads fails, the three values keep the defaults set here.
+                    Bexform = 0 : vnoteTyp = "" : vAmount = 0
                     Try
                         Bexform = XR("IINVCTYPE").ToString
                         vnoteTyp = XR("IEXFORMAT").ToString
@@ -135,7 +135,7 @@ CP1:
                             Dim XGS As New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & IIf(XR("INVCTYPESTR") = "S", Transactions.RET_SALE, Transactions.RET_PURC) & " AND SLINK = ? ORDER BY DATE", structY.Con)
                             XGS.Parameters.AddWithValue("@SLINK", XR("srno"))
                             Dim XGR As OleDb.OleDbDataReader = XGS.ExecuteReader
-
+                            Try
                             Do While XGR.Read
                                 ' A matched group replaces this array by reference, so the sums
                                 ' below update the stored group.
@@ -159,8 +159,10 @@ CP1:
                                 ' 1500.
                                 BGDArr(BSrNo)(1) += XGR("GROSSWOTAX") : BGDArr(BSrNo)(2) += XGR("CESS")
                             Loop
+                            Finally
                             XGR.Close()
                             XGS.Dispose()
+                            End Try
                         End If
                         Dim GDef As Double()
                         Try
@@ -176,14 +178,14 @@ CP1:
                                 SummaryArr(2) -= (XR("SGST") + GDef(2))
                                 SummaryArr(3) -= (XR("IGST") + GDef(3))
                                 SummaryArr(4) -= (XR("CESS") + GDef(4))
-                                SummaryArr(5) -= BGDArr(BSrNo)(1)
+                                SummaryArr(5) -= SumTaxable(BGDArr)
                                 SummaryArr(6) -= XR("AMOUNT")
                             Else
                                 SummaryArr(1) += (XR("CGST") + GDef(1))
                                 SummaryArr(2) += (XR("SGST") + GDef(2))
                                 SummaryArr(3) += (XR("IGST") + GDef(3))
                                 SummaryArr(4) += (XR("CESS") + GDef(4))
-                                SummaryArr(5) += BGDArr(BSrNo)(1)
+                                SummaryArr(5) += SumTaxable(BGDArr)
                                 SummaryArr(6) += XR("AMOUNT")
                             End If
                         Catch
@@ -281,6 +283,14 @@ CP:
         Return wStart
 
 
+    End Function
+
+    Private Function SumTaxable(ByVal GDArr As ArrayList) As Double
+        Dim xTotal As Double = 0
+        For Each GDRow As Object In GDArr
+            xTotal += GDRow(1)
+        Next
+        Return xTotal
     End Function
 
 
