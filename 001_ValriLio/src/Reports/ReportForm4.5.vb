@@ -8,6 +8,7 @@ Namespace Reports
         Inherits Form
 
         Private Sub ExportReports()
+            Dim xlsExcel As Excel.Application = Nothing
             Try
                 Dim filterSql As String = StringTable.GetString0()
                 Dim periodText As String = IIf(RadioMonth.Checked, ComboMonth.Text, IIf(RadioQuarter.Checked, ComboQuarter.Text, IIf(RadioYear.Checked, StringTable.GetString4017(), FromDateBox.Text.Replace(StringTable.GetString1125(), StringTable.GetString0()) & StringTable.CachedText1435() & ToDateBox.Text.Replace(StringTable.GetString1125(), StringTable.GetString0()))))
@@ -16,7 +17,6 @@ Namespace Reports
 
                 Dim saveToFile As String = DataHelpers.TemplateFolder & StringTable.TextEntry17652()
 
-                Dim xlsExcel As Excel.Application = New Excel.ApplicationClass
                 Dim xlsWkBook As Excel.Workbook = Nothing
                 Dim xlsWkSheet As Excel.Worksheet = Nothing
                 Dim rowPointer As Integer = 5
@@ -60,6 +60,7 @@ Namespace Reports
                 ReportHelpers.FillArrayRange(_annualBuffer, 0, 0)
                 If RadioButtonTwo.Checked Then
 
+                    xlsExcel = New Excel.ApplicationClass
                     xlsExcel.Workbooks.Open(saveToFile)
                     xlsWkBook = xlsExcel.Workbooks(1)
                     Try
@@ -222,6 +223,9 @@ Namespace Reports
                                 End If
                                 My.Forms.ProgressForm.StepProgress()
                             Catch
+                                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                                If dtrIn1 IsNot Nothing AndAlso Not dtrIn1.IsClosed Then dtrIn1.Close()
+                                If dr1 IsNot Nothing Then dr1.Dispose()
                             End Try
 
                         End While
@@ -230,14 +234,8 @@ Namespace Reports
 
                         My.Forms.ProgressForm.Close()
 
-                        Try
-                            If rowPointer = 5 And RadioButtonOne.Checked Then My.Computer.FileSystem.DeleteFile(sFilexls1)
-                        Catch
-                        End Try
-
                     Catch
                     End Try
-                End If
 
                 Try
                     arrData = New ArrayList
@@ -297,7 +295,8 @@ Namespace Reports
                         Catch
                         End Try
                     End While
-                    DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
+                    dtr.Close()
+                    dataCommand.Dispose()
                     For vitriI = 0 To arrData.Count - 1
                         If RadioButtonTwo.Checked Then
                             CallByName(xlsWkSheet.Cells(rowPointer, 1), StringTable.LazyString2007(), CallType.Let, arrData(vitriI)(12))
@@ -355,6 +354,12 @@ Namespace Reports
                 Catch
                     MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
+
+                Try
+                    If rowPointer = 5 And RadioButtonOne.Checked Then My.Computer.FileSystem.DeleteFile(sFilexls1)
+                Catch
+                End Try
+                End If
                 '---------------------
                 If CheckBoxNineteen.Checked Or CheckBoxTwentyTwo.Checked Then
                     Try
@@ -551,7 +556,8 @@ Namespace Reports
                                 Catch
                                 End Try
                             End While
-                            DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
+                            dtr.Close()
+                            dataCommand.Dispose()
                             For vitriI = 0 To arrData.Count - 1
                                 If RadioButtonTwo.Checked Then
                                     CallByName(xlsWkSheet.Cells(rowPointer, 1), StringTable.LazyString2007(), CallType.Let, arrData(vitriI)(12))
@@ -1312,7 +1318,7 @@ Namespace Reports
                             Catch
                             End Try
 
-                            My.Computer.FileSystem.WriteAllText(sFilexls_cocpc, chuoicn & StringTable.CachedText1528(), True)
+                            If Not RadioButtonTwo.Checked Then My.Computer.FileSystem.WriteAllText(sFilexls_cocpc, chuoicn & StringTable.CachedText1528(), True)
                             rowPointer = rowPointer + 1
                         Next
 
@@ -1411,6 +1417,7 @@ Namespace Reports
                         xlsWkSheet.SaveAs(saveFile)
 
                     Catch
+                        MsgBox(Err.Description, MsgBoxStyle.Critical)
                     End Try
                     Try
                         xlsWkBook.Close()
@@ -1446,7 +1453,7 @@ Namespace Reports
                     LabelTwo.Text = StringTable.TextEntry17441() & Format(Now.Date, StringTable.CachedString721()) & StringTable.GetString1155() & Now.ToShortTimeString()
                     PanelOne.Visible = True
                 Else
-                    PanelOne.Visible = True
+                    PanelOne.Visible = False
                 End If
 
                 If My.Computer.FileSystem.FileExists(sFilexls) Then
@@ -1454,6 +1461,13 @@ Namespace Reports
                 End If
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                Try
+                    If xlsExcel IsNot Nothing Then
+                        xlsExcel.DisplayAlerts = False
+                        xlsExcel.Quit()
+                    End If
+                Catch
+                End Try
             End Try
         End Sub
 

@@ -5,6 +5,7 @@ Partial Public Class GGEXPORT
     Inherits Form
 
     Private Sub GSTR2Data()
+        Dim MyXLS As Excel.Application = Nothing
         Try
             ' The period text becomes part of every output name. Depending on the option chosen it
             ' is the quarter text, the month text, "Annual", or the two dates with their slashes
@@ -14,7 +15,6 @@ Partial Public Class GGEXPORT
             ' period replaces the earlier workbook.
             Dim FileNm As String = REPORTPATH & "\GSTR2_" & CompArr(CGSTNO) & "_" & MonthNo & ".xls"
             Dim PFileName As String = BLANKXLSPATH & "\GSTR2V1.0.xls"
-            Dim MyXLS As New Excel.Application
             Dim MyXLSBook As Excel.Workbook = Nothing
             Dim MyXLSSheet As Excel.Worksheet = Nothing
             ' Data rows on every sheet start at row 5. Each section resets i to 5, except the
@@ -66,6 +66,7 @@ Partial Public Class GGEXPORT
             afill(ExmptArr, 0, 0)
             afill(SummaryITCRArr, 0, 0)
             If RdExcel.Checked Then
+                MyXLS = New Excel.Application
                 MyXLS.Workbooks.Open(PFileName)
                 ' The Excel instance was created just above, so the template opened here is its
                 ' first and only workbook.
@@ -287,14 +288,6 @@ Partial Public Class GGEXPORT
                     Dr.Close()
                     Cmd.Dispose()
                     PrgBar.Close()
-                    Try
-                        ' In file mode a row counter still at 5 means no row was written, so the
-                        ' header-only file is removed. Excel mode leaves the sheet as it is.
-                        If i = 5 And RdCSV.Checked = True Then
-                            My.Computer.FileSystem.DeleteFile(B2BCsv)
-                        End If
-                    Catch
-                    End Try
                 Catch
                 End Try
             End If
@@ -371,7 +364,7 @@ Partial Public Class GGEXPORT
                     Catch
                     End Try
                 End While
-                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                DisposeCmd(Cmd, Dr, Nothing)
 
                 For ArrIndex = 0 To B2BArr.Count - 1
                     If RdExcel.Checked Then
@@ -429,6 +422,15 @@ Partial Public Class GGEXPORT
             Catch ex As Exception
                 MsgBox(Err.Description, vbCritical)
             End Try
+                Try
+                    ' In file mode a row counter still at 5 after both parts means no row was
+                    ' written, so the header-only file is removed. Excel mode leaves the sheet as
+                    ' it is.
+                    If i = 5 And RdCSV.Checked = True Then
+                        My.Computer.FileSystem.DeleteFile(B2BCsv)
+                    End If
+                Catch
+                End Try
             End If
 
             'b2bur
@@ -633,7 +635,7 @@ Partial Public Class GGEXPORT
                             Catch
                             End Try
                         End While
-                        DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                        DisposeCmd(Cmd, Dr, Nothing)
                         For ArrIndex = 0 To B2BArr.Count - 1
                             If RdExcel.Checked Then
                                 MyXLSSheet.Cells(i, 1).VALUE = B2BArr(ArrIndex)(12)
@@ -1631,6 +1633,7 @@ Partial Public Class GGEXPORT
                     ' filled above goes into FileNm. The template at PFileName is left as it was.
                     MyXLSSheet.SaveAs(FileNm)
                 Catch
+                    MsgBox(Err.Description, vbCritical)
                 End Try
                 Try
                     MyXLSBook.Close()
@@ -1661,14 +1664,13 @@ Partial Public Class GGEXPORT
                 End If
             End If
 
-            ' The panel is shown either way, but the label is updated only when the chosen file
-            ' exists. A file deleted as empty leaves the label as it was.
+            ' The panel is shown only when the chosen file exists.
             If My.Computer.FileSystem.FileExists(FileNm) Then
                 LblFileNm.Text = FileNm
                 LblFileDate.Text = "File exported on " & Format(Now.Date, "dd/MM/yyyy") & " " & Now.ToShortTimeString
                 PnlView.Visible = True
             Else
-                PnlView.Visible = True
+                PnlView.Visible = False
             End If
 
             ' Notepad opens only when some section wrote to the error file during this run.
@@ -1678,6 +1680,10 @@ Partial Public Class GGEXPORT
         Catch
             ' Any exception that reaches here abandons all remaining sections and the save.
             MsgBox(Err.Description, vbCritical)
+            Try
+                If MyXLS IsNot Nothing Then MyXLS.Quit()
+            Catch
+            End Try
         End Try
     End Sub
 

@@ -14,6 +14,7 @@ Partial Public Class GGEXPORT
         Dim B2CSB As New ArrayList
         Dim EXPORTNOREC As New ArrayList
         Dim ARRCREDITNOTE As New ArrayList
+        Dim ExcelApp As Excel.ApplicationClass = Nothing
         Try
             Dim GST_FilePath As String, Qrtr As String
             ' Period label used in every file name: the quarter or month text, "Annual", or the
@@ -22,7 +23,6 @@ Partial Public Class GGEXPORT
             Qrtr = IIf(RdQtr.Checked, CboQrt.Text, IIf(RdMonthly.Checked, CboMonth.Text, IIf(RdAnnaul.Checked, "Annual", DtFrom.Text.Replace("/", "") & "_" & DtTo.Text.Replace("/", ""))))
             GST_FilePath = REPORTPATH & "\GSTR1_" & CompArr(CGSTNO) & "_" & Qrtr & ".xls"
             Dim BlankFile As String = BLANKXLSPATH & "\GSTR1V1.0.xls"
-            Dim ExcelApp As New Excel.ApplicationClass
             Dim ExcelWrkbk As Excel.Workbook = Nothing
             Dim ExcelWrkst As Excel.Worksheet = Nothing
             ' Every template sheet and CSV section starts data at row 5. Each section resets ROW
@@ -55,8 +55,9 @@ Partial Public Class GGEXPORT
 
             ARRHELPDOC = New ArrayList
             If RdExcel.Checked Then
-                ' A new Excel instance is created above, so the template just opened is its only
+                ' A new Excel instance is created here, so the template just opened is its only
                 ' workbook and Item(1) refers to it.
+                ExcelApp = New Excel.ApplicationClass
                 ExcelApp.Workbooks.Open(BlankFile)
                 ExcelWrkbk = ExcelApp.Workbooks.Item(1)
                 ' Filling the help sheet is optional. A template without it, or a missing company
@@ -1898,7 +1899,7 @@ Partial Public Class GGEXPORT
                     If My.Computer.FileSystem.FileExists(GST_FilePath) Then My.Computer.FileSystem.DeleteFile(GST_FilePath)
                     ExcelWrkst.SaveAs(GST_FilePath)
                 Catch
-
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
                 Try
                     ExcelWrkbk.Close()
@@ -1955,6 +1956,10 @@ Partial Public Class GGEXPORT
             ' Only errors outside the per-section Try blocks reach this, such as opening the
             ' template.
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try
+                If ExcelApp IsNot Nothing Then ExcelApp.Quit()
+            Catch
+            End Try
         End Try
     End Sub
 
