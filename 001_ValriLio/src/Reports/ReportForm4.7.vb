@@ -49,6 +49,7 @@ Partial Public Class ReportForm4
                 Try
                     sCMND = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, gs.GetString8613() & reader.Item(gs.CachedString784()), True)
 
+                    nGiaiQuyet = 0 : sLinhVuc = gs.EmptyText() : nSoLuongMTC = 0
                     Try
                         nGiaiQuyet = reader.Item(gs.GetStringSlot2365()).ToString.Trim
                         sLinhVuc = reader.Item(gs.GetStringSlot2367()).ToString.Trim
@@ -217,7 +218,7 @@ Partial Public Class ReportForm4
                                     Try
                                     Catch
                                     End Try
-                                    totals(5) -= ndanhsachkekhailuythe(nKetQua)(1)
+                                    totals(5) -= SumSlot1(ndanhsachkekhailuythe)
                                     totals(6) -= reader.Item(gs.CachedString732())
                                 Else
                                     totals(1) += reader.Item(gs.AmountField2()) + nTongsotien(1)
@@ -227,7 +228,7 @@ Partial Public Class ReportForm4
                                     Try
                                     Catch
                                     End Try
-                                    totals(5) += ndanhsachkekhailuythe(nKetQua)(1)
+                                    totals(5) += SumSlot1(ndanhsachkekhailuythe)
                                     totals(6) += reader.Item(gs.CachedString732())
                                 End If
                             Catch
@@ -376,6 +377,14 @@ Partial Public Class ReportForm4
         End Try
 
         Return row
+    End Function
+
+    Private Function SumSlot1(ByVal groups As ArrayList) As Double
+        Dim nTong As Double = 0
+        For Each nNhom As Object() In groups
+            nTong += nNhom(1)
+        Next
+        Return nTong
     End Function
 
 #End Region

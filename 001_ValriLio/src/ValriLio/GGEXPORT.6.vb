@@ -32,6 +32,7 @@ Partial Public Class GGEXPORT
                ' GREGID values "0", "2" and "3" mark a party as unregistered. Any other value
                ' counts as registered.
                PartyName = GetValue(structC.Con, "SELECT GREGID FROM PARTY WHERE SRNO = " & R("PARTY"), True)
+               IOES = 0 : ExFormat = "" : SaleAmount = 0
                Try
                   IOES = R("IINVCTYPE").ToString.Trim
                   ExFormat = R("IEXFORMAT").ToString.Trim
@@ -161,7 +162,7 @@ SkipLine:
                         Try
                         Catch
                         End Try
-                        SummaryArr(5) -= Artable(i)(1)
+                        SummaryArr(5) -= SumTaxable(Artable)
                         SummaryArr(6) -= R("AMOUNT")
                      Else
                         SummaryArr(1) += (R("CGST") + TaxCalc(1))
@@ -171,7 +172,7 @@ SkipLine:
                         Try
                         Catch
                         End Try
-                        SummaryArr(5) += Artable(i)(1)
+                        SummaryArr(5) += SumTaxable(Artable)
                         SummaryArr(6) += R("AMOUNT")
                      End If
                   Catch
