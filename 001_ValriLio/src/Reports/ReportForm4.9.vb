@@ -11,13 +11,14 @@ Partial Public Class ReportForm4
     Public Sub GenerateReport()
 
         Dim dtp_s0 As String = StringTable.EmptyText
+        Dim xlApp As Excel.Application = Nothing
 
         Try
 
             Dim ip_filen As String = DataHelpers.OutputFolder & StringTable.StringAt17875 & IIf(DataHelpers.SettingsStore(DataHelpers.ReportModeKey) = StringTable.GetString1018, StringTable.StringAt17876, StringTable.CachedText1466) & StringTable.CachedText1435 & DataHelpers.SettingsStore(DataHelpers.UnitNameKey) & StringTable.ReportFileSuffix
             Dim template As String = DataHelpers.TemplateFolder + StringTable.StringAt17877
             '创建Application对象
-            Dim xlApp As New Excel.Application
+            xlApp = New Excel.Application
             Dim xlWorkBook As Excel.Workbook = Nothing
             Dim xlWorkSheet As Excel.Worksheet = Nothing
 
@@ -84,7 +85,10 @@ Partial Public Class ReportForm4
                     My.Forms.ProgressForm.Close()
 
                 Catch ex As Exception
-
+                    If r_sqldr IsNot Nothing AndAlso Not r_sqldr.IsClosed Then r_sqldr.Close()
+                    If r_sqlcmd IsNot Nothing Then r_sqlcmd.Dispose()
+                    My.Forms.ProgressForm.Close()
+                    Throw
                 End Try
 
                 Try
@@ -113,6 +117,7 @@ Partial Public Class ReportForm4
                         ElseIf r_sqldr.Item(StringTable.GetStringSlot2366) = 3 Then
                             Dim cmd0 As New OleDb.OleDbCommand(StringTable.StringAt7187 & BalanceTools.Choice80 & StringTable.StringAt7263 & r_sqldr.Item(StringTable.GetStringSlot2343) & StringTable.StringAt17880, DataHelpers.ConnectionHolder2.connectionString)
                             Dim dr0 As OleDb.OleDbDataReader = cmd0.ExecuteReader
+                            Try
 
                             Do While dr0.Read
                                 If DataHelpers.QueryScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetStringSlot2439 & dr0.Item(StringTable.KeyFieldName), True) = 0 Then
@@ -128,8 +133,10 @@ Partial Public Class ReportForm4
                                 End If
                             Loop
 
-                            dr0.Close()
-                            cmd0.Dispose()
+                            Finally
+                                dr0.Close()
+                                cmd0.Dispose()
+                            End Try
 
                         Else
                             If r_sqldr.Item(StringTable.StringAt7202).ToString.Trim <> StringTable.EmptyText Then
@@ -142,7 +149,12 @@ Partial Public Class ReportForm4
                     r_sqlcmd.Dispose()
 
                     My.Forms.ProgressForm.Close()
-                Catch ex As Exception : End Try
+                Catch ex As Exception
+                    If r_sqldr IsNot Nothing AndAlso Not r_sqldr.IsClosed Then r_sqldr.Close()
+                    If r_sqlcmd IsNot Nothing Then r_sqlcmd.Dispose()
+                    My.Forms.ProgressForm.Close()
+                    Throw
+                End Try
 
                 Try
                     Dim a() As String = {StringTable.EmptyText, StringTable.CachedText1209, StringTable.LazyString2147, StringTable.CachedText1438, StringTable.CachedText1211, StringTable.ColumnText5, StringTable.GetString13969}
@@ -356,11 +368,15 @@ Partial Public Class ReportForm4
                                 _periodInvoices(6) += DataHelpers.ConnectionHolder2.Reader.Item(StringTable.GetString8640)
                             End If
                         Catch
+                            Throw
                         End Try
                     Loop
                     DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
                 Catch
                     MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    Try
+                        DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
+                    Catch : End Try
                 End Try
 
                 Try
@@ -390,12 +406,18 @@ Partial Public Class ReportForm4
                             End If
 
                             My.Forms.ProgressForm.PerformStep()
-                        Catch : End Try
+                        Catch
+                            Throw
+                        End Try
 
                     Loop
                     r_sqldr.Close()
                     r_sqlcmd.Dispose()
-                Catch : End Try
+                Catch
+                    If r_sqldr IsNot Nothing AndAlso Not r_sqldr.IsClosed Then r_sqldr.Close()
+                    If r_sqlcmd IsNot Nothing Then r_sqlcmd.Dispose()
+                    Throw
+                End Try
 
                 Dim a() As String = {StringTable.EmptyText, StringTable.LazyString2147, StringTable.CachedText1438, StringTable.CachedText1211, StringTable.ColumnText5, StringTable.GetString13969}
                 xlWorkSheet = xlWorkBook.Worksheets(StringTable.GetCachedString9567)
@@ -535,6 +557,7 @@ Partial Public Class ReportForm4
                 If My.Computer.FileSystem.FileExists(ip_filen) Then My.Computer.FileSystem.DeleteFile(ip_filen)
                 xlWorkSheet.SaveAs(ip_filen)
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
             '关闭Workbook并退出进程
             Try
@@ -562,7 +585,16 @@ Partial Public Class ReportForm4
                 Me.PanelOne.Visible = False
             End If
 
-        Catch ex As Exception : MsgBox(Err.Description, MsgBoxStyle.Critical) : End Try
+        Catch ex As Exception : MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try
+                If xlApp IsNot Nothing Then
+                    xlApp.DisplayAlerts = False
+                    xlApp.Quit()
+                End If
+            Catch : End Try
+        Finally
+            If xlApp IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+        End Try
 
     End Sub
 

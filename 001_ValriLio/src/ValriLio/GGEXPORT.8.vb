@@ -12,12 +12,13 @@ Partial Public Class GGEXPORT
     ''' </summary>
     Public Sub GSTR9Data()
         Dim qry As String = ""
+        Dim ExA As Excel.Application = Nothing
         Try
             ' The file name is GSTR9A when CREGCOMPOSITE is "Y" and GSTR9 otherwise, followed by
             ' the GSTIN.
             Dim XlsFileNm As String = REPORTPATH & "\GSTR" & IIf(CompArr(CREGCOMPOSITE) = "Y", "9A", "9") & "_" & CompArr(CGSTNO) & ".xls"
             Dim xlspath As String = BLANKXLSPATH & "\GSTR9ANNUAL.xls"
-            Dim ExA As Excel.Application = New Excel.ApplicationClass
+            ExA = New Excel.ApplicationClass
             Dim Xlw As Excel.Workbook = Nothing, Xls As Excel.Worksheet = Nothing
             Dim x1 As Integer = 5, R As Integer = 0
             Dim cmd As OleDbCommand = Nothing
@@ -73,6 +74,8 @@ Partial Public Class GGEXPORT
                     Dr.Close() : cmd.Dispose()
                     PrgBar.Close()
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
                 End Try
                 Dim RET As String()
                 Dim TaxableA As Double(), ExmptA As Double()
@@ -109,6 +112,7 @@ Partial Public Class GGEXPORT
                                 If Dr("INVCTYPE") = 3 Then
                                     Dim Cmd1 As New OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & Transactions.BILL_IN & " AND SLINK = " & Dr("srno") & " AND (ITCVAL = 1 OR ITCVAL = 2 OR ITCVAL = 3) ORDER BY DATE", structY.Con)
                                     Dim Rs1 As OleDbDataReader = Cmd1.ExecuteReader()
+                                    Try
                                     Do While Rs1.Read()
                                         If GetValue(structC.Con, "SELECT GTYPE FROM GGOODS WHERE SRNO = " & Rs1("GOODS"), True) = 0 Then
                                             ImpGoodsArr(1) += Rs1("GROSSWOTAX")
@@ -122,7 +126,9 @@ Partial Public Class GGEXPORT
                                             ImpServiceArr(6) += Rs1("AMTWITHTAX")
                                         End If
                                     Loop
+                                    Finally
                                     Rs1.Close() : Cmd1.Dispose()
+                                    End Try
                                 Else
                                     'InRegArr
                                     If Dr("PGSTNO").ToString.Trim <> "" Then
@@ -135,6 +141,8 @@ Partial Public Class GGEXPORT
                     Dr.Close() : cmd.Dispose()
                     PrgBar.Close()
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
                 End Try
                 Try
                     RET = New String() {"", "L", "O", "R", "U", "X", "AA"}
@@ -274,6 +282,8 @@ Partial Public Class GGEXPORT
                     Dr.Close() : cmd.Dispose()
                     PrgBar.Close()
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
                 End Try
                 Try
                     qry = "CNCLFLG <> 'Y'"
@@ -312,6 +322,8 @@ Partial Public Class GGEXPORT
                     Dr.Close() : cmd.Dispose()
                     PrgBar.Close()
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
                 End Try
                 Try
                     structY.Cmd = New OleDbCommand("SELECT * FROM GEXPENDITURE ORDER BY DOCDATE,DOCNO", structY.Con)
@@ -397,6 +409,8 @@ Partial Public Class GGEXPORT
                     Loop
                     Dr.Close() : cmd.Dispose()
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
                 End Try
                 RET = New String() {"", "O", "R", "U", "X", "AA"}
                 Xls = Xlw.Worksheets("GSTR-9")
@@ -543,14 +557,14 @@ Partial Public Class GGEXPORT
                 If My.Computer.FileSystem.FileExists(XlsFileNm) Then My.Computer.FileSystem.DeleteFile(XlsFileNm)
                 Xls.SaveAs(XlsFileNm)
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
             Try
                 Xlw.Close()
                 ExA.Quit()
             Catch
             End Try
-            ' File existence is the only success test, since save errors are caught and dropped
-            ' above.
+            ' File existence is the only success test; a save error was shown above.
             If My.Computer.FileSystem.FileExists(XlsFileNm) Then
                 Try
                     MsgBox("File genereated successfully ...", MsgBoxStyle.Information)
@@ -566,6 +580,10 @@ Partial Public Class GGEXPORT
             End If
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try
+                If ExA IsNot Nothing Then ExA.Quit()
+            Catch
+            End Try
         End Try
     End Sub
 
