@@ -88,8 +88,8 @@ Partial Public Class ReportForm4
     Dim _yearIgst(4), _yearCgst(4), _yearSgst(4), _yearCess(4) As Double
     Dim _yearExempt(4), _yearNil(4), _yearNonGst(4), _yearInvoices(4) As Double
     Dim _yearNotes(4), _yearRates(4), _yearReverse(4) As Double
-    Public CurrentStep As Integer = CInt(ChoiceOne)
     Public ReadOnly ChoiceOne = 1
+    Public CurrentStep As Integer = CInt(ChoiceOne)
     Public ReadOnly ChoiceTwo = 2
     Public ReadOnly ChoiceThree = 3
     Public ReadOnly ChoiceFour = 4
