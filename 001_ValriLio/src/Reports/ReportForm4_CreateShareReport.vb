@@ -39,13 +39,14 @@ Partial Public Class ReportForm4
                         ' Rows that IsIncludedRecord rejects add nothing but still advance the
                         ' progress bar.
                         If Me.IsIncludedRecord(reader(StringTable.StringAt7246)) Then
-                            ' The reader returns Object, so each value is converted to Double as
-                            ' it is added.
-                            primaryTotals(1) += reader(StringTable.GetStringSlot2501)
-                            primaryTotals(2) += reader(StringTable.ColumnName2)
-                            primaryTotals(3) += reader(StringTable.ColumnName3)
-                            primaryTotals(4) += reader(StringTable.ColumnName4)
-                            primaryTotals(5) += reader(StringTable.GetString5843)
+                            ' The reader returns Object, so each value is converted to Double
+                            ' before any of them is added.
+                            Dim rowAmounts() As Double = {CDbl(reader(StringTable.GetStringSlot2501)), CDbl(reader(StringTable.ColumnName2)), CDbl(reader(StringTable.ColumnName3)), CDbl(reader(StringTable.ColumnName4)), CDbl(reader(StringTable.GetString5843))}
+                            primaryTotals(1) += rowAmounts(0)
+                            primaryTotals(2) += rowAmounts(1)
+                            primaryTotals(3) += rowAmounts(2)
+                            primaryTotals(4) += rowAmounts(3)
+                            primaryTotals(5) += rowAmounts(4)
                         End If
                         App.Forms2.MainForm.ProgressDialog.StepProgress()
                     Catch
@@ -68,11 +69,12 @@ Partial Public Class ReportForm4
                 Do While reader.Read()
                     Try
                         If Me.IsIncludedRecord(reader(StringTable.StringAt7246)) Then
-                            primaryTotals(1) += reader(StringTable.GetStringSlot2501)
-                            primaryTotals(2) += reader(StringTable.ColumnName2)
-                            primaryTotals(3) += reader(StringTable.ColumnName3)
-                            primaryTotals(4) += reader(StringTable.ColumnName4)
-                            primaryTotals(5) += reader(StringTable.GetString5843)
+                            Dim rowAmounts() As Double = {CDbl(reader(StringTable.GetStringSlot2501)), CDbl(reader(StringTable.ColumnName2)), CDbl(reader(StringTable.ColumnName3)), CDbl(reader(StringTable.ColumnName4)), CDbl(reader(StringTable.GetString5843))}
+                            primaryTotals(1) += rowAmounts(0)
+                            primaryTotals(2) += rowAmounts(1)
+                            primaryTotals(3) += rowAmounts(2)
+                            primaryTotals(4) += rowAmounts(3)
+                            primaryTotals(5) += rowAmounts(4)
                         End If
                         App.Forms2.MainForm.ProgressDialog.StepProgress()
                     Catch
@@ -94,11 +96,12 @@ Partial Public Class ReportForm4
                 Do While reader.Read()
                     Try
                         If Me.IsIncludedRecord(reader(StringTable.StringAt7246)) Then
-                            primaryTotals(1) -= reader(StringTable.GetStringSlot2501)
-                            primaryTotals(2) -= reader(StringTable.ColumnName2)
-                            primaryTotals(3) -= reader(StringTable.ColumnName3)
-                            primaryTotals(4) -= reader(StringTable.ColumnName4)
-                            primaryTotals(5) -= reader(StringTable.GetString5843)
+                            Dim rowAmounts() As Double = {CDbl(reader(StringTable.GetStringSlot2501)), CDbl(reader(StringTable.ColumnName2)), CDbl(reader(StringTable.ColumnName3)), CDbl(reader(StringTable.ColumnName4)), CDbl(reader(StringTable.GetString5843))}
+                            primaryTotals(1) -= rowAmounts(0)
+                            primaryTotals(2) -= rowAmounts(1)
+                            primaryTotals(3) -= rowAmounts(2)
+                            primaryTotals(4) -= rowAmounts(3)
+                            primaryTotals(5) -= rowAmounts(4)
                         End If
                         App.Forms2.MainForm.ProgressDialog.StepProgress()
                     Catch
@@ -128,28 +131,38 @@ Partial Public Class ReportForm4
                                 ' command and its reader are recreated for every such record.
                                 detailCommand = New OleDbCommand(StringTable.StringAt7187 & BalanceTools.Choice80 & StringTable.StringAt7263 & reader(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.Db.connectionString)
                                 detailReader = detailCommand.ExecuteReader
-                                Do While detailReader.Read()
-                                    ' A detail row counts only when this scalar returns 1. That
-                                    ' query goes through DataConnection rather than Db.
-                                    If DataHelpers.QueryScalar(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2439 & detailReader(StringTable.KeyColumnName), True) = 1 Then
-                                        ' Detail rows take their first amount from
-                                        ' GetStringSlot2460 instead of GetStringSlot2501. Slots 2
-                                        ' to 5 read the same columns as the main rows.
-                                        secondaryTotals(1) += detailReader(StringTable.GetStringSlot2460)
-                                        secondaryTotals(2) += detailReader(StringTable.ColumnName2)
-                                        secondaryTotals(3) += detailReader(StringTable.ColumnName3)
-                                        secondaryTotals(4) += detailReader(StringTable.ColumnName4)
-                                        secondaryTotals(5) += detailReader(StringTable.GetString5843)
-                                    End If
-                                Loop
-                                detailReader.Close()
-                                detailCommand.Dispose()
+                                Dim detailAmounts(5) As Double
+                                Try
+                                    Do While detailReader.Read()
+                                        ' A detail row counts only when this scalar returns 1. That
+                                        ' query goes through DataConnection rather than Db.
+                                        If DataHelpers.QueryScalar(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2439 & detailReader(StringTable.KeyColumnName), True) = 1 Then
+                                            ' Detail rows take their first amount from
+                                            ' GetStringSlot2460 instead of GetStringSlot2501. Slots 2
+                                            ' to 5 read the same columns as the main rows.
+                                            detailAmounts(1) += detailReader(StringTable.GetStringSlot2460)
+                                            detailAmounts(2) += detailReader(StringTable.ColumnName2)
+                                            detailAmounts(3) += detailReader(StringTable.ColumnName3)
+                                            detailAmounts(4) += detailReader(StringTable.ColumnName4)
+                                            detailAmounts(5) += detailReader(StringTable.GetString5843)
+                                        End If
+                                    Loop
+                                Finally
+                                    detailReader.Close()
+                                    detailCommand.Dispose()
+                                End Try
+                                secondaryTotals(1) += detailAmounts(1)
+                                secondaryTotals(2) += detailAmounts(2)
+                                secondaryTotals(3) += detailAmounts(3)
+                                secondaryTotals(4) += detailAmounts(4)
+                                secondaryTotals(5) += detailAmounts(5)
                             Else
-                                secondaryTotals(1) += reader(StringTable.GetStringSlot2501)
-                                secondaryTotals(2) += reader(StringTable.ColumnName2)
-                                secondaryTotals(3) += reader(StringTable.ColumnName3)
-                                secondaryTotals(4) += reader(StringTable.ColumnName4)
-                                secondaryTotals(5) += reader(StringTable.GetString5843)
+                                Dim rowAmounts() As Double = {CDbl(reader(StringTable.GetStringSlot2501)), CDbl(reader(StringTable.ColumnName2)), CDbl(reader(StringTable.ColumnName3)), CDbl(reader(StringTable.ColumnName4)), CDbl(reader(StringTable.GetString5843))}
+                                secondaryTotals(1) += rowAmounts(0)
+                                secondaryTotals(2) += rowAmounts(1)
+                                secondaryTotals(3) += rowAmounts(2)
+                                secondaryTotals(4) += rowAmounts(3)
+                                secondaryTotals(5) += rowAmounts(4)
                             End If
                         End If
                         App.Forms2.MainForm.ProgressDialog.StepProgress()
@@ -175,23 +188,33 @@ Partial Public Class ReportForm4
                             If reader(StringTable.GetStringSlot2365) = 3 Then
                                 detailCommand = New OleDbCommand(StringTable.StringAt7187 & BalanceTools.Choice89 & StringTable.StringAt7263 & reader(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.Db.connectionString)
                                 detailReader = detailCommand.ExecuteReader
-                                Do While detailReader.Read()
-                                    If DataHelpers.QueryScalar(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2439 & detailReader(StringTable.KeyColumnName), True) = 1 Then
-                                        secondaryTotals(1) += detailReader(StringTable.GetStringSlot2460)
-                                        secondaryTotals(2) += detailReader(StringTable.ColumnName2)
-                                        secondaryTotals(3) += detailReader(StringTable.ColumnName3)
-                                        secondaryTotals(4) += detailReader(StringTable.ColumnName4)
-                                        secondaryTotals(5) += detailReader(StringTable.GetString5843)
-                                    End If
-                                Loop
-                                detailReader.Close()
-                                detailCommand.Dispose()
+                                Dim detailAmounts(5) As Double
+                                Try
+                                    Do While detailReader.Read()
+                                        If DataHelpers.QueryScalar(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2439 & detailReader(StringTable.KeyColumnName), True) = 1 Then
+                                            detailAmounts(1) += detailReader(StringTable.GetStringSlot2460)
+                                            detailAmounts(2) += detailReader(StringTable.ColumnName2)
+                                            detailAmounts(3) += detailReader(StringTable.ColumnName3)
+                                            detailAmounts(4) += detailReader(StringTable.ColumnName4)
+                                            detailAmounts(5) += detailReader(StringTable.GetString5843)
+                                        End If
+                                    Loop
+                                Finally
+                                    detailReader.Close()
+                                    detailCommand.Dispose()
+                                End Try
+                                secondaryTotals(1) += detailAmounts(1)
+                                secondaryTotals(2) += detailAmounts(2)
+                                secondaryTotals(3) += detailAmounts(3)
+                                secondaryTotals(4) += detailAmounts(4)
+                                secondaryTotals(5) += detailAmounts(5)
                             Else
-                                secondaryTotals(1) += reader(StringTable.GetStringSlot2501)
-                                secondaryTotals(2) += reader(StringTable.ColumnName2)
-                                secondaryTotals(3) += reader(StringTable.ColumnName3)
-                                secondaryTotals(4) += reader(StringTable.ColumnName4)
-                                secondaryTotals(5) += reader(StringTable.GetString5843)
+                                Dim rowAmounts() As Double = {CDbl(reader(StringTable.GetStringSlot2501)), CDbl(reader(StringTable.ColumnName2)), CDbl(reader(StringTable.ColumnName3)), CDbl(reader(StringTable.ColumnName4)), CDbl(reader(StringTable.GetString5843))}
+                                secondaryTotals(1) += rowAmounts(0)
+                                secondaryTotals(2) += rowAmounts(1)
+                                secondaryTotals(3) += rowAmounts(2)
+                                secondaryTotals(4) += rowAmounts(3)
+                                secondaryTotals(5) += rowAmounts(4)
                             End If
                         End If
                         App.Forms2.MainForm.ProgressDialog.StepProgress()
@@ -217,23 +240,33 @@ Partial Public Class ReportForm4
                             If reader(StringTable.GetStringSlot2365) = 3 Then
                                 detailCommand = New OleDbCommand(StringTable.StringAt7187 & BalanceTools.Choice89 & StringTable.StringAt7263 & reader(StringTable.GetStringSlot2343) & StringTable.GetStringSlot2341, DataHelpers.Db.connectionString)
                                 detailReader = detailCommand.ExecuteReader
-                                Do While detailReader.Read()
-                                    If DataHelpers.QueryScalar(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2439 & detailReader(StringTable.KeyColumnName), True) = 1 Then
-                                        secondaryTotals(1) -= detailReader(StringTable.GetStringSlot2460)
-                                        secondaryTotals(2) -= detailReader(StringTable.ColumnName2)
-                                        secondaryTotals(3) -= detailReader(StringTable.ColumnName3)
-                                        secondaryTotals(4) -= detailReader(StringTable.ColumnName4)
-                                        secondaryTotals(5) -= detailReader(StringTable.GetString5843)
-                                    End If
-                                Loop
-                                detailReader.Close()
-                                detailCommand.Dispose()
+                                Dim detailAmounts(5) As Double
+                                Try
+                                    Do While detailReader.Read()
+                                        If DataHelpers.QueryScalar(DataHelpers.DataConnection.connectionString, StringTable.GetStringSlot2439 & detailReader(StringTable.KeyColumnName), True) = 1 Then
+                                            detailAmounts(1) += detailReader(StringTable.GetStringSlot2460)
+                                            detailAmounts(2) += detailReader(StringTable.ColumnName2)
+                                            detailAmounts(3) += detailReader(StringTable.ColumnName3)
+                                            detailAmounts(4) += detailReader(StringTable.ColumnName4)
+                                            detailAmounts(5) += detailReader(StringTable.GetString5843)
+                                        End If
+                                    Loop
+                                Finally
+                                    detailReader.Close()
+                                    detailCommand.Dispose()
+                                End Try
+                                secondaryTotals(1) -= detailAmounts(1)
+                                secondaryTotals(2) -= detailAmounts(2)
+                                secondaryTotals(3) -= detailAmounts(3)
+                                secondaryTotals(4) -= detailAmounts(4)
+                                secondaryTotals(5) -= detailAmounts(5)
                             Else
-                                secondaryTotals(1) -= reader(StringTable.GetStringSlot2501)
-                                secondaryTotals(2) -= reader(StringTable.ColumnName2)
-                                secondaryTotals(3) -= reader(StringTable.ColumnName3)
-                                secondaryTotals(4) -= reader(StringTable.ColumnName4)
-                                secondaryTotals(5) -= reader(StringTable.GetString5843)
+                                Dim rowAmounts() As Double = {CDbl(reader(StringTable.GetStringSlot2501)), CDbl(reader(StringTable.ColumnName2)), CDbl(reader(StringTable.ColumnName3)), CDbl(reader(StringTable.ColumnName4)), CDbl(reader(StringTable.GetString5843))}
+                                secondaryTotals(1) -= rowAmounts(0)
+                                secondaryTotals(2) -= rowAmounts(1)
+                                secondaryTotals(3) -= rowAmounts(2)
+                                secondaryTotals(4) -= rowAmounts(3)
+                                secondaryTotals(5) -= rowAmounts(4)
                             End If
                         End If
                         App.Forms2.MainForm.ProgressDialog.StepProgress()

@@ -37,11 +37,12 @@ Partial Public Class GGEXPORT
                         ' CheckEntry decides whether a row falls in the chosen period. Rows
                         ' outside it are read but add nothing.
                         If CheckEntry(dr("date")) = True Then
-                            OutwardArr(1) += dr("AMTAFTDISC")
-                            OutwardArr(2) += dr("IGST")
-                            OutwardArr(3) += dr("CGST")
-                            OutwardArr(4) += dr("SGST")
-                            OutwardArr(5) += dr("Cess")
+                            Dim xAmt As Double() = {dr("AMTAFTDISC"), dr("IGST"), dr("CGST"), dr("SGST"), dr("Cess")}
+                            OutwardArr(1) += xAmt(0)
+                            OutwardArr(2) += xAmt(1)
+                            OutwardArr(3) += xAmt(2)
+                            OutwardArr(4) += xAmt(3)
+                            OutwardArr(5) += xAmt(4)
                         End If
                         ' Progress advances for every row read, in or out of the period, so it
                         ' keeps pace with the unfiltered count.
@@ -65,11 +66,12 @@ Partial Public Class GGEXPORT
                 Do While dr.Read
                     Try
                         If CheckEntry(dr("date")) = True Then
-                            OutwardArr(1) += dr("AMTAFTDISC")
-                            OutwardArr(2) += dr("IGST")
-                            OutwardArr(3) += dr("CGST")
-                            OutwardArr(4) += dr("SGST")
-                            OutwardArr(5) += dr("Cess")
+                            Dim xAmt As Double() = {dr("AMTAFTDISC"), dr("IGST"), dr("CGST"), dr("SGST"), dr("Cess")}
+                            OutwardArr(1) += xAmt(0)
+                            OutwardArr(2) += xAmt(1)
+                            OutwardArr(3) += xAmt(2)
+                            OutwardArr(4) += xAmt(3)
+                            OutwardArr(5) += xAmt(4)
                         End If
                         PrgBar.ShowProgress()
                     Catch
@@ -92,11 +94,12 @@ Partial Public Class GGEXPORT
                 Do While dr.Read
                     Try
                         If CheckEntry(dr("date")) = True Then
-                            OutwardArr(1) -= dr("AMTAFTDISC")
-                            OutwardArr(2) -= dr("IGST")
-                            OutwardArr(3) -= dr("CGST")
-                            OutwardArr(4) -= dr("SGST")
-                            OutwardArr(5) -= dr("Cess")
+                            Dim xAmt As Double() = {dr("AMTAFTDISC"), dr("IGST"), dr("CGST"), dr("SGST"), dr("Cess")}
+                            OutwardArr(1) -= xAmt(0)
+                            OutwardArr(2) -= xAmt(1)
+                            OutwardArr(3) -= xAmt(2)
+                            OutwardArr(4) -= xAmt(3)
+                            OutwardArr(5) -= xAmt(4)
                         End If
                         PrgBar.ShowProgress()
                     Catch
@@ -123,29 +126,39 @@ Partial Public Class GGEXPORT
                             If dr("INVCTYPE") = 3 Then
                                 cmd1 = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & Transactions.BILL_IN & " AND SLINK = " & dr("srno") & " ORDER BY DATE", structY.Con)
                                 dr1 = cmd1.ExecuteReader
+                                Dim xLine(5) As Double
+                                Try
                                 Do While dr1.Read
                                     ' Only items whose GGOODS row has GTYPE 1 count. That lookup
                                     ' runs on structC.Con, while the bill tables use structY.Con.
                                     If GetValue(structC.Con, "SELECT GTYPE FROM GGOODS WHERE SRNO = " & dr1("GOODS"), True) = 1 Then
                                         ' Item lines supply GROSSWOTAX as the taxable value, where
                                         ' bill headers supply AMTAFTDISC.
-                                        InwardArr(1) += dr1("GROSSWOTAX")
-                                        InwardArr(2) += dr1("IGST")
-                                        InwardArr(3) += dr1("CGST")
-                                        InwardArr(4) += dr1("SGST")
-                                        InwardArr(5) += dr1("Cess")
+                                        xLine(1) += dr1("GROSSWOTAX")
+                                        xLine(2) += dr1("IGST")
+                                        xLine(3) += dr1("CGST")
+                                        xLine(4) += dr1("SGST")
+                                        xLine(5) += dr1("Cess")
                                     End If
                                 Loop
+                                Finally
                                 dr1.Close()
                                 cmd1.Dispose()
+                                End Try
+                                InwardArr(1) += xLine(1)
+                                InwardArr(2) += xLine(2)
+                                InwardArr(3) += xLine(3)
+                                InwardArr(4) += xLine(4)
+                                InwardArr(5) += xLine(5)
                             Else
                                 ' The other qualifying bills (CATEGORY 2) add their header amounts
                                 ' directly.
-                                InwardArr(1) += dr("AMTAFTDISC")
-                                InwardArr(2) += dr("IGST")
-                                InwardArr(3) += dr("CGST")
-                                InwardArr(4) += dr("SGST")
-                                InwardArr(5) += dr("Cess")
+                                Dim xAmt As Double() = {dr("AMTAFTDISC"), dr("IGST"), dr("CGST"), dr("SGST"), dr("Cess")}
+                                InwardArr(1) += xAmt(0)
+                                InwardArr(2) += xAmt(1)
+                                InwardArr(3) += xAmt(2)
+                                InwardArr(4) += xAmt(3)
+                                InwardArr(5) += xAmt(4)
                             End If
                         End If
                         PrgBar.ShowProgress()
@@ -173,23 +186,33 @@ Partial Public Class GGEXPORT
                             If dr("IINVCTYPE") = 3 Then
                                 cmd1 = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & Transactions.RET_PURC & " AND SLINK = " & dr("srno") & " ORDER BY DATE", structY.Con)
                                 dr1 = cmd1.ExecuteReader
+                                Dim xLine(5) As Double
+                                Try
                                 Do While dr1.Read
                                     If GetValue(structC.Con, "SELECT GTYPE FROM GGOODS WHERE SRNO = " & dr1("GOODS"), True) = 1 Then
-                                        InwardArr(1) += dr1("GROSSWOTAX")
-                                        InwardArr(2) += dr1("IGST")
-                                        InwardArr(3) += dr1("CGST")
-                                        InwardArr(4) += dr1("SGST")
-                                        InwardArr(5) += dr1("Cess")
+                                        xLine(1) += dr1("GROSSWOTAX")
+                                        xLine(2) += dr1("IGST")
+                                        xLine(3) += dr1("CGST")
+                                        xLine(4) += dr1("SGST")
+                                        xLine(5) += dr1("Cess")
                                     End If
                                 Loop
+                                Finally
                                 dr1.Close()
                                 cmd1.Dispose()
+                                End Try
+                                InwardArr(1) += xLine(1)
+                                InwardArr(2) += xLine(2)
+                                InwardArr(3) += xLine(3)
+                                InwardArr(4) += xLine(4)
+                                InwardArr(5) += xLine(5)
                             Else
-                                InwardArr(1) += dr("AMTAFTDISC")
-                                InwardArr(2) += dr("IGST")
-                                InwardArr(3) += dr("CGST")
-                                InwardArr(4) += dr("SGST")
-                                InwardArr(5) += dr("Cess")
+                                Dim xAmt As Double() = {dr("AMTAFTDISC"), dr("IGST"), dr("CGST"), dr("SGST"), dr("Cess")}
+                                InwardArr(1) += xAmt(0)
+                                InwardArr(2) += xAmt(1)
+                                InwardArr(3) += xAmt(2)
+                                InwardArr(4) += xAmt(3)
+                                InwardArr(5) += xAmt(4)
                             End If
                         End If
                         PrgBar.ShowProgress()
@@ -215,23 +238,33 @@ Partial Public Class GGEXPORT
                             If dr("IINVCTYPE") = 3 Then
                                 cmd1 = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & Transactions.RET_PURC & " AND SLINK = " & dr("srno") & " ORDER BY DATE", structY.Con)
                                 dr1 = cmd1.ExecuteReader
+                                Dim xLine(5) As Double
+                                Try
                                 Do While dr1.Read
                                     If GetValue(structC.Con, "SELECT GTYPE FROM GGOODS WHERE SRNO = " & dr1("GOODS"), True) = 1 Then
-                                        InwardArr(1) -= dr1("GROSSWOTAX")
-                                        InwardArr(2) -= dr1("IGST")
-                                        InwardArr(3) -= dr1("CGST")
-                                        InwardArr(4) -= dr1("SGST")
-                                        InwardArr(5) -= dr1("Cess")
+                                        xLine(1) += dr1("GROSSWOTAX")
+                                        xLine(2) += dr1("IGST")
+                                        xLine(3) += dr1("CGST")
+                                        xLine(4) += dr1("SGST")
+                                        xLine(5) += dr1("Cess")
                                     End If
                                 Loop
+                                Finally
                                 dr1.Close()
                                 cmd1.Dispose()
+                                End Try
+                                InwardArr(1) -= xLine(1)
+                                InwardArr(2) -= xLine(2)
+                                InwardArr(3) -= xLine(3)
+                                InwardArr(4) -= xLine(4)
+                                InwardArr(5) -= xLine(5)
                             Else
-                                InwardArr(1) -= dr("AMTAFTDISC")
-                                InwardArr(2) -= dr("IGST")
-                                InwardArr(3) -= dr("CGST")
-                                InwardArr(4) -= dr("SGST")
-                                InwardArr(5) -= dr("Cess")
+                                Dim xAmt As Double() = {dr("AMTAFTDISC"), dr("IGST"), dr("CGST"), dr("SGST"), dr("Cess")}
+                                InwardArr(1) -= xAmt(0)
+                                InwardArr(2) -= xAmt(1)
+                                InwardArr(3) -= xAmt(2)
+                                InwardArr(4) -= xAmt(3)
+                                InwardArr(5) -= xAmt(4)
                             End If
                         End If
                         PrgBar.ShowProgress()
