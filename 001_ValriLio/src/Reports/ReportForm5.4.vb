@@ -42,12 +42,12 @@ Partial Public Class ReportForm5
                     ' the last row; the two are written as a pair in both layouts.
                     LHTML &= StringTable.CachedString18208()
                     If Not CheckBox46.Checked Then
-                        ' This description cell spans 9 columns, or 10 when CheckBox58 is on,
-                        ' since CInt(9 + 1) gives 10. A blank or whitespace-only description is
+                        ' This description cell spans 8 columns, or 9 when CheckBox58 is on,
+                        ' since CInt(8 + 1) gives 9. A blank or whitespace-only description is
                         ' replaced by Indent(0). LmysubDescription must not be Nothing, because
                         ' Trim is called on it outside the Try. CheckBox46 hides this row as well
                         ' as the title.
-                        LHTML += StringTable.GetString5837() & ReportHelpers.BuildFormattedElement(100, CInt(9 + IIf(CheckBox58.Checked, 1, 0)), 0, StringTable.CachedText1209(), 2, StringTable.DefaultStyle(), StringTable.GetString5838(), True, False, False, 0, 0) + IIf(LmysubDescription.Trim = StringTable.BlankText(), ReportHelpers.Indent(0), LmysubDescription) & (ReportHelpers.BuildRowEnd(True, True, False, False, True) & StringTable.GetString5844())
+                        LHTML += StringTable.GetString5837() & ReportHelpers.BuildFormattedElement(100, CInt(8 + IIf(CheckBox58.Checked, 1, 0)), 0, StringTable.CachedText1209(), 2, StringTable.DefaultStyle(), StringTable.GetString5838(), True, False, False, 0, 0) + IIf(LmysubDescription.Trim = StringTable.BlankText(), ReportHelpers.Indent(0), LmysubDescription) & (ReportHelpers.BuildRowEnd(True, True, False, False, True) & StringTable.GetString5844())
                     End If
                     ' Header and totals cells pass GetString5838 where record cells pass blank
                     ' text, and amount columns use CachedText1438 instead of CachedText1209. Each
@@ -192,7 +192,7 @@ Partial Public Class ReportForm5
                     LHTML = LHTML + ReportHelpers.BuildFormattedElement(10, 0, 0, StringTable.CachedText1438(), Lcol, StringTable.DefaultStyle(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.GetString802() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                     LHTML = LHTML + ReportHelpers.BuildFormattedElement(10, 0, 0, StringTable.CachedText1438(), Lcol, StringTable.DefaultStyle(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.CachedString18218() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                     LHTML = LHTML + ReportHelpers.BuildFormattedElement(10, 0, 0, StringTable.CachedText1438(), Lcol, StringTable.DefaultStyle(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.GetText3525() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
-                    LHTML = LHTML + ReportHelpers.BuildFormattedElement(10, 0, 0, StringTable.CachedText1438(), Lcol, StringTable.DefaultStyle(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.CachedString18219() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
+                    LHTML = LHTML + ReportHelpers.BuildFormattedElement(8, 0, 0, StringTable.CachedText1438(), Lcol, StringTable.DefaultStyle(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.CachedString18219() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                     LHTML = LHTML + ReportHelpers.BuildFormattedElement(10, 0, 0, StringTable.CachedText1438(), Lcol, StringTable.DefaultStyle(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.CachedString18218() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                     LHTML = LHTML + ReportHelpers.BuildFormattedElement(10, 0, 0, StringTable.CachedText1438(), Lcol, StringTable.DefaultStyle(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.AmountHeaderText() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
                     LHTML = LHTML + ReportHelpers.BuildFormattedElement(5, 0, 0, StringTable.CachedText1438(), Lcol, StringTable.DefaultStyle(), StringTable.GetString5838(), False, False, False, 0, 0) + StringTable.CachedString18212() + ReportHelpers.BuildRowEnd(True, True, False, False, True)
