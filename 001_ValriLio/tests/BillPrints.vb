@@ -258,6 +258,16 @@ Public Class BillPrintsTests
         Assert.DoesNotMatch("</h4>\s*>", Printed(1))
     End Sub
 
+    ''' <summary>Without its template the commission report is not built, and says so to PrintOpt.</summary>
+    <Fact>
+    Public Sub GAGCOMM_MissingTemplateBuildsNoReport()
+        Tool.BLANKREPORTPATH = Tool.EXEPATH
+        Dim Frm As GAGCOMM = Global.My.MyProject.Forms.GAGCOMM
+        Frm.Flag = Transactions.T_SALES
+        Frm.Show()
+        Assert.False(CBool(Frm.PrintAgentCommission()))
+    End Sub
+
     ''' <summary>
     ''' With DOS saved as the default format and the options of a report with a text form left open
     ''' in DOS mode, a GST bill (which has no text form) is not offered in DOS mode: PrintOpt starts

@@ -123,6 +123,7 @@ Namespace Reports
                     Dim returnDetailRows As ArrayList
                     Dim retSplit As Double, retPlain As Double, retValue1 As Double, retValue2 As Double, retValue3 As Double
                     Dim returnDecimals1 As Integer, returnDecimals2 As Integer
+                    Try
                     Do While DataHelpers.Db.reader.Read()
                         ReDim rowCells(rowCells.Length - 1)
                         partyName = DataHelpers.PadText(CStr(DataHelpers.LookupScalar(DataHelpers.DataConnection.connection, StringTable.PartyNameSql() & DataHelpers.Db.reader(StringTable.GetString837()), True)), 35, " "c).Trim()
@@ -341,6 +342,7 @@ Namespace Reports
                             If DataHelpers.Db.reader(StringTable.GetStringSlot2364()) = 1 Then
                                 returnCommand = New OleDbCommand(CStr(StringTable.CachedString18258() & DataHelpers.Db.reader(StringTable.IdField()) & StringTable.CachedString18259()), DataHelpers.Db.connectionString)
                                 returnReader = returnCommand.ExecuteReader()
+                                Try
                                 Do While returnReader.Read()
                                     ReDim rowCells(rowCells.Length - 1)
                                     splitAmount = 0
@@ -434,10 +436,10 @@ Namespace Reports
                                                 rowCells(12) = ReportHelpers.FormatNumberValue(-returnDetailRows(returnIndex)(5), StringTable.GetString5828()).Trim()
                                                 rowCells(13) = ReportHelpers.FormatNumberValue(-returnDetailRows(returnIndex)(6), StringTable.GetString5828()).Trim()
                                                 rowCells(14) = ReportHelpers.FormatNumberValue(-retSplit, StringTable.GetString5828()).Trim()
-                                                rowCells(15) = ReportHelpers.FormatNumberValue(-returnDetailRows(returnIndex)(7) + retSplit, StringTable.GetString5828()).Trim()
-                                                rowCells(16) = ReportHelpers.FormatNumberValue(-returnDetailRows(returnIndex)(10) + retValue3, StringTable.GetString5828()).Trim()
-                                                rowCells(17) = ReportHelpers.FormatNumberValue(-returnDetailRows(returnIndex)(11) + retValue2, StringTable.GetString5828()).Trim()
-                                                rowCells(18) = ReportHelpers.FormatNumberValue(-returnDetailRows(returnIndex)(12) + retValue1, StringTable.GetString5828()).Trim()
+                                                rowCells(15) = ReportHelpers.FormatNumberValue(-(returnDetailRows(returnIndex)(7) + retSplit), StringTable.GetString5828()).Trim()
+                                                rowCells(16) = ReportHelpers.FormatNumberValue(-(returnDetailRows(returnIndex)(10) + retValue3), StringTable.GetString5828()).Trim()
+                                                rowCells(17) = ReportHelpers.FormatNumberValue(-(returnDetailRows(returnIndex)(11) + retValue2), StringTable.GetString5828()).Trim()
+                                                rowCells(18) = ReportHelpers.FormatNumberValue(-(returnDetailRows(returnIndex)(12) + retValue1), StringTable.GetString5828()).Trim()
                                                 rowCells(19) = ReportHelpers.FormatNumberValue(-returnDetailRows(returnIndex)(13), StringTable.GetString5828()).Trim()
                                                 rowCells(20) = ReportHelpers.FormatNumberValue(-retPlain, StringTable.CachedText1523()).Trim()
                                                 rowCells(21) = ReportHelpers.FormatNumberValue(-(returnDetailRows(returnIndex)(14) + retSplit + retPlain + retValue3 + retValue2 + retValue1), StringTable.AmountFormat()).Trim()
@@ -496,13 +498,17 @@ Namespace Reports
                                             End If
                                     End Select
                                 Loop
+                                Finally
                                 DataHelpers.CloseReader(returnCommand, returnReader, Nothing)
+                                End Try
                             End If
                         Catch ex As Exception
                         End Try
                         rowCount = rowCount + 1
                     Loop
+                    Finally
                     DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
+                    End Try
                 Next
                 bodyText += IIf(bodyText.Trim() = StringTable.CommonText(), StringTable.CommonText(), IIf(GetPageBreakOption().Checked, ReportHelpers.DefaultSlot, StringTable.EntrySeparator())) & Me.BuildReceiptText(reportRows, headerItems, columnTotals, currentGroup, footerParts, CInt(transType), totals)
                 ReportHelpers.OutputBuffer = ReportHelpers.OutputBuffer.Replace(StringTable.CachedString18261(), bodyText)
@@ -513,6 +519,8 @@ Namespace Reports
                     End If
                 Catch ex As Exception
                 End Try
+            Else
+                Return False
             End If
             Return True
         End Function

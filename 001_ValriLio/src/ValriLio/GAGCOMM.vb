@@ -8,7 +8,7 @@ Partial Public Class GAGCOMM
 
     ''' <summary>
     ''' Builds the agent commission HTML from the template into filestr, grouping bills and adding
-    ''' running totals. It always returns True.
+    ''' running totals. It returns False, building nothing, when the template is missing.
     ''' </summary>
     Function PrintAgentCommission()
         Dim FromDate As Object = DtFrom.SetDateInSaveFormat(),
@@ -39,7 +39,7 @@ Partial Public Class GAGCOMM
         SummaryDetailFile = Tool.BLANKREPORTPATH & "\GSTREPORT\GREPORT\GAGENTCOMM.HTML"
         RepHead = "GST " & IIf(Flag = Transactions.T_PURCHASE, "PURCHASE", "SALES") & " AGENT COMMISSION : "
         RepHead += IIf(HSummarydetail = 1, "SUMMARY", "DETAIL")
-        ' If the template file is missing, no report is built, yet the method still returns True.
+        ' If the template file is missing, no report is built and the method returns False.
         If My.Computer.FileSystem.FileExists(SummaryDetailFile) Then
             ' Totals hold 3 slots in summary mode (0..2) and 12 slots in detail mode (0..11).
             Dim HAMT(IIf(HSummarydetail = 1, 2, 11)) As Double, hcnt As Integer = 1
@@ -111,6 +111,7 @@ Partial Public Class GAGCOMM
             Tool.structY.Cmd = New OleDbCommand(sql & " ORDER BY " & IIf(OptAgent.Checked, "AGENTNM,", "") & IIf(OptCity.Checked, "CLINK,", "") & _
         IIf(ChkAgentCityWise.Checked, "PARTYCT,", "") & IIf(OptParty.Checked, "PARTYNM,", "") & "DATE,BILL", Tool.structY.Con)
             Tool.structY.Dr = Tool.structY.Cmd.ExecuteReader
+            Try
             Do While Tool.structY.Dr.Read
                 ' A new array is needed for every bill because the summary branch adds REC itself
                 ' to Repdet, not a copy. Reusing one array would make every summary row show the
@@ -366,8 +367,9 @@ Partial Public Class GAGCOMM
                 End Select
                 hcnt += 1
             Loop
-
+            Finally
             Tool.DisposeCmd(Tool.structY.Cmd, Tool.structY.Dr, Nothing)
+            End Try
 
             ' The loop flushes a group only on a key change, so the last group is rendered here,
             ' after the reader is closed.
@@ -388,6 +390,8 @@ Partial Public Class GAGCOMM
             Catch
             End Try
 
+        Else
+            Return False
         End If
         Return True
     End Function
