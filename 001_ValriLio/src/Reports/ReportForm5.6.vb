@@ -126,7 +126,8 @@ Partial Public Class ReportForm5
                     End If
                 Next
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -266,6 +266,7 @@ Partial Public Class GOrdForm
             End If
             DgPartyH.Focus()
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
 
