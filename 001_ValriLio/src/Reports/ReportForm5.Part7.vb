@@ -25,6 +25,7 @@ Partial Public Class ReportForm5
 
                 Dim command As New OleDb.OleDbCommand(StringTable.GetStringSlot2356 + whereClause, DataHelpers.ConnectionHolder2.connectionString)
                 Dim reader As OleDb.OleDbDataReader = command.ExecuteReader
+                Try
                 While reader.Read
                     ' ReDim without Preserve gives a new, empty array of the same length for every
                     ' record. Case 1 adds row itself to rows, not a copy, so this is what stops
@@ -203,9 +204,10 @@ Partial Public Class ReportForm5
                     End Select
 
                 End While
-
-                Dim connection As OleDb.OleDbConnection = Nothing
-                DataHelpers.DisposeCommand(command, reader, connection)
+                Finally
+                    Dim connection As OleDb.OleDbConnection = Nothing
+                    DataHelpers.DisposeCommand(command, reader, connection)
+                End Try
 
             Catch
 
@@ -216,6 +218,7 @@ Partial Public Class ReportForm5
             Try
                 Dim command As New OleDb.OleDbCommand(StringTable.StringEntry10797 + whereClause, DataHelpers.ConnectionHolder2.connectionString)
                 Dim reader As OleDb.OleDbDataReader = command.ExecuteReader
+                Try
                 While reader.Read
                     ReDim row(CallByName(row, StringTable.SizeMemberName, CallType.Get) - 1)
                     taxedAmount = 0 : tax1 = 0 : tax2 = 0 : tax3 = 0
@@ -310,10 +313,10 @@ Partial Public Class ReportForm5
                                 row(12) = ReportHelpers.FormatNumberValue(-details(index)(5), StringTable.GetString5828).Trim
                                 row(13) = ReportHelpers.FormatNumberValue(-details(index)(6), StringTable.GetString5828).Trim
                                 row(14) = ReportHelpers.FormatNumberValue(-rowTaxed, StringTable.GetString5828).Trim
-                                row(15) = ReportHelpers.FormatNumberValue(-details(index)(7) + rowTaxed, StringTable.GetString5828).Trim
-                                row(16) = ReportHelpers.FormatNumberValue(-details(index)(10) + rowTax1, StringTable.GetString5828).Trim
-                                row(17) = ReportHelpers.FormatNumberValue(-details(index)(11) + rowTax2, StringTable.GetString5828).Trim
-                                row(18) = ReportHelpers.FormatNumberValue(-details(index)(12) + rowTax3, StringTable.GetString5828).Trim
+                                row(15) = ReportHelpers.FormatNumberValue(-(details(index)(7) + rowTaxed), StringTable.GetString5828).Trim
+                                row(16) = ReportHelpers.FormatNumberValue(-(details(index)(10) + rowTax1), StringTable.GetString5828).Trim
+                                row(17) = ReportHelpers.FormatNumberValue(-(details(index)(11) + rowTax2), StringTable.GetString5828).Trim
+                                row(18) = ReportHelpers.FormatNumberValue(-(details(index)(12) + rowTax3), StringTable.GetString5828).Trim
                                 row(19) = ReportHelpers.FormatNumberValue(-details(index)(13), StringTable.GetString5828).Trim
                                 row(20) = ReportHelpers.FormatNumberValue(-rowOther, StringTable.CachedText1523).Trim
                                 row(21) = ReportHelpers.FormatNumberValue(-(details(index)(14) + rowTaxed + rowOther + rowTax1 + rowTax2 + rowTax3), StringTable.NumberFormat2).Trim
@@ -363,9 +366,10 @@ Partial Public Class ReportForm5
                     End Select
 
                 End While
-
-                Dim connection As OleDb.OleDbConnection = Nothing
-                DataHelpers.DisposeCommand(command, reader, connection)
+                Finally
+                    Dim connection As OleDb.OleDbConnection = Nothing
+                    DataHelpers.DisposeCommand(command, reader, connection)
+                End Try
 
             Catch
 
