@@ -363,4 +363,23 @@ Public Class RegisterReportsTests
         Assert.Matches("<td>101</td>[\s\S]*<td>103</td>[\s\S]*<td colspan=4>Total</td><td>\s*944\.00</td>", Reg)
         Assert.DoesNotContain("<td>102</td>", Reg)
     End Sub
+
+    ''' <summary>
+    ''' Issue 95: the agent-wise due list with previous-year dues ticked, in a first year with no
+    ''' previous-year file, lists each agent's bills (the missing connection was read: an error).
+    ''' </summary>
+    <Fact>
+    Public Sub GPSREG_AgentWiseDueListWithPreviousDuesAndNoPreviousYear()
+        Dim Ram As Integer = Account("RAM AGENT", Transactions.T_AGENT), Shah As Integer = Account("SHAH AGENT", Transactions.T_AGENT)
+        Sale("10/05/2024", "106", Ram) : Sale("12/05/2024", "105", Shah)
+        Dim Mdi As MDISAcc = Global.My.MyProject.Forms.MDISAcc
+        Mdi.Show()
+        Mdi.GSTSALEREGISTERAGEToolStripMenuItem.PerformClick()
+        Dim Frm As GPSREG = Global.My.MyProject.Forms.GPSREG
+        Frm.CboMonth.Text = "May" : Frm.RdInvDue.Checked = True : Frm.ChkPrevDue.Checked = True
+        Dim Reg As String = Generate(Frm.BtnProceed)
+        Frm.Close()
+        Assert.Empty(Dialogs.Shown)
+        Assert.Matches("<td>106</td>[\s\S]*RAM AGENT[\s\S]*<td>105</td>[\s\S]*SHAH AGENT", Reg)
+    End Sub
 End Class

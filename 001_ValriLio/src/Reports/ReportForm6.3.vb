@@ -534,15 +534,15 @@ Namespace Reports
                                             DataHelpers.CloseReader(_dbCommand, _dbReader, Nothing)
                                         End If
                                         cDailyBalance = CDbl(rSqlRearder(StringTable.StringAt6508()))
-                                        ' When column 18597 equals the amount, the day count is
-                                        ' column 18598 minus StringAt7231, subtracted as stored
-                                        ' values, and only if 18598 is not blank. Otherwise the
+                                        ' When column 18597 equals the amount, the day count runs
+                                        ' from StringAt7231 to column 18598 via GetDateDifference,
+                                        ' and only if 18598 is not blank. Otherwise the
                                         ' days run from StringAt7231 to ClosingDate via
                                         ' GetDateDifference, but only when ClosingDate is
                                         ' numerically greater. If neither branch assigns,
                                         ' lDuration keeps its earlier value.
                                         If rSqlRearder(StringTable.LookupString18597()) = rSqlRearder(StringTable.AmountColumn()) Then
-                                            If rSqlRearder(StringTable.LookupString18598()) <> StringTable.BlankText() Then lDuration = rSqlRearder(StringTable.LookupString18598()) - rSqlRearder(StringTable.StringAt7231())
+                                            If rSqlRearder(StringTable.LookupString18598()) <> StringTable.BlankText() Then lDuration = ToolModule.GetDateDifference(CStr(rSqlRearder(StringTable.StringAt7231())), CStr(rSqlRearder(StringTable.LookupString18598())), True)
                                         Else
                                             If Val(DataHelpers.ClosingDate) > Val(rSqlRearder(StringTable.StringAt7231())) Then lDuration = ReportHelpers.FormatNumberValue(ToolModule.GetDateDifference(CStr(rSqlRearder(StringTable.StringAt7231())), DataHelpers.ClosingDate, True), StringTable.GetString9040())
                                         End If
@@ -569,7 +569,7 @@ Namespace Reports
                                                 If cDailyBalance > 0 And creindexint > 0 And cFilterD > 0 Then interestDetail.Add(New Object() {StringTable.StringAt6392(), ReportHelpers.FormatNumberValue(cDailyBalance, StringTable.AmountFormat()), StringTable.LazyString2010(), ReportHelpers.FormatNumberValue(creindexint, StringTable.LookupString15360()), ReportHelpers.FormatNumberValue(Moneyinterest, StringTable.CachedString18220())})
                                             End If
                                             If rSqlRearder(StringTable.LookupString18598()) <> StringTable.BlankText() Then
-                                                creindexint = rSqlRearder(StringTable.LookupString18598()) - rSqlRearder(StringTable.StringAt7231())
+                                                creindexint = CInt(ToolModule.GetDateDifference(CStr(rSqlRearder(StringTable.StringAt7231())), CStr(rSqlRearder(StringTable.LookupString18598())), True))
                                             Else
                                                 creindexint = 0
                                             End If
@@ -623,7 +623,7 @@ Namespace Reports
                                             End Try
                                             rPRinter(2) += rSqlRearder(StringTable.LookupString18597())
                                             rPRinter(3) += rSqlRearder(StringTable.StringAt6511())
-                                            rPRinter(4) += rPRinter(2) + rPRinter(3)
+                                            rPRinter(4) += rSqlRearder(StringTable.LookupString18597()) + rSqlRearder(StringTable.StringAt6511())
                                             rPRinter(5) += cDailyBalance
                                             rPRinter(6) += depthsi
                                             rPRinter(7) += cDailyBalance + depthsi
@@ -784,7 +784,7 @@ Namespace Reports
                                             End If
                                             cDailyBalance = CDbl(readerGroup(StringTable.StringAt6508()))
                                             If readerGroup(StringTable.LookupString18597()) = readerGroup(StringTable.AmountColumn()) Then
-                                                If readerGroup(StringTable.LookupString18598()) <> StringTable.BlankText() Then lDuration = readerGroup(StringTable.LookupString18598()) - readerGroup(StringTable.StringAt7231())
+                                                If readerGroup(StringTable.LookupString18598()) <> StringTable.BlankText() Then lDuration = ToolModule.GetDateDifference(CStr(readerGroup(StringTable.StringAt7231())), CStr(readerGroup(StringTable.LookupString18598())), True)
                                             Else
                                                 If Val(DataHelpers.ClosingDate) > Val(readerGroup(StringTable.StringAt7231())) Then lDuration = ReportHelpers.FormatNumberValue(ToolModule.GetDateDifference(CStr(readerGroup(StringTable.StringAt7231())), DataHelpers.ClosingDate, True), StringTable.GetString9040())
                                             End If
@@ -801,7 +801,7 @@ Namespace Reports
                                                     If cDailyBalance > 0 And groupDays > 0 And cFilterD > 0 Then interestDetail.Add(New Object() {StringTable.StringAt6392(), ReportHelpers.FormatNumberValue(cDailyBalance, StringTable.AmountFormat()), StringTable.LazyString2010(), ReportHelpers.FormatNumberValue(groupDays, StringTable.LookupString15360()), ReportHelpers.FormatNumberValue(groupInterest, StringTable.CachedString18220())})
                                                 End If
                                                 If readerGroup(StringTable.LookupString18598()) <> StringTable.BlankText() Then
-                                                    groupDays = readerGroup(StringTable.LookupString18598()) - readerGroup(StringTable.StringAt7231())
+                                                    groupDays = CInt(ToolModule.GetDateDifference(CStr(readerGroup(StringTable.StringAt7231())), CStr(readerGroup(StringTable.LookupString18598())), True))
                                                 Else
                                                     groupDays = 0
                                                 End If
@@ -842,7 +842,7 @@ Namespace Reports
                                                 End Try
                                                 rPRinter(2) += readerGroup(StringTable.LookupString18597())
                                                 rPRinter(3) += readerGroup(StringTable.StringAt6511())
-                                                rPRinter(4) += rPRinter(2) + rPRinter(3)
+                                                rPRinter(4) += readerGroup(StringTable.LookupString18597()) + readerGroup(StringTable.StringAt6511())
                                                 rPRinter(5) += cDailyBalance
                                                 rPRinter(6) += depthsi
                                                 rPRinter(7) += cDailyBalance + depthsi
@@ -1239,7 +1239,7 @@ Namespace Reports
                                 End If
                                 cDailyBalance = CDbl(DataHelpers.Db.reader(StringTable.StringAt6508()))
                                 If DataHelpers.Db.reader(StringTable.LookupString18597()) = DataHelpers.Db.reader(StringTable.AmountColumn()) Then
-                                    If DataHelpers.Db.reader(StringTable.LookupString18598()) <> StringTable.BlankText() Then lDuration = DataHelpers.Db.reader(StringTable.LookupString18598()) - DataHelpers.Db.reader(StringTable.StringAt7231())
+                                    If DataHelpers.Db.reader(StringTable.LookupString18598()) <> StringTable.BlankText() Then lDuration = ToolModule.GetDateDifference(CStr(DataHelpers.Db.reader(StringTable.StringAt7231())), CStr(DataHelpers.Db.reader(StringTable.LookupString18598())), True)
                                 Else
                                     If Val(DataHelpers.ClosingDate) > Val(DataHelpers.Db.reader(StringTable.StringAt7231())) Then lDuration = ReportHelpers.FormatNumberValue(ToolModule.GetDateDifference(CStr(DataHelpers.Db.reader(StringTable.StringAt7231())), DataHelpers.ClosingDate, True), StringTable.GetString9040())
                                 End If
@@ -1256,7 +1256,7 @@ Namespace Reports
                                         If cDailyBalance > 0 And itemDays > 0 And cFilterD > 0 Then interestDetail.Add(New Object() {StringTable.StringAt6392(), ReportHelpers.FormatNumberValue(cDailyBalance, StringTable.AmountFormat()), StringTable.LazyString2010(), ReportHelpers.FormatNumberValue(itemDays, StringTable.LookupString15360()), ReportHelpers.FormatNumberValue(itemInterest, StringTable.CachedString18220())})
                                     End If
                                     If DataHelpers.Db.reader(StringTable.LookupString18598()) <> StringTable.BlankText() Then
-                                        itemDays = DataHelpers.Db.reader(StringTable.LookupString18598()) - DataHelpers.Db.reader(StringTable.StringAt7231())
+                                        itemDays = CInt(ToolModule.GetDateDifference(CStr(DataHelpers.Db.reader(StringTable.StringAt7231())), CStr(DataHelpers.Db.reader(StringTable.LookupString18598())), True))
                                     Else
                                         itemDays = 0
                                     End If
@@ -1297,7 +1297,7 @@ Namespace Reports
                                     End Try
                                     rPRinter(2) += DataHelpers.Db.reader(StringTable.LookupString18597())
                                     rPRinter(3) += DataHelpers.Db.reader(StringTable.StringAt6511())
-                                    rPRinter(4) += rPRinter(2) + rPRinter(3)
+                                    rPRinter(4) += DataHelpers.Db.reader(StringTable.LookupString18597()) + DataHelpers.Db.reader(StringTable.StringAt6511())
                                     rPRinter(5) += cDailyBalance
                                     rPRinter(6) += depthsi
                                     rPRinter(7) += cDailyBalance + depthsi
@@ -1369,7 +1369,7 @@ Namespace Reports
                 DataHelpers.CloseReader(DataHelpers.Db.command, DataHelpers.Db.reader, Nothing)
 
                 If GroupByCombo.SelectedIndex = 1 Or GroupByCombo.SelectedIndex = 2 Or GroupByCombo.SelectedIndex = 4 Then
-                    If PreviousYearCheck.Checked Then
+                    If PreviousYearCheck.Checked And Not IsNothing(CboConnObj) Then
                         ' Without any grouped current-year records, cIdList is blank and the
                         ' condition is used without the id clause.
                         If cIdList.Trim() <> StringTable.BlankText() Then sPrevYearCondition = sPrevYearCondition & StringTable.LookupString18607() & cIdList & StringTable.ListEndText()
@@ -1468,7 +1468,7 @@ Namespace Reports
                                 End If
                                 cDailyBalance = CDbl(readerPrev(StringTable.StringAt6508()))
                                 If readerPrev(StringTable.LookupString18597()) = readerPrev(StringTable.AmountColumn()) Then
-                                    If readerPrev(StringTable.LookupString18598()) <> StringTable.BlankText() Then lDuration = readerPrev(StringTable.LookupString18598()) - readerPrev(StringTable.StringAt7231())
+                                    If readerPrev(StringTable.LookupString18598()) <> StringTable.BlankText() Then lDuration = ToolModule.GetDateDifference(CStr(readerPrev(StringTable.StringAt7231())), CStr(readerPrev(StringTable.LookupString18598())), True)
                                 Else
                                     If Val(DataHelpers.ClosingDate) > Val(readerPrev(StringTable.StringAt7231())) Then lDuration = ReportHelpers.FormatNumberValue(ToolModule.GetDateDifference(CStr(readerPrev(StringTable.StringAt7231())), DataHelpers.ClosingDate, True), StringTable.GetString9040())
                                 End If
@@ -1485,7 +1485,7 @@ Namespace Reports
                                         If cDailyBalance > 0 And prevDays > 0 And cFilterD > 0 Then interestDetail.Add(New Object() {StringTable.StringAt6392(), ReportHelpers.FormatNumberValue(cDailyBalance, StringTable.AmountFormat()), StringTable.LazyString2010(), ReportHelpers.FormatNumberValue(prevDays, StringTable.LookupString15360()), ReportHelpers.FormatNumberValue(prevInterest, StringTable.CachedString18220())})
                                     End If
                                     If readerPrev(StringTable.LookupString18598()) <> StringTable.BlankText() Then
-                                        prevDays = readerPrev(StringTable.LookupString18598()) - readerPrev(StringTable.StringAt7231())
+                                        prevDays = CInt(ToolModule.GetDateDifference(CStr(readerPrev(StringTable.StringAt7231())), CStr(readerPrev(StringTable.LookupString18598())), True))
                                     Else
                                         prevDays = 0
                                     End If
@@ -1526,7 +1526,7 @@ Namespace Reports
                                     End Try
                                     rPRinter(2) += readerPrev(StringTable.LookupString18597())
                                     rPRinter(3) += readerPrev(StringTable.StringAt6511())
-                                    rPRinter(4) += rPRinter(2) + rPRinter(3)
+                                    rPRinter(4) += readerPrev(StringTable.LookupString18597()) + readerPrev(StringTable.StringAt6511())
                                     rPRinter(5) += cDailyBalance
                                     rPRinter(6) += depthsi
                                     rPRinter(7) += cDailyBalance + depthsi
@@ -1676,6 +1676,7 @@ Namespace Reports
                 Else
                     ReportHelpers.OutputBuffer = ReportHelpers.RenderTableList(allHistoryGroup, ReportHelpers.OutputBuffer)
                 End If
+                If Not IsNothing(CboConnObj) Then CboConnObj.Dispose()
             End If
             ' Every path that does not throw returns True, so callers cannot tell from the result
             ' whether a report was produced.

@@ -819,7 +819,7 @@ Partial Public Class GPSREG
                         ' Before the closed group is written, previous-year GSALE rows with a
                         ' nonzero pending amount and the same key are added. They then print
                         ' inside that group, after its current-year invoices.
-                        If ChkPrevDue.Checked = True Then
+                        If ChkPrevDue.Checked = True And Not IsNothing(NewConnection) Then
                             If AgentName.Trim <> "" Then
                                 ' TotalStr collects this row's party id into a comma list. The
                                 ' previous-year tail query below excludes the parties in that
@@ -1526,7 +1526,7 @@ Partial Public Class GPSREG
         End While
         Tool.DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         If CboRepType.SelectedIndex = 1 Or CboRepType.SelectedIndex = 2 Or CboRepType.SelectedIndex = 4 Then
-            If ChkPrevDue.Checked = True Then
+            If ChkPrevDue.Checked = True And Not IsNothing(NewConnection) Then
                 ' Parties already listed in TotalStr are skipped, so the tail only holds
                 ' previous-year invoices of parties not yet shown.
                 If TotalStr.Trim() <> "" Then STRstr = STRstr & " AND PARTY NOT IN (" & TotalStr & ")"
@@ -1858,6 +1858,7 @@ Partial Public Class GPSREG
             End If
 
         End If
+        If Not IsNothing(NewConnection) Then NewConnection.Dispose()
 NoPresent:
 
         Return True
