@@ -46,18 +46,24 @@ Namespace Reports
                 ' Both reads feed the same no structure, so they must both finish before the rows
                 ' are built.
                 _dbCommand = New OleDbCommand(StringTable.LookupString18614(), DataHelpers.ConnectionHolder2.connectionString)
-                _dbReader = _dbCommand.ExecuteReader()
-                While _dbReader.Read
-                    UpdateCellValues(no, BalanceTools.Choice33)
-                End While
-                DataHelpers.DisposeCommand(_dbCommand, _dbReader, Nothing)
+                Try
+                    _dbReader = _dbCommand.ExecuteReader()
+                    While _dbReader.Read
+                        UpdateCellValues(no, BalanceTools.Choice33)
+                    End While
+                Finally
+                    DataHelpers.DisposeCommand(_dbCommand, _dbReader, Nothing)
+                End Try
 
                 _dbCommand = New OleDbCommand(StringTable.LookupString18615(), DataHelpers.ConnectionHolder2.connectionString)
-                _dbReader = _dbCommand.ExecuteReader()
-                While _dbReader.Read
-                    UpdateCellValues(no, BalanceTools.Choice35)
-                End While
-                DataHelpers.DisposeCommand(_dbCommand, _dbReader, Nothing)
+                Try
+                    _dbReader = _dbCommand.ExecuteReader()
+                    While _dbReader.Read
+                        UpdateCellValues(no, BalanceTools.Choice35)
+                    End While
+                Finally
+                    DataHelpers.DisposeCommand(_dbCommand, _dbReader, Nothing)
+                End Try
 
                 Dim reportHTML As String = StringTable.DefaultText()
 
