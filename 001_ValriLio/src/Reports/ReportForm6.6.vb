@@ -177,8 +177,8 @@ Partial Public Class ReportForm6
                 Try
                     Dim nextIndex As Integer = 1
                     For rowIndex As Integer = 0 To DGV_BighanaKiris.RowCount - 1
-                        ' A failure while collecting names drops the name filter. A failure while
-                        ' appending them can leave it partly written.
+                        ' A failure while collecting or appending names is passed to the outer
+                        ' handler, so the export stops.
                         If DGV_BighanaKiris(ChBlgSec.Name, rowIndex).Value Then
                             ReDim Preserve selectedNames(nextIndex)
                             selectedNames(nextIndex) = DGV_BighanaKiris(TxtBlgName.Name, rowIndex).Value
@@ -196,7 +196,7 @@ Partial Public Class ReportForm6
                         filterText += StringTable.ClosingText
                     End If
                 Catch
-
+                    Throw
                 End Try
             End If
 
@@ -268,11 +268,14 @@ Partial Public Class ReportForm6
                 reportText = BuildReport(rowList, itemList, totals, filterText, previousConnection, reportText, StringTable.EmptyText)
             End If
 
+            If previousConnection IsNot Nothing Then previousConnection.Dispose()
+
             ReportHelpers.OutputBuffer = BuildReportText(itemList, rowList, totals, reportText)
         Catch ex As Exception
             MsgBox(Err.Description)
+            Return False
         End Try
-        ' Returns True even after an error has been shown.
+        ' Returns True when the export completes.
         Return True
     End Function
 End Class
