@@ -32,11 +32,18 @@ Partial Public Class ReportForm6
                     groupName = DataHelpers.Db.Reader(StringTable.StringAt7202())
                 End If
                 If lastKey.Trim() <> UCase(groupKey) Then
+                    If headerFields.Count > 0 Then
+                        If reportText.Trim() <> StringTable.EmptyText() Then
+                            reportText += (StringTable.CachedText1528() & ReportHelpers.DefaultSlot & StringTable.CachedText1528())
+                        End If
+                        reportText = BuildReportText(rows, headerFields, totals, reportText)
+                    End If
                     numberList += (IIf(numberList.Trim() <> StringTable.EmptyText(), StringTable.GetString1076(), StringTable.EmptyText()) + DataHelpers.Db.Reader(StringTable.CachedString784()).ToString())
                     Try
                         If Not IsNothing(detailConnection) Then
                             Dim detailCommand As New OleDb.OleDbCommand(StringTable.LookupString18655() & queryFilter & StringTable.StringAt7205() & DataHelpers.Db.Reader(StringTable.CachedString784()) & StringTable.StringAt18021(), detailConnection)
                             Dim detailReader As OleDb.OleDbDataReader = detailCommand.ExecuteReader
+                            Try
                             While detailReader.Read
                                 Dim detailRow(8) As Object
                                 Try
@@ -75,17 +82,14 @@ Partial Public Class ReportForm6
                                     totals(3) += detailReader(StringTable.LocalizedText7603())
                                 End If
                             End While
+                            Finally
                             DataHelpers.CloseReader(detailCommand, detailReader)
+                            End Try
 
                         End If
                     Catch
+                        MsgBox(Err.Description)
                     End Try
-                    If headerFields.Count > 0 Then
-                        If reportText.Trim() <> StringTable.EmptyText() Then
-                            reportText += (StringTable.CachedText1528() & ReportHelpers.DefaultSlot & StringTable.CachedText1528())
-                        End If
-                        reportText = BuildReportText(rows, headerFields, totals, reportText)
-                    End If
 
                     Dim template As String = ReportHelpers.OutputBuffer
                     Dim width As Integer = 562
@@ -204,6 +208,9 @@ Partial Public Class ReportForm6
             DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader)
         Catch ex As Exception
             MsgBox(Err.Description)
+            If Not IsNothing(DataHelpers.Db.Reader) AndAlso Not DataHelpers.Db.Reader.IsClosed Then
+                DataHelpers.CloseReader(DataHelpers.Db.Command, DataHelpers.Db.Reader)
+            End If
         End Try
         Return reportText
     End Function

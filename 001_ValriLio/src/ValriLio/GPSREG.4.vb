@@ -27,6 +27,10 @@ Partial Public Class GPSREG
                 ' Customers are told apart by upper-cased name, not by PARTY code. Rows are
                 ' ordered by PARTY, so a customer's bills arrive together.
                 If BakCurr.Trim <> UCase(CurrName) Then
+                    If DataArr.Count > 0 Then
+                        If OutStr.Trim <> "" Then OutStr += vbCrLf & PAGEBREAK & vbCrLf
+                        OutStr = InvoiceDueLetterRep(TransArr, DataArr, TotArr, OutStr)
+                    End If
                     ' Collects the PARTY codes already handled into a comma-separated list for the
                     ' caller.
                     xCPartyStr += IIf(xCPartyStr.Trim <> "", ",", "") + Tool.structY.Dr("PARTY").ToString
@@ -84,10 +88,6 @@ Partial Public Class GPSREG
                         End If
                     Catch
                     End Try
-                    If DataArr.Count > 0 Then
-                        If OutStr.Trim <> "" Then OutStr += vbCrLf & PAGEBREAK & vbCrLf
-                        OutStr = InvoiceDueLetterRep(TransArr, DataArr, TotArr, OutStr)
-                    End If
                     ' The header table starts 562 wide with three logo columns. Each missing logo
                     ' adds 64 and drops a column. Example: both logos missing gives width 690 and
                     ' colspan 1, and colspan 1 is removed below.
@@ -217,6 +217,7 @@ Partial Public Class GPSREG
         Catch
             ' On any error the message is shown and whatever text was built so far is returned.
             MsgBox(Err.Description)
+            DisposeCmd(Tool.structY.Cmd, Tool.structY.Dr, Nothing)
         End Try
         Return OutStr
     End Function
