@@ -208,6 +208,7 @@ Partial Public Class ReportForm6
             End If
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub FilterRowsByText(ByVal sender As Object, ByVal e As EventArgs)
@@ -289,6 +290,7 @@ Partial Public Class ReportForm6
                 reportItems.Add(New Object() {StringTable.TableKey(), tableData.Clone})
                 ReportHelpers.OutputBuffer = ReportHelpers.RenderTableList(reportItems, ReportHelpers.OutputBuffer)
             Catch
+                DataHelpers.CloseResources(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
                 MsgBox(Err.Description)
             End Try
         Catch

@@ -230,6 +230,7 @@ Partial Public Class GPSREG
                 Next
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub btnfilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfilter.Click
@@ -361,6 +362,7 @@ Partial Public Class GPSREG
                 InvoicesList.Add(New Object() {"INVREC", REPTAG.Clone})
                 filestr = PrintReportArr(InvoicesList, filestr)
             Catch
+                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                 MsgBox(Err.Description)
             End Try
 
