@@ -271,7 +271,7 @@ Namespace Reports
                                                     ' sx(0) owns the totals at sx(i). Slot 0 of the key
                                                     ' array starts as Nothing, so real keys begin at 1,
                                                     ' matching the first total entry.
-                                                    ReDim Preserve sx(0)(sx(0).aot) : sx(0)(sx(0).aot - 1) = DataHelpers.PadText(PersonnelID, 50, " "c) + Phrase : sx.Add(New Object() {0.0, 0.0})
+                                                    ReDim Preserve sx(0)(CallByName(sx(0), StringTable.aot, CallType.Get)) : sx(0)(CallByName(sx(0), StringTable.aot, CallType.Get) - 1) = DataHelpers.PadText(PersonnelID, 50, " "c) + Phrase : sx.Add(New Object() {0.0, 0.0})
                                                     SND = sx.Count - 1
                                                 End If
                                                 ' These sums read the formatted fifth and sixth
@@ -373,7 +373,7 @@ Namespace Reports
                                             End If
                                         Next
                                         If SNr2 > 1 Then
-                                            vr1 = New Object(6) {} : vr1(0) = StringTable.Blank
+                                            vr1 = New Object(5) {} : vr1(0) = StringTable.Blank
                                             vr1(1) = StringTable.GetCachedString7952 & ReportHelpers.FormatNumberValue(RWC(0), StringTable.CachedString18220) & StringTable.GetCachedString7953
                                             vr1(2) = StringTable.GetCachedString7952 & ReportHelpers.FormatNumberValue(RWC(1), StringTable.CachedString18220) & StringTable.GetCachedString7953
                                             vr1(3) = StringTable.GetCachedString7952 & ReportHelpers.FormatNumberValue(RWC(2), StringTable.CachedString18220) & StringTable.GetCachedString7953
@@ -471,7 +471,7 @@ Namespace Reports
                                                     Dim Phrase As String = DataHelpers.ReadScalar(DataConnection.Connection, StringTable.GetString8614 & Db.Reader(StringTable.CachedString784), True)
                                                     SND = Array.IndexOf(sx(0), DataHelpers.PadText(PersonnelID, 50, " "c) + Phrase)
                                                     If SND = -1 Then
-                                                        ReDim Preserve sx(0)(sx(0).aot) : sx(0)(sx(0).aot - 1) = DataHelpers.PadText(PersonnelID, 50, " "c) + Phrase : sx.Add(New Object() {0.0, 0.0})
+                                                        ReDim Preserve sx(0)(CallByName(sx(0), StringTable.aot, CallType.Get)) : sx(0)(CallByName(sx(0), StringTable.aot, CallType.Get) - 1) = DataHelpers.PadText(PersonnelID, 50, " "c) + Phrase : sx.Add(New Object() {0.0, 0.0})
                                                         SND = sx.Count - 1
                                                     End If
                                                     sx(SND)(0) += Val(vr1(4)) : sx(SND)(1) += Val(vr1(5))
@@ -662,7 +662,7 @@ Namespace Reports
                                                         ' other reports, with GetStringSlot2417 as its
                                                         ' second part.
                                                         SNY = Array.IndexOf(sx2(0), DataHelpers.PadText(PersonnelID, 50, " "c) & Db.Reader(StringTable.GetStringSlot2417))
-                                                        If SNY = -1 Then ReDim Preserve sx2(0)(sx2(0).aot) : sx2(0)(sx2(0).aot - 1) = DataHelpers.PadText(PersonnelID, 50, " "c) & Db.Reader(StringTable.GetStringSlot2417) : sx2.Add(New Object() {0.0, 0.0}) : SNY = sx2.Count - 1
+                                                        If SNY = -1 Then ReDim Preserve sx2(0)(CallByName(sx2(0), StringTable.aot, CallType.Get)) : sx2(0)(CallByName(sx2(0), StringTable.aot, CallType.Get) - 1) = DataHelpers.PadText(PersonnelID, 50, " "c) & Db.Reader(StringTable.GetStringSlot2417) : sx2.Add(New Object() {0.0, 0.0}) : SNY = sx2.Count - 1
                                                         sx2(SNY)(0) += Val(vu1(7)) : sx2(SNY)(1) += Val(vu1(8))
                                                     End If
                                                 End If
@@ -880,10 +880,11 @@ Namespace Reports
                     My.Computer.FileSystem.WriteAllText(Name1, OutputBuffer, True)
                 End If
             Catch ex As Exception
-                ' Any failure ends the export here with only a message. OutputBuffer keeps
-                ' whatever was built so far, and with t set nothing is written, because the write
-                ' comes after the build.
+                ' Any failure ends the export here with a message, and a reader left open is
+                ' closed. OutputBuffer keeps whatever was built so far, and with t set nothing is
+                ' written, because the write comes after the build.
                 MsgBox(Err.Description, vbCritical)
+                If Db.Reader IsNot Nothing AndAlso Not Db.Reader.IsClosed Then DataHelpers.CloseReader(Db.Command, Db.Reader, Nothing)
             End Try
         End Sub
     End Class

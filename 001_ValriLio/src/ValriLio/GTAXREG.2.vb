@@ -428,7 +428,7 @@ Partial Public Class GTAXREG
                                     End If
                                 Next cInd
                                 If totrt > 1 Then
-                                    DetArr = New Object(6) {}
+                                    DetArr = New Object(5) {}
                                     DetArr(0) = ""
                                     DetArr(1) = "<b>" & Transform(xramount(0), "9999999.99") & "</b>"
                                     DetArr(2) = "<b>" & Transform(xramount(1), "9999999.99") & "</b>"
@@ -1049,6 +1049,7 @@ Partial Public Class GTAXREG
             End If
         Catch EX As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
     End Sub
 
