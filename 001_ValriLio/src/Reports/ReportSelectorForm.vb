@@ -147,7 +147,7 @@ Public Class ReportSelectorForm
         Dim txtBody As String = StringTable.CachedString18427() & IIf(CityOption.Checked, StringTable.CachedString18428(), IIf(AreaOption.Checked, StringTable.CachedString18429(), IIf(StateOption.Checked, StringTable.CachedString18430(), StringTable.CachedString18431()))) & StringTable.CachedText1521()
 
         ' When the template file is missing, nothing is built, OutputBuffer keeps its previous
-        ' text, and True is still returned.
+        ' text, and False is returned.
         If (My.Computer.FileSystem.FileExists(xfile)) Then
 
             ' mvec(7 + 4) declares indices 0 to 11, which is twelve slots.
@@ -193,6 +193,7 @@ Public Class ReportSelectorForm
                                  IIf(StateOption.Checked, StringTable.LookupString18435(), StringTable.LookupString18436()))) &
                 StringTable.IdColumn(), DataHelpers.DataConnection.Connection)
             DataHelpers.DataConnection.Reader = DataHelpers.DataConnection.Command.ExecuteReader()
+            Try
 
             While DataHelpers.DataConnection.Reader.Read
                 ' ReDim without Preserve creates a fresh 12-slot array for each row. ardata.Add
@@ -200,7 +201,7 @@ Public Class ReportSelectorForm
                 ' show the last record read.
                 ReDim mvec(mvec.Length - 1)
                 If CityOption.Checked Then
-                    tmpCustomer = DataHelpers.DataConnection.Reader(StringTable.CityColumn())
+                    tmpCustomer = DataHelpers.DataConnection.Reader(StringTable.CityColumn()).ToString.Trim
                 ElseIf AreaOption.Checked Then
                     tmpCustomer = DataHelpers.DataConnection.Reader(StringTable.AreaColumn()).ToString.Trim
                 ElseIf StateOption.Checked Then
@@ -254,14 +255,17 @@ Public Class ReportSelectorForm
 
                 ardata.Add(mvec)
             End While
-
-            DataHelpers.CloseConnection(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
+            Finally
+                DataHelpers.CloseConnection(DataHelpers.DataConnection.Command, DataHelpers.DataConnection.Reader, Nothing)
+            End Try
 
             ' Flushes the last group, which the loop never flushes because no value change follows
             ' it. With no rows read, ardata is empty and the placeholder is replaced by an empty
             ' string.
             factdatavar += IIf(factdatavar.Trim = "", "", IIf(PageBreakCheck.Checked, ReportHelpers.DefaultSlot, StringTable.BreakText())) & AddDataVar(ardata, mvSeqU, mvCUSTOMER)
             ReportHelpers.OutputBuffer = ReportHelpers.OutputBuffer.Replace(StringTable.CachedString18261(), factdatavar)
+        Else
+            Return False
         End If
         Return True
     End Function
