@@ -50,7 +50,7 @@ Partial Public Class SearchForm
                     End If
                 Catch : End Try
                 Try
-                    If DataHelpers.ConnectionHolder2.reader(StringTable.ResourceString14254) = BalanceTools.Choice80 Then
+                    If DataHelpers.ConnectionHolder2.reader(StringTable.ResourceString14254) = BalanceTools.Choice80 Or DataHelpers.ConnectionHolder2.reader(StringTable.ResourceString14254) = BalanceTools.Choice81 Then
                         Dim linkId As Integer = CInt(DataHelpers.GetScalarValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString17184 & IIf(DataHelpers.ConnectionHolder2.reader(StringTable.ResourceString14254) = BalanceTools.Choice81, StringTable.CachedText1269, StringTable.CachedText1270) & StringTable.GetString1046 & DataHelpers.ConnectionHolder2.reader(StringTable.CachedText1273), True))
                         Dim linkState As String = CStr(DataHelpers.GetScalarValue(DataHelpers.ConnectionHolder2.connectionString, StringTable.LazyString1948 & CStr(linkId), True))
                         If linkState = BalanceTools.Choice47 Then
@@ -71,9 +71,10 @@ Partial Public Class SearchForm
                 Catch : End Try
                 _pendingRows.Add(row)
             End While
-            DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
         Catch
             MsgBox(Err.Description)
+        Finally
+            DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.command, DataHelpers.ConnectionHolder2.reader, Nothing)
         End Try
     End Sub
     Public Function PopulateGrid() As Boolean

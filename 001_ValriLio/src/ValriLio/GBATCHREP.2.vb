@@ -85,6 +85,7 @@ Partial Public Class GBATCHREP
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
             MsgBox(Err.Description)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
     End Sub
 
