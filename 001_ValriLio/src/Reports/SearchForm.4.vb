@@ -364,7 +364,8 @@ Namespace Reports
                         End If
                     Next
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
         End Sub
 

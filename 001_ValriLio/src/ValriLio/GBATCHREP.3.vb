@@ -315,6 +315,7 @@ Partial Public Class GBATCHREP
             End If
 
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
 
