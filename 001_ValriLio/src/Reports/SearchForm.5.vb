@@ -18,7 +18,8 @@ Namespace Reports
                     ResultGrid.Item(NameColumn.Name, 0).Selected = True
 
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
         End Sub
 

@@ -29,6 +29,7 @@ Partial Public Class GBATCHREP
             ' Selecting the first row lets Enter pick a lot straight away.
             If DgBatch.RowCount > 0 Then DgBatch.Item(DgHBBALNO.Name, 0).Selected = True
         Catch
+            MsgBox(Err.Description)
         End Try
     End Sub
 #End Region
