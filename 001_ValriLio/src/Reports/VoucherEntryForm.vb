@@ -154,7 +154,8 @@ Public Class VoucherEntryForm
 
         Me.GridView.Rows(Row).Cells(AmountColumn.Name).Value = cdr(Localization.StringTable.CachedString732())
       End If
-    Catch
+    Catch ex As Exception
+      MsgBox(Err.Description, 16, Err.Source)
     End Try
 
     If Not IsNothing(cmd) Then
@@ -258,7 +259,7 @@ Public Class VoucherEntryForm
       CondPartyID = CInt(Me.PartyBox.HelpValues(Me.PartyBox.HelpValues.Length - 1))
       CondAgentID = CInt(Me.AgentBox.HelpValues(Me.AgentBox.HelpValues.Length - 1))
 
-      Ok2Save = CBool(IIf((App.Forms.DataHelpers.A(App.Forms.DataHelpers.Db.connectionString, Localization.StringTable.GetCachedString2889() & Tbl & Localization.StringTable.GetString14527() & _voucherType & Localization.StringTable.GetString14528() & Me.NoteBox.Text.Trim & Localization.StringTable.GetString1059() &
+      Ok2Save = CBool(IIf((App.Forms.DataHelpers.A(App.Forms.DataHelpers.Db.connectionString, Localization.StringTable.GetCachedString2889() & Tbl & Localization.StringTable.GetString14527() & _voucherType & Localization.StringTable.GetString14528() & Me.NoteBox.Text.Trim.Replace("'", "''") & Localization.StringTable.GetString1059() &
                                         IIf(flgNew, Localization.StringTable.StringAt7324() & flgEdtRecID, Localization.StringTable.A()), True) > 0), False, True))
 
       If Not Ok2Save Then
@@ -283,11 +284,11 @@ Public Class VoucherEntryForm
           flgNew = True
         End If
 
-        App.Forms.DataHelpers.A(App.Forms.DataHelpers.Db.connectionString, Localization.StringTable.CachedText1268() & Tbl & Localization.StringTable.StringAt7343() & DatePicker.SetDateInSaveFormat() & Localization.StringTable.GetString14531() & Me.NoteBox.Text.Trim & Localization.StringTable.GetString14532() & CondnAccID &
-                         Localization.StringTable.QI() & CondPartyID & Localization.StringTable.StringAt7344() & CondAgentID & Localization.StringTable.GetString14533() & App.Forms.ReportHelpers.SafeSubstring(Me.AccountNameBox.Text, 1, 45).Trim & Localization.StringTable.QJ() &
-                         App.Forms.ReportHelpers.SafeSubstring(Me.PartyBox.Text, 1, 45).Trim & Localization.StringTable.StringAt7347() & App.Forms.ReportHelpers.SafeSubstring(Me.AgentBox.Text, 1, 45).Trim & Localization.StringTable.GetString14534() & Me.FirstReasonBox.Text.Trim & Localization.StringTable.GetString14535() & Me.SecondReasonBox.Text.Trim &
-                         Localization.StringTable.GetString14536() & Me.ThirdReasonBox.Text.Trim & Localization.StringTable.GetString14537() & Me.FourthReasonBox.Text.Trim & Localization.StringTable.GetString14538() & Me.FifthReasonBox.Text.Trim & Localization.StringTable.GetString14539() & Me.ReasonBox.Text.Trim & Localization.StringTable.rE() & Me.RemarkBox.Text.Trim &
-                         Localization.StringTable.GetString14540() & Me.SecondRemarkBox.Text.Trim & Localization.StringTable.GetString14541() & Me.AmountBox.Value() &
+        App.Forms.DataHelpers.A(App.Forms.DataHelpers.Db.connectionString, Localization.StringTable.CachedText1268() & Tbl & Localization.StringTable.StringAt7343() & DatePicker.SetDateInSaveFormat() & Localization.StringTable.GetString14531() & Me.NoteBox.Text.Trim.Replace("'", "''") & Localization.StringTable.GetString14532() & CondnAccID &
+                         Localization.StringTable.QI() & CondPartyID & Localization.StringTable.StringAt7344() & CondAgentID & Localization.StringTable.GetString14533() & App.Forms.ReportHelpers.SafeSubstring(Me.AccountNameBox.Text, 1, 45).Trim.Replace("'", "''") & Localization.StringTable.QJ() &
+                         App.Forms.ReportHelpers.SafeSubstring(Me.PartyBox.Text, 1, 45).Trim.Replace("'", "''") & Localization.StringTable.StringAt7347() & App.Forms.ReportHelpers.SafeSubstring(Me.AgentBox.Text, 1, 45).Trim.Replace("'", "''") & Localization.StringTable.GetString14534() & Me.FirstReasonBox.Text.Trim.Replace("'", "''") & Localization.StringTable.GetString14535() & Me.SecondReasonBox.Text.Trim.Replace("'", "''") &
+                         Localization.StringTable.GetString14536() & Me.ThirdReasonBox.Text.Trim.Replace("'", "''") & Localization.StringTable.GetString14537() & Me.FourthReasonBox.Text.Trim.Replace("'", "''") & Localization.StringTable.GetString14538() & Me.FifthReasonBox.Text.Trim.Replace("'", "''") & Localization.StringTable.GetString14539() & Me.ReasonBox.Text.Trim.Replace("'", "''") & Localization.StringTable.rE() & Me.RemarkBox.Text.Trim.Replace("'", "''") &
+                         Localization.StringTable.GetString14540() & Me.SecondRemarkBox.Text.Trim.Replace("'", "''") & Localization.StringTable.GetString14541() & Me.AmountBox.Value() &
           Localization.StringTable.GetString1100() & flgEdtRecID, True, True, Localization.StringTable.A())
 
         If _voucherType = App.Forms.BalanceTools.Choice70 Then

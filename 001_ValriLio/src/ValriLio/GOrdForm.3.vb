@@ -176,6 +176,7 @@ Partial Public Class GOrdForm
             End If
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         ' The reader is disposed only when this method opened it itself. A reader passed in by
         ' FillGrid stays open so its loop can continue, and FillGrid closes it.
