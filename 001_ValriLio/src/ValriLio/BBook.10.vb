@@ -338,7 +338,7 @@ Partial Public Class BBook
                 xCatStr = "E+T+C"
             ElseIf xChkETDS And xChkEAudit And xChkECMA Then
                 Amt = 7900
-                xCatStr = "T+A+S"
+                xCatStr = "T+A+C"
             ElseIf xChkETax And xChkETDS Then
                 Amt = 4900
                 xCatStr = "EASYTAX + ETDSR"
