@@ -37,7 +37,7 @@ Partial Public Class BBook
                             mymsgY = "'" & DgNew.CurrentCell.Value & "' is Invalid date !"
                         ElseIf Len(DgNew.CurrentCell.Value) <> 10 Then
                             mymsgY = "'" & DgNew.CurrentCell.Value & "' is Invalid date !"
-                        ElseIf CDbl(Mid(DgNew.CurrentCell.Value, 7, 4)) < CurrYear Then
+                        ElseIf CDbl(Mid(DgNew.CurrentCell.Value, 7, 4)) < CurrYear Or (CDbl(Mid(DgNew.CurrentCell.Value, 7, 4)) = CurrYear And CDbl(Mid(DgNew.CurrentCell.Value, 4, 2)) < 4) Then
                             mymsgY = "'" & DgNew.CurrentCell.Value & "' must be after '01/04/" & CurrYear & "' !"
                         ElseIf (CDbl(Mid(DgNew.CurrentCell.Value, 7, 4)) = CurrYear + 1 And CDbl(Mid(DgNew.CurrentCell.Value, 4, 2)) >= 4) Or CDbl(Mid(DgNew.CurrentCell.Value, 7, 4)) > CurrYear + 1 Then
                             mymsgY = "'" & DgNew.CurrentCell.Value & "' must be before '31/03/" & CurrYear + 1 & "' !"
