@@ -35,6 +35,7 @@ Partial Public Class BBook
             Catch ex As Exception
                 ' On error the function returns whatever it had set before the failure, so a
                 ' template name can come back with its flags still 0.
+                If Not IsNothing(.Dr) AndAlso Not .Dr.IsClosed Then .Dr.Close()
                 MsgBox(Err.Description)
             End Try
         End With
@@ -129,9 +130,10 @@ Partial Public Class BBook
         End Try
         ' Any failure here ends the pass without a message. Rows already updated stay updated and
         ' the rest keep their old party details.
+        Dim Mypcmd As New OleDbCommand("SELECT * FROM BBOOK", structY.Con)
+        Dim Mypdr As OleDbDataReader = Nothing
         Try
-            Dim Mypcmd As New OleDbCommand("SELECT * FROM BBOOK", structY.Con)
-            Dim Mypdr As OleDbDataReader = Mypcmd.ExecuteReader
+            Mypdr = Mypcmd.ExecuteReader
             While Mypdr.Read()
                 ' ab(0) goes into [TYPE] without quotes, so TYPE must be numeric. NAME and PTYPE
                 ' get any single quotes doubled before they go into the SQL text.
@@ -147,6 +149,9 @@ Partial Public Class BBook
                 End Try
             End While
         Catch
+        Finally
+            If Not IsNothing(Mypdr) Then Mypdr.Close()
+            Mypcmd.Dispose()
         End Try
         Me.ProgressBar1.SendToBack() : Me.ProgressBar1.Visible = False
         ' The grid is refilled only if at least one row was processed.
