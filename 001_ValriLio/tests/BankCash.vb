@@ -422,4 +422,22 @@ Public Class BankCashTests
         Assert.Matches("Received from : NASIK BUYER<br>Rs\.\s+600\.00 .*<br>By cheque no\. 004512 on CITY BANK", Generate(Book.BtnPrintRec, "SPECIAL"))
         Finish(Frm)
     End Sub
+
+    ''' <summary>Issue 95: a cheque entry modified to the cheque number of another entry of the bank is refused.</summary>
+    <Fact>
+    Public Sub BBook_ModifiedChequeTakesNoNumberOfAnotherEntry()
+        Dim Frm As Company = Opened("CHEQUE NUMBER LTD")
+        Dim Bank As Integer = Account("CITY BANK", Transactions.T_BANK, "Current assets", "Liabilities")
+        Dim Builder As Integer = Account("PUNE BUILDERS", Transactions.T_SUPPLIER, "Sundry debtors - customer", "Liabilities")
+        Dim Book As BBook = BankBook(Main.CHEQUEENTRYToolStripMenuItem, Bank)
+        Entry(Book, Builder, 500)
+        Tool.DBQuery(Tool.structY.Con, "UPDATE BBOOK SET CHQNO = '004513'", False)
+        Entry(Book, Builder, 700)
+        Book.BtnMod.PerformClick()
+        Book.TxtCHQNO.Text = "004513"
+        Book.Btnsave.PerformClick()
+        Assert.Contains("Duplicate cheque entry is not allowed !", Dialogs.Shown)
+        Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM BBOOK WHERE CHQNO = '004513'") & "")
+        Finish(Frm)
+    End Sub
 End Class

@@ -410,10 +410,8 @@ Partial Public Class BBook
                 If TxtCHQNO.Text.Trim <> "" Then
                     ' The duplicate check is scoped to this FLG and bank. The number is
                     ' upper-cased and its single quotes doubled before being put into the SQL.
-                    ChqCount = GetValue(structY.Con, "SELECT COUNT(SRNO) FROM BBOOK WHERE FLG = " & OptionFlag & " AND BANK = " & BankID & " AND CHQNO = '" & UCase(TxtCHQNO.Text.Trim).Replace("'", "''") & "'", True)
+                    ChqCount = GetValue(structY.Con, "SELECT COUNT(SRNO) FROM BBOOK WHERE FLG = " & OptionFlag & " AND BANK = " & BankID & " AND CHQNO = '" & UCase(TxtCHQNO.Text.Trim).Replace("'", "''") & "'" & If(ModifyFlag Or InsertFlag, " AND SRNO <> " & BBookID, ""), True)
                     If ChqCount = 0 Then
-                        rtn = True
-                    ElseIf (ModifyFlag Or InsertFlag) And ChqCount = 1 Then
                         rtn = True
                     Else
                         MsgBox("Duplicate cheque entry is not allowed !", MsgBoxStyle.Critical)
