@@ -297,7 +297,7 @@ Partial Public Class BBook
                             Dim xCITY As String = GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True)
                             Dim xTRADACC As Integer = GetValue(structC.Con, "SELECT TRADACC FROM GSALE WHERE SRNO = " & xBillId, True)
                             Dim xTmpPartyId As Integer = GetValue(structC.Con, "SELECT PARTY FROM GSALE WHERE SRNO = " & xBillId, True)
-                            Dim xAMT As Integer = GetValue(structC.Con, "SELECT AMOUNT FROM GSALE WHERE SRNO = " & xBillId, True)
+                            Dim xAMT As Double = GetValue(structC.Con, "SELECT AMOUNT FROM GSALE WHERE SRNO = " & xBillId, True)
                             Dim xREFNO As String = GetValue(structC.Con, "SELECT BILL FROM GSALE WHERE SRNO = " & xBillId, True)
                             Dim xREMARK As String = GetValue(structC.Con, "SELECT REMARK FROM GSALE WHERE SRNO = " & xBillId, True)
                             Dim xREMARK1 As String = ""
