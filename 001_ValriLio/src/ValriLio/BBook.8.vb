@@ -380,7 +380,7 @@ Partial Public Class BBook
 
                             txtGross.Text = structY.Dr("GGROSS").ToString
                             txtDiscount.Text = structY.Dr("GDISC").ToString
-                            txtAfterDisc.Text = structY.Dr("GGROSS").ToString
+                            txtAfterDisc.Text = txtGross.Value - txtDiscount.Value
                             txtTotTax.Text = structY.Dr("TOTTAX").ToString
                             txtGLess.Text = structY.Dr("GLESS").ToString
                             txtGAdd.Text = structY.Dr("GADD").ToString
