@@ -122,7 +122,7 @@ Partial Public Class BBook
                             WHICH += IIf(structY.Dr("ETDSR"), "T", "")
                             WHICH += IIf(structY.Dr("EASYAUDIT"), "A", "")
                             WHICH += IIf(structY.Dr("EASYCMA"), "C", "")
-                            WHICH += IIf(structY.Dr("ESET").ToString.Trim <> "" And WHICH <> "", "(" & structY.Dr("ESET").ToString.Trim & structY.Dr("ESRNO").ToString.Trim & ")", "")
+                            WHICH += IIf(structY.Dr("ESET").ToString.Trim <> "" And WHICH.Trim <> "[U]", "(" & structY.Dr("ESET").ToString.Trim & structY.Dr("ESRNO").ToString.Trim & ")", "")
                             WHICH += " "
                             WHICH += IIf(structY.Dr("EASYVAT"), " V" & structY.Dr("VSRNO").ToString.Trim, "")
                             WHICH += IIf(structY.Dr("EASYROC"), " G(" & GSrNo.Trim & ")", "")
@@ -134,7 +134,7 @@ Partial Public Class BBook
                             WHICHINV += IIf(structY.Dr("IETDSR"), "T", "")
                             WHICHINV += IIf(structY.Dr("IEASYAUDIT"), "A", "")
                             WHICHINV += IIf(structY.Dr("IEASYCMA"), "C", "")
-                            WHICHINV += IIf(structY.Dr("ESET").ToString.Trim <> "" And WHICHINV <> "", "(" & structY.Dr("ESET").ToString.Trim & structY.Dr("ESRNO").ToString.Trim & ")", "")
+                            WHICHINV += IIf(structY.Dr("ESET").ToString.Trim <> "" And WHICHINV.Trim <> "[I]", "(" & structY.Dr("ESET").ToString.Trim & structY.Dr("ESRNO").ToString.Trim & ")", "")
                             WHICHINV += IIf(structY.Dr("IEASYVAT"), " V" & structY.Dr("VSRNO").ToString.Trim, "")
                             WHICHINV += IIf(structY.Dr("IEASYROC"), " G(" & GSrNo.Trim & ")", "")
                             WHICHINV += IIf(structY.Dr("IEASYXBRL"), " AC(" & ASrNo.Trim & ")", "")
@@ -148,8 +148,8 @@ Partial Public Class BBook
 
                     End If
                 Catch : End Try
-                DisposeCmd(structY.Cmd, structY.Dr, Nothing)
             End If
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
         End Try
         Return S
