@@ -101,7 +101,7 @@ Partial Public Class CBook
                     structC.Dr.Read()
                     If structC.Dr.HasRows Then
                         ' Party-master tax values are used only when TTYPE is 1.
-                        If structC.Dr("TTYPE") = 1 Then
+                        If Val(structC.Dr("TTYPE").ToString) = 1 Then
                             If RdSal.Checked And Val(structC.Dr("STDS").ToString) = 1 Then
                                 CboSSect.Text = structC.Dr("TSSECTNM").ToString
                                 TxtSTds.Text = structC.Dr("TMON").ToString
