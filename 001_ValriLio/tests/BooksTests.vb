@@ -143,6 +143,29 @@ Public Class BooksTests
         Frm.Hide()
     End Sub
 
+    ''' <summary>A cash payment with other TDS writes the year's first journal under setup's journal start number, not the cash voucher's.</summary>
+    <Fact>
+    Public Sub CBook_TdsJournalTakesTheJournalStartNumber()
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Dim Tds As Integer = Account("TDS PAYABLE", Transactions.T_TDS, "Liabilities", "Asset")
+        ' The year's setup of its own (Dispose gives the program its own back).
+        Tool.SetParaSetup()
+        Tool.SetupArr(Tool.SCVNO) = 3 : Tool.SetupArr(Tool.SJVNO) = 7
+        Dim Frm As New CBook With {.OptionFlag = Transactions.BCHEQUE_CPAID}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.TxtCash.SetHelpValue(Cash)
+        Frm.DtDate.Text = "10/05/2024"
+        Frm.DgParty.CurrentCell = Frm.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgPSrNo.Name).Value & "") = Rent).Cells(Frm.DgPName.Name)
+        GetType(CBook).GetMethod("DgParty_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Frm.DgParty, Nothing})
+        Frm.TxtAMOUNT.Text = "1000"
+        Frm.RdOth.Checked = True : Frm.TxtOTds.Text = "100" : Frm.TxtOTdsA.SetHelpValue(Tds)
+        Frm.Btnsave.PerformClick()
+        Assert.Equal("7", Tool.GetValue(Tool.structY.Con, "SELECT DJVNO FROM JOUR WHERE BCSRNO > 0") & "")
+        Frm.Hide()
+    End Sub
+
     ''' <summary>A package chosen and then unticked leaves its invoice line with no amount and no category.</summary>
     <Fact>
     Public Sub CBook_UntickedPackageLeavesNoCategory()

@@ -322,7 +322,7 @@ Partial Public Class BBook
                 End If
                 nVchNo = Val(GetValue(structY.Con, "SELECT MAX(VAL(DJVNO)) FROM Jour", True))
                 If nVchNo = 0 And Val(SetupArr(SJVNO)) > 0 Then
-                    nVchNo = SetupArr(SCVNO)
+                    nVchNo = SetupArr(SJVNO)
                 Else
                     nVchNo += 1
                 End If

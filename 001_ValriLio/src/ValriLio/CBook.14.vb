@@ -39,7 +39,7 @@ Partial Public Class CBook
                 ' With no numeric voucher yet and a start number set up, the first voucher takes
                 ' the number from setup instead of 1.
                 If nVchNo = 0 And Val(SetupArr(SJVNO)) > 0 Then
-                    nVchNo = SetupArr(SCVNO)
+                    nVchNo = SetupArr(SJVNO)
                 Else
                     ' Every journal written in this call shares this one display number.
                     nVchNo += 1
