@@ -191,4 +191,33 @@ Public Class EntryFaultsTests
             Frm.Close()
         End Try
     End Sub
+
+    ''' <summary>The cash book opened for one cash account (the MDI cash detail's filter) lists that account's entries only.</summary>
+    <Fact>
+    Public Sub CBook_ListOfOneCashAccountLeavesOutTheOthers()
+        Dim Frm As Company = Opened("TWO TILLS LTD")
+        Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Petty As Integer = Account("PETTY CASH", Transactions.T_CASH, "Asset", "Liabilities")
+        Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
+        Menu(Main.CASHPAIDToolStripMenuItem)
+        Dim Book As CBook = Global.My.MyProject.Forms.CBook
+        Book.BtnNew.PerformClick()
+        For Each Till As Integer In {Cash, Petty}
+            Book.TxtCash.SetHelpValue(Till)
+            Book.DtDate.Text = "10/05/2024"
+            Book.DgParty.CurrentCell = Book.DgParty.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Book.DgPSrNo.Name).Value & "") = Rent).Cells(Book.DgPName.Name)
+            Run(Book, "DgParty_CellDoubleClick", Book.DgParty, Nothing)
+            Book.TxtAMOUNT.Text = IIf(Till = Cash, "500", "300")
+            Book.Btnsave.PerformClick()
+        Next
+        Book.MDICondstr = " AND BANK=" & Petty
+        Try
+            Book.FillGrid()
+            Assert.Equal({"300"}, Book.DGrdLst.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(Math.Abs(Val(R.Cells(Book.DgAMOUNT.Name).Value & "")))).ToArray)
+        Finally
+            Book.MDICondstr = ""
+            CloseMain()
+            Frm.Close()
+        End Try
+    End Sub
 End Class

@@ -113,11 +113,13 @@ Partial Public Class CBook
             End If
         End If
 
-        queryStr = cashflagstr & queryStrA & queryStrB & queryStrD & queryStrE & queryStrF & " ORDER BY DATE, SRNO"
+        queryStr = cashflagstr & queryStrA & queryStrB & queryStrD & queryStrE & queryStrF
 
         If MDICondstr.Trim <> "" Then
             queryStr = queryStr & MDICondstr
         End If
+
+        queryStr = queryStr & " ORDER BY DATE, SRNO"
 
         SetDllGridFld(PnlGrid, PnlGrid.DbSourceFile, queryStr, MstrPswd)
 
