@@ -340,7 +340,7 @@ Partial Public Class CBook
             ElseIf xC1 And xC2 And xC5 Then
                 xAmt = 7900 : xCatStr = "E+T+C"
             ElseIf xC2 And xC3 And xC5 Then
-                xAmt = 7900 : xCatStr = "T+A+S"
+                xAmt = 7900 : xCatStr = "T+A+C"
             ElseIf xC1 And xC2 Then
                 xAmt = 4900 : xCatStr = "EASYTAX + ETDSR"
             ElseIf xC1 And xC3 Then
