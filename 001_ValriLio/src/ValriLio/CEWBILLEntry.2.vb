@@ -177,6 +177,7 @@ Partial Public Class CEWBILLEntry
             End If
             Call Tool.FillGridData(Tool.structY.Con, cmdMstr & RetMQuery & TransStr & StaInvStr & EBillTypStr & " ORDER BY TABID", dgMGrid) : Call GridColor()
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' This sits outside the Try, so the count is refreshed even when the query fails.
         lblInvCount.Text = dgMGrid.RowCount
