@@ -229,7 +229,7 @@ Partial Public Class CEWBILLEntry
                 EWBOnline.Close()
                 If RetArr.Count > 0 Then
                     If MsgBox("Consolidated EWay Bill No. : " & RetArr(0) & vbCrLf & "EWay Bill Date : " & RetArr(1) & vbCrLf & "Would you like to update in invoice ?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                        EWayDetail.UpdatEwayBillDetail(structY.Con, TabId, RetArr(0), RetArr(1), MasterTable, True)
+                        EWayDetail.UpdatEwayBillDetail(structY.Con, mTabId, RetArr(0), RetArr(1), MasterTable, True)
                         ChkStr = "UPDATE CEBILLMAST SET "
                         ChkStr += "EBILLDATE=" & IIf(Val(RetArr(1)) = 0, 0, SetDateInSaveFormat(RetArr(1))) & ","
                         ChkStr += "EBILLDATESTR = '" & Replace(CStr(RetArr(1)), "'", "''") & "',"
@@ -305,6 +305,7 @@ Partial Public Class CEWBILLEntry
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Err.Source)
         End Try
     End Sub
 
