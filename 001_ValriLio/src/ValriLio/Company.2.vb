@@ -72,7 +72,7 @@ Partial Public Class Company
                             DBQuery(structM.Con, "UPDATE Company SET NGRPTYPE= 2,NGLINK=" & TxtGroupName.HelpValues(TxtGroupName.HelpValues.Length - 1) & ",NGRPTSTR='GROUP' WHERE SRNO = " & CompanyID, False, True, "")
                         Case Else
                             If OldGrpType = 2 Then
-                                If My.Computer.FileSystem.DirectoryExists(DATAPATH & "\G" & OldGrpType & "\" & CompanyID) = True Then
+                                If My.Computer.FileSystem.DirectoryExists(DATAPATH & "\G" & DgCmpList.CurrentRow.Cells(DgNGLINK.Name).Value & "\" & CompanyID) = True Then
                                     If My.Computer.FileSystem.DirectoryExists(DATAPATH & "\" & CompanyID) = False Then
                                         My.Computer.FileSystem.CreateDirectory(DATAPATH & "\" & CompanyID)
                                         My.Computer.FileSystem.CopyDirectory(DATAPATH & "\G" & DgCmpList.CurrentRow.Cells(DgNGLINK.Name).Value & "\" & CompanyID, DATAPATH & "\" & CompanyID)
@@ -84,6 +84,7 @@ Partial Public Class Company
                                             DBQuery(Tcon, "UPDATE COMPANY SET NGRPTYPE=0,NGLINK=0,NGRPTSTR='Direct Company' WHERE SRNO=" & CompanyID, False, True, "")
                                             Tcon.Close()
                                         Catch
+                                            Throw
                                         End Try
                                         Try
                                             Dim TGcon As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\G" & DgCmpList.CurrentRow.Cells(DgNGLINK.Name).Value & "\ACCDATA.MDB;Jet OLEDB:Database Password=" & MstrPswd)
@@ -102,6 +103,7 @@ Partial Public Class Company
 
                     End Select
                 Catch
+                    Throw
                 End Try
                 AddNewHelpValue(cbocity, CITYLIST)
                 AddNewHelpValue(txtArea, AREALIST)
