@@ -62,10 +62,11 @@ Module CreateDB
         Dim count As Integer
         Dim cmd As New OleDbCommand(str, con)
         Try
-            Dim dr As OleDbDataReader = cmd.ExecuteReader()
-            dr.Read()
-            count = dr(0)
-            Return count
+            Using dr As OleDbDataReader = cmd.ExecuteReader()
+                dr.Read()
+                count = dr(0)
+                Return count
+            End Using
         Catch ex As Exception
         End Try
     End Function
@@ -75,6 +76,7 @@ Module CreateDB
     ''' missing, and opens myDBcon on it with the master password.
     ''' </summary>
     Private Sub selectDb(ByVal levelid As Integer, ByVal DbId As Integer)
+        If myDBcon IsNot Nothing Then myDBcon.Dispose() : myDBcon = Nothing
         cmd = New OleDbCommand(" SELECT d.dbname FROM level1 l1,db d WHERE l1.lid = d.lid and l1.lid=" & levelid & " and d.dbid=" & DbId, con)
         dr = cmd.ExecuteReader()
         dr.Read()
@@ -132,6 +134,7 @@ Module CreateDB
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information, Err.Source)
         End Try
+        dr.Close()
     End Sub
     ''' <summary>
     ''' Runs the update for a level once per marker name. The marker is written before the update
@@ -213,6 +216,7 @@ Module CreateDB
                 TableName(iTable) = ret(1)
                 iTable = iTable + 1
             End While
+            ret.Close()
             ' FieldCnt is reused below as the field count of each table, and the progress maximum
             ' is reset for every table.
             PrgBar.ProgressBar1.Maximum = FieldCnt
@@ -232,6 +236,7 @@ Module CreateDB
                     tblNames(iTable) = ret(1)
                     iTable = iTable + 1
                 End While
+                ret.Close()
                 For iTable = 0 To TableCount - 1
                     tName = "[" & tblNames(iTable).ToString & "]"
                     iField = 0
@@ -243,6 +248,7 @@ Module CreateDB
                         ret.Read()
                         fldname(iField) = ret(0)
                     Next
+                    ret.Close()
                     Try
                         dTable = New DataTable
                         ' Reading the whole table serves as the test for whether it exists. The
@@ -272,19 +278,19 @@ Module CreateDB
                                 bfield = IIf(bdeficit > 0, "(" & ret(2).ToString & ") ", "")
                                 If UCase(ret(1).ToString) = "TEXT" Then
                                     ' The first field is written without a leading comma and every
-                                    ' later one with a comma. The first TEXT field always gets
-                                    ' "(dsize)", even when dsize is blank.
+                                    ' later one with a comma. The first TEXT field gets
+                                    ' "(dsize)" only when dsize is above 0.
                                     If iField = 0 Then
                                         If CBool(ret(4).ToString) Then
-                                            strval = strval & ret(0).ToString & " " & DTYPE & " (" & ret(2).ToString & ") PRIMARY KEY"
+                                            strval = strval & ret(0).ToString & " " & DTYPE & " " & bfield & " PRIMARY KEY"
                                         ElseIf ret(3).ToString = " " Or ret(3).ToString = "" Then
-                                            strval = strval & ret(0).ToString & " " & DTYPE & " (" & ret(2).ToString & ") "
+                                            strval = strval & ret(0).ToString & " " & DTYPE & " " & bfield
                                         Else
-                                            strval = strval & ret(0).ToString & " " & DTYPE & " (" & ret(2).ToString & ")  DEFAULT " & ret(3).ToString
+                                            strval = strval & ret(0).ToString & " " & DTYPE & " " & bfield & " DEFAULT " & ret(3).ToString
                                         End If
                                     ElseIf iField = FieldCnt - 1 Then
                                         If CBool(ret(4).ToString) Then
-                                            strval = strval & "," & ret(0).ToString & " " & DTYPE & " (" & ret(2).ToString & ") PRIMARY KEY"
+                                            strval = strval & "," & ret(0).ToString & " " & DTYPE & " " & bfield & " PRIMARY KEY"
                                         ElseIf ret(3).ToString = " " Or ret(3).ToString = "" Then
                                             strval = strval & "," & ret(0).ToString & " " & DTYPE & " " & bfield
                                         Else
@@ -292,7 +298,7 @@ Module CreateDB
                                         End If
                                     Else
                                         If CBool(ret(4).ToString) Then
-                                            strval = strval & "," & ret(0).ToString & " " & DTYPE & " (" & ret(2).ToString & ") PRIMARY KEY"
+                                            strval = strval & "," & ret(0).ToString & " " & DTYPE & " " & bfield & " PRIMARY KEY"
                                         ElseIf ret(3).ToString.ToString = " " Or ret(3).ToString = "" Then
                                             strval = strval & "," & ret(0).ToString & " " & DTYPE & " " & bfield
                                         Else
@@ -336,6 +342,7 @@ Module CreateDB
                                 End If
                                 iField = iField + 1
                             End While
+                            ret.Close()
                             ' The closing ");" follows the last field read, whatever its position.
                             strval = strval & ");"
                             Try
@@ -387,23 +394,23 @@ Module CreateDB
                                 bdeficit = 0
                                 bdeficit = Val(ret(2).ToString)
                                 bfield = IIf(bdeficit > 0, "(" & ret(2).ToString & ") ", "")
-                                If IsDBNull(ret(3)) Then
+                                If IsDBNull(ret(3)) OrElse ret(3).ToString = " " OrElse ret(3).ToString = "" Then
                                     ' A missing TEXT default fills existing rows with a single
                                     ' space.
                                     defVal = "' '"
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " " & bfield & "; ", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " " & bfield & "; ", myDBcon)
                                 Else
                                     defVal = "'" & ret(3) & "'"
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " " & bfield & " DEFAULT " & ret(3) & "; ", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " " & bfield & " DEFAULT " & ret(3) & "; ", myDBcon)
                                 End If
                             ElseIf ret(1).ToString.ToUpper = "BOOLEAN" Then
                                 If IsDBNull(ret(3)) Then
                                     defVal = False
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE, myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE, myDBcon)
                                 Else
                                     ' CBool turns the stored default into True or False text
                                     ' inside the DDL.
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " DEFAULT " & CBool(ret(3)) & " " & " ;", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " DEFAULT " & CBool(ret(3)) & " " & " ;", myDBcon)
                                     defVal = ret(3)
                                 End If
                             ElseIf ret(1).ToString.ToUpper = "DATETIME" Then
@@ -412,33 +419,33 @@ Module CreateDB
                                     ' GetDateStrInSysFormat converts it to the system format and #
                                     ' marks it as a Jet date literal.
                                     defVal = "#" & GetDateStrInSysFormat(CStr("30/12/1899")) & "#"
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " ;", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " ;", myDBcon)
                                 ElseIf ret(3).ToString.Trim = "" Then
                                     defVal = "#" & GetDateStrInSysFormat(CStr("30/12/1899")) & "#"
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " ;", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " ;", myDBcon)
                                 Else
                                     defVal = "#" & GetDateStrInSysFormat(CStr(ret(3))) & "#"
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " DEFAULT " & ret(3) & " " & " ;", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " DEFAULT " & ret(3) & " " & " ;", myDBcon)
                                 End If
                             Else
                                 ' Every other type (NUMBER) gets 0 in existing rows when no
                                 ' default is defined.
                                 If IsDBNull(ret(3)) Then
                                     defVal = 0
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " ;", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " ;", myDBcon)
                                 ElseIf ret(3).ToString.Trim = "" Then
                                     defVal = 0
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " ;", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " ;", myDBcon)
                                 Else
                                     defVal = ret(3)
-                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD " & ret(0) & " " & DTYPE & " DEFAULT " & ret(3) & " " & " ;", myDBcon)
+                                    cmd = New OleDbCommand("ALTER TABLE " & Trim(tblNames(iTable)) & " ADD [" & ret(0) & "] " & DTYPE & " DEFAULT " & ret(3) & " " & " ;", myDBcon)
                                 End If
                             End If
                             cmd.ExecuteNonQuery()
                             cmd.Dispose()
                             ' The UPDATE has no WHERE clause, so it sets the new column in every
                             ' row of the table.
-                            Tool.DBQuery(myDBcon, "update " & Trim(tblNames(iTable)) & " set " & ret(0) & "=" & defVal, True, True, "")
+                            Tool.DBQuery(myDBcon, "update " & Trim(tblNames(iTable)) & " set [" & ret(0) & "]=" & defVal, True, True, "")
                             Tool.UpdtDBNullField(myDBcon, Trim(tblNames(iTable)), "")
                         End If
                         ' The progress bar advances once for each schema field, whether or not
@@ -465,6 +472,8 @@ Module CreateDB
                      "Database : " & DBName & vbCrLf &
                      "Table: " & tName & vbCrLf &
                      "Field : " & fName, MsgBoxStyle.Critical, "ERROR")
+            If myDBcon IsNot Nothing Then myDBcon.Close()
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
 End Module
