@@ -86,9 +86,10 @@ Partial Public Class DataRectify
                 xPost(LLINK) = JVBookID
                 PostToLedg(xPost, False, L_JOUR)
                 '********************************************************************************
+                Return xLink
             End If
         Catch ex As Exception
-
+            Return -1
         End Try
     End Function
 End Class
