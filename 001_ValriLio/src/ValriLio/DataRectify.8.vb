@@ -141,6 +141,7 @@ Partial Public Class DataRectify
 
                     cmdH = New OleDbCommand("SELECT * FROM GSUBGOODS WHERE SRNO = " & structY.Dr("GOODS"), structY.Con)
                     drH = cmdH.ExecuteReader : drH.Read()
+                    Try
                     ' If the item has no Gsubgoods row, one is inserted with its name, code and
                     ' type text. This movement is not added to totals in this pass.
                     If Not drH.HasRows Then
@@ -192,6 +193,7 @@ Partial Public Class DataRectify
                                             Dim gCmd As OleDbCommand = Nothing
                                             gCmd = New OleDbCommand("SELECT * FROM GFMDET WHERE FMLINK = " & GModelSRNO, structY.Con)
                                             Dim gDr As OleDbDataReader = gCmd.ExecuteReader()
+                                            Try
 
                                             Do While gDr.Read
                                                 ' Each component gets its formula share of the row
@@ -201,8 +203,10 @@ Partial Public Class DataRectify
                                                 gIQty = Math.Round((gDr("QTY") * structY.Dr("QTY")) / gModelQty, 2)
                                                 UpDtGGOODMast(gDr("GOODS"), gIQty, ADDITION, structY.Dr("Type"))
                                             Loop
+                                            Finally
                                             gDr.Close()
                                             gCmd.Dispose()
+                                            End Try
                                         End If
                                     End If
                                 End If
@@ -321,7 +325,7 @@ Partial Public Class DataRectify
                                                 If GetValue(structY.Con, "SELECT SRNO FROM GQTYDET WHERE SRNO = " & DrQTYDET("PLINK"), True) = 0 Then
                                                     DBQuery(structY.Con, "DELETE FROM GQTYDET WHERE SRNO = " & DrQTYDET("SRNO"), True)
                                                 Else
-                                                    DBQuery(structY.Con, "UPDATE GQTYDET SET INVNO = '" & structY.Dr("REFNO").ToString.Trim.Replace("'", "''") & "',INVDATE=" & structY.Dr("DATE").ToString.Trim & ",PARTY=" & structY.Dr("PARTY") & ",PARTYNM='" & structY.Dr("PARTYNM").ToString.Trim.Replace("'", "''") & "',GOODS=" & structY.Dr("GOODS") & ",GOODSNM='" & structY.Dr("GNAME").ToString.Trim.Replace("'", "''") & "' WHERE SRNO = " & DrQTYDET("srno"), False)
+                                                    DBQuery(structY.Con, "UPDATE GQTYDET SET INVNO = '" & structY.Dr("REFNO").ToString.Trim.Replace("'", "''") & "',INVDATE='" & structY.Dr("DATE").ToString.Trim & "',PARTY=" & structY.Dr("PARTY") & ",PARTYNM='" & structY.Dr("PARTYNM").ToString.Trim.Replace("'", "''") & "',GOODS=" & structY.Dr("GOODS") & ",GOODSNM='" & structY.Dr("GNAME").ToString.Trim.Replace("'", "''") & "' WHERE SRNO = " & DrQTYDET("srno"), False)
                                                 End If
                                             Catch ex As Exception
                                                 MsgBox(Err.Description)
@@ -358,9 +362,11 @@ Partial Public Class DataRectify
                             End Try
                         End If
                     End If
+                    Finally
                     ' The item reader is opened again for every movement row, so it must be closed
                     ' here before the next row is read.
                     DisposeCmd(cmdH, drH)
+                    End Try
 
                 End If
             Loop : DisposeCmd(structY.Cmd, structY.Dr)
