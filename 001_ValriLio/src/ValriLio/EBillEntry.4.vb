@@ -37,8 +37,10 @@ Partial Public Class EBILLEntry
                             dgMGrid.Rows(i).Cells("EBILLNO").Style.ForeColor = Color.White
                         ElseIf CreateCount > 1 Then
                             dgMGrid.Rows(i).Cells("EBILLNO").Style.BackColor = Color.LightSkyBlue
+                            dgMGrid.Rows(i).Cells("EBILLNO").Style.ForeColor = Color.Empty
                         Else
                             dgMGrid.Rows(i).Cells("EBILLNO").Style.BackColor = BackClr
+                            dgMGrid.Rows(i).Cells("EBILLNO").Style.ForeColor = Color.Empty
                         End If
                     Catch ex As Exception
                     End Try
