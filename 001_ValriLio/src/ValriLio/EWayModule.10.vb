@@ -165,16 +165,16 @@ Partial Module EWayModule
                             EWaySheet.Cells(xRow, "J").value = structEWAY.EWBREMARKS
 
                             ' The CSV keeps C1State as stored, while column H upper-cases it.
-                            CSVActualtext += tStructTC.ID & "," &
-                            structEWAY.EWBDOCTYPE & "," &
-                            xVehicleType & "," &
-                            structEWAY.EWBVEHICLENO & "," &
-                            structEWAY.EWBLRRRPNO & "," &
-                            structEWAY.EWBLRRRPDate & "," &
-                            C1Place & "," &
-                            C1State & "," &
-                            structEWAY.EWBREASON & "," &
-                            structEWAY.EWBREMARKS & vbCrLf
+                            CSVActualtext += CsvField(tStructTC.ID) & "," &
+                            CsvField(structEWAY.EWBDOCTYPE) & "," &
+                            CsvField(xVehicleType) & "," &
+                            CsvField(structEWAY.EWBVEHICLENO) & "," &
+                            CsvField(structEWAY.EWBLRRRPNO) & "," &
+                            CsvField(structEWAY.EWBLRRRPDate) & "," &
+                            CsvField(C1Place) & "," &
+                            CsvField(C1State) & "," &
+                            CsvField(structEWAY.EWBREASON) & "," &
+                            CsvField(structEWAY.EWBREMARKS) & vbCrLf
                         Catch : End Try
                     End If
 
@@ -270,7 +270,6 @@ Partial Module EWayModule
                 End If
             Else
                 TextELM = ch.FindElementByXPath("//table[" & TableIndex & "]/tbody/tr[" & irow & "]/td[" & icol & "]/" & MyTag)
-                TextELM = ch.FindElementByXPath("//table[1][1]/tbody/tr[" & irow & "]/td[" & icol & "]/" & MyTag)
             End If
 
             ' Only input elements are cleared, so text sent to other tags is added to what is
@@ -296,7 +295,6 @@ Partial Module EWayModule
                 End If
             Else
                 SelElement = New SelectElement(ch.FindElementByXPath("//table[" & TableIndex & "]/tbody/tr[" & irow & "]/td[" & icol & "]/" & MyTag))
-                SelElement = New SelectElement(ch.FindElementByXPath("//table[1][1]/tbody/tr[" & irow & "]/td[" & icol & "]/" & MyTag))
             End If
             ' 0 selects by option value, 1 by visible text and 2 by index. Any other SelectType
             ' changes nothing.
@@ -310,5 +308,12 @@ Partial Module EWayModule
         Catch
         End Try
     End Sub
+    Private Function CsvField(v As Object) As String
+        Dim s As String = "" & v
+        If s.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+            s = """" & s.Replace("""", """""") & """"
+        End If
+        Return s
+    End Function
 End Module
 End Namespace
