@@ -58,7 +58,7 @@ Partial Module EWayModule
                     DBQuery(structY.Con, SqlStr, True, True)
 
                     SqlStr = "UPDATE " & TarMainTable & " SET "
-                    SqlStr &= "EBILLDATE=" & Val(CmbRd.Item("EREFNO").ToString.Trim) & ",EBILLDATESTR='" & CmbRd.Item("EREFDATESTR").ToString.Trim.Replace("'", "''") & "',"
+                    SqlStr &= "EBILLDATE=" & Val(CmbRd.Item("EREFDATE").ToString.Trim) & ",EBILLDATESTR='" & CmbRd.Item("EREFDATESTR").ToString.Trim.Replace("'", "''") & "',"
                     SqlStr &= "EBILLNO='" & CmbRd.Item("EREFNO").ToString.Trim.Replace("'", "''") & "'"
                     SqlStr &= " WHERE Tabid=" & RetTabId
                     DBQuery(structY.Con, SqlStr, True, True)
@@ -98,9 +98,9 @@ Partial Module EWayModule
 
                             Try
                                 ' An id of 0 falls back to the Recepient record with the invoice
-                                ' party's GSTIN.
+                                ' party's GSTIN, or the consignee's GSTIN when the two differ.
                                 If PTABID = 0 Then
-                                    PTABID = CInt(GetValue(structY.Con, "SELECT TABID FROM Recepient WHERE GSTNO='" & CmbRd.Item("PGSTIN").ToString.Replace("'", "''") & "'", True))
+                                    PTABID = CInt(GetValue(structY.Con, "SELECT TABID FROM Recepient WHERE GSTNO='" & CmbRd.Item(IIf(IfSameAsPartySale, "PGSTIN", "CGSTIN").ToString).ToString.Replace("'", "''") & "'", True))
                                 End If
                                 Dim PCmd As New OleDbCommand("SELECT * FROM Recepient WHERE TABID=" & PTABID, structY.Con)
                                 Dim PRd As OleDbDataReader = PCmd.ExecuteReader
