@@ -50,14 +50,13 @@ Partial Module EWayModule
                 ' are still written.
                 Try
                     ' ewbno, transMode, fromState and reason are written without quotes, so they
-                    ' must be numeric. Text values go between quotes unescaped, so they must not
-                    ' contain a double quote or backslash.
+                    ' must be numeric. Text values are quoted and escaped by JsonConvert.ToString.
                     SW.Write(xSpace & """ewbno"":" & xValueArr(ix)(3) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                     SW.Write(xSpace & """transMode"":" & xValueArr(ix)(EWB_TRANSTYPEID) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
 
-                    SW.Write(xSpace & """vehicleType"":" & """" & xValueArr(ix)(EWB_VEHICLETYPE) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                    SW.Write(xSpace & """vehicleNo"":" & """" & xValueArr(ix)(EWB_VEHICLENO) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                    SW.Write(xSpace & """docNo"":" & """" & xValueArr(ix)(EWB_TRANSDOCNO) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                    SW.Write(xSpace & """vehicleType"":" & JsonConvert.ToString(xValueArr(ix)(EWB_VEHICLETYPE) & "") & "," & IIf(ReadJSonFlag, vbCrLf, ""))
+                    SW.Write(xSpace & """vehicleNo"":" & JsonConvert.ToString(xValueArr(ix)(EWB_VEHICLENO) & "") & "," & IIf(ReadJSonFlag, vbCrLf, ""))
+                    SW.Write(xSpace & """docNo"":" & JsonConvert.ToString(xValueArr(ix)(EWB_TRANSDOCNO) & "") & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                     ' Val reads only the leading digits, so "15/06/2021" gives 15 and the date is
                     ' written. An empty date, or one starting with "0", gives 0 and writes an
                     ' empty docDate.
@@ -68,12 +67,12 @@ Partial Module EWayModule
                     End If
                     ' Slot 11 is the city or place and slot 13 is the state name, which is turned
                     ' into its code.
-                    SW.Write(xSpace & """fromPlace"":" & """" & xValueArr(ix)(11) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                    SW.Write(xSpace & """fromPlace"":" & JsonConvert.ToString(xValueArr(ix)(11) & "") & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                     SW.Write(xSpace & """fromState"":" & GetStateCode(CStr(xValueArr(ix)(13))) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                     SW.Write(xSpace & """reason"":" & xValueArr(ix)(EWB_REASONID) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
 
                     ' remark is the last field, so it has no trailing comma.
-                    SW.Write(xSpace & """remark"":" & """" & xValueArr(ix)(EWB_REMARKS) & """" & IIf(ReadJSonFlag, vbCrLf, ""))
+                    SW.Write(xSpace & """remark"":" & JsonConvert.ToString(xValueArr(ix)(EWB_REMARKS) & "") & IIf(ReadJSonFlag, vbCrLf, ""))
                 Catch
                 End Try
                 sSpace = sSpace - 1
@@ -168,11 +167,12 @@ Partial Module EWayModule
                 xarr(EWB_TRANSDOCDATE) = SetDateInShowFormat(dr("TRANSDOCDATE").ToString.Trim)
                 xarr(EWB_VEHICLENO) = dr("VEHICLENO").ToString.Trim
 
+                Dim cmd1 As OleDb.OleDbCommand = Nothing, dr1 As OleDb.OleDbDataReader = Nothing
                 Try
                     ' Member permits are the EBILLMAST rows whose CEWBILLID points at this
                     ' consolidated row. Each is fetched in the short IsEWBFlag form.
-                    cmd = New OleDb.OleDbCommand("Select * FROM " & xPartBTable & " Where CEWBILLID=" & dr("Tabid"), structY.Con)
-                    Dim dr1 As OleDb.OleDbDataReader = cmd.ExecuteReader
+                    cmd1 = New OleDb.OleDbCommand("Select * FROM " & xPartBTable & " Where CEWBILLID=" & dr("Tabid"), structY.Con)
+                    dr1 = cmd1.ExecuteReader
                     Dim xxValueArr As New ArrayList
                     Try
                     While dr1.Read
@@ -182,10 +182,12 @@ Partial Module EWayModule
                         End If
                     End While
                     Finally
-                    DisposeCmd(cmd, dr1)
+                    DisposeCmd(cmd1, dr1)
                     End Try
                     xarr(EWB_ITEMS) = xxValueArr
                 Catch
+                    If dr1 IsNot Nothing AndAlso Not dr1.IsClosed Then dr1.Close()
+                    If cmd1 IsNot Nothing Then cmd1.Dispose()
                     ' The consolidated row is still added, with EWB_ITEMS unset.
                     MsgBox(Err.Description, MsgBoxStyle.Information)
                 End Try
