@@ -80,7 +80,7 @@ Partial Public Class BBook
         ' below.
         DBQuery(xCon, "UPDATE GGOODDET SET [DATE] = '" & DtDate.SetDateInSaveFormat & "',[REFNO] = '" & Replace(BillNo, "'", "''") & "',[PARTY] = " & PartyID & ",[AGENT] = 0,[GOODS] = " & Goodsid & ",[GNAME] = '" & Replace(GoodsName, "'", "''") & "'," &
               "[GCODE] = '" & GetValue(structC.Con, "SELECT [GCODE] FROM GGOODS WHERE SRNO = " & Goodsid, True) & "'," &
-              "[UNITSTR] = 'Nos.',[GSTRATE] = 18," &
+              "[UNITSTR] = 'Nos.',[GSTRATE] = " & xGstRt & "," &
               "[PARTYNM] = '" & Replace(CboParty.Text, "'", "''") & "',[QTY] = " & GQty & ",[RATE] = " & GRate & ",GTOT1 = " & xGTOT1 & "," &
               "[GDISC] = " & 0 & ",[DISCAMT] = " & 0 & ",GTAXABLE = " & xGTOT1 & ",TAXES = 2, TAXESTR = 'External'," &
               "CGSTRT = " & xcgstRt & ",SGSTRT = " & xsgstRt & ",IGSTRT = " & xigstRt & ",CESSRT = 0," &
