@@ -177,7 +177,7 @@ Partial Public Class BBook
 
                 If (IsGARROLINAccountant Or IsGARROLINFlag Or IsVelvetiaCall) Then
                     DBQuery(structY.Con, "UPDATE BBook SET EXECNM = '" & SqlStr(CboExec.Text) & "' WHERE [SRNO] = " & BBookID, False, True, "")
-                    DBQuery(structY.Con, "UPDATE BBook SET [DSCQTY] = " & txtDSCQtyx.Text & " WHERE [SRNO] = " & BBookID, False, True, "")
+                    DBQuery(structY.Con, "UPDATE BBook SET [DSCQTY] = " & Val(txtDSCQtyx.Text) & " WHERE [SRNO] = " & BBookID, False, True, "")
                     UpdtPaymentDetails(BBookID, 2015)
                 End If
                 DBQuery(structY.Con, "UPDATE BBOOK SET EXTYPE = " & CboEXType.SelectedIndex & ",BTYPE = " & CboBTYPE.SelectedIndex & " WHERE SRNO=" & BBookID, False, True, "")
@@ -255,18 +255,18 @@ Partial Public Class BBook
                                 Dim pct As String = GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True)
                                 Dim tr As Integer = GetValue(structC.Con, "SELECT TRADACC FROM GSALE WHERE SRNO = " & xBillId, True)
                                 Dim pr As Integer = GetValue(structC.Con, "SELECT PARTY FROM GSALE WHERE SRNO = " & xBillId, True)
-                                Dim amt As Integer = GetValue(structC.Con, "SELECT AMOUNT FROM GSALE WHERE SRNO = " & xBillId, True)
-                                Dim bill As Integer = GetValue(structC.Con, "SELECT BILL FROM GSALE WHERE SRNO = " & xBillId, True)
-                                Dim rmk As Integer = GetValue(structC.Con, "SELECT REMARK FROM GSALE WHERE SRNO = " & xBillId, True)
-                                Dim rmk1 As Integer = GetValue(structC.Con, "SELECT REMARK1 FROM GSALE WHERE SRNO = " & xBillId, True)
+                                Dim amt As Double = GetValue(structC.Con, "SELECT AMOUNT FROM GSALE WHERE SRNO = " & xBillId, True)
+                                Dim bill As String = GetValue(structC.Con, "SELECT BILL FROM GSALE WHERE SRNO = " & xBillId, True)
+                                Dim rmk As String = GetValue(structC.Con, "SELECT REMARK FROM GSALE WHERE SRNO = " & xBillId, True)
+                                Dim rmk1 As String = GetValue(structC.Con, "SELECT REMARK1 FROM GSALE WHERE SRNO = " & xBillId, True)
 
                                 PostEntToBal(pr, Transactions.DEBIT, Transactions.SUBTRACT, amt)
                                 PostEntToBal(tr, Transactions.CREDIT, Transactions.SUBTRACT, amt)
                                 LedgBackEff(Transactions.L_GSALE, xBillId)
 
                                 DBQuery(structY.Con, "UPDATE GSALE SET [PARTY] = " & PartyID & ", [PARTYNM] = '" & SqlStr(CboParty.Text) & "', [PARTYAREA] = '" & SqlStr(parea) & "', [PARTYCT] = '" & SqlStr(pct) & "' WHERE [SRNO] = " & xBillId, True, True, "")
-                                PostEntToBal(PartyID, Transactions.DEBIT, Transactions.ADDITION, TxtAMOUNT.Value())
-                                PostEntToBal(tr, Transactions.CREDIT, Transactions.ADDITION, TxtAMOUNT.Value())
+                                PostEntToBal(PartyID, Transactions.DEBIT, Transactions.ADDITION, amt)
+                                PostEntToBal(tr, Transactions.CREDIT, Transactions.ADDITION, amt)
                                 dar = New Object(9) {}
                                 dar(Transactions.LDATE) = InvoiceDate.SetDateInSaveFormat
                                 dar(Transactions.LADATE) = dar(Transactions.LDATE)
