@@ -55,7 +55,6 @@ Partial Public Class CBook
         DBQuery(structY.Con, "UPDATE CBook SET [BILLVERIFY] = " & IIf(chkBillVerify.Checked, 1, 0) & " WHERE [SRNO] = " & CBookID, True, True, "")
         DBQuery(structY.Con, "UPDATE CBook SET [BILLDATE] = " & InvoiceDate.SetDateInSaveFormat() & " WHERE [SRNO] = " & CBookID, True, True, "")
 
-        DBQuery(structY.Con, "UPDATE BBook SET [GOODSID7] = " & GoodsID7 & ",[GCAT7] = " & txtGCat7.Value() & ",[GQTY7] = " & txtQty7.Value() & ",[GRATE7] = " & txtRate7.Value() & ",[GAMT7] = " & txtAmt7.Value() & ",[GTAXAMT7] = " & txtTaxAmt7.Value() & ",[GTOTAMT7] = " & txtTotAmt7.Value() & " WHERE [SRNO] = " & CBookID, True, True, "")
     End Sub
     Private Sub btnExitInvoice_Click(sender As Object, e As EventArgs) Handles btnExitInvoice.Click
         If btnSaveInvData.Enabled Then
@@ -135,7 +134,7 @@ Partial Public Class CBook
         End If
         ' Quotes are doubled so names can be embedded in SQL literals. GTAXABLE is the amount
         ' after discount. DISCAMT is written as 0 here and overwritten with Gdisc below.
-        DBQuery(structY.Con, "UPDATE GGOODDET SET [DATE] = '" & DtDate.SetDateInSaveFormat & "',[REFNO] = '" & Replace(BillNo, "'", "''") & "',[PARTY] = " & PartyID & ",[AGENT] = 0,[GOODS] = " & Goodsid & ",[GNAME] = '" & Replace(GoodsName, "'", "''") & "',[GCODE] = '" & GetValue(structC.Con, "SELECT [GCODE] FROM GGOODS WHERE SRNO = " & Goodsid, True) & "'," & "[UNITSTR] = 'Nos.',[GSTRATE] = 18," & "[PARTYNM] = '" & Replace(TxtParty.Text, "'", "''") & "',[QTY] = " & GQty & ",[RATE] = " & GRate & ",GTOT1 = " & xTot & "," & "[GDISC] = " & 0 & ",[DISCAMT] = " & 0 & ",GTAXABLE = " & xTot & ",TAXES = 2, TAXESTR = 'External'," & "CGSTRT = " & xCGSTRT & ",SGSTRT = " & xSGSTRT & ",IGSTRT = " & xIGSTRT & ",CESSRT = 0," & "CGST = " & xCGST & ",SGST = " & xSGST & ",IGST = " & xIGST & ",CESS = 0," & "RATEWOTAX = " & xTaxStr & ",GROSSWOTAX = " & xTot & ",AMTWITHTAX = " & xTot + xGST & "" & " WHERE [SRNO] = " & ID, True, True, "")
+        DBQuery(structY.Con, "UPDATE GGOODDET SET [DATE] = '" & DtDate.SetDateInSaveFormat & "',[REFNO] = '" & Replace(BillNo, "'", "''") & "',[PARTY] = " & PartyID & ",[AGENT] = 0,[GOODS] = " & Goodsid & ",[GNAME] = '" & Replace(GoodsName, "'", "''") & "',[GCODE] = '" & GetValue(structC.Con, "SELECT [GCODE] FROM GGOODS WHERE SRNO = " & Goodsid, True) & "'," & "[UNITSTR] = 'Nos.',[GSTRATE] = " & xTaxStr & "," & "[PARTYNM] = '" & Replace(TxtParty.Text, "'", "''") & "',[QTY] = " & GQty & ",[RATE] = " & GRate & ",GTOT1 = " & xTot & "," & "[GDISC] = " & 0 & ",[DISCAMT] = " & 0 & ",GTAXABLE = " & xTot & ",TAXES = 2, TAXESTR = 'External'," & "CGSTRT = " & xCGSTRT & ",SGSTRT = " & xSGSTRT & ",IGSTRT = " & xIGSTRT & ",CESSRT = 0," & "CGST = " & xCGST & ",SGST = " & xSGST & ",IGST = " & xIGST & ",CESS = 0," & "RATEWOTAX = " & GRate & ",GROSSWOTAX = " & xTot & ",AMTWITHTAX = " & xTot + xGST & "" & " WHERE [SRNO] = " & ID, True, True, "")
         DBQuery(structY.Con, "UPDATE GGOODDET SET REMARK = '" & Replace(CatStr, "'", "''") & "' WHERE SRNO = " & ID, False, True, "")
         DBQuery(structY.Con, "UPDATE GGOODDET SET ROPT = 'R' WHERE SRNO = " & ID, False, True, "")
         DBQuery(structY.Con, "UPDATE GGOODDET SET BALNO = '', DESNO = '' WHERE [SRNO] = " & ID, False, True, "")
