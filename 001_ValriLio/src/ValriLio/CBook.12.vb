@@ -52,6 +52,7 @@ Namespace ValriLio
                             Try
                                 Newparty = 0
                                 PCODE = 0
+                                MovedSrno = 0
                                 ' When closeconC is false, the party number is used unchanged.
                                 ' Otherwise the party is matched in the copy by PCODE first, then
                                 ' by name only if the PCODE match gave nothing.
