@@ -68,7 +68,7 @@ Partial Public Class CBook
                             TempStrU += IIf(structY.Dr("EASYAUDIT"), "A", "")
                             TempStrU += IIf(structY.Dr("EASYCMA"), "C", "")
 
-                            TempStrU += IIf(structY.Dr("ESET").ToString.Trim <> "" And TempStrU <> "", "(" & structY.Dr("ESET").ToString.Trim & structY.Dr("ESRNO").ToString.Trim & ")", "")
+                            TempStrU += IIf(structY.Dr("ESET").ToString.Trim <> "" And TempStrU.Trim <> "[U]", "(" & structY.Dr("ESET").ToString.Trim & structY.Dr("ESRNO").ToString.Trim & ")", "")
 
                             TempStrU &= " "
 
@@ -84,7 +84,7 @@ Partial Public Class CBook
                             TempStrI += IIf(structY.Dr("IEASYAUDIT"), "A", "")
                             TempStrI += IIf(structY.Dr("IEASYCMA"), "C", "")
 
-                            TempStrI += IIf(structY.Dr("ESET").ToString.Trim <> "" And TempStrI <> "", "(" & structY.Dr("ESET").ToString.Trim & structY.Dr("ESRNO").ToString.Trim & ")", "")
+                            TempStrI += IIf(structY.Dr("ESET").ToString.Trim <> "" And TempStrI.Trim <> "[I]", "(" & structY.Dr("ESET").ToString.Trim & structY.Dr("ESRNO").ToString.Trim & ")", "")
 
                             TempStrI += IIf(structY.Dr("IEASYVAT"), " V" & structY.Dr("VSRNO").ToString.Trim, "")
                             TempStrI += IIf(structY.Dr("IEASYROC"), " G(" & GSrNo.Trim & ")", "")
