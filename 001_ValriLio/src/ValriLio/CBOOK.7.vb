@@ -178,6 +178,8 @@ Partial Public Class CBook
             Next
 
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Return ""
         End Try
         Return ReportHTML
     End Function
@@ -239,10 +241,9 @@ Partial Public Class CBook
                 ' and the rest, 1000, is used next.
                 TotArr(18) = Math.Round(RecAmt - ((RecAmt * 100) / 105), 0) 'amount 5%
                 RecAmt = RecAmt - TotArr(18)
-                ' Characters 4-5 of the shown date are read as the month. Before month 6 (from
-                ' 2015 on) 12.36% is taken out, otherwise 14%. For 1000 that gives Round(1000 -
-                ' 889.99) = 110, or Round(1000 - 877.19) = 123.
-                If Val(Mid(TotArr(6), 4, 2)) < 6 And CurrYear >= 2015 Then
+                ' For receipts dated before June 2015, 12.36% is taken out, otherwise 14%. For
+                ' 1000 that gives Round(1000 - 889.99) = 110, or Round(1000 - 877.19) = 123.
+                If structY.Dr("DATE").ToString < "20150601" Then
                     TotArr(17) = Math.Round(RecAmt - (RecAmt * 100) / 112.36, 0) 'amount 12.36%
                 Else
                     TotArr(17) = Math.Round(RecAmt - (RecAmt * 100) / 114, 0) 'amount 14%
@@ -256,6 +257,7 @@ Partial Public Class CBook
                 TransArr.Add(TotArr)
             Catch ex As Exception
                 DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+                MsgBox(ex.Message)
             End Try
         End While
         DisposeCmd(structY.Cmd, structY.Dr, Nothing)
@@ -265,7 +267,7 @@ Partial Public Class CBook
         ' The special-receipt option must be set before the slip HTML is built.
         PrintOpt.RdSpec.Checked = True
         filestr = SpecReceiptPrint()
-        Return True
+        Return filestr <> ""
     End Function
 
 End Class
