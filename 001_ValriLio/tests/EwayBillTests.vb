@@ -245,6 +245,21 @@ Public Class EwayBillTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>A goods line named PVC PIPE 1/2" (an inch mark) still gives a bulk e-way bill JSON that reads back.</summary>
+    <Fact>
+    Public Sub BulkJsonKeepsAnInchMarkInAGoodsName()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY INCH", SalesAc)
+        Dim Row(EWayModule.EWINDEX) As Object, Item(23) As Object
+        For I As Integer = 0 To Row.Length - 1 : Row(I) = 0 : Next
+        For I As Integer = 0 To Item.Length - 1 : Item(I) = 0 : Next
+        Item(3) = "PVC PIPE 1/2""" : Item(4) = "NOS" : Item(5) = 2
+        Row(EWayModule.EWB_ITEMS) = New ArrayList From {Item}
+        Dim Json = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(EWayModule.EWBJSONFile(New ArrayList From {Row})))
+        Assert.Equal("PVC PIPE 1/2""", Json("billLists")(0)("itemList")(0)("productName").ToString)
+        Finish(Frm)
+    End Sub
+
     Private Declare Function XOpenDisplay Lib "libX11" (ByVal Name As IntPtr) As IntPtr
     Private Declare Function XCloseDisplay Lib "libX11" (ByVal Display As IntPtr) As Integer
     Private Declare Function XQueryTree Lib "libX11" (ByVal Display As IntPtr, ByVal Window As IntPtr, ByRef Root As IntPtr, ByRef Parent As IntPtr, ByRef Children As IntPtr, ByRef Count As Integer) As Integer

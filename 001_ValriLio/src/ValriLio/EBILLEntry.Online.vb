@@ -411,7 +411,12 @@ Partial Public Class EBILLEntry
         If xList.Count = 0 Then
             MsgBox("No bill selected for JSON !", MsgBoxStyle.Information) : Exit Sub
         End If
-        Dim xFile As String = EWBJSONFile(xList)
+        Dim xFile As String
+        Try
+            xFile = EWBJSONFile(xList)
+        Catch ex As Exception
+            MsgBox("Json file not Generated ! " & ex.Message, MsgBoxStyle.Information) : Exit Sub
+        End Try
         MsgBox("E-Way bill JSON file created :" & vbCrLf & xFile, MsgBoxStyle.Information)
     End Sub
 

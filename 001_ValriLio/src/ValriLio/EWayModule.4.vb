@@ -1,4 +1,5 @@
 Imports System.IO
+Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 Namespace ValriLio
 Partial Module EWayModule
@@ -59,26 +60,26 @@ Partial Module EWayModule
                 Try
                     ' If the row has no EWB_SUBSUPTYPEOTH entry, the error is swallowed and this
                     ' field is left out.
-                    xWriter.Write(xSpace & """subSupplyDesc"":""" & xValueArr(jj)(EWB_SUBSUPTYPEOTH) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                    xWriter.Write(xSpace & """subSupplyDesc"":""" & EWBJsonText(xValueArr(jj)(EWB_SUBSUPTYPEOTH)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                 Catch : End Try
                 xWriter.Write(xSpace & """docType"":""" & xDocType & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """docNo"":""" & xValueArr(jj)(1) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """docDate"":""" & xValueArr(jj)(2) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """docNo"":""" & EWBJsonText(xValueArr(jj)(1)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """docDate"":""" & EWBJsonText(xValueArr(jj)(2)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """transType"":" & Val(xValueArr(jj)(EWB_TRANSACTIONTYPEID)) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """fromGstin"":""" & xValueArr(jj)(7) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """fromTrdName"":""" & xValueArr(jj)(8) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """fromAddr1"":""" & xValueArr(jj)(9) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """fromAddr2"":""" & xValueArr(jj)(10) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """fromPlace"":""" & xValueArr(jj)(11) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """fromGstin"":""" & EWBJsonText(xValueArr(jj)(7)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """fromTrdName"":""" & EWBJsonText(xValueArr(jj)(8)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """fromAddr1"":""" & EWBJsonText(xValueArr(jj)(9)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """fromAddr2"":""" & EWBJsonText(xValueArr(jj)(10)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """fromPlace"":""" & EWBJsonText(xValueArr(jj)(11)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                 ' The pincode is written unquoted, so the value must already be numeric text.
                 xWriter.Write(xSpace & """fromPincode"":" & xValueArr(jj)(12) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """fromStateCode"":" & xValueArr(jj)(14) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """actualFromStateCode"":" & Val(GetStateCode(xValueArr(jj)(EWB_DISPATCHSTATE))) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """toGstin"":""" & xValueArr(jj)(15) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """toTrdName"":""" & xValueArr(jj)(16) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """toAddr1"":""" & xValueArr(jj)(17) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """toAddr2"":""" & xValueArr(jj)(18) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """toPlace"":""" & xValueArr(jj)(19) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """toGstin"":""" & EWBJsonText(xValueArr(jj)(15)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """toTrdName"":""" & EWBJsonText(xValueArr(jj)(16)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """toAddr1"":""" & EWBJsonText(xValueArr(jj)(17)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """toAddr2"":""" & EWBJsonText(xValueArr(jj)(18)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """toPlace"":""" & EWBJsonText(xValueArr(jj)(19)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """toPincode"":" & xValueArr(jj)(20) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """toStateCode"":" & xValueArr(jj)(22) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """actualToStateCode"":" & Val(GetStateCode(xValueArr(jj)(EWB_SHIPSTATE))) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
@@ -97,11 +98,11 @@ Partial Module EWayModule
                     xWriter.Write(xSpace & """transMode"":" & 1 & "," & IIf(ReadJSonFlag, vbCrLf, ""))
                 End If
                 xWriter.Write(xSpace & """transDistance"":" & Val(xValueArr(jj)(EWB_DISTANCE)) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """transporterName"":""" & xValueArr(jj)(EWB_TRANSNAME) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """transporterName"":""" & EWBJsonText(xValueArr(jj)(EWB_TRANSNAME)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """transporterId"":""" & xValueArr(jj)(EWB_TRANSID) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """transDocNo"":""" & xValueArr(jj)(EWB_TRANSDOCNO) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """transDocNo"":""" & EWBJsonText(xValueArr(jj)(EWB_TRANSDOCNO)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """transDocDate"":""" & xValueArr(jj)(EWB_TRANSDOCDATE) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                xWriter.Write(xSpace & """vehicleNo"":""" & xValueArr(jj)(EWB_VEHICLENO) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                xWriter.Write(xSpace & """vehicleNo"":""" & EWBJsonText(xValueArr(jj)(EWB_VEHICLENO)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                 xWriter.Write(xSpace & """vehicleType"":""" & xValueArr(jj)(EWB_VEHICLETYPE) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                 Dim xHSNCode As String = ""
                 Try
@@ -138,8 +139,8 @@ Partial Module EWayModule
                     xSpace = Space(ii * 2)
                     xSpace = IIf(ReadJSonFlag, xSpace, xSpace.Trim)
                     xWriter.Write(xSpace & """itemNo"":" & CStr(iv + 1) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
-                    xWriter.Write(xSpace & """productName"":""" & xItemDetsArr(iv)(3) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
-                    xWriter.Write(xSpace & """productDesc"":""" & xItemDetsArr(iv)(23) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                    xWriter.Write(xSpace & """productName"":""" & EWBJsonText(xItemDetsArr(iv)(3)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
+                    xWriter.Write(xSpace & """productDesc"":""" & EWBJsonText(xItemDetsArr(iv)(23)) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                     xWriter.Write(xSpace & """hsnCode"":""" & xItemDetsArr(iv)(2) & """," & IIf(ReadJSonFlag, vbCrLf, ""))
                     If xItemDetsArr(iv)(5).ToString.Trim <> "" Then
                         xWriter.Write(xSpace & """quantity"":" & xItemDetsArr(iv)(5) & "," & IIf(ReadJSonFlag, vbCrLf, ""))
@@ -167,7 +168,9 @@ Partial Module EWayModule
                         xWriter.Write(xSpace & "}," & IIf(ReadJSonFlag, vbCrLf, ""))
                     End If
                 Next
-                xWriter.Write(xSpace & "}" & IIf(ReadJSonFlag, vbCrLf, ""))
+                If xItemDetsArr.Count > 0 Then
+                    xWriter.Write(xSpace & "}" & IIf(ReadJSonFlag, vbCrLf, ""))
+                End If
                 ii = ii - 1
                 xSpace = Space(ii * 2)
                 xSpace = IIf(ReadJSonFlag, xSpace, xSpace.Trim)
@@ -188,7 +191,14 @@ Partial Module EWayModule
                 xSpace = IIf(ReadJSonFlag, xSpace, xSpace.Trim)
                 xWriter.Write(xSpace & "]" & IIf(ReadJSonFlag, vbCrLf, ""))
             End If
-        Catch : End Try
+        Catch
+            xWriter.Close()
+            If ReadEWBJonFlag Then
+                ReadJSonFlag = False
+            End If
+            My.Computer.FileSystem.DeleteFile(xJSONFilePath)
+            Throw
+        End Try
         ii = ii - 1
         xSpace = Space(ii * 2)
         xSpace = IIf(ReadJSonFlag, xSpace, xSpace.Trim)
@@ -198,6 +208,11 @@ Partial Module EWayModule
             ReadJSonFlag = False
         End If
         Return xJSONFilePath
+    End Function
+
+    Private Function EWBJsonText(ByVal xValue As Object) As String
+        Dim xQuoted As String = JsonConvert.ToString("" & xValue)
+        Return xQuoted.Substring(1, xQuoted.Length - 2)
     End Function
 End Module
 End Namespace
