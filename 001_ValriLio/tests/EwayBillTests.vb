@@ -260,6 +260,19 @@ Public Class EwayBillTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>A consolidated e-way bill that holds no e-way bills yet still gives a JSON that reads back.</summary>
+    <Fact>
+    Public Sub ConsolidatedJsonOfABillWithNoMembersReadsBack()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY CONS", SalesAc)
+        Dim Row(EWayModule.EWINDEX) As Object
+        For I As Integer = 0 To Row.Length - 1 : Row(I) = "" : Next
+        Row(EWayModule.EWB_ITEMS) = New ArrayList
+        Dim Json = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(EWayModule.CEWBJSONFile(New ArrayList From {Row})))
+        Assert.Empty(Json("tripSheets")(0)("tripSheetEwbBills"))
+        Finish(Frm)
+    End Sub
+
     Private Declare Function XOpenDisplay Lib "libX11" (ByVal Name As IntPtr) As IntPtr
     Private Declare Function XCloseDisplay Lib "libX11" (ByVal Display As IntPtr) As Integer
     Private Declare Function XQueryTree Lib "libX11" (ByVal Display As IntPtr, ByVal Window As IntPtr, ByRef Root As IntPtr, ByRef Parent As IntPtr, ByRef Children As IntPtr, ByRef Count As Integer) As Integer

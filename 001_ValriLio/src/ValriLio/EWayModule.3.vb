@@ -72,21 +72,21 @@ Partial Module EWayModule
                 ' Blank optional fields are left out entirely. fromPlace and fromState are always
                 ' written.
                 If xValueArr.Item(Cnt)(EWB_VEHICLENO).ToString.Trim <> "" Then
-                    xsw.Write(Cspace & """vehicleNo"":""" & xValueArr.Item(Cnt)(EWB_VEHICLENO) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                    xsw.Write(Cspace & """vehicleNo"":""" & EWBJsonText(xValueArr.Item(Cnt)(EWB_VEHICLENO)) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
                 End If
                 If xValueArr.Item(Cnt)(EWB_TRANSDOCNO).ToString.Trim <> "" Then
-                    xsw.Write(Cspace & """transDocNo"":""" & xValueArr.Item(Cnt)(EWB_TRANSDOCNO) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                    xsw.Write(Cspace & """transDocNo"":""" & EWBJsonText(xValueArr.Item(Cnt)(EWB_TRANSDOCNO)) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
                 End If
                 If xValueArr.Item(Cnt)(EWB_TRANSDOCDATE).ToString.Trim <> "" Then
 
-                    xsw.Write(Cspace & """transDocDate"":""" & xValueArr.Item(Cnt)(EWB_TRANSDOCDATE) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                    xsw.Write(Cspace & """transDocDate"":""" & EWBJsonText(xValueArr.Item(Cnt)(EWB_TRANSDOCDATE)) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
                 End If
-                xsw.Write(Cspace & """fromPlace"":""" & xValueArr.Item(Cnt)(11) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                xsw.Write(Cspace & """fromPlace"":""" & EWBJsonText(xValueArr.Item(Cnt)(11)) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
 
                 If xValueArr.Item(Cnt)(EWB_TRANSTYPE).ToString.Trim <> "" Then
-                    xsw.Write(Cspace & """transMode"":""" & xValueArr.Item(Cnt)(EWB_TRANSTYPE) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                    xsw.Write(Cspace & """transMode"":""" & EWBJsonText(xValueArr.Item(Cnt)(EWB_TRANSTYPE)) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
                 End If
-                xsw.Write(Cspace & """fromState"":""" & xValueArr.Item(Cnt)(14) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                xsw.Write(Cspace & """fromState"":""" & EWBJsonText(xValueArr.Item(Cnt)(14)) & """," & IIf(ReadJSonFlag = True, vbCrLf, ""))
                 ' The items cell must hold an ArrayList. Any exception in this body jumps to the
                 ' outer Catch, which closes and removes the file and passes the error on.
                 Dim xItmArr As ArrayList = CType(xValueArr.Item(Cnt)(EWB_ITEMS), ArrayList)
@@ -106,7 +106,7 @@ Partial Module EWayModule
                     Try
                         ' ewbno is written unquoted, as a number. If the item has no usable index
                         ' 3, it falls back to 0.
-                        xsw.Write(Cspace & """ewbno"":" & xItmArr(itmCnt)(3) & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                        xsw.Write(Cspace & """ewbno"":" & IIf(xItmArr(itmCnt)(3).ToString.Trim = "", 0, xItmArr(itmCnt)(3)) & IIf(ReadJSonFlag = True, vbCrLf, ""))
                     Catch
                         xsw.Write(Cspace & """ewbno"":" & 0 & IIf(ReadJSonFlag = True, vbCrLf, ""))
                     End Try
@@ -121,7 +121,9 @@ Partial Module EWayModule
                     End If
 
                 Next
-                xsw.Write(Cspace & "}" & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                If xItmArr.Count > 0 Then
+                    xsw.Write(Cspace & "}" & IIf(ReadJSonFlag = True, vbCrLf, ""))
+                End If
                 i = i - 1
                 Cspace = Space(i * 2)
 
