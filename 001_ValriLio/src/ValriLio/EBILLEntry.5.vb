@@ -205,6 +205,8 @@ Partial Public Class EBILLEntry
                             End If
                         Next
                     Catch EX As Exception
+                        MsgBox("Selection could not be saved, export cancelled ! " & EX.Message, MsgBoxStyle.Information)
+                        Exit Sub
                     End Try
                     ' If no row was checked, the current row is flagged instead, so the export
                     ' always has at least one row when a current row exists.
@@ -221,7 +223,7 @@ Partial Public Class EBILLEntry
                     EWayModule.EWaySelectJsonFlag = ChkFlag
                 Catch ex As Exception
                 End Try
-                ' The export runs even if flagging failed. An empty returned path means nothing is
+                ' The export runs even if flagging the current row failed. An empty returned path means nothing is
                 ' opened.
                 s = EWayModule.EWBXlsExportDLL(ChkFlag, cmbQEBillType.SelectedIndex)
                 If s.Trim <> "" Then Shell(ExcelPath + " " + s, AppWinStyle.NormalFocus)
