@@ -432,7 +432,7 @@ Partial Module EWayModule
             End If
             '------------------------------------------------------
         Catch
-
+            MsgBox(Err.Description, MsgBoxStyle.Information)
         End Try
         DisposeCmd(Cmd, Dr)
         Return ArrDet
