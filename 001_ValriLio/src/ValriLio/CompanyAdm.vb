@@ -292,6 +292,10 @@ Partial Public Class Company
                 DgCmpList.Rows(i).Cells(DgITCA.Name).Value = pDr.Item("ITCA")
                 DgCmpList.Rows(i).Cells(DgSTCA.Name).Value = pDr.Item("STCA")
                 DgCmpList.Rows(i).Cells(DgGSTNo.Name).Value = pDr.Item("GSTNO")
+                DgCmpList.Rows(i).Cells(DgNGLINK.Name).Value = pDr.Item("NGLINK")
+                DgCmpList.Rows(i).Cells(DgNGRPTYPE.Name).Value = pDr.Item("NGRPTYPE")
+                DgCmpList.Rows(i).Cells(DgStartYr.Name).Value = pDr.Item("STARTYR")
+                DgCmpList.Rows(i).Cells(DgEndYr.Name).Value = pDr.Item("CLOSEYR")
                 ' The header starts as SRNO. DisableCtrl may replace it with X for an inactive
                 ' company.
                 DgCmpList.Rows(i).HeaderCell.Value = pDr.Item("SRNO")
