@@ -78,15 +78,17 @@ Partial Public Class DataRectify
         Try
             structY.Cmd = New OleDbCommand("SELECT * FROM GINVPAID", structY.Con)
             structY.Dr = structY.Cmd.ExecuteReader
-            ' There is no per-row Try here, so one failing row ends the pass for all rows after
-            ' it.
+            ' A row that fails is skipped, and the pass goes on with the rows after it.
             While structY.Dr.Read
+                Try
                 _SGNM = GetValue(structC.Con, "SELECT PGROUP FROM PARTY WHERE SRNO=" & structY.Dr("SUPID"), True)
                 _CGNM = GetValue(structC.Con, "SELECT PGROUP FROM PARTY WHERE SRNO=" & structY.Dr("CUSTID"), True)
                 _SGRouID = CInt(GetValue(structC.Con, "SELECT PGROUPID FROM PARTY WHERE SRNO=" & structY.Dr("SUPID"), True))
                 _CGrouID = CInt(GetValue(structC.Con, "SELECT PGROUPID FROM PARTY WHERE SRNO=" & structY.Dr("CUSTID"), True))
 
                 DBQuery(structY.Con, "UPDATE GINVPAID SET SUPGNM = '" & Replace(_SGNM, "'", "''") & "',CUSTGNM  = '" & Replace(_CGNM, "'", "''") & "',SGROUPID = " & _SGRouID & ",CGROUPID = " & _CGrouID & " WHERE SRNO = " & structY.Dr("SRNO"), False, True, "")
+                Catch
+                End Try
             End While
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch
