@@ -179,10 +179,9 @@ Partial Public Class DataRectify
             While structY.Dr.Read()
 
                 vAprove = True
-                ' CHQNO holds the Jour SRNO. The row is kept only if the trimmed CHQNO is longer
-                ' than one character and that Jour row exists, so a CHQNO of "7" is always
-                ' deleted.
-                If structY.Dr("CHQNO").ToString.Trim.Length > 1 Then If GetValue(structY.Con, "SELECT SRNO FROM Jour WHERE SRNO = " & Val(structY.Dr("CHQNO").ToString.Trim), True) > 0 Then vAprove = False
+                ' CHQNO holds the Jour SRNO. The row is kept only if the trimmed CHQNO is not
+                ' empty and that Jour row exists.
+                If structY.Dr("CHQNO").ToString.Trim.Length > 0 Then If GetValue(structY.Con, "SELECT SRNO FROM Jour WHERE SRNO = " & Val(structY.Dr("CHQNO").ToString.Trim), True) > 0 Then vAprove = False
                 If vAprove = True Then
                     DBQuery(structY.Con, "DELETE FROM CBOOK WHERE SRNO = " & structY.Dr("SRNO"), True, True, "")
                 End If
