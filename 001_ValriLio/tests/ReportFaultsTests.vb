@@ -379,6 +379,16 @@ Public Class ReportFaultsTests
     End Sub
 
     <Fact>
+    Public Sub DataRectify_ProductionRowOfANewItemAddsTheItemsSubgoodsRow()
+        ' Production row 1 consumes item 50, which has no SUBGOODS row yet.
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO PRODSUB (SRNO,GOODS,GNAME,TYPE,QTY) VALUES (1,50,'IRON SHEET',1,4)", False)
+        Dim Frm As New DataRectify
+        Frm.UpDtPSubRect()
+        Frm.Close()
+        Assert.Equal("IRON SHEET", Tool.GetValue(Tool.structY.Con, "SELECT GNAME FROM SUBGOODS WHERE SRNO = 50", True))
+    End Sub
+
+    <Fact>
     Public Sub FrmTISAIS_ImportPassesTheCompanyAsAssesseeToOletax()
         GSTOLModule.MAINUPDTPATH = Path.Combine(Root, "UPDTFILE") : GSTOLModule.ASSUPDTPATH = ""
         GSTOLModule.AssPAN = "AAAPA1234A" : GSTOLModule.AssITPassword = "itpass"

@@ -5,9 +5,9 @@ Partial Public Class DataRectify
     Inherits System.Windows.Forms.Form
 
     Public Function UpDtPSubRect()
+        Dim CmdSub As OleDbCommand = Nothing
+        Dim DrSub As OleDbDataReader = Nothing
         Try
-            Dim CmdSub As OleDbCommand
-            Dim DrSub As OleDbDataReader
             Dim AddConsume As Double = 0
             Dim ColName As String = ""
             structY.Cmd = New OleDbCommand("SELECT * FROM prodsub ORDER BY SRNO", structY.Con)
@@ -21,9 +21,9 @@ Partial Public Class DataRectify
                     ' Single quotes are doubled so that text containing an apostrophe stays a
                     ' valid SQL literal.
                     DBQuery(structY.Con, "INSERT INTO subgoods (SRNO,GNAME,GCODE,GTYPESTR) VALUES (" & _
-                            structY.Dr.Item("SRNO") & ",'" & Replace(structY.Dr.Item("GNAME").ToString, "'", "''") & "','" & _
+                            structY.Dr.Item("GOODS") & ",'" & Replace(structY.Dr.Item("GNAME").ToString, "'", "''") & "','" & _
                             Replace(structY.Dr.Item("GCODE").ToString, "'", "''") & "','" & _
-                            Replace(structY.Dr.Item("GTYPESTR").ToString, "'", "''") & "')", True, False, " SRNO = " & structY.Dr.Item("SRNO"))
+                            Replace(structY.Dr.Item("GTYPESTR").ToString, "'", "''") & "')", True, False, " SRNO = " & structY.Dr.Item("GOODS"))
                 Else
                     '**********assign qty as addconsume or addproduce on prodsub Type************************
                     AddConsume = 0 : ColName = ""
@@ -52,6 +52,7 @@ Partial Public Class DataRectify
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            DisposeCmd(CmdSub, DrSub, Nothing)
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         ' Returns True even after the catch has run.
