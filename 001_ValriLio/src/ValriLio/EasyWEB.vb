@@ -53,6 +53,7 @@ Module EasyWEB
         Try
             Using myWebResponse As HttpWebResponse = CType(myWebRequest.GetResponse(), HttpWebResponse)
                 Dim count As Integer = myWebResponse.Headers.Count
+                headerCollection.Clear()
 
                 For i = 0 To count - 1
                     headerCollection.Add(myWebResponse.Headers.AllKeys(i), myWebResponse.Headers.Get(i))
@@ -101,7 +102,7 @@ Module EasyWEB
 
     Public Function SetWebFile(fieldName As String, filePath As String)
 
-        overloadedFiles.Add(fieldName, filePath)
+        overloadedFiles(fieldName) = filePath
         Return 0
     End Function
 
@@ -125,7 +126,7 @@ Module EasyWEB
                         Case "CHECKBOX"
                             Exit Select
                         Case "RADIO"
-                            If form.GetAttribute("checked") = "true" Then
+                            If element.GetAttribute("checked").ToLower() = "true" Then
                                 AddWebValue(element.Name, element.GetAttribute("value"))
                             End If
                             Exit Select
@@ -165,7 +166,6 @@ Module EasyWEB
             multipartContent.Write(bytes, 0, bytes.Length)
         Next
 
-        multipartContent.Write(boundaryBytes, 0, boundaryBytes.Length)
         'Post Web Files
         For Each pair As ValuePair In WebFiles
             Dim filePath As String
@@ -186,7 +186,8 @@ Module EasyWEB
                 headerTemplate = headerTemplate + "Content-Type: " + contenttype(extension)
                 headerTemplate = headerTemplate + vbCr + vbLf + vbCr + vbLf
                 Dim fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
-                Dim postFile As String = String.Format(headerTemplate, pair.name, filePath)
+                Dim postFile As String = String.Format(headerTemplate, pair.name, fileName)
+                multipartContent.Write(boundaryBytes, 0, boundaryBytes.Length)
                 Dim bytes As Byte() = Encoding.UTF8.GetBytes(postFile)
                 multipartContent.Write(bytes, 0, bytes.Length)
                 Dim buffer As Byte() = New Byte((1024) - 1) {}
@@ -195,13 +196,13 @@ Module EasyWEB
                     multipartContent.Write(buffer, 0, bytesRead)
                 End While
 
-                multipartContent.Write(boundaryBytes, 0, boundaryBytes.Length)
-
                 fs.Close()
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message, "Cannot upload the file", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Try
         Next
+        Dim closingBytes As Byte() = Encoding.ASCII.GetBytes(Convert.ToString(vbCr & vbLf & "--") + boundaryString + "--" + vbCr & vbLf)
+        multipartContent.Write(closingBytes, 0, closingBytes.Length)
         Dim reqParams As New RequestParameters()
         multipartContent.Position = 0
         Dim formData As Byte() = New Byte((CType(multipartContent.Length, Integer) - 1)) {}
@@ -220,7 +221,7 @@ Module EasyWEB
         Dim cnt As Integer
         Dim extcol() As String
         Dim typcol() As String
-        extcol = New String() {".rtf", ".pdf", ".txt", ".ppt" + Chr(9), ".doc", "3gp", ".7z", ".swf", ".apk", ".avi", ".bin", ".bmp", ".csv", ".flv", ".gif", ".jpeg", ".jpg", ".exe", ".pptx", ".xlsx", ".docx", ".mp4"}
+        extcol = New String() {".rtf", ".pdf", ".txt", ".ppt", ".doc", ".3gp", ".7z", ".swf", ".apk", ".avi", ".bin", ".bmp", ".csv", ".flv", ".gif", ".jpeg", ".jpg", ".exe", ".pptx", ".xlsx", ".docx", ".mp4"}
         typcol = New String() {"application/octet-stream", "application/pdf", "application/plain", "application/vnd.ms-powerpoint", "application/doc", "video/3gpp", "application/x-7z-compressed", "application/x-shockwave-flash", "application/vnd.android.package-archive", "video/x-msvideo", "application/octet-stream", "image/bmp", "text/csv", "video/x-flv", "image/gif", "image/jpeg", "image/jpeg", "application/x-msdownload", "application/vnd.openxmlformats-officedocument.presentationml.presentation", "application/vnd.openxmlformats-officedocument.spreadsheetml.sheet", "application/vnd.openxmlformats-officedocument.wordprocessingml.document", "video/mp4"}
         For cnt = 0 To extcol.Length - 1
             If (ext = extcol(cnt)) Then
@@ -256,7 +257,10 @@ Module EasyWEB
             Dim sValue As String = headerCollection.Get(i)
             sCookie = sValue
 
-            myWebRequest.Headers.Add(sKey, sValue)
+            Try
+                cookieContainer.SetCookies(myWebRequest.RequestUri, sValue)
+            Catch ex As CookieException
+            End Try
         Next
         myWebRequest.CookieContainer = cookieContainer
 
@@ -271,13 +275,17 @@ Module EasyWEB
         myWebRequest.ContentLength = result.data.Length
         myWebRequest.Credentials = CredentialCache.DefaultCredentials
         Try
-            Dim requestStream As IO.Stream = myWebRequest.GetRequestStream
-            requestStream.Write(formData, 0, formData.Length)
-            requestStream.Close()
-            Dim myWebResponse As HttpWebResponse = CType(myWebRequest.GetResponse, HttpWebResponse)
+            Using requestStream As IO.Stream = myWebRequest.GetRequestStream
+                requestStream.Write(formData, 0, formData.Length)
+                requestStream.Close()
+            End Using
+            Dim val As String = ""
+            Using myWebResponse As HttpWebResponse = CType(myWebRequest.GetResponse, HttpWebResponse)
 
-            Dim sr As StreamReader = New StreamReader(myWebResponse.GetResponseStream)
-            Dim val As String = sr.ReadToEnd()
+                Using sr As StreamReader = New StreamReader(myWebResponse.GetResponseStream)
+                    val = sr.ReadToEnd()
+                End Using
+            End Using
 
             If xEasyWEB_Post_Url = "http://service.example/myainfo.php" Then
                 Dim xstr As String = val.Replace("<br>", vbCrLf)
@@ -301,10 +309,14 @@ Module EasyWEB
                 Dim xstr As String = ""
                 Dim x1 As Integer = val.IndexOf("-")
 
-                xstr = "TOKEN NUMBER : " & val.Substring(0, x1)
-                xstr &= vbCrLf
-                xstr &= vbCrLf
-                xstr &= val.Substring(val.IndexOf("<br>") + 4)
+                If x1 >= 0 Then
+                    xstr = "TOKEN NUMBER : " & val.Substring(0, x1)
+                    xstr &= vbCrLf
+                    xstr &= vbCrLf
+                    xstr &= val.Substring(val.IndexOf("<br>") + 4)
+                Else
+                    xstr = val.Replace("<br>", vbCrLf)
+                End If
 
                 MessageBox.Show(xstr)
             ElseIf xEasyWEB_Post_Url = "http://service.example/referencebysoftware.php" Then
