@@ -186,6 +186,7 @@ Partial Public Class FrmAdvncTax
             structCQ.Cmd.Dispose()
             structCQ.Dr.Close()
         Catch EX As Exception
+            If structCQ.Dr IsNot Nothing AndAlso Not structCQ.Dr.IsClosed Then structCQ.Dr.Close()
             MsgBox("FILLGRID ERROR : " & Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
 
@@ -337,6 +338,9 @@ Partial Public Class FrmAdvncTax
                 Catch : End Try
             End If
 
+            structCQ.Dr.Close()
+            structCQ.Cmd.Dispose()
+
             ' Runs even when no ATAX row exists for the year, so the fields keep their previous
             ' values.
             UpdtAdvanceTaxORange()
@@ -377,7 +381,7 @@ Partial Public Class FrmAdvncTax
             TxtSearch1.Text = ""
         Else
             If Not IsNothing(dg1.CurrentCell) Then
-                If e.KeyCode = Keys.Space And dg1.CurrentCell.ColumnIndex = 0 And dg1.CurrentRow.Index = 0 Then
+                If e.KeyCode = Keys.Space And dg1.CurrentCell.ColumnIndex = 0 Then
                     If dg1.Rows.Item(dg1.CurrentRow.Index).Cells("Mark").Value = False Then _
                                     dg1.Rows.Item(dg1.CurrentRow.Index).Cells("Mark").Value = True _
                                 Else dg1.Rows.Item(dg1.CurrentRow.Index).Cells("Mark").Value = False
