@@ -21,6 +21,7 @@ Partial Public Class FrmMoveDet
 
         While structY.Dr.Read
             With StructYD
+                Dim xNewRow As Integer = 0, xPosted As Boolean = False, xDone As Boolean = False
                 Try
 
                     ' Account ids from the source mean nothing in the target, so both parties are
@@ -33,6 +34,7 @@ Partial Public Class FrmMoveDet
                     ' new SRNO. Every later statement depends on xSRNO being this row's id.
                     DBQuery(.Con, "INSERT INTO BBook (SRNO,BANK,FLG) VALUES (" _
                     & xSRNO & "," & xBANK & "," & structY.Dr("FLG") & ")", True, True, "")
+                    xNewRow = xSRNO
                     ' Numeric fields such as TYPE and PAMOUNT are concatenated raw, unlike the
                     ' Val() calls further down. A null there yields invalid SQL, and the whole row
                     ' is skipped.
@@ -134,6 +136,7 @@ Partial Public Class FrmMoveDet
                         NPostEntToBal(xPRIMSRNO, CREDIT, ADDITION, structY.Dr("PAMOUNT"))
                         NPostEntToBal(xBANK, DEBIT, ADDITION, structY.Dr("PAMOUNT"))
                     End If
+                    xPosted = True
                     ' Ten slots indexed by the L* constants. The debit and credit accounts follow
                     ' the same paid/received rule as the balances.
                     Dim xLedgEnt = Nothing
@@ -148,6 +151,7 @@ Partial Public Class FrmMoveDet
                     ' The link lets the ledger posting be traced back to this bank row.
                     xLedgEnt(LLINK) = xSRNO
                     NPostToLedg(xLedgEnt, False, L_BANK)
+                    xDone = True
                     ' Removal happens only after the target postings succeed. An exception earlier
                     ' leaves the source untouched.
                     If ChkRem.Checked Then
@@ -163,7 +167,24 @@ Partial Public Class FrmMoveDet
                         LedgBackEff(L_BANK, structY.Dr("SRNO"))
                         DBQuery(structY.Con, "DELETE FROM BBook WHERE [SRNO] = " & structY.Dr("SRNO"), False, True, "")
                     End If
-                Catch
+                Catch ex As Exception
+                    ' An incomplete target row is removed, with its balance postings reversed.
+                    If Not xDone AndAlso xNewRow > 0 Then
+                        Try
+                            If xPosted Then
+                                If structY.Dr("FLG") = BCHEQUE_CPAID Then
+                                    NPostEntToBal(xPRIMSRNO, DEBIT, SUBTRACT, structY.Dr("PAMOUNT"))
+                                    NPostEntToBal(xBANK, CREDIT, SUBTRACT, structY.Dr("PAMOUNT"))
+                                Else
+                                    NPostEntToBal(xPRIMSRNO, CREDIT, SUBTRACT, structY.Dr("PAMOUNT"))
+                                    NPostEntToBal(xBANK, DEBIT, SUBTRACT, structY.Dr("PAMOUNT"))
+                                End If
+                            End If
+                            DBQuery(.Con, "DELETE FROM BBook WHERE [SRNO] = " & xNewRow, False, True, "")
+                        Catch
+                        End Try
+                    End If
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 End Try
             End With
         End While
