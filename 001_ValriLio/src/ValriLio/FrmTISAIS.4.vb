@@ -20,9 +20,10 @@ Partial Public Class FrmTISAIS
     ''' other TAFlag still saves and shows the bare template.
     ''' </summary>
     Private Sub btnExcelRep_Click(sender As Object, e As EventArgs) Handles btnExcelRep.Click
+        Dim WB As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
             'CREATE A NEW WORKBOOK
-            Dim WB As New Microsoft.Office.Interop.Excel.Application
+            WB = New Microsoft.Office.Interop.Excel.Application
             Dim WBN As Microsoft.Office.Interop.Excel.Workbook = Nothing
             Dim WSN As Microsoft.Office.Interop.Excel.Worksheet = Nothing
             ' Row 1 holds the title. Each block first steps the row number, so row 2 stays blank
@@ -730,10 +731,10 @@ Partial Public Class FrmTISAIS
 
                                 Case AIS_PAYMENTOFTAXES
                                     ' These three sections have no master rows. Their rows come
-                                    ' straight from TISAISDet for this TAFlag and section code,
+                                    ' straight from TISAISDet for this year, assessee, TAFlag and section code,
                                     ' and the heading is written only when there is at least one
                                     ' row.
-                                    OLecmd = New OleDb.OleDbCommand("SELECT PartNM,InfDesc,InfSrc,RepVal,ProcVal,DeriVal,N1,N2,AmtDesc,T1,Tabid FROM TISAISDet WHERE TAFlag=" & TAFlag & " AND OptFlag=" & OMFlag, structCQ.Con)
+                                    OLecmd = New OleDb.OleDbCommand("SELECT PartNM,InfDesc,InfSrc,RepVal,ProcVal,DeriVal,N1,N2,AmtDesc,T1,Tabid FROM TISAISDet WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND TAFlag=" & TAFlag & " AND OptFlag=" & OMFlag, structCQ.Con)
                                     OLedr = OLecmd.ExecuteReader()
                                     OLedr.Read()
                                     If OLedr.HasRows Then
@@ -789,7 +790,7 @@ Partial Public Class FrmTISAIS
                                     Call DisposeCmd(OLecmd, OLedr, Nothing)
 
                                 Case AIS_DEMAND
-                                    OLecmd = New OleDb.OleDbCommand("SELECT PartNM,InfDesc,InfSrc,RepVal,ProcVal,AmtDesc,Tabid FROM TISAISDet WHERE TAFlag=" & TAFlag & " AND OptFlag=" & OMFlag, structCQ.Con)
+                                    OLecmd = New OleDb.OleDbCommand("SELECT PartNM,InfDesc,InfSrc,RepVal,ProcVal,AmtDesc,Tabid FROM TISAISDet WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND TAFlag=" & TAFlag & " AND OptFlag=" & OMFlag, structCQ.Con)
                                     OLedr = OLecmd.ExecuteReader()
                                     OLedr.Read()
                                     If OLedr.HasRows Then
@@ -831,7 +832,7 @@ Partial Public Class FrmTISAIS
                                     Call DisposeCmd(OLecmd, OLedr, Nothing)
 
                                 Case AIS_REFUND
-                                    OLecmd = New OleDb.OleDbCommand("SELECT PartNM,InfDesc,InfSrc,RepVal,AmtDesc,Tabid FROM TISAISDet WHERE TAFlag=" & TAFlag & " AND OptFlag=" & OMFlag, structCQ.Con)
+                                    OLecmd = New OleDb.OleDbCommand("SELECT PartNM,InfDesc,InfSrc,RepVal,AmtDesc,Tabid FROM TISAISDet WHERE CYEAR=" & AssYear & " AND ASSID=" & AssId & " AND TAFlag=" & TAFlag & " AND OptFlag=" & OMFlag, structCQ.Con)
                                     OLedr = OLecmd.ExecuteReader()
                                     OLedr.Read()
                                     If OLedr.HasRows Then
@@ -916,6 +917,10 @@ Partial Public Class FrmTISAIS
             End Try
         Catch
             MsgBox(Err.Description)
+            Try
+                If WB IsNot Nothing Then WB.Quit()
+            Catch
+            End Try
         End Try
     End Sub
 
