@@ -66,7 +66,6 @@ Partial Public Class FrmTISAIS
                 CboInfoCd.Visible = PnlMGrid.Visible
                 LblFtot.Visible = PnlMGrid.Visible
                 lblTotPrmt.Visible = PnlMGrid.Visible
-                lblTitle.Text = ""
                 PnlAIS.BringToFront()
                 BtnAISImport.Focus()
             Else
