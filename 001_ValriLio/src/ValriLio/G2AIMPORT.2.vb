@@ -41,6 +41,7 @@ Partial Public Class G2AIMPORT
                 End If
             End If
         Catch ex As Exception
+            GetXLGoodsId = 0
             MsgBox("ERR\GOODS\" & Err.Description)
         End Try
     End Function
@@ -88,7 +89,7 @@ Partial Public Class G2AIMPORT
                 GetSaveDateFromXL = SetDateInSaveFormat(xXLDate)
             End If
         Catch
-            GetSaveDateFromXL = SetDateInShowFormat(xXLDate)
+            GetSaveDateFromXL = ""
         End Try
     End Function
     Private Function GetCSVValue(ByVal xValStr As String) As ArrayList
@@ -135,6 +136,7 @@ Partial Public Class G2AIMPORT
                 xXL.Quit()
             End If
         Catch
+            CreateCSVfile = ""
         End Try
     End Function
 
