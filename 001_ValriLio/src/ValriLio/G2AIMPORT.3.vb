@@ -41,6 +41,7 @@ Partial Public Class G2AIMPORT
             Try
                 ' Errors opening the workbook or writing the CSV are swallowed. Any failure then
                 ' shows up when the file is read below.
+                If Chkb2b.Checked Then B2bFlPath = ""
                 Dim Xl As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.ApplicationClass()
                 Xl.Workbooks.Open(TxtPath.Text)
                 If Chkb2b.Checked Then
@@ -181,6 +182,8 @@ Partial Public Class G2AIMPORT
                             DBQuery(structY.Con, "DELETE FROM GEXPENDITURE", False, True, "")
                         End If
                     Catch
+                        PrgBar.Close()
+                        Throw
                     End Try
                     ' Lines before index 8 are never read.
                     For i As Integer = 8 To XlFile.Length - 1
@@ -259,6 +262,7 @@ Partial Public Class G2AIMPORT
                                             ExpendGstnStr = AutoRunK.padright(TradAcNm, 100, " "c) & PurAcId
                                         End If
                                     Catch
+                                        ExpendGstnStr = AutoRunK.padright(TradAcNm, 100, " "c) & PurAcId
                                     End Try
                                     ' Each distinct value is added once to the combo column's
                                     ' items before it is assigned to the cell.
@@ -371,8 +375,11 @@ Partial Public Class G2AIMPORT
                             DBQuery(structY.Con, "DELETE FROM GPURCH" & RemMonthCond, False, True, "")
                         End If
                     Catch
+                        PrgBar.Close()
+                        Throw
                     End Try
                     For i As Integer = 8 To XlFile.Length - 1
+                        Dim RowTotalsDone As Boolean = False
                         Try
                             LsCSVValue = GetCSVValue(XlFile(i))
                             PartyNm = LsCSVValue.Item(1)
@@ -431,6 +438,7 @@ Partial Public Class G2AIMPORT
                                     DBQuery(structY.Con, "UPDATE GPURCH SET GROSSAMT = GROSSAMT+" & PTaxable & ",AMTAFTDISC = AMTAFTDISC+" & PTaxable & ",CGST =CGST+ " & CGSTVl & "," &
                                             "SGST =SGST+ " & SGSTVl & ",IGST = IGST+" & PIGSTVl & ",CESS =CESS+ " & CessVl & ",[RNDOFF] = 0,RNDTYPE=3,AMOUNT =AMOUNT+ " & PTotal & "," &
                                             "TAMTTDS=TAMTTDS+ " & PTotal & ",PENDAMT=PENDAMT+" & PTotal & " WHERE [SRNO] = " & PurchId, True, True, "")
+                                    RowTotalsDone = True
                                     ' No goods line is written when GetXLGoodsId returns 0 or
                                     ' less, but the bill totals and postings still go through.
                                     GoodsId = GetXLGoodsId(GoodsNm, GstRt)
@@ -445,6 +453,7 @@ Partial Public Class G2AIMPORT
                                             "[SGST]=" & SGSTVl & ",[CGST]=" & CGSTVl & ",[IGST]=" & PIGSTVl & ",CESS =" & CessVl & ",GTAXABLE=" & PTaxable & ",GROSSWOTAX=" & PTaxable & "," &
                                             "[SGSTRT]=" & SGSTRt & ",[CGSTRT]=" & CGSTRt & ",[IGSTRT]=" & PIGSTRt & ",[CESSRT]=" & CessRt & ",AMTWITHTAX =" & PTotal &
                                             " WHERE [SRNO] = " & ColNo, True, True, "")
+                                        UpDtGGOODMast(GoodsId, 1, ADDITION, G_IN, Nothing)
                                     End If
                                     ' PLEDTRAN is reused for every ledger line of this row, and
                                     ' only the fields set before each PostToLedg change. Any
@@ -574,6 +583,7 @@ Partial Public Class G2AIMPORT
                                 End If
                             End If
                         Catch
+                            If RowTotalsDone Then PrgBar.Close() : Throw
                         End Try
                         PrgBar.ShowProgress()
                     Next
@@ -595,7 +605,7 @@ Partial Public Class G2AIMPORT
             End If
         Catch ex As Exception
             ' Only errors outside the per-row Try blocks reach here. Failing rows are skipped
-            ' without any report.
+            ' without any report, except a bill row that fails after its totals are updated.
             MsgBox(Err.Description)
         End Try
     End Sub

@@ -170,7 +170,7 @@ Partial Public Class GImport
                             Call DBQuery(structY.Con, "DELETE FROM GGOODDET WHERE FLAG = " & IIf(iOptFlag = "SI", BILL_OUT, BILL_IN))
                             Call DBQuery(structY.Con, "DELETE FROM LEDGER WHERE EntType = " & IIf(iOptFlag = "SI", L_GSALE, L_GPURCHASE), True)
                         End If
-                    Catch : End Try
+                    Catch : Throw : End Try
                 End If
                 ' Each grid row is passed to ImportInvoice with all three field maps loaded above.
                 ' Header totals are not taken from the grid but rebuilt afterwards.
