@@ -59,11 +59,10 @@ Partial Public Class G2AIMPORT
                             ' RCCount holds the supplier's party id here, not a count. It is the
                             ' credit account for every supplier posting below.
                             RCCount = GetXLPartyId(DGrdLst.Item("DgPARTYNM", cnt).Value, DGrdLst.Item("DgGSTNO", cnt).Value, T_SUPPLIER, PartyArea, PartyCity)
-                            ' The record is first inserted with only its key, and the following
-                            ' update fills every field, keyed by the same SRNO.
+                            ' The update text is built before the record is inserted with only its
+                            ' key, and the update then fills every field, keyed by the same SRNO.
                             Result = GetNextId(structY.Con, "GEXPENDITURE", -1)
-                            DBQuery(structY.Con, "INSERT INTO GEXPENDITURE (SRNO,OPTFLAG,BCLINK) VALUES (" & Result & ",1,0)", True, True, " SRNO=" & Result)
-                            DBQuery(structY.Con, "UPDATE GEXPENDITURE SET [DOCDATE] = '" & Replace(DGrdLst.Item("DgDocDtS", cnt).Value & "", "'", "''") & "',[DOCNO] = '" & Replace(DGrdLst.Item("DgDocNo", cnt).Value & "", "'", "''") & "',[BTYPE] = " & CDbl(DGrdLst.Item("DgBType", cnt).Value) & ",[BTYPESTR] = '" & Replace(DGrdLst.Item("DgBTypeStr", cnt).Value & "", "'", "''") & "'," _
+                            Dim UpdSql As String = "UPDATE GEXPENDITURE SET [DOCDATE] = '" & Replace(DGrdLst.Item("DgDocDtS", cnt).Value & "", "'", "''") & "',[DOCNO] = '" & Replace(DGrdLst.Item("DgDocNo", cnt).Value & "", "'", "''") & "',[BTYPE] = " & CDbl(DGrdLst.Item("DgBType", cnt).Value) & ",[BTYPESTR] = '" & Replace(DGrdLst.Item("DgBTypeStr", cnt).Value & "", "'", "''") & "'," _
                                    & "[EXPENDID] = " & DbExpId & ",[EXPENDNM] = '" & Replace(DbExpNm, "'", "''") & "',EXTYPE = 0,[TAXES] = 0,ITCVAL = 3," _
                                    & "[PARTY] = " & RCCount & ",[PARTYNM] = '" & Replace(DGrdLst.Item("DgPARTYNM", cnt).Value & "", "'", "''") & "',[PGSTNO] = '" & Replace(DGrdLst.Item("DgGSTNO", cnt).Value & "", "'", "''") & "'," _
                                    & "[PARTYAREA] = '" & Replace(PartyArea, "'", "''") & "'," _
@@ -73,7 +72,9 @@ Partial Public Class G2AIMPORT
                                    & "CAMT =" & CDbl(DGrdLst.Item("DgCGSTVl", cnt).Value) & ",SAMT =" & CDbl(DGrdLst.Item("DgSGSTVl", cnt).Value) & "," _
                                    & "IAMT = " & CDbl(DGrdLst.Item("DgIGSTVl", cnt).Value) & ",CSAMT =" & CDbl(DGrdLst.Item("DgCESSVl", cnt).Value) & "," _
                                    & "RNDTYPE=3,TOTAL =" & CDbl(DGrdLst.Item("DgIAmount", cnt).Value) & "" _
-                                   & " WHERE [SRNO] = " & Result & "", False, True, "")
+                                   & " WHERE [SRNO] = " & Result & ""
+                            DBQuery(structY.Con, "INSERT INTO GEXPENDITURE (SRNO,OPTFLAG,BCLINK) VALUES (" & Result & ",1,0)", True, True, " SRNO=" & Result)
+                            DBQuery(structY.Con, UpdSql, False, True, "")
                             ' This runs after the main update so that MONTH2A copies the CMONTH
                             ' just written.
                             DBQuery(structY.Con, "UPDATE GEXPENDITURE SET MONTH2A=CMONTH where [SRNO] = " & Result, False, True, "")
