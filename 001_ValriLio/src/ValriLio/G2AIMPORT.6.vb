@@ -21,7 +21,8 @@ Partial Public Class G2AIMPORT
                 DgExpAc.Items.Add(AutoRunK.padright(dR.Item("PARTYNM").ToString, 100, " "c) & dR.Item("SRNO"))
             End While
             Tool.DisposeCmd(cmd, dR, Nothing)
-        Catch
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub ChkExpndFlag_CheckedChanged(sender As Object, e As EventArgs) Handles ChkExpndFlag.CheckedChanged
