@@ -243,10 +243,10 @@ Partial Public Class G2AIMPORT
                                     DGrdLst.Item("DgBTypeStr", BulkImportVal).Value = BtypeStr : DGrdLst.Item("DgBType", BulkImportVal).Value = GInState
                                     Try
                                         Dim TmpExpndPID As Integer = 0
-                                        If LsCSVValue.Item(0) <> "" Then
+                                        If Trim(LsCSVValue.Item(0)) <> "" Then
                                             ' The party is matched by GSTIN first and by name
                                             ' second, with quotes doubled for the SQL text.
-                                            TmpExpndPID = GetValue(structC.Con, "SELECT SRNO FROM PARTY WHERE GSTNO = '" & Replace(LsCSVValue.Item(0), "'", "''") & "'", False)
+                                            TmpExpndPID = GetValue(structC.Con, "SELECT SRNO FROM PARTY WHERE GSTNO = '" & Replace(Trim(LsCSVValue.Item(0)), "'", "''") & "'", False)
                                         End If
                                         If TmpExpndPID = 0 Then
                                             TmpExpndPID = GetValue(structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = '" & Replace(PartyNm, "'", "''") & "'", False)

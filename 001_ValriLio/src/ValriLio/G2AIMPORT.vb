@@ -119,7 +119,7 @@ Partial Public Class G2AIMPORT
             If xPartyName = "" Then Exit Function
             ' Apostrophes are doubled because the values are spliced into SQL text.
             Dim xPartyNameQ As String = xPartyName.Replace("'", "''")
-            Dim xGSTNoQ As String = xGSTNo.Replace("'", "''")
+            Dim xGSTNoQ As String = xGSTNo.Trim().Replace("'", "''")
             Dim xDbgCode As Integer = 0
             Dim XDbgName As String = ""
             Dim xCrgCode As Integer = 0
