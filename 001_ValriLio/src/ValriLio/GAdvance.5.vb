@@ -254,10 +254,11 @@ Partial Public Class GAdvance
 
             htmcode = plbs.PrintReportArr(INVMTCH, htmcode)
 
+        Catch : MsgBox(Err.Description)
+        Finally
             Call DisposeCmd(structC.Cmd, structC.Dr, Nothing)
             Call DisposeCmd(structY.Cmd, structY.Dr, Nothing)
-
-        Catch : MsgBox(Err.Description) : End Try
+        End Try
         Return htmcode
     End Function
 End Class
