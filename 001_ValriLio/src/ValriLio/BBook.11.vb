@@ -40,9 +40,9 @@ Partial Public Class BBook
             ' created.
             If xBillID = 0 Then
                 Try
-                    BillNo = Val(GetValue(Con, "SELECT TRIM(BILL) FROM GSALE WHERE ENTFLAG = 1 AND VAL(BILL)>0 ORDER BY BILL DESC", True)) + 1
+                    BillNo = Val(GetValue(Con, "SELECT TRIM(BILL) FROM GSALE WHERE ENTFLAG = 1 AND VAL(BILL)>0 ORDER BY VAL(BILL) DESC", True)) + 1
                 Catch
-                    BillNo = Val(GetValue(Con, "SELECT TRIM(BILL) FROM GSALE WHERE ENTFLAG = 1 ORDER BY BILL DESC", True)) + 1
+                    BillNo = Val(GetValue(Con, "SELECT TRIM(BILL) FROM GSALE WHERE ENTFLAG = 1 ORDER BY VAL(BILL) DESC", True)) + 1
                 End Try
                 ' With a pad width of 4, bill "12" becomes "0012".
                 If GSetupArr(GBILLPAD) > 0 Then BillNo = Padl(BillNo, GSetupArr(GBILLPAD), "0")

@@ -50,9 +50,9 @@ Partial Public Class CBook
                     ' The next number is the highest finished bill plus one. Only ENTFLAG = 1 rows
                     ' count, so unfinished rows do not use up a number. If this query throws, a
                     ' second query without the numeric filter is tried.
-                    BillNo = Val(GetValue(Tool.structY.Con, "SELECT TRIM(BILL) FROM GSALE WHERE ENTFLAG = 1 AND VAL(BILL)>0 ORDER BY BILL DESC", True)) + 1
+                    BillNo = Val(GetValue(Tool.structY.Con, "SELECT TRIM(BILL) FROM GSALE WHERE ENTFLAG = 1 AND VAL(BILL)>0 ORDER BY VAL(BILL) DESC", True)) + 1
                 Catch ex As Exception
-                    BillNo = Val(GetValue(Tool.structY.Con, "SELECT TRIM(BILL) FROM GSALE WHERE ENTFLAG = 1 ORDER BY BILL DESC", True)) + 1
+                    BillNo = Val(GetValue(Tool.structY.Con, "SELECT TRIM(BILL) FROM GSALE WHERE ENTFLAG = 1 ORDER BY VAL(BILL) DESC", True)) + 1
                 End Try
                 ' Padding example: bill 42 with a pad of 5 becomes "00042".
                 If GSetupArr(GBILLPAD) > 0 Then BillNo = Padl(BillNo, GSetupArr(GBILLPAD), "0"c)

@@ -152,7 +152,7 @@ Partial Public Class GAdvance
                 BCSrno = 0
                 ' The next number is the top DOCNO for this EntFlag plus one. With no records, Val
                 ' of the empty result is 0, so the first number is 1.
-                TxtDocNo.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GADVANCE WHERE ENTFLAG = " & EntFlag & " ORDER BY DOCNO DESC")) + 1
+                TxtDocNo.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GADVANCE WHERE ENTFLAG = " & EntFlag & " ORDER BY VAL(DOCNO) DESC")) + 1
                 DtDATE.SetDateInShowFormat(DateTodayStr)
             End If
             LblPGstNo.Text = ""

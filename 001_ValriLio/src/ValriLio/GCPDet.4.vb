@@ -96,7 +96,7 @@ Partial Public Class GCPDet
                 LblNUnit.Text = "" : DtNDoc.SetDateInShowFormat(DateTodayStr, False)
                 ' The next number is the numeric part of the highest DOCNO plus one. For example,
                 ' "00042" gives 42, so the new number is 43.
-                TxtNDocNo.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GCPDET ORDER BY DOCNO DESC", True)) + 1
+                TxtNDocNo.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GCPDET ORDER BY VAL(DOCNO) DESC", True)) + 1
                 ' When a pad width is configured, the number is padded on the left with "0"; a
                 ' width of 5 turns 43 into "00043".
                 If GSetupArr(GBILLPAD) > 0 Then TxtNDocNo.Text = Padl(TxtNDocNo.Text, GSetupArr(GBILLPAD), "0"c)
@@ -104,7 +104,7 @@ Partial Public Class GCPDet
                 DtNDoc.Focus()
             Else
                 LblUnit.Text = "" : DtDATE.SetDateInShowFormat(DateTodayStr, False)
-                TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GCPDET ORDER BY DOCNO DESC", True)) + 1
+                TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GCPDET ORDER BY VAL(DOCNO) DESC", True)) + 1
                 If GSetupArr(GBILLPAD) > 0 Then TxtBILL.Text = Padl(TxtBILL.Text, GSetupArr(GBILLPAD), "0"c)
                 ModifyFlag = False : DgProdGrid.Rows.Clear() : DgConsDet.Rows.Clear() : ChkAutoP.Checked = False
                 Pnlgrid.Visible = False : PnlEntry.Visible = True : PnlProdEnt.Enabled = True : PnlConsEnt.Enabled = True
@@ -180,7 +180,7 @@ Partial Public Class GCPDet
         End Try
         FillProdGrid() : FillConsGrid() : PnlProdGrid.Enabled = True : PnlConsGrid.Enabled = True
         If DgProdGrid.RowCount > 0 Then
-            PnlProdEnt.Enabled = True : pnlBtnProd.Enabled = False
+            pnlBtnProd.Enabled = True : PnlProdEnt.Enabled = False
         Else
             pnlBtnProd.Enabled = False : PnlProdEnt.Enabled = True
         End If

@@ -95,7 +95,7 @@ Partial Public Class GPurcSale
                 If MsgBox("Duplicate Invoice number is not allowed !" & vbCrLf & vbCrLf & "Do you wish to take next Invoice Number ?", MsgBoxStyle.YesNo, "ERROR") = MsgBoxResult.Yes Then
                     ' Takes the BILL that sorts first in descending order and adds one, e.g. "41"
                     ' becomes 42. A non-numeric BILL gives Val 0, so the result is 1.
-                    TxtBILL.Text = Val(Tool.GetValue(Tool.structY.Con, "SELECT TRIM(BILL) FROM " & PSTbName & " WHERE ENTFLAG = " & EntType & " ORDER BY BILL DESC", True)) + 1
+                    TxtBILL.Text = Val(Tool.GetValue(Tool.structY.Con, "SELECT TRIM(BILL) FROM " & PSTbName & " WHERE ENTFLAG = " & EntType & " ORDER BY VAL(BILL) DESC", True)) + 1
                     Result = True
                 Else
                     TxtBILL.Focus()
