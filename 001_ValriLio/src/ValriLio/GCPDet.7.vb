@@ -63,6 +63,7 @@ Partial Public Class GCPDet
                 End If
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GOODS")
         End Try
     End Sub
     Private Sub BtnNSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNSave.Click
