@@ -103,7 +103,8 @@ Partial Public Class GCPDet
                         ' The command and reader are disposed whether or not a row was found.
                         DisposeCmd(cmd, DRead, Nothing)
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 End Try
                 ' These steps sit outside the Try, so they run even when the lookup fails. They go
                 ' only by the label text, so column, label and box of the same index are shown
