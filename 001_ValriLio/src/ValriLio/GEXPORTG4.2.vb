@@ -82,7 +82,7 @@ Partial Public Class GEXPORTG4
     End Sub
 
     Private Sub btnFileLoc_Click(sender As Object, e As EventArgs) Handles btnFileLoc.Click
-        Shell("explorer " + Tool.REPORTPATH, AppWinStyle.NormalFocus)
+        Shell("explorer """ + Tool.REPORTPATH + """", AppWinStyle.NormalFocus)
     End Sub
 
     Public Shared Function GetNoteReason(xReasonType As Integer) As String

@@ -114,7 +114,7 @@ Partial Public Class GGEXPORT
     End Sub
 
     Private Sub btnFileLoc_Click(sender As Object, e As EventArgs) Handles btnFileLoc.Click
-        Shell("explorer " + Tool.REPORTPATH, AppWinStyle.NormalFocus)
+        Shell("explorer """ + Tool.REPORTPATH + """", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
