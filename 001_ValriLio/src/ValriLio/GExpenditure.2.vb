@@ -269,6 +269,7 @@ Partial Public Class GExpenditure
                                     DBQuery(structY.Con, "UPDATE TDSDET SET PNAME = '" & TxtPartyNm.Text.Replace("'", "''") & "',PPAN = '" & SqlText(PAN) & "',PARTYID = " & PartyID & ",SECT = '" & SqlText(TDSSect) & "',PAYAMT = " & TxtTOTAL.Value() & ",PAYDATE='" & DtDATE.SetDateInSaveFormat() & "',TDSAMT = " & TxtTDS.Value() & " WHERE SRNO = " & TNo, False, True, "")
                                     DBQuery(structY.Con, "UPDATE GEXPENDITURE SET TDETID=" & TNo & " WHERE SRNO = " & TabId, False, True, "")
                                 Catch
+                                    MsgBox(Err.Description, MsgBoxStyle.Information, "Error")
                                 End Try
                             End If
                             PostEntToBal(PartyID, DEBIT, ADDITION, TxtTDS.Value())
@@ -375,6 +376,7 @@ Partial Public Class GExpenditure
                                         DBQuery(structY.Con, "UPDATE TDSDET SET PNAME = '" & TxtPartyNm.Text.Replace("'", "''") & "',PPAN = '" & SqlText(PAN) & "',PARTYID = " & PartyID & ",SECT = '" & SqlText(TDSSect) & "',PAYAMT = " & TxtTOTAL.Value() & ",PAYDATE='" & DtDATE.SetDateInSaveFormat() & "',TDSAMT = " & TxtTDS.Value() & " WHERE SRNO = " & TNo, False, True, "")
                                         DBQuery(structY.Con, "UPDATE GEXPENDITURE SET TDETID=" & TNo & " WHERE SRNO = " & TabId, False, True, "")
                                     Catch
+                                        MsgBox(Err.Description, MsgBoxStyle.Information, "Error")
                                     End Try
                                 End If
                                 PostEntToBal(PartyID, DEBIT, ADDITION, TxtTDS.Value())
