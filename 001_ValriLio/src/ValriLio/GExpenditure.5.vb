@@ -151,16 +151,21 @@ Partial Public Class GExpenditure
                         ' These undo the postings made below (party debit, bank or cash credit),
                         ' so they must run before the new amount is posted, or the balances count
                         ' the payment twice.
-                        PostEntToBal(tPARTY, DEBIT, SUBTRACT, tAMT)
-                        PostEntToBal(tBANK, CREDIT, SUBTRACT, tAMT)
-                        LedgBackEff(IIf(tTABLE = "BBOOK", L_BANK, L_CASH), tBLINK)
-                        ' Only with "remove" ticked is the linked row deleted and BLINK cleared.
+                        If CheckBox3.Checked Or chkRemoveRecord.Checked Then
+                            PostEntToBal(tPARTY, DEBIT, SUBTRACT, tAMT)
+                            PostEntToBal(tBANK, CREDIT, SUBTRACT, tAMT)
+                            LedgBackEff(IIf(tTABLE = "BBOOK", L_BANK, L_CASH), tBLINK)
+                        End If
+                        ' Only with "remove" ticked, or when the payment moves to the other book,
+                        ' is the linked row deleted and BLINK cleared.
                         ' Otherwise SaveFlag stays False and the same row is updated.
-                        If chkRemoveRecord.Checked Then
+                        If chkRemoveRecord.Checked Or (CheckBox3.Checked And (tTABLE = "BBOOK") <> RdNBank.Checked) Then
                             DBQuery(structY.Con, "DELETE FROM " & tTABLE & " WHERE SRNO = " & tBLINK, True, True, "")
                             DBQuery(structY.Con, "UPDATE GEXPENDITURE SET BLINK = 0 WHERE SRNO = " & TabId, True, True, "")
                             SaveFlag = True
                         End If
+                    Else
+                        SaveFlag = True
                     End If
                 Else
                     SaveFlag = True

@@ -30,11 +30,14 @@ Partial Public Class GPurcSale
                         Dim PAmt As Double = GetValue(structY.Con, "SELECT PAMOUNT FROM " & CTable & " WHERE SRNO = " & OBTabID, False)
                         ' These mirror the ADDITION postings at 73-74 and 97-98. Without them, a
                         ' re-save would count the amount twice in the party and bank balances.
-                        PostEntToBal(PtyID, CREDIT, SUBTRACT, PAmt)
-                        PostEntToBal(BkID, DEBIT, SUBTRACT, PAmt)
-                        LedgBackEff(IIf(CTable = "BBOOK", L_BANK, L_CASH), OBTabID)
+                        If CheckBox1.Checked Or chkRemoveRecord.Checked Then
+                            PostEntToBal(PtyID, CREDIT, SUBTRACT, PAmt)
+                            PostEntToBal(BkID, DEBIT, SUBTRACT, PAmt)
+                            LedgBackEff(IIf(CTable = "BBOOK", L_BANK, L_CASH), OBTabID)
+                        End If
 
-                        If chkRemoveRecord.Checked = True Then
+                        ' The row is deleted when removal is ticked or the receipt moves to the other book.
+                        If chkRemoveRecord.Checked = True Or (CheckBox1.Checked And (CTable = "BBOOK") <> RdNBank.Checked) Then
                             DBQuery(structY.Con, "DELETE FROM " & CTable & " WHERE SRNO = " & OBTabID, True, True, "")
                             ' BOPT uses 1 for bank and 2 for cash, the same coding as at 111 and
                             ' 114.
@@ -43,6 +46,8 @@ Partial Public Class GPurcSale
                             AddNewFlag = True
                         End If
 
+                    Else
+                        AddNewFlag = True
                     End If
                 Else
                     AddNewFlag = True
