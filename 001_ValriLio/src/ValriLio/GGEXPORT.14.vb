@@ -12,14 +12,14 @@ Partial Public Class GGEXPORT
     ''' depth and is passed ByRef so the caller's depth stays in step.
     ''' </summary>
     Private Function GSTR1Json_exmp(CommaStr As String, ByRef JsonVal As StreamWriter, ByVal ReadJSonFlag As Boolean, ByRef LevelId As Integer, ByVal DecStr As String) As String
+        Dim CmdGsale As OleDbCommand = Nothing
+        Dim RdrGsale As OleDbDataReader = Nothing
         Try
             Dim SBCnt As Integer = 0
             Dim SBCntC As Integer = 0
             Dim TransStr As String = ""
             Dim InvStr As String = ""
             Dim GSTN_No As String = ""
-            Dim CmdGsale As OleDbCommand = Nothing
-            Dim RdrGsale As OleDbDataReader = Nothing
             Dim CmdParty As OleDbCommand = Nothing
             Dim RdrParty As OleDbDataReader = Nothing
             Dim Inv_No As String
@@ -183,6 +183,9 @@ Partial Public Class GGEXPORT
                 CommaStr = ","
             End If
         Catch ex As Exception
+            If RdrGsale IsNot Nothing AndAlso Not RdrGsale.IsClosed Then RdrGsale.Close()
+            If CmdGsale IsNot Nothing Then CmdGsale.Dispose()
+            PrgBar.Close()
             MsgBox("exmp\" & Err.Description)
         End Try
         ' Returns "," only when a nil section was written, so the caller's next section gets a
