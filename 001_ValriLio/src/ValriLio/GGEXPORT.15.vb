@@ -176,6 +176,7 @@ Partial Public Class GGEXPORT
             Try
                 tmparr = New Object(5) {}
                 tmparr(0) = "Delivery Challan for job work"
+                tmparr(4) = 0
                 tmparr(5) = 9
                 ' Job work numbers come from DOCNO, and no cancelled count is kept for this type.
                 CMD = New OleDbCommand("SELECT * FROM GJOBWORK WHERE ENTFLAG = 0", Tool.structY.Con)
