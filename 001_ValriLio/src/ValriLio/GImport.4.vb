@@ -16,9 +16,9 @@ Partial Public Class GImport
             ' Doubles single quotes so a value can sit inside a quoted SQL literal. A Nothing
             ' value becomes an empty string.
             Dim SqlText As Func(Of Object, String) = Function(v) Strings.Replace(v & "", "'", "''")
-            ' Val takes only the leading number, so text that is not numeric gives 0. Invariant
-            ' culture keeps '.' as the decimal point whatever the Windows locale.
-            Dim SqlNum As Func(Of Object, String) = Function(v) Val(v & "").ToString(System.Globalization.CultureInfo.InvariantCulture)
+            ' Val takes only the leading number, so text that is not numeric gives 0. A Double is
+            ' used as is. Invariant culture keeps '.' as the decimal point whatever the Windows locale.
+            Dim SqlNum As Func(Of Object, String) = Function(v) If(TypeOf v Is Double, CDbl(v), Val(v & "")).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Dim BKSRNO As Integer = 0
             Dim PARTY As Integer = 0
             Dim TRADACC As Integer = IIf(iOptFlag = "PI", GSetupArr(GPURCHAC), GSetupArr(GSALEAC))
@@ -169,6 +169,7 @@ Partial Public Class GImport
                         GOODS = ImportGoodsMaster(arrExp)
                     End If
                 Catch
+                    Throw
                 End Try
                 ' A goods row is added on every call, even when the bill already existed.
                 GOODDETSRNO = GetNextId(structY.Con, "GGOODDET", -1)
@@ -218,12 +219,12 @@ Partial Public Class GImport
                 sQry += "[DATE] = '" & SetDateInSaveFormat(ValueArr(IINVDATE)) & "'" & ",[REFNO] = '" & SqlText(ValueArr(ISRNO)) & "',"
                 sQry += "[GOODS] = " & GOODS & ",[GNAME] = '" & SqlText(ValueArr(IIGNAME)) & "',[GCODE] = '" & SqlText(ValueArr(IIGHSNCD)) & "',[PARTY] = " & PARTY & ",[AGENT] = " & AGENT & ","
                 sQry += "[UNITSTR] = '" & SqlText(ValueArr(IIGUNIT)) & "',[PARTYNM] = '" & SqlText(ValueArr(IIPARTYNM)) & "',[QTY] = " & SqlNum(ValueArr(IIGQTY)) & ","
-                sQry += "[RATE] = " & SqlNum(ValueArr(IIGRATE)) & ",[GTOT1] = " & bQty & ",[GDISC] = " & SqlNum(ValueArr(IIGDISCRATE)) & ",ROPT = 'R',"
-                sQry += "[DISCAMT] = " & SqlNum(ValueArr(IIGDISCAMT)) & ", [GTAXABLE] = '" & bTaxable & "',TAXES = 2,TAXESTR = 'External',[GSTRATE] = " & SqlNum(ValueArr(IIGSTRATE)) & ","
+                sQry += "[RATE] = " & SqlNum(ValueArr(IIGRATE)) & ",[GTOT1] = " & SqlNum(bQty) & ",[GDISC] = " & SqlNum(ValueArr(IIGDISCRATE)) & ",ROPT = 'R',"
+                sQry += "[DISCAMT] = " & SqlNum(ValueArr(IIGDISCAMT)) & ", [GTAXABLE] = '" & SqlNum(bTaxable) & "',TAXES = 2,TAXESTR = 'External',[GSTRATE] = " & SqlNum(ValueArr(IIGSTRATE)) & ","
 
-                sQry += "[CGSTRT]=" & CalCGSTrate(1) & ",[CGST]=" & CalCGSTrate(2) & ",[SGSTRT]=" & CalCGSTrate(3) & ",[SGST]=" & CalCGSTrate(4) & ",[IGSTRT]=" & CalCGSTrate(5) & ",[IGST]=" & CalCGSTrate(6) & ",[CESSRT]=" & CalCGSTrate(7) & ",[CESS]=" & CalCGSTrate(8) & ","
-                sQry += "[RATEWOTAX] = " & SqlNum(ValueArr(IIGRATE)) & ",[GROSSWOTAX] = " & bTaxable & ",[AMTWITHTAX] = " & bTaxable + CalCGSTrate(0) & ",IRATEWOTAX = " & SqlNum(ValueArr(IIGRATE)) & ","
-                sQry += "IGROSSWOTAX = " & bTaxable & ",IAMTWITHTAX = " & bTaxable + CalCGSTrate(0) & ",IDISCAMT=0,IGTAXABLE = " & bTaxable & ",[PROFITLS]=" & bTaxable
+                sQry += "[CGSTRT]=" & SqlNum(CalCGSTrate(1)) & ",[CGST]=" & SqlNum(CalCGSTrate(2)) & ",[SGSTRT]=" & SqlNum(CalCGSTrate(3)) & ",[SGST]=" & SqlNum(CalCGSTrate(4)) & ",[IGSTRT]=" & SqlNum(CalCGSTrate(5)) & ",[IGST]=" & SqlNum(CalCGSTrate(6)) & ",[CESSRT]=" & SqlNum(CalCGSTrate(7)) & ",[CESS]=" & SqlNum(CalCGSTrate(8)) & ","
+                sQry += "[RATEWOTAX] = " & SqlNum(ValueArr(IIGRATE)) & ",[GROSSWOTAX] = " & SqlNum(bTaxable) & ",[AMTWITHTAX] = " & SqlNum(bTaxable + CalCGSTrate(0)) & ",IRATEWOTAX = " & SqlNum(ValueArr(IIGRATE)) & ","
+                sQry += "IGROSSWOTAX = " & SqlNum(bTaxable) & ",IAMTWITHTAX = " & SqlNum(bTaxable + CalCGSTrate(0)) & ",IDISCAMT=0,IGTAXABLE = " & SqlNum(bTaxable) & ",[PROFITLS]=" & SqlNum(bTaxable)
 
                 sQry += " WHERE SRNO=" & GOODDETSRNO
                 DBQuery(structY.Con, sQry, True, True, "")
