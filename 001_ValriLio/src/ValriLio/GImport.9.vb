@@ -111,7 +111,7 @@ Partial Public Class GImport
                         End Select
                         ImpDt = ImpDt & "/"
                         Try
-                            ImpYr = Val(Mid(DGrdLst("INVDATE", MRowsCount).Value, 8, 4))
+                            ImpYr = Mid(DGrdLst("INVDATE", MRowsCount).Value, Len(DGrdLst("INVDATE", MRowsCount).Value) - 1, 2)
                         Catch
                             ImpYr = CurrYear
                         End Try
