@@ -50,7 +50,8 @@ Partial Public Class GImport
     Private Sub GImport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The form stays hidden while it is positioned and the format list is filled, then it
-            ' is shown. Any failure is swallowed and focus still goes to the path box.
+            ' is shown. Any failure is reported, the form is still shown and focus still goes to
+            ' the path box.
             Me.Hide()
             Tool.SetFrmLocation(Me, -1, -1, -1, True)
             If iOptFlag = "SI" Then
@@ -72,6 +73,8 @@ Partial Public Class GImport
             Tool.FillMultiList(Tool.structM.Con, "SELECT FORMNM,ISTART,SRNO FROM IMPFORMAT WHERE IOPT = '" & Replace(iOptFlag, "'", "''") & "' ORDER BY FORMNM", CboFormat, {200, 5, 2}, False)
             Me.Show()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Me.Show()
         End Try
         TxtIPath.Focus()
     End Sub
@@ -97,9 +100,9 @@ Partial Public Class GImport
     ''' </summary>
     Public Function GetBankFormat(ByVal xFrmId As Integer) As ArrayList
         Dim xarr As New ArrayList
+        Dim rsFrm As OleDbDataReader = Nothing
+        Dim cmd1 As OleDbCommand = Nothing
         Try
-            Dim rsFrm As OleDbDataReader
-            Dim cmd1 As OleDbCommand
             cmd1 = New OleDbCommand("SELECT * FROM IMPFORMAT WHERE SRNO = " & xFrmId, Tool.structM.Con)
             rsFrm = cmd1.ExecuteReader
             ' Read is called before HasRows so the first row is current when its items are read
@@ -182,10 +185,13 @@ Partial Public Class GImport
                 xarr.Add(rsFrm.Item("ISTART").ToString)
                 xarr.Add(rsFrm.Item("IEND").ToString)
             End If
-            ' Closes the command and reader only when no exception occurred. On error the catch
-            ' returns whatever was added so far.
+            ' Closes the command and reader when no exception occurred. On error the catch closes
+            ' them and returns an empty list.
             Tool.DisposeCmd(cmd1, rsFrm, Nothing)
         Catch ex As Exception
+            If rsFrm IsNot Nothing AndAlso Not rsFrm.IsClosed Then rsFrm.Close()
+            If cmd1 IsNot Nothing Then cmd1.Dispose()
+            xarr.Clear()
         End Try
         Return xarr
     End Function
