@@ -85,13 +85,13 @@ Partial Public Class GJobwork
             If OutwardFlag = True Then
                 DtDATE.SetDateInShowFormat(DateTodayStr, False)
                 'bill no
-                TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GJOBWORK WHERE ENTFLAG=0 ORDER BY DOCNO DESC", True)) + 1
+                TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GJOBWORK WHERE ENTFLAG=0 ORDER BY VAL(DOCNO) DESC", True)) + 1
                 If GSetupArr(GBILLPAD) > 0 Then TxtBILL.Text = Padl(TxtBILL.Text, GSetupArr(GBILLPAD), "0"c)
                 DisableCtrlG()
             Else
                 DtIDATE.SetDateInShowFormat(DateTodayStr, False)
                 'bill no
-                TxtIDOCNO.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GJOBWORK WHERE ENTFLAG=1 ORDER BY DOCNO DESC", True)) + 1
+                TxtIDOCNO.Text = Val(GetValue(structY.Con, "SELECT TRIM(DOCNO) FROM GJOBWORK WHERE ENTFLAG=1 ORDER BY VAL(DOCNO) DESC", True)) + 1
                 If GSetupArr(GBILLPAD) > 0 Then TxtIDOCNO.Text = Padl(TxtIDOCNO.Text, GSetupArr(GBILLPAD), "0"c)
                 ' A new inward entry starts with no outward document, and the goods panels start
                 ' disabled.
@@ -132,8 +132,8 @@ Partial Public Class GJobwork
         Try
             If MsgBox("Do you Really Wish to Remove this Record ?", vbCritical + vbYesNo + vbDefaultButton2, "Delete Confirmation") = vbYes Then
                 If MsgBox("A R E   Y O U   S U R E ? ", vbCritical + vbYesNo + vbDefaultButton2, "Delete Confirmation") = vbYes Then
-                    ' Any failure below, for example with no current row, ends silently with the
-                    ' list focused.
+                    ' Any failure below, for example with no current row, shows its message and
+                    ' ends with the list focused.
                     JWTabID = DGrdLst.CurrentRow.Cells(DgSRNO.Name).Value
                     Dim Flag As Boolean = True
                     If OutwardFlag = True Then
@@ -162,6 +162,7 @@ Partial Public Class GJobwork
                 End If
             End If
         Catch xp As Exception
+            MsgBox(Err.Description, vbCritical + vbOKOnly, Err.Source)
         End Try
         DGrdLst.Focus()
     End Sub
@@ -222,6 +223,7 @@ Partial Public Class GJobwork
             End If
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         Catch ex As Exception
+            If structY.Dr IsNot Nothing AndAlso Not structY.Dr.IsClosed Then structY.Dr.Close()
             MsgBox(Err.Description, vbCritical + vbOKOnly, Err.Source)
         End Try
         'GOODS GRID
