@@ -102,6 +102,7 @@ Partial Public Class GJobwork
             tmpDr = cmd.ExecuteReader
 
             If ClrGrid Then DgGoodsDet.Rows.Clear()
+            rNo = DgGoodsDet.RowCount
 
             While tmpDr.Read
                 ' The row must exist before UpdtDgGoodRow writes into index rNo.
@@ -158,7 +159,7 @@ Partial Public Class GJobwork
             DisposeCmd(structY.Cmd, structY.Dr, ncon)
             ' The reader is disposed first because the DELETE runs on the same connection.
             ' Quantities must be reversed before the rows holding them are removed.
-            DBQuery(structY.Con, "DELETE FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & JWTabID, True, True, "")
+            DBQuery(structY.Con, "DELETE FROM GGOODDET WHERE " & IIf(xGDetTabid = -1, " Flag = " & GFlag & " AND SLINK = " & JWTabID, " SRNO = " & xGDetTabid), True, True, "")
         Catch
             MsgBox(Err().Description, MsgBoxStyle.Critical, "GoodsReverseEff")
         End Try
@@ -182,12 +183,12 @@ Partial Public Class GJobwork
             ElseIf CboBTYPE.SelectedIndex = 0 And (CompArr(CSTATE) <> cboPplace.Text Or ChkSEZ.Checked) Then
                 If MsgBox("MISMATCH BETWEEN 'STATE OF SUPPLY' AND 'COMPANY STATE'" & vbCrLf & vbCrLf & "DO YOU WISH TO SELECT INTERSTATE ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     CboBTYPE.SelectedIndex = 1
-                    Return True
+                    Return Me.CheckEntry()
                 End If
             ElseIf CboBTYPE.SelectedIndex = 1 And CompArr(CSTATE) = cboPplace.Text And Not ChkSEZ.Checked Then
                 If MsgBox("MISMATCH BETWEEN 'STATE OF SUPPLY' AND 'COMPANY STATE'" & vbCrLf & vbCrLf & "DO YOU WISH TO SELECT INTRASTATE ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     CboBTYPE.SelectedIndex = 0
-                    Return True
+                    Return Me.CheckEntry()
                 End If
             Else
                 ' The party's ID is the last help value of the selected entry.
