@@ -58,6 +58,7 @@ Partial Public Class GNewInvoice
 
     Private Sub BtnPrintInv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPrintInv.Click
         If cmbPrintFormat.SelectedIndex = 1 Then
+            If DGrdLst.CurrentRow Is Nothing Then Exit Sub
             Pnlgrid.Enabled = False
             PnlCustSlip.Visible = True
             PnlCustSlip.BringToFront()
