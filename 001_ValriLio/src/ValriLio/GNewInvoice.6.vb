@@ -39,20 +39,20 @@ Partial Public Class GNewInvoice
 
     Private Sub DgPartyMast_KeyDown(sender As Object, e As KeyEventArgs) Handles DgPartyMast.KeyDown
         Try
-            If e.KeyCode = Keys.Enter Then
+            If e.KeyCode = Keys.Enter AndAlso Not IsNothing(DgPartyMast.CurrentRow) Then
                 ' Enter stores both the SrNo and the name for the party type the lookup was opened
                 ' with. Details are loaded only when not modifying.
                 If PartyTypeID = Transactions.T_CUSTOMER Then
                     CustID = DgPartyMast.CurrentRow.Cells(DgPSrNo.Name).Value
-                    TxtCustNm.Text = DgPartyMast.CurrentRow.Cells(DgPName.Name).Value
+                    TxtCustNm.Text = Convert.ToString(DgPartyMast.CurrentRow.Cells(DgPName.Name).Value)
                     If (Not ModifyFlag) Then ViewCustomerDetail()
                 ElseIf PartyTypeID = Transactions.T_SUPPLIER Then
                     SupId = DgPartyMast.CurrentRow.Cells(DgPSrNo.Name).Value
-                    TxtSuppNm.Text = DgPartyMast.CurrentRow.Cells(DgPName.Name).Value
+                    TxtSuppNm.Text = Convert.ToString(DgPartyMast.CurrentRow.Cells(DgPName.Name).Value)
                     If (Not ModifyFlag) Then ViewSupplierDetail()
                 ElseIf PartyTypeID = Transactions.T_TRANSPORTER Then
                     TransId = DgPartyMast.CurrentRow.Cells(DgPSrNo.Name).Value
-                    TxtTransNm.Text = DgPartyMast.CurrentRow.Cells(DgPName.Name).Value
+                    TxtTransNm.Text = Convert.ToString(DgPartyMast.CurrentRow.Cells(DgPName.Name).Value)
                 End If
                 BtnPMBack_Click(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then
