@@ -103,7 +103,7 @@ Partial Public Class GOther
     ''' One handler for all ten boxes. For example, 2 + 3 + 5 in three boxes sets TxtQTY to 10.
     ''' </summary>
     Private Sub TxtQ1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQ10.Leave, TxtQ9.Leave, TxtQ8.Leave, TxtQ7.Leave, TxtQ6.Leave, TxtQ5.Leave, TxtQ4.Leave, TxtQ3.Leave, TxtQ2.Leave, TxtQ1.Leave
-        TxtQTY.Text = TxtQ1.Value + TxtQ2.Value + TxtQ3.Value + TxtQ4.Value + TxtQ5.Value + TxtQ6.Value + TxtQ7.Value + TxtQ8.Value + TxtQ9.Value + TxtQ10.Value
+        TxtQTY.Text = IIf(TxtQ1.Visible, TxtQ1.Value, 0) + IIf(TxtQ2.Visible, TxtQ2.Value, 0) + IIf(TxtQ3.Visible, TxtQ3.Value, 0) + IIf(TxtQ4.Visible, TxtQ4.Value, 0) + IIf(TxtQ5.Visible, TxtQ5.Value, 0) + IIf(TxtQ6.Visible, TxtQ6.Value, 0) + IIf(TxtQ7.Visible, TxtQ7.Value, 0) + IIf(TxtQ8.Visible, TxtQ8.Value, 0) + IIf(TxtQ9.Visible, TxtQ9.Value, 0) + IIf(TxtQ10.Visible, TxtQ10.Value, 0)
         ' Must follow the quantity update so the goods amount uses the new total.
         CalcTotGoodsAmt()
     End Sub
