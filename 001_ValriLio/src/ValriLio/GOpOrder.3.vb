@@ -48,6 +48,7 @@ Partial Public Class GOpOrder
                 DGrdLst.Rows(i).Cells(DgTotal.Name).Value = pDr.Item("TOTAL")
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
         End Try
         ' The command is disposed only if this method created it. A reader passed in by FillGrid
         ' stays open so its Read loop can continue.
@@ -157,11 +158,13 @@ Partial Public Class GOpOrder
                     ' PARTY 0 marks a typed-in party, and ShowRecord reads it back that way. ROPT
                     ' 2 means the value was entered, 1 means the rate was. Single quotes are
                     ' doubled inside text values.
-                    DBQuery(structY.Con, "UPDATE GOpOrder SET [ORDDATE] = '" & DtORDDATE.SetDateInSaveFormat() & "',[ORDNO] = '" & Replace(TxtOrdNo.Text, "'", "''") &
+                    If Not DBQuery(structY.Con, "UPDATE GOpOrder SET [ORDDATE] = '" & DtORDDATE.SetDateInSaveFormat() & "',[ORDNO] = '" & Replace(TxtOrdNo.Text, "'", "''") &
                         "',[PARTY] = " & IIf(ChkDirectParty.Checked, 0, PartyID) & ",[GOODS] = " & GoodsID & ",[GNAME] = '" & Replace(TxtGoodsNm.Text, "'", "''") & "',ROPT=" & IIf(RdValue.Checked, 2, 1) & "," &
                         "[PARTYNM] = '" & Replace(IIf(ChkDirectParty.Checked, TxtCParty.Text, TxtPartyNm.Text), "'", "''") & "',[PGSTNo] = '" & Replace(IIf(ChkDirectParty.Checked, TxtCGSTNo.Text, LblPGstNo.Text), "'", "''") & "',[QTY] = " & TxtQTY.Value() &
-                        ",[RATE] = " & TxtRATE.Value() & ",TOTAL = " & TxtGTOTAL.Value() & " WHERE [SRNO] = " & DTabid, False, True, "")
+                        ",[RATE] = " & TxtRATE.Value() & ",TOTAL = " & TxtGTOTAL.Value() & " WHERE [SRNO] = " & DTabid, True, True, "") Then Throw New Exception("The order was not saved.")
                 Catch
+                    If Not ModifyFlag Then DBQuery(structY.Con, "DELETE FROM GOpOrder WHERE SRNO = " & DTabid, True, True, "")
+                    Throw
                 End Try
 
                 ' Called with no arguments, it adds a row for DTabid or refreshes the current row,
@@ -225,6 +228,7 @@ Partial Public Class GOpOrder
                 End If
             End If
         Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
         End Try
         DGrdLst.Focus()
     End Sub
@@ -254,8 +258,8 @@ Partial Public Class GOpOrder
                 ' Changing these radio buttons triggers CalcTotGoodsAmt, so quantity, rate and
                 ' total must be loaded before this line. ROPT "1" selects rate; any other value
                 ' selects value.
-                RdRate.Checked = IIf(structY.Dr.Item("ROPT").ToString = "1", True, False)
                 RdValue.Checked = IIf(structY.Dr.Item("ROPT").ToString <> "1", True, False)
+                RdRate.Checked = IIf(structY.Dr.Item("ROPT").ToString = "1", True, False)
 
             End If
             DisposeCmd(structY.Cmd, structY.Dr, Nothing)
