@@ -34,8 +34,8 @@ Partial Public Class GOrdForm
         PnlEntry.Enabled = True
         ' Blank lines are dropped first, then each remaining line break is stored as the "<\n>"
         ' token, so the remark stays on one line in txtGRemark. For example, "A" CRLF CRLF "B"
-        ' becomes "AB", and "A" CRLF "B" becomes "A<\n>B".
-        txtGRemark.Text = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, "").Replace(vbCrLf, "<\n>")
+        ' and "A" CRLF "B" both become "A<\n>B".
+        txtGRemark.Text = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, vbCrLf).Replace(vbCrLf, "<\n>")
         txtGRemark.Focus()
     End Sub
 

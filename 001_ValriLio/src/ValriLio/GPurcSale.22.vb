@@ -84,12 +84,12 @@ Partial Public Class GPurcSale
         If GGridEnt Then
             ' Blank lines are dropped before breaks are encoded back to "<\n>". For example, "a",
             ' blank line, "b" is stored as "a<\n>b".
-            DgGoodsDet.CurrentCell.Value = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, "").Replace(vbCrLf, "<\n>")
+            DgGoodsDet.CurrentCell.Value = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, vbCrLf).Replace(vbCrLf, "<\n>")
             ' Moves to the next row's first cell.
             SendKeys.Send("{DOWN}{HOME}")
             DgGoodsDet.Focus()
         Else
-            txtGRemark.Text = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, "").Replace(vbCrLf, "<\n>")
+            txtGRemark.Text = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, vbCrLf).Replace(vbCrLf, "<\n>")
             txtGRemark.Focus()
         End If
     End Sub
