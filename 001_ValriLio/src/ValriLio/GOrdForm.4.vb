@@ -117,7 +117,7 @@ Partial Public Class GOrdForm
                                                 "',QDATESTR='" & SqlStr(QDet(0)) & _
                                                 "',QTY=" & QDet(1) & ",ORDDATE='" & DbInvDate & _
                                                 "',ORDNO='" & SqlStr(InvNo) & _
-                                                "',GNAME='" & SqlStr(TxtGoodsNm.Text.Trim) & _
+                                                "',GNAME='" & SqlStr(DgGoodsDet.Item(DgGNAME.Name, I).Value) & _
                                                 "',PARTYNM='" & SqlStr(TxtPartyNm.Text.Trim) & "' WHERE SRNO = " & DtlTabID, False, True, "")
                                     End If
                                 Next
@@ -216,8 +216,8 @@ Partial Public Class GOrdForm
             DgGoodsDet.Item(DgRATE.Name, Index).Value = Rate
             DgGoodsDet.Item(DgTOTAMT.Name, Index).Value = Total
             DgGoodsDet.Item(DgIGST.Name, Index).Value = IGST
-            DgGoodsDet.Item(DgCGST.Name, Index).Value = SGST
-            DgGoodsDet.Item(DgSGST.Name, Index).Value = CGST
+            DgGoodsDet.Item(DgCGST.Name, Index).Value = CGST
+            DgGoodsDet.Item(DgSGST.Name, Index).Value = SGST
             DgGoodsDet.Item(DgCess.Name, Index).Value = Cess
             DgGoodsDet.Item(DgTOTAL.Name, Index).Value = GTotal
             DgGoodsDet.Item(DgGDelDate.Name, Index).Value = DelDate
