@@ -24,8 +24,8 @@ Partial Public Class GOrdForm
             Query1 &= "[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "',[PGSTNo] = '" & Replace(PGSTNo, "'", "''") & "',[BTYPE] = " & CboBTYPE.SelectedIndex & ","
             ' Area and city are read from the PARTY table at save time, not from the form. An
             ' unknown PartyID stores whatever GetValue returns for no row.
-            Query1 += "[PARTYAREA] = '" & GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "',"
-            Query1 += "[PARTYCT] = '" & GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "',"
+            Query1 += "[PARTYAREA] = '" & Replace(GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "',"
+            Query1 += "[PARTYCT] = '" & Replace(GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "',"
             Query1 &= "[REMARK] = '" & TxtREMARK1.Text.Trim.Replace("'", "''") & "',TCTEXT = '" & TxtTC.Text.Trim.Replace("'", "''") & "',"
             Query1 &= "[TQTY] = " & TxtTotQty.Value & ",[AMOUNT] = " & TxtTOTGVAL.Value & ","
             Query1 &= "[IGST] = " & TxtTIGST.Value & ",[CGST] = " & TxtTCGST.Value & ",[SGST] = " & TxtTSGST.Value & ",CESS = " & TxtTCESS.Value & ","
@@ -37,8 +37,8 @@ Partial Public Class GOrdForm
             Dim AL1igst As Double, AL2igst As Double, AL3igst As Double, AL4igst As Double, AL5igst As Double
             Dim AL1amt As Double, AL2amt As Double, AL3amt As Double, AL4amt As Double, AL5amt As Double
 
-            ' An error anywhere in the extra-charge block only ends this block. The header written
-            ' above and the steps below still run, and no message is shown for it.
+            ' An error anywhere in the extra-charge block only ends this block, with a message. The
+            ' header written above and the steps below still run.
             Try
                 ' The last HelpValues entry is saved as the charge reference. A blank charge keeps
                 ' reference 0 and rate 0, so its columns are still written, as zeros.
@@ -77,6 +77,7 @@ Partial Public Class GOrdForm
 
                 DBQuery(structY.Con, "UPDATE GOrdForm SET TOCHARGESTX=" & TotOCharges & ",TOCHARGES=" & TTNTotOCharges & " WHERE SRNO = " & DTabID, False, True, "")
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Information, "Error")
             End Try
 
 
@@ -142,14 +143,13 @@ Partial Public Class GOrdForm
 
             If EntType = OPTQUOTATION Then
                 ' The next number is the highest stored number for this entry type plus one. With
-                ' no rows, Val gives 0, so numbering starts at 1. The sort is on the stored text,
-                ' and padding keeps text order equal to number order. With a pad of 4, "0012"
-                ' gives "0013".
-                DtQDATE.SetDateInShowFormat(DateTodayStr, False) : TxtQno.Text = Val(GetValue(structY.Con, "SELECT TRIM(QNO) FROM GOrdForm WHERE ENTFLAG=" & EntType & " ORDER BY QNO DESC", True)) + 1
+                ' no rows, Val gives 0, so numbering starts at 1. The sort is on the number the
+                ' text holds, so "10" comes before "9". With a pad of 4, "0012" gives "0013".
+                DtQDATE.SetDateInShowFormat(DateTodayStr, False) : TxtQno.Text = Val(GetValue(structY.Con, "SELECT TRIM(QNO) FROM GOrdForm WHERE ENTFLAG=" & EntType & " ORDER BY VAL(QNO) DESC", True)) + 1
                 If GstTool.GSetupArr(GBILLPAD) > 0 Then TxtQno.Text = Padl(TxtQno.Text, GstTool.GSetupArr(GBILLPAD), "0"c)
                 TxtTC.Text = GstTool.GSetupArr(GQTCTEXT)
             Else
-                DtORDDATE.SetDateInShowFormat(DateTodayStr, False) : TxtOrdNo.Text = Val(GetValue(structY.Con, "SELECT TRIM(ORDNO) FROM GOrdForm WHERE ENTFLAG=" & EntType & " ORDER BY ORDNO DESC", True)) + 1
+                DtORDDATE.SetDateInShowFormat(DateTodayStr, False) : TxtOrdNo.Text = Val(GetValue(structY.Con, "SELECT TRIM(ORDNO) FROM GOrdForm WHERE ENTFLAG=" & EntType & " ORDER BY VAL(ORDNO) DESC", True)) + 1
                 If GstTool.GSetupArr(GBILLPAD) > 0 Then TxtOrdNo.Text = Padl(TxtOrdNo.Text, GstTool.GSetupArr(GBILLPAD), "0"c)
                 TxtTC.Text = GstTool.GSetupArr(GOTCTEXT)
             End If
