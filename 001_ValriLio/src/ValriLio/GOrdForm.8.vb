@@ -77,10 +77,12 @@ Partial Public Class GOrdForm
                             Tool.DisposeCmd(Cmd2, Dr2, Nothing)
                     End Select
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#QTYDET")
                 End Try
             End If
 
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "ERR#GROW")
         End Try
         ' Cmd is set only in the no-reader mode, so only that mode disposes its own reader and
         ' refreshes the buttons. FillGoodsGrid does both once, after its loop.
@@ -208,13 +210,14 @@ Partial Public Class GOrdForm
         For I = 0 To DGrdLst.RowCount - 1
             Try
                 If CBool(DGrdLst.Item(DgMARK.Name, I).Value) = True Then
-                    ' pgbrk becomes 1 after the first printed row, so a break is inserted only
-                    ' between documents.
-                    If pgbrk = 1 Then
+                    ' pgbrk becomes 1 once a row is marked. A break is inserted only
+                    ' between printed documents.
+                    pgbrk = 1
+                    Dim lpart As String = PrintForm(I)
+                    If Fstr <> "" Then
                         Fstr += plbs.PAGEBREAK
                     End If
-                    pgbrk = 1
-                    Fstr += PrintForm(I)
+                    Fstr += lpart
                 End If
             Catch ex As Exception
                 MsgBox(Err.Description, MsgBoxStyle.Critical, "B#" & I)
