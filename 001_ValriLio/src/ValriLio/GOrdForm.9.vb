@@ -8,7 +8,7 @@ Partial Public Class GOrdForm
     ''' <summary>
     ''' Builds the filled HTML page for one grid row. Placeholders are collected in ArrHead and
     ''' replaced in one pass by PrintReportArr at the end; ?tqty? and ?ttval? are replaced in PForm
-    ''' directly. An exception in the body is swallowed, and the partly built page is still filled.
+    ''' directly. An exception in the body is passed on to the caller, and no page is filled.
     ''' </summary>
     Private Function PrintForm(BillId As Integer) As String
         Dim ArrHead As New ArrayList, ArrLn As New ArrayList
@@ -81,7 +81,7 @@ Partial Public Class GOrdForm
 
 
             ' PForm is still empty here, so the template is cut just before "</body>". A template
-            ' without "</body>" makes Substring throw, and the outer Catch leaves PForm empty.
+            ' without "</body>" makes Substring throw, and the outer Catch passes the error on.
             If PForm.Trim = "" Then
                 PForm &= plbs.filestr.Substring(0, plbs.filestr.IndexOf("</body>"))
             Else
@@ -455,6 +455,8 @@ Partial Public Class GOrdForm
 
 
                 Catch
+                    Tool.DisposeCmd(LCmd, LDr, Nothing)
+                    Throw
                 End Try
             End While
             Tool.DisposeCmd(LCmd, LDr, Nothing)
@@ -712,8 +714,9 @@ Partial Public Class GOrdForm
             End If
 
         Catch
+            Throw
         End Try
-        ' This also runs after any exception, on whatever PForm and ArrHead hold at that point.
+        ' This runs only when the build above completed without an exception.
         PForm = plbs.PrintReportArr(ArrHead, PForm)
 
         Return PForm
