@@ -334,7 +334,9 @@ Partial Public Class GOther
                 ' its stock update stay saved.
                 Try
                     If GarmFlag Then
-                        DBQuery(structY.Con, "UPDATE GGOODDET SET GGROUP=" & TxtGroup.HelpValues(TxtGroup.HelpValues.Length - 1) & " WHERE SRNO = " & GDetTabID, False, True, "")
+                        If TxtGroup.Text.Trim <> "" Then
+                            DBQuery(structY.Con, "UPDATE GGOODDET SET GGROUP=" & TxtGroup.HelpValues(TxtGroup.HelpValues.Length - 1) & " WHERE SRNO = " & GDetTabID, False, True, "")
+                        End If
                         DBQuery(structY.Con, "UPDATE GGOODDET SET GQ1 = " & TxtQ1.Value & ",GQ2 = " & TxtQ2.Value & ",GQ3 = " & TxtQ3.Value & ",GQ4 = " & TxtQ4.Value & ",GQ5 = " & TxtQ5.Value & ",GQ6 = " & TxtQ6.Value & ",GQ7 = " & TxtQ7.Value & ",GQ8 = " & TxtQ8.Value & ",GQ9 = " & TxtQ9.Value & ",GQ10= " & TxtQ10.Value & " WHERE SRNO=" & GDetTabID, False, True, "")
                         Dim xQty() As Double = {TxtQ1.Value, TxtQ2.Value, TxtQ3.Value, TxtQ4.Value, TxtQ5.Value,
                                 TxtQ6.Value, TxtQ7.Value, TxtQ8.Value, TxtQ9.Value, TxtQ10.Value}
