@@ -327,6 +327,7 @@ Partial Public Class GPSREG
                 ' invoices print together in date order.
                 structY.Cmd = New OleDbCommand("SELECT * FROM " & IIf(Flag = T_PURCHASE, "GPURCH", "GSALE") & " WHERE ENTFLAG = 1 " & pCodeStr & " ORDER BY PARTY,DATE,BILL", structY.Con)
                 structY.Dr = structY.Cmd.ExecuteReader
+                Try
                 Do While structY.Dr.Read
                     Dim BillRow(7) As Object
                     BillRow(0) = SetDateInShowFormat(structY.Dr!DATE)
@@ -351,7 +352,9 @@ Partial Public Class GPSREG
                     BillRow(7) = 45 - Val(BillRow(6))
                     InvoicesList2.Add(BillRow)
                 Loop
+                Finally
                 Call DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                End Try
 
                 ' The first element is the row list; the tags after it follow BillRow's slots 0 to
                 ' 7 in order.
