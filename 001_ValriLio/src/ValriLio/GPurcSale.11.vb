@@ -118,7 +118,9 @@ Partial Public Class GPurcSale
                     DgGoodsDet.Rows(i).Cells("DgGROSSWOTAX").Value = pDr.Item("GROSSWOTAX")
                     ' Total before discount is the taxable gross plus the line discount, e.g. 900
                     ' + 100 = 1000.
-                    DgGoodsDet.Rows(i).Cells("DgGTOTWOTAX").Value = pDr.Item("GROSSWOTAX") + pDr.Item("DISCAMT")
+                    If Not IsDBNull(pDr.Item("GROSSWOTAX")) AndAlso Not IsDBNull(pDr.Item("DISCAMT")) Then
+                        DgGoodsDet.Rows(i).Cells("DgGTOTWOTAX").Value = pDr.Item("GROSSWOTAX") + pDr.Item("DISCAMT")
+                    End If
                     DgGoodsDet.Rows(i).Cells("DgAMTWITHTAX1").Value = pDr.Item("AMTWITHTAX")
                     DgGoodsDet.Rows(i).Cells("DgTAXES1").Value = pDr.Item("Taxes")
                     DgGoodsDet.Rows(i).Cells("DgCGSTRT").Value = pDr.Item("CGSTRT")
