@@ -268,7 +268,7 @@ Partial Public Class GPurcSale
             ElseIf OptionFlag = OPTPURCHASE Or ((RdPurcInv.Checked Or RdExpenditure.Checked) And (OptionFlag = OPTDEBITNOTE Or OptionFlag = OPTCREDITNOTE)) Then
                 ' *** Added Input Tax Credit 20/01/2011
                 DBQuery(structY.Con, "UPDATE GGOODDET SET ITCVAL = " & CboITC.SelectedIndex + 1 & " WHERE [SRNO] = " & GDetTabID)
-                DBQuery(structY.Con, "UPDATE GGOODDET SET TICLAIM = " & TxtIGSTAmt.Value & ",TSCLAIM = " & TxtSGSTAmt.Value & ",TCCLAIM = " & TxtCGSTAmt.Value & ",TCSCLAIM = " & TxtCessAmt.Value & " WHERE [SRNO] = " & GDetTabID)
+                If GetValue(structC.Con, "SELECT TAXCRAPLI FROM GGOODS WHERE SRNO = " & GoodsID, True) <> 1 Then DBQuery(structY.Con, "UPDATE GGOODDET SET TICLAIM = " & TxtIGSTAmt.Value & ",TSCLAIM = " & TxtSGSTAmt.Value & ",TCCLAIM = " & TxtCGSTAmt.Value & ",TCSCLAIM = " & TxtCessAmt.Value & " WHERE [SRNO] = " & GDetTabID)
             End If
             ' Temp Measures For MaterFrame
             DBQuery(structY.Con, "UPDATE GGOODDET SET PERQ = " & TxtPerQty.Value & ", SIZE1 = " & TxtSize1.Value & ", SIZE2 = " & TxtSize2.Value & ", SIZE3 = " & TxtSize3.Value & " WHERE [SRNO] = " & GDetTabID)
