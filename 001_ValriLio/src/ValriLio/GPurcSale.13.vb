@@ -276,7 +276,8 @@ Partial Public Class GPurcSale
 
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         DgGoodsDet.Focus()
 
