@@ -270,8 +270,8 @@ Partial Module EWayModule
                         Catch ex As Exception
                         End Try
 
-                        ' Values are joined with bare commas and no quoting, in the same order as
-                        ' the header.
+                        ' Values are joined with commas, in the same order as the header; a party
+                        ' name or place holding a comma is quoted (addresses come with "/" for it).
                         Try
                             strEWayData += supplyType & ","
                             strEWayData += subSupType & ","
@@ -279,19 +279,19 @@ Partial Module EWayModule
                             strEWayData += arrItmRec(K)(1) & ","
                             strEWayData += tmpstr1 & ","
                             strEWayData += arrItmRec(K)(EWB_TRANSACTIONTYPE) & ","
-                            strEWayData += arrItmRec(K)(8) & ","
+                            strEWayData += CsvField(arrItmRec(K)(8)) & ","
                             strEWayData += arrItmRec(K)(7) & ","
                             strEWayData += arrItmRec(K)(9) & ","
                             strEWayData += arrItmRec(K)(10) & ","
-                            strEWayData += arrItmRec(K)(11) & ","
+                            strEWayData += CsvField(arrItmRec(K)(11)) & ","
                             strEWayData += arrItmRec(K)(12) & ","
                             strEWayData += arrItmRec(K)(13) & ","
                             strEWayData += arrItmRec(K)(EWB_DISPATCHSTATE) & ","
-                            strEWayData += arrItmRec(K)(16) & ","
+                            strEWayData += CsvField(arrItmRec(K)(16)) & ","
                             strEWayData += arrItmRec(K)(15) & ","
                             strEWayData += arrItmRec(K)(17) & ","
                             strEWayData += arrItmRec(K)(18) & ","
-                            strEWayData += arrItmRec(K)(19) & ","
+                            strEWayData += CsvField(arrItmRec(K)(19)) & ","
                             strEWayData += arrItmRec(K)(20) & ","
                             strEWayData += arrItmRec(K)(21) & ","
                             strEWayData += arrItmRec(K)(EWB_SHIPSTATE) & ","
@@ -318,13 +318,14 @@ Partial Module EWayModule
                             strEWayData += arrItmRec(K)(EWB_VEHICLENO) & ","
                             Try
                                 strEWayData += vehicleType & ","
-                                strEWayData += arrItmRec(K)(EWB_SUBSUPTYPEOTH) & vbCrLf
+                                strEWayData += arrItmRec(K)(EWB_SUBSUPTYPEOTH) & ""
                             Catch ex As Exception
                             End Try
 
                         Catch ex As Exception
 
                         End Try
+                        strEWayData += vbCrLf
 
 
                         RowNo += 1
