@@ -113,6 +113,7 @@ Partial Module EWayModule
 				PKGARR = 4
 				For mk As Integer = 0 To BILLARR.Count - 1
 					Try
+						STYPE = "" : SDATE = ""
 
 						STYPE = GetTransTypeText(BILLARR(mk)(EWB_TRANSTYPE))
 						SDATE = BILLARR(mk)(EWB_TRANSDOCDATE)
@@ -134,7 +135,7 @@ Partial Module EWayModule
 						ExcelWorkSheet.Cells(PKGARR, "G").value2 = SDATE
 
 						Try
-							ret = ret + (BILLARR(mk)(EWB_VEHICLENO) & "," & BILLARR(mk)(11) & "," & STYPE & "," & BILLARR(mk)(13) & "," & ITEMARR(3) & "," & BILLARR(mk)(EWB_TRANSDOCNO) & "," & SDATE & vbCrLf)
+							ret = ret + (BILLARR(mk)(EWB_VEHICLENO) & "," & CsvField(BILLARR(mk)(11)) & "," & STYPE & "," & BILLARR(mk)(13) & "," & ITEMARR(3) & "," & CsvField(BILLARR(mk)(EWB_TRANSDOCNO)) & "," & SDATE & vbCrLf)
 						Catch
 						End Try
 						PKGARR = PKGARR + 1
@@ -165,8 +166,9 @@ Partial Module EWayModule
 			If Not IsNothing(ExcelApp) Then
 				ExcelApp.Quit()
 			End If
+			ExcelWorkSheet = Nothing : ExcelWorkBook = Nothing : ExcelWorkBooks = Nothing : ExcelApp = Nothing : GC.Collect() : GC.WaitForPendingFinalizers()
 		End Try
-		' Returns the report path whenever Excel opened; an empty string only when opening failed.
+		' Returns the report path whenever Excel opened; an empty string when preparing the copy or opening failed.
 		Return ReportXlsBlank
 	End Function
 
