@@ -47,7 +47,7 @@ Partial Public Class FrmAutoEnt
     Private Sub ViewPartyDetail()
         LblPGstNo.Text = ""
         Dim VGreg As Integer = 0
-        ' Any lookup error is ignored, so fields set before it keep their values.
+        ' Any lookup error is reported, and fields set before it keep their values.
         Try
             If TxtParty.Text.Trim <> "" Then
                 ' The help box's last value is the party id and the one before it the party type,
@@ -72,6 +72,7 @@ Partial Public Class FrmAutoEnt
                 If ChkPCash.Checked = True Then If GSetupArr(GCASHSALESAC) = PartyID Then PnlCash.Visible = True Else PnlCash.Visible = False
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Information, "Error")
         End Try
     End Sub
     Private Sub TxtParty_Leave(sender As Object, e As EventArgs) Handles TxtParty.Leave
