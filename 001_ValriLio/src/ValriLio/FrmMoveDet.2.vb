@@ -127,12 +127,12 @@ Partial Public Class FrmMoveDet
  Private Function NUpdtSubGoodsBalVal(Optional ByVal GoodsId As Integer = 0) As Boolean
         Dim xTotOp As Double
 
-        Dim BalQty As Double, BalVal As Double, SaleVal As Double
+        Dim BalQty As Double, BalVal As Double, SaleVal As Double, xAllOk As Boolean = True
         Dim TmpCmd As New OleDbCommand("SELECT * FROM SUBGOODS" & IIf(GoodsId = 0, "", " WHERE SRNO = " & GoodsId), StructYD.Con)
         Dim TmpRdr As OleDbDataReader = TmpCmd.ExecuteReader()
 
         While TmpRdr.Read
-            ' A row that fails is skipped, and the loop goes on with the rest.
+            ' A row that fails is skipped, the loop goes on with the rest, and False is returned.
             Try
                 xTotOp = Math.Round(TmpRdr.Item("OPBAL") * TmpRdr.Item("OPRATE"), 2)                                                            '++OP VAL
                 ' For example, OpBal 10 + Purchase 5 - Sale 3, with the other columns at 0, gives
@@ -142,12 +142,13 @@ Partial Public Class FrmMoveDet
                 SaleVal = Math.Round(BalQty * TmpRdr.Item("CURSALE"), 2)                                                                      '++SALE VAL
                 DBQuery(StructYD.Con, "UPDATE SubGoods SET [CURBALQTY] = " & BalQty & ",[CUROPVAL] = " & xTotOp & ",[CURBALVAL] = " & BalVal & ",[CURSAVAL] = " & SaleVal & " WHERE [SRNO] = " & TmpRdr.Item("SRNO"))
             Catch
+                xAllOk = False
             End Try
         End While
 
 
         DisposeCmd(TmpCmd, TmpRdr)
-
+        Return xAllOk
     End Function
 #End Region
 
