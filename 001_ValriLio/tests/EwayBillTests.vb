@@ -229,6 +229,29 @@ Public Class EwayBillTests
         Finish(Frm)
     End Sub
 
+    ''' <summary>The e-way bill CSV of a bill to SHAH & CO., PUNE holds the name whole, each value under its heading.</summary>
+    <Fact>
+    Public Sub EwayBillCsvKeepsAPartyNameWithACommaInOneColumn()
+        Dim SalesAc As Integer
+        Dim Frm As Company = Opened("EWAY CSV", SalesAc)
+        Dim Party As Integer = Account("SHAH & CO., PUNE", Transactions.T_CUSTOMER, "KARNATAKA", "29AABCK4321D1Z8")
+        Dim Bill As GPurcSale = SalesList()
+        SaveBill(Bill, "105", SalesAc, Party, 2)
+        Dim Ewb As EBILLEntry = EwayBill(Bill)
+        Ewb.BtnSave.PerformClick()
+        Ewb.Close()
+        Bill.Close()
+        Tool.BLANKXLSPATH = Tool.eSUPPORTPATH & "\XLSFILES"
+        EWayModule.EWBXlsExportDLL()
+        Using Csv As New Microsoft.VisualBasic.FileIO.TextFieldParser(Path.Combine(Tool.REPORTPATH, "EWB_eWayBill.csv"))
+            Csv.SetDelimiters(",")
+            Dim Head() As String = Csv.ReadFields, Row() As String = Csv.ReadFields
+            Assert.Equal(Head.Length, Row.Length)
+            Assert.Contains("SHAH & CO., PUNE", Row)
+        End Using
+        Finish(Frm)
+    End Sub
+
     ''' <summary>A goods line of the bulk e-way bill JSON (2 NOS) names its quantity and its unit once each.</summary>
     <Fact>
     Public Sub BulkJsonNamesAGoodsLinesQuantityOnce()
