@@ -85,10 +85,10 @@ Partial Public Class GImport
                 ' Reversal reads amounts from the rows that are about to be deleted, so it has to
                 ' finish before the DELETE statements run.
                 If ChkRemOld.Checked = True Then
+                    Dim cmd1 As OleDbCommand = Nothing, rst1 As OleDbDataReader = Nothing
                     Try
                         If MsgBox("Are you sure to remove 'OLD Invoice data' before Import ?", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                             If iOptFlag = "SI" Then
-                                Dim cmd1 As OleDbCommand, rst1 As OleDbDataReader
                                 ' Only headers with ENTFLAG = 1 are reversed. That is the same set
                                 ' deleted at the end of this block and recalculated after the
                                 ' import.
@@ -123,7 +123,6 @@ Partial Public Class GImport
                                 Call DisposeCmd(structY.Cmd, structY.Dr)
 
                             Else
-                                Dim cmd1 As OleDbCommand, rst1 As OleDbDataReader
                                 structY.Cmd = New OleDbCommand("SELECT * FROM GPURCH WHERE ENTFLAG = 1", structY.Con) : structY.Dr = structY.Cmd.ExecuteReader
                                 Do While structY.Dr.Read
                                     If GSetupArr(GDEFSLPOST) = "Y" Then
@@ -170,7 +169,7 @@ Partial Public Class GImport
                             Call DBQuery(structY.Con, "DELETE FROM GGOODDET WHERE FLAG = " & IIf(iOptFlag = "SI", BILL_OUT, BILL_IN))
                             Call DBQuery(structY.Con, "DELETE FROM LEDGER WHERE EntType = " & IIf(iOptFlag = "SI", L_GSALE, L_GPURCHASE), True)
                         End If
-                    Catch : Throw : End Try
+                    Catch : Call DisposeCmd(cmd1, rst1) : Call DisposeCmd(structY.Cmd, structY.Dr) : Throw : End Try
                 End If
                 ' Each grid row is passed to ImportInvoice with all three field maps loaded above.
                 ' Header totals are not taken from the grid but rebuilt afterwards.
@@ -318,7 +317,7 @@ Partial Public Class GImport
                         End If
                     Catch : Call DisposeCmd(iCommand, iRst) : End Try
                     Loop : Call DisposeCmd(structY.Cmd, structY.Dr)
-                Catch : End Try
+                Catch : Call DisposeCmd(structY.Cmd, structY.Dr) : End Try
             End If
             PrgBar.Close()
             MsgBox("'" & DGrdLst.RowCount - iFailCnt & "' records are imported successfully ...", MsgBoxStyle.Information)
