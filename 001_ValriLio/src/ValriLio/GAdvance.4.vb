@@ -115,6 +115,7 @@ Partial Public Class GAdvance
                 End If
                 End Using
             Catch
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
         End If
 
