@@ -79,9 +79,9 @@ Public MustInherit Class OnlineCompany
 
 
     ''' <summary>A sales sheet (invoice S-1: 10 x 100 of STEEL ROD at 18% to a party of this state) imported through GImport.</summary>
-    Protected Shared Sub ImportSalesSheet(ByVal Root As String)
+    Protected Shared Sub ImportSalesSheet(ByVal Root As String, Optional ByVal InvDate As String = "15/05/2024")
         Dim Csv As String = Path.Combine(Root, "sales.csv")
-        File.WriteAllLines(Csv, {"INVNO,DATE,PARTY,GSTIN,GOODS,QTY,RATE,GST", "S-1,15/05/2024,EPSILON TRADERS,27EEEEE4444E1Z5,STEEL ROD,10,100,18"})
+        File.WriteAllLines(Csv, {"INVNO,DATE,PARTY,GSTIN,GOODS,QTY,RATE,GST", "S-1," & InvDate & ",EPSILON TRADERS,27EEEEE4444E1Z5,STEEL ROD,10,100,18"})
         Main.IMPORTGSTSALESINVOICEToolStripMenuItem.PerformClick()
         Dim Frm As GImport = Global.My.MyProject.Forms.GImport
         ' The layout (GImport's Format button): invoice no 1, date 2, party 3, party GSTIN 4, goods 5, quantity 6, rate 7, GST rate 8.
@@ -253,6 +253,12 @@ Public Class OnlineTests
         Assert.Equal(1180.0, Num(Tool.structY, "SELECT AMOUNT FROM GSALE WHERE SRNO=" & Srno))
         Assert.Equal("STEEL ROD", Tool.GetValue(Tool.structY.Con, "SELECT GNAME FROM GGOODDET WHERE SLINK=" & Srno, True))
         Assert.Equal("27EEEEE4444E1Z5", Tool.GetValue(Tool.structC.Con, "SELECT GSTNO FROM PARTY WHERE NAME='EPSILON TRADERS'", True))
+    End Sub
+
+    <Fact>
+    Public Sub SalesInvoiceSheet_TwoDigitYearIsReadAs20xx()
+        ImportSalesSheet(Root, "15/05/24")
+        Assert.Equal("20240515", Tool.GetValue(Tool.structY.Con, "SELECT [DATE] FROM GSALE WHERE BILL='S-1'", True) & "")
     End Sub
 
     <Fact>
