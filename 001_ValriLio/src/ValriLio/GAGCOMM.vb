@@ -108,7 +108,7 @@ Partial Public Class GAGCOMM
             ' The ORDER BY must follow the chosen grouping so that each group's bills come
             ' together. A group is flushed only when the break key changes, so an order that
             ' splits a group would print it more than once.
-            Tool.structY.Cmd = New OleDbCommand(sql & " ORDER BY " & IIf(OptAgent.Checked, "AGENTNM,", "") & IIf(OptCity.Checked, "CLINK,", "") & _
+            Tool.structY.Cmd = New OleDbCommand(sql & " ORDER BY " & IIf(OptAgent.Checked, "AGENTNM,", "") & IIf(OptCity.Checked, "PARTYCT,", "") & _
         IIf(ChkAgentCityWise.Checked, "PARTYCT,", "") & IIf(OptParty.Checked, "PARTYNM,", "") & "DATE,BILL", Tool.structY.Con)
             Tool.structY.Dr = Tool.structY.Cmd.ExecuteReader
             Try
