@@ -57,7 +57,7 @@ Partial Public Class GBATCHREP
                 Catch
                 End Try
                 Try
-                    If structY.Dr("Flag") = Transactions.BILL_IN Then
+                    If structY.Dr("Flag") = Transactions.BILL_IN Or structY.Dr("Flag") = Transactions.BILL_OUT Then
                         Dim xTRACC As Integer = GetValue(structY.Con, "SELECT TRADACC FROM " & IIf(structY.Dr("Flag") = Transactions.BILL_OUT, "GSALE", "GPURCH") & " WHERE SRNO = " & structY.Dr("SLINK"), True)
                         Dim xTYpe As String = GetValue(structY.Con, "SELECT TYPE FROM BALANCE WHERE SRNO = " & xTRACC, True)
                         If xTYpe = Transactions.T_JOBEXPENSE Then
