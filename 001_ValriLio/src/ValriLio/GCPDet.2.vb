@@ -79,7 +79,7 @@ Partial Public Class GCPDet
                 If DgConsDet.Rows.Count > 0 And BtnGRem.Enabled = True Then
                     BtnGRem_Click(sender, e)
                 End If
-            ElseIf PnlProdGrid.Visible = True Then
+            ElseIf PnlProdGrid.Enabled = True And DgProdGrid.Focused = True Then
                 If DgProdGrid.Rows.Count > 0 And BtnPRem.Enabled = True Then
                     BtnPRem_Click(sender, e)
                 End If
