@@ -104,7 +104,7 @@ Partial Public Class GCPDet
                 ' kg per 10 units, producing 25 gives 4 * 25 / 10 = 10 kg.
                 DgConsDet.Item(DgQTY.Name, LBuffer).Value = ((LDR.Item("QTY") * TxtPFMQty.Value) / LFmQty)
                 DgConsDet.Item(DgRATE.Name, LBuffer).Value = LDR.Item("RATE")
-                DgConsDet.Item(DgTOTAMT.Name, LBuffer).Value = (LDR.Item("AMOUNT") * TxtPFMQty.Value)
+                DgConsDet.Item(DgTOTAMT.Name, LBuffer).Value = ((LDR.Item("AMOUNT") * TxtPFMQty.Value) / LFmQty)
             End While
             LDR.Close()
             LCMD.Dispose()
@@ -403,7 +403,7 @@ Partial Public Class GCPDet
                 ' rounded to 2 decimals.
                 TxtPFMRate.Text = Math.Round(Val(GetValue(structY.Con, "SELECT AVG(RATE) FROM GFMDET WHERE FMLINK = " & TxtPFMGoodsNm.HelpValues(TxtPFMGoodsNm.HelpValues.Length - 1), True)), 2)
             End If
-            Dim LCmd As New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & TxtPFMGoodsNm.HelpValues(TxtPFMGoodsNm.HelpValues.Length - 1), structC.Con)
+            Dim LCmd As New OleDbCommand("SELECT * FROM GGOODS WHERE SRNO = " & TxtPFMGoodsNm.HelpValues(TxtPFMGoodsNm.HelpValues.Length - 2), structC.Con)
             Dim LRsRead As OleDbDataReader = LCmd.ExecuteReader()
             Try
             LRsRead.Read()
