@@ -228,11 +228,12 @@ Partial Public Class GCPDet
                 ' its GGOODDET row.
                 PLINKVal = TxtLPurcDet.HelpValues(TxtLPurcDet.HelpValues.Length - 1)
                 xGDetTabId = TxtLPurcDet.HelpValues(TxtLPurcDet.HelpValues.Length - 2)
-                ' An edited row's old quantity is added back before the check, because the stored
-                ' balance already includes it. For example, with a balance of 50, an old quantity
-                ' of 20 and a new quantity of 60: 50 + 20 - 60 = 10, so it is allowed.
+                ' An edited row's old quantity is added back before the check when the row keeps
+                ' the same production lot, because the balance already includes it. For example, with
+                ' a balance of 50, an old quantity of 20 and a new quantity of 60: 50 + 20 - 60 = 10,
+                ' so it is allowed.
                 Dim PLotBal As Double = GetLotBalance(PLINKVal)
-                If LModifyFlag Then PLotBal += DgLotDet.CurrentRow.Cells(DgLQty.Name).Value
+                If LModifyFlag AndAlso DgLotDet.CurrentRow.Cells(DgLPLINK.Name).Value = PLINKVal Then PLotBal += DgLotDet.CurrentRow.Cells(DgLQty.Name).Value
                 PLotBal -= TxtLQty.Value
                 If PLotBal < 0 Then
                     MsgBox("'" & TxtLPurcDet.Text & "' stock not available !", MsgBoxStyle.Information)

@@ -235,10 +235,10 @@ Partial Class GPurcSale
             xQPlink = TxtLPurcDet.HelpValues(TxtLPurcDet.HelpValues.Length - 1)
             xGDetTabid = TxtLPurcDet.HelpValues(TxtLPurcDet.HelpValues.Length - 2)
             Dim xBalQty As Double = GetLotBalance(xQPlink)
-            ' The row's current quantity is added back before the new one is taken off. With a
-            ' balance of 10, a row holding 4 and a new entry of 6, the result is 10 + 4 - 6 = 8,
-            ' which is allowed.
-            If LModifyFlag = True Then xBalQty += Val(DgLotDet.CurrentRow.Cells(DgLQty.Name).Value.ToString)
+            ' The row's current quantity is added back, when the row keeps this lot, before the new
+            ' one is taken off. With a balance of 10, a row holding 4 and a new entry of 6, the
+            ' result is 10 + 4 - 6 = 8, which is allowed.
+            If LModifyFlag = True AndAlso DgLotDet.CurrentRow.Cells(DgLPLINK.Name).Value = xQPlink Then xBalQty += Val(DgLotDet.CurrentRow.Cells(DgLQty.Name).Value.ToString)
             xBalQty -= TxtLQty.Value
             If xBalQty < 0 Then
                 MsgBox("'" & TxtLPurcDet.Text & "'" & " stock not available !", MsgBoxStyle.Information)
