@@ -96,6 +96,7 @@ Partial Public Class GLOTREP
             Dim CurParty As String = ""
             Dim TotArr(2) As Double
             SetReportArr(TotArr)
+            ReDim TotArr(2)
             DgLotDet.Rows.Clear()
             For j As Integer = 0 To TransArr.Count - 1
                 If ChkLotwise.Checked Then

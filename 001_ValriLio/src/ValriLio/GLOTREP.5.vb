@@ -131,6 +131,7 @@ Partial Public Class GLOTREP
                     End If
                 End If
 
+                ReDim pTotalArr(2)
                 For i As Integer = 0 To TransArr.Count - 1
                     If Not RdLIN.Checked And Not RdLOut.Checked Then
                         ' A group is written out whenever the party (field 3) or the lot number
