@@ -217,6 +217,9 @@ Public Class StockReportsTests
         Dim Lots As GLOTREP = Global.My.MyProject.Forms.GLOTREP
         Lots.ChkLotwise.Checked = True
         Assert.Matches("<B>STEEL ROD-LOT-A</B>[\s\S]*<td>Purc</td><td>P-8</td><td>10/05/2024</td><td>RAM SUPPLIERS</td><td>12\.00</td><td></td><td>0\.00</td><td>12\.00</td>[\s\S]*Closing Balance</td><td></td><td>\s*12\.00</td>", Generate(Lots.BtnProceed))
+        ' Inward lots only: the lot's 12 is totalled once, not twice.
+        Lots.RdLIN.Checked = True
+        Assert.Matches("<b>Total</b></td><td><b>\s*12\.00</b>", Generate(Lots.BtnProceed))
         Global.My.MyProject.Forms.MDISAcc.GOODSBATCHDETAILToolStripMenuItem.PerformClick()
         Dim Batches As GBATCHREP = Global.My.MyProject.Forms.GBATCHREP
         Batches.ChkLotwise.Checked = True
