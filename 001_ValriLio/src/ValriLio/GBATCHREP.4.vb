@@ -66,6 +66,7 @@ Partial Public Class GBATCHREP
                 ' was highlighted.
                 e.Handled = True
                 TxtHLotDesc.Text = DgBatch.CurrentRow.Cells(DgHBBALNO.Name).Value
+                DgBatch.CurrentRow.Cells(DgHBTick.Name).Value = True
                 BtnBacthBack_Click(sender, e)
             End If
         Catch

@@ -282,9 +282,10 @@ Partial Public Class GLOTREP
         Try
             If e.KeyCode = Keys.Enter Then
                 e.Handled = True
-                ' Unlike the party grid, the current row is not ticked here. With no ticked rows,
-                ' BtnLotBack_Click clears this text.
+                ' As in the party grid, the current row is ticked here, so BtnLotBack_Click keeps
+                ' it in this text.
                 TxtHLotDesc.Text = DgLot.CurrentRow.Cells(DgHLQDESC.Name).Value
+                DgLot.CurrentRow.Cells(DgHLTick.Name).Value = True
                 BtnLotBack_Click(sender, e)
             End If
         Catch : End Try
