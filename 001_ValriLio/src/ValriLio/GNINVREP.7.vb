@@ -255,7 +255,7 @@ Partial Public Class GNINVREP
                 ' compares each row with the one before it, so a party split across the sort order
                 ' would produce more than one block.
                 If ChkGroupWise.Checked = True Then
-                    strFTF = strFTF + IIf(OptSupp.Checked Or OptDateSup.Checked = True, IIf(strFTF.Trim = "", "", ",") + "SGROUPID,IDATE,SUPNM", "")
+                    strFTF = strFTF + IIf(OptSupp.Checked Or OptDateSup.Checked = True, IIf(strFTF.Trim = "", "", ",") + IIf(OptSupp.Checked, "SGROUPID,SUPNM", "SGROUPID,IDATE,SUPNM"), "")
                     strFTF = strFTF + IIf(OptCustNm.Checked Or OptDateCust.Checked = True, IIf(strFTF.Trim = "", "", ",") + "CGROUPID,CUSTNM", "")
                 Else
                     strFTF = IIf(OptDateSup.Checked Or OptDateCust.Checked = True, "IDATE", "")
@@ -621,12 +621,12 @@ Partial Public Class GNINVREP
                             strFTF = strFTF + IIf(OptSupp.Checked Or OptDateSup.Checked = True, IIf(strFTF.Trim = "", "", ",") + "SGROUPID", "")
                             strFTF = strFTF + IIf(OptCustNm.Checked Or OptDateCust.Checked = True, IIf(strFTF.Trim = "", "", ",") + "CGROUPID", "")
                         End If
-                        ' SNO is always part of the sort for these reports, even when no other
-                        ' sort column is chosen.
-                        strFTF = strFTF + IIf(strFTF.Trim = "", "", ",") + "SNO"
                         strFTF = strFTF + IIf(OptDateSup.Checked Or OptDateCust.Checked = True, IIf(strFTF.Trim = "", "", ",") + "INVDATE", "")
                         strFTF = strFTF + IIf(OptSupp.Checked Or OptDateSup.Checked = True, IIf(strFTF.Trim = "", "", ",") + "SUPNM", "")
                         strFTF = strFTF + IIf(OptCustNm.Checked Or OptDateCust.Checked = True, IIf(strFTF.Trim = "", "", ",") + "CUSTNM", "")
+                        ' SNO is always part of the sort for these reports, even when no other
+                        ' sort column is chosen.
+                        strFTF = strFTF + IIf(strFTF.Trim = "", "", ",") + "SNO"
                         strFTF = strFTF + IIf(strFTF.Trim = "", "", ",INVNO")
                     End If
                 End If
