@@ -172,8 +172,8 @@ Partial Public Class GDelChal
 
             ' Area and city are read from PARTY on the structC connection, while the note itself
             ' is written through structY.
-            strSql = strSql & "[PARTYAREA] = '" & GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "',"
-            strSql = strSql & "[PARTYCT] = '" & GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "',"
+            strSql = strSql & "[PARTYAREA] = '" & Replace(GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True), "'", "''") & "',"
+            strSql = strSql & "[PARTYCT] = '" & Replace(GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True), "'", "''") & "',"
 
             strSql = strSql & "[PSTATE] = '" & cboPplace.Text.Replace("'", "''") & "',"
             strSql = strSql & "[Transmod] = '" & TxtTransMod.Text.Trim.Replace("'", "''") & "',"
@@ -229,9 +229,9 @@ Partial Public Class GDelChal
             LblPGstNo.Text = ""
             DtDATE.SetDateInShowFormat(DateTodayStr, False)
             If OutwardFlag Then
-                ' The next number is the highest outward CHNO plus one. CHNO is ordered as text,
-                ' so padding keeps the numbers the same width; with GBILLPAD 4, 12 becomes "0012".
-                TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(CHNO) FROM GDELCHAL WHERE ENTFLAG=0 ORDER BY CHNO DESC", True)) + 1
+                ' The next number is the highest outward CHNO plus one, ordered by its value; with
+                ' GBILLPAD 4, 12 becomes "0012".
+                TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(CHNO) FROM GDELCHAL WHERE ENTFLAG=0 ORDER BY VAL(CHNO) DESC", True)) + 1
                 If GSetupArr(GBILLPAD) > 0 Then TxtBILL.Text = Padl(TxtBILL.Text, GSetupArr(GBILLPAD), "0"c)
             End If
             DisableCtrlG()
@@ -293,6 +293,7 @@ Partial Public Class GDelChal
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' Focus returns to the list even when deletion is cancelled or fails.
         DGrdLst.Focus()

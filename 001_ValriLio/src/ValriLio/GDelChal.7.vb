@@ -163,7 +163,7 @@ Partial Public Class GDelChal
                 ' The next challan number is the highest CHNO in this book among ENTFLAG = 0 rows,
                 ' plus one. Val of an empty result is 0, so a new book starts at 1. This runs only
                 ' for new challans, so an edited challan keeps its number.
-                TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(CHNO) FROM GDELCHAL WHERE ENTFLAG=0 AND TRADACC = " & TradAccId & " ORDER BY CHNO DESC", True)) + 1
+                TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(CHNO) FROM GDELCHAL WHERE ENTFLAG=0 AND TRADACC = " & TradAccId & " ORDER BY VAL(CHNO) DESC", True)) + 1
                 If GstTool.GSetupArr(GstTool.GBILLPAD) > 0 Then
                     ' With a pad setting of 4, challan 7 becomes "0007".
                     TxtBILL.Text = Padl(TxtBILL.Text, GstTool.GSetupArr(GstTool.GBILLPAD), "0"c)
