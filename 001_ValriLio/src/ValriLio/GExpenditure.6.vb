@@ -91,10 +91,11 @@ Partial Public Class GExpenditure
                     DGrdLst.Rows(i).Visible = flg
                     If flg = True Then
                         mRCnt = mRCnt + 1
-                        If mMinRow = 0 Then mMinRow = i
+                        If mRCnt = 1 Then mMinRow = i
                     End If
-                Catch
+                Catch ex As Exception
                     DisposeCmd(structY.Cmd, structY.Dr, Nothing)
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 End Try
             Next
         End If
