@@ -75,15 +75,15 @@ Partial Public Class GEnvelope
                             structC.Dr.Read()
 
                             If ChkcsName.Checked = True Then
-                                sCName = structC.Dr("NAME")
+                                sCName = structC.Dr("NAME").ToString
                             End If
 
                             If ChkcsGSTNo.Checked = True Then
-                                sGSTNo = structC.Dr("GSTNO")
+                                sGSTNo = structC.Dr("GSTNO").ToString
                             End If
 
                             If ChkcsCPer.Checked = True Then
-                                sCPersonm = structC.Dr("PERSON")
+                                sCPersonm = structC.Dr("PERSON").ToString
                             End If
 
                             If ChkcsPhone.Checked = True Then
@@ -221,6 +221,10 @@ Partial Public Class GEnvelope
         Catch
             MsgBox(Err.Description)
             Return True
+        Finally
+            ' Word was started only to fill and save the document, so it is quit, saved or not.
+            If W IsNot Nothing Then W.Quit(False)
+            W = Nothing
         End Try
 
         Try
