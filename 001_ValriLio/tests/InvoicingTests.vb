@@ -514,6 +514,18 @@ Public Class InvoicingTests
         Assert.DoesNotContain(Dialogs.Shown, Function(D) D.Contains("Empty SQL"))
         Frm.Hide()
     End Sub
+    ''' <summary>Unpadded challans 9 and 10 saved: a new challan is numbered 11, not 10 again.</summary>
+    <Fact>
+    Public Sub DeliveryChallan_NumberFollowsTheHighestChallan()
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GDELCHAL (SRNO,ENTFLAG,CHNO) VALUES (1,0,'9')", True, True, " SRNO=1")
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GDELCHAL (SRNO,ENTFLAG,CHNO) VALUES (2,0,'10')", True, True, " SRNO=2")
+        GstTool.GSetupArr(GstTool.GBILLPAD) = 0
+        Dim Frm As New GDelChal With {.OutwardFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Assert.Equal("11", Frm.TxtBILL.Text)
+        Frm.Hide()
+    End Sub
 
     ''' <summary>
     ''' A stock formula (GFormula as MDISAcc's STOCK FORMULA opens it): a kit is 2 of the goods.
