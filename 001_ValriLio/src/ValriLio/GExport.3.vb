@@ -30,6 +30,7 @@ Partial Public Class GExport
             Dim DBCRCsvFile As String = REPORTPATH & "\DBCR.CSV"
             Dim AdvanceReceivedCsvFile As String = REPORTPATH & "\ADVREC.CSV"
             Dim txtFile As String = ""
+            Dim SkipCount As Integer = 0
 
             Dim AddTaxableArr As ArrayList
             AddTaxableArr = New ArrayList
@@ -231,7 +232,7 @@ Partial Public Class GExport
                                         txtFile += RS.Item("BILL").ToString & ","
                                     End If
                                     txtFile += SetDateInShowFormat(RS.Item("DATE").ToString) & ","
-                                    txtFile += PartyNm & ","
+                                    txtFile += CsvField(PartyNm) & ","
                                     txtFile += PartyGSTN & ","
                                     txtFile += EntryType & ","
                                     txtFile += DPlace & ","
@@ -245,7 +246,7 @@ Partial Public Class GExport
                                     If RDS1.HasRows = True Then
                                         txtFile += IIf(RDS1.Item("GTYPE").ToString = "1", "S", "G") & ","
                                         txtFile += RDS1.Item("GCODE").ToString & ","
-                                        txtFile += RDS1.Item("NAME").ToString & ","
+                                        txtFile += CsvField(RDS1.Item("NAME").ToString) & ","
                                         txtFile += GetGUnit(RDS1.Item("UTYPESTR").ToString) & ","
                                     Else
                                         ' Four empty fields stand in for goods type, HSN,
@@ -267,7 +268,7 @@ Partial Public Class GExport
                                     txtFile += RDS.Item("SGST") + TaxArr(3) & ","
                                     txtFile += RDS.Item("CESSRT") & ","
                                     txtFile += RDS.Item("CESS") & ","
-                                    txtFile += OPNm & ","
+                                    txtFile += CsvField(OPNm) & ","
                                     txtFile += OPGSTN & ","
                                     If RS.Item("INVCTYPE") = 3 Or RS.Item("INVCTYPE") = 4 Then
                                         txtFile += If(RS.Item("EXFORMAT").ToString = "WOPAY", "Without GST", "With GST") & ","
@@ -298,6 +299,7 @@ Partial Public Class GExport
                         ' the bar.
                         PrgBar.ShowProgress()
                     Catch ex As Exception
+                        SkipCount += 1
                     End Try
                 Loop
                 RS.Close() : Cmd.Dispose()
@@ -374,6 +376,7 @@ Partial Public Class GExport
                             ' SRNO.
                             RD = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & BILL_IN & " AND SLINK = " & RS.Item("srno") & " ORDER BY DATE", structY.Con)
                             RDS = RD.ExecuteReader
+                            Try
                             Do While RDS.Read = True
                                 If RdExcel.Checked = True Then
                                     MySheet.Cells(DocIdx, 1).VALUE = InvoiceNo
@@ -428,7 +431,7 @@ Partial Public Class GExport
                                     txtFile = InvoiceNo & ","
                                     txtFile += RS.Item("BILL").ToString & ","
                                     txtFile += SetDateInShowFormat(RS.Item("DATE").ToString) & ","
-                                    txtFile += PartyNm & ","
+                                    txtFile += CsvField(PartyNm) & ","
                                     txtFile += PartyGSTN & ","
                                     txtFile += EntryType & ","
                                     txtFile += DPlace & ","
@@ -442,7 +445,7 @@ Partial Public Class GExport
                                     If RDS1.HasRows = True Then
                                         txtFile += IIf(RDS1.Item("GTYPE").ToString = "1", "S", "G") & ","
                                         txtFile += RDS1.Item("GCODE").ToString & ","
-                                        txtFile += RDS1.Item("NAME").ToString & ","
+                                        txtFile += CsvField(RDS1.Item("NAME").ToString) & ","
                                         txtFile += GetGUnit(RDS1.Item("UTYPESTR").ToString) & ","
                                     Else
                                         txtFile += "," : txtFile += "," : txtFile += "," : txtFile += ","
@@ -458,7 +461,7 @@ Partial Public Class GExport
                                     txtFile += RDS.Item("SGST") + TaxArr(3) & ","
                                     txtFile += RDS.Item("CESSRT") & ","
                                     txtFile += RDS.Item("CESS") & ","
-                                    txtFile += OPNm & ","
+                                    txtFile += CsvField(OPNm) & ","
                                     txtFile += OPGSTN & ","
                                     If RS.Item("INVCTYPE") = 3 Or RS.Item("INVCTYPE") = 4 Then
                                         txtFile += If(RS.Item("EXFORMAT").ToString = "WOPAY", "Without GST", "With GST") & ","
@@ -480,10 +483,13 @@ Partial Public Class GExport
                                 SrNo += 1
                                 DocIdx += 1
                             Loop
+                            Finally
                             RDS.Close() : RD.Dispose()
+                            End Try
                         End If
                         PrgBar.ShowProgress()
                     Catch ex As Exception
+                        SkipCount += 1
                     End Try
                 Loop
                 RS.Close() : Cmd.Dispose()
@@ -575,7 +581,7 @@ Partial Public Class GExport
                                     txtFile = InvoiceNo & ","
                                     txtFile += RS.Item("DOCNO").ToString & ","
                                     txtFile += SetDateInShowFormat(RS.Item("DOCDATE").ToString) & ","
-                                    txtFile += PartyNm & ","
+                                    txtFile += CsvField(PartyNm) & ","
                                     txtFile += PartyGSTN & ","
                                     txtFile += EntryType & ","
                                     txtFile += DPlace & ","
@@ -592,7 +598,7 @@ Partial Public Class GExport
                                     txtFile += RS.Item("SAMT") & ","
                                     txtFile += "," 'CESSRT
                                     txtFile += RS.Item("CSAMT") & ","
-                                    txtFile += OPNm & ","
+                                    txtFile += CsvField(OPNm) & ","
                                     txtFile += OPGSTN & ","
                                     txtFile += "," : txtFile += "," : txtFile += "," : txtFile += "," 'With/Without payment of GST,Shipping Bill No. or Bill of Export No,Shipping Bill Date. or Bill of Export Date,Shipping Bill Port Code
                                     txtFile += IIf(RS.Item("CATEGORY").ToString = "2", "Yes", "No") & ","
@@ -609,6 +615,7 @@ Partial Public Class GExport
                             End If
                             PrgBar.ShowProgress()
                         Catch ex As Exception
+                            SkipCount += 1
                         End Try
                     Loop
                     RS.Close() : Cmd.Dispose()
@@ -656,6 +663,7 @@ Partial Public Class GExport
                             ' this note's SRNO.
                             RD = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE (FLAG = " & RET_SALE & " OR FLAG = " & RET_PURC & ") AND SLINK = " & RS.Item("srno") & " ORDER BY DATE", structY.Con)
                             RDS = RD.ExecuteReader
+                            Try
                             Do While RDS.Read = True
                                 If RdExcel.Checked = True Then
                                     ' INVCTYPESTR "S" marks the note as outward. Anything else is
@@ -710,7 +718,7 @@ Partial Public Class GExport
                                 Else
                                     txtFile = IIf(RS.Item("INVCTYPESTR") = "S", "Outward", "Inward") & ","
                                     txtFile += "Debit" & ","
-                                    txtFile += PartyNm & ","
+                                    txtFile += CsvField(PartyNm) & ","
                                     txtFile += PartyGSTN & ","
                                     txtFile += EntryType & ","
                                     txtFile += CreditDebitNoteNo & ","
@@ -728,7 +736,7 @@ Partial Public Class GExport
                                     If RDS1.HasRows = True Then
                                         txtFile += IIf(RDS1.Item("GTYPE").ToString = "1", "S", "G") & ","
                                         txtFile += RDS1.Item("GCODE").ToString & ","
-                                        txtFile += RDS1.Item("NAME").ToString & ","
+                                        txtFile += CsvField(RDS1.Item("NAME").ToString) & ","
                                         txtFile += GetGUnit(RDS1.Item("UTYPESTR").ToString) & ","
                                     Else
                                         txtFile += "," : txtFile += "," : txtFile += "," : txtFile += ","
@@ -760,10 +768,13 @@ Partial Public Class GExport
                                 End If
                                 SrNo += 1 : DocIdx += 1
                             Loop
+                            Finally
                             RDS.Close() : RD.Dispose()
+                            End Try
                         End If
                         PrgBar.ShowProgress()
                     Catch ex As Exception
+                        SkipCount += 1
                     End Try
                 Loop
                 RS.Close() : Cmd.Dispose()
@@ -800,6 +811,7 @@ Partial Public Class GExport
                             Dim RDS As OleDb.OleDbDataReader
                             RD = New OleDb.OleDbCommand("SELECT * FROM GGOODDET WHERE (FLAG = " & RET_SALE & " Or FLAG = " & RET_PURC & ") AND SLINK = " & RS.Item("srno") & " ORDER BY DATE", structY.Con)
                             RDS = RD.ExecuteReader
+                            Try
                             Do While RDS.Read = True
                                 If RdExcel.Checked = True Then
                                     MySheet.Cells(DocIdx, 1).VALUE = IIf(RS.Item("INVCTYPESTR") = "S", "Outward", "Inward")
@@ -848,7 +860,7 @@ Partial Public Class GExport
                                 Else
                                     txtFile = IIf(RS.Item("INVCTYPESTR") = "S", "Outward", "Inward") & ","
                                     txtFile += "Credit" & ","
-                                    txtFile += PartyNm & ","
+                                    txtFile += CsvField(PartyNm) & ","
                                     txtFile += PartyGSTN & ","
                                     txtFile += EntryType & ","
                                     txtFile += CreditDebitNoteNo & ","
@@ -866,7 +878,7 @@ Partial Public Class GExport
                                     If RDS1.HasRows = True Then
                                         txtFile += IIf(RDS1.Item("GTYPE").ToString = "1", "S", "G") & ","
                                         txtFile += RDS1.Item("GCODE").ToString & ","
-                                        txtFile += RDS1.Item("NAME").ToString & ","
+                                        txtFile += CsvField(RDS1.Item("NAME").ToString) & ","
                                         txtFile += GetGUnit(RDS1.Item("UTYPESTR").ToString) & ","
                                     Else
                                         txtFile += "," : txtFile += "," : txtFile += "," : txtFile += ","
@@ -895,10 +907,13 @@ Partial Public Class GExport
                                 End If
                                 SrNo += 1 : DocIdx += 1
                             Loop
+                            Finally
                             RDS.Close() : RD.Dispose()
+                            End Try
                         End If
                         PrgBar.ShowProgress()
                     Catch ex As Exception
+                        SkipCount += 1
                     End Try
                 Loop
                 RS.Close() : Cmd.Dispose()
@@ -936,6 +951,7 @@ Partial Public Class GExport
                             ' advance's SRNO.
                             RD = New OleDb.OleDbCommand("SELECT * FROM GADVNDET WHERE SLINK = " & RS.Item("srno") & " ORDER BY DATE", structY.Con)
                             RDS = RD.ExecuteReader
+                            Try
                             Do While RDS.Read = True
                                 If RdExcel.Checked = True Then
                                     MySheet.Cells(DocIdx, 1).VALUE = RS.Item("DOCNO")
@@ -989,7 +1005,7 @@ Partial Public Class GExport
                                 Else
                                     txtFile = RS.Item("DOCNO") & ","
                                     txtFile += SetDateInShowFormat(RS.Item("DOCDATE").ToString) & ","
-                                    txtFile += PartyNm & ","
+                                    txtFile += CsvField(PartyNm) & ","
                                     txtFile += PartyGSTN & ","
                                     txtFile += EntryType & ","
                                     txtFile += DPlace & ","
@@ -1008,7 +1024,7 @@ Partial Public Class GExport
                                         If RDS1.HasRows = True Then
                                             txtFile += IIf(RDS1.Item("GTYPE").ToString = "1", "S", "G") & ","
                                             txtFile += RDS1.Item("GCODE").ToString & ","
-                                            txtFile += RDS1.Item("NAME").ToString & ","
+                                            txtFile += CsvField(RDS1.Item("NAME").ToString) & ","
                                             txtFile += GetGUnit(RDS1.Item("UTYPESTR").ToString) & ","
                                             ' Despite its name, HsnCode carries the goods record's
                                             ' CESSRT. It is written to the Cess Rate field. It
@@ -1024,7 +1040,7 @@ Partial Public Class GExport
                                         ' This fills the same four fields as the goods branch:
                                         ' empty type, empty HSN, GNAME as the description, and an
                                         ' empty unit.
-                                        txtFile += ",," & RS.Item("GNAME") & ",,"
+                                        txtFile += ",," & CsvField(RS.Item("GNAME").ToString) & ",,"
                                     End If
                                     txtFile += IIf(AdvTaxableFlag, RDS.Item("QTY"), "") & ","
                                     txtFile += RDS.Item("RATE") & ","
@@ -1039,10 +1055,13 @@ Partial Public Class GExport
                                 End If
                                 SrNo += 1 : DocIdx += 1
                             Loop
+                            Finally
                             RDS.Close() : RD.Dispose()
+                            End Try
                         End If
                         PrgBar.ShowProgress()
                     Catch ex As Exception
+                        SkipCount += 1
                     End Try
                 Loop
                 RS.Close() : Cmd.Dispose()
@@ -1076,6 +1095,7 @@ Partial Public Class GExport
                     XLSFILE = AdvanceReceivedCsvFile
                 End If
             End If
+            If SkipCount > 0 Then MsgBox(SkipCount & " record(s) could not be exported.", MsgBoxStyle.Exclamation)
             ' The panel appears only if the chosen file exists, so a save that failed hides it.
             If My.Computer.FileSystem.FileExists(XLSFILE) = True Then
                 LblFileNm.Text = XLSFILE
@@ -1098,5 +1118,11 @@ Partial Public Class GExport
             End If
         End Try
     End Sub
+
+    Private Function CsvField(ByVal Value As String) As String
+        If String.IsNullOrEmpty(Value) Then Return Value
+        If Value.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then Return """" & Value.Replace("""", """""") & """"
+        Return Value
+    End Function
 End Class
 End Namespace
