@@ -120,8 +120,8 @@ Partial Public Class GGEXPORT
                 Cmd2 = New OleDbCommand("SELECT * FROM GPURCH WHERE " & Wh & " ORDER BY DATE,BILL", structY.Con)
                 DR2 = Cmd2.ExecuteReader
                 While DR2.Read
-                    ' A row that throws is dropped without logging and does not advance the
-                    ' progress bar.
+                    ' A row that throws is logged to the error file, skipped, and does not
+                    ' advance the progress bar.
                     Try
 
                         ' The period filter is applied here rather than in SQL. Rows outside the
@@ -197,7 +197,8 @@ Partial Public Class GGEXPORT
                             ArrDescp.Add(arr2)
                         End If
                         PrgBar.ShowProgress()
-                    Catch
+                    Catch exRow As Exception
+                        My.Computer.FileSystem.WriteAllText(ErrFileNm, "PURCREG : Row skipped - " & exRow.Message & vbCrLf, True)
                     End Try
                 End While
                 Dim CN As OleDbConnection = Nothing : DisposeCmd(Cmd2, DR2, CN)
@@ -245,11 +246,15 @@ Partial Public Class GGEXPORT
                             ArrDescp.Add(arr2)
                         End If
                         PrgBar.ShowProgress()
-                    Catch
+                    Catch exRow As Exception
+                        My.Computer.FileSystem.WriteAllText(ErrFileNm, "PURCREG : Row skipped - " & exRow.Message & vbCrLf, True)
                     End Try
                 End While
                 CN = Nothing : DisposeCmd(Cmd2, DR2, CN)
             Catch ex As Exception
+                If DR2 IsNot Nothing AndAlso Not DR2.IsClosed Then DR2.Close()
+                PrgBar.Close()
+                Throw
             End Try
             ' The collection progress form closes and reopens sized to the rows actually kept.
             PrgBar.Close()
@@ -273,7 +278,7 @@ Partial Public Class GGEXPORT
                     AppLS.Cells(I, 12).VALUE = plbs.Transform(ArrDescp(j)(12), MaxLimit).Trim
                 Else
                     CSVData = ArrDescp(j)(1) & ","
-                    CSVData += ArrDescp(j)(2) & ","
+                    CSVData += """" & ArrDescp(j)(2).ToString.Replace("""", """""") & """" & ","
                     CSVData += ArrDescp(j)(3) & ","
                     CSVData += ArrDescp(j)(4) & ","
                     CSVData += ArrDescp(j)(5) & ","
