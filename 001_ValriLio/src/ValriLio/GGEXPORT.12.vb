@@ -147,6 +147,8 @@ Partial Public Class GGEXPORT
                             End If
                             PrgBar.ShowProgress()
                         Catch
+                            If DrG IsNot Nothing AndAlso Not DrG.IsClosed Then DrG.Close()
+                            If CmdG IsNot Nothing Then CmdG.Dispose()
                         End Try
                     End While
                     SqlDr.Close()
@@ -165,9 +167,9 @@ Partial Public Class GGEXPORT
                             wSh.Cells(RowCount, 10).VALUE = plbs.Transform(Ary(I)(5), AryFMax).Trim()
                             wSh.Cells(RowCount, 11).VALUE = "Add"
                         Else
-                            ' Each data row begins with an empty field. The sheet likewise leaves
+                            ' Each data row holds the header's fields in order. The sheet leaves
                             ' column 1 empty and starts data at column 2.
-                            Str1 = ","
+                            Str1 = ""
                             Str1 += Ary(I)(8) & ","
                             Str1 += Ary(I)(6) & ","
                             Str1 += Ary(I)(7) & ","
@@ -191,6 +193,9 @@ Partial Public Class GGEXPORT
                     Catch
                     End Try
                 Catch
+                    If SqlDr IsNot Nothing AndAlso Not SqlDr.IsClosed Then SqlDr.Close()
+                    PrgBar.Close()
+                    Throw
                 End Try
 
             End If
@@ -256,6 +261,8 @@ Partial Public Class GGEXPORT
                             End If
                             PrgBar.ShowProgress()
                         Catch
+                            If DrG IsNot Nothing AndAlso Not DrG.IsClosed Then DrG.Close()
+                            If CmdG IsNot Nothing Then CmdG.Dispose()
                         End Try
                     End While
                     SqlDr.Close()
@@ -274,7 +281,7 @@ Partial Public Class GGEXPORT
                             wSh.Cells(RowCount, 10).VALUE = plbs.Transform(Ary(I)(5), AryFMax).Trim()
                             wSh.Cells(RowCount, 11).VALUE = "Add"
                         Else
-                            Str1 = ","
+                            Str1 = ""
                             Str1 += Ary(I)(8) & ","
                             Str1 += Ary(I)(6) & ","
                             Str1 += Ary(I)(7) & ","
@@ -296,6 +303,9 @@ Partial Public Class GGEXPORT
                     Catch
                     End Try
                 Catch
+                    If SqlDr IsNot Nothing AndAlso Not SqlDr.IsClosed Then SqlDr.Close()
+                    PrgBar.Close()
+                    Throw
                 End Try
 
             End If
@@ -371,6 +381,8 @@ Partial Public Class GGEXPORT
                             End If
                             PrgBar.ShowProgress()
                         Catch
+                            If DrG IsNot Nothing AndAlso Not DrG.IsClosed Then DrG.Close()
+                            If CmdG IsNot Nothing Then CmdG.Dispose()
                         End Try
                     End While
                     SqlDr.Close()
@@ -390,7 +402,7 @@ Partial Public Class GGEXPORT
                             wSh.Cells(RowCount, 11).VALUE = plbs.Transform(Ary(I)(5), AryFMax).Trim()
                             wSh.Cells(RowCount, 12).VALUE = "Add"
                         Else
-                            Str1 = ","
+                            Str1 = ""
                             Str1 += Ary(I)(8) & ","
                             Str1 += Ary(I)(9) & ","
                             Str1 += Ary(I)(6) & ","
@@ -413,6 +425,9 @@ Partial Public Class GGEXPORT
                     Catch
                     End Try
                 Catch
+                    If SqlDr IsNot Nothing AndAlso Not SqlDr.IsClosed Then SqlDr.Close()
+                    PrgBar.Close()
+                    Throw
                 End Try
             End If
 
@@ -477,6 +492,8 @@ Partial Public Class GGEXPORT
                             End If
                             PrgBar.ShowProgress()
                         Catch
+                            If DrG IsNot Nothing AndAlso Not DrG.IsClosed Then DrG.Close()
+                            If CmdG IsNot Nothing Then CmdG.Dispose()
                         End Try
                     End While
                     SqlDr.Close()
@@ -491,7 +508,7 @@ Partial Public Class GGEXPORT
                             wSh.Cells(RowCount, 6).VALUE = plbs.Transform(Ary(I)(5), AryFMax).Trim()
                             wSh.Cells(RowCount, 7).VALUE = "Add"
                         Else
-                            Str1 = ","
+                            Str1 = ""
                             Str1 += Ary(I)(6) & ","
                             Str1 += plbs.Transform(Ary(I)(1), AryFMax).Trim() & ","
                             Str1 += plbs.Transform(Ary(I)(0), "99.99") & ","
@@ -509,6 +526,9 @@ Partial Public Class GGEXPORT
                     Catch
                     End Try
                 Catch
+                    If SqlDr IsNot Nothing AndAlso Not SqlDr.IsClosed Then SqlDr.Close()
+                    PrgBar.Close()
+                    Throw
                 End Try
 
             End If
@@ -543,7 +563,7 @@ Partial Public Class GGEXPORT
                             Str1 += AryT0(I).ToString & ","
                         End If
                     Next
-                    My.Computer.FileSystem.WriteAllText(FNm4, Str1 & vbCrLf, True)
+                    If RdExcel.Checked = False Then My.Computer.FileSystem.WriteAllText(FNm4, Str1 & vbCrLf, True)
                     RowCount += 1
 
                     If RdExcel.Checked = True Then
@@ -560,7 +580,7 @@ Partial Public Class GGEXPORT
                             Str1 += AryT2(I).ToString & ","
                         End If
                     Next
-                    My.Computer.FileSystem.WriteAllText(FNm4, Str1 & vbCrLf, True)
+                    If RdExcel.Checked = False Then My.Computer.FileSystem.WriteAllText(FNm4, Str1 & vbCrLf, True)
                     RowCount += 1
 
                     If RdExcel.Checked = True Then
@@ -579,7 +599,7 @@ Partial Public Class GGEXPORT
                             Str1 += (AryT0(I) + AryT2(I)).ToString & ","
                         End If
                     Next
-                    My.Computer.FileSystem.WriteAllText(FNm4, Str1 & vbCrLf, True)
+                    If RdExcel.Checked = False Then My.Computer.FileSystem.WriteAllText(FNm4, Str1 & vbCrLf, True)
                     RowCount += 1
 
                     PrgBar.Close()
@@ -594,6 +614,9 @@ Partial Public Class GGEXPORT
                     Catch
                     End Try
                 Catch
+                    If SqlDr IsNot Nothing AndAlso Not SqlDr.IsClosed Then SqlDr.Close()
+                    PrgBar.Close()
+                    Throw
                 End Try
             End If
 
@@ -654,6 +677,8 @@ Partial Public Class GGEXPORT
                             GAddTaxable(Ary, SqlDr, Nothing)
                             PrgBar.ShowProgress()
                         Catch
+                            If DrG IsNot Nothing AndAlso Not DrG.IsClosed Then DrG.Close()
+                            If CmdG IsNot Nothing Then CmdG.Dispose()
                         End Try
                     End While
                     SqlDr.Close()
@@ -664,7 +689,7 @@ Partial Public Class GGEXPORT
                             ' Only the taxable value goes on the sheet, in column 5.
                             wSh.Cells(RowCount, 5).VALUE = Ary(I)(1)
                         Else
-                            Str1 = ","
+                            Str1 = ""
                             ' Sr no. runs from 12 to 16 for the five rates.
                             Str1 += (I + 12) & ","
                             Str1 += "Outward supplies,"
@@ -685,6 +710,9 @@ Partial Public Class GGEXPORT
                     Catch
                     End Try
                 Catch
+                    If SqlDr IsNot Nothing AndAlso Not SqlDr.IsClosed Then SqlDr.Close()
+                    PrgBar.Close()
+                    Throw
                 End Try
             End If
 
