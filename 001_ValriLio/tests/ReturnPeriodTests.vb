@@ -78,4 +78,18 @@ Public Class ReturnPeriodTests
         Frm.Close()
         Assert.Equal("1,Outward supplies (including exempt supplies),3500,0,170,170,0,", File.ReadAllLines(Path.Combine(Tool.REPORTPATH, "G4ANNUAL_CMP08.csv"))(1))
     End Sub
+
+    ''' <summary>The GSTR-4 annual return's B2B part as CSV: a row's fields stand under the header's, the supplier's GSTIN first.</summary>
+    <Fact>
+    Public Sub GSTR4Annual_B2BCsvRowStartsWithTheSuppliersGSTIN()
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GPURCH (SRNO,[DATE],BILL,PARTY,CLINK,CPARTYNM,CGSTNO,PSTATE,ENTFLAG,INVCTYPE,EXFORMAT,BTYPE,CATEGORY,CNCLFLG,AMTAFTDISC,AMOUNT) VALUES (1,'20240520','P-1',1,1,'RAM SUPPLIERS','27BBBBB1111B1Z5','MAHARASHTRA',1,1,'B2B',1,1,'N',1000,1180)", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GGOODDET (SRNO,FLAG,SLINK,GSTRATE,GROSSWOTAX,CGST,SGST,IGST,CESS) VALUES (1," & Transactions.BILL_IN & ",1,18,1000,90,90,0,0)", False)
+        Tool.UpdtDBNullField(Tool.structY.Con, "GPURCH", " SRNO=1")
+        Main.EXPORTTOGSTR4ANNUALGOVTSHHETToolStripMenuItem.PerformClick()
+        Dim Frm As GGEXPORT = Application.OpenForms.OfType(Of GGEXPORT).Last
+        Frm.RdCSV.Checked = True : Frm.ChkAll.Checked = False : Frm.Chkb2b.Checked = True
+        Frm.BtnImport.PerformClick()
+        Frm.Close()
+        Assert.StartsWith("27BBBBB1111B1Z5,27-Maharashtra,Intra-State,1000.00,", File.ReadAllLines(Path.Combine(Tool.REPORTPATH, "G4ANNUAL_B2B.csv"))(1))
+    End Sub
 End Class
