@@ -788,6 +788,7 @@ Partial Public Class GEXPORTG4
                     xlsheet.SaveAs(fnm)
                 Catch
                     MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    fnm = ""
                 End Try
                 Try
                     xlbook.Close() : xlapp.Quit()

@@ -1462,7 +1462,7 @@ Partial Public Class GGEXPORT
                                                 End If
                                             Next
                                             Dim Arr(10) As Object
-                                            If Index = HSNArr.Count Or Index = 0 Then
+                                            If Index = HSNArr.Count Then
                                                 Arr(1) = Acode
                                                 Arr(2) = GetValue(structC.Con, "SELECT PARTICULAR FROM GADDLS WHERE SRNO = " & Dr("Al" & i1), True)
                                                 ' A new charge row gets fixed unit text, quantity 1
@@ -1524,7 +1524,7 @@ Partial Public Class GGEXPORT
                             SummaryHSNArr(6) += HSNArr(i1)(5)
                         Catch
                         End Try
-                        My.Computer.FileSystem.WriteAllText(HSNCsv, CsvStr & vbCrLf, True)
+                        If Not RdExcel.Checked Then My.Computer.FileSystem.WriteAllText(HSNCsv, CsvStr & vbCrLf, True)
                         i += 1
                     Next
                     Try
@@ -1634,6 +1634,7 @@ Partial Public Class GGEXPORT
                     MyXLSSheet.SaveAs(FileNm)
                 Catch
                     MsgBox(Err.Description, vbCritical)
+                    FileNm = ""
                 End Try
                 Try
                     MyXLSBook.Close()

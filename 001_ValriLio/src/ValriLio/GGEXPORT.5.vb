@@ -1349,7 +1349,7 @@ Partial Public Class GGEXPORT
                                                 End If
                                             Next
                                             HSNADDL = New Object(11) {}
-                                            If I = ItemTaxArr.Count Or I = 0 Then
+                                            If I = ItemTaxArr.Count Then
                                                 HSNADDL(1) = ADLS
                                                 HSNADDL(2) = GetValue(structC.Con, "SELECT PARTICULAR FROM GADDLS WHERE SRNO = " & SREADER("Al" & iii), True)
                                                 ' A charge bucket has no real quantity, so it gets
@@ -1900,6 +1900,7 @@ Partial Public Class GGEXPORT
                     ExcelWrkst.SaveAs(GST_FilePath)
                 Catch
                     MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    GST_FilePath = ""
                 End Try
                 Try
                     ExcelWrkbk.Close()
