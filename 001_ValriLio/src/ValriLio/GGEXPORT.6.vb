@@ -114,6 +114,7 @@ SkipLine:
                   Else
                      Dim gCmd As OleDbCommand = New OleDbCommand("SELECT * FROM GGOODDET WHERE FLAG = " & RET_PURC & " AND TYPE = " & IIf(xCDType = "D", G_OUT, G_IN) & " AND SLINK = " & R("srno") & " ORDER BY DATE", structY.Con)
                      Dim gR As OleDbDataReader = gCmd.ExecuteReader
+                     Try
                      Do While gR.Read
                         Dim item(11) As Object
                         ' Lines with the same GSTRATE and ITCVAL are summed into one group.
@@ -143,8 +144,10 @@ SkipLine:
                         Artable.Item(i)(8) += gR("TSCLAIM")
                         Artable.Item(i)(9) += gR("TCSCLAIM")
                      Loop
+                     Finally
                      gR.Close()
                      gCmd.Dispose()
+                     End Try
                   End If
                   Try
                      Dim TaxCalc(4) As Double
@@ -267,7 +270,7 @@ SkipLine:
                         RStr &= plbs.Transform(Artable(i)(8), "9999999999.99").Trim & ","
                         Try
                            RStr &= plbs.Transform(Artable(i)(9), "9999999999.99").Trim & ","
-                           RStr += IIf(R("CLINK") > 0 And R("CPARTYNM").ToString.Trim <> "", R("CPARTYNM").ToString.Trim, R("PARTYNM").ToString.Trim)
+                           RStr += CsvQuote(IIf(R("CLINK") > 0 And R("CPARTYNM").ToString.Trim <> "", R("CPARTYNM").ToString.Trim, R("PARTYNM").ToString.Trim))
                         Catch
                         End Try
                         ' Each row is appended as its own line, so the file keeps rows from
@@ -296,6 +299,12 @@ SkipEntry:
          MsgBox(Err.Description)
       End Try
       FillDbCrNote2 = wStart
+   End Function
+
+   ' A name with a comma or quote goes out quoted, so the CSV columns do not shift.
+   Private Function CsvQuote(ByVal xValue As Object) As String
+      Dim s As String = xValue & ""
+      Return IIf(s.IndexOfAny(New Char() {","c, """"c}) >= 0, """" & s.Replace("""", """""") & """", s)
    End Function
 End Class
 End Namespace
