@@ -475,19 +475,20 @@ Partial Public Class GGEXPORT
                         Xls.Cells(44, RET(R)).VALUE = Val(Xls.Cells(29, RET(R)).VALUE) + Val(Xls.Cells(43, RET(R)).VALUE) - Val(Xls.Cells(22, RET(R)).VALUE)
 
                         If R >= 2 Then
-                            ' R - 2 maps columns R, U, X and AA to ITC indices 0 to 3, so column R
-                            ' receives index 0 (SAMT) and column U index 1 (CAMT). Column O gets
+                            ' IX maps columns R, U, X and AA to ITC indices 1, 0, 2 and 3, so column R
+                            ' (Central tax) receives index 1 (CAMT) and column U index 0 (SAMT). Column O gets
                             ' no ITC value.
-                            Xls.Cells(49, RET(R)).VALUE = ITCAvailF3BArr(R - 2)
-                            Xls.Cells(50, RET(R)).VALUE = ITCInRegIPArr(R - 2)
-                            Xls.Cells(51, RET(R)).VALUE = ITCInRegCPArr(R - 2)
-                            Xls.Cells(52, RET(R)).VALUE = ITCInRegISArr(R - 2)
-                            Xls.Cells(53, RET(R)).VALUE = ITCInRevCRegIPArr(R - 2)
-                            Xls.Cells(54, RET(R)).VALUE = ITCInRevCRegCPArr(R - 2)
-                            Xls.Cells(55, RET(R)).VALUE = ITCInRevCRegISArr(R - 2)
-                            Xls.Cells(56, RET(R)).VALUE = ITCInRevCUnRegIPArr(R - 2)
-                            Xls.Cells(57, RET(R)).VALUE = ITCInRevCUnRegCPArr(R - 2)
-                            Xls.Cells(58, RET(R)).VALUE = ITCInRevCUnRegISArr(R - 2)
+                            Dim IX As Integer = IIf(R = 2, 1, IIf(R = 3, 0, R - 2))
+                            Xls.Cells(49, RET(R)).VALUE = ITCAvailF3BArr(IX)
+                            Xls.Cells(50, RET(R)).VALUE = ITCInRegIPArr(IX)
+                            Xls.Cells(51, RET(R)).VALUE = ITCInRegCPArr(IX)
+                            Xls.Cells(52, RET(R)).VALUE = ITCInRegISArr(IX)
+                            Xls.Cells(53, RET(R)).VALUE = ITCInRevCRegIPArr(IX)
+                            Xls.Cells(54, RET(R)).VALUE = ITCInRevCRegCPArr(IX)
+                            Xls.Cells(55, RET(R)).VALUE = ITCInRevCRegISArr(IX)
+                            Xls.Cells(56, RET(R)).VALUE = ITCInRevCUnRegIPArr(IX)
+                            Xls.Cells(57, RET(R)).VALUE = ITCInRevCUnRegCPArr(IX)
+                            Xls.Cells(58, RET(R)).VALUE = ITCInRevCUnRegISArr(IX)
                             If R = 4 Or R = 5 Then
                                 Xls.Cells(59, RET(R)).VALUE = ITCImpGoodsIPArr(R - 2)
                                 Xls.Cells(60, RET(R)).VALUE = ITCImpGoodsCPArr(R - 2)
@@ -497,13 +498,13 @@ Partial Public Class GGEXPORT
                                 ' column O of row 64 is 0.
                                 ARR(R) += ITCImpGoodsIPArr(R - 2) + ITCImpGoodsCPArr(R - 2) + ITCImpServiceArr(R - 2)
                             End If
-                            Xls.Cells(62, RET(R)).VALUE = ITCFromISD(R - 2)
-                            Xls.Cells(63, RET(R)).VALUE = ITCOther(R - 2)
+                            Xls.Cells(62, RET(R)).VALUE = ITCFromISD(IX)
+                            Xls.Cells(63, RET(R)).VALUE = ITCOther(IX)
 
-                            ARR(R) += ITCInRevCRegIPArr(R - 2) + ITCInRevCRegCPArr(R - 2) + ITCInRevCRegISArr(R - 2)
-                            ARR(R) += ITCInRevCUnRegIPArr(R - 2) + ITCInRevCUnRegCPArr(R - 2) + ITCInRevCUnRegISArr(R - 2)
-                            ARR(R) += ITCInRegIPArr(R - 2) + ITCInRegCPArr(R - 2) + ITCInRegISArr(R - 2)
-                            ARR(R) += ITCFromISD(R - 2) + ITCOther(R - 2)
+                            ARR(R) += ITCInRevCRegIPArr(IX) + ITCInRevCRegCPArr(IX) + ITCInRevCRegISArr(IX)
+                            ARR(R) += ITCInRevCUnRegIPArr(IX) + ITCInRevCUnRegCPArr(IX) + ITCInRevCUnRegISArr(IX)
+                            ARR(R) += ITCInRegIPArr(IX) + ITCInRegCPArr(IX) + ITCInRegISArr(IX)
+                            ARR(R) += ITCFromISD(IX) + ITCOther(IX)
                         End If
                         Xls.Cells(64, RET(R)).VALUE = ARR(R)
 
@@ -539,6 +540,7 @@ Partial Public Class GGEXPORT
                     ' After the first table, x1 is one row past its last entry, and three more
                     ' rows reach the second table's first data row. With 4 outward entries in rows
                     ' 141 to 144, three rows are inserted and the inward table starts at 148.
+                    If GSTRHSNDet.Count = 0 Then x1 += 1
                     x1 += 3
                     For xC As Integer = 0 To GSTRTaxable.Count - 1
                         For I As Integer = 1 To RET.Length - 1
@@ -558,13 +560,14 @@ Partial Public Class GGEXPORT
                 Xls.SaveAs(XlsFileNm)
             Catch
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                XlsFileNm = ""
             End Try
             Try
                 Xlw.Close()
                 ExA.Quit()
             Catch
             End Try
-            ' File existence is the only success test; a save error was shown above.
+            ' File existence is the only success test; a failed save was shown above and cleared the name.
             If My.Computer.FileSystem.FileExists(XlsFileNm) Then
                 Try
                     MsgBox("File genereated successfully ...", MsgBoxStyle.Information)
