@@ -356,6 +356,15 @@ Private Sub ViewSupplierDetail()
             LblSupGrp.Text = ""
             SUgroupId = 0
         End If
+    Catch
+        ' A failed lookup clears the supplier, so no field keeps the previous supplier's data.
+        SupId = 0
+        LblSupGSTNo.Text = ""
+        LblSupState.Text = ""
+        LblSupGrp.Text = ""
+        SUgroupId = 0
+    End Try
+    Try
         FillInvoice(False) ''15-02-2021
     Catch
     End Try

@@ -22,6 +22,15 @@ Partial Public Class GPAYCLR
                 LblCustGrp.Text = ""
                 CUgroupId = 0
             End If
+        Catch
+            ' A failed lookup clears the customer, so no field keeps the previous customer's data.
+            CustID = 0
+            LblPGstNo.Text = ""
+            LblCustState.Text = ""
+            LblCustGrp.Text = ""
+            CUgroupId = 0
+        End Try
+        Try
             ' The invoice list is reloaded on every leave, whether or not the customer changed.
             FillInvoice(False)
         Catch
