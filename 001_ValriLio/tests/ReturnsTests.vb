@@ -282,4 +282,20 @@ Public Class ReturnsTests
         ' The summary's taxable value is that of both rate rows written.
         Assert.Equal(1500.0, Summary(5))
     End Sub
+
+    <Fact>
+    Public Sub GSTR1Json_DocIssueOfAJobWorkChallanIsValid()
+        Tool.DBQueryP(Tool.structY.Con, "INSERT INTO GJOBWORK (SRNO,[DATE],DOCNO,ENTFLAG) VALUES (1,'20240905','7',0)")
+        Tool.UpdtDBNullField(Tool.structY.Con, "GJOBWORK", " SRNO=1")
+        Dim Frm As GGEXPORT = OpenFromMenu(Of GGEXPORT)(Global.My.MyProject.Forms.MDISAcc.EXPORTGSTR1ToolStripMenuItem)
+        Frm.CboMonth.SelectedIndex = 5
+        Frm.ChkAll.Checked = False
+        Frm.ChkDoc.Checked = True
+        Frm.btnGENJson.PerformClick()
+        Dim Text As String = File.ReadAllText(Path.Combine(Tool.REPORTPATH, "GSTR1_" & GSTIN & "_" & Frm.CboMonth.Text & ".json"))
+        Global.My.MyProject.Forms.JSONCreate.BtnClose.PerformClick()
+        Frm.Close()
+        ' The job work challan's docs entry has no cancelled count of its own: 0.
+        Assert.Equal(0, CInt(JObject.Parse(Text)("doc_issue")("doc_det")(0)("docs")(0)("cancel")))
+    End Sub
 End Class
