@@ -41,7 +41,7 @@ Partial Public Class GJobwork
         If ModifyFlag = False And TxtPartyNm.Text.Trim <> "" Then
             LblPGstNo.Text = CStr(TxtPartyNm.HelpValues(2))
             cboPplace.Text = CStr(GetValue(structC.Con, "SELECT state FROM PARTY WHERE SRNO = " & TxtPartyNm.HelpValues(TxtPartyNm.HelpValues.Length - 1), True))
-            If TxtTransMod.Text.Trim <> "" Then TxtTransMod.Text = GetValue(structC.Con, "SELECT TRANSDET FROM PARTY WHERE SRNO = " & TxtPartyNm.HelpValues(TxtPartyNm.HelpValues.Length - 1), False)
+            If TxtTransMod.Text.Trim = "" Then TxtTransMod.Text = GetValue(structC.Con, "SELECT TRANSDET FROM PARTY WHERE SRNO = " & TxtPartyNm.HelpValues(TxtPartyNm.HelpValues.Length - 1), False)
             ' Tax type depends on the place of supply and SEZ. Index 1 is used when the state
             ' differs from the company state or the party is SEZ; otherwise index 0. It is applied
             ' only when ModifyFlag is False, so a saved entry keeps its stored type.
