@@ -367,7 +367,10 @@ Partial Public Class GJobwork
                             BatchId = TxtMedBatch.HelpValues(TxtMedBatch.HelpValues.Length - 1)
                         End If
                     Else
-                        BalQty = tQty - Val(GetValue(structY.Con, "SELECT SUM(QTY) FROM GGOODDET WHERE BATCHID=" & GDetTabID, False))
+                        Dim lineId As Double = 0
+                        If GModifyFlag Then lineId = Val(DgGoodsDet.CurrentRow.Cells(DgGSRNO.Name).Value)
+                        BalQty = tQty
+                        If lineId > 0 Then BalQty = tQty - Val(GetValue(structY.Con, "SELECT SUM(QTY) FROM GGOODDET WHERE BATCHID=" & lineId, False))
                     End If
                 Catch
                 End Try
