@@ -229,10 +229,10 @@ Partial Public Class GNewInvoice
         If CheckBill = False Then
             If MsgBox("Duplicate Invoice is Not Allowed !" & vbCrLf & vbCrLf & _
                            "Do you wish to take Next Invoice No. ?", vbYesNo, "ERROR") = vbYes Then
-                ' The highest number is taken in text order over all suppliers. Val keeps only
+                ' The highest number is taken in numeric order over all suppliers. Val keeps only
                 ' leading digits, so INV7 gives 0 and the suggestion becomes 1. The suggested
                 ' number is accepted without checking it again.
-                TxtBILL.Text = Val(Tool.GetValue(structY.Con, "SELECT TRIM(INVNO) FROM GNINVOICE ORDER BY INVNO DESC", True)) + 1
+                TxtBILL.Text = Val(Tool.GetValue(structY.Con, "SELECT TRIM(INVNO) FROM GNINVOICE ORDER BY VAL(INVNO) DESC", True)) + 1
                 CheckBill = True
             Else
                 TxtBILL.Focus()

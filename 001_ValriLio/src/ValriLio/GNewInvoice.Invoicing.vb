@@ -21,7 +21,7 @@ Partial Public Class GNewInvoice
             rowid = DGrdLst.RowCount
             colid = DGrdLst.Columns(DDgDATE.Name).Index
             DtDATE.SetDateInShowFormat(IIf(LastInvDate = "", DateTodayStr, LastInvDate), False)
-            TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(INVNO) FROM GNINVOICE ORDER BY INVNO DESC", True)) + 1
+            TxtBILL.Text = Val(GetValue(structY.Con, "SELECT TRIM(INVNO) FROM GNINVOICE ORDER BY VAL(INVNO) DESC", True)) + 1
             CboBTYPE.SelectedIndex = 0
             CboGoodsYN.SelectedIndex = 1
             cboRndType.SelectedIndex = RND_CLOSEST
