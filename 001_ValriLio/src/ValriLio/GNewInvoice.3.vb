@@ -42,10 +42,10 @@ Partial Public Class GNewInvoice
                         "CGSTRT = " & DgGoodsDet(DgCGSTRT.Name, i).Value & "," &
                         "SGSTRT = " & DgGoodsDet(DgSGSTRT.Name, i).Value & "," &
                         "IGSTRT = " & DgGoodsDet(DgIGSTRT.Name, i).Value & "," &
-                        "CGST = " & DgGoodsDet(DgSGST.Name, i).Value & "," &
+                        "CGST = " & DgGoodsDet(DgCGST.Name, i).Value & "," &
                         "SGST = " & DgGoodsDet(DgSGST.Name, i).Value & "," &
                         "IGST = " & DgGoodsDet(DgIGST.Name, i).Value & "," &
-                        "DCGST = " & DgGoodsDet(DgdSGST.Name, i).Value & "," &
+                        "DCGST = " & DgGoodsDet(DgdCGST.Name, i).Value & "," &
                         "DSGST = " & DgGoodsDet(DgdSGST.Name, i).Value & "," &
                         "DIGST = " & DgGoodsDet(DgdIGST.Name, i).Value & "," &
                         "IDISCAMT=" & Val(DgGoodsDet(DgDISCAMTINV.Name, i).Value) & "," &

@@ -273,7 +273,7 @@ Partial Public Class GPurcSale
                                     "SGSTRT = " & Val(DgGoodsDet.Item(DgSGSTRT.Name, I).Value) & "," & _
                                     "IGSTRT = " & Val(DgGoodsDet.Item(DgIGSTRT.Name, I).Value) & "," & _
                                     "CESSRT = " & Val(DgGoodsDet.Item(DgGCessRt.Name, I).Value) & "," & _
-                                    "CGST = " & Val(DgGoodsDet.Item(DgSGST.Name, I).Value) & ",SGST = " & Val(DgGoodsDet.Item(DgSGST.Name, I).Value) & "," & _
+                                    "CGST = " & Val(DgGoodsDet.Item(DgCGST.Name, I).Value) & ",SGST = " & Val(DgGoodsDet.Item(DgSGST.Name, I).Value) & "," & _
                                     "IGST = " & Val(DgGoodsDet.Item(DgIGST.Name, I).Value) & ",CESS = " & Val(DgGoodsDet.Item(DgGCess.Name, I).Value) & "," & _
                                     "RATEWOTAX = " & Val(DgGoodsDet.Item(DgRATEWOTAX.Name, I).Value) & ",GROSSWOTAX = " & Val(DgGoodsDet.Item(DgGROSSWOTAX.Name, I).Value) & ",AMTWITHTAX = " & Val(DgGoodsDet.Item(DgAMTWITHTAX1.Name, I).Value) & "" & _
                                     " WHERE [SRNO] = " & GDetTabID, True, True, "")
