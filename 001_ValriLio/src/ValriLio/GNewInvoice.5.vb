@@ -173,6 +173,8 @@ Partial Public Class GNewInvoice
             End If
         Catch
             DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+        Finally
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
         ' Placeholders are replaced last, so every section removal above works on the raw template
         ' tags.

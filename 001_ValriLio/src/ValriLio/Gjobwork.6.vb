@@ -378,6 +378,9 @@ Partial Public Class GJobwork
             End If
         Catch
             Throw
+        Finally
+            DisposeCmd(structC.Cmd, structC.Dr, Nothing)
+            DisposeCmd(structY.Cmd, structY.Dr, Nothing)
         End Try
 
         ReportStr = PrintReportArr(gcal, ReportStr)
