@@ -35,14 +35,17 @@ Partial Public Class GPSREG
                     ' caller.
                     xCPartyStr += IIf(xCPartyStr.Trim <> "", ",", "") + Tool.structY.Dr("PARTY").ToString
                     'Get the previous db entries
+                    Dim PrevDr As OleDbDataReader = Nothing
+                    Dim PrevStartCount As Integer = TransArr.Count
+                    Dim PrevTotArr() As Double = CType(TotArr.Clone, Double())
                     Try
                         ' Prior-year open bills for this PARTY are read with the same filter. Any
                         ' error there is ignored, so a missing prior-year database does not stop
-                        ' the letters.
+                        ' the letters; the rows and totals it had added are taken back.
                         If Not IsNothing(xPrevCon) Then
                             Dim PrevCmd As OleDbCommand = New OleDbCommand("SELECT * FROM GSALE WHERE ENTFLAG = 1 AND PENDAMT <>0" + xCondStr + " AND PARTY=? ORDER BY PARTY,DATE,BILL", xPrevCon)
                             PrevCmd.Parameters.AddWithValue("@PARTY", Tool.structY.Dr("PARTY"))
-                            Dim PrevDr As OleDbDataReader = PrevCmd.ExecuteReader
+                            PrevDr = PrevCmd.ExecuteReader
                             Do While PrevDr.Read
                                 ' Row layout: 0 date, 1 bill, 2 terms, 3 amount, 4 cleared, 5
                                 ' pending, 6 tax or blank, 7 due date, 8 overdue days.
@@ -87,6 +90,9 @@ Partial Public Class GPSREG
                             DisposeCmd(PrevCmd, PrevDr, Nothing)
                         End If
                     Catch
+                        If Not IsNothing(PrevDr) AndAlso Not PrevDr.IsClosed Then PrevDr.Close()
+                        TransArr.RemoveRange(PrevStartCount, TransArr.Count - PrevStartCount)
+                        Array.Copy(PrevTotArr, TotArr, PrevTotArr.Length)
                     End Try
                     ' The header table starts 562 wide with three logo columns. Each missing logo
                     ' adds 64 and drops a column. Example: both logos missing gives width 690 and
