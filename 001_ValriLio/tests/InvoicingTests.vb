@@ -675,6 +675,31 @@ Public Class InvoicingTests
     End Sub
 
     ''' <summary>
+    ''' A job-work challan switched to intra-state at the state question on saving is saved with
+    ''' its party.
+    ''' </summary>
+    <Fact>
+    Public Sub JobWorkOut_TaxTypeSwitchedOnSaveKeepsTheParty()
+        Dim Frm As New GJobwork With {.OutwardFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "18/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Run(Frm, "TxtPartyNm_Leave", Frm.TxtPartyNm, EventArgs.Empty)
+        Frm.CboBTYPE.SelectedIndex = 1
+        Dialogs.Yes.Add("DO YOU WISH TO SELECT INTRASTATE")
+        Try
+            Frm.Btnsave.PerformClick()
+        Finally
+            Dialogs.Yes.Clear()
+        End Try
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT MAX(SRNO) FROM GJOBWORK WHERE ENTFLAG = 0"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(CDbl(Local), Field("GJOBWORK", "PARTY", Id))
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
     ''' An agency invoice (GNewInvoice) billed by the Gujarat supplier to the Maharashtra customer:
     ''' the customer's state makes it intra-state, so 1000 at 5% carries CGST 25 and SGST 25 and
     ''' totals 1050; it is saved, listed and removed.
