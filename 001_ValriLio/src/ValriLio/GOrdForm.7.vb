@@ -220,7 +220,7 @@ Partial Public Class GOrdForm
             ' GoodsID was passed through CInt, so only an integer is added to this query.
             LblUnit.Text = GetValue(structC.Con, "SELECT [UTYPESTR] FROM GGOODS WHERE SRNO = " & GoodsID, True)
             DtGDeldate.Text = DgGoodsDet.CurrentRow.Cells(DgGDelDate.Name).Value
-            txtGRemark.Text = DgGoodsDet.CurrentRow.Cells(DgGRem.Name).Value
+            txtGRemark.Text = DgGoodsDet.CurrentRow.Cells(DgGRem.Name).Value & ""
         Catch
         End Try
         Try
@@ -242,7 +242,7 @@ Partial Public Class GOrdForm
         Try
             Select Case EntType
                 Case OPTPURCHASEORDER, OPTSALEORDER
-                    DgQtyDet.Rows.Clear()
+                    DgQtyDet.Rows.Clear() : QDetArr.Clear()
                     ' The quantity detail is comma-separated entries of the form date^quantity.
                     ' Entries with an empty date or a zero quantity are skipped. An entry without
                     ' ^ fails on ROWDET(1); rows already added stay, and the error is shown.
@@ -252,8 +252,6 @@ Partial Public Class GOrdForm
                         For RID As Integer = 0 To ARRLIST.Length - 1
                             ROWDET = Split(ARRLIST(RID), "^")
                             If Len(ROWDET(0)) > 0 And Val(ROWDET(1)) <> 0 Then
-                                ' This method only appends to QDetArr and never clears it, while
-                                ' DgQtyDet is cleared above.
                                 QDetArr.Add(ROWDET(0) & "^" & ROWDET(1))
                                 DgQtyDet.Rows.Add(1)
                                 DgQtyDet.Item("DgCQDATESTR", I).Value = ROWDET(0)
