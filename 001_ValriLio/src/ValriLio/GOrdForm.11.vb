@@ -141,7 +141,7 @@ Partial Public Class GOrdForm
                         ' closes below.
                         TxtConNm.Text = DgPartyH.CurrentRow.Cells(DgPName.Name).Value
 
-                        TxtConGSTNO.Text = DgPartyH.CurrentRow.Cells(DgPGstNoH.Name).Value
+                        TxtConGSTNO.Text = DgPartyH.CurrentRow.Cells(DgPGstNoH.Name).Value & ""
 
                         ' OLE DB binds "?" by position, so the parameter name is ignored and the
                         ' parameter order must match the placeholders.
@@ -168,7 +168,7 @@ Partial Public Class GOrdForm
                 ElseIf PnlEntry.Visible = True Then
                     PartyID = DgPartyH.CurrentRow.Cells(DgPSrNo.Name).Value
                     TxtPartyNm.Text = DgPartyH.CurrentRow.Cells(DgPName.Name).Value
-                    PGSTNo = DgPartyH.CurrentRow.Cells(DgPGstNoH.Name).Value
+                    PGSTNo = DgPartyH.CurrentRow.Cells(DgPGstNoH.Name).Value & ""
                     LblPGstNo.Text = PGSTNo
                 Else
                     PartyID = DgPartyH.CurrentRow.Cells(DgPSrNo.Name).Value
@@ -334,7 +334,7 @@ Partial Public Class GOrdForm
         PnlGoodsH.Visible = True
         PnlGoodsH.BringToFront()
         PnlEntry.Enabled = False
-        DgGoodsH.Focus()
+        If DgGoodsH.RowCount > 0 Then DgGoodsH.Focus() Else BtnGoodsNew.Focus()
     End Sub
 
     Private Sub BtnGoodsBack_Click(sender As Object, e As EventArgs) Handles BtnGoodsBack.Click
@@ -451,6 +451,7 @@ Partial Public Class GOrdForm
     ''' PnlEntry.
     ''' </summary>
     Private Sub BtnAparty_Click(sender As Object, e As EventArgs) Handles btnAParty.Click
+        HlpOpenFlag = True
         If PartyID > 0 Then
             Tool.DgRowFocus(DgPartyH, DgPartyH.Columns(DgPName.Name).Index, DgPartyH.Columns(DgPSrNo.Name).Index, PartyID)
         Else
