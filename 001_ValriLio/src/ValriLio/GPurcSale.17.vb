@@ -31,6 +31,7 @@ Partial Public Class GPurcSale
                     ' The record is kept and flagged CNCLFLG = 'Y' rather than deleted.
                     DBQuery(structY.Con, "UPDATE " & PSTbName & " SET CNCLFLG = 'Y' WHERE SRNO = " & PSTabID, True, True, "")
                     Me.DGrdLst.CurrentRow.Cells(DgBILL.Name).Style.BackColor = Color.Coral
+                    Me.DGrdLst.CurrentRow.Cells(DgCan.Name).Value = "Y"
                     ' Modify, remove and cancel stay disabled while the row's DgCan cell holds "Y"
                     ' or its DgADTFLG box is ticked.
                     If Me.DGrdLst.CurrentRow.Cells(DgCan.Name).Value = "Y" Or Me.DGrdLst.CurrentRow.Cells("DgADTFLG").Value Then
@@ -103,7 +104,7 @@ Partial Public Class GPurcSale
                         ' shared structY.Con stays open.
                         para = True
                     End If
-                Catch : End Try
+                Catch When Not (OptionFlag = OPTDEBITNOTE Or OptionFlag = OPTCREDITNOTE) : End Try
 
                 Dim Cmd As OleDbCommand = Nothing
                 Dim i As Integer = 0
