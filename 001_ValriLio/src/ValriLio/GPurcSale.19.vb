@@ -276,11 +276,12 @@ Partial Public Class GPurcSale
         TxtDISCOUNT.Text = txtDiscVal.Value
         TotalAmt = TxtCLRAMT.Value + TxtDISCOUNT.Value + txtODiscAmt.Value
         ' When paid plus both discounts exceeds the invoice value, only the other discount is cut,
-        ' to invoice value minus paid and discount. Example: invoice 1000, paid 900, discount 50,
-        ' other discount 100 gives 1050, so the other discount becomes 50 and the total 1000.
+        ' to invoice value minus paid and discount, but not below zero. Example: invoice 1000,
+        ' paid 900, discount 50, other discount 100 gives 1050, so the other discount becomes 50
+        ' and the total 1000.
         If txtInvoicevalue.Value < TotalAmt Then
             TotalAmt = TotalAmt - txtODiscAmt.Value
-            txtODiscAmt.Text = txtInvoicevalue.Value - (TxtCLRAMT.Value + TxtDISCOUNT.Value)
+            txtODiscAmt.Text = Math.Max(0, txtInvoicevalue.Value - (TxtCLRAMT.Value + TxtDISCOUNT.Value))
             TotalAmt += txtODiscAmt.Value
         End If
         txtPendingAmt.Text = txtInvoicevalue.Value - TotalAmt
