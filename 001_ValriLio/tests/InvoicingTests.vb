@@ -871,6 +871,18 @@ Public Class InvoicingTests
         Return Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
     End Function
 
+    ''' <summary>A cancelled sale's goods come back into stock once: its cancel button then stays shut.</summary>
+    <Fact>
+    Public Sub Sale_CancelledInvoiceCannotBeCancelledAgain()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Assert.True(Invoice(Frm, "121", Local, 10, 100) > 0, String.Join(" | ", Dialogs.Shown))
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgBILL.Name, 0)
+        AnsweringYes(Sub() Frm.btnCancel.PerformClick())
+        Assert.Equal(0.0, Field("GSUBGOODS", "SALE", Goods))
+        Assert.False(Frm.btnCancel.Enabled)
+        Frm.Hide()
+    End Sub
+
     ''' <summary>
     ''' A sale order (GOrdForm) to the party of the company's state: 5 of the 18% goods at 100 is
     ''' 500, CGST 45 + SGST 45, total 590.
