@@ -308,7 +308,7 @@ Partial Module EWayModule
         Catch
         End Try
     End Sub
-    Private Function CsvField(v As Object) As String
+    Function CsvField(v As Object) As String
         Dim s As String = "" & v
         If s.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
             s = """" & s.Replace("""", """""") & """"

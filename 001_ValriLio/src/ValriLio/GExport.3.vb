@@ -1118,11 +1118,5 @@ Partial Public Class GExport
             End If
         End Try
     End Sub
-
-    Private Function CsvField(ByVal Value As String) As String
-        If String.IsNullOrEmpty(Value) Then Return Value
-        If Value.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then Return """" & Value.Replace("""", """""") & """"
-        Return Value
-    End Function
 End Class
 End Namespace

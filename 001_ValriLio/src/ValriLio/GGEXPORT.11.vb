@@ -278,7 +278,7 @@ Partial Public Class GGEXPORT
                     AppLS.Cells(I, 12).VALUE = plbs.Transform(ArrDescp(j)(12), MaxLimit).Trim
                 Else
                     CSVData = ArrDescp(j)(1) & ","
-                    CSVData += """" & ArrDescp(j)(2).ToString.Replace("""", """""") & """" & ","
+                    CSVData += CsvField(ArrDescp(j)(2)) & ","
                     CSVData += ArrDescp(j)(3) & ","
                     CSVData += ArrDescp(j)(4) & ","
                     CSVData += ArrDescp(j)(5) & ","

@@ -231,7 +231,7 @@ CP1:
                                     ' Same column order as the registered sheet, except the amount
                                     ' is formatted to two decimals here.
                                     WLst = xGstNo & ","
-                                    WLst = WLst & CsvQuote(XR("PARTYNM").ToString) & ","
+                                    WLst = WLst & CsvField(XR("PARTYNM").ToString) & ","
                                     WLst = WLst & XR("BILL") & ","
                                     WLst = WLst & GetXLDate(XR("DATE").ToString) & ","
                                     WLst = WLst & xCDType & ","

@@ -268,7 +268,7 @@ Partial Public Class GGEXPORT
                                             ' far.
                                             Try
                                                 CsvStr &= Transform(B2BArr(ArrIndx)(9), CheckLimit).Trim & ","
-                                                CsvStr &= CsvQuote(IIf(Dr("CLINK") > 0 And Dr("CPARTYNM").ToString.Trim <> "", Dr("CPARTYNM").ToString.Trim, Dr("PARTYNM").ToString.Trim))
+                                                CsvStr &= CsvField(IIf(Dr("CLINK") > 0 And Dr("CPARTYNM").ToString.Trim <> "", Dr("CPARTYNM").ToString.Trim, Dr("PARTYNM").ToString.Trim))
                                             Catch
                                             End Try
                                             My.Computer.FileSystem.WriteAllText(B2BCsv, CsvStr & vbCrLf, True)
@@ -411,7 +411,7 @@ Partial Public Class GGEXPORT
                         CsvStr &= Transform(B2BArr(ArrIndex)(8), CheckLimit).Trim & ","
                         Try
                             CsvStr &= Transform(B2BArr(ArrIndex)(9), CheckLimit).Trim & ","
-                            CsvStr &= CsvQuote(B2BArr(ArrIndex)(19))
+                            CsvStr &= CsvField(B2BArr(ArrIndex)(19))
                         Catch
                         End Try
                         My.Computer.FileSystem.WriteAllText(B2BCsv, CsvStr & vbCrLf, True)
@@ -557,7 +557,7 @@ Partial Public Class GGEXPORT
                                             CsvStr &= Transform(B2BArr(ArrIndx)(8), CheckLimit).Trim & ","
                                             Try
                                                 CsvStr &= Transform(B2BArr(ArrIndx)(9), CheckLimit).Trim & ","
-                                                CsvStr &= CsvQuote(IIf(Dr("CLINK") > 0 And Dr("CPARTYNM").ToString.Trim <> "", Dr("CPARTYNM").ToString.Trim, Dr("PARTYNM").ToString.Trim))
+                                                CsvStr &= CsvField(IIf(Dr("CLINK") > 0 And Dr("CPARTYNM").ToString.Trim <> "", Dr("CPARTYNM").ToString.Trim, Dr("PARTYNM").ToString.Trim))
                                             Catch
                                             End Try
                                             My.Computer.FileSystem.WriteAllText(B2BUrCsv, CsvStr & vbCrLf, True)
@@ -675,7 +675,7 @@ Partial Public Class GGEXPORT
                                 CsvStr &= Transform(B2BArr(ArrIndex)(8), CheckLimit).Trim & ","
                                 Try
                                     CsvStr &= Transform(B2BArr(ArrIndex)(9), CheckLimit).Trim & ","
-                                    CsvStr &= CsvQuote(B2BArr(ArrIndex)(18))
+                                    CsvStr &= CsvField(B2BArr(ArrIndex)(18))
                                 Catch
                                 End Try
                                 My.Computer.FileSystem.WriteAllText(B2BUrCsv, CsvStr & vbCrLf, True)
@@ -785,7 +785,7 @@ Partial Public Class GGEXPORT
                                         CsvStr &= B2BArr(ArrIndx)(6) & ","
                                         CsvStr &= Transform(B2BArr(ArrIndx)(4), CheckLimit).Trim & ","
                                         CsvStr &= Transform(B2BArr(ArrIndx)(5), CheckLimit).Trim & ","
-                                        CsvStr &= CsvQuote(IIf(Dr("CLINK") > 0 And Dr("CPARTYNM").ToString.Trim <> "", Dr("CPARTYNM").ToString.Trim, Dr("PARTYNM").ToString.Trim))
+                                        CsvStr &= CsvField(IIf(Dr("CLINK") > 0 And Dr("CPARTYNM").ToString.Trim <> "", Dr("CPARTYNM").ToString.Trim, Dr("PARTYNM").ToString.Trim))
 
                                         My.Computer.FileSystem.WriteAllText(ExpCsv, CsvStr & vbCrLf, True)
                                     End If
@@ -920,7 +920,7 @@ Partial Public Class GGEXPORT
                                         CsvStr &= B2BArr(ArrIndx)(6) & ","
                                         CsvStr &= Transform(B2BArr(ArrIndx)(4), CheckLimit).Trim & ","
                                         CsvStr &= Transform(B2BArr(ArrIndx)(5), CheckLimit).Trim & ","
-                                        CsvStr &= CsvQuote(IIf(Dr("CLINK") > 0 And Dr("CPARTYNM").ToString.Trim <> "", Dr("CPARTYNM").ToString.Trim, Dr("PARTYNM").ToString.Trim))
+                                        CsvStr &= CsvField(IIf(Dr("CLINK") > 0 And Dr("CPARTYNM").ToString.Trim <> "", Dr("CPARTYNM").ToString.Trim, Dr("PARTYNM").ToString.Trim))
                                         My.Computer.FileSystem.WriteAllText(ImpGCsv, CsvStr & vbCrLf, True)
                                     End If
 

@@ -270,7 +270,7 @@ SkipLine:
                         RStr &= plbs.Transform(Artable(i)(8), "9999999999.99").Trim & ","
                         Try
                            RStr &= plbs.Transform(Artable(i)(9), "9999999999.99").Trim & ","
-                           RStr += CsvQuote(IIf(R("CLINK") > 0 And R("CPARTYNM").ToString.Trim <> "", R("CPARTYNM").ToString.Trim, R("PARTYNM").ToString.Trim))
+                           RStr += CsvField(IIf(R("CLINK") > 0 And R("CPARTYNM").ToString.Trim <> "", R("CPARTYNM").ToString.Trim, R("PARTYNM").ToString.Trim))
                         Catch
                         End Try
                         ' Each row is appended as its own line, so the file keeps rows from
@@ -299,12 +299,6 @@ SkipEntry:
          MsgBox(Err.Description)
       End Try
       FillDbCrNote2 = wStart
-   End Function
-
-   ' A name with a comma or quote goes out quoted, so the CSV columns do not shift.
-   Private Function CsvQuote(ByVal xValue As Object) As String
-      Dim s As String = xValue & ""
-      Return IIf(s.IndexOfAny(New Char() {","c, """"c}) >= 0, """" & s.Replace("""", """""") & """", s)
    End Function
 End Class
 End Namespace
