@@ -514,6 +514,18 @@ Public Class InvoicingTests
         Assert.DoesNotContain(Dialogs.Shown, Function(D) D.Contains("Empty SQL"))
         Frm.Hide()
     End Sub
+    ''' <summary>Unpadded challans 9 and 10 saved: a new challan is numbered 11, not 10 again.</summary>
+    <Fact>
+    Public Sub DeliveryChallan_NumberFollowsTheHighestChallan()
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GDELCHAL (SRNO,ENTFLAG,CHNO) VALUES (1,0,'9')", True, True, " SRNO=1")
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO GDELCHAL (SRNO,ENTFLAG,CHNO) VALUES (2,0,'10')", True, True, " SRNO=2")
+        GstTool.GSetupArr(GstTool.GBILLPAD) = 0
+        Dim Frm As New GDelChal With {.OutwardFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Assert.Equal("11", Frm.TxtBILL.Text)
+        Frm.Hide()
+    End Sub
 
     ''' <summary>
     ''' A stock formula (GFormula as MDISAcc's STOCK FORMULA opens it): a kit is 2 of the goods.
@@ -659,6 +671,31 @@ Public Class InvoicingTests
         Assert.Equal("1", Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM GGOODDET WHERE FLAG = " & Transactions.JOB_OUT & " AND SLINK = " & Id))
         Assert.Equal(4.0, Field("GSUBGOODS", "JWOUT", Goods))
         Assert.Equal(1, Frm.DGrdLst.RowCount)
+        Frm.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' A job-work challan switched to intra-state at the state question on saving is saved with
+    ''' its party.
+    ''' </summary>
+    <Fact>
+    Public Sub JobWorkOut_TaxTypeSwitchedOnSaveKeepsTheParty()
+        Dim Frm As New GJobwork With {.OutwardFlag = True}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "18/06/2024"
+        Frm.TxtPartyNm.SetHelpValue(Local)
+        Run(Frm, "TxtPartyNm_Leave", Frm.TxtPartyNm, EventArgs.Empty)
+        Frm.CboBTYPE.SelectedIndex = 1
+        Dialogs.Yes.Add("DO YOU WISH TO SELECT INTRASTATE")
+        Try
+            Frm.Btnsave.PerformClick()
+        Finally
+            Dialogs.Yes.Clear()
+        End Try
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT MAX(SRNO) FROM GJOBWORK WHERE ENTFLAG = 0"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(CDbl(Local), Field("GJOBWORK", "PARTY", Id))
         Frm.Hide()
     End Sub
 
@@ -833,6 +870,18 @@ Public Class InvoicingTests
     Private Shared Function Run2(ByVal Frm As Object, ByVal Method As String, ParamArray Args() As Object) As Object
         Return Frm.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Frm, Args)
     End Function
+
+    ''' <summary>A cancelled sale's goods come back into stock once: its cancel button then stays shut.</summary>
+    <Fact>
+    Public Sub Sale_CancelledInvoiceCannotBeCancelledAgain()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Assert.True(Invoice(Frm, "121", Local, 10, 100) > 0, String.Join(" | ", Dialogs.Shown))
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Item(Frm.DgBILL.Name, 0)
+        AnsweringYes(Sub() Frm.btnCancel.PerformClick())
+        Assert.Equal(0.0, Field("GSUBGOODS", "SALE", Goods))
+        Assert.False(Frm.btnCancel.Enabled)
+        Frm.Hide()
+    End Sub
 
     ''' <summary>
     ''' A sale order (GOrdForm) to the party of the company's state: 5 of the 18% goods at 100 is

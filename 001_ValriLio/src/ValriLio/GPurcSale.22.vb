@@ -84,12 +84,12 @@ Partial Public Class GPurcSale
         If GGridEnt Then
             ' Blank lines are dropped before breaks are encoded back to "<\n>". For example, "a",
             ' blank line, "b" is stored as "a<\n>b".
-            DgGoodsDet.CurrentCell.Value = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, "").Replace(vbCrLf, "<\n>")
+            DgGoodsDet.CurrentCell.Value = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, vbCrLf).Replace(vbCrLf, "<\n>")
             ' Moves to the next row's first cell.
             SendKeys.Send("{DOWN}{HOME}")
             DgGoodsDet.Focus()
         Else
-            txtGRemark.Text = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, "").Replace(vbCrLf, "<\n>")
+            txtGRemark.Text = TxtGRemarkE.Text.Replace(vbCrLf & vbCrLf, vbCrLf).Replace(vbCrLf, "<\n>")
             txtGRemark.Focus()
         End If
     End Sub
@@ -273,7 +273,7 @@ Partial Public Class GPurcSale
                                     "SGSTRT = " & Val(DgGoodsDet.Item(DgSGSTRT.Name, I).Value) & "," & _
                                     "IGSTRT = " & Val(DgGoodsDet.Item(DgIGSTRT.Name, I).Value) & "," & _
                                     "CESSRT = " & Val(DgGoodsDet.Item(DgGCessRt.Name, I).Value) & "," & _
-                                    "CGST = " & Val(DgGoodsDet.Item(DgSGST.Name, I).Value) & ",SGST = " & Val(DgGoodsDet.Item(DgSGST.Name, I).Value) & "," & _
+                                    "CGST = " & Val(DgGoodsDet.Item(DgCGST.Name, I).Value) & ",SGST = " & Val(DgGoodsDet.Item(DgSGST.Name, I).Value) & "," & _
                                     "IGST = " & Val(DgGoodsDet.Item(DgIGST.Name, I).Value) & ",CESS = " & Val(DgGoodsDet.Item(DgGCess.Name, I).Value) & "," & _
                                     "RATEWOTAX = " & Val(DgGoodsDet.Item(DgRATEWOTAX.Name, I).Value) & ",GROSSWOTAX = " & Val(DgGoodsDet.Item(DgGROSSWOTAX.Name, I).Value) & ",AMTWITHTAX = " & Val(DgGoodsDet.Item(DgAMTWITHTAX1.Name, I).Value) & "" & _
                                     " WHERE [SRNO] = " & GDetTabID, True, True, "")
