@@ -18,6 +18,10 @@ Partial Public Class GPurcSale
         ' The default button is No, so pressing Enter cancels.
         If MsgBox(Msg, vbYesNo + vbDefaultButton2) <> vbYes Then Exit Sub
         If MsgBox("Are you sure ? ", vbYesNo) <> vbYes Then Exit Sub
+        Dim Cmd As OleDbCommand = Nothing
+        Dim Cmd1 As OleDbCommand = Nothing
+        Dim RD As OleDbDataReader = Nothing
+        Dim RD1 As OleDbDataReader = Nothing
         Try
             ' The bill header is written only once. Later selections for the same bill reuse
             ' PSTabID.
@@ -29,10 +33,6 @@ Partial Public Class GPurcSale
                         ",[PARTY] = " & PartyID & ",[TRADENM] = '" & TxtTradAcNm.Text.Replace("'", "''") & "',[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "' WHERE [SRNO] = " & PSTabID, False, True, "")
                 InsertFlag = True
             End If
-            Dim Cmd As OleDbCommand = Nothing
-            Dim Cmd1 As OleDbCommand = Nothing
-            Dim RD As OleDbDataReader = Nothing
-            Dim RD1 As OleDbDataReader = Nothing
             Dim CGST As Double, SGST As Double, AMTST As Double, CESS As Double, IGSTRT As Double, IGST As Double, CESSRT As Double, SGSTRT As Double
             For J As Integer = 0 To DgDCDet.RowCount - 1
                 If DgDCDet(DgDMark.Name, J).Value = True Then
@@ -119,6 +119,7 @@ Partial Public Class GPurcSale
                                     ' (GDCSTOCK for sales, GDCSTOCKIN for purchase) is not Y.
                                     If (GstTool.GSetupArr(GstTool.GDCSTOCK) <> "Y" And OptionFlag = OPTSALES) Or (GstTool.GSetupArr(GstTool.GDCSTOCKIN) <> "Y" And OptionFlag = OPTPURCHASE) Then GstTool.UpDtGGOODMast(RD1("Goods"), RD1("qty"), ADDITION, GType, Nothing)
                                 Catch
+                                    Throw
                                 End Try
                             End While
                             ' The reader is closed before the bill's lines are read again.
@@ -178,6 +179,7 @@ Partial Public Class GPurcSale
                                     If OptionFlag = OPTPURCHASE Then DBQuery(structY.Con, "UPDATE GGOODDET SET ITCVAL = 1,BQTY=" & RD1("BQTY") & " WHERE SRNO=" & GDetTabID, False, True, "")
                                     If (GstTool.GSetupArr(GstTool.GDCSTOCK) <> "Y" And OptionFlag = OPTSALES) Or (GstTool.GSetupArr(GstTool.GDCSTOCKIN) <> "Y" And OptionFlag = OPTPURCHASE) Then GstTool.UpDtGGOODMast(RD1("Goods"), RD1("qty"), ADDITION, GType, Nothing)
                                 Catch
+                                    Throw
                                 End Try
                             End While
                             DisposeCmd(Cmd1, RD1, Nothing)
@@ -190,6 +192,10 @@ Partial Public Class GPurcSale
                 End If
             Next
         Catch
+            If RD1 IsNot Nothing Then RD1.Close()
+            If Cmd1 IsNot Nothing Then Cmd1.Dispose()
+            If RD IsNot Nothing Then RD.Close()
+            If Cmd IsNot Nothing Then Cmd.Dispose()
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
         ' Refreshing and totalling run even after an error, so the screen shows whatever was
