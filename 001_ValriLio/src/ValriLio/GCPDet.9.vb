@@ -259,12 +259,13 @@ Partial Public Class GCPDet
                 DGRowIndex = DgLotDet.Rows.Count - 1
                 ' SRNO 0 marks a grid row that is not yet saved. A consumption row starts fully
                 ' cleared. A production row starts with its whole quantity as balance. On modify,
-                ' QClr and QBal are left as they were.
+                ' a consumption row stays fully cleared and a production row keeps its cleared part.
                 DgLotDet.Item(DgLSrno.Name, DGRowIndex).Value = 0
                 If LotSaleFlag Then DgLotDet.Item(DgLQClr.Name, DGRowIndex).Value = TxtLQtyVal Else DgLotDet.Item(DgLQClr.Name, DGRowIndex).Value = 0
                 If LotSaleFlag Then DgLotDet.Item(DgLQBal.Name, DGRowIndex).Value = 0 Else DgLotDet.Item(DgLQBal.Name, DGRowIndex).Value = TxtLQtyVal
             Else
                 DGRowIndex = DgLotDet.CurrentRow.Index
+                If LotSaleFlag Then DgLotDet.Item(DgLQClr.Name, DGRowIndex).Value = TxtLQtyVal Else DgLotDet.Item(DgLQBal.Name, DGRowIndex).Value = TxtLQtyVal - Val(DgLotDet.Item(DgLQClr.Name, DGRowIndex).Value.ToString)
             End If
 
             DgLotDet.Item(DgLPLINK.Name, DGRowIndex).Value = PLINKVal

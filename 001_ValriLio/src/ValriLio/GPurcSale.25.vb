@@ -273,6 +273,12 @@ Partial Class GPurcSale
             End If
         Else
             xRow = DgLotDet.CurrentRow.Index
+            If LotSaleFlag = True Then
+                DgLotDet(DgLQClr.Name, xRow).Value = xQty
+                DgLotDet(DgLQBal.Name, xRow).Value = 0
+            Else
+                DgLotDet(DgLQBal.Name, xRow).Value = xQty - Val(DgLotDet(DgLQClr.Name, xRow).Value.ToString)
+            End If
         End If
         DgLotDet(DgLPLINK.Name, xRow).Value = xQPlink
         DgLotDet(DgLGSrno.Name, xRow).Value = xGDetTabid
