@@ -72,6 +72,7 @@ Partial Public Class GPurcSale
                     End If
 
                 Catch
+                    Throw
                 End Try
                 Dim cmd1 As OleDb.OleDbCommand = Nothing
                 Dim dtr1 As OleDb.OleDbDataReader = Nothing
@@ -93,6 +94,7 @@ Partial Public Class GPurcSale
                 If ConOpen Then con1.Close()
             End If
         Catch
+            MsgBox(Err.Description)
         End Try
         DgJWGDet.Focus()
     End Sub
