@@ -59,13 +59,17 @@ Partial Public Class GPurcSale
                 ' A zero or negative pending amount drops the row under both pay/receive analyses.
                 If ((DGrdLst.Item("DgPendAmt", i).Value <= 0) And (AnalysisFlag = A_AMTPAYREC Or AnalysisFlag = A_AMTPAYRECDUE)) Then
                     SetGridDetail = False
-                ElseIf (AnalysisFlag = A_AMTPAYRECDUE Or AnalysisFlag = A_AMTPAYRECDUE) Then
+                ElseIf (AnalysisFlag = A_AMTPAYREC Or AnalysisFlag = A_AMTPAYRECDUE) Then
                     ' Index 1, or the due analysis, keeps only rows whose day difference from due
                     ' date to today is positive. Index 2 keeps the rest. An empty due date keeps
                     ' the row.
                     If (cboDue.SelectedIndex = 1 Or AnalysisFlag = A_AMTPAYRECDUE) Then
                         If DGrdLst.Item("DgDUE", i).Value <> "" Then
-                            InDays = GetDayDiff(DGrdLst.Item("DgDUE", i).Value, DateTodayStr, True)
+                            If Len(DGrdLst.Item("DgDUE", i).Value) = 10 Then
+                                InDays = GetDayDiff(SetDateInSaveFormat(DGrdLst.Item("DgDUE", i).Value), DateTodayStr, True)
+                            Else
+                                InDays = GetDayDiff(DGrdLst.Item("DgDUE", i).Value, DateTodayStr, True)
+                            End If
                             If InDays > 0 Then
                                 SetGridDetail = True
                             Else
@@ -74,7 +78,11 @@ Partial Public Class GPurcSale
                         End If
                     ElseIf cboDue.SelectedIndex = 2 Then
                         If DGrdLst.Item("DgDUE", i).Value <> "" Then
-                            InDays = GetDayDiff(DGrdLst.Item("DgDUE", i).Value, DateTodayStr, True)
+                            If Len(DGrdLst.Item("DgDUE", i).Value) = 10 Then
+                                InDays = GetDayDiff(SetDateInSaveFormat(DGrdLst.Item("DgDUE", i).Value), DateTodayStr, True)
+                            Else
+                                InDays = GetDayDiff(DGrdLst.Item("DgDUE", i).Value, DateTodayStr, True)
+                            End If
                             If InDays > 0 Then
                                 SetGridDetail = False
                             Else
