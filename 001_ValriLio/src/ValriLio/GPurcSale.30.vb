@@ -8,6 +8,7 @@ Partial Public Class GPurcSale
         Dim Res As Double = 0
         Try
             Dim xTotDays As Integer = 0
+            Dim xPaidCounted As Boolean = False
             ' With no rate or no due date the result stays 0.
             If TxtIntrRate.Value <> 0 And xDueDate > 0 Then
                 Try
@@ -18,6 +19,7 @@ Partial Public Class GPurcSale
                         structY.Cmd = New OleDb.OleDbCommand("SELECT * FROM IPAID WHERE GFLAG = 'Y' AND Type=1 AND Flag = " & IIf(OptionFlag = OPTPURCHASE, 1, 2) & " AND SLINK = " & xSlink, structY.Con)
                         structY.Dr = structY.Cmd.ExecuteReader
                         While structY.Dr.Read
+                            xPaidCounted = True
                             xTotDays = GetDateDifference(xDueDate, structY.Dr("Date"), True)
                             ' Each payment earns interest from the due date to its payment date:
                             ' 1000 paid 30 days late at 18% on a 365-day base gives
@@ -27,6 +29,7 @@ Partial Public Class GPurcSale
                         DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                     End If
                 Catch
+                    DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                 End Try
                 ' Reset so the day count of the last payment is not reused for the pending amount.
                 xTotDays = 0
@@ -40,8 +43,8 @@ Partial Public Class GPurcSale
                     If XDeclrDt > xDueDate Then xTotDays = Transform(GetDateDifference(xDueDate, XDeclrDt, True), "9999")
                 End If
                 If xDueAmt > 0 Then Res += ((xDueAmt * xTotDays) * TxtIntrRate.Value) / (TxtIntDay.Value * 100)
-                If xDelDate > 0 Then
-                    xTotDays = xDelDate - xDueDate
+                If xDelDate > 0 And Not xPaidCounted Then
+                    xTotDays = GetDateDifference(xDueDate, xDelDate, True)
                     If xTotDays > 0 Then Res += ((xClrAmt * xTotDays) * TxtIntrRate.Value) / (TxtIntDay.Value * 100)
                 End If
             End If
