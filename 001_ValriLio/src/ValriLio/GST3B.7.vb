@@ -25,6 +25,7 @@ Partial Public Class GST3B
             Dim xlws As Excel.Worksheet
 
             xlapp = New Excel.Application
+            Try
             Dim Row, col, NoOfItems As Integer
             Dim q As Integer
             Dim a, i As Integer
@@ -95,11 +96,11 @@ Partial Public Class GST3B
                     If i > 1 Then
                         Dim tmpR As Integer = 0
                         For tmpR = 79 To 115
-                            If Len(xlws.Cells(tmpR, 1).VALUE) = 0 Then Exit For
-                            ' Later entries look for an existing row in column 1 with the same
-                            ' state name; the scan stops at the first empty cell, and with no
-                            ' match Row stays at the row after the previous write.
-                            If xlws.Cells(tmpR, 1).VALUE = Mid(IStateArr(0)(i), 51).Trim() Then Row = tmpR : Exit For
+                            If Len(xlws.Cells(tmpR, 2).VALUE) = 0 Then Row = tmpR : Exit For
+                            ' Later entries look for an existing row in column 2 with the same
+                            ' state name; the scan stops at the first empty cell, which is used
+                            ' when nothing matches.
+                            If xlws.Cells(tmpR, 2).VALUE = Mid(IStateArr(0)(i), 51).Trim() Then Row = tmpR : Exit For
                         Next
 
                     End If
@@ -215,8 +216,10 @@ Partial Public Class GST3B
             End Try
 
             xlws.SaveAs(stxlfile)
-            xlwb.Close()
-            xlapp.Quit()
+            Finally
+                If xlwb IsNot Nothing Then xlwb.Close(False)
+                xlapp.Quit()
+            End Try
 
             If ExcelPath.Trim = "" Then
                 SetExcelPath()
