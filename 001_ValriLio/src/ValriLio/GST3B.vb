@@ -221,7 +221,8 @@ Partial Public Class GST3B
                                 IStateArr(xIndx)(1) += xTaxArr(2)
                             End If
                         End If
-                    Catch
+                    Catch ex As Exception
+                        MsgBox(Err.Description)
                     End Try
             End Select
         Catch ex As Exception
