@@ -43,10 +43,14 @@ Partial Public Class GSTINVerify
             ' CopyFromScreen takes whatever is visible there, so any window covering the browser
             ' ends up in the image. That is why the timer hides this form first.
             g.CopyFromScreen(x, y, 0, 0, bmp.Size)
+            Dim oldImage As Image = pic_box_captcha.Image
             pic_box_captcha.Image = bmp
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' Moves the browser back to targetSize once the capture is done.
             ch.Manage().Window.Position = targetSize
         Catch ex As Exception
+        Finally
+            g.Dispose()
         End Try
 
     End Sub
@@ -135,11 +139,11 @@ Partial Public Class GSTINVerify
             End Try
 
             Dim readmsg As String = ""
-            ' readmsg is overwritten on each pass, so it keeps only the last non-empty error.
+            ' readmsg collects every non-empty error, one per line.
             ' RetArr gets every error text.
             For Each ErrItem As IWebElement In ErrList
                 If ErrItem.Text <> "" Then
-                    readmsg = ErrItem.Text & vbCrLf
+                    readmsg = readmsg & ErrItem.Text & vbCrLf
                     RetArr.Add(ErrItem.Text)
                 End If
 
@@ -290,8 +294,8 @@ Partial Public Class GSTINVerify
 
 
     ''' <summary>
-    ''' Overwrites the party NAME with the legal name shown on the form. The message appears even
-    ''' when the update throws, because the exception is swallowed.
+    ''' Overwrites the party NAME with the legal name shown on the form. The success message appears
+    ''' only when the update completes; otherwise the error text is shown.
     ''' </summary>
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Dim StrQry As String = ""
@@ -302,17 +306,16 @@ Partial Public Class GSTINVerify
                 StrQry = "UPDATE PARTY SET "
                 StrQry = StrQry & "NAME='" & Replace(lblLegalName.Text.Trim, "'", "''") & "'"
                 StrQry = StrQry & " WHERE TABID=" & xTabId
-                DBQuery(structM.Con, StrQry, True, True, "")
+                If DBQuery(structM.Con, StrQry, True, True, "") Then MsgBox("Name updated successfully")
 
-
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
 
 
         Catch
         End Try
 
-        MsgBox("Name updated successfully")
     End Sub
 
 
@@ -335,7 +338,7 @@ Partial Public Class GSTINVerify
         Try
 ' Each section follows the same pattern. When its div is found, the non-empty texts are collected
 ' and one pass is counted. An empty result is retried until three passes are counted. When the div
-' is not found, the jump back does not count a pass.
+' is not found, the jump back counts a pass as well.
 TryAgainGenInfo:
             ch.FindElementByLinkText("Profile").Click()
 
@@ -352,7 +355,8 @@ TryAgainGenInfo:
 
                 RetryCount = RetryCount + 1
             Else
-                GoTo TryAgainGenInfo
+                RetryCount = RetryCount + 1
+                If RetryCount < 3 Then GoTo TryAgainGenInfo
             End If
 
             ' Or/And are not short-circuit here, so both sides are always evaluated.
@@ -384,7 +388,8 @@ TryAgainPrinciPartners:
 
                 RetryCount = RetryCount + 1
             Else
-                GoTo TryAgainPrinciPartners
+                RetryCount = RetryCount + 1
+                If RetryCount < 3 Then GoTo TryAgainPrinciPartners
             End If
 
             If OthPartnerArr.Count = 0 And RetryCount < 3 Then
@@ -417,7 +422,8 @@ TryAgainPrinciContacts:
 
                 RetryCount = RetryCount + 1
             Else
-                GoTo TryAgainPrinciContacts
+                RetryCount = RetryCount + 1
+                If RetryCount < 3 Then GoTo TryAgainPrinciContacts
             End If
 
             If ContactArr.Count = 0 And RetryCount < 3 Then
@@ -455,7 +461,8 @@ TryAgainPOB:
 
                 RetryCount = RetryCount + 1
             Else
-                GoTo TryAgainPOB
+                RetryCount = RetryCount + 1
+                If RetryCount < 3 Then GoTo TryAgainPOB
             End If
 
             If BussinessArr.Count = 0 And RetryCount < 3 Then
@@ -495,7 +502,8 @@ TryAgainGstPract:
 
                 RetryCount = RetryCount + 1
             Else
-                GoTo TryAgainGstPract
+                RetryCount = RetryCount + 1
+                If RetryCount < 3 Then GoTo TryAgainGstPract
             End If
 
             If GstPractitionerArr.Count = 0 And RetryCount < 3 Then
@@ -522,7 +530,8 @@ TryAgainAuthSign:
                 Next
                 RetryCount = RetryCount + 1
             Else
-                GoTo TryAgainAuthSign
+                RetryCount = RetryCount + 1
+                If RetryCount < 3 Then GoTo TryAgainAuthSign
             End If
 
             If AuthSignatoryArr.Count = 0 And RetryCount < 3 Then
@@ -564,7 +573,8 @@ TryAgainOTHBussState:
                 Next
                 RetryCount = RetryCount + 1
             Else
-                GoTo TryAgainOTHBussState
+                RetryCount = RetryCount + 1
+                If RetryCount < 3 Then GoTo TryAgainOTHBussState
 
             End If
 
@@ -590,7 +600,8 @@ TryAgainOTHBussOutState:
                 Next
                 RetryCount = RetryCount + 1
             Else
-                GoTo TryAgainOTHBussOutState
+                RetryCount = RetryCount + 1
+                If RetryCount < 3 Then GoTo TryAgainOTHBussOutState
 
             End If
 
@@ -635,9 +646,11 @@ TryAgainOTHBussOutState:
             ' The list is flat cell text read three at a time as name, designation and mobile.
             ' Empty cells were dropped while collecting, so a blank cell shifts every later
             ' column. For example, with 7 items the reads start at 0, 3 and 6. At 6 only RepName
-            ' is set before the exception, so that row reuses Designation and Mobile from the
-            ' previous row.
+            ' is set before the exception, so that row leaves Designation and Mobile empty.
             For outerRetIndex = 0 To PCArr.Count - 1 Step 3
+                RepName = ""
+                Designation = ""
+                Mobile = ""
                 Try
 
                     RepName = PCArr.Item(outerRetIndex)
@@ -667,6 +680,9 @@ TryAgainOTHBussOutState:
             ' Same triple layout and short-tail behaviour as the practitioner grid, read from
             ' index 5.
             For outerRetIndex = 0 To PCArr.Count - 1 Step 3
+                RepName = ""
+                Designation = ""
+                Mobile = ""
                 Try
                     RepName = PCArr.Item(outerRetIndex)
                     Designation = PCArr.Item(outerRetIndex + 1)
@@ -695,9 +711,12 @@ TryAgainOTHBussOutState:
             Dim GSTID As String = ""
 
             dgBussiness.Rows.Clear()
-            ' Triples are state, business name and GSTIN, read from index 6. A short tail repeats
-            ' the previous row's values, as in the contact grids.
+            ' Triples are state, business name and GSTIN, read from index 6. A short tail leaves
+            ' the missing values empty, as in the contact grids.
             For outerRetIndex = 0 To PCArr.Count - 1 Step 3
+                StateName = ""
+                BussName = ""
+                GSTID = ""
                 Try
                     StateName = PCArr.Item(outerRetIndex)
                     BussName = PCArr.Item(outerRetIndex + 1)
@@ -727,6 +746,9 @@ TryAgainOTHBussOutState:
             dgBussiness.Rows.Clear()
             ' Same triple layout as the within-state grid, read from index 7.
             For outerRetIndex = 0 To PCArr.Count - 1 Step 3
+                StateName = ""
+                BussName = ""
+                GSTID = ""
                 Try
                     StateName = PCArr.Item(outerRetIndex)
                     BussName = PCArr.Item(outerRetIndex + 1)
