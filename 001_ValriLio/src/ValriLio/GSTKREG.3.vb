@@ -47,7 +47,6 @@ Partial Public Class GSTKREG
             DtFrom.Text = CStr(GetDateInEntryFormat(StDate, True))
             DtTo.Text = CStr(GetDateInEntryFormat(NdDate, True))
             CboOrdRepType.SelectedIndex = 0
-            MDISAcc.tStripNeMo.Text = LblTitle.Text
             ' In order mode, ChkGroup is reused as "Print Detail" and the stock-only option panels
             ' are hidden.
             If OrderRepFlag Then
@@ -59,6 +58,7 @@ Partial Public Class GSTKREG
                 PnlInout.Visible = False
                 PnlPurcPrice.Visible = False
             End If
+            MDISAcc.tStripNeMo.Text = LblTitle.Text
             MyBase.Show()
             TxtPartyNm.Focus()
         Catch ex As Exception
