@@ -226,7 +226,7 @@ Partial Public Class EBILLEntry
                 ' The export runs even if flagging the current row failed. An empty returned path means nothing is
                 ' opened.
                 s = EWayModule.EWBXlsExportDLL(ChkFlag, cmbQEBillType.SelectedIndex)
-                If s.Trim <> "" Then Shell(ExcelPath + " " + s, AppWinStyle.NormalFocus)
+                If s.Trim <> "" Then Shell("""" + ExcelPath + """ """ + s + """", AppWinStyle.NormalFocus)
                 Exit Sub
             End If
         Catch ex As Exception

@@ -52,7 +52,7 @@ REPORTPATH & "\" & Padl(CompanyID, 5, "0") & "_" & CmpGSTIN, FileIO.SearchOption
                 Case vbYes
                     Try
                         ' Any failure to start the spreadsheet program is ignored.
-                        Shell(ExcelPath & " " & REPORTPATH & "\" & Padl(CompanyID, 5, "0") & "_" & CmpGSTIN & "\" & a1, AppWinStyle.NormalFocus)
+                        Shell("""" & ExcelPath.Trim(""""c) & """ """ & REPORTPATH & "\" & Padl(CompanyID, 5, "0") & "_" & CmpGSTIN & "\" & a1 & """", AppWinStyle.NormalFocus)
                     Catch
                     End Try
                 Case vbNo
@@ -110,7 +110,7 @@ REPORTPATH & "\" & Padl(CompanyID, 5, "0") & "_" & CmpGSTIN, FileIO.SearchOption
         ' The party box is hidden on the IMPG tab, so any earlier party filter is dropped here.
         ' Otherwise it would keep narrowing the grid without showing.
         If XcurrBtn.Name = Btn2AIMPG.Name Then
-            TxtPartyHelp.Text = ""
+            TxtPartyHelp2A.Text = ""
             OutGSTINStr = ""
         End If
 
@@ -417,15 +417,19 @@ REPORTPATH & "\" & Padl(CompanyID, 5, "0") & "_" & CmpGSTIN, FileIO.SearchOption
     ''' GSTR2APERIOD. An error stops the loop; rows already updated stay changed.
     ''' </summary>
     Private Sub UpdtGSTR2BPeriod(ByVal xCmdStr As String)
+        Dim Cmd As OleDbCommand = Nothing
+        Dim reader As OleDbDataReader = Nothing
         Try
-            Dim Cmd As New OleDbCommand(xCmdStr, structY.Con)
-            Dim reader As OleDbDataReader
+            Cmd = New OleDbCommand(xCmdStr, structY.Con)
             reader = Cmd.ExecuteReader()
             While reader.Read
                 DBQuery(structY.Con, "UPDATE GSTR2BMAST SET GSTR2APERIOD='" & GetGSTRPeriodMMYYYY(reader.Item("CMONTH"), reader.Item("FINYEAR")) & "' WHERE TABID=" & reader.Item("tabid"), False, True, "")
             End While
             DisposeCmd(Cmd, reader, Nothing)
         Catch
+        Finally
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If Cmd IsNot Nothing Then Cmd.Dispose()
         End Try
     End Sub
 
