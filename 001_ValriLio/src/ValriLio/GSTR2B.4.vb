@@ -134,7 +134,7 @@ Partial Public Class GSTR2B
                 LblCGST.Text = Math.Round(GetValue(structY.Con, "Select Sum(TOTALCGST) FROM " & Mastertable & PrintretQuery, False), 2)
                 LblSGST.Text = Math.Round(GetValue(structY.Con, "Select Sum(TOTALSGST) FROM " & Mastertable & PrintretQuery, False), 2)
                 LblCESS.Text = Math.Round(GetValue(structY.Con, "Select Sum(TOTALCESS) FROM " & Mastertable & PrintretQuery, False), 2)
-                LblCount.Text = DgGrid.RowCount
+                LblCount.Text = If(pnlGrid.Visible = True, DgGrid.RowCount, Dg2A.RowCount)
             End If
         Catch
         End Try
