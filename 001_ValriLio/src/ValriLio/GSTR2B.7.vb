@@ -236,7 +236,7 @@ Partial Public Class GSTR2B
         CmbG1Period.SelectedIndex = 0
         CmbMatchentry.SelectedIndex = 0
         LblMatchentry.Visible = False
-        LblMatchentry.Visible = False
+        CmbMatchentry.Visible = False
         If CmbG1Period.Items.Count > 0 Then
             CmbG1Period.SelectedIndex = 0
         End If
@@ -330,10 +330,10 @@ Partial Public Class GSTR2B
                 LblCDType.Visible = False
                 cmbCDType.Visible = False
                 LblMatchentry.Visible = True
-                LblMatchentry.Visible = True
+                CmbMatchentry.Visible = True
             Case BtnCDNR.Name, BtnCDNRA.Name
                 LblMatchentry.Visible = True
-                LblMatchentry.Visible = True
+                CmbMatchentry.Visible = True
             Case BtnISD.Name, BtnISDA.Name
                 LblPos.Visible = False
                 CmbPos.Visible = False
