@@ -6,7 +6,8 @@ Partial Public Class GSTSetup
 
     Private Sub ShowRecord()
         ' Any exception in this block, such as a stored index outside a list's range or a value
-        ' that won't convert, silently skips every later assignment up to the end of the block.
+        ' that won't convert, skips every later assignment up to the end of the block and is
+        ' reported in a message.
         ' The settings after the block are each wrapped separately so one bad value does not hide
         ' the others.
         Try
@@ -443,7 +444,8 @@ Partial Public Class GSTSetup
             txtTIVNO.Text = GSetupArr(GTIVNO)
             chkJobExpRt.Checked = IIf(GSetupArr(GJOBRATE) = "Y", True, False)
             ChkUpdtRtPrt.Checked = IIf(GSetupArr(GUPDTRTTOPARTY) = "Y", True, False)
-        Catch
+        Catch ex As Exception
+            MsgBox("Some settings could not be shown: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
         ' From here each risky read has its own Try. The plain assignments that follow have none,
