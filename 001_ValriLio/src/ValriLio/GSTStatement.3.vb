@@ -4,8 +4,8 @@ Partial Module GSTStatement
 
     ''' <summary>
     ''' Returns an empty string when the list is empty or when anything fails, including a missing
-    ''' template file or a non-numeric cell. The error is swallowed, so that annexure is simply left
-    ''' out.
+    ''' template file or a non-numeric cell. The error is shown in a message, and that annexure is
+    ''' left out.
     ''' </summary>
     Private Function PrintAnnexure(xAnnxId As Integer, xAnnxDesc As String, xAnnxArr As ArrayList, Optional PrintAnxId As Integer = 1) As Object
         Dim strPrint As String = ""
@@ -72,7 +72,8 @@ Partial Module GSTStatement
                 xfld.Add(New Object() {"?ntot?", xAmt(8)})
                 strPrint = PrintReportArr(xfld, antxtstr)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox("Annexure " & xAnnxId & vbCrLf & ex.Message, MsgBoxStyle.Critical)
         End Try
         PrintAnnexure = strPrint
     End Function
