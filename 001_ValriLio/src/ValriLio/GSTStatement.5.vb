@@ -751,12 +751,13 @@ Partial Module GSTStatement
             Catch ex As Exception
                 MsgBox("ERRADV/" & Err.Description)
             End Try
+            For xMonth = 1 To GRepArr.Length - 1
             'TOTAL
             GRepArr(xMonth)(51) = GRepArr(xMonth)(6) + GRepArr(xMonth)(DOTTEDBORDERBOTTOM) _
                     + GRepArr(xMonth)(171) + GRepArr(xMonth)(161)
 
-            ' The totals run once, after all sections, because they read columns filled above.
-            ' They write to the slot in xMonth, which is 1 when a month was selected. Column 51
+            ' The totals run after all sections, because they read columns filled above.
+            ' They are worked out for every month slot; a selected month sits in slot 1. Column 51
             ' and columns 52 to 55 add sales, received advances, "S" notes and "P" notes.
             GRepArr(xMonth)(52) = GRepArr(xMonth)(7) + GRepArr(xMonth)(DOTTEDBORDERTOP) _
                     + GRepArr(xMonth)(172) + GRepArr(xMonth)(162)
@@ -803,6 +804,7 @@ Partial Module GSTStatement
             GRepArr(xMonth)(33) = GRepArr(xMonth)(53) + GRepArr(xMonth)(193) - GRepArr(xMonth)(188)
             GRepArr(xMonth)(34) = GRepArr(xMonth)(54) + GRepArr(xMonth)(194) - GRepArr(xMonth)(189)
             GRepArr(xMonth)(35) = GRepArr(xMonth)(55) + GRepArr(xMonth)(195) - GRepArr(xMonth)(190)
+            Next
         Catch ez As Exception
             ' An error outside the section blocks, including in the totals, shows only the
             ' message, and the columns already filled stay as they are.
