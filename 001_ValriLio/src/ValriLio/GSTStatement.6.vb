@@ -13,8 +13,9 @@ Partial Module GSTStatement
             Next
         Catch ex As Exception
             MsgBox(Err.Description)
+            Throw
         End Try
-        ' After an error, this returns the partial sum reached so far.
+        ' After an error, the exception is passed on to the caller instead of a partial sum.
         Return Adlamt
     End Function
 
