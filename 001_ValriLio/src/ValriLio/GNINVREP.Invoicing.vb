@@ -95,6 +95,8 @@ ByVal fname As String, Optional ByVal BGcolor As String = "", Optional ByVal Bol
         End If
         MyPrint += " style='padding-left:3pt;padding-right:1.0pt'"
         ' The agency reports pass no border code (0), so no border style is written.
+        ' The style attributes written above sit side by side; join them into one attribute.
+        MyPrint = MyPrint.Replace("' style='", ";")
         If Height > 0 Then
             ' Height is written as a percentage, unlike the pixel height used on the tr.
             MyPrint += " height=" + Height.ToString + "%"

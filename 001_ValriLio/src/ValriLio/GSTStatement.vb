@@ -257,6 +257,8 @@ ByVal fname As String, Optional ByVal BGcolor As String = "", Optional ByVal Bol
             Case BORDERTOPRIGHT
                 MyPrint += " style='border-top:1.0pt solid windowtext; border-right:1.0pt solid windowtext'"
         End Select
+        ' The style attributes written above sit side by side; join them into one attribute.
+        MyPrint = MyPrint.Replace("' style='", ";")
         If Height > 0 Then
             ' Height is written as a percentage, unlike the pixel height used on the tr.
             MyPrint += " height=" + Height.ToString + "%"
