@@ -324,25 +324,25 @@ Partial Public Class GSubGoods
                 DisposeCmd(cmd, dr)
             End If
 
-            ' Unlike the check box handlers, this ignores the Qty/Value/All choice, so these
-            ' columns can show in value mode.
+            ' As in the check box handlers, these columns show only when a quantity mode is
+            ' chosen.
             For i = 1 To 10
-                If ChkCCl.Checked Then
+                If ChkCCl.Checked And (RdQty.Checked Or RdQVAll.Checked) Then
                     DGrdLst.Columns("DgQ" & i & "CL").Visible = Not HideFlag(i)
                 Else
                     DGrdLst.Columns("DgQ" & i & "CL").Visible = False
                 End If
-                If ChkCOp.Checked Then
+                If ChkCOp.Checked And (RdQty.Checked Or RdQVAll.Checked) Then
                     DGrdLst.Columns("DgQ" & i & "OP").Visible = Not HideFlag(i)
                 Else
                     DGrdLst.Columns("DgQ" & i & "OP").Visible = False
                 End If
-                If ChkCPs.Checked Then
+                If ChkCPs.Checked And (RdQty.Checked Or RdQVAll.Checked) Then
                     DGrdLst.Columns("DgQ" & i & "P").Visible = Not HideFlag(i)
                 Else
                     DGrdLst.Columns("DgQ" & i & "P").Visible = False
                 End If
-                If ChkCSl.Checked Then
+                If ChkCSl.Checked And (RdQty.Checked Or RdQVAll.Checked) Then
                     DGrdLst.Columns("DgQ" & i & "S").Visible = Not HideFlag(i)
                 Else
                     DGrdLst.Columns("DgQ" & i & "S").Visible = False
