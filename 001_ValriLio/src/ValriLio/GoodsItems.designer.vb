@@ -982,7 +982,6 @@ Partial Class GoodsItems
         'rdWorkInPrc
         '
         Me.rdWorkInPrc.AutoSize = True
-        Me.rdWorkInPrc.Checked = True
         Me.rdWorkInPrc.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rdWorkInPrc.Location = New System.Drawing.Point(342, 4)
         Me.rdWorkInPrc.Name = "rdWorkInPrc"
