@@ -109,12 +109,12 @@ Partial Public Class ImpExcel
                         ' HIDEFLAG 1 rows get a LemonChiffon background, which replaces the Azure
                         ' posted colour.
                         If Val(DgXlsBank.Rows.Item(xRowNo).Cells(DgHideFlag.Name).Value) = 1 Then
-                            DgXlsBank.Rows.Item(xRowNo).DefaultCellStyle.BackColor = Color.LemonChiffon
                             If DgXlsBank.Rows.Item(xRowNo).DefaultCellStyle.BackColor = Color.Azure Then
                                 DgXlsBank.Rows.Item(xRowNo).DefaultCellStyle.ForeColor = Color.DarkGreen
                             Else
                                 DgXlsBank.Rows.Item(xRowNo).DefaultCellStyle.ForeColor = Color.Red
                             End If
+                            DgXlsBank.Rows.Item(xRowNo).DefaultCellStyle.BackColor = Color.LemonChiffon
                         End If
                     Catch : End Try
                     ' The index still advances when filling a row fails, so it stays aligned with
@@ -148,6 +148,7 @@ Partial Public Class ImpExcel
         Dim xRecordExist As Boolean = False
         Dim FromOk As Boolean = True
         Dim xErrStr As String = ""
+        Dim xSkipStr As String = ""
         Dim xTrnsType As Integer
         Dim xFields(15) As Object
         Dim xTRecCNT As Integer = 0
@@ -164,7 +165,10 @@ Partial Public Class ImpExcel
 
                     If transid Then xErrStr = xErrStr & "TRANSACTION ID '" & DgXlsBank.Rows(xRowNo).Cells(DgNAME.Name).Value.ToString.Trim & "' is already available !" & vbNewLine
 
+                    If Not IsNumeric(DgXlsBank.Rows(xRowNo).Cells(DgAmount.Name).Value) Then xErrStr = xErrStr & "AMOUNT of TRANSACTION ID '" & DgXlsBank.Rows(xRowNo).Cells(DgTransId.Name).Value.ToString.Trim & "' is not valid !" & vbNewLine
+
                     If Not xErrStr = "" Then FromOk = False
+                    xSkipStr = xSkipStr & xErrStr
 
                     If FromOk Then
                         xTRecCNT = xTRecCNT + 1
@@ -240,10 +244,11 @@ Partial Public Class ImpExcel
             End If
         Next
         UpdtDBNullField(structY.Con, "BBOOK", "")
-        ' The grid reloads only if something was posted. The message below shows even when nothing
-        ' was.
+        ' The grid reloads only if something was posted. The success message below shows even when
+        ' nothing was, unless marked rows were skipped; skipped rows are listed separately.
         If xTRecCNT > 0 Then FillGrid()
-        MsgBox("Bank Records are imported successfully ...", MsgBoxStyle.Information)
+        If xTRecCNT > 0 OrElse xSkipStr = "" Then MsgBox("Bank Records are imported successfully ...", MsgBoxStyle.Information)
+        If Not xSkipStr = "" Then MsgBox(xSkipStr, MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
