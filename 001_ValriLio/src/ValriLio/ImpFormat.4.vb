@@ -121,7 +121,7 @@ Partial Public Class ImpFormat
         Else
             ChkAmt.Text = "DEBIT AMOUNT"
             chkCrAmt.Enabled = True
-            txtCredit.Enabled = True
+            txtCredit.Enabled = chkCrAmt.Checked
         End If
     End Sub
     Private Sub chkCrAmt_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkCrAmt.CheckedChanged
@@ -295,12 +295,12 @@ Partial Public Class ImpFormat
             ' gives customer.
             dlg.FileName = IIf(iOptFlag = "G", "GSTGOODS.xls", IIf(iOptFlag = "S", "SUPPLIER.xls", IIf(iOptFlag = "C", "CUSTOMER.xls", "")))
             ' Any result except Cancel copies the file, overwriting the target. Copy errors are
-            ' ignored.
+            ' reported.
             If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.Cancel Then
                 My.Computer.FileSystem.CopyFile(BLANKXLSPATH & "\" & IIf(iOptFlag = "G", "GSTGOODS.xls", IIf(iOptFlag = "S", "SUPPLIER.xls", IIf(iOptFlag = "C", "CUSTOMER.xls", ""))), dlg.FileName, True)
             End If
         Catch ex As Exception
-
+            MsgBox(Err.Description)
         End Try
     End Sub
 End Class
