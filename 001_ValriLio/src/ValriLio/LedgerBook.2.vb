@@ -168,7 +168,7 @@ Partial Public Class LedgerBook
                     LblCredit.TextAlign = ContentAlignment.MiddleLeft
                 End If
                 ' A zero balance is labelled "cr", because only values above zero get "db".
-                LblDebit.Text = "Opening Balance : " & TranArr(3) & IIf(TranArr(3) > 0, "db", "cr")
+                LblDebit.Text = "Opening Balance : " & Math.Abs(TranArr(3)) & IIf(TranArr(3) > 0, "db", "cr")
                 LblCredit.Text = "Closing Balance : " & Math.Abs(TranArr(1) - TranArr(2)) & IIf(TranArr(1) - TranArr(2) > 0, "db", "cr")
                 Dim mDb As Object = RkArr(Transactions.DEBIT).Clone
                 For d1 As Int32 = 0 To RkArr(Transactions.CREDIT).Count - 1
