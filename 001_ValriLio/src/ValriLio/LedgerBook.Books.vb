@@ -297,7 +297,7 @@ Partial Public Class LedgerBook
             Dim xDr As OleDbDataReader = xCmd.ExecuteReader
             While xDr.Read
                 Dim xCol As Integer = IIf(xDr("Amount") > 0, DEBIT, CREDIT)
-                ClubArr(xCol).Add(New Object() {Nothing, xDr("CrAcc"), xDr("Date"), xDr("Amount"), xDr("RefNo"), xDr("Remark"), xDr("Link"), xDr("EntType"),
+                ClubArr(xCol).Add(New Object() {Nothing, xDr("CrAcc"), xDr("Date"), Math.Abs(xDr("Amount")), xDr("RefNo"), xDr("Remark"), xDr("Link"), xDr("EntType"),
                                    GetValueP(xDb.Con, "SELECT PARTYNM FROM BALANCE WHERE SRNO = ?", xDr("CrAcc")), xNick})
                 ClubArr(IIf(xCol = DEBIT, 3, 4)) += Math.Abs(xDr("Amount"))
                 TranArr(IIf(xCol = DEBIT, 1, 2)) += Math.Abs(xDr("Amount"))

@@ -105,7 +105,7 @@ Partial Public Class LedgerBook
             xRow = RkArr(xAcCol).Count - 1
             RkArr(xAcCol)(xRow)(1) = DrLedg("CrAcc")
             RkArr(xAcCol)(xRow)(2) = DrLedg("Date")
-            RkArr(xAcCol)(xRow)(3) = DrLedg("Amount")
+            RkArr(xAcCol)(xRow)(3) = Math.Abs(DrLedg("Amount"))
             RkArr(xAcCol)(xRow)(4) = DrLedg("RefNo")
             RkArr(xAcCol)(xRow)(5) = DrLedg("Remark")
             RkArr(xAcCol)(xRow)(6) = DrLedg("Link")
