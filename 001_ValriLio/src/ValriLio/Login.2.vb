@@ -157,16 +157,21 @@ Partial Public Class Login
         If Not My.Computer.FileSystem.FileExists(DATAPATH & "\PrnFile.mdb") Then CopyFileTo(eSUPPORTPATH & "\PrnFile.mdb", DATAPATH & "\PrnFile.mdb", True, True)
         If Not My.Computer.FileSystem.FileExists(DATAPATH & "\LANDET.mdb") Then CopyFileTo(eSUPPORTPATH & "\LANDET.mdb", DATAPATH & "\LANDET.mdb", False, False)
         If Not My.Computer.FileSystem.FileExists(DATAPATH & "\GSMASTERS.MDB") Then CopyFileTo(eSUPPORTPATH & "\GSMASTERS.MDB", DATAPATH & "\GSMASTERS.MDB", True, False)
+        Dim CQOpen As Boolean = False
         Try
             If My.Computer.FileSystem.FileExists(DATAPATH & "\GSMASTERS.MDB") Then
                 structCQ.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\GSMASTERS.mdb")
+                ' OpenConnection drops its own error; opening again here brings it to the Catch below.
+                If structCQ.Con.State <> ConnectionState.Open Then structCQ.Con.Open()
+                CQOpen = True
             Else
                 structCQ = Nothing
             End If
         Catch ex As Exception
+            MsgBox(ex.Message & "-" & DATAPATH & "\GSMASTERS.MDB", MsgBoxStyle.Information)
         End Try
 
-        If Not My.Computer.FileSystem.FileExists(MAINUPDTPATH & "\UpdtGlbRSum24_1.txt") Then
+        If CQOpen AndAlso Not My.Computer.FileSystem.FileExists(MAINUPDTPATH & "\UpdtGlbRSum24_1.txt") Then
             Dim SQLQuery As String = ""
             SQLQuery = "CREATE TABLE GRETURN (TABID NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,ASSTYPE NUMBER,ASSNAME TEXT,GSTNO TEXT,STATE TEXT,CMONTH NUMBER,"
             SQLQuery &= "GRETSTATUS1 TEXT,GRETSTATUS3B TEXT,D1 NUMBER,D1STR TEXT,D3B NUMBER,D3BSTR TEXT,"
@@ -177,7 +182,7 @@ Partial Public Class Login
                 My.Computer.FileSystem.WriteAllText(MAINUPDTPATH & "\UpdtGlbRSum24_1.txt", "", False)
             End If
         End If
-        If Not My.Computer.FileSystem.FileExists(MAINUPDTPATH & "\UpdtDueDt24_1.txt") Then
+        If CQOpen AndAlso Not My.Computer.FileSystem.FileExists(MAINUPDTPATH & "\UpdtDueDt24_1.txt") Then
             Dim SQLQuery As String = ""
             SQLQuery = "CREATE TABLE AMASTER (TABID NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,ASSTYPEID NUMBER,ASSNAME TEXT,GSTNO TEXT,STATE TEXT,RETFLAGQ1 TEXT,RETFLAGQ2 TEXT,RETFLAGQ3 TEXT,RETFLAGQ4 TEXT,AUDITYN TEXT,ANNUALYN TEXT,"
             SQLQuery &= "G1DT1 NUMBER,G1DT2 NUMBER,G1DT3 NUMBER,G1DT4 NUMBER,G1DT5 NUMBER,G1DT6 NUMBER,G1DT7 NUMBER,G1DT8 NUMBER,G1DT9 NUMBER,G1DT10 NUMBER,G1DT11 NUMBER,G1DT12 NUMBER,"
@@ -191,13 +196,13 @@ Partial Public Class Login
             DBQuery(structCQ.Con, "ALTER TABLE AMASTER ADD COLUMN RETFLAG TEXT", False, True, "")
             My.Computer.FileSystem.WriteAllText(MAINUPDTPATH & "\UpdtDueDt24_1.txt", "", False)
         End If
-        If Not My.Computer.FileSystem.FileExists(MAINUPDTPATH & "RETDET1.txt") Then
+        If CQOpen AndAlso Not My.Computer.FileSystem.FileExists(MAINUPDTPATH & "RETDET1.txt") Then
             DBQuery(structCQ.Con, "CREATE TABLE RETURNDET (TabId NUMBER PRIMARY KEY,AssId NUMBER,AssNm TEXT,AssFlNo TEXT,AssTy TEXT,AssPAN TEXT,TaxAmt NUMBER,FileStatus NUMBER,RetDueDt DATE,RetMethod NUMBER,RetType NUMBER,DigSign NUMBER,RetDt DATE,RetAckNo TEXT,ESubmt NUMBER,EDueDt DATE,ERetDt DATE,ERefNo TEXT,PrevSubDt DATE,PrevRecNo TEXT,RefAmt NUMBER,RefDt DATE,Refund NUMBER,RecAmt NUMBER,IntRecAmt NUMBER,Rem1 TEXT,RetPlace TEXT,Int234Mnul NUMBER,Amt234A NUMBER,Amt234B NUMBER,Amt234C NUMBER,DueDtTy NUMBER,TRPIdNo TEXT,TRPName TEXT,TRPAmt NUMBER,HwRtFiled NUMBER,FBTFiled NUMBER,AssWard TEXT,SelfPenl NUMBER,SelfOth NUMBER,RetSubDt DATE,ITRNO TEXT,IS44ADINT234 NUMBER,RetThrough NUMBER,RetDueDtT TEXT,RetSubDtT TEXT,GrpNm TEXT,EDueDtT TEXT,ERetDtT TEXT,PrevSubDtT TEXT,RefDtT TEXT,FileStatusT TEXT,RetThroughT TEXT,RetMethodT TEXT,RetTypeT TEXT,DigSignT TEXT,Colorid NUMBER,Assdob TEXT,SelCol YESNO,RetDueDt1 TEXT,RetDt1 TEXT,EDueDt1 TEXT,ERetDt1 TEXT,PrevSubDt1 TEXT,RefDt1 TEXT,RetSubDt1 TEXT,CPCNO TEXT,Amt234F NUMBER,ISRETHIST TEXT,IS26ASDATA TEXT,IS26ASPDF TEXT,IS26AIMP TEXT,ISPROFILE TEXT,ISITRPDF TEXT,ISXML TEXT,ISRHDT TEXT,IS26ASDT TEXT,RPRINAMT NUMBER,ISAISJSON TEXT,ISAISPDF TEXT,ISAISSDT TEXT,ISAISIMP TEXT,ADTYN TEXT,RWSTATUS TEXT,usrNm TEXT,usrId NUMBER)", False, True, "")
             DBQuery(structCQ.Con, "ALTER TABLE RETURNDET ADD COLUMN CYEAR NUMBER", False, True, "")
             My.Computer.FileSystem.WriteAllText(MAINUPDTPATH & "RETDET1.txt", "", False)
         End If
         'ATAX1
-        If Not My.Computer.FileSystem.FileExists(MAINUPDTPATH & "ATAX1.txt") Then
+        If CQOpen AndAlso Not My.Computer.FileSystem.FileExists(MAINUPDTPATH & "ATAX1.txt") Then
             DBQuery(structCQ.Con, "CREATE TABLE ATAX(tabid NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,tds16 NUMBER,tds16a NUMBER,tcs27d NUMBER,tottds NUMBER,u1506 NUMBER,u1509 NUMBER,u1512 NUMBER,u1503 NUMBER,u3103 NUMBER,uTotAtx NUMBER,presat NUMBER,satpaid NUMBER,dtSAT DATE,chalyn TEXT,sbank TEXT,sbsr TEXT,schl TEXT,SelfInt NUMBER,SelfPenl NUMBER,SelfOth NUMBER,ChqNo TEXT,ChqDt DATE,DrwnBnk TEXT,Sbranch TEXT,TDS26QB NUMBER,IsClubbed16 NUMBER,IsClubbed16A NUMBER,IsClubbed27D NUMBER,IsClubbed26QB NUMBER,dtSAT1 TEXT,ChqDt1 TEXT)", False, True, "")
             DBQuery(structCQ.Con, "CREATE TABLE TDSDET(tabid NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,type NUMBER,NAME TEXT,addr TEXT,ct TEXT,state TEXT,pcode TEXT,tan TEXT,tcn TEXT,dtpay DATE,a1 NUMBER,a2 NUMBER,a3 NUMBER,a4 NUMBER,a5 NUMBER,eid NUMBER,AdvChqNo TEXT,AdvChqDt DATE,AdvDrwnBnk TEXT,IntOth NUMBER,UTN TEXT,DEDYEAR NUMBER,ISBF TEXT,S44AD TEXT,HeadInc NUMBER,TCRTYPE TEXT,SPAN TEXT,TAADHARNO TEXT,TAADHARNOOTH TEXT,dtpay1 TEXT,AdvChqDt1 TEXT)", False, True, "")
             DBQuery(structCQ.Con, "CREATE TABLE TISAISMast(tabid NUMBER PRIMARY KEY,CYEAR NUMBER,ASSID NUMBER,TAFlag NUMBER,OptFlag NUMBER,InfCode TEXT,InfCate TEXT,InfCateCd TEXT,InfSrc TEXT,InfDesc TEXT,ICount NUMBER,ProcVal NUMBER,DeriVal NUMBER,N1 NUMBER,N2 NUMBER,N3 NUMBER,N4 NUMBER,N5 NUMBER,T1 TEXT,T2 TEXT,T3 TEXT,T4 TEXT,T5 TEXT)", False, True, "")
