@@ -115,6 +115,10 @@ Partial Public Class Login
                 Dim con As OleDbConnection = Nothing
                 DisposeCmd(selcmd, rd, con)
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                PnlPassword.Visible = False
+                pnlLogin.Enabled = True
+                Exit Sub
             End Try
 
             If APasswd.Trim <> "" Then
@@ -149,6 +153,7 @@ Partial Public Class Login
             Dim IsBackupTaken As Boolean = False
             If IsGARROLINAccountant = True Then
                 Me.Close()
+                Exit Sub
             End If
             If BackupOption > 0 Then
                 If BackupOption = 1 Then
