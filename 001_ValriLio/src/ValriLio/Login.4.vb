@@ -18,10 +18,11 @@ Partial Public Class Login
 
     Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
 
-        Dim _MSMEVerNumber As String = "", _isVersionOK As Boolean = False
+        Dim _MSMEVerNumber As String = "", _isVersionOK As Boolean = False, _isVerReadOK As Boolean = True
         Try
             If My.Computer.FileSystem.FileExists(LanFilePath + "\ADATA\" + MSMEVerFile) Then _MSMEVerNumber = My.Computer.FileSystem.ReadAllText(LanFilePath + "\ADATA\" + MSMEVerFile).Replace(vbCrLf, "").Trim
         Catch ex As Exception
+            _isVerReadOK = False
         End Try
 
         Try
@@ -39,7 +40,7 @@ Partial Public Class Login
 
                 End If
             End If
-            If CreateDB.SoftVerNumber <> _MSMEVerNumber Then
+            If _isVerReadOK AndAlso CreateDB.SoftVerNumber <> _MSMEVerNumber Then
                 Dim _str As String = "", JJJJ As Integer = 0
                 For JJJJ = 0 To 150
                     _str = _str + vbCrLf
