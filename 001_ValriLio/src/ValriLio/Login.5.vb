@@ -41,9 +41,9 @@ Partial Public Class Login
         ' version.
         If MainPC Then
             If SoftVerNumber = eNetVerNumber Then
-                My.Computer.FileSystem.WriteAllText(FileName, SoftVerNumber, False)
+                My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\" & FileName, SoftVerNumber, False)
                 Try
-                    If My.Computer.FileSystem.FileExists(FileName) Then
+                    If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\" & FileName) Then
                         Dim NetOn As Boolean = False
                         Dim wreq As System.Net.WebRequest
                         ' A successful request means the file is already on the server, so nothing
@@ -53,16 +53,18 @@ Partial Public Class Login
                         Try
                             Dim wres As System.Net.WebResponse
                             wres = wreq.GetResponse()
+                            wres.Close()
                             NetOn = True
                         Catch ex As System.Net.WebException     'error in http request
                             Dim wres As System.Net.WebResponse = CType(ex.Response, System.Net.WebResponse)
+                            If wres IsNot Nothing Then wres.Close()
                             NetOn = False
                         End Try
                         If NetOn = False Then
                             Try
-                                ' The upload reads from the application folder, so the relative
-                                ' name written above must resolve there. The timeout is 1,000,000
-                                ' ms, about 16.7 minutes. Failures are swallowed.
+                                ' The file written above in the application folder is uploaded.
+                                ' The timeout is 1,000,000 ms, about 16.7 minutes. Failures are
+                                ' swallowed.
                                 My.Computer.Network.UploadFile(My.Application.Info.DirectoryPath & "\" & FileName, "ftp://vendorweb.example/EACC/" & MainFol & "/" & FileName, "FTP_USER", "FTP_PASSWORD", False, 1000000, FileIO.UICancelOption.DoNothing)
                             Catch
                             End Try
@@ -89,9 +91,11 @@ Partial Public Class Login
                                 Try
                                     Dim wres As System.Net.WebResponse
                                     wres = wreq.GetResponse()
+                                    wres.Close()
                                     NetOn = True
                                 Catch ex As System.Net.WebException     'error in http request
                                     Dim wres As System.Net.WebResponse = CType(ex.Response, System.Net.WebResponse)
+                                    If wres IsNot Nothing Then wres.Close()
                                     NetOn = False
                                 End Try
                                 If NetOn = False Then ''''' Not Found
@@ -131,9 +135,11 @@ Partial Public Class Login
                                 Try
                                     Dim wres As System.Net.WebResponse
                                     wres = wreq.GetResponse()
+                                    wres.Close()
                                     NetOn = True
                                 Catch ex As System.Net.WebException     'error in http request
                                     Dim wres As System.Net.WebResponse = CType(ex.Response, System.Net.WebResponse)
+                                    If wres IsNot Nothing Then wres.Close()
                                     NetOn = False
                                 End Try
                                 If NetOn = False Then ''''' Not Found
@@ -218,6 +224,7 @@ Partial Public Class Login
                 If ID = 0 Then
                     Dim DBC As New MyDatabase
                     DBC.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & eSUPPORTPATH & "\GSMASTERS.mdb")
+                    Try
                     DBC.Cmd = New OleDb.OleDbCommand("SELECT * FROM CHQTEMPMAST WHERE TEMPLATENAME=?", DBC.Con)
                     DBC.Cmd.Parameters.AddWithValue("?", Tempname)
                     DBC.Dr = DBC.Cmd.ExecuteReader
@@ -295,7 +302,9 @@ Partial Public Class Login
                         Catch
                         End Try
                     End If
+                    Finally
                     DBC.DisposeConnection(DBC)
+                    End Try
                 End If
             End If
 
