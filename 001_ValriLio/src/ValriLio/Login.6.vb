@@ -19,8 +19,8 @@ Partial Public Class Login
         ' NULL in a newly added column, and the UPDATEs replace those NULLs with defaults.
         If My.Computer.FileSystem.FileExists(UPDTPATH & "\UpdtN6.txt") = False Then
             DBQuery(structM.Con, "ALTER TABLE Company ADD COLUMN STATE TEXT, STATECODE TEXT", , True)
-            DBQuery(structM.Con, "UPDATE BALANCE SET STATE='' WHERE ISNULL(STATE)", , True)
-            DBQuery(structM.Con, "UPDATE BALANCE SET STATECODE='' WHERE ISNULL(STATECODE)", , True)
+            DBQuery(structM.Con, "UPDATE Company SET STATE='' WHERE ISNULL(STATE)", , True)
+            DBQuery(structM.Con, "UPDATE Company SET STATECODE='' WHERE ISNULL(STATECODE)", , True)
             My.Computer.FileSystem.WriteAllText(UPDTPATH & "\UpdtN6.txt", "", False)
         End If
         If My.Computer.FileSystem.FileExists(UPDTPATH & "\UpdtN7.txt") = False Then
