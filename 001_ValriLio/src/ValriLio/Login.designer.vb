@@ -751,7 +751,7 @@ Partial Class Login
         Me.TxtSelPath.InActiveFont = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtSelPath.InActiveForeColor = System.Drawing.Color.Black
         Me.TxtSelPath.Location = New System.Drawing.Point(99, 15)
-        Me.TxtSelPath.MaxLength = 10
+        Me.TxtSelPath.MaxLength = 260
         Me.TxtSelPath.MaxValue = 25.0R
         Me.TxtSelPath.MinValue = 0R
         Me.TxtSelPath.myFlag = mySWTOOL.melraRel.myTextbox1.MyTextbox.myFlag1._All
