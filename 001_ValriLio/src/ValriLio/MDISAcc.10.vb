@@ -41,7 +41,7 @@ Partial Public Class MDISAcc
         End If
         ' When the grid is not party-wise, its description column holds the format name that
         ' GPurcSale should filter on.
-        If Mid(Me.BtnGSInvDet.Tag, 2, 1) <> "P" Then
+        If Mid(Me.BtnGSInvDet.Tag, 2, 1) <> "P" AndAlso IsNothing(DgGSDet.CurrentRow) = False Then
             My.Forms.GPurcSale.CboFExFormat.Text = DgGSDet.CurrentRow.Cells(DgGSDescr.Name).Value
         End If
     End Sub
