@@ -73,19 +73,19 @@ Module OnLineITPara
             ' Each path file overrides its default only if it can be read. Errors keep the
             ' default.
             If My.Computer.FileSystem.FileExists(EXEPATH & "\pdfpath.txt") Then
-                xPDFPath = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\pdfpath.txt")
+                xPDFPath = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\pdfpath.txt").Trim()
             End If
         Catch
         End Try
         Try
             If My.Computer.FileSystem.FileExists(EXEPATH & "\wpath.txt") Then
-                xExcelPath = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\wpath.txt")
+                xExcelPath = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\wpath.txt").Trim()
             End If
         Catch
         End Try
         Try
             If My.Computer.FileSystem.FileExists(EXEPATH & "\htmlpath.txt") Then
-                xRPADIRPath = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\htmlpath.txt")
+                xRPADIRPath = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\htmlpath.txt").Trim()
             End If
         Catch
         End Try
@@ -238,7 +238,7 @@ Module OnLineITPara
                         ' file is shown once and not remembered.
                         If My.Computer.FileSystem.FileExists(xLFileName) Then
                             Dim xStr1 As String = My.Computer.FileSystem.ReadAllText(xLFileName)
-                            Dim xSpStr1() As String = xStr1.Split(Chr(13))
+                            Dim xSpStr1() As String = xStr1.Replace(vbLf, "").Split(Chr(13))
                             xDt = IIf(xFlag = 1, "TISPDF,Y,", "AISPDF,Y,")
                             xDt &= oFDateArr(xCnt).Trim & ","
                             xDt &= oFTimeArr(xCnt).Trim & ","
@@ -249,10 +249,10 @@ Module OnLineITPara
                                 xSpStr1(OTISJSONPATH) = xDt
                             End If
 
-                            ' The file is truncated first and each row is then appended with CRLF.
+                            ' The file is truncated first and each row is then appended, separated by CRLF.
                             My.Computer.FileSystem.WriteAllText(xLFileName, "", False)
                             For xXCnt As Integer = 0 To xSpStr1.Length - 1
-                                My.Computer.FileSystem.WriteAllText(xLFileName, xSpStr1(xXCnt) & vbCrLf, True)
+                                My.Computer.FileSystem.WriteAllText(xLFileName, xSpStr1(xXCnt) & If(xXCnt < xSpStr1.Length - 1, vbCrLf, ""), True)
                             Next
                         End If
                     Catch
@@ -494,8 +494,8 @@ CRLF:
             Catch
             End Try
         End If
-        ' Always returns True, whether the client row was found or not.
-        Return True
+        ' Returns True only when the client row was found and read.
+        Return IsDataFound
     End Function
 
     Public Function ExtractAISJson(ByVal AISFilePath As String, Optional ByVal xPassFile As String = "", Optional ByVal xTitleStr As String = "") As String
