@@ -24,6 +24,7 @@ Partial Public Class Party
                     If My.Computer.FileSystem.FileExists(DATAPATH & "\" & structM.Dr("SRNO") & "\ACCDATA.mdb") Then
                         mdb.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\" & structM.Dr("SRNO") & "\ACCDATA.mdb;Jet OLEDB:Database Password=" & MstrPswd)
                         Dim cmdDB As New MyDatabase
+                        Try
                         DBQuery(mdb.Con, "ALTER TABLE PARTY ADD COLUMN PCODE NUMBER", False, True, "")  'ONLY FIRST TIME
                         If blnFlag = False And ModifyFlag = False Then
                             ' New accounts only: a highest PCODE of 41 gives 42, and setting
@@ -35,10 +36,13 @@ Partial Public Class Party
                         If txtPCode.Value > 0 Then pID = Val(GetValue(mdb.Con, "SELECT SRNO FROM Party WHERE PCODE = " & txtPCode.Value & " AND NAME='" & TxtAccNAME.Text.Trim.Replace("'", "''") & "'", False))
                         If My.Computer.FileSystem.FileExists(DATAPATH & "\" & structM.Dr("SRNO") & "\" & CurrYear & "\ACCYEAR.mdb") Then cmdDB.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\" & structM.Dr("SRNO") & "\" & CurrYear & "\ACCYEAR.mdb;Jet OLEDB:Database Password=" & MstrPswd)
                         SavePartyRecord(mdb.Con, cmdDB.Con, pID)
+                        Finally
                         mdb.DisposeConnection(mdb)
                         cmdDB.DisposeConnection(cmdDB)
+                        End Try
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox("Party record could not be saved for company " & structM.Dr("SRNO") & ": " & ex.Message, MsgBoxStyle.Exclamation)
                 End Try
             End While
             DisposeCmd(structM.Cmd, structM.Dr, Nothing)
