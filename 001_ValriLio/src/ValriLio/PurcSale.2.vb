@@ -75,7 +75,7 @@ Partial Public Class PurcSale
                         GstTool.MyGetDayDiff(pDr("Due"), Tool.DateTodayStr, True)
                     End If
                     DGrdLst.Rows(i).Cells(DgDUE.Name).Value = DtDue.SetDateInShowFormat(pDr("Due"), True)
-                    DGrdLst.Rows(i).Cells(DgCHDATE.Name).Value = DtCHDATE.SetDateInShowFormat(CStr(pDr("ChDate")), True)
+                    DGrdLst.Rows(i).Cells(DgCHDATE.Name).Value = If(IsDBNull(pDr("ChDate")), "", DtCHDATE.SetDateInShowFormat(CStr(pDr("ChDate")), True))
                     DGrdLst.Rows(i).Cells(DgCHNO.Name).Value = pDr("ChNo")
                     DGrdLst.Rows(i).Cells(DgDELTHRU.Name).Value = pDr("DelThru")
                     DGrdLst.Rows(i).Cells(DgDELREF.Name).Value = pDr("DelRef")
@@ -176,6 +176,7 @@ Partial Public Class PurcSale
                 End Try
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         ' Cmd is set only when this method ran its own query. A reader passed in by FillGrid stays
         ' with the caller, which closes it and refreshes the buttons itself.
