@@ -76,9 +76,9 @@ Partial Public Class PurcSale
             ' saved as 0.
             DBQuery(structY.Con, "UPDATE " & PSTbName & " SET [RNDTYPE] = " & cboRndType.SelectedIndex & " WHERE [SRNO] = " & PSTabID, True, True, "")
             DBQuery(structY.Con, "UPDATE " & PSTbName & " SET [S9] = " & txtKCRt.Value() & ", [S10] = " & txtKC.Value() & " WHERE [SRNO] = " & PSTabID, True, True, "")
-            DBQuery(structY.Con, "UPDATE SALE SET OPTFLAG = 0 WHERE [SRNO] = " & PSTabID, False, True, "")
-            DBQuery(structY.Con, "UPDATE SALE SET BPREFIX = '" & Replace(txtPrefix.Text, "'", "''") & "', BPOSTFIX='" & Replace(txtPostfix.Text, "'", "''") & "', PRNBILLNO ='" & Replace(txtPrefix.Text.Trim & TxtBILL.Text & txtPostfix.Text.Trim, "'", "''") & "' WHERE [SRNO] = " & PSTabID, False, True, "")
             If OptionFlag = T_SALES Then
+                DBQuery(structY.Con, "UPDATE SALE SET OPTFLAG = 0 WHERE [SRNO] = " & PSTabID, False, True, "")
+                DBQuery(structY.Con, "UPDATE SALE SET BPREFIX = '" & Replace(txtPrefix.Text, "'", "''") & "', BPOSTFIX='" & Replace(txtPostfix.Text, "'", "''") & "', PRNBILLNO ='" & Replace(txtPrefix.Text.Trim & TxtBILL.Text & txtPostfix.Text.Trim, "'", "''") & "' WHERE [SRNO] = " & PSTabID, False, True, "")
                 ' Only a BOPT of 1 is moved to 2. Any other value is left as it is.
                 If Val(GetValue(structY.Con, "SELECT BOPT FROM SALE WHERE SRNO = " & PSTabID, True)) = 1 Then
                     DBQuery(structY.Con, "UPDATE SALE SET BOPT = 2 WHERE SRNO = " & PSTabID, False, True, "")
