@@ -126,9 +126,11 @@ Partial Public Class PurcSale
                 RdOther.Checked = True
         End Select
 
+        Dim icmd As OleDb.OleDbCommand = Nothing
+        Dim IDR As OleDb.OleDbDataReader = Nothing
         Try
-            Dim icmd As New OleDb.OleDbCommand("SELECT BOPT,BOPTID,BLINK FROM IPAID WHERE SRNO = " & IPAIDTabID, structY.Con)
-            Dim IDR As OleDb.OleDbDataReader = icmd.ExecuteReader
+            icmd = New OleDb.OleDbCommand("SELECT BOPT,BOPTID,BLINK FROM IPAID WHERE SRNO = " & IPAIDTabID, structY.Con)
+            IDR = icmd.ExecuteReader
             ' HasRows is checked after Read. With no row, the bank fields reset to their defaults.
             IDR.Read()
             If IDR.HasRows Then
@@ -148,7 +150,12 @@ Partial Public Class PurcSale
 
             DisposeCmd(icmd, IDR, Nothing)
         Catch ex As Exception
-
+            TxtClrBank.Text = ""
+            RdBank.Checked = True
+            CboBank.SelectedIndex = -1
+        Finally
+            If IDR IsNot Nothing AndAlso Not IDR.IsClosed Then IDR.Close()
+            If icmd IsNot Nothing Then icmd.Dispose()
         End Try
     End Sub
     Private Sub CboBTYPE_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboBTYPE.SelectedIndexChanged
