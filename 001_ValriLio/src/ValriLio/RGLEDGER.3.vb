@@ -76,9 +76,9 @@ Partial Public Class RGLEDGER
                                 Dim _PADDR As String = ""
                                 ' If the party lookup fails, the address keeps whatever was built
                                 ' so far, and the letter still prints the party name.
+                                Dim cmd As OleDb.OleDbCommand = Nothing
+                                Dim dr As OleDb.OleDbDataReader = Nothing
                                 Try
-                                    Dim cmd As OleDb.OleDbCommand = Nothing
-                                    Dim dr As OleDb.OleDbDataReader = Nothing
                                     cmd = New OleDb.OleDbCommand("SELECT * FROM PARTY WHERE SRNO = " & _SRNO, structC.Con)
                                     dr = cmd.ExecuteReader
                                     dr.Read()
@@ -91,6 +91,9 @@ Partial Public Class RGLEDGER
                                     If ChkPGSTN.Checked = True Then _PADDR += IIf(_PADDR <> "" And dr("GSTNO").ToString.Trim <> "", ",", "") & IIf(dr("GSTNO").ToString.Trim = "", "", "GSTN : " & dr("GSTNO").ToString)
                                     cmd.Dispose() : dr.Close()
                                 Catch
+                                Finally
+                                    If dr IsNot Nothing Then dr.Close()
+                                    If cmd IsNot Nothing Then cmd.Dispose()
                                 End Try
 
                                 _CMPADDR.Add({"?acname?", _DR("PARTYNM") & IIf(_PADDR.Trim <> "", "<br>" & _PADDR, "")})
