@@ -327,7 +327,7 @@ Partial Public Class RINTCAL
                     End If
                     RowArr(3) = Padr(TDT, 8, " ") & RESDT
                     If Not IsNothing(IntArr1) Then IntArr1(1) = 0 : IntArr1(2) = NIP - NIR
-                    IntArr.Add(RowArr) : IntArr1(1) = NIR : IntArr1(2) = NIP
+                    IntArr.Add(RowArr) : If Not IsNothing(IntArr1) Then IntArr1(1) = NIR : IntArr1(2) = NIP
                 Else
                     RowArr(0) = SetDateInShowFormat(OpDC)
                     RowArr(1) = Transform(Math.Abs(CombArr(i - 1)(2)), "9999999999.99") + IIf(CombArr(i - 1)(2) > 0, "d", "c")
