@@ -147,6 +147,7 @@ Partial Public Class RPSREG
                         ' Reset for each data source, so no year carries the previous year's state
                         ' into AddPSLine1.
                         BILLAMT = 1 'reset BillAmt Flag
+                        TOTAMT = DATAARR(AMTTOT)
 
                         YRLINE = "Year " & AllTrim(Str(CurrYear - NYrs))
                         PRINTLINE(DATAARR(FHANDLE), YRLINE)
@@ -177,7 +178,7 @@ Partial Public Class RPSREG
                         End If
                         ' A year with nothing due and no amount prints no subtotal, is not added
                         ' to YARR and does not set OKDETAIL.
-                        If PAYARR(DUEAMT) > 0 Or DATAARR(AMTTOT) > 0 Then
+                        If PAYARR(DUEAMT) > 0 Or DATAARR(AMTTOT) > TOTAMT Then
                             PrinBFoot1(NPAR, DATAARR(FHANDLE), HEADARR1, LINCNT, True)
 
                             ' In this scope YARR and PAYARR both have three slots, so their
