@@ -80,7 +80,7 @@ Partial Public Class RSTKREG
             PrintLine(Handle, DOSPAGEBREAK)
 
             ' Each page total is added to the running total, then zeroed for the next page.
-            For J = 1 To Len(PgArr)
+            For J = 0 To UBound(PgArr)
                 TArr(J) += PgArr(J)
                 PgArr(J) = 0
             Next J
