@@ -301,7 +301,7 @@ Namespace ValriLio
 								plbs.PrintLine(Handle, RnArr1)
 								plbs.Crow += 1
 							Else
-								RnArr1 += Space(89)
+								RnArr1 += Space(88)
 								RnArr1 += Space(1)
 								RnArr1 += Transform((structY.Dr.Item("Qty") - BQty), "999999.999")
 								RnArr1 += Space(1)
@@ -388,7 +388,7 @@ Namespace ValriLio
 							' There is no Type filter, so both purchases and sales of the item are
 							' listed.
 							structY.Cmd = New OleDbCommand("SELECT * FROM gooddet WHERE Goods = ?" &
-											   " AND (Qty - SaleQty) > 0 ORDER BY [GName]",
+											   " ORDER BY [GName]",
 											   structY.Con)
 							structY.Cmd.Parameters.AddWithValue("?", Dr.Item("srno"))
 							structY.Dr = structY.Cmd.ExecuteReader()
