@@ -121,10 +121,12 @@ Module Tool
             ' Passing the local machine name makes this the same as a local lookup; the name is
             ' matched without the ".exe" extension.
             Dim lstProcByName As System.Diagnostics.Process() = Process.GetProcessesByName(ProcName, My.Computer.Name)
-            ' If this first Kill throws, the outer Catch skips the loop and no other copy is
-            ' killed.
+            ' If this first Kill throws, its own Catch lets the loop below still run.
             If lstProcByName.Length > 0 Then
-                lstProcByName(0).Kill()
+                Try
+                    lstProcByName(0).Kill()
+                Catch
+                End Try
             End If
             For i As Integer = 0 To lstProcByName.Length - 1
                 ' Each kill has its own Catch, so one process that fails or has already exited
