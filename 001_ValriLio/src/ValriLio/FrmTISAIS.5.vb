@@ -45,7 +45,7 @@ Partial Public Class FrmTISAIS
                     For i2 = 0 To dgM.ColumnCount - 1
                         ' Commas become spaces so a value cannot spill into the next column. Every
                         ' field, including the last, ends with a comma.
-                        If dgM.Columns.Item(i2).Visible Then aa = aa & Replace(dgM.Item(i2, ridM).Value, ",", " ") & ","
+                        If dgM.Columns.Item(i2).Visible Then aa = aa & Replace(If(IsDBNull(dgM.Item(i2, ridM).Value), "", dgM.Item(i2, ridM).Value), ",", " ") & ","
                     Next
                     aa = aa & vbCrLf & vbCrLf
                     My.Computer.FileSystem.WriteAllText(xFile, aa, True)
@@ -67,7 +67,7 @@ Partial Public Class FrmTISAIS
                 aa = ""
                 For i2 = 0 To dg.ColumnCount - 1
                     ' The row test ignores case too, so every value stays under its header.
-                    If dg.Columns.Item(i2).Visible And ExclColNmStr.ToUpper.IndexOf(dg.Columns.Item(i2).Name.ToUpper) = -1 Then aa = aa & Replace(dg.Item(i2, i1).Value, ",", " ") & ","
+                    If dg.Columns.Item(i2).Visible And ExclColNmStr.ToUpper.IndexOf(dg.Columns.Item(i2).Name.ToUpper) = -1 Then aa = aa & Replace(If(IsDBNull(dg.Item(i2, i1).Value), "", dg.Item(i2, i1).Value), ",", " ") & ","
                 Next
                 aa = aa & vbCrLf
                 My.Computer.FileSystem.WriteAllText(xFile, aa, True)

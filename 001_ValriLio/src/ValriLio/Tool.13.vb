@@ -38,7 +38,7 @@ Partial Module Tool
                 sb = ""
                 For j As Integer = 0 To dg.ColumnCount - 1
                     If dg.Columns(j).Visible Then
-                        sb = sb & Replace(dg.Item(j, i).Value, ",", " ") & ","
+                        sb = sb & Replace(If(IsDBNull(dg.Item(j, i).Value), "", dg.Item(j, i).Value), ",", " ") & ","
                     End If
                 Next
                 sb = sb & vbNewLine
