@@ -38,11 +38,12 @@ Partial Module Tool
         Cmd = New OleDb.OleDbCommand("SELECT * FROM COMPANY WHERE SRNO = " & CompanyID, Con)
         Dr = Cmd.ExecuteReader
         Dr.Read()
+        Dim xFound As Boolean = Dr.HasRows
         ' Read is called before HasRows. If there is no matching row, everything up to the
-        ' return-period lookup is skipped, yet the function still returns True.
+        ' return-period lookup is skipped, and the function returns False.
         If Dr.HasRows = True Then
-            ' Loading stops at the first missing or failing column. Any Ass* value not yet reached
-            ' keeps whatever it held before this call, because nothing here resets it.
+            ' Within each group below, loading stops at the first missing or failing column. Any
+            ' Ass* value of that group not yet reached keeps whatever it held before this call.
             Try
                 AssUserIdGST = Dr("GSTUNM").ToString.Trim()
                 AssUserPassGST = Dr("GSTPASS").ToString.Trim()
@@ -51,16 +52,23 @@ Partial Module Tool
                 ' The test is exact and untrimmed, so only "Y" gives 9. "y" or " Y" gives 1.
                 AssTypeFlag = IIf(Dr("GTYPE").ToString = "Y", 9, 1)
                 AssStateCode = GetStateCode(Dr("STATE").ToString.Trim())
-
+            Catch
+            End Try
+            Try
                 AssUserIdTAX = Dr("ITUNM").ToString.Trim()
                 AssITPassword = Dr("ITPASS").ToString.Trim()
                 AssPAN = Dr("ITCA").ToString.Trim()
                 AssPANName = Dr("NAME").ToString.Trim()
-
+            Catch
+            End Try
+            Try
                 AssUserIdTDS = Dr("TDSUNM").ToString.Trim()
                 AssUserPassTDS = Dr("TDSPASS").ToString.Trim()
                 AssTAN = Dr("TAN").ToString.Trim()
                 AssTANName = Dr("NAME").ToString.Trim()
+            Catch
+            End Try
+            Try
                 AssType = Dr("CATEGORYSTR")
             Catch
             End Try
@@ -275,7 +283,7 @@ Partial Module Tool
         Catch
         End Try
 
-        Return True
+        Return xFound
     End Function
     ''' <summary>
     ''' Returns True only when GetDateDifference(ChkDate, xInvDate, False) is zero or more. Any
