@@ -55,7 +55,11 @@ Partial Module Tool
                 If opFiledlg.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                     WordPath = opFiledlg.FileName
                     ' Overwrites the file, so the last selection wins.
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\WPATH.TXT", WordPath, False)
+                    Try
+                        My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\WPATH.TXT", WordPath, False)
+                    Catch ex As Exception
+                        MsgBox(ex.Message, vbExclamation)
+                    End Try
                 End If
             End If
         Catch
@@ -77,7 +81,11 @@ Partial Module Tool
                 opFiledlg.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.ProgramFiles
                 If opFiledlg.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                     HtmPath = opFiledlg.FileName
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\HTMLPATH.TXT", HtmPath, False)
+                    Try
+                        My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\HTMLPATH.TXT", HtmPath, False)
+                    Catch ex As Exception
+                        MsgBox(ex.Message, vbExclamation)
+                    End Try
                 End If
             End If
         Catch
@@ -98,7 +106,11 @@ Partial Module Tool
                 opFiledlg.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.ProgramFiles + "\Adobe"
                 If opFiledlg.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                     PDFPath = opFiledlg.FileName
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\PDFPATH.TXT", PDFPath, False)
+                    Try
+                        My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\PDFPATH.TXT", PDFPath, False)
+                    Catch ex As Exception
+                        MsgBox(ex.Message, vbExclamation)
+                    End Try
                 End If
             End If
         Catch
@@ -119,7 +131,11 @@ Partial Module Tool
                 opFiledlg.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.ProgramFiles
                 If opFiledlg.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                     ExcelPath = opFiledlg.FileName
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\XPATH.TXT", ExcelPath, False)
+                    Try
+                        My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\XPATH.TXT", ExcelPath, False)
+                    Catch ex As Exception
+                        MsgBox(ex.Message, vbExclamation)
+                    End Try
                 End If
             End If
         Catch
