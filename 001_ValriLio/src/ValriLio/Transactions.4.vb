@@ -72,6 +72,7 @@ Partial Module Transactions
                     ' copies above, which match on FAcc.
                     DBQuery(structY.Con, "UPDATE PURCH SET PARTY   = " & TAcc & " WHERE PARTY   = " & FAcc)
                     DBQuery(structY.Con, "UPDATE PURCH SET TRADACC = " & TAcc & " WHERE TRADACC = " & FAcc)
+                    DBQuery(structY.Con, "UPDATE PURCH SET AGENT   = " & TAcc & " WHERE AGENT   = " & FAcc)
                     'correction into bachat when purchase party
                     DBQuery(structY.Con, "UPDATE IPAID SET [BOPTID] = " & TAcc & " WHERE FLAG = 1 AND BOPTID = " & FAcc)
 
@@ -82,13 +83,14 @@ Partial Module Transactions
                     'correction to sale
                     DBQuery(structY.Con, "UPDATE SALE SET PARTY   = " & TAcc & " WHERE PARTY   = " & FAcc)
                     DBQuery(structY.Con, "UPDATE SALE SET TRADACC = " & TAcc & " WHERE TRADACC = " & FAcc)
+                    DBQuery(structY.Con, "UPDATE SALE SET AGENT   = " & TAcc & " WHERE AGENT   = " & FAcc)
                     'correction into bachat when Sale party
                     DBQuery(structY.Con, "UPDATE IPAID SET [BOPTID] = " & TAcc & " WHERE FLAG = 2 AND BOPTID = " & FAcc)
 
                 Case 6
                     'ledger account correction i.e on return of this day
                     DBQuery(structY.Con, "UPDATE [LEDGER] SET [DPARTYNM] = '" & SqlText(RS("NAME")) & "',[DPARTYTY] = '" & SqlText(RS("PTYPE")) & "' WHERE DBACC=" & FAcc)
-                    DBQuery(structY.Con, "UPDATE [LEDGER] SET [DPARTYNM] = '" & SqlText(RS("NAME")) & "',[DPARTYTY] = '" & SqlText(RS("PTYPE")) & "' WHERE CRACC=" & FAcc)
+                    DBQuery(structY.Con, "UPDATE [LEDGER] SET [CPARTYNM] = '" & SqlText(RS("NAME")) & "',[CPARTYTY] = '" & SqlText(RS("PTYPE")) & "' WHERE CRACC=" & FAcc)
                     ' DBACC and CRACC are moved last, after both name copies have matched their
                     ' rows on FAcc.
                     DBQuery(structY.Con, "UPDATE LEDGER SET DBACC = " & TAcc & " WHERE DBACC = " & FAcc)
@@ -103,6 +105,7 @@ Partial Module Transactions
                     DBQuery(structY.Con, "UPDATE [PRET] SET [AGENTNM] = '" & SqlText(RS("NAME")) & "' WHERE AGENT=" & FAcc)
                     DBQuery(structY.Con, "UPDATE PRET SET PARTY   = " & TAcc & " WHERE PARTY   = " & FAcc)
                     DBQuery(structY.Con, "UPDATE PRET SET TRADACC = " & TAcc & " WHERE TRADACC = " & FAcc)
+                    DBQuery(structY.Con, "UPDATE PRET SET AGENT   = " & TAcc & " WHERE AGENT   = " & FAcc)
 
                 Case 8
                     'sale return Area
@@ -113,6 +116,7 @@ Partial Module Transactions
                     DBQuery(structY.Con, "UPDATE [SRET] SET [AGENTNM] = '" & SqlText(RS("NAME")) & "' WHERE AGENT=" & FAcc)
                     DBQuery(structY.Con, "UPDATE SRET SET PARTY   = " & TAcc & " WHERE PARTY   = " & FAcc)
                     DBQuery(structY.Con, "UPDATE SRET SET TRADACC = " & TAcc & " WHERE TRADACC = " & FAcc)
+                    DBQuery(structY.Con, "UPDATE SRET SET AGENT   = " & TAcc & " WHERE AGENT   = " & FAcc)
 
                 ' Here each statement sets the new id and its name columns together, so their
                 ' order does not matter. Each one still matches only on FAcc.
@@ -142,7 +146,7 @@ Partial Module Transactions
                     'ginvoice
                     DBQuery(structY.Con, "UPDATE [GNINVOICE] SET SUPID=" & TAcc & ",[SUPNM] = '" & SqlText(RS("NAME")) & "',[SGSTNo]='" & SqlText(RS("GSTNO")) & "' WHERE SUPID=" & FAcc, False)
                     DBQuery(structY.Con, "UPDATE [GNINVOICE] SET CUSTID=" & TAcc & ",[CUSTNM] = '" & SqlText(RS("NAME")) & "',[CGSTNo]='" & SqlText(RS("GSTNO")) & "' WHERE CUSTID=" & FAcc, False)
-                    DBQuery(structY.Con, "UPDATE [GNINVOICE] SET SUBAGENT = " & TAcc & " WHERE AGENT=" & FAcc, False)
+                    DBQuery(structY.Con, "UPDATE [GNINVOICE] SET AGENT = " & TAcc & " WHERE AGENT=" & FAcc, False)
                     'gordform
                     DBQuery(structY.Con, "UPDATE [GOrdForm] SET PARTY=" & TAcc & ",[PARTYNM] = '" & SqlText(RS("NAME")) & "',[PGSTNO]='" & SqlText(RS("GSTNO")) & "' WHERE PARTY=" & FAcc, False)
                     'gordgoods
