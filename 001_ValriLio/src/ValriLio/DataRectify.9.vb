@@ -55,7 +55,7 @@ Partial Public Class DataRectify
                         If structY.Dr("IYEAR") = 0 Then
                             ICon = structY.Con
                         Else
-                            ICon = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" & COMPPATH & "\" & structY.Dr("IYEAR") & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & MstrPswd & ";")
+                            ICon = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & COMPPATH & "\" & structY.Dr("IYEAR") & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & MstrPswd & ";")
                             ICon.Open()
                         End If
                         If structY.Dr("INVCTYPESTR").ToString = "E" Then

@@ -555,7 +555,7 @@ Partial Public Class GPSREG
         If ChkPrevDue.Checked = True Then
             Try
                 If My.Computer.FileSystem.FileExists(Tool.GCOMPPATH & "\" & Tool.CurrYear - 1 & "\ACCYEAR.mdb") = True Then
-                    NewConnection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" & Tool.GCOMPPATH & "\" & Tool.CurrYear - 1 & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
+                    NewConnection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.GCOMPPATH & "\" & Tool.CurrYear - 1 & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
                     NewConnection.Open()
                     ' Only the ungrouped selections (0 and 3) read previous-year rows here, before
                     ' the current-year query. Their rows therefore come first in the single table.

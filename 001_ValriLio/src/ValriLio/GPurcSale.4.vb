@@ -48,7 +48,7 @@ Partial Public Class GPurcSale
         Else
             Try
                 If xYr > 0 Then
-                    conRGRID = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" _
+                    conRGRID = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" _
                                    & GCOMPPATH & "\" & xYr & "\ACCYEAR.MDB" & ";Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
                     conRGRID.Open()
                     ConOpen = True

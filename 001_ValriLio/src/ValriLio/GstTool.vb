@@ -1588,7 +1588,7 @@ Module GstTool
         Try
             If My.Computer.FileSystem.FileExists(GCOMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.mdb") = True Then
                 Dim tSerNo As Integer = 0
-                Dim tModIcur As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" & GCOMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & MstrPswd & ";")
+                Dim tModIcur As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GCOMPPATH & "\" & CurrYear - 1 & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & MstrPswd & ";")
                 tModIcur.Open()
                 ' The latest matching row is taken as the highest SRNO, and Val turns a missing
                 ' result into 0.

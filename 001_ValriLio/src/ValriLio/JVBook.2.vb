@@ -30,7 +30,7 @@ Partial Public Class JVBook
                         structY.Dr.Read()
 
                         If structY.Dr.HasRows Then
-                            Dim dbconn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" & GCOMPPATH & "\" & CurrYear + 1 & "\" & "ACCYEAR.MDB;Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
+                            Dim dbconn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GCOMPPATH & "\" & CurrYear + 1 & "\" & "ACCYEAR.MDB;Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
 
                             dbconn.Open()
                             Try

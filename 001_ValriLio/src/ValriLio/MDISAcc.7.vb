@@ -392,7 +392,7 @@ Partial Public Class MDISAcc
                             ' Earlier years get a private connection with the same
                             ' RegTool.MstrPswd password. It is opened here and closed after the
                             ' four queries.
-                            TranCon = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" & Tool.GCOMPPATH & "\" & CurYr & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
+                            TranCon = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.GCOMPPATH & "\" & CurYr & "\ACCYEAR.MDB;Jet OLEDB:Database Password=" & RegTool.MstrPswd & ";")
                             TranCon.Open()
                         End If
                         ' Only rows with ENTFLAG = 1 that are not cancelled count. Rows with a

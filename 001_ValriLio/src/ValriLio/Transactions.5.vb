@@ -31,7 +31,7 @@ Partial Module Transactions
         Dim PPath As String = GCOMPPATH & "\" & YVal, GoodPrice As Integer = 1
         Dim IsGrTran As Boolean = False, IsGDTNeed As Integer = 1, StDate As Object
         'CONNECTING PREVIOUS YEAR
-        StructPrev.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0.0;Data Source=" & PPath & "\ACCYEAR.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
+        StructPrev.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & PPath & "\ACCYEAR.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
 
         ' StDate is built as year, month, day text; with both setup values at 0 a year YVal
         ' becomes YVal & "0401".
