@@ -128,7 +128,7 @@ Public Function PstGoodClBal(ByVal NvDt As String) As Boolean
 	
 	DBQuery(structY.Con, "UPDATE gooddet SET " & _
 	"Goods = " & StructPrev.Dr("SrNo") & ", [GNAME] = '" & Replace(StructPrev.Dr("GNAME") & "", "'", "''") & "'," & _
-	"Qty = " & StructPrev.Dr("OpBal") & ",Rate = " & StructPrev.Dr("PurRate") & ", Remark = '" & Replace(StructPrev.Dr("Remark") & "", "'", "''") & "', " & _
+	"Qty = " & ClBal & ",Rate = " & StructPrev.Dr("PurRate") & ", Remark = '" & Replace(StructPrev.Dr("Remark") & "", "'", "''") & "', " & _
 	"GRefNo = 'L', Count = 0.0, Party = 0.0, RefNo = '', Type = " & G_IN & "," & _
 	"Flag = " & OPEN_IN & ",SLink = 0, [Date] = '" & NvDt & "' WHERE SrNo = " & K, True, True, "")
 	
@@ -151,7 +151,7 @@ End Function
 	
 	' Only the first entry posted for an item sets OpBal. Later entries find OpBal non-zero and
 	' leave it.
-	DBQuery(structY.Con, "UPDATE subgoods SET OpBal = OpBal + " & StructPrev.Dr("Qty") & " WHERE [OPBAL] = 0.0 AND SRNO = " & StructPrev.Dr("Goods"), True, True, "")
+	DBQuery(structY.Con, "UPDATE subgoods SET OpBal = OpBal + " & (StructPrev.Dr("Qty") - StructPrev.Dr("SaleQty")) & " WHERE [OPBAL] = 0.0 AND SRNO = " & StructPrev.Dr("Goods"), True, True, "")
 	
 	End Function
 	
@@ -167,14 +167,14 @@ Public Function PostGInOpBal(ByVal np As Integer, ByVal NvDt As String) As Boole
 	 & "[Rate] = " & IIf(np = 1, StructPrev.Dr("Rate"), StructPrev.Dr("PurPrice")) & ", [Remark] = '" & Replace(StructPrev.Dr("Remark") & "", "'", "''") & "'," _
 	 & "[GRefNo] = 'L" & Replace(StructPrev.Dr("GRefNo") & "", "'", "''") & "', [Count] = " & StructPrev.Dr("Count") & "," _
 	 & "[Party] = " & StructPrev.Dr("Party") & ", " _
-	 & "[RefNo] = " & StructPrev.Dr("RefNo") & ", " _
+	 & "[RefNo] = '" & Replace(StructPrev.Dr("RefNo") & "", "'", "''") & "', " _
 	 & "[Type] = " & G_IN & ", [Flag] = " & OPEN_IN & ", [SLink] = 0, " _
 	 & "[Date] = '" & NvDt & "', [NoBale] = " & StructPrev.Dr("NoBale") & "," _
 	 & "[Godown] = " & StructPrev.Dr("Godown") & ", [GodownNm] = '" & Replace(StructPrev.Dr("GodownNm") & "", "'", "''") & "', " _
 	 & "[PurPrice] = " & IIf(np = 1, StructPrev.Dr("Rate"), StructPrev.Dr("PurPrice")) & ", [Quality] = '" & Replace(StructPrev.Dr("Quality") & "", "'", "''") & "', " _
 	 & "[Category] = '" & Replace(StructPrev.Dr("Category") & "", "'", "''") & "', [RateOn] = " & StructPrev.Dr("RateOn") & " WHERE [SRNO] = " & K, True, True, "")
 	
-	DBQuery(structY.Con, "UPDATE subgoods SET [OpBal] = [OpBal] + " & StructPrev.Dr("Qty") & " WHERE [OPBAL] = 0.0 AND [SRNO] = " & StructPrev.Dr("Goods"), True, True, "")
+	DBQuery(structY.Con, "UPDATE subgoods SET [OpBal] = [OpBal] + " & (StructPrev.Dr("Qty") - (StructPrev.Dr("SaleQty") + StructPrev.Dr("Consume"))) & " WHERE [OPBAL] = 0.0 AND [SRNO] = " & StructPrev.Dr("Goods"), True, True, "")
 	Return True
 	
 End Function
