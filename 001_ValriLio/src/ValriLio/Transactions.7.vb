@@ -141,39 +141,39 @@ Partial Module Transactions
                         End If
                         Try
                             If DeleteAll = True Then
+                                If m <> CurrYear Then ChkCon.Close()
                                 ' When CompArr(CNGRPTYPE) is 2, the same year is also checked in
                                 ' every company sharing this NGRPTYPE and NGLINK.
                                 If CompArr(CNGRPTYPE) = 2 Then
-                                    If m <> CurrYear Then ChkCon.Close()
                                     Dim Cmd As New OleDb.OleDbCommand("SELECT SRNO FROM COMPANY WHERE NGRPTYPE=" & CompArr(CNGRPTYPE) & " AND NGLINK=" & CompArr(CNGLINK), structM.Con)
                                     Dim Dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
                                     Do While Dr.Read
                                         ChkDBFath = COMPPATH & "\" & Dr!SRNO & "\" & m
                                         If My.Computer.FileSystem.DirectoryExists(ChkDBFath) = True Then
-                                            If m <> CurrYear Then
-                                                If My.Computer.FileSystem.FileExists(ChkDBFath & "\" & "ACCYEAR.mdb") Then
-                                                    ChkCon = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ChkDBFath & "\ACCYEAR.mdb;Jet OLEDB:Database Password=" & MstrPswd)
-                                                    ChkCon.Open()
-                                                Else
-                                                    Continue Do
-                                                End If
+                                            If My.Computer.FileSystem.FileExists(ChkDBFath & "\" & "ACCYEAR.mdb") Then
+                                                ChkCon = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ChkDBFath & "\ACCYEAR.mdb;Jet OLEDB:Database Password=" & MstrPswd)
+                                                ChkCon.Open()
+                                            Else
+                                                Continue Do
                                             End If
                                             If GetValue(ChkCon, ChkString, True) > 0 Then
-                                                DeleteAll = False : If m <> CurrYear Then ChkCon.Close()
+                                                DeleteAll = False : ChkCon.Close()
                                                 Exit Do
                                             End If
+                                            ChkCon.Close()
                                         End If
                                     Loop
                                     DisposeCmd(Cmd, Dr, Nothing)
+                                    If m = CurrYear Then ChkCon = structY.Con
                                 End If
                             End If
                         Catch
-
+                            DeleteAll = False
                         End Try
                         If DeleteAll = False Then Exit For
                     End If
                 Catch
-
+                    DeleteAll = False : Exit For
                 End Try
             Next
             ' This runs only after the loop completed without finding balances, so m is CurrYear +
