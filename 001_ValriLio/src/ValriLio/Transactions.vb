@@ -88,12 +88,14 @@ Partial Module Transactions
                             Catch
                             End Try
                         End If
-                        DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                     Catch
+                    Finally
+                        DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                     End Try
                 Loop
                 DisposeCmd(structC.Cmd, structC.Dr, Nothing)
             End If
+            RefreshAccounts = True
         Catch
             ' Only failures outside the per-row handling, such as the count queries or opening the
             ' reader, reach this message.
@@ -145,12 +147,14 @@ Partial Module Transactions
                             Catch
                             End Try
                         End If
-                        DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                     Catch
+                    Finally
+                        DisposeCmd(structY.Cmd, structY.Dr, Nothing)
                     End Try
                 Loop
                 DisposeCmd(structC.Cmd, structC.Dr, Nothing)
             End If
+            RefreshParty = True
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
