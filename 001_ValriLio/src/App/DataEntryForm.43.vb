@@ -192,10 +192,13 @@ Partial Public Class DataEntryForm
                 Else
                     GetTextBox13().Enabled = True
                 End If
-                ' The net is updated only when the price is at least the discount: 200 − 30 =
-                ' 170. When the two are equal, the net becomes zero and prices are recalculated.
+                ' The net is the price less the discount: 200 − 30 = 170. A discount at or above
+                ' the price makes the net zero, and prices are recalculated either way.
                 If GetTextBox122().Value >= GetTextBox13().Value Then
                     Me.Textbox8().Text = Math.Round(GetTextBox122().Value - GetTextBox13().Value, GetTextBox122().DecimalsPlaces)
+                    RecalculatePrices()
+                Else
+                    Me.Textbox8().Text = 0
                     RecalculatePrices()
                 End If
                 Me.Textbox8().Enabled = False

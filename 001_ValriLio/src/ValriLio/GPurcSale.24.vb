@@ -188,10 +188,12 @@ Partial Public Class GPurcSale
                     TxtDedVal1.Enabled = True
                 End If
 
-                ' Net quantity, e.g. 100 − 2.5 = 97.5. It is written only when the gross is at
-                ' least the deduction, so a full deduction makes it 0.
+                ' Net quantity, e.g. 100 − 2.5 = 97.5. A deduction at or above the gross makes it 0.
                 If TxtQty1.Value() >= TxtDedVal1.Value() Then
                     TxtQTY.Text = Math.Round((TxtQty1.Value() - TxtDedVal1.Value()), TxtQty1.DecimalsPlaces)
+                    CalcTotGoodsAmt()
+                Else
+                    TxtQTY.Text = 0
                     CalcTotGoodsAmt()
                 End If
                 ' QTY is derived from the gross, so it is locked.
