@@ -150,8 +150,8 @@ Partial Public Class GExpenditure
                         Dim tAMT As Double = GetValue(structY.Con, "SELECT PAMOUNT FROM " & tTABLE & " WHERE SRNO = " & tBLINK, False)
                         ' These undo the postings made below (party debit, bank or cash credit),
                         ' so they must run before the new amount is posted, or the balances count
-                        ' the payment twice.
-                        If CheckBox3.Checked Or chkRemoveRecord.Checked Then
+                        ' the payment twice. They run only when the amount is removed or posted again.
+                        If chkRemoveRecord.Checked Or (CheckBox3.Checked And TxtClrBank1.Text.Trim <> "" And TxtClrAmt1.Value > 0) Then
                             PostEntToBal(tPARTY, DEBIT, SUBTRACT, tAMT)
                             PostEntToBal(tBANK, CREDIT, SUBTRACT, tAMT)
                             LedgBackEff(IIf(tTABLE = "BBOOK", L_BANK, L_CASH), tBLINK)
@@ -159,7 +159,7 @@ Partial Public Class GExpenditure
                         ' Only with "remove" ticked, or when the payment moves to the other book,
                         ' is the linked row deleted and BLINK cleared.
                         ' Otherwise SaveFlag stays False and the same row is updated.
-                        If chkRemoveRecord.Checked Or (CheckBox3.Checked And (tTABLE = "BBOOK") <> RdNBank.Checked) Then
+                        If chkRemoveRecord.Checked Or (CheckBox3.Checked And TxtClrBank1.Text.Trim <> "" And TxtClrAmt1.Value > 0 And (tTABLE = "BBOOK") <> RdNBank.Checked) Then
                             DBQuery(structY.Con, "DELETE FROM " & tTABLE & " WHERE SRNO = " & tBLINK, True, True, "")
                             DBQuery(structY.Con, "UPDATE GEXPENDITURE SET BLINK = 0 WHERE SRNO = " & TabId, True, True, "")
                             SaveFlag = True

@@ -30,14 +30,15 @@ Partial Public Class GPurcSale
                         Dim PAmt As Double = GetValue(structY.Con, "SELECT PAMOUNT FROM " & CTable & " WHERE SRNO = " & OBTabID, False)
                         ' These mirror the ADDITION postings at 73-74 and 97-98. Without them, a
                         ' re-save would count the amount twice in the party and bank balances.
-                        If CheckBox1.Checked Or chkRemoveRecord.Checked Then
+                        ' They run only when the amount is removed or posted again below.
+                        If chkRemoveRecord.Checked Or (CheckBox1.Checked And TxtClrBank1.Text.Trim <> "" And TxtClrAmt1.Value > 0) Then
                             PostEntToBal(PtyID, CREDIT, SUBTRACT, PAmt)
                             PostEntToBal(BkID, DEBIT, SUBTRACT, PAmt)
                             LedgBackEff(IIf(CTable = "BBOOK", L_BANK, L_CASH), OBTabID)
                         End If
 
                         ' The row is deleted when removal is ticked or the receipt moves to the other book.
-                        If chkRemoveRecord.Checked = True Or (CheckBox1.Checked And (CTable = "BBOOK") <> RdNBank.Checked) Then
+                        If chkRemoveRecord.Checked = True Or (CheckBox1.Checked And TxtClrBank1.Text.Trim <> "" And TxtClrAmt1.Value > 0 And (CTable = "BBOOK") <> RdNBank.Checked) Then
                             DBQuery(structY.Con, "DELETE FROM " & CTable & " WHERE SRNO = " & OBTabID, True, True, "")
                             ' BOPT uses 1 for bank and 2 for cash, the same coding as at 111 and
                             ' 114.
