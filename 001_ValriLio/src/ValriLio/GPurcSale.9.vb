@@ -420,6 +420,7 @@ Namespace ValriLio
                     Try
                         'Added in ver1.5
                         TxtClrBank1.Text = ""
+                        TxtOBANK.Text = ""
                         cboOcity.Text = ""
                         TxtCHQNO.Text = ""
                         TxtClrAmt1.Text = ""
