@@ -429,7 +429,7 @@ Partial Public Class GDelChal
             End While
             DisposeCmd(mCmd, mDr, Nothing)
             ' A full page pads to 20 lines and a half page to 7.
-            Dim lbreak As Integer = 20 - Goods.Count
+            Dim lbreak As Integer = 19
             If ChkHalf.Checked Then
                 lbreak = 7
                 ' On a half page the FORMAT3 blocks are always removed.
@@ -571,7 +571,7 @@ Partial Public Class GDelChal
             Next
             lbreak = lbreak - rn
             ' Goods.Count is read once, before any blank row is added. Example: on a full page
-            ' with 5 items and 3 breaks, lbreak is 20 - 5 - 3 = 12, and rows 5 to 12 add 8 blanks.
+            ' with 5 items and 3 breaks, lbreak is 19 - 3 = 16, and rows 5 to 16 add 12 blanks.
             ' If lbreak is below the item count, no blanks are added.
             For BlankNo As Integer = Goods.Count To lbreak
                 ' Slots 0 to 9 cover the nine mapped columns.

@@ -169,14 +169,13 @@ Partial Public Class GJobwork
             While (dr.Read)
                 Try
                     RDDCM = GetValue(structC.Con, "SELECT QTYDEC FROM GGOODS WHERE SRNO = " & dr("Goods"), False)
-                    ' GRPDCMLQty is the largest QTYDEC seen so far, and it is used for each item
-                    ' and for the total. With QTYDEC 3 and then 2, the second item still prints
-                    ' with 3 decimals.
+                    ' GRPDCMLQty is the largest QTYDEC seen so far, and it is used for the total.
+                    ' Each item prints with its own QTYDEC.
                     If (GRPDCMLQty < RDDCM) Then
                         GRPDCMLQty = RDDCM
                     End If
                     If (RDDCM > 0) Then
-                        ItemQty = Transform(dr("Qty"), "99999999." & Replicate("9", GRPDCMLQty))
+                        ItemQty = Transform(dr("Qty"), "99999999." & Replicate("9", RDDCM))
                     Else
                         ItemQty = Transform(dr("Qty"), "999999999999")
                     End If
@@ -274,11 +273,9 @@ Partial Public Class GJobwork
             DisposeCmd(cmd, dr)
             Dim TotRow, i1 As Integer
 
-            ' Pads the table with blank rows. With 5 lines TotRow is 15 and the loop adds 11
-            ' blanks, giving 16 rows. With no lines it gives 21 rows. From 11 lines on, nothing is
-            ' added.
+            ' Pads the table with blank rows up to 20 rows. From 20 lines on, nothing is added.
             TotRow = 20 - PDetail.Count
-            For i1 = PDetail.Count To TotRow
+            For i1 = 1 To TotRow
                 Dim arr(9) As Object
                 afill(arr, HtmlSpace(0))
                 PDetail.Add(arr)
