@@ -226,6 +226,30 @@ Public Class StockReportsTests
         Assert.Matches("<B>STEEL ROD-[^<]*</B>[\s\S]*<td>Purc</td><td>P-8</td><td>10/05/2024</td><td>RAM SUPPLIERS</td><td>12\.00</td><td></td>", Generate(Batches.BtnProceed))
     End Sub
 
+    ''' <summary>
+    ''' A purchase lot of 12 keyed in GPurcSale's lot panel and changed to 15 keeps its balance in
+    ''' step: 15, the figure the lot row is saved with.
+    ''' </summary>
+    <Fact>
+    Public Sub GPurcSale_ModifiedPurchaseLotKeepsItsBalance()
+        GstTool.GSetupArr(GstTool.GQTYLOTDET) = "Y"
+        Dim Frm As New GPurcSale
+        Frm.OptionFlag = Frm.OPTPURCHASE
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.BtnGNew.PerformClick()
+        Frm.DgGoods.CurrentCell = Row(Frm.DgGoods, Frm.DgHGSrNo.Name, Goods, Frm.DgHGName.Name)
+        Run(Frm, "GoodsSelection", Frm.DgGoods, EventArgs.Empty)
+        Frm.BtnLotDet.PerformClick()
+        Frm.TxtLDesc.Text = "LOT-A" : Frm.TxtLQty.Text = "12"
+        Run(Frm, "BtnLSave_Click", Frm.BtnLSave, EventArgs.Empty)
+        Frm.DgLotDet.CurrentCell = Frm.DgLotDet(Frm.DgLDesc.Name, 0)
+        Run(Frm, "BtnLMod_Click", Frm.BtnLMod, EventArgs.Empty)
+        Frm.TxtLQty.Text = "15"
+        Run(Frm, "BtnLSave_Click", Frm.BtnLSave, EventArgs.Empty)
+        Assert.Equal(15.0, Val(Frm.DgLotDet(Frm.DgLQBal.Name, 0).Value & ""))
+    End Sub
+
     <Fact>
     Public Sub GLOTREP_InOutRegisterWithNoLotsLeavesNoPlaceholders()
         Global.My.MyProject.Forms.MDISAcc.Show()
