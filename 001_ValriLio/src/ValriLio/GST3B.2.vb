@@ -46,7 +46,7 @@ Partial Public Class GST3B
             structY.Dr = structY.Cmd.ExecuteReader
             While structY.Dr.Read
                 ' Each row has its own Try, so a row that fails to convert (a DBNull amount, say)
-                ' is skipped without a message and is left out of every total.
+                ' is reported with a message and is left out of every total.
                 Try
                     md = GetMon(structY.Dr!Date.ToString, True)
                     ' Regular sales (ENTFLAG 1) and returns marked "S" count as outward. Returns
@@ -102,6 +102,7 @@ Partial Public Class GST3B
                         End If
                     End If
                 Catch
+                    MsgBox(Err.Description, MsgBoxStyle.Critical)
                 End Try
             End While
         Catch
