@@ -12,8 +12,8 @@ Partial Public Class GST3B
         GSTR3BNPath = REPORTPATH & "\GSTR3BN_" & CboMonth.Text & ".XLS"
         Dim GSTR3BNOrgPath As String
         GSTR3BNOrgPath = BLANKXLSPATH & "\GSTR3B_N.XLS"
+        Dim oXL As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
-            Dim oXL As Microsoft.Office.Interop.Excel.Application
             Dim oWB As Microsoft.Office.Interop.Excel.Workbook
             Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
             Dim z As Integer = 1
@@ -205,6 +205,8 @@ Partial Public Class GST3B
 
         Catch ex As Exception
             MsgBox(Err.Description, vbCritical)
+            Try : If oXL IsNot Nothing Then oXL.Quit()
+            Catch : End Try
         End Try
         ' The result is True even after an error; errors appear only as message boxes.
         Return True
