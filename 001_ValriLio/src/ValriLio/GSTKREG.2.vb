@@ -214,6 +214,7 @@ Partial Public Class GSTKREG
                 Cmd = New OleDb.OleDbCommand("SELECT * FROM GPRODPLAN" & IIf(TotStr.Trim = "", "", " WHERE " & TotStr) & mPPartyOrdDtl, structY.Con)
                 Dr = Cmd.ExecuteReader
                 Do While Dr.Read
+                    If vGroupid <> 0 AndAlso Val(GetValue(structC.Con, "SELECT GGROUP FROM GGOODS WHERE SRNO = " & Dr("GOODS"), True)) <> vGroupid Then Continue Do
                     pStkQty = GetUptoStockOrder(Dr("GOODS"), pDateArr, Dr("QTY"), "PSORDFLAG<>0 AND FLAG=" & PROD_IN & " AND VAL(DATE)>=" & Dr("PDATE") & "", OrdArr)
 
                     If Dr("PDATE") >= DtFrom.SetDateInSaveFormat And Dr("PDATE") <= DtTo.SetDateInSaveFormat Then
@@ -850,9 +851,11 @@ Partial Public Class GSTKREG
 
                     plbs.filestr = mTotStr
                 Else
+                    Dim pGrpCond As String = If(TxtGroup.Text.Trim <> "", GetGroupCond(), "")
                     Cmd = New OleDb.OleDbCommand("SELECT * FROM Gsubgoods" & TotStr & " ORDER BY GNAME", structY.Con)
                     Dr = Cmd.ExecuteReader
                     Do While Dr.Read
+                        If pGrpCond.Trim <> "" AndAlso Val(GetValue(structC.Con, "SELECT SRNO FROM GGOODS WHERE SRNO = " & Dr("srno") & " AND " & pGrpCond, True)) = 0 Then Continue Do
                         Dim pPRate As Double = 0
                         Dim CPurRate As Double = 0
                         If mCType < 5 Then
@@ -925,7 +928,7 @@ Partial Public Class GSTKREG
                         If RdAll.Checked = False Then
                             ' Transaction rows filter on GOODS, whereas the goods master filters
                             ' on SRNO.
-                            If pGDtl.Length > 1 Then
+                            If TxtGoodsNm.Text.Trim <> "" AndAlso pGDtl.Length > 1 Then
                                 TrnsStr = " WHERE GOODS IN("
                                 For ii As Integer = 1 To pGDtl.Length - 1
                                     TrnsStr += IIf(ii = 1, "", ",") & pGDtl(ii).ToString
