@@ -178,8 +178,10 @@ Partial Public Class GSTKREG
     Private Sub DgParty_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DgParty.KeyDown
         Try
             If e.KeyCode = 13 Then
-                ' BtnPartyBack_Click then resets the text from the ticked rows.
-                e.Handled = True : TxtPartyNm.Text = DgParty.CurrentRow.Cells(DgPName.Name).Value : BtnPartyBack_Click(sender, e)
+                ' With no row ticked, Enter ticks the current row, so that it is the party chosen.
+                e.Handled = True
+                If Not DgParty.Rows.Cast(Of DataGridViewRow).Any(Function(R) CBool(R.Cells(DgPTick.Name).Value)) Then DgParty.CurrentRow.Cells(DgPTick.Name).Value = True
+                BtnPartyBack_Click(sender, e)
             End If
         Catch
         End Try

@@ -260,7 +260,12 @@ Partial Public Class GSTKREG
     End Sub
     Private Sub DgGoodsH_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgGoodsH.KeyDown
         Try
-            If e.KeyCode = Keys.Enter Then e.Handled = True : TxtGoodsNm.Text = DgGoodsH.CurrentRow.Cells(DgHGName.Name).Value : BtnGoodsBack_Click(sender, e)
+            If e.KeyCode = Keys.Enter Then
+                e.Handled = True
+                ' With no row ticked, Enter ticks the current row, so that it is the goods chosen.
+                If Not DgGoodsH.Rows.Cast(Of DataGridViewRow).Any(Function(R) CBool(R.Cells(DgGDMark.Name).Value)) Then DgGoodsH.CurrentRow.Cells(DgGDMark.Name).Value = True
+                BtnGoodsBack_Click(sender, e)
+            End If
         Catch : End Try
     End Sub
 #End Region
