@@ -143,6 +143,20 @@ Public Class ReportFaultsTests
         Assert.Contains("<td>P-9</td>", plbs.filestr)
     End Sub
 
+    ''' <summary>Goods chosen instead of All, with no goods named: the register lists the goods' rows.</summary>
+    <Fact>
+    Public Sub GSTKREG_StockRegisterOfGoodsWithNoneNamed()
+        Invoice(False, "P-10", "10/05/2024", Supplier, 12, 50)
+        Dim Frm As New GSTKREG
+        Frm.Show()
+        Frm.RdGIOReg.Checked = True
+        Frm.RdGd.Checked = True
+        plbs.filestr = ""
+        Frm.R_StkReg()
+        Frm.Close()
+        Assert.Contains("<td>P-10</td>", plbs.filestr)
+    End Sub
+
     <Fact>
     Public Sub GBATCHREP_BatchRegisterListsThePurchaseAndSale()
         Invoice(False, "P-8", "10/05/2024", Supplier, 12, 50)
