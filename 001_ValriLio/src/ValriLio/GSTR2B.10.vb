@@ -32,10 +32,10 @@ Partial Public Class GSTR2B
                         Me.LblTitle.Text = "RECIPIENT MASTER"
                         ' Rows with VIEWCS = 'Y' appear in both the recipient and the supplier
                         ' lists.
-                        cmdHelpStr = "Select NAME,GSTNO,GREGTYPE,STATE,SRNO from PARTY WHERE TYPE=" & T_CUSTOMER & " OR VIEWCS = 'Y'"
+                        cmdHelpStr = "Select NAME,GSTNO,GREGTYPE,STATE,SRNO from PARTY WHERE (TYPE=" & T_CUSTOMER & " OR VIEWCS = 'Y')"
                     ElseIf PartyTable = "Supplier" Then
                         Me.LblTitle.Text = "SUPPLIER MASTER"
-                        cmdHelpStr = "Select NAME,GSTNO,GREGTYPE,STATE,SRNO from PARTY WHERE TYPE=" & T_SUPPLIER & " OR VIEWCS = 'Y'"
+                        cmdHelpStr = "Select NAME,GSTNO,GREGTYPE,STATE,SRNO from PARTY WHERE (TYPE=" & T_SUPPLIER & " OR VIEWCS = 'Y')"
                     End If
                     btnHelpAddMore.Visible = True
             End Select
