@@ -59,9 +59,12 @@ Partial Public Class GSTINVerify
                 Catch
                 End Try
             ElseIf ch.Url.IndexOf("services.gst.gov.in/services/auth/quicklinks/returns") >= 0 Then
-                If ElementCheck("a", "href", "//services.gst.gov.in/services/auth/dashboard", "", "", False) Then
-                    ch.FindElementByLinkText("Track Return Status").Click()
-                End If
+                Try
+                    If ElementCheck("a", "href", "//services.gst.gov.in/services/auth/dashboard", "", "", False) Then
+                        ch.FindElementByLinkText("Track Return Status").Click()
+                    End If
+                Catch
+                End Try
             ElseIf ch.Url.IndexOf("return.gst.gov.in/returns/auth/trackreturnstatus") >= 0 Then
                 Try
                     Dim temActivate As Boolean = False
@@ -100,9 +103,9 @@ Partial Public Class GSTINVerify
                                 Dim DArr As String() = u.ToString.Split("-")
                                 Dim sup As Boolean = False
                                 sup = FillDateValue("sacFromDAte", DArr(0).Trim, True, False, "", "class")
-                                sup = FillDateValue("sacToDate", DArr(1).Trim, True, False, "", "class")
-                                ' sup is reassigned by the to-date fill, so only that result
-                                ' decides whether the search goes ahead.
+                                sup = FillDateValue("sacToDate", DArr(1).Trim, True, False, "", "class") And sup
+                                ' Both the from-date and the to-date fill results decide
+                                ' whether the search goes ahead.
                                 If Not sup Then
                                     WebUrlTimer.Enabled = False
                                     MsgBox("Please try after some time...", MsgBoxStyle.Information)
@@ -321,6 +324,7 @@ TakePage1:
                 ' downloads the PDF and 3 the CSV. 0 does all three. A value CInt cannot convert
                 ' throws, and the outer Catch ends the tick with nothing done.
                 Dim xR As Integer = CInt(xRetFlag)
+                Dim PHit As Integer = 0
 
                 If ch.Url.IndexOf("services.gst.gov.in/services/auth/dashboard") >= 0 Or ch.Url.IndexOf("services.gst.gov.in/services/auth/fowelcome") >= 0 Then
                     If ElementCheck("a", "href", "//services.gst.gov.in/services/auth/dashboard", "", "", False) Then
@@ -398,9 +402,9 @@ TakePage1:
 PeriodFill:
                         Dim DArr As String() = u.ToString.Split("-")
                         Dim sup As Boolean = False
-                        ' As in the status search, only the to-date fill result is tested.
+                        ' As in the status search, both fill results are tested.
                         sup = FillDateValue("chlg_frdt", DArr(0).Trim, True, False, "", "class")
-                        sup = FillDateValue("chlg_todt", DArr(1).Trim, True, False, "", "class")
+                        sup = FillDateValue("chlg_todt", DArr(1).Trim, True, False, "", "class") And sup
                         If Not sup Then
                             WebUrlTimer.Enabled = False
                             MsgBox("Please try after some time...", MsgBoxStyle.Information)
@@ -421,10 +425,16 @@ PeriodFill:
                                     If ele.Text <> "" Then ErrMsg = ele.Text & vbCrLf
                                 Next
                                 If ErrMsg.Trim <> "" Then
+                                    PHit += 1
+                                    If PHit >= 3 Then
+                                        MessageBox.Show(ErrMsg)
+                                        lblProgress.Text = ErrMsg
+                                        Exit Sub
+                                    End If
                                     GetElement("chlg_frdt", False).Clear()
                                     GetElement("chlg_todt", False).Clear()
                                     ' On a portal error both date fields are cleared and the same
-                                    ' period text is entered again.
+                                    ' period text is entered again, until the third error is shown.
                                     GoTo PeriodFill
                                 End If
                             End If
@@ -503,6 +513,7 @@ PeriodFill:
                 Dim temActivate As Boolean = False
                 ' Option 6 takes the same 0 to 3 selector from xStatus instead of xRetFlag.
                 Dim xR As Integer = CInt(xStatus)
+                Dim PHit As Integer = 0
                 If ch.Url.IndexOf("services.gst.gov.in/services/auth/dashboard") >= 0 Or ch.Url.IndexOf("services.gst.gov.in/services/auth/fowelcome") >= 0 Then
                     If ElementCheck("a", "href", "//services.gst.gov.in/services/auth/dashboard", "", "", False) Then
                         ch.FindElementByLinkText("Services").Click()
@@ -574,7 +585,7 @@ PeriodFill1:
                         Dim DArr As String() = u.ToString.Split("-")
                         Dim sup As Boolean = False
                         sup = FillDateValue("sumlg_frdt", DArr(0).Trim, True, False, "", "class")
-                        sup = FillDateValue("sumlg_todt", DArr(1).Trim, True, False, "", "class")
+                        sup = FillDateValue("sumlg_todt", DArr(1).Trim, True, False, "", "class") And sup
                         If Not sup Then
                             WebUrlTimer.Enabled = False
                             MsgBox("Please try after some time...", MsgBoxStyle.Information)
@@ -594,10 +605,16 @@ PeriodFill1:
                                     If ele.Text <> "" Then ErrMsg = ele.Text & vbCrLf
                                 Next
                                 If ErrMsg.Trim <> "" Then
+                                    PHit += 1
+                                    If PHit >= 3 Then
+                                        MessageBox.Show(ErrMsg)
+                                        lblProgress.Text = ErrMsg
+                                        Exit Sub
+                                    End If
                                     GetElement("sumlg_frdt", False).Clear()
                                     GetElement("sumlg_todt", False).Clear()
                                     ' On a portal error the credit-ledger dates are cleared and
-                                    ' the same period is filled again.
+                                    ' the same period is filled again, until the third error is shown.
                                     GoTo PeriodFill1
                                 End If
                             End If
@@ -672,6 +689,7 @@ PeriodFill1:
                 ' Option 7 reads the same selector from xStatus. Only 0, 2 and 3 do anything,
                 ' since this page has no balance step.
                 Dim xR As Integer = CInt(xStatus)
+                Dim PHit As Integer = 0
                 If ch.Url.IndexOf("services.gst.gov.in/services/auth/dashboard") >= 0 Or ch.Url.IndexOf("services.gst.gov.in/services/auth/fowelcome") >= 0 Then
                     If ElementCheck("a", "href", "//services.gst.gov.in/services/auth/dashboard", "", "", False) Then
                         ch.FindElementByLinkText("Services").Click()
@@ -710,8 +728,14 @@ Label:
                                     End If
                                 Next
                                 If ErrMsg.Trim <> "" Then
+                                    PHit += 1
+                                    If PHit >= 3 Then
+                                        MessageBox.Show(ErrMsg)
+                                        lblProgress.Text = ErrMsg
+                                        Exit Sub
+                                    End If
                                     ' A real error goes back and selects the year and month again
-                                    ' before searching once more.
+                                    ' before searching once more, until the third error is shown.
                                     GoTo Label
                                 End If
                             End If
@@ -809,9 +833,9 @@ TakeAgain:
                     Dim pArr As ArrayList = RetArr(0)
                     hit += 1
                     Try
-                        ' VB's And evaluates every operand. When pArr is empty, pArr(0) throws,
-                        ' and the Catch reads the profile again instead of testing the hit count.
-                        If pArr.Count = 0 And hit < 3 And pArr(0).ToString <> "" Then
+                        ' AndAlso stops at the first false operand. While pArr is empty and hit is
+                        ' below three, pArr(0) throws and the Catch reads the profile again.
+                        If pArr.Count = 0 AndAlso hit < 3 AndAlso pArr(0).ToString <> "" Then
                             GoTo TakeAgain
                         End If
                     Catch
@@ -993,9 +1017,12 @@ TakeAgain:
                     ' pass over the text, so three spaces become two and four spaces also become
                     ' two.
                     lblLegalName.Text = lblLegalName.Text.ToUpper.Trim.Replace("&AMP;", "&").Replace("  ", " ")
-                    ' The fourth non-empty paragraph is shown with " Valid " appended. This line
-                    ' is outside the Try, so fewer than four paragraphs raise here.
-                    lblProgress.Text = RetArr(3) & " Valid "
+                    ' The fourth non-empty paragraph is shown with " Valid " appended. With fewer
+                    ' than four paragraphs the label is left as it was.
+                    Try
+                        lblProgress.Text = RetArr(3) & " Valid "
+                    Catch
+                    End Try
                 End If
             End If
         ElseIf ElementCheck("input", "name", "for_gstin", "", "", False) Then
