@@ -143,11 +143,12 @@ Partial Public Class GSTINVerify
                         Dim xTab As IWebElement = ch.FindElementByXPath("//table[@data-ng-table='NAME']")
                         Try
                             For Each rw As IWebElement In xTab.FindElements(By.TagName("td"))
-                                ' Blank cells are dropped. FillStatusGrid reads the list in groups
-                                ' of seven, so this only lines up when every cell in a row has
-                                ' text.
+                                ' Blank cells are kept as empty text. FillStatusGrid reads the list
+                                ' in groups of seven, so every cell must keep its place.
                                 If rw.Text.Trim <> "" Then
                                     TempArr.Add(rw.Text)
+                                Else
+                                    TempArr.Add("")
                                 End If
                             Next
                         Catch ex As Exception
