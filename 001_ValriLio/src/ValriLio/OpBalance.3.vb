@@ -102,11 +102,11 @@ Partial Public Class OpBalance
 
     Private Sub cboAP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboAP.SelectedIndexChanged
         cEaccPStr = ""
-        If cboA.SelectedIndex = 1 Then
+        If cboAP.SelectedIndex = 1 Then
             cEaccPStr = " AUPDTP='Y'"
-        ElseIf cboA.SelectedIndex = 2 Then
+        ElseIf cboAP.SelectedIndex = 2 Then
             cEaccPStr = " AUPDTP='N'"
-        ElseIf cboA.SelectedIndex = 3 Then
+        ElseIf cboAP.SelectedIndex = 3 Then
             cEaccPStr = " AUPDTP=''"
         End If
         Tool.RetQueryStr = mySWTOOL.melraRel.ToolModule.RetQueryStr
@@ -116,11 +116,11 @@ Partial Public Class OpBalance
 
     Private Sub cboGP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboGP.SelectedIndexChanged
         cEgstPStr = ""
-        If cboG.SelectedIndex = 1 Then
+        If cboGP.SelectedIndex = 1 Then
             cEgstPStr = " GUPDTP='Y'"
-        ElseIf cboG.SelectedIndex = 2 Then
+        ElseIf cboGP.SelectedIndex = 2 Then
             cEgstPStr = " GUPDTP='N'"
-        ElseIf cboG.SelectedIndex = 3 Then
+        ElseIf cboGP.SelectedIndex = 3 Then
             cEgstPStr = " GUPDTP=''"
         End If
         Tool.RetQueryStr = mySWTOOL.melraRel.ToolModule.RetQueryStr
@@ -130,11 +130,11 @@ Partial Public Class OpBalance
 
     Private Sub cboEP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboEP.SelectedIndexChanged
         cEtaxPStr = ""
-        If CboE.SelectedIndex = 1 Then
+        If cboEP.SelectedIndex = 1 Then
             cEtaxPStr = " EUPDTP='Y'"
-        ElseIf CboE.SelectedIndex = 2 Then
+        ElseIf cboEP.SelectedIndex = 2 Then
             cEtaxPStr = " EUPDTP='N'"
-        ElseIf CboE.SelectedIndex = 3 Then
+        ElseIf cboEP.SelectedIndex = 3 Then
             cEtaxPStr = " EUPDTP=''"
         End If
         Tool.RetQueryStr = mySWTOOL.melraRel.ToolModule.RetQueryStr
