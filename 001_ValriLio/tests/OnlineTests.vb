@@ -177,6 +177,27 @@ Public Class OnlineTests
         Assert.Equal(2.0, Num(Tool.structY, "SELECT COUNT(*) FROM BBOOK WHERE BANK=" & BankId))
         Frm.Close()
     End Sub
+
+    <Fact>
+    Public Sub BankLine_WithABlankAmountIsLeftOutAndTheOthersArePosted()
+        Dim BankId As Integer
+        Dim Frm As ImpExcel = ImportStatement(BankId)
+        ' A line whose amount cell is blank, as the ICICI / IDBI import stores it (NULL).
+        Tool.DBQuery(Tool.structY.Con, "UPDATE XLSIMP SET AMOUNT=NULL WHERE TRANSID='T1001'", False)
+        Frm.FillGrid()
+        Frm.DefPartyId = Bank("SUSPENSE")
+        For Each Row As DataGridViewRow In Frm.DgXlsBank.Rows
+            Frm.DgXlsBank.CurrentCell = Row.Cells(Frm.DgNAME.Name)
+            Frm.Button1.PerformClick()
+            Frm.CboParty.Text = "SUSPENSE"
+            Frm.btnSave.PerformClick()
+            Row.Cells(Frm.DgMARK.Name).Value = True
+        Next
+        Frm.btnTransfer.PerformClick()
+        Assert.True(1.0 = Num(Tool.structY, "SELECT COUNT(*) FROM BBOOK WHERE BANK=" & BankId), String.Join(" | ", Dialogs.Shown))
+        Assert.Equal(-400.0, Num(Tool.structY, "SELECT AMOUNT FROM BBOOK WHERE TRANSID='T1002'"))
+        Frm.Close()
+    End Sub
     <Fact>
     Public Sub CustomerMaster_ImportsEachRowAsALedgerAccount()
         ' The layout of a customer sheet: name 1, GSTIN 2, city 3, state 4.
