@@ -278,14 +278,16 @@ SkipBrw:
                                 Dim AccUp As String = IIf(MainPC, "ValriLioUpdate.exe", "EAccLanUpdate.exe")
                                 Try
                                     If MainPC Then 'CODE MODIFIED 04JUN'21
-                                        Shell(MCrPath & "\EAU.exe M " & MCrPath & " " & AccUp, AppWinStyle.NormalFocus, False, -1)
+                                        Shell(Chr(34) & MCrPath & "\EAU.exe" & Chr(34) & " M " & Chr(34) & MCrPath & Chr(34) & " " & AccUp, AppWinStyle.NormalFocus, False, -1)
                                     Else
                                         LanUpdt.CopyFilesToLan("EAU.exe", MCrPath)
                                         If MsgBox("Latest ValriLio Software version : " & AccVer & NetPatch & " Update Dated : " & NetDate & vbCrLf & vbCrLf & NetVerDtl & vbCrLf & vbCrLf &
                                                   "Check your ValriLio Software version at SERVER !" & vbCrLf & "(Update of ValriLio at SERVER is must before LAN Update)" & vbCrLf &
                                                   "if it is new version " & AccVer & " then you can update this LAN Computer" & vbCrLf & vbCrLf &
                                                   "Do you wish to Update this LAN Computer ?", MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
-                                            Shell(MCrPath & "\EAU.exe L " & LanFilePath & " " & MCrPath, AppWinStyle.NormalFocus, False, -1)
+                                            Shell(Chr(34) & MCrPath & "\EAU.exe" & Chr(34) & " L " & Chr(34) & LanFilePath & Chr(34) & " " & Chr(34) & MCrPath & Chr(34), AppWinStyle.NormalFocus, False, -1)
+                                        Else
+                                            Exit Sub
                                         End If
                                     End If
                                     Me.Close()
@@ -347,7 +349,7 @@ SkipBrw:
                     End Try
                     If My.Computer.FileSystem.DirectoryExists(MDataStr) Then
                         Try
-                            Shell(LanFilePath & "\7za.exe A " & BackupDir & " " & MDataStr, vbNormalFocus, True, -1)
+                            Shell(Chr(34) & LanFilePath & "\7za.exe" & Chr(34) & " A " & Chr(34) & BackupDir & Chr(34) & " " & Chr(34) & MDataStr & Chr(34), vbNormalFocus, True, -1)
                             If My.Computer.FileSystem.FileExists(BackupDir) Then
                                 MsgBox("Backup of ValriLio data taken successfully at '" & BackupDir & "'", MsgBoxStyle.Information)
                                 My.Computer.FileSystem.WriteAllText(EXEPATH & "\LBACKUP.txt", GetDateInEntryFormat(Now.Date, True), False)
