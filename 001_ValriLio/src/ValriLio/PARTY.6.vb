@@ -26,7 +26,7 @@ Partial Public Class Party
                     StructCopyP.Dr = StructCopyP.Cmd.ExecuteReader()
                     StructCopyP.Dr.Read()
                     If StructCopyP.Dr.HasRows Then
-                        If Val(GetValue(StructParty.Con, "SELECT COUNT(SRNO) FROM PARTY WHERE UCASE(NAME) ='" & UCase(StructCopyP.Dr("NAME").ToString) & "'", True)) = 0 Then
+                        If Val(GetValue(StructParty.Con, "SELECT COUNT(SRNO) FROM PARTY WHERE UCASE(NAME) ='" & UCase(StructCopyP.Dr("NAME").ToString.Replace("'", "''")) & "'", True)) = 0 Then
                             PartyID = GetNextId(StructParty.Con, "Party", -1)
                             Dim DBSide As Integer = GetValue(StructParty.Con, "SELECT SRNO FROM ACCOUNT WHERE NAME='" & StructCopyP.Dr("DBGROUP") & "'", True)
                             Dim CrSide As Integer = GetValue(StructParty.Con, "SELECT SRNO FROM ACCOUNT WHERE NAME='" & StructCopyP.Dr("CRGROUP") & "'", True)
@@ -44,7 +44,7 @@ Partial Public Class Party
                                 If GetValue(structY.Con, "SELECT SRNO FROM Balance WHERE SRNO = " & PartyID, True) = 0 Then
                                     DBQuery(structY.Con, "INSERT INTO Balance (SRNO) VALUES (" & PartyID & ")", True, False, " SRNO=" & PartyID)
                                 End If
-                                DBQuery(structY.Con, "UPDATE Balance SET [TYPE] = " & StructCopyP.Dr("TYPE") & ",[PARTYNM] = '" & StructCopyP.Dr("NAME") & "',[PARTYPTY] = '" & StructCopyP.Dr("PTYPE") & "' WHERE SRNO=" & PartyID, True, True, "")
+                                DBQuery(structY.Con, "UPDATE Balance SET [TYPE] = " & StructCopyP.Dr("TYPE") & ",[PARTYNM] = '" & StructCopyP.Dr("NAME").ToString.Replace("'", "''") & "',[PARTYPTY] = '" & StructCopyP.Dr("PTYPE") & "' WHERE SRNO=" & PartyID, True, True, "")
 
                                 DBQuery(structY.Con, "UPDATE Balance SET GSTNO = '" & StructCopyP.Dr("GSTNO") & "' WHERE SRNO = " & PartyID, False, True, "")
 
@@ -54,23 +54,23 @@ Partial Public Class Party
 
                                 DBQuery(structY.Con, "UPDATE Balance SET GREGTYPE='" & StructCopyP.Dr("GREGTYPE") & "',GREGID = " & StructCopyP.Dr("GREGID") & " WHERE SRNO = " & PartyID, False, True, "")
 
-                                DBQuery(structY.Con, "UPDATE Balance SET PCITY = '" & StructCopyP.Dr("CITY") & "' WHERE SRNO = " & PartyID, False, True, "")
+                                DBQuery(structY.Con, "UPDATE Balance SET PCITY = '" & StructCopyP.Dr("CITY").ToString.Replace("'", "''") & "' WHERE SRNO = " & PartyID, False, True, "")
                                 UpdtDBNullField(structY.Con, "Balance", " SRNO=" & PartyID)
                             End If
 
-                            DBQuery(StructParty.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,PTYPE) VALUES (" & PartyID & ",'" & StructCopyP.Dr("NAME") & "'," & StructCopyP.Dr("TYPE") & ",'" & StructCopyP.Dr("PTYPE") & "')", True, True, " SRNO=" & PartyID)
-                            SQL = "UPDATE Party SET MARK=" & StructCopyP.Dr("MARK") & ",NAME='" & StructCopyP.Dr("NAME") & "',TYPE = " & StructCopyP.Dr("TYPE") & ",CHNO=" & StructCopyP.Dr("CHNO") & ""
-                            SQL += ",PERSON='" & StructCopyP.Dr("PERSON") & "',ADD1='" & StructCopyP.Dr("ADD1") & "',ADD2='" & StructCopyP.Dr("ADD2") & "'"
+                            DBQuery(StructParty.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,PTYPE) VALUES (" & PartyID & ",'" & StructCopyP.Dr("NAME").ToString.Replace("'", "''") & "'," & StructCopyP.Dr("TYPE") & ",'" & StructCopyP.Dr("PTYPE") & "')", True, True, " SRNO=" & PartyID)
+                            SQL = "UPDATE Party SET MARK=" & StructCopyP.Dr("MARK") & ",NAME='" & StructCopyP.Dr("NAME").ToString.Replace("'", "''") & "',TYPE = " & StructCopyP.Dr("TYPE") & ",CHNO=" & StructCopyP.Dr("CHNO") & ""
+                            SQL += ",PERSON='" & StructCopyP.Dr("PERSON").ToString.Replace("'", "''") & "',ADD1='" & StructCopyP.Dr("ADD1").ToString.Replace("'", "''") & "',ADD2='" & StructCopyP.Dr("ADD2").ToString.Replace("'", "''") & "'"
                             SQL += ",DBSIDE=" & DBSide & ",CRSIDE=" & CrSide
-                            SQL += ",BUILDNO = '" & StructCopyP.Dr("BUILDNO") & "'"
-                            SQL += ",AREA='" & StructCopyP.Dr("AREA") & "',CITY='" & StructCopyP.Dr("CITY") & "',PIN='" & StructCopyP.Dr("PIN") & "'"
+                            SQL += ",BUILDNO = '" & StructCopyP.Dr("BUILDNO").ToString.Replace("'", "''") & "'"
+                            SQL += ",AREA='" & StructCopyP.Dr("AREA").ToString.Replace("'", "''") & "',CITY='" & StructCopyP.Dr("CITY").ToString.Replace("'", "''") & "',PIN='" & StructCopyP.Dr("PIN") & "'"
                             SQL += ",STDCODE = '" & StructCopyP.Dr("STDCODE") & "',PHONE='" & StructCopyP.Dr("PHONE") & "'"
                             SQL += ",FAX='" & StructCopyP.Dr("FAX") & "',TELEX='" & StructCopyP.Dr("TELEX") & "'"
                             SQL += ",PAGER='" & StructCopyP.Dr("PAGER") & "',EMAIL='" & StructCopyP.Dr("EMAIL") & "'"
                             SQL += ",PANO = '" & StructCopyP.Dr("PANO") & "',TAN = '" & StructCopyP.Dr("TAN") & "'"
                             SQL += ",STDT = '" & StructCopyP.Dr("STDT") & "',STNO = '" & StructCopyP.Dr("STNO") & "'"
                             SQL += ",CSTDT = '" & StructCopyP.Dr("CSTDT") & "',CSTNO = '" & StructCopyP.Dr("CSTNO") & "'"
-                            SQL += ",REMARK = '" & StructCopyP.Dr("REMARK") & "',PTYPE = '" & StructCopyP.Dr("PTYPE") & "'"
+                            SQL += ",REMARK = '" & StructCopyP.Dr("REMARK").ToString.Replace("'", "''") & "',PTYPE = '" & StructCopyP.Dr("PTYPE") & "'"
                             SQL += ",DBGROUP ='" & StructCopyP.Dr("DBGROUP") & "', CRGROUP ='" & StructCopyP.Dr("CRGROUP") & "'"
                             SQL += ",REGKEY ='" & StructCopyP.Dr("REGKEY") & "', ACTKEY ='" & StructCopyP.Dr("ACTKEY") & "'"
                             SQL += ",CHQPAD = " & StructCopyP.Dr("CHQPAD") & ",EXCISEDT = '" & StructCopyP.Dr("EXCISEDT") & "'"
