@@ -110,7 +110,7 @@ Partial Public Class Party
                                 TxtMonTDS.Text = DR("TMON").ToString
                                 TxtSSect.SetHelpValue(Val(DR("TSSECT").ToString))
                                 ' Section 0 means none, so the text is cleared after the lookup.
-                                If DR("TSSECT") = 0 Then _
+                                If Val(DR("TSSECT").ToString) = 0 Then _
                                     TxtSSect.Text = ""
                             Else
                                 TxtMonTDS.Text = ""
@@ -121,7 +121,7 @@ Partial Public Class Party
                             If Val(DR("OTDS").ToString) = 1 Then
                                 TxtTdsRate.Text = DR("TRATE").ToString
                                 TxtOSect.SetHelpValue(Val(DR("TSECT").ToString))
-                                If DR("TSECT") = 0 Then _
+                                If Val(DR("TSECT").ToString) = 0 Then _
                                     TxtOSect.Text = ""
                                 ' Failing here clears only the account, and the rate and section
                                 ' stay filled.
