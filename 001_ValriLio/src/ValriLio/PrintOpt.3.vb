@@ -166,6 +166,7 @@ Partial Public Class PrintOpt
                     System.IO.File.WriteAllLines(DATAPATH & "\PrnFile.mdb", str)
                 End If
             Catch ex As Exception
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
             End Try
         End If
     End Sub
