@@ -365,8 +365,8 @@ Partial Public Class PurcSale
                 DgGoodsDet.Rows(i).Cells(DgQTY.Name).Value = pDr("Qty")
                 DgGoodsDet.Rows(i).Cells(DgRATE.Name).Value = pDr("Rate")
                 ' The line total uses Count when RateOn is 2, otherwise Qty; e.g. Count 4 at rate
-                ' 2.5 gives 10, whatever the quantity.
-                DgGoodsDet.Rows(i).Cells(DgGTOTAL.Name).Value = Math.Round((IIf(pDr("RateOn") = 2, pDr("Count"), pDr("Qty")) * pDr("Rate")), 2)
+                ' 2.5 gives 10, whatever the quantity. An empty field counts as 0.
+                DgGoodsDet.Rows(i).Cells(DgGTOTAL.Name).Value = Math.Round((IIf(Val(pDr("RateOn") & "") = 2, Val(pDr("Count") & ""), Val(pDr("Qty") & "")) * Val(pDr("Rate") & "")), 2)
                 DgGoodsDet.Rows(i).Cells(DgGREMARK.Name).Value = pDr("Remark")
                 DgGoodsDet.Rows(i).Cells(DgCATEGORY.Name).Value = pDr("Category")
                 DgGoodsDet.Rows(i).Cells(DgGL.Name).Value = pDr("Gl")
@@ -376,6 +376,7 @@ Partial Public Class PurcSale
                 DgGoodsDet.Rows(i).Cells(DgGDISC.Name).Value = pDr("Gdisc")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "ERR#GOODS")
         End Try
         ' Cmd is set only when this method ran its own query, so a reader passed in by the caller
         ' is left for the caller to close.
