@@ -33,8 +33,8 @@ Partial Public Class GAdvance
                     "[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "'," & _
                     "[ADVAC] = " & AdvAcID & "," & _
                     "[ADVNM] = '" & TxtAdvanceAc.Text.Replace("'", "''") & "'," & _
-                    "[PARTYAREA] = '" & GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID) & "'," & _
-                    "[PARTYCT] = '" & GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID) & "'," & _
+                    "[PARTYAREA] = '" & Replace(GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID) & "", "'", "''") & "'," & _
+                    "[PARTYCT] = '" & Replace(GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID) & "", "'", "''") & "'," & _
                     "[PAYTYPE] = '" & PaymentType & "'," & _
                     "[BKCSNAME] = ''," & _
                     "[BCSRNO]=" & BCSrno & "," & _

@@ -186,8 +186,8 @@ Partial Public Class PurcSaleRet
             ' edits to the party do not change this bill.
             DBQuery(structY.Con, _
                     "UPDATE " & PSTbName & " SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[BILL] = '" & TxtBILL.Text.Trim.Replace("'", "''") & "'," & _
-                    "[TRADACC] = " & TradAccId & ",[PARTY] = " & PartyID & ",[AGENT]=" & AgentID & ",[TRADENM] = '" & TxtTradAcNm.Text.Replace("'", "''") & "',[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "',[AGENTNM]='" & TxtAgentNm.Text.Replace("'", "''") & "',[PARTYAREA] = '" & GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "'," & _
-                    "[PARTYCT] = '" & GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "'," & _
+                    "[TRADACC] = " & TradAccId & ",[PARTY] = " & PartyID & ",[AGENT]=" & AgentID & ",[TRADENM] = '" & TxtTradAcNm.Text.Replace("'", "''") & "',[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "',[AGENTNM]='" & TxtAgentNm.Text.Replace("'", "''") & "',[PARTYAREA] = '" & Replace(GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & _
+                    "[PARTYCT] = '" & Replace(GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & _
                     "[CH_BILL] = " & CboCH_BILL.SelectedIndex + 1 & "," & _
                     "[REMARK] = '" & TxtREMARK.Text.Trim.Replace("'", "''") & "',[REMARK1] = '" & TxtREMARK1.Text.Trim.Replace("'", "''") & "'," & _
                     "[AMOUNT] = " & TxtAMOUNT.Value & "" & _
