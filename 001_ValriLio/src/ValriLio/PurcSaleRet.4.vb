@@ -311,6 +311,7 @@ Partial Public Class PurcSaleRet
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
         DgGoodsDet.Focus()
     End Sub
