@@ -235,7 +235,7 @@ Namespace ValriLio
                         ' by the end date.
                         cmdstr = cmdstr & " AND VAL([RCDate]) > 0 AND VAL([RCDate]) <= " & Val(UDate2)
                     Case 7
-                        cmdstr = cmdstr & " AND ((VAL([Date]) <= " & Val(UDate2) & ") OR VAL([RCDate]) > " & Val(UDate2) & ")"
+                        cmdstr = cmdstr & " AND VAL([Date]) <= " & Val(UDate2) & " AND (VAL([RCDate]) = 0 OR VAL([RCDate]) > " & Val(UDate2) & ")"
                 End Select
                 ' Rows come in date order first, so each day's rows arrive together for the day
                 ' totals.
