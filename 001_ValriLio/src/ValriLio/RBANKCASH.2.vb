@@ -300,7 +300,7 @@ Namespace ValriLio
                 End If
             End If
 
-            If RScope = 5 Then
+            If RScope = 5 And Form8s(CCDATE) <> "" Then
                 ' The date is turned back into a Date only to get its weekday name.
                 Dim oDate As Date = GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(Form8s(CCDATE), True))
 

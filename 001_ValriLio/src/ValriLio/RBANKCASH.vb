@@ -245,7 +245,7 @@ Partial Public Class RBANKCASH
                         Case 7
                             ' Pending items are dated up to the To date but cleared after it or
                             ' not at all.
-                            cmdstr &= "AND VAL([Date]) <= " & Val(OkToPrint(DATE2)) & " AND (VAL([RCDate]) > " & Val(OkToPrint(DATE2)) & " OR VAL([RCDATE])=0)"
+                            cmdstr &= " AND VAL([Date]) <= " & Val(OkToPrint(DATE2)) & " AND (VAL([RCDate]) > " & Val(OkToPrint(DATE2)) & " OR VAL([RCDATE])=0)"
                     End Select
                     ' Scope 6 is ordered by clearing date so the running balance follows the order
                     ' in which entries cleared.
@@ -636,7 +636,7 @@ Partial Public Class RBANKCASH
                 End If
                 ' The last day of the summary is written here, since the loop writes a day only
                 ' when a later date is read.
-                If RScope = 5 Then
+                If RScope = 5 And OkToPrint(CCDATE) <> "" Then
                     Dim SDate As Date = DateModule.GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(OkToPrint(CCDATE), True))
                     Result1 = New Object(Result1.Length - 1) {}
                     Result1(0) = DtFrom.SetDateInShowFormat(OkToPrint(CCDATE), True) : Result1(1) = ""
@@ -695,7 +695,7 @@ Partial Public Class RBANKCASH
                 ' The daily book pairs DATEPART headings with BANKREC1 blocks and has no total
                 ' row.
                 If RScope = 1 Then
-                    BankHead = GetReportDetail(BankArrList, Result(1), "DATEPART", "BANKREC1", False, "")
+                    BankHead &= GetReportDetail(BankArrList, Result(1), "DATEPART", "BANKREC1", False, "")
                 Else
                     If RScope <> 1 And RScope <> 5 Then
                         ' Both total cells show the larger of DEBTOT and CRDTOT.
