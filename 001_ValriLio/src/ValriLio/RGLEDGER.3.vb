@@ -84,9 +84,9 @@ Partial Public Class RGLEDGER
                                     dr.Read()
                                     _PADDR = dr("BUILDNO").ToString.Trim & IIf(dr("BUILDNO").ToString.Trim <> "", ", ", "") & dr("add1").ToString.Trim
                                     _PADDR += IIf(_PADDR <> "" And (dr("add2").ToString.Trim <> "" Or dr("AREA").ToString.Trim <> ""), ",", "") & dr("add2") & IIf(dr("add2").ToString.Trim <> "", ", ", "") & dr("AREA").ToString.Trim
-                                    _PADDR += IIf(_PADDR <> "", ",", "") & dr("CITY") & IIf(dr("PIN") <> "", " - ", "") & dr("PIN")
+                                    _PADDR += IIf(_PADDR <> "", ",", "") & dr("CITY") & IIf(dr("PIN").ToString <> "", " - ", "") & dr("PIN")
                                     _PADDR += IIf(_PADDR <> "", ",", "") & dr("STATE").ToString
-                                    _PADDR += IIf(_PADDR <> "", ",", "") + IIf(dr("PHONE") <> "", "Phone : " & dr("PHONE"), "") & IIf(dr("Pager") <> "", " Mobile :" & dr("Pager"), "")
+                                    _PADDR += IIf(_PADDR <> "", ",", "") + IIf(dr("PHONE").ToString <> "", "Phone : " & dr("PHONE"), "") & IIf(dr("Pager").ToString <> "", " Mobile :" & dr("Pager"), "")
                                     If ChkPPan.Checked = True Then _PADDR += IIf(_PADDR <> "" And dr("PANO").ToString.Trim <> "", ",", "") & IIf(dr("PANO").ToString.Trim = "", "", "PAN : " & dr("PANO").ToString)
                                     If ChkPGSTN.Checked = True Then _PADDR += IIf(_PADDR <> "" And dr("GSTNO").ToString.Trim <> "", ",", "") & IIf(dr("GSTNO").ToString.Trim = "", "", "GSTN : " & dr("GSTNO").ToString)
                                     cmd.Dispose() : dr.Close()

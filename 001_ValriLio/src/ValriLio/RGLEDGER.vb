@@ -62,7 +62,7 @@ Partial Public Class RGLEDGER
                 DR = CMND.ExecuteReader
 
                 While DR.Read
-                    ' Any failure while building an account drops that account's output without a
+                    ' Any failure while building an account drops that account's output and shows a
                     ' message.
                     Try
                         Dim row, AccId, DtCheck As Object
@@ -82,9 +82,9 @@ Partial Public Class RGLEDGER
                                 If ChkPrintPAddr.Checked = True Then
                                     PartyAdd = DR1("BUILDNO").ToString.Trim & IIf(DR1("BUILDNO").ToString.Trim <> "", ", ", "") & DR1("add1").ToString.Trim
                                     PartyAdd += IIf(PartyAdd <> "" And (DR1("add2").ToString.Trim <> "" Or DR1("AREA").ToString.Trim <> ""), ",", "") & DR1("add2") & IIf(DR1("add2").ToString.Trim <> "", ", ", "") & DR1("AREA").ToString.Trim
-                                    PartyAdd += IIf(PartyAdd <> "", ",", "") & DR1("CITY") & IIf(DR1("PIN") <> "", " - ", "") & DR1("PIN")
+                                    PartyAdd += IIf(PartyAdd <> "", ",", "") & DR1("CITY") & IIf(DR1("PIN").ToString <> "", " - ", "") & DR1("PIN")
                                     PartyAdd += IIf(PartyAdd <> "", ",", "") & DR1("STATE").ToString
-                                    PartyAdd += IIf(PartyAdd <> "", ",", "") & IIf(DR1("PHONE") <> "", "Phone : " & DR1("PHONE"), "") & IIf(DR1("Pager") <> "", " Mobile :" & DR1("Pager"), "")
+                                    PartyAdd += IIf(PartyAdd <> "", ",", "") & IIf(DR1("PHONE").ToString <> "", "Phone : " & DR1("PHONE"), "") & IIf(DR1("Pager").ToString <> "", " Mobile :" & DR1("Pager"), "")
                                 End If
                                 If ChkPPan.Checked = True Then
                                     PartyAdd += IIf(PartyAdd <> "" And DR1("PANO").ToString.Trim <> "", "<br>", "") & IIf(DR1("PANO").ToString.Trim = "", "", "PAN : " & DR1("PANO").ToString)
@@ -133,11 +133,11 @@ Partial Public Class RGLEDGER
                                     structM.Dr = structM.Cmd.ExecuteReader
                                     While structM.Dr.Read
                                         Try
-                                            CoLGRs = COMPPATH & "\" & structM.Dr("srno")
-                                            If My.Computer.FileSystem.FileExists(COMPPATH & "\ACCDATA.mdb") Then
+                                            CoLGRs = DATAPATH & "\" & structM.Dr("srno")
+                                            If My.Computer.FileSystem.FileExists(CoLGRs & "\ACCDATA.mdb") Then
                                                 Dim DB As New MyDatabase
                                                 Dim SchID As Integer = 0
-                                                DB.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & COMPPATH & "\ACCDATA.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
+                                                DB.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & CoLGRs & "\ACCDATA.mdb;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
                                                 Try
                                                 SchID = AccId
                                                 If SchID > 0 Then
@@ -156,6 +156,8 @@ Partial Public Class RGLEDGER
                                                             End While
                                                             DisposeCmd(DB2.Cmd, DB2.Dr)
                                                         Catch
+                                                            If DB2.Dr IsNot Nothing Then DB2.Dr.Close()
+                                                            MsgBox(Err.Description)
                                                         End Try
                                                         Try
                                                             DB2.Cmd = New OleDb.OleDbCommand("SELECT * FROM LEDGER WHERE DbAcc = " & SchID & " AND VAL(DATE) <= " & Val(Str(2)) & " ORDER BY DATE", DB2.Con)
@@ -302,6 +304,7 @@ Partial Public Class RGLEDGER
                             PageStr += Rstr
                         End If
                     Catch
+                        MsgBox(Err.Description)
                     End Try
                 End While
                 DisposeCmd(CMND, DR)
