@@ -363,6 +363,25 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub PurcSale_APurchaseLeavesTheSaleOfTheSameNumberAsItIs()
+        Dim Customer As Integer = Account("RAM TRADERS", Transactions.T_CUSTOMER, "Asset", "Liabilities")
+        Tool.SetParaSetup()
+        For Each Bill In {New Object() {Transactions.T_SALES, "15"}, New Object() {Transactions.T_PURCHASE, "P9"}}
+            Dim Frm As New PurcSale With {.OptionFlag = Bill(0)}
+            Frm.Show()
+            Frm.BtnNew.PerformClick()
+            Frm.DtDATE.Text = "20/06/2024" : Frm.TxtBILL.Text = Bill(1)
+            Frm.TxtTradAcNm.SetHelpValue(Account("TRADE " & Bill(1), Bill(0), "Trading-Debit", "Trading-Credit")) : Frm.TxtPartyNm.SetHelpValue(Customer)
+            Frm.CboBTYPE.SelectedIndex = 0
+            Frm.TxtDISCV.Text = "1000" : Frm.CalcTotBillAmt()
+            Frm.Btnsave.PerformClick()
+            Frm.Hide()
+        Next
+        Assert.True(Tool.GetValue(Tool.structY.Con, "SELECT COUNT(*) FROM PURCH") = "1", String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("15", Tool.GetValue(Tool.structY.Con, "SELECT PRNBILLNO FROM SALE") & "")
+    End Sub
+
+    <Fact>
     Public Sub FrmAutoEnt_MonthlyCashPaymentsArePostedForThePeriod()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
