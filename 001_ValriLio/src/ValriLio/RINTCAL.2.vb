@@ -355,7 +355,6 @@ Partial Public Class RINTCAL
 
                     If chkCumm.Checked = True Then
                         Dim CumArr As New ArrayList
-                        TotDay = 0
                         For I As Integer = 0 To Coutstg.Length - 1
                             Tarr(2) = IIf(I = Coutstg.Length - 1, True, False)
                             TotDay += IntrstCal(Handle, MArr(SNo), D_PARTY, Coutstg(I), PrnFlag, Ledger_, RScope, CumArr, , Tarr)
