@@ -67,7 +67,7 @@ Partial Public Class RINTCAL
             TxtParty.DbFieldNames = cHNAME
             ' The TYPE and SRNO columns get a width of 1, so they are kept as values but are not
             ' visible.
-            Dim dCOLWD() As Integer = {20 * DGCELLHEIGHTRATIO, 250 * DGCELLHEIGHTRATIO, 75 * DGCELLHEIGHTRATIO, 80 * DGCELLHEIGHTRATIO, 100 * DGCELLHEIGHTRATIO, 1, 1}
+            Dim dCOLWD() As Integer = {20 * DGCELLWIDTHRATIO, 250 * DGCELLWIDTHRATIO, 75 * DGCELLWIDTHRATIO, 80 * DGCELLWIDTHRATIO, 100 * DGCELLWIDTHRATIO, 1, 1}
             TxtParty.DbFieldWidth = dCOLWD
             Dim ConHead() As String = {"S", "A/C NAME", "A/C TYPE", "BALANCE", "AREA", "TYPEID", "SRNO"}
             TxtParty.DbGridHeadText = ConHead
