@@ -36,11 +36,11 @@ Partial Public Class RINTCAL
                 ' Expected line layout: date in columns 1–10, amount in 16–30, and the Dr/Cr mark
                 ' from column 31 on. Shorter lines are skipped.
                 If Store_Inp(I).Length > 15 Then
-                    DgUForm.Rows.Add(1)
+                    Dim xRow As Integer = DgUForm.Rows.Add(1)
                     Try
-                        DgUForm.Rows.Item(I).Cells(DgDate.Name).Value = Mid(Store_Inp(I), 1, 10).Trim
-                        DgUForm.Rows.Item(I).Cells(DgAmt.Name).Value = Mid(Store_Inp(I), 16, 15).Trim
-                        DgUForm.Rows.Item(I).Cells(DgDbCr.Name).Value = Mid(Store_Inp(I), 31).Trim
+                        DgUForm.Rows.Item(xRow).Cells(DgDate.Name).Value = Mid(Store_Inp(I), 1, 10).Trim
+                        DgUForm.Rows.Item(xRow).Cells(DgAmt.Name).Value = Mid(Store_Inp(I), 16, 15).Trim
+                        DgUForm.Rows.Item(xRow).Cells(DgDbCr.Name).Value = Mid(Store_Inp(I), 31).Trim
                     Catch abc As Exception
 
                     End Try
