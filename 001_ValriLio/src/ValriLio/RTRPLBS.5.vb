@@ -58,7 +58,7 @@ Partial Public Class RTRPLBS
                                                 If Len(tmpArr(0)) = 0 And Len(tmpArr(2)) > 0 Then
                                                     For j1 = 0 To HTMLSubArr.Count - 1
                                                         Try
-                                                            HTMLSubArr.Item(j1)(1) = "<p style='font-size=10pt'><B>" & HTMLSubArr.Item(j1)(1) & "</B></p>"
+                                                            HTMLSubArr.Item(j1)(1) = "<p style='font-size:10pt'><B>" & HTMLSubArr.Item(j1)(1) & "</B></p>"
                                                         Catch ex As Exception
                                                             MsgBox(Err.Description)
                                                         End Try
@@ -91,7 +91,7 @@ Partial Public Class RTRPLBS
                                             If tmpArr(4) <> 2 Then
                                                 If Len(tmpArr(0)) = 0 And Len(tmpArr(1)) > 0 Then
                                                     For j1 = 0 To HTMLSubArr.Count - 1
-                                                        HTMLSubArr.Item(j1)(1) = "<p style='font-size=10pt'><B>" & HTMLSubArr.Item(j1)(1) & "</B></p>"
+                                                        HTMLSubArr.Item(j1)(1) = "<p style='font-size:10pt'><B>" & HTMLSubArr.Item(j1)(1) & "</B></p>"
                                                     Next
 
                                                     StDet = HtmTabAC(1).ToString().Replace("<tr>", "<tr bgcolor=#C0C0C0>")
@@ -116,7 +116,7 @@ Partial Public Class RTRPLBS
                                             If tmpArr(6) <> 2 Then
                                                 If Len(tmpArr(0)) = 0 And Len(tmpArr(2)) > 0 Then
                                                     For j1 = 0 To 2
-                                                        HTMLSubArr.Item(j1)(1) = "<p style='font-size=10pt'><B>" & HTMLSubArr.Item(j1)(1) & "</B></p>"
+                                                        HTMLSubArr.Item(j1)(1) = "<p style='font-size:10pt'><B>" & HTMLSubArr.Item(j1)(1) & "</B></p>"
                                                     Next
                                                     StDet = HtmTabAC(1).ToString().Replace("<tr>", "<tr bgcolor=#C0C0C0>")
                                                 Else
