@@ -32,6 +32,15 @@ Partial Module Tool
    End Function
 
    ''' <summary>
+   ''' Writes a number for an unquoted SQL position with a "." decimal point; a DBNull, Nothing or
+   ''' empty value becomes NULL.
+   ''' </summary>
+   Private Function SqlNum(xValue As Object) As String
+      Dim xText As String = Convert.ToString(xValue, System.Globalization.CultureInfo.InvariantCulture).Trim
+      Return If(xText = "", "NULL", xText)
+   End Function
+
+   ''' <summary>
    ''' Copies one goods record and/or one party record from the company master into every yearly
    ''' database of each company in the same group; an ID of zero or less skips that part.
    ''' </summary>
@@ -94,14 +103,13 @@ Partial Module Tool
                                  If GetValue(xYCon, "Select SRNO FROM GSUBGOODS WHERE SRNO = " & xGoodsID, False) = 0 Then
                                     DBQuery(xYCon, "INSERT INTO gsubgoods (SRNO, GNAME, GCODE) VALUES (" & xGoodsID & ",'" & SqlQuote(xGReader("NAME").ToString.Trim) & "','" & SqlQuote(xGReader("GCODE").ToString.Trim) & "')", False, True, " SRNO=" & xGoodsID)
                                  End If
-                                 ' GSTRT, PURCRATE and SALERATE are put into the SQL without
-                                 ' quotes, so they must hold numeric values for the statement to
-                                 ' be valid.
-                                 DBQuery(xYCon, "UPDATE Gsubgoods SET GNAME = '" & SqlQuote(xGReader("NAME").ToString.Trim) & "',GCODE = '" & SqlQuote(xGReader("GCODE").ToString.Trim) & "',GTYPESTR = '" & SqlQuote(xGReader("GTYPESTR")) & "',REMARK = '" & SqlQuote(xGReader("REMARK")) & "',GSTRATE = " & xGReader("GSTRT") & ",[PURRATE] = " & xGReader("PURCRATE") & ",[CURSALE] = " & xGReader("SALERATE") & " WHERE SRNO = " & xGoodsID, False, True, "")
+                                 ' GSTRT, PURCRATE and SALERATE go into the SQL without quotes,
+                                 ' through SqlNum, so an empty one is written as NULL.
+                                 DBQuery(xYCon, "UPDATE Gsubgoods SET GNAME = '" & SqlQuote(xGReader("NAME").ToString.Trim) & "',GCODE = '" & SqlQuote(xGReader("GCODE").ToString.Trim) & "',GTYPESTR = '" & SqlQuote(xGReader("GTYPESTR")) & "',REMARK = '" & SqlQuote(xGReader("REMARK")) & "',GSTRATE = " & SqlNum(xGReader("GSTRT")) & ",[PURRATE] = " & SqlNum(xGReader("PURCRATE")) & ",[CURSALE] = " & SqlNum(xGReader("SALERATE")) & " WHERE SRNO = " & xGoodsID, False, True, "")
                                  DBQuery(xYCon, "UPDATE Gsubgoods SET GTYPE = " & xGReader("GTYPE") & ",GTYPESTR1 = '" & SqlQuote(xGReader("GTYPESTR1").ToString) & "',GRPID = " & xGReader("GGROUP") & " WHERE SRNO=" & xGoodsID, False, True, "")
                                  ' The unit text comes from GUQCSTRP when DIFPUUQC is "Y",
                                  ' otherwise from UTYPESTR.
-                                 DBQuery(xYCon, "UPDATE GGOODDET SET GNAME = '" & SqlQuote(xGReader("NAME").ToString.Trim) & "', GCODE = '" & SqlQuote(xGReader("GCODE").ToString.Trim) & "', UNITSTR = '" & SqlQuote(IIf(xGReader("DIFPUUQC").ToString = "Y", xGReader("GUQCSTRP"), xGReader("UTYPESTR")).ToString.Trim) & "',GSTRATE = " & xGReader("GSTRT") & " WHERE GOODS = " & xGoodsID, True, True, "")
+                                 DBQuery(xYCon, "UPDATE GGOODDET SET GNAME = '" & SqlQuote(xGReader("NAME").ToString.Trim) & "', GCODE = '" & SqlQuote(xGReader("GCODE").ToString.Trim) & "', UNITSTR = '" & SqlQuote(IIf(xGReader("DIFPUUQC").ToString = "Y", xGReader("GUQCSTRP"), xGReader("UTYPESTR")).ToString.Trim) & "',GSTRATE = " & SqlNum(xGReader("GSTRT")) & " WHERE GOODS = " & xGoodsID, True, True, "")
                               End If
                               DisposeCmd(xGCmd, xGReader, Nothing)
                            End If
