@@ -449,6 +449,35 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub RSTKREG_GoodsStockDetailKeepsAPurchaseFullySold()
+        Dim Sub1 As New SubGoods With {.Flag = 1}
+        Sub1.Show()
+        Sub1.BtnNew.PerformClick()
+        Sub1.TxtGNAME.Text = "CEMENT BAG"
+        Sub1.TxtOPBAL.Text = "0" : Sub1.TxtOPRATE.Text = "5" : Sub1.TxtPURRATE.Text = "6" : Sub1.TxtCURSALE.Text = "8"
+        Sub1.Btnsave.PerformClick()
+        Sub1.Hide()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structY.Con, "SELECT SRNO FROM SUBGOODS WHERE GNAME = 'CEMENT BAG'"))
+        ' Lot L1: 12 bought at 5, all 12 sold at 8 (the purchase's SALEQTY is then 12).
+        For Each Row In {New Object() {1, Transactions.BILL_IN, Transactions.G_IN, "20240510", "P-1", 12}, New Object() {2, Transactions.BILL_OUT, Transactions.G_OUT, "20240620", "S-1", 0}}
+            Tool.DBQuery(Tool.structY.Con, "INSERT INTO GOODDET (SRNO,FLAG,TYPE,SLINK,[DATE],GOODS,GNAME,GCODE,PARTY,PARTYNM,REFNO,GREFNO,[COUNT],QTY,RATE,SALEQTY) VALUES (" &
+                Row(0) & "," & Row(1) & "," & Row(2) & ",1,'" & Row(3) & "'," & Id & ",'CEMENT BAG','',1,'RAM TRADERS','" & Row(4) & "','L1',0,12," & IIf(Row(0) = 1, 5, 8) & "," & Row(5) & ")", False)
+        Next
+        Tool.SetParaSetup()
+        Tool.BLANKREPORTPATH = Support & "\SACCREPORT"
+        Global.My.MyProject.Forms.PrintOpt.RdSpec.Checked = True
+        Dim Frm As New RSTKREG
+        Frm.Show()
+        Frm.TxtGoodsNm.SetHelpValue(Id)
+        Frm.RdGoodStockDet.Checked = True
+        plbs.filestr = ""
+        Frm.R_StkReg()
+        Frm.Hide()
+        Assert.Matches("Purc\s+10/05\s+RAM TRADERS\s+P-1", plbs.filestr)
+        Assert.Matches("Balance Qty : 0\.000\s+12\.000\s+12\.000", plbs.filestr)
+    End Sub
+
+    <Fact>
     Public Sub DataRectify_LedgerRectifierRepostsTheBankBook()
         Dim Bank As Integer = Account("STATE BANK", Transactions.T_BANK, "Asset", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
