@@ -94,6 +94,7 @@ Partial Module Tool
             DisposeCmd(structM.Cmd, structM.Dr, Nothing)
         Catch Ex As Exception
             MsgBox("ERR/TOOL/021" & vbCrLf & Err.Description, MsgBoxStyle.Critical)
+            DisposeCmd(structM.Cmd, structM.Dr, Nothing)
         End Try
     End Sub
 
@@ -225,12 +226,12 @@ Partial Module Tool
     End Sub
 
     ''' <summary>
-    ''' Chr is evaluated first, then any value of zero or below gives Nothing, so an unused printer
+    ''' Any value of zero or below gives Nothing before Chr is evaluated, so an unused printer
     ''' code column adds nothing to the joined code string.
     ''' </summary>
     Private Function GetChr(ByVal pVal As Integer) As String
+        If pVal <= 0 Then Return Nothing
         GetChr = Chr(pVal)
-        If pVal <= 0 Then GetChr = Nothing
     End Function
 
     ''26/5/17 SUB
