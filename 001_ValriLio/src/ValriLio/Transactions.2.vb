@@ -3,7 +3,7 @@ Partial Module Transactions
 
     Public Function RefreshOpBalRecord(Optional RectFlag As Boolean = False) As Boolean
         Try
-            Dim ClsPtyCount As Integer = Val(GetValue(structC.Con, "SELECT COUNT(SRNO) FROM PARTY WHERE ISCLOSE<>'Y' OR (ISCLOSE='Y' AND VAL(CLOSEYR)<" & CurrYear & ")", True))
+            Dim ClsPtyCount As Integer = Val(GetValue(structC.Con, "SELECT COUNT(SRNO) FROM PARTY WHERE ISCLOSE<>'Y' OR (ISCLOSE='Y' AND (VAL(CLOSEYR)<=0 OR VAL(CLOSEYR)>" & CurrYear & "))", True))
             Dim BalPtyCount As Integer = Val(GetValue(structY.Con, "SELECT COUNT(SRNO) FROM BALANCE", True))
 
             If ClsPtyCount = BalPtyCount = False Or RectFlag = True Then
@@ -149,7 +149,7 @@ Partial Module Transactions
         Dim xRefNo As String = Replace(xDataArr(LREFNO) & "", "'", "''")
         Dim xRemark As String = Replace(xDataArr(LREMARK) & "", "'", "''")
         DBQuery(structY.Con, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & LedNxtId & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LDBACC) & "," & xDataArr(LAMNT) & "," & "'" & xRefNo & "'," & xDataArr(LCRACC) & ",'" & xRemark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & xDbPtyNm & "','" & xDbPtyTy & "','" & xCrPtyNm & "','" & xCrPtyTy & "')", True, False, "")
-        DBQuery(structY.Con, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & LedNxtId + 1 & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LCRACC) & "," & -xDataArr(LAMNT) & "," & "'" & xRefNo & "'," & xDataArr(LDBACC) & ",'" & xRemark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & xDbPtyNm & "','" & xDbPtyTy & "','" & xCrPtyNm & "','" & xCrPtyTy & "')", True, False, "")
+        DBQuery(structY.Con, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & LedNxtId + 1 & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LCRACC) & "," & -xDataArr(LAMNT) & "," & "'" & xRefNo & "'," & xDataArr(LDBACC) & ",'" & xRemark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & xCrPtyNm & "','" & xCrPtyTy & "','" & xDbPtyNm & "','" & xDbPtyTy & "')", True, False, "")
     End Sub
 
 End Module

@@ -227,8 +227,8 @@ Partial Module Transactions
 
         DBQuery(xCon, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & nExtraId & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LDBACC) & "," & xDataArr(LAMNT) & "," & "'" & RefNo & "'," & xDataArr(LCRACC) & ",'" & Remark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & DbPartyNm & "','" & DbPartyTy & "','" & CrPartyNm & "','" & CrPartyTy & "')", True, False, "")
         ' The mirror row swaps the debit and credit accounts and negates the amount, so each
-        ' account carries its own side. The party name columns keep their original order.
-        DBQuery(xCon, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & nExtraId + 1 & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LCRACC) & "," & -(xDataArr(LAMNT)) & "," & "'" & RefNo & "'," & xDataArr(LDBACC) & ",'" & Remark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & DbPartyNm & "','" & DbPartyTy & "','" & CrPartyNm & "','" & CrPartyTy & "')", True, False, "")
+        ' account carries its own side. The party name columns swap with them.
+        DBQuery(xCon, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & nExtraId + 1 & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LCRACC) & "," & -(xDataArr(LAMNT)) & "," & "'" & RefNo & "'," & xDataArr(LDBACC) & ",'" & Remark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & CrPartyNm & "','" & CrPartyTy & "','" & DbPartyNm & "','" & DbPartyTy & "')", True, False, "")
     End Sub
 
 End Module
