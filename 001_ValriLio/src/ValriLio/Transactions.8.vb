@@ -4,9 +4,9 @@ Namespace ValriLio
 Partial Module Transactions
     Public Function RefreshCompany(ByRef xSrcCon As OleDbConnection, ByRef xDestCon As OleDbConnection, Optional ByVal RestoreFlag As Boolean = False) As Integer
         Dim xNewId As Integer = 0
+        Dim xCmd As OleDbCommand = Nothing
+        Dim xdr As OleDbDataReader = Nothing
         Try
-            Dim xCmd As OleDbCommand = Nothing
-            Dim xdr As OleDbDataReader = Nothing
             Dim xNew As Boolean = True
             Dim mQry As String
 
@@ -110,6 +110,8 @@ Partial Module Transactions
             End If
             DisposeCmd(xCmd, xdr, Nothing)
         Catch
+            DisposeCmd(xCmd, xdr, Nothing)
+            xNewId = 0
         End Try
         Return xNewId
     End Function
