@@ -261,6 +261,24 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub PrevData_GoodsWithDetailsCarryOnlyTheUnsoldPartOfALot()
+        ' 2023: a purchase lot of 10 of the goods, 6 of it sold.
+        Tool.CurrYear = 2023 : OpenYear(2023)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO subgoods (SRNO,GNAME,OPBAL,PURCHASE,PRODUCE,SRET,OTHPURCH,SALE,CONSUME,OTHSALE,PRET,PURRATE,CURSALE) VALUES (1,'STEEL ROD',0,10,0,0,0,6,0,0,0,12,0)", False)
+        Tool.DBQuery(Tool.structY.Con, "INSERT INTO gooddet (SRNO,GOODS,GNAME,TYPE,FLAG,QTY,SALEQTY,CONSUME,RATE,PURPRICE,REFNO,GREFNO) VALUES (1,1,'STEEL ROD'," & Transactions.G_IN & "," & Transactions.BILL_IN & ",10,6,0,12,12,'','')", False)
+        Tool.CurrYear = 2024 : OpenYear(2024)
+        Dim Frm As New PrevData
+        Frm.Show()
+        ' The goods are carried with their details, (B): the selection is not answered Yes.
+        Dialogs.Yes.AddRange({"previous year balances", "transfer closing goods"})
+        Frm.BtnProceed.PerformClick()
+        ' BalCrForward gives the Tools menu back open at its item, as after a menu choice; closed here.
+        Main.toolstripTools.HideDropDown()
+        Assert.Equal("4", Tool.GetValue(Tool.structY.Con, "SELECT QTY FROM gooddet WHERE FLAG = " & Transactions.OPEN_IN) & "")
+        Assert.Equal("4", Tool.GetValue(Tool.structY.Con, "SELECT OPBAL FROM subgoods WHERE SRNO = 1") & "")
+    End Sub
+
+    <Fact>
     Public Sub PrevData_WithoutAPreviousYearNothingIsCarried()
         Tool.DBQuery(Tool.structC.Con, "DELETE FROM [YEAR]", False)
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
