@@ -235,7 +235,7 @@ Namespace ValriLio
                         ' by the end date.
                         cmdstr = cmdstr & " AND VAL([RCDate]) > 0 AND VAL([RCDate]) <= " & Val(UDate2)
                     Case 7
-                        cmdstr = cmdstr & " AND ((VAL([Date]) <= " & Val(UDate2) & ") OR VAL([RCDate]) > " & Val(UDate2) & ")"
+                        cmdstr = cmdstr & " AND VAL([Date]) <= " & Val(UDate2) & " AND (VAL([RCDate]) = 0 OR VAL([RCDate]) > " & Val(UDate2) & ")"
                 End Select
                 ' Rows come in date order first, so each day's rows arrive together for the day
                 ' totals.
@@ -300,7 +300,7 @@ Namespace ValriLio
                 End If
             End If
 
-            If RScope = 5 Then
+            If RScope = 5 And Form8s(CCDATE) <> "" Then
                 ' The date is turned back into a Date only to get its weekday name.
                 Dim oDate As Date = GetDateStrInSysFormat(DtFrom.SetDateInShowFormat(Form8s(CCDATE), True))
 

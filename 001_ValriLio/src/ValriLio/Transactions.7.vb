@@ -141,39 +141,39 @@ Partial Module Transactions
                         End If
                         Try
                             If DeleteAll = True Then
+                                If m <> CurrYear Then ChkCon.Close()
                                 ' When CompArr(CNGRPTYPE) is 2, the same year is also checked in
                                 ' every company sharing this NGRPTYPE and NGLINK.
                                 If CompArr(CNGRPTYPE) = 2 Then
-                                    If m <> CurrYear Then ChkCon.Close()
                                     Dim Cmd As New OleDb.OleDbCommand("SELECT SRNO FROM COMPANY WHERE NGRPTYPE=" & CompArr(CNGRPTYPE) & " AND NGLINK=" & CompArr(CNGLINK), structM.Con)
                                     Dim Dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
                                     Do While Dr.Read
                                         ChkDBFath = COMPPATH & "\" & Dr!SRNO & "\" & m
                                         If My.Computer.FileSystem.DirectoryExists(ChkDBFath) = True Then
-                                            If m <> CurrYear Then
-                                                If My.Computer.FileSystem.FileExists(ChkDBFath & "\" & "ACCYEAR.mdb") Then
-                                                    ChkCon = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ChkDBFath & "\ACCYEAR.mdb;Jet OLEDB:Database Password=" & MstrPswd)
-                                                    ChkCon.Open()
-                                                Else
-                                                    Continue Do
-                                                End If
+                                            If My.Computer.FileSystem.FileExists(ChkDBFath & "\" & "ACCYEAR.mdb") Then
+                                                ChkCon = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ChkDBFath & "\ACCYEAR.mdb;Jet OLEDB:Database Password=" & MstrPswd)
+                                                ChkCon.Open()
+                                            Else
+                                                Continue Do
                                             End If
                                             If GetValue(ChkCon, ChkString, True) > 0 Then
-                                                DeleteAll = False : If m <> CurrYear Then ChkCon.Close()
+                                                DeleteAll = False : ChkCon.Close()
                                                 Exit Do
                                             End If
+                                            ChkCon.Close()
                                         End If
                                     Loop
                                     DisposeCmd(Cmd, Dr, Nothing)
+                                    If m = CurrYear Then ChkCon = structY.Con
                                 End If
                             End If
                         Catch
-
+                            DeleteAll = False
                         End Try
                         If DeleteAll = False Then Exit For
                     End If
                 Catch
-
+                    DeleteAll = False : Exit For
                 End Try
             Next
             ' This runs only after the loop completed without finding balances, so m is CurrYear +
@@ -227,8 +227,8 @@ Partial Module Transactions
 
         DBQuery(xCon, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & nExtraId & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LDBACC) & "," & xDataArr(LAMNT) & "," & "'" & RefNo & "'," & xDataArr(LCRACC) & ",'" & Remark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & DbPartyNm & "','" & DbPartyTy & "','" & CrPartyNm & "','" & CrPartyTy & "')", True, False, "")
         ' The mirror row swaps the debit and credit accounts and negates the amount, so each
-        ' account carries its own side. The party name columns keep their original order.
-        DBQuery(xCon, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & nExtraId + 1 & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LCRACC) & "," & -(xDataArr(LAMNT)) & "," & "'" & RefNo & "'," & xDataArr(LDBACC) & ",'" & Remark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & DbPartyNm & "','" & DbPartyTy & "','" & CrPartyNm & "','" & CrPartyTy & "')", True, False, "")
+        ' account carries its own side. The party name columns swap with them.
+        DBQuery(xCon, "INSERT INTO LEDGER ([SrNo],[Date],[ADate],[DbAcc],[Amount],[Refno],[CrAcc],[Remark],[Link],[EntType],[VNO],[DPARTYNM],[DPARTYTY],[CPARTYNM],[CPARTYTY]) VALUES (" & nExtraId + 1 & ",'" & xDataArr(LDATE) & "','" & xDataArr(LADATE) & "'," & xDataArr(LCRACC) & "," & -(xDataArr(LAMNT)) & "," & "'" & RefNo & "'," & xDataArr(LDBACC) & ",'" & Remark & "'," & xDataArr(LLINK) & "," & xEntType & ",''," & "'" & CrPartyNm & "','" & CrPartyTy & "','" & DbPartyNm & "','" & DbPartyTy & "')", True, False, "")
     End Sub
 
 End Module
