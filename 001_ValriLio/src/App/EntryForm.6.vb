@@ -1,6 +1,0 @@
-Namespace App
-Partial Public Class EntryForm
-    Inherits Form
-
-End Class
-End Namespace

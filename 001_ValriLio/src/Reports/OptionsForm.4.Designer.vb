@@ -1,6 +1,0 @@
-Namespace Reports
-Partial Class OptionsForm
-    Inherits System.Windows.Forms.Form
-
-End Class
-End Namespace
