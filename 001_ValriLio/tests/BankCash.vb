@@ -119,7 +119,7 @@ Public Class BankCashTests
     End Function
 
     ''' <summary>
-    ''' Items 1 and 2 of issue 27: the bank list lists the bank; the book's list shows the saved
+    ''' The bank list lists the bank; the book's list shows the saved
     ''' entries, and the one picked there is cleared against a pre-GST sale (ClrINVOICE) and, as a
     ''' TDS challan, mapped to the deduction it pays (MapDet).
     ''' </summary>
@@ -162,7 +162,7 @@ Public Class BankCashTests
         Finish(Frm)
     End Sub
 
-    ''' <summary>Item 3 of issue 62: the pay-in-slip's New keeps its bank, so the multi-entry grid opens on it and takes input, and the slip prints it.</summary>
+    ''' <summary>The pay-in-slip's New keeps its bank, so the multi-entry grid opens on it and takes input, and the slip prints it.</summary>
     <Fact>
     Public Sub BBook_NewKeepsItsBank()
         Dim Frm As Company = Opened("PAY SLIP LTD")
@@ -381,7 +381,7 @@ Public Class BankCashTests
     End Sub
 
     ''' <summary>
-    ''' Item 1 of issue 65: a row of the pay-in-slip's multi-entry grid, on the working date, whose
+    ''' A row of the pay-in-slip's multi-entry grid, on the working date, whose
     ''' party is picked from the list (Enter) and whose amount is then typed, is saved as an entry of
     ''' the bank on that date.
     ''' </summary>
@@ -411,7 +411,7 @@ Public Class BankCashTests
         Finish(Frm)
     End Sub
 
-    ''' <summary>Item 2 of issue 65: Print Receipt on a saved pay-in-slip entry opens the print manager on the bank receipt, written with the entry's party, amount, cheque number and bank.</summary>
+    ''' <summary>Print Receipt on a saved pay-in-slip entry opens the print manager on the bank receipt, written with the entry's party, amount, cheque number and bank.</summary>
     <Fact>
     Public Sub BBook_PrintReceiptWritesTheEntrysReceipt()
         Dim Frm As Company = Opened("BANK RECEIPT LTD")
@@ -423,7 +423,7 @@ Public Class BankCashTests
         Finish(Frm)
     End Sub
 
-    ''' <summary>Issue 95: a cheque entry modified to the cheque number of another entry of the bank is refused.</summary>
+    ''' <summary>A cheque entry modified to the cheque number of another entry of the bank is refused.</summary>
     <Fact>
     Public Sub BBook_ModifiedChequeTakesNoNumberOfAnotherEntry()
         Dim Frm As Company = Opened("CHEQUE NUMBER LTD")

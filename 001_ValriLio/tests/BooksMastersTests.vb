@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 34: the bank, cash and journal books and the goods and charge masters of a company
+''' The bank, cash and journal books and the goods and charge masters of a company
 ''' opened as a user opens it behind the licence check (Company → New → Proceed → MDISAcc), on
 ''' entries made through the forms its menu items open.
 ''' </summary>

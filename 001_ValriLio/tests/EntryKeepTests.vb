@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 39 items 1 and 2 and issue 45 item 1: what an entry keeps and shows, in a company opened as a user opens it behind the
+''' What an entry keeps and shows, in a company opened as a user opens it behind the
 ''' licence check (Company → New → Proceed → MDISAcc), through the windows its menu items open.
 ''' </summary>
 Public Class EntryKeepTests
@@ -91,7 +91,7 @@ Public Class EntryKeepTests
     End Sub
 
     ''' <summary>
-    ''' Issue 45 item 1: New of CASH PAID and of CHEQUE ENTRY (the bank book) opens the entry with Save in
+    ''' New of CASH PAID and of CHEQUE ENTRY (the bank book) opens the entry with Save in
     ''' reach: at Save's place the entry panel lies on top, not the payment-type panel pnlPayType.
     ''' </summary>
     <Fact>

@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 50 items 1 and 2: the bank book's bank picker and an e-way bill's goods entry, in a
+''' The bank book's bank picker and an e-way bill's goods entry, in a
 ''' company opened as a user opens it behind the licence check (Company → New → Proceed → MDISAcc),
 ''' through the windows MDISAcc's menu items open.
 ''' </summary>

@@ -172,7 +172,7 @@ Public Class EwayBillTests
     End Sub
 
     ''' <summary>
-    ''' Issue 45 items 2 and 3: the e-way bill of bill 106 (4 KGS of goods of HSN 7214 at 100 and 12%,
+    ''' The e-way bill of bill 106 (4 KGS of goods of HSN 7214 at 100 and 12%,
     ''' FREIGHT 100 at 18%), saved and then reopened and saved again, keeps its goods' quantity, HSN
     ''' and unit; each time the box under GOODS VALUE shows 400, TAXABLE VALUE 400 and TOTAL VALUE 566.
     ''' </summary>
@@ -198,7 +198,7 @@ Public Class EwayBillTests
     End Sub
 
     ''' <summary>
-    ''' Issue 54 item 1: e-way bills 101, 103 and 104, 101 stored as ticked before; in the E-WAY BILL
+    ''' E-way bills 101, 103 and 104, 101 stored as ticked before; in the E-WAY BILL
     ''' list 103 and 104 ticked in the Tick boxes: Prepare EWB JSON (Bulk) holds those two alone.
     ''' </summary>
     <Fact>

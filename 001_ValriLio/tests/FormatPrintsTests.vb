@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' The bill, challan and order formats of issue 35, each through its form's own button (and the
+''' The bill, challan and order formats, each through its form's own button (and the
 ''' print options' Generate where the form prints through them), reading the entry's figures in
 ''' the file written: a reopened order, a GST bill's charges, the old bill in DOS mode, a challan
 ''' without rates, a user bill format and the production sheet.

@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Faults of the imports and of the income-tax online forms on good input (issue 23), each through
+''' Faults of the imports and of the income-tax online forms on good input, each through
 ''' the form as MDISAcc opens it, on a company year the test makes. The online tool oletax.exe is
 ''' started as 001 starts it, from the folder of the program, with no portal (itportal.txt: nothing answers).
 ''' </summary>

@@ -1,8 +1,8 @@
 Imports ValriLio
 
 ''' <summary>
-''' The purchase-invoice import, the report manager, the AIS view and the GSTR-1 CSV sheets of
-''' issue 30, each through the form's own buttons as MDISAcc opens it, on a company year the test makes.
+''' The purchase-invoice import, the report manager, the AIS view and the GSTR-1 CSV sheets,
+''' each through the form's own buttons as MDISAcc opens it, on a company year the test makes.
 ''' </summary>
 Public Class ImportViewsTests
     Inherits OnlineCompany

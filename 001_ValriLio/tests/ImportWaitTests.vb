@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 36, through the forms as MDISAcc opens them on a company year the test makes: a quoted
+''' Through the forms as MDISAcc opens them on a company year the test makes: a quoted
 ''' amount with thousands in a master import, and the wait for oletax.exe, which runs under Mono as
 ''' mono-sgen, not under its own name.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 39: the general ledger's From box after a print and SOFTWARE SETUP's size, on a company
+''' The general ledger's From box after a print and SOFTWARE SETUP's size, on a company
 ''' opened as a user opens it behind the licence check (Company → New → Proceed → MDISAcc).
 ''' </summary>
 Public Class LedgerSetupTests

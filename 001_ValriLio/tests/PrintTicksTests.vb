@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 49: the GST bills ticked for print by clicks on the list's P column, as the mouse reaches
+''' The GST bills ticked for print by clicks on the list's P column, as the mouse reaches
 ''' the grid (its button-down and button-up messages), stay ticked; PRINT MANAGER counts them and
 ''' Generate writes each of them.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Reports, returns, imports and online forms of issue 23, each run on entries the test makes
+''' Reports, returns, imports and online forms, each run on entries the test makes
 ''' through the forms, with the report routines called as PrintOpt's dispatch calls them.
 ''' </summary>
 Public Class ReportFaultsTests

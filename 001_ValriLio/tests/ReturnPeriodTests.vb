@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' The job card and the CMP-08 / GSTR-4 annual periods (issue 50 items 3, 4), opened from MDISAcc's
+''' The job card and the CMP-08 / GSTR-4 annual periods, opened from MDISAcc's
 ''' menu items on a company opened as a user opens it behind the licence check (Company → New →
 ''' Proceed → MDISAcc).
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' The stock, order, production plan and lot / batch report modes of issue 29: each opened from
+''' The stock, order, production plan and lot / batch report modes: each opened from
 ''' its MDISAcc menu item, its Proceed opening the print options, whose Generate writes the report
 ''' of entries made through the forms.
 ''' </summary>

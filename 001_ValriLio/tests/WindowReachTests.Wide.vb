@@ -3,7 +3,7 @@ Imports ValriLio
 Partial Public Class WindowReachTests
 
     ''' <summary>
-    ''' Issue 44 items 5 and 6, in a company opened behind the licence check (Company → New →
+    ''' In a company opened behind the licence check (Company → New →
     ''' Proceed): the windows that the project laid out wider than the 800-wide design that Form_Skin
     ''' scales to the screen and MERGE ACCOUNT, each from its menu item, and a GST bill's PRINT MANAGER
     ''' (F5 Print Invoice): each named button (and the job list) lies within what the screen shows of

@@ -1,7 +1,7 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 44: the windows opened from MDISAcc's menu items on a new company behind the licence check
+''' The windows opened from MDISAcc's menu items on a new company behind the licence check
 ''' (Company → New → Proceed → MDISAcc), with each named button where a click reaches it and a way to close them.
 ''' </summary>
 Public Class WindowReachTests

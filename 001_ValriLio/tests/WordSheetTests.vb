@@ -1,9 +1,9 @@
 Imports ValriLio
 
 ''' <summary>
-''' Issue 40's pre-GST bill in Word and the production sheet's headings, each through its form's
+''' The pre-GST bill in Word and the production sheet's headings, each through its form's
 ''' own button: the print options' Word output of an old sale bill is the file View shows, and the
-''' production entry's Excel sheet heads the quantity and rate columns with their titles; issue 45's
+''' production entry's Excel sheet heads the quantity and rate columns with their titles; the
 ''' old bills' amounts in their list, ticked bills in one Word file and the monthly purchase / sales
 ''' report.
 ''' </summary>
@@ -181,7 +181,7 @@ Public Class WordSheetTests
     End Function
 
     ''' <summary>
-    ''' Issue 45: two old sale bills of 1600 and 1700 saved through the bill window. The list shows
+    ''' Two old sale bills of 1600 and 1700 saved through the bill window. The list shows
     ''' each bill's amounts; both ticked and printed to Word, the one file the print options name
     ''' holds both bills with their amounts; the PRE-GST monthly purchase / sales report (SPECIAL)
     ''' shows June's sales and no placeholder.
