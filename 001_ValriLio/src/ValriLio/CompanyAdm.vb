@@ -419,7 +419,7 @@ Partial Public Class Company
         xGridRowCnt = DgCmpList.RowCount
     End Sub
 
-    Private Sub cboCPDesg_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbocity.GotFocus
+    Private Sub cbocity_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbocity.GotFocus
         If cbocity.Focused Then
             cbocity.BackColor = Color.Yellow
         ElseIf txtPAN.Focused Then
@@ -429,7 +429,7 @@ Partial Public Class Company
         End If
     End Sub
 
-    Private Sub cbostate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbocity.LostFocus
+    Private Sub cbocity_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbocity.LostFocus
         cbocity.BackColor = Color.White
         txtPAN.BackColor = Color.White
         txtArea.BackColor = Color.White

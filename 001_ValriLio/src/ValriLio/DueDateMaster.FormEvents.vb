@@ -21,7 +21,7 @@ Partial Public Class DueDateMaster
             e.Handled = True
             BtnClose_Click(sender, e)
         ElseIf e.KeyCode = Keys.F10 Then
-            BtnSave_Click(sender, e)
+            btnSaveComposite_Click(sender, e)
         End If
     End Sub
 
@@ -42,7 +42,7 @@ Partial Public Class DueDateMaster
         cmbAssType.SelectedIndex = IIf(AssTypeFlag = 1, 1, 2) : ShowRecord() : pnlAssType.Enabled = False : cmbAssType.Focus()
     End Sub
 
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles btnSaveComposite.Click
+    Private Sub btnSaveComposite_Click(sender As Object, e As EventArgs) Handles btnSaveComposite.Click
         ' Saving always closes the form afterwards, whether started by F10 or the button.
         SaveRecord() : BtnClose_Click(sender, e)
     End Sub

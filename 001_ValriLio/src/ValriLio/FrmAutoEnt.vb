@@ -78,7 +78,7 @@ Partial Public Class FrmAutoEnt
     Private Sub TxtParty_Leave(sender As Object, e As EventArgs) Handles TxtParty.Leave
         If CboVoucType.SelectedIndex = 3 Then ViewPartyDetail()
     End Sub
-    Private Sub RdRate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboPplace.KeyDown
+    Private Sub cboPplace_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboPplace.KeyDown
         ContKyDwn(sender, e.KeyCode)
     End Sub
     Private Sub TxtGoodsNm_Leave(sender As Object, e As EventArgs) Handles TxtGoodsNm.Leave

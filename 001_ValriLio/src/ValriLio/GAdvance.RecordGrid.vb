@@ -85,7 +85,7 @@ Partial Public Class GAdvance
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         End Try
     End Sub
-    Private Sub CboTRADACC_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboBTYPE.KeyDown
+    Private Sub CboBTYPE_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboBTYPE.KeyDown
         ContKyDwn(sender, e.KeyCode)
     End Sub
     ''' <summary>

@@ -210,7 +210,7 @@ Partial Public Class GDelChal
         GPurcSale.Show()
     End Sub
 
-    Private Sub BtnConsBack_Click(sender As Object, e As EventArgs) Handles BtnConBack.Click
+    Private Sub BtnConBack_Click(sender As Object, e As EventArgs) Handles BtnConBack.Click
         PnlConDet.Visible = False
         PnlEntry.Enabled = True
         Btnsave.Focus()

@@ -28,7 +28,7 @@ Partial Public Class GDelChal
         ' save prompt for the whole record.
         If PnlEntry.Visible = True Then
             If PnlConDet.Visible = True Then
-                BtnConsBack_Click(sender, e)
+                BtnConBack_Click(sender, e)
             ElseIf PnlGoodsEnt.Enabled = True Then
                 PnlGoodsEnt.Enabled = False
                 PnlGoodGrid.Enabled = True

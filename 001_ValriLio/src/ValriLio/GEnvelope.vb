@@ -132,7 +132,7 @@ Partial Public Class GEnvelope
         FillGrid()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSelectAll.CheckedChanged
+    Private Sub chkSelectAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSelectAll.CheckedChanged
         ' This relies on the checkbox column's Name being "DgSel".
         For i As Integer = 0 To DGrdLst.RowCount - 1 : DGrdLst.Item("DgSel", i).Value = chkSelectAll.Checked : Next
     End Sub

@@ -127,7 +127,7 @@ Partial Public Class GLOTREP
         TxtGoods.Enabled = RdGSelected.Checked
     End Sub
 
-    Private Sub RdPSel_CheckedChanged(sender As Object, e As EventArgs) Handles RdPSelected.CheckedChanged
+    Private Sub RdPSelected_CheckedChanged(sender As Object, e As EventArgs) Handles RdPSelected.CheckedChanged
         TxtPartyNm.Enabled = RdPSelected.Checked
         BtnPartyHelp.Enabled = RdPSelected.Checked
     End Sub

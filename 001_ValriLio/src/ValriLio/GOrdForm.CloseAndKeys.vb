@@ -79,7 +79,7 @@ Partial Public Class GOrdForm
                 BtnQdetSave_Click(sender, e)
             ElseIf PnlEntry.Visible = True Then
                 If PnlConDet.Visible = True Then
-                    BtnConsBack_Click(sender, e)
+                    BtnConBack_Click(sender, e)
                 ElseIf PnlViewRem.Visible = True Then
                     BtnViewRem_Click(sender, e)
                 ElseIf PnlOthDet.Visible = True Then

@@ -135,7 +135,7 @@ Partial Public Class GOrdForm
         ViewReport(PRN_GSTPERFORMA, Me, False, False, False)
     End Sub
 
-    Private Sub BtnConsBack_Click(sender As Object, e As EventArgs) Handles BtnConBack.Click
+    Private Sub BtnConBack_Click(sender As Object, e As EventArgs) Handles BtnConBack.Click
         PnlConDet.Visible = False : PnlEntry.Enabled = True : Btnsave.Focus()
     End Sub
 
@@ -211,7 +211,7 @@ Partial Public Class GOrdForm
         End Try
     End Sub
 
-    Private Sub ChkManualParty_CheckedChanged(sender As Object, e As EventArgs) Handles ChkDirectParty.CheckedChanged
+    Private Sub ChkDirectParty_CheckedChanged(sender As Object, e As EventArgs) Handles ChkDirectParty.CheckedChanged
         PnlDirectParty.Visible = ChkDirectParty.Checked : TxtPartyNm.Enabled = Not (ChkDirectParty.Checked) : btnAddParty.Enabled = Not (ChkDirectParty.Checked) : btnEditParty.Enabled = Not (ChkDirectParty.Checked)
         ' A direct party has no PARTY row, so the selected party id is cleared.
         If ChkDirectParty.Checked Then PartyID = 0

@@ -171,7 +171,7 @@ Partial Public Class GOrdForm
             If PnlQtyDet.Visible = True Then
                 BtnQdetExit_Click(sender, e)
             ElseIf PnlConDet.Visible = True Then
-                BtnConsBack_Click(sender, e)
+                BtnConBack_Click(sender, e)
             ElseIf PnlViewRem.Visible = True Then
                 BtnViewRem_Click(sender, e)
             ElseIf PnlGOtherDet.Visible = True Then

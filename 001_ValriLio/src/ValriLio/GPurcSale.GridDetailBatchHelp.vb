@@ -321,7 +321,7 @@ Partial Public Class GPurcSale
         TxtTransMod.Text = txtTransporter.Text
     End Sub
 
-    Private Sub TxtHLotDesc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtMedBatch.KeyDown
+    Private Sub TxtMedBatch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtMedBatch.KeyDown
         If e.KeyCode = Keys.Space Then
             BtnHLotDesc_Click(sender, e)
         End If
@@ -376,7 +376,7 @@ Partial Public Class GPurcSale
         eInvoice.Show()
     End Sub
 
-    Private Sub TxtHLotDesc_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMedBatch.GotFocus
+    Private Sub TxtMedBatch_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMedBatch.GotFocus
         Try
             If TxtMedBatch.Text.Trim = "" Then
                 ' The flag alternates, so that focus coming back from the help panel (which sets

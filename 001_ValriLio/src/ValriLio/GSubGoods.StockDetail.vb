@@ -154,7 +154,7 @@ Partial Public Class GSubGoods
         PnlGarm.Visible = False
     End Sub
 
-    Private Sub gtnGarmCL_Click(sender As Object, e As EventArgs) Handles btnGarmCL.Click
+    Private Sub btnGarmCL_Click(sender As Object, e As EventArgs) Handles btnGarmCL.Click
         ViewStockDetail("CL")
     End Sub
 

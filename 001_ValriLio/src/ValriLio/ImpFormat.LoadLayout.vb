@@ -8,7 +8,7 @@ Partial Public Class ImpFormat
     ''' Loads the saved layout for the entered grid row into the controls of the current mode. Which
     ''' controls are filled depends on iOptFlag.
     ''' </summary>
-    Private Sub DgUForm_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DgForm.CellEnter
+    Private Sub DgForm_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DgForm.CellEnter
         ' An empty grid has no current row, so nothing is loaded and the controls keep their
         ' values.
         If IsNothing(DgForm.CurrentRow) = True Then Exit Sub

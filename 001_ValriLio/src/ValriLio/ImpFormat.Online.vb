@@ -4,7 +4,7 @@ Namespace ValriLio
 ''' <summary>
 ''' Start, list buttons and saving of the import layouts (IMPFORMAT): bank statements (no option), goods
 ''' ("G"), customers / suppliers ("C" / "S") and purchase / sales invoices ("PI" / "SI"). A layout is
-''' saved into the same columns that DgUForm_CellEnter reads back for the option.
+''' saved into the same columns that DgForm_CellEnter reads back for the option.
 ''' </summary>
 Partial Public Class ImpFormat
     Inherits System.Windows.Forms.Form

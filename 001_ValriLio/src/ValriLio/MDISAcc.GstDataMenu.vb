@@ -305,7 +305,7 @@ Partial Public Class MDISAcc
     ''' <summary>
     ''' Toggles the hot-key panel on each click. It handles HotkeyTool.Click, not a label.
     ''' </summary>
-    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HotkeyTool.Click
+    Private Sub HotkeyTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HotkeyTool.Click
         If pnlHotKey.Visible = True Then
             pnlHotKey.Visible = False
         Else

@@ -299,7 +299,7 @@ Partial Public Class OpBalance
         ProgressBar1.Visible = False
     End Sub
 
-    Private Sub btnUpdtPaymStatus_Click(sender As System.Object, e As System.EventArgs) Handles btnETax.Click
+    Private Sub btnETax_Click(sender As System.Object, e As System.EventArgs) Handles btnETax.Click
         ' Two passes are made on ESRNO: the CurrYear folder sets EUPDT and the CurrYear - 1 folder
         ' sets EUPDTP. The grid is reloaded afterwards to show the flags.
         Dim RemoteFilePath As String = "\\fileserver.example\bbbb\suggestions\MQUERY\E\UPLOAD" & CurrYear

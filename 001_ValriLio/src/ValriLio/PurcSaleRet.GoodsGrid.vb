@@ -59,7 +59,7 @@ Partial Public Class PurcSaleRet
         FillGoodsGrid()
     End Sub
 
-    Private Sub CboTRADACC_KeyDown(sender As Object, e As KeyEventArgs) Handles CboCH_BILL.KeyDown
+    Private Sub CboCH_BILL_KeyDown(sender As Object, e As KeyEventArgs) Handles CboCH_BILL.KeyDown
         ContKyDwn(sender, e.KeyCode)
     End Sub
 
