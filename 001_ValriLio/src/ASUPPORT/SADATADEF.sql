@@ -1535,7 +1535,7 @@ INSERT INTO field1 VALUES
 
 INSERT INTO table1 VALUES (106,3,'SCHDEF');
 INSERT INTO field1 SELECT fid + 1060000, 106, srno, fname, dtype, dsize, defaultval, keyfield FROM field1 WHERE tid = 105;
--- Login's one-time steps (Login.AlterMasterTable.vb AlterMasterTable) add these to MASTERS.MDB on its first start, so its
+-- Login's one-time steps (Login.AlterMasterTable.vb) add these to MASTERS.MDB on its first start, so its
 -- schema leaves them out (the copies above keep them): COMPANY's GSTNO to NAMET but NAME, IMPFORMAT's CHK5 to
 -- NCHK19, LOGIN's DASHOPT and IDUEREG, PRINTER's APASSWD and PASSANS, SCHDEF's ECDBDEF to TRCRDEF, GGROUP, GNOTEDET.
 DELETE FROM field1 WHERE tid IN (41, 50) OR fid BETWEEN 638 AND 696 AND fid <> 649 OR fid BETWEEN 3448 AND 3478
