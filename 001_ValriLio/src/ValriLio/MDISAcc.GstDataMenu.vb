@@ -303,7 +303,7 @@ Partial Public Class MDISAcc
 #End Region
 
     ''' <summary>
-    ''' Toggles the hot-key panel on each click. It handles HotkeyTool.Click, not a label.
+    ''' Toggles the hot-key panel on each click.
     ''' </summary>
     Private Sub HotkeyTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HotkeyTool.Click
         If pnlHotKey.Visible = True Then
