@@ -172,14 +172,14 @@ Partial Public Class ClearingEntryForm
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString19849() & EntryHelpBox.HelpValues(EntryHelpBox.HelpValues.Length - 1) &
                     StringTable.GetString19850() & DateHelpBox.HelpValues(DateHelpBox.HelpValues.Length - 1) &
                     StringTable.GetString19851() & DatePicker.SetDateInSaveFormat() &
-                    StringTable.GetString19852() & CType(SecondEntryTextBox, TextBox).Text.Trim &
-                    StringTable.GetString19853() & CType(EntryHelpBox, TextBox).Text.Trim &
-                    StringTable.GetString19854() & CType(DateHelpBox, TextBox).Text.Trim &
-                    StringTable.GetString9022() & CType(EntryTextBox, TextBox).Text.Trim &
-                    StringTable.GetString19855() & CType(FourthEntryTextBox, TextBox).Text.Trim &
-                    StringTable.GetString19856() & CType(FifthEntryTextBox, TextBox).Text.Trim &
+                    StringTable.GetString19852() & CType(SecondEntryTextBox, TextBox).Text.Trim.Replace("'", "''") &
+                    StringTable.GetString19853() & CType(EntryHelpBox, TextBox).Text.Trim.Replace("'", "''") &
+                    StringTable.GetString19854() & CType(DateHelpBox, TextBox).Text.Trim.Replace("'", "''") &
+                    StringTable.GetString9022() & CType(EntryTextBox, TextBox).Text.Trim.Replace("'", "''") &
+                    StringTable.GetString19855() & CType(FourthEntryTextBox, TextBox).Text.Trim.Replace("'", "''") &
+                    StringTable.GetString19856() & CType(FifthEntryTextBox, TextBox).Text.Trim.Replace("'", "''") &
                     StringTable.GetString19857() & SecondDatePicker.SetDateInSaveFormat() &
-                    StringTable.GetString19858() & ReferenceBox.Text &
+                    StringTable.GetString19858() & ReferenceBox.Text.Replace("'", "''") &
                     StringTable.GetString19859() & IIf(FlagCheckBox.Checked, StringTable.GetString1018(), StringTable.GetString1102()) &
                     StringTable.GetString19860() & MainValueTextBox.Value() &
                     StringTable.GetString19861() & SecondValueTextBox.Value() &
@@ -193,9 +193,9 @@ Partial Public Class ClearingEntryForm
                     StringTable.GetString19868() & ThirdValueTextBox.Value() &
                     StringTable.GetString19869() & FourthValueTextBox.Value() &
                     StringTable.GetString19870() & FifthValueTextBox.Value() &
-                    StringTable.GetString1076() & StringTable.GetString19871() & CType(SixthEntryTextBox, TextBox).Text.Trim &
+                    StringTable.GetString1076() & StringTable.GetString19871() & CType(SixthEntryTextBox, TextBox).Text.Trim.Replace("'", "''") &
                     StringTable.GetString19872() & ThirdDatePicker.SetDateInSaveFormat() &
-                    StringTable.GetString19873() & CType(SeventhEntryTextBox, TextBox).Text.Trim &
+                    StringTable.GetString19873() & CType(SeventhEntryTextBox, TextBox).Text.Trim.Replace("'", "''") &
                     StringTable.GetString1059() & StringTable.GetString1100() & _currentInvoiceId, True, True, StringTable.GetBlankText())
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14485() & GetSupplierGroupLabel.Text.Trim &
                     StringTable.GetString19874() & GetCustomerGroupLabel.Text.Trim &
