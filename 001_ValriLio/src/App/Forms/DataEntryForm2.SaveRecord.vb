@@ -323,7 +323,7 @@ Partial Public Class DataEntryForm2
                 _recordId = DataHelpers.Set_Rec_ID(DataHelpers.ConnectionHolder2.connectionString, StringTable.FieldName(), -1)
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResolveString28760() & _recordId & StringTable.ResolveString28761(), True, True, StringTable.RTrimmedStr())
             End If
-            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString28333() & IIf(CategoryCombo.SelectedIndex + 1 = BalanceTools.BackupPrefix, -1, 1) * DateTextbox.Value() & StringTable.ResolveString28762() & AmountTextbox.Text.Trim & StringTable.GetString1135() & _recordId, True, True, StringTable.RTrimmedStr())
+            DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString28333() & IIf(CategoryCombo.SelectedIndex + 1 = BalanceTools.BackupPrefix, -1, 1) * DateTextbox.Value() & StringTable.ResolveString28762() & AmountTextbox.Text.Trim.Replace("'", "''") & StringTable.GetString1135() & _recordId, True, True, StringTable.RTrimmedStr())
             DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.StringEntry10953() & EntryDate.SetDateInSaveFormat() & StringTable.GetString1135() & _recordId, False, True, StringTable.RTrimmedStr())
             BalanceTools.GetTotal(_recordId)
             LoadRowData(0, Nothing)
