@@ -152,7 +152,7 @@ Module RecordImporter
 
                                 kN = DataHelpers.A(DataHelpers.Db.agpu, StringTable.ResourceString14285, -1) '取得筆數
                                 '新增 客戶單頭
-                                DataHelpers.A(DataHelpers.Db.agpu, StringTable.LookupString23529 & kN & StringTable.GetString1160 & IIf(Y(2) = StringTable.A, Y(1), Y(2)) & StringTable.GetString1129, True, True, StringTable.A)
+                                DataHelpers.A(DataHelpers.Db.agpu, StringTable.LookupString23529 & kN & StringTable.GetString1160 & CStr(IIf(Y(2) = StringTable.A, Y(1), Y(2))).Replace("'", "''") & StringTable.GetString1129, True, True, StringTable.A)
 
 
                                 Y(3) = NormalizeDate(Y(3))
@@ -163,13 +163,13 @@ Module RecordImporter
                                 fg += StringTable.GetString23585 & i + 1
                                 fg += StringTable.LookupString23531 + DateHelper.ToCompactDate(Y(3)) + StringTable.GetString1059
                                 '出貨日期
-                                fg += StringTable.GetString23586 & Y(5) & StringTable.GetString1059
+                                fg += StringTable.GetString23586 & CStr(Y(5)).Replace("'", "''") & StringTable.GetString1059
                                 '客戶單號 
-                                fg += StringTable.GetString23587 & Y(6) & StringTable.GetString1155 & Y(8) & StringTable.GetString1059
+                                fg += StringTable.GetString23587 & CStr(Y(6)).Replace("'", "''") & StringTable.GetString1155 & CStr(Y(8)).Replace("'", "''") & StringTable.GetString1059
 
                                 If o(7)(0) = StringTable.GetString1018 Then
                                     '自訂客號
-                                    fg += StringTable.GetString23761 & Y(7) & StringTable.GetString1059
+                                    fg += StringTable.GetString23761 & CStr(Y(7)).Replace("'", "''") & StringTable.GetString1059
                                     fg += StringTable.GetString23589 & IIf(Y(1) = StringTable.A, i, Y(1))
                                     fg += StringTable.GetString1092 & Val(Y(9))
                                 Else
@@ -183,7 +183,7 @@ Module RecordImporter
 
 
                                 '備註
-                                fg += StringTable.QW & Y(FieldSlotEleven) & StringTable.GetString1059
+                                fg += StringTable.QW & CStr(Y(FieldSlotEleven)).Replace("'", "''") & StringTable.GetString1059
 
 
                                 fg += StringTable.GetString23590 & q
