@@ -59,7 +59,7 @@ Partial Public Class EntryForm2
             DataHelpers.DataConnection.Command = New OleDbCommand(StringTable.CachedString18432(), DataHelpers.DataConnection.Connection)
             DataHelpers.DataConnection.Reader = DataHelpers.DataConnection.Command.ExecuteReader()
             While DataHelpers.DataConnection.Reader.Read()
-                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.CachedString29283() & Val(DataHelpers.DataConnection.Reader(StringTable.FirstKeyField()).ToString()) & StringTable.ResolveString28779() & Val(DataHelpers.DataConnection.Reader(StringTable.SecondKeyField()).ToString()) & StringTable.CachedString29284() & DataHelpers.DataConnection.Reader(StringTable.TextField()).ToString() & StringTable.ResourceString14193() & DataHelpers.DataConnection.Reader(StringTable.ValueField()), True, True, StringTable.EmptyText())
+                DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedText1268() & _recordKey & StringTable.CachedString29283() & Val(DataHelpers.DataConnection.Reader(StringTable.FirstKeyField()).ToString()) & StringTable.ResolveString28779() & Val(DataHelpers.DataConnection.Reader(StringTable.SecondKeyField()).ToString()) & StringTable.CachedString29284() & DataHelpers.DataConnection.Reader(StringTable.TextField()).ToString().Replace("'", "''") & StringTable.ResourceString14193() & DataHelpers.DataConnection.Reader(StringTable.ValueField()), True, True, StringTable.EmptyText())
             End While
             DataHelpers.DataConnection.Command.Dispose()
             DataHelpers.DataConnection.Reader.Close()
