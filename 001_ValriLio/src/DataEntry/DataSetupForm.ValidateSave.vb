@@ -20,7 +20,7 @@ Partial Public Class DataSetupForm
     Public Function ValidateEntry() As Boolean
         ValidateEntry = False
         If BalanceBox.Text.Trim <> StringTable.BlankText Then
-            Dim existingId As Integer = DataHelpers.ReadValue(DataHelpers.DbSession.Connection, StringTable.StringAt24196 & UCase(BalanceBox.Text.Trim) & StringTable.GetString1059(), True)
+            Dim existingId As Integer = DataHelpers.ReadValue(DataHelpers.DbSession.Connection, StringTable.StringAt24196 & UCase(BalanceBox.Text.Trim.Replace("'", "''")) & StringTable.GetString1059(), True)
             If existingId = 0 Or (_editMode = True And DataHelpers.CurrentId = existingId) Then
                 ValidateEntry = True
                 Try
@@ -54,29 +54,29 @@ Partial Public Class DataSetupForm
                 If _editMode = False Then
                     DataHelpers.CurrentId = DataHelpers.GetNextId(DataHelpers.DbSession.Connection, StringTable.LazyString2106, -1)
 
-                    DataHelpers.ExecuteQuery(DataHelpers.DbSession.Connection, StringTable.StringAt24204 & DataHelpers.CurrentId & StringTable.GetString1160 & BalanceBox.Text.Trim & StringTable.GetString1129, True, True, StringTable.BlankText)
+                    DataHelpers.ExecuteQuery(DataHelpers.DbSession.Connection, StringTable.StringAt24204 & DataHelpers.CurrentId & StringTable.GetString1160 & BalanceBox.Text.Trim.Replace("'", "''") & StringTable.GetString1129, True, True, StringTable.BlankText)
                 End If
 
                 Dim sql As String = StringTable.BlankText()
-                sql = StringTable.StringAt24205 & BalanceBox.Text.Trim & StringTable.StringAt24206 & CustomerCombo.Text & StringTable.StringAt24207 & CustomerCombo.SelectedIndex + 1
+                sql = StringTable.StringAt24205 & BalanceBox.Text.Trim.Replace("'", "''") & StringTable.StringAt24206 & CustomerCombo.Text & StringTable.StringAt24207 & CustomerCombo.SelectedIndex + 1
                 sql &= StringTable.StringAt24208 & TypeCombo.Text & StringTable.StringAt24209 & TypeCombo.SelectedIndex + 1
-                sql &= StringTable.StringEntry10946 & GrandTotalBox.Text.Trim & StringTable.JoinText1 & UnitPriceBox.Text.Trim & StringTable.GetString1059
-                sql &= StringTable.LazyString2240 & ProductCombo.Text.Trim & StringTable.JoinText2 & QuantityCombo.Text.Trim & StringTable.GetString1059()
-                sql &= StringTable.StringAt24210 & DiscountBox.Text & StringTable.GetString1059
-                sql &= StringTable.StringAt24211 & TaxBox.Text() & StringTable.GetString1059
-                sql &= StringTable.LazyString2244 & InsuranceBox.Text & StringTable.JoinText3 & SearchBox.Text & StringTable.GetString1059
-                sql &= StringTable.LazyString2246 & ShippingBox.Text & StringTable.GetString1059
-                sql &= StringTable.StringAt24212 & TotalBox.Text & StringTable.GetString1059()
-                sql &= StringTable.LazyString2251 & DueDate.SetDateInSaveFormat & StringTable.LazyString2253 & ReferenceBox.Text & StringTable.GetString1059()
-                sql &= StringTable.LazyString2255 & OrderDate.SetDateInSaveFormat & StringTable.LazyString2257 & PaymentBox.Text & StringTable.GetString1059()
+                sql &= StringTable.StringEntry10946 & GrandTotalBox.Text.Trim.Replace("'", "''") & StringTable.JoinText1 & UnitPriceBox.Text.Trim.Replace("'", "''") & StringTable.GetString1059
+                sql &= StringTable.LazyString2240 & ProductCombo.Text.Trim.Replace("'", "''") & StringTable.JoinText2 & QuantityCombo.Text.Trim.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.StringAt24210 & DiscountBox.Text.Replace("'", "''") & StringTable.GetString1059
+                sql &= StringTable.StringAt24211 & TaxBox.Text().Replace("'", "''") & StringTable.GetString1059
+                sql &= StringTable.LazyString2244 & InsuranceBox.Text.Replace("'", "''") & StringTable.JoinText3 & SearchBox.Text.Replace("'", "''") & StringTable.GetString1059
+                sql &= StringTable.LazyString2246 & ShippingBox.Text.Replace("'", "''") & StringTable.GetString1059
+                sql &= StringTable.StringAt24212 & TotalBox.Text.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.LazyString2251 & DueDate.SetDateInSaveFormat & StringTable.LazyString2253 & ReferenceBox.Text.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.LazyString2255 & OrderDate.SetDateInSaveFormat & StringTable.LazyString2257 & PaymentBox.Text.Replace("'", "''") & StringTable.GetString1059()
 
-                sql &= StringTable.LazyString2269 & ThirdDate.SetDateInSaveFormat & StringTable.StringAt24213 & ThirdDateNote.Text & StringTable.GetString1059()
-                sql &= StringTable.LazyString2275 & FourthDate.SetDateInSaveFormat & StringTable.LazyString2277 & FourthDateNote.Text & StringTable.GetString1059()
-                sql &= StringTable.StringAt24214 & FifthDate.SetDateInSaveFormat & StringTable.StringAt24215 & FifthDateNote.Text & StringTable.GetString1059()
-                sql &= StringTable.StringAt24216 & SixthDate.SetDateInSaveFormat & StringTable.StringAt24217 & SixthDateNote.Text & StringTable.GetString1059()
-                sql &= StringTable.StringAt24218 & SeventhDate.SetDateInSaveFormat & StringTable.StringAt24219 & SeventhDateNote.Text & StringTable.GetString1059()
-                sql &= StringTable.StringAt24220 & AmountInput.Text & StringTable.LazyString2249 & AmountNoteBox.Text & StringTable.GetString1059()
-                sql &= StringTable.StringAt24221 & NoteBox.Text & StringTable.StringAt24222 & CommentBox.Text.Trim & StringTable.GetString1059()
+                sql &= StringTable.LazyString2269 & ThirdDate.SetDateInSaveFormat & StringTable.StringAt24213 & ThirdDateNote.Text.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.LazyString2275 & FourthDate.SetDateInSaveFormat & StringTable.LazyString2277 & FourthDateNote.Text.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.StringAt24214 & FifthDate.SetDateInSaveFormat & StringTable.StringAt24215 & FifthDateNote.Text.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.StringAt24216 & SixthDate.SetDateInSaveFormat & StringTable.StringAt24217 & SixthDateNote.Text.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.StringAt24218 & SeventhDate.SetDateInSaveFormat & StringTable.StringAt24219 & SeventhDateNote.Text.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.StringAt24220 & AmountInput.Text.Replace("'", "''") & StringTable.LazyString2249 & AmountNoteBox.Text.Replace("'", "''") & StringTable.GetString1059()
+                sql &= StringTable.StringAt24221 & NoteBox.Text.Replace("'", "''") & StringTable.StringAt24222 & CommentBox.Text.Trim.Replace("'", "''") & StringTable.GetString1059()
                 sql &= StringTable.GetString1121 & DataHelpers.CurrentId()
 
 
