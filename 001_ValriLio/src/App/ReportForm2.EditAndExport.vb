@@ -25,7 +25,7 @@ Partial Public Class ReportForm2
     End Sub
 
     Private Sub SaveEdit(ByVal sender As Object, ByVal e As EventArgs)
-        DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.CachedText1268 & _filterText & StringTable.GetString3797 & EditNameBox.Text & StringTable.GetString3798 & DateHelper.ToCompactDate(EditDateBox.Text) & StringTable.GetString3799 & IIf(EditDateBox.IsBlankDate(StringTable.BlankText), StringTable.BlankText, EditDateBox.Text) & StringTable.GetString3800 & EditNoteBox.Text & StringTable.GetText3757 & _categoryIndex, False, True, StringTable.BlankText)
+        DataHelpers.ExecuteNonQuery(ConnectionHolder2.connectionString, StringTable.CachedText1268 & _filterText & StringTable.GetString3797 & EditNameBox.Text.Replace("'", "''") & StringTable.GetString3798 & DateHelper.ToCompactDate(EditDateBox.Text) & StringTable.GetString3799 & IIf(EditDateBox.IsBlankDate(StringTable.BlankText), StringTable.BlankText, EditDateBox.Text) & StringTable.GetString3800 & EditNoteBox.Text.Replace("'", "''") & StringTable.GetText3757 & _categoryIndex, False, True, StringTable.BlankText)
         MainGrid.CurrentRow.Cells(StringTable.GetString3861).Value = EditNameBox.Text
         MainGrid.CurrentRow.Cells(StringTable.GetString3862).Value = IIf(EditDateBox.IsBlankDate(StringTable.BlankText), StringTable.BlankText, EditDateBox.Text)
         MainGrid.CurrentRow.Cells(StringTable.GetString3863).Value = EditNoteBox.Text
