@@ -329,8 +329,8 @@ Partial Public Class DataEntryForm2
                                         gauaLocFat = StringTable.StringAt12502()
 
                                 End Select
-                                gauaOrgAm = StringTable.StringAt12503() & gauaNameFat & StringTable.StringAt12504() & gauaLocFat & StringTable.StringAt12505() & DateHelper.ToCompactDate(gauaTextSpli(3)) &
-                                            StringTable.StringAt12506() & gauaNatOc & StringTable.StringAt12507() & gauaUnico.ToString & StringTable.StringAt12508() & gauaTextSpli(12) & StringTable.StringAt12509() & gauaNumeroAme & StringTable.GetString1059()
+                                gauaOrgAm = StringTable.StringAt12503() & gauaNameFat.Replace("'", "''") & StringTable.StringAt12504() & gauaLocFat & StringTable.StringAt12505() & DateHelper.ToCompactDate(gauaTextSpli(3)) &
+                                            StringTable.StringAt12506() & gauaNatOc & StringTable.StringAt12507() & gauaUnico.ToString & StringTable.StringAt12508() & CStr(gauaTextSpli(12)).Replace("'", "''") & StringTable.StringAt12509() & gauaNumeroAme.Replace("'", "''") & StringTable.GetString1059()
 
                                 DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder.Connection, StringTable.StringAt12510() & gauaOrgAm, True, True, StringTable.BlankText())
                             End If
