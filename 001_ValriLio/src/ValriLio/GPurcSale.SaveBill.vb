@@ -13,7 +13,7 @@ Partial Public Class GPurcSale
                 If Not ModifyFlag Then
                     If Not InsertFlag Then
                         PSTabID = GetNextId(structY.Con, PSTbName)
-                        DBQuery(structY.Con, "INSERT INTO " & PSTbName & " (SRNO,STATUS,ENTFLAG,ALINK,BILL) VALUES (" & PSTabID & "," & NOCLR & "," & EntType & ",0," & "'" & TxtBILL.Text.Trim & "')", , , " SRNO=" & PSTabID)
+                        DBQuery(structY.Con, "INSERT INTO " & PSTbName & " (SRNO,STATUS,ENTFLAG,ALINK,BILL) VALUES (" & PSTabID & "," & NOCLR & "," & EntType & ",0," & "'" & TxtBILL.Text.Trim.Replace("'", "''") & "')", , , " SRNO=" & PSTabID)
                         InsertFlag = True
                     End If
                 Else
@@ -25,7 +25,7 @@ Partial Public Class GPurcSale
                 Dim OPID As Integer = 0, SGSTIN As String
                 If TxteOpName.Text.Trim <> "" Then OPID = TxteOpName.HelpValues(TxteOpName.HelpValues.Length - 1)
                 SGSTIN = TxtSGSTIN.Text.Trim
-                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[BILL] = '" & TxtBILL.Text.Trim & "',[TRADACC] = " & TradAccId & ",[PARTY] = " & PartyID & ",[AGENT]=" & AgentID & ",[TRADENM] = '" & TxtTradAcNm.Text & "',[PARTYNM] = '" & TxtPartyNm.Text & "',[PGSTNo] = '" & LblPGstNo.Text.Trim & "',[AGENTNM]='" & TxtAgentNm.Text & "',[PARTYAREA] = '" & Replace(GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & "[PARTYCT] = '" & Replace(GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & "[PSTATE] = '" & cboPplace.Text & "'," & "[BTYPE] = " & CboBTYPE.SelectedIndex & ",[BTYPESTR] = '" & CboBTYPE.Text & "'," & "[OPID] = " & OPID & ",[OPNAME] = '" & TxteOpName.Text & "',GOODSYN = " & CboGoodsYN.SelectedIndex & "," & "[INVCTYPE] = " & CboInvType.SelectedIndex + 1 & ", [INVCTYPESTR] = '" & CboInvType.Text & "', [OINVCTYPE] = '" & TxtOthInvc.Text & "'," & "[CATEGORY] = " & CboCategory.SelectedIndex + 1 & ",[ORDNO] = '" & TxtORDNO.Text.Trim & "',[ORDDT] = '" & DtORDDT.SetDateInSaveFormat & "'," & "[CHNO] = '" & TxtCHNO.Text.Trim & "',[CHDATE] = '" & DtCHDATE.SetDateInSaveFormat & "',[DUE] = '" & DtDue.SetDateInSaveFormat & "',TermsDays = " & TxtNDays.Value & "," & "[Transmod] = '" & TxtTransMod.Text.Trim & "',[DtSupply] = '" & DtSupply.SetDateInSaveFormat & "',[VehicleNo] = '" & TxtVehicleNo.Text & "'," & "[GROSSAMT] = " & TxtDISCV.Value & ",[DISCAMT] = " & TxtDISCA.Value & ",[AMTAFTDISC] = " & TxtAmtAftDisc.Value & ",[CGST] = " & TxtCGST.Value & ",[SGST] = " & TxtSGST.Value & "," & "[IGST] = " & TxtIGST.Value & ",[CESS] = " & TxtRCESS.Value & ",[RNDOFF] = " & TxtRNDOFF.Value & ",[AMOUNT] = " & TxtAMOUNT.Value & ",[REMARK] = '" & TxtREMARK1.Text.Trim & "'," & "[SHIPDET] = '" & IIf(ChkShipAddr.Checked, "Y", "N") & "',[SPARTY]=" & SPartyID & ",[SPARTYNM] = '" & TxtSPartyNm.Text & "',[SGSTNo] = '" & SGSTIN & "'," & "[SBUILDNO] = '" & txtSbuildno.Text & "',[SBUILDNM]='" & TxtSADD1.Text.Trim & "',[SROAD]='" & TxtSADD2.Text.Trim & "'," & "[SAREA]='" & TxtSAREA.Text.Trim & "',[SCITY]='" & cboScity.Text.Trim & "',[SPIN]='" & TxtSPIN.Text.Trim & "'," & "[SSTATE]='" & CboSState.Text.Trim & "',EXDATE = '" & DtExp.SetDateInSaveFormat & "',EXNO = '" & TxtExpNo.Text.Trim & "',EXFORMAT = '" & CboExpFormat.Text & "'," & "[GSTRATE] = " & TxtGSTRate1.Value & ",EREFNO='" & TxtERefNo.Text & "',ERDATE = '" & SetDateInSaveFormat(DtERDate.Text) & "'" & " WHERE [SRNO] = " & PSTabID, True, True)
+                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[BILL] = '" & TxtBILL.Text.Trim.Replace("'", "''") & "',[TRADACC] = " & TradAccId & ",[PARTY] = " & PartyID & ",[AGENT]=" & AgentID & ",[TRADENM] = '" & TxtTradAcNm.Text.Replace("'", "''") & "',[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "',[PGSTNo] = '" & LblPGstNo.Text.Trim & "',[AGENTNM]='" & TxtAgentNm.Text.Replace("'", "''") & "',[PARTYAREA] = '" & Replace(GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & "[PARTYCT] = '" & Replace(GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & "[PSTATE] = '" & cboPplace.Text & "'," & "[BTYPE] = " & CboBTYPE.SelectedIndex & ",[BTYPESTR] = '" & CboBTYPE.Text & "'," & "[OPID] = " & OPID & ",[OPNAME] = '" & TxteOpName.Text.Replace("'", "''") & "',GOODSYN = " & CboGoodsYN.SelectedIndex & "," & "[INVCTYPE] = " & CboInvType.SelectedIndex + 1 & ", [INVCTYPESTR] = '" & CboInvType.Text & "', [OINVCTYPE] = '" & TxtOthInvc.Text.Replace("'", "''") & "'," & "[CATEGORY] = " & CboCategory.SelectedIndex + 1 & ",[ORDNO] = '" & TxtORDNO.Text.Trim.Replace("'", "''") & "',[ORDDT] = '" & DtORDDT.SetDateInSaveFormat & "'," & "[CHNO] = '" & TxtCHNO.Text.Trim.Replace("'", "''") & "',[CHDATE] = '" & DtCHDATE.SetDateInSaveFormat & "',[DUE] = '" & DtDue.SetDateInSaveFormat & "',TermsDays = " & TxtNDays.Value & "," & "[Transmod] = '" & TxtTransMod.Text.Trim.Replace("'", "''") & "',[DtSupply] = '" & DtSupply.SetDateInSaveFormat & "',[VehicleNo] = '" & TxtVehicleNo.Text.Replace("'", "''") & "'," & "[GROSSAMT] = " & TxtDISCV.Value & ",[DISCAMT] = " & TxtDISCA.Value & ",[AMTAFTDISC] = " & TxtAmtAftDisc.Value & ",[CGST] = " & TxtCGST.Value & ",[SGST] = " & TxtSGST.Value & "," & "[IGST] = " & TxtIGST.Value & ",[CESS] = " & TxtRCESS.Value & ",[RNDOFF] = " & TxtRNDOFF.Value & ",[AMOUNT] = " & TxtAMOUNT.Value & ",[REMARK] = '" & TxtREMARK1.Text.Trim.Replace("'", "''") & "'," & "[SHIPDET] = '" & IIf(ChkShipAddr.Checked, "Y", "N") & "',[SPARTY]=" & SPartyID & ",[SPARTYNM] = '" & TxtSPartyNm.Text.Replace("'", "''") & "',[SGSTNo] = '" & SGSTIN & "'," & "[SBUILDNO] = '" & txtSbuildno.Text.Replace("'", "''") & "',[SBUILDNM]='" & TxtSADD1.Text.Trim.Replace("'", "''") & "',[SROAD]='" & TxtSADD2.Text.Trim.Replace("'", "''") & "'," & "[SAREA]='" & TxtSAREA.Text.Trim.Replace("'", "''") & "',[SCITY]='" & cboScity.Text.Trim.Replace("'", "''") & "',[SPIN]='" & TxtSPIN.Text.Trim & "'," & "[SSTATE]='" & CboSState.Text.Trim & "',EXDATE = '" & DtExp.SetDateInSaveFormat & "',EXNO = '" & TxtExpNo.Text.Trim.Replace("'", "''") & "',EXFORMAT = '" & CboExpFormat.Text & "'," & "[GSTRATE] = " & TxtGSTRate1.Value & ",EREFNO='" & TxtERefNo.Text.Replace("'", "''") & "',ERDATE = '" & SetDateInSaveFormat(DtERDate.Text) & "'" & " WHERE [SRNO] = " & PSTabID, True, True)
 
                 If EntType = 1 And PSTbName = "GSALE" Then 'FOR MODULE ENTRY
                     Try
@@ -33,7 +33,7 @@ Partial Public Class GPurcSale
                     Catch
                     End Try
                 End If
-                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET PREBILLPOST='" & txtFinalBillNo.Text.Trim & "' WHERE [SRNO] = " & PSTabID, , True)
+                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET PREBILLPOST='" & txtFinalBillNo.Text.Trim.Replace("'", "''") & "' WHERE [SRNO] = " & PSTabID, , True)
                 DBQuery(structY.Con, "UPDATE " & PSTbName & " SET CMONTH = " & GetMon(DtDATE.Text) & ",TRADACTYPE = " & TxtTradAcNm.HelpValues(TxtTradAcNm.HelpValues.Length - 2) & " WHERE SRNO = " & PSTabID, , True)
                 DBQuery(structY.Con, "UPDATE " & PSTbName & " SET [TRADETYPE] = " & TxtTradAcNm.HelpValues(TxtTradAcNm.HelpValues.Length - 2) & ",[PARTYTYPE] = " & PartyTypeID & " WHERE [SRNO] = " & PSTabID, True, True)
                 If CboInvType.SelectedIndex = 2 Or CboInvType.SelectedIndex = 3 Then DBQuery(structY.Con, "UPDATE " & PSTbName & " SET EXFORMAT = '" & IIf(CboExpFormat.SelectedIndex = 1, "WOPAY", "WPAY") & "' WHERE [SRNO] = " & PSTabID, , True)
@@ -79,7 +79,7 @@ Partial Public Class GPurcSale
                         EXEMPTL10 = GetValue(structY.Con, "SELECT SUM(TEXEMP) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
                         NONGSTL11 = GetValue(structY.Con, "SELECT SUM(TNONGST) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
                         DBQuery(structY.Con, "UPDATE GSALE SET TNILRT=" & CESSL9 & ",TEXEMP=" & EXEMPTL10 & ",TNONGST = " & NONGSTL11 & " WHERE SRNO = " & PSTabID, , True)
-                        DBQuery(structY.Con, "UPDATE GSALE SET CPARTYNM = '" & TxtCParty.Text.Trim & "',CGSTNO = '" & TxtCGSTNo.Text & "' WHERE SRNO = " & PSTabID, , True)
+                        DBQuery(structY.Con, "UPDATE GSALE SET CPARTYNM = '" & TxtCParty.Text.Trim.Replace("'", "''") & "',CGSTNO = '" & TxtCGSTNo.Text & "' WHERE SRNO = " & PSTabID, , True)
                         DBQuery(structY.Con, "UPDATE GSALE SET PORTNO = '" & TxtPortNo.Text.Trim & "' WHERE SRNO = " & PSTabID, , True)
                     ElseIf OptionFlag = OPTPURCHASE Or ((RdPurcInv.Checked Or RdExpenditure.Checked) And (OptionFlag = OPTDEBITNOTE Or OptionFlag = OPTCREDITNOTE)) Then
                         TICLAIML12 = GetValue(structY.Con, "SELECT SUM(TICLAIM) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
@@ -88,7 +88,7 @@ Partial Public Class GPurcSale
                         TCSCLAIML15 = GetValue(structY.Con, "SELECT SUM(TCSCLAIM) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
                         DBQuery(structY.Con, "UPDATE " & PSTbName & " SET TICLAIM=" & TICLAIML12 & ",TSCLAIM=" & TSCLAIML14 & ",TCCLAIM=" & TCCLAIML13 & ",TCSCLAIM=" & TCSCLAIML15 & " WHERE SRNO = " & PSTabID, , True)
                         If OptionFlag = OPTPURCHASE Then
-                            DBQuery(structY.Con, "UPDATE GPURCH SET CPARTYNM = '" & TxtCParty.Text.Trim & "',CGSTNO = '" & TxtCGSTNo.Text & "' WHERE SRNO = " & PSTabID, , True)
+                            DBQuery(structY.Con, "UPDATE GPURCH SET CPARTYNM = '" & TxtCParty.Text.Trim.Replace("'", "''") & "',CGSTNO = '" & TxtCGSTNo.Text & "' WHERE SRNO = " & PSTabID, , True)
                             DBQuery(structY.Con, "UPDATE GPURCH SET PORTNO = '" & TxtPortNo.Text.Trim & "' WHERE SRNO = " & PSTabID, , True)
                             DBQuery(structY.Con, "UPDATE GPURCH SET [IYEAR] = " & IIf(Val(cboJWYr.Text) = CurrYear, 0, Val(cboJWYr.Text)) & " WHERE [SRNO] = " & PSTabID, , True) 'ADDED ON 28/9/2024
                         End If
@@ -295,7 +295,7 @@ Partial Public Class GPurcSale
                             NCASHACID = GetNextId(structY.Con, "CBook")
                             DBQuery(structY.Con, "INSERT INTO CBook (SRNO,BANK,FLG) VALUES (" & NCASHACID & "," & SALEACCID & "," & Transactions.BPAYSLIP_CRECEIVED & ")", True, True, " SRNO=" & NCASHACID)
                         End If
-                        DBQuery(structY.Con, "UPDATE CBook SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[ADATE] = '" & DtDATE.SetDateInSaveFormat & "',[CHQNO] = 'P" & TxtBILL.Text & "',[PARTY] = " & PartyID & ",[TYPE] = " & PartyTypeID & " ,[PARTYNM] = '" & TxtPartyNm.Text & "',[PARTYPTY] = 'Customer'," & "[PAMOUNT] = " & TxtAMOUNT.Value() & ",[AMOUNT] = " & TxtAMOUNT.Value() & ",[SLIPNO] = '',[OBANK] = '',[OCITY] = '',[REMARK] = '" & TxtREMARK1.Text.Trim & "' WHERE [SRNO] = " & NCASHACID, True, True)
+                        DBQuery(structY.Con, "UPDATE CBook SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[ADATE] = '" & DtDATE.SetDateInSaveFormat & "',[CHQNO] = 'P" & TxtBILL.Text.Replace("'", "''") & "',[PARTY] = " & PartyID & ",[TYPE] = " & PartyTypeID & " ,[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "',[PARTYPTY] = 'Customer'," & "[PAMOUNT] = " & TxtAMOUNT.Value() & ",[AMOUNT] = " & TxtAMOUNT.Value() & ",[SLIPNO] = '',[OBANK] = '',[OCITY] = '',[REMARK] = '" & TxtREMARK1.Text.Trim.Replace("'", "''") & "' WHERE [SRNO] = " & NCASHACID, True, True)
                         DBQuery(structY.Con, "UPDATE CBOOK SET CMONTH = " & GetMon(DtDATE.Text) & " WHERE [SRNO] = " & NCASHACID, , True)
                         PostEntToBal(PartyID, CREDIT, ADDITION, TxtAMOUNT.Value)
                         PostEntToBal(SALEACCID, DEBIT, ADDITION, TxtAMOUNT.Value)
@@ -315,8 +315,8 @@ Partial Public Class GPurcSale
                             'ENDS HERE
                             IPAIDTabID = GetNextId(structY.Con, "IPAID")
                             DBQuery(structY.Con, "INSERT INTO IPAID (SRNO,FLAG,SLINK,BOPT,BOPTID,BLINK,GFLAG) VALUES (" & IPAIDTabID & "," & IPFlag & "," & PSTabID & ",2," & SALEACCID & "," & NCASHACID & ",'Y')", True, True, " SRNO=" & IPAIDTabID)
-                            DBQuery(structY.Con, "UPDATE IPAID SET [PARTYNM] = '" & TxtCParty.Text & "',[PARTYPTY] = 'Customer',[TYPESTR] = 'Invioce Amount',[TYPE] = 1,[DATE] = '" & DtDATE.SetDateInSaveFormat & "', AMOUNT=" & TxtAMOUNT.Value() & ",[REMARK] = '' WHERE [SRNO] = " & IPAIDTabID, , True)
-                            DBQuery(structY.Con, "UPDATE IPAID SET INVNO = '" & TxtBILL.Text.Trim & "',INVDATE = '" & DtDATE.Text & "' WHERE [SRNO] = " & IPAIDTabID, , True)
+                            DBQuery(structY.Con, "UPDATE IPAID SET [PARTYNM] = '" & TxtCParty.Text.Replace("'", "''") & "',[PARTYPTY] = 'Customer',[TYPESTR] = 'Invioce Amount',[TYPE] = 1,[DATE] = '" & DtDATE.SetDateInSaveFormat & "', AMOUNT=" & TxtAMOUNT.Value() & ",[REMARK] = '' WHERE [SRNO] = " & IPAIDTabID, , True)
+                            DBQuery(structY.Con, "UPDATE IPAID SET INVNO = '" & TxtBILL.Text.Trim.Replace("'", "''") & "',INVDATE = '" & DtDATE.Text & "' WHERE [SRNO] = " & IPAIDTabID, , True)
                         End If
                     End If
                     DBQuery(structY.Con, "UPDATE GSALE SET CLINK = " & NCASHACID & " WHERE SRNO = " & PSTabID, , True)
@@ -328,7 +328,7 @@ Partial Public Class GPurcSale
                             NCASHACID = GetNextId(structY.Con, "CBook")
                             DBQuery(structY.Con, "INSERT INTO CBook (SRNO,BANK,FLG) VALUES (" & NCASHACID & "," & PURCHACID & "," & Transactions.BCHEQUE_CPAID & ")", True, True, " SRNO=" & NCASHACID)
                         End If
-                        DBQuery(structY.Con, "UPDATE CBook SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[ADATE] = '" & DtDATE.SetDateInSaveFormat & "',[CHQNO] = 'P" & TxtBILL.Text & "',[PARTY] = " & PartyID & ",[TYPE] = " & PartyTypeID & " ,[PARTYNM] = '" & TxtPartyNm.Text & "',[PARTYPTY] = 'Supplier'," & "[PAMOUNT] = " & TxtAMOUNT.Value() & ",[AMOUNT] = " & -TxtAMOUNT.Value() & ",[SLIPNO] = '',[OBANK] = '',[OCITY] = '',[REMARK] = '" & TxtREMARK1.Text.Trim & "' WHERE [SRNO] = " & NCASHACID, True, True)
+                        DBQuery(structY.Con, "UPDATE CBook SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[ADATE] = '" & DtDATE.SetDateInSaveFormat & "',[CHQNO] = 'P" & TxtBILL.Text.Replace("'", "''") & "',[PARTY] = " & PartyID & ",[TYPE] = " & PartyTypeID & " ,[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "',[PARTYPTY] = 'Supplier'," & "[PAMOUNT] = " & TxtAMOUNT.Value() & ",[AMOUNT] = " & -TxtAMOUNT.Value() & ",[SLIPNO] = '',[OBANK] = '',[OCITY] = '',[REMARK] = '" & TxtREMARK1.Text.Trim.Replace("'", "''") & "' WHERE [SRNO] = " & NCASHACID, True, True)
                         DBQuery(structY.Con, "UPDATE CBOOK SET CMONTH = " & GetMon(DtDATE.Text) & " WHERE [SRNO] = " & NCASHACID, , True)
                         PostEntToBal(PURCHACID, CREDIT, ADDITION, TxtAMOUNT.Value)
                         PostEntToBal(PartyID, DEBIT, ADDITION, TxtAMOUNT.Value)
@@ -348,8 +348,8 @@ Partial Public Class GPurcSale
                             'ENDS HERE
                             IPAIDTabID = GetNextId(structY.Con, "IPAID")
                             DBQuery(structY.Con, "INSERT INTO IPAID (SRNO,FLAG,SLINK,BOPT,BOPTID,BLINK,GFLAG) VALUES (" & IPAIDTabID & "," & IPFlag & "," & PSTabID & ",2," & PURCHACID & "," & NCASHACID & ",'Y')", True, True, " SRNO=" & IPAIDTabID)
-                            DBQuery(structY.Con, "UPDATE IPAID SET [PARTYNM] = '" & TxtCParty.Text & "',[PARTYPTY] = 'Customer',[TYPESTR] = 'Invioce Amount',[TYPE] = 1,[DATE] = '" & DtDATE.SetDateInSaveFormat & "', AMOUNT=" & TxtAMOUNT.Value() & ",[REMARK] = '' WHERE [SRNO] = " & IPAIDTabID, , True)
-                            DBQuery(structY.Con, "UPDATE IPAID SET INVNO = '" & TxtBILL.Text.Trim & "',INVDATE = '" & DtDATE.Text & "' WHERE [SRNO] = " & IPAIDTabID, , True)
+                            DBQuery(structY.Con, "UPDATE IPAID SET [PARTYNM] = '" & TxtCParty.Text.Replace("'", "''") & "',[PARTYPTY] = 'Customer',[TYPESTR] = 'Invioce Amount',[TYPE] = 1,[DATE] = '" & DtDATE.SetDateInSaveFormat & "', AMOUNT=" & TxtAMOUNT.Value() & ",[REMARK] = '' WHERE [SRNO] = " & IPAIDTabID, , True)
+                            DBQuery(structY.Con, "UPDATE IPAID SET INVNO = '" & TxtBILL.Text.Trim.Replace("'", "''") & "',INVDATE = '" & DtDATE.Text & "' WHERE [SRNO] = " & IPAIDTabID, , True)
                         End If
                     End If
                     DBQuery(structY.Con, "UPDATE GPURCH SET CLINK = " & NCASHACID & " WHERE SRNO = " & PSTabID, , True)
@@ -430,7 +430,7 @@ Partial Public Class GPurcSale
                                             TDSSECT = GetValue(StructNPAY.Con, "SELECT SECNAME FROM NPAY WHERE SRNO=" & TSECTL37)
                                         End If
                                         If TDETIDL = 0 Then TDETIDL = GetNextId(structY.Con, "TDSDET") : DBQuery(structY.Con, "INSERT INTO TDSDET (SRNO,PAYTYPE) VALUES (" & TDETIDL & ",'P')", True, True, " SRNO=" & TDETIDL)
-                                        DBQuery(structY.Con, "UPDATE TDSDET SET PNAME = '" & TxtPartyNm.Text & "',PPAN = '" & TDSPANNO & "',PARTYID = " & PartyID & ",SECT = '" & TDSSECT & "',PAYAMT = " & TxtAMOUNT.Value & ",PAYDATE='" & DtDATE.SetDateInSaveFormat & "',TDSAMT = " & TxtTDS.Value & " WHERE SRNO = " & TDETIDL)
+                                        DBQuery(structY.Con, "UPDATE TDSDET SET PNAME = '" & TxtPartyNm.Text.Replace("'", "''") & "',PPAN = '" & TDSPANNO & "',PARTYID = " & PartyID & ",SECT = '" & TDSSECT & "',PAYAMT = " & TxtAMOUNT.Value & ",PAYDATE='" & DtDATE.SetDateInSaveFormat & "',TDSAMT = " & TxtTDS.Value & " WHERE SRNO = " & TDETIDL)
                                         DBQuery(structY.Con, "UPDATE " & PSTbName & " SET TDETID=" & TDETIDL & " WHERE SRNO = " & PSTabID)
                                     Catch
                                     End Try
