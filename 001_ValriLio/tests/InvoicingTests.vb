@@ -168,6 +168,15 @@ Public Class InvoicingTests
     End Sub
 
     <Fact>
+    Public Sub Sale_RemarkWithAnApostropheIsSavedWithTheBill()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "103", Local, 2, 100, , Sub() Frm.TxtREMARK1.Text = "BUYER'S COPY")
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("BUYER'S COPY", Tool.GetValue(Tool.structY.Con, "SELECT REMARK FROM GSALE WHERE SRNO = " & Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub Sale_TotalIsRoundedToTheRupee()
         Dim Frm As GPurcSale = OpenInvoices(True)
         ' 3 x 33.33 = 99.99 taxable, 9% CGST and SGST of it 9.00 each: 117.99 is rounded to 118.
