@@ -161,13 +161,13 @@ Partial Public Class EntryForm
                     StringTable.GetString1101 &
                     IIf(OptionCheck.Checked, StringTable.GetString1018, StringTable.GetString1102) &
                     StringTable.GetString1103 &
-                    InputTextTwo.Text &
+                    ToSqlLiteral(InputTextTwo.Text) &
                     StringTable.GetString1104 &
                     DateValue.SetDateInSaveFormat &
                     StringTable.GetString1105 &
                     ModifiedTextbox.Value() &
                     StringTable.GetString1106 &
-                    InputTextOne.Text &
+                    ToSqlLiteral(InputTextOne.Text) &
                     StringTable.GetString1107 &
                     _pageIndex, False, True, StringTable.GetBlankText
                     )
@@ -175,17 +175,17 @@ Partial Public Class EntryForm
                 If OptionCheck.Checked Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString,
                         StringTable.GetString1108 &
-                        InputTextTwo.Text.Trim &
+                        ToSqlLiteral(InputTextTwo.Text.Trim) &
                         StringTable.GetString1109 &
                         DateValue.SetDateInSaveFormat &
                         StringTable.GetString1110 &
-                        InputTextOne.Text &
+                        ToSqlLiteral(InputTextOne.Text) &
                         StringTable.GetString1111 &
                         ToSqlLiteral(ReferenceBox.Text) &
                         StringTable.GetString1112 &
                         EntryDateBox.SetDateInSaveFormat &
                         StringTable.GetString1113 &
-                        HelpBox.Text &
+                        ToSqlLiteral(HelpBox.Text) &
                         StringTable.GetString1114 &
                         HelpBox.HelpValues(HelpBox.HelpValues.Length - 1) &
                         StringTable.GetString1115 &
