@@ -35,7 +35,7 @@ Partial Public Class ReportForm4
 
             newId = Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder.connectionString, Localization.StringTable.LazyString2009, -1)
 
-            Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder.connectionString, Localization.StringTable.StringEntry10941 & newId & Localization.StringTable.GetString1160 & record(ColumnKeyB) & Localization.StringTable.GetString1129, False, True, Localization.StringTable.GetString1077 & newId)
+            Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder.connectionString, Localization.StringTable.StringEntry10941 & newId & Localization.StringTable.GetString1160 & Convert.ToString(record(ColumnKeyB)).Replace("'", "''") & Localization.StringTable.GetString1129, False, True, Localization.StringTable.GetString1077 & newId)
 
             Dim sql As String = Localization.StringTable.StringEntry10942
 
@@ -43,17 +43,17 @@ Partial Public Class ReportForm4
                     Or Me.CurrentMode = Localization.StringTable.CachedText6210, Forms.BalanceTools.Choice38, Forms.BalanceTools.Choice29) & Localization.StringTable.StringEntry10944 & IIf(Me.CurrentMode = Localization.StringTable.CachedText1437 _
                     Or Me.CurrentMode = Localization.StringTable.CachedText6210, Localization.StringTable.GetString847, Localization.StringTable.GetString838) & Localization.StringTable.GetString1059
 
-            sql += Localization.StringTable.StringEntry10763 & record(ColumnKeyC) & Localization.StringTable.StringEntry10945 & record(ColumnKeyD) & Localization.StringTable.Fragment1 & record(ColumnKeyE) & Localization.StringTable.Fragment2 & record(ColumnKeyP) & Localization.StringTable.GetString1059
+            sql += Localization.StringTable.StringEntry10763 & Convert.ToString(record(ColumnKeyC)).Replace("'", "''") & Localization.StringTable.StringEntry10945 & Convert.ToString(record(ColumnKeyD)).Replace("'", "''") & Localization.StringTable.Fragment1 & Convert.ToString(record(ColumnKeyE)).Replace("'", "''") & Localization.StringTable.Fragment2 & Convert.ToString(record(ColumnKeyP)).Replace("'", "''") & Localization.StringTable.GetString1059
 
             sql += Localization.StringTable.LazyString2237 & firstId & Localization.StringTable.LazyString2238 & secondId & Localization.StringTable.LazyString2261 & firstName & Localization.StringTable.LazyString2262 & secondName & Localization.StringTable.GetString1059
 
-            sql += Localization.StringTable.StringEntry10946 & record(ColumnKeyF) & Localization.StringTable.Fragment3 & record(ColumnKeyG) & Localization.StringTable.GetString1059
+            sql += Localization.StringTable.StringEntry10946 & Convert.ToString(record(ColumnKeyF)).Replace("'", "''") & Localization.StringTable.Fragment3 & Convert.ToString(record(ColumnKeyG)).Replace("'", "''") & Localization.StringTable.GetString1059
 
-            sql += Localization.StringTable.LazyString2240 & record(ColumnKeyH) & Localization.StringTable.Fragment4 & record(ColumnKeyI) & Localization.StringTable.GetCachedString9288 & record(ColumnKeyJ) & Localization.StringTable.Fragment5 & record(ColumnKeyK) & Localization.StringTable.GetString1059
+            sql += Localization.StringTable.LazyString2240 & Convert.ToString(record(ColumnKeyH)).Replace("'", "''") & Localization.StringTable.Fragment4 & Convert.ToString(record(ColumnKeyI)).Replace("'", "''") & Localization.StringTable.GetCachedString9288 & Convert.ToString(record(ColumnKeyJ)).Replace("'", "''") & Localization.StringTable.Fragment5 & Convert.ToString(record(ColumnKeyK)).Replace("'", "''") & Localization.StringTable.GetString1059
 
-            sql += Localization.StringTable.LazyString2241 & record(ColumnKeyL) & Localization.StringTable.LazyString2243 & record(ColumnKeyM) & Localization.StringTable.GetString1059
+            sql += Localization.StringTable.LazyString2241 & Convert.ToString(record(ColumnKeyL)).Replace("'", "''") & Localization.StringTable.LazyString2243 & Convert.ToString(record(ColumnKeyM)).Replace("'", "''") & Localization.StringTable.GetString1059
 
-            sql += Localization.StringTable.LazyString2235 & record(ColumnKeyN) & Localization.StringTable.LazyString2285 & record(ColumnKeyO) & Localization.StringTable.StringEntry10947
+            sql += Localization.StringTable.LazyString2235 & Convert.ToString(record(ColumnKeyN)).Replace("'", "''") & Localization.StringTable.LazyString2285 & Convert.ToString(record(ColumnKeyO)).Replace("'", "''") & Localization.StringTable.StringEntry10947
 
             sql += Localization.StringTable.StringEntry10948 & kindText & Localization.StringTable.StringEntry10765 & kind
 
@@ -65,9 +65,9 @@ Partial Public Class ReportForm4
 
                 Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.LazyString2222 & newId & Localization.StringTable.QuerySuffix, False, True, Localization.StringTable.GetString1077 & newId)
 
-                Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.StringEntry10949 & record(ColumnKeyB) & Localization.StringTable.StringEntry10950 & IIf(Me.CurrentMode = Localization.StringTable.CachedText1437 _
+                Forms.DataHelpers.ExecuteNonQuery(Forms.DataHelpers.ConnectionHolder2.connectionString, Localization.StringTable.StringEntry10949 & Convert.ToString(record(ColumnKeyB)).Replace("'", "''") & Localization.StringTable.StringEntry10950 & IIf(Me.CurrentMode = Localization.StringTable.CachedText1437 _
                  Or Me.CurrentMode = Localization.StringTable.CachedText6210, Localization.StringTable.GetString847, Localization.StringTable.GetString838) & Localization.StringTable.LazyString2233 & IIf(Me.CurrentMode = Localization.StringTable.CachedText1437 _
-                 Or Me.CurrentMode = Localization.StringTable.CachedText6210, Forms.BalanceTools.Choice38, Forms.BalanceTools.Choice29) & Localization.StringTable.StringEntry10763 & record(ColumnKeyC) & Localization.StringTable.StringEntry10764 & kindText & Localization.StringTable.StringEntry10765 & kind & Localization.StringTable.StringEntry10951 & record(ColumnKeyH) & Localization.StringTable.StringEntry10952 & record(ColumnKeyI) & Localization.StringTable.StringEntry10759 & firstName & Localization.StringTable.StringEntry10760 & secondName & Localization.StringTable.StringEntry10761 & firstId & Localization.StringTable.StringEntry10762 & secondId & Localization.StringTable.GetString1046 & newId, True, True, Localization.StringTable.EmptyText)
+                 Or Me.CurrentMode = Localization.StringTable.CachedText6210, Forms.BalanceTools.Choice38, Forms.BalanceTools.Choice29) & Localization.StringTable.StringEntry10763 & Convert.ToString(record(ColumnKeyC)).Replace("'", "''") & Localization.StringTable.StringEntry10764 & kindText & Localization.StringTable.StringEntry10765 & kind & Localization.StringTable.StringEntry10951 & Convert.ToString(record(ColumnKeyH)).Replace("'", "''") & Localization.StringTable.StringEntry10952 & Convert.ToString(record(ColumnKeyI)).Replace("'", "''") & Localization.StringTable.StringEntry10759 & firstName & Localization.StringTable.StringEntry10760 & secondName & Localization.StringTable.StringEntry10761 & firstId & Localization.StringTable.StringEntry10762 & secondId & Localization.StringTable.GetString1046 & newId, True, True, Localization.StringTable.EmptyText)
 
                 Try
                     If record(ColumnKeyR) <> 0 Then
