@@ -225,8 +225,8 @@ Partial Public Class DataEntryForm
 
                         sqlText = StringTable.Text16066
                         sqlText += StringTable.GetText15740 & IIf(Val(selection(1)) = 0, 0, DateHelper.ToCompactDate(selection(1))) & StringTable.GetString1076
-                        sqlText += StringTable.GetText15741 & selection(1) & StringTable.GetString1094
-                        sqlText += StringTable.GetText15742 & selection(0) & StringTable.GetString1059
+                        sqlText += StringTable.GetText15741 & CStr(selection(1)).Replace("'", "''") & StringTable.GetString1094
+                        sqlText += StringTable.GetText15742 & CStr(selection(0)).Replace("'", "''") & StringTable.GetString1059
                         sqlText &= StringTable.GetText3753 & recordId
                         DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, sqlText, True, True, StringTable.DefaultText)
 
@@ -254,8 +254,8 @@ Partial Public Class DataEntryForm
                             End If
                             sqlText += StringTable.Text16023 & IIf(selection(0) <> StringTable.DefaultText, StringTable.FlagText, StringTable.CachedText1210) & StringTable.GetString1094
                             sqlText += StringTable.Text16024 & IIf(Val(selection(1)) = 0, 0, DateHelper.ToCompactDate(selection(1))) & StringTable.GetString1094
-                            sqlText += StringTable.Text16025 & selection(1) & StringTable.GetString1094
-                            sqlText += StringTable.Text16026 & selection(0) & StringTable.GetString1059
+                            sqlText += StringTable.Text16025 & CStr(selection(1)).Replace("'", "''") & StringTable.GetString1094
+                            sqlText += StringTable.Text16026 & CStr(selection(0)).Replace("'", "''") & StringTable.GetString1059
                             sqlText += StringTable.GetText3753 & linkedRow(1)
                             DataHelpers.ExecuteCommand(DataHelpers.ConnectionHolder2.connectionString, sqlText, False, True, StringTable.DefaultText)
                         End If
