@@ -351,7 +351,7 @@ Partial Public Class MainForm
                     result = AppConfig.UploadDocument(filePath, FourthLabel, False)
                     If CDbl(result(0)) = 1 Then
                         If ActionCount > 0 Then
-                            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedText1268() & DocumentName & StringTable.LookupString16903() & result(10) & StringTable.GetString1135() & CStr(ActionCount), False, True, StringTable.Blank())
+                            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.CachedText1268() & DocumentName & StringTable.LookupString16903() & Replace(result(10), "'", "''") & StringTable.GetString1135() & CStr(ActionCount), False, True, StringTable.Blank())
                         End If
                     End If
                 ElseIf ExportMode = 54 Then
