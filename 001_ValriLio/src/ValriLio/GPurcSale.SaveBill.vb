@@ -63,7 +63,7 @@ Partial Public Class GPurcSale
                         If TxtTCSAc.Text.Trim <> "" Then TCSACID = Val(TxtTCSAc.HelpValues(TxtTCSAc.HelpValues.Length - 1))
                         DBQuery(structY.Con, "UPDATE " & PSTbName & " SET TCSRATE = " & txtTCSRt.Value & ",TCSAMT = " & txtTCS.Value & ",TCSAC = " & TCSACID & ",TDSSECT='" & CboTDSSect.Text & "',TCSSECT='" & CboTCSSect.Text & "' WHERE SRNO = " & PSTabID, , True)
                     End If
-                    DBQuery(structY.Con, "UPDATE " & PSTbName & " SET NREMARK='" & txtRemarkN.Text.Trim & "' WHERE SRNO = " & PSTabID, , True)
+                    DBQuery(structY.Con, "UPDATE " & PSTbName & " SET NREMARK='" & txtRemarkN.Text.Trim.Replace("'", "''") & "' WHERE SRNO = " & PSTabID, , True)
                 Catch
                 End Try
                 'ADDED ON 2/3/2024
@@ -175,7 +175,7 @@ Partial Public Class GPurcSale
                 DBQuery(structY.Con, "UPDATE " & PSTbName & " SET TOURFLG = '" & IIf(Tourflag, "Y", "N") & "' WHERE SRNO = " & PSTabID, , True) 'ADDED ON 19/1/2018
                 DBQuery(structY.Con, "UPDATE " & PSTbName & " SET JWELLARY = '" & IIf(Jwellaryflag, "Y", "N") & "' WHERE SRNO = " & PSTabID, , True) 'ADDED ON 26/4/2020
                 'ADDED ON 24/5/2019
-                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET SREFNO='" & TxtSupRef.Text & "',SRDATE = '" & SetDateInSaveFormat(DtSupp.Text) & "' WHERE SRNO = " & PSTabID, , True)
+                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET SREFNO='" & TxtSupRef.Text.Replace("'", "''") & "',SRDATE = '" & SetDateInSaveFormat(DtSupp.Text) & "' WHERE SRNO = " & PSTabID, , True)
                 'ENDS HERE
                 If OptionFlag = OPTSALES Then
                     'LOGISTIC_HERE
