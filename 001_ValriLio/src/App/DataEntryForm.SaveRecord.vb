@@ -102,7 +102,7 @@ Namespace App
                             End If
                             RunSql(Db.connectionString, CachedText1268() & _documentCode & StringAt7391() & GetNameTextbox2.Value & StringAt7392() & GetEntryTextbox.Value & StringAt7393() & ciu & StringAt7394() & GetCategoryCombo3.Text & StringAt7395() & GetSelectionCombo.Text & CachedText1460() & CurrentId, False, True, DefaultText())
                         End If
-                        RunSql(Db.connectionString, CachedText1268() & _documentCode & StringAt7396() & CType(GetNoteTextbox, TextBox).Text.Trim & CachedText1460() & CurrentId, False, True, DefaultText())
+                        RunSql(Db.connectionString, CachedText1268() & _documentCode & StringAt7396() & CType(GetNoteTextbox, TextBox).Text.Trim.Replace("'", "''") & CachedText1460() & CurrentId, False, True, DefaultText())
                     Catch
 
                     End Try
@@ -202,7 +202,7 @@ Namespace App
                     RunSql(Db.connectionString, CachedText1268() & _documentCode & StringAt7452() & IIf(HighlightEmptySecond, GetString1018(), GetString1102()) & CachedText1460() & CurrentId, False, True, DefaultText())
                     RunSql(Db.connectionString, CachedText1268() & _documentCode & StringAt7453() & IIf(_discountByAmount, GetString1018(), GetString1102()) & CachedText1460() & CurrentId, False, True, DefaultText())
 
-                    RunSql(Db.connectionString, CachedText1268() & _documentCode & LocalizedText7454() & CType(SupportTextbox, TextBox).Text & LocalizedText7455() & ToolModule.SetDateInSaveFormat(CType(SupportDate, MaskedTextBox).Text) & CachedText1460() & CurrentId, False, True, DefaultText())
+                    RunSql(Db.connectionString, CachedText1268() & _documentCode & LocalizedText7454() & CType(SupportTextbox, TextBox).Text.Replace("'", "''") & LocalizedText7455() & ToolModule.SetDateInSaveFormat(CType(SupportDate, MaskedTextBox).Text) & CachedText1460() & CurrentId, False, True, DefaultText())
                     If CurrentMode = ModeSummary Then
                         RunSql(Db.connectionString, CachedText1268() & _documentCode & LocalizedText7456() & IIf(HighlightEmptyThird, GetString1018(), GetString1102()) & CachedText1460() & CurrentId, False, True, DefaultText())
                         If HighlightEmptyThird Then
