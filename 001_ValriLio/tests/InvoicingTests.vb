@@ -170,9 +170,26 @@ Public Class InvoicingTests
     <Fact>
     Public Sub Sale_RemarkWithAnApostropheIsSavedWithTheBill()
         Dim Frm As GPurcSale = OpenInvoices(True)
-        Dim Id As Integer = Invoice(Frm, "103", Local, 2, 100, , Sub() Frm.TxtREMARK1.Text = "BUYER'S COPY")
+        Dim Id As Integer = Invoice(Frm, "103", Local, 2, 100, , Sub()
+                                                                     Frm.TxtREMARK1.Text = "BUYER'S COPY"
+                                                                     Frm.TxtSupRef.Text = "PO'7"
+                                                                     Frm.txtRemarkN.Text = "SELLER'S NOTE"
+                                                                 End Sub)
         Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
         Assert.Equal("BUYER'S COPY", Tool.GetValue(Tool.structY.Con, "SELECT REMARK FROM GSALE WHERE SRNO = " & Id))
+        Assert.Equal("PO'7", Tool.GetValue(Tool.structY.Con, "SELECT SREFNO FROM GSALE WHERE SRNO = " & Id))
+        Assert.Equal("SELLER'S NOTE", Tool.GetValue(Tool.structY.Con, "SELECT NREMARK FROM GSALE WHERE SRNO = " & Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_BillWithAnApostropheRemarkIsCopied()
+        Dim Frm As GPurcSale = OpenInvoices(True)
+        Dim Id As Integer = Invoice(Frm, "104", Local, 2, 100, , Sub() Frm.TxtREMARK1.Text = "BUYER'S COPY")
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Frm.DGrdLst.CurrentCell = Frm.DGrdLst.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(Frm.DgSRNO.Name).Value & "") = Id).Cells(Frm.DDgDATE.Name)
+        Frm.BtnCopy.PerformClick()
+        Assert.Equal(236.0, Val(Tool.GetValue(Tool.structY.Con, "SELECT AMOUNT FROM GSALE WHERE BILL = '104-Copy' AND REMARK = 'BUYER''S COPY'") & ""))
         Frm.Hide()
     End Sub
 
