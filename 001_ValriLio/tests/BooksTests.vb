@@ -132,6 +132,34 @@ Public Class BooksTests
     End Sub
 
     <Fact>
+    Public Sub Party_AccountWhoseGroupHasAnApostropheIsCopiedFromAnotherCompany()
+        Tool.COMPPATH = Tool.DATAPATH & "\2" : CreateDB.CheckDatabase(3) : Tool.COMPPATH = Tool.DATAPATH & "\1"
+        Tool.DBQuery(Tool.structM.Con, "ALTER TABLE Company ADD COLUMN NGRPTYPE NUMBER,NGRPTSTR TEXT,NGLINK NUMBER", False)
+        Tool.DBQuery(Tool.structM.Con, "INSERT INTO COMPANY (SRNO,NAME,NGRPTYPE) VALUES (2,'OTHER TRADERS',0)", False)
+        Dim C2 As New Tool.MyDatabase
+        C2.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\2\ACCDATA.MDB;Jet OLEDB:Database Password=" & RegTool.MstrPswd)
+        Tool.DBQuery(C2.Con, "INSERT INTO ACCOUNT (SRNO,NAME,HEAD) VALUES (7,'PARTNER''S CAPITAL',0)", False)
+        Tool.DBQuery(C2.Con, "INSERT INTO PARTY (SRNO,NAME,TYPE,DBSIDE,CRSIDE,DBGROUP,CRGROUP,BRANCH,SHORTNM) VALUES (1,'RAM CAPITAL'," & Transactions.T_EXPENSE & ",7,7,'PARTNER''S CAPITAL','PARTNER''S CAPITAL','ST. JOHN''S','D''SOUZA')", False)
+        Tool.UpdtDBNullField(C2.Con, "PARTY", " SRNO=1")
+        C2.Con.Close()
+        Dim Frm As New Party
+        Frm.OptionFlag = Frm.TRANSACTION
+        Frm.Show()
+        Frm.BtnCopy.PerformClick()
+        ' Nothing in the form shows PnlCopyGrid, so it is shown here to reach BtnCopySel.
+        Frm.PnlCopyGrid.Visible = True
+        Frm.DgCopy.Item("dgCMARK", 0).Value = True
+        Frm.BtnCopySel.PerformClick()
+        Dim Id As Integer = Val(Tool.GetValue(Tool.structC.Con, "SELECT SRNO FROM PARTY WHERE NAME = 'RAM CAPITAL'"))
+        Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
+        Assert.Equal("PARTNER'S CAPITAL", Tool.GetValue(Tool.structC.Con, "SELECT DBGROUP FROM PARTY WHERE SRNO = " & Id))
+        Assert.Equal("PARTNER'S CAPITAL", Tool.GetValue(Tool.structC.Con, "SELECT A.NAME FROM ACCOUNT A, PARTY P WHERE A.SRNO = P.CRSIDE AND P.SRNO = " & Id))
+        Assert.Equal("ST. JOHN'S|D'SOUZA", Tool.GetValue(Tool.structC.Con, "SELECT BRANCH & '|' & SHORTNM FROM PARTY WHERE SRNO = " & Id))
+        Assert.Equal("PARTNER'S CAPITAL", Tool.GetValue(Tool.structY.Con, "SELECT DBNAME FROM BALANCE WHERE SRNO = " & Id))
+        Frm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub CBook_CashPaymentPostsToBalanceAndLedger()
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
