@@ -25,7 +25,7 @@ Partial Public Class GPurcSale
                 Dim OPID As Integer = 0, SGSTIN As String
                 If TxteOpName.Text.Trim <> "" Then OPID = TxteOpName.HelpValues(TxteOpName.HelpValues.Length - 1)
                 SGSTIN = TxtSGSTIN.Text.Trim
-                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[BILL] = '" & TxtBILL.Text.Trim.Replace("'", "''") & "',[TRADACC] = " & TradAccId & ",[PARTY] = " & PartyID & ",[AGENT]=" & AgentID & ",[TRADENM] = '" & TxtTradAcNm.Text.Replace("'", "''") & "',[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "',[PGSTNo] = '" & LblPGstNo.Text.Trim & "',[AGENTNM]='" & TxtAgentNm.Text.Replace("'", "''") & "',[PARTYAREA] = '" & Replace(GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & "[PARTYCT] = '" & Replace(GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & "[PSTATE] = '" & cboPplace.Text & "'," & "[BTYPE] = " & CboBTYPE.SelectedIndex & ",[BTYPESTR] = '" & CboBTYPE.Text & "'," & "[OPID] = " & OPID & ",[OPNAME] = '" & TxteOpName.Text.Replace("'", "''") & "',GOODSYN = " & CboGoodsYN.SelectedIndex & "," & "[INVCTYPE] = " & CboInvType.SelectedIndex + 1 & ", [INVCTYPESTR] = '" & CboInvType.Text & "', [OINVCTYPE] = '" & TxtOthInvc.Text.Replace("'", "''") & "'," & "[CATEGORY] = " & CboCategory.SelectedIndex + 1 & ",[ORDNO] = '" & TxtORDNO.Text.Trim.Replace("'", "''") & "',[ORDDT] = '" & DtORDDT.SetDateInSaveFormat & "'," & "[CHNO] = '" & TxtCHNO.Text.Trim.Replace("'", "''") & "',[CHDATE] = '" & DtCHDATE.SetDateInSaveFormat & "',[DUE] = '" & DtDue.SetDateInSaveFormat & "',TermsDays = " & TxtNDays.Value & "," & "[Transmod] = '" & TxtTransMod.Text.Trim.Replace("'", "''") & "',[DtSupply] = '" & DtSupply.SetDateInSaveFormat & "',[VehicleNo] = '" & TxtVehicleNo.Text.Replace("'", "''") & "'," & "[GROSSAMT] = " & TxtDISCV.Value & ",[DISCAMT] = " & TxtDISCA.Value & ",[AMTAFTDISC] = " & TxtAmtAftDisc.Value & ",[CGST] = " & TxtCGST.Value & ",[SGST] = " & TxtSGST.Value & "," & "[IGST] = " & TxtIGST.Value & ",[CESS] = " & TxtRCESS.Value & ",[RNDOFF] = " & TxtRNDOFF.Value & ",[AMOUNT] = " & TxtAMOUNT.Value & ",[REMARK] = '" & TxtREMARK1.Text.Trim.Replace("'", "''") & "'," & "[SHIPDET] = '" & IIf(ChkShipAddr.Checked, "Y", "N") & "',[SPARTY]=" & SPartyID & ",[SPARTYNM] = '" & TxtSPartyNm.Text.Replace("'", "''") & "',[SGSTNo] = '" & SGSTIN & "'," & "[SBUILDNO] = '" & txtSbuildno.Text.Replace("'", "''") & "',[SBUILDNM]='" & TxtSADD1.Text.Trim.Replace("'", "''") & "',[SROAD]='" & TxtSADD2.Text.Trim.Replace("'", "''") & "'," & "[SAREA]='" & TxtSAREA.Text.Trim.Replace("'", "''") & "',[SCITY]='" & cboScity.Text.Trim.Replace("'", "''") & "',[SPIN]='" & TxtSPIN.Text.Trim & "'," & "[SSTATE]='" & CboSState.Text.Trim & "',EXDATE = '" & DtExp.SetDateInSaveFormat & "',EXNO = '" & TxtExpNo.Text.Trim.Replace("'", "''") & "',EXFORMAT = '" & CboExpFormat.Text & "'," & "[GSTRATE] = " & TxtGSTRate1.Value & ",EREFNO='" & TxtERefNo.Text.Replace("'", "''") & "',ERDATE = '" & SetDateInSaveFormat(DtERDate.Text) & "'" & " WHERE [SRNO] = " & PSTabID, True, True)
+                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET [DATE] = '" & DtDATE.SetDateInSaveFormat & "',[BILL] = '" & TxtBILL.Text.Trim.Replace("'", "''") & "',[TRADACC] = " & TradAccId & ",[PARTY] = " & PartyID & ",[AGENT]=" & AgentID & ",[TRADENM] = '" & TxtTradAcNm.Text.Replace("'", "''") & "',[PARTYNM] = '" & TxtPartyNm.Text.Replace("'", "''") & "',[PGSTNo] = '" & LblPGstNo.Text.Trim.Replace("'", "''") & "',[AGENTNM]='" & TxtAgentNm.Text.Replace("'", "''") & "',[PARTYAREA] = '" & Replace(GetValue(structC.Con, "SELECT AREA FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & "[PARTYCT] = '" & Replace(GetValue(structC.Con, "SELECT CITY FROM PARTY WHERE SRNO = " & PartyID, True) & "", "'", "''") & "'," & "[PSTATE] = '" & cboPplace.Text & "'," & "[BTYPE] = " & CboBTYPE.SelectedIndex & ",[BTYPESTR] = '" & CboBTYPE.Text & "'," & "[OPID] = " & OPID & ",[OPNAME] = '" & TxteOpName.Text.Replace("'", "''") & "',GOODSYN = " & CboGoodsYN.SelectedIndex & "," & "[INVCTYPE] = " & CboInvType.SelectedIndex + 1 & ", [INVCTYPESTR] = '" & CboInvType.Text & "', [OINVCTYPE] = '" & TxtOthInvc.Text.Replace("'", "''") & "'," & "[CATEGORY] = " & CboCategory.SelectedIndex + 1 & ",[ORDNO] = '" & TxtORDNO.Text.Trim.Replace("'", "''") & "',[ORDDT] = '" & DtORDDT.SetDateInSaveFormat & "'," & "[CHNO] = '" & TxtCHNO.Text.Trim.Replace("'", "''") & "',[CHDATE] = '" & DtCHDATE.SetDateInSaveFormat & "',[DUE] = '" & DtDue.SetDateInSaveFormat & "',TermsDays = " & TxtNDays.Value & "," & "[Transmod] = '" & TxtTransMod.Text.Trim.Replace("'", "''") & "',[DtSupply] = '" & DtSupply.SetDateInSaveFormat & "',[VehicleNo] = '" & TxtVehicleNo.Text.Replace("'", "''") & "'," & "[GROSSAMT] = " & TxtDISCV.Value & ",[DISCAMT] = " & TxtDISCA.Value & ",[AMTAFTDISC] = " & TxtAmtAftDisc.Value & ",[CGST] = " & TxtCGST.Value & ",[SGST] = " & TxtSGST.Value & "," & "[IGST] = " & TxtIGST.Value & ",[CESS] = " & TxtRCESS.Value & ",[RNDOFF] = " & TxtRNDOFF.Value & ",[AMOUNT] = " & TxtAMOUNT.Value & ",[REMARK] = '" & TxtREMARK1.Text.Trim.Replace("'", "''") & "'," & "[SHIPDET] = '" & IIf(ChkShipAddr.Checked, "Y", "N") & "',[SPARTY]=" & SPartyID & ",[SPARTYNM] = '" & TxtSPartyNm.Text.Replace("'", "''") & "',[SGSTNo] = '" & SGSTIN.Replace("'", "''") & "'," & "[SBUILDNO] = '" & txtSbuildno.Text.Replace("'", "''") & "',[SBUILDNM]='" & TxtSADD1.Text.Trim.Replace("'", "''") & "',[SROAD]='" & TxtSADD2.Text.Trim.Replace("'", "''") & "'," & "[SAREA]='" & TxtSAREA.Text.Trim.Replace("'", "''") & "',[SCITY]='" & cboScity.Text.Trim.Replace("'", "''") & "',[SPIN]='" & TxtSPIN.Text.Trim.Replace("'", "''") & "'," & "[SSTATE]='" & CboSState.Text.Trim & "',EXDATE = '" & DtExp.SetDateInSaveFormat & "',EXNO = '" & TxtExpNo.Text.Trim.Replace("'", "''") & "',EXFORMAT = '" & CboExpFormat.Text & "'," & "[GSTRATE] = " & TxtGSTRate1.Value & ",EREFNO='" & TxtERefNo.Text.Replace("'", "''") & "',ERDATE = '" & SetDateInSaveFormat(DtERDate.Text) & "'" & " WHERE [SRNO] = " & PSTabID, True, True)
 
                 If EntType = 1 And PSTbName = "GSALE" Then 'FOR MODULE ENTRY
                     Try
@@ -52,7 +52,7 @@ Partial Public Class GPurcSale
                 End Try
                 'ADDED ON 20/5/2024
                 Try
-                    DBQuery(structY.Con, "UPDATE " & PSTbName & " SET UDYMREGNO='" & GetValue(structC.Con, "SELECT UDYMREGNO FROM PARTY WHERE SRNO = " & PartyID) & "' WHERE SRNO = " & PSTabID, , True)
+                    DBQuery(structY.Con, "UPDATE " & PSTbName & " SET UDYMREGNO='" & Replace(GetValue(structC.Con, "SELECT UDYMREGNO FROM PARTY WHERE SRNO = " & PartyID) & "", "'", "''") & "' WHERE SRNO = " & PSTabID, , True)
                 Catch
                 End Try
                 'ADDED UPTO 20/5/2024
@@ -79,8 +79,8 @@ Partial Public Class GPurcSale
                         EXEMPTL10 = GetValue(structY.Con, "SELECT SUM(TEXEMP) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
                         NONGSTL11 = GetValue(structY.Con, "SELECT SUM(TNONGST) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
                         DBQuery(structY.Con, "UPDATE GSALE SET TNILRT=" & CESSL9 & ",TEXEMP=" & EXEMPTL10 & ",TNONGST = " & NONGSTL11 & " WHERE SRNO = " & PSTabID, , True)
-                        DBQuery(structY.Con, "UPDATE GSALE SET CPARTYNM = '" & TxtCParty.Text.Trim.Replace("'", "''") & "',CGSTNO = '" & TxtCGSTNo.Text & "' WHERE SRNO = " & PSTabID, , True)
-                        DBQuery(structY.Con, "UPDATE GSALE SET PORTNO = '" & TxtPortNo.Text.Trim & "' WHERE SRNO = " & PSTabID, , True)
+                        DBQuery(structY.Con, "UPDATE GSALE SET CPARTYNM = '" & TxtCParty.Text.Trim.Replace("'", "''") & "',CGSTNO = '" & TxtCGSTNo.Text.Replace("'", "''") & "' WHERE SRNO = " & PSTabID, , True)
+                        DBQuery(structY.Con, "UPDATE GSALE SET PORTNO = '" & TxtPortNo.Text.Trim.Replace("'", "''") & "' WHERE SRNO = " & PSTabID, , True)
                     ElseIf OptionFlag = OPTPURCHASE Or ((RdPurcInv.Checked Or RdExpenditure.Checked) And (OptionFlag = OPTDEBITNOTE Or OptionFlag = OPTCREDITNOTE)) Then
                         TICLAIML12 = GetValue(structY.Con, "SELECT SUM(TICLAIM) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
                         TSCLAIML14 = GetValue(structY.Con, "SELECT SUM(TSCLAIM) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
@@ -88,8 +88,8 @@ Partial Public Class GPurcSale
                         TCSCLAIML15 = GetValue(structY.Con, "SELECT SUM(TCSCLAIM) FROM GGOODDET WHERE Flag = " & GFlag & " AND SLINK = " & PSTabID)
                         DBQuery(structY.Con, "UPDATE " & PSTbName & " SET TICLAIM=" & TICLAIML12 & ",TSCLAIM=" & TSCLAIML14 & ",TCCLAIM=" & TCCLAIML13 & ",TCSCLAIM=" & TCSCLAIML15 & " WHERE SRNO = " & PSTabID, , True)
                         If OptionFlag = OPTPURCHASE Then
-                            DBQuery(structY.Con, "UPDATE GPURCH SET CPARTYNM = '" & TxtCParty.Text.Trim.Replace("'", "''") & "',CGSTNO = '" & TxtCGSTNo.Text & "' WHERE SRNO = " & PSTabID, , True)
-                            DBQuery(structY.Con, "UPDATE GPURCH SET PORTNO = '" & TxtPortNo.Text.Trim & "' WHERE SRNO = " & PSTabID, , True)
+                            DBQuery(structY.Con, "UPDATE GPURCH SET CPARTYNM = '" & TxtCParty.Text.Trim.Replace("'", "''") & "',CGSTNO = '" & TxtCGSTNo.Text.Replace("'", "''") & "' WHERE SRNO = " & PSTabID, , True)
+                            DBQuery(structY.Con, "UPDATE GPURCH SET PORTNO = '" & TxtPortNo.Text.Trim.Replace("'", "''") & "' WHERE SRNO = " & PSTabID, , True)
                             DBQuery(structY.Con, "UPDATE GPURCH SET [IYEAR] = " & IIf(Val(cboJWYr.Text) = CurrYear, 0, Val(cboJWYr.Text)) & " WHERE [SRNO] = " & PSTabID, , True) 'ADDED ON 28/9/2024
                         End If
                     End If
@@ -144,7 +144,7 @@ Partial Public Class GPurcSale
                     DBQuery(structY.Con, "UPDATE " & PSTbName & " SET [IYEAR] = " & IIf(Val(CboFYr.Text) = CurrYear, 0, Val(CboFYr.Text)) & " WHERE [SRNO] = " & PSTabID, , True) 'ADDED ON 28/9/2024
                     Try
                         DBQuery(structY.Con, "UPDATE " & PSTbName & " SET DCMANUAL=" & IIf(chkDBManual.Checked, 1, 0) & " WHERE SRNO = " & PSTabID, , True)
-                        If A5Format Or chkDBManual.Checked Then DBQuery(structY.Con, "UPDATE " & PSTbName & " SET IBILL = '" & TxtRefINo.Text.Trim & "',IDATE = '" & DtRefI.SetDateInSaveFormat & "',IINVCTYPE = " & CboRefInvType.SelectedIndex + 1 & ",IEXFORMAT = '" & CboRefExFormat.Text & "',IAMOUNT = " & TxtRefIAmt.Value & " WHERE [SRNO] = " & PSTabID, , True)
+                        If A5Format Or chkDBManual.Checked Then DBQuery(structY.Con, "UPDATE " & PSTbName & " SET IBILL = '" & TxtRefINo.Text.Trim.Replace("'", "''") & "',IDATE = '" & DtRefI.SetDateInSaveFormat & "',IINVCTYPE = " & CboRefInvType.SelectedIndex + 1 & ",IEXFORMAT = '" & CboRefExFormat.Text & "',IAMOUNT = " & TxtRefIAmt.Value & " WHERE [SRNO] = " & PSTabID, , True)
                     Catch
                     End Try
                     'ADDED UPTO 27/11/2024
@@ -169,7 +169,7 @@ Partial Public Class GPurcSale
                         ",ALRNDTYPE3 =" & CboALTaxRndType3.SelectedIndex & ",ALRNDTYPE4 =" & CboALTaxRndType4.SelectedIndex & ",ALRNDTYPE5 =" & CboALTaxRndType5.SelectedIndex & " WHERE [SRNO] = " & PSTabID, , True)
                 'ENDS HERE
                 'ADDED ON 14/7/2022
-                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET TDISCSTR = '" & TxtDiscStr.Text.Trim & "',DISCRT = " & TxtDiscR.Value & ",TDISCAMT = " & TxtDiscAmtI.Value & " WHERE SRNO = " & PSTabID, , True)
+                DBQuery(structY.Con, "UPDATE " & PSTbName & " SET TDISCSTR = '" & TxtDiscStr.Text.Trim.Replace("'", "''") & "',DISCRT = " & TxtDiscR.Value & ",TDISCAMT = " & TxtDiscAmtI.Value & " WHERE SRNO = " & PSTabID, , True)
                 'ENDS HERE
                 DBQuery(structY.Con, "UPDATE " & PSTbName & " SET GARMFLG = '" & IIf(GarmFlag, "Y", "N") & "' WHERE SRNO = " & PSTabID, , True) 'ADDED ON 27/8/2024
                 DBQuery(structY.Con, "UPDATE " & PSTbName & " SET TOURFLG = '" & IIf(Tourflag, "Y", "N") & "' WHERE SRNO = " & PSTabID, , True) 'ADDED ON 19/1/2018
@@ -180,7 +180,7 @@ Partial Public Class GPurcSale
                 If OptionFlag = OPTSALES Then
                     'LOGISTIC_HERE
                     DBQuery(structY.Con, "UPDATE " & PSTbName & " SET LOGFLG = '" & IIf(Logisticflag, "Y", "N") & "' WHERE SRNO = " & PSTabID, , True)
-                    If Logisticflag Then DBQuery(structY.Con, "UPDATE " & PSTbName & " SET EXNO = '" & TxtShipRefNo.Text.Trim & "',ORDDT = '" & TxtWeight.Text.Trim & "',ORDNO = '" & TxtMawbNo.Text.Trim & "',CHNO = '" & TxtHawbNo.Text.Trim & "',CHDATE = '" & TxtPortDest.Text.Trim & "',Transmod = '" & TxtShipMode.Text.Trim & "',VehicleNo = '" & TxtShipTerms.Text.Trim & "',[NPACK] = " & TxtPieces.Value & ",[DtSupply] = '" & TxtPortLoad.Text.Trim & "',[SPARTYNM] = '" & txtSConsNm.Text & "' WHERE [SRNO] = " & PSTabID, , True)
+                    If Logisticflag Then DBQuery(structY.Con, "UPDATE " & PSTbName & " SET EXNO = '" & TxtShipRefNo.Text.Trim.Replace("'", "''") & "',ORDDT = '" & TxtWeight.Text.Trim.Replace("'", "''") & "',ORDNO = '" & TxtMawbNo.Text.Trim.Replace("'", "''") & "',CHNO = '" & TxtHawbNo.Text.Trim.Replace("'", "''") & "',CHDATE = '" & TxtPortDest.Text.Trim.Replace("'", "''") & "',Transmod = '" & TxtShipMode.Text.Trim.Replace("'", "''") & "',VehicleNo = '" & TxtShipTerms.Text.Trim.Replace("'", "''") & "',[NPACK] = " & TxtPieces.Value & ",[DtSupply] = '" & TxtPortLoad.Text.Trim.Replace("'", "''") & "',[SPARTYNM] = '" & txtSConsNm.Text.Replace("'", "''") & "' WHERE [SRNO] = " & PSTabID, , True)
                     'COURIER_HERE
                     DBQuery(structY.Con, "UPDATE " & PSTbName & " SET COURIER = '" & IIf(CourierFlag, "Y", "N") & "' WHERE SRNO = " & PSTabID, , True)
                     'ADDED ON 7/1/2023
@@ -205,9 +205,9 @@ Partial Public Class GPurcSale
                 DBQuery(structY.Con, "UPDATE " & PSTbName & " SET SECT7= '" & IIf(ChkSec7.Checked, "Y", "N") & "' WHERE SRNO = " & PSTabID, , True)
                 'IMPORTANT
                 If Logisticflag Then
-                    DBQuery(structY.Con, "UPDATE " & PSTbName & " SET MODEL = '" & TxtLNewText.Text.Trim & "',COLOR = '" & TxtLNewText1.Text.Trim & "' WHERE SRNO = " & PSTabID, , True)
+                    DBQuery(structY.Con, "UPDATE " & PSTbName & " SET MODEL = '" & TxtLNewText.Text.Trim.Replace("'", "''") & "',COLOR = '" & TxtLNewText1.Text.Trim.Replace("'", "''") & "' WHERE SRNO = " & PSTabID, , True)
                 Else
-                    DBQuery(structY.Con, "UPDATE " & PSTbName & " SET MODEL = '" & TxtModel.Text.Trim & "',COLOR = '" & TxtColor.Text.Trim & "' WHERE SRNO = " & PSTabID, , True)
+                    DBQuery(structY.Con, "UPDATE " & PSTbName & " SET MODEL = '" & TxtModel.Text.Trim.Replace("'", "''") & "',COLOR = '" & TxtColor.Text.Trim.Replace("'", "''") & "' WHERE SRNO = " & PSTabID, , True)
                 End If
                 'IMPORTANT
                 'ADDED FOR AL1,AL2,AL3 ON 20/9/2023
@@ -244,7 +244,7 @@ Partial Public Class GPurcSale
                 If JobExpFlag Then
                     OWTABID = 0
                     If TxtOWDetail.Text.Trim <> "" Then OWTABID = TxtOWDetail.HelpValues(TxtOWDetail.HelpValues.Length - 1)
-                    DBQuery(structY.Con, "UPDATE GPURCH SET OWTABID = " & OWTABID & ",OWCHNO='" & TxtJWOrgCh.Text.Trim & "',OWCHDT='" & DtJWOrgCh.SetDateInSaveFormat & "',JWNATURE=" & CboJWNature.SelectedIndex & ",JWNATURET='" & CboJWNature.Text.Trim & "',JWCHNO='" & TxtJWBill.Text.Trim & "',JWCHDT='" & DtJWBillDt.SetDateInSaveFormat & "',JWGSTNO='" & TxtJWGSTNo.Text.Trim & "',JWPSTATE='" & CboJWState.Text & "' WHERE SRNO = " & PSTabID, , True)
+                    DBQuery(structY.Con, "UPDATE GPURCH SET OWTABID = " & OWTABID & ",OWCHNO='" & TxtJWOrgCh.Text.Trim.Replace("'", "''") & "',OWCHDT='" & DtJWOrgCh.SetDateInSaveFormat & "',JWNATURE=" & CboJWNature.SelectedIndex & ",JWNATURET='" & CboJWNature.Text.Trim & "',JWCHNO='" & TxtJWBill.Text.Trim.Replace("'", "''") & "',JWCHDT='" & DtJWBillDt.SetDateInSaveFormat & "',JWGSTNO='" & TxtJWGSTNo.Text.Trim.Replace("'", "''") & "',JWPSTATE='" & CboJWState.Text & "' WHERE SRNO = " & PSTabID, , True)
                 End If
                 Dim CESSL91, EXEMPTL101, NONGSTL111 As Double
                 Try
