@@ -174,11 +174,13 @@ Public Class InvoicingTests
                                                                      Frm.TxtREMARK1.Text = "BUYER'S COPY"
                                                                      Frm.TxtSupRef.Text = "PO'7"
                                                                      Frm.txtRemarkN.Text = "SELLER'S NOTE"
+                                                                     Frm.TxtModel.Text = "O'NEIL"
                                                                  End Sub)
         Assert.True(Id > 0, String.Join(" | ", Dialogs.Shown))
         Assert.Equal("BUYER'S COPY", Tool.GetValue(Tool.structY.Con, "SELECT REMARK FROM GSALE WHERE SRNO = " & Id))
         Assert.Equal("PO'7", Tool.GetValue(Tool.structY.Con, "SELECT SREFNO FROM GSALE WHERE SRNO = " & Id))
         Assert.Equal("SELLER'S NOTE", Tool.GetValue(Tool.structY.Con, "SELECT NREMARK FROM GSALE WHERE SRNO = " & Id))
+        Assert.Equal("O'NEIL", Tool.GetValue(Tool.structY.Con, "SELECT MODEL FROM GSALE WHERE SRNO = " & Id))
         Frm.Hide()
     End Sub
 
