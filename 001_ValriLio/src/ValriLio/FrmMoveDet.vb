@@ -43,8 +43,8 @@ Partial Public Class FrmMoveDet
                         Else
                             W = GetNextId(structYD.Con, "TDSDET", -1)
                             DBQuery(structYD.Con, "INSERT INTO TDSDET (SRNO,LINK) VALUES (" & W & ",0)")
-                            DBQuery(structYD.Con, "UPDATE TDSDET SET PNAME = '" & Dr("PNAME").ToString & "',PPAN = '" & Dr("PPAN").ToString & "',PARTYID = " & PARTY & ",SECT = '" & Dr("SECT").ToString & "',PAYAMT = " & Val(Dr("PAYAMT").ToString) & ",PAYDATE='" & Dr("PAYDATE").ToString & "',TDSAMT = " & Val(Dr("TDSAMT").ToString) & " WHERE SRNO = " & W, False)
-                            DBQuery(structYD.Con, "UPDATE TDSDET SET CHNO = '" & Dr("CHNO").ToString & "',CHDATE = '" & Dr("CHDATE").ToString & "',BSRCD = '" & Dr("BSRCD").ToString & "',CHQNO = '" & Dr("CHQNO").ToString & "',CHQDATE = '" & Dr("CHQDATE").ToString & "',BNAME = '" & Dr("BNAME").ToString & "',BANKID = " & BANK & ",BBRANCH = '" & Dr("BBRANCH").ToString & "' WHERE SRNO = " & W, False)
+                            DBQuery(structYD.Con, "UPDATE TDSDET SET PNAME = '" & Dr("PNAME").ToString.Replace("'", "''") & "',PPAN = '" & Dr("PPAN").ToString.Replace("'", "''") & "',PARTYID = " & PARTY & ",SECT = '" & Dr("SECT").ToString.Replace("'", "''") & "',PAYAMT = " & Val(Dr("PAYAMT").ToString) & ",PAYDATE='" & Dr("PAYDATE").ToString & "',TDSAMT = " & Val(Dr("TDSAMT").ToString) & " WHERE SRNO = " & W, False)
+                            DBQuery(structYD.Con, "UPDATE TDSDET SET CHNO = '" & Dr("CHNO").ToString.Replace("'", "''") & "',CHDATE = '" & Dr("CHDATE").ToString & "',BSRCD = '" & Dr("BSRCD").ToString.Replace("'", "''") & "',CHQNO = '" & Dr("CHQNO").ToString.Replace("'", "''") & "',CHQDATE = '" & Dr("CHQDATE").ToString & "',BNAME = '" & Dr("BNAME").ToString.Replace("'", "''") & "',BANKID = " & BANK & ",BBRANCH = '" & Dr("BBRANCH").ToString.Replace("'", "''") & "' WHERE SRNO = " & W, False)
                             If ChkRem.Checked = True Then
                                 DBQuery(structY.Con, "DELETE FROM TDSDET WHERE SRNO = " & Dr("SRNO"))
                             End If
@@ -69,14 +69,14 @@ Partial Public Class FrmMoveDet
                     DBQuery(structYD.Con, "INSERT INTO CBook (SRNO,BANK,FLG) VALUES (" & LINKID2 & "," & BANK & "," & structY.Dr("FLG") & ")")
 
                     DBQuery(structYD.Con, "UPDATE CBook SET [DATE] = '" & structY.Dr("DATE") & "'," _
-                            & "[CHQNO] = '" & structY.Dr("CHQNO") & "',[BANK] = " & BANK & ",[PARTY] = " & PARTY & ",[TYPE] = " & structY.Dr("TYPE") & " ," _
-                            & "[PARTYNM] = '" & structY.Dr("PARTYNM") & "',[PARTYPTY] = '" & structY.Dr("PARTYPTY") & "',[PAMOUNT] = " & structY.Dr("PAMOUNT") & "," _
+                            & "[CHQNO] = '" & structY.Dr("CHQNO").ToString.Replace("'", "''") & "',[BANK] = " & BANK & ",[PARTY] = " & PARTY & ",[TYPE] = " & structY.Dr("TYPE") & " ," _
+                            & "[PARTYNM] = '" & structY.Dr("PARTYNM").ToString.Replace("'", "''") & "',[PARTYPTY] = '" & structY.Dr("PARTYPTY").ToString.Replace("'", "''") & "',[PAMOUNT] = " & structY.Dr("PAMOUNT") & "," _
                             & "[AMOUNT] = " & structY.Dr("AMOUNT") & "," _
-                            & "[REMARK] = '" & structY.Dr("REMARK") & "'" _
+                            & "[REMARK] = '" & structY.Dr("REMARK").ToString.Replace("'", "''") & "'" _
                             & " WHERE [SRNO] = " & LINKID2)
 
-                    DBQuery(structYD.Con, "UPDATE CBOOK SET EXECNM = '" & structY.Dr("EXECNM") & "' WHERE [SRNO] = " & LINKID2, False)
-                    DBQuery(structYD.Con, "UPDATE CBOOK SET RCPTNO1 = '" & structY.Dr("RCPTNO1") & "' WHERE [SRNO] = " & LINKID2, False)
+                    DBQuery(structYD.Con, "UPDATE CBOOK SET EXECNM = '" & structY.Dr("EXECNM").ToString.Replace("'", "''") & "' WHERE [SRNO] = " & LINKID2, False)
+                    DBQuery(structYD.Con, "UPDATE CBOOK SET RCPTNO1 = '" & structY.Dr("RCPTNO1").ToString.Replace("'", "''") & "' WHERE [SRNO] = " & LINKID2, False)
                     If structY.Dr("FLG") = BCHEQUE_CPAID Or structY.Dr("FLG") = BPAYSLIP_CRECEIVED Then
                         If structY.Dr("FLG") = BCHEQUE_CPAID Then
                             Try
@@ -97,7 +97,7 @@ Partial Public Class FrmMoveDet
                                 ElseIf structY.Dr("STYPE").ToString = "2" Then
                                     If structY.Dr("OTDSID") > 0 Then OTDSID = InsertParty(structY.Dr("OTDSID"))
                                 End If
-                                DBQuery(structYD.Con, "UPDATE CBOOK SET STYPE = " & Val(structY.Dr("STYPE").ToString) & ",OTDSID = " & OTDSID & ",STDSID = " & STDSID & ",SPFID = " & SPFID & ",SPTID = " & SPTID & ",SOTHID = " & SOTHID & ",SAMT = " & structY.Dr("SAMT").ToString() & ",STDS = " & structY.Dr("STDS").ToString() & ",SPF = " & structY.Dr("SPF").ToString() & ",SPT = " & structY.Dr("SPT").ToString() & ",SOTH = " & structY.Dr("SOTH").ToString() & ",SNET = " & structY.Dr("SNET").ToString() & ",OAMT = " & structY.Dr("OAMT").ToString() & ",OTDS = " & structY.Dr("OTDS").ToString() & ",ONET = " & structY.Dr("ONET").ToString() & ",OSECT = '" & structY.Dr("OSECT").ToString() & "',SADD1ID = " & SADD1ID & ",SADD2ID = " & SADD2ID & ",SADD1 = " & structY.Dr("SADD1") & ",SADD2 = " & structY.Dr("SADD2") & ",SJVID = " & SJVID & ",SJVID1 = " & SJVID1 & ",SSECT = '" & structY.Dr("SSECT") & "',TRATE = " & structY.Dr("TRATE") & " WHERE [SRNO] = " & LINKID2, False)
+                                DBQuery(structYD.Con, "UPDATE CBOOK SET STYPE = " & Val(structY.Dr("STYPE").ToString) & ",OTDSID = " & OTDSID & ",STDSID = " & STDSID & ",SPFID = " & SPFID & ",SPTID = " & SPTID & ",SOTHID = " & SOTHID & ",SAMT = " & structY.Dr("SAMT").ToString() & ",STDS = " & structY.Dr("STDS").ToString() & ",SPF = " & structY.Dr("SPF").ToString() & ",SPT = " & structY.Dr("SPT").ToString() & ",SOTH = " & structY.Dr("SOTH").ToString() & ",SNET = " & structY.Dr("SNET").ToString() & ",OAMT = " & structY.Dr("OAMT").ToString() & ",OTDS = " & structY.Dr("OTDS").ToString() & ",ONET = " & structY.Dr("ONET").ToString() & ",OSECT = '" & structY.Dr("OSECT").ToString().Replace("'", "''") & "',SADD1ID = " & SADD1ID & ",SADD2ID = " & SADD2ID & ",SADD1 = " & structY.Dr("SADD1") & ",SADD2 = " & structY.Dr("SADD2") & ",SJVID = " & SJVID & ",SJVID1 = " & SJVID1 & ",SSECT = '" & structY.Dr("SSECT").ToString.Replace("'", "''") & "',TRATE = " & structY.Dr("TRATE") & " WHERE [SRNO] = " & LINKID2, False)
                             Catch
 
                             End Try
@@ -150,22 +150,22 @@ Partial Public Class FrmMoveDet
                     AGENT = InsertParty(structY.Dr("AGENT"))
                     LINKID1 = GetNextId(structYD.Con, "PURCH", -1)
                     DBQuery(structYD.Con, "INSERT INTO PURCH (SRNO,STATUS) VALUES (" & LINKID1 & "," & structY.Dr("STATUS") & ")")
-                    DBQuery(structYD.Con, "UPDATE PURCH SET [DATE] = '" & structY.Dr("DATE") & "',[BILL] = '" & structY.Dr("BILL") & "'," _
+                    DBQuery(structYD.Con, "UPDATE PURCH SET [DATE] = '" & structY.Dr("DATE") & "',[BILL] = '" & structY.Dr("BILL").ToString.Replace("'", "''") & "'," _
                             & "[TRADACC] = " & TRADACC & ",[PARTY] = " & PARTY & ",[AGENT]=" & AGENT & "," _
-                            & "[TRADENM] = '" & structY.Dr("TRADENM") & "',[PARTYNM] = '" & structY.Dr("PARTYNM") & "',[AGENTNM]='" & structY.Dr("AGENTNM") & "'," _
-                            & "[PARTYAREA] = '" & structY.Dr("PARTYAREA") & "'," _
-                            & "[PARTYCT] = '" & structY.Dr("PARTYCT") & "'," _
-                            & "[GBTYPE] = '" & structY.Dr("GBTYPE") & "',[CH_BILL] = " & structY.Dr("CH_BILL") & "," _
-                            & "[BTYPE] = " & structY.Dr("BTYPE") & ",[BTYPESTR] = '" & structY.Dr("BTYPESTR") & "'," _
-                            & "[TAXES] = " & structY.Dr("TAXES") & ",[TAXESTR] = '" & structY.Dr("TAXESTR") & "'," _
-                            & "[UNDER] = " & structY.Dr("UNDER") & ",[UNDERSTR] = '" & structY.Dr("UNDERSTR") & "'," _
-                            & "[REMARK] = '" & structY.Dr("REMARK") & "',[REMARK1] = '" & structY.Dr("REMARK1") & "'," _
-                            & "[ORDNO] = '" & structY.Dr("ORDNO") & "',[ORDDT] = '" & structY.Dr("ORDDT") & "'," _
-                            & "[CHNO] = '" & structY.Dr("CHNO") & "',[CHDATE] = '" & structY.Dr("CHDATE") & "'," _
-                            & "[DELTHRU] = '" & structY.Dr("DELTHRU") & "',[DELREF] = '" & structY.Dr("DELREF") & "'," _
+                            & "[TRADENM] = '" & structY.Dr("TRADENM").ToString.Replace("'", "''") & "',[PARTYNM] = '" & structY.Dr("PARTYNM").ToString.Replace("'", "''") & "',[AGENTNM]='" & structY.Dr("AGENTNM").ToString.Replace("'", "''") & "'," _
+                            & "[PARTYAREA] = '" & structY.Dr("PARTYAREA").ToString.Replace("'", "''") & "'," _
+                            & "[PARTYCT] = '" & structY.Dr("PARTYCT").ToString.Replace("'", "''") & "'," _
+                            & "[GBTYPE] = '" & structY.Dr("GBTYPE").ToString.Replace("'", "''") & "',[CH_BILL] = " & structY.Dr("CH_BILL") & "," _
+                            & "[BTYPE] = " & structY.Dr("BTYPE") & ",[BTYPESTR] = '" & structY.Dr("BTYPESTR").ToString.Replace("'", "''") & "'," _
+                            & "[TAXES] = " & structY.Dr("TAXES") & ",[TAXESTR] = '" & structY.Dr("TAXESTR").ToString.Replace("'", "''") & "'," _
+                            & "[UNDER] = " & structY.Dr("UNDER") & ",[UNDERSTR] = '" & structY.Dr("UNDERSTR").ToString.Replace("'", "''") & "'," _
+                            & "[REMARK] = '" & structY.Dr("REMARK").ToString.Replace("'", "''") & "',[REMARK1] = '" & structY.Dr("REMARK1").ToString.Replace("'", "''") & "'," _
+                            & "[ORDNO] = '" & structY.Dr("ORDNO").ToString.Replace("'", "''") & "',[ORDDT] = '" & structY.Dr("ORDDT") & "'," _
+                            & "[CHNO] = '" & structY.Dr("CHNO").ToString.Replace("'", "''") & "',[CHDATE] = '" & structY.Dr("CHDATE") & "'," _
+                            & "[DELTHRU] = '" & structY.Dr("DELTHRU").ToString.Replace("'", "''") & "',[DELREF] = '" & structY.Dr("DELREF").ToString.Replace("'", "''") & "'," _
                             & "[DUE] = '" & structY.Dr("DUE") & "'," _
-                            & "[AFORM] = '" & structY.Dr("AFORM") & "',[NFORM] = '" & structY.Dr("NFORM") & "'," _
-                            & "[DFORM] = '" & structY.Dr("DFORM") & "',[SFORM] = " & structY.Dr("SFORM") & "," _
+                            & "[AFORM] = '" & structY.Dr("AFORM").ToString.Replace("'", "''") & "',[NFORM] = '" & structY.Dr("NFORM").ToString.Replace("'", "''") & "'," _
+                            & "[DFORM] = '" & structY.Dr("DFORM").ToString.Replace("'", "''") & "',[SFORM] = " & structY.Dr("SFORM") & "," _
                             & "[DISCV] = " & structY.Dr("DISCV") & ",[DISCP] = " & structY.Dr("DISCP") & "," _
                             & "[DISCA] = " & structY.Dr("DISCA") & ",[LSTP] = " & structY.Dr("LSTP") & "," _
                             & "[LSTA] = " & structY.Dr("LSTA") & ",[EXCISEP] = " & structY.Dr("EXCISEP") & "," _
@@ -178,7 +178,7 @@ Partial Public Class FrmMoveDet
                             & "[S1]=" & structY.Dr("S1") & ", [S2]=" & structY.Dr("S2") & ", " _
                             & "[RNDOFF] = " & structY.Dr("RNDOFF") & ",[AMOUNT] = " & structY.Dr("AMOUNT") & "" _
                             & " WHERE [SRNO] = " & LINKID1)
-                    DBQuery(structYD.Con, "UPDATE PURCH SET [INVCTYPE] = " & structY.Dr("INVCTYPE") & ", [INVCTYPESTR] = '" & structY.Dr("INVCTYPESTR") & "', [OINVCTYPE] = '" & structY.Dr("OINVCTYPE") & "',[AMTAFTDISC] = " & structY.Dr("AMTAFTDISC") & ", [AMTWITHTAX] = " & structY.Dr("AMTWITHTAX") & " WHERE [SRNO] = " & LINKID1)
+                    DBQuery(structYD.Con, "UPDATE PURCH SET [INVCTYPE] = " & structY.Dr("INVCTYPE") & ", [INVCTYPESTR] = '" & structY.Dr("INVCTYPESTR").ToString.Replace("'", "''") & "', [OINVCTYPE] = '" & structY.Dr("OINVCTYPE").ToString.Replace("'", "''") & "',[AMTAFTDISC] = " & structY.Dr("AMTAFTDISC") & ", [AMTWITHTAX] = " & structY.Dr("AMTWITHTAX") & " WHERE [SRNO] = " & LINKID1)
                     DBQuery(structYD.Con, "UPDATE PURCH SET [S3] = " & structY.Dr("S3") & ", [S4] = " & structY.Dr("S4") & ", [S5] = " & structY.Dr("S5") & ", [S6] = " & structY.Dr("S6") & " WHERE [SRNO] = " & LINKID1)
                     DBQuery(structYD.Con, "UPDATE PURCH SET [S7] = " & structY.Dr("S7") & ", [S8] = " & structY.Dr("S8") & " WHERE [SRNO] = " & LINKID1)
                     Try
@@ -222,22 +222,22 @@ Partial Public Class FrmMoveDet
                     AGENT = InsertParty(structY.Dr("AGENT"))
                     LINKID1 = GetNextId(structYD.Con, "SALE", -1)
                     DBQuery(structYD.Con, "INSERT INTO SALE (SRNO,STATUS) VALUES (" & LINKID1 & "," & structY.Dr("STATUS") & ")")
-                    DBQuery(structYD.Con, "UPDATE SALE SET [DATE] = '" & structY.Dr("DATE") & "',[BILL] = '" & structY.Dr("BILL") & "'," _
+                    DBQuery(structYD.Con, "UPDATE SALE SET [DATE] = '" & structY.Dr("DATE") & "',[BILL] = '" & structY.Dr("BILL").ToString.Replace("'", "''") & "'," _
                             & "[TRADACC] = " & TRADACC & ",[PARTY] = " & PARTY & ",[AGENT]=" & AGENT & "," _
-                            & "[TRADENM] = '" & structY.Dr("TRADENM") & "',[PARTYNM] = '" & structY.Dr("PARTYNM") & "',[AGENTNM]='" & structY.Dr("AGENTNM") & "'," _
-                            & "[PARTYAREA] = '" & structY.Dr("PARTYAREA") & "'," _
-                            & "[PARTYCT] = '" & structY.Dr("PARTYCT") & "'," _
-                            & "[GBTYPE] = '" & structY.Dr("GBTYPE") & "',[CH_BILL] = " & structY.Dr("CH_BILL") & "," _
-                            & "[BTYPE] = " & structY.Dr("BTYPE") & ",[BTYPESTR] = '" & structY.Dr("BTYPESTR") & "'," _
-                            & "[TAXES] = " & structY.Dr("TAXES") & ",[TAXESTR] = '" & structY.Dr("TAXESTR") & "'," _
-                            & "[UNDER] = " & structY.Dr("UNDER") & ",[UNDERSTR] = '" & structY.Dr("UNDERSTR") & "'," _
-                            & "[REMARK] = '" & structY.Dr("REMARK") & "',[REMARK1] = '" & structY.Dr("REMARK1") & "'," _
-                            & "[ORDNO] = '" & structY.Dr("ORDNO") & "',[ORDDT] = '" & structY.Dr("ORDDT") & "'," _
-                            & "[CHNO] = '" & structY.Dr("CHNO") & "',[CHDATE] = '" & structY.Dr("CHDATE") & "'," _
-                            & "[DELTHRU] = '" & structY.Dr("DELTHRU") & "',[DELREF] = '" & structY.Dr("DELREF") & "'," _
+                            & "[TRADENM] = '" & structY.Dr("TRADENM").ToString.Replace("'", "''") & "',[PARTYNM] = '" & structY.Dr("PARTYNM").ToString.Replace("'", "''") & "',[AGENTNM]='" & structY.Dr("AGENTNM").ToString.Replace("'", "''") & "'," _
+                            & "[PARTYAREA] = '" & structY.Dr("PARTYAREA").ToString.Replace("'", "''") & "'," _
+                            & "[PARTYCT] = '" & structY.Dr("PARTYCT").ToString.Replace("'", "''") & "'," _
+                            & "[GBTYPE] = '" & structY.Dr("GBTYPE").ToString.Replace("'", "''") & "',[CH_BILL] = " & structY.Dr("CH_BILL") & "," _
+                            & "[BTYPE] = " & structY.Dr("BTYPE") & ",[BTYPESTR] = '" & structY.Dr("BTYPESTR").ToString.Replace("'", "''") & "'," _
+                            & "[TAXES] = " & structY.Dr("TAXES") & ",[TAXESTR] = '" & structY.Dr("TAXESTR").ToString.Replace("'", "''") & "'," _
+                            & "[UNDER] = " & structY.Dr("UNDER") & ",[UNDERSTR] = '" & structY.Dr("UNDERSTR").ToString.Replace("'", "''") & "'," _
+                            & "[REMARK] = '" & structY.Dr("REMARK").ToString.Replace("'", "''") & "',[REMARK1] = '" & structY.Dr("REMARK1").ToString.Replace("'", "''") & "'," _
+                            & "[ORDNO] = '" & structY.Dr("ORDNO").ToString.Replace("'", "''") & "',[ORDDT] = '" & structY.Dr("ORDDT") & "'," _
+                            & "[CHNO] = '" & structY.Dr("CHNO").ToString.Replace("'", "''") & "',[CHDATE] = '" & structY.Dr("CHDATE") & "'," _
+                            & "[DELTHRU] = '" & structY.Dr("DELTHRU").ToString.Replace("'", "''") & "',[DELREF] = '" & structY.Dr("DELREF").ToString.Replace("'", "''") & "'," _
                             & "[DUE] = '" & structY.Dr("DUE") & "'," _
-                            & "[AFORM] = '" & structY.Dr("AFORM") & "',[NFORM] = '" & structY.Dr("NFORM") & "'," _
-                            & "[DFORM] = '" & structY.Dr("DFORM") & "',[SFORM] = " & structY.Dr("SFORM") & "," _
+                            & "[AFORM] = '" & structY.Dr("AFORM").ToString.Replace("'", "''") & "',[NFORM] = '" & structY.Dr("NFORM").ToString.Replace("'", "''") & "'," _
+                            & "[DFORM] = '" & structY.Dr("DFORM").ToString.Replace("'", "''") & "',[SFORM] = " & structY.Dr("SFORM") & "," _
                             & "[DISCV] = " & structY.Dr("DISCV") & ",[DISCP] = " & structY.Dr("DISCP") & "," _
                             & "[DISCA] = " & structY.Dr("DISCA") & ",[LSTP] = " & structY.Dr("LSTP") & "," _
                             & "[LSTA] = " & structY.Dr("LSTA") & ",[EXCISEP] = " & structY.Dr("EXCISEP") & "," _
@@ -250,7 +250,7 @@ Partial Public Class FrmMoveDet
                             & "[S1]=" & structY.Dr("S1") & ", [S2]=" & structY.Dr("S2") & ", " _
                             & "[RNDOFF] = " & structY.Dr("RNDOFF") & ",[AMOUNT] = " & structY.Dr("AMOUNT") & "" _
                             & " WHERE [SRNO] = " & LINKID1)
-                    DBQuery(structYD.Con, "UPDATE SALE SET [INVCTYPE] = " & structY.Dr("INVCTYPE") & ", [INVCTYPESTR] = '" & structY.Dr("INVCTYPESTR") & "', [OINVCTYPE] = '" & structY.Dr("OINVCTYPE") & "',[AMTAFTDISC] = " & structY.Dr("AMTAFTDISC") & ", [AMTWITHTAX] = " & structY.Dr("AMTWITHTAX") & " WHERE [SRNO] = " & LINKID1)
+                    DBQuery(structYD.Con, "UPDATE SALE SET [INVCTYPE] = " & structY.Dr("INVCTYPE") & ", [INVCTYPESTR] = '" & structY.Dr("INVCTYPESTR").ToString.Replace("'", "''") & "', [OINVCTYPE] = '" & structY.Dr("OINVCTYPE").ToString.Replace("'", "''") & "',[AMTAFTDISC] = " & structY.Dr("AMTAFTDISC") & ", [AMTWITHTAX] = " & structY.Dr("AMTWITHTAX") & " WHERE [SRNO] = " & LINKID1)
                     DBQuery(structYD.Con, "UPDATE SALE SET [S3] = " & structY.Dr("S3") & ", [S4] = " & structY.Dr("S4") & ", [S5] = " & structY.Dr("S5") & ", [S6] = " & structY.Dr("S6") & " WHERE [SRNO] = " & LINKID1)
                     If Val(GetValue(structYD.Con, "SELECT BOPT FROM SALE WHERE SRNO = " & LINKID1)) = 1 Then
                         DBQuery(structYD.Con, "UPDATE SALE SET BOPT = 2 WHERE SRNO = " & LINKID1, False)
