@@ -723,6 +723,7 @@ Public Class BooksTests
         Dim Cash As Integer = Account("CASH", Transactions.T_CASH, "Asset", "Liabilities")
         Dim Rent As Integer = Account("RENT", Transactions.T_EXPENSE, "Expense", "Income")
         PayCash(Cash, Rent, 500).Hide()
+        Tool.DBQuery(Tool.structY.Con, "UPDATE CBOOK SET REMARK = 'MAY''S RENT'", False)
         ' Company 2 with its books of the same year.
         Tool.COMPPATH = Tool.DATAPATH & "\2" : Tool.YEARPATH = Tool.COMPPATH & "\2024"
         CreateDB.CheckDatabase(3) : CreateDB.CheckDatabase(4)
@@ -744,6 +745,7 @@ Public Class BooksTests
             Dim Rent2 As Integer = Val(Tool.GetValue(C2.Con, "SELECT SRNO FROM PARTY WHERE NAME = 'RENT'"))
             Dim Cash2 As Integer = Val(Tool.GetValue(C2.Con, "SELECT SRNO FROM PARTY WHERE NAME = 'CASH'"))
             Assert.True(Rent2 > 0 And Cash2 > 0, String.Join(" | ", Dialogs.Shown))
+            Assert.Equal("MAY'S RENT", Tool.GetValue(Y2.Con, "SELECT REMARK FROM CBOOK WHERE PARTY = " & Rent2 & " AND BANK = " & Cash2))
             Assert.Equal("500", Tool.GetValue(Y2.Con, "SELECT PAMOUNT FROM CBOOK WHERE PARTY = " & Rent2 & " AND BANK = " & Cash2))
             Assert.Equal(500.0, Val(Tool.GetValue(Y2.Con, "SELECT DBBAL FROM BALANCE WHERE SRNO = " & Rent2)))
             Assert.Equal(500.0, Val(Tool.GetValue(Y2.Con, "SELECT CRBAL FROM BALANCE WHERE SRNO = " & Cash2)))
