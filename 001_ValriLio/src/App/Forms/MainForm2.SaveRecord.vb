@@ -49,22 +49,22 @@ Partial Public Class MainForm2
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LazyString2283 & GetKindComboBox().SelectedIndex + 1 & StringTable.LazyString2284 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.GetString1090 & GetKindComboBox().Text & StringTable.GetString1135 & recordId, True, True, StringTable.DefaultText)
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.ResourceString14097 & GetDetailsHelpBox().Text.Replace("'", "''") & StringTable.StringEntry10760 & GetHelpBox().Text.Replace("'", "''") & StringTable.StringEntry10761 & GetDetailsHelpBox().HelpValues(2) & StringTable.StringEntry10762 & GetHelpBox().HelpValues(2) & StringTable.GetString1046 & recordId, True, True, StringTable.DefaultText)
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.StringAt12441 & GetParentField().Text.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
-                        DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.UpdatePrefix1 & GetTitleField().Text & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
+                        DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.UpdatePrefix1 & GetTitleField().Text.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.StringAt12442 & GetListComboBox().Text & StringTable.StringEntry10765 & GetListComboBox().SelectedIndex & StringTable.GetString1046 & recordId, False, True, StringTable.DefaultText)
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28333 & IIf(GetSignComboBox().SelectedIndex + 1 = BalanceTools.BackupPrefix, -1, 1) * GetAmountBox3().Value() & StringTable.GetString1046 & recordId, False, True, StringTable.DefaultText)
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.ResourceString14187 & IIf(GetActiveCheckBox().Checked, StringTable.GetString1018, StringTable.GetString1102) & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.StringAt12443 & GetGroupField().Text.Trim.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.StringAt12444 & GetDetailTextBox8().Text.Trim.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
-                        DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LookupString28334 & GetSearchBox().Text.Trim & StringTable.CachedText1460 & ProfileId, False, True, StringTable.DefaultText)
+                        DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.LookupString28334 & GetSearchBox().Text.Trim.Replace("'", "''") & StringTable.CachedText1460 & ProfileId, False, True, StringTable.DefaultText)
                         Try
-                            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14197 & GetSearchBox().Text.Trim & StringTable.ResourceString14193 & ProfileId, False, True, StringTable.DefaultText)
-                            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14198 & GetSearchBox().Text.Trim & StringTable.ResourceString14193 & ProfileId, False, True, StringTable.DefaultText)
+                            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14197 & GetSearchBox().Text.Trim.Replace("'", "''") & StringTable.ResourceString14193 & ProfileId, False, True, StringTable.DefaultText)
+                            DataHelpers.ExecuteNonQuery(DataHelpers.Db.connectionString, StringTable.ResourceString14198 & GetSearchBox().Text.Trim.Replace("'", "''") & StringTable.ResourceString14193 & ProfileId, False, True, StringTable.DefaultText)
                         Catch
                         End Try
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.StringEntry10953 & GetDatePicker1().SetDateInSaveFormat & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
                         DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28335 & IIf(GetAltOptionRadioButton().Checked, StringTable.LookupString28336, IIf(GetOptionRadioButton().Checked, StringTable.CachedText1310, StringTable.DefaultText)) & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
                         If DataHelpers.SettingsStore(DataHelpers.SettingKey) = 2 Then
-                            DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28337 & GetAmountBox2().Value() & StringTable.LazyString2267 & GetTextBox1().Value() & StringTable.LookupString28338 & GetNoteTextBox().Text.Trim & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
+                            DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28337 & GetAmountBox2().Value() & StringTable.LazyString2267 & GetTextBox1().Value() & StringTable.LookupString28338 & GetNoteTextBox().Text.Trim.Replace("'", "''") & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
                         End If
                         BalanceTools.GetTotal(recordId)
                     End If
@@ -75,12 +75,12 @@ Partial Public Class MainForm2
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28347 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.JoinText2 & GetKindComboBox().Text & StringTable.LookupString28348 & recordId, True, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28349 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.JoinText3 & GetKindComboBox().Text & StringTable.LookupString28346 & recordId, True, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28350 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.LookupString28340 & recordId, True, True, StringTable.DefaultText)
-                    DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28351 & GetTitleField().Text.Trim & StringTable.ResourceString14192 & GetGroupField().Text.Trim.Replace("'", "''") & StringTable.ResourceString14193 & recordId, False, True, StringTable.DefaultText)
+                    DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28351 & GetTitleField().Text.Trim.Replace("'", "''") & StringTable.ResourceString14192 & GetGroupField().Text.Trim.Replace("'", "''") & StringTable.ResourceString14193 & recordId, False, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28352 & GetDetailTextBox8().Text.Trim.Replace("'", "''") & StringTable.ResourceString14193 & recordId, False, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28353 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.LookupString28354 & recordId, True, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28355 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.StringAt7348 & GetParentField().Text.Trim.Replace("'", "''") & StringTable.LookupString28340 & recordId, True, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28356 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.LookupString28357 & recordId, True, True, StringTable.DefaultText)
-                    DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28358 & GetTitleField().Text.Trim & StringTable.ResourceString14192 & GetGroupField().Text.Trim.Replace("'", "''") & StringTable.ResourceString14193 & recordId, False, True, StringTable.DefaultText)
+                    DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28358 & GetTitleField().Text.Trim.Replace("'", "''") & StringTable.ResourceString14192 & GetGroupField().Text.Trim.Replace("'", "''") & StringTable.ResourceString14193 & recordId, False, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28359 & GetDetailTextBox8().Text.Trim.Replace("'", "''") & StringTable.ResourceString14193 & recordId, False, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28360 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.LookupString28354 & recordId, True, True, StringTable.DefaultText)
                     DataHelpers.ExecuteNonQuery(sharedConnection, StringTable.LookupString28361 & GetCodeTextBox().Text.Trim.Replace("'", "''") & StringTable.StringAt7348 & GetParentField().Text.Trim.Replace("'", "''") & StringTable.LookupString28340 & recordId, True, True, StringTable.DefaultText)
@@ -132,10 +132,10 @@ Partial Public Class MainForm2
             sql += StringTable.LazyString2279 & IIf(GetStatusComboBox().SelectedIndex = 1, StringTable.GetString1018, StringTable.GetString1102) & StringTable.LazyString2281 & GetYearTextBox().Text & StringTable.GetString1059
             sql &= StringTable.GetString1121 & recordId
             DataHelpers.ExecuteNonQuery(mainConnection, sql, True, True, StringTable.DefaultText)
-            DataHelpers.ExecuteNonQuery(mainConnection, StringTable.UpdatePrefix2 & GetField3().Text & StringTable.LazyString2285 & GetNoteTextBox().Text.Trim & StringTable.LazyString2287 & GetTitleField().Text.Trim & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
-            DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LazyString2292 & GetField4().Text & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
+            DataHelpers.ExecuteNonQuery(mainConnection, StringTable.UpdatePrefix2 & GetField3().Text & StringTable.LazyString2285 & GetNoteTextBox().Text.Trim.Replace("'", "''") & StringTable.LazyString2287 & GetTitleField().Text.Trim.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
+            DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LazyString2292 & GetField4().Text.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
             DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString23431 & GetAmountBox4().Value() & StringTable.GetString1046 & recordId, False, True, StringTable.DefaultText)
-            DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28389 & GetField5().Text & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
+            DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28389 & GetField5().Text.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
             DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28390 & GetAmountBox5().Value() & StringTable.GetString1046 & recordId, False, True, StringTable.DefaultText)
             DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LazyString2294 & GetLevelComboBox().SelectedIndex & StringTable.LazyString2296 & Val(GetField6().Text) & StringTable.GetString1121 & recordId, False, True, StringTable.DefaultText)
             DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28391 & IIf(GetActiveCheckBox().Checked, StringTable.GetString1018, StringTable.GetString1102) & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
@@ -145,25 +145,25 @@ Partial Public Class MainForm2
             DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28393 & GetAmountBox6().Value() & StringTable.GetString1121 & recordId, False, True, StringTable.DefaultText)
             DataHelpers.ExecuteNonQuery(mainConnection, StringTable.UpdatePrefix3 & GetDatePicker6().SetDateInSaveFormat & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
             DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28394 & IIf(GetEnableCheckBox().Checked, StringTable.GetString1018, StringTable.GetString1102) & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
-            DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28395 & GetRegionComboBox().Text & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
+            DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28395 & GetRegionComboBox().Text.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
             DataHelpers.ExecuteNonQuery(mainConnection, StringTable.StringAt12486 & GetDate1().SetDateInSaveFormat & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
 
             If DataHelpers.RunCounter >= 2023 Then
-                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28396 & GetTextBox32().Text & StringTable.StringAt7370 & GetComboBox22().Text.Trim & StringTable.StringAt7371 & GetTextBox42().Text.Trim & StringTable.LookupString28397 & GetComboBox32().Text.Trim & StringTable.StringAt7373 & GetComboBox42().Text.Trim & StringTable.StringAt7374 & GetTextBox22().Text.Trim & StringTable.LookupString28398 & GetComboBox12().Text.Trim & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
-                DataHelpers.ExecuteNonQuery(ConnectionSet.connectionString, StringTable.LookupString28399 & GetMaskedInput().Text.Trim & StringTable.CachedText1460 & ProfileId, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28396 & GetTextBox32().Text.Replace("'", "''") & StringTable.StringAt7370 & GetComboBox22().Text.Trim.Replace("'", "''") & StringTable.StringAt7371 & GetTextBox42().Text.Trim.Replace("'", "''") & StringTable.LookupString28397 & GetComboBox32().Text.Trim.Replace("'", "''") & StringTable.StringAt7373 & GetComboBox42().Text.Trim.Replace("'", "''") & StringTable.StringAt7374 & GetTextBox22().Text.Trim.Replace("'", "''") & StringTable.LookupString28398 & GetComboBox12().Text.Trim & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(ConnectionSet.connectionString, StringTable.LookupString28399 & GetMaskedInput().Text.Trim.Replace("'", "''") & StringTable.CachedText1460 & ProfileId, False, True, StringTable.DefaultText)
             End If
 
-            DataHelpers.ExecuteNonQuery(ConnectionSet.connectionString, StringTable.LookupString28400 & GetSearchBox().Text.Trim & StringTable.CachedText1460 & ProfileId, False, True, StringTable.DefaultText)
+            DataHelpers.ExecuteNonQuery(ConnectionSet.connectionString, StringTable.LookupString28400 & GetSearchBox().Text.Trim.Replace("'", "''") & StringTable.CachedText1460 & ProfileId, False, True, StringTable.DefaultText)
 
             If GetKindComboBox().SelectedIndex = BalanceTools.Choice29 - 1 Or GetKindComboBox().SelectedIndex = BalanceTools.Choice38 - 1 Then
-                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28401 & GetItemComboBox().Text.Trim & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28401 & GetItemComboBox().Text.Trim.Replace("'", "''") & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
                 If GetItemComboBox().Items.IndexOf(GetItemComboBox().Text.Trim) > -1 And Val(GetCategoryComboBox().Text) > 0 Then
                     DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28402 & Val(GetCategoryComboBox().Text) & StringTable.GetString1121 & recordId, False, True, StringTable.DefaultText)
                 Else
                     DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28403 & recordId, False, True, StringTable.DefaultText)
                 End If
                 DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28404 & GetValueTextBox().Value() & StringTable.GetString1046 & recordId, False, True, StringTable.DefaultText)
-                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LazyString2300 & GetDetailTextBox16().Text & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LazyString2300 & GetDetailTextBox16().Text.Replace("'", "''") & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
             Else
 
                 DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28403 & recordId, False, True, StringTable.DefaultText)
@@ -176,7 +176,7 @@ Partial Public Class MainForm2
                     If row > 0 Then gridText &= StringTable.LazyString1978
                     gridText &= DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28251, row).Value), 10, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28253, row).Value), 10, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28255, row).Value), 10, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28250, row).Value), 20, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28252, row).Value), 50, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28247, row).Value), 100, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28248, row).Value), 50, " "c)
                 Next
-                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28405 & gridText & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28405 & gridText.Replace("'", "''") & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
             Catch
                 MsgBox(StringTable.LookupString28406 & Err.Description)
             End Try
@@ -196,7 +196,7 @@ Partial Public Class MainForm2
                     MsgBox(StringTable.LookupString28407 & Err.Description)
                 End Try
                 DataHelpers.ExecuteNonQuery(mainConnection, StringTable.CachedString14967 & IIf(GetCheckBox2().Checked, 1, 0) & StringTable.CachedString14968 & firstHelpId & StringTable.CachedString14970 & GetTextBox5().Value() & StringTable.CachedString14971 & secondHelpId & StringTable.CachedString14973 & GetTextBox4().Value() & StringTable.CachedString14974 & IIf(GetCheckBox4().Checked, 1, 0) & StringTable.CachedString14975 & IIf(GetCheckBox3().Checked, 1, 0) & StringTable.GetString1121 & recordId, False, True, StringTable.DefaultText)
-                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.CachedString14976 & GetHelpBox2().Text & StringTable.CachedString14977 & GetHelpBox1().Text & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.CachedString14976 & GetHelpBox2().Text.Replace("'", "''") & StringTable.CachedString14977 & GetHelpBox1().Text.Replace("'", "''") & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
                 Try
                     If GetHelpBox12().Text.Trim <> StringTable.DefaultText Then
                         DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28408 & GetHelpBox12().HelpValues(GetHelpBox12().HelpValues.Length - 1) & StringTable.GetString1046 & recordId, False, True, StringTable.DefaultText)
@@ -210,10 +210,10 @@ Partial Public Class MainForm2
                 Else
                     DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28411 & recordId, False, True, StringTable.DefaultText)
                 End If
-                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28412 & GetDetailTextBox17().Text.Trim & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
+                DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28412 & GetDetailTextBox17().Text.Trim.Replace("'", "''") & StringTable.CachedText1460 & recordId, False, True, StringTable.DefaultText)
 
                 Try
-                    DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28413 & GetDetailTextBox18().Text.Trim & StringTable.LookupString28414 & CounterThree & StringTable.GetString1046 & recordId, False, True, StringTable.DefaultText)
+                    DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28413 & GetDetailTextBox18().Text.Trim.Replace("'", "''") & StringTable.LookupString28414 & CounterThree & StringTable.GetString1046 & recordId, False, True, StringTable.DefaultText)
                 Catch
                     MsgBox(StringTable.LookupString28415 & Err.Description)
                 End Try
@@ -226,7 +226,7 @@ Partial Public Class MainForm2
                         gridText2 &= DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28251, row2).Value), 10, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28250, row2).Value), 20, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28252, row2).Value), 50, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28247, row2).Value), 100, " "c) & DataHelpers.FixedWidth(CStr(GetResultsGrid().Item(StringTable.CachedString28248, row2).Value), 50, " "c)
                     Next
 
-                    DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28405 & gridText2 & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
+                    DataHelpers.ExecuteNonQuery(mainConnection, StringTable.LookupString28405 & gridText2.Replace("'", "''") & StringTable.GetString1135 & recordId, False, True, StringTable.DefaultText)
                 Catch
                     MsgBox(StringTable.LookupString28416 & Err.Description)
                 End Try
