@@ -62,15 +62,15 @@ Partial Public Class BankImportForm
                                         joined += fields(9) + StringTable.CachedText1528()
                                         joined += fields(10) + StringTable.CachedText1528()
                                         Dim lastId As Integer = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14285(), -1)
-                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23529() & CStr(lastId) & StringTable.GetString1160() & fields(1) & StringTable.GetString1129(), True, True, StringTable.BlankText())
+                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23529() & CStr(lastId) & StringTable.GetString1160() & CStr(fields(1)).Replace("'", "''") & StringTable.GetString1129(), True, True, StringTable.BlankText())
                                         Dim dateText As String = StringTable.BlankText()
                                         If fields(3).ToString.Length = 8 Then
                                             dateText = StringTable.GetString4795() & Mid(CStr(fields(3)), 7, 2) & Mid(CStr(fields(3)), 4, 2) & Mid(CStr(fields(3)), 1, 2)
                                         Else
                                             dateText = Mid(CStr(fields(3)), 7, 4) & Mid(CStr(fields(3)), 4, 2) & Mid(CStr(fields(3)), 1, 2)
                                         End If
-                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23530() & index + 1 & StringTable.LookupString23531() & dateText & StringTable.GetString1094() & StringTable.ExtraText() & fields(5) & StringTable.LookupString23532() & fields(4).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText()) & StringTable.GetString1155() & fields(7) & StringTable.LookupString23533() & fields(6) & StringTable.GetString1094() & StringTable.LookupString23534() & fields(1) & StringTable.GetStringSlot2305() & fields(8) & StringTable.LookupString23535() & fields(9) & StringTable.GetString1100() & lastId, True, True, StringTable.BlankText())
-                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23536() & fields(10).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText()) & StringTable.GetString1155() & fields(7) & StringTable.GetString1107() & lastId, True, True, StringTable.BlankText())
+                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23530() & index + 1 & StringTable.LookupString23531() & dateText.Replace("'", "''") & StringTable.GetString1094() & StringTable.ExtraText() & CStr(fields(5)).Replace("'", "''") & StringTable.LookupString23532() & fields(4).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText()) & StringTable.GetString1155() & CStr(fields(7)).Replace("'", "''") & StringTable.LookupString23533() & CStr(fields(6)).Replace("'", "''") & StringTable.GetString1094() & StringTable.LookupString23534() & fields(1) & StringTable.GetStringSlot2305() & fields(8) & StringTable.LookupString23535() & fields(9) & StringTable.GetString1100() & lastId, True, True, StringTable.BlankText())
+                                        DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23536() & fields(10).ToString.Replace(StringTable.GetString1059(), StringTable.BlankText()) & StringTable.GetString1155() & CStr(fields(7)).Replace("'", "''") & StringTable.GetString1107() & lastId, True, True, StringTable.BlankText())
                                     Catch ex As Exception
                                         MsgBox(CStr(index + 1) & ": " & ex.Message, MsgBoxStyle.Exclamation)
                                     End Try
@@ -92,9 +92,9 @@ Partial Public Class BankImportForm
                                     joined += fields(7) + StringTable.CachedText1528()
                                     joined += fields(8) + StringTable.CachedText1528()
                                     Dim lastId As Integer = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.ResourceString14285(), -1)
-                                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23529() & CStr(lastId) & StringTable.GetString1160() & fields(2) & StringTable.GetString1129(), True, True, StringTable.BlankText())
+                                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23529() & CStr(lastId) & StringTable.GetString1160() & CStr(fields(2)).Replace("'", "''") & StringTable.GetString1129(), True, True, StringTable.BlankText())
                                     Dim dateText As String = Mid(CStr(fields(3)), 7, 4) & Mid(CStr(fields(3)), 4, 2) & Mid(CStr(fields(3)), 1, 2)
-                                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23530() & index + 1 & StringTable.LookupString23531() & dateText & StringTable.GetString1094() & StringTable.ExtraText() & fields(4) & StringTable.LookupString23532() & fields(5) & StringTable.LookupString23533() & fields(6) & StringTable.GetString1094() & StringTable.LookupString23534() & fields(1) & StringTable.GetStringSlot2305() & fields(7) & StringTable.LookupString23535() & fields(8) & StringTable.GetString1100() & lastId, True, True, StringTable.BlankText())
+                                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23530() & index + 1 & StringTable.LookupString23531() & dateText.Replace("'", "''") & StringTable.GetString1094() & StringTable.ExtraText() & CStr(fields(4)).Replace("'", "''") & StringTable.LookupString23532() & CStr(fields(5)).Replace("'", "''") & StringTable.LookupString23533() & CStr(fields(6)).Replace("'", "''") & StringTable.GetString1094() & StringTable.LookupString23534() & fields(1) & StringTable.GetStringSlot2305() & fields(7) & StringTable.LookupString23535() & fields(8) & StringTable.GetString1100() & lastId, True, True, StringTable.BlankText())
                                 End If
                             End If
                         Catch ex As Exception
@@ -173,7 +173,7 @@ Partial Public Class BankImportForm
         If rowIndex = -1 Then
             For rowIndex = 0 To ItemsGrid.RowCount - 1 Step 1
                 Try
-                    If Val(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23539() & ItemsGrid.Rows(rowIndex).Cells(PathColumn.Name).Value & StringTable.LookupString23540() & ItemsGrid.Rows(rowIndex).Cells(NameColumn.Name).Value, True)) > 0 Then
+                    If Val(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23539() & Convert.ToString(ItemsGrid.Rows(rowIndex).Cells(PathColumn.Name).Value).Replace("'", "''") & StringTable.LookupString23540() & ItemsGrid.Rows(rowIndex).Cells(NameColumn.Name).Value, True)) > 0 Then
                         ItemsGrid.Rows(rowIndex).DefaultCellStyle.BackColor = Color.Azure
                     End If
                 Catch
@@ -181,7 +181,7 @@ Partial Public Class BankImportForm
             Next
         Else
             Try
-                If Val(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23539() & ItemsGrid.Rows(rowIndex).Cells(PathColumn.Name).Value & StringTable.LookupString23540() & ItemsGrid.Rows(rowIndex).Cells(NameColumn.Name).Value, True)) > 0 Then
+                If Val(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.LookupString23539() & Convert.ToString(ItemsGrid.Rows(rowIndex).Cells(PathColumn.Name).Value).Replace("'", "''") & StringTable.LookupString23540() & ItemsGrid.Rows(rowIndex).Cells(NameColumn.Name).Value, True)) > 0 Then
                     ItemsGrid.Rows(rowIndex).DefaultCellStyle.BackColor = Color.Azure
                 End If
             Catch
