@@ -193,7 +193,7 @@ Partial Public Class DataEntryForm4
             End If
         End If
 
-        ValidateInput = IIf(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19341() & LinkedRecordId & StringTable.Text19342() & InvoiceNoTextBox.Text.Trim & StringTable.GetString1059() & IIf(_isDirty, StringTable.StringAt7324() & RowCount, StringTable.EmptyText()), True) > 0, False, True)
+        ValidateInput = IIf(DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19341() & LinkedRecordId & StringTable.Text19342() & InvoiceNoTextBox.Text.Trim.Replace("'", "''") & StringTable.GetString1059() & IIf(_isDirty, StringTable.StringAt7324() & RowCount, StringTable.EmptyText()), True) > 0, False, True)
 
         If Not ValidateInput Then
             If MsgBox(StringTable.Text19343(), MsgBoxStyle.YesNo, StringTable.GetString1067()) = MsgBoxResult.Yes Then
@@ -212,12 +212,12 @@ Partial Public Class DataEntryForm4
                     RowCount = DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19335(), -1)
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19345() & RowCount & StringTable.StringEntry10977(), True, True, StringTable.EmptyText())
                 End If
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19346() & VoucherDate.SetDateInSaveFormat() & StringTable.Text19347() & VoucherNoTextBox.Text.Trim & StringTable.Text19348() & EntryDate.SetDateInSaveFormat() & StringTable.Text19349() & InvoiceNoTextBox.Text.Trim &
-                                  StringTable.Text19350() & LinkedRecordId & StringTable.Text19351() & OwnerId & StringTable.Text19352() & GetDateField.SetDateInSaveFormat() & StringTable.StringAt7359() & GetOwnerTextBox.Value() & StringTable.Text19353() & GetFirstTextBox.Text &
-                                  StringTable.StringAt7368() & AccountTextBox.Text & StringTable.Text19354() & BranchTextBox.Text & StringTable.Text19355() & GetSecondTextBox.Text & StringTable.Text19356() & ItemTextBox.Text & StringTable.Text19357() & PartyComboBox.Text &
-                                  StringTable.StringEntry10839() & ModeComboBox.SelectedIndex & StringTable.QueryPart1() & ModeComboBox.Text & StringTable.Text19358() & GetMyTextBox2.Text & StringTable.Text19359() & GetMyTextBox1.Text &
-                                  StringTable.Text19360() & GetDate1.SetDateInSaveFormat() & StringTable.Text19361() & GetMyTextBox3.Text.Trim & StringTable.StringAt7351() & RateTypeComboBox.SelectedIndex & StringTable.Text19362() & InterestTextBox.Value() &
-                                  StringTable.QueryPart2() & NarrationTextBox.Text.Trim & StringTable.GetString1107() & RowCount, True, True, StringTable.EmptyText())
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19346() & VoucherDate.SetDateInSaveFormat() & StringTable.Text19347() & VoucherNoTextBox.Text.Trim.Replace("'", "''") & StringTable.Text19348() & EntryDate.SetDateInSaveFormat() & StringTable.Text19349() & InvoiceNoTextBox.Text.Trim.Replace("'", "''") &
+                                  StringTable.Text19350() & LinkedRecordId & StringTable.Text19351() & OwnerId & StringTable.Text19352() & GetDateField.SetDateInSaveFormat() & StringTable.StringAt7359() & GetOwnerTextBox.Value() & StringTable.Text19353() & GetFirstTextBox.Text.Replace("'", "''") &
+                                  StringTable.StringAt7368() & AccountTextBox.Text.Replace("'", "''") & StringTable.Text19354() & BranchTextBox.Text.Replace("'", "''") & StringTable.Text19355() & GetSecondTextBox.Text.Replace("'", "''") & StringTable.Text19356() & ItemTextBox.Text.Replace("'", "''") & StringTable.Text19357() & PartyComboBox.Text &
+                                  StringTable.StringEntry10839() & ModeComboBox.SelectedIndex & StringTable.QueryPart1() & ModeComboBox.Text & StringTable.Text19358() & GetMyTextBox2.Text.Replace("'", "''") & StringTable.Text19359() & GetMyTextBox1.Text.Replace("'", "''") &
+                                  StringTable.Text19360() & GetDate1.SetDateInSaveFormat() & StringTable.Text19361() & GetMyTextBox3.Text.Trim.Replace("'", "''") & StringTable.StringAt7351() & RateTypeComboBox.SelectedIndex & StringTable.Text19362() & InterestTextBox.Value() &
+                                  StringTable.QueryPart2() & NarrationTextBox.Text.Trim.Replace("'", "''") & StringTable.GetString1107() & RowCount, True, True, StringTable.EmptyText())
                 If GetContentPanel.Visible Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19363() & GetCommentTextBox.Value() & StringTable.QueryPart3() & GetCountTextBox.Value() & StringTable.Text19364() & GetSearchTextBox.Value() &
                                      StringTable.GetString1092() & GetReasonTextBox.Value() & StringTable.GetString1100() & RowCount, True, True, StringTable.EmptyText())
@@ -235,7 +235,7 @@ Partial Public Class DataEntryForm4
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19366() & (NetAmountTextBox.Value() - InterestRate) & StringTable.GetString1100() & RowCount, False, True, StringTable.EmptyText())
                 End If
 
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19384() & GetNameTextBox2.Text.Trim & StringTable.GetString1107() & RowCount, False, True, StringTable.EmptyText())
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19384() & GetNameTextBox2.Text.Trim.Replace("'", "''") & StringTable.GetString1107() & RowCount, False, True, StringTable.EmptyText())
 
                 Dim vrItemLineId As Integer = 0
                 If GetNotesHelpBox.Text.Trim <> StringTable.EmptyText() Then
@@ -244,7 +244,7 @@ Partial Public Class DataEntryForm4
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.Text19385() & vrItemLineId & StringTable.Text19386() & SortOrder & StringTable.Text19387() & GetCodeTextBox2.Value() & StringTable.Text19388() & GetAmountTextBox.Value() &
                                   StringTable.Text19389() & GetQuantityTextBox2.Value() & StringTable.GetString1100() & RowCount, False, True, StringTable.EmptyText())
 
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14480() & GetTextbox54.Text.Trim & StringTable.GetString14482() & Capacity & StringTable.GetString14483() & ItemCount & StringTable.Text19390() & custGroupBox.Text.Trim & StringTable.Text19391() &
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14480() & GetTextbox54.Text.Trim.Replace("'", "''") & StringTable.GetString14482() & Capacity & StringTable.GetString14483() & ItemCount & StringTable.Text19390() & custGroupBox.Text.Trim.Replace("'", "''") & StringTable.Text19391() &
                                   IIf(GetComboBox27.SelectedIndex = 1, StringTable.CachedString700(), StringTable.CachedText1437()) & StringTable.CachedText1460() & RowCount, False, True, StringTable.EmptyText())
 
                 Return True
