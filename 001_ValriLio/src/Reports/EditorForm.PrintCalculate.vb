@@ -124,7 +124,7 @@ Partial Public Class EditorForm
             Try
             While (DataHelpers.DataConnection.Reader.Read)
                 If DataHelpers.GetScalar(DataHelpers.Db.connectionString, StringTable.LookupString15367() & DataHelpers.DataConnection.Reader(StringTable.KeyField()), True) = 0 Then
-                    DataHelpers.ExecuteSql(DataHelpers.Db.connectionString, StringTable.LookupString15368() & DataHelpers.DataConnection.Reader(StringTable.KeyField()) & StringTable.GetString1160() & DataHelpers.DataConnection.Reader(StringTable.FieldText1()).ToString & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.FieldText2()).ToString & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.FieldText3()).ToString & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.CachedString767()).ToString & StringTable.GetString1129(), True, True, StringTable.EmptyText())
+                    DataHelpers.ExecuteSql(DataHelpers.Db.connectionString, StringTable.LookupString15368() & DataHelpers.DataConnection.Reader(StringTable.KeyField()) & StringTable.GetString1160() & DataHelpers.DataConnection.Reader(StringTable.FieldText1()).ToString.Replace("'", "''") & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.FieldText2()).ToString.Replace("'", "''") & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.FieldText3()).ToString.Replace("'", "''") & StringTable.LazyString2228() & DataHelpers.DataConnection.Reader(StringTable.CachedString767()).ToString.Replace("'", "''") & StringTable.GetString1129(), True, True, StringTable.EmptyText())
                 End If
                 result += 1
             End While
