@@ -47,7 +47,7 @@ Partial Public Class ReportForm
                     khovitua = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString14479() & reader(StringTable.GetString14478()), True)
                     khoviduc = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString14479() & reader(StringTable.LazyString2286()), True)
 
-                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14480() & maykh & StringTable.GetString14481() & maykhto & StringTable.GetString14482() & khovitua & StringTable.GetString14483() & khoviduc & StringTable.GetString1046() & reader(StringTable.KeyColumnName()), False, True, StringTable.DefaultTag())
+                    DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14480() & Replace(maykh, "'", "''") & StringTable.GetString14481() & Replace(maykhto, "'", "''") & StringTable.GetString14482() & khovitua & StringTable.GetString14483() & khoviduc & StringTable.GetString1046() & reader(StringTable.KeyColumnName()), False, True, StringTable.DefaultTag())
                 Catch ex As Exception
 
                 End Try
@@ -67,7 +67,7 @@ Partial Public Class ReportForm
                 maykhto = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString14477() & DataHelpers.ConnectionHolder2.Reader(StringTable.LazyString2286()), True)
                 khovitua = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString14479() & DataHelpers.ConnectionHolder2.Reader(StringTable.GetString14478()), True)
                 khoviduc = DataHelpers.ExecuteScalar(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString14479() & DataHelpers.ConnectionHolder2.Reader(StringTable.LazyString2286()), True)
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14485() & maykh & StringTable.GetString14481() & maykhto & StringTable.GetString14482() & khovitua & StringTable.GetString14483() & khoviduc & StringTable.GetString1046() & DataHelpers.ConnectionHolder2.Reader(StringTable.KeyColumnName()), False, True, StringTable.DefaultTag())
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14485() & Replace(maykh, "'", "''") & StringTable.GetString14481() & Replace(maykhto, "'", "''") & StringTable.GetString14482() & khovitua & StringTable.GetString14483() & khoviduc & StringTable.GetString1046() & DataHelpers.ConnectionHolder2.Reader(StringTable.KeyColumnName()), False, True, StringTable.DefaultTag())
             End While
 
             DataHelpers.CloseReader(DataHelpers.ConnectionHolder2.Command, DataHelpers.ConnectionHolder2.Reader, Nothing)
