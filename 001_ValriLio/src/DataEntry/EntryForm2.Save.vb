@@ -36,7 +36,7 @@ Partial Public Class EntryForm2
                 sql = sql & StringTable.GetString1121() & CurrentId
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, sql, True, True, StringTable.GetString0())
                 DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString20901() & IIf(VerifyCheckBox.Checked, 1, 0) & StringTable.GetString1121() & CurrentId, True, True, StringTable.GetString0())
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString20902() & NoteTextBox.Value & StringTable.GetString20903() & CommentTextbox.Text.Trim & StringTable.GetString1135() & CurrentId, False, True, StringTable.GetString0())
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.GetString20902() & NoteTextBox.Value & StringTable.GetString20903() & CommentTextbox.Text.Trim.Replace("'", "''") & StringTable.GetString1135() & CurrentId, False, True, StringTable.GetString0())
                 If HelpBox.Text.Trim <> StringTable.GetString0() Then
                     DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder.connectionString, StringTable.StringEntry10976() & HelpBox.HelpValues(HelpBox.HelpValues.Length - 1) & StringTable.GetString1121() & CurrentId, False, True, StringTable.GetString0())
                 Else
