@@ -197,8 +197,8 @@ Partial Public Class ClearingEntryForm
                     StringTable.GetString19872() & ThirdDatePicker.SetDateInSaveFormat() &
                     StringTable.GetString19873() & CType(SeventhEntryTextBox, TextBox).Text.Trim.Replace("'", "''") &
                     StringTable.GetString1059() & StringTable.GetString1100() & _currentInvoiceId, True, True, StringTable.GetBlankText())
-                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14485() & GetSupplierGroupLabel.Text.Trim &
-                    StringTable.GetString19874() & GetCustomerGroupLabel.Text.Trim &
+                DataHelpers.ExecuteNonQuery(DataHelpers.ConnectionHolder2.connectionString, StringTable.GetString14485() & GetSupplierGroupLabel.Text.Trim.Replace("'", "''") &
+                    StringTable.GetString19874() & GetCustomerGroupLabel.Text.Trim.Replace("'", "''") &
                     StringTable.GetString14482() & _deductionTotal &
                     StringTable.GetString14483() & _adjustmentTotal &
                     StringTable.GetString1046() & _currentInvoiceId, False, True, StringTable.GetBlankText())
