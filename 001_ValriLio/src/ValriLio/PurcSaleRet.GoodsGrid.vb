@@ -239,7 +239,7 @@ Partial Public Class PurcSaleRet
                 DBQuery(structY.Con, "UPDATE GOODDET SET [REFNO] = '" _
                         & Replace(TxtBILL.Text.Trim, "'", "''") & "',[PARTY] = " & PartyID & ",[AGENT] = " & AgentID _
                         & ",[GOODS] = " & GoodsID & ",[GNAME] = '" & Replace(TxtGoodsNm.Text, "'", "''") & "',[GCODE] = '" _
-                          & GetValue(structC.Con, "SELECT [GCODE] FROM GOODS WHERE SRNO = " & GoodsID, True) & "'," _
+                          & Replace(GetValue(structC.Con, "SELECT [GCODE] FROM GOODS WHERE SRNO = " & GoodsID, True) & "", "'", "''") & "'," _
                           & "[PARTYNM] = '" & Replace(TxtPartyNm.Text, "'", "''") & "'," _
                           & "[QTY] = " & TxtQTY.Value & ",[RATE] = " & TxtRATE.Value() & "," _
                           & "[COUNT] = " & TxtCOUNT.Value() & "," & "[REMARK] = '" _
