@@ -91,6 +91,23 @@ Public Class BillListsTests
         Again.Close()
     End Sub
 
+    ''' <summary>A goods line of a purchase return, for an item whose code has an apostrophe, is saved.</summary>
+    <Fact>
+    Public Sub PurchaseReturn_GoodsLineOfAnItemCodeWithAnApostropheIsSaved()
+        Tool.DBQuery(Tool.structC.Con, "INSERT INTO GOODS (SRNO,NAME,GCODE) VALUES (901,'WIRE','W''7')", False)
+        Dim Frm As New PurcSaleRet With {.OptionFlag = Transactions.T_PURCHASERETURN}
+        Frm.Show()
+        Frm.BtnNew.PerformClick()
+        Frm.DtDATE.Text = "21/06/2024" : Frm.TxtBILL.Text = "PR-2"
+        Frm.TxtPartyNm.SetHelpValue(Account("RIVER SUPPLIERS", Transactions.T_SUPPLIER))
+        Frm.BtnGNew.PerformClick()
+        Frm.TxtGoodsNm.SetHelpValue(901)
+        Frm.TxtQTY.Text = "2" : Frm.TxtRATE.Text = "50"
+        Frm.BtnGSave.PerformClick()
+        Assert.Equal("W'7|2", Tool.GetValue(Tool.structY.Con, "SELECT GCODE & '|' & QTY FROM GOODDET WHERE GOODS = 901"))
+        Frm.Close()
+    End Sub
+
     ''' <summary>
     ''' A sales return with its remarks, saved through its window: the list row holds them, and
     ''' Modify, which takes them from the row, saves them again.
