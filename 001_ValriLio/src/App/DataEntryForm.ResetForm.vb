@@ -197,6 +197,18 @@ Partial Public Class DataEntryForm
                     DataGrid1.Rows(rowIndex).Cells(GetTextColumn21.Name).Style.BackColor = Color.White
                 End If
                 Try
+                    DataGrid1.Item(StringAt6436, rowIndex).Value = reader(StringAt6434).ToString.Trim
+                    If DataGrid1.Item(StringAt6436, rowIndex).Value <> DefaultText() Then
+                        DataGrid1.Rows(rowIndex).DefaultCellStyle.BackColor = Color.MintCream
+                    Else
+                        DataGrid1.Rows(rowIndex).DefaultCellStyle.BackColor = Color.White
+                    End If
+
+                Catch
+
+                End Try
+
+                Try
                     Dim thirdFlag As String = GetString1102
                     If CurrentMode = ModeSummary Then
                         thirdFlag = reader(StringAt6517).ToString.Trim
@@ -268,18 +280,6 @@ Partial Public Class DataEntryForm
 
                 Try
                     DataGrid1.Rows(rowIndex).Cells(StringAt6438).Value = reader(StringAt6437)
-
-                Catch
-
-                End Try
-
-                Try
-                    DataGrid1.Item(StringAt6436, rowIndex).Value = reader(StringAt6434).ToString.Trim
-                    If DataGrid1.Item(StringAt6436, rowIndex).Value <> DefaultText() Then
-                        DataGrid1.Rows(rowIndex).DefaultCellStyle.BackColor = Color.MintCream
-                    Else
-                        DataGrid1.Rows(rowIndex).DefaultCellStyle.BackColor = Color.White
-                    End If
 
                 Catch
 
