@@ -180,7 +180,7 @@ Namespace App
                                         tax2 = Val(fields(11))
                                         rate1 = 0
                                         tax1 = Val(fields(12))
-                                        extraAmount = Val(fields(13))
+                                        extraAmount = If(fields.Count > 13, Val(fields(13)), 0)
 
                                         If taxSingle <> 0 Then
                                             taxType = 2
@@ -344,7 +344,7 @@ Namespace App
                                         tax2 = Val(fields(11))
                                         rate1 = 0
                                         tax1 = Val(fields(12))
-                                        extraAmount = Val(fields(13))
+                                        extraAmount = If(fields.Count > 13, Val(fields(13)), 0)
 
                                         If taxSingle <> 0 Then
                                             taxType = 2
