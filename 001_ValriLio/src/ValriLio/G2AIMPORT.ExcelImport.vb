@@ -203,8 +203,7 @@ Partial Public Class G2AIMPORT
                                 End If
                             Catch
                             End Try
-                            ' Item(13) is read below, so a row with only 13 fields ends in the
-                            ' Catch and is skipped.
+                            ' A row of 13 fields has no cess column, and its cess is taken as 0.
                             If Len(PartyNm) > 0 And LsCSVValue.Count >= 13 Then
                                 InvDtStr = GetSaveDateFromXL(LsCSVValue.Item(4))
                                 GInState = 1 : BtypeStr = "IntraState" : PurchType = "B2B" : PartyState = UCase(LsCSVValue.Item(6))
@@ -214,7 +213,7 @@ Partial Public Class G2AIMPORT
                                 GstRt = Val(LsCSVValue.Item(8)) : PTaxable = Val(LsCSVValue.Item(9))
                                 PIGSTRt = 0 : PIGSTVl = Val(LsCSVValue.Item(10))
                                 CGSTRt = 0 : CGSTVl = Val(LsCSVValue.Item(11))
-                                SGSTRt = 0 : SGSTVl = Val(LsCSVValue.Item(12)) : CessVl = Val(LsCSVValue.Item(13))
+                                SGSTRt = 0 : SGSTVl = Val(LsCSVValue.Item(12)) : CessVl = If(LsCSVValue.Count > 13, Val(LsCSVValue.Item(13)), 0)
                                 ' A non-zero IGST cell only decides that the bill is inter-state.
                                 ' The sheet's tax values are discarded and recomputed from the
                                 ' rate. For example, taxable 1000 at 18 gives IGST 180, or else
@@ -398,7 +397,7 @@ Partial Public Class G2AIMPORT
                                 GstRt = Val(LsCSVValue.Item(8)) : PTaxable = Val(LsCSVValue.Item(9))
                                 PIGSTRt = 0 : PIGSTVl = Val(LsCSVValue.Item(10))
                                 CGSTRt = 0 : CGSTVl = Val(LsCSVValue.Item(11))
-                                SGSTRt = 0 : SGSTVl = Val(LsCSVValue.Item(12)) : CessVl = Val(LsCSVValue.Item(13))
+                                SGSTRt = 0 : SGSTVl = Val(LsCSVValue.Item(12)) : CessVl = If(LsCSVValue.Count > 13, Val(LsCSVValue.Item(13)), 0)
                                 If PIGSTVl <> 0 Then
                                     GInState = 2 : BtypeStr = "Inter-State" : PIGSTRt = GstRt : PIGSTVl = Math.Round((PTaxable * PIGSTRt) / 100, 2)
                                 Else
