@@ -248,6 +248,10 @@ Public Class OnlineTests
         Assert.Equal(1180.0, Num(Tool.structY, "SELECT AMOUNT FROM GPURCH WHERE BILL='G/101'"))
         Assert.Equal(45.0, Num(Tool.structY, "SELECT CGST FROM GPURCH WHERE BILL='D-7'"))
         Assert.Equal("27DDDDD3333D1Z5", Tool.GetValue(Tool.structY.Con, "SELECT PGSTNO FROM GPURCH WHERE BILL='D-7'", True))
+        ' A sheet whose columns end at SGST, with no cess column.
+        File.WriteAllLines(Book, Rows.Take(9).Concat({String.Join(vbTab, {"24EEEEE4444E1Z5", "EPSILON TRADERS", "E-9", "Regular", "14-May-2024", "118", "GUJARAT", "N", "18", "100", "18", "0", "0"})}))
+        Frm.BtnXLImport.PerformClick()
+        Assert.True(118.0 = Num(Tool.structY, "SELECT AMOUNT FROM GPURCH WHERE BILL='E-9'"), String.Join(" | ", Dialogs.Shown))
         Frm.Close()
     End Sub
     <Fact>
