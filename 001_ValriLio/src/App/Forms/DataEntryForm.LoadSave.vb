@@ -14,10 +14,9 @@ Namespace App.Forms
         Private _lastPrepayment As Integer '上一次输入的预收款金额
 
         ''' <summary>
-        ''' Wired to Load, KeyDown and FormClosing, so the whole setup reruns on each of those
-        ''' events, including the grid reloads and the automatic Save.
+        ''' Wired to Load, so the setup, the grid loads and the automatic Save run once.
         ''' </summary>
-        Private Sub LoadRecord(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing, Me.KeyDown, MyBase.Load
+        Private Sub LoadRecord(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
             Try
                 ' The form stays hidden while columns, grids and queries are set up, and is shown
                 ' again only once that finishes.
