@@ -214,9 +214,9 @@ Partial Public Class EditorForm
                             CType(SeventhInputBox, TextBox).Text = StringTable.GetDefaultString()
                             Dim iss As Integer = 0
                             If (MainForm.ImportProductForm.Visible) Then
-                                iss = MainForm.ImportProductForm.GoodsGrid.CurrentRow.Cells(MainForm.ImportProductForm.MeanAction.Name).Value
+                                If MainForm.ImportProductForm.GoodsGrid.CurrentRow IsNot Nothing Then iss = MainForm.ImportProductForm.GoodsGrid.CurrentRow.Cells(MainForm.ImportProductForm.MeanAction.Name).Value
                             Else
-                                iss = MainForm.DeliveryForm.DgvGoods.CurrentRow.Cells(MainForm.DeliveryForm.ActionType.Name).Value
+                                If MainForm.DeliveryForm.DgvGoods.CurrentRow IsNot Nothing Then iss = MainForm.DeliveryForm.DgvGoods.CurrentRow.Cells(MainForm.DeliveryForm.ActionType.Name).Value
                             End If
                             ' The action value of the current grid row picks the entry. Action 2
                             ' depends only on the percent flag, actions 3 and 4 always use 6, and
