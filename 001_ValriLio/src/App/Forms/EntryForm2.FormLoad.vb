@@ -10,10 +10,9 @@ Partial Public Class EntryForm2
     Public VchEdtChk As Integer
 
     ''' <summary>
-    ''' Runs on Load and also on every KeyDown and on FormClosing, so each step below repeats for
-    ''' those events, not only when the form first opens.
+    ''' Runs on Load, so each step below runs once, when the form first opens.
     ''' </summary>
-    Private Sub LoadForm(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.FormClosing, Me.KeyDown, MyBase.Load
+    Private Sub LoadForm(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Try
             '--
             Me.Hide()
