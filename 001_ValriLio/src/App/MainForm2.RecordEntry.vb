@@ -8,7 +8,7 @@ Partial Public Class MainForm2
 
     Private _formType As String
 
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing, Me.KeyDown, MyBase.Load
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Hide()
         DataHelpers.ArrangeChildForm(Me, -1, -1, -1, True)
 
