@@ -7,7 +7,7 @@ Partial Public Class BankImportForm
 
     Public intPickGrid As Integer
 
-    Private Sub LoadFormData(sender As Object, e As EventArgs) Handles Me.KeyDown, MyBase.Load
+    Private Sub LoadFormData(sender As Object, e As EventArgs) Handles MyBase.Load
 
         DataHelpers.ArrangeChildForm(Me, -1, -1, -1, True)
 
